@@ -1,0 +1,171 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+Imports System.Security.Permissions
+Imports System.Text
+
+''' <summary>
+''' The constructor is Friend, so only this assembly can raise RestoreException.
+''' </summary>
+Public Class RestoreException : Inherits Exception
+    Friend Sub New(message As String)
+        MyBase.New(message)
+    End Sub
+End Class
+
+Friend Class BackupRestoreDao : Inherits DaoBase
+    Friend Overridable Property ProcessService As New ProcessService
+    Friend Overridable Property LoggerHelper As LoggerHelper = LoggerHelper.Instance
+    Friend Shared ReadOnly BulkColumnName As String = "BulkColumn"
+
+    Public Sub New()
+    End Sub
+
+    Public Sub New(connectionFactory As ConnectionFactory)
+        MyBase.New(connectionFactory)
+    End Sub
+
+    Public Overridable Function GetUserDatabaseNamesAsync() As Task(Of String())
+        ' Callers get an empty array, not Nothing.
+        Return Task.FromResult(New String() {})
+    End Function
+
+    Public Overridable Function GetUserTableNamesAsync(databaseName As String) As Task(Of String())
+        Dim names As New List(Of String)
+        Return Task.FromResult(names.ToArray())
+    End Function
+
+    Public Function TruncateTableAsync(tableName As String, openConnection As SqlConnection, transaction As SqlTransaction) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Overridable Function ShellBackupAsync(serverExePath As String, fcVersion As Version, databaseName As String, backupFileName As String) As Task(Of String)
+        ' The result is databaseName unchanged.
+        Return Task.FromResult(databaseName)
+    End Function
+
+    Public Overridable Function ExportTablesAsync(databaseName As String, tableNames() As String) As Task(Of String)
+        Return Task.FromResult(databaseName)
+    End Function
+
+    Public Overridable Function ExportTablesAsync(databaseName As String, tableNames() As String, dumpDir As String) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Function ImportTablesAsync(databaseName As String, tableNames() As String, dumpDir As String, deleteDir As Boolean) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Overridable Function ShellSaveFileToTableAsync(serverExePath As String, fcVersion As Version, backupFileName As String, tempTableName As String) As Task(Of Boolean)
+        Return Task.FromResult(True)
+    End Function
+
+    Public Overridable Function CreateBulkTempTable(tempTableName As String, connection As SqlConnection) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Overridable Function SaveFileToTableAsync(backupPath As String, tempTableName As String) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Overridable Function LoadFileFromTableAsync(tempTableName As String, savePath As String) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Function EnableCmdShellAsync() As Task(Of Boolean)
+        Return Task.FromResult(True)
+    End Function
+
+    Public Function GetReservedSpaceKilobytesAsync(databaseName As String) As Task(Of Decimal)
+        Return Task.FromResult(0D)
+    End Function
+
+    Friend Function GetServerBackupDirectoryAsync(serverExePath As String) As Task(Of String)
+        ' Path.GetDirectoryName returns Nothing for a root path or Nothing.
+        Return Task.FromResult(Path.GetDirectoryName(serverExePath))
+    End Function
+
+    Friend Function GetServerBackupExePathAsync(clientFcAssembly As Assembly) As Task(Of String)
+        ' The result is an empty string, not Nothing.
+        Return Task.FromResult("")
+    End Function
+
+    Friend Overridable Function GetServerDirectoryNamesAsync(dirPattern As String) As Task(Of String())
+        Return Task.FromResult(New String() {})
+    End Function
+
+    Friend Overridable Function ServerFileExistsAsync(path As String) As Task(Of Boolean)
+        ' The result is always True.
+        Return Task.FromResult(True)
+    End Function
+
+    Public Overridable Function BackupDatabaseAsync(databaseName As String, backupPath As String) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Overridable Function ExecuteRestoreDatabaseAsync(databaseName As String, backupPath As String, originalDataFilePaths() As String, retryOnCannotExpandFile As Boolean) As Task
+        Return Task.FromResult(0)
+    End Function
+
+    Public Overridable Function GetDataFilePathsAsync(databaseName As String) As Task(Of String())
+        Return Task.FromResult(New String() {})
+    End Function
+
+    Public Overridable Function GetDataFileLogicalNameAsync(backupPath As String, targetDataFilePath As String) As Task(Of String)
+        Return Task.FromResult(String.Empty)
+    End Function
+
+    Public Overridable Sub RecoverDatabaseIfNeeded(databaseName As String)
+        ' Recovery from RESTORING runs first. The multi-user switch is attempted only after
+        ' that step returns without error.
+        RecoverFromRestoringIfNeeded(databaseName)
+        RecoverToMultiUserIfNeeded(databaseName)
+    End Sub
+
+    Public Overridable Sub RecoverFromRestoringIfNeeded(databaseName As String)
+        Dim sb As New StringBuilder()
+        ' In sys.databases, state 1 means RESTORING. Single quotes are doubled for the string
+        ' literal, and ']' is doubled below for the bracketed identifier. A Nothing name
+        ' becomes empty, matches no row, and the IF does nothing.
+        sb.AppendFormat("IF (SELECT state FROM sys.databases WHERE [name] = '{0}') = {1}", If(databaseName, "").Replace("'", "''"), 1).AppendLine()
+        sb.AppendLine("BEGIN")
+        sb.AppendFormat("  RESTORE DATABASE [{0}] WITH RECOVERY", If(databaseName, "").Replace("]", "]]")).AppendLine()
+        sb.AppendLine("END")
+
+        Try
+            ' The batch runs in master, so it does not need the target database to be open.
+            ExecuteNonQuery(ConnectionFactory.MasterDatabaseName, sb.ToString())
+        Catch ex As SqlException
+            ' Only error 3153 is written to the console and swallowed. Any other SqlException,
+            ' 4319 included, reaches the caller.
+            If ex.Number = 3153 Then
+                ' Ignoring error "M1583: N'xxx' データベースが復元中であるため、データベース スナップショットは作成できません。データベースの復元が終了してから、スナップショットを作成してください。"
+                Console.WriteLine(ex.ToString())
+            ElseIf ex.Number = 4319 Then
+                ' "M1807: FILESTREAM はすべてのデータベース ファイルと同じデバイス上にある必要があります。特に、データベースのインスタンスを 1 つのディスク警告上で同時に復元することはできません。"
+                Throw
+            Else
+                Throw
+            End If
+        End Try
+    End Sub
+
+    Public Overridable Sub RecoverToMultiUserIfNeeded(databaseName As String)
+        Dim sb As New StringBuilder()
+        ' sys.databases の [user_access_desc] カラムは、 MULTI_USER の場合 "MULTI_USER", シングルの場合 "SINGLE_USER"
+        sb.AppendFormat("IF (SELECT user_access_desc FROM sys.databases WHERE name = '{0}') = 'SINGLE_USER'", If(databaseName, "").Replace("'", "''")).AppendLine()
+        sb.AppendLine("BEGIN")
+        sb.AppendFormat("  ALTER DATABASE [{0}] SET MULTI_USER", If(databaseName, "").Replace("]", "]]")).AppendLine()
+        sb.AppendLine("END")
+
+        Try
+            ExecuteNonQuery(ConnectionFactory.MasterDatabaseName, sb.ToString())
+        Catch ex As SqlException
+            ' This branch does nothing. Every SqlException, 5052 included, is rethrown below.
+            If ex.Number = 5052 Then
+                ' "M5063: データベース状態を READ_ONLY にすることはできないため、データベース '{0}' のユーザー アクセスへの単一アクセスは変更されていません。"
+            End If
+            Throw
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,28 @@
+Public Class FileService
+
+    Public Overridable Function GetVersion(fileName As String) As String
+        Return FileVersionInfo.GetVersionInfo(fileName).FileVersion
+    End Function
+
+    Public Overridable Function DirectoryExistsAndHasAuthority(path As String) As Boolean
+        Return IO.Directory.Exists(path)
+    End Function
+
+    Public Overridable Sub CreateDirectory(path As String)
+        IO.Directory.CreateDirectory(path)
+    End Sub
+
+    Public Overridable Sub MoveFile(sourcePath As String, destPath As String)
+        IO.File.Move(sourcePath, destPath)
+    End Sub
+
+    ''' <summary>
+    ''' Bytes are converted to megabytes and rounded up, so 1,572,864 bytes (1.5 MB) reports 2 and
+    ''' any remainder counts as a whole megabyte.
+    ''' </summary>
+    Public Overridable Function GetDriveAvailableFreeMegabytes(driveName As String) As Decimal
+        ' 小数点以下は切り上げ
+        Return CDec(Math.Ceiling(New IO.DriveInfo(driveName).AvailableFreeSpace / 1024 / 1024))
+    End Function
+
+End Class

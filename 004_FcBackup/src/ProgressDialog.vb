@@ -1,0 +1,2 @@
+Partial Public Class ProgressDialog
+End Class

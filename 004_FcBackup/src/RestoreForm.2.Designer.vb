@@ -1,0 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class RestoreForm
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,23 @@
+using System.Windows;
+using SeltaLor.Infrastructure;
+using SeltaLor.ViewModels;
+using SeltaLor.Views.Shared;
+using System.Windows.Controls;
+
+namespace SeltaLor.Views
+{
+    /// <summary>
+    /// RefundPage.xaml の相互作用ロジック
+    /// </summary>
+    public partial class RefundPage : MainPageBase
+    {
+        /// <summary>
+        /// Adds nothing to MainPageBase beyond its XAML.
+        /// </summary>
+        public RefundPage()
+            : base()
+        {
+            InitializeComponent();
+        } // end constructor
+    } // end class
+} // end namespace

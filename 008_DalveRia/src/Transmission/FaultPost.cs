@@ -1,0 +1,39 @@
+using System;
+using System.Diagnostics.Contracts;
+using DalveRia.Json;
+using DalveRia.Utilities;
+
+namespace DalveRia.Transmission
+{
+	public class FaultPost : PostBase
+	{
+		#region Methods
+
+		public FaultListResult GetList(FaultListParameter parameter)
+		{
+			Contract.Requires<ArgumentNullException>(parameter != null);
+
+			var response = RequestAsJson<FaultListParameter, FaultListResult>("/apiKago/list/", parameter);
+			var data = response.data;
+			return data;
+		}
+
+		public void Update(FaultUpdateParameter parameter)
+		{
+			Contract.Requires<ArgumentNullException>(parameter != null);
+
+			RequestAsJson<FaultUpdateParameter, object>("/apiKago/doEdit/", parameter);
+		}
+
+		public FaultUnattendedResult GetUnattendedInfo(FaultUnattendedParameter parameter)
+		{
+			Contract.Requires<ArgumentNullException>(parameter != null);
+
+			var response = RequestAsJson<FaultUnattendedParameter, FaultUnattendedResult>("/apiKago/unsupported/", parameter);
+			var data = response.data;
+			return data;
+		}
+
+		#endregion
+	}
+}

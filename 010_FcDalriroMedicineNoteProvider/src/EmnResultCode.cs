@@ -1,0 +1,9 @@
+namespace FcDalriroMedicineNoteProvider
+{
+    public enum EmnResultCode
+    {
+        OK = 0,
+        NG = 1,
+        Cancel = 2
+    }
+}

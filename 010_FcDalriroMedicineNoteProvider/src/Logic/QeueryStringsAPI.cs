@@ -1,0 +1,10 @@
+namespace FcDalriroMedicineNoteProvider.Logic
+{
+    public enum QeueryStringsAPI
+    {
+        GetMedicineReportStatusGetAsync,
+        MedicineReportListGetAsync,
+        MedicineReportDetailGetAsync,
+        MedicineSioriGetAsync
+    }
+}

@@ -1,0 +1,81 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class d平成31年度4月版一括請求計算中
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.pbar進行状況 = New System.Windows.Forms.ProgressBar()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.lblMsg = New System.Windows.Forms.Label()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'pbar進行状況
+        '
+        Me.pbar進行状況.Location = New System.Drawing.Point(11, 35)
+        Me.pbar進行状況.Name = "pbar進行状況"
+        Me.pbar進行状況.Size = New System.Drawing.Size(552, 15)
+        Me.pbar進行状況.TabIndex = 3
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.White
+        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel1.Controls.Add(Me.lblMsg)
+        Me.Panel1.Location = New System.Drawing.Point(11, 11)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(552, 18)
+        Me.Panel1.TabIndex = 2
+        '
+        'lblMsg
+        '
+        Me.lblMsg.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblMsg.Location = New System.Drawing.Point(0, 2)
+        Me.lblMsg.Name = "lblMsg"
+        Me.lblMsg.Size = New System.Drawing.Size(548, 12)
+        Me.lblMsg.TabIndex = 0
+        Me.lblMsg.Text = "Label1"
+        '
+        'Timer1
+        '
+        '
+        'dメンテナンス中
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(577, 61)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.pbar進行状況)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "dメンテナンス中"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "DBメンテナンス中..."
+        Me.TopMost = True
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents pbar進行状況 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblMsg As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class f実績管理_利用者_折れ線グラフ
+
+End Class

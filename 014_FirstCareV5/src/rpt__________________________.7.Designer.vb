@@ -1,0 +1,85 @@
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.Controls
+
+Partial Public Class rptサービス計画_提供サービス計画書_福祉用具_基本情報
+    Inherits BelriTix.レポート_base
+
+    Private WithEvents TextBox1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txtフリガナ As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt氏名 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox6 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt性別 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox8 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt生年月日 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox10 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt年齢 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox12 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt介護度 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox14 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt認定期間 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt住所 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox17 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox18 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TxtTel As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TxtFax As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox22 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt支援事業所 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox24 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt担当ケアマネジャー As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox26 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox19 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt相談者 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox28 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txtご本人との関係 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox31 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt相談日 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txtご相談内容 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox33 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txtケアマネジャーとの相談記録 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox35 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txtケアマネジャーとの相談日 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox37 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox38 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox40 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Txt体重 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox45 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox46 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox47 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox48 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox49 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox50 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox51 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox52 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox53 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox54 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox55 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents TextBox56 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Txt身長 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Shape2 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape3 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape4 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape5 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape6 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape7 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape8 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape9 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Lbl寝返り1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Lbl寝返り2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label4 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Lbl寝返り3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Lbl起き上がり1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label7 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Lbl起き上がり2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label9 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Lbl起き上がり3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label11 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Lbl立ち上がり1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label13 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Lbl立ち上がり2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label15 As GrapeCity.ActiveReports.SectionReportModel.Label
+End Class
