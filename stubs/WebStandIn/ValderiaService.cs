@@ -180,7 +180,8 @@ namespace WebStandIn
                 {
                     ["kokuhoseikyu_data_id"] = id,
                     ["jigyosho_id"] = office,
-                    ["uketsuke_data_file_name"] = fileName,
+                    ["valderia_file_name"] = fileName,
+                    ["created_date"] = UnixMs(DateTime.UtcNow),
                     ["soshin_date"] = UnixMs(DateTime.UtcNow),
                     ["shinsashori_nengetsu"] = DateTime.Now.ToString("yyyyMM"),
                     ["shomeisoshin_kihon_status_code"] = "",
@@ -242,7 +243,7 @@ namespace WebStandIn
         private static void DownloadClaim(HttpListenerContext context, Store store, JObject p)
         {
             var claim = FindClaim(store, p, out _);
-            File(context, store, "claimfile-" + claim["kokuhoseikyu_data_id"], (string)claim["uketsuke_data_file_name"]);
+            File(context, store, "claimfile-" + claim["kokuhoseikyu_data_id"], (string)claim["valderia_file_name"]);
         }
 
         // ---- notices, faults, refunds, service end

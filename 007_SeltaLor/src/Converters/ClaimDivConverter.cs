@@ -15,9 +15,9 @@ namespace SeltaLor.Converters
         {
             switch (value)
             {
-                case ClaimDiv.KaigoKyufuhi:
+                case ClaimDiv.Care:
                     return "介護";
-                case ClaimDiv.SogoJigyouhi:
+                case ClaimDiv.Total:
                     return "総合事業";
             }
             // A null result leaves the bound text empty or shows the binding's fallback.

@@ -27,8 +27,8 @@ namespace SeltaLor.Converters
                     return item;
                 }
             }
-            // Null or unknown text falls back to NotRefund.
-            return RefundStatus.NotRefund;
+            // Null or unknown text falls back to ToBeConfirmed.
+            return RefundStatus.ToBeConfirmed;
         }
     }
 }

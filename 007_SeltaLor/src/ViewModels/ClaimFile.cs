@@ -5,7 +5,7 @@ namespace SeltaLor.ViewModels
     using System.ComponentModel.DataAnnotations;
     using System.IO;
     using System.Linq;
-    using SeltaLor.Infrastructure.Messages;
+    using static SeltaLor.Infrastructure.Messages;
     using SeltaLor.Validation;
     using SeltaLor.ViewModels.Services;
     using DalveRia.Utilities;

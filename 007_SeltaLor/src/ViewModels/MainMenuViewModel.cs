@@ -2,7 +2,7 @@ using System.Windows;
 using System.Windows.Input;
 using System.Runtime.CompilerServices;
 using System.Xaml;
-using SeltaLor.Infrastructure.Messages;
+using static SeltaLor.Infrastructure.Messages;
 using SeltaLor.Views;
 using SeltaLor.Infrastructure;
 using DalveRia;

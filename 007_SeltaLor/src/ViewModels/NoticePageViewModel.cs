@@ -290,8 +290,8 @@ namespace SeltaLor.ViewModels
             // IsFilling is true only while the window is blocked for the synchronous GetList call.
             using (var blocker = new UIBlocker(
                 ApplicationInfoService.MainWindow,
-                onBeforeBlocking: () => this.IsFilling = true,
-                onAfterUnblocking: () => this.IsFilling = false))
+                () => this.IsFilling = true,
+                () => this.IsFilling = false))
             {
                 var transmission = new NoticePost();
                 result = transmission.GetList(parameter);

@@ -1,5 +1,5 @@
 using SeltaLor.Infrastructure;
-using SeltaLor.Infrastructure.Messages;
+using static SeltaLor.Infrastructure.Messages;
 using SeltaLor.Properties;
 using SeltaLor.Views;
 using DalveRia.Json;

@@ -101,13 +101,13 @@ namespace SeltaLor.ViewModels {
         }
 
         /// <summary>
-        /// Done is left out, so it cannot be chosen when editing a record.
+        /// AutoJudge (set by the server) is left out, so it cannot be chosen when editing a record.
         /// </summary>
         public static OrderedDictionary GetRefundStatusesForEdit() {
             var od = new OrderedDictionary();
             foreach (var item in
                 RefundStatusExtensions.GetItems()
-                .Where(s => s != RefundStatus.Done)) {
+                .Where(s => s != RefundStatus.AutoJudge)) {
                 od.Add(item, item.GetCaption());
             }
             return od;

@@ -207,8 +207,8 @@ namespace SeltaLor.ViewModels
             // GetList call.
             using (
                 var blocker = new UIBlocker(
-                    ApplicationInfoService.MainWindow, preprocess: () => { this.IsFilling = true; },
-                    cleanup: () => { this.IsFilling = false; }))
+                    ApplicationInfoService.MainWindow, () => { this.IsFilling = true; },
+                    () => { this.IsFilling = false; }))
             {
                 var listGetter = new ServiceEndPost();
                 listResult = listGetter.GetList(listParameter);
