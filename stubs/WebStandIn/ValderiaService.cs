@@ -24,7 +24,7 @@ namespace WebStandIn
     /// claims-{jigyosho_id}.json [valderia_map records]; claimfile-{id} (sent CSV);
     /// notices-{jigyosho_id}.json [notice records]; noticefile-{no}-{file_name};
     /// kago-{jigyosho_id}.json / henrei-{jigyosho_id}.json [records]; servicecancel-{jigyosho_id}.json [records];
-    /// servicecancelfile-{data_id}-{file_type}; document-{tsuchibunsho_number}-{document_kind}.{csv|pdf};
+    /// servicecancelfile-{data_id}-{file_type}; pull-{api}-{kind}-{jigyosho_id}.json (last refresh request); document-{tsuchibunsho_number}-{document_kind}.{csv|pdf};
     /// errorcsv-{id}.csv; precheck-{id}.json; {listSend|listReviewResultWithDate|...}-{shinsashori_nengetsu}.json.
     /// </summary>
     public sealed class ValderiaService : IService
@@ -80,7 +80,8 @@ namespace WebStandIn
                         case "/apiNotify/pulln":
                         case "/apiNotify/pullf":
                         case "/apiServiceCancel/updateInfo":
-                            Office(token, p);
+                            // The pull request itself is what is kept: pull-{api}-{kind}-{jigyosho_id}.json holds the last one.
+                            Put(store, "pull-" + path.Split('/')[1] + "-" + path.Split('/')[2] + "-" + Office(token, p) + ".json", p);
                             Ok(context, "success");
                             return;
                         case "/apiNotify/list": Page(context, store, "notices-" + Office(token, p) + ".json", "oshirase_list", (int?)p["offset"] ?? 0); return;

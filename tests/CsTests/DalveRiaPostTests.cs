@@ -15,6 +15,7 @@ using Xunit;
 namespace CsTests
 {
     /// <summary>008's Post calls against the VALDERIA stand-in hosted in-process on a free port.</summary>
+    [Collection("Valderia")]
     public class DalveRiaPostTests : IDisposable
     {
         private readonly WebStandInServer server;
