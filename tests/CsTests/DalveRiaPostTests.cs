@@ -5,6 +5,7 @@ using System.Net;
 using System.Net.Http;
 using System.Net.Sockets;
 using System.Text;
+using DalveRia.Account;
 using DalveRia.Json;
 using DalveRia.Transmission;
 using DalveRia.Utilities;
@@ -126,6 +127,27 @@ namespace CsTests
             var tooMany = new ClaimParameter("t", "J1");
             for (var i = 0; i <= ClaimParameter.MaxFileCount; i++) tooMany.ClaimFileEntries.Add(new ClaimFileEntry("f" + i + ".csv"));
             Assert.Throws<ArgumentOutOfRangeException>(() => new ClaimPost().Send(tooMany));
+        }
+
+        [Fact]
+        public void AccountLookup_IsRefused_SoTheOptionStaysUnlicensed()
+        {
+            AccountClient.BaseAddress = server.BaseUrl;
+            var ex = Assert.Throws<AccountException>(() => new AccountClient("token").GetValderiaAccount(new AccountParameter { cloudcode = "12345678" }));
+            Assert.Equal(AccountResultCode.ValderiaIdErr, ex.ResultCode);
+            Assert.False(ex.IsSystemFailure);
+        }
+
+        [Fact]
+        public void OfficeNumber_IsReadFromPlainFiles_AndEncryptedOnesNeedTheHiddenKey()
+        {
+            var csv = Path.Combine(data, "A1.csv");
+            File.WriteAllText(csv, "1,2,3,4,5,6,7,1234567890,9\r\n", ClaimFileUtility.FileEncoding);
+            Assert.Equal("1234567890", ClaimFileUtility.GetOfficeNumber(csv));
+
+            var dso = Path.Combine(data, "A1.dso");
+            File.WriteAllBytes(dso, new byte[0]);
+            Assert.Throws<FormatException>(() => ClaimFileUtility.GetOfficeNumber(dso));
         }
     }
 }

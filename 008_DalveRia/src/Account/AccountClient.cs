@@ -35,10 +35,10 @@ namespace DalveRia.Account
             {
                 request.Headers.Add("X-Api-Token", apiToken ?? "");
                 request.Content = new ObjectContent<AccountParameter>(parameter, new System.Net.Http.Formatting.JsonMediaTypeFormatter());
-                using (var response = client.SendAsync(request).Result)
+                using (var response = AsyncUtility.GetTaskResult(client.SendAsync(request)))
                 {
                     response.EnsureSuccessStatusCode();
-                    var result = response.Content.ReadAsAsync<AccountResult>().Result;
+                    var result = AsyncUtility.GetTaskResult(response.Content.ReadAsAsync<AccountResult>());
                     if (result.result_code != AccountResultCode.Success)
                     {
                         throw new AccountException(result.result_code, result.message);
