@@ -24,7 +24,7 @@ namespace WebStandIn
     /// claims-{jigyosho_id}.json [valderia_map records]; claimfile-{id} (sent CSV);
     /// notices-{jigyosho_id}.json [notice records]; noticefile-{no}-{file_name};
     /// kago-{jigyosho_id}.json / henrei-{jigyosho_id}.json [records]; servicecancel-{jigyosho_id}.json [records];
-    /// servicecancelfile-{data_id}-{file_type}; pull-{api}-{kind}-{jigyosho_id}.json (last refresh request); document-{tsuchibunsho_number}-{document_kind}.{csv|pdf};
+    /// servicecancelfile-{data_id}-{file_type}.{csv|pdf}; pull-{api}-{kind}-{jigyosho_id}.json (last refresh request); document-{tsuchibunsho_number}-{document_kind}.{csv|pdf};
     /// errorcsv-{id}.csv; precheck-{id}.json; {listSend|listReviewResultWithDate|...}-{shinsashori_nengetsu}.json.
     /// </summary>
     public sealed class ValderiaService : IService
@@ -96,7 +96,7 @@ namespace WebStandIn
                         case "/apiServiceCancel/list": Page(context, store, "servicecancel-" + Office(token, p) + ".json", "service_cancel_info_list", (int?)p["offset"] ?? 0); return;
                         case "/apiServiceCancel/csvDownload":
                         case "/apiServiceCancel/pdfDownload":
-                            File(context, store, "servicecancelfile-" + p["data_id"] + "-" + p["file_type"], null); return;
+                            File(context, store, "servicecancelfile-" + p["data_id"] + "-" + p["file_type"] + (path.EndsWith("csvDownload") ? ".csv" : ".pdf"), null); return;
                     }
                     throw new Failure(404, "DK400", "no such API: " + path);
                 }
