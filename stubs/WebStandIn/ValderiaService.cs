@@ -20,12 +20,13 @@ namespace WebStandIn
     /// <summary>
     /// Store "valderia" entries:
     /// account-{hojin}-{login}.json {password, jigyosho_list:[{jigyosho_id, jigyosho_number, jigyosho_name}]};
-    /// token-{token}.json {hojin_id, login_id, jigyosho_ids, expires (unix ms)};
+    /// token-{token}.json {hojin_id, login_id, jigyosho_ids, jigyosho_list, expires (unix ms)};
     /// claims-{jigyosho_id}.json [valderia_map records]; claimfile-{id} (sent CSV);
     /// notices-{jigyosho_id}.json [notice records]; noticefile-{no}-{file_name};
     /// kago-{jigyosho_id}.json / henrei-{jigyosho_id}.json [records]; servicecancel-{jigyosho_id}.json [records];
     /// servicecancelfile-{data_id}-{file_type}.{csv|pdf}; pull-{api}-{kind}-{jigyosho_id}.json (last refresh request); document-{tsuchibunsho_number}-{document_kind}.{csv|pdf};
-    /// errorcsv-{id}.csv; precheck-{id}.json; {listSend|listReviewResultWithDate|...}-{shinsashori_nengetsu}.json.
+    /// errorcsv-{id}.csv; precheck-{id}.json; {listReviewResultWithDate|listPaymentWithDate|...PartWithDate}-{shinsashori_nengetsu}.json
+    /// (review and payment results come from the federation, so they are answered from what is put there).
     /// </summary>
     public sealed class ValderiaService : IService
     {
@@ -57,7 +58,7 @@ namespace WebStandIn
                     switch (path)
                     {
                         case "/apiViewResult/list": OfficeLists(context, store, p); return;
-                        case "/apiViewResult/listSend":
+                        case "/apiViewResult/listSend": CorpClaimList(context, store, token, p); return;
                         case "/apiViewResult/listReviewResultWithDate":
                         case "/apiViewResult/listPaymentWithDate":
                         case "/apiViewResult/listReviewResultPartWithDate":
@@ -134,6 +135,7 @@ namespace WebStandIn
                 ["hojin_id"] = p["hojin_id"],
                 ["login_id"] = p["login_id"],
                 ["jigyosho_ids"] = new JArray(offices.Select(o => o["jigyosho_id"])),
+                ["jigyosho_list"] = offices,
                 ["expires"] = UnixMs(DateTime.UtcNow + TokenLifetime),
             });
             Ok(context, new JObject { ["access_token"] = token, ["jigyosho_list"] = offices });
@@ -213,6 +215,40 @@ namespace WebStandIn
                 ["shiharai_tsuchi_list"] = new JArray(),
                 ["shinsa_kekka_list"] = new JArray(),
             }));
+        }
+
+        /// <summary>The sent claims of the month, per office of the token's user.</summary>
+        private static void CorpClaimList(HttpListenerContext context, Store store, JObject token, JObject p)
+        {
+            var month = (string)p["shinsashori_nengetsu"];
+            var months = new SortedSet<string>();
+            if (month != null) months.Add(month);
+            var records = new JArray();
+            int count = 0, amount = 0;
+            foreach (var office in ((JArray)token["jigyosho_list"] ?? new JArray()).Cast<JObject>())
+            {
+                var claims = ((Held(store, "claims-" + office["jigyosho_id"] + ".json") as JArray) ?? new JArray()).Cast<JObject>().ToList();
+                foreach (var c in claims) months.Add((string)c["shinsashori_nengetsu"]);
+                var ofMonth = claims.Where(c => (string)c["shinsashori_nengetsu"] == month).ToList();
+                var sum = ofMonth.Sum(c => (int?)c["soseikyugaku_total"] ?? 0);
+                count += ofMonth.Count;
+                amount += sum;
+                records.Add(new JObject
+                {
+                    ["jigyosho_id"] = office["jigyosho_id"],
+                    ["jigyosho_number"] = office["jigyosho_number"],
+                    ["jigyosho_name"] = office["jigyosho_name"],
+                    ["bunrui_list"] = new JArray(new JObject { ["bunrui"] = 1, ["soshin_kensu_total"] = ofMonth.Count, ["soshin_kingaku_total"] = sum, ["soshin_status"] = ofMonth.Count > 0 ? 1 : 0 }),
+                });
+            }
+            Ok(context, new JObject
+            {
+                ["shinsa_nengetsu"] = month,
+                ["jigyosho_soshin_record_info_list"] = records,
+                ["shinsa_nengetsu_list"] = new JArray(months.Reverse()),
+                ["soshin_kensu_total_all_jigyosho"] = count,
+                ["soshin_kingaku_total_all_jigyosho"] = amount,
+            });
         }
 
         private static JObject FindClaim(Store store, JObject p, out string office)
