@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
-# Starts the S3 stand-in (the npm package s3rver, pinned in stubs/s3rver/package-lock.json) on 127.0.0.1 in the
-# background, with the buckets the programs use (013: example-backup-bucket, 003: miretra-v7-example).
+# Starts the S3 stand-in (the npm package s3rver, pinned in stubs/s3rver/package-lock.json, run by stubs/s3rver/start.js
+# which also decodes the SDK's aws-chunked uploads) on 127.0.0.1 in the background, with the buckets the programs use
+# (013: example-backup-bucket, 003: miretra-v7-example).
 # Keys: s3rver's defaults S3RVER/S3RVER, which stubs/CognitoStandIn hands to the AWS SDK.
 # Usage: stubs/start-s3.sh [port] [data folder]   (defaults 4568, /tmp/s3standin)
 set -euo pipefail
@@ -9,7 +10,6 @@ port="${1:-4568}"; data="${2:-/tmp/s3standin}"
 command -v npm >/dev/null || { apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y nodejs npm; }
 [ -x "$here/s3rver/node_modules/.bin/s3rver" ] || (cd "$here/s3rver" && npm ci --no-audit --no-fund >/dev/null)
 mkdir -p "$data"
-nohup "$here/s3rver/node_modules/.bin/s3rver" -d "$data" -a 127.0.0.1 -p "$port" --no-vhost-buckets \
-  --configure-bucket example-backup-bucket --configure-bucket miretra-v7-example >/tmp/s3standin.log 2>&1 &
+nohup node "$here/s3rver/start.js" "$port" "$data" example-backup-bucket miretra-v7-example >/tmp/s3standin.log 2>&1 &
 for _ in $(seq 50); do grep -q "listening" /tmp/s3standin.log 2>/dev/null && exit 0; sleep 0.2; done
 cat /tmp/s3standin.log; exit 1

@@ -3,9 +3,9 @@ Option Explicit On
 
 Imports FCLib.fc.server
 
-Public Module MainAction    '20160801
+Partial Public Module MainAction    '20160801
 
-    Private sslCreator As SslStreamCreator
+    Private WithEvents sslCreator As New SslStreamCreator
 
     Public cts As System.Threading.CancellationTokenSource
     Private progressWindowS3upload As cバックアップアップロード状況
@@ -28,11 +28,11 @@ Public Module MainAction    '20160801
     'インナーエラー
     Private Const INNERRET_INCORRECT_PARAM As String = "ER"   '引数の異数 
 
-    Private is通信エラー As Boolean
+    Public is通信エラー As Boolean
 
     Private threadS3Abort As Object
 
-    Async Sub Main()
+    Async Function Main() As Task
         Dim cmdArgs() As String = mCmdArgs
         Dim ret As String = "0000" 'サーバーからの戻り=「処理に成功した場合の戻り 4バイト or エラーコード 4バイト」
         Dim mid返却サフィックス As String = "0000"
@@ -102,14 +102,14 @@ Public Module MainAction    '20160801
                 mid返却サフィックス = "S3NG"
                 ' Output is suffix plus four-character ret, for example "S3NG0000".
                 ReturnWriteLine(mid返却サフィックス & ret)
-                Exit Sub
+                Exit Function
         End Select
         progressWindowS3upload.Getフォーム_クライアント.Dispose()
         If "" = strURLupload Then
             mid返却サフィックス = INNERRET_NOTGET_UPLOADURL
             logger.WriteTraceLog("ERROR_" & mid返却サフィックス & ret & "：URLの取得に失敗しました。", Nothing, "", False)
             ReturnWriteLine(mid返却サフィックス & ret)
-            Exit Sub
+            Exit Function
         End If
 
         Dim strFileName As String = backupfile
@@ -118,7 +118,7 @@ Public Module MainAction    '20160801
             mid返却サフィックス = INNERRET_BKUPUPLOAD_EXISTS
             logger.WriteTraceLog("ERROR_" & mid返却サフィックス & ret & "：バックアップファイルが存在しません。", Nothing, "", False)
             ReturnWriteLine(mid返却サフィックス & ret)
-            Exit Sub
+            Exit Function
         End If
 
         Dim targetUri As New Uri(strURLbkupupload)                                'URL設定
@@ -214,7 +214,7 @@ Public Module MainAction    '20160801
                                 fs.Close()
                                 mid返却サフィックス = INNERRET_TERMINATE
                                 ReturnWriteLine(mid返却サフィックス & ret)
-                                Exit Sub
+                                Exit Function
                             End If
                         End If
                         ' The progress check runs before this test, so the final empty read still
@@ -270,5 +270,5 @@ Public Module MainAction    '20160801
         ' The success output is "0000" followed by the server's four-digit code.
         ReturnWriteLine(mid返却サフィックス & ret)
 
-    End Sub
+    End Function
 End Module

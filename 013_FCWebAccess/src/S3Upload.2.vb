@@ -22,10 +22,10 @@ Partial Public Class S3Upload
 
 
     Public Async Function putS3MultPartAsync(filepath As String, s3filepath As String, progress As IProgress(Of S3UploadProgressInfo), cancelToken As Threading.CancellationToken) As Task(Of String)
-        Dim fileName As String = Path.GetFileName(filepath)
-        ' s3filepath is joined to the bucket name after a slash, for example
-        ' "example-backup-bucket/C01-1234".
-        Dim bucketName As String = "example-backup-bucket" & "/" & s3filepath
+        ' The object sits in the folder s3filepath of the bucket, for example key "C01-1234/<file name>" in
+        ' "example-backup-bucket" (the SDK takes no folder in the bucket name).
+        Dim fileName As String = s3filepath & "/" & Path.GetFileName(filepath)
+        Dim bucketName As String = targetBucketName
         Dim s3Client As AmazonS3Client = createS3Clienet()
         Dim uploadResponses As New List(Of UploadPartResponse)()
 

@@ -7,7 +7,7 @@ Imports Amazon.CognitoIdentity
 Imports Amazon.S3
 Imports Amazon.S3.Model
 
-Public Class S3Upload
+Partial Public Class S3Upload
 
 	Public Const targetBucketName As String = "example-backup-bucket"
 
@@ -25,92 +25,24 @@ Public Class S3Upload
 
 		Dim s3config = New AmazonS3Config()
 		With s3config
-			.ServiceURL = "s3.amazonaws.com"
+			.ServiceURL = "https://s3.amazonaws.com"
 			.RegionEndpoint = Amazon.RegionEndpoint.APNortheast1
 		End With
+		' The setting S3.ServiceURL (with S3.ForcePathStyle) points the client at another S3 endpoint.
+		Dim serviceUrlSetting As String = System.Configuration.ConfigurationManager.AppSettings("S3.ServiceURL")
+		If Not String.IsNullOrEmpty(serviceUrlSetting) Then
+			s3config.AuthenticationRegion = s3config.RegionEndpoint.SystemName
+			s3config.ServiceURL = serviceUrlSetting
+			s3config.ForcePathStyle = (System.Configuration.ConfigurationManager.AppSettings("S3.ForcePathStyle") = "true")
+		End If
 
 		Return New AmazonS3Client(credentials, s3config)
-	End Function
-
-	Public Class S3UploadProgressInfo
-		Public value As Long
-		Public message As String
-
-		Public Sub New(value As Long, message As String)
-			Me.value = value
-			Me.message = message
-		End Sub
-	End Class
-
-	Public Async Function putS3MultPartAsync(ByVal filePath As String, cloudcode As String, progress As IProgress(Of S3UploadProgressInfo), ct As CancellationToken) As Task(Of String)
-
-		Dim objS3 = createS3Clienet()
-		' The part size is 1024 × 1024 = 1,048,576 bytes.
-		Dim LO64 = Long.Parse("1024") * Long.Parse("1024")
-
-		' マルチパート　アップロードの開始
-		Dim objInitiate As New InitiateMultipartUploadRequest() With {
-		   .BucketName = targetBucketName, .Key = cloudcode & "/" & Path.GetFileName(filePath)
-		}
-		Dim objInitiateResponse As InitiateMultipartUploadResponse
-		objInitiateResponse = objS3.InitiateMultipartUpload(objInitiate)
-
-		' アップロードパートの設定
-		Dim uploadPartNum As Integer = 0
-		Dim objUpload As New UploadPartRequest() With {
-			.BucketName = targetBucketName,
-			.Key = cloudcode & "/" & Path.GetFileName(filePath), .UploadId = objInitiateResponse.UploadId, .FilePath = filePath
-		}
-
-		Dim lnFileWans As Long
-		' A missing file counts as 0 bytes, which gives zero parts, so no part upload or
-		' completion happens.
-		Dim lnFileSize As Long = If(File.Exists(filePath), New FileInfo(filePath).Length, 0)
-		Dim percent As Integer
-
-		'１パート分のデータにて実行
-		lnFileWans = lnFileSize \ LO64 + IIf(lnFileSize Mod LO64 = 0, 0, 1)
-		For lnFileCount As Integer = 0 To lnFileWans - 1
-			If lnFileWans = 0 Then Exit For
-			Try
-				objUpload.UploadPartNumber = uploadPartNum + 1
-				objUpload.PartSize = LO64
-				' Part N starts at byte (N − 1) × 1 MiB, e.g. part 3 starts at 2,097,152.
-				objUpload.FilePosition = uploadPartNum * LO64
-
-				objS3.UploadPart(objUpload)
-				uploadPartNum += 1
-				' 処理済みパーセント
-
-				percent = uploadPartNum * 100 \ lnFileWans
-				progress?.Report(New S3UploadProgressInfo(percent, ""))
-
-				' Cancellation is checked only after a part finishes, so a part in progress always
-				' completes first.
-				If ct.IsCancellationRequested Then
-					Throw New OperationCanceledException
-				End If
-
-			Catch asex As AmazonS3Exception
-				' Any failure aborts the multipart upload so the parts sent so far are discarded.
-				objS3.AbortMultipartUpload(New AbortMultipartUploadRequest() With {.BucketName = targetBucketName, .Key = objInitiate.Key, .UploadId = objInitiateResponse.UploadId})
-				Throw asex
-			Catch ex As Exception
-				objS3.AbortMultipartUpload(New AbortMultipartUploadRequest() With {.BucketName = targetBucketName, .Key = objInitiate.Key, .UploadId = objInitiateResponse.UploadId})
-				Throw ex
-			End Try
-
-		Next
-
-		' アップロードの最終処理
-		If lnFileWans > 0 Then CompleteMultipartUpload(objInitiate.Key, objInitiateResponse, objS3, uploadPartNum)
-		Return ""
 	End Function
 
 	Private Sub completeMultipartUpload(destFilePrefix As String, objInitiateResponse As InitiateMultipartUploadResponse, objS3 As AmazonS3Client, uploadPartNum As Integer)
 		Dim completeRequest As New CompleteMultipartUploadRequest() With {.BucketName = targetBucketName, .Key = destFilePrefix, .UploadId = objInitiateResponse.UploadId}
 		' ETags are taken from ListParts instead of being collected from each part response.
-		completeRequest.AddPartETags(objS3.ListParts(New ListPartsRequest() With {.BucketName = targetBucketName, .Key = destFilePrefix, .UploadId = objInitiateResponse.UploadId}))
+		completeRequest.AddPartETags(objS3.ListParts(New ListPartsRequest() With {.BucketName = targetBucketName, .Key = destFilePrefix, .UploadId = objInitiateResponse.UploadId}).Parts)
 		objS3.CompleteMultipartUpload(completeRequest)
 	End Sub
 

@@ -43,17 +43,9 @@ Public Class SQLServerAccess
     Private SQLServer_UserID As String = "sa"
     Private SQLServer_Password As String = "<DB_PASSWORD>"
     Private mCn As SqlClient.SqlConnection = Nothing
+    Public isDB接続エラー As Boolean
 
     Const WAIT_TIMEOUT = 258
-
-    Private Declare Function OpenProcess Lib "kernel32" ( _
-       ByVal dwDesiredAccess As Integer, _
-       ByVal bInheritHandle As Integer, _
-       ByVal dwProcessId As Integer) As Integer
-
-    Private Declare Function WaitForSingleObject Lib "kernel32" ( _
-       ByVal hHandle As Integer, _
-       ByVal dwMilliseconds As Integer) As Integer
 
     Sub New(Optional サーバ稼働チェック As Boolean = True, Optional Isエディション判定 As Boolean = False)
 
@@ -1117,20 +1109,14 @@ Public Class SQLServerAccess
         Try
             If is終了するまで待つ Then
                 Dim iTaskID As Integer
-                Dim iErrorCode As Integer
-                Dim hProcess As Integer
-
-                Const SYNCHRONIZE = &H100000
-                Const WAIT_TIMEOUT = 258
 
                 iTaskID = Shell(プログラム名_フルパス, 起動後のウィンドウスタイル)
 
-                hProcess = OpenProcess(SYNCHRONIZE, -1, iTaskID)
-
-                Do
-                    iErrorCode = WaitForSingleObject(hProcess, 500)
-                    System.Windows.Forms.Application.DoEvents()
-                Loop Until iErrorCode <> WAIT_TIMEOUT
+                ' Waits for the started program to end (a program already ended has no process left to wait for).
+                Try
+                    Process.GetProcessById(iTaskID).WaitForExit()
+                Catch ex As ArgumentException
+                End Try
 
             Else
                 Shell(プログラム名_フルパス, 起動後のウィンドウスタイル)
