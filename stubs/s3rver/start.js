@@ -1,7 +1,10 @@
-// S3 stand-in: the npm package s3rver on 127.0.0.1 (started by stubs/start-s3.sh), with one addition that S3 has
-// and s3rver lacks: bodies sent as SigV4 streaming uploads ("aws-chunked", which the AWS SDK for .NET uses for
-// PutObject/UploadPart) are decoded to their data before s3rver stores them.
+// S3 stand-in: the npm package s3rver on 127.0.0.1 (started by stubs/start-s3.sh), with two things that S3 has and
+// s3rver lacks: bodies sent as SigV4 streaming uploads ("aws-chunked", which the AWS SDK for .NET uses for
+// PutObject/UploadPart) are decoded to their data before s3rver stores them, and AbortMultipartUpload
+// (DELETE <key>?uploadId=<id>) drops the parts of an unfinished multipart upload.
 // Usage: node start.js <port> <data folder> <bucket>...
+const fs = require('fs');
+const path = require('path');
 const S3rver = require('s3rver');
 const { Transform } = require('stream');
 
@@ -48,6 +51,21 @@ server.middleware.unshift(async (ctx, next) => {
     ctx.req = decoded;
   }
   await next();
+});
+server.middleware.unshift(async (ctx, next) => {
+  if (ctx.method !== 'DELETE' || ctx.query.uploadId === undefined) return next();
+  const bucket = decodeURIComponent(ctx.path.split('/')[1]);
+  const parts = path.join(directory, bucket, '._S3rver_uploads', path.basename(ctx.query.uploadId));
+  if (!fs.existsSync(parts)) {
+    ctx.status = 404;
+    ctx.type = 'application/xml';
+    ctx.body = '<?xml version="1.0" encoding="UTF-8"?>\n<Error><Code>NoSuchUpload</Code>' +
+      '<Message>The specified upload does not exist.</Message></Error>';
+    return undefined;
+  }
+  fs.rmSync(parts, { recursive: true, force: true });
+  ctx.status = 204;
+  return undefined;
 });
 server.run((err, address) => {
   if (err) throw err;
