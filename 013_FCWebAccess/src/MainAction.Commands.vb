@@ -73,24 +73,17 @@ Partial Public Module MainAction
     End Function
 
     ''' <summary>
-    ''' Runs an upload inside a WinForms message loop: its windows and the awaits after them continue on this
-    ''' thread. A failure is thrown again here once the loop has ended.
+    ''' Runs an upload on this thread with WinForms messages pumped until it ends: its windows and the awaits
+    ''' after them continue here. A failure is thrown again here.
     ''' </summary>
     Private Sub RunInMessageLoop(work As Func(Of Task))
-        Dim failure As Exception = Nothing
-        Dim context As New ApplicationContext
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
-        SynchronizationContext.Current.Post(Async Sub(state)
-                                                Try
-                                                    Await work()
-                                                Catch ex As Exception
-                                                    failure = ex
-                                                Finally
-                                                    context.ExitThread()
-                                                End Try
-                                            End Sub, Nothing)
-        Application.Run(context)
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Dim running As Task = work()
+        Do Until running.IsCompleted
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        running.GetAwaiter().GetResult()
     End Sub
 
     ''' <summary>
