@@ -1,0 +1,77 @@
+''' <summary>
+''' A combo or list item: the text shown (ToString) and the key behind it (内部キー). An item with
+''' columns is built as (text1, text2, width1, text3, width2, ..., key): each further text is drawn at
+''' the given offset (表示テキスト情報).
+''' </summary>
+Public Class cComboData
+    ''' <summary>One drawn column of an item.</summary>
+    Public Class ComboTextItem
+        Public 表示テキスト As String = ""
+        Public 表示位置 As Integer = 0
+        Public 表示色 As Color = Color.Black
+    End Class
+
+    Public 表示テキスト As String
+    Public 内部キー As String
+    ''' <summary>The key as the caller gave it (an object when not text).</summary>
+    Public キー値 As Object
+    Public 表示テキスト情報 As List(Of ComboTextItem)
+
+    Public Sub New()
+        Me.New("", "")
+    End Sub
+    Public Sub New(ByVal text As String, ByVal ParamArray rest() As Object)
+        表示テキスト = If(text, "")
+        If rest Is Nothing OrElse rest.Length = 0 Then
+            内部キー = 表示テキスト
+            Exit Sub
+        End If
+        キー値 = rest(rest.Length - 1)
+        内部キー = If(キー値 Is Nothing, "", キー値.ToString())
+        If rest.Length >= 3 Then
+            表示テキスト情報 = New List(Of ComboTextItem) From {New ComboTextItem With {.表示テキスト = 表示テキスト}}
+            Dim x As Integer = 0
+            For i As Integer = 0 To rest.Length - 3 Step 2
+                x += Global.FCLib.fc.fc.ToInt(rest(i + 1))
+                表示テキスト情報.Add(New ComboTextItem With {.表示テキスト = If(rest(i), "").ToString(), .表示位置 = x})
+            Next
+        End If
+    End Sub
+
+    ''' <summary>The key of the item a combo shows: its selected item's, or "" when it shows none.</summary>
+    Public Shared Function get__pValue(ByVal cmb As ComboBox) As String
+        Dim cd = TryCast(cmb.SelectedItem, cComboData)
+        If cd Is Nothing Then Return ""
+        Return cd.内部キー
+    End Function
+
+    Public Overrides Function ToString() As String
+        Return 表示テキスト
+    End Function
+End Class
+
+''' <summary>A list row with a check box: checked state, two texts, a key, and drawn columns added by _MyAddItem.</summary>
+Public Class c一覧ComboData
+    Public IsChecked As Boolean
+    Public 表示テキスト As String
+    Public 表示テキスト2 As String
+    Public 内部キー As String
+    Public 表示テキスト情報 As New List(Of cComboData.ComboTextItem)
+
+    Public Sub New(ByVal isChecked As Boolean, ByVal text As String, ByVal text2 As String, ByVal key As Object)
+        Me.IsChecked = isChecked
+        表示テキスト = If(text, "")
+        表示テキスト2 = If(text2, "")
+        内部キー = If(key Is Nothing, "", key.ToString())
+    End Sub
+
+    ''' <summary>Adds a column drawn at x (is表示 False keeps it hidden).</summary>
+    Public Sub _MyAddItem(ByVal text As String, ByVal is表示 As Boolean, ByVal color As Color, ByVal x As Integer)
+        If Not is表示 Then Exit Sub
+        表示テキスト情報.Add(New cComboData.ComboTextItem With {.表示テキスト = If(text, ""), .表示色 = color, .表示位置 = x})
+    End Sub
+
+    Public Overrides Function ToString() As String
+        Return 表示テキスト
+    End Function
+End Class

@@ -1,0 +1,124 @@
+Imports System.Drawing.Drawing2D
+
+''' <summary>How a 3D box or button is drawn: face, light and dark edge colours, and its caption.</summary>
+Public Class g3D_Data
+    Public 表面色 As Color = SystemColors.Control
+    Public 明影色 As Color = SystemColors.ControlLightLight
+    Public 暗影色 As Color = SystemColors.ControlDark
+    Public Isグラデーション As Boolean = False
+    ''' <summary>Pressed look: the dark edge on the top and left.</summary>
+    Public Is凹み As Boolean = False
+    Public 文字列 As String = ""
+    Public 文字色 As Color = Color.Black
+    Public 文字フォント As Font = Nothing
+    Public 文字表示位置 As ContentAlignment = ContentAlignment.MiddleCenter
+    Public 文字表示X座標 As Integer = 0
+    Public 文字表示Y座標 As Integer = 0
+End Class
+
+''' <summary>Colours the print helpers share.</summary>
+Public Class gグラフィック関係_Data
+    ''' <summary>The grey printed for shaded cells.</summary>
+    Public Shared 印刷グレー As Color = Color.FromArgb(212, 212, 212)
+End Class
+
+Namespace fc
+    Partial Public Module fc
+
+        ''' <summary>Drawing on screen: gradients and 3D boxes and buttons.</summary>
+        Public Class gグラフィック関係
+            Public Shared Sub Init()
+            End Sub
+
+            ''' <summary>A rectangle from (x1,y1) to (x2,y2) shaded from the first colour at the top to the second at the bottom.</summary>
+            Public Shared Sub draw四角形_グラデーション(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal color1 As Color, ByVal color2 As Color)
+                Dim r As New Rectangle(Math.Min(x1, x2), Math.Min(y1, y2), Math.Abs(x2 - x1) + 1, Math.Abs(y2 - y1) + 1)
+                Using b As New LinearGradientBrush(r, color1, color2, LinearGradientMode.Vertical)
+                    g.FillRectangle(b, r)
+                End Using
+            End Sub
+
+            ''' <summary>A 3D frame: light edges top and left, dark edges bottom and right (swapped when pressed), face filled.</summary>
+            Public Shared Sub draw3D矩形(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal d3 As g3D_Data)
+                Dim r As New Rectangle(x1, y1, Math.Max(0, x2 - x1), Math.Max(0, y2 - y1))
+                If d3.Isグラデーション Then
+                    draw四角形_グラデーション(g, x1, y1, x2, y2, d3.明影色, d3.表面色)
+                Else
+                    Using b As New SolidBrush(d3.表面色)
+                        g.FillRectangle(b, r)
+                    End Using
+                End If
+                Dim lt As Color = If(d3.Is凹み, d3.暗影色, d3.明影色)
+                Dim rb As Color = If(d3.Is凹み, d3.明影色, d3.暗影色)
+                Using pl As New Pen(lt), pd As New Pen(rb)
+                    g.DrawLine(pl, x1, y1, x2, y1)
+                    g.DrawLine(pl, x1, y1, x1, y2)
+                    g.DrawLine(pd, x1, y2, x2, y2)
+                    g.DrawLine(pd, x2, y1, x2, y2)
+                End Using
+            End Sub
+
+            ''' <summary>A 3D button: the frame of draw3D矩形 with its caption placed as 文字表示位置 says (or at 文字表示X/Y座標).</summary>
+            Public Shared Sub draw3Dボタン(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal d3 As g3D_Data)
+                draw3D矩形(g, x1, y1, x2, y2, d3)
+                If String.IsNullOrEmpty(d3.文字列) Then Exit Sub
+                Dim f As Font = If(d3.文字フォント, SystemFonts.DefaultFont)
+                Dim r As New RectangleF(x1 + 1, y1 + 1, Math.Max(0, x2 - x1 - 1), Math.Max(0, y2 - y1 - 1))
+                Using b As New SolidBrush(d3.文字色)
+                    If d3.文字表示X座標 <> 0 OrElse d3.文字表示Y座標 <> 0 Then
+                        g.DrawString(d3.文字列, f, b, x1 + d3.文字表示X座標, y1 + d3.文字表示Y座標)
+                    Else
+                        Using sf As StringFormat = FormatOf(d3.文字表示位置)
+                            g.DrawString(d3.文字列, f, b, r, sf)
+                        End Using
+                    End If
+                End Using
+            End Sub
+
+            ''' <summary>A polygon button: face filled, its top-left edges light and the others dark.</summary>
+            Public Shared Sub draw3D多角形_ボタン(ByVal g As Graphics, ByVal ParamArray points As Point())
+                draw3D多角形_ボタン(g, points, New g3D_Data())
+            End Sub
+            Public Shared Sub draw3D多角形_ボタン(ByVal g As Graphics, ByVal points As Point(), ByVal d3 As g3D_Data)
+                If points Is Nothing OrElse points.Length < 2 Then Exit Sub
+                Using b As New SolidBrush(d3.表面色)
+                    g.FillPolygon(b, points)
+                End Using
+                Using pl As New Pen(d3.明影色), pd As New Pen(d3.暗影色)
+                    For i As Integer = 0 To points.Length - 1
+                        Dim p1 As Point = points(i), p2 As Point = points((i + 1) Mod points.Length)
+                        ' edges going up or left are lit, the others shaded
+                        g.DrawLine(If(p2.Y < p1.Y OrElse (p2.Y = p1.Y AndAlso p2.X > p1.X), pl, pd), p1, p2)
+                    Next
+                End Using
+            End Sub
+
+            ''' <summary>The caption position from a ContentAlignment number (0 is centred).</summary>
+            Public Shared Function eVal_g3d表示位置(ByVal n As Integer) As ContentAlignment
+                If n = 0 OrElse Not [Enum].IsDefined(GetType(ContentAlignment), n) Then Return ContentAlignment.MiddleCenter
+                Return CType(n, ContentAlignment)
+            End Function
+
+            Private Shared Function FormatOf(ByVal a As ContentAlignment) As StringFormat
+                Dim sf As New StringFormat()
+                Select Case a
+                    Case ContentAlignment.TopLeft, ContentAlignment.MiddleLeft, ContentAlignment.BottomLeft : sf.Alignment = StringAlignment.Near
+                    Case ContentAlignment.TopRight, ContentAlignment.MiddleRight, ContentAlignment.BottomRight : sf.Alignment = StringAlignment.Far
+                    Case Else : sf.Alignment = StringAlignment.Center
+                End Select
+                Select Case a
+                    Case ContentAlignment.TopLeft, ContentAlignment.TopCenter, ContentAlignment.TopRight : sf.LineAlignment = StringAlignment.Near
+                    Case ContentAlignment.BottomLeft, ContentAlignment.BottomCenter, ContentAlignment.BottomRight : sf.LineAlignment = StringAlignment.Far
+                    Case Else : sf.LineAlignment = StringAlignment.Center
+                End Select
+                Return sf
+            End Function
+        End Class
+
+        ''' <summary>Drawing on the printed page (the rest stands in 012's c印刷関連).</summary>
+        Public Class gグラフィック関係_印刷専用
+            Public Shared Sub Init()
+            End Sub
+        End Class
+    End Module
+End Namespace
