@@ -79,9 +79,37 @@ Namespace fc
         ''' <summary>The command line as the program saw it (filled at start-up).</summary>
         Public コマンドライン() As String = New String() {}
         Public _印刷ビットマップ_データ As Bitmap
-        Public IniFc As cIniFile
-        Public IniMsg As cIniFile
-        Public IniColor As cIniFile
+        Private mIniFc, mIniMsg, mIniColor As cIniFile
+        ''' <summary>FirstCare.ini beside the EXE (the program sets it at start-up; read from there until then).</summary>
+        Public Property IniFc As cIniFile
+            Get
+                If mIniFc Is Nothing Then mIniFc = New cIniFile(aシステム関係.実行時のEXEパスを追加した完全パスを作成("FirstCare.ini"))
+                Return mIniFc
+            End Get
+            Set(value As cIniFile)
+                mIniFc = value
+            End Set
+        End Property
+        ''' <summary>Message.Ini beside the EXE: the texts of the message codes.</summary>
+        Public Property IniMsg As cIniFile
+            Get
+                If mIniMsg Is Nothing Then mIniMsg = New cIniFile(aシステム関係.実行時のEXEパスを追加した完全パスを作成("Message.Ini"))
+                Return mIniMsg
+            End Get
+            Set(value As cIniFile)
+                mIniMsg = value
+            End Set
+        End Property
+        ''' <summary>Color.Ini beside the EXE: the screen colours.</summary>
+        Public Property IniColor As cIniFile
+            Get
+                If mIniColor Is Nothing Then mIniColor = New cIniFile(aシステム関係.実行時のEXEパスを追加した完全パスを作成("Color.Ini"))
+                Return mIniColor
+            End Get
+            Set(value As cIniFile)
+                mIniColor = value
+            End Set
+        End Property
 #End Region
 
 #Region "debug and run-time helpers"
