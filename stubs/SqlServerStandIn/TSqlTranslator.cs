@@ -1,0 +1,323 @@
+// Stand-in for SQL Server: turns the T-SQL the programs send into SQLite's dialect. Square brackets, Is Null,
+// SUBSTRING and Japanese names pass as they are; [dbo]. / master.dbo. / ON [PRIMARY] / WITH (NOLOCK) / N'' go;
+// TOP n becomes LIMIT n; ISNULL -> IFNULL; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
+// "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE -> DELETE FROM; in table
+// definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
+// and uniqueidentifier columns compare without case.
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using System.Text;
+using Mono.Data.Sqlite;
+
+namespace SqlServerStandIn
+{
+    public static class TSqlTranslator
+    {
+        enum K { Ws, Str, Id, Word, Num, Sym, Param }
+
+        sealed class T
+        {
+            public K Kind; public string Text;
+            public T(K k, string t) { Kind = k; Text = t; }
+            public bool Is(string w) { return (Kind == K.Word || Kind == K.Sym) && string.Equals(Text, w, StringComparison.OrdinalIgnoreCase); }
+            public string Name { get { return Kind == K.Id ? Text.Substring(1, Text.Length - 2) : Text; } }
+            public override string ToString() { return Text; }
+        }
+
+        static List<T> Tokenize(string s)
+        {
+            var r = new List<T>();
+            int i = 0;
+            while (i < s.Length)
+            {
+                char c = s[i];
+                int st = i;
+                if (char.IsWhiteSpace(c)) { while (i < s.Length && char.IsWhiteSpace(s[i])) i++; r.Add(new T(K.Ws, s.Substring(st, i - st))); }
+                else if (c == '-' && i + 1 < s.Length && s[i + 1] == '-') { while (i < s.Length && s[i] != '\n') i++; r.Add(new T(K.Ws, " ")); }
+                else if (c == '/' && i + 1 < s.Length && s[i + 1] == '*') { int e = s.IndexOf("*/", i + 2, StringComparison.Ordinal); i = e < 0 ? s.Length : e + 2; r.Add(new T(K.Ws, " ")); }
+                else if (c == '\'' || ((c == 'N' || c == 'n') && i + 1 < s.Length && s[i + 1] == '\'' && (i == 0 || !IsWordChar(s[i - 1]))))
+                {
+                    if (c != '\'') { i++; st = i; }
+                    i++;
+                    while (i < s.Length) { if (s[i] == '\'') { if (i + 1 < s.Length && s[i + 1] == '\'') i += 2; else { i++; break; } } else i++; }
+                    r.Add(new T(K.Str, s.Substring(st, i - st)));
+                }
+                else if (c == '[') { int e = s.IndexOf(']', i); i = e < 0 ? s.Length : e + 1; r.Add(new T(K.Id, s.Substring(st, i - st))); }
+                else if (c == '"') { int e = s.IndexOf('"', i + 1); i = e < 0 ? s.Length : e + 1; r.Add(new T(K.Id, "[" + s.Substring(st + 1, i - st - 2) + "]")); }
+                else if (c == '@') { i++; while (i < s.Length && (IsWordChar(s[i]) || s[i] == '@')) i++; r.Add(new T(K.Param, s.Substring(st, i - st))); }
+                else if (char.IsDigit(c)) { while (i < s.Length && (char.IsDigit(s[i]) || s[i] == '.')) i++; r.Add(new T(K.Num, s.Substring(st, i - st))); }
+                else if (IsWordChar(c)) { while (i < s.Length && IsWordChar(s[i])) i++; r.Add(new T(K.Word, s.Substring(st, i - st))); }
+                else
+                {
+                    string two = i + 1 < s.Length ? s.Substring(i, 2) : "";
+                    if (two == "<=" || two == ">=" || two == "<>" || two == "!=" || two == "||") { r.Add(new T(K.Sym, two)); i += 2; }
+                    else { r.Add(new T(K.Sym, c.ToString())); i++; }
+                }
+            }
+            return r;
+        }
+
+        static bool IsWordChar(char c) { return char.IsLetterOrDigit(c) || c == '_' || c == '#' || c == '$'; }
+
+        static int Next(List<T> t, int i) { i++; while (i < t.Count && t[i].Kind == K.Ws) i++; return i; }
+        static int Prev(List<T> t, int i) { i--; while (i >= 0 && t[i].Kind == K.Ws) i--; return i; }
+        static bool At(List<T> t, int i, string w) { return i >= 0 && i < t.Count && t[i].Is(w); }
+
+        /// <summary>Index of the ")" that closes the "(" at open.</summary>
+        static int Close(List<T> t, int open)
+        {
+            int d = 0;
+            for (int i = open; i < t.Count; i++)
+            {
+                if (t[i].Is("(")) d++;
+                else if (t[i].Is(")")) { d--; if (d == 0) return i; }
+            }
+            return t.Count - 1;
+        }
+
+        static int OpenOf(List<T> t, int close)
+        {
+            int d = 0;
+            for (int i = close; i >= 0; i--)
+            {
+                if (t[i].Is(")")) d++;
+                else if (t[i].Is("(")) { d--; if (d == 0) return i; }
+            }
+            return 0;
+        }
+
+        static void Blank(List<T> t, int from, int to) { for (int i = from; i <= to && i < t.Count; i++) { t[i].Kind = K.Ws; t[i].Text = i == from ? " " : ""; } }
+
+        public static string Translate(string sql, SqliteConnection conn)
+        {
+            // GO on a line of its own ends a batch.
+            sql = System.Text.RegularExpressions.Regex.Replace(sql, @"(?im)^\s*GO\s*$", ";");
+            var t = Tokenize(sql);
+            bool ddl = t.Any(x => x.Is("TABLE")) && t.Any(x => x.Is("CREATE") || x.Is("ALTER"));
+
+            for (int i = 0; i < t.Count; i++)
+            {
+                var x = t[i];
+                int n = Next(t, i);
+                // [dbo]. / dbo. / master.dbo.
+                if ((x.Kind == K.Id || x.Kind == K.Word) && (x.Name.Equals("dbo", StringComparison.OrdinalIgnoreCase) || x.Name.Equals("master", StringComparison.OrdinalIgnoreCase)) && At(t, n, "."))
+                {
+                    Blank(t, i, n); t[i].Text = ""; continue;
+                }
+                if (x.Is("ON") && n < t.Count && (t[n].Name.Equals("PRIMARY", StringComparison.OrdinalIgnoreCase)) && (ddl || Prev(t, i) >= 0 && t[Prev(t, i)].Is(")")))
+                { Blank(t, i, n); continue; }
+                if ((x.Is("TEXTIMAGE_ON") || x.Is("FILESTREAM_ON")) && n < t.Count) { Blank(t, i, n); continue; }
+                if (x.Is("WITH") && At(t, n, "(") && At(t, Next(t, n), "NOLOCK")) { Blank(t, i, Close(t, n)); continue; }
+                if (x.Is("(") && At(t, n, "NOLOCK")) { Blank(t, i, Close(t, i)); continue; }
+                if (x.Is("ISNULL") && At(t, n, "(")) { x.Text = "IFNULL"; continue; }
+                if ((x.Is("LEFT") || x.Is("RIGHT")) && At(t, n, "(")) { x.Text = "tsql_" + x.Text.ToLowerInvariant(); continue; }
+                if (x.Is("TRUNCATE") && At(t, n, "TABLE")) { x.Text = "DELETE"; t[n].Text = "FROM"; continue; }
+                if ((x.Is("DATEDIFF") || x.Is("DATEADD")) && At(t, n, "("))
+                {
+                    int p = Next(t, n);
+                    if (p < t.Count && t[p].Kind == K.Word) { t[p].Kind = K.Str; t[p].Text = "'" + t[p].Text + "'"; }
+                    continue;
+                }
+                if (x.Is("OBJECT_ID") && At(t, n, "("))
+                {
+                    int c = Close(t, n);
+                    int a = Next(t, n);
+                    string name = a < c && t[a].Kind == K.Str ? t[a].Text.Substring(1, t[a].Text.Length - 2).Replace("''", "'") : "";
+                    name = name.Replace("[dbo].", "").Replace("dbo.", "").Trim('[', ']');
+                    Blank(t, i, c);
+                    t[i].Text = "(SELECT name FROM sqlite_master WHERE name = '" + name.Replace("'", "''") + "')";
+                    continue;
+                }
+                if (x.Is("CONVERT") && At(t, n, "("))
+                {
+                    // CONVERT(type[(n)], value[, style]) -> tsql_convert('type(n)', value[, style])
+                    int c = Close(t, n);
+                    int a = Next(t, n), e = a;
+                    var type = new StringBuilder();
+                    while (e < c && !t[e].Is(",")) { if (t[e].Kind != K.Ws) type.Append(t[e].Name); e++; }
+                    x.Text = "tsql_convert";
+                    Blank(t, a, e - 1);
+                    t[a].Kind = K.Str; t[a].Text = "'" + type.ToString().ToLowerInvariant() + "'";
+                    continue;
+                }
+                if (x.Is("CAST") && At(t, n, "("))
+                {
+                    // CAST(value AS type) -> tsql_convert('type', value)
+                    int c = Close(t, n);
+                    int d = 0, asAt = -1;
+                    for (int k = n + 1; k < c; k++)
+                    {
+                        if (t[k].Is("(")) d++; else if (t[k].Is(")")) d--;
+                        else if (d == 0 && t[k].Is("AS")) asAt = k;
+                    }
+                    if (asAt < 0) continue;
+                    var type = new StringBuilder();
+                    for (int k = asAt + 1; k < c; k++) if (t[k].Kind != K.Ws) type.Append(t[k].Name);
+                    Blank(t, asAt, c - 1);
+                    t[asAt].Text = "";
+                    x.Text = "tsql_convert";
+                    t[n].Text = "('" + type.ToString().ToLowerInvariant() + "', ";
+                    continue;
+                }
+                if (ddl)
+                {
+                    if (x.Is("(") && At(t, n, "max") && At(t, Next(t, n), ")")) { Blank(t, i, Next(t, n)); continue; }
+                    if (x.Is("FILESTREAM") || x.Is("ROWGUIDCOL") || x.Is("CLUSTERED") || x.Is("NONCLUSTERED")) { Blank(t, i, i); continue; }
+                    if ((x.Kind == K.Id || x.Kind == K.Word) && x.Name.Equals("datetime", StringComparison.OrdinalIgnoreCase) && IsTypePosition(t, i))
+                    { x.Kind = K.Word; x.Text = "datetime COLLATE SQLDATE"; continue; }
+                    if ((x.Kind == K.Id || x.Kind == K.Word) && x.Name.Equals("uniqueidentifier", StringComparison.OrdinalIgnoreCase) && IsTypePosition(t, i))
+                    { x.Kind = K.Word; x.Text = "uniqueidentifier COLLATE NOCASE"; continue; }
+                    if (x.Is("DEFAULT") && At(t, n, "(") && At(t, Next(t, n), "NEWID"))
+                    {
+                        // DEFAULT(NewID()) -> DEFAULT (newid())
+                        int c = Close(t, n);
+                        Blank(t, n, c); t[n].Text = " (newid())";
+                        continue;
+                    }
+                }
+            }
+
+            TopToLimit(t);
+            PlusToConcat(t, conn);
+            return string.Concat(t.Select(x => x.Text));
+        }
+
+        static bool IsTypePosition(List<T> t, int i)
+        {
+            int p = Prev(t, i);
+            return p >= 0 && (t[p].Kind == K.Id || t[p].Kind == K.Word) && !t[p].Is("AS");
+        }
+
+        /// <summary>SELECT [DISTINCT] TOP n / TOP (n) -> ... LIMIT n at the end of that select.</summary>
+        static void TopToLimit(List<T> t)
+        {
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (!t[i].Is("TOP")) continue;
+                int p = Prev(t, i);
+                if (!(At(t, p, "SELECT") || At(t, p, "DISTINCT"))) continue;
+                int a = Next(t, i);
+                string count; int end;
+                if (At(t, a, "(")) { int c = Close(t, a); count = string.Concat(t.Skip(a + 1).Take(c - a - 1).Select(x => x.Text)).Trim(); end = c; }
+                else { count = t[a].Text; end = a; }
+                int pc = Next(t, end);
+                if (At(t, pc, "PERCENT")) { count = "-1"; end = pc; }
+                Blank(t, i, end);
+                // the end of this select: the ")" closing its level, a ";" or the end of the text
+                int d = 0, k = end + 1;
+                for (; k < t.Count; k++)
+                {
+                    if (t[k].Is("(")) d++;
+                    else if (t[k].Is(")")) { if (d == 0) break; d--; }
+                    else if (d == 0 && (t[k].Is(";") || t[k].Is("UNION"))) break;
+                }
+                t.Insert(k, new T(K.Word, " LIMIT " + count + " "));
+            }
+        }
+
+        /// <summary>"+" between strings -> "||": a chain of "+" whose operands hold a string literal, a text
+        /// function or a column that the database declares as text.</summary>
+        static void PlusToConcat(List<T> t, SqliteConnection conn)
+        {
+            if (!t.Any(x => x.Is("+"))) return;
+            HashSet<string> text = null;
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (!t[i].Is("+") || t[i].Text == "||") continue;
+                // gather the chain
+                var pluses = new List<int>();
+                var operands = new List<Tuple<int, int>>();
+                int j = i;
+                int ls = OperandStart(t, Prev(t, j));
+                operands.Add(Tuple.Create(ls, Prev(t, j)));
+                while (true)
+                {
+                    pluses.Add(j);
+                    int rs = Next(t, j);
+                    int re = OperandEnd(t, rs);
+                    operands.Add(Tuple.Create(rs, re));
+                    int nx = Next(t, re);
+                    if (At(t, nx, "+")) j = nx; else break;
+                }
+                bool str = false;
+                foreach (var o in operands)
+                {
+                    if (o.Item1 < 0 || o.Item1 >= t.Count) continue;
+                    var f = t[o.Item1];
+                    if (f.Kind == K.Str) { str = true; break; }
+                    if (f.Kind == K.Word && (f.Is("tsql_convert") || f.Is("substring") || f.Is("tsql_left") || f.Is("tsql_right") || f.Is("ltrim") || f.Is("rtrim") || f.Is("upper") || f.Is("lower") || f.Is("replace") || f.Is("char")))
+                    {
+                        if (!f.Is("tsql_convert") || (o.Item1 + 2 < t.Count && t[Next(t, Next(t, o.Item1))].Text.Contains("char"))) { str = true; break; }
+                    }
+                    if (f.Kind == K.Word && (f.Is("IFNULL") || f.Is("COALESCE")))
+                    {
+                        for (int k = o.Item1; k <= o.Item2; k++) if (t[k].Kind == K.Str) { str = true; break; }
+                        if (str) break;
+                    }
+                    // a column: its last name part
+                    var last = t[o.Item2];
+                    if (o.Item2 >= 0 && (last.Kind == K.Id || last.Kind == K.Word) && o.Item1 <= o.Item2 && !t.Skip(o.Item1).Take(o.Item2 - o.Item1 + 1).Any(x => x.Is("(")))
+                    {
+                        if (text == null) text = TextColumns(conn);
+                        if (text.Contains(last.Name.ToLowerInvariant())) { str = true; break; }
+                    }
+                }
+                foreach (int p in pluses) if (str) t[p].Text = "||"; else t[p].Text = "+ ";
+                i = pluses[pluses.Count - 1];
+            }
+        }
+
+        static int OperandStart(List<T> t, int e)
+        {
+            if (e < 0) return e;
+            int s = e;
+            if (t[e].Is(")")) { s = OpenOf(t, e); int p = Prev(t, s); if (p >= 0 && t[p].Kind == K.Word && !IsKeyword(t[p])) s = p; }
+            // qualified names a.[b]
+            while (true)
+            {
+                int p = Prev(t, s);
+                if (At(t, p, ".")) { int q = Prev(t, p); if (q >= 0) { s = q; continue; } }
+                break;
+            }
+            return s;
+        }
+
+        static int OperandEnd(List<T> t, int s)
+        {
+            if (s >= t.Count) return t.Count - 1;
+            int e = s;
+            if (t[s].Is("(")) e = Close(t, s);
+            else if (t[s].Kind == K.Word && At(t, Next(t, s), "(")) e = Close(t, Next(t, s));
+            while (true)
+            {
+                int n = Next(t, e);
+                if (At(t, n, ".") && Next(t, n) < t.Count) { e = Next(t, n); continue; }
+                break;
+            }
+            return e;
+        }
+
+        static bool IsKeyword(T x)
+        {
+            return x.Is("SELECT") || x.Is("WHERE") || x.Is("AND") || x.Is("OR") || x.Is("ON") || x.Is("IN") || x.Is("AS") || x.Is("THEN") || x.Is("ELSE") || x.Is("WHEN") || x.Is("SET") || x.Is("VALUES") || x.Is("NOT") || x.Is("FROM");
+        }
+
+        static HashSet<string> TextColumns(SqliteConnection conn)
+        {
+            var r = new HashSet<string>();
+            if (conn == null) return r;
+            using (var cmd = conn.CreateCommand())
+            {
+                cmd.CommandText = "SELECT p.name, p.type FROM sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table'";
+                using (var rd = cmd.ExecuteReader())
+                    while (rd.Read())
+                    {
+                        string type = Convert.ToString(rd.GetValue(1)).ToLowerInvariant();
+                        if (type.Contains("char") || type.Contains("text")) r.Add(Convert.ToString(rd.GetValue(0)).ToLowerInvariant());
+                    }
+            }
+            return r;
+        }
+    }
+}
