@@ -214,11 +214,11 @@ Partial Public Module MainAction
     End Function
 
     ''' <summary>
-    ''' Reads the vendor server's URLs: the appSetting FCWebAccess.WebUrl of the program's .config is their base
-    ''' (the vendor's host when it is not set).
+    ''' Reads the vendor server's URLs: the setting WebUrl of the program's .config is their base (the vendor's
+    ''' host when it is blank).
     ''' </summary>
     Public Sub ReadUploadURL()
-        Dim baseUrl As String = Configuration.ConfigurationManager.AppSettings("FCWebAccess.WebUrl")
+        Dim baseUrl As String = My.Settings.WebUrl
         If String.IsNullOrEmpty(baseUrl) Then baseUrl = DefaultWebUrl
         If Not baseUrl.EndsWith("/") Then baseUrl &= "/"
         strURLbkupupload = baseUrl & "backup_upload"

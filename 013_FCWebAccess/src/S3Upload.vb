@@ -28,12 +28,11 @@ Partial Public Class S3Upload
 			.ServiceURL = "https://s3.amazonaws.com"
 			.RegionEndpoint = Amazon.RegionEndpoint.APNortheast1
 		End With
-		' The setting S3.ServiceURL (with S3.ForcePathStyle) points the client at another S3 endpoint.
-		Dim serviceUrlSetting As String = System.Configuration.ConfigurationManager.AppSettings("S3.ServiceURL")
-		If Not String.IsNullOrEmpty(serviceUrlSetting) Then
+		' The setting S3ServiceURL (with S3ForcePathStyle) points the client at another S3 endpoint.
+		If My.Settings.S3ServiceURL <> "" Then
 			s3config.AuthenticationRegion = s3config.RegionEndpoint.SystemName
-			s3config.ServiceURL = serviceUrlSetting
-			s3config.ForcePathStyle = (System.Configuration.ConfigurationManager.AppSettings("S3.ForcePathStyle") = "true")
+			s3config.ServiceURL = My.Settings.S3ServiceURL
+			s3config.ForcePathStyle = My.Settings.S3ForcePathStyle
 		End If
 
 		Return New AmazonS3Client(credentials, s3config)
