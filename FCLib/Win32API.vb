@@ -25,5 +25,5 @@ Public Class Win32API
     Public Declare Auto Function lstrcpy Lib "kernel32.dll" (ByVal dest As String, ByVal src As String) As IntPtr
     Public Declare Function SetForegroundWindow Lib "user32.dll" (ByVal hWnd As IntPtr) As Boolean
     Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As Integer, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-    Public Declare Ansi Function Unlha Lib "unlha32.dll" (ByVal hwnd As Integer, ByVal szCmdLine As String, ByVal szOutput As Text.StringBuilder, ByVal dwSize As Integer) As Integer
+    Public Declare Ansi Function Unlha Lib "unlha32.dll" (ByVal hwnd As Integer, ByVal szCmdLine As String, ByVal szOutput As String, ByVal dwSize As Integer) As Integer
 End Class

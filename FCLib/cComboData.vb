@@ -9,6 +9,8 @@ Public Class cComboData
         Public 表示テキスト As String = ""
         Public 表示位置 As Integer = 0
         Public 表示色 As Color = Color.Black
+        ''' <summary>Drawn in a proportional font instead of the list's fixed-width one.</summary>
+        Public Isプロポーショナルフォント As Boolean = False
     End Class
 
     Public 表示テキスト As String

@@ -58,6 +58,17 @@ Namespace fc
                 Return Date.Today
             End Function
 
+            ''' <summary>"09:05"; a null date gives "" with isNull時空白.</summary>
+            Public Shared Overloads Function 時間HM(ByVal d As Date, ByVal isNull時空白 As Boolean) As String
+                If isNull時空白 AndAlso isNullDate(d) Then Return ""
+                Return 時間HM(d)
+            End Function
+            ''' <summary>"09:05:30"; a null date gives "" with isNull時空白.</summary>
+            Public Shared Overloads Function 時間HMS(ByVal d As Date, ByVal isNull時空白 As Boolean) As String
+                If isNull時空白 AndAlso isNullDate(d) Then Return ""
+                Return 時間HMS(d)
+            End Function
+
 #Region "eras"
             ''' <summary>Each era's first day and its name (明治 to the present era), oldest first.</summary>
             Public Shared Function GetJapanaseEras() As SortedDictionary(Of Date, String)
@@ -169,8 +180,8 @@ Namespace fc
                 Return Wareki(d, "")
             End Function
             ''' <summary>"04月01日".</summary>
-            Public Shared Function 和暦MD(ByVal d As Date) As String
-                If isNullDate(d) Then Return "  月  日"
+            Public Shared Function 和暦MD(ByVal d As Date, Optional ByVal isNull時空白 As Boolean = False) As String
+                If isNullDate(d) Then Return If(isNull時空白, "", "  月  日")
                 Return d.ToString("MM'月'dd'日'", JP)
             End Function
             ''' <summary>The year always as a number: "令和01年05月01日" (never 元年).</summary>

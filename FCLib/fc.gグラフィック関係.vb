@@ -1,20 +1,20 @@
 Imports System.Drawing.Drawing2D
 
-''' <summary>How a 3D box or button is drawn: face, light and dark edge colours, and its caption.</summary>
-Public Class g3D_Data
-    Public 表面色 As Color = SystemColors.Control
-    Public 明影色 As Color = SystemColors.ControlLightLight
-    Public 暗影色 As Color = SystemColors.ControlDark
-    Public Isグラデーション As Boolean = False
+''' <summary>How a 3D box or button is drawn: face, light and dark edge colours, and its caption (a value: Dim d As g3D_Data is ready to fill).</summary>
+Public Structure g3D_Data
+    Public 表面色 As Color
+    Public 明影色 As Color
+    Public 暗影色 As Color
+    Public Isグラデーション As Boolean
     ''' <summary>Pressed look: the dark edge on the top and left.</summary>
-    Public Is凹み As Boolean = False
-    Public 文字列 As String = ""
-    Public 文字色 As Color = Color.Black
-    Public 文字フォント As Font = Nothing
-    Public 文字表示位置 As ContentAlignment = ContentAlignment.MiddleCenter
-    Public 文字表示X座標 As Integer = 0
-    Public 文字表示Y座標 As Integer = 0
-End Class
+    Public Is凹み As Boolean
+    Public 文字列 As String
+    Public 文字色 As Color
+    Public 文字フォント As Font
+    Public 文字表示位置 As en.表示位置
+    Public 文字表示X座標 As Integer
+    Public 文字表示Y座標 As Integer
+End Structure
 
 ''' <summary>Colours the print helpers share.</summary>
 Public Class gグラフィック関係_Data
@@ -61,11 +61,15 @@ Namespace fc
             ''' <summary>A 3D button: the frame of draw3D矩形 with its caption placed as 文字表示位置 says (or at 文字表示X/Y座標).</summary>
             Public Shared Sub draw3Dボタン(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal d3 As g3D_Data)
                 draw3D矩形(g, x1, y1, x2, y2, d3)
+                DrawCaption(g, x1, y1, x2, y2, d3)
+            End Sub
+
+            Private Shared Sub DrawCaption(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal d3 As g3D_Data)
                 If String.IsNullOrEmpty(d3.文字列) Then Exit Sub
                 Dim f As Font = If(d3.文字フォント, SystemFonts.DefaultFont)
                 Dim r As New RectangleF(x1 + 1, y1 + 1, Math.Max(0, x2 - x1 - 1), Math.Max(0, y2 - y1 - 1))
-                Using b As New SolidBrush(d3.文字色)
-                    If d3.文字表示X座標 <> 0 OrElse d3.文字表示Y座標 <> 0 Then
+                Using b As New SolidBrush(If(d3.文字色.IsEmpty, Color.Black, d3.文字色))
+                    If d3.文字表示X座標 <> 0 OrElse d3.文字表示Y座標 <> 0 OrElse d3.文字表示位置 = en.表示位置.座標指定 Then
                         g.DrawString(d3.文字列, f, b, x1 + d3.文字表示X座標, y1 + d3.文字表示Y座標)
                     Else
                         Using sf As StringFormat = FormatOf(d3.文字表示位置)
@@ -75,9 +79,27 @@ Namespace fc
                 End Using
             End Sub
 
+            ''' <summary>
+            ''' A button drawn in layers: the first g3D_Data of the list gives the frame (its light edges only
+            ''' with isLight), every item its caption.
+            ''' </summary>
+            Public Shared Sub draw3Dボタン(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal list As Collection, ByVal isLight As Boolean)
+                Dim first As Boolean = True
+                For Each o As Object In list
+                    Dim d3 As g3D_Data = CType(o, g3D_Data)
+                    If first Then
+                        If Not isLight Then d3.明影色 = d3.表面色
+                        draw3Dボタン(g, x1, y1, x2, y2, d3)
+                        first = False
+                    Else
+                        DrawCaption(g, x1, y1, x2, y2, d3)
+                    End If
+                Next
+            End Sub
+
             ''' <summary>A polygon button: face filled, its top-left edges light and the others dark.</summary>
             Public Shared Sub draw3D多角形_ボタン(ByVal g As Graphics, ByVal ParamArray points As Point())
-                draw3D多角形_ボタン(g, points, New g3D_Data())
+                draw3D多角形_ボタン(g, points, New g3D_Data With {.表面色 = SystemColors.Control, .明影色 = SystemColors.ControlLightLight, .暗影色 = SystemColors.ControlDark})
             End Sub
             Public Shared Sub draw3D多角形_ボタン(ByVal g As Graphics, ByVal points As Point(), ByVal d3 As g3D_Data)
                 If points Is Nothing OrElse points.Length < 2 Then Exit Sub
@@ -93,24 +115,23 @@ Namespace fc
                 End Using
             End Sub
 
-            ''' <summary>The caption position from a ContentAlignment number (0 is centred).</summary>
-            Public Shared Function eVal_g3d表示位置(ByVal n As Integer) As ContentAlignment
-                If n = 0 OrElse Not [Enum].IsDefined(GetType(ContentAlignment), n) Then Return ContentAlignment.MiddleCenter
-                Return CType(n, ContentAlignment)
+            ''' <summary>The caption position for a ContentAlignment number (0 is centred).</summary>
+            Public Shared Function eVal_g3d表示位置(ByVal n As Integer) As en.表示位置
+                Select Case CType(n, ContentAlignment)
+                    Case ContentAlignment.TopLeft : Return en.表示位置.左上
+                    Case ContentAlignment.MiddleLeft : Return en.表示位置.左中
+                    Case ContentAlignment.BottomLeft : Return en.表示位置.左寄せ
+                    Case ContentAlignment.TopRight : Return en.表示位置.右上表示
+                    Case ContentAlignment.MiddleRight, ContentAlignment.BottomRight : Return en.表示位置.右寄せ
+                    Case Else : Return en.表示位置.中央
+                End Select
             End Function
 
-            Private Shared Function FormatOf(ByVal a As ContentAlignment) As StringFormat
+            Private Shared Function FormatOf(ByVal a As en.表示位置) As StringFormat
                 Dim sf As New StringFormat()
-                Select Case a
-                    Case ContentAlignment.TopLeft, ContentAlignment.MiddleLeft, ContentAlignment.BottomLeft : sf.Alignment = StringAlignment.Near
-                    Case ContentAlignment.TopRight, ContentAlignment.MiddleRight, ContentAlignment.BottomRight : sf.Alignment = StringAlignment.Far
-                    Case Else : sf.Alignment = StringAlignment.Center
-                End Select
-                Select Case a
-                    Case ContentAlignment.TopLeft, ContentAlignment.TopCenter, ContentAlignment.TopRight : sf.LineAlignment = StringAlignment.Near
-                    Case ContentAlignment.BottomLeft, ContentAlignment.BottomCenter, ContentAlignment.BottomRight : sf.LineAlignment = StringAlignment.Far
-                    Case Else : sf.LineAlignment = StringAlignment.Center
-                End Select
+                Dim name As String = a.ToString()
+                sf.Alignment = If(name.Contains("左"), StringAlignment.Near, If(name.Contains("右"), StringAlignment.Far, StringAlignment.Center))
+                sf.LineAlignment = If(name.Contains("上"), StringAlignment.Near, StringAlignment.Center)
                 Return sf
             End Function
         End Class

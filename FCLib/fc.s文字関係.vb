@@ -46,11 +46,11 @@ Namespace fc
                 Return sb.ToString()
             End Function
 
-            ''' <summary>The value right-aligned in a width of half-width characters: (5, 3) gives "  5".</summary>
-            Public Shared Function To文字列_半角文字数桁固定(ByVal 値 As Object, ByVal 桁数 As Integer) As String
+            ''' <summary>The value in a width of half-width characters, right-aligned ((5, 3) gives "  5") or left-aligned with is左詰め.</summary>
+            Public Shared Function To文字列_半角文字数桁固定(ByVal 値 As Object, ByVal 桁数 As Integer, Optional ByVal is左詰め As Boolean = False) As String
                 Dim s As String = If(値 Is Nothing, "", 値.ToString())
                 Dim pad As Integer = 桁数 - ByteLengthFromString(s)
-                If pad > 0 Then s = New String(" "c, pad) & s
+                If pad > 0 Then s = If(is左詰め, s & New String(" "c, pad), New String(" "c, pad) & s)
                 Return s
             End Function
 
@@ -199,7 +199,6 @@ Namespace fc
                 Return New String() {(郵便 & " " & 都道府県 & 市区町村).TrimEnd(), (その他 & その他2).Trim()}
             End Function
 
-            Private Const よみ行 As String = "あかさたなはまやらわ"
             Private Const よみ表 As String = "あいうえおぁぃぅぇぉゔ|かきくけこがぎぐげご|さしすせそざじずぜぞ|たちつてとだぢづでどっ|なにぬねの|はひふへほばびぶべぼぱぴぷぺぽ|まみむめも|やゆよゃゅょ|らりるれろ|わをんゎ"
 
             ''' <summary>The kana row a reading starts in (あ行 0 ... わ行 9), katakana and half-width too; -1 for none.</summary>

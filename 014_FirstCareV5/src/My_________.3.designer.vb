@@ -22,25 +22,25 @@ Partial Class Myサービス種類ボタン
     'コード エディタを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.btn種類_73_13 = New FCLib.MyButton()
-        Me.btn種類_73_15 = New FCLib.MyButton()
-        Me.btn種類_73_21 = New FCLib.MyButton()
-        Me.btn種類_73_11 = New FCLib.MyButton()
-        Me.btn種類_73 = New FCLib.MyButton()
-        Me.btn種類_99 = New FCLib.MyButton()
-        Me.btn夜間訪問71 = New FCLib.MyButton()
-        Me.btn療養管理31 = New FCLib.MyButton()
-        Me.btn認知通所72 = New FCLib.MyButton()
-        Me.btn福祉用具17 = New FCLib.MyButton()
-        Me.btn通所リハ16 = New FCLib.MyButton()
-        Me.btn通所介護15 = New FCLib.MyButton()
-        Me.btn訪問リハ14 = New FCLib.MyButton()
-        Me.btn訪問看護13 = New FCLib.MyButton()
-        Me.btn訪問入浴12 = New FCLib.MyButton()
-        Me.btn訪問介護11 = New FCLib.MyButton()
-        Me.btn定期巡回76 = New FCLib.MyButton()
-        Me.btn種類_73_22 = New FCLib.MyButton()
-        Me.btn地域通所78 = New FCLib.MyButton()
+        Me.btn種類_73_13 = New FirstCareV5.MyButton()
+        Me.btn種類_73_15 = New FirstCareV5.MyButton()
+        Me.btn種類_73_21 = New FirstCareV5.MyButton()
+        Me.btn種類_73_11 = New FirstCareV5.MyButton()
+        Me.btn種類_73 = New FirstCareV5.MyButton()
+        Me.btn種類_99 = New FirstCareV5.MyButton()
+        Me.btn夜間訪問71 = New FirstCareV5.MyButton()
+        Me.btn療養管理31 = New FirstCareV5.MyButton()
+        Me.btn認知通所72 = New FirstCareV5.MyButton()
+        Me.btn福祉用具17 = New FirstCareV5.MyButton()
+        Me.btn通所リハ16 = New FirstCareV5.MyButton()
+        Me.btn通所介護15 = New FirstCareV5.MyButton()
+        Me.btn訪問リハ14 = New FirstCareV5.MyButton()
+        Me.btn訪問看護13 = New FirstCareV5.MyButton()
+        Me.btn訪問入浴12 = New FirstCareV5.MyButton()
+        Me.btn訪問介護11 = New FirstCareV5.MyButton()
+        Me.btn定期巡回76 = New FirstCareV5.MyButton()
+        Me.btn種類_73_22 = New FirstCareV5.MyButton()
+        Me.btn地域通所78 = New FirstCareV5.MyButton()
         Me.SuspendLayout()
         '
         'btn種類_73_13
@@ -645,24 +645,24 @@ Partial Class Myサービス種類ボタン
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btn種類_73 As FCLib.MyButton
-    Friend WithEvents btn種類_99 As FCLib.MyButton
-    Friend WithEvents btn夜間訪問71 As FCLib.MyButton
-    Friend WithEvents btn療養管理31 As FCLib.MyButton
-    Friend WithEvents btn認知通所72 As FCLib.MyButton
-    Friend WithEvents btn福祉用具17 As FCLib.MyButton
-    Friend WithEvents btn通所リハ16 As FCLib.MyButton
-    Friend WithEvents btn通所介護15 As FCLib.MyButton
-    Friend WithEvents btn訪問リハ14 As FCLib.MyButton
-    Friend WithEvents btn訪問看護13 As FCLib.MyButton
-    Friend WithEvents btn訪問入浴12 As FCLib.MyButton
-    Friend WithEvents btn訪問介護11 As FCLib.MyButton
-    Friend WithEvents btn種類_73_13 As FCLib.MyButton
-    Friend WithEvents btn種類_73_15 As FCLib.MyButton
-    Friend WithEvents btn種類_73_21 As FCLib.MyButton
-    Friend WithEvents btn種類_73_11 As FCLib.MyButton
-    Friend WithEvents btn定期巡回76 As FCLib.MyButton
-    Friend WithEvents btn種類_73_22 As FCLib.MyButton
-    Friend WithEvents btn地域通所78 As FCLib.MyButton
+    Friend WithEvents btn種類_73 As FirstCareV5.MyButton
+    Friend WithEvents btn種類_99 As FirstCareV5.MyButton
+    Friend WithEvents btn夜間訪問71 As FirstCareV5.MyButton
+    Friend WithEvents btn療養管理31 As FirstCareV5.MyButton
+    Friend WithEvents btn認知通所72 As FirstCareV5.MyButton
+    Friend WithEvents btn福祉用具17 As FirstCareV5.MyButton
+    Friend WithEvents btn通所リハ16 As FirstCareV5.MyButton
+    Friend WithEvents btn通所介護15 As FirstCareV5.MyButton
+    Friend WithEvents btn訪問リハ14 As FirstCareV5.MyButton
+    Friend WithEvents btn訪問看護13 As FirstCareV5.MyButton
+    Friend WithEvents btn訪問入浴12 As FirstCareV5.MyButton
+    Friend WithEvents btn訪問介護11 As FirstCareV5.MyButton
+    Friend WithEvents btn種類_73_13 As FirstCareV5.MyButton
+    Friend WithEvents btn種類_73_15 As FirstCareV5.MyButton
+    Friend WithEvents btn種類_73_21 As FirstCareV5.MyButton
+    Friend WithEvents btn種類_73_11 As FirstCareV5.MyButton
+    Friend WithEvents btn定期巡回76 As FirstCareV5.MyButton
+    Friend WithEvents btn種類_73_22 As FirstCareV5.MyButton
+    Friend WithEvents btn地域通所78 As FirstCareV5.MyButton
 
 End Class

@@ -1222,7 +1222,7 @@ Public Class c吹き出し_月間_99_保険外
     ''' Fills the tax-included label from the pre-tax box. If the box does not parse as an integer,
     ''' the label is emptied.
     ''' </summary>
-    Private Sub Fill税込金額(txt本体金額 As FCLib.MyNumeric, txt税込金額 As My3Dパネル, 税区分 As String)
+    Private Sub Fill税込金額(txt本体金額 As FirstCareV5.MyNumeric, txt税込金額 As My3Dパネル, 税区分 As String)
 
         Dim pp As Integer
 

@@ -55,7 +55,7 @@ Public Class c一覧表示_サービス計画_提供サービス計画
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_よみSelect As FCLib.MySelectYomi
+    Public Overrides ReadOnly Property 画面_よみSelect As FirstCareV5.MySelectYomi
         Get
             Return クライアントForm.MySelectYomi1
         End Get

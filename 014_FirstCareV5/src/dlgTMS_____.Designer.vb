@@ -72,14 +72,14 @@ Partial Class dlgTMS利用者検索
         Me.btn閉じる = New System.Windows.Forms.Button()
         Me.lblErrorMes = New System.Windows.Forms.Label()
         Me.lblYajirushi = New System.Windows.Forms.Label()
-        Me.date生年月日 = New FCLib.MyDate()
+        Me.date生年月日 = New FirstCareV5.MyDate()
         Me.zip本人 = New FCLib.cMy郵便番号()
-        Me.date生年月日_登録 = New FCLib.MyDate()
-        Me.txtTel_登録 = New FCLib.MyTel()
-        Me.txtFax_登録 = New FCLib.MyTel()
-        Me.txtMobile_登録 = New FCLib.MyTel()
-        Me.hist市区町村_本人_登録 = New FCLib.MyHistoryCombo()
-        Me.hist都道府県_本人_登録 = New FCLib.MyHistoryCombo()
+        Me.date生年月日_登録 = New FirstCareV5.MyDate()
+        Me.txtTel_登録 = New FirstCareV5.MyTel()
+        Me.txtFax_登録 = New FirstCareV5.MyTel()
+        Me.txtMobile_登録 = New FirstCareV5.MyTel()
+        Me.hist市区町村_本人_登録 = New FirstCareV5.MyHistoryCombo()
+        Me.hist都道府県_本人_登録 = New FirstCareV5.MyHistoryCombo()
         Me.zip本人_登録 = New FCLib.cMy郵便番号()
         Me.grpSearch.SuspendLayout()
         Me.grpSeibetus_検索.SuspendLayout()
@@ -817,7 +817,7 @@ Partial Class dlgTMS利用者検索
     End Sub
     Friend WithEvents grpSearch As System.Windows.Forms.GroupBox
     Friend WithEvents btn検索 As System.Windows.Forms.Button
-    Friend WithEvents date生年月日 As FCLib.MyDate
+    Friend WithEvents date生年月日 As FirstCareV5.MyDate
     Friend WithEvents 生年月日 As System.Windows.Forms.Label
     Friend WithEvents txt名_かな As System.Windows.Forms.TextBox
     Friend WithEvents txt姓_かな As System.Windows.Forms.TextBox
@@ -830,7 +830,7 @@ Partial Class dlgTMS利用者検索
     Friend WithEvents zip本人 As FCLib.cMy郵便番号
     Friend WithEvents Label3 As Label
     Friend WithEvents grpRegist As GroupBox
-    Friend WithEvents date生年月日_登録 As FCLib.MyDate
+    Friend WithEvents date生年月日_登録 As FirstCareV5.MyDate
     Friend WithEvents Label1 As Label
     Friend WithEvents txt名_かな_登録 As TextBox
     Friend WithEvents txt姓_かな_登録 As TextBox
@@ -847,9 +847,9 @@ Partial Class dlgTMS利用者検索
     Friend WithEvents btn閉じる As Button
     Friend WithEvents btnTMS登録 As Button
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents hist市区町村_本人_登録 As FCLib.MyHistoryCombo
+    Friend WithEvents hist市区町村_本人_登録 As FirstCareV5.MyHistoryCombo
     Friend WithEvents txt住所1_本人_登録 As System.Windows.Forms.TextBox
-    Friend WithEvents hist都道府県_本人_登録 As FCLib.MyHistoryCombo
+    Friend WithEvents hist都道府県_本人_登録 As FirstCareV5.MyHistoryCombo
     Friend WithEvents txt住所2_本人_登録 As System.Windows.Forms.TextBox
     Friend WithEvents zip本人_登録 As FCLib.cMy郵便番号
     Friend WithEvents Label4 As Label
@@ -859,9 +859,9 @@ Partial Class dlgTMS利用者検索
     Friend WithEvents lblNoData As System.Windows.Forms.Label
     Friend WithEvents lblYajirushi As System.Windows.Forms.Label
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtTel_登録 As FCLib.MyTel
-    Friend WithEvents txtFax_登録 As FCLib.MyTel
-    Friend WithEvents txtMobile_登録 As FCLib.MyTel
+    Friend WithEvents txtTel_登録 As FirstCareV5.MyTel
+    Friend WithEvents txtFax_登録 As FirstCareV5.MyTel
+    Friend WithEvents txtMobile_登録 As FirstCareV5.MyTel
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label

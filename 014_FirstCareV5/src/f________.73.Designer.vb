@@ -1,19 +1,19 @@
 Partial Class f登録_事業所画面
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents MyTime54 As FCLib.MyTime
+    Friend WithEvents MyTime54 As FirstCareV5.MyTime
     Friend WithEvents Label553 As System.Windows.Forms.Label
     Friend WithEvents Label554 As System.Windows.Forms.Label
-    Friend WithEvents MyTime55 As FCLib.MyTime
-    Friend WithEvents MyTime56 As FCLib.MyTime
+    Friend WithEvents MyTime55 As FirstCareV5.MyTime
+    Friend WithEvents MyTime56 As FirstCareV5.MyTime
     Friend WithEvents Label555 As System.Windows.Forms.Label
     Friend WithEvents Label556 As System.Windows.Forms.Label
-    Friend WithEvents MyTime57 As FCLib.MyTime
-    Friend WithEvents MyTime58 As FCLib.MyTime
+    Friend WithEvents MyTime57 As FirstCareV5.MyTime
+    Friend WithEvents MyTime58 As FirstCareV5.MyTime
     Friend WithEvents Label557 As System.Windows.Forms.Label
-    Friend WithEvents MyTime59 As FCLib.MyTime
+    Friend WithEvents MyTime59 As FirstCareV5.MyTime
     Friend WithEvents Label558 As System.Windows.Forms.Label
-    Friend WithEvents MyTime60 As FCLib.MyTime
+    Friend WithEvents MyTime60 As FirstCareV5.MyTime
     Friend WithEvents Label559 As System.Windows.Forms.Label
     Friend WithEvents GroupBox91 As System.Windows.Forms.GroupBox
     Friend WithEvents Label560 As System.Windows.Forms.Label
@@ -27,20 +27,20 @@ Partial Class f登録_事業所画面
     Friend WithEvents GroupBox92 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel319 As System.Windows.Forms.Panel
     Friend WithEvents Label564 As System.Windows.Forms.Label
-    Friend WithEvents MyTime61 As FCLib.MyTime
-    Friend WithEvents MyTime62 As FCLib.MyTime
+    Friend WithEvents MyTime61 As FirstCareV5.MyTime
+    Friend WithEvents MyTime62 As FirstCareV5.MyTime
     Friend WithEvents Label565 As System.Windows.Forms.Label
     Friend WithEvents Label566 As System.Windows.Forms.Label
-    Friend WithEvents MyTime63 As FCLib.MyTime
-    Friend WithEvents MyTime64 As FCLib.MyTime
+    Friend WithEvents MyTime63 As FirstCareV5.MyTime
+    Friend WithEvents MyTime64 As FirstCareV5.MyTime
     Friend WithEvents Label567 As System.Windows.Forms.Label
     Friend WithEvents Label568 As System.Windows.Forms.Label
-    Friend WithEvents MyTime65 As FCLib.MyTime
-    Friend WithEvents MyTime66 As FCLib.MyTime
+    Friend WithEvents MyTime65 As FirstCareV5.MyTime
+    Friend WithEvents MyTime66 As FirstCareV5.MyTime
     Friend WithEvents Label569 As System.Windows.Forms.Label
-    Friend WithEvents MyTime67 As FCLib.MyTime
+    Friend WithEvents MyTime67 As FirstCareV5.MyTime
     Friend WithEvents Label570 As System.Windows.Forms.Label
-    Friend WithEvents MyTime68 As FCLib.MyTime
+    Friend WithEvents MyTime68 As FirstCareV5.MyTime
     Friend WithEvents Label571 As System.Windows.Forms.Label
     Friend WithEvents GroupBox93 As System.Windows.Forms.GroupBox
     Friend WithEvents Label572 As System.Windows.Forms.Label

@@ -10,10 +10,10 @@ Partial Class f登録_自社情報画面
     Friend WithEvents cmb預金科目 As System.Windows.Forms.ComboBox
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents histCombo支店名 As FCLib.MyHistoryCombo
-    Friend WithEvents MyHistoryCombo3 As FCLib.MyHistoryCombo
-    Friend WithEvents histCombo銀行名 As FCLib.MyHistoryCombo
-    Friend WithEvents MyHistoryCombo1 As FCLib.MyHistoryCombo
+    Friend WithEvents histCombo支店名 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents MyHistoryCombo3 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents histCombo銀行名 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents MyHistoryCombo1 As FirstCareV5.MyHistoryCombo
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents Label37 As System.Windows.Forms.Label
     Friend WithEvents Label36 As System.Windows.Forms.Label
