@@ -183,7 +183,7 @@ Public MustInherit Class c吹き出し表示_基本 : Inherits c画面_基本
     ' An expired authentication moves the upper bound to one month from the expiry date.
     If m認証.Is認証期限切れ_機能制限中 Then
       i対象年_対象月 = d日付関係.翌月または前月(PropDB.FC_認証期限日付, 1)
-    ElseIf fc.Is体験版モード AndAlso fc.Is期間限定の体験版 Then
+    ElseIf fc_.Is体験版モード AndAlso fc_.Is期間限定の体験版 Then
     End If
 
     If 0 <> PropIni.IsDebug_各種年月コンボ延長月数 Then
@@ -283,7 +283,7 @@ Public MustInherit Class c吹き出し表示_基本 : Inherits c画面_基本
     End If
 
     ' In the composite edition, types 11, 61, 13 and 63 are shown as service type 77.
-    If fc.Is複合型サービス版_認証済み Then '2011年度給付費請求
+    If fc_.Is複合型サービス版_認証済み Then '2011年度給付費請求
       '日中サービス支援
       If 11 = ToInt(表示用スケジュール.対象_サービス種類, False) OrElse
         61 = ToInt(表示用スケジュール.対象_サービス種類, False) OrElse

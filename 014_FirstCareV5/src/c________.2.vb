@@ -321,7 +321,7 @@ Public Class c利用者_被保画面
             If FCLib.fc.Is小規模多機能版_認証済み Then
                 If .要介護状態区分等.Contains("事業対象者") Then
 
-                    Dim msgMei As String = IIf(fc.Is複合型サービス版_認証済み, "看護小規模多機能サービス", "小規模多機能サービス").ToString()
+                    Dim msgMei As String = IIf(fc_.Is複合型サービス版_認証済み, "看護小規模多機能サービス", "小規模多機能サービス").ToString()
                     MsgBox(String.Format(MSG_事業対象NG,
                                          msgMei))
 
@@ -333,7 +333,7 @@ Public Class c利用者_被保画面
                     End If
 
                 ElseIf .要介護状態区分等.Contains("支援") Then
-                    If fc.Is複合型サービス版_認証済み Then
+                    If fc_.Is複合型サービス版_認証済み Then
                         MsgBox(MSG_要支援NG_複型)
                         If My.Computer.Keyboard.ShiftKeyDown Then
                             '警告のみ

@@ -927,7 +927,7 @@ Public Class c計画書_居宅_計画書3
                 sv_種類 = Format(FCLib.c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(sv_種類)), "00")
             End If
             ' In the combined-service edition, 73 and 75 are merged into 77.
-            If FCLib.fc.Is複合型サービス版_認証済み Then
+            If fc_.Is複合型サービス版_認証済み Then
                 If sv_種類 = "73" OrElse sv_種類 = "75" Then
                     sv_種類 = "77"
                 End If

@@ -18,7 +18,7 @@ Public Class 利用者請求CSVCreator
         End If
         ' Checked after the small-multifunction block, so the composite lists win if both
         ' editions apply.
-        If fc.Is複合型サービス版_認証済み Then
+        If fc_.Is複合型サービス版_認証済み Then
             If mCashManager.認証適用後のサービス種類別自社FK_事業所List(77) <> "" Then
                 m請求_通常系サービスサービス種類F_K = {"77", "79", "99"}
                 m請求_通常系予防サービスサービス種類F_K = {"77", "79", "99"}

@@ -73,14 +73,14 @@ Partial Class dlgTMS利用者検索
         Me.lblErrorMes = New System.Windows.Forms.Label()
         Me.lblYajirushi = New System.Windows.Forms.Label()
         Me.date生年月日 = New FirstCareV5.MyDate()
-        Me.zip本人 = New FCLib.cMy郵便番号()
+        Me.zip本人 = New FirstCareV5.cMy郵便番号()
         Me.date生年月日_登録 = New FirstCareV5.MyDate()
         Me.txtTel_登録 = New FirstCareV5.MyTel()
         Me.txtFax_登録 = New FirstCareV5.MyTel()
         Me.txtMobile_登録 = New FirstCareV5.MyTel()
         Me.hist市区町村_本人_登録 = New FirstCareV5.MyHistoryCombo()
         Me.hist都道府県_本人_登録 = New FirstCareV5.MyHistoryCombo()
-        Me.zip本人_登録 = New FCLib.cMy郵便番号()
+        Me.zip本人_登録 = New FirstCareV5.cMy郵便番号()
         Me.grpSearch.SuspendLayout()
         Me.grpSeibetus_検索.SuspendLayout()
         Me.grpRegist.SuspendLayout()
@@ -827,7 +827,7 @@ Partial Class dlgTMS利用者検索
     Friend WithEvents grpSeibetus_検索 As GroupBox
     Friend WithEvents RadioButton1 As RadioButton
     Friend WithEvents RadioButton2 As RadioButton
-    Friend WithEvents zip本人 As FCLib.cMy郵便番号
+    Friend WithEvents zip本人 As FirstCareV5.cMy郵便番号
     Friend WithEvents Label3 As Label
     Friend WithEvents grpRegist As GroupBox
     Friend WithEvents date生年月日_登録 As FirstCareV5.MyDate
@@ -851,7 +851,7 @@ Partial Class dlgTMS利用者検索
     Friend WithEvents txt住所1_本人_登録 As System.Windows.Forms.TextBox
     Friend WithEvents hist都道府県_本人_登録 As FirstCareV5.MyHistoryCombo
     Friend WithEvents txt住所2_本人_登録 As System.Windows.Forms.TextBox
-    Friend WithEvents zip本人_登録 As FCLib.cMy郵便番号
+    Friend WithEvents zip本人_登録 As FirstCareV5.cMy郵便番号
     Friend WithEvents Label4 As Label
     Friend WithEvents lblErrorMes As System.Windows.Forms.Label
     Friend WithEvents lblSex As System.Windows.Forms.Label

@@ -28,11 +28,11 @@ Partial Module mMaintenance
         Next
 
         ' This overwrites every earlier mode. The loop below only revisits rows left as 支援.
-        adoObj.ExecCmd(String.Format("UPDATE {0} SET [表示モード] = '{1}' WHERE [レコード削除情報] is NULL", FCLib.mAdo.TBL_ASESUMENTO, IIf(fc.Isサービス提供のみ, "提供", "支援").ToString))
+        adoObj.ExecCmd(String.Format("UPDATE {0} SET [表示モード] = '{1}' WHERE [レコード削除情報] is NULL", FCLib.mAdo.TBL_ASESUMENTO, IIf(fc_.Isサービス提供のみ, "提供", "支援").ToString))
 
         ' With a single-mode licence the blanket update is already final, so the per-row pass is
         ' skipped.
-        If Not ((fc.Is居宅介護支援のみ AndAlso Not FCLib.fc.Is高齢者住宅版_認証済み) OrElse fc.Isサービス提供のみ) Then
+        If Not ((fc_.Is居宅介護支援のみ AndAlso Not FCLib.fc.Is高齢者住宅版_認証済み) OrElse fc_.Isサービス提供のみ) Then
 
             Dim 介支援あり As Boolean = False
             Dim 対象利用者No As String = ""
@@ -43,7 +43,7 @@ Partial Module mMaintenance
             For Each asesu In (New FCLib.SelectUpdate(FCLib.mAdo.TBL_ASESUMENTO, "[表示モード] = '支援' ORDER BY [FK_利用者] ASC, [作成番号] DESC", adoObj))
                 Dim riyosya As cCashRiyosya = mCashManager.Get利用者情報(asesu.GetString(Field_モニタリング_FK_利用者))
                 If riyosya.PK_Key = "" Then Continue For
-                If (fc.Is居宅介護支援のみ AndAlso Not FCLib.fc.Is高齢者住宅版_認証済み) OrElse fc.Isサービス提供のみ Then Continue For
+                If (fc_.Is居宅介護支援のみ AndAlso Not FCLib.fc.Is高齢者住宅版_認証済み) OrElse fc_.Isサービス提供のみ Then Continue For
 
 
                 ' コピー済み介護支援 applies only within one user, so it is cleared when the user changes.
@@ -56,9 +56,9 @@ Partial Module mMaintenance
                 Dim Is表示モード As Boolean = False
                 Dim IsTa As Boolean = False
 
-                If (fc.Is居宅介護支援のみ AndAlso Not FCLib.fc.Is高齢者住宅版_認証済み) Then
+                If (fc_.Is居宅介護支援のみ AndAlso Not FCLib.fc.Is高齢者住宅版_認証済み) Then
                     Is表示モード = True
-                ElseIf fc.Isサービス提供のみ Then
+                ElseIf fc_.Isサービス提供のみ Then
                 Else
                     If Not (String.IsNullOrEmpty(asesu.GetString("支援事業所_番号"))) Then
                         If jis IsNot Nothing AndAlso jis.Any(Function(d) d.事業所番号 = asesu.GetString("支援事業所_番号")) Then
