@@ -1,0 +1,382 @@
+// Stand-in for the section-report library's SectionReport: Run() raises the report's own events
+// (ReportStart, DataInitialize, FetchData, section Format/BeforePrint/AfterPrint, PageStart, PageEnd, ReportEnd)
+// over its data source or FetchData, and lays its sections onto the pages of Document.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Data;
+using System.Drawing;
+using System.Linq;
+using GrapeCity.ActiveReports.Document;
+using GrapeCity.ActiveReports.Document.Section;
+using GrapeCity.ActiveReports.SectionReportModel;
+
+namespace GrapeCity.ActiveReports
+{
+    public class SectionReport : Component, ISupportInitialize
+    {
+        internal const string PageCountMark = "\u0001PageCount\u0001";
+
+        public class FetchEventArgs : EventArgs { public bool EOF { get; set; } = true; }
+        public delegate void FetchEventHandler(object sender, FetchEventArgs eArgs);
+
+        public event EventHandler ReportStart;
+        public event EventHandler ReportEnd;
+        public event EventHandler PageStart;
+        public event EventHandler PageEnd;
+        public event EventHandler DataInitialize;
+        public event FetchEventHandler FetchData;
+
+        public SectionDocument Document { get; private set; } = new SectionDocument();
+        public PageSettings PageSettings { get; } = new PageSettings();
+        public float PrintWidth { get; set; } = 6.5f;
+        public SectionCollection Sections { get; } = new SectionCollection();
+        public StyleSheet StyleSheet { get; } = new StyleSheet();
+        public bool MasterReport { get; set; }
+        public string ScriptLanguage { get; set; } = "C#";
+        public string Name { get; set; }
+        /// <summary>1-based number of the page being laid out.</summary>
+        public int PageNumber { get; private set; }
+        public Page CurrentPage { get; private set; }
+        public object DataSource { get; set; }
+        public string DataMember { get; set; }
+        public Data.FieldCollection Fields { get; } = new Data.FieldCollection();
+        public SectionReport ParentReport { get; set; }
+
+        public static float CmToInch(float cm) { return cm / 2.54f; }
+        public static float InchToCm(float inch) { return inch * 2.54f; }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        // ---- layout state of one run ----
+        private float y, bodyTop, bodyBottom, left;
+        private bool printedOnPage, breakPending, subMode;
+        private readonly List<GroupHeader> openGroups = new List<GroupHeader>();
+        private GroupHeader pendingHeader;
+        private readonly Dictionary<Section, float> designSectionHeights = new Dictionary<Section, float>();
+        private readonly Dictionary<ARControl, float> designControlHeights = new Dictionary<ARControl, float>();
+        private Page subPage;
+
+        private float PaperW { get { var w = PageSettings.PaperWidth; var h = PageSettings.PaperHeight; return PageSettings.Orientation == PageOrientation.Landscape && w < h ? h : w; } }
+        private float PaperH { get { var w = PageSettings.PaperWidth; var h = PageSettings.PaperHeight; return PageSettings.Orientation == PageOrientation.Landscape && w < h ? w : h; } }
+
+        public void Run() { Run(false); }
+        public void Run(bool syncDocument)
+        {
+            Document.Pages.Clear();
+            subMode = false;
+            Execute();
+            int total = Document.Pages.Count;
+            foreach (var p in Document.Pages) p.TotalPages = total;
+        }
+
+        /// <summary>Runs the report as a subreport: all sections below each other on one scratch page, no page breaks.</summary>
+        internal Page RunAsSubReport(float width, out float height)
+        {
+            subMode = true;
+            subPage = new Page { Width = width, Height = 1000f };
+            Execute();
+            height = y;
+            subMode = false;
+            return subPage;
+        }
+
+        private T Find<T>() where T : Section { return Sections.OfType<T>().FirstOrDefault(); }
+
+        private void Execute()
+        {
+            PageNumber = 0;
+            CurrentPage = null;
+            openGroups.Clear();
+            pendingHeader = null;
+            breakPending = false;
+            ReportStart?.Invoke(this, EventArgs.Empty);
+
+            var rows = Rows();
+            DataInitialize?.Invoke(this, EventArgs.Empty);
+
+            designSectionHeights.Clear(); designControlHeights.Clear();
+            foreach (var s in Sections)
+            {
+                designSectionHeights[s] = s.Height;
+                foreach (var c in s.Controls) { designControlHeights[c] = c.Height; (c as TextBox)?.ResetSummary(); }
+            }
+            var groups = Sections.OfType<GroupHeader>().ToList();
+            var footers = Sections.OfType<GroupFooter>().ToList();
+            // Group footers pair with headers from the inside out.
+            for (int i = 0; i < groups.Count; i++)
+            {
+                int fi = footers.Count - 1 - i;
+                groups[i].Footer = fi >= 0 ? footers[fi] : null;
+            }
+            var detail = Find<Detail>();
+
+            StartPage();
+            var rh = Find<ReportHeader>();
+            if (rh != null) PrintSection(rh);
+
+            var keys = new object[groups.Count];
+            bool first = true;
+            int index = 0;
+            IEnumerator rowEnum = rows?.GetEnumerator();
+            while (true)
+            {
+                var e = new FetchEventArgs();
+                if (rowEnum != null)
+                {
+                    if (!rowEnum.MoveNext()) break;
+                    SetFields(rowEnum.Current);
+                    e.EOF = false;
+                    FetchData?.Invoke(this, e);
+                    if (e.EOF) break;
+                }
+                else
+                {
+                    FetchData?.Invoke(this, e);
+                    // Unbound and nothing fetching: the detail is printed once.
+                    if (e.EOF && (FetchData != null || index > 0)) break;
+                }
+                index++;
+
+                // Group breaks: the first level whose key changed closes from the inside out and reopens.
+                int changed = -1;
+                for (int g = 0; g < groups.Count; g++)
+                {
+                    var k = string.IsNullOrEmpty(groups[g].DataField) ? null : (Fields.Contains(groups[g].DataField) ? Fields[groups[g].DataField].Value : null);
+                    if (changed < 0 && (first || !Equals(Convert.ToString(k), Convert.ToString(keys[g])))) changed = g;
+                    keys[g] = k;
+                }
+                if (changed >= 0)
+                {
+                    if (!first) CloseGroups(changed);
+                    for (int g = changed; g < groups.Count; g++) OpenGroup(groups[g]);
+                }
+                first = false;
+
+                foreach (var s in Sections)
+                    foreach (var tb in s.Controls.OfType<TextBox>())
+                        if (tb.SummaryType != SummaryType.None && tb.SummaryType != SummaryType.PageCount && !string.IsNullOrEmpty(tb.DataField) && Fields.Contains(tb.DataField))
+                            tb.Accumulate(Fields[tb.DataField].Value);
+
+                if (detail != null) PrintSection(detail);
+            }
+            if (!first) CloseGroups(0);
+            var rf = Find<ReportFooter>();
+            if (rf != null) PrintSection(rf);
+            EndPage();
+            ReportEnd?.Invoke(this, EventArgs.Empty);
+        }
+
+        private void OpenGroup(GroupHeader gh)
+        {
+            openGroups.Add(gh);
+            foreach (var s in Sections)
+                foreach (var tb in s.Controls.OfType<TextBox>())
+                    if (tb.SummaryType == SummaryType.SubTotal && (string.IsNullOrEmpty(tb.SummaryGroup) || tb.SummaryGroup == gh.Name)) tb.ResetSummary();
+            if (gh.GroupKeepTogether != GroupKeepTogether.None && !subMode)
+            {
+                // Laid out now, printed with the first detail so both land on one page.
+                Layout(gh);
+                if (!gh.Visible) return;
+                pendingHeader = gh;
+            }
+            else PrintSection(gh);
+        }
+
+        private void CloseGroups(int level)
+        {
+            FlushPending(0f);
+            for (int g = openGroups.Count - 1; g >= level; g--)
+            {
+                var gh = openGroups[g];
+                openGroups.RemoveAt(g);
+                if (gh.Footer != null) PrintSection(gh.Footer);
+            }
+        }
+
+        private void FlushPending(float nextHeight)
+        {
+            if (pendingHeader == null) return;
+            var gh = pendingHeader;
+            pendingHeader = null;
+            if (breakPending) BreakPage();
+            if (y + gh.LaidHeight + nextHeight > bodyBottom + 0.0001f && printedOnPage) BreakPage();
+            Place(gh);
+        }
+
+        private void Layout(Section s)
+        {
+            float h;
+            designSectionHeights.TryGetValue(s, out h);
+            if (!designSectionHeights.ContainsKey(s)) h = s.Height;
+            s.Layout(this, h, designControlHeights);
+        }
+
+        /// <summary>Formats a section, breaks the page where it does not fit or asks for a break, and paints it.</summary>
+        private void PrintSection(Section s)
+        {
+            Layout(s);
+            if (!s.Visible) return;
+            if (pendingHeader != null && s is Detail) { FlushPending(s.LaidHeight); }
+            else FlushPending(0f);
+            if (!subMode)
+            {
+                if (breakPending && !(s is GroupFooter && !printedOnPage)) BreakPage();
+                breakPending = false;
+                if ((s.NewPage == NewPage.Before || s.NewPage == NewPage.BeforeAfter) && printedOnPage) BreakPage();
+                if (y + s.LaidHeight > bodyBottom + 0.0001f && printedOnPage) BreakPage();
+                if (s is GroupFooter && ((GroupFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
+                if (s is ReportFooter && ((ReportFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
+            }
+            Place(s);
+            if (!subMode && (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter)) breakPending = true;
+        }
+
+        private void Place(Section s)
+        {
+            var page = subMode ? subPage : CurrentPage;
+            if (page != null) s.Paint(page, left, y, this);
+            y += s.LaidHeight;
+            printedOnPage = true;
+        }
+
+        private void StartPage()
+        {
+            if (subMode) { y = 0; left = 0; bodyBottom = float.MaxValue; return; }
+            PageNumber++;
+            Page page;
+            // Pages the report made itself (ReportStart) are used in order before new ones are added.
+            if (Document.Pages.Count >= PageNumber) page = Document.Pages[PageNumber - 1];
+            else
+            {
+                page = new Page { Width = PaperW, Height = PaperH, Orientation = PageSettings.Orientation };
+                Document.Pages.Add(page);
+            }
+            CurrentPage = page;
+            left = PageSettings.Margins.Left + PageSettings.Gutter;
+            y = PageSettings.Margins.Top;
+            var pf = Find<PageFooter>();
+            float footer = pf != null && pf.Visible ? pf.Height : 0f;
+            bodyBottom = PaperH - PageSettings.Margins.Bottom - footer;
+            PageStart?.Invoke(this, EventArgs.Empty);
+            var ph = Find<PageHeader>();
+            if (ph != null) { Layout(ph); if (ph.Visible) { ph.Paint(CurrentPage, left, y, this); y += ph.LaidHeight; } }
+            // Open groups that repeat on every page print their header again.
+            foreach (var gh in openGroups)
+                if (gh.RepeatStyle == RepeatStyle.OnPage || gh.RepeatStyle == RepeatStyle.All || gh.RepeatStyle == RepeatStyle.OnPageIncludeNoDetail)
+                    if (gh != pendingHeader) { Layout(gh); if (gh.Visible) { gh.Paint(CurrentPage, left, y, this); y += gh.LaidHeight; } }
+            bodyTop = y;
+            printedOnPage = false;
+        }
+
+        private void EndPage()
+        {
+            if (subMode || CurrentPage == null) return;
+            var pf = Find<PageFooter>();
+            if (pf != null)
+            {
+                Layout(pf);
+                if (pf.Visible) pf.Paint(CurrentPage, left, PaperH - PageSettings.Margins.Bottom - pf.LaidHeight, this);
+            }
+            PageEnd?.Invoke(this, EventArgs.Empty);
+        }
+
+        private void BreakPage()
+        {
+            if (subMode) return;
+            EndPage();
+            StartPage();
+            breakPending = false;
+        }
+
+        // ---- data ----
+        private IEnumerable Rows()
+        {
+            var ds = DataSource;
+            if (ds == null) return null;
+            if (ds is DataSet) ds = string.IsNullOrEmpty(DataMember) ? ((DataSet)ds).Tables[0] : ((DataSet)ds).Tables[DataMember];
+            if (ds is DataTable) return ((DataTable)ds).Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted).ToList();
+            if (ds is DataView) return ((DataView)ds).Cast<DataRowView>().Select(v => v.Row).ToList();
+            if (ds is IDataReader)
+            {
+                var list = new List<Dictionary<string, object>>();
+                var rd = (IDataReader)ds;
+                while (rd.Read())
+                {
+                    var d = new Dictionary<string, object>();
+                    for (int i = 0; i < rd.FieldCount; i++) d[rd.GetName(i)] = rd.GetValue(i);
+                    list.Add(d);
+                }
+                return list;
+            }
+            if (ds is IEnumerable) return ((IEnumerable)ds).Cast<object>().ToList();
+            return new[] { ds };
+        }
+
+        private void SetFields(object row)
+        {
+            if (row is DataRow)
+            {
+                var r = (DataRow)row;
+                foreach (DataColumn c in r.Table.Columns) Fields.Add(c.ColumnName).Value = r[c];
+            }
+            else if (row is IDictionary<string, object>)
+            {
+                foreach (var kv in (IDictionary<string, object>)row) Fields.Add(kv.Key).Value = kv.Value;
+            }
+            else if (row != null)
+            {
+                foreach (var p in row.GetType().GetProperties())
+                    if (p.GetIndexParameters().Length == 0) Fields.Add(p.Name).Value = p.GetValue(row, null);
+                foreach (var f in row.GetType().GetFields()) Fields.Add(f.Name).Value = f.GetValue(row);
+            }
+        }
+
+        /// <summary>Reads a layout file (sections and their labels, text boxes, lines and shapes; sizes in twips).</summary>
+        public void LoadLayout(System.Xml.XmlReader reader)
+        {
+            var doc = System.Xml.Linq.XDocument.Load(reader);
+            Func<System.Xml.Linq.XElement, string, float> tw = (e, n) => { var a = e.Attribute(n); float v; return a != null && float.TryParse(a.Value, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out v) ? v / 1440f : 0f; };
+            Func<System.Xml.Linq.XElement, string, string> at = (e, n) => e.Attribute(n)?.Value;
+            var root = doc.Root;
+            var pw = root.Descendants().FirstOrDefault(e => e.Name.LocalName == "Layout" || e.Name.LocalName == "ActiveReportsLayout") ?? root;
+            if (pw.Attribute("PrintWidth") != null) PrintWidth = tw(pw, "PrintWidth");
+            Sections.Clear();
+            foreach (var se in root.Descendants().Where(e => e.Name.LocalName == "Section"))
+            {
+                Section s;
+                switch (at(se, "Type"))
+                {
+                    case "PageHeader": s = new PageHeader(); break;
+                    case "PageFooter": s = new PageFooter(); break;
+                    case "ReportHeader": s = new ReportHeader(); break;
+                    case "ReportFooter": s = new ReportFooter(); break;
+                    case "GroupHeader": s = new GroupHeader { DataField = at(se, "DataField") ?? "" }; break;
+                    case "GroupFooter": s = new GroupFooter(); break;
+                    default: s = new Detail(); break;
+                }
+                s.Name = at(se, "Name");
+                s.Height = tw(se, "Height");
+                foreach (var ce in se.Descendants().Where(e => e.Name.LocalName == "Control"))
+                {
+                    ARControl c;
+                    switch (at(ce, "Type"))
+                    {
+                        case "AR.Label": c = new Label { Text = at(ce, "Caption") ?? at(ce, "Text") ?? "" }; break;
+                        case "AR.Line": c = new Line { X1 = tw(ce, "X1"), Y1 = tw(ce, "Y1"), X2 = tw(ce, "X2"), Y2 = tw(ce, "Y2") }; break;
+                        case "AR.Shape": c = new Shape(); break;
+                        default: c = new TextBox { Text = at(ce, "Text") ?? "" }; break;
+                    }
+                    if (!(c is Line)) { c.Left = tw(ce, "Left"); c.Top = tw(ce, "Top"); c.Width = tw(ce, "Width"); c.Height = tw(ce, "Height"); }
+                    c.Name = at(ce, "Name");
+                    c.DataField = at(ce, "DataField") ?? "";
+                    if (c is TextControl && at(ce, "Style") != null) ((TextControl)c).Style = at(ce, "Style");
+                    s.Controls.Add(c);
+                }
+                Sections.Add(s);
+            }
+        }
+    }
+}
