@@ -26,6 +26,8 @@ Partial Class d印刷プレビュー_base
         Me.PdfExport = New GrapeCity.ActiveReports.Export.Pdf.Section.PdfExport()
         Me.Viewer = New GrapeCity.ActiveReports.Viewer.Win.Viewer()
         Me.Timer = New System.Windows.Forms.Timer(Me.components)
+        Me.BtnPDF出力 = New System.Windows.Forms.ToolStripButton("PDF出力")
+        Me.BtnRPX出力 = New System.Windows.Forms.ToolStripButton("RPX出力")
         Me.SuspendLayout()
         '
         'PdfExport
@@ -74,4 +76,6 @@ Partial Class d印刷プレビュー_base
     Friend WithEvents PdfExport As GrapeCity.ActiveReports.Export.Pdf.Section.PdfExport
     Friend WithEvents Viewer As GrapeCity.ActiveReports.Viewer.Win.Viewer
     Friend WithEvents Timer As System.Windows.Forms.Timer
+    Friend WithEvents BtnPDF出力 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnRPX出力 As System.Windows.Forms.ToolStripButton
 End Class

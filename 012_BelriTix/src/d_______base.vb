@@ -220,6 +220,8 @@ Public Class d印刷プレビュー_base
         Me.Viewer.Toolbar.ToolStrip.Items.Add(btnPageContinuos)
 
         Me.Viewer.Toolbar.ToolStrip.Items.Add(New System.Windows.Forms.ToolStripSeparator)
+        Me.Viewer.Toolbar.ToolStrip.Items.Add(BtnPDF出力)
+        Me.Viewer.Toolbar.ToolStrip.Items.Add(BtnRPX出力)
     End Sub
 
     Private Function CreateCustomToolButton(id As Integer, text As String, image As Image) As ToolStripButton
@@ -308,7 +310,7 @@ Public Class d印刷プレビュー_base
     ''' PDF出力
     ''' </summary>
 
-    Private Sub BtnPDF出力_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPDF出力_Click(sender As Object, e As EventArgs) Handles BtnPDF出力.Click
         Using sfd As New SaveFileDialog()
             Using pdfExport As New GrapeCity.ActiveReports.Export.Pdf.Section.PdfExport
                 Try
@@ -329,7 +331,7 @@ Public Class d印刷プレビュー_base
     ''' RPX出力
     ''' </summary>
 
-    Private Sub BtnRPX出力_Click(sender As Object, e As EventArgs)
+    Private Sub BtnRPX出力_Click(sender As Object, e As EventArgs) Handles BtnRPX出力.Click
 
         Dim thisAssembly As Reflection.Assembly
         Dim resourceNames() As String

@@ -179,7 +179,7 @@ Public Class rpt_sテーブル
         c.LineSpacing = 列情報.行間
         c.CharacterSpacing = 列情報.文字間
         c.Padding = 列情報.Padding
-        SetBorder(c.Border, 列情報.Border)
+        c印刷関連.SetBorder(c.Border, 列情報.Border)
         ' When bound, 値 is taken as a column name of the data. Otherwise it is printed as literal
         ' text.
         If データの紐付け Then

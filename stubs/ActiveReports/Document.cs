@@ -135,13 +135,15 @@ namespace GrapeCity.ActiveReports.Document.Section
     public class PagesCollection : IEnumerable<Page>
     {
         private readonly List<Page> list = new List<Page>();
+        /// <summary>Raised when pages come or go (the viewer redraws).</summary>
+        internal event Action Changed;
         public int Count { get { return list.Count; } }
         public Page this[int index] { get { return list[index]; } }
-        public void Add(Page page) { list.Add(page); }
-        public void Insert(int index, Page page) { list.Insert(index, page); }
-        public void Remove(Page page) { list.Remove(page); }
-        public void RemoveAt(int index) { list.RemoveAt(index); }
-        public void Clear() { list.Clear(); }
+        public void Add(Page page) { list.Add(page); Changed?.Invoke(); }
+        public void Insert(int index, Page page) { list.Insert(index, page); Changed?.Invoke(); }
+        public void Remove(Page page) { list.Remove(page); Changed?.Invoke(); }
+        public void RemoveAt(int index) { list.RemoveAt(index); Changed?.Invoke(); }
+        public void Clear() { list.Clear(); Changed?.Invoke(); }
         public IEnumerator<Page> GetEnumerator() { return list.GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return list.GetEnumerator(); }
     }

@@ -133,6 +133,7 @@ namespace GrapeCity.ActiveReports.Viewer.Win
             strip.Dock = DockStyle.Top;
             Controls.Add(panel);
             Controls.Add(strip);
+            Document = document;
         }
 
         public Toolbar Toolbar { get; }
@@ -144,7 +145,19 @@ namespace GrapeCity.ActiveReports.Viewer.Win
         public SectionDocument Document
         {
             get { return document; }
-            set { document = value ?? new SectionDocument(); ReportViewer.CurrentPage = document.Pages.Count > 0 ? 1 : 0; }
+            set
+            {
+                if (document != null) document.Pages.Changed -= PagesChanged;
+                document = value ?? new SectionDocument();
+                document.Pages.Changed += PagesChanged;
+                ReportViewer.CurrentPage = document.Pages.Count > 0 ? 1 : 0;
+            }
+        }
+
+        private void PagesChanged()
+        {
+            if (ReportViewer.CurrentPage == 0 && document.Pages.Count > 0) ReportViewer.CurrentPage = 1;
+            else Refresh2(false);
         }
 
         private static ToolStripButton Button(string text, EventHandler click, Image image = null)
