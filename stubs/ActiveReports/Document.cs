@@ -15,6 +15,17 @@ namespace GrapeCity.ActiveReports.Document.Section
     public enum TextJustify { Auto, Distribute, DistributeAllLines }
     public enum PenStyles { Solid, Dash, Dot, DashDot, DashDotDot, Transparent }
 
+    /// <summary>Where a page is drawn: pixels per inch and the pixel position of the page's corner.</summary>
+    internal struct Tx
+    {
+        public Tx(float s, float x0, float y0) { S = s; X0 = x0; Y0 = y0; }
+        public float S, X0, Y0;
+        public float X(float inch) { return X0 + inch * S; }
+        public float Y(float inch) { return Y0 + inch * S; }
+        public RectangleF R(RectangleF r) { return new RectangleF(X(r.X), Y(r.Y), r.Width * S, r.Height * S); }
+        public Tx Offset(float x, float y) { return new Tx(S, X(x), Y(y)); }
+    }
+
     public class Margins
     {
         public float Top { get; set; } = 1f;
@@ -29,7 +40,7 @@ namespace GrapeCity.ActiveReports.Document.Section
     /// using the pen, font and colours set on the page at the time of the call.</summary>
     public class Page : IDisposable
     {
-        internal readonly List<Action<Graphics>> Ops = new List<Action<Graphics>>();
+        internal readonly List<Action<Graphics, Tx>> Ops = new List<Action<Graphics, Tx>>();
         public float Width { get; set; } = 8.5f;
         public float Height { get; set; } = 11f;
         public PageOrientation Orientation { get; set; }
@@ -54,24 +65,24 @@ namespace GrapeCity.ActiveReports.Document.Section
         {
             var s = Snapshot();
             Texts.Add(text);
-            Ops.Add(g => Painter.Text(g, text != null && text.Contains(SectionReport.PageCountMark) ? text.Replace(SectionReport.PageCountMark, TotalPages.ToString()) : text, bounds, s.font, s.fore, s.back, s.align, s.valign, s.vertical, s.wrap));
+            Ops.Add((g, t) => Painter.Text(g, t, text != null && text.Contains(SectionReport.PageCountMark) ? text.Replace(SectionReport.PageCountMark, TotalPages.ToString()) : text, bounds, s.font, s.fore, s.back, s.align, s.valign, s.vertical, s.wrap));
         }
         public void DrawRect(float x, float y, float width, float height) { DrawRect(new RectangleF(x, y, width, height)); }
         public void DrawRect(RectangleF bounds)
         {
             var s = Snapshot();
-            Ops.Add(g => Painter.Rect(g, bounds, s.back, s.fore, s.pen, s.penWidth, false));
+            Ops.Add((g, t) => Painter.Rect(g, t, bounds, s.back, s.fore, s.pen, s.penWidth, false));
         }
         public void DrawEllipse(float x, float y, float width, float height) { DrawEllipse(new RectangleF(x, y, width, height)); }
         public void DrawEllipse(RectangleF bounds)
         {
             var s = Snapshot();
-            Ops.Add(g => Painter.Rect(g, bounds, s.back, s.fore, s.pen, s.penWidth, true));
+            Ops.Add((g, t) => Painter.Rect(g, t, bounds, s.back, s.fore, s.pen, s.penWidth, true));
         }
         public void DrawLine(float x1, float y1, float x2, float y2)
         {
             var s = Snapshot();
-            Ops.Add(g => Painter.Line(g, x1, y1, x2, y2, s.fore, s.pen, s.penWidth));
+            Ops.Add((g, t) => Painter.Line(g, t, x1, y1, x2, y2, s.fore, s.pen, s.penWidth));
         }
         public void DrawLine(PointF p1, PointF p2) { DrawLine(p1.X, p1.Y, p2.X, p2.Y); }
         public void DrawImage(Image image, float x, float y, float width, float height) { DrawImage(image, new RectangleF(x, y, width, height)); }
@@ -79,7 +90,7 @@ namespace GrapeCity.ActiveReports.Document.Section
         {
             if (image == null) return;
             var copy = (Image)image.Clone();
-            Ops.Add(g => g.DrawImage(copy, bounds));
+            Ops.Add((g, t) => g.DrawImage(copy, t.R(bounds)));
         }
         /// <summary>The size of the text in inches with the page's current font (no wrapping).</summary>
         public SizeF MeasureText(string text)
@@ -90,15 +101,15 @@ namespace GrapeCity.ActiveReports.Document.Section
         {
             var p = (Page)MemberwiseClone();
             typeof(Page).GetField("Ops", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)
-                .SetValue(p, new List<Action<Graphics>>(Ops));
+                .SetValue(p, new List<Action<Graphics, Tx>>(Ops));
             return p;
         }
         public void Dispose() { }
 
-        /// <summary>Replays the page on g, whose unit must be inches with (0,0) at the page's corner.</summary>
-        internal void Render(Graphics g)
+        /// <summary>Replays the page on g (pixel unit, no transform), placed and scaled by t.</summary>
+        internal void Render(Graphics g, Tx t)
         {
-            foreach (var op in Ops) op(g);
+            foreach (var op in Ops) op(g, t);
         }
 
         /// <summary>The page as a bitmap at the given resolution.</summary>
@@ -109,10 +120,10 @@ namespace GrapeCity.ActiveReports.Document.Section
             using (var g = Graphics.FromImage(bmp))
             {
                 g.Clear(Color.White);
-                g.PageUnit = GraphicsUnit.Inch;
+                g.PageUnit = GraphicsUnit.Pixel;
                 g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAliasGridFit;
                 g.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias;
-                Render(g);
+                Render(g, new Tx(dpi, 0, 0));
             }
             return bmp;
         }
@@ -195,10 +206,9 @@ namespace GrapeCity.ActiveReports.Document
                 {
                     var g = e.Graphics;
                     var state = g.Save();
-                    // The page's origin is the paper's corner: undo the hard margin the printer reports.
-                    g.PageUnit = GraphicsUnit.Inch;
-                    g.TranslateTransform(-e.PageSettings.HardMarginX / 100f, -e.PageSettings.HardMarginY / 100f);
-                    Pages[index].Render(g);
+                    // Drawn in device pixels; the page's origin is the paper's corner, less the printer's hard margin.
+                    g.PageUnit = GraphicsUnit.Pixel;
+                    Pages[index].Render(g, new Tx(g.DpiX, -e.PageSettings.HardMarginX / 100f * g.DpiX, -e.PageSettings.HardMarginY / 100f * g.DpiY));
                     g.Restore(state);
                     index++;
                     e.HasMorePages = index <= last;

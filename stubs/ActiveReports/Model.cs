@@ -372,7 +372,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
                 var pct = RoundingRadius.Default ?? 10f;
                 var rad = Math.Min(r.Width, r.Height) * pct / 100f;
                 var s = new { fore = LineColor, back = BackColor, pen = (PenStyles)(int)LineStyle, w = LineWeight };
-                page.Ops.Add(g => Painter.RoundRect(g, r, rad, s.back, s.fore, s.pen, s.w));
+                page.Ops.Add((g, t) => Painter.RoundRect(g, t, r, rad, s.back, s.fore, s.pen, s.w));
             }
             else page.DrawRect(r);
             page.BackColor = Color.Transparent;
@@ -438,13 +438,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             if (laid != null)
             {
                 var ops = laid.Ops; float ox = x + Left, oy = y + Top;
-                page.Ops.Add(g =>
-                {
-                    var st = g.Save();
-                    g.TranslateTransform(ox, oy);
-                    foreach (var op in ops) op(g);
-                    g.Restore(st);
-                });
+                page.Ops.Add((g, t) => { var t2 = t.Offset(ox, oy); foreach (var op in ops) op(g, t2); });
             }
             laid = null;
             PaintBorder(page, x, y);

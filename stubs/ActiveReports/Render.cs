@@ -72,41 +72,52 @@ namespace GrapeCity.ActiveReports
             return sf;
         }
 
+        /// <summary>The font at its point size scaled to s pixels per inch (a pixel-unit font: no DPI conversion).</summary>
+        public static Font Scaled(Font font, float s)
+        {
+            var f = FontMap.Resolve(font);
+            return new Font(f.FontFamily, Math.Max(0.5f, f.SizeInPoints / 72f * s), f.Style, GraphicsUnit.Pixel);
+        }
+
+        private const float MeasureDpi = 96f;
+
         /// <summary>Text size in inches; width 0 means no wrapping.</summary>
         public static SizeF Measure(string text, Font font, float width)
         {
             lock (measureBmp)
                 using (var g = Graphics.FromImage(measureBmp))
+                using (var f = Scaled(font, MeasureDpi))
                 {
-                    g.PageUnit = GraphicsUnit.Inch;
-                    var f = FontMap.Resolve(font);
+                    g.PageUnit = GraphicsUnit.Pixel;
                     var sf = Format(TextAlignment.Left, VerticalTextAlignment.Top, false, width > 0 ? WrapMode.WordWrap : WrapMode.NoWrap);
                     var s = string.IsNullOrEmpty(text) ? " " : text;
-                    var size = width > 0 ? g.MeasureString(s, f, new SizeF(width, 1000f), sf) : g.MeasureString(s, f, new PointF(0, 0), sf);
+                    var size = width > 0 ? g.MeasureString(s, f, new SizeF(width * MeasureDpi, 100000f), sf) : g.MeasureString(s, f, new PointF(0, 0), sf);
+                    size = new SizeF(size.Width / MeasureDpi, size.Height / MeasureDpi);
                     if (string.IsNullOrEmpty(text)) size.Width = 0;
                     return size;
                 }
         }
 
-        public static void Text(Graphics g, string text, RectangleF r, Font font, Color fore, Color back, TextAlignment align, VerticalTextAlignment valign, bool vertical, WrapMode wrap)
+        public static void Text(Graphics g, Tx t, string text, RectangleF r, Font font, Color fore, Color back, TextAlignment align, VerticalTextAlignment valign, bool vertical, WrapMode wrap)
         {
+            r = t.R(r);
             if (back.A != 0)
                 using (var b = new SolidBrush(back)) g.FillRectangle(b, r);
             if (string.IsNullOrEmpty(text)) return;
-            var f = FontMap.Resolve(font);
+            using (var f = Scaled(font, t.S))
             using (var sf = Format(align, valign, vertical, wrap))
             using (var b = new SolidBrush(fore))
             {
                 var state = g.Save();
-                g.IntersectClip(new RectangleF(r.X - 0.01f, r.Y - 0.01f, r.Width + 0.02f, r.Height + 0.02f));
+                g.IntersectClip(new RectangleF(r.X - 1f, r.Y - 1f, r.Width + 2f, r.Height + 2f));
                 g.DrawString(text, f, b, r, sf);
                 g.Restore(state);
             }
         }
 
-        private static Pen MakePen(Color c, PenStyles style, float width)
+        private static Pen MakePen(Color c, PenStyles style, float width, float s)
         {
-            var p = new Pen(c, width <= 1f ? 0f : width / 96f);
+            var p = new Pen(c, width <= 1f ? 0f : width / 96f * s);
             switch (style)
             {
                 case PenStyles.Dash: p.DashStyle = DashStyle.Dash; break;
@@ -117,20 +128,22 @@ namespace GrapeCity.ActiveReports
             return p;
         }
 
-        public static void Rect(Graphics g, RectangleF r, Color back, Color fore, PenStyles style, float width, bool ellipse)
+        public static void Rect(Graphics g, Tx t, RectangleF r, Color back, Color fore, PenStyles style, float width, bool ellipse)
         {
+            r = t.R(r);
             if (back.A != 0)
                 using (var b = new SolidBrush(back))
                     if (ellipse) g.FillEllipse(b, r); else g.FillRectangle(b, r);
             if (style == PenStyles.Transparent || fore.A == 0) return;
-            using (var p = MakePen(fore, style, width))
+            using (var p = MakePen(fore, style, width, t.S))
                 if (ellipse) g.DrawEllipse(p, r.X, r.Y, r.Width, r.Height); else g.DrawRectangle(p, r.X, r.Y, r.Width, r.Height);
         }
 
-        public static void RoundRect(Graphics g, RectangleF r, float radius, Color back, Color fore, PenStyles style, float width)
+        public static void RoundRect(Graphics g, Tx t, RectangleF r0, float radius, Color back, Color fore, PenStyles style, float width)
         {
-            float d = Math.Min(radius * 2, Math.Min(r.Width, r.Height));
-            if (d <= 0) { Rect(g, r, back, fore, style, width, false); return; }
+            var r = t.R(r0);
+            float d = Math.Min(radius * 2 * t.S, Math.Min(r.Width, r.Height));
+            if (d <= 0) { Rect(g, t, r0, back, fore, style, width, false); return; }
             using (var path = new GraphicsPath())
             {
                 path.AddArc(r.X, r.Y, d, d, 180, 90);
@@ -139,14 +152,14 @@ namespace GrapeCity.ActiveReports
                 path.AddArc(r.X, r.Bottom - d, d, d, 90, 90);
                 path.CloseFigure();
                 if (back.A != 0) using (var b = new SolidBrush(back)) g.FillPath(b, path);
-                if (style != PenStyles.Transparent && fore.A != 0) using (var p = MakePen(fore, style, width)) g.DrawPath(p, path);
+                if (style != PenStyles.Transparent && fore.A != 0) using (var p = MakePen(fore, style, width, t.S)) g.DrawPath(p, path);
             }
         }
 
-        public static void Line(Graphics g, float x1, float y1, float x2, float y2, Color c, PenStyles style, float width)
+        public static void Line(Graphics g, Tx t, float x1, float y1, float x2, float y2, Color c, PenStyles style, float width)
         {
             if (style == PenStyles.Transparent || c.A == 0) return;
-            using (var p = MakePen(c, style, width)) g.DrawLine(p, x1, y1, x2, y2);
+            using (var p = MakePen(c, style, width, t.S)) g.DrawLine(p, t.X(x1), t.Y(y1), t.X(x2), t.Y(y2));
         }
 
         public static PenStyles ToPen(BorderLineStyle s)

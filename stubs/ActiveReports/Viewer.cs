@@ -314,12 +314,7 @@ namespace GrapeCity.ActiveReports.Viewer.Win
                     var page = owner.Document.Pages[t.Item1];
                     var st = g.Save();
                     g.SetClip(r);
-                    // Pages draw in inches: fonts in points then scale with the page.
-                    g.PageUnit = GraphicsUnit.Inch;
-                    float k = r.Width / (page.Width * g.DpiX);
-                    g.TranslateTransform(r.X / g.DpiX, r.Y / g.DpiY);
-                    g.ScaleTransform(k, k);
-                    page.Render(g);
+                    page.Render(g, new Tx(r.Width / page.Width, r.X, r.Y));
                     g.Restore(st);
                 }
             }
