@@ -79,7 +79,7 @@ namespace GrapeCity.ActiveReports
             return new Font(f.FontFamily, Math.Max(0.5f, f.SizeInPoints / 72f * s), f.Style, GraphicsUnit.Pixel);
         }
 
-        private const float MeasureDpi = 96f;
+        private const float MeasureDpi = 960f;
 
         /// <summary>Text size in inches; width 0 means no wrapping.</summary>
         public static SizeF Measure(string text, Font font, float width)
@@ -105,11 +105,16 @@ namespace GrapeCity.ActiveReports
                 using (var b = new SolidBrush(back)) g.FillRectangle(b, r);
             if (string.IsNullOrEmpty(text)) return;
             using (var f = Scaled(font, t.S))
-            using (var sf = Format(align, valign, vertical, wrap))
             using (var b = new SolidBrush(fore))
             {
+                // Glyph widths differ a little between the measuring and the drawing resolution: a line that
+                // was measured to fit is not wrapped for a few percent.
+                if (wrap != WrapMode.NoWrap && !vertical && text.IndexOf('\n') < 0)
+                    using (var one = Format(align, valign, false, WrapMode.NoWrap))
+                        if (g.MeasureString(text, f, new PointF(0, 0), one).Width <= r.Width * 1.12f + 1f) wrap = WrapMode.NoWrap;
+                var sf = Format(align, valign, vertical, wrap);
                 var state = g.Save();
-                g.IntersectClip(new RectangleF(r.X - 1f, r.Y - 1f, r.Width + 2f, r.Height + 2f));
+                g.IntersectClip(new RectangleF(r.X - 1f, r.Y - 1f, r.Width * 1.12f + 2f, r.Height + 2f));
                 g.DrawString(text, f, b, r, sf);
                 g.Restore(state);
             }

@@ -236,7 +236,6 @@ namespace GrapeCity.ActiveReports
 
         private void Place(Section s)
         {
-            if (Environment.GetEnvironmentVariable("AR_TRACE") != null) Console.Error.WriteLine("place " + s.Name + " page " + PageNumber + " y=" + y + " h=" + s.LaidHeight + " bottom=" + bodyBottom + " printed=" + printedOnPage);
             var page = subMode ? subPage : CurrentPage;
             if (page != null) s.Paint(page, left, y, this);
             y += s.LaidHeight;
