@@ -206,9 +206,10 @@ namespace GrapeCity.ActiveReports.Document
                 {
                     var g = e.Graphics;
                     var state = g.Save();
-                    // Drawn in device pixels; the page's origin is the paper's corner, less the printer's hard margin.
-                    g.PageUnit = GraphicsUnit.Pixel;
-                    Pages[index].Render(g, new Tx(g.DpiX, -e.PageSettings.HardMarginX / 100f * g.DpiX, -e.PageSettings.HardMarginY / 100f * g.DpiY));
+                    // Drawn in points (the unit libgdiplus keeps for both text and shapes on a printer); the page's
+                    // origin is the paper's corner, less the printer's hard margin.
+                    g.PageUnit = GraphicsUnit.Point;
+                    Pages[index].Render(g, new Tx(72f, -e.PageSettings.HardMarginX / 100f * 72f, -e.PageSettings.HardMarginY / 100f * 72f));
                     g.Restore(state);
                     index++;
                     e.HasMorePages = index <= last;

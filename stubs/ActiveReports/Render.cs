@@ -73,9 +73,12 @@ namespace GrapeCity.ActiveReports
         }
 
         /// <summary>The font at its point size scaled to s pixels per inch (a pixel-unit font: no DPI conversion).</summary>
-        public static Font Scaled(Font font, float s)
+        public static Font Scaled(Font font, float s, GraphicsUnit unit = GraphicsUnit.Pixel)
         {
             var f = FontMap.Resolve(font);
+            // On a printer surface (drawn in points) a point-unit font keeps text and shapes in one scale;
+            // libgdiplus sizes it as if at 96 dpi there, hence 72/96.
+            if (unit == GraphicsUnit.Point) return new Font(f.FontFamily, Math.Max(0.5f, f.SizeInPoints / 72f * s * 72f / 96f), f.Style, GraphicsUnit.Point);
             return new Font(f.FontFamily, Math.Max(0.5f, f.SizeInPoints / 72f * s), f.Style, GraphicsUnit.Pixel);
         }
 
@@ -104,19 +107,15 @@ namespace GrapeCity.ActiveReports
             if (back.A != 0)
                 using (var b = new SolidBrush(back)) g.FillRectangle(b, r);
             if (string.IsNullOrEmpty(text)) return;
-            using (var f = Scaled(font, t.S))
+            using (var f = Scaled(font, t.S, g.PageUnit))
             using (var b = new SolidBrush(fore))
             {
                 // Glyph widths differ a little between the measuring and the drawing resolution: a line that
                 // was measured to fit is not wrapped for a few percent.
-                if (wrap != WrapMode.NoWrap && !vertical && text.IndexOf('\n') < 0)
-                    using (var one = Format(align, valign, false, WrapMode.NoWrap))
-                        if (g.MeasureString(text, f, new PointF(0, 0), one).Width <= r.Width * 1.12f + 1f) wrap = WrapMode.NoWrap;
+                if (wrap != WrapMode.NoWrap && !vertical && text.IndexOf('\n') < 0 && Measure(text, font, 0f).Width <= r.Width / t.S * 1.12f) wrap = WrapMode.NoWrap;
                 var sf = Format(align, valign, vertical, wrap);
-                var state = g.Save();
-                g.IntersectClip(new RectangleF(r.X - 1f, r.Y - 1f, r.Width * 1.12f + 2f, r.Height + 2f));
+                // Not clipped: libgdiplus drops clipped text on printer surfaces; the layout rectangle bounds it.
                 g.DrawString(text, f, b, r, sf);
-                g.Restore(state);
             }
         }
 
