@@ -16,18 +16,20 @@ Public Structure g3D_Data
     Public 文字表示Y座標 As Integer
 End Structure
 
-''' <summary>Colours the print helpers share.</summary>
+''' <summary>The settings the print helpers share (印刷グレー, Is単位_ミリ: 012's c印刷関連).</summary>
 Public Class gグラフィック関係_Data
-    ''' <summary>The grey printed for shaded cells.</summary>
-    Public Shared 印刷グレー As Color = Color.FromArgb(212, 212, 212)
+    Inherits Global.BelriTix.c印刷関連
 End Class
 
 Namespace fc
     Partial Public Module fc
 
-        ''' <summary>Drawing on screen: gradients and 3D boxes and buttons.</summary>
+        ''' <summary>Drawing on screen: 012's c印刷関連 (lines, boxes, text, fonts) plus gradients and 3D boxes and buttons.</summary>
         Public Class gグラフィック関係
-            Public Shared Sub Init()
+            Inherits Global.BelriTix.c印刷関連
+
+            ''' <summary>Nothing to prepare: the helpers keep no state.</summary>
+            Public Shared Shadows Sub Init()
             End Sub
 
             ''' <summary>A rectangle from (x1,y1) to (x2,y2) shaded from the first colour at the top to the second at the bottom.</summary>
@@ -136,9 +138,12 @@ Namespace fc
             End Function
         End Class
 
-        ''' <summary>Drawing on the printed page (the rest stands in 012's c印刷関連).</summary>
+        ''' <summary>Drawing on the printed page: 012's c印刷関連 (millimetre units, vertical text, Inch2Mili, M2I).</summary>
         Public Class gグラフィック関係_印刷専用
-            Public Shared Sub Init()
+            Inherits Global.BelriTix.c印刷関連
+
+            ''' <summary>Nothing to prepare: the helpers keep no state.</summary>
+            Public Shared Shadows Sub Init()
             End Sub
         End Class
     End Module
