@@ -313,6 +313,18 @@ Public Class cAdo
     End Using
   End Sub
 
+  Public Function Null2Int(ByVal v As Integer) As Integer
+    Return mAdo.Null2Int(v)
+  End Function
+
+  Public Function Null2Int(ByVal v As Long) As Integer
+    Return mAdo.Null2Int(v)
+  End Function
+
+  Public Function isNullDate(ByVal d As Date) As Boolean
+    Return mAdo.isNullDate(d)
+  End Function
+
   Public Function AdoMakeSQLWhere(Optional ByVal prefix As String = "", Optional ByVal isSingle As Boolean = False) As String
     Return mAdo.AdoMakeSqlWhere(prefix, isSingle)
   End Function

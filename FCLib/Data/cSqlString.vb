@@ -12,7 +12,7 @@ Public Class cSqlString
   Public Sub New()
   End Sub
 
-  Public Function Add(ByVal value As String, ByVal quote As String, ByVal separator As String, ByVal extra As String) As Boolean
+  Public Function Add(ByVal value As String, Optional ByVal quote As String = "'", Optional ByVal separator As String = ",", Optional ByVal extra As String = "") As Boolean
     Return Add(value, False, quote, separator, extra)
   End Function
 

@@ -26,7 +26,8 @@ namespace SqlServerStandIn
         public override bool DesignTimeVisible { get; set; }
         protected override DbConnection DbConnection { get { return connection; } set { connection = (StandInConnection)value; } }
         protected override DbParameterCollection DbParameterCollection { get { return inner.Parameters; } }
-        protected override DbTransaction DbTransaction { get { return inner.Transaction; } set { inner.Transaction = (SqliteTransaction)value; } }
+        SqliteTransaction transaction;
+        protected override DbTransaction DbTransaction { get { return transaction; } set { transaction = (SqliteTransaction)value; } }
         protected override DbParameter CreateDbParameter() { return new SqliteParameter(); }
         public override void Cancel() { }
         public override void Prepare() { }
@@ -65,6 +66,7 @@ namespace SqlServerStandIn
         {
             if (connection == null || connection.Inner == null) throw new InvalidOperationException("The connection is not open.");
             inner.Connection = connection.Inner;
+            inner.Transaction = transaction != null && transaction.Connection != null ? transaction : null;
             inner.CommandText = TSqlTranslator.Translate(CommandText ?? "", connection.Inner);
             foreach (SqliteParameter p in inner.Parameters)
             {

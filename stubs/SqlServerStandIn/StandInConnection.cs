@@ -78,11 +78,11 @@ namespace SqlServerStandIn
             string file = DatabaseFile(dataSource, database);
             if (!IsMaster && !File.Exists(file))
                 throw new StandInException(string.Format("Cannot open database \"{0}\" requested by the login. The login failed.", database));
-            Inner = new SqliteConnection("Data Source=" + file + ";Version=3;BinaryGUID=False;Pooling=False");
+            Inner = new SqliteConnection("Data Source=" + file + ";Version=3;BinaryGUID=False;Pooling=False;Journal Mode=WAL;Default Timeout=30");
             Inner.Open();
             using (var cmd = Inner.CreateCommand())
             {
-                cmd.CommandText = "PRAGMA journal_mode=WAL; PRAGMA busy_timeout=30000;" +
+                cmd.CommandText = "PRAGMA busy_timeout=30000;" +
                     "CREATE TEMP VIEW IF NOT EXISTS sysobjects AS SELECT name, name AS id," +
                     " CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' WHEN 'index' THEN 'K' ELSE 'TR' END AS xtype," +
                     " CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' WHEN 'index' THEN 'K' ELSE 'TR' END AS type" +
