@@ -63,11 +63,12 @@ Public Class cAdo
   End Function
 
   ''' <summary>
-  ''' Data Source is ds (else the ini's server) with the ini's instance; Initial Catalog is db (else the session's
+  ''' Data Source is ds (else the ini's server, else this computer) with the ini's instance; Initial Catalog is db (else the session's
   ''' database, else the ini's), left out when isDB名を含めない.
   ''' </summary>
   Public Shared Function makeConnectionString(ByVal ds As String, ByVal db As String, ByVal isDB名を含めない As Boolean) As String
     If "" = ds Then ds = PropIni.MSEE_ServerName
+    If "" = ds Then ds = "(local)"
     If "" <> PropIni.MSEE_InstanceName AndAlso InStr(ds, "\") = 0 Then ds = ds & "\" & PropIni.MSEE_InstanceName
     If "" = db Then db = PropRes.SQL_DbName
     If "" = db Then db = PropIni.MSEE_DbName
@@ -312,6 +313,18 @@ Public Class cAdo
       End Using
     End Using
   End Sub
+
+  Public Function Null2Int(ByVal v As Integer) As Integer
+    Return mAdo.Null2Int(v)
+  End Function
+
+  Public Function Null2Int(ByVal v As Long) As Integer
+    Return mAdo.Null2Int(v)
+  End Function
+
+  Public Function isNullDate(ByVal d As Date) As Boolean
+    Return mAdo.isNullDate(d)
+  End Function
 
   Public Function AdoMakeSQLWhere(Optional ByVal prefix As String = "", Optional ByVal isSingle As Boolean = False) As String
     Return mAdo.AdoMakeSqlWhere(prefix, isSingle)
