@@ -14,9 +14,9 @@ if [ ! -f "$tls/cert.pfx" ]; then
     -addext "subjectAltName=IP:127.0.0.1" -keyout "$tls/key.pem" -out "$tls/cert.pem" 2>/dev/null
   openssl pkcs12 -export -inkey "$tls/key.pem" -in "$tls/cert.pem" -out "$tls/cert.pfx" -passout pass: \
     -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1
-  mkdir -p "$HOME/.config/.mono/new-certs/Trust"
-  cert-sync --user "$tls/cert.pem" >/dev/null
 fi
+mkdir -p "$HOME/.config/.mono/new-certs/Trust"
+cert-sync --user "$tls/cert.pem" >/dev/null
 nohup mono "$exe" --port "${1:-18080}" --data "${2:-/tmp/webstandin}" --tls-port "${3:-443}" --cert "$tls/cert.pfx" \
   >/tmp/webstandin.log 2>&1 &
 for _ in $(seq 50); do grep -q "web stand-in at" /tmp/webstandin.log 2>/dev/null && exit 0; sleep 0.2; done
