@@ -2,7 +2,8 @@ Option Strict Off
 
 Imports System.Globalization
 
-Class d日付関係
+' The date helpers FCLib's fc.d日付関係 builds on (it inherits this class and adds the rest).
+Public Class d日付関係_基本
  Public Shared ReadOnly EnglishCultureInfo As CultureInfo = New CultureInfo("en-US")
  Public Shared ReadOnly JapanseCalendarCultureInfo As CultureInfo = New CultureInfo("ja-JP")
 
