@@ -55,15 +55,15 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
     ''' <param name="printWidth"></param>
     ''' <param name="kd"></param>
     ''' <remarks></remarks>
-    Private Sub m_PrintShizisyo固定行欄(ByRef pdList As List(Of BelriTix.c印刷_Cell),
-                                       ByRef ThisBlockPdLlist As List(Of List(Of BelriTix.c印刷_Cell)),
+    Private Sub m_PrintShizisyo固定行欄(ByRef pdList As List(Of c印刷_Cell),
+                                       ByRef ThisBlockPdLlist As List(Of List(Of c印刷_Cell)),
                                                 ByRef Reftop As Integer, ByVal printWidth As Integer, kd As cデータ_提供サービス計画書_基本情報_訪問看護,
                                         ByVal iIndent As Integer, ByRef page数 As Integer)
         '-----------------------------------------------------------------------------
         Dim Resu As Boolean
-        Dim pCell1 As BelriTix.c印刷_Cell
-        Dim pCell As BelriTix.c印刷_Cell
-        Dim tCell As BelriTix.c印刷_Cell
+        Dim pCell1 As c印刷_Cell
+        Dim pCell As c印刷_Cell
+        Dim tCell As c印刷_Cell
 
         Dim istart_横線位置 As Integer
         Dim iGrapTextWidth As Integer
@@ -99,7 +99,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         '２段目 
         istart_横線位置 = iIndent
         iGrapTextWidth = 0
-        pCell1 = New BelriTix.c印刷_Cell(pdList)
+        pCell1 = New c印刷_Cell(pdList)
         With pCell1
             .FontSet(9, "ＭＳ ゴシック", False, False)
             .Text1 = " 要 介 護 認 定 の 状 況 "
@@ -640,14 +640,14 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
     End Sub
 
     '現在の状況　日常生活自立度　認知症の状況　共通部分
-    Private Sub m_PrintShizisyo固定行欄_精神(ByRef pdList As List(Of BelriTix.c印刷_Cell),
+    Private Sub m_PrintShizisyo固定行欄_精神(ByRef pdList As List(Of c印刷_Cell),
                                        ByRef Reftop As Integer, ByVal printWidth As Integer, kd As cデータ_提供サービス計画書_基本情報_訪問看護,
                                         ByVal iIndent As Integer)
         '-----------------------------------------------------------------------------
-        Dim tCell As BelriTix.c印刷_Cell
+        Dim tCell As c印刷_Cell
 
         Dim istart_横線位置 As Integer = iIndent
-        Dim pCell1 As New BelriTix.c印刷_Cell
+        Dim pCell1 As New c印刷_Cell
 
         pdList.Add(pCell1)
         ' '---  輪郭 
@@ -704,9 +704,9 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         End With
         Reftop = pCell1.top + pCell1.height
     End Sub
-    Private Sub m_PrintShizisyo現在の状況欄(ByRef pdList As List(Of BelriTix.c印刷_Cell), ByVal iHeight As Integer, ByVal iTop As Integer, ByVal iIndent As Integer)
+    Private Sub m_PrintShizisyo現在の状況欄(ByRef pdList As List(Of c印刷_Cell), ByVal iHeight As Integer, ByVal iTop As Integer, ByVal iIndent As Integer)
 
-        Dim pCell1 As New BelriTix.c印刷_Cell
+        Dim pCell1 As New c印刷_Cell
         pdList.Add(pCell1)
 
         '--'---  輪郭　-------------
