@@ -39,11 +39,6 @@ namespace GrapeCity.ActiveReports
             get { return TopStyle; }
             set { TopStyle = BottomStyle = LeftStyle = RightStyle = value; }
         }
-        public Color Color
-        {
-            get { return TopColor; }
-            set { TopColor = BottomColor = LeftColor = RightColor = value; }
-        }
     }
 
     /// <summary>Padding in points.</summary>

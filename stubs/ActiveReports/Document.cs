@@ -153,7 +153,6 @@ namespace GrapeCity.ActiveReports.Document.Section
         public void Add(Page page) { list.Add(page); Changed?.Invoke(); }
         public void Insert(int index, Page page) { list.Insert(index, page); Changed?.Invoke(); }
         public void Remove(Page page) { list.Remove(page); Changed?.Invoke(); }
-        public void RemoveAt(int index) { list.RemoveAt(index); Changed?.Invoke(); }
         public void Clear() { list.Clear(); Changed?.Invoke(); }
         public IEnumerator<Page> GetEnumerator() { return list.GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return list.GetEnumerator(); }

@@ -465,17 +465,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
 
     public class PageBreak : ARControl { internal override void Paint(Page page, float x, float y, SectionReport report) { } }
     public class Barcode : TextControl { }
-    public class CheckBox : TextControl
-    {
-        public bool Checked { get; set; }
-        internal override void Paint(Page page, float x, float y, SectionReport report)
-        {
-            base.Paint(page, x, y, report);
-            page.PenStyle = PenStyles.Solid; page.PenWidth = 1; page.ForeColor = Color.Black; page.BackColor = Color.Transparent;
-            page.DrawRect(x + Left, y + Top + 0.02f, 0.1f, 0.1f);
-            if (Checked) page.DrawText("✓", x + Left, y + Top, 0.12f, 0.14f);
-        }
-    }
+    public class CheckBox : TextControl { }
     public class RichTextBox : TextControl { }
     public class ChartControl : Picture { }
     public class OleObject : Picture { }
@@ -568,7 +558,6 @@ namespace GrapeCity.ActiveReports.SectionReportModel
     public class Detail : Section
     {
         public float ColumnSpacing { get; set; }
-        public int ColumnCount { get; set; } = 1;
         public bool RepeatToFill { get; set; }
     }
     public class PageHeader : Section { }

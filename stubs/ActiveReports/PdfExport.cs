@@ -15,7 +15,7 @@ namespace GrapeCity.ActiveReports.Export.Pdf.Section
     public class PdfExport : Component
     {
         public bool Pagination { get; set; } = true;
-        public float Dpi { get; set; } = 200f;
+        private const float Dpi = 200f;
 
         public void Export(SectionDocument document, string filePath) { Export(document, filePath, ""); }
         public void Export(SectionDocument document, string filePath, string pageRange)

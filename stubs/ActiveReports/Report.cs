@@ -40,12 +40,10 @@ namespace GrapeCity.ActiveReports
         public int PageNumber { get; private set; }
         public Page CurrentPage { get; private set; }
         public object DataSource { get; set; }
-        public string DataMember { get; set; }
         public Data.FieldCollection Fields { get; } = new Data.FieldCollection();
         public SectionReport ParentReport { get; set; }
 
         public static float CmToInch(float cm) { return cm / 2.54f; }
-        public static float InchToCm(float inch) { return inch * 2.54f; }
 
         public void BeginInit() { }
         public void EndInit() { }
@@ -296,7 +294,7 @@ namespace GrapeCity.ActiveReports
         {
             var ds = DataSource;
             if (ds == null) return null;
-            if (ds is DataSet) ds = string.IsNullOrEmpty(DataMember) ? ((DataSet)ds).Tables[0] : ((DataSet)ds).Tables[DataMember];
+            if (ds is DataSet) ds = ((DataSet)ds).Tables[0];
             if (ds is DataTable) return ((DataTable)ds).Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted).ToList();
             if (ds is DataView) return ((DataView)ds).Cast<DataRowView>().Select(v => v.Row).ToList();
             if (ds is IDataReader)

@@ -44,7 +44,7 @@ namespace GrapeCity.ActiveReports.Viewer.Win
         public SidebarPanel ThumbnailsPanel { get; } = new SidebarPanel();
         public SidebarPanel TocPanel { get; } = new SidebarPanel();
         public int Width { get; set; } = 200;
-        public bool Visible { get; set; }
+        internal bool Visible { get; set; }
     }
 
     /// <summary>The page view: current page (1-based), zoom (1 = 100 %) and view type.</summary>

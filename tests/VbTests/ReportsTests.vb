@@ -71,6 +71,27 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub TrialMode_StampsThePagesWhenTheReportEnds()
+        Dim pdfOf = Function(trial As Boolean) As Byte()
+                        c印刷_共通設定.印刷関連_定義 = New c印刷関連_定義 With {.印刷_Is体験版 = trial}
+                        Dim rpt As New rpt印刷プレビュー変換(Drawing.Printing.PaperKind.A4, False)
+                        rpt.draw文字列(100, 100, "本文")
+                        rpt.Run()
+                        Dim path = IO.Path.GetTempFileName()
+                        c印刷関連.ExportPagesToPdfFile(rpt.Document, {0}, path)
+                        Dim bytes = IO.File.ReadAllBytes(path)
+                        IO.File.Delete(path)
+                        Return bytes
+                    End Function
+        Try
+            Assert.Equal(pdfOf(False), pdfOf(False))
+            Assert.NotEqual(pdfOf(False), pdfOf(True))
+        Finally
+            c印刷_共通設定.印刷関連_定義 = Nothing
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AdjustMargins_ShiftsTheContentByTheUsersOffsets()
         Dim rpt As New rpt印刷プレビュー変換(Drawing.Printing.PaperKind.A4, False)
         c印刷関連.AdjustMargins(rpt, New c印刷関連_定義 With {.印刷_A4たて_上位置 = 1, .印刷_A4たて_左位置 = 5})
