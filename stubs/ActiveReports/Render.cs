@@ -112,7 +112,14 @@ namespace GrapeCity.ActiveReports
             {
                 // Glyph widths differ a little between the measuring and the drawing resolution: a line that
                 // was measured to fit is not wrapped for a few percent.
-                if (wrap != WrapMode.NoWrap && !vertical && text.IndexOf('\n') < 0 && Measure(text, font, 0f).Width <= r.Width / t.S * 1.12f) wrap = WrapMode.NoWrap;
+                if (wrap != WrapMode.NoWrap && !vertical && text.IndexOf('\n') < 0)
+                {
+                    float w;
+                    // Printer surfaces measure in their own scale: there the layout measure decides.
+                    if (g.PageUnit == GraphicsUnit.Point) w = Measure(text, font, 0f).Width * t.S;
+                    else using (var one = Format(align, valign, false, WrapMode.NoWrap)) w = g.MeasureString(text, f, new PointF(0, 0), one).Width;
+                    if (w <= r.Width * 1.12f + 1f) wrap = WrapMode.NoWrap;
+                }
                 var sf = Format(align, valign, vertical, wrap);
                 // Not clipped: libgdiplus drops clipped text on printer surfaces; the layout rectangle bounds it.
                 g.DrawString(text, f, b, r, sf);

@@ -91,9 +91,9 @@ namespace GrapeCity.ActiveReports.Viewer.Win
             strip.Items.Add(Button("コピー", (s, e) => CopyPage()));                                // 5
             strip.Items.Add(Button("検索", (s, e) => Find()));                                       // 6
             strip.Items.Add(new ToolStripSeparator());                                              // 7
-            strip.Items.Add(Button("縮小", (s, e) => ReportViewer.Zoom = Math.Max(0.1f, ReportViewer.Zoom - 0.25f)));  // 8
-            strip.Items.Add(Button("拡大", (s, e) => ReportViewer.Zoom = Math.Min(8f, ReportViewer.Zoom + 0.25f)));    // 9
-            cboZoom = new ToolStripComboBox { AutoSize = false, Width = 70 };                       // 10
+            strip.Items.Add(Button("－", (s, e) => ReportViewer.Zoom = Math.Max(0.1f, ReportViewer.Zoom - 0.25f)));  // 8
+            strip.Items.Add(Button("＋", (s, e) => ReportViewer.Zoom = Math.Min(8f, ReportViewer.Zoom + 0.25f)));    // 9
+            cboZoom = new ToolStripComboBox { Size = new Size(70, 23) };                       // 10
             cboZoom.Items.AddRange(new object[] { "25%", "50%", "75%", "100%", "150%", "200%", "400%" });
             cboZoom.SelectedIndexChanged += (s, e) => SetZoomText(cboZoom.Text);
             cboZoom.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) SetZoomText(cboZoom.Text); };
@@ -102,9 +102,9 @@ namespace GrapeCity.ActiveReports.Viewer.Win
             strip.Items.Add(Button("幅に合わせる", (s, e) => FitWidth()));                           // 12
             strip.Items.Add(Button("ページ全体", (s, e) => FitPage()));                              // 13
             strip.Items.Add(new ToolStripSeparator());                                              // 14
-            strip.Items.Add(Button("単一ページ", (s, e) => ReportViewer.ViewType = ViewType.SinglePage));  // 15
-            strip.Items.Add(Button("連続ページ", (s, e) => ReportViewer.ViewType = ViewType.Continuous));  // 16
-            var multi = new ToolStripDropDownButton("複数ページ");                                   // 17
+            strip.Items.Add(Button("単一", (s, e) => ReportViewer.ViewType = ViewType.SinglePage));  // 15
+            strip.Items.Add(Button("連続", (s, e) => ReportViewer.ViewType = ViewType.Continuous));  // 16
+            var multi = new ToolStripDropDownButton("複数");                                   // 17
             foreach (var rc in new[] { "1x2", "2x2", "2x3", "3x3" })
             {
                 var it = new ToolStripMenuItem(rc);
@@ -119,18 +119,20 @@ namespace GrapeCity.ActiveReports.Viewer.Win
             }
             strip.Items.Add(multi);
             strip.Items.Add(new ToolStripSeparator());                                              // 18
-            strip.Items.Add(Button("先頭", (s, e) => ReportViewer.CurrentPage = 1));                  // 19
-            strip.Items.Add(Button("前へ", (s, e) => ReportViewer.CurrentPage = Math.Max(1, ReportViewer.CurrentPage - 1)));  // 20
-            txtPage = new ToolStripTextBox { AutoSize = false, Width = 60 };                          // 21
+            strip.Items.Add(Button("|◀", (s, e) => ReportViewer.CurrentPage = 1));                  // 19
+            strip.Items.Add(Button("◀", (s, e) => ReportViewer.CurrentPage = Math.Max(1, ReportViewer.CurrentPage - 1)));  // 20
+            txtPage = new ToolStripTextBox { Size = new Size(60, 23) };                          // 21
             txtPage.KeyDown += (s, e) =>
             {
                 int n;
                 if (e.KeyCode == Keys.Enter && int.TryParse(txtPage.Text.Split('/')[0].Trim(), out n)) ReportViewer.CurrentPage = n;
             };
             strip.Items.Add(txtPage);
-            strip.Items.Add(Button("次へ", (s, e) => ReportViewer.CurrentPage = Math.Min(Document.Pages.Count, ReportViewer.CurrentPage + 1)));  // 22
-            strip.Items.Add(Button("最後", (s, e) => ReportViewer.CurrentPage = Document.Pages.Count));  // 23
+            strip.Items.Add(Button("▶", (s, e) => ReportViewer.CurrentPage = Math.Min(Document.Pages.Count, ReportViewer.CurrentPage + 1)));  // 22
+            strip.Items.Add(Button("▶|", (s, e) => ReportViewer.CurrentPage = Document.Pages.Count));  // 23
             strip.Dock = DockStyle.Top;
+            txtPage.TextBox.MinimumSize = new Size(60, 0);
+            cboZoom.ComboBox.MinimumSize = new Size(70, 0);
             Controls.Add(panel);
             Controls.Add(strip);
             Document = document;
