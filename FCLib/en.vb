@@ -1,5 +1,5 @@
 ' The enums every part shares (en.X). Their names come from the callers; the numbers are the ones
-' the code relies on where it casts or stores them (サービス種類 and 月単位_サービス種類 are the
+' the code relies on where it casts, stores or counts them (サービス種類 and 月単位_サービス種類 are the
 ' 介護保険 service-type codes), else the names' order.
 Namespace en
     Public Module en
@@ -818,14 +818,14 @@ Namespace en
             公費1 = 1
             公費2 = 2
             公費3 = 3
-            公費5 = 4
-            保険分_1 = 5
-            公費分_2 = 6
-            公費分_3 = 7
-            最大数 = 8
-            合計 = 9
-            保険給付分 = 10
-            地方公費_法28_2 = 11
+            公費5 = 5
+            保険分_1 = 1
+            公費分_2 = 2
+            公費分_3 = 3
+            最大数 = 9
+            合計 = 8
+            保険給付分 = 0
+            地方公費_法28_2 = 6
         End Enum
         Public Enum 公費情報取得タイプ
             法別番号検索 = 0

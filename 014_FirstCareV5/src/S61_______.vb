@@ -196,7 +196,7 @@ Public Class c月間スケジュール61_予防訪問介護
         Dim i開始 As DateTime = Me.サービス開始_日時
         Dim i終了 As DateTime = Me.サービス終了_日時
         If Me.Is日割タイプ = True Then
-            If fc.mAdo.Null2Int(i日割_開始日) = 0 Then
+            If mAdo.Null2Int(i日割_開始日) = 0 Then
                 '　開始日付の情報がない場合、サービス提供票なら前月最終日からのデータであり、スケジュール上の開始日付は空白なので、開始日時を設定しないでください
                 i開始 = Nothing
             Else
@@ -204,7 +204,7 @@ Public Class c月間スケジュール61_予防訪問介護
                 ' becomes the 5th of that month.
                 i開始 = DateSerial(i年, i月, i日割_開始日)
             End If
-            If fc.mAdo.Null2Int(i日割_終了日) = 0 Then
+            If mAdo.Null2Int(i日割_終了日) = 0 Then
                 '　終了日付の情報がない（次月１日サービスの）場合
                 i終了 = Nothing
             Else
@@ -218,7 +218,7 @@ Public Class c月間スケジュール61_予防訪問介護
         Me.利用提供票用集計キー = Me.事業所番号 & ".1.1." & Me.サービス種類 & "." & Me.サービスコード & "." & fc.d日付関係.時間HM(サービス開始_日時, False) & "." & fc.d日付関係.時間HM(サービス終了_日時, False)
         ' The 日割 start day is zero-padded, so 5 becomes "05" and a missing day "00". This keeps
         ' the text sort in day order.
-        Me.画面表示用ソートキー = "1." & fc.d日付関係.時間HM(サービス開始_日時, False) & "." & fc.d日付関係.時間HM(サービス終了_日時, False) & "." & iサービス種類_番号 & "." & Format(fc.mAdo.Null2Int(i日割_開始日), "00") & "." & Me.FK_事業所
+        Me.画面表示用ソートキー = "1." & fc.d日付関係.時間HM(サービス開始_日時, False) & "." & fc.d日付関係.時間HM(サービス終了_日時, False) & "." & iサービス種類_番号 & "." & Format(mAdo.Null2Int(i日割_開始日), "00") & "." & Me.FK_事業所
         Dim kyotaku1 As String = ".1.2."
 
         Dim sCodeオプション As String = ""
@@ -286,9 +286,9 @@ Public Class c月間スケジュール61_予防訪問介護
 
             s時間 = ""
             s時間 = fc.d日付関係.時間HM(Me.サービス開始_日時, False)
-            .サービス開始日時 = fc.DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
+            .サービス開始日時 = DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
             s時間 = fc.d日付関係.時間HM(Me.サービス終了_日時, False)
-            .サービス終了日時 = fc.DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
+            .サービス終了日時 = DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
 
             .対象_61_予防訪問介護_介護費区分 = Me._s訪問介護費区分
             .対象_61_月単位_訪問介護費区分 = Me._s訪問介護費区分

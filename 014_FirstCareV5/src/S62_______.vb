@@ -199,9 +199,9 @@ Public Class c月間スケジュール62_予防訪問入浴
 
             s時間 = ""
             s時間 = fc.d日付関係.時間HM(Me.サービス開始_日時, False)
-            .サービス開始日時 = fc.DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
+            .サービス開始日時 = DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
             s時間 = fc.d日付関係.時間HM(Me.サービス終了_日時, False)
-            .サービス終了日時 = fc.DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
+            .サービス終了日時 = DateJp.CDate(DateSerial(iYear, iMonth, i日付) & " " & s時間)
 
             .対象_XX_サービス提供体制強化加算 = Me.対象_XX_サービス提供体制強化
             .対象_XX_中山間地域事業所加算 = Me.対象_XX_中山間地域事業所

@@ -18,7 +18,7 @@ Partial Public Class c実績管理_一覧
   ''' Footer for one printed page: a centered "- n -" page number, and on the last page only, a
   ''' left-aligned record count 30 units above it.
   ''' </summary>
-  Private Sub print事業者_利用者別一覧Footer(pdList As List(Of FCLib.c印刷_Cell), printWidth As Integer, ByRef oTop As Integer, pageNo As Integer, maxPageSu As Integer,
+  Private Sub print事業者_利用者別一覧Footer(pdList As List(Of FirstCareV5.c印刷_Cell), printWidth As Integer, ByRef oTop As Integer, pageNo As Integer, maxPageSu As Integer,
                                      ByRef oCellRiyoTanniSu As c印刷_Cell, ByRef oCellKyufuTanniSu As c印刷_Cell, ByRef oCellJihiTanniSu As c印刷_Cell,
                                      ByRef oCellHokenFutan As c印刷_Cell, ByRef oCellKohiFutan As c印刷_Cell, ByRef oCellRiyosyaFutan As c印刷_Cell)
 

@@ -27,7 +27,7 @@ Partial Public Class c請求_利用者情報
 
     Public Isサービス提供証明書印刷中 As Boolean
     Public DB読み込み更新チェック用時間 As Date
-    Public 認証サービス種類 As New FCLib._SS(Of Boolean)(True)
+    Public 認証サービス種類 As New FirstCareV5._SS(Of Boolean)(True)
 #Region "   住所地特例情報"
     Public 住所地特例情報 As New Listデータ_利用者_住所地特例
 #End Region '住所地特例情報

@@ -34,7 +34,7 @@ Public Class c利用管理_居住利用_月別日付毎_一覧
 
     Dim m日別リスト As FirstCareV5.cデータ_月別日付毎一覧.日別リスト = New FirstCareV5.cデータ_月別日付毎一覧.日別リスト
 
-    Public Overrides Function Getデータ_基本() As FCLib.cデータ_基本
+    Public Overrides Function Getデータ_基本() As FirstCareV5.cデータ_基本
         Return Nothing
     End Function
 

@@ -6,8 +6,8 @@ Partial Public Class c画面_請求_医療保険請求
     ''' boxes for insurance, 公費① and 公費②, then the remarks. Positions are absolute page units, with
     ''' the footer starting at top 2490.
     ''' </summary>
-    Public Sub Print様式第四_Footer(ByVal iData As cデータ_医療_保険請求, ByRef pdList As List(Of FCLib.c印刷_Cell))
-        Dim cr As New FCLib.c印刷_Cell
+    Public Sub Print様式第四_Footer(ByVal iData As cデータ_医療_保険請求, ByRef pdList As List(Of FirstCareV5.c印刷_Cell))
+        Dim cr As New FirstCareV5.c印刷_Cell
         ' The cell is added first and configured afterwards. Every later cell comes from CellCopy
         ' of the current one, so properties not set in a block are whatever the copy supplies.
         pdList.Add(cr)

@@ -28,6 +28,9 @@ Public Class FCLibTests
         Assert.Equal(#5/1/2019#, fc.d日付関係.GetJapaneseEraFirstDate("令和").Value)
         Assert.Equal(202501, fc.d日付関係.西暦YM_Int翌月または前月(202412, 1))
         Assert.Equal(#6/30/2024#, fc.d日付関係.三ヶ月後の前日(#4/1/2024#))
+        ' members FCLib takes from 012's date class
+        Assert.Equal(23, fc.d日付関係.年齢(#5/20/2000#, #5/10/2024#))
+        Assert.Equal(#2/29/2024#, fc.d日付関係.月末(202402))
     End Sub
 
     <Fact>

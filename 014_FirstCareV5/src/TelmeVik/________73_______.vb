@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports FirstCareV5
 Imports TelmeVik.FCLib
-Imports en = TelmeVik.FCLib.en
+Imports en = FCLib.en
 
 Namespace Global.TelmeVik
 Public Class c吹き出し_月間_73_小規模多機能
