@@ -25,12 +25,6 @@ End Class
 Namespace fc
     Partial Public Module fc
 
-        Public Function isNullDate(ByVal d As Object) As Boolean
-            If d Is Nothing OrElse TypeOf d Is DBNull Then Return True
-            If TypeOf d Is Date Then Return d日付関係.isNullDate(CDate(d))
-            Return d日付関係.isNullDate(d.ToString())
-        End Function
-
         ''' <summary>
         ''' Date helpers: the ones in 012's d日付関係_基本 (inherited) and the Japanese-era (和暦) forms.
         ''' Era text comes from the Japanese calendar, so 令和 and later eras follow the framework.
@@ -51,6 +45,17 @@ Namespace fc
                     Return JP.DateTimeFormat.Calendar
                 End Get
             End Property
+
+            ''' <summary>
+            ''' No date (year 1, SQL Server's 1899/12/30 or 1900/01/01 at midnight): 012's rule, for FCLib's own
+            ''' use (mAdo.isNullDate); the parts call mAdo.isNullDate, so importing this class and mAdo leaves one.
+            ''' </summary>
+            Friend Shared Shadows Function isNullDate(ByVal d As Date) As Boolean
+                Return Global.BelriTix.d日付関係_基本.isNullDate(d)
+            End Function
+            Friend Shared Shadows Function isNullDate(ByVal d As String) As Boolean
+                Return Global.BelriTix.d日付関係_基本.isNullDate(d)
+            End Function
 
             ''' <summary>Today without the time (is時刻あり False), or now with it.</summary>
             Public Shared Overloads Function 当日(ByVal is時刻あり As Boolean) As Date

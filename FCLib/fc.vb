@@ -230,26 +230,24 @@ Namespace fc
             Return Date.DaysInMonth(d.Year, d.Month)
         End Function
 
-        ''' <summary>Two service months (yyyymm, as text, number or date) are the same month.</summary>
-        Public Function IsEqual_サービス年月(ByVal a As Object, ByVal b As Object) As Boolean
-            Return ToYM(a) = ToYM(b)
-        End Function
-        Private Function ToYM(ByVal v As Object) As Integer
-            If TypeOf v Is Date Then Return d日付関係.西暦YM_Int(CDate(v))
-            Dim s As String = ToStr(v).Replace("/", "").Replace("-", "")
-            Return ToInt(Left(s, 6))
+        ''' <summary>
+        ''' A monthly schedule row (対象_サービスコード, 対象_総合事業_適用開始年月) carries the key built from a
+        ''' service code and the yyyymm of its start month ("A21001" &amp; "202404").
+        ''' </summary>
+        Public Function IsEqual_サービス年月(ByVal サービス年月キー As String, ByVal 月間行 As Object) As Boolean
+            Return サービス年月キー = CStr(月間行.対象_サービスコード) & d日付関係.西暦YM_Int(CDate(月間行.対象_総合事業_適用開始年月)).ToString()
         End Function
 
         ''' <summary>
-        ''' A 総合事業 own service code matches a service code when the type (first two characters) and
-        ''' the item (last four) are equal, the own codes using letters where national codes use digits.
+        ''' A unit-management row (総合事業 own service) and an office display row are the same entry: same
+        ''' office, same service type (its first two characters), same service code, start month and insurer.
         ''' </summary>
-        Public Function IsEqual_総合事業_独自サービスコードとサービスコード(ByVal a As String, ByVal b As String) As Boolean
-            a = If(a, "").Trim() : b = If(b, "").Trim()
-            If a = b Then Return True
-            If a.Length <> 6 OrElse b.Length <> 6 Then Return False
-            Return String.Equals(a.Substring(0, 2), b.Substring(0, 2), StringComparison.OrdinalIgnoreCase) _
-                AndAlso String.Equals(a.Substring(2), b.Substring(2), StringComparison.OrdinalIgnoreCase)
+        Public Function IsEqual_総合事業_独自サービスコードとサービスコード(ByVal 単位数管理行 As Object, ByVal 表示行 As Object) As Boolean
+            Return Left(CStr(単位数管理行.サービス種類コード), 2) = Left(CStr(表示行.サービス種類), 2) _
+                AndAlso CStr(単位数管理行.FK_サービス提供事業所番号) = CStr(表示行.FK_事業所番号) _
+                AndAlso CStr(単位数管理行.サービスコード) = CStr(表示行.サービスコード) _
+                AndAlso CDate(単位数管理行.適用開始年月) = CDate(表示行.適用開始年月) _
+                AndAlso CStr(単位数管理行.証記載保険者番号) = CStr(表示行.証記載保険者番号)
         End Function
 #End Region
 

@@ -403,14 +403,14 @@ ElseIf (i期間_開始 > iチェックされる日時_終了 OrElse iチェッ�
 End If
 Return True
 End Function
-Public Shared Function isNullDate(ByVal d As Date) As Boolean
+Protected Friend Shared Function isNullDate(ByVal d As Date) As Boolean
 ' Any time of day other than 00:00 means a real date, so the string check is skipped.
 If ("00:00" <> Format(d, "HH:mm")) Then
     Return False
 End If
 Return isNullDate(d.ToString)
 End Function
-Public Shared Function isNullDate(ByVal d As String) As Boolean
+Protected Friend Shared Function isNullDate(ByVal d As String) As Boolean
 If (Not IsDate(d)) Then
     Return True
 End If

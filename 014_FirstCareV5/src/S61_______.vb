@@ -109,8 +109,8 @@ Public Class c月間スケジュール61_予防訪問介護
         ' Only 要支援１ and 要支援２ are accepted.
         bIs要介護度_Err = (CBool("要支援１" <> i要介護度 And "要支援２" <> i要介護度))
         bIs事業所_Err = ("" = iCash事業所情報.PK_サービス事業者)
-        bIsサービス開始_Err = (fc.isNullDate(iサービス開始_日時))
-        bIsサービス終了_Err = (fc.isNullDate(iサービス終了_日時) OrElse iサービス開始_日時 >= iサービス終了_日時)
+        bIsサービス開始_Err = (mAdo.isNullDate(iサービス開始_日時))
+        bIsサービス終了_Err = (mAdo.isNullDate(iサービス終了_日時) OrElse iサービス開始_日時 >= iサービス終了_日時)
         ' An empty category is an error. A category starting with "3" is also an error for 要支援１.
         bIs介護費区分_Err = ("" = i訪問介護費区分 _
                         OrElse (i要介護度 = "要支援１" AndAlso "3" = Mid(i訪問介護費区分, 1, 1)))

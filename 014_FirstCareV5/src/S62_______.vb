@@ -61,8 +61,8 @@ Public Class c月間スケジュール62_予防訪問入浴
 
         Me.ErrMsg = ""
         bIs事業所_Err = ("" = iCash事業所情報.PK_サービス事業者)
-        bIsサービス開始_Err = (fc.isNullDate(iサービス開始_日時))
-        bIsサービス終了_Err = (fc.isNullDate(iサービス終了_日時) OrElse iサービス開始_日時 >= iサービス終了_日時)
+        bIsサービス開始_Err = (mAdo.isNullDate(iサービス開始_日時))
+        bIsサービス終了_Err = (mAdo.isNullDate(iサービス終了_日時) OrElse iサービス開始_日時 >= iサービス終了_日時)
 
         ' With isErrAssertなし, the first failed check sets ErrMsg and stops construction. Otherwise
         ' every failure is recorded as an error code and the row is still built.

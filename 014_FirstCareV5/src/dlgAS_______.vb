@@ -416,7 +416,7 @@ Public Class dlgAS実績_一括設定
 
     End Sub
 
-    Private Sub My一覧SelectList1_MyCheckBoxClick(ByVal Index As Integer, ByRef obj As FirstCareV5.c一覧ComboData) Handles My一覧SelectList1._MyCheckBoxClick
+    Private Sub My一覧SelectList1_MyCheckBoxClick(ByVal Index As Integer, ByRef obj As FCLib.c一覧ComboData) Handles My一覧SelectList1._MyCheckBoxClick
         If 0 <= Index Then
             If Not ValidateListItem(Index) Then
                 Exit Sub

@@ -1,4 +1,5 @@
 Imports FCLib
+Imports FCLib.fc
 
 Partial Module mMaintenance
     Private Sub Patch_通所系計画書_プログラムに昼食セット(Optional ByVal lblMsg As System.Windows.Forms.Label = Nothing, Optional ByVal pbar As System.Windows.Forms.ProgressBar = Nothing)

@@ -27,14 +27,14 @@ Partial Public Class rpt訪問看護療養費明細書H30
                               合計 As Integer, 公費金額1 As Integer, 公費金額2 As Integer, Optional 療養費_項目名Length As Integer = 33, Optional str単位 As String = "日") As String
         Dim line_sb As New System.Text.StringBuilder
 
-        line_sb.Append(FC.To文字列_半角文字数桁固定(名称, 療養費_項目名Length, True))
+        line_sb.Append(FC.s文字関係.To文字列_半角文字数桁固定(名称, 療養費_項目名Length, True))
         line_sb.Append(" ")
         line_sb.Append(format円(単価))
         line_sb.Append("×")
 
         ' Zero days format to an empty field. Counts of 1,000 or more need more than the 3 columns
         ' given here.
-        line_sb.Append(FC.To文字列_半角文字数桁固定(Format(日数, "###,###"), 3, False))
+        line_sb.Append(FC.s文字関係.To文字列_半角文字数桁固定(Format(日数, "###,###"), 3, False))
         line_sb.Append(String.Format("{0} ", str単位))
 
         line_sb.Append(create療養費_行_金額のみ(合計, 公費金額1, 公費金額2))
@@ -46,12 +46,12 @@ Partial Public Class rpt訪問看護療養費明細書H30
                               合計 As Integer, 公費金額1 As Integer, 公費金額2 As Integer, Optional 療養費_項目名Length As Integer = 33) As String
         Dim line_sb As New System.Text.StringBuilder
 
-        line_sb.Append(FC.To文字列_半角文字数桁固定(名称, 療養費_項目名Length, True))
+        line_sb.Append(FC.s文字関係.To文字列_半角文字数桁固定(名称, 療養費_項目名Length, True))
         line_sb.Append(" ")
         line_sb.Append(format円(単価))
         line_sb.Append("×")
 
-        line_sb.Append(FC.To文字列_半角文字数桁固定(Format(日数, "###"), 3, False))
+        line_sb.Append(FC.s文字関係.To文字列_半角文字数桁固定(Format(日数, "###"), 3, False))
         line_sb.Append("時間")
 
         line_sb.Append(create療養費_行_金額のみ(合計, 公費金額1, 公費金額2))
@@ -68,7 +68,7 @@ Partial Public Class rpt訪問看護療養費明細書H30
         ' 51 columns equals the name, price and days part of create療養費_行 at default widths,
         ' counting full-width characters as two: 33+1+9+2+3+2+1. This keeps the amount columns
         ' aligned.
-        line_sb.Append(FC.To文字列_半角文字数桁固定(名称, 51, True))
+        line_sb.Append(FC.s文字関係.To文字列_半角文字数桁固定(名称, 51, True))
         line_sb.Append(create療養費_行_金額のみ(金額, 公費金額1, 公費金額2))
 
         Return line_sb.ToString
@@ -96,13 +96,13 @@ Partial Public Class rpt訪問看護療養費明細書H30
     Private Function format円(value As Integer) As String
         ' The value is padded to 7 half-width columns so the 円 marks line up. For example 12345
         ' becomes "12,345" in a 7-wide field.
-        Return FC.To文字列_半角文字数桁固定(Format(value, "###,###"), 7, False) + "円"
+        Return FC.s文字関係.To文字列_半角文字数桁固定(Format(value, "###,###"), 7, False) + "円"
     End Function
 
     Private Function create指示期間(targetDate As Date) As String
         ' A missing date returns 16 spaces so the following columns keep their position.
         If mAdo.isNullDate(targetDate) Then Return Space(16)
-        Return FC.和暦YMD(targetDate, False)
+        Return FC.d日付関係.和暦YMD(targetDate, False)
     End Function
 
     Private Sub testCreate特記事項()
@@ -142,13 +142,13 @@ Partial Public Class rpt訪問看護療養費明細書H30
             ' The period is printed when either date is set, not only when both are.
             If Not (mAdo.isNullDate(.特別指示３_開始) And mAdo.isNullDate(.特別指示３_終了)) Then
                 stringList.Add(String.Format("特別指示書期間：{0}　～　{1}",
-                                              FC.和暦YMD(.特別指示３_開始, False),
-                                              FC.和暦YMD(.特別指示３_終了, False)))
+                                              FC.d日付関係.和暦YMD(.特別指示３_開始, False),
+                                              FC.d日付関係.和暦YMD(.特別指示３_終了, False)))
             End If
             If Not (mAdo.isNullDate(.精神特別指示３_開始) And mAdo.isNullDate(.精神特別指示３_終了)) Then
                 stringList.Add(String.Format("精神特別指示書期間：{0}　～　{1}",
-                                              FC.和暦YMD(.精神特別指示３_開始, False),
-                                              FC.和暦YMD(.精神特別指示３_終了, False)))
+                                              FC.d日付関係.和暦YMD(.精神特別指示３_開始, False),
+                                              FC.d日付関係.和暦YMD(.精神特別指示３_終了, False)))
             End If
 #End Region
             Dim 他1, 他2, 同一緊急, _退支, _連 As String
@@ -201,30 +201,30 @@ Partial Public Class rpt訪問看護療養費明細書H30
             stringList.Add(同一緊急)
 
             If .特記事項８_同一緊急 Then
-                stringList.Add(Space(3) & FC.和暦YMD(.特記事項８_同一緊急_直近の訪問日, False))
+                stringList.Add(Space(3) & FC.d日付関係.和暦YMD(.特記事項８_同一緊急_直近の訪問日, False))
                 stringList.Add(Space(3) & String.Join(Space(1), .特記事項８_同一緊急_加算算定日List.ToArray))
             End If
 
             ' 退支 and 連 are marked by whether their date is set, not by a flag.
             _退支 = add特記事項カッコ付き(Not mAdo.isNullDate(.特記事項９_退支_死亡日または再入院日), 9) & "退支"
             If Not mAdo.isNullDate(.特記事項９_退支_死亡日または再入院日) Then
-                _退支 &= Space(1) & FC.和暦YMD(.特記事項９_退支_死亡日または再入院日, False)
+                _退支 &= Space(1) & FC.d日付関係.和暦YMD(.特記事項９_退支_死亡日または再入院日, False)
             End If
             stringList.Add(_退支)
 
             _連 = add特記事項カッコ付き(Not mAdo.isNullDate(.特記事項１０_連_同行訪問日), 10) & "連"
             If Not mAdo.isNullDate(.特記事項１０_連_同行訪問日) Then
-                _連 &= Space(1) & String.Join(Space(1), FC.和暦YMD(.特記事項１０_連_同行訪問日, False))
+                _連 &= Space(1) & String.Join(Space(1), FC.d日付関係.和暦YMD(.特記事項１０_連_同行訪問日, False))
             End If
             stringList.Add(_連)
 
-            Dim sentences = m印刷処理.MakeSentence(FC.DecodeChar(.特記事項, True), 40, vbCrLf, False)
+            Dim sentences = m印刷処理.MakeSentence(FC.s文字関係.DecodeChar(.特記事項, True), 40, vbCrLf, False)
 
             ' This counts the same notes lines that are appended below, because both loops start
             ' at index 1. The warning only tells the user; the actual cut happens when the lines
             ' are joined.
             If stringList.Count + UBound(sentences) > max_col Then
-                MsgBox(FC.和暦YM(FC.西暦YM_Int2Date月初(.出力対象年月), False) & "の" &
+                MsgBox(FC.d日付関係.和暦YM(FC.d日付関係.西暦YM_Int2Date月初(.出力対象年月), False) & "の" &
                    mCashManager.Get利用者情報(.FK_利用者).simei & "さんの" &
                    " 訪問看護療養費明細書(様式第四)の「特記事項」欄について、記載しきれない部分を割愛します。")
 
