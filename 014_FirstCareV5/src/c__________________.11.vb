@@ -244,7 +244,7 @@ Public Class c利用管理_居住利用_月別日付毎_一覧
         Dim wLoop As Integer
         For wLoop = wStartDay To wLastDay
             Dim w利用者一覧 As New FirstCareV5.cデータ_月別日付毎一覧.利用者一覧
-            For Each r As FCLib.cCashRiyosya In mCashManager.mRiyosya
+            For Each r As FirstCareV5.cCashRiyosya In mCashManager.mRiyosya
 
                 Dim wList利用者別データ As New List(Of FirstCareV5.cデータ_居住利用)
                 If r Is Nothing = True Then Continue For

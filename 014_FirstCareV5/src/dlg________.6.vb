@@ -49,7 +49,7 @@ Partial Public Class dlg療養費明細書情報
         Dim s As c医療_請求_月単位情報
         s = d月単位Data
 
-        Dim cap As FCLib.cCashJigyosyo
+        Dim cap As FirstCareV5.cCashJigyosyo
 
         ' A zero amount leaves the box untouched, so zero is not shown as "0".
         If 0 <> FCLib.mAdo.Null2Int(s.負担金額_一部負担金) Then

@@ -42,7 +42,7 @@ Module m利用者パネル情報
 
             '保険証情報は、最低限必要な情報しかセットされていない
             'したがって、使える情報としては限りがある
-            Dim SrvHife As FCLib.cCashHokensyo = cr.GetHokensyoInf(月末(対象年月日), True, "")
+            Dim SrvHife As FirstCareV5.cCashHokensyo = cr.GetHokensyoInf(月末(対象年月日), True, "")
 
             ' An empty HihoNo means no card was found for the target month.
             If SrvHife.HihoNo <> "" Then
@@ -396,7 +396,7 @@ Module m利用者パネル情報
         '保険証情報は、最低限必要な情報しかセットされていない
         'したがって、使える情報としては限りがある
         '薬情Ｈ27.9.10対応
-        Dim SrvHife As FCLib.cCashHokensyo = cr.GetHokensyoInf(Nothing, False, "")
+        Dim SrvHife As FirstCareV5.cCashHokensyo = cr.GetHokensyoInf(Nothing, False, "")
 
         ' Unlike the full-panel setter, this card is requested with Nothing as the date and False
         ' as the flag, not with a target month end.
