@@ -234,14 +234,6 @@ Public Module PropIni
                 SetBool("設定", "保存確認メッセージなし", value)
             End Set
         End Property
-        Public Property PrintOption利用者請求書_Is請求金額0円でも印刷 As Boolean
-            Get
-                Return GetBool("印刷オプション", "利用者請求書_Is請求金額0円でも印刷")
-            End Get
-            Set(value As Boolean)
-                SetBool("印刷オプション", "利用者請求書_Is請求金額0円でも印刷", value)
-            End Set
-        End Property
         Public Property 計画書_居宅_担当者会議出席者捺印 As Boolean
             Get
                 Return GetBool("計画書", "居宅_担当者会議出席者捺印")
@@ -1065,14 +1057,6 @@ Public Module PropIni
                 SetBool("印刷オプション", "月間予定表印刷", value)
             End Set
         End Property
-        Public Property PrintOption利用提供票別表_印刷部数 As Integer
-            Get
-                Return GetInt("印刷オプション", "利用提供票別表_印刷部数")
-            End Get
-            Set(value As Integer)
-                SetString("印刷オプション", "利用提供票別表_印刷部数", value.ToString())
-            End Set
-        End Property
         Public Property Print性別表示しない As Boolean
             Get
                 Return GetBool("印刷オプション", "性別表示しない")
@@ -1391,14 +1375,6 @@ Public Module PropIni
             End Get
             Set(value As Boolean)
                 SetBool("印刷オプション", "利用者請求書_領収日空欄元号印字", value)
-            End Set
-        End Property
-        Public Property PrintOption利用者請求書_支払い方法 As String
-            Get
-                Return GetString("印刷オプション", "利用者請求書_支払い方法")
-            End Get
-            Set(value As String)
-                SetString("印刷オプション", "利用者請求書_支払い方法", value)
             End Set
         End Property
         Public Property PrintOption日常業務_デイスケジュール_印刷開始時間 As Boolean
@@ -1933,21 +1909,6 @@ Public Module PropIni
             Set(value As Boolean)
                 SetBool("Debug", "利用者請求書_印刷しますかメッセージなし", value)
             End Set
-        End Property
-        Public ReadOnly Property SS_FaceColor As Color
-            Get
-                Return GetColor("色", "SS_FaceColor", SystemColors.Control)
-            End Get
-        End Property
-        Public ReadOnly Property SS_BrightShadowColor As Color
-            Get
-                Return GetColor("色", "SS_BrightShadowColor", SystemColors.ControlLightLight)
-            End Get
-        End Property
-        Public ReadOnly Property SS_DarkShadowColor As Color
-            Get
-                Return GetColor("色", "SS_DarkShadowColor", SystemColors.ControlDark)
-            End Get
         End Property
         Public Property IsDebug担当職員コンボ表示 As Boolean
             Get

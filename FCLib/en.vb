@@ -1,6 +1,6 @@
 ' The enums every part shares (en.X). Their names come from the callers; the numbers are the ones
 ' the code relies on where it casts, stores or counts them (サービス種類 and 月単位_サービス種類 are the
-' 介護保険 service-type codes), else the names' order.
+' 介護保険 service-type codes; 定義_透明度 is an alpha value), else the names' order.
 Namespace en
     Public Module en
 
@@ -1009,16 +1009,16 @@ Namespace en
             ボタン_未チェック = 11
         End Enum
         Public Enum 定義_透明度
-            不透明 = 0
-            こうこうだど濃い = 1
-            こうこうだど薄 = 2
-            非透明 = 3
-            透明96 = 4
-            カラー = 5
-            二分の一 = 6
-            なし = 7
-            幽霊 = 8
-            水中 = 9
+            不透明 = 255
+            こうこうだど濃い = 192
+            こうこうだど薄 = 64
+            非透明 = 255
+            透明96 = 96
+            カラー = 255
+            二分の一 = 128
+            なし = 0
+            幽霊 = 32
+            水中 = 160
         End Enum
         Public Enum スケジュール_表示モード
             一般 = 0

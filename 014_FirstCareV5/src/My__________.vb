@@ -1227,9 +1227,9 @@ Public Class Myビュー_日常業務デイ
 
                             Case Else
                                 If .Is訪看レセプトの行 = False Then
-                                    g3DData.表面色 = PropIni.SS_FaceColor(Mid(.対象_サービス種類, 1, 2))
-                                    g3DData.明影色 = PropIni.SS_BrightShadowColor(Mid(.対象_サービス種類, 1, 2))
-                                    g3DData.暗影色 = PropIni.SS_DarkShadowColor(Mid(.対象_サービス種類, 1, 2))
+                                    g3DData.表面色 = PropIni_.SS_FaceColor(Mid(.対象_サービス種類, 1, 2))
+                                    g3DData.明影色 = PropIni_.SS_BrightShadowColor(Mid(.対象_サービス種類, 1, 2))
+                                    g3DData.暗影色 = PropIni_.SS_DarkShadowColor(Mid(.対象_サービス種類, 1, 2))
                                 Else
                                     g3DData.表面色 = mAdo_Welnolio.医療訪問看護_ボタン表面色
                                     g3DData.明影色 = mAdo_Welnolio.医療訪問看護_ボタン左上色

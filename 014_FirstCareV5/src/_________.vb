@@ -343,7 +343,7 @@ Partial Public Class dlg利用提供票別表印刷
 
             PropRes.DlgPrintStampBox = (PropIni.PrintOptionStamp = True)
             .chkOptRiyoran.Checked = PropRes.DlgPrintStampBox
-            PropRes.DlgPrint利用提供票別表_印刷部数 = PropIni.PrintOption利用提供票別表_印刷部数
+            PropRes.DlgPrint利用提供票別表_印刷部数 = PropIni_.PrintOption利用提供票別表_印刷部数
 
             ' The copy count maps to index count minus one, clamped to 0..9. For example, 3 gives
             ' index 2, 0 or a negative count gives index 0, and 15 gives index 9. The combo must

@@ -135,7 +135,7 @@ Public Class cCSV_利用者請求データ_詳細
             If Not IsNothing(cSeikyu) Then
 
                 'Print Option ON=0円でも印刷 
-                If False = PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
+                If False = PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
 
                     '0円は印刷しない場合
                     If 0 = cSeikyu.合計_請求額 Then
@@ -814,7 +814,7 @@ Public Class cCSV_利用者請求データ_詳細
                cSeikyuList(i).FK_利用者)
             If Not IsNothing(Seikyu) Then
                 'Print Option ON=0円でも印刷 
-                If False = PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
+                If False = PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
 
                     '0円は印刷しない場合
                     If 0 = Seikyu.合計_請求額 Then

@@ -470,7 +470,7 @@ Public Class c画面_利用者請求
             .btn初回加算の算定利用者をチェック.Parent.Visible = If("" = mCashManager.認証適用後のサービス種類別自社FK_事業所List(11) AndAlso
                                       "" = mCashManager.認証適用後のサービス種類別自社FK_事業所List(61), False, True)
 
-            .chk金額０円でも印刷する.Checked = PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷
+            .chk金額０円でも印刷する.Checked = PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷
             .btn売掛入金管理へ反映.Visible = PropIni_.IsDebug_口座振替
             ' Starts True. Only unchecking a service type clears it, and no code here sets it
             ' back.
@@ -977,7 +977,7 @@ Public Class c画面_利用者請求
     Private Sub クライアントForm_btn請求一覧表印刷Click(sender As Object, e As EventArgs)
         With クライアントForm
 
-            PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 = .chk金額０円でも印刷する.Checked
+            PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 = .chk金額０円でも印刷する.Checked
 
             Dim InfList As New List(Of c請求_利用者情報)
 
@@ -989,7 +989,7 @@ Public Class c画面_利用者請求
             '一覧表の作成
             For Each objInf As c請求_利用者情報 In c印刷_利用者請求書.請求計算結果_利用者リスト
                 If objInf.Is利用者請求書_金額が０円 = True Then
-                    If PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 = True Then
+                    If PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 = True Then
                     Else
                         System.Diagnostics.Debug.Print("利用者請求書の印刷で、金額０円のため印刷をスキップ >" & objInf.氏名)
                         Continue For
@@ -1010,7 +1010,7 @@ Public Class c画面_利用者請求
                 Using dlg As New d利用者請求書_支払方法選択()
 
                     dlg.Title = "利用者請求書一覧印刷の設定"
-                    dlg.Default支払方法 = PropIni.PrintOption利用者請求書_支払い方法
+                    dlg.Default支払方法 = PropIni_.PrintOption利用者請求書_支払い方法
                     dlg.支払方法データ_リスト = New List(Of cComboData)
 
                     Dim str As New cSqlString
@@ -1028,7 +1028,7 @@ Public Class c画面_利用者請求
                         Exit Sub
                     End If
 
-                    PropIni.PrintOption利用者請求書_支払い方法 = dlg.選択後_支払方法
+                    PropIni_.PrintOption利用者請求書_支払い方法 = dlg.選択後_支払方法
                     If vbTab & "旧方式の一括印刷" = dlg.選択後_支払方法 Then
                         c印刷_利用者請求_一覧表.Is支払方法_対応 = False
                     ElseIf "" = dlg.選択後_支払方法 Then
@@ -2027,7 +2027,7 @@ Public Class c画面_利用者請求
 
             c印刷_利用者請求書.Is印刷_医療費控除_金額 = .chk医療費控除の金額を印刷する.Checked
             PropIni.PrintOption利用者請求書_税区分を印刷しない = .chk税区分を印刷しない.Checked
-            PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 = .chk金額０円でも印刷する.Checked
+            PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 = .chk金額０円でも印刷する.Checked
             PropIni.PrintOption利用者請求書_ご利用日カレンダーを印刷する = .chkご利用日を印刷する.Checked
             PropIni.PrintOption利用者請求書_保険外のご利用日を印刷する = .chk保険外のご利用日を印刷する.Checked
             PropIni.PrintOption利用者請求書_ご利用日カレンダーを領収書にも印刷する = .chkご利用日を領収書にも印刷.Checked
@@ -2730,7 +2730,7 @@ Public Class c画面_利用者請求
         c印刷_利用者請求書.請求日 = クライアントForm.date請求日._My日付
         c印刷_利用者請求書.Is印刷_医療費控除_金額 = クライアントForm.chk医療費控除の金額を印刷する.Checked
 
-        PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 = クライアントForm.chk金額０円でも印刷する.Checked
+        PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 = クライアントForm.chk金額０円でも印刷する.Checked
 
 
         c印刷_利用者請求書.請求計算結果_利用者リスト = c印刷_利用者請求書.s_Sort請求利用者情報データ(c印刷_利用者請求書.請求計算結果_利用者リスト)

@@ -275,7 +275,7 @@ Partial Public Class c印刷_利用者請求書
 
       ' Zero-amount users are skipped unless the ini option asks to print them anyway.
       If 請求計算結果.Is利用者請求書_金額が０円 Then
-        If PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
+        If PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
         Else
           Debug.Print("利用者請求書の印刷で、金額０円のため印刷をスキップ >" + 請求計算結果.氏名)
           Continue For
@@ -359,7 +359,7 @@ Partial Public Class c印刷_利用者請求書
             Dim _請求計算結果 As c請求_利用者情報 = 請求計算結果
 
             If 請求計算結果.Is利用者請求書_金額が０円 Then
-                If PropIni.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
+                If PropIni_.PrintOption利用者請求書_Is請求金額0円でも印刷 Then
                 Else
                     Debug.Print("利用者請求書の印刷で、金額０円のため印刷をスキップ >" + 請求計算結果.氏名)
                     Continue For

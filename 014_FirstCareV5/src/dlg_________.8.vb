@@ -226,7 +226,7 @@ Partial Public Class dlg利用提供票別表印刷
             If .cmbBusu.SelectedItem IsNot Nothing Then
                 PropRes.DlgPrint利用提供票別表_印刷部数 = fc.ToInt(CStr(.cmbBusu.SelectedItem), False)
             End If
-            PropIni.PrintOption利用提供票別表_印刷部数 = PropRes.DlgPrint利用提供票別表_印刷部数
+            PropIni_.PrintOption利用提供票別表_印刷部数 = PropRes.DlgPrint利用提供票別表_印刷部数
 
 
             PropRes.DlgPrintYoboKaisu = .chkYoboKaisu.Checked
