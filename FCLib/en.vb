@@ -1,6 +1,8 @@
 ' The enums every part shares (en.X). Their names come from the callers; the numbers are the ones
 ' the code relies on where it casts, stores or counts them (サービス種類 and 月単位_サービス種類 are the
-' 介護保険 service-type codes; 定義_透明度 is an alpha value), else the names' order.
+' 介護保険 service-type codes; 定義_透明度 is an alpha value; 保険外サービス_課金単位 the stored
+' 料金計算単位 code, 1 回, 2 日, 3 月; 印刷_方向's portrait names 0 and landscape names 1, as 012's
+' AR_en.印刷_方向), else the names' order.
 Namespace en
     Public Module en
 
@@ -917,20 +919,20 @@ Namespace en
             縦 = 0
             _横 = 1
             A3横印刷 = 2
-            [Tate] = 3
-            [Portrait] = 4
-            縦向き = 5
-            [Yoko] = 6
-            横 = 7
-            横印刷 = 8
-            [LandScape] = 9
-            ヨコ = 10
-            [Portret] = 11
-            [Normal] = 12
-            横向き = 13
-            プロパティ設定 = 14
-            T縦方向 = 15
-            milクライアント指定 = 16
+            [Tate] = 0
+            [Portrait] = 0
+            縦向き = 0
+            [Yoko] = 1
+            横 = 1
+            横印刷 = 1
+            [LandScape] = 1
+            ヨコ = 1
+            [Portret] = 0
+            [Normal] = 0
+            横向き = 1
+            プロパティ設定 = 3
+            T縦方向 = 0
+            milクライアント指定 = 4
         End Enum
         Public Enum 利用者請求書_見出し明細情報区分
             見出し_介護保険サービス = 0
@@ -949,11 +951,11 @@ Namespace en
             見出し_タイプ3 = 13
         End Enum
         Public Enum 保険外サービス_課金単位
-            回 = 0
-            日 = 1
-            月 = 2
-            時間 = 3
-            件 = 4
+            回 = 1
+            日 = 2
+            月 = 3
+            時間 = 4
+            件 = 5
         End Enum
         Public Enum DriveType
             [Removable_2] = 0
