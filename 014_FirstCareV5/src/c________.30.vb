@@ -5,8 +5,68 @@ Partial Public Class c請求_月単位情報
     ''' "対象_13_給付単位_日割1_開始日" matches "13"). Fields of other types are left alone unless the data is
     ''' being cleared.
     ''' </summary>
-    Public WriteOnly Property _p日割り_情報(ByVal iサービス種類 As String) As c日割り_情報()
+    Public Property _p日割り_情報(ByVal iサービス種類 As String) As c日割り_情報()
 
+        Get
+            iサービス種類 = Mid(iサービス種類, 1, 2)
+
+            Dim bl日割有無 As Boolean = False
+            Dim StartDay As Integer = Integer.MinValue
+            Dim EndDay As Integer = Integer.MinValue
+            Dim StartDay2 As Integer = Integer.MinValue
+            Dim EndDay2 As Integer = Integer.MinValue
+            Dim n日数 As Integer = Integer.MinValue
+            Dim n日数_2 As Integer = Integer.MinValue
+
+            Dim fs As System.Reflection.FieldInfo
+            For Each fs In MyPublicFields
+                If InStr(fs.Name, "_給付単位_日割有無") > 0 Then
+                    ' For "対象_13_給付単位_日割1_開始日", positions 4–5 give "13".
+                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
+                        bl日割有無 = fs.GetValue(Me)
+                    End If
+                End If
+                If InStr(fs.Name, "_給付単位_日割1_開始日") > 0 Then
+                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
+                        StartDay = fs.GetValue(Me)
+                    End If
+                End If
+                If InStr(fs.Name, "_給付単位_日割1_終了日") > 0 Then
+                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
+                        EndDay = fs.GetValue(Me)
+                    End If
+                End If
+                If InStr(fs.Name, "_給付単位_日割2_開始日") > 0 Then
+                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
+                        StartDay2 = fs.GetValue(Me)
+                    End If
+                End If
+                If InStr(fs.Name, "_給付単位_日割2_終了日") > 0 Then
+                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
+                        EndDay2 = fs.GetValue(Me)
+                    End If
+                End If
+                If InStr(fs.Name, "_給付単位_日割日数") > 0 Then
+                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
+                        n日数 = fs.GetValue(Me)
+                    End If
+                End If
+                If InStr(fs.Name, "_給付単位_日割日数_2") > 0 Then
+                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
+                        n日数_2 = fs.GetValue(Me)
+                    End If
+                End If
+            Next
+
+            ' Always returns exactly two entries, for period 1 and period 2; period 3 and later
+            ' (up to 日割10 for 76) are never read. A code with no matching fields yields two
+            ' entries whose start and end are Integer.MinValue.
+            Dim l As New List(Of c日割り_情報)
+            l.Add(New c日割り_情報(StartDay, EndDay))
+            l.Add(New c日割り_情報(StartDay2, EndDay2))
+
+            Return l.ToArray
+        End Get
         Set(ByVal Value As c日割り_情報())
             ' Without this mapping, "-01" would be cut to "-0" on the next line and would no
             ' longer count as the "clear everything" value.

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class AbstractDlg印刷_日常業務
     Inherits AbstractDlg印刷_ダイアログ
@@ -22,7 +21,7 @@ Partial Public Class AbstractDlg印刷_日常業務
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.MyComboBox自社事業所名称リスト1 = New TelmeVik.MyComboBox自社事業所名称リスト()
+        Me.MyComboBox自社事業所名称リスト1 = New FirstCareV5.MyComboBox自社事業所名称リスト()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -73,4 +72,3 @@ Partial Public Class AbstractDlg印刷_日常業務
     Protected WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents MyComboBox自社事業所名称リスト1 As MyComboBox自社事業所名称リスト
 End Class
-End Namespace

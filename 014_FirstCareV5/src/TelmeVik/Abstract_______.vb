@@ -5,7 +5,6 @@ Imports FCLib.Log
 Imports FCLib.Crypt
 
 
-Namespace Global.TelmeVik
 
   ''' <summary>
   ''' 日常業務用印刷ダイアログ
@@ -67,4 +66,3 @@ Namespace Global.TelmeVik
 
 
   End Class
-End Namespace

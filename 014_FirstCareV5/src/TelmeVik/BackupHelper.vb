@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 Imports FcBackup
-Namespace Global.TelmeVik
 Friend Module BackupHelper
 
 #Region "■■■ 内部プロパティ ■■■"
@@ -196,4 +195,3 @@ Friend Module BackupHelper
 #End Region
 
 End Module
-End Namespace

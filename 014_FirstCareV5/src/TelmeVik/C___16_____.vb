@@ -1,6 +1,5 @@
 Imports FirstCareV5
 Imports FCLib
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Popup logic for one outpatient rehabilitation schedule entry. It exposes the form's controls to
 ''' c吹き出し_画面_共通, loads the provider's defaults into them, warns when a choice differs from the
@@ -1346,4 +1345,3 @@ Public Class c吹き出し_月間_16_通所リハ
     End Sub
 
 End Class
-End Namespace

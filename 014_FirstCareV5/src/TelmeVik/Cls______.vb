@@ -2,17 +2,8 @@ Option Strict Off
 Imports FirstCareV5
 Imports System.Linq
 Imports FCLib
-Namespace Global.TelmeVik
     Partial Public Class c請求_利用者情報
-        Public FK_利用者 As String
-        Public 氏名_フリガナ As String
-        Public 氏名 As String
-        Private Const TERMINAL_ONLY_SEIGENKYUFU_TANISU As Integer = 99999   'ターミナルケア加算のみ使っている場合、支給限度対象内の単位数は実際の対象単位数でなく99999を入れる
-        Public 請求年月_月初 As DateTime
-        Public 保険証情報 As c請求_保険証情報
         '----------------------------------------------------
-        Private m短期系日数_当月連続利用日数List As List(Of Integer)
-        Public DB単位数管理実績_リスト As List(Of c単位数管理DB_データ)
 
         'i制限給付値:1ヶ月の支給限度の単位数 NULLの場合は単位数管理データの支給限度内単位数を使って計算します
         Private Sub s_Calc支給限度対象外加算_超過分(ByVal i月間DBスケジュール_リスト As List(Of c月間DB_データ), ByVal i提供票リスト As List(Of c請求_基本), ByVal io別表_明細行リスト As List(Of c請求_基本), ByVal io合計行リスト As List(Of c請求_基本), ByVal i単位数管理データ As c単位数管理DB_データ, ByVal i公費リスト As List(Of c請求_公費情報), ByVal i制限給付値 As Integer)
@@ -657,4 +648,3 @@ Namespace Global.TelmeVik
         End Property
 
     End Class
-End Namespace

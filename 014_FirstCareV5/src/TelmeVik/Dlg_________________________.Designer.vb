@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Dlgサービス計画_提供サービス計画書_福祉用具品目選択
     Inherits System.Windows.Forms.Form
@@ -486,4 +485,3 @@ Partial Class Dlgサービス計画_提供サービス計画書_福祉用具品�
     Friend WithEvents txt基準年月 As System.Windows.Forms.TextBox
 
 End Class
-End Namespace

@@ -3,7 +3,6 @@ Imports FCLib
 
 Imports System.Text
 
-Namespace Global.TelmeVik
 Public Class Dlgサービス計画_提供サービス計画書_福祉用具品目選択
 
 #Region " 外部公開プロパティー "
@@ -623,4 +622,3 @@ Public Class Dlgサービス計画_提供サービス計画書_福祉用具品�
     End Function
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Class dlg利用提供票別表印刷
     Inherits System.Windows.Forms.Form
 
@@ -97,8 +96,8 @@ Partial Class dlg利用提供票別表印刷
         Me.Cancel_Button = New System.Windows.Forms.Button()
         Me.OK_Button = New System.Windows.Forms.Button()
         Me.chk申請中請求対象外を除外 = New System.Windows.Forms.CheckBox()
-        Me.txtPrintDate = New TelmeVik.MyDate()
-        Me.txtWakugaiInsatuBi = New TelmeVik.MyDate()
+        Me.txtPrintDate = New FirstCareV5.MyDate()
+        Me.txtWakugaiInsatuBi = New FirstCareV5.MyDate()
         Me.panel条件設定.SuspendLayout()
         Me.grp提供票印刷単位.SuspendLayout()
         Me.grp作成年月日.SuspendLayout()
@@ -1169,4 +1168,3 @@ Partial Class dlg利用提供票別表印刷
 
     End Sub
 End Class
-End Namespace

@@ -2,11 +2,10 @@ Imports FirstCareV5
 #Region "Imports"
 
 Imports FCLib
-Imports TelmeVik.fc
+Imports FCLib.fc
 
 #End Region
 
-Namespace Global.TelmeVik
 Partial Public Class c画面_国保連or包括
     Inherits c画面_基本
 
@@ -672,4 +671,3 @@ Partial Public Class c画面_国保連or包括
     End Sub
 
 End Class
-End Namespace

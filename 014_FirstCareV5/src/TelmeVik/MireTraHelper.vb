@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports FcMireTra
 Imports FCLib
 
-Namespace Global.TelmeVik
 Friend Module MireTraHelper
 
 #Region "■■■ 内部プロパティ ■■■"
@@ -59,4 +58,3 @@ Friend Module MireTraHelper
 #End Region
 
 End Module
-End Namespace

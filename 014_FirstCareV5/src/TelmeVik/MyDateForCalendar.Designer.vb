@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial NotInheritable Class MyDateForCalendar
     Inherits System.Windows.Forms.Form
@@ -23,7 +22,7 @@ Partial NotInheritable Class MyDateForCalendar
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.MyCalendar1 = New TelmeVik.MyCalendar()
+        Me.MyCalendar1 = New FirstCareV5.MyCalendar()
         Me.SuspendLayout()
         '
         'MyCalendar1
@@ -73,7 +72,6 @@ Partial NotInheritable Class MyDateForCalendar
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents MyCalendar1 As TelmeVik.MyCalendar
+    Friend WithEvents MyCalendar1 As FirstCareV5.MyCalendar
 
 End Class
-End Namespace

@@ -1,6 +1,5 @@
 Imports FirstCareV5
 Imports FCLib
-Namespace Global.TelmeVik
 Public Class MyPictureタブボタン
     Inherits MyPictureボタン
 
@@ -92,4 +91,3 @@ Public Class MyPictureタブボタン
 
     End Sub
 End Class
-End Namespace

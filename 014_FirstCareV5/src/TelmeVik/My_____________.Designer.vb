@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Myビュー_週間_スケジュール
     Inherits System.Windows.Forms.UserControl
@@ -69,4 +68,3 @@ Partial Class Myビュー_週間_スケジュール
     Friend WithEvents スケジュールの削除ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class
-End Namespace

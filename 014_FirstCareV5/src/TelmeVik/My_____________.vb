@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class Myビュー_週間_スケジュール
 
 #Region "イベント定義"
@@ -628,4 +627,3 @@ Public Class Myビュー_週間_スケジュール
 #End Region
 
 End Class
-End Namespace

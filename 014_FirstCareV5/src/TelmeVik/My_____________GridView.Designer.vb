@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class My通所介護_施設区分履歴情報GridView
     Inherits System.Windows.Forms.UserControl
@@ -87,4 +86,3 @@ Partial Class My通所介護_施設区分履歴情報GridView
     Friend WithEvents 適用開始日 As DataGridViewTextBoxColumn
     Friend WithEvents 施設区分 As DataGridViewTextBoxColumn
 End Class
-End Namespace

@@ -1,8 +1,7 @@
 Imports FirstCareV5
 Imports System.ComponentModel
-Imports TelmeVik.MyConst
-Imports TelmeVik.FcUtil
-Namespace Global.TelmeVik
+Imports FirstCareV5.MyConst
+Imports FirstCareV5.FcUtil
 Public Class My通所介護_施設区分履歴情報GridView
     Public FK_事業所 As String
     Public サービス種類 As String
@@ -186,7 +185,7 @@ Public Class My通所介護_施設区分履歴情報GridView
     End Function
 
     Private Function データ編集(ByRef newRow As cデータ_登録_事業所_履歴管理) As Boolean
-        Using dlg As New TelmeVik.dlg通所介護_施設区分追加
+        Using dlg As New FirstCareV5.dlg通所介護_施設区分追加
             With dlg
                 .row通所介護_施設区分履歴 = newRow
                 .InitControls()
@@ -200,4 +199,3 @@ Public Class My通所介護_施設区分履歴情報GridView
         Return True
     End Function
 End Class
-End Namespace

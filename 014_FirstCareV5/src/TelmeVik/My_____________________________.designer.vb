@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Myサービス計画_提供サービス計画書_福祉用具_必要な理由_行
     Inherits System.Windows.Forms.UserControl
@@ -88,4 +87,3 @@ Partial Class Myサービス計画_提供サービス計画書_福祉用具_必�
     Friend WithEvents Txt必要な理由No As System.Windows.Forms.TextBox
 
 End Class
-End Namespace

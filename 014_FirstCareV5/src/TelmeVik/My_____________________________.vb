@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class Myサービス計画_提供サービス計画書_福祉用具_必要な理由_行
     Public mData As cデータ_サービス計画_提供サービス計画書_福祉用具_必要な理由
     Public ReadOnly Property データ() As cデータ_サービス計画_提供サービス計画書_福祉用具_必要な理由
@@ -177,4 +176,3 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_必�
         End If
     End Sub
 End Class
-End Namespace

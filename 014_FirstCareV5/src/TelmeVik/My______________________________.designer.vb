@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Myサービス計画_提供サービス計画書_福祉用具_提案福祉用具_行
     Inherits System.Windows.Forms.UserControl
@@ -28,7 +27,7 @@ Partial Class Myサービス計画_提供サービス計画書_福祉用具_提�
         Me.txt基準年月 = New System.Windows.Forms.TextBox()
         Me.txt上限価格 = New System.Windows.Forms.TextBox()
         Me.txt貸与価格M = New System.Windows.Forms.TextBox()
-        Me.hist補記 = New TelmeVik.MyHistoryCombo()
+        Me.hist補記 = New FirstCareV5.MyHistoryCombo()
         Me.txt説明方法 = New System.Windows.Forms.TextBox()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.btn品目選択 = New System.Windows.Forms.Button()
@@ -303,10 +302,9 @@ Partial Class Myサービス計画_提供サービス計画書_福祉用具_提�
     Friend WithEvents txt必要な理由No As System.Windows.Forms.TextBox
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents txt説明方法 As System.Windows.Forms.TextBox
-    Friend WithEvents hist補記 As TelmeVik.MyHistoryCombo
+    Friend WithEvents hist補記 As FirstCareV5.MyHistoryCombo
     Friend WithEvents txt貸与価格M As System.Windows.Forms.TextBox
     Friend WithEvents txt上限価格 As System.Windows.Forms.TextBox
     Friend WithEvents txt基準年月 As System.Windows.Forms.TextBox
 
 End Class
-End Namespace

@@ -3,7 +3,6 @@ Imports System.Text
 Imports FCLib
 
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' 提案福祉用具を表示する行
 ''' </summary>
@@ -634,4 +633,3 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_提�
         Return chgValue
     End Function
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class c地域区分_未設定チェック
     ''' <summary>
     ''' Returns "" when nothing is missing; otherwise it stops at the first gap and returns its
@@ -142,4 +141,3 @@ Public Class c地域区分_未設定チェック
 
     End Function
 End Class
-End Namespace

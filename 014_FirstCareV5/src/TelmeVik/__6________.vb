@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class c地域区分_単価
 #Region "地域区分(en)地域区分の値として「地域区分_不明」を指定するのは極力避けるように [for debug]"
     Enum en地域区分
@@ -125,4 +124,3 @@ Public Class c地域区分_単価
     End Function
 #End Region
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ケア記録行表示Ctl
     Inherits System.Windows.Forms.UserControl
@@ -29,8 +28,8 @@ Partial Class ケア記録行表示Ctl
         Me.lbl分類 = New System.Windows.Forms.Label
         Me.lbl報告者 = New System.Windows.Forms.Label
         Me.txtDummy = New System.Windows.Forms.TextBox
-        Me.rtxt内容 = New TelmeVik.myRichTextBox
-        Me.MyImage1 = New TelmeVik.MyImage
+        Me.rtxt内容 = New FirstCareV5.myRichTextBox
+        Me.MyImage1 = New FirstCareV5.MyImage
         Me.SuspendLayout()
         '
         'lbl記録日時
@@ -140,9 +139,8 @@ Partial Class ケア記録行表示Ctl
     Friend WithEvents lblサービス種類 As System.Windows.Forms.Label
     Friend WithEvents lbl分類 As System.Windows.Forms.Label
     Friend WithEvents lbl報告者 As System.Windows.Forms.Label
-    Friend WithEvents rtxt内容 As TelmeVik.myRichTextBox
+    Friend WithEvents rtxt内容 As FirstCareV5.myRichTextBox
     Friend WithEvents txtDummy As System.Windows.Forms.TextBox
-    Friend WithEvents MyImage1 As TelmeVik.MyImage
+    Friend WithEvents MyImage1 As FirstCareV5.MyImage
 
 End Class
-End Namespace

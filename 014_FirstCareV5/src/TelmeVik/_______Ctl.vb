@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class ケア記録行表示Ctl
     Public mデータ As Iデータ_ケア記録
 
@@ -141,4 +140,3 @@ Public Class ケア記録行表示Ctl
         End With
     End Sub
 End Class
-End Namespace

@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Controller for the popup that edits one 訪問看護(定期巡回) entry in the monthly or weekly schedule.
 ''' クライアントForm holds the controls and mData holds the entry. Almost every control event ends in
@@ -1769,4 +1768,3 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
 
 
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class c月間スケジュール14_訪問リハ
     Inherits c請求_基本
 #Region "サービスコード"
@@ -356,4 +355,3 @@ Public Class c月間スケジュール14_訪問リハ
         End Get
     End Property
 End Class
-End Namespace

@@ -1,10 +1,9 @@
 Option Explicit On
 
 Imports FirstCareV5
-Imports TelmeVik.FCLib
-Imports en = TelmeVik.FCLib.en
+Imports FCLib
+Imports en = FCLib.en
 
-Namespace Global.TelmeVik
 Public Class c吹き出し_月間_73_小規模多機能
 	Inherits c吹き出し_画面_共通
 
@@ -1143,4 +1142,3 @@ Nothing, .radioサービス種別_看取り, Nothing)
 	End Sub
 End Class
 
-End Namespace

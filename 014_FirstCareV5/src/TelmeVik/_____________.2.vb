@@ -1,20 +1,13 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
     Partial Public Class c予定管理_スケジュール画面
         Inherits c画面_基本
 
 #Region "CONST"
-        Public Const DB_TBL_NAME As String = "T_予定管理_月単位情報"
 #End Region
 
 #Region "Member"
-        Private mCmb対象年月リスト As List(Of c請求_月単位情報)
-        Private mIsNeedRefreshView As Boolean
-        Private mSelected利用者Key As String
-        Private mOldSelected_Cmb対象年月 As FCLib.cComboData
-        Private m請求計算情報_医療 As c医療_請求_利用者情報
 #End Region
 
         '2019/04/23
@@ -551,4 +544,3 @@ Namespace Global.TelmeVik
             AddHandler_cmb対象年月()
         End Sub
     End Class
-End Namespace

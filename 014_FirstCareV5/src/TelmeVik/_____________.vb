@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 Imports mAdo = FCLib.mAdo
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Record of one service staff meeting, numbered per client and plan base, which prints as 第４表.
 ''' </summary>
@@ -1160,4 +1159,3 @@ Public Class cデータ_サービス担当者会議
 End Class
 
 
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Dialog for picking a client and a target month before a preview. Results are passed through the
 ''' shared fields and Run's dialog return value.
@@ -128,4 +127,3 @@ Public Class c印刷ダイアログ_サービス計画証明書
 
 End Class
 
-End Namespace

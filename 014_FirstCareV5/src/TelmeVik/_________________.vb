@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' 付帯サービス一覧
 ''' </summary>
@@ -3628,4 +3627,3 @@ Public Class c利用管理_居住利用_共通_全利用者
 
 
 End Class
-End Namespace

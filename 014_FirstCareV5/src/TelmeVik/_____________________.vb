@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class rptサービス計画_提供サービス計画書_福祉用具_基本情報_H26
     Inherits BelriTix.レポート_base
 
@@ -70,4 +69,3 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
     End Function
 
 End Class
-End Namespace

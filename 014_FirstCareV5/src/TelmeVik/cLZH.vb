@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Calls Unlha through Win32API. IsFailed is never reset here, so once True it stays True for later
 ''' calls.
@@ -79,4 +78,3 @@ Public Class cLZH
 		End Try
 	End Sub
 End Class
-End Namespace

@@ -3,7 +3,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class cObj利用者請求_利用者一覧
     Public Event _MyValueChanged(sender As cObj利用者請求_利用者一覧, changedData As ObjListData)
 
@@ -639,4 +638,3 @@ Public Class cObj利用者請求_利用者一覧
 #End Region
 
 End Class
-End Namespace

@@ -1,6 +1,5 @@
 Imports FirstCareV5
 Imports FCLib
-Namespace Global.TelmeVik
 Public Class cV4_日常業務_TOP_送信メール画面
     Inherits c画面_基本
 
@@ -602,4 +601,3 @@ skip010:
 
 
 End Class
-End Namespace

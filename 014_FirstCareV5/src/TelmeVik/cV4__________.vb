@@ -3,7 +3,6 @@ Imports System.Text
 Imports FCLib
 Imports VeltaTixV4
 
-Namespace Global.TelmeVik
 Public Class cV4_日常業務_外出外泊 : Inherits c画面_基本
     ''' <summary>クライアントとなるform</summary>
     Private WithEvents クライアントForm As fV4_日常業務_外出外泊
@@ -989,4 +988,3 @@ Toroku:
 #End Region
 
 End Class
-End Namespace

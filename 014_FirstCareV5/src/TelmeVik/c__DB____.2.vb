@@ -4,52 +4,30 @@ Option Strict On
 Imports FirstCareV5
 Imports System.Linq
 Imports System.Reflection
-Imports TelmeVik.FCLib.fc
+Imports FCLib.fc
 
 
-Namespace Global.TelmeVik
 
     Partial Public Class c月間DB_データ
         Implements IComparable, I介護スケジュール_初回加算
 
 
-        Public ログ更新情報 As String
-        Public 更新キー As String
-        Dim mレコード更新情報 As String
 
-        Public FK_利用者 As String
 
-        Public サービス開始日時 As Date
-        Public サービス終了日時 As Date
-        Public 対象_サービス種類 As String
-        Public 対象_サービスコード As String
-        Public 対象_サービスコード名称 As String
-        Public FK_サービス事業所 As String
 
-        Public アサインPro実績_確認済フラグ As String
 
         ''' <summary>
         ''' Prorated day range. A start of 0 or less means no proration, and aDebugデータ内容 then leaves
         ''' the range out.
         ''' </summary>
-        Public 対象_XX_日割開始日 As Integer
-        Public 対象_XX_日割終了日 As Integer
 
-        Public 対象_総合事業_保険者番号 As String
 
-        Public 課金_訪用_地域外交通費 As Integer
-        Public 課金情報_リスト As String
 
-        Public 担当者_ID1 As String
-        Public 担当者_ID2 As String
-        Public 担当者_ID3 As String
-        Public 担当者_ID4 As String
 
         ''' <summary>
         ''' Shared by all instances. It is filled from mClassPool the first time an instance method
         ''' finds it empty.
         ''' </summary>
-        Private Shared mPublicFieldList As FieldInfo()
 
         Public ReadOnly Property 表示用_事業所名(syurui As String) As String
             Get
@@ -253,7 +231,6 @@ Namespace Global.TelmeVik
             End If
         End Function
 
-        Private mIs削除済みスケジュール As Boolean
         Public Property Is削除済みスケジュール As Boolean
             Get
                 Return mIs削除済みスケジュール
@@ -263,7 +240,6 @@ Namespace Global.TelmeVik
             End Set
         End Property
 
-        Private mIs新規スケジュール As Boolean
         Public Property Is新規スケジュール As Boolean
             Get
                 Return mIs新規スケジュール
@@ -785,4 +761,3 @@ Namespace Global.TelmeVik
         End Function
     End Class
 
-End Namespace

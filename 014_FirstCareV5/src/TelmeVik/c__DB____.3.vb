@@ -4,11 +4,9 @@ Option Strict On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Partial Public Class c月間DB_データ
     Implements IComparable, I介護スケジュール_初回加算
 
-    Public FK_サテライト As Integer
 
 
     ''' <summary>
@@ -637,4 +635,3 @@ fc.d日付関係.西暦YMD(iサービス終了日時1) <> fc.d日付関係.西�
         End With
     End Function
 End Class
-End Namespace

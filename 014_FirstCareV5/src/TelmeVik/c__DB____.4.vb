@@ -3,13 +3,12 @@ Option Explicit On
 
 Imports FirstCareV5
 Imports FCLib
-Imports TelmeVik.FLib
+Imports FirstCareV5.FLib
 Imports FCLib.fc
-Imports TelmeVik.Ver4対応_基本
-Imports TelmeVik.Ver4対応_介護保険
+Imports FirstCareV5.Ver4対応_基本
+Imports FirstCareV5.Ver4対応_介護保険
 Imports TelmeVik
 
-Namespace Global.TelmeVik
 Partial Public Class c月間DB_データ
     Implements IComparable
 
@@ -718,4 +717,3 @@ LABEL_SKIP_A5:
     End Function
 
 End Class
-End Namespace

@@ -1,13 +1,11 @@
 Imports FirstCareV5
 Imports FCLib
-Imports TelmeVik.c請求_基本
+Imports FirstCareV5.c請求_基本
 
-Namespace Global.TelmeVik
 Partial Public Class c月間DB_データ
     Implements System.IComparable, I介護スケジュール_初回加算
 
 
-    Public 対象_総合事業_適用開始年月 As Date
 
 
     ''' <summary>
@@ -482,4 +480,3 @@ Partial Public Class c月間DB_データ
     End Function
 
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class c週間DB_計画書
 
     Public 更新キー As String
@@ -319,4 +318,3 @@ Public Class c週間DB_計画書
         Next
     End Sub
 End Class
-End Namespace

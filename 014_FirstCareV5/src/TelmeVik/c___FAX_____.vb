@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 Imports FcStandardReports
-Namespace Global.TelmeVik
 Public Class c印刷_日常業務_FAX連絡票
     Inherits Abstract印刷_日常業務
 
@@ -88,4 +87,3 @@ Public Class c印刷_日常業務_FAX連絡票
         PropIni.日常業務_FAX連絡票_都道府県出力 = IIf(m印刷ダイアログ.chk送付元都道府県名出力フラグ.Checked, "1", "0").ToString
     End Sub
 End Class
-End Namespace

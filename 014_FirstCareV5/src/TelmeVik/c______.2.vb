@@ -1,8 +1,7 @@
 Imports FirstCareV5
 Imports FCLib
-Imports TelmeVik.cデータ_医療_保険請求
+Imports FirstCareV5.cデータ_医療_保険請求
 
-Namespace Global.TelmeVik
 Public Class cデータ_請求_利用者請求書
 
     'プロパティ　定数　============================================================================================
@@ -1276,4 +1275,3 @@ Public Class cデータ_請求_利用者請求書
 
 End Class
 
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class cデータ_保険者
 	Private mKey As String
 	Public IsYuko As Boolean
@@ -52,4 +51,3 @@ Public Class cデータ_保険者
 
 End Class
 
-End Namespace

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 Imports FirstCareV5
 Imports System.Reflection
-Namespace Global.TelmeVik
 Partial Public Class c請求_月単位情報
     ''' <summary>
     ''' Maps one service type's pro-rated slots on a record to that record's fields by reflection.
@@ -453,4 +452,3 @@ Partial Public Class c請求_月単位情報
         公費情報タブ画面でのチェック = 3
     End Enum
 End Class
-End Namespace

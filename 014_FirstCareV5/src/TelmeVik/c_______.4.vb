@@ -3,7 +3,6 @@ Imports System.Linq
 Imports Newtonsoft.Json
 Imports System.Runtime.Serialization.Json
 Imports FCLib
-Namespace Global.TelmeVik
 ''' <summary>
 ''' News screen. Downloads the announcement JSON, writes osirase.html and osiraseStyle.css next to
 ''' the EXE and shows the page in WebBrowser1. Any failure shows Label2 and LinkLabel1 instead.
@@ -190,4 +189,3 @@ Public Class serviceinfo
     Public title As String
     Public content As String
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Holidays and their names are kept in parallel arrays, mHoliday(I) with mComment(I). Lookups
 ''' start at index 1, so slot 0 is never read.
@@ -192,4 +191,3 @@ Public Class cデータ_祝祭日
 	End Sub
 
 End Class
-End Namespace

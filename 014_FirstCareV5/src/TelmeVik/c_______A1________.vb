@@ -3,7 +3,6 @@ Imports TelmeVik
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
     ''' <summary>
     ''' Popup editor for one month's visit-type support service (A1). Every control change rebuilds
     ''' the schedule record and recalculates its units through InvokeScreen2Data.
@@ -819,4 +818,3 @@ Namespace Global.TelmeVik
             End If
         End Sub
     End Class
-End Namespace

@@ -6,30 +6,20 @@ Imports System.Collections.Generic
 Imports System.Linq
 Imports FCLib
 
-Namespace Global.TelmeVik
     Partial Public Class c請求_利用者情報
         '請求の対象者を設定した時点で DBから取得する
-        Public 請求年月_月末 As DateTime
 
         '個人情報
         '-----------------------------------------------------------------------------------------
-        Public 公費リスト As List(Of c請求_公費情報)
 
         '単位数管理DB　150:居宅介護支援、15:通所介護 31:福祉用具　32:訪問看護 などサービス単位　　1レコード
-        Public DB単位数管理プラン_リスト As List(Of c単位数管理DB_データ)
-        Public DB月単位情報_プラン As c請求_月単位情報
-        Public DB月単位情報_実績 As c請求_月単位情報
 
         '予定月間スケジュール　１回の訪問ごと1レコード
-        Public 予定_月間スケジュールリスト As List(Of c請求_基本)
 
-        Public 実績_月間スケジュールリスト As List(Of c請求_基本)
 
         '印刷用提供票データ。上記リストから生成させる
-        Public 予定_提供票リスト As List(Of c請求_基本)
 
         '印刷用提供票データ。上記リストから生成させる
-        Public 実績_提供票リスト As List(Of c請求_基本)
 
         Private Sub s_set日割情報(ByVal i対象日 As DateTime,
                          ByRef o日割_開始日付 As Int32, ByRef o日割_終了日付 As Int32)
@@ -430,4 +420,3 @@ Namespace Global.TelmeVik
 
     End Class
 
-End Namespace

@@ -5,20 +5,13 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 Partial Public Class c請求_利用者情報
 
-    Public debug用_プランor実績 As FCLib.en.プランまたは実績
 
     ''' <summary>
     ''' 合計行の作成が完了した時に発生します。
     ''' </summary>
-    Public Event Notify合計行作成完了 As Notify合計行作成完了EventHandler
 
-    Public Isサービス提供証明書印刷中 As Boolean
-    Public 負担額減額リスト As List(Of c請求_負担額減額)
-    Public DB月間プラン_リスト As List(Of c月間DB_データ)
-    Public DB月間実績_リスト As List(Of c月間DB_データ)
 
     ''提供表用の行だけを集めたリスト
 
@@ -757,4 +750,3 @@ Partial Public Class c請求_利用者情報
 
 End Class
 
-End Namespace

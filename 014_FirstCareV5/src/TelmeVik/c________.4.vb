@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports System.Reflection
 
-Namespace Global.TelmeVik
 Partial Public Class c請求_月単位情報
 
     ''' <summary>
@@ -114,39 +113,13 @@ Partial Public Class c請求_月単位情報
     Public 種類_A5_制限給付単位数 As Integer
     Public 種類_A6_制限給付単位数 As Integer
 
-    Public 対象_13_特別管理加算区分 As String
-    Public 対象_13_緊急時訪問 As String
-    Public 対象_13_特別管理 As String
-    Public 対象_13_ターミナル As String
     Public 対象_13_退院時共同 As String
 
-    Public 対象_XX_退院時共同指導加算_FK_事業所_1回目 As String
-    Public 対象_XX_退院時共同指導加算_FK_事業所_2回目 As String
-    Public 対象_XX_退院時共同指導加算_サービス種類_1回目 As Integer
-    Public 対象_XX_退院時共同指導加算_サービス種類_2回目 As Integer
-    Public 対象_XX_退院時共同指導加算_摘要_指導日_1回目 As DateTime
-    Public 対象_XX_退院時共同指導加算_摘要_指導日_2回目 As DateTime
 
     ''' <summary>
     ''' These are properties, so the reflection-based indexers and MyPublicFields never see them.
     ''' </summary>
-    Public Property _13_Is緊急時訪問算定済 As Boolean
-    Public Property _63_Is緊急時訪問算定済 As Boolean
-    Public Property _13_Is特別管理算定済 As Boolean
-    Public Property _63_Is特別管理算定済 As Boolean
-    Public Property _13_Isターミナル算定済 As Boolean
-    Public Property _63_Isターミナル算定済 As Boolean
-    Public Property _13_Is退院時共同算定済 As Boolean
-    Public Property _63_Is退院時共同算定済 As Boolean
 
-    Public Property _76_Is緊急時訪問算定済 As Boolean
-    Public Property _77_Is緊急時訪問算定済 As Boolean
-    Public Property _76_Is特別管理算定済 As Boolean
-    Public Property _77_Is特別管理算定済 As Boolean
-    Public Property _76_Isターミナル算定済 As Boolean
-    Public Property _77_Isターミナル算定済 As Boolean
-    Public Property _76_Is退院時共同算定済 As Boolean
-    Public Property _77_Is退院時共同算定済 As Boolean
 
     ''' <summary>
     ''' The 日割 lookup reads the service code from positions 4–5 of the field name, so each block
@@ -162,15 +135,10 @@ Partial Public Class c請求_月単位情報
     Public 対象_13_給付単位_日割日数 As Integer
     Public 対象_13_給付単位_日割日数_2 As Integer
 
-    Public 対象_63_特別管理加算区分 As String
-    Public 対象_63_緊急時訪問 As String
-    Public 対象_63_特別管理 As String
-    Public 対象_63_ターミナル As String
     Public 対象_63_退院時共同 As String
 
     Public 対象_14_退院日 As Date
 
-    Public 対象_16_訪問指導 As String
     Public 対象_16_退院日 As Date
 
     Public 対象_61_訪問介護費区分 As String
@@ -332,10 +300,6 @@ Partial Public Class c請求_月単位情報
     Public 対象_75_給付単位_日割日数_2 As Integer
     Public 対象_75_減算指定 As String
 
-    Public 対象_76_特別管理加算区分 As String
-    Public 対象_76_緊急時訪問 As String
-    Public 対象_76_特別管理 As String
-    Public 対象_76_ターミナル As String
 
     Public 対象_76_給付単位_日割有無 As Boolean
     Public 対象_76_給付単位_日割1_開始日 As Integer
@@ -361,10 +325,6 @@ Partial Public Class c請求_月単位情報
     Public 対象_76_給付単位_日割日数 As Integer
     Public 対象_76_給付単位_日割日数_2 As Integer
 
-    Public 対象_77_特別管理加算区分 As String
-    Public 対象_77_緊急時訪問 As String
-    Public 対象_77_特別管理 As String
-    Public 対象_77_ターミナル As String
 
     Public 対象_77_給付単位_日割有無 As Boolean
     Public 対象_77_給付単位_日割1_開始日 As Integer
@@ -393,11 +353,7 @@ Partial Public Class c請求_月単位情報
     ''' Shared, so one print sort setting applies to every instance.
     ''' </summary>
     Shared m印刷ソート順 As en.印刷_ソート順
-    Public Shared Property 印刷ソート支援事業所ごと As Boolean
 
-    Public Property 印刷ソート用_支援事業所番号 As String
-    Public Property 印刷ソート用_支援事業所名カナ As String
-    Public Property 印刷ソート用_ケアマネ名 As String
     Private mIs新規スケジュール As Boolean
 
     Dim m日割情報 As Dictionary(Of String, c日割フィールド対応情報)
@@ -481,73 +437,5 @@ Partial Public Class c請求_月単位情報
         End Set
     End Property
 
-    ''' <summary>
-    ''' Only the first two characters of the code are used for matching.
-    ''' </summary>
-    Property _p日割り_情報(ByVal iサービス種類 As String) As c日割り_情報()
-        Get
-            iサービス種類 = Mid(iサービス種類, 1, 2)
-
-            Dim bl日割有無 As Boolean = False
-            Dim StartDay As Integer = Integer.MinValue
-            Dim EndDay As Integer = Integer.MinValue
-            Dim StartDay2 As Integer = Integer.MinValue
-            Dim EndDay2 As Integer = Integer.MinValue
-            Dim n日数 As Integer = Integer.MinValue
-            Dim n日数_2 As Integer = Integer.MinValue
-
-            Dim fs As System.Reflection.FieldInfo
-            For Each fs In MyPublicFields
-                If InStr(fs.Name, "_給付単位_日割有無") > 0 Then
-                    ' For "対象_13_給付単位_日割1_開始日", positions 4–5 give "13".
-                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
-                        bl日割有無 = fs.GetValue(Me)
-                    End If
-                End If
-                If InStr(fs.Name, "_給付単位_日割1_開始日") > 0 Then
-                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
-                        StartDay = fs.GetValue(Me)
-                    End If
-                End If
-                If InStr(fs.Name, "_給付単位_日割1_終了日") > 0 Then
-                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
-                        EndDay = fs.GetValue(Me)
-                    End If
-                End If
-                If InStr(fs.Name, "_給付単位_日割2_開始日") > 0 Then
-                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
-                        StartDay2 = fs.GetValue(Me)
-                    End If
-                End If
-                If InStr(fs.Name, "_給付単位_日割2_終了日") > 0 Then
-                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
-                        EndDay2 = fs.GetValue(Me)
-                    End If
-                End If
-                If InStr(fs.Name, "_給付単位_日割日数") > 0 Then
-                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
-                        n日数 = fs.GetValue(Me)
-                    End If
-                End If
-                If InStr(fs.Name, "_給付単位_日割日数_2") > 0 Then
-                    If iサービス種類 = Mid(fs.Name, 4, 2) Then
-                        n日数_2 = fs.GetValue(Me)
-                    End If
-                End If
-            Next
-
-            ' Always returns exactly two entries, for period 1 and period 2; period 3 and later
-            ' (up to 日割10 for 76) are never read. A code with no matching fields yields two
-            ' entries whose start and end are Integer.MinValue.
-            Dim l As New List(Of c日割り_情報)
-            l.Add(New c日割り_情報(StartDay, EndDay))
-            l.Add(New c日割り_情報(StartDay2, EndDay2))
-
-            Return l.ToArray
-        End Get
-        Set(ByVal value As c日割り_情報())
-        End Set
-    End Property
 
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class c請求_減算型計算
     ''' <summary>
     ''' Searching the reversed copy finds the last matching row of the original, so each deduction
@@ -35,4 +34,3 @@ Public Class c請求_減算型計算
         Return gr比較機能
     End Function
 End Class
-End Namespace

@@ -2,11 +2,9 @@ Option Explicit On
 
 
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class c登録_事業所画面
     Inherits c画面_基本
 
-    Private WithEvents クライアントForm As f登録_事業所画面
     '-------------------------------------------------------------------------------
     '　各種機能
     '-------------------------------------------------------------------------------
@@ -457,4 +455,3 @@ Partial Public Class c登録_事業所画面
 
 
 End Class
-End Namespace

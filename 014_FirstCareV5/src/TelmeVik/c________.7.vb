@@ -6,7 +6,6 @@ Imports GrapeCity.ActiveReports
 Imports GrapeCity.ActiveReports.Document
 
 
-Namespace Global.TelmeVik
 Partial Public Class c利用者_基本画面
     Inherits c画面_基本
 
@@ -57,4 +56,3 @@ Partial Public Class c利用者_基本画面
     End Function
 
 End Class
-End Namespace

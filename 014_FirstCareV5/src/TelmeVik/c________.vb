@@ -3,7 +3,6 @@ Imports System.Collections.Generic
 Imports FCLib
 Imports FCLib.en
 
-Namespace Global.TelmeVik
 Public Class cデータ_実績事象
 	Inherits cデータ_基本
 
@@ -218,4 +217,3 @@ Public Class cデータ_実績事象
 	End Function
 
 End Class
-End Namespace

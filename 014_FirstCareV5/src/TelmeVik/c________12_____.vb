@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class c吹き出し_月間_12_訪問入浴
     Inherits c吹き出し_画面_共通
     Public WithEvents クライアントForm As f吹き出し_12_訪問入浴
@@ -477,4 +476,3 @@ Public Class c吹き出し_月間_12_訪問入浴
     End Sub
 #End Region
 End Class
-End Namespace

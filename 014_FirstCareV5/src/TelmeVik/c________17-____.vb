@@ -3,7 +3,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' 福祉用具貸与
 ''' </summary>
@@ -273,4 +272,3 @@ Public Class c月間スケジュール17_福祉用具
     End Function
 
 End Class
-End Namespace

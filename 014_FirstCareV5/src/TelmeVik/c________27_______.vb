@@ -3,7 +3,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 Public Class c吹き出し_月間_27_特定施設短期
     Inherits c吹き出し_画面_共通
 
@@ -610,4 +609,3 @@ Public Class c吹き出し_月間_27_特定施設短期
     End Sub
 
 End Class
-End Namespace

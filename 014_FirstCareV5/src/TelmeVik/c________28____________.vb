@@ -1,7 +1,6 @@
 Option Explicit On
 
 Imports FirstCareV5
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Exists so the 28 schedule type has its own editor class. All behaviour comes from the 27 editor,
 ''' which branches on intサービス種類.
@@ -15,4 +14,3 @@ Public Class c吹き出し_月間_28_地域密着型特定施設短期
         MyBase.New(iスケジュールデータ, riyosyaInf, i提供票_日付リスト)
     End Sub
 End Class
-End Namespace

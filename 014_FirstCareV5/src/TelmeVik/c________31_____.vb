@@ -6,7 +6,6 @@ Imports System.Collections.Generic
 
 Imports FCLib
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Dialog controller for the monthly home medical-management guidance entry. It copies the user's
 ''' choices into the schedule data and rebuilds the schedule and its units after every change.
@@ -496,4 +495,3 @@ Public Class c吹き出し_月間_31_療養指導
 #End Region
 
 End Class
-End Namespace

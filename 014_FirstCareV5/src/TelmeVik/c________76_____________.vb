@@ -4,7 +4,6 @@ Imports FirstCareV5
 Imports TelmeVik
 Imports FCLib
 
-Namespace Global.TelmeVik
     ''' <summary>
     ''' [(旧　サービス内容)]
     ''' 
@@ -922,4 +921,3 @@ iIs中山間地域事業所 As Boolean, iIs中山間地域利用者 As Boolean, 
             Return curr月間DB_データ作成
         End Function
     End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
     Public Class c月間スケジュール79_看護小規模多機能_短期利用
         Inherits c請求_基本
 
@@ -264,4 +263,3 @@ Namespace Global.TelmeVik
             Return mDB
         End Function
     End Class
-End Namespace

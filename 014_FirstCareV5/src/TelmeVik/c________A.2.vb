@@ -2,7 +2,6 @@ Option Explicit On
 
 Imports FirstCareV5
 Imports FCLib.en
-Namespace Global.TelmeVik
 ''' <summary>
 ''' One tab button, its colours and images, and the tab sheets it owns.
 ''' </summary>
@@ -112,4 +111,3 @@ Public Class cタブボタン_定義
 #End Region
 #End Region
 End Class
-End Namespace

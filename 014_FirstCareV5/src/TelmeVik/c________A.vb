@@ -1,7 +1,6 @@
 Option Explicit On
 
 Imports FirstCareV5
-Namespace Global.TelmeVik
 ''' <summary>
 ''' One tab sheet under a tab button. Isタブ表示 and Isタブ有効 are not set by the constructor and stay
 ''' False until assigned.
@@ -43,4 +42,3 @@ Public Class cタブシート_定義
 
 #End Region
 End Class
-End Namespace

@@ -4,7 +4,6 @@ Imports System.Windows.Forms
 Imports FCLib
 Imports JPStandardMaster
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Builds one month's billing schedule for a community day-service user. The constructor creates
 ''' the base row and then appends one option row for each allowance or reduction that applies; the
@@ -879,4 +878,3 @@ Public Class c月間スケジュールA5_通所型サービス
     End Function
 
 End Class
-End Namespace

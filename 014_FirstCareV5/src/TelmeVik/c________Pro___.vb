@@ -4,7 +4,6 @@ Imports log4net
 Imports System.Text
 Imports FCLib
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Base for upload records. Subclasses override one GetDBtoJson overload and return {"value":[...]}
 ''' JSON.
@@ -273,4 +272,3 @@ Public MustInherit Class cデータ_アサインPro_基本
     End Function
 
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports log4net
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Own-company office codes. Each field name matches its column name and becomes the JSON key, so
 ''' adding a code means adding both the field and its assignment below.
@@ -162,4 +161,3 @@ Public Class cデータ_アサインPro_登録情報_自社
     End Function
 
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports log4net
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Data holder only. It overrides no GetDBtoJson, so the base overloads return Nothing.
 ''' </summary>
@@ -45,4 +44,3 @@ Public Class cデータ_アサインPro_月間予定データ
     Public FK_サテライト As Integer?
 
 End Class
-End Namespace

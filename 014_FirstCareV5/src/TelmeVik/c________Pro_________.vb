@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports log4net
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Public holiday rows changed since the last upload.
 ''' </summary>
@@ -58,4 +57,3 @@ Public Class cデータ_アサインPro_登録情報_祝祭日
     End Function
 
 End Class
-End Namespace

@@ -4,7 +4,6 @@ Imports FCLib.fc
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Selection-item settings from M_記録設定_選択項目. Every row is exported as JSON.
 ''' </summary>
@@ -64,4 +63,3 @@ Public Class cデータ_アサインPro_記録設定_選択項目
 
 
 End Class
-End Namespace

@@ -4,7 +4,6 @@ Imports FCLib.fc
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Progress-note settings from M_記録設定_経過記録. Every row is exported as JSON.
 ''' </summary>
@@ -63,4 +62,3 @@ Public Class cデータ_アサインPro_記録設定_経過記録
 	End Function
 
 End Class
-End Namespace

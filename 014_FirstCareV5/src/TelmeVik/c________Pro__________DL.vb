@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Selection items received from the service, written into M_記録設定_選択項目.
 ''' </summary>
@@ -48,4 +47,3 @@ Public Class cデータ_アサインPro_記録設定_選択項目_DL
     End Sub
 
 End Class
-End Namespace

@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' One progress note from the mobile service, saved into the table named by
 ''' mAdo.TBL_KAIGOSHIENKEIKA by AP_更新キー.
@@ -88,4 +87,3 @@ Public Class cデータ_アサインPro_記録データ_経過記録
     End Sub
 
 End Class
-End Namespace

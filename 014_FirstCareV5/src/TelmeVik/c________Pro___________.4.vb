@@ -4,7 +4,6 @@ Imports FCLib.fc
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Default values and recording settings from M_初期値情報. Times are exported as text in "yyyy-MM-dd
 ''' HH:mm:ss".
@@ -107,4 +106,3 @@ Public Class cデータ_アサインPro_設定情報_初期値情報
 	End Function
 
 End Class
-End Namespace

@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' One bathing record from the mobile service, saved into T_日常業務_入浴記録 by AP_更新キー.
 ''' </summary>
@@ -72,4 +71,3 @@ Public Class cデータ_アサインPro_記録データ_入浴記録
     End Sub
 
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports log4net
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Precaution records changed after the last upload, one instance per row. Public fields become the
 ''' JSON property names.
@@ -70,4 +69,3 @@ Public Class cデータ_アサインPro_利用者情報_注意事項
     End Function
 
 End Class
-End Namespace

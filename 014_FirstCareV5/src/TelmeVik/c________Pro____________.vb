@@ -4,7 +4,6 @@ Imports FCLib.fc
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Excretion icon set as stored in M_記録設定_排泄アイコン. GetDBtoJson exports every row as JSON.
 ''' </summary>
@@ -90,4 +89,3 @@ Public Class cデータ_アサインPro_記録設定_排泄アイコン
 	End Function
 
 End Class
-End Namespace

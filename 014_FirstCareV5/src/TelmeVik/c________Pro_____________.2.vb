@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' One meal and fluid record from the mobile service, saved into T_日常業務_食事摂取記録 by AP_更新キー.
 ''' </summary>
@@ -87,4 +86,3 @@ Public Class cデータ_アサインPro_記録データ_食事水分記録
     End Sub
 
 End Class
-End Namespace

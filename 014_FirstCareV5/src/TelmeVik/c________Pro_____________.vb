@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' One vital-sign record from the mobile service. The list holds the batch that SaveListToDB writes
 ''' into T_日常業務_バイタル.
@@ -81,4 +80,3 @@ Public Class cデータ_アサインPro_記録データ_バイタル記録
     End Sub
 
 End Class
-End Namespace

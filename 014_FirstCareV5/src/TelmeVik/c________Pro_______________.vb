@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports log4net
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Staff mail group rows exported to the service.
 ''' </summary>
@@ -60,4 +59,3 @@ Public Class cデータ_アサインPro_日常業務_簡易メールグループ
     End Function
 
 End Class
-End Namespace

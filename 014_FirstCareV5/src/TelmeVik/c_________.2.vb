@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class c印刷_利用者請求書
 
     ''' <summary>
@@ -997,4 +996,3 @@ Partial Public Class c印刷_利用者請求書
     End Sub
 
 End Class
-End Namespace

@@ -2,19 +2,16 @@ Option Strict Off
 Option Explicit On
 
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class c印刷_利用者請求書
 
     ''' <summary>
     ''' This is shared by all instances. It switches the medical nursing 保険請求額 heading and amounts
     ''' on or off.
     ''' </summary>
-    Public Shared Is印刷_医療保険請求額 As Boolean
 
     ''' <summary>
     ''' This is the number of rows laid out per call, whether or not there is data for them.
     ''' </summary>
-    Dim mページ内行数 As Integer
 
     ''' <summary>
     ''' 請求書または領収書 利用者用　データ部分の印刷
@@ -618,4 +615,3 @@ Partial Public Class c印刷_利用者請求書
 
 
 End Class
-End Namespace

@@ -1,6 +1,5 @@
 Imports FirstCareV5
 Imports FCLib
-Namespace Global.TelmeVik
 Public Class cデータ_日常業務_FAX連絡票
     Inherits cデータ_記録系クラス_基本
     Public 作成者 As String
@@ -494,4 +493,3 @@ Public Class cデータ_日常業務_FAX連絡票_検索印刷用
         arg印刷データ.Add(CellData)
     End Sub
 End Class
-End Namespace

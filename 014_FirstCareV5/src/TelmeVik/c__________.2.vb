@@ -4,14 +4,9 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Partial Public Class c画面_請求_医療保険請求
 	Inherits c画面_基本
 
-	Private pageカウント As Integer
-    Private mA4_たて_height As Integer
-    Private mA4_左端_left As Integer
-    Private 公費種類数 As Integer
 
 	Private Sub Print様式第二_Detail(ByVal iData As cデータ_医療_保険請求, ByRef pdList As List(Of c印刷_Cell), ByVal jData() As 医療請求様式データ, ByVal kData() As 医療請求様式データ)
 
@@ -735,4 +730,3 @@ Partial Public Class c画面_請求_医療保険請求
 	End Sub
 
 End Class
-End Namespace

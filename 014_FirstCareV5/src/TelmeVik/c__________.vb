@@ -1,8 +1,6 @@
 Imports FirstCareV5
 Imports FCLib.mReflactionSample
 
-Namespace Global.TelmeVik
 ''' <summary> 実施サービス「短期入所生活介護（特養・ユニット型・経過）」 </summary>
 Public Class cデータ_事業者_特養
 End Class
-End Namespace

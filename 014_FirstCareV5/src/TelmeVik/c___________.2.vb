@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Evaluation sheet header. Its result and comment rows live in 詳細List and are saved and deleted
 ''' with it.
@@ -145,4 +144,3 @@ Public Class cデータ_計画書_評価表
                                                d.サービス種別_詳細番号 = dサービス種別.サービス種別_詳細番号)
     End Function
 End Class
-End Namespace

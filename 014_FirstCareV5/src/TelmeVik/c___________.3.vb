@@ -1,6 +1,5 @@
 Imports FirstCareV5
 Imports FCLib
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Record class for care-service progress notes. It maps one note to and from its database row and
 ''' prints the notes as progress record sheets, either landscape with two entry columns per sheet or
@@ -1118,4 +1117,3 @@ Public Class cデータ_提供_経過記録
     End Sub
 
 End Class
-End Namespace

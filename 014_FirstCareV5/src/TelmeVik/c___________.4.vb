@@ -4,13 +4,12 @@ Option Explicit On
 Imports FirstCareV5
 Imports FcLicense
 Imports FcMireTra
-Imports TelmeVik.FCLib
-Imports TelmeVik.FCLib.DateJp
+Imports FCLib
+Imports FCLib.DateJp
 Imports System.Text
 Imports TelmeVik
 Imports FcMcsProvider
 
-Namespace Global.TelmeVik
 Public Class cケア記録_データ_取得
 
     ''' <summary>
@@ -1281,4 +1280,3 @@ Public Class cケア記録_データ_取得
     End Function
 
 End Class
-End Namespace

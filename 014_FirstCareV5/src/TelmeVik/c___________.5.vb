@@ -8,43 +8,15 @@ Imports FCLib.fc
 Imports FCLib.FcConst.介護保険.帳票
 Imports FCLib.Jigyosyo
 
-Namespace Global.TelmeVik
 Partial Public Class c印刷_利用提供票_別表
 #Region "メンバー変数"
-    Private m別表_明細行と合計行リスト As List(Of c請求_基本)
-
-    Public m処理対象_事業所番号 As String
-    Private m単位数_利用分 As Integer
-    Private m単位数_種類支給限度基準を超える単位数 As Integer
-    Private m単位数_種類支給限度内 As Integer
-    Private m単位数_区分支給限度基準を超える単位数 As Integer
-    Private m単位数_区分支給限度内 As Integer
-    Private m単位数_区分支給限度対象外単位数 As Integer
-
-    Private m金額_費用総額 As Integer
-    Private m金額_保険負担分 As Integer
-    Private m金額_公費負担分 As Integer
-    Private m金額_利用者負担分 As Integer
-    Private m金額_利用者負担_全額自費分 As Integer
-
-    Private m単位数_その他事業所分_利用分 As Integer
-    Private m単位数_その他事業所分_種類支給限度基準を超える単位数 As Integer
-    Private m単位数_その他事業所分_種類支給限度内 As Integer
-    Private m単位数_その他事業所分_区分支給限度基準を超える単位数 As Integer
-    Private m単位数_その他事業所分_区分支給限度内 As Integer
-    Private m単位数_その他事業所分_区分支給限度対象外単位数 As Integer
-
-    Private m金額_その他事業所分_費用総額 As Integer
-    Private m金額_その他事業所分_保険負担分 As Integer
-    Private m金額_その他事業所分_公費負担分 As Integer
-    Private m金額_その他事業所分_利用者負担分 As Integer
-    Private m金額_その他事業所分_利用者負担_全額自費分 As Integer
 
 
-    Private mConst名称_他事業所計 As String
-    Private mConst名称_他事業所計_限度対象外 As String
 
-    Private Property m請求計算情報 As c請求_利用者情報
+
+
+
+
 
 #End Region
 
@@ -581,4 +553,3 @@ Partial Public Class c印刷_利用提供票_別表
 #End Region
 
 End Class
-End Namespace

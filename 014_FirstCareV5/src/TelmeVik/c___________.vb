@@ -3,7 +3,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class c計画書_活動状況リスト
     Public Event _MyValueChanged(sender As c計画書_活動状況リスト, idx As Integer, changedData As String)
 
@@ -267,4 +266,3 @@ Public Class c計画書_活動状況リスト
         Me.mフォーカス時_活動状況コントロール時間_30分単位 = DateAdd(DateInterval.Day, 2, DateJp.CDate("0:00"))
     End Sub
 End Class
-End Namespace

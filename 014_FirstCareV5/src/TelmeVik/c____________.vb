@@ -7,9 +7,8 @@ Imports FCLib.fc
 Imports FCLib.fc.s文字関係
 Imports FCLib.fc.d日付関係
 Imports System.Data.SqlClient
-Imports TelmeVik.印刷
+Imports FirstCareV5.印刷
 
-Namespace Global.TelmeVik
 Partial Public Class c画面_請求_医療保険請求
     Inherits c画面_基本
 
@@ -1160,4 +1159,3 @@ Partial Public Class c画面_請求_医療保険請求
     End Sub
 
 End Class
-End Namespace

@@ -5,12 +5,10 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 Partial Public Class c予定管理_スケジュール画面
     Inherits c画面_基本
 
     'pap固有情報 
-    Private mサービス種類 As String '小規模多機能、居宅介護支援事業所、夜間、等"00"or"08"
 
     '=============================================================================
     '予定管理_スケジュール画面 （ver7)  
@@ -381,4 +379,3 @@ Partial Public Class c予定管理_スケジュール画面
 #End Region
 
 End Class
-End Namespace

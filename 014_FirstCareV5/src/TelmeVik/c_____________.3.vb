@@ -4,7 +4,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Partial Public Class c予定管理_スケジュール画面
 	Inherits c画面_基本
 
@@ -130,7 +129,7 @@ Partial Public Class c予定管理_スケジュール画面
                 '小規模
                 If (73 = clickObj.intサービス種類) OrElse (75 = clickObj.intサービス種類) OrElse (77 = clickObj.intサービス種類) Then
                     ' The 小規模 nursing deduction kinds are kept out of the dialog branch.
-                    If (clickObj.小規模多機能_サービス種別 = TelmeVik.en.小規模多機能サービス種別.訪問看護特別指示減算) OrElse (clickObj.小規模多機能_サービス種別 = TelmeVik.en.小規模多機能サービス種別.医療訪問看護減算日割) Then
+                    If (clickObj.小規模多機能_サービス種別 = FCLib.en.小規模多機能サービス種別.訪問看護特別指示減算) OrElse (clickObj.小規模多機能_サービス種別 = FCLib.en.小規模多機能サービス種別.医療訪問看護減算日割) Then
                         i月途中_予防_予防 = False
                     End If
                 End If
@@ -391,4 +390,3 @@ Partial Public Class c予定管理_スケジュール画面
     End Property
 
 End Class
-End Namespace

@@ -3,9 +3,8 @@ Imports FCLib
 Imports FCGrouping
 Imports FCGrouping.c日付入力グループInfo
 
-Namespace Global.TelmeVik
 Partial Public Class c予定管理_スケジュール画面
-    Inherits TelmeVik.c画面_基本
+    Inherits FirstCareV5.c画面_基本
 
     ''' <summary>
     ''' Counts visits per two-character service type, writes the unit and count totals to the screen
@@ -697,4 +696,3 @@ Partial Public Class c予定管理_スケジュール画面
     End Sub
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 ''' <summary>
 ''' One result and comment row per service type line of the second sheet, keyed by plan base, sheet
 ''' number and the five detail numbers.
@@ -98,4 +97,3 @@ Public Class cデータ_計画書_評価表_詳細
 
 
 End Class
-End Namespace

@@ -4,7 +4,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc.s文字関係
-Namespace Global.TelmeVik
 Partial Public Class cデータ_予防計画書_支援計画表
     Inherits cデータ_基本
     ''' <summary>
@@ -578,4 +577,3 @@ Partial Public Class cデータ_予防計画書_支援計画表
 
 
 End Class
-End Namespace

@@ -9,7 +9,6 @@ Imports FCLib.gグラフィック関係_func
 Imports FCLib.gフォント関係
 Imports FCLib.mAdo
 
-Namespace Global.TelmeVik
 Partial Public Class cデータ_予防計画書_支援計画表
     Inherits cデータ_基本
 
@@ -659,4 +658,3 @@ Partial Public Class cデータ_予防計画書_支援計画表
 
 End Class
 
-End Namespace

@@ -4,17 +4,13 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Partial Public Class cデータ_予防計画書_支援計画表
     Inherits cデータ_基本
     '---------------- Table Fields -------------
-    Public FK_計画_基準 As Int32
-    Public 計画書番号 As Int32
 
     Public 計画変更日 As Date
 
     Public 基本_詳細番号 As Int32  '基本は０から始まる。
-    Public FK_利用者 As String
 
     Public 姓名 As String
 
@@ -22,26 +18,13 @@ Partial Public Class cデータ_予防計画書_支援計画表
 
     Public 予防給付または地域支援事業 As String
 
-    Public 生活管理 As Boolean
-    Public 運動不足 As Boolean
-    Public 栄養改善 As Boolean
-    Public 口腔内ケア As Boolean
-    Public 閉じこもり予防 As Boolean
-    Public 物忘れ予防 As Boolean
-    Public うつ予防 As Boolean
 
-    Public 健康状態 As String
 
     Public 目標生活_1日 As String
-    Public 目標生活_1年 As String
-    Public 今後の方針 As String
-    Public 包括_意見 As String
 
-    Public 総合的な方針 As String
 
     Public Property isA3印刷 As Boolean
 
-    Private _詳細_アセスメント行データ() As cデータ_予防支援計画_アセスメント行
     Public Property 詳細_アセスメント行データ() As cデータ_予防支援計画_アセスメント行()
         Get
             Return _詳細_アセスメント行データ
@@ -51,7 +34,6 @@ Partial Public Class cデータ_予防計画書_支援計画表
         End Set
     End Property
 
-    Private _詳細_目標行データ() As cデータ_予防支援計画_目標行
     Public Property 詳細_目標行データ() As cデータ_予防支援計画_目標行()
         Get
             Return _詳細_目標行データ
@@ -61,7 +43,6 @@ Partial Public Class cデータ_予防計画書_支援計画表
         End Set
     End Property
 
-    Private _詳細_ポイント行データ() As cデータ_予防支援計画_ポイント行
     Public Property 詳細_ポイント行データ() As cデータ_予防支援計画_ポイント行()
         Get
             Return _詳細_ポイント行データ
@@ -102,19 +83,6 @@ Partial Public Class cデータ_予防計画書_支援計画表
         End Set
     End Property
 
-    Private AsesuWidthDbl As Integer = 440
-    Private IyokuWidthDbl As Integer = 335
-    Private RyouikiWidthDbl As Integer = 370
-    Private kadaiWidthDbl As Integer = 270
-    Private MokuhyoWidthDbl As Integer = 400
-    Private IkouDblWid As Integer = 310
-    Private MokuhyouDblWid As Integer = 225
-    Private PointDblWid As Integer = 225
-    Private InformalDblWid As Integer = 225
-    Private SeiviceDblWid As Integer = 230
-    Private SyubetuDblWid As Integer = 200
-    Private JigyosyoDblWid As Integer = 200
-    Private KikanDblWid As Integer = 200
 
 #Region " 初期化関連 "
     Public Sub New()
@@ -825,4 +793,3 @@ Partial Public Class cデータ_予防計画書_支援計画表
 #End Region
 
 End Class
-End Namespace

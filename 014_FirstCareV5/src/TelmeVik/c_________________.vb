@@ -3,7 +3,6 @@ Imports FCLib
 Imports FCLib.fc
 Imports FCLib.en
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Popup controller for the A6 day-service schedule. It maps the shared popup screen properties
 ''' onto the controls of f吹き出し_A6_通所型サービス_独自.
@@ -1152,4 +1151,3 @@ Public Class c吹き出し_月間_A6_通所型サービス独自
         End With
     End Sub
 End Class
-End Namespace

@@ -4,12 +4,10 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 
 Partial Public Class c日常業務_サービス提供_通所系日付別設定
     Inherits c一覧表示_基本クラス
 
-    Private クライアントForm As f日常業務_サービス提供_通所日付別設定
 
     Private Sub s_create対象年月日_データ()
 
@@ -626,4 +624,3 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
 End Class
 
-End Namespace

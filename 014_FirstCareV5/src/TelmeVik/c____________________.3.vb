@@ -3,7 +3,6 @@ Imports FCLib
 Imports FCLib.fc
 
 
-Namespace Global.TelmeVik
 Partial Public Class c日常業務_サービス提供_通所系日付別設定
     Inherits c一覧表示_基本クラス
 
@@ -12,9 +11,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         ''' Display strings for the three states: excluded for this service kind, applies, and does
         ''' not apply. Every 加減算 property returns one of these or a specific label.
         ''' </summary>
-        Private 加減算マーク_対象外 As String
-        Private 加減算マーク_該当 As String
-        Private 加減算マーク_非該当 As String
 
         ''' <summary>
         ''' Returns False for empty, ×, なし or ナシ, or when the first character is 無, or is - or 0
@@ -467,17 +463,12 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             End Get
         End Property
 
-        Public 対象年月日 As Date
 
 
-        Public 週間スケジュール As c週間DB_データ
-        Public 予定スケジュール As c月間DB_データ
-        Public 実績スケジュール As c月間DB_データ
 
         ''' <summary>
         ''' Extra services used on this date. They are matched to the price-list slots by 課金コード.
         ''' </summary>
-        Private 付帯サービス_リスト As List(Of cデータ_登録_保険外サービスBase)
 
         ''' <summary>
         ''' Properties 付帯サービス01 to 10 show slots 1 to 10 of the price list that applies to 対象年月日.
@@ -643,4 +634,3 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         End Function
     End Class
 End Class
-End Namespace

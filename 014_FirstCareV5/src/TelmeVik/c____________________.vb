@@ -5,20 +5,10 @@ Imports FirstCareV5
 Imports FCLib
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 Partial Public Class cデータ_サービス計画_サービス利用申込み
     Inherits cデータ_基本
-    Public サービス種類 As String
-    Public FK_サービス事業所番号 As String
-    Public 担当者名 As String
 
-    Public 申込日 As Date
-    Public 申込者_氏名 As String
-    Public 申込者_続柄 As String
-    Public 申込者_住所_郵便番号 As String
 
-    Public 申込者_TEL As String
-    Public 高さ基準変数 As Integer
 
 
     ''' <summary>
@@ -895,4 +885,3 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
         End With
     End Sub
 End Class
-End Namespace

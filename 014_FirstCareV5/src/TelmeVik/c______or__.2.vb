@@ -1,6 +1,5 @@
 Imports FirstCareV5
 Imports FCLib
-Namespace Global.TelmeVik
 
 Partial Public Class c画面_国保連or包括
     Inherits c画面_基本
@@ -440,4 +439,3 @@ Partial Public Class c画面_国保連or包括
 
 End Class
 
-End Namespace

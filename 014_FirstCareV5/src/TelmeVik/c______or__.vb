@@ -4,11 +4,9 @@ Imports FCLib.fc
 Imports FCLib.fc.d日付関係
 Imports FCLib.入力補助
 
-Namespace Global.TelmeVik
 Partial Public Class c画面_国保連or包括
     Inherits c画面_基本
 
-    Private WithEvents クライアントForm As f請求_国保連or包括
 
 #Region "初期化"
 
@@ -35,7 +33,6 @@ Partial Public Class c画面_国保連or包括
 
 #Region "利用者一覧コントロール"
     Private WithEvents mコントロール_利用者一覧リスト As cObj国保連請求_利用者一覧
-    Private mIs包括支援_データ出力 As Boolean
     Private mページ番号 As FCLib.en.請求_画面ページ番号
 
 #End Region
@@ -94,7 +91,6 @@ Partial Public Class c画面_国保連or包括
     Private m利用者リスト As New List(Of cデータ_請求手順_利用者別)
     Private mIsよみ_強制リフレッシュ As Boolean = True
     Private mOldYomiIndex As Integer = -1
-    Private mIs給付管理マージ後の出力 As Boolean
 #End Region
 
     Public Sub New()
@@ -765,4 +761,3 @@ Partial Public Class c画面_国保連or包括
 #End Region
 
 End Class
-End Namespace

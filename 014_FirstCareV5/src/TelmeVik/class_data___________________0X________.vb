@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Monthly pop-up for visiting nursing on either the medical-insurance or the care-insurance
 ''' display. The dialog comes from the factory below with its medical controls disabled.
@@ -168,7 +167,7 @@ Public Class cサービス種類03_月間吹き出し表示_Factory
 
 
     Public Shared Function createInstance月間(
-                                     ByRef iスケジュールデータ As TelmeVik.c月間スケジュール13_訪問看護,
+                                     ByRef iスケジュールデータ As FirstCareV5.c月間スケジュール13_訪問看護,
                                      ByRef riyosyaInf As c請求_利用者情報,
                                      ByRef i提供票_日付リスト() As Boolean,
                                      ByVal i中山間地域事業所リスト As System.Collections.Generic.List(Of String),
@@ -205,4 +204,3 @@ Public Class cサービス種類03_月間吹き出し表示_Factory
     End Function
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class cサービス種類13_月間吹き出し表示
     Inherits c吹き出し表示_基本
 
@@ -161,4 +160,3 @@ Public Class cサービス種類13_月間吹き出し表示
 End Class
 
 
-End Namespace

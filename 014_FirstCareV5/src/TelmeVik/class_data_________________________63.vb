@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class cサービス種類63_月間吹き出し表示
     Inherits c吹き出し表示_基本
 
@@ -105,4 +104,3 @@ Public Class cサービス種類63_月間吹き出し表示
 End Class
 
 
-End Namespace

@@ -3,7 +3,6 @@ Imports FCLib
 Imports System.Net.Http
 Imports System.Runtime.InteropServices
 
-Namespace Global.TelmeVik
 Public Class cアサインPro実績
     Inherits c一覧表示_基本クラス
 
@@ -2743,4 +2742,3 @@ Public Class cアサインPro実績
 #End Region
 
 End Class
-End Namespace

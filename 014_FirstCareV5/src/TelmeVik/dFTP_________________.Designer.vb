@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dFTPによる月額利用型アクティベーション
     Inherits System.Windows.Forms.Form
@@ -27,7 +26,7 @@ Partial Class dFTPによる月額利用型アクティベーション
         Me.components = New System.ComponentModel.Container()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.lblVersion確認メッセージ = New System.Windows.Forms.Label()
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル()
+        Me.My3Dパネル1 = New FirstCareV5.My3Dパネル()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -95,4 +94,3 @@ Partial Class dFTPによる月額利用型アクティベーション
     Friend WithEvents My3Dパネル1 As My3Dパネル
     Friend WithEvents Timer1 As Timer
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class dFTPによる月額利用型アクティベーション
 
     Dim licenseGenrator As New FcLicense.LicenseGenerater
@@ -103,4 +102,3 @@ Public Class dFTPによる月額利用型アクティベーション
         Timer1.Enabled = True
     End Sub
 End Class
-End Namespace

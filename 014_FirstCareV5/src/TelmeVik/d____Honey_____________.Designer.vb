@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dフリー版Honey_直前警告と終了のお知らせ
     Inherits System.Windows.Forms.Form
@@ -171,4 +170,3 @@ Partial Class dフリー版Honey_直前警告と終了のお知らせ
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents LinkLabel1 As LinkLabel
 End Class
-End Namespace

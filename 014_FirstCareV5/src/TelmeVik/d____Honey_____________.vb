@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class dフリー版Honey_直前警告と終了のお知らせ
 
     Protected Overrides Sub OnLoad(e As EventArgs)
@@ -33,4 +32,3 @@ Public Class dフリー版Honey_直前警告と終了のお知らせ
         fc.aシステム関係.URLまたはMailで開く("https://www.vendor.example/honey/index.html")
     End Sub
 End Class
-End Namespace

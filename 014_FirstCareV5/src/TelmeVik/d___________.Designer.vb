@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class d必要な理由__との対応
     Inherits System.Windows.Forms.Form
@@ -96,4 +95,3 @@ Partial Class d必要な理由__との対応
     Friend WithEvents Label1 As System.Windows.Forms.Label
 
 End Class
-End Namespace

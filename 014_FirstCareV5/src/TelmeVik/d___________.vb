@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class d必要な理由__との対応
     Dim 必要な理由 As New List(Of cデータ_サービス計画_提供サービス計画書_福祉用具_必要な理由)
     Private 選択中のNo As String()
@@ -79,4 +78,3 @@ Public Class d必要な理由__との対応
 
 
 End Class
-End Namespace

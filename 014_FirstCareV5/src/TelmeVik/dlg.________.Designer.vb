@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dlg利用者管理表印刷
     Inherits System.Windows.Forms.Form
@@ -27,15 +26,15 @@ Partial Class dlg利用者管理表印刷
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.MyDate印刷日付 = New TelmeVik.MyDate()
+        Me.MyDate印刷日付 = New FirstCareV5.MyDate()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル()
+        Me.My3Dパネル1 = New FirstCareV5.My3Dパネル()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.OK_Button = New System.Windows.Forms.Button()
         Me.Cancel_Button = New System.Windows.Forms.Button()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
-        Me.MyDateタイトル年月 = New TelmeVik.MyDate()
+        Me.MyDateタイトル年月 = New FirstCareV5.MyDate()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
         Me.Panel1.SuspendLayout()
@@ -215,16 +214,15 @@ Partial Class dlg利用者管理表印刷
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyDate印刷日付 As TelmeVik.MyDate
+    Friend WithEvents MyDate印刷日付 As FirstCareV5.MyDate
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル1 As FirstCareV5.My3Dパネル
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents MyDateタイトル年月 As TelmeVik.MyDate
+    Friend WithEvents MyDateタイトル年月 As FirstCareV5.MyDate
     Friend WithEvents Label3 As System.Windows.Forms.Label
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class dlg利用者管理表印刷
     Private Sub OK_Button_Click(sender As Object, e As EventArgs)
         ' The caller of ShowDialog reads this result to tell preview from cancel.
@@ -12,4 +11,3 @@ Partial Public Class dlg利用者管理表印刷
         Me.Close()
     End Sub
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class dlg利用提供票別表印刷
     Inherits System.Windows.Forms.Form
 
@@ -12,4 +11,3 @@ Partial Public Class dlg利用提供票別表印刷
         Public Property FK_サービス事業所 As String
     End Class
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dlgCSV_データ一覧
     Inherits System.Windows.Forms.Form
@@ -175,4 +174,3 @@ Partial Class dlgCSV_データ一覧
     Friend WithEvents lbl実行結果 As Label
     Friend WithEvents Button2 As Button
 End Class
-End Namespace

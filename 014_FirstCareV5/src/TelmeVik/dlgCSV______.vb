@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib.fc
 
-Namespace Global.TelmeVik
 Public Class dlgCSV_データ一覧
 
     Public 対象年月 As Integer
@@ -375,4 +374,3 @@ Public Class dlgCSV_データ一覧
     End Sub
 
 End Class
-End Namespace

@@ -4,7 +4,6 @@ Imports FcCom
 Imports FcCom.XmlAccessClass
 Imports jp.or.med.orca.qkan
 
-Namespace Global.TelmeVik
 Partial Public Class dlg利用者追加
   Inherits Form
 
@@ -491,4 +490,3 @@ Partial Public Class dlg利用者追加
   End Function
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class dlg利用者追加
     Inherits Form
 
@@ -335,4 +334,3 @@ Partial Public Class dlg利用者追加
     End Sub
 
 End Class
-End Namespace

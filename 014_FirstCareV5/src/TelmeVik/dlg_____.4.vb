@@ -5,7 +5,6 @@ Imports FirstCareV5
 Imports FCLib
 
 
-Namespace Global.TelmeVik
 Partial Public Class dlg利用者追加
     Inherits System.Windows.Forms.Form
 
@@ -340,4 +339,3 @@ Partial Public Class dlg利用者追加
 
 End Class
 
-End Namespace

@@ -4,12 +4,9 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Partial Public Class dlg利用者追加
     Inherits Form
 
-    Private mデータ_職員 As cデータ_ログイン
-    Private mFK_利用者_新規追加後 As String
 
     ''' <summary>
     ''' Creates one recipient for each same-building and night-flag pair, 2*3 = 6 recipients. Each
@@ -508,4 +505,3 @@ Partial Public Class dlg利用者追加
 
     End Sub
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dlg訪問介護初回加算_チェック
     Inherits System.Windows.Forms.Form
@@ -311,4 +310,3 @@ Partial Class dlg訪問介護初回加算_チェック
     Friend WithEvents lbl進行状況 As System.Windows.Forms.Label
 
 End Class
-End Namespace

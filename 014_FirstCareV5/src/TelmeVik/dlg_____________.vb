@@ -1,6 +1,5 @@
 Imports FirstCareV5
 Imports FCLib
-Namespace Global.TelmeVik
 Public Class dlg訪問介護初回加算_チェック
 
     Dim mIs処理中断 As Boolean
@@ -744,4 +743,3 @@ Public Class dlg訪問介護初回加算_チェック
     Dim mGrayColor As Color
     Dim mPage As Integer
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dlg介護予防ケアマネジメント費設定
     Inherits System.Windows.Forms.Form
@@ -147,7 +146,7 @@ Partial Class dlg介護予防ケアマネジメント費設定
         '
         'c介護予防ケアマネジメント費_コード設定データBindingSource
         '
-        Me.c介護予防ケアマネジメント費_コード設定データBindingSource.DataSource = GetType(TelmeVik.c介護予防ケアマネジメント費_コード設定データ)
+        Me.c介護予防ケアマネジメント費_コード設定データBindingSource.DataSource = GetType(FirstCareV5.c介護予防ケアマネジメント費_コード設定データ)
         '
         'grp利用者名
         '
@@ -267,4 +266,3 @@ Partial Class dlg介護予防ケアマネジメント費設定
     Friend WithEvents サービス名称DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents 単位数DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class
-End Namespace

@@ -4,7 +4,6 @@ Imports FirstCareV5
 Imports System.ComponentModel
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class dlg介護予防ケアマネジメント費設定
     Private selected介護予防ケアマネジメント費_データ As New c介護予防ケアマネジメント費_一覧データ
     Private List介護予防ケアマネジメント_コード As BindingList(Of c介護予防ケアマネジメント費_コード設定データ) = New BindingList(Of c介護予防ケアマネジメント費_コード設定データ)
@@ -158,4 +157,3 @@ Public Class dlg介護予防ケアマネジメント費設定
 
 
 End Class
-End Namespace

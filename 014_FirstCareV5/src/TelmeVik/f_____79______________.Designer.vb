@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f吹き出し_79_看護小規模多機能_短期利用
     Inherits System.Windows.Forms.Form
@@ -95,13 +94,13 @@ Partial Class f吹き出し_79_看護小規模多機能_短期利用
         Me.radio特定処遇改善加算_Ⅱ = New System.Windows.Forms.RadioButton()
         Me.radio特定処遇改善加算_Ⅰ = New System.Windows.Forms.RadioButton()
         Me.radio特定処遇改善加算_なし = New System.Windows.Forms.RadioButton()
-        Me.date翌月以降の退所日 = New TelmeVik.MyDate()
-        Me.date前月以前の入所日 = New TelmeVik.MyDate()
-        Me.lbl期間_終了日 = New TelmeVik.My3Dパネル()
-        Me.lbl期間_開始日 = New TelmeVik.My3Dパネル()
-        Me.time終了時間 = New TelmeVik.MyTime()
-        Me.time開始時間 = New TelmeVik.MyTime()
-        Me.dateカレンダー = New TelmeVik.MyCalendar()
+        Me.date翌月以降の退所日 = New FirstCareV5.MyDate()
+        Me.date前月以前の入所日 = New FirstCareV5.MyDate()
+        Me.lbl期間_終了日 = New FirstCareV5.My3Dパネル()
+        Me.lbl期間_開始日 = New FirstCareV5.My3Dパネル()
+        Me.time終了時間 = New FirstCareV5.MyTime()
+        Me.time開始時間 = New FirstCareV5.MyTime()
+        Me.dateカレンダー = New FirstCareV5.MyCalendar()
         CType(Me.line_white, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picタイトル, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.line_gray, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1040,7 +1039,7 @@ Partial Class f吹き出し_79_看護小規模多機能_短期利用
 
     End Sub
     Friend WithEvents lblサービス種類タイトル As System.Windows.Forms.Label
-    Friend WithEvents dateカレンダー As TelmeVik.MyCalendar
+    Friend WithEvents dateカレンダー As FirstCareV5.MyCalendar
     Friend WithEvents lblMsg As System.Windows.Forms.Label
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents line_white As System.Windows.Forms.PictureBox
@@ -1085,23 +1084,23 @@ Partial Class f吹き出し_79_看護小規模多機能_短期利用
     Friend WithEvents RadioButton17 As System.Windows.Forms.RadioButton
     Friend WithEvents base背景 As System.Windows.Forms.PictureBox
     Friend WithEvents Label35 As System.Windows.Forms.Label
-    Friend WithEvents lbl期間_終了日 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl期間_開始日 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl期間_終了日 As FirstCareV5.My3Dパネル
+    Friend WithEvents lbl期間_開始日 As FirstCareV5.My3Dパネル
     Friend WithEvents lblFrom As System.Windows.Forms.Label
     Friend WithEvents lbl日１ As System.Windows.Forms.Label
     Friend WithEvents lblDuration As System.Windows.Forms.Label
     Friend WithEvents lbl日２ As System.Windows.Forms.Label
-    Friend WithEvents time終了時間 As TelmeVik.MyTime
-    Friend WithEvents time開始時間 As TelmeVik.MyTime
+    Friend WithEvents time終了時間 As FirstCareV5.MyTime
+    Friend WithEvents time開始時間 As FirstCareV5.MyTime
     Friend WithEvents lbl提供期間 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents pnlダミー時間枠_非表示中 As System.Windows.Forms.Panel
     Friend WithEvents pnl期間_非表示中 As System.Windows.Forms.Panel
     Friend WithEvents panel前月以前の入所日 As System.Windows.Forms.Panel
-    Friend WithEvents date前月以前の入所日 As TelmeVik.MyDate
+    Friend WithEvents date前月以前の入所日 As FirstCareV5.MyDate
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents panel翌月以降の退所日 As System.Windows.Forms.Panel
-    Friend WithEvents date翌月以降の退所日 As TelmeVik.MyDate
+    Friend WithEvents date翌月以降の退所日 As FirstCareV5.MyDate
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents chk前月以前の入所日 As System.Windows.Forms.CheckBox
     Friend WithEvents chk翌月以降の退所日 As System.Windows.Forms.CheckBox
@@ -1117,4 +1116,3 @@ Partial Class f吹き出し_79_看護小規模多機能_短期利用
     Friend WithEvents radio特定処遇改善加算_Ⅰ As System.Windows.Forms.RadioButton
     Friend WithEvents radio特定処遇改善加算_なし As System.Windows.Forms.RadioButton
 End Class
-End Namespace

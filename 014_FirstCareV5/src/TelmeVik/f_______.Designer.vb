@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class fお知らせ_画面
     Inherits System.Windows.Forms.Form
@@ -28,8 +27,8 @@ Partial Class fお知らせ_画面
         Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
-        Me.MyImageボタン2 = New TelmeVik.MyImageボタン()
-        Me.MyImageボタン1 = New TelmeVik.MyImageボタン()
+        Me.MyImageボタン2 = New FirstCareV5.MyImageボタン()
+        Me.MyImageボタン1 = New FirstCareV5.MyImageボタン()
         Me.SuspendLayout()
         '
         'WebBrowser1
@@ -129,4 +128,3 @@ End Sub
     Friend WithEvents LinkLabel1 As LinkLabel
     Friend WithEvents MyImageボタン2 As MyImageボタン
 End Class
-End Namespace

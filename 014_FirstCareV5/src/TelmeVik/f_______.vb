@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Public Class fお知らせ_画面
     Private isInit As Boolean
 
@@ -45,4 +44,3 @@ Public Class fお知らせ_画面
     End Sub
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Class f登録_事業所画面
     Inherits System.Windows.Forms.Form
 
@@ -85,4 +84,3 @@ Partial Class f登録_事業所画面
     Friend WithEvents RadioButton580 As RadioButton
     Friend WithEvents RadioButton581 As RadioButton
 End Class
-End Namespace

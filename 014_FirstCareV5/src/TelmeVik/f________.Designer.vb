@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Class f登録_事業所画面
     Inherits System.Windows.Forms.Form
 
@@ -1179,4 +1178,3 @@ Partial Class f登録_事業所画面
     End Sub
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Class f登録_初期情報画面
     Inherits System.Windows.Forms.Form
 
@@ -86,4 +85,3 @@ Partial Class f登録_初期情報画面
     Friend WithEvents Label258 As System.Windows.Forms.Label
     Friend WithEvents Label259 As System.Windows.Forms.Label
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f提供サービス計画書_H27通所介護計画書
     Inherits System.Windows.Forms.Form
@@ -29,9 +28,9 @@ Partial Class f提供サービス計画書_H27通所介護計画書
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.cmb通所介護計画書 = New System.Windows.Forms.ComboBox()
         Me.grp作成日 = New System.Windows.Forms.GroupBox()
-        Me.SMyDate作成日 = New TelmeVik.MyDate()
+        Me.SMyDate作成日 = New FirstCareV5.MyDate()
         Me.grp前回作成日 = New System.Windows.Forms.GroupBox()
-        Me.SMyDate前回作成日 = New TelmeVik.MyDate()
+        Me.SMyDate前回作成日 = New FirstCareV5.MyDate()
         Me.grp計画作成者 = New System.Windows.Forms.GroupBox()
         Me.cmb計画作成者 = New System.Windows.Forms.ComboBox()
         Me.tab通所介護計画書 = New System.Windows.Forms.TabControl()
@@ -71,15 +70,15 @@ Partial Class f提供サービス計画書_H27通所介護計画書
         Me.grp短期目標 = New System.Windows.Forms.GroupBox()
         Me.tb短期目標 = New System.Windows.Forms.TextBox()
         Me.grp短期達成予定日 = New System.Windows.Forms.GroupBox()
-        Me.SMyDate短期達成予定日 = New TelmeVik.MyDate()
+        Me.SMyDate短期達成予定日 = New FirstCareV5.MyDate()
         Me.grp短期設定日 = New System.Windows.Forms.GroupBox()
-        Me.SMyDate短期設定日 = New TelmeVik.MyDate()
+        Me.SMyDate短期設定日 = New FirstCareV5.MyDate()
         Me.grp長期目標 = New System.Windows.Forms.GroupBox()
         Me.tb長期目標 = New System.Windows.Forms.TextBox()
         Me.grp長期達成予定日 = New System.Windows.Forms.GroupBox()
-        Me.SMyDate長期達成予定日 = New TelmeVik.MyDate()
+        Me.SMyDate長期達成予定日 = New FirstCareV5.MyDate()
         Me.grp長期設定日 = New System.Windows.Forms.GroupBox()
-        Me.SMyDate長期設定日 = New TelmeVik.MyDate()
+        Me.SMyDate長期設定日 = New FirstCareV5.MyDate()
         Me.tabサービス提供内容_1 = New System.Windows.Forms.TabPage()
         Me.lbl提供内容件数 = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
@@ -120,15 +119,15 @@ Partial Class f提供サービス計画書_H27通所介護計画書
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.cmb居宅介護支援事業者 = New System.Windows.Forms.ComboBox()
-        Me.cmb介護支援専門員 = New TelmeVik.MyHistoryCombo()
+        Me.cmb介護支援専門員 = New FirstCareV5.MyHistoryCombo()
         Me.Cmb要介護度 = New System.Windows.Forms.ComboBox()
         Me.lbl通所介護計画書 = New System.Windows.Forms.Label()
         Me.grp要介護度 = New System.Windows.Forms.GroupBox()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.grp共同作成者 = New System.Windows.Forms.GroupBox()
-        Me.MyHcmb通所介護共同作成者 = New TelmeVik.MyHistoryCombo()
-        Me.My提供サービス_H27計画書ページ切り替えボタン1 = New TelmeVik.Abstract提供サービス_H27計画書ページ切り替えボタン()
-        Me.My利用者パネル1 = New TelmeVik.My利用者パネル()
+        Me.MyHcmb通所介護共同作成者 = New FirstCareV5.MyHistoryCombo()
+        Me.My提供サービス_H27計画書ページ切り替えボタン1 = New FirstCareV5.Abstract提供サービス_H27計画書ページ切り替えボタン()
+        Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.grp作成日.SuspendLayout()
         Me.grp前回作成日.SuspendLayout()
@@ -1398,14 +1397,14 @@ Partial Class f提供サービス計画書_H27通所介護計画書
         Me.My提供サービス_H27計画書ページ切り替えボタン1.Name = "My提供サービス_H27計画書ページ切り替えボタン1"
         Me.My提供サービス_H27計画書ページ切り替えボタン1.Size = New System.Drawing.Size(710, 35)
         Me.My提供サービス_H27計画書ページ切り替えボタン1.TabIndex = 258
-        Me.My提供サービス_H27計画書ページ切り替えボタン1.タブシート_番号 = TelmeVik.en.タブシート_番号.提供サービス計画書_通所介護
+        Me.My提供サービス_H27計画書ページ切り替えボタン1.タブシート_番号 = FCLib.en.タブシート_番号.提供サービス計画書_通所介護
         '
         'My利用者パネル1
         '
         Me.My利用者パネル1._MyIs他支援事業所 = False
         Me.My利用者パネル1._MyIs公費あり = False
         Me.My利用者パネル1._MyIs負担額減額あり = False
-        Me.My利用者パネル1._MyMajorNo = TelmeVik.en.タブボタン_番号.TOP画面
+        Me.My利用者パネル1._MyMajorNo = FCLib.en.タブボタン_番号.TOP画面
         Me.My利用者パネル1._Myケアマネージャ = ""
         Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
         Me.My利用者パネル1._My他支援事業所名 = Nothing
@@ -1513,13 +1512,13 @@ Partial Class f提供サービス計画書_H27通所介護計画書
 
     End Sub
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents My提供サービス_H27計画書ページ切り替えボタン1 As TelmeVik.Abstract提供サービス_H27計画書ページ切り替えボタン
+    Friend WithEvents My提供サービス_H27計画書ページ切り替えボタン1 As FirstCareV5.Abstract提供サービス_H27計画書ページ切り替えボタン
     Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
-    Friend WithEvents SMyDate作成日 As TelmeVik.MyDate
-    Friend WithEvents SMyDate前回作成日 As TelmeVik.MyDate
+    Friend WithEvents SMyDate作成日 As FirstCareV5.MyDate
+    Friend WithEvents SMyDate前回作成日 As FirstCareV5.MyDate
     Friend WithEvents cmb通所介護計画書 As System.Windows.Forms.ComboBox
     Friend WithEvents grp作成日 As System.Windows.Forms.GroupBox
     Friend WithEvents grp前回作成日 As System.Windows.Forms.GroupBox
@@ -1551,14 +1550,14 @@ Partial Class f提供サービス計画書_H27通所介護計画書
     Friend WithEvents rdoJ2 As System.Windows.Forms.RadioButton
     Friend WithEvents grp短期目標 As System.Windows.Forms.GroupBox
     Friend WithEvents grp短期達成予定日 As System.Windows.Forms.GroupBox
-    Friend WithEvents SMyDate短期達成予定日 As TelmeVik.MyDate
+    Friend WithEvents SMyDate短期達成予定日 As FirstCareV5.MyDate
     Friend WithEvents grp短期設定日 As System.Windows.Forms.GroupBox
-    Friend WithEvents SMyDate短期設定日 As TelmeVik.MyDate
+    Friend WithEvents SMyDate短期設定日 As FirstCareV5.MyDate
     Friend WithEvents grp長期目標 As System.Windows.Forms.GroupBox
     Friend WithEvents grp長期達成予定日 As System.Windows.Forms.GroupBox
-    Friend WithEvents SMyDate長期達成予定日 As TelmeVik.MyDate
+    Friend WithEvents SMyDate長期達成予定日 As FirstCareV5.MyDate
     Friend WithEvents grp長期設定日 As System.Windows.Forms.GroupBox
-    Friend WithEvents SMyDate長期設定日 As TelmeVik.MyDate
+    Friend WithEvents SMyDate長期設定日 As FirstCareV5.MyDate
     Friend WithEvents grp特記事項 As System.Windows.Forms.GroupBox
     Friend WithEvents grp自宅での活動 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
@@ -1575,7 +1574,7 @@ Partial Class f提供サービス計画書_H27通所介護計画書
     Friend WithEvents tb短期目標 As System.Windows.Forms.TextBox
     Friend WithEvents tb長期目標 As System.Windows.Forms.TextBox
     Friend WithEvents tb特記事項 As System.Windows.Forms.TextBox
-    Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
+    Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents btn行追加 As System.Windows.Forms.Button
     Friend WithEvents btn上移動 As System.Windows.Forms.Button
     Friend WithEvents btn行削除 As System.Windows.Forms.Button
@@ -1612,12 +1611,11 @@ Partial Class f提供サービス計画書_H27通所介護計画書
     Friend WithEvents tab居宅介護支援事業者 As System.Windows.Forms.TabPage
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents cmb介護支援専門員 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb介護支援専門員 As FirstCareV5.MyHistoryCombo
     Friend WithEvents cmb居宅介護支援事業者 As System.Windows.Forms.ComboBox
     Friend WithEvents Cmb要介護度 As System.Windows.Forms.ComboBox
     Friend WithEvents grp要介護度 As System.Windows.Forms.GroupBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents grp共同作成者 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyHcmb通所介護共同作成者 As TelmeVik.MyHistoryCombo
+    Friend WithEvents MyHcmb通所介護共同作成者 As FirstCareV5.MyHistoryCombo
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f提供サービス計画書_訪問看護報告書
     Inherits System.Windows.Forms.Form
@@ -43,14 +42,14 @@ Partial Class f提供サービス計画書_訪問看護報告書
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.DateS計画変更日 = New TelmeVik.MyDate()
+        Me.DateS計画変更日 = New FirstCareV5.MyDate()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.pnl報告書 = New TelmeVik.MyPanel()
+        Me.pnl報告書 = New FirstCareV5.MyPanel()
         Me.grpGAF = New System.Windows.Forms.GroupBox()
-        Me.num_GAF尺度判定値 = New TelmeVik.MyNumeric()
+        Me.num_GAF尺度判定値 = New FirstCareV5.MyNumeric()
         Me.lbl_GAF尺度判定日 = New System.Windows.Forms.Label()
-        Me.date_GAF尺度判定日 = New TelmeVik.MyDate()
+        Me.date_GAF尺度判定日 = New FirstCareV5.MyDate()
         Me.btnGAF取得 = New System.Windows.Forms.Button()
         Me.lbl_GAF尺度判定値 = New System.Windows.Forms.Label()
         Me.grpPersonJob = New System.Windows.Forms.GroupBox()
@@ -74,22 +73,22 @@ Partial Class f提供サービス計画書_訪問看護報告書
         Me.btn情報提供取得 = New System.Windows.Forms.Button()
         Me.lbl7_2情報提供日 = New System.Windows.Forms.Label()
         Me.lbl7_1情報提供先 = New System.Windows.Forms.Label()
-        Me.Ttxt7_情報提供日 = New TelmeVik.TransTextbox()
-        Me.Ttxt7_情報提供先 = New TelmeVik.TransTextbox()
+        Me.Ttxt7_情報提供日 = New FirstCareV5.TransTextbox()
+        Me.Ttxt7_情報提供先 = New FirstCareV5.TransTextbox()
         Me.grb6衛生材料等の種類_量の変更内容 = New System.Windows.Forms.GroupBox()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.lbl6_2変更内容 = New System.Windows.Forms.Label()
-        Me.Ttxt6_2変更内容 = New TelmeVik.TransTextbox()
+        Me.Ttxt6_2変更内容 = New FirstCareV5.TransTextbox()
         Me.grb5衛生材料等の使用量および使用状況 = New System.Windows.Forms.GroupBox()
         Me.lbl5_3使用量 = New System.Windows.Forms.Label()
-        Me.Ttxt5_3使用量 = New TelmeVik.TransTextbox()
+        Me.Ttxt5_3使用量 = New FirstCareV5.TransTextbox()
         Me.lbl5_2使用及び交換頻度 = New System.Windows.Forms.Label()
-        Me.Ttxt5_2使用及び交換頻度 = New TelmeVik.TransTextbox()
+        Me.Ttxt5_2使用及び交換頻度 = New FirstCareV5.TransTextbox()
         Me.lbl5_1衛生材料等の名称 = New System.Windows.Forms.Label()
-        Me.Ttxt5_1衛生材料等の名称 = New TelmeVik.TransTextbox()
+        Me.Ttxt5_1衛生材料等の名称 = New FirstCareV5.TransTextbox()
         Me.grp訪問日 = New System.Windows.Forms.GroupBox()
         Me.btnカレンダー2訪問日取得 = New System.Windows.Forms.Button()
         Me.btnカレンダー2クリア = New System.Windows.Forms.Button()
@@ -97,26 +96,26 @@ Partial Class f提供サービス計画書_訪問看護報告書
         Me.btnカレンダー2 = New System.Windows.Forms.Button()
         Me.btnカレンダー1 = New System.Windows.Forms.Button()
         Me.btnカレンダー1クリア = New System.Windows.Forms.Button()
-        Me.My訪問看護報告書_訪問日2 = New TelmeVik.My訪問看護報告書_訪問日()
-        Me.My訪問看護報告書_訪問日1 = New TelmeVik.My訪問看護報告書_訪問日()
+        Me.My訪問看護報告書_訪問日2 = New FirstCareV5.My訪問看護報告書_訪問日()
+        Me.My訪問看護報告書_訪問日1 = New FirstCareV5.My訪問看護報告書_訪問日()
         Me.lbl区分 = New System.Windows.Forms.Label()
         Me.grp2病状の経過 = New System.Windows.Forms.GroupBox()
-        Me.tb1 = New TelmeVik.TransTextbox()
+        Me.tb1 = New FirstCareV5.TransTextbox()
         Me.lbl実績取得の記号_優先説明 = New System.Windows.Forms.Label()
         Me.grp3看護リハの目標 = New System.Windows.Forms.GroupBox()
-        Me.tb2 = New TelmeVik.TransTextbox()
+        Me.tb2 = New FirstCareV5.TransTextbox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.grp4家庭での介護の状況 = New System.Windows.Forms.GroupBox()
-        Me.tb3 = New TelmeVik.TransTextbox()
+        Me.tb3 = New FirstCareV5.TransTextbox()
         Me.lbl記号説明 = New System.Windows.Forms.Label()
         Me.grb5特記すべき事項 = New System.Windows.Forms.GroupBox()
-        Me.tb4 = New TelmeVik.TransTextbox()
-        Me.MyDate2 = New TelmeVik.MyDate()
+        Me.tb4 = New FirstCareV5.TransTextbox()
+        Me.MyDate2 = New FirstCareV5.MyDate()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.MyDate1 = New TelmeVik.MyDate()
+        Me.MyDate1 = New FirstCareV5.MyDate()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
-        Me.My提供サービス計画書ページ切り替え_訪問看護1 = New TelmeVik.My提供サービス計画書ページ切り替え_訪問看護()
-        Me.My利用者パネル1 = New TelmeVik.My利用者パネル()
+        Me.My提供サービス計画書ページ切り替え_訪問看護1 = New FirstCareV5.My提供サービス計画書ページ切り替え_訪問看護()
+        Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.grp保険区分.SuspendLayout()
         Me.Panel1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1295,14 +1294,14 @@ Partial Class f提供サービス計画書_訪問看護報告書
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Size = New System.Drawing.Size(946, 40)
         Me.My提供サービス計画書ページ切り替え_訪問看護1.TabIndex = 10
         Me.My提供サービス計画書ページ切り替え_訪問看護1.TabStop = False
-        Me.My提供サービス計画書ページ切り替え_訪問看護1.タブシート_番号 = TelmeVik.en.タブシート_番号.提供サービス計画書_訪問看護
+        Me.My提供サービス計画書ページ切り替え_訪問看護1.タブシート_番号 = FCLib.en.タブシート_番号.提供サービス計画書_訪問看護
         '
         'My利用者パネル1
         '
         Me.My利用者パネル1._MyIs他支援事業所 = False
         Me.My利用者パネル1._MyIs公費あり = False
         Me.My利用者パネル1._MyIs負担額減額あり = False
-        Me.My利用者パネル1._MyMajorNo = TelmeVik.en.タブボタン_番号.TOP画面
+        Me.My利用者パネル1._MyMajorNo = FCLib.en.タブボタン_番号.TOP画面
         Me.My利用者パネル1._Myケアマネージャ = ""
         Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
         Me.My利用者パネル1._My他支援事業所名 = Nothing
@@ -1393,21 +1392,21 @@ Partial Class f提供サービス計画書_訪問看護報告書
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents grp訪問日 As System.Windows.Forms.GroupBox
     Friend WithEvents grp2病状の経過 As System.Windows.Forms.GroupBox
-    Friend WithEvents tb1 As TelmeVik.TransTextbox
+    Friend WithEvents tb1 As FirstCareV5.TransTextbox
     Friend WithEvents grb5特記すべき事項 As System.Windows.Forms.GroupBox
-    Friend WithEvents tb4 As TelmeVik.TransTextbox
+    Friend WithEvents tb4 As FirstCareV5.TransTextbox
     Friend WithEvents grp4家庭での介護の状況 As System.Windows.Forms.GroupBox
-    Friend WithEvents tb3 As TelmeVik.TransTextbox
+    Friend WithEvents tb3 As FirstCareV5.TransTextbox
     Friend WithEvents grp3看護リハの目標 As System.Windows.Forms.GroupBox
-    Friend WithEvents tb2 As TelmeVik.TransTextbox
-    Friend WithEvents DateS計画変更日 As TelmeVik.MyDate
+    Friend WithEvents tb2 As FirstCareV5.TransTextbox
+    Friend WithEvents DateS計画変更日 As FirstCareV5.MyDate
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
-    Friend WithEvents My訪問看護報告書_訪問日1 As TelmeVik.My訪問看護報告書_訪問日
+    Friend WithEvents My訪問看護報告書_訪問日1 As FirstCareV5.My訪問看護報告書_訪問日
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents MyDate1 As TelmeVik.MyDate
+    Friend WithEvents MyDate1 As FirstCareV5.MyDate
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents MyDate2 As TelmeVik.MyDate
-    Friend WithEvents My訪問看護報告書_訪問日2 As TelmeVik.My訪問看護報告書_訪問日
+    Friend WithEvents MyDate2 As FirstCareV5.MyDate
+    Friend WithEvents My訪問看護報告書_訪問日2 As FirstCareV5.My訪問看護報告書_訪問日
     Friend WithEvents btnカレンダー1クリア As System.Windows.Forms.Button
     Friend WithEvents btnカレンダー1 As System.Windows.Forms.Button
     Friend WithEvents btnカレンダー2 As System.Windows.Forms.Button
@@ -1424,7 +1423,7 @@ Partial Class f提供サービス計画書_訪問看護報告書
     Friend WithEvents cmb管理者 As System.Windows.Forms.ComboBox
     Friend WithEvents lbl指示期間_表示用 As System.Windows.Forms.Label
     Friend WithEvents lbl指示書種類_表示用 As System.Windows.Forms.Label
-    Friend WithEvents My提供サービス計画書ページ切り替え_訪問看護1 As TelmeVik.My提供サービス計画書ページ切り替え_訪問看護
+    Friend WithEvents My提供サービス計画書ページ切り替え_訪問看護1 As FirstCareV5.My提供サービス計画書ページ切り替え_訪問看護
     Friend WithEvents btnカレンダー1訪問日取得 As System.Windows.Forms.Button
     Friend WithEvents btnカレンダー2訪問日取得 As System.Windows.Forms.Button
     Friend WithEvents btnカレンダー2クリア As System.Windows.Forms.Button
@@ -1432,26 +1431,26 @@ Partial Class f提供サービス計画書_訪問看護報告書
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents grb6衛生材料等の種類_量の変更内容 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl6_2変更内容 As System.Windows.Forms.Label
-    Friend WithEvents Ttxt6_2変更内容 As TelmeVik.TransTextbox
+    Friend WithEvents Ttxt6_2変更内容 As FirstCareV5.TransTextbox
     Friend WithEvents grb5衛生材料等の使用量および使用状況 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl5_3使用量 As System.Windows.Forms.Label
-    Friend WithEvents Ttxt5_3使用量 As TelmeVik.TransTextbox
+    Friend WithEvents Ttxt5_3使用量 As FirstCareV5.TransTextbox
     Friend WithEvents lbl5_2使用及び交換頻度 As System.Windows.Forms.Label
-    Friend WithEvents Ttxt5_2使用及び交換頻度 As TelmeVik.TransTextbox
+    Friend WithEvents Ttxt5_2使用及び交換頻度 As FirstCareV5.TransTextbox
     Friend WithEvents lbl5_1衛生材料等の名称 As System.Windows.Forms.Label
-    Friend WithEvents Ttxt5_1衛生材料等の名称 As TelmeVik.TransTextbox
+    Friend WithEvents Ttxt5_1衛生材料等の名称 As FirstCareV5.TransTextbox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
-    Friend WithEvents pnl報告書 As TelmeVik.MyPanel
+    Friend WithEvents pnl報告書 As FirstCareV5.MyPanel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents chkTeikiJunkai As System.Windows.Forms.CheckBox
     Friend WithEvents grb7情報提供 As System.Windows.Forms.GroupBox
-    Friend WithEvents Ttxt7_情報提供先 As TelmeVik.TransTextbox
-    Friend WithEvents Ttxt7_情報提供日 As TelmeVik.TransTextbox
+    Friend WithEvents Ttxt7_情報提供先 As FirstCareV5.TransTextbox
+    Friend WithEvents Ttxt7_情報提供日 As FirstCareV5.TransTextbox
     Friend WithEvents lbl7_2情報提供日 As System.Windows.Forms.Label
     Friend WithEvents lbl7_1情報提供先 As System.Windows.Forms.Label
-    Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
+    Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents grpPersonJob As System.Windows.Forms.GroupBox
     Friend WithEvents chkGengo2 As System.Windows.Forms.CheckBox
     Friend WithEvents chkSagyo2 As System.Windows.Forms.CheckBox
@@ -1478,7 +1477,6 @@ Partial Class f提供サービス計画書_訪問看護報告書
     Friend WithEvents btnGAF取得 As System.Windows.Forms.Button
     Friend WithEvents lbl_GAF尺度判定値 As System.Windows.Forms.Label
     Friend WithEvents lbl_GAF尺度判定日 As System.Windows.Forms.Label
-    Friend WithEvents date_GAF尺度判定日 As TelmeVik.MyDate
-    Friend WithEvents num_GAF尺度判定値 As TelmeVik.MyNumeric
+    Friend WithEvents date_GAF尺度判定日 As FirstCareV5.MyDate
+    Friend WithEvents num_GAF尺度判定値 As FirstCareV5.MyNumeric
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Public Class MyDateCell
     Inherits DataGridViewTextBoxCell
 
@@ -376,4 +375,3 @@ Public NotInheritable Class MyDateForCalendar
     End Sub
 
 End Class
-End Namespace

@@ -2,7 +2,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Friend Module mBrivaria_タブ表示権限設定
     ''' <summary>
     ''' The risk-improvement sheet is always hidden. Other sheets keep the caller's value.
@@ -15,4 +14,3 @@ Friend Module mBrivaria_タブ表示権限設定
         End Select
     End Sub
 End Module
-End Namespace

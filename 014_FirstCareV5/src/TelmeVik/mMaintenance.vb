@@ -1,17 +1,12 @@
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Partial Module mMaintenance
 
     ''' <summary>
     ''' Shared with the recalculation patch. The user keys and target months drive the invoice
     ''' recalculation, and the plan-main keys limit the weekly plan table.
     ''' </summary>
-    Dim m平成31年4月請求再計算用_FK_利用者List As cSqlString
-    Dim m平成31年4月請求再計算用_対象年月List As cSqlString
-    Dim m平成31年4月プラン_メインList As cSqlString
-    Dim m平成31年4月サービス提供責任者減算_文字列 As String
 
     ''' <summary>
     ''' 平成31年4月報酬改定に際し、請求再計算を実施する。
@@ -388,4 +383,3 @@ Partial Module mMaintenance
     End Function
 
 End Module
-End Namespace

@@ -2,7 +2,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Friend Module mWelnolio_タブ表示権限設定
     ''' <summary>
     ''' Only the two medical-insurance sheets are overridden, by the debug flag. Every other sheet
@@ -21,4 +20,3 @@ Friend Module mWelnolio_タブ表示権限設定
         End Select
     End Sub
 End Module
-End Namespace

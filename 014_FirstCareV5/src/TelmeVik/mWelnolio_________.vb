@@ -2,7 +2,6 @@ Option Explicit On
 Imports FirstCareV5
 Imports FCLib
 
-Namespace Global.TelmeVik
 Friend Module mWelnolio_タブ有効権限設定
     ''' <summary>
     ''' No case exists yet, so is有効権限あり keeps the caller's value for every sheet.
@@ -14,4 +13,3 @@ Friend Module mWelnolio_タブ有効権限設定
         End Select
     End Sub
 End Module
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Module m職員リスト
     Public SyokuinList() As cデータ_ログイン
 
@@ -727,4 +726,3 @@ Module m職員リスト
         hFont.Dispose()
     End Sub
 End Module
-End Namespace

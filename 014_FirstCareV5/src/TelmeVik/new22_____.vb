@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Controller for one monthly short-stay entry. It mirrors the form's controls to the base class,
 ''' keeps individual rehab days per day of month, and rebuilds the schedule and units on every
@@ -904,4 +903,3 @@ Public Class cNew吹き出し_月間_22_短期老健
     End Sub
 
 End Class
-End Namespace

@@ -2,7 +2,6 @@ Imports FirstCareV5
 Imports GrapeCity.ActiveReports
 Imports GrapeCity.ActiveReports.SectionReportModel
 
-Namespace Global.TelmeVik
 ''' <summary>
 ''' Base for the second-sheet report and for the sub-reports nested in it. Each row's bottom rule is
 ''' drawn as the top rule of the next row's header. The last row's rule is handed up to the parent
@@ -211,4 +210,3 @@ Public Class rpt居宅サービス計画書2Base
     End Function
 End Class
 
-End Namespace

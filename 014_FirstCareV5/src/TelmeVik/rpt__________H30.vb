@@ -2,22 +2,9 @@ Imports FirstCareV5
 Imports FCLib
 Imports FC = FCLib.fc
 
-Namespace Global.TelmeVik
 Partial Public Class rpt訪問看護療養費明細書H30
     Inherits GrapeCity.ActiveReports.SectionReport
 
-    Private WithEvents circle性別_男 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle性別_女 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle生年月日_明治 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle生年月日_大正 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle生年月日_昭和 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle生年月日_平成 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle給付_10割 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle給付_9割 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle給付_8割 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents circle給付_7割 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents txt特記事項 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private WithEvents circle生年月日_令和 As GrapeCity.ActiveReports.SectionReportModel.Shape
 
 
     '' <summary>
@@ -306,4 +293,3 @@ Partial Public Class rpt訪問看護療養費明細書H30
         Me.PageSettings.Margins.Top += GrapeCity.ActiveReports.SectionReport.CmToInch(0.4F)
     End Sub
 End Class
-End Namespace

@@ -1,11 +1,7 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class rpt訪問看護療養費明細書H30
     Inherits GrapeCity.ActiveReports.SectionReport
 
-    Private WithEvents circle情報提供_医療機関 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private WithEvents Line107 As GrapeCity.ActiveReports.SectionReportModel.Line
-    Private WithEvents lbl生年月日_新元 As GrapeCity.ActiveReports.SectionReportModel.Label
 
     Public Function 回数表記_基本Ⅲと精神Ⅳ() As String
         Return "回"
@@ -418,4 +414,3 @@ Partial Public Class rpt訪問看護療養費明細書H30
 #End Region
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class rptサービス計画_提供サービス計画書_福祉用具_モニタリング_H26
     Inherits BelriTix.レポート_base
 
@@ -608,4 +607,3 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
 
     End Sub
 End Class
-End Namespace

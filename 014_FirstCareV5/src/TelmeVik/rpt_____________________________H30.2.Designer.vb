@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 Partial Public Class rptサービス計画_提供サービス計画書_福祉用具_モニタリング_H30
     Inherits GrapeCity.ActiveReports.SectionReport
 
@@ -13,4 +12,3 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
     Private WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
     Private WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports FirstCareV5
-Namespace Global.TelmeVik
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class rptサービス計画_提供サービス計画書_福祉用具_モニタリング_H30
     Inherits GrapeCity.ActiveReports.SectionReport
@@ -267,4 +266,3 @@ Partial Class rptサービス計画_提供サービス計画書_福祉用具_モ
     Friend WithEvents PageFooter1 As GrapeCity.ActiveReports.SectionReportModel.PageFooter
     Private データ_DataTable As System.Data.DataTable
 End Class
-End Namespace
