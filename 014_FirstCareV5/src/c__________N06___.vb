@@ -84,7 +84,7 @@ Public Class cデータ_ガイドラインN0604_社会生活力
    Public N5_8_日中の活動 As String
    Public N5_9_生活不活発化 As String
 
-   Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_基本.Createデータインスタンス
+   Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_計画書系_新規_複写_関連データ有.Createデータインスタンス
       Return New cデータ_ガイドラインN0604_社会生活力
    End Function
    Public Sub SetParamaterTo関連データAt新規作成時(ParentData As cデータ_基本) Implements Iデータ_計画書系_新規_複写_関連データ有.SetParamaterTo関連データAt新規作成時
