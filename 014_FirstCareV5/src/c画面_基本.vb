@@ -88,8 +88,13 @@ Public MustInherit Class c画面_基本
         If Not IsUpdate Then Exit Sub
         Select Case MsgBox("データが変更されています。保存しますか？", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
             Case MsgBoxResult.Yes
-                Click_保存ボタン(Nothing, Nothing)
-                If mClick保存ボタン_ステータス <> en.保存ボタン_ステータス.保存 Then isCancel = True
+                mIs保存確認済み = True
+                Try
+                    Click_保存ボタン(Nothing, Nothing)
+                Finally
+                    mIs保存確認済み = False
+                End Try
+                If mClick保存ボタン_ステータス <> en.保存ボタン_ステータス.保存成功 Then isCancel = True
             Case MsgBoxResult.No
                 IsUpdate = False
             Case Else
@@ -97,6 +102,7 @@ Public MustInherit Class c画面_基本
         End Select
         If isCancel Then bc画面遷移がキャンセルされた()
     End Sub
+    Private mIs保存確認済み As Boolean
 
     ''' <summary>
     ''' The side list selected another entry: the screen leaves new-record mode; a screen loads the
@@ -315,17 +321,25 @@ Public MustInherit Class c画面_基本
 
     ''' <summary>
     ''' Save flow: Screen2Data, the screen's checks (IsDataOK, duplicate check), InvokeSaveData,
-    ''' then bc保存成功 and a refresh of the side list. The outcome is left in
-    ''' mClick保存ボタン_ステータス.
+    ''' then bc保存成功 and a refresh of the side list. Called from code (sender Nothing) it first
+    ''' asks whether to save. The outcome is left in mClick保存ボタン_ステータス: 保存成功, 保存失敗,
+    ''' キャンセル (not saved on request), 処理を中断 (a check refused) or 保存対象なし.
     ''' </summary>
     Public Overridable Sub Click_保存ボタン(ByVal sender As Object, ByVal e As EventArgs)
         Dim isNew As Boolean = Is新規作成中
-        mClick保存ボタン_ステータス = en.保存ボタン_ステータス.処理を中断
 
         If Getデータ_基本() Is Nothing Then
             mClick保存ボタン_ステータス = en.保存ボタン_ステータス.保存対象なし
             Exit Sub
         End If
+        If sender Is Nothing AndAlso Not mIs保存確認済み Then
+            If MsgBox("データが変更されています。保存しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then
+                mClick保存ボタン_ステータス = en.保存ボタン_ステータス.キャンセル
+                Exit Sub
+            End If
+        End If
+
+        mClick保存ボタン_ステータス = en.保存ボタン_ステータス.処理を中断
         If Not InvokeScreen2Data() Then Exit Sub
         If Not IsDataOK(isNew) Then Exit Sub
         If Not bc保存時に二重登録の可否確認() Then Exit Sub
@@ -336,7 +350,7 @@ Public MustInherit Class c画面_基本
             Exit Sub
         End If
 
-        mClick保存ボタン_ステータス = en.保存ボタン_ステータス.保存
+        mClick保存ボタン_ステータス = en.保存ボタン_ステータス.保存成功
         Is新規作成中 = False
         IsUpdate = False
         SetForm削除ボタン(True)
@@ -352,7 +366,7 @@ Public MustInherit Class c画面_基本
     Public Overridable Sub Click_印刷ボタン(ByVal sender As Object, ByVal e As EventArgs)
         If IsUpdate Then
             Click_保存ボタン(Nothing, Nothing)
-            If mClick保存ボタン_ステータス <> en.保存ボタン_ステータス.保存 Then Exit Sub
+            If mClick保存ボタン_ステータス <> en.保存ボタン_ステータス.保存成功 Then Exit Sub
         End If
         InvokePrintData()
     End Sub
