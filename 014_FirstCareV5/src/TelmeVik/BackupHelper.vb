@@ -24,26 +24,16 @@ Friend Module BackupHelper
     ''' <summary>
     ''' フォルダ選択のダイアログを表示してリストアする
     ''' </summary>
-    ''' <returns></returns>
-    Public Async Function ShowRestoreDialog() As Task(Of Boolean)
-        Dim remoteClient = CreateBackupClient()
-        ' Resumes on the caller's synchronization context.
-        Dim result = Await remoteClient.ShowRestoreDialogAsync().ConfigureAwait(True)
-        Select Case result
-            ' Only these two results count as failure; every other result value is treated as
-            ' success.
-            Case ComplateResult.Abort, ComplateResult.TargetNotFound
-                Return False
-            Case Else
-                Return True
-        End Select
+    ''' <returns>True when the restore form was closed after restoring (OK).</returns>
+    Public Function ShowRestoreDialog() As Boolean
+        Return BackupClient.ShowRestoreDialog(New cRestoreDomainInvoker(), PropIni.MSEE_InstanceName, PropIni.MSEE_DbName, False)
     End Function
 
     ''' <summary>
     ''' 標準の手順でデータベースをバックアップする
     ''' </summary>
     ''' <returns>無事にバックアップが完了した場合にTrue</returns>
-    Public Async Function AutomatonBackupDatabase(flatClient As BackupRestoreFacade, dbSpecifiedDatabaseName As String, dbSpecifiedCustomDatabaseName As String) As Task(Of Boolean)
+    Public Async Function AutomatonBackupDatabase(flatClient As FcBackup.BackupClient, dbSpecifiedDatabaseName As String, dbSpecifiedCustomDatabaseName As String) As Task(Of Boolean)
         Dim fileName = BuildBackupFileName(flatClient, dbSpecifiedDatabaseName, dbSpecifiedCustomDatabaseName)
         If String.IsNullOrWhiteSpace(fileName) Then
             'ユーザーがデータベースフォルダを選択しなかった場合
@@ -59,10 +49,12 @@ Friend Module BackupHelper
     End Function
 
     ''' <summary>
-    ''' 起動後にすぐに実行するタスク
+    ''' 起動後にすぐに実行するタスク: -backup [instance] [database] [file] takes a backup, the
+    ''' recovery switch shows the restore dialog. True means the run was such a command-line run and
+    ''' the program ends without its normal start.
     ''' </summary>
     ''' <returns></returns>
-    Public Async Function DoIdleTaskAsync() As Task(Of Boolean)
+    Public Async Function BackupOrRestoreByCommandLine() As Task(Of Boolean)
         'コマンドライン引数で-backupがある場合のみバックアップモード
         'FC起動ショートカットではこのパラメーターは付与されていない
         Dim backupIdx = My.Application.CommandLineArgs.IndexOf("-backup")
@@ -132,7 +124,7 @@ Friend Module BackupHelper
             ' Recovery mode initialises, logs in and reloads the cache before the restore dialog
             ' is shown.
             fc_._Init()
-            Login()
+            If Not Login() Then Return True
 
             mCashManager.ReloadCashData(True)
 
@@ -150,15 +142,15 @@ Friend Module BackupHelper
     ''' サーバークライアント構成に対応したバックアップクライアントを作成する
     ''' </summary>
     ''' <returns></returns>
-    Public Function CreateBackupClient() As BackupRestoreFacade
-        Return New BackupRestoreFacade()
+    Public Function CreateBackupClient() As FcBackup.BackupClient
+        Return New FcBackup.BackupClient(Reflection.Assembly.GetExecutingAssembly(), PropIni.MSEE_ServerName, PropIni.MSEE_InstanceName)
     End Function
 
     ''' <summary>
     ''' バックアップファイル名を決定する
     ''' </summary>
     ''' <returns></returns>
-    Private Function BuildBackupFileName(flatClient As BackupRestoreFacade, dbSpecifiedDatabaseName As String, dbSpecifiedCustomDatabaseName As String) As String
+    Private Function BuildBackupFileName(flatClient As FcBackup.BackupClient, dbSpecifiedDatabaseName As String, dbSpecifiedCustomDatabaseName As String) As String
 
 #If DEBUG Then
         '--- 開発では「FC」までにする
@@ -166,7 +158,7 @@ Friend Module BackupHelper
 #Else
         ' Release builds use the authenticated office number and the trial-mode flag. Debug builds
         ' use a fixed "FC".
-        Return flatClient.BuildBackupFileName(PropDB.FC_認証時の事業所番号, dbSpecifiedDatabaseName, fc.Is体験版ボタン押下による体験版モード)
+        Return flatClient.BuildBackupFileName(PropDB.FC_認証時の事業所番号, dbSpecifiedDatabaseName, fc.Is体験版ボタン押下による体験版モード, Nothing, False, True)
 #End If
     End Function
 #End Region
@@ -184,7 +176,7 @@ Friend Module BackupHelper
     ''' ファイルストリーム移行前のデータフォルダが存在するかを調べる
     ''' </summary>
     ''' <returns>移行前のデータフォルダが存在する場合にTrue</returns>
-    Public Async Function MigDataFolderAsync() As Task(Of Boolean)
+    Public Async Function PreFilestreamMigrationDataFolderExistsAsync() As Task(Of Boolean)
         Dim remoteClient = CreateBackupClient()
         ' A fault here is rethrown by Await, so the folder check runs only after the cmd shell
         ' call completes.
@@ -192,6 +184,72 @@ Friend Module BackupHelper
         Return Await remoteClient.PreFilestreamMigrationDataFolderExistsAsync().ConfigureAwait(False)
     End Function
 
+    ''' <summary>
+    ''' Recovers the database on the server when it is left in a restoring or suspect state.
+    ''' </summary>
+    Public Sub RecoverDatabaseIfNeeded()
+        CreateBackupClient().RecoverDatabaseIfNeeded(PropIni.MSEE_DbName)
+    End Sub
+
+    ''' <summary>
+    ''' Backs the database up on the server with a progress dialog. Without additionalInfo the
+    ''' user may edit the file name (Nothing = cancelled, False).
+    ''' </summary>
+    Public Function RequestBackupWithProgressDialog(backupClient As FcBackup.BackupClient, Optional additionalInfo As String = Nothing) As Boolean
+        Dim fileName As String = BuildBackupFileNameFor(backupClient, additionalInfo, additionalInfo Is Nothing)
+        If String.IsNullOrEmpty(fileName) Then Return False
+        Return backupClient.RequestBackupWithProgressDialog(PropIni.MSEE_DbName, fileName)
+    End Function
+
+    ''' <summary>
+    ''' Backs the database up on the server without a dialog of its own. False when no file name
+    ''' was given.
+    ''' </summary>
+    Public Async Function RequestBackupAsync(backupClient As FcBackup.BackupClient, additionalInfo As String, canEdit As Boolean) As Task(Of Boolean)
+        Dim fileName As String = BuildBackupFileNameFor(backupClient, additionalInfo, canEdit)
+        If String.IsNullOrEmpty(fileName) Then Return False
+        Await backupClient.RequestBackupAsync(PropIni.MSEE_DbName, fileName).ConfigureAwait(True)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Backs the database up on the server under the chosen file's name, then copies the file to
+    ''' localPath on this PC. Errors are logged and shown over owner; the result is False.
+    ''' </summary>
+    Public Function BackupAndDownload(backupClient As FcBackup.BackupClient, localPath As String, owner As IWin32Window) As Boolean
+        Dim fileName As String = IO.Path.GetFileName(localPath)
+        Dim taskException As Exception = Nothing
+        If Not backupClient.RequestBackupWithProgressDialog(PropIni.MSEE_DbName, fileName, True, taskException) Then Return False
+        Try
+            backupClient.DownloadAsync(fileName, localPath).GetAwaiter().GetResult()
+        Catch ex As Exception
+            PropLog.WriteTextLog("バックアップファイルのダウンロードでエラーが発生しました。" & vbCrLf & ex.ToString)
+            MessageBox.Show(owner, "バックアップファイルのダウンロードに失敗しました。" & vbCrLf & vbCrLf & ex.Message)
+            Return False
+        End Try
+        Return True
+    End Function
+
+    Private Function BuildBackupFileNameFor(backupClient As FcBackup.BackupClient, additionalInfo As String, canEdit As Boolean) As String
+        Return backupClient.BuildBackupFileName(PropDB.FC_認証時の事業所番号(False), fc_.__Edition文字列(), fc_.Is体験版モード, additionalInfo, canEdit, PropIni.MSEE_ServerIsLocal)
+    End Function
+
+#End Region
+
+#Region "■■■ リカバリモード ■■■"
+    ''' <summary>
+    ''' Command-line switch that starts the program in recovery mode (restore from a backup).
+    ''' </summary>
+    Private Const recoveryParamString As String = "-recovery"
+
+    ''' <summary>
+    ''' Login for recovery mode: the login dialog checks the server and the database.
+    ''' </summary>
+    Private Function Login() As Boolean
+        Using dlg As New dログイン()
+            Return dlg.ShowDialog() = DialogResult.OK
+        End Using
+    End Function
 #End Region
 
 End Module

@@ -22,10 +22,16 @@ Friend Module MireTraHelper
 #Region "■■■ Create ■■■"
 
     ''' <summary>
+    ''' The server-side program of あずけてねっと (FcMireTra), installed beside the server's backup
+    ''' program.
+    ''' </summary>
+    Private Const MireTraExeName As String = "FcMireTra_Server.exe"
+
+    ''' <summary>
     ''' あずけてネットのインストール先Exeの完全パスを取得する
     ''' </summary>
     ''' <returns></returns>
-    Public Async Function CreateMireTraPath() As Task(Of String)
+    Public Async Function GetServerAzuketeExePathAsync() As Task(Of String)
         '*** BackupHelper.CreateBackupClient()を使用するので
         '*** 常にFcBackupの「最新」を使うようになる
 
@@ -49,7 +55,7 @@ Friend Module MireTraHelper
     ''' あずけてNetをバックアップモードで実行する
     ''' </summary>
     ''' <returns></returns>
-    Public Async Function ExecuteMireTraAsBackupMode(mireTraPath As String) As Task(Of Boolean)
+    Public Async Function ServerExecuteAzuketeBackupAsync(mireTraPath As String) As Task(Of Boolean)
         Dim afm As New AzuketeBackup()
         Dim ret = Await afm.ServerExecuteAsync(mireTraPath, False).ConfigureAwait(False)
         Return ret
