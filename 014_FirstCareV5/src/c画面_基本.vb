@@ -8,7 +8,7 @@ Imports FCLib
 ''' may override. Controls whose Tag names a DB field become the items of the data class
 ''' (CreateControlList); buttons tagged 新規/保存/削除/印刷 are wired to the Click_*ボタン routines.
 ''' </summary>
-Public MustInherit Class c画面_基本
+Partial Public MustInherit Class c画面_基本
 
 #Region "状態"
     ''' <summary>
@@ -123,15 +123,6 @@ Public MustInherit Class c画面_基本
     End Sub
 
     Public Overridable Sub 利用者一覧リスト付き_ダイアログ_Closed()
-    End Sub
-
-    Public Overridable Sub サービス種類吹き出し_Closed(ByRef iスケジュールデータ_基本 As c請求_基本)
-    End Sub
-
-    Public Overridable Sub サービス種類吹き出し_Closed(ByRef iスケジュール_計画書リスト As List(Of c週間DB_計画書))
-    End Sub
-
-    Public Overridable Sub サービス種類吹き出し_Closed_V4(ByRef iスケジュールデータ_基本 As cV4_請求_基本)
     End Sub
 
     ''' <summary>
@@ -424,20 +415,28 @@ Public MustInherit Class c画面_基本
 #End Region
 
 #Region "共通リスト（利用者リスト等）への通知"
+    ' The frame (Run) carries these out; its part of this class is c画面_基本.Run.vb.
     Public Sub Notifyカテゴリ別共通リスト_Refresh()
-        Run.クライアントClass_Invokeカテゴリ別共通リスト_Refresh()
+        OnNotifyカテゴリ別共通リスト_Refresh()
     End Sub
 
     Public Sub Notifyカテゴリ別共通リスト_非選択状態()
-        Run.クライアントClass_Invokeカテゴリ別共通リスト_非選択状態()
+        OnNotifyカテゴリ別共通リスト_非選択状態()
     End Sub
 
     Public Sub カテゴリ別共通リスト_通常表示()
-        Run.クライアントClass_Invokeカテゴリ別共通リスト_表示()
+        Onカテゴリ別共通リスト_表示切替(True)
     End Sub
 
     Public Sub カテゴリ別共通リスト_非表示()
-        Run.Show共通一覧リスト(選択タブとカテゴリ別_共通リスト表示(), False)
+        Onカテゴリ別共通リスト_表示切替(False)
+    End Sub
+
+    Partial Private Sub OnNotifyカテゴリ別共通リスト_Refresh()
+    End Sub
+    Partial Private Sub OnNotifyカテゴリ別共通リスト_非選択状態()
+    End Sub
+    Partial Private Sub Onカテゴリ別共通リスト_表示切替(ByVal isVisible As Boolean)
     End Sub
 #End Region
 
