@@ -1,7 +1,7 @@
 ''' <summary>
 ''' 機能訓練計画書で使われるMultiRowControlsManagerの抽象クラス
 ''' </summary>
-Public MustInherit Class H27機能訓練_MultiRowCreater
+Public MustInherit Class MultiRowCreater
     Public MustOverride Function CreateInstance() As Control
 End Class
 
@@ -9,7 +9,7 @@ End Class
 ''' Keeps one row control per data item in column 0 of the TableLayoutPanel; a row's order is
 ''' its cell row, not its place in Controls.
 ''' </summary>
-Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデータ_基本)
+Public Class MultiRowControlsManager(Of T As cデータ_基本)
 
     Dim myParentPanel As Panel
     Protected myTableLayout As TableLayoutPanel
@@ -20,9 +20,9 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
     ''' <summary>
     ''' Nothing when no row is selected, and then delete and move are disabled.
     ''' </summary>
-    Dim mSelectedRow As H27機能訓練_IMultiRowControl = Nothing
-    Dim mH27機能訓練_MultiRowCreater As H27機能訓練_MultiRowCreater
-    Dim myControl As H27機能訓練_IMultiRowControl
+    Dim mSelectedRow As IMultiRowControl = Nothing
+    Dim mMultiRowCreater As MultiRowCreater
+    Dim myControl As IMultiRowControl
     ''' <summary>
     ''' Set only by numberingRowControls, so RowCount is the count at the last numbering.
     ''' </summary>
@@ -57,7 +57,7 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
     ''' </summary>
     Public Sub New(ByVal ParentPanel As Panel, ByVal TableLayout As TableLayoutPanel _
                        , ByVal btn行追加 As Button, ByVal btn行削除 As Button, ByVal btn上移動 As Button, ByVal btn下移動 As Button _
-                       , ByVal H27機能訓練_MultiRowCreater As H27機能訓練_MultiRowCreater)
+                       , ByVal MultiRowCreater As MultiRowCreater)
 
         Me.myParentPanel = ParentPanel
         Me.myTableLayout = TableLayout
@@ -67,7 +67,7 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
         Me.mbtn下移動 = btn下移動
         Me.List保存対象データ = List保存対象データ
         Me.List削除対象データ = List削除対象データ
-        Me.mH27機能訓練_MultiRowCreater = H27機能訓練_MultiRowCreater
+        Me.mMultiRowCreater = MultiRowCreater
 
         'ボタンにイベントハンドラー追加
         AddHandler mbtn行追加.Click, AddressOf btn行追加_Click
@@ -173,13 +173,13 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
 
             Me.initTableLayout()
 
-            Dim rowControl As H27機能訓練_IMultiRowControl
+            Dim rowControl As IMultiRowControl
 
             ' An empty list gives zero rows, and numberingRowControls then hides the table.
             For Each data As T In Me.List保存対象データ
 
                 '新規追加
-                rowControl = mH27機能訓練_MultiRowCreater.CreateInstance()
+                rowControl = mMultiRowCreater.CreateInstance()
                 rowControl.GetDataClass = data
                 rowControl.Data2Screen()
                 add行(rowControl)
@@ -209,7 +209,7 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
 
         With Run.クライアントForm
 
-            Dim rowControl As H27機能訓練_IMultiRowControl
+            Dim rowControl As IMultiRowControl
 
             For Each rowControl In myTableLayout.Controls
 
@@ -227,7 +227,7 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
     ''' </summary>
     Private Sub Row_Contorol_Click(sender As Object, e As EventArgs)
 
-        Dim RowControl = DirectCast(sender, H27機能訓練_IMultiRowControl)
+        Dim RowControl = DirectCast(sender, IMultiRowControl)
 
         If RowControl.IsSelected Then
             '既に選択済み⇒解除する必要なし
@@ -270,8 +270,8 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
     Private Sub btn行追加_Click(ByVal sender As Object, ByVal e As EventArgs)
 
         'Rowコントロール生成
-        Dim row_control As H27機能訓練_IMultiRowControl
-        row_control = mH27機能訓練_MultiRowCreater.CreateInstance()
+        Dim row_control As IMultiRowControl
+        row_control = mMultiRowCreater.CreateInstance()
 
         If Me.add新規行追加(row_control) Then
 
@@ -295,7 +295,7 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
     ''' Return False to cancel the add. The data item is not put in the save list here;
     ''' Screen2Data collects it from the row.
     ''' </summary>
-    Protected Overridable Function add新規行追加(ByRef row_control As H27機能訓練_IMultiRowControl) As Boolean
+    Protected Overridable Function add新規行追加(ByRef row_control As IMultiRowControl) As Boolean
 
         Me.add行(row_control)
 
@@ -435,7 +435,7 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
     ''' <summary>
     ''' 選択されたコントロールをTableLayoutPanel.Controlsに追加する
     ''' </summary>
-    Private Sub add行(ByRef row_control As H27機能訓練_IMultiRowControl)
+    Private Sub add行(ByRef row_control As IMultiRowControl)
 
         AddHandler row_control.Click, AddressOf Row_Contorol_Click
         AddHandler row_control.TextChanged, AddressOf Me.raiseTextChanged
@@ -474,8 +474,8 @@ Public Class H27_機能訓練計画書_MultiRowControlsManager(Of T As cデー�
 
         For Each obj In myTableLayout.Controls
 
-            Debug.Assert(TypeOf (obj) Is H27機能訓練_IMultiRowControl)
-            Dim row_Control = CType(obj, H27機能訓練_IMultiRowControl)
+            Debug.Assert(TypeOf (obj) Is IMultiRowControl)
+            Dim row_Control = CType(obj, IMultiRowControl)
 
             row_Control.RowID = myTableLayout.GetPositionFromControl(row_Control.myControl).Row + 1
 
