@@ -34,12 +34,3 @@ End Interface
 Public Interface Iデータ_提供サービス計画_訪問看護指示書以降
     Function GetCombodata(ByVal arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, ByVal arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData
 End Interface
-
-''' <summary>
-''' A print class of the plan screens: DoPrint opens its dialog, Loaded印刷ダイアログ is raised once
-''' the dialog is loaded so the screen can preset it.
-''' </summary>
-Public Interface I印刷_計画書系_基本
-    Sub DoPrint()
-    Event Loaded印刷ダイアログ(ByVal sender As Object, ByVal e As EventArgs)
-End Interface
