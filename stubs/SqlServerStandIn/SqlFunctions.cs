@@ -1,5 +1,5 @@
 // Stand-in for SQL Server: the built-in functions and collations of T-SQL that the programs' SQL uses, added to
-// SQLite (GETDATE, NEWID, LEN, CHARINDEX, DATEDIFF, DATEADD, YEAR/MONTH/DAY, LEFT/RIGHT, CONVERT/CAST with styles,
+// SQLite (GETDATE, NEWID, SERVERPROPERTY, LEN, CHARINDEX, DATEDIFF, DATEADD, YEAR/MONTH/DAY, LEFT/RIGHT, CONVERT/CAST with styles,
 // the Japanese_CI_AS collation and a date collation for datetime columns).
 using System;
 using System.Globalization;
@@ -166,6 +166,22 @@ namespace SqlServerStandIn
 
     [SqliteFunction(Name = "newid", Arguments = 0, FuncType = FunctionType.Scalar)]
     public sealed class NewId : SqliteFunction { public override object Invoke(object[] a) { return Guid.NewGuid().ToString().ToUpperInvariant(); } }
+
+    /// <summary>SERVERPROPERTY: the product version; no FILESTREAM (level 0); NULL for what the stand-in does not know.</summary>
+    [SqliteFunction(Name = "serverproperty", Arguments = 1, FuncType = FunctionType.Scalar)]
+    public sealed class ServerProperty : SqliteFunction
+    {
+        public override object Invoke(object[] a)
+        {
+            switch (SqlFunctions.TypeName(a[0]))
+            {
+                case "productversion": return "11.0.0.0";
+                case "filestreameffectivelevel": case "filestreamconfiguredlevel": return 0L;
+                case "servername": return Environment.MachineName;
+                default: return DBNull.Value;
+            }
+        }
+    }
 
     [SqliteFunction(Name = "len", Arguments = 1, FuncType = FunctionType.Scalar)]
     public sealed class Len : SqliteFunction

@@ -34,6 +34,8 @@ namespace SqlServerStandIn
 
         static readonly Regex CreateDb = new Regex(@"^\s*CREATE\s+DATABASE\s+\[?([^\]\s;]+)\]?", RegexOptions.IgnoreCase);
         static readonly Regex DropDb = new Regex(@"^\s*DROP\s+DATABASE\s+\[?([^\]\s;]+)\]?", RegexOptions.IgnoreCase);
+        /// <summary>The server's data folder is the folder of this server's database files.</summary>
+        static readonly Regex DataPath = new Regex(@"\bSERVERPROPERTY\s*\(\s*N?'Instance(?:Default)?DataPath'\s*\)", RegexOptions.IgnoreCase);
         static readonly Regex TableDdl = new Regex(@"\b(?:CREATE|ALTER)\s+TABLE\s+(?:\[?dbo\]?\.)?(?:\[([^\]]+)\]|([^\s(]+))", RegexOptions.IgnoreCase);
 
         /// <summary>Runs CREATE/DROP DATABASE itself; returns true when it did.</summary>
@@ -67,7 +69,8 @@ namespace SqlServerStandIn
             if (connection == null || connection.Inner == null) throw new InvalidOperationException("The connection is not open.");
             inner.Connection = connection.Inner;
             inner.Transaction = transaction != null && transaction.Connection != null ? transaction : null;
-            inner.CommandText = TSqlTranslator.Translate(CommandText ?? "", connection.Inner);
+            string text = DataPath.Replace(CommandText ?? "", "'" + StandInConnection.ServerFolder(connection.DataSource).Replace("'", "''") + Path.DirectorySeparatorChar + "'");
+            inner.CommandText = TSqlTranslator.Translate(text, connection.Inner);
             foreach (SqliteParameter p in inner.Parameters)
             {
                 if (p.Value is DateTime) p.Value = ((DateTime)p.Value).ToString(SqlFunctions.DateFormat, System.Globalization.CultureInfo.InvariantCulture);
