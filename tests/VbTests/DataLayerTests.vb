@@ -6,12 +6,17 @@ Imports FCLib
 ''' </summary>
 Public Class DataLayerTests
 
+    Private Shared ReadOnly Schema As String = New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版")
+
     Shared Sub New()
+        NewDatabase()
+        Assert.True(mSchema.CreateFirstCareTables(Schema))
+    End Sub
+
+    Private Shared Sub NewDatabase()
         PropRes.SQL_DbName = "TEST_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         fc._AdoObj_CloseAll()
         Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
-        Dim schema As String = New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版")
-        Assert.True(mSchema.CreateFirstCareTables(schema))
     End Sub
 
     Private Shared Sub AddPlan(key As String, user As String, month As Integer)
@@ -60,6 +65,21 @@ Public Class DataLayerTests
         Assert.Equal("確定", fc.AdoObj_Seq.GetString("ケアプラン_状態"))
         fc.AdoObj_Seq.GetRs_SelectAll("K_管理情報", "", "")
         Assert.Equal(stamp, fc.AdoObj_Seq.GetDate("初期値情報_更新日"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateSqlSchema_AddsTheColumnsAnOlderDatabaseLacks()
+        Dim dbName As String = PropRes.SQL_DbName
+        Try
+            NewDatabase()
+            fc.AdoObj_Upd.ExecCmd("CREATE TABLE [dbo].[T_予定管理_居宅月間] ([更新キー] [uniqueidentifier] Default(NewID()) NOT NULL ) ON [PRIMARY]")
+            mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
+            Assert.Contains("ケアプラン_対象年月", fc.AdoObj_Upd.GetColumnList("T_予定管理_居宅月間"))
+            Assert.Contains("K_管理情報", fc.AdoObj_Upd.GetTableList())
+        Finally
+            PropRes.SQL_DbName = dbName
+            fc._AdoObj_CloseAll()
+        End Try
     End Sub
 
 End Class
