@@ -87,9 +87,14 @@ namespace SqlServerStandIn
                     " CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' WHEN 'index' THEN 'K' ELSE 'TR' END AS xtype," +
                     " CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' WHEN 'index' THEN 'K' ELSE 'TR' END AS type" +
                     " FROM main.sqlite_master WHERE name NOT LIKE 'sqlite_%';" +
+                    "CREATE TEMP VIEW IF NOT EXISTS systypes AS SELECT 'varchar' AS name, 167 AS xtype UNION ALL SELECT 'int', 56" +
+                    " UNION ALL SELECT 'datetime', 61 UNION ALL SELECT 'uniqueidentifier', 36 UNION ALL SELECT 'varbinary', 165;" +
                     "CREATE TEMP VIEW IF NOT EXISTS syscolumns AS SELECT p.name AS name, m.name AS id, p.cid + 1 AS colid," +
-                    " lower(p.type) AS typename, CASE WHEN p.[notnull] = 1 THEN 0 ELSE 1 END AS isnullable, -1 AS length" +
-                    " FROM main.sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table';";
+                    " lower(p.type) AS typename, CASE lower(p.type) WHEN 'int' THEN 56 WHEN 'datetime' THEN 61 WHEN 'uniqueidentifier' THEN 36" +
+                    " WHEN 'varbinary' THEN 165 ELSE 167 END AS xtype, CASE lower(p.type) WHEN 'int' THEN 4 WHEN 'datetime' THEN 8" +
+                    " WHEN 'uniqueidentifier' THEN 16 ELSE -1 END AS length, CASE WHEN p.[notnull] = 1 THEN 0 ELSE 1 END AS isnullable" +
+                    " FROM main.sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table';" +
+                    "CREATE TEMP VIEW IF NOT EXISTS sysindexkeys AS SELECT NULL AS id, NULL AS colid, NULL AS indid WHERE 0;";
                 cmd.ExecuteNonQuery();
             }
             if (IsMaster) RefreshDatabaseList();
