@@ -10,7 +10,7 @@ Public Class DataLayerTests
 
     Shared Sub New()
         NewDatabase()
-        Assert.True(mSchema.CreateFirstCareTables(Schema))
+        mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
     End Sub
 
     Private Shared Sub NewDatabase()
