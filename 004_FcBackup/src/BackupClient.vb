@@ -21,7 +21,7 @@ Partial Public Class BackupClient
 
 #Region "静的メソッド"
     Public Async Shared Function EnableCmdShellAsync(serverName As String, sqlInstanceName As String) As Task(Of Boolean)
-        Return Await BackupRestoreDao.EnableCmdShellAsync(serverName, sqlInstanceName)
+        Return Await New BackupRestoreDao(New ConnectionFactory(serverName, sqlInstanceName)).EnableXpCmdShellAsync()
     End Function
 
     ''' <summary>
@@ -99,12 +99,6 @@ Partial Public Class BackupClient
     End Sub
 
 
-    ''' <summary>
-    ''' あとで連続して動かすことがあるので、先にシェルを実行するためのフラグを上げる
-    ''' </summary>
-    Public Async Function EnableCmdShellAsync() As Task(Of Boolean)
-        Return Await BackupRestoreDao.EnableCmdShellAsync()
-    End Function
 
     ''' <summary>
     ''' バックアップファイルのファイル名を作成する
@@ -113,15 +107,15 @@ Partial Public Class BackupClient
                                              jigyoshoNumber As String,
                                              edition As String,
                                              isTrialEdition As Boolean,
-                                             additionalInfo As String,
-                                             canEdit As Boolean,
-                                             canChangeBackupDir As Boolean) As String
+                                             Optional additionalInfo As String = Nothing,
+                                             Optional canEdit As Boolean = True,
+                                             Optional canChangeBackupDir As Boolean = True) As String
         Dim connectionFactory = BackupRestoreDao.ConnectionFactory
         ' The server-side exe path is only looked up for a remote server; for a local one Nothing
         ' is passed. The lookup blocks the calling thread until it finishes.
         Dim serverExePath As String =
             If(connectionFactory.IsLocal, Nothing,
-            BackupRestoreDao.GetServerBackupExePathAsync(fcExeAssembly_).GetAwaiter.GetResult)
+            BackupRestoreDao.GetServerDirectoryAsync(fcExeAssembly_).GetAwaiter.GetResult)
         Dim fileName As String =
             BuildBackupFileName(
                 fcExeAssembly_.GetName().Version,
@@ -166,12 +160,26 @@ Partial Public Class BackupClient
         End Using
     End Function
 
+    ''' <summary>
+    ''' サーバーの FcBackup.exe に、サーバーのバックアップフォルダへのバックアップを依頼する
+    ''' </summary>
     Public Overridable Async Function RequestBackupAsync(databaseName As String, backupFileName As String) As Task
+        Await BackupRestoreDao.EnableXpCmdShellAsync().ConfigureAwait(False)
+        Dim serverExePath = Await GetServerExePathAsync().ConfigureAwait(False)
+        Dim serverBackupDir = If(Await BackupRestoreDao.GetBackupDirAsync(serverExePath).ConfigureAwait(False), FcBackupConfig.DefaultBackupDirectory)
+        Dim errorMessage = Await BackupRestoreDao.GetBackupCmdCodeAsync(databaseName, IO.Path.Combine(serverBackupDir, backupFileName), serverExePath, FCLibAccess.DB_PASSWORD).ConfigureAwait(False)
+        If Not String.IsNullOrEmpty(errorMessage) Then Throw New BackupException(errorMessage)
     End Function
+
+    Private Sub RequestBackup(databaseName As String, backupFileName As String, progress As IProgress(Of BackupProgressReport), cancellationPending As Func(Of Boolean))
+        If cancellationPending() Then Return
+        progress.Report(New BackupProgressReport With {.Text = "サーバーでデータをバックアップしています..."})
+        RequestBackupAsync(databaseName, backupFileName).GetAwaiter().GetResult()
+    End Sub
 
     Public Overridable Async Function DownloadAsync(backupFileName As String, savePath As String) As Task
         Await Task.Run(Sub()
-                           CopyBackupFileToClient(backupFileName, savePath)
+                           RestoreTablesAsync(backupFileName, savePath).GetAwaiter().GetResult()
                        End Sub)
     End Function
 
@@ -221,7 +229,7 @@ Partial Public Class BackupClient
     End Function
 
     Public Overridable Async Function TruncateTablesAsync(databaseName As String, progress As IProgress(Of BackupProgressReport)) As Task
-        Await Task.Run(Sub() TruncateTables(databaseName, progress))
+        Await Task.Run(Function() TruncateUserTablesAsync(databaseName, progress))
     End Function
 
     Public Overridable Sub RecoverDatabaseIfNeeded(databaseName As String)
@@ -229,16 +237,10 @@ Partial Public Class BackupClient
     End Sub
 
     ''' <summary>
-    ''' サーバーのファイルシステムで見た、FcBackup_nn.exeのパスを取得する
-    ''' </summary>
-    Public Async Function GetServerExePathAsync() As Task(Of String)
-        Return Await BackupRestoreDao.GetServerBackupExePathAsync(fcExeAssembly_)
-    End Function
-    ''' <summary>
     ''' ファイルストリーム移行無しデータの存在確認をする
     ''' </summary>
     Public Async Function PreFilestreamMigrationDataFolderExistsAsync() As Task(Of Boolean)
-        Return Await BackupRestoreDao.PreFilestreamMigrationDataFolderExistsAsync(PreFilestreamMigrationDataFolder)
+        Return Await BackupRestoreDao.ServerFileExistsAsync(PreFilestreamMigrationDataFolder)
     End Function
 
 End Class

@@ -1,4 +1,4 @@
-Friend Class BackupFileNameDialog
+Partial Friend Class BackupFileNameDialog
     Private Shared ReadOnly invalidChars_ As Char() = IO.Path.GetInvalidFileNameChars()
 
     Friend Overridable Property BackupConfig As FcBackupConfig = FcBackupConfig.Default
@@ -46,7 +46,7 @@ Friend Class BackupFileNameDialog
             Me.backupDirTextBox.Text = New BackupStorage().GetLocalBackupDirectory()
         Else
             ' サーバ−モードの場合、サーバー機にバックアップファイルを保存するため、パスはサーバー機側のパスを表示する。
-            Me.backupDirTextBox.Text = BackupRestoreDao.GetServerBackupDirectoryAsync(serverExePath_).GetAwaiter().GetResult()
+            Me.backupDirTextBox.Text = BackupRestoreDao.GetBackupDirAsync(serverExePath_).GetAwaiter().GetResult()
             ' An empty answer from the server falls back to the default directory rather than
             ' leaving the box blank.
             If String.IsNullOrEmpty(Me.backupDirTextBox.Text) Then

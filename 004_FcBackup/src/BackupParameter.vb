@@ -38,4 +38,14 @@ Public Class BackupParameter
 
     Public Property FirstCareVersion As Version
 
+    ''' <summary>014 names the program's version VeltaTixVersion: the same value as FirstCareVersion.</summary>
+    Public Property VeltaTixVersion As Version
+        Get
+            Return FirstCareVersion
+        End Get
+        Set(value As Version)
+            FirstCareVersion = value
+        End Set
+    End Property
+
 End Class

@@ -88,7 +88,7 @@ Partial Friend Class BackupRestoreDao
 
     Friend Async Function BackupToTempDirAsync(catalog As String, tableNames() As String) As Task(Of String)
         Dim destinationDirPath = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
-        Await Me.ExportTablesAsync(catalog, tableNames, destinationDirPath).ConfigureAwait(False)
+        Await Me.BulkOutAsync(catalog, tableNames, destinationDirPath).ConfigureAwait(False)
         Return destinationDirPath
     End Function
 
@@ -420,7 +420,7 @@ Partial Friend Class BackupRestoreDao
         End Try
 
         If (isConfigChanged) Then
-            Await ExecuteRestoreDatabaseAsync(catalog, backupFilePath, newPath, False).ConfigureAwait(False)
+            Await ExecuteRestoreCatalog(catalog, backupFilePath, newPath, False).ConfigureAwait(False)
         End If
     End Function
 

@@ -30,11 +30,6 @@ Friend Class BackupRestoreDao : Inherits DaoBase
         Return Task.FromResult(New String() {})
     End Function
 
-    Public Overridable Function GetUserTableNamesAsync(databaseName As String) As Task(Of String())
-        Dim names As New List(Of String)
-        Return Task.FromResult(names.ToArray())
-    End Function
-
     Public Function TruncateTableAsync(tableName As String, openConnection As SqlConnection, transaction As SqlTransaction) As Task
         Return Task.FromResult(0)
     End Function
@@ -68,8 +63,11 @@ Friend Class BackupRestoreDao : Inherits DaoBase
         Return Task.FromResult(0)
     End Function
 
-    Public Overridable Function LoadFileFromTableAsync(tempTableName As String, savePath As String) As Task
-        Return Task.FromResult(0)
+    Public Overridable Async Function LoadFileFromTableAsync(tempTableName As String, savePath As String) As Task
+        ' Reads the file the server helper stored into the global temporary table and writes it here.
+        Dim sql = String.Format("SELECT {0} FROM [##{1}]", BulkColumnName, tempTableName.Replace("]", "]]"))
+        Dim data = DirectCast(Await ExecuteScalarAsync(ConnectionFactory.MasterDatabaseName, sql).ConfigureAwait(False), Byte())
+        File.WriteAllBytes(savePath, data)
     End Function
 
     Public Function EnableCmdShellAsync() As Task(Of Boolean)
@@ -90,13 +88,46 @@ Friend Class BackupRestoreDao : Inherits DaoBase
         Return Task.FromResult("")
     End Function
 
-    Friend Overridable Function GetServerDirectoryNamesAsync(dirPattern As String) As Task(Of String())
-        Return Task.FromResult(New String() {})
+    Friend Overridable Async Function GetServerDirectoryNamesAsync(dirPattern As String) As Task(Of String())
+        ' Folder names matching the pattern, listed by the server's own shell; none when dir fails.
+        Dim sql = New StringBuilder
+        sql.AppendLine("DECLARE @exitcode int;")
+        sql.AppendLine("CREATE TABLE #temp_dir (output nvarchar(255) NULL);")
+        sql.AppendLine("INSERT #temp_dir")
+        sql.AppendLine("EXEC @exitcode = master..xp_cmdshell @cmd;")
+        sql.AppendLine("IF @exitcode = 0")
+        sql.AppendLine("  SELECT output FROM #temp_dir WHERE output IS NOT NULL;")
+        sql.AppendLine("DROP TABLE #temp_dir;")
+        Dim names As New List(Of String)
+        Using connection = ConnectionFactory.Create(ConnectionFactory.MasterDatabaseName), command = New SqlCommand(sql.ToString(), connection)
+            command.Parameters.AddWithValue("@cmd", String.Format("dir ""{0}"" /b /ad", dirPattern))
+            Await connection.OpenAsync().ConfigureAwait(False)
+            Using reader = Await command.ExecuteReaderAsync().ConfigureAwait(False)
+                While reader.Read()
+                    names.Add(reader.GetString(0).TrimEnd())
+                End While
+            End Using
+        End Using
+        Return names.ToArray()
     End Function
 
-    Friend Overridable Function ServerFileExistsAsync(path As String) As Task(Of Boolean)
-        ' The result is always True.
-        Return Task.FromResult(True)
+    ''' <summary>
+    ''' Program folders (FirstCareVer6, FirstCareVer7S) hold the helper; data folders (FirstCareVer6data) do not.
+    ''' </summary>
+    Friend Shared Function IsServerDirectoryName(name As String) As Boolean
+        Return Not String.IsNullOrEmpty(name) AndAlso Not name.EndsWith("data", StringComparison.OrdinalIgnoreCase)
+    End Function
+
+    Friend Overridable Async Function ServerFileExistsAsync(path As String) As Task(Of Boolean)
+        ' Looked up by the server itself: a file or a folder of that path exists there.
+        Using connection = ConnectionFactory.Create(ConnectionFactory.MasterDatabaseName), command = New SqlCommand("EXEC master.dbo.xp_fileexist @path", connection)
+            command.Parameters.AddWithValue("@path", path)
+            Await connection.OpenAsync().ConfigureAwait(False)
+            Using reader = Await command.ExecuteReaderAsync().ConfigureAwait(False)
+                ' Columns: File Exists, File is a Directory, Parent Directory Exists.
+                Return reader.Read() AndAlso (reader.GetInt32(0) = 1 OrElse reader.GetInt32(1) = 1)
+            End Using
+        End Using
     End Function
 
     Public Overridable Function BackupDatabaseAsync(databaseName As String, backupPath As String) As Task
@@ -107,12 +138,36 @@ Friend Class BackupRestoreDao : Inherits DaoBase
         Return Task.FromResult(0)
     End Function
 
-    Public Overridable Function GetDataFilePathsAsync(databaseName As String) As Task(Of String())
-        Return Task.FromResult(New String() {})
+    Public Overridable Async Function GetDataFilePathsAsync(databaseName As String) As Task(Of String())
+        ' The database's own files: data (.mdf), log (.ldf) and the FILESTREAM folder (no extension).
+        Dim paths As New List(Of String)
+        Using connection = ConnectionFactory.Create(databaseName), command = New SqlCommand("SELECT physical_name FROM sys.database_files ORDER BY file_id", connection)
+            Await connection.OpenAsync().ConfigureAwait(False)
+            Using reader = Await command.ExecuteReaderAsync().ConfigureAwait(False)
+                While reader.Read()
+                    paths.Add(reader.GetString(0))
+                End While
+            End Using
+        End Using
+        Return paths.ToArray()
     End Function
 
-    Public Overridable Function GetDataFileLogicalNameAsync(backupPath As String, targetDataFilePath As String) As Task(Of String)
-        Return Task.FromResult(String.Empty)
+    Public Overridable Async Function GetDataFileLogicalNameAsync(backupPath As String, targetDataFilePath As String) As Task(Of String)
+        ' The logical name, in the backup, of the file of the same kind as the target: D for a data file, L for the log.
+        Dim fileType = If(Path.GetExtension(targetDataFilePath).Equals(".ldf", StringComparison.OrdinalIgnoreCase), "L", "D")
+        Using connection = ConnectionFactory.Create(ConnectionFactory.MasterDatabaseName), command = New SqlCommand("RESTORE FILELISTONLY FROM DISK = @path", connection)
+            command.Parameters.AddWithValue("@path", backupPath)
+            command.CommandTimeout = 0
+            Await connection.OpenAsync().ConfigureAwait(False)
+            Using reader = Await command.ExecuteReaderAsync().ConfigureAwait(False)
+                While reader.Read()
+                    If String.Equals(CStr(reader("Type")), fileType, StringComparison.OrdinalIgnoreCase) Then
+                        Return CStr(reader("LogicalName"))
+                    End If
+                End While
+            End Using
+        End Using
+        Return String.Empty
     End Function
 
     Public Overridable Sub RecoverDatabaseIfNeeded(databaseName As String)

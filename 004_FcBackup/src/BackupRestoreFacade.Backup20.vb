@@ -11,7 +11,7 @@ Partial Public Class BackupRestoreFacade
     ''' <summary>
     ''' 旧式バックアップをバックアップ先として選んだ場合の動作。
     ''' </summary>
-    Friend Overridable Async Function SaveToTableAsync(parameter As BackupParameter, tempTableName As String) As Task
+    Friend Overridable Async Function SaveToTableAsync(parameter As BackupParameter, tempTableName As String) As System.Threading.Tasks.Task
     End Function
 
 End Class

@@ -1,7 +1,8 @@
 Imports System.Windows.Forms
 Imports FCLib
 
-Public Class BackupRestoreFacade
+Partial Public Class BackupRestoreFacade
+    Inherits BackupClient
 
     ''' <summary>
     ''' Runs once per process. Logging is configured from the embedded log4net text only when
@@ -87,20 +88,6 @@ Public Class BackupRestoreFacade
     Public Overridable Function ExecuteLegacyBackupForced() As Boolean
         ' Uses the path LegacyBackup provides for the forced backup before a restore.
         Return ExecuteLegacyBackup(LegacyBackup.Get復旧前の強制バックアップパス())
-    End Function
-    ''' <summary>
-    ''' These four values always overwrite whatever the caller set on the parameter, before the
-    ''' backup is delegated.
-    ''' </summary>
-    Public Overridable Async Function BackupAsync(parameter As BackupParameter) As Task(Of String)
-        parameter.TruncateLogFile = Settings.Default.最後にバックアップする際にはバックアップヘッダのログファイル節を圧縮する
-        parameter.AssurePersonalNumber = Settings.Default.正規の個人番号が確実に設定される為に必ず確認ダイアログを表示する
-        parameter.FunctionList = BackupFunctionAndOption.Build
-        parameter.ManagedBinaryFolderName = GetManagedBinaryFolderName()
-        Return Await BuildBackupClient(
-                parameter.FcExeAssembly,
-                parameter.InstanceName,
-                parameter.DbName).BackupAsync(parameter)
     End Function
 
 End Class

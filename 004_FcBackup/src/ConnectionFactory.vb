@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 ''' <summary>
 ''' SQL Server DB接続プロパティクラス
 ''' </summary>
-Friend Class ConnectionFactory
+Partial Friend Class ConnectionFactory
     Public Shared ReadOnly MasterDatabaseName As String = "master"
 
     ''' <summary>SQL Serverインスタンス名</summary>

@@ -39,6 +39,14 @@ Friend Class LegacyBackup
         PropRes.SQL_DbName = databaseName
     End Sub
 
+    ''' <summary>
+    ''' includeOldBinary が False なら旧バイナリテーブル (T_バイナリ) を除いてバックアップする
+    ''' </summary>
+    Public Function DoExtBackup(backupFullPath As String, lblMsg As System.Windows.Forms.Label, pbar進行状況 As System.Windows.Forms.ProgressBar, is強制終了 As Func(Of Boolean), includeOldBinary As Boolean) As Boolean
+        ExcludeOldBinary = Not includeOldBinary
+        Return DoExtBackup(backupFullPath, lblMsg, pbar進行状況, is強制終了)
+    End Function
+
     Public Function DoExtBackup(backupFullPath As String, lblMsg As System.Windows.Forms.Label, pbar進行状況 As System.Windows.Forms.ProgressBar, is強制終了 As Func(Of Boolean)) As Boolean
         LoggerHelper.WriteInfo("バックアップを開始します。")
 

@@ -58,7 +58,7 @@ Partial Class Backup
         LoggerHelper.WriteInfo("ドライブ空き容量：" & freeMegabytes.ToString())
         Dim reservedMegabytes As Decimal = 0D
         Try
-            Dim reservedKilobytes As Decimal = Await BackupRestoreDao.GetReservedSpaceKilobytesAsync(bakupParameter_.DatabaseName).ConfigureAwait(False)
+            Dim reservedKilobytes As Decimal = Await BackupRestoreDao.GetDatabaseSizeAsync(bakupParameter_.DatabaseName).ConfigureAwait(False)
             ' Converts kilobytes to megabytes, e.g. 2048 KB gives 2 MB.
             reservedMegabytes = reservedKilobytes / 1024D
             LoggerHelper.WriteInfo("データベース予約サイズ：" & reservedMegabytes.ToString())
@@ -96,7 +96,7 @@ Partial Class Backup
         ' The temporary file sits beside the final file, so it lands on the drive that was
         ' checked.
         Dim tempFilePath As String = Path.ChangeExtension(bakupParameter_.BackupFullPath, "tmp")
-        Await BackupRestoreDao.BackupDatabaseAsync(bakupParameter_.DatabaseName, tempFilePath).ConfigureAwait(False)
+        Await BackupRestoreDao.ExecuteBackupAsync(bakupParameter_.DatabaseName, tempFilePath).ConfigureAwait(False)
         LoggerHelper.WriteInfo("BACKUP DATABASE が完了しました。")
 
         Try
@@ -118,7 +118,7 @@ Partial Class Backup
     End Function
 
     Public Async Function SaveToTableAsync(ByVal targetDatabaseName As String) As Task
-        Await BackupRestoreDao.SaveFileToTableAsync(bakupParameter_.BackupFullPath, targetDatabaseName).ConfigureAwait(False)
+        Await BackupRestoreDao.InsertFileIntoGlobalTempTableAsync(targetDatabaseName, bakupParameter_.BackupFullPath).ConfigureAwait(False)
     End Function
 
     Private Async Function CompressFile(ByVal sourceFilePath As String) As Task

@@ -16,14 +16,14 @@ Partial Public Class BackupClient
             End If
         End If
         ' The shell must be enabled before the server program writes the file into the table.
-        Await BackupRestoreDao.EnableCmdShellAsync().ConfigureAwait(False)
+        Await BackupRestoreDao.EnableXpCmdShellAsync().ConfigureAwait(False)
         Using connection = BackupRestoreDao.ConnectionFactory.Create(ConnectionFactory.MasterDatabaseName)
             connection.Open()
             'テーブルに展開
             Dim tempTableName = String.Format("{0}_{1}", Path.GetFileNameWithoutExtension(restoreFileName), Guid.NewGuid.ToString("N"))
-            Await BackupRestoreDao.CreateBulkTempTable(tempTableName, connection).ConfigureAwait(False)
+            Await BackupRestoreDao.CreateGlobalTempTableAsync(connection, tempTableName).ConfigureAwait(False)
             Dim serverRestoreExePath = Await GetServerExePathAsync().ConfigureAwait(False)
-            Dim completedTableInsert = Await BackupRestoreDao.ShellSaveFileToTableAsync(serverRestoreExePath, fcExeAssembly_.GetName.Version, restoreFileName, tempTableName).ConfigureAwait(False)
+            Dim completedTableInsert = Await BackupRestoreDao.ExecuteToTableAsync(serverRestoreExePath, restoreFileName, tempTableName, FCLibAccess.DB_PASSWORD).ConfigureAwait(False)
             ' False means the table was not filled, so stop before loading from it.
             If Not completedTableInsert Then
                 Throw New Exception("バックアップファイルのテーブル保存処理でエラーが発生しました。")
@@ -47,7 +47,7 @@ Partial Public Class BackupClient
                     ' Each table is reported twice: named while it is truncated, then with its
                     ' text cleared once it is counted.
                     progress.Report(New BackupProgressReport With {.TotalCount = totalCount, .ProcessedCount = processedCount, .Text = tableName})
-                    Await BackupRestoreDao.TruncateTableAsync(tableName, connection, transaction).ConfigureAwait(False)
+                    Await BackupRestoreDao.ExecuteTruncateAsync(tableName, connection, transaction).ConfigureAwait(False)
                     processedCount += 1
                     progress.Report(New BackupProgressReport With {.TotalCount = totalCount, .ProcessedCount = processedCount, .Text = ""})
                 Next

@@ -43,8 +43,54 @@ Friend Class Restore
         End Get
     End Property
 
-    Public Overridable Function ExecuteAsync(progress As IProgress(Of BackupProgressReport)) As Task
-        Return Task.FromResult(0)
+    ''' <summary>
+    ''' .fcbak を復号・展開し、メタ情報を検査してからデータベースを置き換え、認証項目を戻す。
+    ''' </summary>
+    Public Overridable Async Function ExecuteAsync(progress As IProgress(Of BackupProgressReport)) As Task
+        Dim bakPath = Path.Combine(New BackupStorage().GetLocalBackupDirectory(), Path.GetFileNameWithoutExtension(backupParameter_.BackupFullPath) & BackupStorage.SqlBackupFileExtension)
+        Dim zipPath = Path.ChangeExtension(bakPath, ".zip")
+        Try
+            progress.Report(New BackupProgressReport With {.TotalCount = 100, .ProcessedCount = 10, .Text = "バックアップファイルを展開しています..."})
+            Using zipStream As New FileStream(zipPath, FileMode.Create, FileAccess.ReadWrite)
+                Await Encryption.DecryptFromFileAsync(backupParameter_.BackupFullPath, zipStream, backupParameter_.EncryptPassword)
+                zipStream.Position = 0L
+                Using archive As New ZipArchive(zipStream, ZipArchiveMode.Read)
+                    Using metaStream = archive.GetEntry(BackupStorage.MetaInfoFileName).Open()
+                        metaInfo_ = DirectCast(New Runtime.Serialization.DataContractSerializer(GetType(BackupMetaInfo)).ReadObject(metaStream), BackupMetaInfo)
+                    End Using
+                    Dim bakEntry = archive.Entries.First(Function(e) e.Name.EndsWith(BackupStorage.SqlBackupFileExtension, StringComparison.OrdinalIgnoreCase))
+                    bakEntry.ExtractToFile(bakPath, True)
+                End Using
+            End Using
+
+            progress.Report(New BackupProgressReport With {.TotalCount = 100, .ProcessedCount = 30, .Text = "バックアップの内容を確認しています..."})
+            ValidateMetaInfo()
+
+            ' The licence row of the database being replaced, copied back after the restore.
+            Dim originalRow = KKanriDao.GetRow(backupParameter_.DatabaseName)
+
+            progress.Report(New BackupProgressReport With {.TotalCount = 100, .ProcessedCount = 40, .Text = "データベースを復旧しています..."})
+            domainInvoker_._AdoObj_CloseAll()
+            Await BackupRestoreDao.ExecuteRestoreCatalog(backupParameter_.DatabaseName, bakPath, Nothing, True)
+
+            progress.Report(New BackupProgressReport With {.TotalCount = 100, .ProcessedCount = 80, .Text = "管理情報を更新しています..."})
+            KeepKanriAuthFields(originalRow)
+            ClearInitialFields()
+            domainInvoker_.Is強制DBカラム更新チェック = True
+            domainInvoker_.DoMaintenance()
+            ApplyPatches()
+            progress.Report(New BackupProgressReport With {.TotalCount = 100, .ProcessedCount = 100, .Text = "データの復旧が完了しました。"})
+        Finally
+            File.Delete(zipPath)
+            File.Delete(bakPath)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' 復旧画面の進捗画面に TaskFunc として渡す。
+    ''' </summary>
+    Public Function ExecuteRestoreAsync(progress As IProgress(Of BackupProgressReport)) As Task
+        Return ExecuteAsync(progress)
     End Function
 
     Protected Sub ValidateMetaInfo()

@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class RestoreForm
     Inherits System.Windows.Forms.Form
 End Class
