@@ -47,7 +47,8 @@ Friend Class Restore
     ''' .fcbak を復号・展開し、メタ情報を検査してからデータベースを置き換え、認証項目を戻す。
     ''' </summary>
     Public Overridable Async Function ExecuteAsync(progress As IProgress(Of BackupProgressReport)) As Task
-        Dim bakPath = Path.Combine(New BackupStorage().GetLocalBackupDirectory(), Path.GetFileNameWithoutExtension(backupParameter_.BackupFullPath) & BackupStorage.SqlBackupFileExtension)
+        ' Unpacked beside the backup file, where the local SQL Server reads the .bak.
+        Dim bakPath = Path.ChangeExtension(backupParameter_.BackupFullPath, BackupStorage.SqlBackupFileExtension)
         Dim zipPath = Path.ChangeExtension(bakPath, ".zip")
         Try
             progress.Report(New BackupProgressReport With {.TotalCount = 100, .ProcessedCount = 10, .Text = "バックアップファイルを展開しています..."})
