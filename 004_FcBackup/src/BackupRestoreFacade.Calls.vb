@@ -29,14 +29,14 @@ Partial Public Class BackupRestoreFacade
     End Function
 
     ''' <summary>
-    ''' 既定のバックアップフォルダに、ログイン中のデータベースをバックアップする。作成したファイルのパスを返す。
+    ''' 既定のバックアップフォルダに、設定 (PropIni) のデータベースをバックアップする。作成したファイルのパスを返す。
     ''' </summary>
     Public Function ExecuteAsync(fcExeVersion As Version) As Task(Of String)
         Dim parameter As New BackupParameter With {
-            .InstanceName = PropRes.SQL_Instance,
-            .DatabaseName = PropRes.SQL_DbName,
+            .InstanceName = PropIni.MSEE_InstanceName,
+            .DatabaseName = PropIni.MSEE_DbName,
             .UseDefaultBackupDirectory = True,
-            .BackupFileName = BuildBackupFileName(fcExeVersion, PropDB.FC_認証時の事業所番号, PropRes.SQL_DbName, fc.Is体験版ボタン押下による体験版モード, ""),
+            .BackupFileName = BuildBackupFileName(fcExeVersion, PropDB.FC_認証時の事業所番号, PropIni.MSEE_DbName, fc.Is体験版ボタン押下による体験版モード, ""),
             .FirstCareVersion = fcExeVersion
         }
         Return BackupAsync(parameter)
