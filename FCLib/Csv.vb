@@ -54,7 +54,7 @@ Public Class CsvWriter
 End Class
 
 ''' <summary>Whole CSV/text files: lines written at once, or read back into rows of fields (Shift_JIS).</summary>
-Public Class cCsvFile
+Partial Public Class cCsvFile
     ''' <summary>Writes the lines (CR LF after each); False, with the reason shown, when the file cannot be written.</summary>
     Public Shared Function WriteAll(ByVal lines As IEnumerable(Of String), ByVal fileName As String, ByVal enc As Encoding) As Boolean
         Try
