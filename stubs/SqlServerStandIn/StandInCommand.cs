@@ -26,7 +26,7 @@ namespace SqlServerStandIn
         public override bool DesignTimeVisible { get; set; }
         protected override DbConnection DbConnection { get { return connection; } set { connection = (StandInConnection)value; } }
         protected override DbParameterCollection DbParameterCollection { get { return inner.Parameters; } }
-        protected override DbTransaction DbTransaction { get { return inner.Transaction; } set { inner.Transaction = (SqliteTransaction)value; } }
+        protected override DbTransaction DbTransaction { get { return inner.Transaction; } set { if (value != null || inner.Connection != null) inner.Transaction = (SqliteTransaction)value; } }
         protected override DbParameter CreateDbParameter() { return new SqliteParameter(); }
         public override void Cancel() { }
         public override void Prepare() { }

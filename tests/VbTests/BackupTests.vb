@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.IO.Compression
 Imports System.Runtime.Serialization
 Imports FcBackup
+Imports FCLib
 
 Public Class BackupTests
 
@@ -44,6 +45,38 @@ Public Class BackupTests
 
         Assert.Equal(refused, TypeOf ex Is RestoreException AndAlso ex.Message = "製品版からの復旧はできません。")
         Assert.NotNull(ex) ' past the check, the restore goes on to SQL Server, which is not here
+    End Sub
+
+    ''' <summary>
+    ''' The legacy backup writes each table to a .TBL file and zips the Backup folder into the .TB_; the legacy
+    ''' restore unzips it and puts the rows back (through FCLib's data layer on the SQL Server stand-in).
+    ''' </summary>
+    <Fact>
+    Public Sub LegacyBackup_ZipsTheTableFolder_LegacyRestoreUnzipsAndPutsTheRowsBack()
+        aシステム関係_DATA._アウトプット_出力形式 = aシステム関係_DATA._アウトプット_出力形式_enum.Log4net ' a failure is logged, not shown
+        PropRes.SQL_DbName = "BK_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        fc._AdoObj_CloseAll()
+        Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
+        Dim common = "[更新キー] varchar(50), [レコード作成情報] varchar(50), [レコード更新情報] varchar(50), [レコード削除情報] varchar(50), [更新ユーザー情報] varchar(50)"
+        Dim ado As cAdo = fc.AdoObj_Upd
+        ado.ExecCmd("CREATE TABLE [K_管理情報] (" & common & ", [Ver7認証番号] varchar(50), [HA_認証番号] varchar(50), [インストール日時] datetime, [初期インストール日時] datetime, [解約コード] varchar(50), [解約用新規インストール日時] datetime, [前回標準バックアップ日時] datetime, [バックアップ時のバージョン] varchar(50))")
+        ado.ExecCmd("CREATE TABLE [T_メモ] (" & common & ", [本文] varchar(200), [データ] varbinary(max))")
+        Dim text = "一行目" & vbCrLf & "二行目, ""引用"""
+        ado.GetRs_Update("T_メモ", "1 = 0")
+        ado.Append()
+        ado.SetString("本文", text)
+        ado.SetBytes("データ", {0, 1, 255})
+        ado.Update()
+        Dim backupPath = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "a.TB_").Replace("/"c, "\"c)
+
+        Assert.True(New BackupRestoreFacade().ExecuteLegacyBackupSilent(backupPath))
+        ado.ExecCmd("DELETE FROM [T_メモ]")
+        Call New LegacyRestore(PropRes.SQL_ServerName, PropRes.SQL_Instance, PropRes.SQL_DbName, False).DoExtRestore(backupPath, Nothing, Nothing, New FreeEditionInvoker)
+
+        ado.GetRs("SELECT * FROM [T_メモ]")
+        Assert.Equal(1, ado.RecordCount)
+        Assert.Equal(text, ado.GetString("本文"))
+        Assert.Equal(New Byte() {0, 1, 255}, ado.GetBytes("データ"))
     End Sub
 
     Private Class FreeEditionInvoker
