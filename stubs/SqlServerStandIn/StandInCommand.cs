@@ -28,7 +28,6 @@ namespace SqlServerStandIn
         protected override DbParameterCollection DbParameterCollection { get { return inner.Parameters; } }
         SqliteTransaction transaction;
         protected override DbTransaction DbTransaction { get { return transaction; } set { transaction = (SqliteTransaction)value; } }
-        protected override DbTransaction DbTransaction { get { return inner.Transaction; } set { if (value != null || inner.Connection != null) inner.Transaction = (SqliteTransaction)value; } }
         protected override DbParameter CreateDbParameter() { return new SqliteParameter(); }
         public override void Cancel() { }
         public override void Prepare() { }

@@ -79,7 +79,6 @@ namespace SqlServerStandIn
             if (!IsMaster && !File.Exists(file))
                 throw new StandInException(string.Format("Cannot open database \"{0}\" requested by the login. The login failed.", database));
             Inner = new SqliteConnection("Data Source=" + file + ";Version=3;BinaryGUID=False;Pooling=False;Journal Mode=WAL;Default Timeout=30");
-            Inner = new SqliteConnection("Data Source=" + file + ";Version=3;BinaryGUID=False;Pooling=False;Journal Mode=Wal");
             Inner.Open();
             using (var cmd = Inner.CreateCommand())
             {
