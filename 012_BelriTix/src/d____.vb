@@ -109,10 +109,10 @@ Public Shared Function 日付D(ByVal d As Date) As String
 Return Format(d, "dd")
 End Function
 Public Shared Function 日付D_Int(ByVal d As Date) As Integer
-Return s文字関係.ToInt(日付D(d), False)
+Return CInt(日付D(d))
 End Function
 Public Shared Function 日付S_Int(ByVal d As Date) As Integer
-Return s文字関係.ToInt(Format(d, "ss"), False)
+Return CInt(Format(d, "ss"))
 End Function
 '------------------------------------------------------------------
 Public Shared Function 曜日_Index(ByVal d As Date, Optional ByVal is初日は日曜日 As Boolean = True) As Integer
