@@ -27,6 +27,7 @@ Public MustInherit Class AbstractMentenanceBatch
         Dim adoObj As cAdo = mLock.LockDB()
         Try
             adoObj.GetRs_Update("K_管理情報")
+            If adoObj.EOF Then adoObj.Append()
             adoObj.SetString(管理情報_対象フィールド名, "済," & fc.d日付関係.西暦YMDHMS(adoObj.GetObjDate(True)))
             adoObj.Update()
             mLock.UnLockDB(adoObj)

@@ -167,7 +167,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
     ''' " (date) ", e.g. 1, 2, 3 gives "No01-02-003". If no instruction sheet in the list matches
     ''' FK_指示書基準, or its number is 0, an empty entry is returned.
     ''' </summary>
-    Public Function GetCombodata(arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, arrayデータ_指示書 As cデータ_提供サービス計画書_訪問看護指示書()) As FCLib.cComboData
+    Public Function GetCombodata(arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, arrayデータ_指示書 As cデータ_提供サービス計画書_訪問看護指示書()) As FCLib.cComboData Implements Iデータ_提供サービス計画_訪問看護指示書以降.GetCombodata
         Dim 帳票種別呼称 As String = "No"
         Dim iKeikakusyoNo As Integer = 0
         Dim shijisyonum As Integer = 0 '指示書番号が入る
@@ -189,7 +189,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
     End Function
 #End Region
 #Region "インターフェイス実装"
-    Public ReadOnly Property Pk_key As Integer Implements Iデータ_提供サービス計画_訪問看護指示書以降.Pk_key
+    Public ReadOnly Property Pk_key As Integer
         Get
             Return Me.PK_記録書Ⅱ基準
         End Get

@@ -357,7 +357,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                 ' The last page is not added here. It is added after the loop once the footer is
                 ' on it, so a list that ends exactly on row 30 gets the footer on that same page.
                 If i行ループ < i一覧データ_リスト.Count - 1 Then
-                    Me.m印刷処理.PrintDataListOfList.Add(PrintDataList)
+                    m印刷処理.PrintDataListOfList.Add(PrintDataList)
                 End If
                 i行数 = 0
             Else
@@ -371,7 +371,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
         If RowsCount > 0 Then
             Me.PrintFooter月別表示利用者毎(TopPos, PrintDataList, PrintWidth, i一覧データ_リスト.Count)
 
-            Me.m印刷処理.PrintDataListOfList.Add(PrintDataList)
+            m印刷処理.PrintDataListOfList.Add(PrintDataList)
         End If
     End Sub
 

@@ -709,7 +709,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
 
         ' MakeSentence splits the note using 33 as its length argument. Only elements 1 and 2
         ' of the result are printed.
-        oneLineStr = Me.m印刷処理.MakeSentence(Me.特記事項1, 33, vbCrLf, False)
+        oneLineStr = m印刷処理.MakeSentence(Me.特記事項1, 33, vbCrLf, False)
         ' ReDim Preserve makes sure indices 1 and 2 exist when fewer lines come back; missing
         ' ones stay Nothing. It also drops any lines past index 2, so at most two lines of the
         ' note appear.
@@ -966,7 +966,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
             .height = 70
             .width = 1520 + 60
         End With
-        oneLineStr = Me.m印刷処理.MakeSentence(Me.特記事項2, 33, vbCrLf, False)
+        oneLineStr = m印刷処理.MakeSentence(Me.特記事項2, 33, vbCrLf, False)
         ReDim Preserve oneLineStr(2)
         oneCell = oneCell.CellCopy(oneCell, strList, 印刷セル_コピー方向.なし, 1)
         oneCell.Text1 = oneLineStr(1)
@@ -1262,7 +1262,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
             .width = 1520 + 60
         End With
 
-        oneLineStr = Me.m印刷処理.MakeSentence(Me.特記事項3, 33, vbCrLf, False)
+        oneLineStr = m印刷処理.MakeSentence(Me.特記事項3, 33, vbCrLf, False)
         ReDim Preserve oneLineStr(2)
         oneCell = oneCell.CellCopy(oneCell, strList, 印刷セル_コピー方向.なし, 1)
         oneCell.Text1 = oneLineStr(1)
@@ -1476,7 +1476,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
             .height = 70
             .width = 1520 + 60
         End With
-        oneLineStr = Me.m印刷処理.MakeSentence(Me.特記事項4, 33, vbCrLf, False)
+        oneLineStr = m印刷処理.MakeSentence(Me.特記事項4, 33, vbCrLf, False)
         ReDim Preserve oneLineStr(2)
         oneCell = oneCell.CellCopy(oneCell, strList, 印刷セル_コピー方向.なし, 1)
         oneCell.Text1 = oneLineStr(1)
@@ -1645,7 +1645,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
             .height = 70
             .width = 1520 + 60
         End With
-        oneLineStr = Me.m印刷処理.MakeSentence(Me.特記事項5, 33, vbCrLf, False)
+        oneLineStr = m印刷処理.MakeSentence(Me.特記事項5, 33, vbCrLf, False)
         ReDim Preserve oneLineStr(2)
         oneCell = oneCell.CellCopy(oneCell, strList, 印刷セル_コピー方向.なし, 1)
         oneCell.Text1 = oneLineStr(1)
@@ -1775,7 +1775,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
             .height = 70
             .width = 1520 + 60
         End With
-        oneLineStr = Me.m印刷処理.MakeSentence(Me.特記事項6, 33, vbCrLf, False)
+        oneLineStr = m印刷処理.MakeSentence(Me.特記事項6, 33, vbCrLf, False)
         ReDim Preserve oneLineStr(2)
         oneCell = oneCell.CellCopy(oneCell, strList, 印刷セル_コピー方向.なし, 1)
         oneCell.Text1 = oneLineStr(1)
@@ -1788,7 +1788,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
         oneCell.NoFrame = True
         ' The finished page is queued as one entry only after every cell has been built. If
         ' anything throws before this point, nothing for this sheet is queued.
-        Me.m印刷処理.PrintDataListOfList.Add(strList)
+        m印刷処理.PrintDataListOfList.Add(strList)
 
 
     End Sub

@@ -193,7 +193,7 @@ Partial Public Class c月間DB_データ
     ''' True only for independent fixed-rate or fixed-amount services whose master 算定単位 is 2. A
     ''' missing master code gives False.
     ''' </summary>
-    Public ReadOnly Property Is日単位_総合事業定率定額() As Boolean Implements I介護スケジュール_初回加算.Is日単位_総合事業定率定額
+    Public ReadOnly Property Is日単位_総合事業定率定額() As Boolean
         Get
             Dim wサービス種類2 = Mid(対象_サービス種類, 1, 2)
             If c請求_基本.is総合事業_独自定率サービス(wサービス種類2) OrElse
@@ -223,7 +223,7 @@ Partial Public Class c月間DB_データ
         End Get
     End Property
 
-    Public Property 対象_XX_ADL値() As String Implements I介護スケジュール_初回加算.対象_XX_ADL値
+    Public Property 対象_XX_ADL値() As String
         Get
             Return 対象_通所_ADL値
         End Get
@@ -232,7 +232,7 @@ Partial Public Class c月間DB_データ
         End Set
     End Property
 
-    Public Property 対象_XX_ADL値_測定日() As Date Implements I介護スケジュール_初回加算.対象_XX_ADL値_測定日
+    Public Property 対象_XX_ADL値_測定日() As Date
         Get
             Return 対象_通所_ADL値測定日
         End Get

@@ -51,7 +51,7 @@ Partial Public Class c週間DB_データ
     ''' This interface property shares storage with 対象_XX_同一建物減算_1or2. Writing either changes
     ''' both.
     ''' </summary>
-    Public Property 対象_XX_同一建物居住減算_20人以上or50人以上 As String Implements I介護スケジュール_初回加算.対象_XX_同一建物居住減算_20人以上or50人以上
+    Public Property 対象_XX_同一建物居住減算_20人以上or50人以上 As String
         Get
             Return 対象_XX_同一建物減算_1or2
         End Get

@@ -31,7 +31,7 @@ Partial Public Class c週間DB_データ
     ''' writes the "初回：" entry in 対象_個別項目09, a field that the type 16 discharge date and a type 66
     ''' reduction also use.
     ''' </summary>
-    Public Property 対象_13_初回加算 As String Implements I介護スケジュール_初回加算.対象_13_初回加算
+    Public Property 対象_13_初回加算 As String
         Get
             Return Replace(対象_個別項目09, "初回：", "")
         End Get
@@ -41,7 +41,7 @@ Partial Public Class c週間DB_データ
         End Set
     End Property
 
-    Public Property 対象_13_区分_特別管理 As String Implements I介護スケジュール_初回加算.対象_13_区分_特別管理
+    Public Property 対象_13_区分_特別管理 As String
         Get
             Select Case Intサービス種類
                 ' 対象_個別項目10 also carries "療送：" for types 15 and 78 and "生活：" for type 16. The type
@@ -60,7 +60,7 @@ Partial Public Class c週間DB_データ
     ''' <summary>
     '''初回/03/07/10連携
     ''' </summary>
-    Public Property 対象_13_介護連携強化加算_出席日 As DateTime Implements I介護スケジュール_初回加算.対象_13_介護連携強化加算_出席日
+    Public Property 対象_13_介護連携強化加算_出席日 As DateTime
         Get
             Dim S As String = Replace(対象_個別項目11, "出席：", "")
             対象_13_介護連携強化加算_出席日 = New DateTime
@@ -75,7 +75,7 @@ Partial Public Class c週間DB_データ
         End Set
     End Property
 
-    Public Property 対象_13_退院時共同指導加算_指導日 As DateTime Implements I介護スケジュール_初回加算.対象_13_退院時共同指導加算_指導日
+    Public Property 対象_13_退院時共同指導加算_指導日 As DateTime
         Get
             Dim S As String = Replace(対象_個別項目12, "指導：", "")
             Dim ret As New DateTime
@@ -99,7 +99,7 @@ Partial Public Class c週間DB_データ
     ''' <summary>　''訪看療養_退院時共同指導加算
     '''２回目指導の場合に使用
     ''' </summary>
-    Public Property 対象_7X_退院時共同指導加算_指導日2回目 As DateTime Implements I介護スケジュール_初回加算.対象_7X_退院時共同指導加算_指導日2回目
+    Public Property 対象_7X_退院時共同指導加算_指導日2回目 As DateTime
         Get
             Dim ret As DateTime
             Select Case Intサービス種類
@@ -127,7 +127,7 @@ Partial Public Class c週間DB_データ
     ''' <summary>
     '''訪看療養_看護体制強化加算
     ''' </summary>
-    Public Property 対象_13_看護体制強化加算 As String Implements I介護スケジュール_初回加算.対象_13_看護体制強化加算
+    Public Property 対象_13_看護体制強化加算 As String
         Get
             Select Case Intサービス種類
                 ' 対象_個別項目16 also holds "移行：" for type 14 and "地域：" for type 16, so only types 13

@@ -466,12 +466,12 @@ Partial Public Class c月間DB_データ
     End Sub
 
 #Region "I介護スケジュール_初回加算"
-    Public ReadOnly Property Is同一建物居住減算 As Boolean Implements I介護スケジュール_初回加算.Is同一建物居住減算
+    Public ReadOnly Property Is同一建物居住減算 As Boolean
         Get
             Return (2 = fc.ToInt(Me.対象_XX_同一建物居住減算, False) OrElse 3 = fc.ToInt(Me.対象_XX_同一建物居住減算, False))
         End Get
     End Property
-    Public ReadOnly Property 対象_11_サービス提供責任者減算 As String Implements I介護スケジュール_初回加算.対象_11_サービス提供責任者減算
+    Public ReadOnly Property 対象_11_サービス提供責任者減算 As String
         Get
             Return CStr(IIf((0 < InStr(対象_サービスコード名称, "・" & Ver4対応_サービスコード.Get訪問介護_サービス提供責任者減算_文字列(Me.サービス開始日時))), "2.該当", "1.非該当"))
         End Get

@@ -169,7 +169,7 @@ Public Class cデータ_ケア記録用_バイタル記録
         End Get
     End Property
 
-    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータto記録行Ctl
+    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
         Ctl.ShowDataToScreen(Me, m検索_職種)
     End Sub
     ''' <summary>
@@ -241,23 +241,23 @@ Public Class cデータ_ケア記録用_バイタル記録
             Return W_str
         End Get
     End Property
-    ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_ケア記録.GetStringソート用利用者名, Iデータ_レポート.GetStringソート用利用者名
+    ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_レポート.GetStringソート用利用者名
         Get
             ' This returns the same adjusted kana as GetStringソート用利用者氏名カナ.
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(GetString利用者キー).simeiKana)
         End Get
     End Property
-    ReadOnly Property GetString利用者名() As String Implements Iデータ_ケア記録.GetString利用者名, Iデータ_レポート.GetString利用者名
+    ReadOnly Property GetString利用者名() As String Implements Iデータ_レポート.GetString利用者名
         Get
             Return 氏名
         End Get
     End Property
-    ReadOnly Property GetImage掲載() As Image Implements Iデータ_ケア記録.GetImage掲載, Iデータ_レポート.GetImage掲載
+    ReadOnly Property GetImage掲載() As Image Implements Iデータ_レポート.GetImage掲載
         Get
             Return cレポート一覧.Get掲載イメージ(期間_選択項目, True)
         End Get
     End Property
-    ReadOnly Property GetImage内容() As Image Implements Iデータ_ケア記録.GetImage内容, Iデータ_レポート.GetImage内容
+    ReadOnly Property GetImage内容() As Image Implements Iデータ_レポート.GetImage内容
         Get
             Return Nothing
         End Get
@@ -338,7 +338,7 @@ Public Class cデータ_ケア記録用_入浴記録
         End Get
     End Property
 
-    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータto記録行Ctl
+    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
         Ctl.ShowDataToScreen(Me, m検索_職種)
     End Sub
     Public Function CreateDlgケア記録(IsNew As Boolean, 設定画面ID As String) As Form Implements Iデータ_ケア記録.CreateDlgケア記録, Iデータ_レポート.CreateDlgケア記録
@@ -401,23 +401,23 @@ Public Class cデータ_ケア記録用_入浴記録
             Return W_str
         End Get
     End Property
-    ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_ケア記録.GetStringソート用利用者名, Iデータ_レポート.GetStringソート用利用者名
+    ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_レポート.GetStringソート用利用者名
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(GetString利用者キー).simeiKana)
         End Get
     End Property
-    ReadOnly Property GetString利用者名() As String Implements Iデータ_ケア記録.GetString利用者名, Iデータ_レポート.GetString利用者名
+    ReadOnly Property GetString利用者名() As String Implements Iデータ_レポート.GetString利用者名
         Get
             Return 氏名
         End Get
     End Property
 
-    ReadOnly Property GetImage掲載() As Image Implements Iデータ_ケア記録.GetImage掲載, Iデータ_レポート.GetImage掲載
+    ReadOnly Property GetImage掲載() As Image Implements Iデータ_レポート.GetImage掲載
         Get
             Return cレポート一覧.Get掲載イメージ(期間_選択項目, True)
         End Get
     End Property
-    ReadOnly Property GetImage内容() As Image Implements Iデータ_ケア記録.GetImage内容, Iデータ_レポート.GetImage内容
+    ReadOnly Property GetImage内容() As Image Implements Iデータ_レポート.GetImage内容
         Get
             Return Nothing
         End Get
@@ -523,7 +523,7 @@ Public Class cデータ_ケア記録用_排泄記録
         End Get
     End Property
 
-    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータto記録行Ctl
+    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
         Ctl.ShowDataToScreen(Me, m検索_職種)
     End Sub
     Public Function CreateDlgケア記録(IsNew As Boolean, 設定画面ID As String) As Form Implements Iデータ_ケア記録.CreateDlgケア記録, Iデータ_レポート.CreateDlgケア記録
@@ -582,22 +582,22 @@ Public Class cデータ_ケア記録用_排泄記録
             Return W_str
         End Get
     End Property
-    ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_ケア記録.GetStringソート用利用者名, Iデータ_レポート.GetStringソート用利用者名
+    ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_レポート.GetStringソート用利用者名
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(GetString利用者キー).simeiKana)
         End Get
     End Property
-    ReadOnly Property GetString利用者名() As String Implements Iデータ_ケア記録.GetString利用者名, Iデータ_レポート.GetString利用者名
+    ReadOnly Property GetString利用者名() As String Implements Iデータ_レポート.GetString利用者名
         Get
             Return 氏名
         End Get
     End Property
-    ReadOnly Property GetImage掲載() As Image Implements Iデータ_ケア記録.GetImage掲載, Iデータ_レポート.GetImage掲載
+    ReadOnly Property GetImage掲載() As Image Implements Iデータ_レポート.GetImage掲載
         Get
             Return cレポート一覧.Get掲載イメージ(期間_選択項目, True)
         End Get
     End Property
-    ReadOnly Property GetImage内容() As Image Implements Iデータ_ケア記録.GetImage内容, Iデータ_レポート.GetImage内容
+    ReadOnly Property GetImage内容() As Image Implements Iデータ_レポート.GetImage内容
         Get
             Return Nothing
         End Get

@@ -1,6 +1,5 @@
 Public MustInherit Class cデータ_計画書2Base
     Inherits cデータ_基本
-    Implements IGridActionData
     Public FK_計画_基準 As Integer
     Public FK_利用者 As String
     ''' <summary>
@@ -15,13 +14,13 @@ Public MustInherit Class cデータ_計画書2Base
 
     Public MustOverride Function CreateChildWithDescendants() As cデータ_計画書2Base
     Public MustOverride Sub RenumberChild詳細番号(child As cデータ_計画書2Base)
-    Public ReadOnly Property Bound_Self As cデータ_計画書2Base Implements IGridActionData.Bound_Self
+    Public ReadOnly Property Bound_Self As cデータ_計画書2Base
         Get
             Return Me
         End Get
     End Property
 
-    Public ReadOnly Property Bound_InstanceId As String Implements IGridActionData.Bound_InstanceId
+    Public ReadOnly Property Bound_InstanceId As String
         Get
             Return mInstanceId.ToString
         End Get

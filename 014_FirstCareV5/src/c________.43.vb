@@ -1,7 +1,7 @@
 Imports FCLib
 
 ' なぜこれは viewモデル にならないのだ ... いっしょじゃんね...
-Public Class cデータ_上限価格 : Inherits cデータ_基本 : Implements IGridActionData
+Public Class cデータ_上限価格 : Inherits cデータ_基本
 
 #Region "定数定義"
     Public Shared ReadOnly TBL_福祉用具_厚労省 As String = "M_登録情報_福祉用具_厚労省"
@@ -25,7 +25,7 @@ Public Class cデータ_上限価格 : Inherits cデータ_基本 : Implements I
 #End Region
 
 
-    Public ReadOnly Property _商品コード As String Implements IGridActionData._商品コード
+    Public ReadOnly Property _商品コード As String
         Get
             Return 商品コード
         End Get
@@ -35,7 +35,7 @@ Public Class cデータ_上限価格 : Inherits cデータ_基本 : Implements I
     ''' DataGridView に表示できるように和暦年月に編集して返す
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property _価格適用開始年月 As String Implements IGridActionData._価格適用開始年月
+    Public ReadOnly Property _価格適用開始年月 As String
         Get
             Return fc.d日付関係.和暦YM(DateJp.CDate(String.Format("{0}-{1}-01", 価格適用開始年月.Substring(0, 4), 価格適用開始年月.Substring(4, 2))), False) & " ～"
         End Get
@@ -45,7 +45,7 @@ Public Class cデータ_上限価格 : Inherits cデータ_基本 : Implements I
     ''' DataGridView に表示できるように和暦年月に編集して返す
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property _価格適用終了年月 As String Implements IGridActionData._価格適用終了年月
+    Public ReadOnly Property _価格適用終了年月 As String
         Get
             If 価格適用終了年月 = "999999" Then
                 ' 規定の値が入っていた場合は（現在、有効であれば）空欄にする
@@ -60,7 +60,7 @@ Public Class cデータ_上限価格 : Inherits cデータ_基本 : Implements I
     ''' XtraInputBox などで使用可
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property _価格適用年月 As String Implements IGridActionData._価格適用年月
+    Public ReadOnly Property _価格適用年月 As String
         Get
             Dim t As String = fc.d日付関係.和暦YM(DateJp.CDate(String.Format("{0}-{1}-01", 価格適用開始年月.Substring(0, 4), 価格適用開始年月.Substring(4, 2))), False) & " ～ "
             If 価格適用終了年月 = "999999" Then
@@ -72,37 +72,37 @@ Public Class cデータ_上限価格 : Inherits cデータ_基本 : Implements I
         End Get
     End Property
 
-    Public ReadOnly Property _法人名 As String Implements IGridActionData._法人名
+    Public ReadOnly Property _法人名 As String
         Get
             Return 法人名
         End Get
     End Property
 
-    Public ReadOnly Property _商品名 As String Implements IGridActionData._商品名
+    Public ReadOnly Property _商品名 As String
         Get
             Return 商品名
         End Get
     End Property
 
-    Public ReadOnly Property _型番 As String Implements IGridActionData._型番
+    Public ReadOnly Property _型番 As String
         Get
             Return 型番
         End Get
     End Property
 
-    Public ReadOnly Property _更新キー As String Implements IGridActionData._更新キー
+    Public ReadOnly Property _更新キー As String
         Get
             Return __更新キー__
         End Get
     End Property
 
-    Public ReadOnly Property _全国平均貸与価格 As String Implements IGridActionData._全国平均貸与価格
+    Public ReadOnly Property _全国平均貸与価格 As String
         Get
             Return String.Format("{0:#,0} 円", Int64.Parse(全国平均貸与価格_円))
         End Get
     End Property
 
-    Public ReadOnly Property _貸与価格の上限 As String Implements IGridActionData._貸与価格の上限
+    Public ReadOnly Property _貸与価格の上限 As String
         Get
             Return String.Format("{0:#,0} 円", Int64.Parse(貸与価格の上限_円))
         End Get

@@ -498,13 +498,13 @@ Public Class cデータ_機能訓練記録01_基本
         End Get
     End Property
 
-    Public ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_ケア記録.GetStringソート用利用者名
+    Public ReadOnly Property GetStringソート用利用者名() As String
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(Me.GetString利用者キー).simeiKana)
         End Get
     End Property
 
-    Public ReadOnly Property GetString利用者名() As String Implements Iデータ_ケア記録.GetString利用者名, Iデータ_レポート.GetString利用者名
+    Public ReadOnly Property GetString利用者名() As String Implements Iデータ_レポート.GetString利用者名
         Get
             Return 利用者_氏名
         End Get

@@ -137,7 +137,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     ''' Chooses the copy label drawn by PrintHeader: "事業所控" when True, "利用者控" when False. It has no
     ''' effect unless the ini setting 計画書_療養管理指導_控印刷 is non-empty.
     ''' </summary>
-    Public Property Is事業所控 As Boolean Implements Iデータ_居宅療養管理指導計画書.Is事業所控
+    Public Property Is事業所控 As Boolean
         Get
             Return _Is事業所控
         End Get

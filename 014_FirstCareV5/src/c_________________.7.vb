@@ -140,7 +140,7 @@ Public Class c提供サービス計画書_印刷_通所介護
         Dim tDataList As New List(Of c印刷_Cell)
         Dim 全体の印刷可能幅 As Integer
 
-        全体の印刷可能幅 = Me.m印刷処理.PrintableSize.Width
+        全体の印刷可能幅 = m印刷処理.PrintableSize.Width
 
         '帳票種類系
         With Me.Dlg印刷_通所介護
@@ -174,7 +174,7 @@ Public Class c提供サービス計画書_印刷_通所介護
             xデータForcast計画.PrintKeikakusyo(Me.データ_基本情報, 全体の印刷可能幅, tDataList, Me.Is題名に介護予防をつける)
             'tDataListをAddする以外の約束は無い
 
-            Me.m印刷処理.PrintDataListOfList.Add(tDataList)
+            m印刷処理.PrintDataListOfList.Add(tDataList)
         End If
 
         '機能訓練計画書
@@ -232,12 +232,12 @@ Public Class c提供サービス計画書_印刷_通所介護
 
                 ' The training plan body is 50 narrower than the page; the consent block below
                 ' uses the full width.
-                xPrint機能訓練計画書.doPrint機能訓練計画書(Me.m印刷処理.PrintDataListOfList, refTop, 全体の印刷可能幅 - 50)
+                xPrint機能訓練計画書.doPrint機能訓練計画書(m印刷処理.PrintDataListOfList, refTop, 全体の印刷可能幅 - 50)
 
                 ' Takes the last page list the training plan produced, so the consent and delivery
                 ' block is appended to its final page; at least one list must exist or the index
                 ' is -1.
-                Dim x機能訓練同意欄列 As List(Of c印刷_Cell) = Me.m印刷処理.PrintDataListOfList(Me.m印刷処理.PrintDataListOfList.Count - 1)
+                Dim x機能訓練同意欄列 As List(Of c印刷_Cell) = m印刷処理.PrintDataListOfList(m印刷処理.PrintDataListOfList.Count - 1)
 
                 ' Builds a fresh copy of the day-care plan data for its consent text and office;
                 ' this also writes the selected office to PropIni_ again.

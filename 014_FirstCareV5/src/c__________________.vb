@@ -160,18 +160,18 @@ End Class
            ' in the plain preview; False builds the ActiveReports preview with the new layout.
            If m_Is簡易アセスメント印刷 = True Then
                mデータ_簡易アセスメント.PrintKeikakusyo(w印刷データ, False)
-               Me.m印刷処理.PrintDataListOfList = w印刷データ
+               m印刷処理.PrintDataListOfList = w印刷データ
                w印刷プレビュー.Show(0, w印刷データ.Count - 1)
            Else
 
                Dim wプレビュー As BelriTix.c印刷プレビュー変換
-               Dim w印刷定義 As BelriTix.c印刷関連_定義 = Me.m印刷処理.Get印刷設定ForActiveReports
+               Dim w印刷定義 As BelriTix.c印刷関連_定義 = m印刷処理.Get印刷設定ForActiveReports
                Dim w利用者 As cCashRiyosya = mCashManager.Get利用者情報(mデータ_簡易アセスメント.FK_利用者)
 
                wプレビュー = New BelriTix.c印刷プレビュー変換(BelriTix.AR_en.印刷_方向.縦, w利用者.simei & "様 標準アセスメント", w印刷定義, True)
                mデータ_簡易アセスメント.PrintKeikakusyo(w印刷データ, True)
-               Me.m印刷処理.PrintDataListOfList = w印刷データ
-               wプレビュー.PrintDataListOfList = Me.m印刷処理.Convert印刷CellsToActiveReports
+               m印刷処理.PrintDataListOfList = w印刷データ
+               wプレビュー.PrintDataListOfList = m印刷処理.Convert印刷CellsToActiveReports
                ' This is the last page index, so an empty list gives -1.
                Dim cnt As Integer = wプレビュー.PrintDataListOfList.Count - 1
 

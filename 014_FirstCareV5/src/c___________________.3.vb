@@ -282,7 +282,7 @@ Public Class cデータ_チェックインチェックアウト記録
         End Get
     End Property
 
-    Public ReadOnly Property GetImage内容() As Image Implements Iデータ_ケア記録.GetImage内容
+    Public ReadOnly Property GetImage内容() As Image
         Get
             'レポート用ケア記録一覧の添付データ編集に使用するプロパティー
 
@@ -308,33 +308,33 @@ Public Class cデータ_チェックインチェックアウト記録
     ''' レポート用ケア記録一覧の掲載データ編集に使用するプロパティー
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property GetImage掲載() As Image Implements Iデータ_ケア記録.GetImage掲載
+    Public ReadOnly Property GetImage掲載() As Image
         Get
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property GetDateソート用掲載期限日() As Date Implements Iデータ_ケア記録.GetDateソート用掲載期限日
+    Public ReadOnly Property GetDateソート用掲載期限日() As Date
         Get
             ' Nothing here becomes Date's default value, not a null.
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property GetInteger掲載期間() As Integer Implements Iデータ_ケア記録.GetInteger掲載期間
+    Public ReadOnly Property GetInteger掲載期間() As Integer
         Get
             ' Nothing here becomes 0.
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_ケア記録.GetStringソート用利用者名
+    Public ReadOnly Property GetStringソート用利用者名() As String
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(Me.GetString利用者キー).simeiKana)
         End Get
     End Property
 
-    Public ReadOnly Property GetString利用者名() As String Implements Iデータ_ケア記録.GetString利用者名
+    Public ReadOnly Property GetString利用者名() As String
         Get
             Return mCashManager.Get利用者情報(Me.GetString利用者キー).simei
         End Get

@@ -122,7 +122,7 @@ Partial Public Class cデータ_療養管理_支援向け診療情報提供書
 
 #Region "計画書印刷メソッド"
 
-    Public Sub PrintKeikakusyo(ByVal printWidth As Integer) Implements Iデータ_居宅療養管理指導計画書.PrintKeikakusyo
+    Public Sub PrintKeikakusyo(ByVal printWidth As Integer)
         Dim pdList As New List(Of c印刷_Cell)
         ' Must be a fresh empty list so that the first 複数行印刷メソッド call prints page 1 with the
         ' recipient block.

@@ -73,7 +73,7 @@ Public Class cデータ_提供サービス計画書_訪問看護報告書
     ''' and report 5 give "No03-12-05 (…) ". When the linked instruction or its plan is not found,
     ''' the text and key are both empty.
     ''' </summary>
-    Public Function GetCombodata(arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As cComboData
+    Public Function GetCombodata(arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As cComboData Implements Iデータ_提供サービス計画_訪問看護指示書以降.GetCombodata
 
         Dim keikaku As Integer = 0
         Dim uid As Integer = 0

@@ -51,7 +51,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
     ''' Builds the selection label from the plan number, document number, period and a one-character
     ''' kind marker.
     ''' </summary>
-    Public Function GetCombodata(ByVal arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, ByVal arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData
+    Public Function GetCombodata(ByVal arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, ByVal arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData Implements Iデータ_提供サービス計画_訪問看護指示書以降.GetCombodata
 
         Dim s_Combowork As String
         Dim int計画書番号 As Integer = 0

@@ -10,7 +10,7 @@ Public Class cデータ_提供サービス計画書_訪問看護計画書
     ''' basic info by that instruction's FK_計画基準. With no match a number stays 0 and prints as "00";
     ''' with several matches the last one wins. The local 計画書番号 hides the field of the same name.
     ''' </summary>
-    Public Function GetCombodata(ByVal arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, ByVal arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData
+    Public Function GetCombodata(ByVal arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, ByVal arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData Implements Iデータ_提供サービス計画_訪問看護指示書以降.GetCombodata
         Dim 計画書番号 As Integer : Dim 指示書番号 As Integer
         For Each 指示書 As cデータ_提供サービス計画書_訪問看護指示書 In arrayデータ_指示書
             If 指示書.PK_指示書基準 = FK_指示書基準 Then
@@ -26,15 +26,15 @@ Public Class cデータ_提供サービス計画書_訪問看護計画書
     End Function
     'Iデータ_基本以降 **********************************
     'key情報
-    Public ReadOnly Property Pk_key As Integer Implements Iデータ_提供サービス計画_訪問看護指示書以降.Pk_key
+    Public ReadOnly Property Pk_key As Integer
         Get
             ' The plan's own key.
             Return PK_計画書基準
         End Get
     End Property
     'Iデータ_基本 ***************************************
-    Public Overloads Property _pBase基本情報 As cデータ_提供サービス計画書_基本 Implements Iデータ_提供サービス計画_訪問看護指示書以降._pBase基本情報
-    Public Overloads Property _pBase指示書情報 As cデータ_提供サービス計画書_訪問看護指示書 Implements Iデータ_提供サービス計画_訪問看護指示書以降._pBase指示書情報
+    Public Overloads Property _pBase基本情報 As cデータ_提供サービス計画書_基本
+    Public Overloads Property _pBase指示書情報 As cデータ_提供サービス計画書_訪問看護指示書
     '***************************************************************************************************************
     '***************************************************************************************************************
 

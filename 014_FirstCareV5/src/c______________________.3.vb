@@ -161,7 +161,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
     Public 訪問職種 As String
     Public 現病歴等 As String
 
-    Public ReadOnly Property Pk_key As Integer Implements Iデータ_提供サービス計画_訪問看護指示書以降.Pk_key
+    Public ReadOnly Property Pk_key As Integer
         Get
             Return PK_記録書Ⅰ基準
         End Get
@@ -174,7 +174,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
     ''' Example: plan 1, instruction 3, record 2 gives "No01-03-02 (…)". The value is 更新キー. An
     ''' empty entry is returned when no instruction matches FK_指示書基準 or its number is 0.
     ''' </summary>
-    Public Function GetCombodata(arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData
+    Public Function GetCombodata(arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData Implements Iデータ_提供サービス計画_訪問看護指示書以降.GetCombodata
         Dim lngNo As Integer = 0
         Dim lng指示書No As Integer = 0
         Dim Str適用期間 As String

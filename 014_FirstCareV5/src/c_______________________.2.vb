@@ -94,7 +94,7 @@ Public Class cデータ_提供サービス計画書_訪問看護情報提供書
     ''' municipality give "No01-02-03 (&lt;year-month&gt;) 市". The format "0#" pads to two digits
     ''' but does not cut, so 123 stays "123".
     ''' </summary>
-    Public Function GetCombodata(ByVal arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, ByVal arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData
+    Public Function GetCombodata(ByVal arrayデータ_基本情報() As cデータ_提供サービス計画書_基本情報_訪問看護, ByVal arrayデータ_指示書() As cデータ_提供サービス計画書_訪問看護指示書) As FCLib.cComboData Implements Iデータ_提供サービス計画_訪問看護指示書以降.GetCombodata
         Dim f計画書番号 As Integer = 0
         Dim f指示書番号 As Integer = 0
         For Each wデータ In arrayデータ_指示書

@@ -3089,7 +3089,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
         Dim w印刷_A As New c印刷プレビュー(en.印刷_方向.横, "付帯サービス一覧表")
 
-        Me.m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+        m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
         Dim wList_Cele As New List(Of c印刷_Cell)
         Dim wtop As Integer = 0
         Dim Page As Integer = 1
@@ -3110,7 +3110,7 @@ Public Class c利用管理_居住利用_共通_全利用者
             Page = 1
 
             Call PrintHeader(wList_Cele, wカラムList_1, wtop, Page, i, w一括印刷用_カラムList.Count)
-            Me.m印刷処理.PrintDataListOfList.Add(wList_Cele)
+            m印刷処理.PrintDataListOfList.Add(wList_Cele)
 
             For ii As Integer = 0 To m全利用者_居住利用リスト.Count - 1
 
@@ -3124,7 +3124,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
                     Call PrintHeader(wList_Cele, wカラムList_1, wtop, Page, i, w一括印刷用_カラムList.Count)
 
-                    Me.m印刷処理.PrintDataListOfList.Add(wList_Cele)
+                    m印刷処理.PrintDataListOfList.Add(wList_Cele)
 
                 End If
 
@@ -3139,7 +3139,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
         Next
 
-        w印刷_A.Show(0, Me.m印刷処理.PrintDataListOfList.Count - 1)
+        w印刷_A.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
 
         Return True
 
@@ -3154,7 +3154,7 @@ Public Class c利用管理_居住利用_共通_全利用者
     Dim wid当月請求合計 As Integer
     Private Sub PrintHeader(ByVal pdList As List(Of c印刷_Cell), ByVal aカラムList() As cデータ_登録_有料サービスBase, ByRef RefTop As Integer, ByVal PageNo As Integer, ByVal Page_holz_No As Integer, ByVal Page_holz_cnt As Integer)
 
-        Dim Right印刷可能サイズ As Integer = Me.m印刷処理.PrintableSize.Width
+        Dim Right印刷可能サイズ As Integer = m印刷処理.PrintableSize.Width
 
         Dim pd1 As New c印刷_Cell
         pdList.Add(pd1)
@@ -3188,7 +3188,7 @@ Public Class c利用管理_居住利用_共通_全利用者
                 .Text1 &= " - " & Page_holz_No
             End If
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央揃え
-            .width = Me.m印刷処理.PrintableSize.Width
+            .width = m印刷処理.PrintableSize.Width
 
         End With
         '----[対象年月]-------------------
@@ -3480,7 +3480,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
     Private Sub PrintFooter(ByVal pdList As List(Of c印刷_Cell), ByVal aカラムList() As cデータ_登録_有料サービスBase, ByRef RefTop As Integer, ByVal PageNo As Integer, ByVal Page_holz_No As Integer, ByVal Page_holz_cnt As Integer)
 
-        Dim Right印刷可能サイズ As Integer = Me.m印刷処理.PrintableSize.Width
+        Dim Right印刷可能サイズ As Integer = m印刷処理.PrintableSize.Width
 
         Dim pd12 As New c印刷_Cell
         Dim pd13 As c印刷_Cell

@@ -1,0 +1,38 @@
+Imports FCLib
+
+''' <summary>
+''' 014's start-up maintenance batches (AbstractMentenanceBatch): a batch does its work once per
+''' database and stamps its K_管理情報 field. Runs in DataLayerTests' database (014's schema script
+''' through the SQL Server stand-in), so the two never run side by side.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    Private Shared Function Read利用サービス78(user As String) As String
+        fc.AdoObj_Seq.GetRs_SelectAll("M_利用者_個人", String.Format("[PK_利用者] = '{0}'", user), "")
+        Return fc.AdoObj_Seq.GetString("種類78_地域密着型通所介護")
+    End Function
+
+    <Fact>
+    Public Sub MaintenanceBatch_RunsOncePerDatabase()
+        For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("PK_利用者", "MB1")
+            rec.SetString("種類15_通所介護", "1")
+        Next
+        Dim batch As New FirstCareV5.MentenanceBatch78利用者情報_利用サービス更新()
+
+        batch.doMentenance()
+        Assert.Equal("1", Read利用サービス78("MB1"))
+        fc.AdoObj_Seq.GetRs_SelectAll("K_管理情報", "", "")
+        Assert.StartsWith("済,", fc.AdoObj_Seq.GetString("データ更新情報_78利用情報_更新日"))
+
+        With fc.AdoObj_Upd
+            .GetRs_Update("M_利用者_個人", "[PK_利用者] = 'MB1'")
+            .SetString("種類78_地域密着型通所介護", "")
+            .Update()
+        End With
+        batch.doMentenance()
+        Assert.Equal("", Read利用サービス78("MB1"))
+    End Sub
+
+End Class
