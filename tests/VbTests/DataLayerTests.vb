@@ -1,5 +1,8 @@
 Imports FCLib
 
+' The data-layer tests share FCLib's session (PropRes.SQL_DbName, fc.AdoObj_*): they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The data layer against a database made from 014's schema script, through the SQL Server stand-in that
 ''' app.config registers and names.
