@@ -4,6 +4,9 @@ Imports System.Runtime.Serialization
 Imports FcBackup
 Imports FCLib
 
+' FCLib keeps its session (PropRes, fc.AdoObj_*) in shared state: test classes that use it must not run side by side.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class BackupTests
 
     <Fact>
