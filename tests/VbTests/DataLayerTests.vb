@@ -1,6 +1,6 @@
 Imports FCLib
 
-' The data-layer tests share FCLib's session (PropRes.SQL_DbName, fc.AdoObj_*): they run one at a time.
+' Test classes share FCLib's session (PropRes.SQL_DbName, fc.AdoObj_*): they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
