@@ -1,0 +1,18 @@
+' Screens written when the program's input parts sat in other namespaces name them there
+' (CustomControl.MyButton, CustomControls.MyHistoryCombo, My.FcInputParts.MyNumeric,
+' libmy3Dパネル.My3Dパネル). These names are the program's own controls (the rest in FcControlNames.2.vb).
+
+Namespace My.FcInputParts
+    Public Class MyNumeric
+        Inherits Global.FirstCareV5.MyNumeric
+    End Class
+    Public Class MyTel
+        Inherits Global.FirstCareV5.MyTel
+    End Class
+End Namespace
+
+Namespace libmy3Dパネル
+    Public Class My3Dパネル
+        Inherits Global.FirstCareV5.My3Dパネル
+    End Class
+End Namespace
