@@ -1,0 +1,59 @@
+Imports FirstCareV5
+
+''' <summary>The rules of 014's shared input controls that the screens' jobs rest on.</summary>
+Public Class CommonControlsTests
+
+    <Fact>
+    Public Sub MyNumeric_keeps_only_the_numbers_its_settings_allow()
+        Using n As New MyNumeric()
+            n.Text = "12"
+            n.Text = "1.5"
+            Assert.Equal("12", n.Text)
+            n.Text = "-3"
+            Assert.Equal("12", n.Text)
+
+            n.Isピリオドを許可する = True
+            n.Isマイナスを許可する = True
+            n.Text = "-1.5"
+            Assert.Equal("-1.5", n.Text)
+            n.Text = "1.5.2"
+            Assert.Equal("-1.5", n.Text)
+            n.Text = "3-"
+            Assert.Equal("-1.5", n.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransTextbox_grows_by_whole_lines_and_lines_up_with_its_group()
+        Using t As New TransTextbox()
+            t.Width = 300
+            t.行数 = 2
+            Assert.Equal(t.fontHeight * 2, t.Height)
+            t._MyText = "1" & vbCrLf & "2" & vbCrLf & "3" & vbCrLf & "4" & vbCrLf & "5"
+            Assert.Equal(5, t.入力行数)
+            Assert.Equal(t.fontHeight * 5, t.Height)
+
+            t.グループ最大行数 = 7
+            t.ChangeHeight()
+            Assert.Equal(t.fontHeight * 7, t.Height)
+
+            t._hasMaxHeight = True
+            Assert.Equal(t.fontHeight * 2, t.Height)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Furigana_reports_the_kana_typed_as_hiragana()
+        Using box As New TextBox()
+            Dim readings As New List(Of String)
+            Dim f As New IMEComp.Furigana(box)
+            AddHandler f.Converted, Sub(s, e) readings.Add(e.FuriganaString)
+            box.Text = "やま"
+            box.Text = "山"
+            box.Text = "山ダ"
+            box.Text = "山"
+            Assert.Equal(New String() {"やま", "だ"}, readings.ToArray())
+        End Using
+    End Sub
+
+End Class
