@@ -865,7 +865,7 @@ Public Class MyGradSelectList
 
             Dim tmpG3DData As g3D_Data
             ' One text run per entry, each at its own X and at Y 3.
-            For Each data In cd.表示テキスト情報
+            For Each data As cComboData.ComboTextItem In cd.表示テキスト情報
                 tmpG3DData.文字列 = data.表示テキスト
                 tmpG3DData.文字表示X座標 = data.表示位置
                 tmpG3DData.文字表示位置 = FCLib.en.表示位置.左
