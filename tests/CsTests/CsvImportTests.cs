@@ -1,0 +1,29 @@
+using System.Collections.Generic;
+using System.IO;
+using System.Text;
+using FcCsvImport;
+using Xunit;
+
+namespace CsTests
+{
+    public class CsvImportTests
+    {
+        [Fact]
+        public void ReadCsv_FillsModelsFromFixedColumnsAndNumbers独自項目ByColumn()
+        {
+            string path = Path.GetTempFileName();
+            File.WriteAllText(path, "利用者,記録日,記録時刻,職員コード,脈拍,呼吸,体温\r\n" +
+                                    "U001,2026/03/01,08:00,S01,72,,\"36,5\"\r\n", Encoding.GetEncoding("shift_jis"));
+            var header = new List<string>();
+
+            var models = Program.ReadCsv(path, Encoding.GetEncoding("shift_jis"), header);
+
+            Assert.Equal(new[] { "利用者", "記録日", "記録時刻", "職員コード", "脈拍", "呼吸", "体温" }, header);
+            var m = Assert.Single(models);
+            Assert.Equal("U001", m.PK_利用者);
+            Assert.Equal("2026/03/01 08:00", m.記録日時);
+            Assert.Equal("S01", m.職員コード);
+            Assert.Equal(new Dictionary<string, string> { { "01", "72" }, { "03", "36,5" } }, m.dic独自項目);
+        }
+    }
+}
