@@ -358,14 +358,14 @@ namespace FcDocGenerator
             string result = string.Empty;
             switch (App._Edition)
             {
-                case FCLib.en.FC_エディション.厚労省対応_兵庫西宮版:
-                case FCLib.en.FC_エディション.厚労省対応_宮城大崎岩沼仙南版:
-                case FCLib.en.FC_エディション.厚労省対応_belvanex版:
-                case FCLib.en.FC_エディション.OSAKA_LSC:
+                case FC_エディション.厚労省対応_兵庫西宮版:
+                case FC_エディション.厚労省対応_宮城大崎岩沼仙南版:
+                case FC_エディション.厚労省対応_belvanex版:
+                case FC_エディション.OSAKA_LSC:
                     result = "入所";
                     break;
-                case FCLib.en.FC_エディション.厚労省対応_仙台版:
-                case FCLib.en.FC_エディション.厚労省対応_関東版:
+                case FC_エディション.厚労省対応_仙台版:
+                case FC_エディション.厚労省対応_関東版:
                 default:
                     result = "入居";
                     break;
