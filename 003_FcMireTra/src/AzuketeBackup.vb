@@ -8,7 +8,7 @@ Imports FcBackup
 ''' a folder named after the program version, pruning of old uploads and a completion notice to the
 ''' server.
 ''' </summary>
-Public Class AzuketeBackup
+Partial Public Class AzuketeBackup
 
     ''' <summary>
     ''' Both are Overridable so a subclass can replace them; each is created when the object is
@@ -21,6 +21,13 @@ Public Class AzuketeBackup
     Private ReadOnly cloudId_ As String
     Private ReadOnly jigyoshoNumber_ As String
     Private ReadOnly isTrial_ As Boolean
+
+    ''' <summary>
+    ''' The office as the licence module and PropDB hold it: edition name, cloud ID, office number, trial mode.
+    ''' </summary>
+    Public Sub New()
+        Me.New(m認証.Getエディション名(PropDB.FC_認証番号), PropDB.FC_クラウドID, PropDB.FC_認証時の事業所番号, fc.Is体験版ボタン押下による体験版モード)
+    End Sub
 
     Friend Sub New(editionName As String, cloudId As String, jigyoshoNumber As String, isTrial As Boolean)
         Me.editionName_ = editionName

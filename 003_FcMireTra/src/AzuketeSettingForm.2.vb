@@ -2,7 +2,7 @@ Imports System.Net.Mail
 Imports System.Text
 Imports FcBackup
 Imports FCLib
-Friend Class AzuketeSettingForm
+Partial Friend Class AzuketeSettingForm
 
     ''' <summary>
     ''' Address as loaded from the service, or Nothing if none is registered. It is the baseline for

@@ -4,7 +4,6 @@ Option Strict On
 
 Imports FcMireTra.My.Resources
 Imports System.Data.SqlClient
-Imports Zenlanix.IO
 
 Partial Friend MustInherit Class DaoBase
     Friend Const TableNameOfKAzuketeLog As String = "K_あずけてねっと_ログ"

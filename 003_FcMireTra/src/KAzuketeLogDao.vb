@@ -1,7 +1,7 @@
 Imports System.Text
 Imports FcMireTra.My.Resources
 
-Friend Class KAzuketeLogDao
+Partial Friend Class KAzuketeLogDao
     Inherits DaoBase
 
     ''' <summary>

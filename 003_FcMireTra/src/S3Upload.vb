@@ -11,7 +11,8 @@ Imports Amazon.CognitoIdentity
 ''' </summary>
 Public Class S3Upload
 
-    Private Shared ReadOnly ServiceUrl As String = "s3.amazonaws.com"
+    ' The setting S3ServiceURL (with S3ForcePathStyle) points the client at another S3 endpoint.
+    Private Shared ReadOnly ServiceUrl As String = If(My.Settings.S3ServiceURL <> "", My.Settings.S3ServiceURL, "https://s3.amazonaws.com")
     Private Shared ReadOnly IdentityPoolId As String = "YOUR_IDENTITY_POOL_ID"
     Private Shared ReadOnly CredentialRegion As RegionEndpoint = RegionEndpoint.APNortheast1
     Private Shared ReadOnly ConfigRegion As RegionEndpoint = RegionEndpoint.APNortheast1
@@ -31,7 +32,8 @@ Public Class S3Upload
 
         Dim config = New AmazonS3Config With {
             .ServiceURL = ServiceUrl,
-            .RegionEndpoint = ConfigRegion
+            .RegionEndpoint = ConfigRegion,
+            .ForcePathStyle = My.Settings.S3ForcePathStyle
         }
 
         Dim client = New AmazonS3Client(credentials, config)
@@ -40,11 +42,11 @@ Public Class S3Upload
 
     Public Overridable Async Function UploadMultipartAsync(filePath As String, s3folder As String, progress As IProgress(Of S3UploadProgressInfo), cancellationToken As Threading.CancellationToken) As Task
         Dim client As AmazonS3Client = CreateS3Clienet()
-        Dim fileName = IO.Path.GetFileName(filePath)
+        Dim fileName = System.IO.Path.GetFileName(filePath)
 
         ' The whole file is held in memory for one PutObject request.
-        Dim bytes = IO.File.ReadAllBytes(filePath)
-        Dim stream = New IO.MemoryStream(bytes)
+        Dim bytes = System.IO.File.ReadAllBytes(filePath)
+        Dim stream = New System.IO.MemoryStream(bytes)
         ' The division is rounded by Integer conversion. For example, 1536 bytes gives 1.5 and is
         ' stored as 2.
         Dim requestSizeByKb As Integer = bytes.Length / 1024
@@ -57,7 +59,7 @@ Public Class S3Upload
             .Key = key,
             .InputStream = stream
         }
-        AddHandler putRequest1.StreamTransferProgress,
+        putRequest1.StreamTransferProgress =
             Sub(s, e)
                 Dim args = New S3UploadProgressInfo() With {
                     .TotalBytes = e.TotalBytes,

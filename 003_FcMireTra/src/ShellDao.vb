@@ -4,10 +4,9 @@ Option Strict On
 
 Imports FcMireTra.My.Resources
 Imports System.Data.SqlClient
-Imports Zenlanix.IO
 Imports System.Text
 
-Friend Class ShellDao
+Partial Friend Class ShellDao
     Inherits DaoBase
 
     ''' <summary>

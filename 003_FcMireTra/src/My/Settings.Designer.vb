@@ -39,6 +39,26 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ''' <summary>Another S3 endpoint for S3Upload (blank: AWS).</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property S3ServiceURL() As String
+            Get
+                Return CType(Me("S3ServiceURL"), String)
+            End Get
+        End Property
+
+        ''' <summary>Path-style bucket addressing at the S3ServiceURL endpoint.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public ReadOnly Property S3ForcePathStyle() As Boolean
+            Get
+                Return CType(Me("S3ForcePathStyle"), Boolean)
+            End Get
+        End Property
     End Class
 End Namespace
 
