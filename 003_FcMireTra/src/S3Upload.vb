@@ -11,8 +11,7 @@ Imports Amazon.CognitoIdentity
 ''' </summary>
 Public Class S3Upload
 
-    ' The setting S3ServiceURL (with S3ForcePathStyle) points the client at another S3 endpoint.
-    Private Shared ReadOnly ServiceUrl As String = If(My.Settings.S3ServiceURL <> "", My.Settings.S3ServiceURL, "https://s3.amazonaws.com")
+    Private Shared ReadOnly ServiceUrl As String = "https://s3.amazonaws.com"
     Private Shared ReadOnly IdentityPoolId As String = "YOUR_IDENTITY_POOL_ID"
     Private Shared ReadOnly CredentialRegion As RegionEndpoint = RegionEndpoint.APNortheast1
     Private Shared ReadOnly ConfigRegion As RegionEndpoint = RegionEndpoint.APNortheast1
@@ -32,9 +31,13 @@ Public Class S3Upload
 
         Dim config = New AmazonS3Config With {
             .ServiceURL = ServiceUrl,
-            .RegionEndpoint = ConfigRegion,
-            .ForcePathStyle = My.Settings.S3ForcePathStyle
+            .RegionEndpoint = ConfigRegion
         }
+        ' The setting S3ServiceURL (with S3ForcePathStyle) points the client at another S3 endpoint.
+        If My.Settings.S3ServiceURL <> "" Then
+            config.ServiceURL = My.Settings.S3ServiceURL
+            config.ForcePathStyle = My.Settings.S3ForcePathStyle
+        End If
 
         Dim client = New AmazonS3Client(credentials, config)
         Return client
