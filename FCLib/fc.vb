@@ -200,6 +200,7 @@ Namespace fc
         End Function
 
         ''' <summary>Bytes as hexadecimal text, two upper-case digits a byte: {&amp;H41, &amp;H0A} gives "410A".</summary>
+        <System.Runtime.CompilerServices.Extension()>
         Public Function To16進数文字列FromByteArray(ByVal bytes As Byte()) As String
             If bytes Is Nothing Then Return ""
             Dim sb As New StringBuilder(bytes.Length * 2)

@@ -5,7 +5,6 @@ using System.Linq;
 using System.Reflection;
 using System.Threading.Tasks;
 using System.Windows.Forms;
-using FcDalriroMedicineNoteProvider.Constant;
 using FcDalriroMedicineNoteProvider.DataAccess;
 using FcDalriroMedicineNoteProvider.Logic;
 using FcDalriroMedicineNoteProvider.Model;

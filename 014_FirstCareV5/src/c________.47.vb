@@ -44,7 +44,7 @@ Partial Public Class c利用者_お薬手帳
             isかかりつけ薬局一覧取得中 = True
             Dim medicine As EmnResult = Await EmnProvider.ShowPharmacyListForm(利用者ID)
 
-            If medicine.Result.Equals(EmnResultCode.Error) Then
+            If medicine.Result.Equals(EmnResultCode.NG) Then
                 MsgBox("かかりつけ薬局一覧の表示に失敗しました。", MsgBoxStyle.OkOnly)
             End If
             isかかりつけ薬局一覧取得中 = False
@@ -63,7 +63,7 @@ Partial Public Class c利用者_お薬手帳
             If Not isContinue = MsgBoxResult.Yes Then Return
             Dim medicine As EmnResult = Await EmnProvider.AddUser(利用者ID)
 
-            If medicine.Result.Equals(EmnResultCode.Success) Then
+            If medicine.Result.Equals(EmnResultCode.OK) Then
                 MsgBox("ユーザーを登録しました。", MsgBoxStyle.OkOnly)
                 ' Redraws the recipient list so that the new registration state appears.
                 Me.利用者一覧描画()
@@ -80,7 +80,7 @@ Partial Public Class c利用者_お薬手帳
             If Not isContinue = MsgBoxResult.Yes Then Return
             Dim medicine As EmnResult = Await EmnProvider.DeleteUser(利用者ID)
 
-            If medicine.Result.Equals(EmnResultCode.Success) Then
+            If medicine.Result.Equals(EmnResultCode.OK) Then
                 MsgBox("ユーザーを削除しました。", MsgBoxStyle.OkOnly)
                 Me.利用者一覧描画()
             Else
@@ -99,7 +99,7 @@ Partial Public Class c利用者_お薬手帳
             ' Downloads only this recipient's records, as of now.
             Dim medicine As EmnResult = Await EmnProvider.GetMedicineReport(利用者ID, DateTime.Now)
 
-            If medicine.Result.Equals(EmnResultCode.Success) Then
+            If medicine.Result.Equals(EmnResultCode.OK) Then
                 MsgBox($"ダウンロードに成功しました。{medicine.Message}", MsgBoxStyle.OkOnly)
                 Me.利用者一覧描画()
             Else
@@ -129,7 +129,7 @@ Partial Public Class c利用者_お薬手帳
 
             Dim medicine As EmnResult = Await EmnProvider.GetMedicineReports(selectDate)
 
-            If medicine.Result.Equals(EmnResultCode.Success) Then
+            If medicine.Result.Equals(EmnResultCode.OK) Then
                 MsgBox($"ダウンロードに成功しました。{medicine.Message}", MsgBoxStyle.OkOnly)
                 Me.利用者一覧描画()
             Else

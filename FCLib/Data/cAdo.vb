@@ -348,7 +348,7 @@ Public Class cAdo
   End Function
 
   ''' <summary>The rows of the table that match where (not deleted), in the given order.</summary>
-  Public Sub GetRs_SelectAll(ByVal tableName As String, ByVal where As String, ByVal order As String)
+  Public Sub GetRs_SelectAll(ByVal tableName As String, Optional ByVal where As String = "", Optional ByVal order As String = "")
     GetRs(SelectText("*", tableName, where, order))
     mTableName = tableName
   End Sub
@@ -359,7 +359,7 @@ Public Class cAdo
   End Sub
 
   ''' <summary>How many rows match where: the rows not deleted, or every row when isAll.</summary>
-  Public Function GetRs_SelectCount(ByVal tableName As String, ByVal where As String, ByVal order As String, ByVal isAll As Boolean) As Integer
+  Public Function GetRs_SelectCount(ByVal tableName As String, ByVal where As String, Optional ByVal order As String = "", Optional ByVal isAll As Boolean = False) As Integer
     Dim sql As String
     If isAll Then
       sql = String.Format("Select Count(*) From [{0}]", tableName) & If("" = Trim(where), "", " Where " & where)

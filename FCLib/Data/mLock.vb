@@ -12,7 +12,7 @@ Public Module mLock
     Return LockDB(CType(Nothing, cAdo))
   End Function
 
-  Public Function LockDB(ByVal lockType As Integer) As cAdo
+  Public Function LockDB(ByVal lockType As en.LOCK_TYPE) As cAdo
     Return LockDB(CType(Nothing, cAdo))
   End Function
 

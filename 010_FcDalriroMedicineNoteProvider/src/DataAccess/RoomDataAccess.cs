@@ -38,7 +38,7 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
                 // matched, with dates compared as yyyy-MM-dd text.
                 fc.AdoObj_Seq.GetRs_SelectAll(TableName1, 
                     $"[{FkRiyosya}] = '{fkRisyosya?.Replace("'", "''")}' AND " +
-                    $"[{StartDate}] <= '{FCLib.fc.d日付関係.当日().ToString("yyyy-MM-dd")}' AND '{FCLib.fc.d日付関係.当日().ToString("yyyy-MM-dd")}' <= [{EndDate}] AND " +
+                    $"[{StartDate}] <= '{fc.d日付関係.当日().ToString("yyyy-MM-dd")}' AND '{fc.d日付関係.当日().ToString("yyyy-MM-dd")}' <= [{EndDate}] AND " +
                     $"[{Flag}] = '1'");
                 string fkKey = "";
                 // When several bookings match, only the first row returned is used.

@@ -125,8 +125,8 @@ namespace FcDalriroMedicineNoteProvider.Logic
             formParts.Add("first_name", riyosyaData.FirstName);
             // Kana names are converted to full-width hiragana before sending; the converter is
             // applied to the last and first name alike.
-            formParts.Add("last_name_kana", FCLib.fc.s文字関係.To全角ひらがな(riyosyaData.LastNameKana));
-            formParts.Add("first_name_kana", FCLib.fc.s文字関係.To全角ひらがな(riyosyaData.FirstNameKana));
+            formParts.Add("last_name_kana", fc.s文字関係.To全角ひらがな(riyosyaData.LastNameKana));
+            formParts.Add("first_name_kana", fc.s文字関係.To全角ひらがな(riyosyaData.FirstNameKana));
             formParts.Add("gender", gender);
             // Birthday is sent as yyyy-MM-dd, for example 1980-04-01, formatted with the current
             // culture's calendar.

@@ -78,7 +78,7 @@ namespace FcDalriroMedicineNoteProvider.UI
 				foreach (cComboData combo in comboBox1.Items)
 				{
 					// 調剤年月が一致したらそれを起点とする
-					if (FCLib.fc.d日付関係.西暦YM_Int(DataList[0].DosageDate).ToString().Equals(combo.内部キー))
+					if (fc.d日付関係.西暦YM_Int(DataList[0].DosageDate).ToString().Equals(combo.内部キー))
 					{
 						comboBox1.SelectedIndex = idx;
 						break;

@@ -164,7 +164,7 @@ namespace FcDalriroMedicineNoteProvider.UI
                     this.CustomDataGridView1.Rows[no].Cells[1].Value = detail.ShopId;
 
                     //申請ステータス
-                    this.CustomDataGridView1.Rows[no].Cells[3].Value = ((ApprovalStatus)detail.ApprovalStatus).ObtainStatus();
+                    this.CustomDataGridView1.Rows[no].Cells[3].Value = ((ApprovalStatus)detail.ApprovalStatus).MyObtainStatus();
 
                     //申請ID
                     this.CustomDataGridView1.Rows[no].Cells[6].Value = detail.Id;

@@ -13,7 +13,7 @@ using FcDalriroMedicineNoteProvider.Logic;
 
 namespace FcDalriroMedicineNoteProvider.Util
 {
-    class StringUtils
+    static class StringUtils
     {
         public static string UnescapeUnicode(string unicodeStrings)
         {
@@ -128,7 +128,7 @@ namespace FcDalriroMedicineNoteProvider.Util
             return intValue;
         }
 
-        public static string SpecialCharacterEncode(string str)
+        public static string SpecialCharacterEncode(this string str)
         {
             string ret = str;
 
@@ -138,7 +138,7 @@ namespace FcDalriroMedicineNoteProvider.Util
             return ret;
         }
 
-        public static string SpecialCharacterDecode(string str)
+        public static string SpecialCharacterDecode(this string str)
         {
             string ret = str;
 
@@ -147,7 +147,7 @@ namespace FcDalriroMedicineNoteProvider.Util
             return ret;
         }
 
-        public static string ConvertHexadecimalString(string value)
+        public static string ConvertHexadecimalString(this string value)
         {
             string ret = "";
 

@@ -69,7 +69,7 @@ namespace FcDalriroMedicineNoteProvider.UI.UserControls
             this.userGender.Text = dtHihokensya.Gender;
 
             // 生年月日
-            this.userBirthday.Text = FCLib.fc.d日付関係.和暦YMD(dtHihokensya.Birthday, false);
+            this.userBirthday.Text = fc.d日付関係.和暦YMD(dtHihokensya.Birthday, false);
         }
 
         private void tableLayoutPanel1_CellPaint(object sender, TableLayoutCellPaintEventArgs e)
