@@ -12,7 +12,8 @@ Public Module mLock
     Return LockDB(CType(Nothing, cAdo))
   End Function
 
-  Public Function LockDB(ByVal lockType As en.LOCK_TYPE) As cAdo
+  ''' <summary>lockType (en.LOCK_TYPE) names the kind of update; every kind takes the same lock.</summary>
+  Public Function LockDB(ByVal lockType As [Enum]) As cAdo
     Return LockDB(CType(Nothing, cAdo))
   End Function
 
