@@ -1,6 +1,8 @@
 ' The enums every part shares (en.X). Their names come from the callers; the numbers are the ones
-' the code relies on where it casts or stores them (サービス種類 and 月単位_サービス種類 are the
-' 介護保険 service-type codes), else the names' order.
+' the code relies on where it casts, stores or counts them (サービス種類 and 月単位_サービス種類 are the
+' 介護保険 service-type codes; 定義_透明度 is an alpha value; 保険外サービス_課金単位 the stored
+' 料金計算単位 code, 1 回, 2 日, 3 月; 印刷_方向's portrait names 0 and landscape names 1, as 012's
+' AR_en.印刷_方向), else the names' order.
 Namespace en
     Public Module en
 
@@ -818,14 +820,14 @@ Namespace en
             公費1 = 1
             公費2 = 2
             公費3 = 3
-            公費5 = 4
-            保険分_1 = 5
-            公費分_2 = 6
-            公費分_3 = 7
-            最大数 = 8
-            合計 = 9
-            保険給付分 = 10
-            地方公費_法28_2 = 11
+            公費5 = 5
+            保険分_1 = 1
+            公費分_2 = 2
+            公費分_3 = 3
+            最大数 = 9
+            合計 = 8
+            保険給付分 = 0
+            地方公費_法28_2 = 6
         End Enum
         Public Enum 公費情報取得タイプ
             法別番号検索 = 0
@@ -917,20 +919,20 @@ Namespace en
             縦 = 0
             _横 = 1
             A3横印刷 = 2
-            [Tate] = 3
-            [Portrait] = 4
-            縦向き = 5
-            [Yoko] = 6
-            横 = 7
-            横印刷 = 8
-            [LandScape] = 9
-            ヨコ = 10
-            [Portret] = 11
-            [Normal] = 12
-            横向き = 13
-            プロパティ設定 = 14
-            T縦方向 = 15
-            milクライアント指定 = 16
+            [Tate] = 0
+            [Portrait] = 0
+            縦向き = 0
+            [Yoko] = 1
+            横 = 1
+            横印刷 = 1
+            [LandScape] = 1
+            ヨコ = 1
+            [Portret] = 0
+            [Normal] = 0
+            横向き = 1
+            プロパティ設定 = 3
+            T縦方向 = 0
+            milクライアント指定 = 4
         End Enum
         Public Enum 利用者請求書_見出し明細情報区分
             見出し_介護保険サービス = 0
@@ -949,11 +951,11 @@ Namespace en
             見出し_タイプ3 = 13
         End Enum
         Public Enum 保険外サービス_課金単位
-            回 = 0
-            日 = 1
-            月 = 2
-            時間 = 3
-            件 = 4
+            回 = 1
+            日 = 2
+            月 = 3
+            時間 = 4
+            件 = 5
         End Enum
         Public Enum DriveType
             [Removable_2] = 0
@@ -1009,16 +1011,16 @@ Namespace en
             ボタン_未チェック = 11
         End Enum
         Public Enum 定義_透明度
-            不透明 = 0
-            こうこうだど濃い = 1
-            こうこうだど薄 = 2
-            非透明 = 3
-            透明96 = 4
-            カラー = 5
-            二分の一 = 6
-            なし = 7
-            幽霊 = 8
-            水中 = 9
+            不透明 = 255
+            こうこうだど濃い = 192
+            こうこうだど薄 = 64
+            非透明 = 255
+            透明96 = 96
+            カラー = 255
+            二分の一 = 128
+            なし = 0
+            幽霊 = 32
+            水中 = 160
         End Enum
         Public Enum スケジュール_表示モード
             一般 = 0

@@ -25,12 +25,6 @@ End Class
 Namespace fc
     Partial Public Module fc
 
-        Public Function isNullDate(ByVal d As Object) As Boolean
-            If d Is Nothing OrElse TypeOf d Is DBNull Then Return True
-            If TypeOf d Is Date Then Return d日付関係.isNullDate(CDate(d))
-            Return d日付関係.isNullDate(d.ToString())
-        End Function
-
         ''' <summary>
         ''' Date helpers: the ones in 012's d日付関係_基本 (inherited) and the Japanese-era (和暦) forms.
         ''' Era text comes from the Japanese calendar, so 令和 and later eras follow the framework.
@@ -52,10 +46,32 @@ Namespace fc
                 End Get
             End Property
 
+            ''' <summary>
+            ''' No date (year 1, SQL Server's 1899/12/30 or 1900/01/01 at midnight): 012's rule, for FCLib's own
+            ''' use (mAdo.isNullDate); the parts call mAdo.isNullDate, so importing this class and mAdo leaves one.
+            ''' </summary>
+            Friend Shared Shadows Function isNullDate(ByVal d As Date) As Boolean
+                Return Global.BelriTix.d日付関係_基本.isNullDate(d)
+            End Function
+            Friend Shared Shadows Function isNullDate(ByVal d As String) As Boolean
+                Return Global.BelriTix.d日付関係_基本.isNullDate(d)
+            End Function
+
             ''' <summary>Today without the time (is時刻あり False), or now with it.</summary>
             Public Shared Overloads Function 当日(ByVal is時刻あり As Boolean) As Date
                 If is時刻あり Then Return 当日()
                 Return Date.Today
+            End Function
+
+            ''' <summary>"09:05"; a null date gives "" with isNull時空白.</summary>
+            Public Shared Overloads Function 時間HM(ByVal d As Date, ByVal isNull時空白 As Boolean) As String
+                If isNull時空白 AndAlso isNullDate(d) Then Return ""
+                Return 時間HM(d)
+            End Function
+            ''' <summary>"09:05:30"; a null date gives "" with isNull時空白.</summary>
+            Public Shared Overloads Function 時間HMS(ByVal d As Date, ByVal isNull時空白 As Boolean) As String
+                If isNull時空白 AndAlso isNullDate(d) Then Return ""
+                Return 時間HMS(d)
             End Function
 
 #Region "eras"
@@ -169,8 +185,8 @@ Namespace fc
                 Return Wareki(d, "")
             End Function
             ''' <summary>"04月01日".</summary>
-            Public Shared Function 和暦MD(ByVal d As Date) As String
-                If isNullDate(d) Then Return "  月  日"
+            Public Shared Function 和暦MD(ByVal d As Date, Optional ByVal isNull時空白 As Boolean = False) As String
+                If isNullDate(d) Then Return If(isNull時空白, "", "  月  日")
                 Return d.ToString("MM'月'dd'日'", JP)
             End Function
             ''' <summary>The year always as a number: "令和01年05月01日" (never 元年).</summary>

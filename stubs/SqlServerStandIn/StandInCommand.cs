@@ -26,13 +26,16 @@ namespace SqlServerStandIn
         public override bool DesignTimeVisible { get; set; }
         protected override DbConnection DbConnection { get { return connection; } set { connection = (StandInConnection)value; } }
         protected override DbParameterCollection DbParameterCollection { get { return inner.Parameters; } }
-        protected override DbTransaction DbTransaction { get { return inner.Transaction; } set { inner.Transaction = (SqliteTransaction)value; } }
+        SqliteTransaction transaction;
+        protected override DbTransaction DbTransaction { get { return transaction; } set { transaction = (SqliteTransaction)value; } }
         protected override DbParameter CreateDbParameter() { return new SqliteParameter(); }
         public override void Cancel() { }
         public override void Prepare() { }
 
         static readonly Regex CreateDb = new Regex(@"^\s*CREATE\s+DATABASE\s+\[?([^\]\s;]+)\]?", RegexOptions.IgnoreCase);
         static readonly Regex DropDb = new Regex(@"^\s*DROP\s+DATABASE\s+\[?([^\]\s;]+)\]?", RegexOptions.IgnoreCase);
+        /// <summary>The server's data folder is the folder of this server's database files.</summary>
+        static readonly Regex DataPath = new Regex(@"\bSERVERPROPERTY\s*\(\s*N?'Instance(?:Default)?DataPath'\s*\)", RegexOptions.IgnoreCase);
         static readonly Regex TableDdl = new Regex(@"\b(?:CREATE|ALTER)\s+TABLE\s+(?:\[?dbo\]?\.)?(?:\[([^\]]+)\]|([^\s(]+))", RegexOptions.IgnoreCase);
 
         /// <summary>Runs CREATE/DROP DATABASE itself; returns true when it did.</summary>
@@ -65,7 +68,9 @@ namespace SqlServerStandIn
         {
             if (connection == null || connection.Inner == null) throw new InvalidOperationException("The connection is not open.");
             inner.Connection = connection.Inner;
-            inner.CommandText = TSqlTranslator.Translate(CommandText ?? "", connection.Inner);
+            inner.Transaction = transaction != null && transaction.Connection != null ? transaction : null;
+            string text = DataPath.Replace(CommandText ?? "", "'" + StandInConnection.ServerFolder(connection.DataSource).Replace("'", "''") + Path.DirectorySeparatorChar + "'");
+            inner.CommandText = TSqlTranslator.Translate(text, connection.Inner);
             foreach (SqliteParameter p in inner.Parameters)
             {
                 if (p.Value is DateTime) p.Value = ((DateTime)p.Value).ToString(SqlFunctions.DateFormat, System.Globalization.CultureInfo.InvariantCulture);

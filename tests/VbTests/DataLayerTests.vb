@@ -1,0 +1,88 @@
+Imports FCLib
+
+' Test classes share FCLib's session (PropRes.SQL_DbName, fc.AdoObj_*): they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The data layer against a database made from 014's schema script, through the SQL Server stand-in that
+''' app.config registers and names.
+''' </summary>
+Public Class DataLayerTests
+
+    Private Shared ReadOnly Schema As String = New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版")
+
+    Shared Sub New()
+        NewDatabase()
+        mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
+    End Sub
+
+    Private Shared Sub NewDatabase()
+        PropRes.SQL_DbName = "TEST_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        fc._AdoObj_CloseAll()
+        Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
+    End Sub
+
+    Private Shared Sub AddPlan(key As String, user As String, month As Integer)
+        For Each rec As cAdo In New SelectAppend("T_予定管理_居宅月間", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("PK_プラン_メイン", key)
+            rec.SetString("FK_利用者", user)
+            rec.SetInt("ケアプラン_対象年月", month)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SelectAll_LeavesOutDeletedRowsAndKeepsTheOrder()
+        AddPlan("A1", "U1", 201905)
+        AddPlan("A2", "U1", 201904)
+        AddPlan("A3", "U1", 201906)
+        AddPlan("B1", "U2", 201901)
+        fc.AdoObj_Upd.ReflectDeleteToDB("T_予定管理_居宅月間", "[PK_プラン_メイン] = 'A3'")
+
+        Dim keys As New List(Of String)
+        For Each rec As cAdo In New SelectAll("T_予定管理_居宅月間", "[FK_利用者] = 'U1'", "[ケアプラン_対象年月] Desc", Nothing)
+            keys.Add(rec.GetString("PK_プラン_メイン"))
+        Next
+        Assert.Equal({"A1", "A2"}, keys)
+    End Sub
+
+    <Fact>
+    Public Sub LockDB_CancelKeepsTheRowAndUnlockWritesItAndTheStamp()
+        AddPlan("L1", "U9", 202001)
+        Dim ado As cAdo = mLock.LockDB()
+        ado.GetRs_Update("T_予定管理_居宅月間", "[PK_プラン_メイン] = 'L1'")
+        ado.SetString("ケアプラン_状態", "確定")
+        ado.Update()
+        mLock.CancelLockDB(ado)
+        Assert.False(cAdo.Isロック中)
+        fc.AdoObj_Seq.GetRs_SelectAll("T_予定管理_居宅月間", "[PK_プラン_メイン] = 'L1'", "")
+        Assert.Equal("", fc.AdoObj_Seq.GetString("ケアプラン_状態"))
+
+        Dim stamp As New Date(2020, 1, 2, 3, 4, 5)
+        ado = mLock.LockDB()
+        ado.GetRs_Update("T_予定管理_居宅月間", "[PK_プラン_メイン] = 'L1'")
+        ado.SetString("ケアプラン_状態", "確定")
+        ado.Update()
+        mLock.UnLockDB(ado, "初期値情報_更新日", stamp)
+        fc.AdoObj_Seq.GetRs_SelectAll("T_予定管理_居宅月間", "[PK_プラン_メイン] = 'L1'", "")
+        Assert.Equal("確定", fc.AdoObj_Seq.GetString("ケアプラン_状態"))
+        fc.AdoObj_Seq.GetRs_SelectAll("K_管理情報", "", "")
+        Assert.Equal(stamp, fc.AdoObj_Seq.GetDate("初期値情報_更新日"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateSqlSchema_AddsTheColumnsAnOlderDatabaseLacks()
+        Dim dbName As String = PropRes.SQL_DbName
+        Try
+            NewDatabase()
+            fc.AdoObj_Upd.ExecCmd("CREATE TABLE [dbo].[T_予定管理_居宅月間] ([更新キー] [uniqueidentifier] Default(NewID()) NOT NULL ) ON [PRIMARY]")
+            mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
+            Assert.Contains("ケアプラン_対象年月", fc.AdoObj_Upd.GetColumnList("T_予定管理_居宅月間"))
+            Assert.Contains("K_管理情報", fc.AdoObj_Upd.GetTableList())
+        Finally
+            PropRes.SQL_DbName = dbName
+            fc._AdoObj_CloseAll()
+        End Try
+    End Sub
+
+End Class
