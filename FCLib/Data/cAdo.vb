@@ -495,6 +495,8 @@ Public Class cAdo
         v = New Guid(CStr(v))
       ElseIf c.DataType Is GetType(String) AndAlso TypeOf v Is Date Then
         v = CDate(v).ToString("yyyy/MM/dd HH:mm:ss")
+      ElseIf c.DataType Is GetType(Boolean) AndAlso TypeOf v Is String Then
+        v = (CStr(v) = "1" OrElse LCase(CStr(v)) = "true")
       Else
         v = Convert.ChangeType(v, c.DataType)
       End If

@@ -17,6 +17,10 @@ using Newtonsoft.Json.Linq;
 using WebStandIn;
 using Xunit;
 
+// The first reads of the .config (the stand-in's provider factory) failed while another class ran beside them:
+// the classes of this assembly run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace CsTests
 {
     /// <summary>
@@ -88,8 +92,9 @@ namespace CsTests
         {
             Hold("report-" + id + ".json", JObject.Parse(@"{
                 'medicine_report_id': " + id + ", 'user_id': " + userId + ", 'dosage_date': '" + date + @"',
-                'drugstore_name': 'みどり薬局', 'pharmacist': '薬剤 次郎', 'hospital_name': '青葉クリニック', 'amount': '1200',
-                'dosage_attentions': ['食後'], 'user_weight': 50,
+                'drugstore_name': 'みどり薬局', 'drugstore_tel': '03-0000-0000', 'drugstore_address': '東京都', 'pharmacist': '薬剤 次郎',
+                'hospital_name': '青葉クリニック', 'medicine_report_memo': '', 'dosage_attentions': ['食後'], 'amount': '1200', 'amount_origin': 1,
+                'medicine_comment_dosage_attention': '', 'medicine_comment_notes': '', 'user_weight': 50,
                 'formula_records': [{ 'rp_no': 1, 'doctor_name': '医師 太郎', 'medical_care_department': '内科',
                     'prescription': { 'usage_name': '1日3回毎食後', 'usage_num': 7, 'usage_unit': '日分', 'usage_supplements': [], 'prescription_attentions': [] },
                     'medicines': [{ 'medicine_name': 'アムロジピン錠5mg', 'dosage_num': '1', 'dosage_unit': '錠', 'medicine_type': 2,
@@ -142,11 +147,16 @@ namespace CsTests
             Report(1000 + int.Parse(userId) * 10 + 1, userId, "2025-12-20", "620000001");
             Report(1000 + int.Parse(userId) * 10 + 2, userId, "2026-03-05", "620000001");
             Report(1000 + int.Parse(userId) * 10 + 3, userId, "2026-05-10", "620000002");
-            Hold("siori-2-620000002.json", new JObject { ["jp"] = new JObject { ["m_no"] = 1, ["name"] = "アムロジピン錠5mg", ["operation"] = "血圧を下げます。" }, ["img"] = new JObject { ["image"] = "" } });
+            var leaflet = new JObject { ["m_no"] = 1 };
+            foreach (var key in new[] { "headnote", "comp_name", "name", "operation", "message", "japanese", "english", "text", "mentioned", "handle", "attention", "aftereffect", "comment", "footer" })
+                leaflet[key] = "";
+            leaflet["name"] = "アムロジピン錠5mg";
+            leaflet["operation"] = "血圧を下げます。";
+            Hold("siori-2-620000002.json", new JObject { ["jp"] = leaflet, ["img"] = new JObject { ["image"] = "" } });
 
             var result = await EmnProvider.GetMedicineReport(resident, new DateTime(2026, 6, 1));
 
-            Assert.Equal(EmnResultCode.OK, result.Result);
+            Assert.True(result.Result == EmnResultCode.OK, result.Message);
             Assert.Equal("（2件）", result.Message);
             Assert.Equal("2026/05/10", EmnProvider.GetLatestDate(resident));
             var reportId = 1000 + int.Parse(userId) * 10 + 3;
@@ -164,7 +174,7 @@ namespace CsTests
 
             var result = await EmnProvider.GetMedicineReports(new DateTime(2024, 1, 1));
 
-            Assert.Equal(EmnResultCode.OK, result.Result);
+            Assert.True(result.Result == EmnResultCode.OK, result.Message);
             Assert.Equal("（2件）", result.Message);
         }
 
