@@ -361,7 +361,7 @@ Public Class cAdo
   End Function
 
   ''' <summary>The rows of the table that match where (not deleted), in the given order.</summary>
-  Public Sub GetRs_SelectAll(ByVal tableName As String, ByVal where As String, ByVal order As String)
+  Public Sub GetRs_SelectAll(ByVal tableName As String, Optional ByVal where As String = "", Optional ByVal order As String = "")
     GetRs(SelectText("*", tableName, where, order))
     mTableName = tableName
   End Sub
@@ -372,7 +372,7 @@ Public Class cAdo
   End Sub
 
   ''' <summary>How many rows match where: the rows not deleted, or every row when isAll.</summary>
-  Public Function GetRs_SelectCount(ByVal tableName As String, ByVal where As String, ByVal order As String, ByVal isAll As Boolean) As Integer
+  Public Function GetRs_SelectCount(ByVal tableName As String, ByVal where As String, Optional ByVal order As String = "", Optional ByVal isAll As Boolean = False) As Integer
     Dim sql As String
     If isAll Then
       sql = String.Format("Select Count(*) From [{0}]", tableName) & If("" = Trim(where), "", " Where " & where)
@@ -495,6 +495,8 @@ Public Class cAdo
         v = New Guid(CStr(v))
       ElseIf c.DataType Is GetType(String) AndAlso TypeOf v Is Date Then
         v = CDate(v).ToString("yyyy/MM/dd HH:mm:ss")
+      ElseIf c.DataType Is GetType(Boolean) AndAlso TypeOf v Is String Then
+        v = (CStr(v) = "1" OrElse LCase(CStr(v)) = "true")
       Else
         v = Convert.ChangeType(v, c.DataType)
       End If
