@@ -1,0 +1,311 @@
+Imports FCLib
+Imports FirstCareV5
+
+Namespace Global.FCLib
+
+    ''' <summary>
+    ''' Cache of the master data the screens read over and over (users, service offices, staff, own office,
+    ''' initial settings, holidays), loaded from the database through fc.AdoObj_Seq and kept in memory.
+    ''' K_管理情報 holds one update stamp per master; Update管理情報_* writes the stamp after a save and
+    ''' ReloadCashData reloads each master whose stamp differs from the one held (or all with isRefresh).
+    ''' Callers name it mCashManager and FCLib.mCashManager, so it sits in Namespace FCLib inside 014.
+    ''' </summary>
+    Public Module mCashManager
+
+        Private Const TBL_管理情報 As String = "K_管理情報"
+
+        Public Structure SORT_DATA
+            Public Key As String
+            Public Index As Integer
+        End Structure
+
+#Region "held data"
+        Public mRiyosya() As cCashRiyosya = {}
+        Public mDicRiyosya As New Dictionary(Of String, cCashRiyosya)
+        Public mJigyosyoJoho_V2() As cCashJigyosyo = {}
+        Public mDicJigyosyo As New Dictionary(Of String, cCashJigyosyo)
+        Public mSyokuinJoho() As cデータ_ログイン = {}
+        Public mJisyaJoho As cデータ_登録_自社情報
+        Public m初期値情報 As cデータ_登録_初期値情報
+
+        Public EmptyCashRiyosya As New cCashRiyosya
+        Public EmptyCashJigyosyo As New cCashJigyosyo
+        Private mEmpty職員 As New cデータ_ログイン
+
+        Public IsCash更新あり_利用者情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+        Public IsCash更新あり_事業所情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+        Public IsCash更新あり_職員情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+
+        ''' <summary>stamps of the data held (K_管理情報 values when they were loaded)</summary>
+        Public mSyokuinJohoDate As Date
+        Public mJisyaJohoDate As Date
+        Public mJigyosyoJohoDate As Date
+        Public mSyokitiDate As Date
+        Public mHolidayDate As Date
+
+        ''' <summary>own office FK by two-digit service type, after the licence is applied</summary>
+        Private mDic認証適用後_自社FK As New Dictionary(Of String, String)
+#End Region
+
+#Region "stamps"
+        ''' <summary>(column of K_管理情報, what it stamps)</summary>
+        Private Function Read管理情報Stamp(ByVal adoObj As cAdo, ByVal col As String) As Date
+            adoObj.GetRs_SelectAll(TBL_管理情報, "", "")
+            If adoObj.EOF Then Return Date.MinValue
+            Return adoObj.GetDate(col)
+        End Function
+
+        ''' <summary>Writes now into the stamp column of every K_管理情報 row and returns it.</summary>
+        Private Function Write管理情報Stamp(ByVal adoObj As cAdo, ByVal col As String) As Date
+            Dim now As Date = Date.Now
+            now = now.AddTicks(-(now.Ticks Mod TimeSpan.TicksPerSecond))
+            adoObj.GetRs_Update(TBL_管理情報, "")
+            Do While Not adoObj.EOF
+                adoObj.SetDate(col, now)
+                adoObj.Update()
+                adoObj.MoveNext()
+            Loop
+            Return now
+        End Function
+
+        Public Sub Update管理情報_職員情報(ByVal adoObj As cAdo)
+            mSyokuinJohoDate = Write管理情報Stamp(adoObj, "職員情報_更新日")
+            Load職員情報(adoObj)
+            IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+
+        Public Sub Update管理情報_自社情報(ByVal adoObj As cAdo)
+            mJisyaJohoDate = Write管理情報Stamp(adoObj, "自社情報_更新日")
+            Load自社情報(adoObj)
+        End Sub
+
+        Public Sub Update管理情報_事業所情報(ByVal adoObj As cAdo)
+            mJigyosyoJohoDate = Write管理情報Stamp(adoObj, "サービス事業所情報_更新日")
+            Load事業所情報(adoObj)
+            ' the own office's per-service entries point at the offices just reloaded
+            Load自社情報(adoObj)
+            IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+
+        Public Sub Update管理情報_初期値情報(ByVal adoObj As cAdo)
+            mSyokitiDate = Write管理情報Stamp(adoObj, "初期値情報_更新日")
+            Load初期値情報(adoObj)
+        End Sub
+
+        ''' <summary>
+        ''' After a user's record is saved: reloads that user's cache entry (all users when the key is
+        ''' empty or is全件 is set) and marks the user cache as updated for the lists that show it.
+        ''' </summary>
+        Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = True)
+            If is全件 OrElse String.IsNullOrEmpty(iFK_利用者) Then
+                Load利用者情報(adoObj, Nothing)
+            Else
+                Load利用者情報(adoObj, iFK_利用者)
+            End If
+            IsCash更新あり_利用者情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+#End Region
+
+#Region "reload"
+        ''' <summary>
+        ''' Reloads every master whose K_管理情報 stamp differs from the one held; isRefresh reloads all.
+        ''' The own office is reloaded after the offices, since its per-service entries point at them.
+        ''' </summary>
+        Public Sub ReloadCashData(Optional ByVal isRefresh As Boolean = False)
+            Dim adoObj As cAdo = fc.AdoObj_Seq
+            Dim d As Date
+
+            d = Read管理情報Stamp(adoObj, "職員情報_更新日")
+            If isRefresh OrElse d <> mSyokuinJohoDate OrElse mSyokuinJoho.Length = 0 Then
+                Load職員情報(adoObj)
+                mSyokuinJohoDate = d
+            End If
+
+            d = Read管理情報Stamp(adoObj, "初期値情報_更新日")
+            If isRefresh OrElse d <> mSyokitiDate OrElse m初期値情報 Is Nothing Then
+                Load初期値情報(adoObj)
+                mSyokitiDate = d
+            End If
+
+            Dim is事業所 As Boolean = False
+            d = Read管理情報Stamp(adoObj, "サービス事業所情報_更新日")
+            If isRefresh OrElse d <> mJigyosyoJohoDate OrElse mDicJigyosyo.Count = 0 Then
+                Load事業所情報(adoObj)
+                mJigyosyoJohoDate = d
+                is事業所 = True
+            End If
+
+            d = Read管理情報Stamp(adoObj, "自社情報_更新日")
+            If isRefresh OrElse is事業所 OrElse d <> mJisyaJohoDate OrElse mJisyaJoho Is Nothing Then
+                Load自社情報(adoObj)
+                mJisyaJohoDate = d
+            End If
+
+            If isRefresh OrElse mRiyosya.Length = 0 Then
+                Load利用者情報(adoObj, Nothing)
+            End If
+        End Sub
+#End Region
+
+#Region "loaders"
+        Private Sub Load職員情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_ログイン)
+            adoObj.GetRs_SelectAll("M_登録情報_職員", "", "[職員コード]")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_ログイン
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            mSyokuinJoho = list.ToArray()
+        End Sub
+
+        Private Sub Load初期値情報(ByVal adoObj As cAdo)
+            Dim w As New cデータ_登録_初期値情報
+            adoObj.GetRs_SelectAll("M_初期値情報", "", "")
+            If Not adoObj.EOF Then w.LoadData_Ado(adoObj)
+            m初期値情報 = w
+        End Sub
+
+        ''' <summary>M_登録情報_サービス事業者: each public field of cCashJigyosyo takes the column of its name.</summary>
+        Private Sub Load事業所情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cCashJigyosyo)
+            Dim dic As New Dictionary(Of String, cCashJigyosyo)
+            Dim cols As New HashSet(Of String)(adoObj.GetColumnList("M_登録情報_サービス事業者"))
+            Dim fields = GetType(cCashJigyosyo).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+            adoObj.GetRs_SelectAll("M_登録情報_サービス事業者", "", "[名称_フリガナ]")
+            Do While Not adoObj.EOF
+                Dim j As New cCashJigyosyo
+                For Each f In fields
+                    If Not cols.Contains(f.Name) Then Continue For
+                    If f.FieldType Is GetType(String) Then
+                        f.SetValue(j, adoObj.GetString(f.Name))
+                    ElseIf f.FieldType Is GetType(Boolean) Then
+                        f.SetValue(j, adoObj.GetBoolean(f.Name))
+                    ElseIf f.FieldType Is GetType(Integer) Then
+                        f.SetValue(j, adoObj.GetInt(f.Name))
+                    ElseIf f.FieldType Is GetType(Date) Then
+                        f.SetValue(j, adoObj.GetDate(f.Name))
+                    End If
+                Next
+                If Not dic.ContainsKey(j.PK_サービス事業者) Then
+                    dic.Add(j.PK_サービス事業者, j)
+                    list.Add(j)
+                End If
+                adoObj.MoveNext()
+            Loop
+            mDicJigyosyo = dic
+            mJigyosyoJoho_V2 = list.ToArray()
+        End Sub
+
+        Private Sub Load自社情報(ByVal adoObj As cAdo)
+            Dim w As New cデータ_登録_自社情報
+            adoObj.GetRs_SelectAll("M_登録情報_自社", "", "")
+            If Not adoObj.EOF Then
+                w.LoadData_Ado(adoObj)      ' calls Set認証適用後の自社のFK_サービス提供事業所List
+            Else
+                mDic認証適用後_自社FK.Clear()
+            End If
+            mJisyaJoho = w
+        End Sub
+
+        ''' <summary>
+        ''' One user (iFK_利用者) or all (Nothing): the base row of M_利用者_個人, then the certificate,
+        ''' public expense and burden loaders of cCashRiyosya over the users read.
+        ''' </summary>
+        Private Sub Load利用者情報(ByVal adoObj As cAdo, ByVal iFK_利用者 As String)
+            Dim where As String = ""
+            If iFK_利用者 IsNot Nothing Then where = String.Format("[PK_利用者] = '{0}'", Replace(iFK_利用者, "'", "''"))
+            Dim loaded As New List(Of cCashRiyosya)
+            adoObj.GetRs_SelectAll("M_利用者_個人", where, "")
+            Do While Not adoObj.EOF
+                Dim r As New cCashRiyosya
+                r.LoadData_Ado(adoObj)
+                loaded.Add(r)
+                adoObj.MoveNext()
+            Loop
+
+            If iFK_利用者 Is Nothing Then mDicRiyosya.Clear()
+            If iFK_利用者 IsNot Nothing AndAlso loaded.Count = 0 Then mDicRiyosya.Remove(iFK_利用者)
+            For Each r In loaded
+                mDicRiyosya(r.PK_Key) = r
+            Next
+            mRiyosya = mDicRiyosya.Values.ToArray()
+
+            ' the loaders take 1-based indexes into the whole list
+            Dim idx As New List(Of Integer) From {0}
+            For i As Integer = 0 To mRiyosya.Length - 1
+                If loaded.Contains(mRiyosya(i)) Then idx.Add(i)
+            Next
+            If idx.Count > 1 Then
+                cCashRiyosya.LoadData_Hiho(adoObj, idx.ToArray(), mRiyosya)
+                cCashRiyosya.LoadData_Kohi(adoObj, idx.ToArray(), mRiyosya)
+                cCashRiyosya.LoadData_Futan(adoObj, idx.ToArray(), mRiyosya)
+            End If
+        End Sub
+#End Region
+
+#Region "lookups"
+        ''' <summary>The cached user; an empty entry (never Nothing) for an unknown key.</summary>
+        Public Function Get利用者情報(ByVal iFK_利用者 As String) As cCashRiyosya
+            If mDicRiyosya.Count = 0 Then ReloadCashData(False)
+            Dim r As cCashRiyosya = Nothing
+            If iFK_利用者 IsNot Nothing AndAlso mDicRiyosya.TryGetValue(iFK_利用者, r) Then Return r
+            Return EmptyCashRiyosya
+        End Function
+
+        ''' <summary>The cached service office; EmptyCashJigyosyo (never Nothing) for an unknown key.</summary>
+        Public Function Get_サービス事業所情報_PK_Key(ByVal iPK_Key As String) As cCashJigyosyo
+            If mDicJigyosyo.Count = 0 Then ReloadCashData(False)
+            Dim j As cCashJigyosyo = Nothing
+            If iPK_Key IsNot Nothing AndAlso mDicJigyosyo.TryGetValue(iPK_Key, j) Then Return j
+            Return EmptyCashJigyosyo
+        End Function
+
+        ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
+        Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン
+            If mSyokuinJoho.Length = 0 Then ReloadCashData(False)
+            For Each s In mSyokuinJoho
+                If s.SyokuinCode = i職員コード Then Return s
+            Next
+            Return mEmpty職員
+        End Function
+
+        Public Function Get自社情報() As cデータ_登録_自社情報
+            If mJisyaJoho Is Nothing Then ReloadCashData(False)
+            Return mJisyaJoho
+        End Function
+
+        ''' <summary>Keeps, by service type, the own office FK of each 自己_PK_事業所_NN column of the row read.</summary>
+        Public Sub Set認証適用後の自社のFK_サービス提供事業所List(ByVal adoObj As cAdo)
+            Const prefix As String = "自己_PK_事業所_"
+            Dim dic As New Dictionary(Of String, String)
+            For Each col As String In adoObj.GetColumnList("M_登録情報_自社")
+                If col.StartsWith(prefix) Then dic(col.Substring(prefix.Length)) = adoObj.GetString(col)
+            Next
+            mDic認証適用後_自社FK = dic
+        End Sub
+
+        Public Function get_認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As String) As String
+            Dim v As String = Nothing
+            If iサービス種類 Is Nothing Then Return ""
+            If mDic認証適用後_自社FK.TryGetValue(Left(iサービス種類, 2), v) AndAlso v IsNot Nothing Then Return v
+            Return ""
+        End Function
+
+        Public Function get_認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As Integer) As String
+            Return get_認証適用後のサービス種類別自社FK_事業所List(Format(iサービス種類, "00"))
+        End Function
+
+        Public Function 認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As String) As String
+            Return get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類)
+        End Function
+
+        Public Function 認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As Integer) As String
+            Return get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類)
+        End Function
+#End Region
+
+    End Module
+
+End Namespace
