@@ -35,6 +35,18 @@ Namespace Global.FCLib
         Public IsCash更新あり_利用者情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
         Public IsCash更新あり_事業所情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
         Public IsCash更新あり_職員情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+        Public IsCash更新あり_保険者情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+
+        Public mHokensyaJoho() As cデータ_保険者 = {}
+        Private mDicHokensya As New Dictionary(Of String, cデータ_保険者)
+        ''' <summary>when the insurer list was last saved on this terminal (K_管理情報 holds no stamp for it)</summary>
+        Public mHokensyaJohoDate As Date
+
+        ''' <summary>the holidays of M_登録情報_祝祭日</summary>
+        Public ReadOnly Holiday As New cHoliday
+
+        ''' <summary>the service types of the care-plan support businesses (居宅介護支援, 介護予防支援)</summary>
+        Public ReadOnly 支援事業サービス種類群 As String() = {"43", "46"}
 
         ''' <summary>stamps of the data held (K_管理情報 values when they were loaded)</summary>
         Public mSyokuinJohoDate As Date
@@ -87,6 +99,12 @@ Namespace Global.FCLib
             IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
         End Sub
 
+        Public Sub Update管理情報_保険者情報(ByVal adoObj As cAdo)
+            Load保険者情報(adoObj)
+            mHokensyaJohoDate = Date.Now
+            IsCash更新あり_保険者情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+
         Public Sub Update管理情報_初期値情報(ByVal adoObj As cAdo)
             mSyokitiDate = Write管理情報Stamp(adoObj, "初期値情報_更新日")
             Load初期値情報(adoObj)
@@ -96,7 +114,7 @@ Namespace Global.FCLib
         ''' After a user's record is saved: reloads that user's cache entry (all users when the key is
         ''' empty or is全件 is set) and marks the user cache as updated for the lists that show it.
         ''' </summary>
-        Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = True)
+        Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = False)
             If is全件 OrElse String.IsNullOrEmpty(iFK_利用者) Then
                 Load利用者情報(adoObj, Nothing)
             Else
@@ -117,8 +135,19 @@ Namespace Global.FCLib
 
             d = Read管理情報Stamp(adoObj, "職員情報_更新日")
             If isRefresh OrElse d <> mSyokuinJohoDate OrElse mSyokuinJoho.Length = 0 Then
+                If mSyokuinJoho.Length > 0 Then IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
                 Load職員情報(adoObj)
                 mSyokuinJohoDate = d
+            End If
+
+            d = Read管理情報Stamp(adoObj, "祝祭日_更新日")
+            If isRefresh OrElse d <> mHolidayDate OrElse Not Holiday.IsLoaded Then
+                Holiday.Load(adoObj)
+                mHolidayDate = d
+            End If
+
+            If isRefresh OrElse mHokensyaJoho.Length = 0 Then
+                Load保険者情報(adoObj)
             End If
 
             d = Read管理情報Stamp(adoObj, "初期値情報_更新日")
@@ -130,6 +159,7 @@ Namespace Global.FCLib
             Dim is事業所 As Boolean = False
             d = Read管理情報Stamp(adoObj, "サービス事業所情報_更新日")
             If isRefresh OrElse d <> mJigyosyoJohoDate OrElse mDicJigyosyo.Count = 0 Then
+                If mDicJigyosyo.Count > 0 Then IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
                 Load事業所情報(adoObj)
                 mJigyosyoJohoDate = d
                 is事業所 = True
@@ -158,6 +188,23 @@ Namespace Global.FCLib
                 adoObj.MoveNext()
             Loop
             mSyokuinJoho = list.ToArray()
+        End Sub
+
+        Private Sub Load保険者情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_保険者)
+            Dim dic As New Dictionary(Of String, cデータ_保険者)
+            adoObj.GetRs_SelectAll("M_登録情報_保険者", "", "[保険者番号]")
+            Do While Not adoObj.EOF
+                Dim h As New cデータ_保険者
+                h.LoadData_Ado(adoObj)
+                If Not dic.ContainsKey(h.保険者番号) Then
+                    dic.Add(h.保険者番号, h)
+                    list.Add(h)
+                End If
+                adoObj.MoveNext()
+            Loop
+            mDicHokensya = dic
+            mHokensyaJoho = list.ToArray()
         End Sub
 
         Private Sub Load初期値情報(ByVal adoObj As cAdo)
@@ -271,6 +318,38 @@ Namespace Global.FCLib
             Return mEmpty職員
         End Function
 
+        ''' <summary>The cached insurer by 保険者番号; an empty entry for an unknown number.</summary>
+        Public Function Get保険者情報(ByVal i保険者番号 As String) As cデータ_保険者
+            If mHokensyaJoho.Length = 0 Then ReloadCashData(False)
+            Dim h As cデータ_保険者 = Nothing
+            If i保険者番号 IsNot Nothing AndAlso mDicHokensya.TryGetValue(i保険者番号, h) Then Return h
+            Return New cデータ_保険者
+        End Function
+
+        ''' <summary>The name of the first cached office (in name order) with the office number; "" when none.</summary>
+        Public Function GetFirst事業所名(ByVal i事業所番号 As String) As String
+            If mDicJigyosyo.Count = 0 Then ReloadCashData(False)
+            For Each j In mJigyosyoJoho_V2
+                If j.事業所番号 = i事業所番号 Then Return j.名称
+            Next
+            Return ""
+        End Function
+
+        ''' <summary>The own office that runs 居宅介護支援 (43).</summary>
+        Public Function get自社_居宅介護支援事業者() As cCashJigyosyo
+            Return Get_サービス事業所情報_PK_Key(get_認証適用後のサービス種類別自社FK_事業所List("43"))
+        End Function
+
+        Public Function has自社_介護予防支援事業() As Boolean
+            Return "" <> get_認証適用後のサービス種類別自社FK_事業所List("46")
+        End Function
+
+        Public ReadOnly Property get居宅介護支援_自社事業所名称 As String
+            Get
+                Return get自社_居宅介護支援事業者().名称
+            End Get
+        End Property
+
         Public Function Get自社情報() As cデータ_登録_自社情報
             If mJisyaJoho Is Nothing Then ReloadCashData(False)
             Return mJisyaJoho
@@ -307,5 +386,34 @@ Namespace Global.FCLib
 #End Region
 
     End Module
+
+    ''' <summary>The dates of M_登録情報_祝祭日 (column 年月日), for the calendars' holiday shading.</summary>
+    Public Class cHoliday
+        Private mDays As New HashSet(Of Date)
+        Private mIsLoaded As Boolean
+
+        Public ReadOnly Property IsLoaded As Boolean
+            Get
+                Return mIsLoaded
+            End Get
+        End Property
+
+        Public Sub Load(ByVal adoObj As cAdo)
+            Dim days As New HashSet(Of Date)
+            adoObj.GetRs_SelectAll("M_登録情報_祝祭日", "", "")
+            Do While Not adoObj.EOF
+                Dim d As Date = adoObj.GetDate("年月日")
+                If Not isNullDate(d) Then days.Add(d.Date)
+                adoObj.MoveNext()
+            Loop
+            mDays = days
+            mIsLoaded = True
+        End Sub
+
+        Public Function IsHoliday(ByVal d As Date) As Boolean
+            If Not mIsLoaded Then mCashManager.ReloadCashData(False)
+            Return mDays.Contains(d.Date)
+        End Function
+    End Class
 
 End Namespace
