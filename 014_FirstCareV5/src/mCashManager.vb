@@ -45,8 +45,8 @@ Namespace Global.FCLib
         ''' <summary>the holidays of M_登録情報_祝祭日</summary>
         Public ReadOnly Holiday As New cHoliday
 
-        ''' <summary>the service types of the care-plan support businesses (居宅介護支援, 介護予防支援)</summary>
-        Public ReadOnly 支援事業サービス種類群 As String() = {"43", "46"}
+        ''' <summary>the service types of the care-plan support businesses (居宅介護支援 43, 介護予防支援 46, AF), as _SS counts them</summary>
+        Public ReadOnly 支援事業サービス種類群 As String() = {"43", "46", "AF"}
 
         ''' <summary>stamps of the data held (K_管理情報 values when they were loaded)</summary>
         Public mSyokuinJohoDate As Date
@@ -214,27 +214,15 @@ Namespace Global.FCLib
             m初期値情報 = w
         End Sub
 
-        ''' <summary>M_登録情報_サービス事業者: each public field of cCashJigyosyo takes the column of its name.</summary>
+        ''' <summary>M_登録情報_サービス事業者, each row through cCashJigyosyo.LoadData_Ado.</summary>
         Private Sub Load事業所情報(ByVal adoObj As cAdo)
             Dim list As New List(Of cCashJigyosyo)
             Dim dic As New Dictionary(Of String, cCashJigyosyo)
-            Dim cols As New HashSet(Of String)(adoObj.GetColumnList("M_登録情報_サービス事業者"))
-            Dim fields = GetType(cCashJigyosyo).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+            Dim cols As New List(Of String)(adoObj.GetColumnList("M_登録情報_サービス事業者"))
             adoObj.GetRs_SelectAll("M_登録情報_サービス事業者", "", "[名称_フリガナ]")
             Do While Not adoObj.EOF
                 Dim j As New cCashJigyosyo
-                For Each f In fields
-                    If Not cols.Contains(f.Name) Then Continue For
-                    If f.FieldType Is GetType(String) Then
-                        f.SetValue(j, adoObj.GetString(f.Name))
-                    ElseIf f.FieldType Is GetType(Boolean) Then
-                        f.SetValue(j, adoObj.GetBoolean(f.Name))
-                    ElseIf f.FieldType Is GetType(Integer) Then
-                        f.SetValue(j, adoObj.GetInt(f.Name))
-                    ElseIf f.FieldType Is GetType(Date) Then
-                        f.SetValue(j, adoObj.GetDate(f.Name))
-                    End If
-                Next
+                j.LoadData_Ado(adoObj, cols)
                 If Not dic.ContainsKey(j.PK_サービス事業者) Then
                     dic.Add(j.PK_サービス事業者, j)
                     list.Add(j)
