@@ -14,14 +14,17 @@ Namespace Global.FCLib
 
         Private Const TBL_管理情報 As String = "K_管理情報"
 
+        ''' <summary>one row of a sort: its key and its index in the list sorted</summary>
         Public Structure SORT_DATA
-            Public Key As String
-            Public Index As Integer
+            Public sortKey As String
+            Public recNo As Integer
         End Structure
 
 #Region "held data"
         Public mRiyosya() As cCashRiyosya = {}
         Public mDicRiyosya As New Dictionary(Of String, cCashRiyosya)
+        ''' <summary>database time of the last user load</summary>
+        Public mRiyosyaDate As Date
         Public mJigyosyoJoho_V2() As cCashJigyosyo = {}
         Public mDicJigyosyo As New Dictionary(Of String, cCashJigyosyo)
         Public mSyokuinJoho() As cデータ_ログイン = {}
@@ -111,15 +114,11 @@ Namespace Global.FCLib
         End Sub
 
         ''' <summary>
-        ''' After a user's record is saved: reloads that user's cache entry (all users when the key is
-        ''' empty or is全件 is set) and marks the user cache as updated for the lists that show it.
+        ''' After a user's record is saved: reads again the users updated since the last load and that user's certificates, public expense and burden (
+        ''' all users when is全件) and marks the user cache as updated for the lists that show it.
         ''' </summary>
         Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = False)
-            If is全件 OrElse String.IsNullOrEmpty(iFK_利用者) Then
-                Load利用者情報(adoObj, Nothing)
-            Else
-                Load利用者情報(adoObj, iFK_利用者)
-            End If
+            Load利用者情報(adoObj, is全件 OrElse mRiyosya.Length = 0, iFK_利用者)
             IsCash更新あり_利用者情報 = en.キャッシュ更新状態.更新あり
         End Sub
 #End Region
@@ -171,9 +170,8 @@ Namespace Global.FCLib
                 mJisyaJohoDate = d
             End If
 
-            If isRefresh OrElse mRiyosya.Length = 0 Then
-                Load利用者情報(adoObj, Nothing)
-            End If
+            ' users: all on the first load or a refresh, else those updated since the last load
+            Load利用者情報(adoObj, isRefresh OrElse mRiyosya.Length = 0)
         End Sub
 #End Region
 
@@ -245,32 +243,33 @@ Namespace Global.FCLib
         End Sub
 
         ''' <summary>
-        ''' One user (iFK_利用者) or all (Nothing): the base row of M_利用者_個人, then the certificate,
-        ''' public expense and burden loaders of cCashRiyosya over the users read.
+        ''' The users through cCashRiyosya.MakeSqlText: all of them (isAll), or the rows of M_利用者_個人 updated or
+        ''' deleted since the last load (mRiyosyaDate, from the start of that day); a deleted row leaves the cache.
+        ''' Then the certificate, public expense and burden loaders of cCashRiyosya over the users read and iFK_利用者.
         ''' </summary>
-        Private Sub Load利用者情報(ByVal adoObj As cAdo, ByVal iFK_利用者 As String)
-            Dim where As String = ""
-            If iFK_利用者 IsNot Nothing Then where = String.Format("[PK_利用者] = '{0}'", Replace(iFK_利用者, "'", "''"))
+        Private Sub Load利用者情報(ByVal adoObj As cAdo, ByVal isAll As Boolean, Optional ByVal iFK_利用者 As String = Nothing)
+            Dim started As Date = adoObj.GetObjDate(True)
             Dim loaded As New List(Of cCashRiyosya)
-            adoObj.GetRs_SelectAll("M_利用者_個人", where, "")
+            If isAll Then mDicRiyosya.Clear()
+            adoObj.GetRs(New cCashRiyosya().MakeSqlText(isAll, mRiyosyaDate))
             Do While Not adoObj.EOF
-                Dim r As New cCashRiyosya
-                r.LoadData_Ado(adoObj)
-                loaded.Add(r)
+                If Not isNullDate(adoObj.GetDate("レコード削除情報")) Then
+                    mDicRiyosya.Remove(adoObj.GetString("PK_利用者"))
+                Else
+                    Dim r As New cCashRiyosya
+                    r.LoadData_Ado(adoObj)
+                    mDicRiyosya(r.PK_Key) = r
+                    loaded.Add(r)
+                End If
                 adoObj.MoveNext()
             Loop
-
-            If iFK_利用者 Is Nothing Then mDicRiyosya.Clear()
-            If iFK_利用者 IsNot Nothing AndAlso loaded.Count = 0 Then mDicRiyosya.Remove(iFK_利用者)
-            For Each r In loaded
-                mDicRiyosya(r.PK_Key) = r
-            Next
             mRiyosya = mDicRiyosya.Values.ToArray()
+            mRiyosyaDate = started
 
             ' the loaders take 1-based indexes into the whole list
             Dim idx As New List(Of Integer) From {0}
             For i As Integer = 0 To mRiyosya.Length - 1
-                If loaded.Contains(mRiyosya(i)) Then idx.Add(i)
+                If loaded.Contains(mRiyosya(i)) OrElse mRiyosya(i).PK_Key = iFK_利用者 Then idx.Add(i)
             Next
             If idx.Count > 1 Then
                 cCashRiyosya.LoadData_Hiho(adoObj, idx.ToArray(), mRiyosya)
