@@ -60,6 +60,10 @@ Namespace Global.FCLib
 
         ''' <summary>own office FK by two-digit service type, after the licence is applied</summary>
         Private mDic認証適用後_自社FK As New Dictionary(Of String, String)
+
+        ''' <summary>the first load is done / a load is running (the loaders call the lookups back)</summary>
+        Private mIsLoaded As Boolean
+        Private mIsLoading As Boolean
 #End Region
 
 #Region "stamps"
@@ -129,49 +133,64 @@ Namespace Global.FCLib
         ''' The own office is reloaded after the offices, since its per-service entries point at them.
         ''' </summary>
         Public Sub ReloadCashData(Optional ByVal isRefresh As Boolean = False)
-            Dim adoObj As cAdo = fc.AdoObj_Seq
+            If mIsLoading Then Return
+            mIsLoading = True
+            Try
+                Reload(fc.__キャッシュ読込み専用_AdoObj, isRefresh OrElse Not mIsLoaded)
+                mIsLoaded = True
+            Finally
+                mIsLoading = False
+            End Try
+        End Sub
+
+        ''' <summary>The first load before a lookup answers.</summary>
+        Private Sub EnsureLoaded()
+            If Not mIsLoaded Then ReloadCashData(False)
+        End Sub
+
+        Private Sub Reload(ByVal adoObj As cAdo, ByVal isRefresh As Boolean)
             Dim d As Date
 
             d = Read管理情報Stamp(adoObj, "職員情報_更新日")
-            If isRefresh OrElse d <> mSyokuinJohoDate OrElse mSyokuinJoho.Length = 0 Then
-                If mSyokuinJoho.Length > 0 Then IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
+            If isRefresh OrElse d <> mSyokuinJohoDate Then
+                If mIsLoaded Then IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
                 Load職員情報(adoObj)
                 mSyokuinJohoDate = d
             End If
 
             d = Read管理情報Stamp(adoObj, "祝祭日_更新日")
-            If isRefresh OrElse d <> mHolidayDate OrElse Not Holiday.IsLoaded Then
+            If isRefresh OrElse d <> mHolidayDate Then
                 Holiday.Load(adoObj)
                 mHolidayDate = d
             End If
 
-            If isRefresh OrElse mHokensyaJoho.Length = 0 Then
+            If isRefresh Then
                 Load保険者情報(adoObj)
             End If
 
             d = Read管理情報Stamp(adoObj, "初期値情報_更新日")
-            If isRefresh OrElse d <> mSyokitiDate OrElse m初期値情報 Is Nothing Then
+            If isRefresh OrElse d <> mSyokitiDate Then
                 Load初期値情報(adoObj)
                 mSyokitiDate = d
             End If
 
             Dim is事業所 As Boolean = False
             d = Read管理情報Stamp(adoObj, "サービス事業所情報_更新日")
-            If isRefresh OrElse d <> mJigyosyoJohoDate OrElse mDicJigyosyo.Count = 0 Then
-                If mDicJigyosyo.Count > 0 Then IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
+            If isRefresh OrElse d <> mJigyosyoJohoDate Then
+                If mIsLoaded Then IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
                 Load事業所情報(adoObj)
                 mJigyosyoJohoDate = d
                 is事業所 = True
             End If
 
             d = Read管理情報Stamp(adoObj, "自社情報_更新日")
-            If isRefresh OrElse is事業所 OrElse d <> mJisyaJohoDate OrElse mJisyaJoho Is Nothing Then
+            If isRefresh OrElse is事業所 OrElse d <> mJisyaJohoDate Then
                 Load自社情報(adoObj)
                 mJisyaJohoDate = d
             End If
 
             ' users: all on the first load or a refresh, else those updated since the last load
-            Load利用者情報(adoObj, isRefresh OrElse mRiyosya.Length = 0)
+            Load利用者情報(adoObj, isRefresh)
         End Sub
 #End Region
 
@@ -282,7 +301,7 @@ Namespace Global.FCLib
 #Region "lookups"
         ''' <summary>The cached user; an empty entry (never Nothing) for an unknown key.</summary>
         Public Function Get利用者情報(ByVal iFK_利用者 As String) As cCashRiyosya
-            If mDicRiyosya.Count = 0 Then ReloadCashData(False)
+            EnsureLoaded()
             Dim r As cCashRiyosya = Nothing
             If iFK_利用者 IsNot Nothing AndAlso mDicRiyosya.TryGetValue(iFK_利用者, r) Then Return r
             Return EmptyCashRiyosya
@@ -290,7 +309,7 @@ Namespace Global.FCLib
 
         ''' <summary>The cached service office; EmptyCashJigyosyo (never Nothing) for an unknown key.</summary>
         Public Function Get_サービス事業所情報_PK_Key(ByVal iPK_Key As String) As cCashJigyosyo
-            If mDicJigyosyo.Count = 0 Then ReloadCashData(False)
+            EnsureLoaded()
             Dim j As cCashJigyosyo = Nothing
             If iPK_Key IsNot Nothing AndAlso mDicJigyosyo.TryGetValue(iPK_Key, j) Then Return j
             Return EmptyCashJigyosyo
@@ -298,7 +317,7 @@ Namespace Global.FCLib
 
         ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
         Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン
-            If mSyokuinJoho.Length = 0 Then ReloadCashData(False)
+            EnsureLoaded()
             For Each s In mSyokuinJoho
                 If s.SyokuinCode = i職員コード Then Return s
             Next
@@ -307,7 +326,7 @@ Namespace Global.FCLib
 
         ''' <summary>The cached insurer by 保険者番号; an empty entry for an unknown number.</summary>
         Public Function Get保険者情報(ByVal i保険者番号 As String) As cデータ_保険者
-            If mHokensyaJoho.Length = 0 Then ReloadCashData(False)
+            EnsureLoaded()
             Dim h As cデータ_保険者 = Nothing
             If i保険者番号 IsNot Nothing AndAlso mDicHokensya.TryGetValue(i保険者番号, h) Then Return h
             Return New cデータ_保険者
@@ -315,7 +334,7 @@ Namespace Global.FCLib
 
         ''' <summary>The name of the first cached office (in name order) with the office number; "" when none.</summary>
         Public Function GetFirst事業所名(ByVal i事業所番号 As String) As String
-            If mDicJigyosyo.Count = 0 Then ReloadCashData(False)
+            EnsureLoaded()
             For Each j In mJigyosyoJoho_V2
                 If j.事業所番号 = i事業所番号 Then Return j.名称
             Next
@@ -338,7 +357,7 @@ Namespace Global.FCLib
         End Property
 
         Public Function Get自社情報() As cデータ_登録_自社情報
-            If mJisyaJoho Is Nothing Then ReloadCashData(False)
+            EnsureLoaded()
             Return mJisyaJoho
         End Function
 
