@@ -1,0 +1,425 @@
+Imports FCLib
+Imports FirstCareV5
+
+Namespace Global.FCLib
+
+    ''' <summary>
+    ''' Cache of the master data the screens read over and over (users, service offices, staff, own office,
+    ''' initial settings, holidays), loaded from the database through fc.AdoObj_Seq and kept in memory.
+    ''' K_管理情報 holds one update stamp per master; Update管理情報_* writes the stamp after a save and
+    ''' ReloadCashData reloads each master whose stamp differs from the one held (or all with isRefresh).
+    ''' Callers name it mCashManager and FCLib.mCashManager, so it sits in Namespace FCLib inside 014.
+    ''' </summary>
+    Public Module mCashManager
+
+        Private Const TBL_管理情報 As String = "K_管理情報"
+
+        ''' <summary>one row of a sort: its key and its index in the list sorted</summary>
+        Public Structure SORT_DATA
+            Public sortKey As String
+            Public recNo As Integer
+        End Structure
+
+#Region "held data"
+        Public mRiyosya() As cCashRiyosya = {}
+        Public mDicRiyosya As New Dictionary(Of String, cCashRiyosya)
+        ''' <summary>database time of the last user load</summary>
+        Public mRiyosyaDate As Date
+        Public mJigyosyoJoho_V2() As cCashJigyosyo = {}
+        Public mDicJigyosyo As New Dictionary(Of String, cCashJigyosyo)
+        Public mSyokuinJoho() As cデータ_ログイン = {}
+        Public mJisyaJoho As cデータ_登録_自社情報
+        Public m初期値情報 As cデータ_登録_初期値情報
+
+        Public EmptyCashRiyosya As New cCashRiyosya
+        Public EmptyCashJigyosyo As New cCashJigyosyo
+        Private mEmpty職員 As New cデータ_ログイン
+
+        Public IsCash更新あり_利用者情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+        Public IsCash更新あり_事業所情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+        Public IsCash更新あり_職員情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+        Public IsCash更新あり_保険者情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
+
+        Public mHokensyaJoho() As cデータ_保険者 = {}
+        Private mDicHokensya As New Dictionary(Of String, cデータ_保険者)
+        ''' <summary>when the insurer list was last saved on this terminal (K_管理情報 holds no stamp for it)</summary>
+        Public mHokensyaJohoDate As Date
+
+        ''' <summary>the holidays of M_登録情報_祝祭日</summary>
+        Public ReadOnly Holiday As New cHoliday
+
+        ''' <summary>the service types of the care-plan support businesses (居宅介護支援 43, 介護予防支援 46, AF), as _SS counts them</summary>
+        Public ReadOnly 支援事業サービス種類群 As String() = {"43", "46", "AF"}
+
+        ''' <summary>stamps of the data held (K_管理情報 values when they were loaded)</summary>
+        Public mSyokuinJohoDate As Date
+        Public mJisyaJohoDate As Date
+        Public mJigyosyoJohoDate As Date
+        Public mSyokitiDate As Date
+        Public mHolidayDate As Date
+
+        ''' <summary>own office FK by two-digit service type, after the licence is applied</summary>
+        Private mDic認証適用後_自社FK As New Dictionary(Of String, String)
+
+        ''' <summary>the first load is done / a load is running (the loaders call the lookups back)</summary>
+        Private mIsLoaded As Boolean
+        Private mIsLoading As Boolean
+#End Region
+
+#Region "stamps"
+        ''' <summary>(column of K_管理情報, what it stamps)</summary>
+        Private Function Read管理情報Stamp(ByVal adoObj As cAdo, ByVal col As String) As Date
+            adoObj.GetRs_SelectAll(TBL_管理情報, "", "")
+            If adoObj.EOF Then Return Date.MinValue
+            Return adoObj.GetDate(col)
+        End Function
+
+        ''' <summary>Writes now into the stamp column of every K_管理情報 row and returns it.</summary>
+        Private Function Write管理情報Stamp(ByVal adoObj As cAdo, ByVal col As String) As Date
+            Dim now As Date = Date.Now
+            now = now.AddTicks(-(now.Ticks Mod TimeSpan.TicksPerSecond))
+            adoObj.GetRs_Update(TBL_管理情報, "")
+            Do While Not adoObj.EOF
+                adoObj.SetDate(col, now)
+                adoObj.Update()
+                adoObj.MoveNext()
+            Loop
+            Return now
+        End Function
+
+        Public Sub Update管理情報_職員情報(ByVal adoObj As cAdo)
+            mSyokuinJohoDate = Write管理情報Stamp(adoObj, "職員情報_更新日")
+            Load職員情報(adoObj)
+            IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+
+        Public Sub Update管理情報_自社情報(ByVal adoObj As cAdo)
+            mJisyaJohoDate = Write管理情報Stamp(adoObj, "自社情報_更新日")
+            Load自社情報(adoObj)
+        End Sub
+
+        Public Sub Update管理情報_事業所情報(ByVal adoObj As cAdo)
+            mJigyosyoJohoDate = Write管理情報Stamp(adoObj, "サービス事業所情報_更新日")
+            Load事業所情報(adoObj)
+            ' the own office's per-service entries point at the offices just reloaded
+            Load自社情報(adoObj)
+            IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+
+        Public Sub Update管理情報_保険者情報(ByVal adoObj As cAdo)
+            Load保険者情報(adoObj)
+            mHokensyaJohoDate = Date.Now
+            IsCash更新あり_保険者情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+
+        Public Sub Update管理情報_初期値情報(ByVal adoObj As cAdo)
+            mSyokitiDate = Write管理情報Stamp(adoObj, "初期値情報_更新日")
+            Load初期値情報(adoObj)
+        End Sub
+
+        ''' <summary>
+        ''' After a user's record is saved: reads again the users updated since the last load and that user's certificates, public expense and burden (
+        ''' all users when is全件) and marks the user cache as updated for the lists that show it.
+        ''' </summary>
+        Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = False)
+            Load利用者情報(adoObj, is全件 OrElse mRiyosya.Length = 0, iFK_利用者)
+            IsCash更新あり_利用者情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+#End Region
+
+#Region "reload"
+        ''' <summary>
+        ''' Reloads every master whose K_管理情報 stamp differs from the one held; isRefresh reloads all.
+        ''' The own office is reloaded after the offices, since its per-service entries point at them.
+        ''' </summary>
+        Public Sub ReloadCashData(Optional ByVal isRefresh As Boolean = False)
+            If mIsLoading Then Return
+            mIsLoading = True
+            Try
+                Reload(fc.__キャッシュ読込み専用_AdoObj, isRefresh OrElse Not mIsLoaded)
+                mIsLoaded = True
+            Finally
+                mIsLoading = False
+            End Try
+        End Sub
+
+        ''' <summary>The first load before a lookup answers.</summary>
+        Private Sub EnsureLoaded()
+            If Not mIsLoaded Then ReloadCashData(False)
+        End Sub
+
+        Private Sub Reload(ByVal adoObj As cAdo, ByVal isRefresh As Boolean)
+            Dim d As Date
+
+            d = Read管理情報Stamp(adoObj, "職員情報_更新日")
+            If isRefresh OrElse d <> mSyokuinJohoDate Then
+                If mIsLoaded Then IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
+                Load職員情報(adoObj)
+                mSyokuinJohoDate = d
+            End If
+
+            d = Read管理情報Stamp(adoObj, "祝祭日_更新日")
+            If isRefresh OrElse d <> mHolidayDate Then
+                Holiday.Load(adoObj)
+                mHolidayDate = d
+            End If
+
+            If isRefresh Then
+                Load保険者情報(adoObj)
+            End If
+
+            d = Read管理情報Stamp(adoObj, "初期値情報_更新日")
+            If isRefresh OrElse d <> mSyokitiDate Then
+                Load初期値情報(adoObj)
+                mSyokitiDate = d
+            End If
+
+            Dim is事業所 As Boolean = False
+            d = Read管理情報Stamp(adoObj, "サービス事業所情報_更新日")
+            If isRefresh OrElse d <> mJigyosyoJohoDate Then
+                If mIsLoaded Then IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
+                Load事業所情報(adoObj)
+                mJigyosyoJohoDate = d
+                is事業所 = True
+            End If
+
+            d = Read管理情報Stamp(adoObj, "自社情報_更新日")
+            If isRefresh OrElse is事業所 OrElse d <> mJisyaJohoDate Then
+                Load自社情報(adoObj)
+                mJisyaJohoDate = d
+            End If
+
+            ' users: all on the first load or a refresh, else those updated since the last load
+            Load利用者情報(adoObj, isRefresh)
+        End Sub
+#End Region
+
+#Region "loaders"
+        Private Sub Load職員情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_ログイン)
+            adoObj.GetRs_SelectAll("M_登録情報_職員", "", "[職員コード]")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_ログイン
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            mSyokuinJoho = list.ToArray()
+        End Sub
+
+        Private Sub Load保険者情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_保険者)
+            Dim dic As New Dictionary(Of String, cデータ_保険者)
+            adoObj.GetRs_SelectAll("M_登録情報_保険者", "", "[保険者番号]")
+            Do While Not adoObj.EOF
+                Dim h As New cデータ_保険者
+                h.LoadData_Ado(adoObj)
+                If Not dic.ContainsKey(h.保険者番号) Then
+                    dic.Add(h.保険者番号, h)
+                    list.Add(h)
+                End If
+                adoObj.MoveNext()
+            Loop
+            mDicHokensya = dic
+            mHokensyaJoho = list.ToArray()
+        End Sub
+
+        Private Sub Load初期値情報(ByVal adoObj As cAdo)
+            Dim w As New cデータ_登録_初期値情報
+            adoObj.GetRs_SelectAll("M_初期値情報", "", "")
+            If Not adoObj.EOF Then w.LoadData_Ado(adoObj)
+            m初期値情報 = w
+        End Sub
+
+        ''' <summary>M_登録情報_サービス事業者, each row through cCashJigyosyo.LoadData_Ado.</summary>
+        Private Sub Load事業所情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cCashJigyosyo)
+            Dim dic As New Dictionary(Of String, cCashJigyosyo)
+            Dim cols As New List(Of String)(adoObj.GetColumnList("M_登録情報_サービス事業者"))
+            adoObj.GetRs_SelectAll("M_登録情報_サービス事業者", "", "[名称_フリガナ]")
+            Do While Not adoObj.EOF
+                Dim j As New cCashJigyosyo
+                j.LoadData_Ado(adoObj, cols)
+                If Not dic.ContainsKey(j.PK_サービス事業者) Then
+                    dic.Add(j.PK_サービス事業者, j)
+                    list.Add(j)
+                End If
+                adoObj.MoveNext()
+            Loop
+            mDicJigyosyo = dic
+            mJigyosyoJoho_V2 = list.ToArray()
+        End Sub
+
+        Private Sub Load自社情報(ByVal adoObj As cAdo)
+            Dim w As New cデータ_登録_自社情報
+            adoObj.GetRs_SelectAll("M_登録情報_自社", "", "")
+            If Not adoObj.EOF Then
+                w.LoadData_Ado(adoObj)      ' calls Set認証適用後の自社のFK_サービス提供事業所List
+            Else
+                mDic認証適用後_自社FK.Clear()
+            End If
+            mJisyaJoho = w
+        End Sub
+
+        ''' <summary>
+        ''' The users through cCashRiyosya.MakeSqlText: all of them (isAll), or the rows of M_利用者_個人 updated or
+        ''' deleted since the last load (mRiyosyaDate, from the start of that day); a deleted row leaves the cache.
+        ''' Then the certificate, public expense and burden loaders of cCashRiyosya over the users read and iFK_利用者.
+        ''' </summary>
+        Private Sub Load利用者情報(ByVal adoObj As cAdo, ByVal isAll As Boolean, Optional ByVal iFK_利用者 As String = Nothing)
+            Dim started As Date = adoObj.GetObjDate(True)
+            Dim loaded As New List(Of cCashRiyosya)
+            If isAll Then mDicRiyosya.Clear()
+            adoObj.GetRs(New cCashRiyosya().MakeSqlText(isAll, mRiyosyaDate))
+            Do While Not adoObj.EOF
+                If Not isNullDate(adoObj.GetDate("レコード削除情報")) Then
+                    mDicRiyosya.Remove(adoObj.GetString("PK_利用者"))
+                Else
+                    Dim r As New cCashRiyosya
+                    r.LoadData_Ado(adoObj)
+                    mDicRiyosya(r.PK_Key) = r
+                    loaded.Add(r)
+                End If
+                adoObj.MoveNext()
+            Loop
+            mRiyosya = mDicRiyosya.Values.ToArray()
+            mRiyosyaDate = started
+
+            ' the loaders take 1-based indexes into the whole list
+            Dim idx As New List(Of Integer) From {0}
+            For i As Integer = 0 To mRiyosya.Length - 1
+                If loaded.Contains(mRiyosya(i)) OrElse mRiyosya(i).PK_Key = iFK_利用者 Then idx.Add(i)
+            Next
+            If idx.Count > 1 Then
+                cCashRiyosya.LoadData_Hiho(adoObj, idx.ToArray(), mRiyosya)
+                cCashRiyosya.LoadData_Kohi(adoObj, idx.ToArray(), mRiyosya)
+                cCashRiyosya.LoadData_Futan(adoObj, idx.ToArray(), mRiyosya)
+            End If
+        End Sub
+#End Region
+
+#Region "lookups"
+        ''' <summary>The cached user; an empty entry (never Nothing) for an unknown key.</summary>
+        Public Function Get利用者情報(ByVal iFK_利用者 As String) As cCashRiyosya
+            EnsureLoaded()
+            Dim r As cCashRiyosya = Nothing
+            If iFK_利用者 IsNot Nothing AndAlso mDicRiyosya.TryGetValue(iFK_利用者, r) Then Return r
+            Return EmptyCashRiyosya
+        End Function
+
+        ''' <summary>The cached service office; EmptyCashJigyosyo (never Nothing) for an unknown key.</summary>
+        Public Function Get_サービス事業所情報_PK_Key(ByVal iPK_Key As String) As cCashJigyosyo
+            EnsureLoaded()
+            Dim j As cCashJigyosyo = Nothing
+            If iPK_Key IsNot Nothing AndAlso mDicJigyosyo.TryGetValue(iPK_Key, j) Then Return j
+            Return EmptyCashJigyosyo
+        End Function
+
+        ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
+        Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン
+            EnsureLoaded()
+            For Each s In mSyokuinJoho
+                If s.SyokuinCode = i職員コード Then Return s
+            Next
+            Return mEmpty職員
+        End Function
+
+        ''' <summary>The cached insurer by 保険者番号; an empty entry for an unknown number.</summary>
+        Public Function Get保険者情報(ByVal i保険者番号 As String) As cデータ_保険者
+            EnsureLoaded()
+            Dim h As cデータ_保険者 = Nothing
+            If i保険者番号 IsNot Nothing AndAlso mDicHokensya.TryGetValue(i保険者番号, h) Then Return h
+            Return New cデータ_保険者
+        End Function
+
+        ''' <summary>The name of the first cached office (in name order) with the office number; "" when none.</summary>
+        Public Function GetFirst事業所名(ByVal i事業所番号 As String) As String
+            EnsureLoaded()
+            For Each j In mJigyosyoJoho_V2
+                If j.事業所番号 = i事業所番号 Then Return j.名称
+            Next
+            Return ""
+        End Function
+
+        ''' <summary>The own office that runs 居宅介護支援 (43).</summary>
+        Public Function get自社_居宅介護支援事業者() As cCashJigyosyo
+            Return Get_サービス事業所情報_PK_Key(get_認証適用後のサービス種類別自社FK_事業所List("43"))
+        End Function
+
+        Public Function has自社_介護予防支援事業() As Boolean
+            Return "" <> get_認証適用後のサービス種類別自社FK_事業所List("46")
+        End Function
+
+        Public ReadOnly Property get居宅介護支援_自社事業所名称 As String
+            Get
+                Return get自社_居宅介護支援事業者().名称
+            End Get
+        End Property
+
+        Public Function Get自社情報() As cデータ_登録_自社情報
+            EnsureLoaded()
+            Return mJisyaJoho
+        End Function
+
+        ''' <summary>Keeps, by service type, the own office FK of each 自己_PK_事業所_NN column of the row read.</summary>
+        Public Sub Set認証適用後の自社のFK_サービス提供事業所List(ByVal adoObj As cAdo)
+            Const prefix As String = "自己_PK_事業所_"
+            Dim dic As New Dictionary(Of String, String)
+            For Each col As String In adoObj.GetColumnList("M_登録情報_自社")
+                If col.StartsWith(prefix) Then dic(col.Substring(prefix.Length)) = adoObj.GetString(col)
+            Next
+            mDic認証適用後_自社FK = dic
+        End Sub
+
+        Public Function get_認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As String) As String
+            Dim v As String = Nothing
+            If iサービス種類 Is Nothing Then Return ""
+            If mDic認証適用後_自社FK.TryGetValue(Left(iサービス種類, 2), v) AndAlso v IsNot Nothing Then Return v
+            Return ""
+        End Function
+
+        Public Function get_認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As Integer) As String
+            Return get_認証適用後のサービス種類別自社FK_事業所List(Format(iサービス種類, "00"))
+        End Function
+
+        Public Function 認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As String) As String
+            Return get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類)
+        End Function
+
+        Public Function 認証適用後のサービス種類別自社FK_事業所List(ByVal iサービス種類 As Integer) As String
+            Return get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類)
+        End Function
+#End Region
+
+    End Module
+
+    ''' <summary>The dates of M_登録情報_祝祭日 (column 年月日), for the calendars' holiday shading.</summary>
+    Public Class cHoliday
+        Private mDays As New HashSet(Of Date)
+        Private mIsLoaded As Boolean
+
+        Public ReadOnly Property IsLoaded As Boolean
+            Get
+                Return mIsLoaded
+            End Get
+        End Property
+
+        Public Sub Load(ByVal adoObj As cAdo)
+            Dim days As New HashSet(Of Date)
+            adoObj.GetRs_SelectAll("M_登録情報_祝祭日", "", "")
+            Do While Not adoObj.EOF
+                Dim d As Date = adoObj.GetDate("年月日")
+                If Not isNullDate(d) Then days.Add(d.Date)
+                adoObj.MoveNext()
+            Loop
+            mDays = days
+            mIsLoaded = True
+        End Sub
+
+        Public Function IsHoliday(ByVal d As Date) As Boolean
+            If Not mIsLoaded Then mCashManager.ReloadCashData(False)
+            Return mDays.Contains(d.Date)
+        End Function
+    End Class
+
+End Namespace
