@@ -45,4 +45,99 @@ Public Class cItemData
         If FI_項目 Is Nothing OrElse data Is Nothing Then Exit Sub
         FI_項目.SetValue(data, value)
     End Sub
+
+    ''' <summary>
+    ''' Writes the field's value of the data object into the current row's column. A value that differs
+    ''' from the row's old one is listed as "項目名:旧値→新値" for the change log. Strings are stored encoded
+    ''' (read back with GetDecodeString).
+    ''' </summary>
+    Public Shared Sub SaveVal(ByVal adoObj As Global.FCLib.cAdo, ByVal item As cItemData, ByVal data As Object, ByVal changes As List(Of String))
+        If item.FI_項目 Is Nothing OrElse item.DB_タイプ = "未定義" Then Exit Sub
+        Dim col As String = item.DB_項目名
+        Dim t As Type = item.FI_項目.FieldType
+        Dim v As Object = item.GetValue(data)
+        Dim oldStr As String, newStr As String
+        If t Is GetType(String) Then
+            oldStr = adoObj.GetDecodeString(col) : newStr = CStr(If(v, ""))
+            adoObj.SetString(col, Global.FCLib.fc.fc.s文字関係.EncodeChar(newStr, True))
+        ElseIf t Is GetType(Boolean) Then
+            oldStr = adoObj.GetBoolean(col).ToString : newStr = CBool(v).ToString
+            adoObj.SetBoolean(col, CBool(v))
+        ElseIf t Is GetType(Integer) Then
+            oldStr = adoObj.GetInt(col).ToString : newStr = CInt(v).ToString
+            adoObj.SetInt(col, CInt(v))
+        ElseIf t Is GetType(DateTime) Then
+            oldStr = adoObj.GetDate(col).ToString : newStr = CDate(v).ToString
+            adoObj.SetDate(col, CDate(v))
+        Else
+            Exit Sub '未実装
+        End If
+        If changes IsNot Nothing AndAlso oldStr <> newStr Then changes.Add(col & ":" & oldStr & "→" & newStr)
+    End Sub
+
+    ''' <summary>Shows the field's value in the item's control (check box inverted by 反, a radio button
+    ''' checked when the value equals its radio value, a date/time control through its value).</summary>
+    Public Shared Sub DispVal(ByVal item As cItemData, ByVal data As Object)
+        Dim ctl As Control = item.画面_コントロール
+        If ctl Is Nothing OrElse item.FI_項目 Is Nothing Then Exit Sub
+        Dim v As Object = item.GetValue(data)
+        If TypeOf ctl Is RadioButton Then
+            DirectCast(ctl, RadioButton).Checked = (Convert.ToString(v) = item.ラジオボタン値 OrElse (TypeOf v Is Boolean AndAlso item.ラジオボタン値 = "" AndAlso CBool(v)))
+        ElseIf TypeOf ctl Is CheckBox Then
+            DirectCast(ctl, CheckBox).Checked = (CBool(If(TypeOf v Is String AndAlso CStr(v) = "", False, v)) Xor item.Is値反転)
+        ElseIf TypeOf ctl Is DateTimePicker Then
+            If TypeOf v Is Date AndAlso CDate(v) > DateTimePicker.MinimumDateTime Then DirectCast(ctl, DateTimePicker).Value = CDate(v)
+        ElseIf TypeOf ctl Is NumericUpDown Then
+            If TypeOf v Is Integer AndAlso CInt(v) <> Integer.MinValue Then DirectCast(ctl, NumericUpDown).Value = CInt(v)
+        ElseIf DateProperty(ctl) IsNot Nothing AndAlso TypeOf v Is Date Then
+            DateProperty(ctl).SetValue(ctl, v, Nothing)
+        ElseIf TypeOf v Is Integer Then
+            ctl.Text = If(CInt(v) = Integer.MinValue, "", CInt(v).ToString)
+        ElseIf TypeOf v Is Date Then
+            ctl.Text = If(CDate(v) = Date.MinValue, "", CDate(v).ToString)
+        Else
+            ctl.Text = Convert.ToString(v)
+        End If
+    End Sub
+
+    ''' <summary>Reads the item's control back into the field (the reverse of DispVal); an unchecked radio
+    ''' button leaves the field alone, so the checked one of a group sets it.</summary>
+    Public Shared Sub ReadVal(ByVal item As cItemData, ByVal data As Object)
+        Dim ctl As Control = item.画面_コントロール
+        If ctl Is Nothing OrElse item.FI_項目 Is Nothing Then Exit Sub
+        Dim t As Type = item.FI_項目.FieldType
+        Dim v As Object
+        If TypeOf ctl Is RadioButton Then
+            If Not DirectCast(ctl, RadioButton).Checked Then Exit Sub
+            v = If(t Is GetType(Boolean), CObj(True), item.ラジオボタン値)
+        ElseIf TypeOf ctl Is CheckBox Then
+            v = DirectCast(ctl, CheckBox).Checked Xor item.Is値反転
+        ElseIf TypeOf ctl Is DateTimePicker Then
+            v = DirectCast(ctl, DateTimePicker).Value
+        ElseIf TypeOf ctl Is NumericUpDown Then
+            v = CInt(DirectCast(ctl, NumericUpDown).Value)
+        ElseIf DateProperty(ctl) IsNot Nothing Then
+            v = DateProperty(ctl).GetValue(ctl, Nothing)
+        Else
+            v = ctl.Text
+        End If
+        If t Is GetType(String) Then
+            item.SetValue(data, Convert.ToString(v))
+        ElseIf t Is GetType(Boolean) Then
+            item.SetValue(data, If(TypeOf v Is Boolean, v, Convert.ToString(v) = "1" OrElse LCase(Convert.ToString(v)) = "true"))
+        ElseIf t Is GetType(Integer) Then
+            item.SetValue(data, If(IsNumeric(v), CInt(v), Integer.MinValue))
+        ElseIf t Is GetType(DateTime) Then
+            item.SetValue(data, If(IsDate(v), CDate(v), Date.MinValue))
+        End If
+    End Sub
+
+    ''' <summary>The date property of the program's own date/time controls (_My日付).</summary>
+    Private Shared Function DateProperty(ByVal ctl As Control) As Reflection.PropertyInfo
+        For Each n As String In {"_My日付"}
+            Dim p As Reflection.PropertyInfo = ctl.GetType.GetProperty(n)
+            If p IsNot Nothing AndAlso p.PropertyType Is GetType(Date) Then Return p
+        Next
+        Return Nothing
+    End Function
 End Class
