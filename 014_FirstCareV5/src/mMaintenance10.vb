@@ -6,7 +6,6 @@ Imports Newtonsoft.Json
 
 Partial Module mMaintenance
 
-    Public Delegate Function execメンテナンス処理(adoObj As FCLib.cAdo, lblMsg As Label, pbar As ProgressBar) As Boolean
 
     ''' <summary>
     ''' Every undeleted assessment is set to 提供 or 支援 by licence. With mixed licences, 支援 rows that
