@@ -84,7 +84,7 @@ Public Class cItemData
         If TypeOf ctl Is RadioButton Then
             DirectCast(ctl, RadioButton).Checked = (Convert.ToString(v) = item.ラジオボタン値 OrElse (TypeOf v Is Boolean AndAlso item.ラジオボタン値 = "" AndAlso CBool(v)))
         ElseIf TypeOf ctl Is CheckBox Then
-            DirectCast(ctl, CheckBox).Checked = (CBool(If(TypeOf v Is String AndAlso CStr(v) = "", False, v)) Xor item.Is値反転)
+            DirectCast(ctl, CheckBox).Checked = (If(TypeOf v Is Boolean, CBool(v), Convert.ToString(v) = "1" OrElse LCase(Convert.ToString(v)) = "true") Xor item.Is値反転)
         ElseIf TypeOf ctl Is DateTimePicker Then
             If TypeOf v Is Date AndAlso CDate(v) > DateTimePicker.MinimumDateTime Then DirectCast(ctl, DateTimePicker).Value = CDate(v)
         ElseIf TypeOf ctl Is NumericUpDown Then
@@ -122,7 +122,7 @@ Public Class cItemData
             v = ctl.Text
         End If
         If t Is GetType(String) Then
-            item.SetValue(data, Convert.ToString(v))
+            item.SetValue(data, If(TypeOf v Is Boolean, If(CBool(v), "1", "0"), Convert.ToString(v)))
         ElseIf t Is GetType(Boolean) Then
             item.SetValue(data, If(TypeOf v Is Boolean, v, Convert.ToString(v) = "1" OrElse LCase(Convert.ToString(v)) = "true"))
         ElseIf t Is GetType(Integer) Then
