@@ -1,0 +1,23 @@
+''' <summary>
+''' Side list of 事業所 (Run.事業所リストForm); filled and shown by its m*リスト module.
+''' </summary>
+Public Class f事業所リスト
+    Inherits fXXリスト_基本
+
+    Friend WithEvents lbl見出し As System.Windows.Forms.Label
+    Friend WithEvents cmbサービス種類 As System.Windows.Forms.ComboBox
+
+    Public Sub New()
+        MyBase.New()
+        Me.SuspendLayout()
+        Me.lbl見出し = New System.Windows.Forms.Label()
+        Me.lbl見出し.Name = "lbl見出し"
+        Addヘッダ(Me.lbl見出し, 4, 28, 232, "事業所")
+        Me.cmbサービス種類 = New System.Windows.Forms.ComboBox()
+        Me.cmbサービス種類.Name = "cmbサービス種類"
+        Addヘッダ(Me.cmbサービス種類, 4, 50, 232)
+        Me.Name = "f事業所リスト"
+        Me.Text = "事業所リスト"
+        Me.ResumeLayout(False)
+    End Sub
+End Class

@@ -1,0 +1,23 @@
+''' <summary>
+''' Side list of 保険者 (Run.保険者リストForm); filled and shown by its m*リスト module.
+''' </summary>
+Public Class f保険者リスト
+    Inherits fXXリスト_基本
+
+    Friend WithEvents lbl基準年月 As System.Windows.Forms.Label
+    Friend WithEvents cmb基準年月 As System.Windows.Forms.ComboBox
+
+    Public Sub New()
+        MyBase.New()
+        Me.SuspendLayout()
+        Me.lbl基準年月 = New System.Windows.Forms.Label()
+        Me.lbl基準年月.Name = "lbl基準年月"
+        Addヘッダ(Me.lbl基準年月, 4, 28, 60, "基準年月")
+        Me.cmb基準年月 = New System.Windows.Forms.ComboBox()
+        Me.cmb基準年月.Name = "cmb基準年月"
+        Addヘッダ(Me.cmb基準年月, 66, 28, 170)
+        Me.Name = "f保険者リスト"
+        Me.Text = "保険者リスト"
+        Me.ResumeLayout(False)
+    End Sub
+End Class
