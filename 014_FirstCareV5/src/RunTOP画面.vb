@@ -1,11 +1,11 @@
 Imports FCLib
 
 ''' <summary>
-''' The frame's start screen and the maintenance jobs started from the login dialog and the
-''' 維持管理 TOP screen. Run.Start shows the start screen; the first Run.DispatchPage sees
+''' The frame's start screen and the update job of the 維持管理 TOP screen (the login dialog's
+''' maintenance members are in RunTOP画面.start.vb). Run.Start shows the start screen; the first Run.DispatchPage sees
 ''' IsVisible_TOP画面, clears it and builds the frame (Run.InitWindow).
 ''' </summary>
-Module RunTOP画面
+Partial Module RunTOP画面
 
     ''' <summary>True from Run.Start until the first screen is dispatched.</summary>
     Public IsVisible_TOP画面 As Boolean = False
@@ -25,42 +25,6 @@ Module RunTOP画面
         Else
             Run.DispatchPage(en.タブボタン_番号.お知らせ, en.タブシート_番号.お知らせ_TOP, 0)
         End If
-    End Sub
-
-    ''' <summary>
-    ''' The day's password that, typed in the login dialog with Shift held, skips the forced DB
-    ''' maintenance so the login count can be cleared: the licence number's second segment plus
-    ''' today's YYMMDD (the same kind of code as the 解約コード of the 維持管理 TOP screen).
-    ''' </summary>
-    Public Function Getログインユーザー数クリア_パスワード() As String
-        Dim mID() As String = Split(PropDB.FC_認証番号, "-")
-        ReDim Preserve mID(4)
-        Dim code As Long = CLng(Val(mID(1))) + CLng(Val(Format(fc.d日付関係.当日(False), "yyMMdd")))
-        Return CStr(code)
-    End Function
-
-    ''' <summary>Clears every staff member's login password (M_登録情報_職員.パスワード).</summary>
-    Public Sub Clear全ユーザーのパスワード()
-        With fc.AdoObj_Upd
-            .GetRs_Update("M_登録情報_職員", "")
-            Do Until .EOF
-                .SetString("パスワード", "")
-                .Update()
-                .MoveNext()
-            Loop
-        End With
-    End Sub
-
-    ''' <summary>Deletes every login-session row, so the client count starts again from zero.</summary>
-    Public Sub Clearログイン数()
-        With fc.AdoObj_Upd
-            .GetRs_Update("M_ログインユーザー情報", "")
-            Do Until .EOF
-                .Delete()
-                .Update()
-                .MoveNext()
-            Loop
-        End With
     End Sub
 
     ''' <summary>
