@@ -174,7 +174,7 @@ Partial Module Ver4対応_サービスコード
 
       For Each w介護保険マスタ行 As String In w介護保険マスタ
          If "" = w介護保険マスタ行 Then
-            _Assert(False, "介護マスター取得エラー")
+            fc._Assert(False, "介護マスター取得エラー")
          End If
          w介護保険マスタ行 = Trim(w介護保険マスタ行)
          ' InStrRev gives 0 when there is no comma, so the whole row becomes the name.
@@ -227,7 +227,7 @@ Partial Module Ver4対応_サービスコード
          Exit Sub
       Next
       ' Reaching here means no row matched, so the monthly row keeps its old code and name.
-      _Assert(False, "介護マスターに存在しない - " & i吹き出しのサービス名称)
+      fc._Assert(False, "介護マスターに存在しない - " & i吹き出しのサービス名称)
    End Sub
 
    Private Function getサービス名称Fromサービスコード(ByVal i年月日 As DateTime, ByVal iサービス種類 As String, ByVal iサービスコード As String) As String

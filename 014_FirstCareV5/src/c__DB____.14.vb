@@ -511,15 +511,15 @@ Partial Public Class c週間DB_データ
     ''' FK_利用者 and FK_プラン_メイン must be set before saving.
     ''' </summary>
     Public Sub SaveData_Ado(ByVal adoObj As cAdo)
-        Assert(FK_利用者 <> "", "FK_利用者が未設定")
-        Assert(FK_プラン_メイン <> "", "FK_プランメインが未設定")
+        fc._Assert(FK_利用者 <> "", "FK_利用者が未設定")
+        fc._Assert(FK_プラン_メイン <> "", "FK_プランメインが未設定")
 
         ' An empty PK means a new row, and a key is generated here.
         If PK_プラン_居宅週間 = "" Then
             Dim obj利用者 As cCashRiyosya = mCashManager.Get利用者情報(FK_利用者)
-            PK_プラン_居宅週間 = Replace5桁_受付ID(obj利用者.simei)
+            PK_プラン_居宅週間 = obj利用者.simei & "_" & FK_プラン_メイン & "_" & Guid.NewGuid().ToString("N").Substring(0, 12)
         End If
-        対象_サービス種類 = Replace(Replace(cサービスコースBase.Getサービス種類名称(対象_サービス種類), ":", "."), "'", "")
+        対象_サービス種類 = Replace(Replace(c請求_基本.Getサービス種類名称(対象_サービス種類, en.Getサービス種類名称_オプション.番号つき, False), ":", "."), "'", "")
 
         '20140923  親クラスにサービス名称を保存しているが、その値は変化するもの(1.訪問介護身A　を訪問介護とか、実行年月度によって、名称が変わる）というのが要注意。
         Me.対象_サービスコード名称 = Me.サービスコード名称
@@ -534,11 +534,11 @@ Partial Public Class c週間DB_データ
             With aInfo
                 strFld = cデータ_基本.Convertフィールド名(FCLib.en.フィールド名_変換モード.スーパーフラグつき, .Name)
                 If (.FieldType.Name = "String") Then
-                    mAdo.SetString(adoObj, strFld, CStr(.GetValue(Me)))
+                    adoObj.SetString(strFld, CStr(.GetValue(Me)))
                 ElseIf (.FieldType.Name = "Int32") Then
-                    mAdo.SetInt(adoObj, strFld, CInt(.GetValue(Me)))
+                    adoObj.SetInt(strFld, CInt(.GetValue(Me)))
                 ElseIf (.FieldType.Name = "DateTime") Then
-                    mAdo.SetDate(adoObj, strFld, CDate(.GetValue(Me)))
+                    adoObj.SetDate(strFld, CDate(.GetValue(Me)))
                 End If
             End With
         Next

@@ -1,4 +1,5 @@
 Imports FCLib
+Imports FirstCareV5.FcExtensions
 
 Partial Public Class c週間DB_データ
     Implements I介護スケジュール_初回加算

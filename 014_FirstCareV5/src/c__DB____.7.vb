@@ -58,6 +58,15 @@ Partial Public Class c月間DB_データ
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' A new record key for this schedule row: the user's name, the main key and a fresh GUID's first
+    ''' twelve characters, so rows made in one run never share a key.
+    ''' </summary>
+    Public Function Getレコード名(ByVal i氏名 As String) As String
+        Return i氏名 & "_" & FK_XXメイン & "_" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
 #Enable Warning BC42105 ' 関数には、すべてのコード パスで値が返されるわけではありません
 #Enable Warning BC42105 ' 関数には、すべてのコード パスで値が返されるわけではありません
 

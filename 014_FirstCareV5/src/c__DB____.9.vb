@@ -1,4 +1,5 @@
 Imports FCLib
+Imports FirstCareV5.FcExtensions
 Imports System.Collections.Generic
 
 Partial Public Class c月間DB_データ
@@ -218,7 +219,7 @@ Partial Public Class c月間DB_データ
                         End If
                     Next
                     ' The month-level calculator gets a one-item list holding just this visit.
-                    MyClass1.s_set月間スケジュール等To介護保険情報(cr.PK_Key, True, yokaigodoArray, New List(Of c月間DB_データ)({Me}), Me, mainData)
+                    MyClass1.s_set月間スケジュール等To介護保険情報(cr.PK_Key, True, yokaigodoArray, New List(Of c月間DB_データ)({Me}), Me, mainData, Nothing)
                     'サービスコードの取得
                     c介護保険_マスター情報取得.s_Get介護保険情報_コードと名称(MyClass1)
                     ' The code and name are set here directly, and strサービスコード stays empty. The
@@ -240,7 +241,7 @@ Partial Public Class c月間DB_データ
                             yokaigodoArray(i) = wk_h.Yokaigodo
                         End If
                     Next
-                    MyClass1.s_set月間スケジュール等To介護保険情報(cr.PK_Key, True, yokaigodoArray, New List(Of c月間DB_データ)({Me}), Me, mainData)
+                    MyClass1.s_set月間スケジュール等To介護保険情報(cr.PK_Key, True, yokaigodoArray, New List(Of c月間DB_データ)({Me}), Me, mainData, Nothing)
                     'サービスコードの取得
                     c介護保険_マスター情報取得.s_Get介護保険情報_コードと名称(MyClass1)
                     Me.対象_サービスコード = MyClass1.dbMサービスコード
@@ -259,7 +260,7 @@ Partial Public Class c月間DB_データ
                             yokaigodoArray(i) = wk_h.Yokaigodo
                         End If
                     Next
-                    MyClass1.s_set月間スケジュール等To介護保険情報(cr.PK_Key, True, yokaigodoArray, New List(Of c月間DB_データ)({Me}), Me, mainData)
+                    MyClass1.s_set月間スケジュール等To介護保険情報(cr.PK_Key, True, yokaigodoArray, New List(Of c月間DB_データ)({Me}), Me, mainData, Nothing)
                     'サービスコードの取得
                     c介護保険_マスター情報取得.s_Get介護保険情報_コードと名称(MyClass1)
                     Me.対象_サービスコード = MyClass1.dbMサービスコード

@@ -224,7 +224,7 @@ Public Class c単位数管理DB_データ
             If iサービスコード <> "" AndAlso i適用開始年月 <> Nothing AndAlso i証記載保険者番号 <> "" Then
 
             Else
-                _Assert(False, "独自サービス　引数不正")
+                fc._Assert(False, "独自サービス　引数不正")
             End If
         End If
 
@@ -1110,7 +1110,7 @@ Public Class c単位数管理DB_データ
                 If .自費_優先順位 > 0 Then
 
                     ' Two different providers may not share one priority number.
-                    _Assert(Not ((j別規定(.自費_優先順位 - 1).FK_事業所 <> "") AndAlso .FK_サービス提供事業所番号 <> j別規定(.自費_優先順位 - 1).FK_事業所), "c単位数管理DB_データ" & ":Calcサービス種類別_制限給付値() 事業所別制限給付順位が重複している？ - " & .自費_優先順位 & " FK_事業所=" & .FK_サービス提供事業所番号 & " サービス種類=" & .サービス種類コード)
+                    fc._Assert(Not ((j別規定(.自費_優先順位 - 1).FK_事業所 <> "") AndAlso .FK_サービス提供事業所番号 <> j別規定(.自費_優先順位 - 1).FK_事業所), "c単位数管理DB_データ" & ":Calcサービス種類別_制限給付値() 事業所別制限給付順位が重複している？ - " & .自費_優先順位 & " FK_事業所=" & .FK_サービス提供事業所番号 & " サービス種類=" & .サービス種類コード)
 
                     With j別規定(.自費_優先順位 - 1)
                         .FK_事業所 = d1.FK_サービス提供事業所番号
@@ -1130,7 +1130,7 @@ Public Class c単位数管理DB_データ
         ' Default slots have FK_事業所 Nothing, which VB string comparison treats as "". After
         ' skipping the filled head and then the empty slots, anything left is a filled slot after
         ' a gap, e.g. priorities 1 and 3 without 2.
-        _Assert(Not j別規定.SkipWhile(Function(d)
+        fc._Assert(Not j別規定.SkipWhile(Function(d)
                                           Return d.FK_事業所 <> ""
                                       End Function).SkipWhile(Function(d)
                                                                   Return d.FK_事業所 = ""

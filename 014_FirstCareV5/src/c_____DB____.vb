@@ -369,7 +369,7 @@ Public Class c医療_月間DB_データ
         '「処理ログ」を設定する
         Dim Now処理ログ As String = fc.d日付関係.西暦YMD(fc.d日付関係.当日(False)) & " " & _
             fc.d日付関係.時間HMS(fc.d日付関係.当日(False), False) & "." & _
-            PropRes.LoginUser & "." & _
+            CStr(PropRes.LoginUser) & "." & _
             fc.nネットワーク関係.コンピュータ名() & ">"
         Now処理ログ &= i追加ログ
         '追加するとかなり長くなるので２００文字だけ残す

@@ -1031,17 +1031,17 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 							' Only 2, or 3 and more, visits in a day earn the add-on. From 201912
 							' on, the code also depends on the same-building class, and a blank
 							' code adds nothing.
-							If (3 <= .複数回訪問加算_回数) OrElse (2 = .複数回訪問加算_回数) Then
-								Dim key As String = .get複数回訪問加算コード(.複数回訪問加算_回数, .複数回訪問_同一建物区分, .is精神基本療養費)
+							If (3 <= ._複数回訪問加算_回数) OrElse (2 = ._複数回訪問加算_回数) Then
+								Dim key As String = .get複数回訪問加算コード(._複数回訪問加算_回数, .複数回訪問_同一建物区分, .is精神基本療養費)
 								If key <> "" Then
 									addオプション行_日付情報(key, iCash事業所情報.事業所番号, en.スケジュール_算定単位.一回につき, iサービス種類のみの公費リスト)
 								End If
 							End If
 
 						Else
-							If 3 <= .複数回訪問加算_回数 Then
+							If 3 <= ._複数回訪問加算_回数 Then
 								addオプション行_日付情報(Code医療_難病複数回訪問加算３, iCash事業所情報.事業所番号, en.スケジュール_算定単位.一回につき, iサービス種類のみの公費リスト)
-							ElseIf 2 = .複数回訪問加算_回数 Then
+							ElseIf 2 = ._複数回訪問加算_回数 Then
 								addオプション行_日付情報(Code医療_難病複数回訪問加算２, iCash事業所情報.事業所番号, en.スケジュール_算定単位.一回につき, iサービス種類のみの公費リスト)
 							End If
 						End If
@@ -1123,17 +1123,17 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 				'7.精神科複数回訪問加算
 				If .精神科複数回訪問加算 Then
 					If 201912 <= fc.d日付関係.西暦YM_Int(dt訪問看護_開始時間) Then
-						If (3 <= .精神科複数回訪問加算_回数) OrElse (2 = .精神科複数回訪問加算_回数) Then
-							Dim key As String = .get複数回訪問加算コード(.精神科複数回訪問加算_回数, .複数回訪問_同一建物区分, .is精神基本療養費)
+						If (3 <= ._精神科複数回訪問加算_回数) OrElse (2 = ._精神科複数回訪問加算_回数) Then
+							Dim key As String = .get複数回訪問加算コード(._精神科複数回訪問加算_回数, .複数回訪問_同一建物区分, .is精神基本療養費)
 							If key <> "" Then
 								addオプション行_日付情報(key, iCash事業所情報.事業所番号, en.スケジュール_算定単位.一回につき, iサービス種類のみの公費リスト)
 							End If
 						End If
 					Else
-						If 3 <= .精神科複数回訪問加算_回数 Then
+						If 3 <= ._精神科複数回訪問加算_回数 Then
 							addオプション行_日付情報(Code精神科複数回訪問加算１日に３回以上, iCash事業所情報.事業所番号, en.スケジュール_算定単位.一回につき, iサービス種類のみの公費リスト)
 
-						ElseIf 2 = .精神科複数回訪問加算_回数 Then
+						ElseIf 2 = ._精神科複数回訪問加算_回数 Then
 							addオプション行_日付情報(Code精神科複数回訪問加算１日に２回, iCash事業所情報.事業所番号, en.スケジュール_算定単位.一回につき, iサービス種類のみの公費リスト)
 
 						End If
@@ -1144,11 +1144,11 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 
 			'8.訪問看護管理療養費
 			If .療養費区分 <> c医療_月間DB_データ.en療養費区分.管理療養費 AndAlso
-				0 < .訪問看護管理療養費_回数 AndAlso Me._医療_訪問看護スケジュール.訪問回数 = 1 Then
+				0 < ._訪問看護管理療養費_回数 AndAlso Me._医療_訪問看護スケジュール._回数 = 1 Then
 				' This runs only on visit 1 and for rows outside the management-fee category. A
 				' count of 1 gives the month-first-day code once a month, and any other positive
 				' count gives 管理療養費２ per visit.
-				If 1 = .訪問看護管理療養費_回数 Then
+				If 1 = ._訪問看護管理療養費_回数 Then
 					addオプション行_日付情報(Me._医療_訪問看護スケジュール.管理療養費_月初日のサービスコードコード, iCash事業所情報.事業所番号, en.スケジュール_算定単位.月1回限度, iサービス種類のみの公費リスト)
 				Else
 					addオプション行_日付情報(Code医療_訪問看護管理療養費２, iCash事業所情報.事業所番号, en.スケジュール_算定単位.一回につき, iサービス種類のみの公費リスト)

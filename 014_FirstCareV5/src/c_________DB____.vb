@@ -37,7 +37,7 @@ Partial Public Class c週間DB_データ
             Dim dataYM = mainData.XX_対象年月
             ' The care level comes from the insurance card valid on the last day of the target
             ' month.
-            Dim h As c介護保険証_正しい期間 = cr.GetHokensyoInf(fc.d日付関係.月末(mainData.XX_対象年月_Date))
+            Dim h As cCashHokensyo = cr.GetHokensyoInf(fc.d日付関係.月末(mainData.XX_対象年月_Date))
             Dim yokaigodo As String = h.Yokaigodo
             Dim sv前 As String = ""
             Dim fk As String = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(.対象_サービス種類)
@@ -183,7 +183,7 @@ commonProc:
                         ' stay Nothing.
                         Dim wks_light(31) As String
                         For i = 1 To fc.d日付関係.日付D_Int(fc.d日付関係.月末(dataDate))
-                            Dim holN As c介護保険証_正しい期間 = cr.GetHokensyoInf(fc.d日付関係.西暦YMD_Date日指定(dataDate, i))
+                            Dim holN As cCashHokensyo = cr.GetHokensyoInf(fc.d日付関係.西暦YMD_Date日指定(dataDate, i))
                             If "" <> holN.HihoNo Then wks_light(i) = holN.Yokaigodo
                         Next
                         cns.s_set週間スケジュール等To介護保険情報(cr.PK_Key, True, wks_light, New List(Of c週間DB_データ)(New c週間DB_データ() {Me}), Me, mainData)
@@ -202,7 +202,7 @@ commonProc:
                         Dim dataDate = mainData.XX_対象年月_Date
                         Dim wks_light(31) As String
                         For i = 1 To fc.d日付関係.日付D_Int(fc.d日付関係.月末(dataDate))
-                            Dim holN As c介護保険証_正しい期間 = cr.GetHokensyoInf(fc.d日付関係.西暦YMD_Date日指定(dataDate, i))
+                            Dim holN As cCashHokensyo = cr.GetHokensyoInf(fc.d日付関係.西暦YMD_Date日指定(dataDate, i))
                             If "" <> holN.HihoNo Then wks_light(i) = holN.Yokaigodo
                         Next
                         cns.s_set週間スケジュール等To介護保険情報(cr.PK_Key, True, wks_light, New List(Of c週間DB_データ)(New c週間DB_データ() {Me}), Me, mainData)
@@ -218,7 +218,7 @@ commonProc:
                         Dim dataDate = mainData.XX_対象年月_Date
                         Dim wks_light(31) As String
                         For i = 1 To fc.d日付関係.日付D_Int(fc.d日付関係.月末(dataDate))
-                            Dim holN As c介護保険証_正しい期間 = cr.GetHokensyoInf(fc.d日付関係.西暦YMD_Date日指定(dataDate, i))
+                            Dim holN As cCashHokensyo = cr.GetHokensyoInf(fc.d日付関係.西暦YMD_Date日指定(dataDate, i))
                             If "" <> holN.HihoNo Then wks_light(i) = holN.Yokaigodo
                         Next
                         cns.s_set週間スケジュール等To介護保険情報(cr.PK_Key, True, wks_light, New List(Of c週間DB_データ)(New c週間DB_データ() {Me}), Me, mainData)
@@ -357,7 +357,7 @@ commonProc:
         Do
             sameList.Clear()
             Dim f As New cFor(Of c週間DB_データ)(ioリスト, cFor(Of c週間DB_データ).en処理順.最後から)
-            For Each data In f
+            For Each data As c週間DB_データ In f
                 If data.Is通所系スケジュール Then
                     '同一の場合は消される場合が多い重複にはならない.
                     For Each itr In ioリスト

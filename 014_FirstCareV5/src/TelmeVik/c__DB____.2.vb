@@ -87,11 +87,11 @@ Imports FCLib.fc
                 ret = ret & 氏名_カナ & "(" & FK_利用者 & ") "
                 ret &= FK_サービス事業所
                 ret &= " "
-                ret &= FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(サービス開始日時, "")
+                ret &= FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(CStr(サービス開始日時), "")
                 ' Period schedules show dates only. Other schedules add the time after each date.
                 If Not Is期間あり_スケジュール Then ret = ret & " " & FCLib.fc.d日付関係.時間HM(サービス開始日時, False)
                 ret &= "～"
-                ret &= FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(サービス終了日時, "")
+                ret &= FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(CStr(サービス終了日時), "")
                 If Not Is期間あり_スケジュール Then ret = ret & " " & FCLib.fc.d日付関係.時間HM(サービス終了日時, False)
                 ret &= " "
                 ' The width of 2 pads single digits. For example, days 3 to 15 give "(日割 3日～15日)
