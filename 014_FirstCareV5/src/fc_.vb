@@ -1,5 +1,6 @@
 Imports FcFaxProvider
 Imports FCLib
+Imports FCLib.fc
 Imports BelriTix
 Imports FcTmgProvider
 Imports FcBackup
