@@ -295,6 +295,20 @@ Namespace Global.FCLib
                 cCashRiyosya.LoadData_Kohi(adoObj, idx.ToArray(), mRiyosya)
                 cCashRiyosya.LoadData_Futan(adoObj, idx.ToArray(), mRiyosya)
             End If
+            Load住所地特例(adoObj)
+        End Sub
+
+        ''' <summary>Listデータ_利用者_住所地特例.キャッシュList: every live row of M_利用者情報_住所地特例, read with the users.</summary>
+        Private Sub Load住所地特例(ByVal adoObj As cAdo)
+            Dim list As New Listデータ_利用者_住所地特例
+            adoObj.GetRs_SelectAll("M_利用者情報_住所地特例", "", "[FK_利用者], [適用期間_開始]")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_利用者_住所地特例
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            Listデータ_利用者_住所地特例.キャッシュList = list
         End Sub
 #End Region
 
