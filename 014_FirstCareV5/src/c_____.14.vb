@@ -15,7 +15,7 @@ Partial Public Class c請求_基本
     ''' option picks the form: code-prefixed full name (the default), short name, calendar name or
     ''' very short name.
     ''' </summary>
-    Public Shared Function Getサービス種類名称(ByVal iサービス種類 As String,
+    Public Overloads Shared Function Getサービス種類名称(ByVal iサービス種類 As String,
                                      Optional getサービス種類名称オプション As en.Getサービス種類名称_オプション = en.Getサービス種類名称_オプション.番号つき,
                                      Optional is印刷_複合型サービス As Boolean = False) As String
 

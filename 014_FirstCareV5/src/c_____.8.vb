@@ -4,16 +4,6 @@ Imports System.Collections.Generic
 
 Partial Public Class c請求_基本
 
-    Public 送迎加算区分 As FCLib.en.送迎加算_タイプ = 0
-
-    Public 公費請求額() As Integer = {0, 0, 0}
-    Public 公費本人負担額() As Integer = {0, 0, 0}
-    Public 公費含む区分支給限度対象外_単位数() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
-    Public 公費含む公費別請求額() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
-    Public 公費含む利用者負担額() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
-
-    Public 公費計算用_データ As New c請求_基本.c公費計算用_データ
-
     Private Function Set地域区分And単価From保険者(ByVal i基準年月 As Date, ByVal i保険者番号 As String) As Boolean
         Dim s As cデータ_登録情報_総合事業単価_Selector = New cデータ_登録情報_総合事業単価_Selector With {.基準年月 = i基準年月, .対象保険者番号 = i保険者番号}
         Dim b = (From d In cデータ_登録情報_総合事業単価.総合事業単価Listキャッシュ Where d.is対象(s) Order By d.基準年月 Descending)
