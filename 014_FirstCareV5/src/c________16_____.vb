@@ -10,7 +10,7 @@ Public Class c月間スケジュール16_通所リハ
                    ByVal i退院日 As Date, ByVal i認知症短期集中リハビリ加算 As String, _
                    ByVal i有無_理学療法士体制強化 As String, ByVal iサービス提供体制強化加算 As String, _
                    ByVal iIs中山間地域利用者 As Boolean, ByVal iIs若年性認知症受入加算 As Boolean, ByVal i有無_重度療養管理加算 As String,
-                   ByVal i送迎減算 As FirstCareV5.en.送迎減算, ByVal i処遇改善加算 As String, ByVal i摘要_重度療養加算_利用者の状態 As String,
+                   ByVal i送迎減算 As en.送迎減算, ByVal i処遇改善加算 As String, ByVal i摘要_重度療養加算_利用者の状態 As String,
                    ByVal i生活行為向上リハ加算 As String, ByVal i有無_生活行為向上リハ減算 As String,
                    ByVal i有無_中重度者ケア体制加算 As String, ByVal i有無_社会参加支援加算 As String, ByVal iIs同一建物居住減算 As Boolean,
                    ByVal i栄養スクリーニング加算 As String, ByVal iリハ提供体制加算 As String, ByVal iVISIT登録番号 As String,
