@@ -8,188 +8,188 @@ Public Class c月間スケジュール21_短期生活
     ''' <summary>
     ''' 機能訓練体制加算
     ''' </summary>
-    Shared Code機能訓練体制加算 As String
+    Public Shared Code機能訓練体制加算 As String
     ''' <summary>
     ''' 認知症行動心理症状緊急対応
     ''' </summary>
-    Shared Code認知症緊急対応加算 As String
+    Public Shared Code認知症緊急対応加算 As String
     ''' <summary>
     ''' 若年性認知症利用者受入加算
     ''' </summary>
-    Shared Code若年性認知症利用者受入加算 As String
+    Public Shared Code若年性認知症利用者受入加算 As String
     ''' <summary>
     ''' 送迎加算
     ''' </summary>
-    Shared Code送迎加算 As String
+    Public Shared Code送迎加算 As String
     ''' <summary>
     ''' 療養食加算
     ''' </summary>
-    Shared Code療養食加算 As String
+    Public Shared Code療養食加算 As String
     ''' <summary>
     ''' 看護体制加算Ⅰイ
     ''' </summary>
-    Shared Code看護体制加算Ⅰ As String
+    Public Shared Code看護体制加算Ⅰ As String
     ''' <summary>
     ''' 看護体制加算Ⅱイ
     ''' </summary>
-    Shared Code看護体制加算Ⅱ As String
+    Public Shared Code看護体制加算Ⅱ As String
     ''' <summary>
     ''' 看護体制加算Ⅰロ
     ''' </summary>
-    Shared Code看護体制加算Ⅲ１ As String
+    Public Shared Code看護体制加算Ⅲ１ As String
     ''' <summary>
     ''' 看護体制加算Ⅱロ
     ''' </summary>
-    Shared Code看護体制加算Ⅲ２ As String
+    Public Shared Code看護体制加算Ⅲ２ As String
     ''' <summary>
     ''' 看護体制加算Ⅰハ
     ''' </summary>
-    Shared Code看護体制加算Ⅳ１ As String
+    Public Shared Code看護体制加算Ⅳ１ As String
     ''' <summary>
     ''' 看護体制加算Ⅱハ
     ''' </summary>
-    Shared Code看護体制加算Ⅳ２ As String
+    Public Shared Code看護体制加算Ⅳ２ As String
     ''' <summary>
     ''' 夜勤職員配置加算Ⅰ
     ''' </summary>
-    Shared Code夜勤職員配置加算Ⅰ As String
+    Public Shared Code夜勤職員配置加算Ⅰ As String
     ''' <summary>
     ''' 夜勤職員配置加算Ⅱ
     ''' </summary>
-    Shared Code夜勤職員配置加算Ⅱ As String
+    Public Shared Code夜勤職員配置加算Ⅱ As String
     ''' <summary>
     ''' 夜勤職員配置加算Ⅲ
     ''' </summary>
-    Shared Code夜勤職員配置加算Ⅲ As String
+    Public Shared Code夜勤職員配置加算Ⅲ As String
     ''' <summary>
     ''' 夜勤職員配置加算Ⅳ
     ''' </summary>
-    Shared Code夜勤職員配置加算Ⅳ As String
+    Public Shared Code夜勤職員配置加算Ⅳ As String
 
     ''' <summary>
     ''' 在宅重度系 Ｈ27.4から （該当者多数の場合は、2番目から）
     ''' </summary>
-    Shared Code在宅中重度受入加算１ As String
+    Public Shared Code在宅中重度受入加算１ As String
     ''' <summary>
     ''' 在宅重度系 Ｈ27.4から （該当者多数の場合は、2番目から）
     ''' </summary>
-    Shared Code在宅中重度受入加算２ As String
+    Public Shared Code在宅中重度受入加算２ As String
     ''' <summary>
     ''' 在宅重度系 Ｈ27.4から （該当者多数の場合は、2番目から）
     ''' </summary>
-    Shared Code在宅中重度受入加算３ As String
+    Public Shared Code在宅中重度受入加算３ As String
     ''' <summary>
     ''' 在宅重度系 Ｈ27.4から （該当者多数の場合は、2番目から）
     ''' </summary>
-    Shared Code在宅中重度受入加算４ As String
+    Public Shared Code在宅中重度受入加算４ As String
 
     ''' <summary>
     ''' サービス提供体制強化加算 Ｈ30.4から
     ''' </summary>
-    Shared Codeサービス提供体制加算Ⅰイ As String
+    Public Shared Codeサービス提供体制加算Ⅰイ As String
     ''' <summary>
     ''' サービス提供体制強化加算 Ｈ30.4から
     ''' </summary>
-    Shared Codeサービス提供体制加算Ⅰロ As String
+    Public Shared Codeサービス提供体制加算Ⅰロ As String
     ''' <summary>
     ''' サービス提供体制強化加算　Ｈ30.4から
     ''' </summary>
-    Shared Codeサービス提供体制加算Ⅱ As String
+    Public Shared Codeサービス提供体制加算Ⅱ As String
     ''' <summary>
     ''' サービス提供体制強化加算　Ｈ30.4から
     ''' </summary>
-    Shared Codeサービス提供体制加算Ⅲ As String
+    Public Shared Codeサービス提供体制加算Ⅲ As String
 
 
     ''' <summary>
     ''' 緊急短期入所体制確保加算
     ''' </summary>
-    Shared Code緊急短期入所体制確保加算 As String
+    Public Shared Code緊急短期入所体制確保加算 As String
     ''' <summary>
     ''' 緊急短期入所受入加算
     ''' </summary>
-    Shared Code緊急短期入所受入加算 As String
+    Public Shared Code緊急短期入所受入加算 As String
 
     ''' <summary>
     ''' 個別機能訓練加算
     ''' </summary>
-    Shared Code個別機能訓練加算 As String
+    Public Shared Code個別機能訓練加算 As String
 
     ''' <summary>
     ''' 医療連携強化加算
     ''' </summary>
-    Shared Code医療連携強化加算 As String
+    Public Shared Code医療連携強化加算 As String
     ''' <summary>
     ''' 長期利用減算
     ''' </summary>
-    Shared Code長期利用減算 As String
+    Public Shared Code長期利用減算 As String
     ''' <summary>
     ''' 処遇改善加算Ⅰ
     ''' </summary>
-    Shared Code処遇改善加算Ⅰ As String
+    Public Shared Code処遇改善加算Ⅰ As String
     ''' <summary>
     ''' 処遇改善加算Ⅱ
     ''' </summary>
-    Shared Code処遇改善加算Ⅱ As String
+    Public Shared Code処遇改善加算Ⅱ As String
     ''' <summary>
     ''' 処遇改善加算Ⅲ
     ''' </summary>
-    Shared Code処遇改善加算Ⅲ As String
+    Public Shared Code処遇改善加算Ⅲ As String
     ''' <summary>
     ''' 処遇改善加算Ⅳ
     ''' </summary>
-    Shared Code処遇改善加算Ⅳ As String
+    Public Shared Code処遇改善加算Ⅳ As String
     ''' <summary>
     ''' 処遇改善加算Ⅴ
     ''' </summary>
-    Shared Code処遇改善加算Ⅴ As String
+    Public Shared Code処遇改善加算Ⅴ As String
 
     ''' <summary>
     ''' 処遇改善加算Ⅰ
     ''' </summary>
-    Shared Code処遇改善加算Ⅰ_H2903 As String
+    Public Shared Code処遇改善加算Ⅰ_H2903 As String
     ''' <summary>
     ''' 処遇改善加算Ⅱ
     ''' </summary>
-    Shared Code処遇改善加算Ⅱ_H2903 As String
+    Public Shared Code処遇改善加算Ⅱ_H2903 As String
     ''' <summary>
     ''' 処遇改善加算Ⅲ
     ''' </summary>
-    Shared Code処遇改善加算Ⅲ_H2903 As String
+    Public Shared Code処遇改善加算Ⅲ_H2903 As String
     ''' <summary>
     ''' 処遇改善加算Ⅳ
     ''' </summary>
-    Shared Code処遇改善加算Ⅳ_H2903 As String
+    Public Shared Code処遇改善加算Ⅳ_H2903 As String
 
     ''' <summary>
     ''' 短期生活共生型サービス
     ''' </summary>
-    Shared Code短期生活共生型サービス As String
+    Public Shared Code短期生活共生型サービス As String
     ''' <summary>
     ''' 生活相談員配置等加算
     ''' </summary>
-    Shared Code生活相談員配置等加算 As String
+    Public Shared Code生活相談員配置等加算 As String
     ''' <summary>
     ''' 生活機能向上連携加算Ⅰ
     ''' </summary>
-    Shared Code生活機能向上連携加算１ As String
+    Public Shared Code生活機能向上連携加算１ As String
     ''' <summary>
     ''' 生活機能向上連携加算Ⅱ
     ''' </summary>
-    Shared Code生活機能向上連携加算２ As String
+    Public Shared Code生活機能向上連携加算２ As String
     ''' <summary>
     ''' 認知症専門ケア加算（Ⅰ）
     ''' </summary>
-    Shared Code認知症専門ケア加算Ⅰ As String
+    Public Shared Code認知症専門ケア加算Ⅰ As String
     ''' <summary>
     ''' 認知症専門ケア加算（Ⅱ）
     ''' </summary>
-    Shared Code認知症専門ケア加算Ⅱ As String
+    Public Shared Code認知症専門ケア加算Ⅱ As String
 
 #Region "R3.4から"
     ''特定処遇改善加算
-    Shared Code特定処遇改善加算Ⅰ As String
-    Shared Code特定処遇改善加算Ⅱ As String
+    Public Shared Code特定処遇改善加算Ⅰ As String
+    Public Shared Code特定処遇改善加算Ⅱ As String
 #End Region
 
 #Region "クラス変数"

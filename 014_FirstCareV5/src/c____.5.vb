@@ -1,4 +1,5 @@
 Option Strict On
+Imports FCLib.fc
 
 Partial Public Class c請求_基本
     ''' <summary>

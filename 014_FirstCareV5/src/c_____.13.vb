@@ -296,7 +296,7 @@ Partial Public Class c請求_基本
     End Function
     Public Overloads Shared Function Get単位数単価(ByVal iサービス種類 As String, ByVal i地域区分 As String) As Integer
 
-        Return c地域区分_単価.f_Get地域区分_単価(iサービス種類, FCLib.fc.ToInt(i地域区分, False))
+        Return c地域区分_単価.f_Get地域区分_単価(iサービス種類, CType(FCLib.fc.ToInt(i地域区分, False), c地域区分_単価.en地域区分))
     End Function
 
 

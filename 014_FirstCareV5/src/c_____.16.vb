@@ -1,4 +1,5 @@
 Imports FCLib
+Imports FCLib.fc
 Imports FCLib.fc.d日付関係
 Partial Public Class c請求_基本
 

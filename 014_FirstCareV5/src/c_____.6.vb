@@ -270,7 +270,7 @@ Partial Public Class c請求_基本
 				End If
             ElseIf (intサービス種類 = 73) OrElse (intサービス種類 = 75) Then
                 If TypeOf Me Is c月間スケジュール73_小規模多機能 Then
-                    b初期の行 = (fc.ToInt(CType(Me, c月間スケジュール73_小規模多機能)._sサービス種別, False) = c月間スケジュール73_小規模多機能.サービス種類.初期加算)
+                    b初期の行 = (fc.ToInt(CType(Me, c月間スケジュール73_小規模多機能)._sサービス種別, False) = en.小規模多機能サービス種別.初期加算)
                 End If
             ElseIf (intサービス種類 = 77) Then
                 If TypeOf Me Is c月間スケジュール77_複合型サービス Then

@@ -1,6 +1,7 @@
 Imports FCLib
 Imports FCLib.en
 Imports FCLib.fc
+Imports FCLib.fc.d日付関係
 
 Public Class c請求_公費情報
     Public Is該当公費 As Boolean

@@ -5,7 +5,7 @@ Partial Public Class c請求_基本
     ''' Null dates or a start after the end add nothing, but the totals are still recomputed.
     ''' </summary>
     Public Shared Sub Add明細行_日付リスト(ByRef i明細行 As c請求_基本, ByVal iサービス開始日 As Date, ByVal iサービス終了日 As Date, _
-                                                 ByVal i残り最大_回数 As Integer, ByRef i公費リスト As List(Of c請求_公費情報), Optional is開始終了日時をセットする As Boolean = True, _
+                                                 Optional ByVal i残り最大_回数 As Integer = Integer.MinValue, Optional ByRef i公費リスト As List(Of c請求_公費情報) = Nothing, Optional is開始終了日時をセットする As Boolean = True, _
                                                 Optional iAdd回数 As Integer = 1, _
                                                 Optional Is月n回限定_回数セット可 As Boolean = False, Optional i送迎加算区分 As FCLib.en.送迎加算_タイプ = FCLib.en.送迎加算_タイプ.送迎加算なし, _
                                                 Optional i短期XX個別加算_日付リスト As String = "", Optional i短期XX療養食加算_日付リスト As String = "")
@@ -255,6 +255,16 @@ Partial Public Class c請求_基本
     ''' Merges another date list into this line. Prorated lines take only the positive values,
     ''' so repeated merges do not double them. Other lines add the values.
     ''' </summary>
+    ''' <summary>
+    ''' The same for this line itself.
+    ''' </summary>
+    Public Sub Add明細行_日付リスト(ByVal iサービス開始日 As Date, ByVal iサービス終了日 As Date, _
+                                                 Optional ByVal i残り最大_回数 As Integer = Integer.MinValue, Optional ByRef i公費リスト As List(Of c請求_公費情報) = Nothing, Optional is開始終了日時をセットする As Boolean = True, _
+                                                Optional iAdd回数 As Integer = 1, _
+                                                Optional Is月n回限定_回数セット可 As Boolean = False, Optional i送迎加算区分 As FCLib.en.送迎加算_タイプ = FCLib.en.送迎加算_タイプ.送迎加算なし, _
+                                                Optional i短期XX個別加算_日付リスト As String = "", Optional i短期XX療養食加算_日付リスト As String = "")
+        Add明細行_日付リスト(Me, iサービス開始日, iサービス終了日, i残り最大_回数, i公費リスト, is開始終了日時をセットする, iAdd回数, Is月n回限定_回数セット可, i送迎加算区分, i短期XX個別加算_日付リスト, i短期XX療養食加算_日付リスト)
+    End Sub
     Public Shared Sub Add日付リスト(ByRef i明細行 As c請求_基本, ByRef i日付リスト As c請求_日付, ByVal i残り最大_回数 As Integer, ByRef i公費リスト As List(Of c請求_公費情報))
         With i明細行
             Dim i単位 As Integer, i日付 As Integer
