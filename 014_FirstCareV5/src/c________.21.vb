@@ -17,7 +17,6 @@ Partial Public Class c請求_利用者情報
 
 
 #Region " Notify合計行作成完了Event "
-    Public Delegate Sub Notify合計行作成完了EventHandler(ByVal sender As Object, ByVal e As EventArgs)
     Public Event Notify合計行作成完了 As Notify合計行作成完了EventHandler
 #End Region 'Notify合計行作成完了Event
 
