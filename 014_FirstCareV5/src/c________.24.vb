@@ -262,7 +262,7 @@ Partial Public Class c請求_利用者情報
                     ' In the user-billing tab or during the TMS upload calculation, a 償還
                     ' restriction turns the rate into -1. The 償還 flag below is computed in every
                     ' tab.
-                    If Me.Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse cTMS_請求計算.IsTMS_アップロード用の請求計算中() Then
+                    If Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse cTMS_請求計算.IsTMS_アップロード用の請求計算中() Then
                         If InStr(ddのHihoTAIL最後のHokensyo.SiteiKyufuSeigen_Kubun, "償還") > 0 Then
                             指定期間中における_軽減_給付率 = -1
                         End If
@@ -318,7 +318,7 @@ Partial Public Class c請求_利用者情報
         dbHokensyo = dbRiyosya.GetHokensyoInf(i対象年月日, False, "")
         ' The missing-certificate message is built only in the schedule and results management
         ' tabs. Elsewhere only the flag below is set.
-        If Me.Run.MajorNo = en.タブボタン_番号.予定管理 OrElse Me.Run.MajorNo = en.タブボタン_番号.実績管理 Then
+        If Run.MajorNo = en.タブボタン_番号.予定管理 OrElse Run.MajorNo = en.タブボタン_番号.実績管理 Then
 
 
             If dbHokensyo Is Nothing OrElse dbHokensyo.HihoNo = "" Then
@@ -626,7 +626,7 @@ Partial Public Class c請求_利用者情報
             ' Program codes starting with 99 are kept only in the user-billing and TMS upload
             ' tabs.
             If "99" = Mid(db.制度, 1, 2) Then
-                If Me.Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse Me.Run.MinorNo = en.タブシート_番号.請求_TMS_アップロード Then
+                If Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse Run.MinorNo = en.タブシート_番号.請求_TMS_アップロード Then
                 Else
                     Continue For
                 End If

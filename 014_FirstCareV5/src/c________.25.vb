@@ -197,7 +197,7 @@ Partial Public Class c請求_利用者情報
 
 		' The list is cleared before the early exits, so a client without a certificate or
 		' plan ends with no preferred providers.
-		Me.m事業所リスト.優先JigyosyoList.Clear()
+		m事業所リスト.優先JigyosyoList.Clear()
 		If Me.保険証情報 Is Nothing OrElse FCLib.mAdo.isNullDate(Me.保険証情報.認定有効期間_開始) Then
 			Exit Sub
 		End If
@@ -233,8 +233,8 @@ Partial Public Class c請求_利用者情報
 		Do While iAdoObj.EOF = False
 			iサービス種類 = Mid(iAdoObj.GetString("サービス種類コード"), 1, 2)
 			iサービス提供事業所番号 = iAdoObj.GetString("FK_サービス提供事業所番号")
-			If Me.m事業所リスト.優先JigyosyoList(iサービス種類) Is Nothing Then Me.m事業所リスト.優先JigyosyoList(iサービス種類) = New List(Of cCashJigyosyo)
-			With Me.m事業所リスト.優先JigyosyoList(iサービス種類)
+			If m事業所リスト.優先JigyosyoList(iサービス種類) Is Nothing Then m事業所リスト.優先JigyosyoList(iサービス種類) = New List(Of cCashJigyosyo)
+			With m事業所リスト.優先JigyosyoList(iサービス種類)
 				' At most three providers are kept per service type, in the order rows are
 				' read. The loop leaves i番号 equal to Count when the provider is not yet in the
 				' list.
@@ -242,7 +242,7 @@ Partial Public Class c請求_利用者情報
 
 					Dim i番号 As Integer = 0
 					For i番号 = 0 To .Count - 1
-						If Me.m事業所リスト.優先JigyosyoList(iサービス種類)(i番号).PK_サービス事業者 = iサービス提供事業所番号 Then Exit For
+						If m事業所リスト.優先JigyosyoList(iサービス種類)(i番号).PK_サービス事業者 = iサービス提供事業所番号 Then Exit For
 					Next
 
 					If i番号 > .Count - 1 Then

@@ -1,5 +1,6 @@
 Imports FCLib
 Imports FCLib.en
+Imports FCLib.fc
 
 Partial Public Class c請求_月単位情報
 

@@ -1,4 +1,5 @@
 Imports FCLib
+Imports FCLib.fc
 
 Partial Public Class c請求_利用者情報
 

@@ -642,7 +642,7 @@ Partial Public Class c請求_利用者情報
             ' used. Without a schedule, the last day of the target month is used, so the map
             ' must be indexable by day of month.
             Dim wlast月間DB As c月間DB_データ = (From item月間DB As c月間DB_データ In i月間スケジュール_リスト
-                               Where item月間DB.サービス種類 = iサービス種類 AndAlso item月間DB.FK_事業所 = iFK_事業所
+                               Where item月間DB.サービス種類 = iサービス種類 AndAlso item月間DB.FK_サービス事業所 = iFK_事業所
                                Order By item月間DB.サービス開始日時 Descending).FirstOrDefault
             If Not wlast月間DB Is Nothing Then
                 Return i日付別要介護度マップ(wlast月間DB.サービス開始日時.Day)
@@ -662,7 +662,7 @@ Partial Public Class c請求_利用者情報
         With Me
 
             Dim wlast月間DB As c月間DB_データ = (From item月間DB As c月間DB_データ In i月間スケジュール_リスト
-                               Where item月間DB.サービス種類 = iサービス種類 AndAlso item月間DB.FK_事業所 = iFK_事業所
+                               Where item月間DB.サービス種類 = iサービス種類 AndAlso item月間DB.FK_サービス事業所 = iFK_事業所
                                Order By item月間DB.サービス開始日時 Descending).FirstOrDefault
             If Not wlast月間DB Is Nothing Then
                 ' The stored pattern is used unless it is Integer.MinValue, in which case it
