@@ -2,7 +2,7 @@
 ''' A list of values that makes an SQL "In" list or a separated line: Add(value, quote, separator, extra) keeps the
 ''' value quoted (quotes inside doubled) and an extra value beside it; Text gives "[col] In (...)".
 ''' </summary>
-Public Class cSqlString
+Partial Public Class cSqlString
 
   Private ReadOnly mItems As New List(Of String)
   Private ReadOnly mSeparators As New List(Of String)
