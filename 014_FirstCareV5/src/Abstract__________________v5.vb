@@ -81,15 +81,15 @@ Public MustInherit Class Abstractデータ_提供サービス計画書_基本情
         argList.Add(objS3)
     End Sub
 
-    Public Overridable Sub Create新規作成時_関連データリストインスタンス(argList As List(Of cデータ_基本), adoObj As cAdo)
+    Public Overridable Sub Create新規作成時_関連データリストインスタンス(argList As List(Of cデータ_基本), adoObj As cAdo) Implements ITargetExecuterOf計画書系_新規_複写_削除.Create新規作成時_関連データリストインスタンス
         Create関連データリストインスタンスExtracted(argList)
     End Sub
 
-    Public Overridable Sub Create削除時_関連データリストインスタンス(argList As List(Of cデータ_基本), adoObj As cAdo)
+    Public Overridable Sub Create削除時_関連データリストインスタンス(argList As List(Of cデータ_基本), adoObj As cAdo) Implements ITargetExecuterOf計画書系_新規_複写_削除.Create削除時_関連データリストインスタンス
         Create関連データリストインスタンスExtracted(argList)
     End Sub
 
-    Public Overridable Sub Create複写作成時_関連データリストインスタンス(argList As List(Of cデータ_基本), adoObj As cAdo)
+    Public Overridable Sub Create複写作成時_関連データリストインスタンス(argList As List(Of cデータ_基本), adoObj As cAdo) Implements ITargetExecuterOf計画書系_新規_複写_削除.Create複写作成時_関連データリストインスタンス
         Create関連データリストインスタンスExtracted(argList)
     End Sub
 
@@ -107,7 +107,7 @@ Public MustInherit Class Abstractデータ_提供サービス計画書_基本情
     ''' numbered only within the same client and service type, so each client's plans of one type
     ''' have their own sequence.
     ''' </summary>
-    Public Overridable Function 新規作成時の処理AtSaveDataLocked(adoObj As cAdo) As Boolean
+    Public Overridable Function 新規作成時の処理AtSaveDataLocked(adoObj As cAdo) As Boolean Implements ITargetExecuterOf計画書系_新規_複写_削除.新規作成時の処理AtSaveDataLocked
         PK_計画基準 = Get最大_計画基準番号_改(adoObj, "T_サービス計画_提供_基本情報", "PK_計画基準", True, "")
         計画書番号 = Get最大_計画基準番号_改(adoObj, "T_サービス計画_提供_基本情報", "計画書番号", False,
                                            String.Format("[FK_利用者] = '{0}' And [サービス区分] = '{1}'", Replace(FK_利用者, "'", "''"), サービス区分))

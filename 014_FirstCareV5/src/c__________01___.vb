@@ -303,7 +303,7 @@ Public Class cデータ_機能訓練記録01_基本
 
 #Region "レポート作成のIf設定---------------------------------------------------"
 
-    Public ReadOnly Property GetDateソート用日付() As Date Implements Iデータ_ケア記録.GetDateソート用日付
+    Public ReadOnly Property GetDateソート用日付() As Date Implements Iデータ_ケア記録.GetDateソート用日付, Iデータ_レポート.GetDateソート用日付
         Get
             ' Formatting the date and parsing it back with 00:00 drops any time part, so records
             ' sort by day only.
@@ -319,13 +319,13 @@ Public Class cデータ_機能訓練記録01_基本
         End Get
     End Property
 
-    Public ReadOnly Property GetString職員情報() As String Implements Iデータ_ケア記録.GetString職員情報
+    Public ReadOnly Property GetString職員情報() As String Implements Iデータ_ケア記録.GetString職員情報, Iデータ_レポート.GetString職員情報
         Get
             Return 報告者
         End Get
     End Property
 
-    Public ReadOnly Property GetString記録日時() As String Implements Iデータ_ケア記録.GetString記録日時
+    Public ReadOnly Property GetString記録日時() As String Implements Iデータ_ケア記録.GetString記録日時, Iデータ_レポート.GetString記録日時
         Get
             '対象年月日からセットすること 2015/11/08
             Return fc.d日付関係.和暦YMD(対象年月日) & fc.d日付関係.曜日_カッコつき1文字(対象年月日)
@@ -397,7 +397,7 @@ Public Class cデータ_機能訓練記録01_基本
         End Get
     End Property
 
-    Public ReadOnly Property GetString分類() As String Implements Iデータ_ケア記録.GetString分類
+    Public ReadOnly Property GetString分類() As String Implements Iデータ_ケア記録.GetString分類, Iデータ_レポート.GetString分類
         Get
             Return "機能訓練記録"
         End Get
@@ -464,7 +464,7 @@ Public Class cデータ_機能訓練記録01_基本
         End Get
     End Property
 
-    Public ReadOnly Property GetString利用者キー() As String Implements Iデータ_ケア記録.GetString利用者キー
+    Public ReadOnly Property GetString利用者キー() As String Implements Iデータ_ケア記録.GetString利用者キー, Iデータ_レポート.GetString利用者キー
         Get
             Return Me.FK_利用者
         End Get
@@ -498,7 +498,7 @@ Public Class cデータ_機能訓練記録01_基本
         End Get
     End Property
 
-    Public ReadOnly Property GetStringソート用利用者名() As String
+    Public ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_レポート.GetStringソート用利用者名
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(Me.GetString利用者キー).simeiKana)
         End Get

@@ -8,10 +8,6 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
     Inherits cデータ_基本
     Implements Iデータ_提供サービス計画_訪問看護指示書以降
 
-    Public Property _m指示書区分 As My訪問看護指示期間.en訪問看護指示書区分
-
-    Public Property _pCls薬剤リスト As List(Of cデータ_提供サービス計画書_訪問看護指示書_薬剤)
-
     ''' <summary>
     ''' Lays out the standard instruction sheet into printDataList and moves RefTop down as it goes.
     ''' Special and psychiatric sheets are handed to their own layouts. Headers for every page are
