@@ -1,4 +1,6 @@
 Imports FCLib
+Imports FirstCareV5.K_TBL_FLD.Kanri
+Imports FirstCareV5.K_TBL_FLD.サービス計画
 
 ''' <summary>
 ''' Rebuilds the latest instruction period for every user and instruction category.

@@ -3,6 +3,8 @@ Option Explicit On
 
 Imports System.Text
 Imports FCLib
+Imports FCLib.fc
+Imports FirstCareV5.Run
 Imports FcBackup
 
 Partial Module mMaintenance

@@ -566,7 +566,18 @@ Partial Module mMaintenance
 
     End Function
 
-    Private Sub SetProgressBarProp(Optional ByVal lblMsg As Label = Nothing, Optional ByVal pbar As ProgressBar = Nothing, Optional ByVal c As Integer = 0, Optional ByVal rc As Integer = 0, Optional ByVal Tytle As String = "")
+    ''' <summary>
+    ''' The size and storage of a varbinary column: a FILESTREAM copy of a binary table (*_FS) keeps its
+    ''' data in the database's FILESTREAM file group when the database has one.
+    ''' </summary>
+    Private Function BuildFilestreamColumnOption(ByVal iTableName As String) As String
+        If iTableName.ToUpper.EndsWith("_FS") AndAlso mAdo.DatabaseSupportsFilestream() Then
+            Return "(max) FILESTREAM NULL"
+        End If
+        Return "(max) NULL"
+    End Function
+
+    Friend Sub SetProgressBarProp(Optional ByVal lblMsg As Label = Nothing, Optional ByVal pbar As ProgressBar = Nothing, Optional ByVal c As Integer = 0, Optional ByVal rc As Integer = 0, Optional ByVal Tytle As String = "")
 
         If pbar IsNot Nothing Then
             With pbar

@@ -10,7 +10,7 @@ Imports System.Data.Common
 ''' instance and db, and open through DbProviderFactories with the provider the .config names (appSettings
 ''' "DbProviderName", or the providerName of connectionStrings "FirstCare"), System.Data.SqlClient otherwise.
 ''' </summary>
-Public Class cAdo
+Partial Public Class cAdo
   Implements IDisposable
 
   Public Delegate Function updateProc(ByVal adoObj As cAdo) As Boolean
