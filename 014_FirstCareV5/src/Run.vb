@@ -11,6 +11,8 @@ Module Run
     Public 事業所リストForm As f事業所リスト
     Public 用具貸与リストForm As f用具貸与リスト
     Public Isクローズボタン押下 As Boolean
+    ''' <summary>True once the start-up version check has run; the notice page is then not loaded (ShowMIB).</summary>
+    Public Is起動時アップデートチェック済み As Boolean = False
     Public Is利用者リスト_メインフレームと連動 As Boolean
     Public 利用者リスト_表示座標 As Point
     Public Is利用者リスト座標初期化済み As Boolean = False
@@ -1206,6 +1208,15 @@ Module Run
             .WebBrowser1.Navigate(tmpUrl)
             .MIB_Timer.Enabled = True
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Places a side list shown with a balloon or dialog at x, y in parentForm's client area, or in
+    ''' the main frame's when no parent is given.
+    ''' </summary>
+    Private Sub 共通リストウィンドウ_位置決め(ByVal parentForm As Form, ByVal childForm As Form, ByVal x As Integer, ByVal y As Integer)
+        If parentForm Is Nothing Then parentForm = メインフレームForm
+        共通_ウィンドウ位置決め(parentForm, childForm, x, y)
     End Sub
 
     Private Sub 共通_ウィンドウ位置決め(ByVal parentForm As Form, ByVal childForm As Form, ByVal x As Integer, ByVal y As Integer, Optional ByVal isメインフレームと連動 As Boolean = True)

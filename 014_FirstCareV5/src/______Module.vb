@@ -287,7 +287,7 @@ Module m事業所リスト
             Dim s2 As String = ""
 
             fontColor = Color.Black
-            If Status <> FCLib.en.ボタン_表示状態._押されている Then fontColor = Get背景色と枠色(MajorNo)
+            If Status <> FCLib.en.ボタン_表示状態._押されている Then fontColor = Run.Get背景色と枠色(MajorNo)
             FCLib.fc.gグラフィック関係.draw文字列(g, i, yy, s2, fontColor, "ＭＳ ゴシック", 9, False)
         End With
 
@@ -786,7 +786,7 @@ Module m事業所リスト
 
                 Dim s As String = obj.GetKobetuMeisyo(JigyosyoListOptionSyurui)
                 Dim col As Color = Color.Black
-                Dim col2 = Get背景色と枠色(MajorNo)
+                Dim col2 = Run.Get背景色と枠色(MajorNo)
 
 
                 Dim cd As FCLib.cComboData = New FCLib.cComboData(" ", obj.PK_サービス事業者)

@@ -20,4 +20,21 @@ Partial Public MustInherit Class c画面_基本
         End If
     End Sub
 
+    ''' <summary>
+    ''' Asked by the frame before a tab button leaves the screen: the same unsaved-changes question
+    ''' as a change of user or sheet (カテゴリ別共通リスト_Clicking).
+    ''' </summary>
+    Public Overridable Sub 画面遷移_直前確認(ByRef isCancel As Boolean)
+        カテゴリ別共通リスト_Clicking(isCancel)
+    End Sub
+
+    ''' <summary>
+    ''' Asked by the side list (Run.事業所プロパティ_一致確認) whether an office fits the service of
+    ''' this screen; the balloons that need office properties list what is missing in errItems and
+    ''' return False. A screen that needs none takes every office.
+    ''' </summary>
+    Public Overridable Function 事業所情報_プロパティ_確認(ByRef iキャッシュ_データ As cCashJigyosyo, ByRef errItems As List(Of String)) As Boolean
+        Return True
+    End Function
+
 End Class

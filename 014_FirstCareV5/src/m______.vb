@@ -218,7 +218,7 @@ Module m保険者リスト
         str塗り = ""
         col = Color.Black
         If (Status <> 1) Then
-            col = Get背景色と枠色(MajorNo)
+            col = Run.Get背景色と枠色(MajorNo)
         End If
         fc.gグラフィック関係.draw文字列(g, x, y, str塗り, col, "ＭＳ ゴシック", 9, False)
 
@@ -552,7 +552,7 @@ Module m保険者リスト
 
                 str保険者名 = zz.保険者名
                 col文字色 = Color.Black
-                col背景 = Get背景色と枠色(MajorNo)
+                col背景 = Run.Get背景色と枠色(MajorNo)
 
 
                 objx = New FCLib.cComboData(" ", zz.更新キー)

@@ -204,7 +204,7 @@ Module m保険外サービスリスト
             Dim fore色 As Color = Color.Black
 
             If Status <> FCLib.en.ボタン_表示状態.Click Then
-                fore色 = Get背景色と枠色(MajorNo)   '契約情報の種類別色
+                fore色 = Run.Get背景色と枠色(MajorNo)   '契約情報の種類別色
             End If
 
             fc.gグラフィック関係.draw文字列(g, x, y, s右寄せ文字列, fore色, "ＭＳ ゴシック", 9, False)
@@ -459,7 +459,7 @@ Module m保険外サービスリスト
                 If kV IsNot Nothing Then
                     i課金名称 = kV.課金名称
                     s_文字色 = Color.Black
-                    s_背景色 = Get背景色と枠色(MajorNo)
+                    s_背景色 = Run.Get背景色と枠色(MajorNo)
                     obj = New FCLib.cComboData(Space(1), kV.更新キー)
 
                     obj.表示テキスト情報 = New List(Of FCLib.cComboData.ComboTextItem)

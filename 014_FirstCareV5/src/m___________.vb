@@ -190,7 +190,7 @@ Module m旧保険外サービスリスト
         x = 0
         Txt = ""
         Dim drawCol As Color = Color.Black
-        If Status <> FCLib.en.ボタン_表示状態.marking反転 Then drawCol = Get背景色と枠色(MajorNo)
+        If Status <> FCLib.en.ボタン_表示状態.marking反転 Then drawCol = Run.Get背景色と枠色(MajorNo)
         draw文字列(g, x, y, Txt, drawCol, "ＭＳ ゴシック", 9, False)
         sender._Myツールチップ = edit保険外サービス情報ツールチップ(hs)
     End Sub
@@ -444,7 +444,7 @@ Module m旧保険外サービスリスト
                 If cData Is Nothing Then Continue For
                 Txt = cData.課金名称
                 COL_TXT = Color.Black
-                COL_BOX = Get背景色と枠色(MajorNo)
+                COL_BOX = Run.Get背景色と枠色(MajorNo)
 
                 ' The row key is 更新キー, so header rows keep their Tab prefix for the click and
                 ' drawing checks.

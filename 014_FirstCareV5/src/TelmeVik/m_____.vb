@@ -252,8 +252,8 @@ Module m職員リスト
         mIs再帰呼び出し回避 = True
 
         ' The client is told only when the selected staff member really changes.
-        If mVeltaTix_共通情報.Selected職員Key <> obj.内部キー Then
-            mVeltaTix_共通情報.Selected職員Key = obj.内部キー
+        If mFirstCare_共通情報.Selected職員Key <> obj.内部キー Then
+            mFirstCare_共通情報.Selected職員Key = obj.内部キー
             クライアントClass.カテゴリ別共通リスト_Click(obj.内部キー)
         End If
 
@@ -301,7 +301,7 @@ Module m職員リスト
             Dim cd As FCLib.cComboData = 職員リストForm.MyNameList1.MySelectList1.List(i)
             If cd.内部キー = 職員情報_更新キー Then
                 職員リストForm.MyNameList1.MySelectList1.ListIndex = i
-                mVeltaTix_共通情報.Selected職員Key = 職員情報_更新キー
+                mFirstCare_共通情報.Selected職員Key = 職員情報_更新キー
                 Exit Sub
             End If
         Next
@@ -311,7 +311,7 @@ Module m職員リスト
 
     Public Sub UnSelectSyokuinList()
         mClick直前の職員Key = ""
-        mVeltaTix_共通情報.Selected職員Key = ""
+        mFirstCare_共通情報.Selected職員Key = ""
         職員リストForm.MyNameList1.MySelectList1.ListIndex = -1
     End Sub
 
@@ -393,7 +393,7 @@ Module m職員リスト
         ' The key saved in MyClicking becomes the selection before the rebuild, so focus returns
         ' to the staff member just clicked.
         If mClick直前の職員Key <> "" Then
-            mVeltaTix_共通情報.Selected職員Key = mClick直前の職員Key
+            mFirstCare_共通情報.Selected職員Key = mClick直前の職員Key
             mClick直前の職員Key = ""
         End If
         If 職員リストForm Is Nothing Then Exit Sub
@@ -430,7 +430,7 @@ Module m職員リスト
 
                 Dim s氏名 As String = syokuin.Sei & " " & syokuin.Mei
                 Dim i文字色 As Color = Color.Black
-                Dim i背景色 As Color = Get背景色と枠色(MajorNo)
+                Dim i背景色 As Color = Run.Get背景色と枠色(MajorNo)
                 Dim cdSyokuin As New FCLib.cComboData(" ", syokuin.SyokuinCode)
                 cdSyokuin.表示テキスト情報 = New List(Of FCLib.cComboData.ComboTextItem)
                 Dim ctiText As New FCLib.cComboData.ComboTextItem
@@ -448,7 +448,7 @@ Module m職員リスト
                 Else
                     .ListUpd(ixx, cdSyokuin)
                 End If
-                If syokuin.SyokuinCode = mVeltaTix_共通情報.Selected職員Key Then iFocus = ixx
+                If syokuin.SyokuinCode = mFirstCare_共通情報.Selected職員Key Then iFocus = ixx
 
                 ixx += 1
             Next
