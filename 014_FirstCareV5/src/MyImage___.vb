@@ -225,6 +225,17 @@ Public Class MyImageボタン
         End If
     End Sub
 
+    ''' <summary>
+    ''' Hover: a button in its normal state shows its focus image (MouseLeave turns it back), raises
+    ''' _MyFocus and shows its tool tip.
+    ''' </summary>
+    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If _Myボタン現在状態 <> FCLib.en.ボタン_表示状態.Normal Then Exit Sub
+        _Myボタン現在状態 = FCLib.en.ボタン_表示状態.Focus
+        RaiseEvent _MyFocus(Me)
+        If Not String.IsNullOrEmpty(mToolTip) Then Me.ToolTip1.Show(mToolTip, Me, e.X, e.Y + 20)
+    End Sub
+
     Private Sub PictureBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave
         If _Myボタン現在状態 = FCLib.en.ボタン_表示状態.Focus Then
             _Myボタン現在状態 = FCLib.en.ボタン_表示状態.Normal

@@ -354,7 +354,7 @@ Module mローカルのEXE自動アップデート
 			If False = iバージョンが古い Then
 				Return True
 			End If
-            If 0 = (PropIni_.IsSOLDAVAN_クルーさまVPN関連調査 And 8) Then
+            If 0 = (PropIni_.IsMSEE_クルーさまVPN関連調査 And 8) Then
                 pTextbox.Text = fc.s文字関係.DecodeChar(cAdo.GetString("バージョンアップ更新履歴"), True)
                 pTextbox.Refresh()
             End If

@@ -525,12 +525,12 @@ Module m保険外サービスリスト
         ' The array is sized by upper bound, so this holds every cached record plus two slots;
         ' showing a single kana row needs only one extra slot for its header.
         Dim hit_count(
-            UBound(FirstCareV5.mCashManager.mHokengaiService_201910, 1) + 2) As cデータ_登録_保険外サービス_201910
+            UBound(mCashManager.mHokengaiService_201910, 1) + 2) As cデータ_登録_保険外サービス_201910
 
         If 1 = HokengaiListOptionYomi Then
             ' With all rows shown, up to 11 headers (あ to わ plus その他) can be added, so the array
             ' gets Length + 11 slots.
-            ReDim hit_count(UBound(FirstCareV5.mCashManager.mHokengaiService_201910, 1) + 11)
+            ReDim hit_count(UBound(mCashManager.mHokengaiService_201910, 1) + 11)
         End If
         Dim h As Integer = -1
 
