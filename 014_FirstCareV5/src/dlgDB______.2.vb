@@ -10,8 +10,6 @@ Partial Public Class dlgDBメンテナンス
 
     '2015/02  0.0.0.7 ADOからADO.Netに変更
 
-    Private Property mIsDB更新不可 As Boolean
-
     Private Sub btnデタッチDB_Click(sender As Object, e As EventArgs) Handles btnデタッチDB.Click
         Dim iレコード数 As Integer
         Dim dbNm As String = ""
