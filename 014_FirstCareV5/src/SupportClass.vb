@@ -232,6 +232,12 @@ Public Class c請求_負担額減額
         ' its _pIs受領委任払いや国保連による利用者請求書計算の対象 is False.
         Return New c請求_負担額減額
     End Function
+#Region "小数点以下の調整方法の列挙体"
+    Public Enum en小数点以下の処理
+        サービスごとの切り捨て = 2
+        不足分を第1項目に反映 = 3
+    End Enum
+#End Region
 #Region "負担額軽減認定書の軽減額の算定方法の列挙体"
     Public Enum en制度3_軽減額の算定方法
         不明 = 0

@@ -552,6 +552,7 @@ Partial Public Class c請求_基本
     Public Isターミナルケア加算のみ算定 As Boolean
 
     Public 日付リスト As New c請求_日付
+    Public fc提供予定(31) As Boolean
 
     Public サテライト用_名称 As String = String.Empty
     Public FK_サテライト As Integer = Integer.MinValue
