@@ -116,7 +116,7 @@ Partial Public Class c請求_月単位情報
                 If cDB月間ス.対象_XX_日割開始日 = i吹き出し_スケジュール.日割_サービス開始日付 AndAlso cDB月間ス.対象_XX_日割終了日 = i吹き出し_スケジュール.日割_サービス終了日付 Then
                     If cDB月間ス.FK_サービス事業所 <> i吹き出し_スケジュール.FK_事業所 Then
                         With mCashManager.Get_サービス事業所情報_PK_Key(cDB月間ス.FK_サービス事業所)
-                            msgリスト.Add(String.Format("日割期間「{0}日～{1}日」の事業所が不一致です。 《{2}》", cDB月間ス.対象_XX_日割開始日, cDB月間ス.対象_XX_日割終了日, .GetKobetuMeisyo(cDB月間ス.対象_サービス種類)))
+                            msgリスト.Add(String.Format("日割期間「{0}日～{1}日」の事業所が不一致です。 《{2}》", cDB月間ス.対象_XX_日割開始日, cDB月間ス.対象_XX_日割終了日, .KobetuMeisyo(cDB月間ス.対象_サービス種類)))
                             Return msgリスト  '終了
                         End With
                     End If

@@ -440,7 +440,7 @@ LOADENDW:
                 '登録はあり。
                 Me.DB入浴介助_記録ListOfリスト(fc.d日付関係.日付D_Int(記録.対象年月日)).Add(記録)
                 ' The list is re-sorted after each add so that it stays in ascending 記録日時 order.
-                Me.DB入浴介助_記録ListOfリスト(fc.d日付関係.日付D_Int(記録.対象年月日)) = Me.DB入浴介助_記録ListOfリスト(fc.d日付関係.日付D_Int(記録.対象年月日)).OrderBy(Function(a) a.記録日時).ToList
+                Me.DB入浴介助_記録ListOfリスト(fc.d日付関係.日付D_Int(記録.対象年月日)) = Me.DB入浴介助_記録ListOfリスト(fc.d日付関係.日付D_Int(記録.対象年月日)).OrderBy(Function(a) a.Getソート用日付).ToList
             End If
         Next
 

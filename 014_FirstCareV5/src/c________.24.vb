@@ -162,7 +162,7 @@ Partial Public Class c請求_利用者情報
 
                     ' From here ddのJigyosyo holds the 包括 office, not the plan office read above.
                     ddのJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(ddのHihoTAIL最後のHokensyo.HokatuJigyosyoNo)
-                    防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.GetKobetuMeisyo(46)
+                    防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.KobetuMeisyo(46)
 
                     If "" <> ddのJigyosyo.PK_サービス事業者 Then
                         保険金算定に係る居宅介護支援の単位数 = c請求_基本.Get単位数単価(46, ddのJigyosyo.地域区分)
@@ -177,7 +177,7 @@ Partial Public Class c請求_利用者情報
                             ddのJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(jigyosya_ServiceShurui43_PK)
                             ddのHihoTAIL最後のHokensyo.HokatuJigyosyoNo = ddのJigyosyo.PK_サービス事業者
 
-                            防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.GetKobetuMeisyo(サービス種類)
+                            防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.KobetuMeisyo(サービス種類)
                         End If
                     End If
 
