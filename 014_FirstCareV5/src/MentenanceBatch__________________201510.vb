@@ -21,9 +21,9 @@ Public Class MentenanceBatch医療スケジュール_療養費区分再設定_20
         '医療スケジュール（週間）のDBテーブル(新法)
         updateField(c医療_週間DB_データ._TBL名, adoObj)
         '医療スケジュール（月間）のDB_予定テーブル(新法)
-        updateField(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.予), adoObj)
+        updateField(c医療_月間DB_データ._TBL名(en.プランまたは実績.予), adoObj)
         '医療スケジュール（月間）のDB_実績テーブル(新法)
-        updateField(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実), adoObj)
+        updateField(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), adoObj)
 
         mLock.UnLockDB(adoObj)
     End Sub

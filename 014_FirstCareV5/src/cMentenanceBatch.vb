@@ -12,19 +12,19 @@ Public Class MentenanceBatchデータ更新情報_V7_医療訪問看護_デー�
         ' All four updates go as one command inside a single BEGIN ... END block; the plan and
         ' actual tables are matched by the same category text.
         sb.Append(" begin")
-        sb.Append(String.Format(" update {0}", c医療_月間DB_データ.get__TBL名(en.プランまたは実績.予定)))
+        sb.Append(String.Format(" update {0}", c医療_月間DB_データ._TBL名(en.プランまたは実績.予定)))
         sb.Append(" set 訪問看護情報提供療養費_区分 = '1'")
         sb.Append(" Where 療養費区分 = '8.情報提供療養費';")
 
-        sb.Append(String.Format(" update {0}", c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績)))
+        sb.Append(String.Format(" update {0}", c医療_月間DB_データ._TBL名(en.プランまたは実績.実績)))
         sb.Append(" set 訪問看護情報提供療養費_区分 = '1'")
         sb.Append(" Where 療養費区分 = '8.情報提供療養費';")
 
-        sb.Append(String.Format(" update {0}", c医療_月間DB_データ.get__TBL名(en.プランまたは実績.予定)))
+        sb.Append(String.Format(" update {0}", c医療_月間DB_データ._TBL名(en.プランまたは実績.予定)))
         sb.Append(" set ターミナルケア療養費_区分 = '1'")
         sb.Append(" Where 療養費区分 = '9.ターミナルケア療養費';")
 
-        sb.Append(String.Format(" update {0}", c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績)))
+        sb.Append(String.Format(" update {0}", c医療_月間DB_データ._TBL名(en.プランまたは実績.実績)))
         sb.Append(" set ターミナルケア療養費_区分 = '1'")
         sb.Append(" Where 療養費区分 = '9.ターミナルケア療養費';")
 

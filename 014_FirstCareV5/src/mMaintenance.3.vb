@@ -208,7 +208,7 @@ Partial Module mMaintenance
                                 .SetString("保険者番号", hokenInf.HokensyaNo)
                                 .SetString("被保険者番号", hokenInf.HihoNo)
                                 .SetString("要介護状態区分等", hokenInf.Yokaigodo)
-                                .SetDate("認定の有効期間_開始", hokenInf(False))
+                                .SetDate("認定の有効期間_開始", hokenInf.kaisiBi(False))
                                 .SetDate("認定の有効期間_終了", Nothing)
                                 .SetString("申請区分", hokenInf.SinseiKubun)
                                 .Update()

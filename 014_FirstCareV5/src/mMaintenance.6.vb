@@ -124,7 +124,7 @@ Partial Module mMaintenance
         Dim list As New List(Of c医療_月間DB_データ)
 
         ' Every record row of the medical monthly table is loaded into memory before grouping.
-        For Each adoObj As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績), "", "", Nothing)
+        For Each adoObj As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績), "", "", Nothing)
             Dim item As New c医療_月間DB_データ
             adoObj.Load_1レコード(item, Nothing)
             list.Add(item)
@@ -134,7 +134,7 @@ Partial Module mMaintenance
         Dim 不正データ As New List(Of c医療_月間DB_データ)
 
         For Each groupedItemList As IGrouping(Of String, c医療_月間DB_データ) In
-                    list.GroupBy(Function(x) x.FK_プラン_メイン).OrderBy(Function(grp) grp.Key)
+                    list.GroupBy(Function(x) x.FK_メイン).OrderBy(Function(grp) grp.Key)
 
             Dim 長時間項目の複数回算定 = From Item In groupedItemList Where Item.長時間訪問看護加算
 
@@ -197,7 +197,7 @@ Partial Module mMaintenance
                                        Order By Group.Count, key)
                                       From Item In (From Item In GItem_ID.Group
                                                     Order By Item.サービス開始日時)
-                                      Select Item.ToString).ToArray, vbCrLf)
+                                      Select s = Item.ToString).ToArray, vbCrLf)
                 dlg.ShowDialog(parentDlg)
             End Using
         End If
@@ -393,7 +393,7 @@ Partial Module mMaintenance
             If list.Count = 0 Then
                 Return True
             End If
-            list = (From item In list Order By item.事業所FK, item.サービス開始日時).ToList
+            list = (From item In list Order By item.FK_サービス事業所, item.サービス開始日時).ToList
             'ダイアログ表示＝データ差分更新のフラグ立て
             Using dlg As New d総合事業_独自定率定額_週単位データ_通知()
                 dlg.ShowDialog()

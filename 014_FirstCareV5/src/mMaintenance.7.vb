@@ -11,7 +11,7 @@ Partial Module mMaintenance
 
     Private Function Patch_R02年01月_上限価格一覧基準年月() As Boolean
 
-        Dim adoObj = mLock.LockDB(Nothing)
+        Dim adoObj = mLock.LockDB()
         Dim strSQL As System.Text.StringBuilder
         Dim sqlPrms As New List(Of SqlClient.SqlParameter)
         Dim Param As SqlClient.SqlParameter
@@ -210,7 +210,7 @@ Partial Module mMaintenance
         End If
 
         'mLocker.LockOpen()でLockWithTransactionしようとするとラッチタイムアウトになってうまくいかないのでnothingでlockとる
-        Dim adoObj As cAdo = mLock.LockDB(Nothing)
+        Dim adoObj As cAdo = mLock.LockDB()
 
         Try
 

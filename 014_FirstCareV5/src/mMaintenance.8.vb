@@ -362,7 +362,7 @@ Partial Module mMaintenance
         ' nothing is recorded, so it asks again next time.
         If bln要更新 = False Then
             With fc.AdoObj_Upd
-                Dim ret = .GetRs_Update("K_管理情報", "")
+                .GetRs_Update("K_管理情報", "")
                 If Not .EOF Then
                     .SetString(TBL管理情報_フィールド名_総合事業独自定率_単位数管理更新, "済")
                     .Update()

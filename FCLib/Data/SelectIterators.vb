@@ -32,7 +32,7 @@ End Class
 Public Class SelectUpdate
   Inherits SelectAll
 
-  Public Sub New(ByVal tableName As String, ByVal where As String, ByVal adoObj As cAdo)
+  Public Sub New(ByVal tableName As String, Optional ByVal where As String = "", Optional ByVal adoObj As cAdo = Nothing)
     MyBase.New(If(adoObj, fc.AdoObj_Upd))
     mRs.GetRs_Update(tableName, where)
   End Sub

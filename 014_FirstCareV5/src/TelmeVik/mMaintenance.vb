@@ -81,7 +81,7 @@ Partial Module mMaintenance
                             ' For A2 the final name comes from the insurer-specific cache, matched
                             ' on insurer number and the new code. If nothing matches, the name
                             ' with the suffix stripped is kept.
-                            Dim dataInfo = cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ.Where(Function(n) (n.保険者番号 = hokenshaNo) AndAlso (n.サービスコード = newCode)).FirstOrDefault
+                            Dim dataInfo = cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ.Where(Function(n) (n.証記載保険者番号 = hokenshaNo) AndAlso (n.サービス種類コード & n.サービス項目コード = newCode)).FirstOrDefault
                             If dataInfo IsNot Nothing Then
                                 name1 = dataInfo.サービス名称
                             End If
@@ -234,7 +234,7 @@ Partial Module mMaintenance
             If userList.Count > 0 Then
                 ' Writes one line per user per table, in the form "| 予定 | user number |", ordered
                 ' by user number.
-                Dim line As String = String.Join(vbCrLf, userList.GroupBy(Function(x) (x.利用者番号)) _
+                Dim line As String = String.Join(vbCrLf, userList.GroupBy(Function(x) (x.FK_利用者)) _
                   .OrderBy(Function(x) x.Key) _
                   .ThenBy(Function(y) y.Select(Function(z) z.対象_契約年月_対象年).First) _
                   .Select(Function(g) String.Format("| {0} | {1} |", targetTbl(index), g.Key)) _
