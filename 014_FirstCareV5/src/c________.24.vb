@@ -162,7 +162,7 @@ Partial Public Class c請求_利用者情報
 
                     ' From here ddのJigyosyo holds the 包括 office, not the plan office read above.
                     ddのJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(ddのHihoTAIL最後のHokensyo.HokatuJigyosyoNo)
-                    防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.GetKobetuMeisyo(46)
+                    防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.KobetuMeisyo(46)
 
                     If "" <> ddのJigyosyo.PK_サービス事業者 Then
                         保険金算定に係る居宅介護支援の単位数 = c請求_基本.Get単位数単価(46, ddのJigyosyo.地域区分)
@@ -177,7 +177,7 @@ Partial Public Class c請求_利用者情報
                             ddのJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(jigyosya_ServiceShurui43_PK)
                             ddのHihoTAIL最後のHokensyo.HokatuJigyosyoNo = ddのJigyosyo.PK_サービス事業者
 
-                            防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.GetKobetuMeisyo(サービス種類)
+                            防担tmp_自社の居宅介護支援事業所 = ddのJigyosyo.KobetuMeisyo(サービス種類)
                         End If
                     End If
 
@@ -262,7 +262,7 @@ Partial Public Class c請求_利用者情報
                     ' In the user-billing tab or during the TMS upload calculation, a 償還
                     ' restriction turns the rate into -1. The 償還 flag below is computed in every
                     ' tab.
-                    If Me.Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse cTMS_請求計算.IsTMS_アップロード用の請求計算中() Then
+                    If Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse cTMS_請求計算.IsTMS_アップロード用の請求計算中() Then
                         If InStr(ddのHihoTAIL最後のHokensyo.SiteiKyufuSeigen_Kubun, "償還") > 0 Then
                             指定期間中における_軽減_給付率 = -1
                         End If
@@ -318,7 +318,7 @@ Partial Public Class c請求_利用者情報
         dbHokensyo = dbRiyosya.GetHokensyoInf(i対象年月日, False, "")
         ' The missing-certificate message is built only in the schedule and results management
         ' tabs. Elsewhere only the flag below is set.
-        If Me.Run.MajorNo = en.タブボタン_番号.予定管理 OrElse Me.Run.MajorNo = en.タブボタン_番号.実績管理 Then
+        If Run.MajorNo = en.タブボタン_番号.予定管理 OrElse Run.MajorNo = en.タブボタン_番号.実績管理 Then
 
 
             If dbHokensyo Is Nothing OrElse dbHokensyo.HihoNo = "" Then
@@ -626,7 +626,7 @@ Partial Public Class c請求_利用者情報
             ' Program codes starting with 99 are kept only in the user-billing and TMS upload
             ' tabs.
             If "99" = Mid(db.制度, 1, 2) Then
-                If Me.Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse Me.Run.MinorNo = en.タブシート_番号.請求_TMS_アップロード Then
+                If Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse Run.MinorNo = en.タブシート_番号.請求_TMS_アップロード Then
                 Else
                     Continue For
                 End If
