@@ -321,10 +321,10 @@ Public Class cデータ_居住利用
                 '正確な居住日数を設定する。
                 Me.居住日数 = 居住日数
                 ' The daily price is taken as of the first day of the month.
-                Me.日割り単価 = yd._金額(i居住情報.対象年月_開始日)
+                Me.日割り単価 = yd._p日割り単価のための月別単価(i居住情報.対象年月_開始日)
                 If TypeOf (yd) Is cデータ_登録_有料サービス_201910 Then
                     With CType(yd, cデータ_登録_有料サービス_201910)
-                        Me.日割り本体単価 = .金額_本体(i居住情報.対象年月_開始日)
+                        Me.日割り本体単価 = ._p日割り単価のための月別本体単価(i居住情報.対象年月_開始日)
                     End With
                 End If
             End If

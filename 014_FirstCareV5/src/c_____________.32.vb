@@ -273,6 +273,11 @@ Public MustInherit Class cデータ_登録_有料サービスBase
         Return False
     End Function
 
+    ''' <summary>the service type code of the 高齢者住宅 charges (the combos list it as 05)</summary>
+    Public Enum enサービス種類
+        高齢者住宅 = 5
+    End Enum
+
     Public Enum enサービス種類による絞込み
         全てが対象
         無指定のみ

@@ -57,6 +57,9 @@ Namespace Global.FCLib
         Public mJigyosyoJohoDate As Date
         Public mSyokitiDate As Date
         Public mHolidayDate As Date
+        Public mYuryoDate As Date
+        Public mYuryoOldDate As Date
+        Public mSogoDate As Date
 
         ''' <summary>own office FK by two-digit service type, after the licence is applied</summary>
         Private mDic認証適用後_自社FK As New Dictionary(Of String, String)
@@ -110,6 +113,20 @@ Namespace Global.FCLib
             Load保険者情報(adoObj)
             mHokensyaJohoDate = Date.Now
             IsCash更新あり_保険者情報 = en.キャッシュ更新状態.更新あり
+        End Sub
+
+        ''' <summary>After a save of the 保険外 (居住) charges: the stamp that makes the other terminals reload them.</summary>
+        Public Sub Update管理情報_有料サービス情報(ByVal adoObj As cAdo)
+            mYuryoDate = Write管理情報Stamp(adoObj, "有料サービス情報_更新日")
+        End Sub
+        Public Sub Update管理情報_旧有料サービス情報(ByVal adoObj As cAdo)
+            mYuryoOldDate = Write管理情報Stamp(adoObj, "旧有料サービス情報_更新日")
+        End Sub
+
+        ''' <summary>After a save of the 総合事業 service codes: stamps and reloads them (isStampOnly: stamp only).</summary>
+        Public Sub Update管理情報_総合事業マスタ(ByVal adoObj As cAdo, Optional ByVal isStampOnly As Boolean = False)
+            mSogoDate = Write管理情報Stamp(adoObj, "総合事業マスタ_更新日")
+            If Not isStampOnly Then Load総合事業マスタ(adoObj)
         End Sub
 
         Public Sub Update管理情報_初期値情報(ByVal adoObj As cAdo)
@@ -168,6 +185,20 @@ Namespace Global.FCLib
                 Load保険者情報(adoObj)
             End If
 
+            d = Read管理情報Stamp(adoObj, "総合事業マスタ_更新日")
+            If isRefresh OrElse d <> mSogoDate Then
+                Load総合事業マスタ(adoObj)
+                mSogoDate = d
+            End If
+
+            ' the 保険外 charges keep their own caches, read again from their newest rows
+            d = Read管理情報Stamp(adoObj, "有料サービス情報_更新日")
+            If mIsLoaded AndAlso d <> mYuryoDate Then cデータ_登録_有料サービス_201910.CreateCash(True)
+            mYuryoDate = d
+            d = Read管理情報Stamp(adoObj, "旧有料サービス情報_更新日")
+            If mIsLoaded AndAlso d <> mYuryoOldDate Then cデータ_登録_有料サービス.CreateCash(True)
+            mYuryoOldDate = d
+
             d = Read管理情報Stamp(adoObj, "初期値情報_更新日")
             If isRefresh OrElse d <> mSyokitiDate Then
                 Load初期値情報(adoObj)
@@ -222,6 +253,19 @@ Namespace Global.FCLib
             Loop
             mDicHokensya = dic
             mHokensyaJoho = list.ToArray()
+        End Sub
+
+        ''' <summary>cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ: the 総合事業 service code master.</summary>
+        Private Sub Load総合事業マスタ(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_登録情報_総合事業サービスコード)
+            adoObj.GetRs_SelectAll("M_登録情報_総合事業サービスコード", "", "")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_登録情報_総合事業サービスコード
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ = list
         End Sub
 
         Private Sub Load初期値情報(ByVal adoObj As cAdo)
@@ -328,6 +372,69 @@ Namespace Global.FCLib
             If iPK_Key IsNot Nothing AndAlso mDicJigyosyo.TryGetValue(iPK_Key, j) Then Return j
             Return EmptyCashJigyosyo
         End Function
+
+        ''' <summary>The cached service office into oJigyosyo (EmptyCashJigyosyo for an unknown key); True when found.</summary>
+        Public Function Get_サービス事業所情報_PK_Key(ByVal iPK_Key As String, ByRef oJigyosyo As cCashJigyosyo) As Boolean
+            oJigyosyo = Get_サービス事業所情報_PK_Key(iPK_Key)
+            Return oJigyosyo IsNot EmptyCashJigyosyo
+        End Function
+
+        ''' <summary>
+        ''' The office that provides a service type (first two characters) under a 10-digit office number: its PK and
+        ''' its name for that type; both "" when none does. The further arguments the callers pass (the same in
+        ''' every call) don't change the lookup.
+        ''' </summary>
+        Public Sub Get_サービス事業所情報_JigyosyoNo(ByVal iサービス種類 As String, ByVal i事業所番号 As String, ByRef oPK_事業所 As String, ByRef o名称 As String,
+                                                 Optional ByVal is略称 As Boolean = False, Optional ByVal i総合事業 As String = "", Optional ByVal i総合事業_年月 As String = "",
+                                                 Optional ByVal is個別名称 As Boolean = True)
+            EnsureLoaded()
+            oPK_事業所 = "" : o名称 = ""
+            If "" = i事業所番号 OrElse iサービス種類 Is Nothing Then Exit Sub
+            Dim svc As String = Left(iサービス種類, 2)
+            For Each j As cCashJigyosyo In mJigyosyoJoho_V2
+                Dim w As cCashJigyosyo.cサービス種類別_事業所情報 = j.get__Find事業所情報(svc)
+                If "" = w.PK_事業所 Then Continue For
+                If i事業所番号 <> If("" = w.事業所番号, j.事業所番号, w.事業所番号) Then Continue For
+                oPK_事業所 = j.PK_サービス事業者
+                o名称 = If("" = w.個別名称, j.名称, w.個別名称)
+                Exit Sub
+            Next
+        End Sub
+        Public Sub Get_サービス事業所情報_JigyosyoNo(ByVal iサービス種類 As Integer, ByVal i事業所番号 As String, ByRef oPK_事業所 As String, ByRef o名称 As String,
+                                                 Optional ByVal is略称 As Boolean = False, Optional ByVal i総合事業 As String = "", Optional ByVal i総合事業_年月 As String = "",
+                                                 Optional ByVal is個別名称 As Boolean = True)
+            Get_サービス事業所情報_JigyosyoNo(Format(iサービス種類, "00"), i事業所番号, oPK_事業所, o名称, is略称, i総合事業, i総合事業_年月, is個別名称)
+        End Sub
+
+        ''' <summary>
+        ''' The own office of a service type (the 認証時 office when the type is ""): its PK, office number and name
+        ''' for the type, and its prefecture; all "" when the company has none. The date output stays "".
+        ''' </summary>
+        Public Sub Get自社情報_JigyosyoNo(ByVal iサービス種類 As String, ByRef oPK_事業所 As String, ByRef o事業所番号 As String, ByRef o名称 As String,
+                                          Optional ByVal is略称 As Boolean = False, Optional ByVal is正式名称 As Boolean = False,
+                                          Optional ByRef o都道府県 As String = "", Optional ByRef o年月日 As String = "")
+            EnsureLoaded()
+            oPK_事業所 = "" : o事業所番号 = "" : o名称 = "" : o都道府県 = "" : o年月日 = ""
+            If mJisyaJoho Is Nothing Then Exit Sub
+            Dim pk As String
+            If "" = iサービス種類 Then
+                pk = mJisyaJoho.FK_事業所番号
+            Else
+                pk = get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類)
+            End If
+            Dim j As cCashJigyosyo = Get_サービス事業所情報_PK_Key(pk)
+            If "" = j.PK_サービス事業者 Then Exit Sub
+            oPK_事業所 = j.PK_サービス事業者
+            Dim w As cCashJigyosyo.cサービス種類別_事業所情報 = j.get__Find事業所情報(If(iサービス種類, ""))
+            o事業所番号 = If("" = w.事業所番号, j.事業所番号, w.事業所番号)
+            o名称 = If("" = w.個別名称, j.名称, w.個別名称)
+            o都道府県 = j.住所_都道府県
+        End Sub
+        Public Sub Get自社情報_JigyosyoNo(ByVal iサービス種類 As Integer, ByRef oPK_事業所 As String, ByRef o事業所番号 As String, ByRef o名称 As String,
+                                          Optional ByVal is略称 As Boolean = False, Optional ByVal is正式名称 As Boolean = False,
+                                          Optional ByRef o都道府県 As String = "", Optional ByRef o年月日 As String = "")
+            Get自社情報_JigyosyoNo(Format(iサービス種類, "00"), oPK_事業所, o事業所番号, o名称, is略称, is正式名称, o都道府県, o年月日)
+        End Sub
 
         ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
         Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン

@@ -7,7 +7,7 @@ Public Class SelectAll
 
   Protected ReadOnly mRs As cAdo
 
-  Public Sub New(ByVal tableName As String, ByVal where As String, ByVal order As String, ByVal adoObj As cAdo)
+  Public Sub New(ByVal tableName As String, Optional ByVal where As String = "", Optional ByVal order As String = "", Optional ByVal adoObj As cAdo = Nothing)
     mRs = If(adoObj, New cAdo(True))
     mRs.GetRs_SelectAll(tableName, where, order)
   End Sub

@@ -346,6 +346,11 @@ Public Class cAdo
     mTableName = If(m.Success, If(m.Groups(1).Success, m.Groups(1).Value, m.Groups(2).Value), "")
   End Sub
 
+  ''' <summary>The select built in a StringBuilder.</summary>
+  Public Sub GetRs(ByVal sql As Text.StringBuilder)
+    GetRs(sql.ToString())
+  End Sub
+
   Private Shared Function SelectText(ByVal fields As String, ByVal tableName As String, ByVal where As String, ByVal order As String) As String
     Dim sql As String = String.Format("Select {0} From [{1}]", fields, tableName)
     If "" = Trim(where) Then

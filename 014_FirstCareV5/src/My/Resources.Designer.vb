@@ -2119,21 +2119,21 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property 小icon_提供版() As Global.System.Drawing.Bitmap
+        Friend ReadOnly Property 小icon_提供版() As Global.System.Drawing.Icon
             Get
-                Return ImageOf("小icon_提供版")
+                Return Global.System.Drawing.Icon.FromHandle(ImageOf("小icon_提供版").GetHicon())
             End Get
         End Property
 
-        Friend ReadOnly Property 小icon_支援版() As Global.System.Drawing.Bitmap
+        Friend ReadOnly Property 小icon_支援版() As Global.System.Drawing.Icon
             Get
-                Return ImageOf("小icon_支援版")
+                Return Global.System.Drawing.Icon.FromHandle(ImageOf("小icon_支援版").GetHicon())
             End Get
         End Property
 
-        Friend ReadOnly Property 小icon_高齢者住宅版() As Global.System.Drawing.Bitmap
+        Friend ReadOnly Property 小icon_高齢者住宅版() As Global.System.Drawing.Icon
             Get
-                Return ImageOf("小icon_高齢者住宅版")
+                Return Global.System.Drawing.Icon.FromHandle(ImageOf("小icon_高齢者住宅版").GetHicon())
             End Get
         End Property
 
