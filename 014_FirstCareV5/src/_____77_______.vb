@@ -103,7 +103,7 @@ Public Class c介護保険_77複合型サービス
                 i終了日 = i月間スケジュール.対象_XX_日割終了日
                 ' The medical-nursing reduction is checked only over this schedule's prorated
                 ' days.
-                _p月単位_医療訪問看護減算 = cVal.To_1なし_or_2あり(cVal.Isあり(i月単位情報.get__p日割も考慮_医療訪問看護減算(i開始日, i終了日)))
+                _p月単位_医療訪問看護減算 = cVal.To_1なし_or_2あり(cVal.Isあり(i月単位情報._p日割も考慮_医療訪問看護減算(i開始日, i終了日)))
 
                 'ターミナル加算について
                 With i月単位情報
@@ -495,7 +495,7 @@ Public Class c介護保険_77複合型サービス
                     End If
 
 
-                    io月単位情報.set__p日割も考慮_医療訪問看護減算(i開始日, i終了日, Me._p月単位_医療訪問看護減算)
+                    io月単位情報._p日割も考慮_医療訪問看護減算(i開始日, i終了日) = Me._p月単位_医療訪問看護減算
 
             End Select
 

@@ -81,7 +81,7 @@ Partial Public Class c請求_基本
                 Case Else
                     ' With an empty user key, 地域区分 and 単位数単価 are not assigned in this branch for
                     ' special-address service types.
-                    If get_Is住所地特例_対象サービス種類(iサービス種類) Then
+                    If Is住所地特例_対象サービス種類(iサービス種類) Then
                         '----- 住所地特例 -----
                         If "" <> i総合事業_地域密着_FK_利用者 Then
                             Dim oCash利用者情報 As cCashRiyosya
@@ -213,7 +213,7 @@ Partial Public Class c請求_基本
                     Call Set地域区分And単価From保険者(i総合事業_地域密着_対象年月, ._対象_総合事業_保険者番号)
 
                 Case Else
-                    If get_Is住所地特例_対象サービス種類(iサービス種類) Then
+                    If Is住所地特例_対象サービス種類(iサービス種類) Then
                         '----- 住所地特例 -----
                         If "" <> i総合事業_地域密着_FK_利用者 Then
                             Dim oCash利用者情報 As cCashRiyosya

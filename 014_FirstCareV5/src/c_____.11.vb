@@ -228,7 +228,7 @@ Partial Public Class c請求_基本
             c総合事業提供票リスト = New List(Of c請求_基本)
             c総合事業総合事業以外の提供票リスト = New List(Of c請求_基本)
 
-            Dim gr = i提供票リスト.Where(Function(p) is総合事業_サービスコード(p.サービスコード)) _
+            Dim gr = i提供票リスト.Where(Function(p) is総合事業_サービスコード(p.サービス種類 & p.サービスコード)) _
                                   .GroupBy(Function(p) 総合事業_サービスIGroupKeys(p)).ToList
 
             For Each q In gr
@@ -1438,18 +1438,18 @@ Partial Public Class c請求_基本
 
             ' ToList fixes the community-program groups now, before the RemoveAll below
             ' changes i提供票リスト. A deferred query would instead see the replaced rows.
-            Dim gr1 = i提供票リスト.Where(Function(g) is総合事業_サービスコード(g.サービスコード)) _
+            Dim gr1 = i提供票リスト.Where(Function(g) is総合事業_サービスコード(g.サービス種類 & g.サービスコード)) _
                                    .GroupBy(Function(g) 総合事業_サービスIGroupKeys(g)).ToList
 
             ' i提供票リスト is ByRef and changed in place. Its community-program input rows are
             ' swapped for the merged rows taken out of o別表リスト, with Is合計行 cleared. Each group
             ' then gets one new total row, appended at the end.
-            i提供票リスト.RemoveAll(Function(p) is総合事業_サービスコード(p.サービスコード))
+            i提供票リスト.RemoveAll(Function(p) is総合事業_サービスコード(p.サービス種類 & p.サービスコード))
 
-            Dim c総合事業_別表行 = o別表リスト.Where(Function(p) is総合事業_サービスコード(p.サービスコード)).ToList
+            Dim c総合事業_別表行 = o別表リスト.Where(Function(p) is総合事業_サービスコード(p.サービス種類 & p.サービスコード)).ToList
             c総合事業_別表行.ForEach(Sub(p) p.Is合計行 = False)
             i提供票リスト.AddRange(c総合事業_別表行)
-            o別表リスト.RemoveAll(Function(p) is総合事業_サービスコード(p.サービスコード))
+            o別表リスト.RemoveAll(Function(p) is総合事業_サービスコード(p.サービス種類 & p.サービスコード))
 
             For Each q In gr1
 

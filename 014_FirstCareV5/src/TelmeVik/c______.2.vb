@@ -176,7 +176,7 @@ Public Class cデータ_請求_利用者請求書
     Public ReadOnly Property 合計_請求額 As Integer
         Get
             ' Medical home-nursing lines count only through their total rows, and
-            ' get__p利用者負担額調整_四捨五入 runs once on their sum rather than per row. Every other category
+            ' _p利用者負担額調整_四捨五入 runs once on their sum rather than per row. Every other category
             ' adds all of its rows.
             Dim ret As Integer = 0
             Dim mTotal As Integer = 0
@@ -193,7 +193,7 @@ Public Class cデータ_請求_利用者請求書
                     End If
                 End With
             Next
-            ret += get__p利用者負担額調整_四捨五入(mTotal)
+            ret += _p利用者負担額調整_四捨五入(mTotal)
             ' From 201910 on, consumption tax is part of the billed total. 合計_利用者負担額_保険請求分
             ' therefore subtracts it again for those months.
             If fc.d日付関係.西暦YM_Int(請求対象年月) >= 201910 Then
@@ -253,7 +253,7 @@ Public Class cデータ_請求_利用者請求書
                 End With
             Next
             ' Same single rounding of medical total rows as in 合計_請求額.
-            ret += get__p利用者負担額調整_四捨五入(mTotal)
+            ret += _p利用者負担額調整_四捨五入(mTotal)
             Return ret
         End Get
     End Property
