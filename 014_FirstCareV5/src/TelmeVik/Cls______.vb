@@ -451,7 +451,7 @@ Imports FCLib
 
                 '同一のサービスコードの単位数管理データが一件だけの場合が対象
                 Dim gcs As IEnumerable(Of c単位数管理DB_データ) = i単位数管理データList.Where(
-                                Function(x) x._FK_利用者 = cg.FK_利用者 AndAlso
+                                Function(x) x.FK_利用者 = Me.FK_利用者 AndAlso
                                             x.サービスコード = cg.サービスコード)
                 ' Zero or several management records with the same code skip the row.
                 If gcs Is Nothing OrElse gcs.Count <> 1 Then Continue For
