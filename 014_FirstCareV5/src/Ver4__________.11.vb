@@ -197,9 +197,9 @@ Partial Module Ver4対応_サービスコード
         o同一建物居住減算 = "1.なし"
         o過少サービス減算 = "1.なし"
         o日割 = "1.なし"
-        If iサービス種類 = enumServiceSyurui.小規模多機能型居宅介護 Then
+        If iサービス種類 = en.サービス種類.小規模多機能型居宅介護 Then
             o要介護度 = "要介護"
-        ElseIf iサービス種類 = enumServiceSyurui.介護予防小規模多機能型居宅介護 Then
+        ElseIf iサービス種類 = en.サービス種類.介護予防小規模多機能型居宅介護 Then
             o要介護度 = "要支援"
         Else
             ' Any other service kind returns with 要介護度 empty and the other outputs left at

@@ -1,4 +1,5 @@
 Imports FCLib
+Imports FirstCareV5.FcExtensions
 
 Partial Module Ver4対応_サービスコード
 

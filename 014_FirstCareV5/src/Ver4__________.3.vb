@@ -276,7 +276,7 @@ Partial Module Ver4対応_サービスコード
 
         Dim s As String()
         ' Nothing for a Date is DateTime.MinValue, and that is the date passed here.
-        s = Get介護保険マスタ(Nothing, "12")
+        s = Get介護保険マスタ(0, "12")
         For Each i As String In s
             If rtn = Mid(i, 12) Then  '一致
                 oCode = Mid(i, 1, 4)
@@ -349,7 +349,7 @@ Partial Module Ver4対応_サービスコード
         End If
 
         Dim s As String()
-        s = Get介護保険マスタ(Nothing, "62")
+        s = Get介護保険マスタ(0, "62")
         For Each i As String In s
             If rtn = Mid(i, 12) Then  '一致
                 oCode = Mid(i, 1, 4)
@@ -438,7 +438,7 @@ Partial Module Ver4対応_サービスコード
         End If
 
         Dim s As String()
-        s = Get介護保険マスタ(Nothing, "13")
+        s = Get介護保険マスタ(0, "13")
         For Each i As String In s
             If rtn = Mid(i, 12) Then  '一致
                 oCode = Mid(i, 1, 4)

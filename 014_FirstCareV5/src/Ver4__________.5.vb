@@ -180,53 +180,51 @@ Partial Module Ver4対応_サービスコード
         For i = 0 To strArray.Length - 1
             If InStr(strArray(i), "共生型") > 0 Then Exit For
         Next
-        With c月間スケジュール15_通所介護
-            .Code共生型サービス生活 = Mid(strArray(i), 1, 4) : i += 1
-            .Code共生型サービス自立 = Mid(strArray(i), 1, 4) : i += 1
-            .Code共生型サービス児童 = Mid(strArray(i), 1, 4) : i += 1
-            .Code共生型サービスデイ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code共生型サービス生活 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code共生型サービス自立 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code共生型サービス児童 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code共生型サービスデイ = Mid(strArray(i), 1, 4) : i += 1
 
-            .Code生活相談員配置等加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code中山間地域利用者加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code入浴介助加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code中重度者ケア体制加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code生活機能向上連携加算１ = Mid(strArray(i), 1, 4) : i += 1
-            .Code生活機能向上連携加算２ = Mid(strArray(i), 1, 4) : i += 1
-            .Code個別機能訓練加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Code個別機能訓練加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
-            .CodeADL維持等加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .CodeADL維持等加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code生活相談員配置等加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code中山間地域利用者加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code入浴介助加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code中重度者ケア体制加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code生活機能向上連携加算１ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code生活機能向上連携加算２ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code個別機能訓練加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code個別機能訓練加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.CodeADL維持等加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.CodeADL維持等加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
 
-            .Code認知症加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code若年性認知症利用者受入加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code栄養改善加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code栄養スクリーニング加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code口腔機能向上加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code同一建物減算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code送迎減算 = Mid(strArray(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅰイ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅰロ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code認知症加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code若年性認知症利用者受入加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code栄養改善加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code栄養スクリーニング加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code口腔機能向上加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code同一建物減算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code送迎減算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Codeサービス提供体制加算Ⅰイ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Codeサービス提供体制加算Ⅰロ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Codeサービス提供体制加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
 
-            .Code処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅲ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅳ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅴ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅲ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅳ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅴ = Mid(strArray(i), 1, 4) : i += 1
             ' The H2903 codes sit one step down: the old Ⅰ is the current Ⅱ, and so on to the old
             ' Ⅳ as the current Ⅴ.
-            .Code処遇改善加算Ⅰ_H2903 = .Code処遇改善加算Ⅱ
-            .Code処遇改善加算Ⅱ_H2903 = .Code処遇改善加算Ⅲ
-            .Code処遇改善加算Ⅲ_H2903 = .Code処遇改善加算Ⅳ
-            .Code処遇改善加算Ⅳ_H2903 = .Code処遇改善加算Ⅴ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅰ_H2903 = .Code処遇改善加算Ⅱ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅱ_H2903 = .Code処遇改善加算Ⅲ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅲ_H2903 = .Code処遇改善加算Ⅳ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅳ_H2903 = .Code処遇改善加算Ⅴ
 
-            .Code特定処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Code特定処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code特定処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール15_通所介護.Code特定処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
             ' These three are fixed literals. They use up no master rows, so i is not advanced.
-            .Code個別送迎体制強化加算 = "5613"
-            .Code入浴介助体制強化加算 = "5614"
-            .Codeサービス提供体制加算Ⅲ = "6103"
-        End With
+            c月間スケジュール15_通所介護.Code個別送迎体制強化加算 = "5613"
+            c月間スケジュール15_通所介護.Code入浴介助体制強化加算 = "5614"
+            c月間スケジュール15_通所介護.Codeサービス提供体制加算Ⅲ = "6103"
     End Sub
 
     ''' <summary>
@@ -304,7 +302,6 @@ Partial Module Ver4対応_サービスコード
         ' visit code. The first character of rehabilitationKasan picks the variant: 3 or 4 for Ⅱ,
         ' 5 or 6 for Ⅲ.
         If rehabilitationKasan IsNot Nothing AndAlso rehabilitationKasan.Contains("：単独") Then
-            Dim jd As New br    'リハビリマネジメント加算：単独（Ⅱの１）０３３４　　リハビリマネジメント加算　（単独Ⅲの１）　０３９４
 
             If rehabilitationKasan.Contains("：単独Ⅱ") Then
                 Dim sK As String = Mid(rehabilitationKasan, 1, 1)
@@ -325,11 +322,10 @@ Partial Module Ver4対応_サービスコード
                         Exit Sub
                 End Select
             End If
-            jd.bfx = oCode
             Dim strArray() As String = Get介護保険マスタ(iStartTime, "16")
             ' First throws when no master row passes the filter. The name is taken from character
             ' 12 of the first row that does.
-            oMeisyo = Mid(strArray.Where(AddressOf jd.bfy).First, 12)
+            oMeisyo = Mid(strArray.Where(Function(row) Mid(row, 1, 4) = oCode).First, 12)
         Else
             Dim jigyosyoKubun As String = jjV2_詳細_通所リハ_施設区分
 
@@ -467,50 +463,48 @@ Partial Module Ver4対応_サービスコード
         For i = 0 To strArray.Length - 1
             If InStr(strArray(i), "加算") > 0 Then Exit For
         Next
-        With c月間スケジュール16_通所リハ
-            .Code理学療法士等体制強化加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハ提供体制加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハ提供体制加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハ提供体制加算Ⅲ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハ提供体制加算Ⅳ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハ提供体制加算Ⅴ = Mid(strArray(i), 1, 4) : i += 1
-            .Code中山間地域利用者加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code入浴介助加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハビリマネジメント加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハビリマネジメント加算Ⅱ１ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハビリマネジメント加算Ⅱ２ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハビリマネジメント加算Ⅲ１ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハビリマネジメント加算Ⅲ２ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code理学療法士等体制強化加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハ提供体制加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハ提供体制加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハ提供体制加算Ⅲ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハ提供体制加算Ⅳ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハ提供体制加算Ⅴ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code中山間地域利用者加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code入浴介助加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハビリマネジメント加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハビリマネジメント加算Ⅱ１ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハビリマネジメント加算Ⅱ２ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハビリマネジメント加算Ⅲ１ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハビリマネジメント加算Ⅲ２ = Mid(strArray(i), 1, 4) : i += 1
 
-            .Codeリハビリマネジメント加算Ⅳ１ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeリハビリマネジメント加算Ⅳ２ = Mid(strArray(i), 1, 4) : i += 1
-            .Code短期集中リハビリ加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code認知症短期集中リハ加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Code認知症短期集中リハ加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
-            .Code生活行為向上リハ加算１ = Mid(strArray(i), 1, 4) : i += 1
-            .Code生活行為向上リハ加算２ = Mid(strArray(i), 1, 4) : i += 1
-            .Code若年性認知症利用者受入加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code栄養改善加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code栄養スクリーニング加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code口腔機能向上加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code重度療養管理加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code中重度者ケア体制加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code同一建物減算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code送迎減算 = Mid(strArray(i), 1, 4) : i += 1
-            .Code社会参加支援加算 = Mid(strArray(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅰイ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅰロ = Mid(strArray(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハビリマネジメント加算Ⅳ１ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeリハビリマネジメント加算Ⅳ２ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code短期集中リハビリ加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code認知症短期集中リハ加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code認知症短期集中リハ加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code生活行為向上リハ加算１ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code生活行為向上リハ加算２ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code若年性認知症利用者受入加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code栄養改善加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code栄養スクリーニング加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code口腔機能向上加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code重度療養管理加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code中重度者ケア体制加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code同一建物減算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code送迎減算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code社会参加支援加算 = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeサービス提供体制加算Ⅰイ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeサービス提供体制加算Ⅰロ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Codeサービス提供体制加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
 
-            .Code処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅲ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅳ = Mid(strArray(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅴ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code処遇改善加算Ⅲ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code処遇改善加算Ⅳ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code処遇改善加算Ⅴ = Mid(strArray(i), 1, 4) : i += 1
 
-            .Code特定処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
-            .Code特定処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
-        End With
+            c月間スケジュール16_通所リハ.Code特定処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
+            c月間スケジュール16_通所リハ.Code特定処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
     End Sub
 
     Public Sub InitServiceCodeTable_17()

@@ -77,7 +77,7 @@ Partial Module Ver4対応_サービスコード
 
 
                 Dim xCs = From a As cデータ_登録情報_総合事業サービスコード In cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ
-                          Where a.保険者番号 = i保険者番号 AndAlso a.サービスコード = "A2" & Mid(s2, 1, 4) AndAlso a.年月日 = 年月
+                          Where a.証記載保険者番号 = i保険者番号 AndAlso a.サービス種類コード & a.サービス項目コード = "A2" & Mid(s2, 1, 4) AndAlso a.適用開始年月 = 年月
 
                 ' The code is returned even when no registered name exists. Only oMsg reports the
                 ' missing registration.
@@ -528,7 +528,7 @@ Partial Module Ver4対応_サービスコード
 
 
                 Dim xCs = From a As cデータ_登録情報_総合事業サービスコード In cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ
-                          Where a.保険者番号 = i保険者番号 AndAlso a.サービスコード = "A6" & Mid(s2, 1, 4) AndAlso a.年月日 = 年月
+                          Where a.証記載保険者番号 = i保険者番号 AndAlso a.サービス種類コード & a.サービス項目コード = "A6" & Mid(s2, 1, 4) AndAlso a.適用開始年月 = 年月
 
                 If xCs Is Nothing OrElse xCs.Count = 0 Then
                     oMsg = "A6" & oCode & " " & s & " のマスタが登録されていません"
@@ -567,7 +567,7 @@ Partial Module Ver4対応_サービスコード
         ' Nothing is searched in the insurance master here. The name comes only from the
         ' registered list for that insurer and month.
         Dim xCs = From a As cデータ_登録情報_総合事業サービスコード In cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ
-                  Where a.保険者番号 = i保険者番号 AndAlso a.サービスコード = iサービス種類 & iCode AndAlso a.年月日 = gen年月
+                  Where a.証記載保険者番号 = i保険者番号 AndAlso a.サービス種類コード & a.サービス項目コード = iサービス種類 & iCode AndAlso a.適用開始年月 = gen年月
 
         If xCs Is Nothing OrElse xCs.Count = 0 Then
             oMsg = iサービス種類 & iCode & " のマスタが登録されていません"

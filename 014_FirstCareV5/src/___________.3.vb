@@ -28,7 +28,7 @@ Public Class c医療_請求_月単位情報
     Public 請求外フラグ As String
     Public 職務上の理由 As String
 
-    Public Shared ReadOnly Property __TBL名(ByVal 予定または実績 As en.プランまたは実績) As String
+    Public Shared ReadOnly Property _TBL名(ByVal 予定または実績 As en.プランまたは実績) As String
         Get
             Return IIf(予定または実績 = en.プランまたは実績.実績, "T_実績管理_医療_月単位情報", "T_予定管理_医療_月単位情報")
         End Get

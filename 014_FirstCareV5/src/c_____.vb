@@ -59,8 +59,8 @@ Partial Module Ver4対応_サービスコード
         ' Returns every row starting on or before the month, not only the latest one, in cache
         ' order.
         Dim aListQuery = cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ _
-            .Where(Function(mm) mm.適用開始年月_Int <= 年月YYYYMM_Int _
-                   AndAlso mm.請求サービスコード = サービス種類 _
+            .Where(Function(mm) fc.ToInt(mm.適用開始年月) <= 年月YYYYMM_Int _
+                   AndAlso mm.サービス種類コード = サービス種類 _
                    AndAlso mm.証記載保険者番号 = 証記載保険者番号)
 
         Return aListQuery.ToArray
@@ -348,8 +348,8 @@ Partial Module Ver4対応_サービスコード
 
             Dim t取得値 As List(Of cデータ_登録情報_総合事業サービスコード)
             t取得値 = cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ _
-                .Where(Function(mm) mm.適用開始年月_Int <= fc.d日付関係.西暦YM_Int(iDate) _
-                       AndAlso mm.請求サービスコード = iサービス種類 _
+                .Where(Function(mm) fc.ToInt(mm.適用開始年月) <= fc.d日付関係.西暦YM_Int(iDate) _
+                       AndAlso mm.サービス種類コード = iサービス種類 _
                        AndAlso mm.サービス項目コード = iサービスコード_4桁 _
                        AndAlso mm.証記載保険者番号 = 証記載保険者番号) _
                 .ToList
@@ -404,8 +404,8 @@ Partial Module Ver4対応_サービスコード
         ' type.
         iSyurui = Mid(iSyurui, 1, 2)
         Return cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ _
-            .Where(Function(mm) mm.適用開始年月_Int <= fc.d日付関係.西暦YM_Int(iDate) _
-                   AndAlso mm.請求サービスコード = iSyurui _
+            .Where(Function(mm) fc.ToInt(mm.適用開始年月) <= fc.d日付関係.西暦YM_Int(iDate) _
+                   AndAlso mm.サービス種類コード = iSyurui _
                    AndAlso mm.サービス項目コード = iCode4Keta _
                    AndAlso mm.証記載保険者番号 = iHokensyaCode) _
             .FirstOrDefault

@@ -401,7 +401,7 @@ Public Class c単位数管理DB_データ
                     Me.制限給付値 = Integer.MinValue
                 End If
             Else
-                Me.制限給付値 = i月単位情報.get_サービス種類別_制限給付値(Me.サービス種類コード)
+                Me.制限給付値 = i月単位情報.サービス種類別_制限給付値(Me.サービス種類コード)
             End If
 
         End If
@@ -620,7 +620,7 @@ Public Class c単位数管理DB_データ
 
                 ' 独自 records keep their limit; regular ones take the per-type limit again.
                 If Not is総合事業_独自定率サービス(c.サービス種類コード) AndAlso Not is総合事業_独自定額サービス(c.サービス種類コード) Then
-                    .制限給付値 = io月単位情報.get_サービス種類別_制限給付値(.サービス種類コード)
+                    .制限給付値 = io月単位情報.サービス種類別_制限給付値(.サービス種類コード)
                 End If
 
                 .訪通_保険負担分_金額 = 0
