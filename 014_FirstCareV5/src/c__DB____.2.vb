@@ -572,7 +572,7 @@ Partial Public Class c月間DB_データ
         End Set
     End Property
 
-    Public Property 対象_13_介護連携強化加算 As String
+    Public Property 対象_13_看護介護連携強化加算 As String
         Get
             If 13 = Intサービス種類 Then
                 Return Replace(対象_個別項目08, "連携：", "")
