@@ -250,59 +250,7 @@ Module fc_
         fc.gグラフィック関係.Init()
         fc.gグラフィック関係_印刷専用.Init()
 
-        Dim iカウンタ As Integer
-
-
-        iカウンタ = -1
-        ' With no arguments this is ReDim (-1), an empty array, so both loops below do
-        ' nothing.
-        ReDim fc.コマンドライン(My.Application.CommandLineArgs.Count - 1)
-        For Each cnt文字 As String In My.Application.CommandLineArgs
-            iカウンタ += 1
-            fc.コマンドライン(iカウンタ) = cnt文字
-            ' Only "-u" followed by text sets the updater value. A bare "-u" leaves it
-            ' unchanged.
-            If "-u" = Mid(cnt文字, 1, 2) Then
-                If "" <> Mid(cnt文字, 3) Then
-                    fc.User_Updaterからの自動起動 = Mid(cnt文字, 3)
-                End If
-            End If
-        Next
-        fc.Is居宅支援モード = True
-
-        ' Only "-mig" is compared case-insensitively, and it writes the SQL file and
-        ' force-exits. The other flags are exact matches and can be combined. "-0" repeats the
-        ' default already set above.
-        For Each cnt文字 As String In fc.コマンドライン
-            If "-mig" = cnt文字.ToLower() Then
-                fc.Isスプラッシュスクリーン消去 = True
-                fc.writeSQL_Ini_Text(My.Resources.CreateTable_SQL_V6_居宅版)
-                MsgBox("ファイルの書き出しを終了しました", vbOKOnly)
-                fc.aシステム関係.強制終了()
-            End If
-
-
-            If "-0" = cnt文字 Then
-                fc.Is居宅支援モード = True
-            End If
-            If "-1" = cnt文字 Then
-                fc.Isサービス提供モード = True
-            End If
-
-            If "-4" = cnt文字 Then
-                fc.Is生活介護版 = True
-            End If
-            If "-5" = cnt文字 Then
-                fc.Is特養版 = True
-            End If
-            If "-6" = cnt文字 Then
-                fc.Is老健版 = True
-            End If
-            If "-9" = cnt文字 Then
-                fc.Is高齢者住宅版_認証済み = True
-                fc.Is居住モード = True
-            End If
-        Next
+        Setコマンドライン(My.Application.CommandLineArgs)
 
         cnt日付 = New Date(2018, 4, 1)
         If PropIni.IsDebug_平成24年1月から表示 Then
@@ -350,6 +298,66 @@ Module fc_
         InitializeSeltaLor()
 
         InitLog4Net()
+    End Sub
+
+    ''' <summary>
+    ''' The command line: fc.コマンドライン, -u&lt;id&gt; (started by the updater), -mig (writes the SQL ini text and
+    ''' ends), the modes -0/-1/-4/-5/-6 and -9 (高齢者住宅版 in 居住 mode).
+    ''' </summary>
+    Friend Sub Setコマンドライン(args As IList(Of String))
+        Dim iカウンタ As Integer
+
+
+        iカウンタ = -1
+        ' With no arguments this is ReDim (-1), an empty array, so both loops below do
+        ' nothing.
+        ReDim fc.コマンドライン(args.Count - 1)
+        For Each cnt文字 As String In args
+            iカウンタ += 1
+            fc.コマンドライン(iカウンタ) = cnt文字
+            ' Only "-u" followed by text sets the updater value. A bare "-u" leaves it
+            ' unchanged.
+            If "-u" = Mid(cnt文字, 1, 2) Then
+                If "" <> Mid(cnt文字, 3) Then
+                    fc.User_Updaterからの自動起動 = Mid(cnt文字, 3)
+                End If
+            End If
+        Next
+        fc.Is居宅支援モード = True
+
+        ' Only "-mig" is compared case-insensitively, and it writes the SQL file and
+        ' force-exits. The other flags are exact matches and can be combined. "-0" repeats the
+        ' default already set above.
+        For Each cnt文字 As String In fc.コマンドライン
+            If "-mig" = cnt文字.ToLower() Then
+                fc.Isスプラッシュスクリーン消去 = True
+                fc.writeSQL_Ini_Text(My.Resources.CreateTable_SQL_V6_居宅版)
+                MsgBox("ファイルの書き出しを終了しました", vbOKOnly)
+                fc.aシステム関係.強制終了()
+            End If
+
+
+            If "-0" = cnt文字 Then
+                fc.Is居宅支援モード = True
+            End If
+            If "-1" = cnt文字 Then
+                fc.Isサービス提供モード = True
+            End If
+
+            If "-4" = cnt文字 Then
+                fc.Is生活介護版 = True
+            End If
+            If "-5" = cnt文字 Then
+                fc.Is特養版 = True
+            End If
+            If "-6" = cnt文字 Then
+                fc.Is老健版 = True
+            End If
+            If "-9" = cnt文字 Then
+                fc.Is高齢者住宅版_認証済み = True
+                fc.Is居住モード = True
+            End If
+        Next
     End Sub
 
     Private Sub InitLog4Net()
