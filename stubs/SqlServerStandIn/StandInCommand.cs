@@ -36,6 +36,8 @@ namespace SqlServerStandIn
         static readonly Regex DropDb = new Regex(@"^\s*DROP\s+DATABASE\s+\[?([^\]\s;]+)\]?", RegexOptions.IgnoreCase);
         /// <summary>The server's data folder is the folder of this server's database files.</summary>
         static readonly Regex DataPath = new Regex(@"\bSERVERPROPERTY\s*\(\s*N?'Instance(?:Default)?DataPath'\s*\)", RegexOptions.IgnoreCase);
+        /// <summary>@@VERSION (the login's probe "Select @@Version"): the stand-in's version text.</summary>
+        static readonly Regex Version = new Regex(@"@@VERSION\b", RegexOptions.IgnoreCase);
         static readonly Regex TableDdl = new Regex(@"\b(?:CREATE|ALTER)\s+TABLE\s+(?:\[?dbo\]?\.)?(?:\[([^\]]+)\]|([^\s(]+))", RegexOptions.IgnoreCase);
 
         /// <summary>Runs CREATE/DROP DATABASE itself; returns true when it did.</summary>
@@ -70,6 +72,7 @@ namespace SqlServerStandIn
             inner.Connection = connection.Inner;
             inner.Transaction = transaction != null && transaction.Connection != null ? transaction : null;
             string text = DataPath.Replace(CommandText ?? "", "'" + StandInConnection.ServerFolder(connection.DataSource).Replace("'", "''") + Path.DirectorySeparatorChar + "'");
+            text = Version.Replace(text, "'SQL Server stand-in " + connection.ServerVersion + "'");
             inner.CommandText = TSqlTranslator.Translate(text, connection.Inner);
             foreach (SqliteParameter p in inner.Parameters)
             {
