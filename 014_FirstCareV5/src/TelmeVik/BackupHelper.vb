@@ -185,10 +185,16 @@ Friend Module BackupHelper
     End Function
 
     ''' <summary>
-    ''' Recovers the database on the server when it is left in a restoring or suspect state.
+    ''' Recovers the database on the server when it is left in a restoring or suspect state. The
+    ''' login calls it before its own probe: when the backup client cannot reach the server, that is
+    ''' logged and the probe decides.
     ''' </summary>
     Public Sub RecoverDatabaseIfNeeded()
-        CreateBackupClient().RecoverDatabaseIfNeeded(PropIni.MSEE_DbName)
+        Try
+            CreateBackupClient().RecoverDatabaseIfNeeded(PropIni.MSEE_DbName)
+        Catch ex As System.Data.SqlClient.SqlException
+            PropLog.WriteTextLog("データベースの復旧確認ができませんでした。 - " & ex.ToString())
+        End Try
     End Sub
 
     ''' <summary>
