@@ -249,12 +249,11 @@ Friend Module BackupHelper
     Private Const recoveryParamString As String = "-recovery"
 
     ''' <summary>
-    ''' Login for recovery mode: the login dialog checks the server and the database.
+    ''' Login for recovery mode: the start's login (the dialog checks the server and the database, then
+    ''' the user's password).
     ''' </summary>
     Private Function Login() As Boolean
-        Using dlg As New dログイン()
-            Return dlg.ShowDialog() = DialogResult.OK
-        End Using
+        Return mログイン.Login()
     End Function
 #End Region
 
