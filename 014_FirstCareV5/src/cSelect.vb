@@ -601,7 +601,7 @@ Public Class cデータ_ログイン
     ''' <param name="is通所系サービスとその他のサービスも含む"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public ReadOnly Property Is通所系サービスを含むログインユーザ(Optional is通所系サービスとその他のサービスも含む As Boolean = True) As Boolean
+    Public ReadOnly Property Is通所系サービスを含むログインユーザー(Optional is通所系サービスとその他のサービスも含む As Boolean = True) As Boolean
         Get
             If False = Is認証_通所系サービスあり Then Return False
 
