@@ -571,6 +571,51 @@ Namespace Global.FCLib
             Return New cデータ_登録_用具貸与
         End Function
 
+        ''' <summary>the own office of a service type after the licence is applied (EmptyCashJigyosyo when none)</summary>
+        Private Function 自社事業所(ByVal iサービス種類 As String) As cCashJigyosyo
+            Return Get_サービス事業所情報_PK_Key(get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類))
+        End Function
+
+        ''' <summary>
+        ''' 職員欠員 of the own office of a service type for the month of a day ("" when the company has no such office);
+        ''' is自社 is set by the callers when they compare with the own office and doesn't change the lookup.
+        ''' </summary>
+        Public Function GetJissekiJisyo_Inf_職員欠員(ByVal iサービス種類 As Integer, ByVal is自社 As Boolean, ByVal i年月日 As Date) As String
+            Return 自社事業所(Format(iサービス種類, "00")).f_Get事象優先_事業所体制_職員欠員(iサービス種類, fc.d日付関係.西暦YM_Int(i年月日))
+        End Function
+
+        ''' <summary>中山間地域 small-office 加算 of the own office of a service type ("2.該当" / "1.非該当")</summary>
+        Public Function GetJissekiJisyo_Inf_中山間事業所(ByVal iサービス種類 As Integer, ByVal is自社 As Boolean, ByVal i年月日 As Date) As String
+            Dim j As cCashJigyosyo = 自社事業所(Format(iサービス種類, "00"))
+            If "" = j.PK_サービス事業者 Then Return ""
+            Return j.f_Get事象優先_事業所体制_中山間小規模事業所加算(iサービス種類, fc.d日付関係.西暦YM_Int(i年月日))
+        End Function
+
+        ''' <summary>訪問介護's 特定事業所加算 of the own 11 office</summary>
+        Public Function GetJissekiJisyo_Inf_11_特定事業所加算(ByVal i年月日 As Date) As String
+            Return 自社事業所("11").f_Get事象優先_事業所体制_特定事業所加算(11, fc.d日付関係.西暦YM_Int(i年月日))
+        End Function
+
+        ''' <summary>
+        ''' The care-plan support office's settings the billing rows 44, 48 and 49 take: 特定事業所集中減算 (44), 中山間地域
+        ''' (48) and 特定事業所加算 (49) of the own 居宅介護支援 office; "" for another kind or no office.
+        ''' </summary>
+        Public Sub GetJissekiJisyo_Inf_支援_集中減算44_中山間事業所48_事業所加算49(ByVal i年月日 As Date, ByVal i種類 As Integer, ByRef o値 As String)
+            Dim j As cCashJigyosyo = 自社事業所("43")
+            o値 = ""
+            If "" = j.PK_サービス事業者 Then Exit Sub
+            Select Case i種類
+                Case 44 : o値 = j.詳細_サービス計画_特定事業所集中減算
+                Case 48 : o値 = j.f_Get事象優先_事業所体制_中山間小規模事業所加算(43, fc.d日付関係.西暦YM_Int(i年月日))
+                Case 49 : o値 = j.f_Get事象優先_事業所体制_特定事業所加算(43, fc.d日付関係.西暦YM_Int(i年月日))
+            End Select
+        End Sub
+
+        ''' <summary>特定事業所加算Ⅳ of the own 居宅介護支援 office</summary>
+        Public Sub GetJissekiJisyo_Inf_支援_特定事業所加算Ⅳ(ByVal i年月日 As Date, ByRef o値 As String)
+            o値 = 自社事業所("43").f_Get事象優先_事業所体制_特定事業所加算Ⅳ(43, fc.d日付関係.西暦YM_Int(i年月日))
+        End Sub
+
         ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
         Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン
             EnsureLoaded()
