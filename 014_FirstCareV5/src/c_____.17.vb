@@ -7,17 +7,6 @@ Imports FCLib
 Public Class cデータ_登録_自社情報 : Inherits cデータ_基本
     Public ログ更新情報 As String
 
-    ''' <summary>the A6 生活機能向上連携 加算: those left out of it, and its 届出 state</summary>
-    Public 加算対象外_生活機能向上連携 As String
-    Public 届出_総合事業A6生活機能向上連携 As String
-
-    ''' <summary>the company's own record as mCashManager holds it</summary>
-    Public Shared ReadOnly Property 自社情報 As cデータ_登録_自社情報
-        Get
-            Return mCashManager.Get自社情報()
-        End Get
-    End Property
-
     Public 請求_請求書備考 As String
     Public 請求_領収書備考 As String
 

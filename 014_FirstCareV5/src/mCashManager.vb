@@ -40,20 +40,6 @@ Namespace Global.FCLib
         Public IsCash更新あり_職員情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
         Public IsCash更新あり_保険者情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
 
-        ''' <summary>the 保険外 services (before and from 2019-10), by 課金コード</summary>
-        Public mHokengaiService() As cデータ_登録_保険外サービス = {}
-        Public mHokengaiService_201910() As cデータ_登録_保険外サービス_201910 = {}
-        Public mDicHokengaiService As New Dictionary(Of String, cデータ_登録_保険外サービス)
-        Private mDicHokengaiService_201910 As New Dictionary(Of String, cデータ_登録_保険外サービス_201910)
-        Public IsCash更新あり_旧課金情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
-        Public mKakinJohoDate As Date
-        Public mKakinJohoDate_201910 As Date
-
-        ''' <summary>the 福祉用具 rental master (M_登録情報_福祉用具)</summary>
-        Public m用具貸与List() As cデータ_登録_用具貸与 = {}
-        Public IsCash更新あり_用具貸与 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
-        Public mYoguDate As Date
-
         Public mHokensyaJoho() As cデータ_保険者 = {}
         Private mDicHokensya As New Dictionary(Of String, cデータ_保険者)
         ''' <summary>when the insurer list was last saved on this terminal (K_管理情報 holds no stamp for it)</summary>
@@ -143,46 +129,9 @@ Namespace Global.FCLib
             If Not isStampOnly Then Load総合事業マスタ(adoObj)
         End Sub
 
-        ''' <summary>After a save of the 保険外 services before 2019-10: stamp and reload them.</summary>
-        Public Sub Update管理情報_旧課金情報(ByVal adoObj As cAdo)
-            mKakinJohoDate = Write管理情報Stamp(adoObj, "旧課金情報_更新日")
-            Load保険外サービス(adoObj)
-            IsCash更新あり_旧課金情報 = en.キャッシュ更新状態.更新あり
-        End Sub
-        ''' <summary>the same for the 保険外 services from 2019-10</summary>
-        Public Sub Update管理情報_課金情報(ByVal adoObj As cAdo)
-            mKakinJohoDate_201910 = Write管理情報Stamp(adoObj, "課金情報_更新日")
-            Load保険外サービス_201910(adoObj)
-        End Sub
-
-        ''' <summary>After a save of the 福祉用具 master: stamp and reload it.</summary>
-        Public Sub Update管理情報_用具貸与情報(ByVal adoObj As cAdo)
-            mYoguDate = Write管理情報Stamp(adoObj, "用具貸与情報_更新日")
-            Load用具貸与(adoObj)
-            IsCash更新あり_用具貸与 = en.キャッシュ更新状態.更新あり
-        End Sub
-
-        ''' <summary>
-        ''' Reloads the 福祉用具 master alone, when another terminal saved it since it was read, or always with
-        ''' isRefresh. The date the callers pass (MinValue) is not acted on.
-        ''' </summary>
-        Public Sub Reload福祉用具マスター専用(ByVal isRefresh As Boolean, ByVal i基準日時 As DateTime)
-            Dim adoObj As cAdo = fc.__キャッシュ読込み専用_AdoObj
-            Dim d As Date = Read管理情報Stamp(adoObj, "用具貸与情報_更新日")
-            If isRefresh OrElse d <> mYoguDate Then
-                Load用具貸与(adoObj)
-                mYoguDate = d
-            End If
-        End Sub
-
         ''' <summary>After a save of the insurers' own 加算 settings: the insurers are read again.</summary>
         Public Sub Update管理情報_保険者情報_市町村独自加算設定(ByVal adoObj As cAdo)
             Update管理情報_保険者情報(adoObj)
-        End Sub
-
-        ''' <summary>the timer's refresh: reloads what other terminals changed (K_管理情報 stamps)</summary>
-        Public Sub 自動キャッシュ更新()
-            ReloadCashData(False)
         End Sub
 
         Public Sub Update管理情報_初期値情報(ByVal adoObj As cAdo)
@@ -239,24 +188,6 @@ Namespace Global.FCLib
 
             If isRefresh Then
                 Load保険者情報(adoObj)
-            End If
-
-            d = Read管理情報Stamp(adoObj, "旧課金情報_更新日")
-            If isRefresh OrElse d <> mKakinJohoDate Then
-                If mIsLoaded Then IsCash更新あり_旧課金情報 = en.キャッシュ更新状態.更新あり
-                Load保険外サービス(adoObj)
-                mKakinJohoDate = d
-            End If
-            d = Read管理情報Stamp(adoObj, "課金情報_更新日")
-            If isRefresh OrElse d <> mKakinJohoDate_201910 Then
-                Load保険外サービス_201910(adoObj)
-                mKakinJohoDate_201910 = d
-            End If
-            d = Read管理情報Stamp(adoObj, "用具貸与情報_更新日")
-            If isRefresh OrElse d <> mYoguDate Then
-                If mIsLoaded Then IsCash更新あり_用具貸与 = en.キャッシュ更新状態.更新あり
-                Load用具貸与(adoObj)
-                mYoguDate = d
             End If
 
             d = Read管理情報Stamp(adoObj, "総合事業マスタ_更新日")
@@ -340,43 +271,6 @@ Namespace Global.FCLib
                 adoObj.MoveNext()
             Loop
             cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ = list
-        End Sub
-
-        ''' <summary>every live row of a data class's table, each through its LoadData_Ado</summary>
-        Private Function LoadRows(Of T As {cデータ_基本, New})(ByVal adoObj As cAdo, ByVal table As String, ByVal order As String) As List(Of T)
-            Dim list As New List(Of T)
-            adoObj.GetRs_SelectAll(table, "", order)
-            Do While Not adoObj.EOF
-                Dim w As New T
-                w.LoadData_Ado(adoObj)
-                list.Add(w)
-                adoObj.MoveNext()
-            Loop
-            Return list
-        End Function
-
-        Private Sub Load保険外サービス(ByVal adoObj As cAdo)
-            Dim list As List(Of cデータ_登録_保険外サービス) = LoadRows(Of cデータ_登録_保険外サービス)(adoObj, "M_登録情報_保険外サービス", "[課金コード]")
-            Dim dic As New Dictionary(Of String, cデータ_登録_保険外サービス)
-            For Each w In list
-                If w.課金コード IsNot Nothing AndAlso Not dic.ContainsKey(w.課金コード) Then dic.Add(w.課金コード, w)
-            Next
-            mDicHokengaiService = dic
-            mHokengaiService = list.ToArray()
-        End Sub
-
-        Private Sub Load保険外サービス_201910(ByVal adoObj As cAdo)
-            Dim list As List(Of cデータ_登録_保険外サービス_201910) = LoadRows(Of cデータ_登録_保険外サービス_201910)(adoObj, "M_登録情報_保険外サービス_201910", "[課金コード]")
-            Dim dic As New Dictionary(Of String, cデータ_登録_保険外サービス_201910)
-            For Each w In list
-                If w.課金コード IsNot Nothing AndAlso Not dic.ContainsKey(w.課金コード) Then dic.Add(w.課金コード, w)
-            Next
-            mDicHokengaiService_201910 = dic
-            mHokengaiService_201910 = list.ToArray()
-        End Sub
-
-        Private Sub Load用具貸与(ByVal adoObj As cAdo)
-            m用具貸与List = LoadRows(Of cデータ_登録_用具貸与)(adoObj, "M_登録情報_福祉用具", "[登録コード]").ToArray()
         End Sub
 
         Private Sub Load初期値情報(ByVal adoObj As cAdo)
@@ -546,30 +440,6 @@ Namespace Global.FCLib
                                           Optional ByRef o都道府県 As String = "", Optional ByRef o年月日 As String = "")
             Get自社情報_JigyosyoNo(Format(iサービス種類, "00"), oPK_事業所, o事業所番号, o名称, is略称, is正式名称, o都道府県, o年月日)
         End Sub
-
-        ''' <summary>The 保険外 service (before 2019-10) of a 課金コード; an empty one (更新キー "") for an unknown code.</summary>
-        Public Function Get保険外サービス情報(ByVal i課金コード As String) As cデータ_登録_保険外サービス
-            EnsureLoaded()
-            Dim w As cデータ_登録_保険外サービス = Nothing
-            If i課金コード IsNot Nothing AndAlso mDicHokengaiService.TryGetValue(i課金コード, w) Then Return w
-            Return New cデータ_登録_保険外サービス
-        End Function
-        ''' <summary>The 保険外 service from 2019-10 of a 課金コード; an empty one for an unknown code.</summary>
-        Public Function Get保険外サービス情報_201910(ByVal i課金コード As String) As cデータ_登録_保険外サービス_201910
-            EnsureLoaded()
-            Dim w As cデータ_登録_保険外サービス_201910 = Nothing
-            If i課金コード IsNot Nothing AndAlso mDicHokengaiService_201910.TryGetValue(i課金コード, w) Then Return w
-            Return New cデータ_登録_保険外サービス_201910
-        End Function
-
-        ''' <summary>The rental item of a 登録コード; an empty one for an unknown code.</summary>
-        Public Function Get用具貸与情報(ByVal i登録コード As String) As cデータ_登録_用具貸与
-            EnsureLoaded()
-            For Each w In m用具貸与List
-                If w IsNot Nothing AndAlso w.登録コード = i登録コード Then Return w
-            Next
-            Return New cデータ_登録_用具貸与
-        End Function
 
         ''' <summary>the own office of a service type after the licence is applied (EmptyCashJigyosyo when none)</summary>
         Private Function 自社事業所(ByVal iサービス種類 As String) As cCashJigyosyo
