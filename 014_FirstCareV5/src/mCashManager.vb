@@ -446,45 +446,76 @@ Namespace Global.FCLib
             Return Get_サービス事業所情報_PK_Key(get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類))
         End Function
 
+#Region "実績事象"
+        ''' <summary>the monthly office events (T_実績管理_月単位_加減算情報), in 対象日 order</summary>
+        Private m実績事象 As New List(Of cデータ_実績事象)
+        Private mIs実績事象Loaded As Boolean
+
+        Private Sub Load実績事象(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_実績事象)
+            adoObj.GetRs_SelectAll("T_実績管理_月単位_加減算情報", "", "[対象日]")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_実績事象
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            m実績事象 = list
+            mIs実績事象Loaded = True
+        End Sub
+
+        ''' <summary>After a monthly event row is written: the events are read again.</summary>
+        Public Sub Update管理情報_実績事象(ByVal adoObj As cAdo)
+            Load実績事象(adoObj)
+        End Sub
+
         ''' <summary>
-        ''' 職員欠員 of the own office of a service type for the month of a day ("" when the company has no such office);
-        ''' is自社 is set by the callers when they compare with the own office and doesn't change the lookup.
+        ''' The value the event rows hold for the month of a day (the last row whose months, 対象日 to 対象終了日 or
+        ''' its own month alone, take it in), as pick reads it; "" when no row has one, and the callers then fall
+        ''' back on the office's settings.
         ''' </summary>
+        Private Function 実績事象の値(ByVal i年月日 As Date, ByVal pick As Func(Of cデータ_実績事象, String)) As String
+            If Not mIs実績事象Loaded Then Load実績事象(fc.__キャッシュ読込み専用_AdoObj)
+            Dim m As Date = fc.d日付関係.月初(i年月日)
+            Dim ret As String = ""
+            For Each w As cデータ_実績事象 In m実績事象
+                Dim e As Date = If(isNullDate(w.対象終了日), w.TaisyoBi, w.対象終了日)
+                If fc.d日付関係.月初(w.TaisyoBi) <= m AndAlso m <= fc.d日付関係.月初(e) Then
+                    Dim v As String = pick(w)
+                    If "" <> v Then ret = v
+                End If
+            Next
+            Return ret
+        End Function
+
+        ''' <summary>the 職員欠員 event of a service type for the month of a day (is自社 doesn't change the lookup)</summary>
         Public Function GetJissekiJisyo_Inf_職員欠員(ByVal iサービス種類 As Integer, ByVal is自社 As Boolean, ByVal i年月日 As Date) As String
-            Return 自社事業所(Format(iサービス種類, "00")).f_Get事象優先_事業所体制_職員欠員(iサービス種類, fc.d日付関係.西暦YM_Int(i年月日))
+            Return 実績事象の値(i年月日, Function(w) If(0 < InStr(w.Jisyo, "欠員"), If(w.GetTaisyoService(iサービス種類), ""), ""))
         End Function
 
-        ''' <summary>中山間地域 small-office 加算 of the own office of a service type ("2.該当" / "1.非該当")</summary>
+        ''' <summary>the 中山間地域 office event of a service type for the month (is自社 doesn't change the lookup)</summary>
         Public Function GetJissekiJisyo_Inf_中山間事業所(ByVal iサービス種類 As Integer, ByVal is自社 As Boolean, ByVal i年月日 As Date) As String
-            Dim j As cCashJigyosyo = 自社事業所(Format(iサービス種類, "00"))
-            If "" = j.PK_サービス事業者 Then Return ""
-            Return j.f_Get事象優先_事業所体制_中山間小規模事業所加算(iサービス種類, fc.d日付関係.西暦YM_Int(i年月日))
+            Return 実績事象の値(i年月日, Function(w) If(w.Get中山間事業所(iサービス種類), ""))
         End Function
 
-        ''' <summary>訪問介護's 特定事業所加算 of the own 11 office</summary>
+        ''' <summary>訪問介護's 特定事業所加算 event for the month</summary>
         Public Function GetJissekiJisyo_Inf_11_特定事業所加算(ByVal i年月日 As Date) As String
-            Return 自社事業所("11").f_Get事象優先_事業所体制_特定事業所加算(11, fc.d日付関係.西暦YM_Int(i年月日))
+            Return 実績事象の値(i年月日, Function(w) If(0 < InStr(w.Jisyo, "欠員"), "", If(w.GetTaisyoService(11), "")))
         End Function
 
         ''' <summary>
-        ''' The care-plan support office's settings the billing rows 44, 48 and 49 take: 特定事業所集中減算 (44), 中山間地域
-        ''' (48) and 特定事業所加算 (49) of the own 居宅介護支援 office; "" for another kind or no office.
+        ''' The care-plan support office's event of the month for the billing rows 44 (特定事業所集中減算), 48 (中山間地域)
+        ''' and 49 (特定事業所加算); "" when the month has none (c居宅介護支援_実績事象Creater then writes it).
         ''' </summary>
         Public Sub GetJissekiJisyo_Inf_支援_集中減算44_中山間事業所48_事業所加算49(ByVal i年月日 As Date, ByVal i種類 As Integer, ByRef o値 As String)
-            Dim j As cCashJigyosyo = 自社事業所("43")
-            o値 = ""
-            If "" = j.PK_サービス事業者 Then Exit Sub
-            Select Case i種類
-                Case 44 : o値 = j.詳細_サービス計画_特定事業所集中減算
-                Case 48 : o値 = j.f_Get事象優先_事業所体制_中山間小規模事業所加算(43, fc.d日付関係.西暦YM_Int(i年月日))
-                Case 49 : o値 = j.f_Get事象優先_事業所体制_特定事業所加算(43, fc.d日付関係.西暦YM_Int(i年月日))
-            End Select
+            o値 = 実績事象の値(i年月日, Function(w) If(w.GetTaisyoService(i種類), ""))
         End Sub
 
-        ''' <summary>特定事業所加算Ⅳ of the own 居宅介護支援 office</summary>
+        ''' <summary>特定事業所加算Ⅳ of the care-plan support office's event of the month</summary>
         Public Sub GetJissekiJisyo_Inf_支援_特定事業所加算Ⅳ(ByVal i年月日 As Date, ByRef o値 As String)
-            o値 = 自社事業所("43").f_Get事象優先_事業所体制_特定事業所加算Ⅳ(43, fc.d日付関係.西暦YM_Int(i年月日))
+            o値 = 実績事象の値(i年月日, Function(w) If(w.種類43_サービス計画_特定事業所加算Ⅳ, ""))
         End Sub
+#End Region
 
         ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
         Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン
