@@ -188,6 +188,7 @@ Namespace Global.FCLib
 
             If isRefresh Then
                 Load保険者情報(adoObj)
+                Loadサテライト情報(adoObj)
             End If
 
             d = Read管理情報Stamp(adoObj, "総合事業マスタ_更新日")
@@ -271,6 +272,24 @@ Namespace Global.FCLib
                 adoObj.MoveNext()
             Loop
             cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ = list
+        End Sub
+
+        ''' <summary>cデータ_サテライト情報.cacheList: the satellite offices (M_登録情報_サテライト情報).</summary>
+        Private Sub Loadサテライト情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_サテライト情報)
+            adoObj.GetRs_SelectAll(cデータ_サテライト情報.TBL_NAME, "", "[FK_事業所], [PK_サテライト]")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_サテライト情報
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            cデータ_サテライト情報.cacheList = list
+        End Sub
+
+        ''' <summary>After a save of a satellite office: the satellites are read again (isReload, True in every call).</summary>
+        Public Sub Update管理情報_サテライト情報(ByVal adoObj As cAdo, Optional ByVal isReload As Boolean = True)
+            If isReload Then Loadサテライト情報(adoObj)
         End Sub
 
         Private Sub Load初期値情報(ByVal adoObj As cAdo)
