@@ -190,6 +190,12 @@ Namespace fc
                 If d > Integer.MaxValue OrElse d < Integer.MinValue Then Return 0
                 Return CInt(Math.Truncate(d))
             End If
+            ' A coded value ("2.あり", "3.Ⅰ") counts by its leading number, as Val reads it.
+            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(s, "^[+-]?\d+")
+            If m.Success AndAlso Double.TryParse(m.Value, Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, d) Then
+                If d > Integer.MaxValue OrElse d < Integer.MinValue Then Return 0
+                Return CInt(d)
+            End If
             If is警告 Then Global.FCLib.PropLog.Debugログ出力("ToInt: not a number [" & s & "]")
             Return 0
         End Function

@@ -83,6 +83,7 @@ Public Class FCLibTests
         Assert.Equal(12, fc.ToInt("12.9"))
         Assert.Equal(12, fc.ToInt("１２"))
         Assert.Equal(0, fc.ToInt("abc", False))
+        Assert.Equal(2, fc.ToInt("2.あり"))
         Assert.Equal(0, fc.ToInt(DBNull.Value))
     End Sub
 End Class
