@@ -129,6 +129,11 @@ Namespace Global.FCLib
             If Not isStampOnly Then Load総合事業マスタ(adoObj)
         End Sub
 
+        ''' <summary>After a save of the insurers' own 加算 settings: the insurers are read again.</summary>
+        Public Sub Update管理情報_保険者情報_市町村独自加算設定(ByVal adoObj As cAdo)
+            Update管理情報_保険者情報(adoObj)
+        End Sub
+
         Public Sub Update管理情報_初期値情報(ByVal adoObj As cAdo)
             mSyokitiDate = Write管理情報Stamp(adoObj, "初期値情報_更新日")
             Load初期値情報(adoObj)
@@ -183,6 +188,7 @@ Namespace Global.FCLib
 
             If isRefresh Then
                 Load保険者情報(adoObj)
+                Loadサテライト情報(adoObj)
             End If
 
             d = Read管理情報Stamp(adoObj, "総合事業マスタ_更新日")
@@ -266,6 +272,24 @@ Namespace Global.FCLib
                 adoObj.MoveNext()
             Loop
             cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ = list
+        End Sub
+
+        ''' <summary>cデータ_サテライト情報.cacheList: the satellite offices (M_登録情報_サテライト情報).</summary>
+        Private Sub Loadサテライト情報(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_サテライト情報)
+            adoObj.GetRs_SelectAll(cデータ_サテライト情報.TBL_NAME, "", "[FK_事業所], [PK_サテライト]")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_サテライト情報
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            cデータ_サテライト情報.cacheList = list
+        End Sub
+
+        ''' <summary>After a save of a satellite office: the satellites are read again (isReload, True in every call).</summary>
+        Public Sub Update管理情報_サテライト情報(ByVal adoObj As cAdo, Optional ByVal isReload As Boolean = True)
+            If isReload Then Loadサテライト情報(adoObj)
         End Sub
 
         Private Sub Load初期値情報(ByVal adoObj As cAdo)
@@ -435,6 +459,82 @@ Namespace Global.FCLib
                                           Optional ByRef o都道府県 As String = "", Optional ByRef o年月日 As String = "")
             Get自社情報_JigyosyoNo(Format(iサービス種類, "00"), oPK_事業所, o事業所番号, o名称, is略称, is正式名称, o都道府県, o年月日)
         End Sub
+
+        ''' <summary>the own office of a service type after the licence is applied (EmptyCashJigyosyo when none)</summary>
+        Private Function 自社事業所(ByVal iサービス種類 As String) As cCashJigyosyo
+            Return Get_サービス事業所情報_PK_Key(get_認証適用後のサービス種類別自社FK_事業所List(iサービス種類))
+        End Function
+
+#Region "実績事象"
+        ''' <summary>the monthly office events (T_実績管理_月単位_加減算情報), in 対象日 order</summary>
+        Private m実績事象 As New List(Of cデータ_実績事象)
+        Private mIs実績事象Loaded As Boolean
+
+        Private Sub Load実績事象(ByVal adoObj As cAdo)
+            Dim list As New List(Of cデータ_実績事象)
+            adoObj.GetRs_SelectAll("T_実績管理_月単位_加減算情報", "", "[対象日]")
+            Do While Not adoObj.EOF
+                Dim w As New cデータ_実績事象
+                w.LoadData_Ado(adoObj)
+                list.Add(w)
+                adoObj.MoveNext()
+            Loop
+            m実績事象 = list
+            mIs実績事象Loaded = True
+        End Sub
+
+        ''' <summary>After a monthly event row is written: the events are read again.</summary>
+        Public Sub Update管理情報_実績事象(ByVal adoObj As cAdo)
+            Load実績事象(adoObj)
+        End Sub
+
+        ''' <summary>
+        ''' The value the event rows hold for the month of a day (the last row whose months, 対象日 to 対象終了日 or
+        ''' its own month alone, take it in), as pick reads it; "" when no row has one, and the callers then fall
+        ''' back on the office's settings.
+        ''' </summary>
+        Private Function 実績事象の値(ByVal i年月日 As Date, ByVal pick As Func(Of cデータ_実績事象, String)) As String
+            If Not mIs実績事象Loaded Then Load実績事象(fc.__キャッシュ読込み専用_AdoObj)
+            Dim m As Date = fc.d日付関係.月初(i年月日)
+            Dim ret As String = ""
+            For Each w As cデータ_実績事象 In m実績事象
+                Dim e As Date = If(isNullDate(w.対象終了日), w.TaisyoBi, w.対象終了日)
+                If fc.d日付関係.月初(w.TaisyoBi) <= m AndAlso m <= fc.d日付関係.月初(e) Then
+                    Dim v As String = pick(w)
+                    If "" <> v Then ret = v
+                End If
+            Next
+            Return ret
+        End Function
+
+        ''' <summary>the 職員欠員 event of a service type for the month of a day (is自社 doesn't change the lookup)</summary>
+        Public Function GetJissekiJisyo_Inf_職員欠員(ByVal iサービス種類 As Integer, ByVal is自社 As Boolean, ByVal i年月日 As Date) As String
+            Return 実績事象の値(i年月日, Function(w) If(0 < InStr(w.Jisyo, "欠員"), If(w.GetTaisyoService(iサービス種類), ""), ""))
+        End Function
+
+        ''' <summary>the 中山間地域 office event of a service type for the month (is自社 doesn't change the lookup)</summary>
+        Public Function GetJissekiJisyo_Inf_中山間事業所(ByVal iサービス種類 As Integer, ByVal is自社 As Boolean, ByVal i年月日 As Date) As String
+            Return 実績事象の値(i年月日, Function(w) If(w.Get中山間事業所(iサービス種類), ""))
+        End Function
+
+        ''' <summary>訪問介護's 特定事業所加算 event for the month</summary>
+        Public Function GetJissekiJisyo_Inf_11_特定事業所加算(ByVal i年月日 As Date) As String
+            Return 実績事象の値(i年月日, Function(w) If(0 < InStr(w.Jisyo, "欠員"), "", If(w.GetTaisyoService(11), "")))
+        End Function
+
+        ''' <summary>
+        ''' The care-plan support office's event of the month for the billing rows 44 (特定事業所集中減算), 48 (中山間地域)
+        ''' and 49 (特定事業所加算); "" when the month has none (c居宅介護支援_実績事象Creater then writes it).
+        ''' </summary>
+        Public Sub GetJissekiJisyo_Inf_支援_集中減算44_中山間事業所48_事業所加算49(ByVal i年月日 As Date, ByVal i種類 As Integer, ByRef o値 As String)
+            o値 = 実績事象の値(i年月日, Function(w) If(w.GetTaisyoService(i種類), ""))
+        End Sub
+
+        ''' <summary>特定事業所加算Ⅳ of the care-plan support office's event of the month</summary>
+        Public Sub GetJissekiJisyo_Inf_支援_特定事業所加算Ⅳ(ByVal i年月日 As Date, ByRef o値 As String)
+            o値 = 実績事象の値(i年月日, Function(w) If(w.種類43_サービス計画_特定事業所加算Ⅳ, ""))
+        End Sub
+#End Region
 
         ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
         Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン
