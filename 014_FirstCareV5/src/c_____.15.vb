@@ -493,7 +493,7 @@ Partial Public Class c請求_基本
         csc = From c As cデータ_登録情報_総合事業サービスコード In cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ
               Where (Me.Is総合事業サービス = True) _
             AndAlso (c.適用開始年月.CompareTo(iYYYYMM) <= 0) _
-            AndAlso (Me.サービスコード = c.サービスコード)
+            AndAlso (Me.サービスコード = c.サービス項目コード)
         Return csc.ToList
     End Function
 

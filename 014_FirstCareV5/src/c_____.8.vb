@@ -6,9 +6,9 @@ Partial Public Class c請求_基本
 
     Private Function Set地域区分And単価From保険者(ByVal i基準年月 As Date, ByVal i保険者番号 As String) As Boolean
         Dim s As cデータ_登録情報_総合事業単価_Selector = New cデータ_登録情報_総合事業単価_Selector With {.基準年月 = i基準年月, .対象保険者番号 = i保険者番号}
-        Dim b = (From d In cデータ_登録情報_総合事業単価.総合事業単価Listキャッシュ Where d.is対象(s) Order By d.基準年月 Descending)
+        Dim b = (From d In cデータ_登録情報_総合事業単価.総合事業単価Listキャッシュ Where d.is対象(s) Order By d.適用開始年月 Descending)
         ' The query is deferred and is never Nothing. Count and every b(0) run it again over the
-        ' cache, and b(0) is the entry with the latest 基準年月.
+        ' cache, and b(0) is the entry with the latest 適用開始年月.
         If b Is Nothing OrElse b.Count = 0 Then Return False
 
         地域区分 = b(0).地域区分
@@ -52,7 +52,7 @@ Partial Public Class c請求_基本
     Protected Function Check総合事業単価AndSetエラーメッセージ(ByVal i基準年月 As Date) As Boolean
         Dim s As cデータ_登録情報_総合事業単価_Selector = New cデータ_登録情報_総合事業単価_Selector With {.基準年月 = i基準年月}
 
-        Dim b = (From d In cデータ_登録情報_総合事業単価.総合事業単価Listキャッシュ Where d.is対象(s) Order By d.基準年月 Descending)
+        Dim b = (From d In cデータ_登録情報_総合事業単価.総合事業単価Listキャッシュ Where d.is対象(s) Order By d.適用開始年月 Descending)
         ' Passes only when the newest matching entry has an individual price set for this service
         ' type. Otherwise ErrMsg is replaced with the message below.
         If b IsNot Nothing AndAlso b.Count <> 0 AndAlso Not b(0).is個別単価未設定(サービス種類) Then Return True

@@ -807,6 +807,11 @@ Public Class c請求_保険証情報
 
     End Function
 
+    ''' <summary>月途中の区分変更でそのサービス種類の日割が要るか（既定のプロパティと同じ）。</summary>
+    Public Function IsExist(ByVal syurui As String, Optional ByVal is夜間訪問_月単位区分 As Boolean = False) As Boolean
+        Return Is月途中の区分変更による日割が必要(syurui, is夜間訪問_月単位区分)
+    End Function
+
     Public Function search月途中要介護_変更前の要介護度() As String
         Return 要介護リスト(dayLastChangedYokaigod())
     End Function
