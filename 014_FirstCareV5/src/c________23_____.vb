@@ -133,7 +133,7 @@ Public Class c月間スケジュール23_短期医療
                    iCash事業所情報.GetMeisyoByService(),
                    iCash事業所情報.GetKobetuMeisyo(iサービス種類_番号),
                    iCash事業所情報.名称, iCash事業所情報.住所_郵便番号, iCash事業所情報.住所_都道府県 & iCash事業所情報.住所_市区町村 & iCash事業所情報.住所_その他 & iCash事業所情報.住所_その他2, iCash事業所情報.TEL, iCash事業所情報.FAX, iCash事業所情報.GetKobetuWaribiki(iサービス種類_番号),
-                   i減算指定, iCash事業所情報.GetKobetuTokutiKasan(iサービス種類_番号), False, False, iサービス提供体制強化加算, iIs若年性認知症受入加算, i処遇改善加算, i特定処遇改善加算, False, en.送迎減算.不明, i短期医療_施設区分, iサービス種類_番号,
+                   i減算指定, iCash事業所情報.GetKobetuTokutiKasan(iサービス種類_番号), False, False, iサービス提供体制強化加算, iIs若年性認知症受入加算, i処遇改善加算, i特定処遇改善加算, False, en.送迎減算.不明, i短期医療_施設区分, CStr(iサービス種類_番号),
                    "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
 
         Dim wサービス種類名称 As String = c請求_基本.Getサービス種類名称(iサービス種類_番号, en.Getサービス種類名称_オプション.番号つき, False)

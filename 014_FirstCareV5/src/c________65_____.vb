@@ -130,7 +130,7 @@ Public Class c月間スケジュール65_予防通所介護
                    iIs中山間地域利用者, _
                    iサービス提供体制強化加算, iIs若年性認知症受入加算, i処遇改善加算, is同一建物減算, _
                     en.送迎減算.なし, _
-                   "", iサービス種類_番号, "", Nothing, "", Nothing, Nothing, iFK_サテライト)
+                   "", CStr(iサービス種類_番号), "", Nothing, "", Nothing, Nothing, iFK_サテライト)
 
         Dim サービス種類名 As String = Getサービス種類名称(iサービス種類_番号, en.Getサービス種類名称_オプション.番号つき, False)
 

@@ -88,7 +88,7 @@ Public Class c月間スケジュール73_小規模多機能
             i介護保険情報.dbM減算区分, i介護保険情報._pCash事業所情報.GetKobetuTokutiKasan(i介護保険情報._pサービス種類),
             cVal.Is該当(i介護保険情報.db中山間事業所加算), cVal.Is該当(i介護保険情報.db中山間利用者加算),
             i介護保険情報.dbサービス提供体制加算, cVal.Isあり(DirectCast(i介護保険情報, c介護保険_73小規模多機能).db若年性認知症利用者受入加算), i介護保険情報.db処遇改善加算, i介護保険情報.db特定処遇改善加算, cVal.Is該当(i介護保険情報.dbM同一居住減算), en.送迎減算.不明,
-            "", i介護保険情報._pサービス種類, i介護保険情報.dbFK_利用者, i介護保険情報.dbサービス開始日時, "", Nothing, Nothing, Integer.MinValue _
+            "", CStr(i介護保険情報._pサービス種類), i介護保険情報.dbFK_利用者, i介護保険情報.dbサービス開始日時, "", Nothing, Nothing, Integer.MinValue _
         )
 
         ' This is stored before any check can exit early, so the weekly and monthly copy methods

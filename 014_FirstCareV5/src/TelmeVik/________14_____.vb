@@ -76,7 +76,7 @@ Public Class c月間スケジュール14_訪問リハ
                                i同一建物居住減算,
                                en.送迎減算.不明,
                                "",
-                               iサービス種類_番号,
+                               CStr(iサービス種類_番号),
                                "",
                                DateTime.MinValue,
                                "",

@@ -282,7 +282,7 @@ iIs中山間地域事業所 As Boolean, iIs中山間地域利用者 As Boolean, 
                            iCash事業所情報.GetKobetuMeisyo(iサービス種類_番号), iCash事業所情報.名称, iCash事業所情報.住所_郵便番号, iCash事業所情報.住所_都道府県 & iCash事業所情報.住所_市区町村 & iCash事業所情報.住所_その他 & iCash事業所情報.住所_その他2, iCash事業所情報.TEL, iCash事業所情報.FAX, iCash事業所情報.GetKobetuWaribiki(iサービス種類_番号), "", iCash事業所情報.GetKobetuTokutiKasan(iサービス種類_番号), _
                            iIs中山間地域事業所, iIs中山間地域利用者, iサービス提供体制強化加算, False, i処遇改善加算,
                            i特定処遇改善加算,
-                           i同一建物居住減算, en.送迎減算.不明, "", iサービス種類_番号, iFK_利用者, iサービス開始_日時)
+                           i同一建物居住減算, en.送迎減算.不明, "", CStr(iサービス種類_番号), iFK_利用者, iサービス開始_日時)
 
             Dim サービス種類 As String = c請求_基本.Getサービス種類名称(iサービス種類_番号, en.Getサービス種類名称_オプション.番号つき)
             _s訪問介護看護費区分 = i訪問介護看護費区分

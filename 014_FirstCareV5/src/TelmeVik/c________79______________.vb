@@ -69,7 +69,7 @@ Imports FCLib
                        i介護保険情報._pCash事業所情報.FAX,
                        i介護保険情報._pCash事業所情報.GetKobetuWaribiki(i介護保険情報._pサービス種類),
                        i介護保険情報.dbM減算区分, i介護保険情報._pCash事業所情報.GetKobetuTokutiKasan(i介護保険情報._pサービス種類), cVal.Is該当(i介護保険情報.db中山間事業所加算), cVal.Is該当(i介護保険情報.db中山間利用者加算), i介護保険情報.dbサービス提供体制加算, False, i介護保険情報.db処遇改善加算, i介護保険情報.db特定処遇改善加算, cVal.Is該当(i介護保険情報.dbM同一居住減算),
-                       en.送迎減算.不明, "", i介護保険情報._pサービス種類, i介護保険情報.dbFK_利用者, i介護保険情報.dbサービス開始日時)
+                       en.送迎減算.不明, "", CStr(i介護保険情報._pサービス種類), i介護保険情報.dbFK_利用者, i介護保険情報.dbサービス開始日時)
 
             ' i介護保険情報 must actually be a c介護保険_79看護小規模多機能_短期利用, or this conversion fails at run
             ' time.
