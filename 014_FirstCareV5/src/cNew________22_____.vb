@@ -1,3 +1,4 @@
+Imports FirstCareV5.FcExtensions
 ''' <summary>
 ''' Builds one short-stay care-facility schedule line. It checks the settings, looks up the base
 ''' code and units, and adds one option row for each allowance that applies.
@@ -214,7 +215,7 @@ Public Class cNew月間スケジュール22_短期老健 : Inherits c請求_基�
         ' emergency additions. The 2 <= test passed to Get_22_ServiceCode is a separate, wider
         ' check.
         Dim r_オーバーサービス As Boolean = (4 <= _s有無_日帰りショート.ToInt)
-        Dim ri_事業所 As cCashSvJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(iCash事業所情報.PK_サービス事業者)
+        Dim ri_事業所 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(iCash事業所情報.PK_サービス事業者)
         If Not ri_要支援 Then
             Ver4対応_サービスコード.Get_22_ServiceCode(
                                 サービス開始_日時,

@@ -1541,7 +1541,7 @@ Partial Public Class c請求_基本
                     ' Every unit-management row of this type, in any office, is zeroed. The
                     ' first one by service code then receives the group's insured, public and
                     ' user amounts.
-                    Dim c単位数管理DB_該当 = i単位数管理DB_リスト.Where(Function(p) Mid(p.サービス種類, 1, 2) = k_サービス種類) _
+                    Dim c単位数管理DB_該当 = i単位数管理DB_リスト.Where(Function(p) Mid(p.サービス種類コード, 1, 2) = k_サービス種類) _
                                                                .OrderBy(Function(p) p.サービスコード).ToList
                     c単位数管理DB_該当.ForEach(Sub(p)
                                              p.訪通_保険負担分_金額 = 0

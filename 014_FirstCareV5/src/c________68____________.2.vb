@@ -180,7 +180,7 @@ Public Class c月間スケジュール68_小規模多機能_短期利用
                 End If
 
                 '公費
-                Dim adj公費リスト As List(Of c請求_公費情報) = Adj公費リスト(._pサービス種類, i公費リスト)
+                Dim adj公費リスト As List(Of c請求_公費情報) = c請求_基本.Adj公費リスト(._pサービス種類, i公費リスト)
 
                 '日割
                 Dim d開始M日付, d終了M日付 As DateTime
