@@ -191,13 +191,13 @@ Partial Public Class c介護保険_13訪問看護_定期巡回
 
 
     ''' <summary>
-    ''' The monthly and weekly data hold this add-on in 対象_13_介護連携強化加算. The write-backs
-    ''' below use the same field.
+    ''' The monthly data holds this add-on in 対象_13_看護介護連携強化加算 and the weekly data in
+    ''' 対象_13_介護連携強化加算. The write-backs below use the same pairing.
     ''' </summary>
     Protected Overloads Function f_is訪問看護_介護連携強化加算(iサービス種類と事業所で絞込み後のリスト As List(Of c月間DB_データ)) As Boolean
         For Each w対象スケジュール In iサービス種類と事業所で絞込み後のリスト
             If 1 = fcFormatter.ToInt(w対象スケジュール.対象_13_サービス種別, False) Then
-                If cVal.Isあり(w対象スケジュール.対象_13_介護連携強化加算) Then Return True
+                If cVal.Isあり(w対象スケジュール.対象_13_看護介護連携強化加算) Then Return True
             End If
         Next
         Return False
@@ -274,7 +274,7 @@ Partial Public Class c介護保険_13訪問看護_定期巡回
             .対象_13_サービス種別 = dbサービス種別
 
             .対象_13_資格者区分 = db資格者区分
-            .対象_13_介護連携強化加算 = db介護連携強化加算
+            .対象_13_看護介護連携強化加算 = db介護連携強化加算
             .対象_13_介護連携強化加算_出席日 = db出席日
             .対象_13_初回加算 = db初回加算
             .対象_13_看護体制強化加算 = db看護体制強化加算
@@ -390,7 +390,7 @@ Partial Public Class c介護保険_13訪問看護_定期巡回
 
         For Each w月間スケジュール In w対象の月間スケジュールList
             w月間スケジュール.対象_13_初回加算 = w13訪問看護_定期巡回.db初回加算
-            w月間スケジュール.対象_13_介護連携強化加算 = w13訪問看護_定期巡回.db介護連携強化加算
+            w月間スケジュール.対象_13_看護介護連携強化加算 = w13訪問看護_定期巡回.db介護連携強化加算
             w月間スケジュール.対象_13_介護連携強化加算_出席日 = w13訪問看護_定期巡回.db出席日
             w月間スケジュール.対象_13_看護体制強化加算 = w13訪問看護_定期巡回.db看護体制強化加算
         Next
