@@ -660,9 +660,9 @@ Public Class cデータ_請求_利用者請求書
                 Else
                     mObj保険外サービス = mCashManager.Get保険外サービス情報_201910(iスケジュール.対象_サービスコード)
                 End If
-                ' Hidden out-of-insurance services mark the service day but not the calendar-print
+                ' Hidden out-of-insurance services (axf) mark the service day but not the calendar-print
                 ' flag.
-                If Not mObj保険外サービス.不可視 Then
+                If Not mObj保険外サービス.axf Then
                     pカレンダー印刷対象保険外サービス利用日リスト(mDay) = True
                 End If
             End If
