@@ -460,7 +460,7 @@ Partial Public Class c請求_月単位情報
                                                 "78"}
         Dim 自社FKサービス As String
 
-        For Each サービス種類 In ary月間サービス種類
+        For Each サービス種類 As String In ary月間サービス種類
             自社FKサービス = mCashManager.認証適用後のサービス種類別自社FK_事業所List(サービス種類)
 
             b存在 = False

@@ -39,6 +39,13 @@ Partial Public Class c月間DB_データ
         End Get
     End Property
 
+    ''' <summary>The schedule's service name, as rows are matched against the plan (c請求_基本.Get突合_計画上のサービス名).</summary>
+    Public ReadOnly Property サービス名 As String
+        Get
+            Return 対象_サービスコード名称
+        End Get
+    End Property
+
     Public ReadOnly Property s利用者id_ As String
         Get
             Return FK_利用者
