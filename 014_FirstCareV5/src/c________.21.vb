@@ -148,7 +148,7 @@ Partial Public Class c請求_利用者情報
     Public Shared Function Get利用者請求書_お支払い方法(ByVal cr As cCashRiyosya, ByVal i対象年月日 As Date) As String
         Dim ans As String
         '--------------------------------------------------------------------------------
-        ans = cr.get__p支払い方法(FCLib.fc.d日付関係.西暦YM_Int(i対象年月日))
+        ans = cr._p支払い方法(FCLib.fc.d日付関係.西暦YM_Int(i対象年月日))
         ' The free-text entry for "その他" replaces the per-month payment method.
         If cr.支払方法 = "その他" Then
             ans = cr.支払方法_その他
