@@ -145,7 +145,7 @@ Partial Public Class c請求_月単位情報
 						For Each itm_13 As c月間DB_データ In 作業.clm
 							If 正のサービス種類 = itm_13.Intサービス種類 Then
 								If .FK_事業所 = itm_13.FK_サービス事業所 Then
-									itm_13.対象_13_介護連携強化加算 = ._s有無_介護連携強化加算
+									itm_13.対象_13_看護介護連携強化加算 = ._s有無_介護連携強化加算
 									itm_13.対象_13_介護連携強化加算_出席日 = ._s摘要_連携加算_出席日
 									
 									If itm_13.Is看護_定期巡回 Then
@@ -154,7 +154,7 @@ Partial Public Class c請求_月単位情報
 									End If
 								Else
 									If fc.ToInt(._s有無_介護連携強化加算, False) = 2 Then
-										itm_13.対象_13_介護連携強化加算 = "1.なし"
+										itm_13.対象_13_看護介護連携強化加算 = "1.なし"
 										itm_13.対象_13_介護連携強化加算_出席日 = Nothing
 									End If
 								End If
