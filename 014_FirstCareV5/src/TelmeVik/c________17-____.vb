@@ -33,7 +33,7 @@ Public Class c月間スケジュール17_福祉用具
         i貸与品の種類 As String, i貸与品の価格 As Integer, i運搬費 As Integer, i商品コード As String, i連番 As Integer, iIs中山間地域事業所 As Boolean, iIs中山間地域利用者 As Boolean, i用具貸与_登録コード As String, Optional is国保連請求 As Boolean = False)
 
 
-        MyBase.New(i更新キー, iCash事業所情報.PK_サービス事業者, iCash事業所情報.事業所番号, iCash事業所情報.地域区分, iCash事業所情報.事業区分, iCash事業所情報.GetMeisyoByService(), iCash事業所情報.GetKobetuMeisyo(iサービス種類_番号), iCash事業所情報.名称, iCash事業所情報.住所_郵便番号, iCash事業所情報.住所_都道府県 & iCash事業所情報.住所_市区町村 & iCash事業所情報.住所_その他 & iCash事業所情報.住所_その他2, iCash事業所情報.TEL, iCash事業所情報.FAX, iCash事業所情報.GetKobetuWaribiki(iサービス種類_番号), "", iCash事業所情報.GetKobetuTokutiKasan(iサービス種類_番号), iIs中山間地域事業所, iIs中山間地域利用者, "", False, "", False, en.送迎減算.不明, "", iサービス種類_番号, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
+        MyBase.New(i更新キー, iCash事業所情報.PK_サービス事業者, iCash事業所情報.事業所番号, iCash事業所情報.地域区分, iCash事業所情報.事業区分, iCash事業所情報.GetMeisyoByService(), iCash事業所情報.GetKobetuMeisyo(iサービス種類_番号), iCash事業所情報.名称, iCash事業所情報.住所_郵便番号, iCash事業所情報.住所_都道府県 & iCash事業所情報.住所_市区町村 & iCash事業所情報.住所_その他 & iCash事業所情報.住所_その他2, iCash事業所情報.TEL, iCash事業所情報.FAX, iCash事業所情報.GetKobetuWaribiki(iサービス種類_番号), "", iCash事業所情報.GetKobetuTokutiKasan(iサービス種類_番号), iIs中山間地域事業所, iIs中山間地域利用者, "", False, "", "", False, en.送迎減算.不明, "", CStr(iサービス種類_番号), "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
 
         Dim is福祉用具以外 As Boolean = Not (17 = iサービス種類_番号)
 
