@@ -46,6 +46,28 @@ Partial Public Class c月間DB_データ
         End Get
     End Property
 
+    ' The billing calculation (Make別表) splits a satellite office's service days between the office that takes the
+    ' schedule (the window) and the one that provides it when the schedule records a handover date. This version
+    ' stores no handover: a schedule is provided by the satellite it is booked under, from its own date.
+
+    Public ReadOnly Property 窓口名称_FK_サービス As String
+        Get
+            Return FK_サービス事業所
+        End Get
+    End Property
+
+    Public ReadOnly Property サービス提供名_FK_サービス As Integer
+        Get
+            Return FK_サテライト
+        End Get
+    End Property
+
+    Public ReadOnly Property サービス提供_受渡日 As String
+        Get
+            Return ""
+        End Get
+    End Property
+
     Public ReadOnly Property s利用者id_ As String
         Get
             Return FK_利用者
