@@ -8,8 +8,8 @@ Namespace FcExtensions
     ''' </summary>
     Public Module FcExtensionMethods
         <Extension()>
-        Public Function ToInt(ByVal s As String) As Integer
-            Return FCLib.fc.ToInt(s)
+        Public Function ToInt(ByVal s As String, Optional ByVal is警告 As Boolean = False) As Integer
+            Return FCLib.fc.ToInt(s, is警告)
         End Function
 
         <Extension()>

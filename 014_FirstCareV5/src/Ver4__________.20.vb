@@ -246,10 +246,11 @@ Partial Module Ver4対応_サービスコード
 
    ' サービス名称に含まれる施設区分から該当するサービス名称を取得する
    Private Function getA2A6_サービス名称再取得(ByVal io月間スケジュール As c月間DB_データ) As String
-      ' The first row matching both the facility category and the code gives the name. If none
-      ' matches, the result is an empty string.
+      ' The first of the insurer's rows for the month with the schedule's code gives the name (the
+      ' master rows hold no facility category apart from the code). If none matches, the result is
+      ' an empty string.
       Dim w総合事業_介護保険サービスコード As cデータ_登録情報_総合事業サービスコード = (From v総単マ月 In Get総合事業単位数マスタ(fc.d日付関係.西暦YM_Int(io月間スケジュール.サービス開始日時), io月間スケジュール.サービス種類, io月間スケジュール.対象_総合事業_保険者番号)
-                                          Where v総単マ月.対象_施設区分 = io月間スケジュール.対象_施設区分 AndAlso v総単マ月.対象_サービスコード = io月間スケジュール.対象_サービスコード).FirstOrDefault
+                                          Where v総単マ月.サービス項目コード = io月間スケジュール.対象_サービスコード).FirstOrDefault
       If w総合事業_介護保険サービスコード IsNot Nothing Then Return w総合事業_介護保険サービスコード.サービス名称
       Return String.Empty
    End Function

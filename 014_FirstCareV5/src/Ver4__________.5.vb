@@ -214,10 +214,10 @@ Partial Module Ver4対応_サービスコード
             c月間スケジュール15_通所介護.Code処遇改善加算Ⅴ = Mid(strArray(i), 1, 4) : i += 1
             ' The H2903 codes sit one step down: the old Ⅰ is the current Ⅱ, and so on to the old
             ' Ⅳ as the current Ⅴ.
-            c月間スケジュール15_通所介護.Code処遇改善加算Ⅰ_H2903 = .Code処遇改善加算Ⅱ
-            c月間スケジュール15_通所介護.Code処遇改善加算Ⅱ_H2903 = .Code処遇改善加算Ⅲ
-            c月間スケジュール15_通所介護.Code処遇改善加算Ⅲ_H2903 = .Code処遇改善加算Ⅳ
-            c月間スケジュール15_通所介護.Code処遇改善加算Ⅳ_H2903 = .Code処遇改善加算Ⅴ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅰ_H2903 = c月間スケジュール15_通所介護.Code処遇改善加算Ⅱ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅱ_H2903 = c月間スケジュール15_通所介護.Code処遇改善加算Ⅲ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅲ_H2903 = c月間スケジュール15_通所介護.Code処遇改善加算Ⅳ
+            c月間スケジュール15_通所介護.Code処遇改善加算Ⅳ_H2903 = c月間スケジュール15_通所介護.Code処遇改善加算Ⅴ
 
             c月間スケジュール15_通所介護.Code特定処遇改善加算Ⅰ = Mid(strArray(i), 1, 4) : i += 1
             c月間スケジュール15_通所介護.Code特定処遇改善加算Ⅱ = Mid(strArray(i), 1, 4) : i += 1
@@ -322,10 +322,11 @@ Partial Module Ver4対応_サービスコード
                         Exit Sub
                 End Select
             End If
+            Dim w加算コード As String = oCode
             Dim strArray() As String = Get介護保険マスタ(iStartTime, "16")
             ' First throws when no master row passes the filter. The name is taken from character
             ' 12 of the first row that does.
-            oMeisyo = Mid(strArray.Where(Function(row) Mid(row, 1, 4) = oCode).First, 12)
+            oMeisyo = Mid(strArray.Where(Function(row) Mid(row, 1, 4) = w加算コード).First, 12)
         Else
             Dim jigyosyoKubun As String = jjV2_詳細_通所リハ_施設区分
 
