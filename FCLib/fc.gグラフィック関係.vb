@@ -14,6 +14,8 @@ Public Structure g3D_Data
     Public 文字表示位置 As en.表示位置
     Public 文字表示X座標 As Integer
     Public 文字表示Y座標 As Integer
+    ''' <summary>Pixels the caption is moved down from where 文字表示位置 or the coordinates put it.</summary>
+    Public 文字表示Topマージン As Integer
 End Structure
 
 ''' <summary>The settings the print helpers share (印刷グレー, Is単位_ミリ: 012's c印刷関連).</summary>
@@ -69,10 +71,11 @@ Namespace fc
             Private Shared Sub DrawCaption(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal d3 As g3D_Data)
                 If String.IsNullOrEmpty(d3.文字列) Then Exit Sub
                 Dim f As Font = If(d3.文字フォント, SystemFonts.DefaultFont)
-                Dim r As New RectangleF(x1 + 1, y1 + 1, Math.Max(0, x2 - x1 - 1), Math.Max(0, y2 - y1 - 1))
+                Dim top As Integer = d3.文字表示Topマージン
+                Dim r As New RectangleF(x1 + 1, y1 + 1 + top, Math.Max(0, x2 - x1 - 1), Math.Max(0, y2 - y1 - 1 - top))
                 Using b As New SolidBrush(If(d3.文字色.IsEmpty, Color.Black, d3.文字色))
                     If d3.文字表示X座標 <> 0 OrElse d3.文字表示Y座標 <> 0 OrElse d3.文字表示位置 = en.表示位置.座標指定 Then
-                        g.DrawString(d3.文字列, f, b, x1 + d3.文字表示X座標, y1 + d3.文字表示Y座標)
+                        g.DrawString(d3.文字列, f, b, x1 + d3.文字表示X座標, y1 + d3.文字表示Y座標 + top)
                     Else
                         Using sf As StringFormat = FormatOf(d3.文字表示位置)
                             g.DrawString(d3.文字列, f, b, r, sf)

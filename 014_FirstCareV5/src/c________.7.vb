@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports FCLib
 
-Public Class c介護支援経過記録
+Partial Public Class c介護支援経過記録
     Inherits Abstract画面_記録系クラス
 
 #Region "フォーム関連"
@@ -462,7 +462,6 @@ Public Class c介護支援経過記録
 #End Region
 
 #Region "印刷"
-    Public Shared Str支援経過記録DB検索 As String = "(([サービス名称] <> '提供' And [サービス名称] <> '居住') Or [サービス名称] Is Null) "
 
     Private m分類Items As cComboData()
     Private m場所Items As cComboData()

@@ -2,14 +2,9 @@ Imports FCLib
 Imports FCLib.mAdo
 Imports FCLib.en
 
-Public Class c日常業務_業務日誌
+Partial Public Class c日常業務_業務日誌
     Inherits Abstract画面_基本_計画書関連
 
-
-    ''' <summary>
-    ''' Filled in by InvokeMakeList with every log of the selected staff member.
-    ''' </summary>
-    Public Shared 共有_日誌LoadData As cデータ_基本()
 
     Public Const DB_TBL_NAME As String = "T_日常業務_業務日誌_基本"
     'ActiveForm
