@@ -15,6 +15,14 @@ Partial Public Class 国保連サービスコード
 
     Private Shared ReadOnly m介護保険マスタ As New Dictionary(Of String, Dictionary(Of String, String()))
 
+    ''' <summary>
+    ''' Made once at start (fc_._Init): builds the medical home-nursing tables and fills the code
+    ''' slots Ver4対応_サービスコード.InitServiceCodeTable_03 takes from them.
+    ''' </summary>
+    Public Sub New()
+        Ver4対応_サービスコード.InitServiceCodeTable_03()
+    End Sub
+
     ''' <summary>The medical home-nursing table in force on the date: R02 from 2020/04, R01 from 2019/10, else H30.</summary>
     Public Shared Function get医療訪問看護サービスコードリスト(ByVal i年月日 As Date) As String()
         If V4_ServiceCodeTable_03 Is Nothing Then Ver4対応_サービスコード.InitServiceCodeTable_03()

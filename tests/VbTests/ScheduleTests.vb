@@ -1,0 +1,21 @@
+Imports FirstCareV5
+
+''' <summary>The schedule classes' service-code rules that the monthly billing rows rest on.</summary>
+Public Class ScheduleTests
+
+    <Fact>
+    Public Sub Medical_nursing_codes_come_from_the_revision_tables_the_master_builds_at_start()
+        Ver4対応_サービスコード.m国保連マスタ_V4 = New 国保連サービスコード
+
+        Assert.Equal("難病等複数回訪問加算(２回)", Ver4対応_サービスコード.get医療サービス名称Byコード("A151"))
+
+        ' 複数回訪問加算: the count picks the row, the same-building class the variant; one visit has none.
+        Dim m As New c医療_月間DB_データ
+        Assert.Equal("A152", m.get複数回訪問加算コード(3, 0))
+        Assert.Equal("A151", m.get複数回訪問加算コード(2, 0))
+        Assert.Equal("A157", m.get複数回訪問加算コード(3, 2))
+        Assert.Equal("A675", m.get複数回訪問加算コード(2, 3, True))
+        Assert.Equal("", m.get複数回訪問加算コード(1, 0))
+        Assert.Equal("", m.get複数回訪問加算コード(2, 4))
+    End Sub
+End Class
