@@ -26,6 +26,16 @@ Partial Public Class c週間DB_データ
         End Set
     End Property
 
+    ''' <summary>The same 介護連携強化加算 value under the name the nursing billing code reads and sets.</summary>
+    Public Property czi As String
+        Get
+            Return 対象_13_介護連携強化加算
+        End Get
+        Set(value As String)
+            対象_13_介護連携強化加算 = value
+        End Set
+    End Property
+
     ''' <summary>
     ''' Unlike the neighbouring type 13 add-ons, this one has no type check. Any type reads and
     ''' writes the "初回：" entry in 対象_個別項目09, a field that the type 16 discharge date and a type 66

@@ -585,6 +585,16 @@ Partial Public Class c月間DB_データ
         End Set
     End Property
 
+    ''' <summary>The same 介護連携強化加算 value under the name the nursing billing code reads and sets.</summary>
+    Public Property czh As String
+        Get
+            Return 対象_13_看護介護連携強化加算
+        End Get
+        Set(value As String)
+            対象_13_看護介護連携強化加算 = value
+        End Set
+    End Property
+
     Public Property 対象_13_初回加算 As String
         Get
             If 13 = Intサービス種類 OrElse 63 = Intサービス種類 Then
