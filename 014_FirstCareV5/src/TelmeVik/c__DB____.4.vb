@@ -354,12 +354,12 @@ LABEL_CAHCEK_同一建物:
             mca月間.対象_99_保険外事業所名 = i元となる週間_データ.対象_99_保険外事業所名
         End If
 
-        ' This stays Integer.MinValue unless the coverage check below passes. In that case the
+        ' This stays Integer.MinValue unless the mid-month level-change check below passes. In that case the
         ' lookups for 65, 66, 71, A1, A2, A5 and A6 receive MinValue as the day count.
         Dim i給付単位_日割数 As Integer = Integer.MinValue
 
         '月内最後の要介護度        
-        If i請求_利用者情報.保険証情報.IsExist(i元となる週間_データ.対象_サービス種類, (71 = サービス種類 AndAlso "Ⅱ" = Mid(mca月間.対象_71_夜間訪問_介護費区分, 2, 1))) Then
+        If i請求_利用者情報.保険証情報.Is月途中の区分変更による日割が必要(i元となる週間_データ.対象_サービス種類, (71 = サービス種類 AndAlso "Ⅱ" = Mid(mca月間.対象_71_夜間訪問_介護費区分, 2, 1))) Then
             Dim n開始, n終了 As Integer
             n開始 = 0 : n終了 = 0
             ' The loop runs to day 31 whatever the month length, so 要介護リスト must accept indexes 1
