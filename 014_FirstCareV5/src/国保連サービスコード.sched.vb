@@ -17,10 +17,57 @@ Partial Public Class 国保連サービスコード
 
     ''' <summary>
     ''' Made once at start (fc_._Init): builds the medical home-nursing tables and fills the code
-    ''' slots Ver4対応_サービスコード.InitServiceCodeTable_03 takes from them.
+    ''' slots Ver4対応_サービスコード.InitServiceCodeTable_03 takes from them. The care kinds' slots are
+    ''' taken from the 介護保険 masters by row position, so they are filled when the installation has
+    ''' put all three masters in place.
     ''' </summary>
     Public Sub New()
         Ver4対応_サービスコード.InitServiceCodeTable_03()
+        If 0 < get介護保険マスタDictionary().Count AndAlso 0 < get介護保険マスタDictionary_2018年10月().Count _
+                AndAlso 0 < get介護保険マスタDictionary_2019年10月().Count Then
+            Ver4対応_サービスコード.InitServiceCodeTable_66()
+            Ver4対応_サービスコード.InitServiceCodeTable_71()
+            Ver4対応_サービスコード.InitServiceCodeTable_72()
+            Ver4対応_サービスコード.InitServiceCodeTable_74()
+            Ver4対応_サービスコード.InitServiceCodeTable_73()
+            Ver4対応_サービスコード.InitServiceCodeTable_75()
+            Ver4対応_サービスコード.InitServiceCodeTable_68()
+            Ver4対応_サービスコード.InitServiceCodeTable_69()
+            Ver4対応_サービスコード.InitServiceCodeTable_21()
+            Ver4対応_サービスコード.InitServiceCodeTable_24()
+            Ver4対応_サービスコード.InitServiceCodeTable_23()
+            Ver4対応_サービスコード.InitServiceCodeTable_2B()
+            Ver4対応_サービスコード.InitServiceCodeTable_22()
+            Ver4対応_サービスコード.InitServiceCodeTable_25()
+            Ver4対応_サービスコード.InitServiceCodeTable_27()
+            Ver4対応_サービスコード.InitServiceCodeTable_28()
+            Ver4対応_サービスコード.InitServiceCodeTable_77()
+            Ver4対応_サービスコード.InitServiceCodeTable_79()
+            Ver4対応_サービスコード.InitServiceCodeTable_78()
+            Ver4対応_サービスコード.InitServiceCodeTable_11()
+            Ver4対応_サービスコード.InitServiceCodeTable_12()
+            Ver4対応_サービスコード.InitServiceCodeTable_62()
+            Ver4対応_サービスコード.InitServiceCodeTable_13()
+            Ver4対応_サービスコード.InitServiceCodeTable_63()
+            Ver4対応_サービスコード.InitServiceCodeTable_14()
+            Ver4対応_サービスコード.InitServiceCodeTable_64()
+            Ver4対応_サービスコード.InitServiceCodeTable_15()
+            Ver4対応_サービスコード.InitServiceCodeTable_16()
+            Ver4対応_サービスコード.InitServiceCodeTable_17()
+            Ver4対応_サービスコード.InitServiceCodeTable_67()
+            Ver4対応_サービスコード.InitServiceCodeTable_31()
+            Ver4対応_サービスコード.InitServiceCodeTable_34()
+            Ver4対応_サービスコード.InitServiceCodeTable_38()
+            Ver4対応_サービスコード.InitServiceCodeTable_39()
+            Ver4対応_サービスコード.InitServiceCodeTable_43()
+            Ver4対応_サービスコード.InitServiceCodeTable_46()
+            Ver4対応_サービスコード.InitServiceCodeTable_61()
+            Ver4対応_サービスコード.InitServiceCodeTable_A1()
+            Ver4対応_サービスコード.InitServiceCodeTable_A2()
+            Ver4対応_サービスコード.InitServiceCodeTable_A5()
+            Ver4対応_サービスコード.InitServiceCodeTable_A6()
+            Ver4対応_サービスコード.InitServiceCodeTable_65()
+        End If
     End Sub
 
     ''' <summary>The medical home-nursing table in force on the date: R02 from 2020/04, R01 from 2019/10, else H30.</summary>
