@@ -21,7 +21,7 @@ Public Class cデータ_おたより帳
     Public Overrides Function ToString() As String
         Dim retText As String = ""
 
-        retText &= 氏名 & "(" & FK_利用者 & ") " & __和暦YMD_MyDate内部用(対象年月日, "") & " サービス：" & サービス種類 & " 画面ID：" & 設定画面ID
+        retText &= 氏名 & "(" & FK_利用者 & ") " & __和暦YMD_MyDate内部用(対象年月日.ToString(), "") & " サービス：" & サービス種類 & " 画面ID：" & 設定画面ID
         Return retText
     End Function
     Public Overrides Function GetDataClassType() As System.Type

@@ -257,7 +257,7 @@ Partial Module mMaintenance
             Do Until .EOF
                 Dim data被保 As New cデータ_利用者_被保
                 data被保.LoadData_Ado(adoObj)
-                Dim data利用者 As cCashRiyosya = FirstCareV5.mCashManager.Get利用者情報(data被保.FK_利用者)
+                Dim data利用者 As cCashRiyosya = mCashManager.Get利用者情報(data被保.FK_利用者)
                 Dim str As String = data利用者.Sei & " " & data利用者.Mei & _
                     "さん " & data被保.被保険者番号 & " " & data被保.保険者番号 & " " & _
                     fc.d日付関係.和暦YMD(data被保.認定の有効期間_開始, False) & "～" & fc.d日付関係.和暦YMD(data被保.認定の有効期間_終了, False)
@@ -364,7 +364,7 @@ Partial Module mMaintenance
                 ' user key and name of the matching 計画書1. The lookup uses FK_計画_基準 alone. When no
                 ' 計画書1 is found, the entry keeps its own values and an empty 計画書1.
                 appada.SetString(Field_モニタリング_FK_利用者, 利用者ID)
-                appada.SetString("姓名", FirstCareV5.mCashManager.Get利用者情報(利用者ID).simei)
+                appada.SetString("姓名", mCashManager.Get利用者情報(利用者ID).simei)
             End If
             Dim data課題1 As New cデータ_計画書2_詳細01_課題
             data課題1.LoadData_Ado(appada)

@@ -189,10 +189,10 @@ Partial Module mMaintenance
 
         If 不正データ.Count > 0 Then
             Using dlg As New d医療訪問看護_長時間訪問看護_不正算定チェック
-                ' Rows are grouped by FK_未来_退避Item_ID, with smaller groups first and then by key.
+                ' Rows are grouped by FK_メイン, with smaller groups first and then by key.
                 ' Each group's rows are listed by start time, one per line.
                 dlg.TextBox1.Text = Join((From GItem_ID In (From Item In 不正データ
-                                       Group By key = Item.FK_未来_退避Item_ID
+                                       Group By key = Item.FK_メイン
                                        Into Group
                                        Order By Group.Count, key)
                                       From Item In (From Item In GItem_ID.Group

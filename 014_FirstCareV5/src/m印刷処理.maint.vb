@@ -1,0 +1,24 @@
+Partial Module m印刷処理
+
+    ''' <summary>
+    ''' Readies a print job: the direction (横 and A3横 print landscape, A3横 on A3), the first page, no
+    ''' cancel; 用紙名 (when given) picks the printer's paper of that name.
+    ''' </summary>
+    Public Sub InitPrintInfo(ByVal pd As System.Drawing.Printing.PrintDocument, ByVal direction As FCLib.en.印刷_方向, ByVal 用紙名 As String)
+        PrintDirection = direction
+        IsA3 = (direction = FCLib.en.印刷_方向.A3横印刷)
+        PrintCurPageNo = 0
+        IsPrintCancel = False
+        pd.DefaultPageSettings.Landscape = (direction = FCLib.en.印刷_方向.横 OrElse IsA3)
+        If IsA3 AndAlso "" = 用紙名 Then 用紙名 = "A3"
+        If "" <> 用紙名 Then
+            For Each ps As System.Drawing.Printing.PaperSize In pd.PrinterSettings.PaperSizes
+                If ps.PaperName.StartsWith(用紙名, StringComparison.OrdinalIgnoreCase) Then
+                    pd.DefaultPageSettings.PaperSize = ps
+                    Exit For
+                End If
+            Next
+        End If
+    End Sub
+
+End Module
