@@ -236,7 +236,7 @@ Partial Module mMaintenance
                 ' by user number.
                 Dim line As String = String.Join(vbCrLf, userList.GroupBy(Function(x) (x.FK_利用者)) _
                   .OrderBy(Function(x) x.Key) _
-                  .ThenBy(Function(y) y.Select(Function(z) z._対象年月).First) _
+                  .ThenBy(Function(y) y.Select(Function(z) z.サービス開始日時).First) _
                   .Select(Function(g) String.Format("| {0} | {1} |", targetTbl(index), g.Key)) _
                   .ToArray())
                 messages.AppendLine(line)
