@@ -110,7 +110,7 @@ Public MustInherit Class Abstractデータ_サービス計画_居宅サービス
             Dim wInstance As cデータ_基本 = CType(argData.Createインスタンス(), cデータ_基本)
             ReDim Preserve getViewListLeftJoin居宅サービス計画書1(mCount)
             cmd.Load_1レコードForLeftJoinSQL((wInstance), tableName)
-            getViewListLeftJoin居宅サービス計画書1(mCount) = wInstance
+            getViewListLeftJoin居宅サービス計画書1.SetValue(wInstance, mCount)
             mCount += 1
             cmd.MoveNext()
         End While

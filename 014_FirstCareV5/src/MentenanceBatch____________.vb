@@ -28,7 +28,7 @@ Public Class MentenanceBatch医療訪問看護_請求再計算
         Dim statusMsgWrite = String.Format("訪問看護（医療） {0}の再計算の結果を保存中", argプランまたは実績.ToString)
 
         Dim counter As Integer = 0
-        For Each w_ADO As cAdo In New SelectUpdate(c医療_請求_月単位情報.__TBL名(argプランまたは実績), String.Format("[対象年月] >= '{0}'", arg対象年月), adoObj)
+        For Each w_ADO As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(argプランまたは実績), String.Format("[対象年月] >= '{0}'", arg対象年月), adoObj)
             SetProgressBarProp(lblMsg, pbar, counter, w_ADO.RecordCount, statusMsgRed)
             Dim w As New c医療_請求_月単位情報(adoObj.GetString("FK_利用者"), adoObj.GetInt("対象年月"))
             w.LoadData_Ado(w_ADO)
@@ -56,7 +56,7 @@ Public Class MentenanceBatch医療訪問看護_請求再計算
             w請求クラス.calc請求計算_医療()
             w請求クラス.Calc医療_請求計算_利用者請求書など(argプランまたは実績)
 
-            For Each w_ADO As cAdo In New SelectUpdate(c医療_請求_月単位情報.__TBL名(argプランまたは実績), String.Format("[FK_メイン] = '{0}'", 作成メインID), adoObj)
+            For Each w_ADO As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(argプランまたは実績), String.Format("[FK_メイン] = '{0}'", 作成メインID), adoObj)
                 With w請求クラス
                     If argプランまたは実績 = en.プランまたは実績.予 Then
                         .DB月単位情報_予定.請求金額 = w請求クラス._合計_請求金額

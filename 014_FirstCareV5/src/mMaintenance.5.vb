@@ -372,7 +372,7 @@ Partial Module mMaintenance
             appada.MoveNext()
         Loop
         ' This ordering only affects the listing written to the text file.
-        dataList = dataList.OrderBy(Function(item) item.Item2.計画書番号).ThenBy(Function(item) item.Item2.FK_計画).ThenBy(Function(item) item.Item1.課題_詳細番号).ToList
+        dataList = dataList.OrderBy(Function(item) item.Item2.計画書番号).ThenBy(Function(item) item.Item2.FK_計画_基準).ThenBy(Function(item) item.Item1.課題_詳細番号).ToList
 
         '通知してテキストに書き出す
         Using dlg As New d計画書2新形式_利用者FK不正データ補正削除_通知()

@@ -62,7 +62,7 @@ Public Class cデータ_計画書_評価表
         Dim rc = MyBase.LoadData(defaultTblName, defaultFindStr, defaultOrderStr)
         ' Doubling quotes keeps the user key a valid SQL string literal, and a missing key becomes
         ' empty. Detail rows are filtered by user, plan base and sheet number.
-        Dim userKey As String = If(mVeltaTix_共通情報.Selected利用者Key, "").Replace("'", "''")
+        Dim userKey As String = If(mFirstCare_共通情報.Selected利用者Key, "").Replace("'", "''")
         詳細List = cデータ_基本.MakeList(Of cデータ_計画書_評価表_詳細)(
             "T_サービス計画_居宅_評価表02_詳細",
             $"[FK_利用者] = '{userKey}' And [FK_計画_基準]='{FK_計画_基準}' And [評価表_番号]='{評価表_番号}'", "", "", Nothing).ToList
@@ -77,7 +77,7 @@ Public Class cデータ_計画書_評価表
             FK_計画_基準 = Me.新規_データ_計画書_計画書1.FK_計画_基準
             計画書番号 = Me.新規_データ_計画書_計画書1.計画書番号
             ' The sheet number is counted within the selected user and plan base.
-            Dim userKey As String = If(mVeltaTix_共通情報.Selected利用者Key, "").Replace("'", "''")
+            Dim userKey As String = If(mFirstCare_共通情報.Selected利用者Key, "").Replace("'", "''")
             評価表_番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, "T_サービス計画_居宅_評価表01_基本", NameOf(評価表_番号), False, $"[FK_利用者] = '{userKey}' And [FK_計画_基準] ='{FK_計画_基準}'")
         End If
         Return True
@@ -87,7 +87,7 @@ Public Class cデータ_計画書_評価表
         If isNew Then
             ' The raw selected key is stored here. Quote doubling applies only where the key is
             ' built into filter text.
-            FK_利用者 = mVeltaTix_共通情報.Selected利用者Key
+            FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         End If
 
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then Return False
