@@ -11,11 +11,6 @@ Namespace Global.FCLib
             Return h
         End Function
 
-        ''' <summary>After a save of the 保険外 charges: the stamp that makes the other terminals reload them.</summary>
-        Public Sub Update管理情報_課金情報(ByVal adoObj As cAdo)
-            Write管理情報Stamp(adoObj, "課金情報_更新日")
-        End Sub
-
         ''' <summary>
         ''' After a save of the insurers' 総合事業 unit prices: stamps them and reloads
         ''' cデータ_登録情報_総合事業単価.総合事業単価Listキャッシュ (isStampOnly: stamp only).
