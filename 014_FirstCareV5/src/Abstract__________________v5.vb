@@ -2,6 +2,7 @@ Imports FCLib.mAdo
 Imports FirstCareV5.mBrivariaModule
 Imports BelriTix
 Imports FCLib.fc
+Imports FCLib.fc.s文字関係
 Imports FirstCareV5.m印刷処理
 Imports FcBackup
 Imports FirstCareV5.m印刷Cellを作る.提供

@@ -67,7 +67,7 @@ Public Class ExecuterOf計画書系_新規_複写_削除
                 unitクラス.SQL_TblName = CType(ts, cデータ_基本).SQL_TblName
                 unitクラス.SQL_Find = CType(ts, cデータ_基本).SQL_Find
 
-                If tempadoObj.Load_1レコード(unitクラス, unitクラス.GetType.GetFields) = False Then Return False
+                tempadoObj.Load_1レコード(unitクラス, unitクラス.GetType.GetFields)
 
                 unitクラス.更新キー = "" '複写を作成するため、現在のロックを外します
                 List新規作成時関連データ.Add(unitクラス)

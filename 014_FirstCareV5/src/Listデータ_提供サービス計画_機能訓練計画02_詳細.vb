@@ -25,23 +25,23 @@ Public Class Listデータ_提供サービス計画_機能訓練計画02_詳細
     ''' appended; the others overwrite their stored row.
     ''' </summary>
     Public Function SaveData(adoObj As FCLib.cAdo) As Boolean
-        For Each data In Me
-            data.FK_利用者 = Me.FK_利用者
-            data.利用者_氏名 = Me.利用者_氏名
-            data.FK_機能訓練計画書_基本 = Me.FK_機能訓練計画書_基本
-            data.FK_計画基準 = Me.FK_計画基準
+        For Each 行データ In Me
+            行データ.FK_利用者 = Me.FK_利用者
+            行データ.利用者_氏名 = Me.利用者_氏名
+            行データ.FK_機能訓練計画書_基本 = Me.FK_機能訓練計画書_基本
+            行データ.FK_計画基準 = Me.FK_計画基準
 
-            If data.更新キー = "" Then
-                data.PK_機能訓練計画書_詳細 = cデータ_提供サービス計画_機能訓練計画02_詳細.get_max_PK_機能訓練計画書_詳細(adoObj)
-                data.更新キー = Guid.NewGuid.ToString
+            If 行データ.更新キー = "" Then
+                行データ.PK_機能訓練計画書_詳細 = cデータ_提供サービス計画_機能訓練計画02_詳細.get_max_PK_機能訓練計画書_詳細(adoObj)
+                行データ.更新キー = Guid.NewGuid.ToString
             End If
 
-            adoObj.GetRs_Update(cデータ_提供サービス計画_機能訓練計画02_詳細.TBL_NAME(), String.Format("[更新キー] = '{0}'", data.更新キー.Replace("'", "''")))
+            adoObj.GetRs_Update(cデータ_提供サービス計画_機能訓練計画02_詳細.TBL_NAME(), String.Format("[更新キー] = '{0}'", 行データ.更新キー.Replace("'", "''")))
             If adoObj.EOF Then
                 adoObj.Append()
-                adoObj.SetString("更新キー", data.更新キー)
+                adoObj.SetString("更新キー", 行データ.更新キー)
             End If
-            adoObj.Save_1レコード(data, data.GetType.GetFields)
+            adoObj.Save_1レコード(data, 行データ.GetType.GetFields)
             adoObj.Update()
         Next
         Return True
@@ -49,11 +49,11 @@ Public Class Listデータ_提供サービス計画_機能訓練計画02_詳細
 
     ''' <summary>Deletes the stored rows of the list's items; items never saved (no update key) are skipped.</summary>
     Public Function DeleteData(adoObj As FCLib.cAdo) As Boolean
-        For Each data In Me
-            If data.更新キー = "" Then Continue For
-            adoObj.GetRs_Update(cデータ_提供サービス計画_機能訓練計画02_詳細.TBL_NAME(), String.Format("[更新キー] = '{0}'", data.更新キー.Replace("'", "''")))
+        For Each 行データ In Me
+            If 行データ.更新キー = "" Then Continue For
+            adoObj.GetRs_Update(cデータ_提供サービス計画_機能訓練計画02_詳細.TBL_NAME(), String.Format("[更新キー] = '{0}'", 行データ.更新キー.Replace("'", "''")))
             If Not adoObj.EOF Then
-                data.DeleteData_Ado(adoObj)
+                行データ.DeleteData_Ado(adoObj)
             End If
         Next
         Return True

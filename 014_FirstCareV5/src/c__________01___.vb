@@ -151,7 +151,7 @@ Public Class cデータ_機能訓練記録01_基本
                               fc.d日付関係.西暦YMD(i対象年月日_開始), fc.d日付関係.西暦YMD(i対象年月日_終了))
         End If
         ' Detail rows are read only after all base rows, with one query per record.
-        For Each tmpAdo In New SelectAll(_TBL名, AND_利用者 & AND_対象年月日, , fc.AdoObj_Seq)
+        For Each tmpAdo In New SelectAll(_TBL名, AND_利用者 & AND_対象年月日, "", fc.AdoObj_Seq)
 
             Dim aデータ As New cデータ_機能訓練記録01_基本(tmpAdo)
             ret.Add(aデータ)
