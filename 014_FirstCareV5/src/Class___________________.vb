@@ -242,7 +242,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
             Return False
         End If
         ' The name is refilled from the client cache, keyed by FK_利用者.
-        Me.利用者_氏名 = Me.mCashManager.Get利用者情報(Me.FK_利用者).simei
+        Me.利用者_氏名 = mCashManager.Get利用者情報(Me.FK_利用者).simei
         Return True
     End Function
     ''' <summary>
@@ -260,13 +260,13 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         End If
 
 
-        Me.FK_利用者 = Me.mFirstCare_共通情報.Selected利用者Key
-        Me.利用者_氏名 = Me.mCashManager.Get利用者情報(Me.FK_利用者).simei
+        Me.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
+        Me.利用者_氏名 = mCashManager.Get利用者情報(Me.FK_利用者).simei
 
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then
             Return False
         End If
-        Me.mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者, False)
+        mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者, False)
         Return True
     End Function
     ''' <summary>
@@ -286,7 +286,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
             If Me._pBase指示書情報 Is Nothing Then
             Else
                 ' Single quotes in the client key are doubled for the SQL literal.
-                selectWord = String.Format("[FK_利用者] = '{0}' And [FK_指示書基準] ='{1}'", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''"), Me._pBase指示書情報.PK_指示書基準)
+                selectWord = String.Format("[FK_利用者] = '{0}' And [FK_指示書基準] ='{1}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), Me._pBase指示書情報.PK_指示書基準)
             End If
             Me.記録書Ⅱ番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, "T_サービス計画_提供_訪問看護記録書Ⅱ", "記録書Ⅱ番号", False, selectWord)
         End If
@@ -307,7 +307,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
             ado1.Update()
             Exit For
         Next
-        Me.mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者, False)
+        mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者, False)
         Return True
     End Function
 
@@ -316,8 +316,8 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
     ''' basic plan of サービス区分 13, kept in the order of ary_Shizisyo.
     ''' </summary>
     Private Sub s_InitShizisyo()
-        Me.mKihonList = FirstCareV5.cデータ_基本.MakeList(Of cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", [String].Format("[FK_利用者] = '{0}' and [サービス区分] = '{1}'", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''"), 13), "[計画書番号] desc", "", Nothing)
-        Dim ary_Shizisyo() As cデータ_提供サービス計画書_訪問看護指示書 = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問看護指示書)("T_サービス計画_提供_訪問看護指示書", [String].Format("[FK_利用者] = '{0}'", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''")), "Order By [計画書番号] desc , [指示書番号] desc", "", Nothing)
+        Me.mKihonList = FirstCareV5.cデータ_基本.MakeList(Of cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", [String].Format("[FK_利用者] = '{0}' and [サービス区分] = '{1}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), 13), "[計画書番号] desc", "", Nothing)
+        Dim ary_Shizisyo() As cデータ_提供サービス計画書_訪問看護指示書 = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問看護指示書)("T_サービス計画_提供_訪問看護指示書", [String].Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")), "Order By [計画書番号] desc , [指示書番号] desc", "", Nothing)
         Dim count As Integer = 0
         For Each ShiS As cデータ_提供サービス計画書_訪問看護指示書 In ary_Shizisyo
             For Each ki As cデータ_提供サービス計画書_基本 In mKihonList
@@ -344,7 +344,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         Dim Kaisu As Integer = 1
         If Me.訪問日時 <> Nothing Then
             Dim iTaisyousyoList As New List(Of Integer)
-            Dim sl1 As New FCLib.SelectAll("T_サービス計画_提供_訪問看護記録書Ⅱ", [String].Format("[FK_利用者] = '{0}' and [訪問日時] = '{1}' ", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''"), FCLib.fc.d日付関係.西暦YMD_Date(Me.訪問日時)), "", Nothing)
+            Dim sl1 As New FCLib.SelectAll("T_サービス計画_提供_訪問看護記録書Ⅱ", [String].Format("[FK_利用者] = '{0}' and [訪問日時] = '{1}' ", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), FCLib.fc.d日付関係.西暦YMD_Date(Me.訪問日時)), "", Nothing)
             For Each ado As FCLib.cAdo In sl1
                 If ado.GetString("訪問日時_開始時刻") < Me.訪問日時_開始時刻 Then
                     iTaisyousyoList.Add(ado.GetInt("FK_指示書基準"))
@@ -377,7 +377,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         Dim Kaisu As Integer = 1
         If Me.訪問日時 <> Nothing Then
             Dim iTaisyousyoList As New List(Of Integer)
-            Dim sl1 As New FCLib.SelectAll("T_サービス計画_提供_訪問看護記録書Ⅱ", [String].Format("[FK_利用者] = '{0}' and [訪問日時] between '{1}' and '{2}'", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''"), FCLib.fc.d日付関係.月初(Me.訪問日時), FCLib.fc.d日付関係.月末_最終時間(Me.訪問日時)), "[訪問日時] asc", Nothing)
+            Dim sl1 As New FCLib.SelectAll("T_サービス計画_提供_訪問看護記録書Ⅱ", [String].Format("[FK_利用者] = '{0}' and [訪問日時] between '{1}' and '{2}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), FCLib.fc.d日付関係.月初(Me.訪問日時), FCLib.fc.d日付関係.月末_最終時間(Me.訪問日時)), "[訪問日時] asc", Nothing)
             For Each ado As FCLib.cAdo In sl1
                 Dim adoDate As Date = ado.GetDate("訪問日時")
                 If DateTime.Compare(adoDate, Me.訪問日時) < 0 Then

@@ -41,7 +41,7 @@ Public Class Listデータ_提供サービス計画_機能訓練計画02_詳細
                 adoObj.Append()
                 adoObj.SetString("更新キー", 行データ.更新キー)
             End If
-            adoObj.Save_1レコード(data, 行データ.GetType.GetFields)
+            adoObj.Save_1レコード(行データ, 行データ.GetType.GetFields)
             adoObj.Update()
         Next
         Return True

@@ -81,6 +81,10 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
         Return Me.GetType
     End Function
 
+    Sub New()
+        MyClass.New(Nothing, "T_サービス計画_提供_利用者状況記録1")
+    End Sub
+
     Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
         Me.ModifyList("FK_計画基準")
