@@ -10,7 +10,7 @@ Imports System.Data.Common
 ''' instance and db, and open through DbProviderFactories with the provider the .config names (appSettings
 ''' "DbProviderName", or the providerName of connectionStrings "FirstCare"), System.Data.SqlClient otherwise.
 ''' </summary>
-Public Class cAdo
+Partial Public Class cAdo
   Implements IDisposable
 
   Public Delegate Function updateProc(ByVal adoObj As cAdo) As Boolean
@@ -344,6 +344,11 @@ Public Class cAdo
     mPos = 0
     Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(sql, "\bFrom\s+(?:\[?dbo\]?\.)?(?:\[([^\]]+)\]|([^\s,()]+))", Text.RegularExpressions.RegexOptions.IgnoreCase)
     mTableName = If(m.Success, If(m.Groups(1).Success, m.Groups(1).Value, m.Groups(2).Value), "")
+  End Sub
+
+  ''' <summary>The select built in a StringBuilder.</summary>
+  Public Sub GetRs(ByVal sql As Text.StringBuilder)
+    GetRs(sql.ToString())
   End Sub
 
   Private Shared Function SelectText(ByVal fields As String, ByVal tableName As String, ByVal where As String, ByVal order As String) As String
