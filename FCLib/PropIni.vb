@@ -593,20 +593,14 @@ Public Module PropIni
                 SetString("印刷オプション", "Amikake", value)
             End Set
         End Property
-        Public Property 訪問看護計画報告_報告日 As Boolean
+        ''' <summary>The report date last chosen in the print dialog, kept for the session like 014's 計画日.</summary>
+        Public Property 訪問看護計画報告_報告日 As Date
+        Public Property 訪問看護計画報告_窓付き封筒_主治医宛敬称 As String
             Get
-                Return GetBool("訪問看護計画報告", "報告日")
+                Return GetString("訪問看護計画報告", "窓付き封筒_主治医宛敬称")
             End Get
-            Set(value As Boolean)
-                SetBool("訪問看護計画報告", "報告日", value)
-            End Set
-        End Property
-        Public Property 訪問看護計画報告_窓付き封筒_主治医宛敬称 As Boolean
-            Get
-                Return GetBool("訪問看護計画報告", "窓付き封筒_主治医宛敬称")
-            End Get
-            Set(value As Boolean)
-                SetBool("訪問看護計画報告", "窓付き封筒_主治医宛敬称", value)
+            Set(value As String)
+                SetString("訪問看護計画報告", "窓付き封筒_主治医宛敬称", value)
             End Set
         End Property
         Public Property IsDebug_吹き出しで自社の事業所体制を無効にする As Boolean

@@ -57,7 +57,7 @@ Public MustInherit Class Abstract印刷_計画書関連_基本
     ''' </summary>
     Protected Function Getデータ_基本(Of T As {New})(KeyString As String) As T
         If TypeOf PrintTargetData Is T Then
-            Return DirectCast(PrintTargetData, T)
+            Return DirectCast(CObj(PrintTargetData), T)
         End If
         Dim data As New T
         DirectCast(CObj(data), cデータ_基本).LoadData("", KeyString, "")

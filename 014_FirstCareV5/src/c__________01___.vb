@@ -313,7 +313,7 @@ Public Class cデータ_機能訓練記録01_基本
             Return dt
         End Get
     End Property
-    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者
+    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者, Iデータ_レポート.GetString記録者
         Get
             Return mCashManager.Get職員情報(Me.報告者).氏名
         End Get

@@ -35,6 +35,7 @@ Public Interface Iデータ_レポート
     ReadOnly Property GetString利用者名 As String
     ReadOnly Property GetString記録日時 As String
     ReadOnly Property GetString職員情報 As String
+    ReadOnly Property GetString記録者 As String
     ReadOnly Property GetString内容 As String
     ReadOnly Property GetString分類 As String
     ReadOnly Property GetImage掲載 As Image
