@@ -78,15 +78,22 @@ Public Class cデータ_機能訓練記録02_詳細
         mCash機能訓練マスター = dic
     End Sub
 
+    ''' <summary>The training items by PK_訓練内容 (in category and name order), built on first use.</summary>
+    Public Shared ReadOnly Property _機能訓練マスター As Dictionary(Of Integer, cデータ_登録情報_機能訓練_訓練内容)
+        Get
+            If mCash機能訓練マスター Is Nothing Then CreateCashList機能訓練マスター()
+            Return mCash機能訓練マスター
+        End Get
+    End Property
+
     ''' <summary>
     ''' The master item of FK_訓練内容. The cache is built on first use; an item no longer in the
     ''' master gives an empty item, so callers can show the line without a name.
     ''' </summary>
     Public ReadOnly Property _p機能訓練マスター As cデータ_登録情報_機能訓練_訓練内容
         Get
-            If mCash機能訓練マスター Is Nothing Then CreateCashList機能訓練マスター()
             Dim ret As cデータ_登録情報_機能訓練_訓練内容 = Nothing
-            If mCash機能訓練マスター.TryGetValue(FK_訓練内容, ret) Then Return ret
+            If _機能訓練マスター.TryGetValue(FK_訓練内容, ret) Then Return ret
             Return New cデータ_登録情報_機能訓練_訓練内容 With {.PK_訓練内容 = FK_訓練内容, .訓練内容名 = "", .カテゴリ1 = "", .カテゴリ2 = "",
                                                               .単位_強度 = "", .単位_量 = "", .単位_セット = "", .特記事項 = ""}
         End Get
