@@ -110,7 +110,7 @@ Public Class cデータ_提供サービス計画書_訪問介護評価書
     Public Overrides Function DeleteData_Ado(adoObj As FCLib.cAdo) As Boolean
         If MyBase.DeleteData_Ado(adoObj) = False Then Return False
         For Each tbl In {cデータ_訪問介護評価書_援助目標.TBL_NAME, cデータ_訪問介護評価書_援助内容.TBL_NAME}
-            For Each row As FCLib.cAdo In New FCLib.SelectUpdate(tbl, Sql評価書の行(), Nothing)
+            For Each row As FCLib.cAdo In New FCLib.SelectUpdate(tbl, Sql評価書の行(), adoObj)
                 row.Delete()
             Next
         Next
