@@ -185,10 +185,16 @@ Friend Module BackupHelper
     End Function
 
     ''' <summary>
-    ''' Recovers the database on the server when it is left in a restoring or suspect state.
+    ''' Recovers the database on the server when it is left in a restoring or suspect state. The
+    ''' login calls it before its own probe: when the backup client cannot reach the server, that is
+    ''' logged and the probe decides.
     ''' </summary>
     Public Sub RecoverDatabaseIfNeeded()
-        CreateBackupClient().RecoverDatabaseIfNeeded(PropIni.MSEE_DbName)
+        Try
+            CreateBackupClient().RecoverDatabaseIfNeeded(PropIni.MSEE_DbName)
+        Catch ex As System.Data.SqlClient.SqlException
+            PropLog.WriteTextLog("データベースの復旧確認ができませんでした。 - " & ex.ToString())
+        End Try
     End Sub
 
     ''' <summary>
@@ -243,12 +249,11 @@ Friend Module BackupHelper
     Private Const recoveryParamString As String = "-recovery"
 
     ''' <summary>
-    ''' Login for recovery mode: the login dialog checks the server and the database.
+    ''' Login for recovery mode: the start's login (the dialog checks the server and the database, then
+    ''' the user's password).
     ''' </summary>
     Private Function Login() As Boolean
-        Using dlg As New dログイン()
-            Return dlg.ShowDialog() = DialogResult.OK
-        End Using
+        Return mログイン.Login()
     End Function
 #End Region
 
