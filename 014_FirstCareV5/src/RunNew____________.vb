@@ -2375,7 +2375,7 @@ Module RunNew_タブボタン_タブシート
 
         '_________________________________________________________
         Dim ud As cデータ_ログイン = mCashManager.Get職員情報(PropRes.LoginUserId)
-        If ud.Is通所系サービスを含むログインユーザ AndAlso m認証.Is認証_通所系サービスあり Then
+        If ud.Is通所系サービスを含むログインユーザー AndAlso m認証.Is認証_通所系サービスあり Then
             Return True
         Else
             Return False

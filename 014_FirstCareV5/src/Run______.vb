@@ -292,7 +292,7 @@ Module Runサイドボタン
                     If fc.Isサービス提供モード Then
                         If (minor = en.タブシート_番号.実績管理_付帯サービス OrElse minor = en.タブシート_番号.実績管理_加算と表示) Then
                             Dim li As cデータ_ログイン = mCashManager.Get職員情報(FCLib.PropRes.LoginUserId)
-                            If li.Is通所系サービスを含むログインユーザ(True) Then
+                            If li.Is通所系サービスを含むログインユーザー(True) Then
                                 page = 1
                             End If
                         End If
@@ -417,7 +417,7 @@ Module Runサイドボタン
                             en.タブボタン_番号.TOP画面, en.タブシート_番号.TOP, 0, en.タブボタン_番号.TOP画面, en.タブシート_番号.TOP, 0))
         End If
         Dim li As cデータ_ログイン = mCashManager.Get職員情報(FCLib.PropRes.LoginUserId)
-        If li.Is通所系サービスを含むログインユーザ(True) Then
+        If li.Is通所系サービスを含むログインユーザー(True) Then
             l.Add(New cサイドボタン_定義("通所日付別", "通所日付別", "通所日付別", "通所日付別設定画面", en.タブボタン_番号.日常業務, en.タブシート_番号.日常業務_提供_通所介護日付別設定, 0, 255,
                             en.タブボタン_番号.TOP画面, en.タブシート_番号.TOP, 0, en.タブボタン_番号.TOP画面, en.タブシート_番号.TOP, 0))
         End If
