@@ -2,7 +2,7 @@
 ''' Common shape of the side selection lists that Run keeps beside the main frame (利用者, 職員, 保険者,
 ''' 保険外サービス, 旧保険外サービス, 事業所, 用具貸与): a header with the filters (pnlヘッダ) above a
 ''' MyNameList that fills the rest. The m*リスト modules fill the list, wire the events, show and place
-''' the form (ClientSize 240 x 631, 利用者 240 x 668). Closing it only hides it: Run keeps the one instance.
+''' the form (ClientSize 240 x 631, 利用者 240 x 668). Run keeps the one instance, so its close box hides it.
 ''' </summary>
 Public Class fXXリスト_基本
     Inherits System.Windows.Forms.Form
@@ -102,8 +102,11 @@ Public Class fXXリスト_基本
         End Set
     End Property
 
+    ''' <summary>
+    ''' The close box (shown only while Is閉じるボタン有効) hides the list; Run closes it with the frame.
+    ''' </summary>
     Private Sub fXXリスト_基本_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If e.CloseReason = CloseReason.UserClosing Then
+        If e.CloseReason = CloseReason.UserClosing AndAlso Me.ControlBox Then
             e.Cancel = True
             Me.Visible = False
         End If
