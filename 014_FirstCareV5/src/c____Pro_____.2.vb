@@ -7,7 +7,6 @@ Imports log4net
 
 Partial Public Class cアサインPro_連携基本
 
-    Private Shared ReadOnly log As ILog = LogManager.GetLogger(System.Reflection.MethodBase.GetCurrentMethod().DeclaringType)
 
     Public Async Function GetResponse(ByVal api As String,
                                       ByVal cloudCode As String,
