@@ -1,5 +1,5 @@
 // Stand-in for SQL Server: the built-in functions and collations of T-SQL that the programs' SQL uses, added to
-// SQLite (GETDATE, NEWID, SERVERPROPERTY, LEN, CHARINDEX, DATEDIFF, DATEADD, YEAR/MONTH/DAY, LEFT/RIGHT, CONVERT/CAST with styles,
+// SQLite (GETDATE, SYSDATETIME, FORMAT, NEWID, SERVERPROPERTY, LEN, CHARINDEX, DATEDIFF, DATEADD, YEAR/MONTH/DAY, LEFT/RIGHT, CONVERT/CAST with styles,
 // the Japanese_CI_AS collation and a date collation for datetime columns).
 using System;
 using System.Globalization;
@@ -163,6 +163,25 @@ namespace SqlServerStandIn
 
     [SqliteFunction(Name = "getdate", Arguments = 0, FuncType = FunctionType.Scalar)]
     public sealed class GetDate : SqliteFunction { public override object Invoke(object[] a) { return DateTime.Now.ToString(SqlFunctions.DateFormat, CultureInfo.InvariantCulture); } }
+
+    [SqliteFunction(Name = "sysdatetime", Arguments = 0, FuncType = FunctionType.Scalar)]
+    public sealed class SysDateTime : SqliteFunction { public override object Invoke(object[] a) { return DateTime.Now.ToString(SqlFunctions.DateFormat, CultureInfo.InvariantCulture); } }
+
+    /// <summary>FORMAT(value, format[, culture]): a date or a number through .NET's format string.</summary>
+    [SqliteFunction(Name = "tsql_format", Arguments = -1, FuncType = FunctionType.Scalar)]
+    public sealed class FormatFn : SqliteFunction
+    {
+        public override object Invoke(object[] a)
+        {
+            if (a.Length < 2 || a[0] == null || a[0] is DBNull) return DBNull.Value;
+            string f = Convert.ToString(a[1], CultureInfo.InvariantCulture);
+            DateTime d;
+            if (SqlFunctions.TryDate(a[0], out d)) return d.ToString(f, CultureInfo.InvariantCulture);
+            double x;
+            if (double.TryParse(Convert.ToString(a[0], CultureInfo.InvariantCulture), NumberStyles.Any, CultureInfo.InvariantCulture, out x)) return x.ToString(f, CultureInfo.InvariantCulture);
+            return a[0];
+        }
+    }
 
     [SqliteFunction(Name = "newid", Arguments = 0, FuncType = FunctionType.Scalar)]
     public sealed class NewId : SqliteFunction { public override object Invoke(object[] a) { return Guid.NewGuid().ToString().ToUpperInvariant(); } }

@@ -1,6 +1,6 @@
 // Stand-in for SQL Server: turns the T-SQL the programs send into SQLite's dialect. Square brackets, Is Null,
 // SUBSTRING and Japanese names pass as they are; [dbo]. / master.dbo. / ON [PRIMARY] / WITH (NOLOCK) / N'' go;
-// TOP n becomes LIMIT n; ISNULL -> IFNULL; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
+// TOP n becomes LIMIT n; ISNULL -> IFNULL; FORMAT -> the stand-in's; BEGIN ... END blocks lose their keywords; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
 // "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE -> DELETE FROM; in table
 // definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
 // and uniqueidentifier columns compare without case.
@@ -111,6 +111,7 @@ namespace SqlServerStandIn
                 if (x.Is("WITH") && At(t, n, "(") && At(t, Next(t, n), "NOLOCK")) { Blank(t, i, Close(t, n)); continue; }
                 if (x.Is("(") && At(t, n, "NOLOCK")) { Blank(t, i, Close(t, i)); continue; }
                 if (x.Is("ISNULL") && At(t, n, "(")) { x.Text = "IFNULL"; continue; }
+                if (x.Is("FORMAT") && At(t, n, "(")) { x.Text = "tsql_format"; continue; }
                 if ((x.Is("LEFT") || x.Is("RIGHT")) && At(t, n, "(")) { x.Text = "tsql_" + x.Text.ToLowerInvariant(); continue; }
                 if (x.Is("TRUNCATE") && At(t, n, "TABLE")) { x.Text = "DELETE"; t[n].Text = "FROM"; continue; }
                 if ((x.Is("DATEDIFF") || x.Is("DATEADD")) && At(t, n, "("))
@@ -178,9 +179,32 @@ namespace SqlServerStandIn
                 }
             }
 
+            BeginEndBlocks(t);
             TopToLimit(t);
             PlusToConcat(t, conn);
             return string.Concat(t.Select(x => x.Text));
+        }
+
+        /// <summary>
+        /// T-SQL's BEGIN ... END statement blocks lose their keywords (SQLite would read BEGIN as a transaction and
+        /// runs the statements one after the other anyway); BEGIN TRAN/TRANSACTION, CASE ... END and trigger bodies stay.
+        /// </summary>
+        static void BeginEndBlocks(List<T> t)
+        {
+            if (t.Any(x => x.Is("TRIGGER"))) return;
+            var blocks = new Stack<bool>();
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (t[i].Is("CASE")) blocks.Push(false);
+                else if (t[i].Is("BEGIN"))
+                {
+                    int n = Next(t, i);
+                    if (At(t, n, "TRAN") || At(t, n, "TRANSACTION")) continue;
+                    blocks.Push(true);
+                    Blank(t, i, i);
+                }
+                else if (t[i].Is("END") && blocks.Count > 0 && blocks.Pop()) Blank(t, i, i);
+            }
         }
 
         static bool IsTypePosition(List<T> t, int i)
