@@ -1,6 +1,7 @@
 // Stand-in for SQL Server: turns the T-SQL the programs send into SQLite's dialect. Square brackets, Is Null,
 // SUBSTRING and Japanese names pass as they are; [dbo]. / master.dbo. / ON [PRIMARY] / WITH (NOLOCK) / N'' go;
-// TOP n becomes LIMIT n; ISNULL -> IFNULL; FORMAT -> the stand-in's; BEGIN ... END blocks lose their keywords; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
+// TOP n becomes LIMIT n; ISNULL -> IFNULL; FORMAT -> the stand-in's; BEGIN ... END blocks lose their keywords;
+// UPDATE T ... FROM T JOIN x ON c becomes UPDATE T ... FROM x WHERE c; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
 // "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE -> DELETE FROM; in table
 // definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
 // and uniqueidentifier columns compare without case.
@@ -180,6 +181,7 @@ namespace SqlServerStandIn
             }
 
             BeginEndBlocks(t);
+            UpdateFromJoin(t);
             TopToLimit(t);
             PlusToConcat(t, conn);
             return string.Concat(t.Select(x => x.Text));
@@ -205,6 +207,47 @@ namespace SqlServerStandIn
                 }
                 else if (t[i].Is("END") && blocks.Count > 0 && blocks.Pop()) Blank(t, i, i);
             }
+        }
+
+        /// <summary>
+        /// UPDATE T SET ... FROM T [INNER] JOIN source ON cond [WHERE rest] -> UPDATE T SET ... FROM source WHERE (cond)
+        /// [AND (rest)]: SQLite's UPDATE ... FROM must not name the target again.
+        /// </summary>
+        static void UpdateFromJoin(List<T> t)
+        {
+            int u = Next(t, -1);
+            if (!At(t, u, "UPDATE")) return;
+            int target = Next(t, u);
+            if (target >= t.Count) return;
+            int from = -1, depth = 0;
+            for (int i = target + 1; i < t.Count; i++)
+            {
+                if (t[i].Is("(")) depth++; else if (t[i].Is(")")) depth--;
+                else if (depth == 0 && t[i].Is("FROM")) { from = i; break; }
+            }
+            if (from < 0) return;
+            int again = Next(t, from);
+            if (again >= t.Count || !t[again].Name.Equals(t[target].Name, StringComparison.OrdinalIgnoreCase)) return;
+            int join = Next(t, again);
+            int joinEnd = join;
+            if (At(t, join, "INNER")) joinEnd = Next(t, join);
+            if (!At(t, joinEnd, "JOIN")) return;
+            int on = -1, where = -1;
+            depth = 0;
+            for (int i = joinEnd + 1; i < t.Count; i++)
+            {
+                if (t[i].Is("(")) depth++; else if (t[i].Is(")")) depth--;
+                else if (depth == 0 && t[i].Is("JOIN")) return;
+                else if (depth == 0 && on < 0 && t[i].Is("ON")) on = i;
+                else if (depth == 0 && on >= 0 && t[i].Is("WHERE")) { where = i; break; }
+            }
+            if (on < 0) return;
+            Blank(t, again, joinEnd);
+            t[on].Text = "WHERE (";
+            if (where >= 0) t[where].Text = ") AND (";
+            int last = t.Count - 1;
+            while (last > on && (t[last].Kind == K.Ws || t[last].Is(";"))) last--;
+            t[last].Text += ")";
         }
 
         static bool IsTypePosition(List<T> t, int i)
