@@ -1,7 +1,7 @@
 // Stand-in for SQL Server: turns the T-SQL the programs send into SQLite's dialect. Square brackets, Is Null,
 // SUBSTRING and Japanese names pass as they are; [dbo]. / master.dbo. / ON [PRIMARY] / WITH (NOLOCK) / N'' go;
 // TOP n becomes LIMIT n; ISNULL -> IFNULL; FORMAT -> the stand-in's; BEGIN ... END blocks lose their keywords;
-// UPDATE T ... FROM T JOIN x ON c becomes UPDATE T ... FROM x WHERE c; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
+// UPDATE T ... FROM T JOIN x ON c becomes UPDATE T ... FROM x WHERE c; an UPDATE through a CTE over one table updates the table; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
 // "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE -> DELETE FROM; in table
 // definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
 // and uniqueidentifier columns compare without case.
@@ -94,6 +94,7 @@ namespace SqlServerStandIn
         {
             // GO on a line of its own ends a batch.
             sql = System.Text.RegularExpressions.Regex.Replace(sql, @"(?im)^\s*GO\s*$", ";");
+            sql = UpdateThroughCte(sql);
             var t = Tokenize(sql);
             bool ddl = t.Any(x => x.Is("TABLE")) && t.Any(x => x.Is("CREATE") || x.Is("ALTER"));
 
@@ -248,6 +249,68 @@ namespace SqlServerStandIn
             int last = t.Count - 1;
             while (last > on && (t[last].Kind == K.Ws || t[last].Is(";"))) last--;
             t[last].Text += ")";
+        }
+
+        /// <summary>
+        /// ;WITH c AS (SELECT cols, [alias] = expr, ... FROM T [WHERE w]) UPDATE c SET ... -> UPDATE T SET ... WHERE w, the
+        /// aliases in the SET replaced by their expressions (SQLite can't update through a common table expression).
+        /// Anything of another shape is left as it is.
+        /// </summary>
+        static string UpdateThroughCte(string sql)
+        {
+            var t = Tokenize(sql);
+            int w = Next(t, -1);
+            if (At(t, w, ";")) w = Next(t, w);
+            if (!At(t, w, "WITH")) return sql;
+            int name = Next(t, w);
+            int asAt = Next(t, name);
+            int open = Next(t, asAt);
+            if (name >= t.Count || !At(t, asAt, "AS") || !At(t, open, "(")) return sql;
+            int close = Close(t, open);
+            int sel = Next(t, open);
+            if (!At(t, sel, "SELECT")) return sql;
+            int from = -1, where = -1, depth = 0;
+            for (int i = sel + 1; i < close; i++)
+            {
+                if (t[i].Is("(")) depth++; else if (t[i].Is(")")) depth--;
+                else if (depth == 0 && from < 0 && t[i].Is("FROM")) from = i;
+                else if (depth == 0 && from >= 0 && t[i].Is("WHERE")) { where = i; break; }
+            }
+            if (from < 0) return sql;
+            int table = Next(t, from);
+            int afterTable = Next(t, table);
+            if (afterTable != (where >= 0 ? where : close)) return sql;
+            var aliases = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+            int itemStart = sel + 1;
+            depth = 0;
+            for (int i = sel + 1; i <= from; i++)
+            {
+                if (i < from && t[i].Is("(")) { depth++; continue; }
+                if (i < from && t[i].Is(")")) { depth--; continue; }
+                if (i == from || (depth == 0 && t[i].Is(",")))
+                {
+                    int a = Next(t, itemStart - 1);
+                    int eq = Next(t, a);
+                    if (a < i && At(t, eq, "=") && (t[a].Kind == K.Id || t[a].Kind == K.Word))
+                        aliases[t[a].Name] = string.Concat(t.Skip(eq + 1).Take(i - eq - 1).Select(x => x.Text)).Trim();
+                    itemStart = i + 1;
+                }
+            }
+            int upd = Next(t, close);
+            int target = Next(t, upd);
+            int set = Next(t, target);
+            if (!At(t, upd, "UPDATE") || target >= t.Count || !t[target].Name.Equals(t[name].Name, StringComparison.OrdinalIgnoreCase) || !At(t, set, "SET")) return sql;
+            var sb = new StringBuilder("UPDATE ").Append(t[table].Text).Append(' ');
+            int last = t.Count - 1;
+            while (last > set && (t[last].Kind == K.Ws || t[last].Is(";"))) last--;
+            for (int i = set; i <= last; i++)
+            {
+                string v;
+                if ((t[i].Kind == K.Id || t[i].Kind == K.Word) && aliases.TryGetValue(t[i].Name, out v)) sb.Append('(').Append(v).Append(')');
+                else sb.Append(t[i].Text);
+            }
+            if (where >= 0) sb.Append(" WHERE ").Append(string.Concat(t.Skip(where + 1).Take(close - where - 1).Select(x => x.Text)).Trim());
+            return sb.Append(';').ToString();
         }
 
         static bool IsTypePosition(List<T> t, int i)
