@@ -516,7 +516,7 @@ Public Class cデータ_機能訓練記録01_基本
 #Region "レポートで使用する場合は下記を追加する"
     Public ReadOnly Property GetImage掲載() As Image Implements Iデータ_レポート.GetImage掲載
         Get
-            Return cレポート一覧.Get掲載イメージ(Me.期間_選択項目)
+            Return cレポート一覧.Get掲載イメージ(Me.期間_選択項目, True)
         End Get
     End Property
     Public ReadOnly Property GetImage内容() As Image Implements Iデータ_レポート.GetImage内容
