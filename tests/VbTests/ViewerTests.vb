@@ -1,0 +1,52 @@
+Imports FCLib
+Imports _請求viewer
+
+''' <summary>002's billing viewer: the CSV check and the grouping of records into forms.</summary>
+Public Class ViewerTests
+
+    Private Shared Function NewScreen() As c請求viewer_メイン画面
+        PropRes.IsFC起動 = False
+        m共通情報.FC事業所情報データ = New cFC事業所データ
+        m共通情報.FC利用者情報データ = New cFC利用者情報データ
+        Return New c請求viewer_メイン画面
+    End Function
+
+    Private Shared Function Check(screen As c請求viewer_メイン画面, line As String) As String
+        Dim m = GetType(c請求viewer_メイン画面).GetMethod("ErrorCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return CStr(m.Invoke(screen, New Object() {"K.csv", line.Split(","c), New String() {}, 2}))
+    End Function
+
+    <Fact>
+    Public Sub ErrorCheck_DropsRecordsBefore200604AndUnknownCodes()
+        Dim screen = NewScreen()
+        Assert.Equal("", Check(screen, "2,1,8222,200604,131011,1310100001,1"))
+        Assert.Contains("2006年3月以前", Check(screen, "2,1,8222,200603,131011,1310100001,1"))
+        Assert.Contains("交換情報識別番号が設定されていません", Check(screen, "2,1,9999,200604"))
+        Assert.Contains("コントロールレコードの項目が少なすぎます", Check(screen, "1,1,0,0,0,0,0,0,0,0,202404"))
+        Assert.Contains("レコード種別が判別できません", Check(screen, "4,1,8222,200604"))
+    End Sub
+
+    Private Shared Function Record8222(office As String, user As String, month As String) As cRecord
+        Dim f(30) As String
+        For i = 0 To 30 : f(i) = "" : Next
+        f(0) = "2" : f(1) = "1" : f(2) = "8222" : f(3) = month : f(4) = "131011" : f(5) = office : f(6) = "1" : f(10) = user
+        Dim r As New cRecord
+        r.SetRecord(f)
+        Return r
+    End Function
+
+    <Fact>
+    Public Sub Grouping_OneFormPerOfficeInTheOrderTheyCame()
+        Dim screen = NewScreen()
+        m共通情報.Is一覧印刷 = False
+        Dim records As New List(Of cRecord) From {
+            Record8222("1310100002", "0000000001", "202404"),
+            Record8222("1310100001", "0000000001", "202404"),
+            Record8222("1310100002", "0000000002", "202405")}
+        Dim groups = screen.makeListFromAllRecored(records, False)
+        Assert.Equal({"1310100002", "1310100001"}, groups.Select(Function(g) g.事業所番号).ToArray())
+        Assert.Equal(2, groups(0)._MyListOfRecord.Count)
+        Assert.Equal(2, groups(0)._MyList利用者毎.Count)
+    End Sub
+
+End Class
