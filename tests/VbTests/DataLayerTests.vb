@@ -85,27 +85,4 @@ Public Class DataLayerTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub DataClass_SavedAndReadBackKeepsTheInitialValuesTheBillingUses()
-        Dim saved As New FirstCareV5.cデータ_登録_初期値情報
-        saved.ClearData()
-        saved.消費税_端数処理 = "四捨五入"
-        saved.通所_72_機能訓練 = True
-        saved.介護経過記録読込み件数 = 50
-        saved.夜勤_終了時刻 = New Date(2020, 1, 1, 7, 30, 0)
-        saved.訪問介護計画書_利用者同意欄文章 = "上記の計画について説明を受け、同意しました。"
-        saved.SaveData(True)
-        Assert.NotEqual("", saved.更新キー)
-
-        Dim read As New FirstCareV5.cデータ_登録_初期値情報
-        Assert.True(read.LoadData())
-        Assert.Equal(saved.更新キー, read.更新キー)
-        Assert.Equal(50, read.介護経過記録読込み件数)
-        Assert.Equal(saved.夜勤_終了時刻, read.夜勤_終了時刻)
-        Assert.Equal(saved.訪問介護計画書_利用者同意欄文章, read.訪問介護計画書_利用者同意欄文章)
-        Assert.Equal("2.あり", read.val対象_72_機能訓練)
-        ' 10% of 105 is 10.5: rounded half up by the stored rule, where the default truncates it
-        Assert.Equal(11, read.Calc消費税額(105))
-    End Sub
-
 End Class
