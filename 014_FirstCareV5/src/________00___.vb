@@ -6,7 +6,6 @@ Partial Public MustInherit Class c吹き出し_画面_共通 : Inherits c画面_
     '-- データ⇒画面 へ反映中 ?
     '--  スケジュールをすべて探しているときは、制御の必要なし。
     '----------------------------------------------------
-    Public IsScreen2Dataの処理中 As Boolean
     ''' <summary>
     ''' Holds the IsScreen2Dataの処理中 values saved by _DisableControlEvent. It is created lazily
     ''' by whichever of the two methods runs first.
@@ -120,10 +119,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通 : Inherits c画面_
     '----------------------------------------------------
     '-- 各項目を確認するためのリスト
     '----------------------------------------------------
-    Public チェック用中山間地域事業所リスト As List(Of String)
-    Public チェック用中山間地域利用者リスト As List(Of String)
 
-    Public チェック用スケジュール内全事業所リスト As List(Of String)
 
 
     Public タイトル_サービスコードと名称 As String
@@ -447,44 +443,21 @@ Partial Public MustInherit Class c吹き出し_画面_共通 : Inherits c画面_
     Private m_jjV2 As cCashJigyosyo
     Private mIsタイトル_ドラッグ As Boolean
     Private mタイトルXY As Point
-    Public 事業所情報デフォルト値_施設区分 As String
     '-----------------------------------------------------------------
     '-- 新・加算もここから管理する
     '-- すべて値・Select文字列型
     '-----------------------------------------------------------------
 
-    Public 事業所情報デフォルト値_サービス提供体制強化加算 As String
-    Public 事業所情報デフォルト値_中山間地域事業所 As String
-    Public 事業所情報デフォルト値_Is中山間地域利用者 As Boolean
-    Public 事業所情報デフォルト値_Is若年性認知症利用者加算 As Boolean
-    Public 事業所情報デフォルト値_事業所情報優先_Is若年性認知症利用者加算 As Boolean
 
-    Public 事業所情報デフォルト値_減算指定 As String
-    Public 事業所情報デフォルト値_送迎 As String
 
-    Public 事業所情報デフォルト値_療養食加算 As String
     Public 事業所情報デフォルト値_緊急短期入所ネットワーク加算 As String
-    Public 事業所情報デフォルト値_ユニットケア体制未整備 As String
 
-    Public 事業所情報デフォルト値_夜勤職員の勤務条件が基準外 As String
-    Public 事業所情報デフォルト値_夜勤職員配置加算 As String
 
-    Public 事業所情報デフォルト値_介護職員処遇改善加算 As String
-    Public 事業所情報デフォルト値_介護職員等特定処遇改善加算 As String
 
     Public 事業所情報デフォルト値_同一建物居住減算 As String
-    Public 事業所情報デフォルト値_ターミナルケア体制 As String
-    Public 事業所情報デフォルト値_認知症専門ケア加算 As String
-    Public 事業所情報デフォルト値_重度認知症疾患療養体制加算 As String
-
-    Public 事業所情報デフォルト値_生活相談員配置等加算 As String
-    Public 事業所情報デフォルト値_生活機能向上連携加算 As String
 
 
-    Private mIs事業所は利用者の提供地域内 As Boolean
-    Private mツールチップ用_事業所の提供地域文字列 As String
-    Private m利用者_住所 As String
-    Private jjv2 As cCashJigyosyo
+
 
     ''' <summary>
     ''' Each concrete balloon builds the schedule record for its own service type from the

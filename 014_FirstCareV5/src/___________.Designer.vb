@@ -7,7 +7,6 @@ Partial Class c予定管理_スケジュール画面
     Private mGrp提供票View_負担額情報 As System.Windows.Forms.GroupBox
     Private mGrp提供票View_ショート日数 As System.Windows.Forms.GroupBox
     Private WithEvents クライアントForm As f予定管理_スケジュール_画面
-    Private WithEvents m請求計算情報 As c請求_利用者情報
 
     Private Sub layout計画書の活動状況または回数()
         Dim ud As en.View表示形式

@@ -670,9 +670,6 @@ Public Class c維持管理_TOP画面
         System.Diagnostics.Process.Start("http://www.support-center.example/support/1669.html")
     End Sub
 
-    Private Function DownloadFilestreamSetupAsync(setupPath As String) As System.Threading.Tasks.Task
-        Return Task.FromResult(Of Integer)(0)
-    End Function
 
 
 #End Region

@@ -1,7 +1,6 @@
 Partial Public Class c登録_事業所画面
     Inherits c画面_基本
 
-    Private Property クライアントForm As f登録_事業所画面
 
     Private Sub ShowIconサービス種類()
         ' Hide every icon first, so icons for services that are no longer selected do not stay

@@ -3,9 +3,6 @@ Imports FCLib
 Partial Public MustInherit Class c吹き出し_画面_共通
     Inherits c画面_基本
 
-    Public WithEvents 画面_サービス提供強化加算_Ⅰイ As RadioButton
-    Public WithEvents 画面_サービス提供強化加算_Ⅰロ As RadioButton
-    Public WithEvents 画面_同一建物居住減算 As CheckBox
     Public WithEvents 画面_通所_送迎減算_なし As RadioButton
     Public WithEvents 画面_通所_送迎減算_送迎 As RadioButton
     Public WithEvents 画面_通所_送迎減算_迎えのみ As RadioButton

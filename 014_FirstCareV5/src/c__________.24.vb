@@ -3,14 +3,6 @@ Imports FCLib
 Partial Public Class c登録_初期値情報画面
     Inherits c画面_基本
 
-    Private mCmb全サービス種類_分類_居宅List()(),
-        mCmb全サービス種類_サービス種類_居宅List()(),
-        mCmb全サービス種類_分類_予防List()(),
-        mCmb全サービス種類_サービス種類_予防List()(),
-        mCmb全サービス種類_分類_居宅List_201910()(),
-        mCmb全サービス種類_サービス種類_居宅List_201910()(),
-        mCmb全サービス種類_分類_予防List_201910()(),
-        mCmb全サービス種類_サービス種類_予防List_201910()() As System.Windows.Forms.ComboBox
 
     ''' <summary>
     ''' 画面からデータに反映する

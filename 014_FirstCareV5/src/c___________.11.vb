@@ -222,8 +222,6 @@ Partial Public Class c医療_請求_利用者情報
 
     End Sub
 
-    Public Property スケジュール表示用_指示期間開始日 As Integer
-    Public Property スケジュール表示用_指示期間終了日 As Integer
     Public Sub make予定スケジュール画面_指示期間表示_開始終了日(is実績 As Boolean)
         Dim w月単位情報 = DB月単位情報_予定
         If is実績 Then

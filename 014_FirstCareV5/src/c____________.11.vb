@@ -79,18 +79,6 @@ Partial Public Class c医療_請求_利用者情報
         Public p広域連合コード As String
         Public p広域連合名 As String
 
-        ''' <summary>
-        ''' Values are stored exactly as passed, with no trimming or validation. Names that carry
-        ''' leading or trailing spaces in the table keep them.
-        ''' </summary>
-        Public Sub New(ByVal argBln作成時に切り捨てない As Boolean, ByVal arg市区町村コード As String, ByVal arg市区町村名 As String, ByVal arg広域連合コード As String, ByVal arg広域連合名 As String)
-            MyClass.pBln作成時に切り捨てない = argBln作成時に切り捨てない
-            MyClass.p市区町村コード = arg市区町村コード
-            MyClass.p市区町村名 = arg市区町村名
-            MyClass.p広域連合コード = arg広域連合コード
-            MyClass.p広域連合名 = arg広域連合名
-
-        End Sub
     End Class
 
     Partial Public Class c医療_広域連合

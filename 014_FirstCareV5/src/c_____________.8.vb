@@ -9,7 +9,6 @@ Partial Public Class c予定管理_スケジュール画面
     Private mChk計画書Value As Boolean = False
     Private mChkプランまたは実績Value As Boolean = False
 
-    Const DB_TBL_NAME As String = "tbl_予定管理_スケジュール画面_プラン_メイン"
 
     ''' <summary>
     ''' {0} is filled with the 利用者 key, and the match is on FK_利用者 only.
@@ -123,7 +122,7 @@ Partial Public Class c予定管理_スケジュール画面
     Dim mIsNeed請求計算_プラン As Boolean = True
     Dim mIsNeed請求計算_実績 As Boolean = True
 
-    Dim m請求計算情報 As New c請求_利用者情報(en.請求計算方式.利用提供票別表_方式)
+    Private WithEvents m請求計算情報 As New c請求_利用者情報(en.請求計算方式.利用提供票別表_方式)
 
     Private m請求計算情報_医療 As New c医療_請求_利用者情報
 

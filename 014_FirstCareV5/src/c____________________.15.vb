@@ -6,17 +6,8 @@ Imports FCLib
 Partial Public Class c日常業務_サービス提供_通所系日付別設定
 	Inherits c一覧表示_基本クラス
 
-    ''' <summary>
-    ''' One entry per grid row in the same order, because row indices from grid events are used
-    ''' directly as indices into this list.
-    ''' </summary>
-    Public Property _p表示用_利用者データ_リスト As List(Of c通所系日付別設定DataSet)
 
 
-    ''' <summary>
-    ''' The day shown on the screen; every dialog opened here is given this date.
-    ''' </summary>
-    Private Property _p対象年月日 As DateTime
 
 
 #Region "セル表示制御"
