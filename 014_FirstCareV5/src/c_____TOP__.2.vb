@@ -647,7 +647,7 @@ Public Class c維持管理_TOP画面
     ''' <summary>
     ''' This screen never shows the category list.
     ''' </summary>
-    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As FirstCareV5.en.XXリスト表示
+    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
         Return en.XXリスト表示.リスト表示なし
     End Function
 

@@ -986,7 +986,7 @@ label_Skip:
 
         End With
     End Sub
-    Private Sub クライアントForm_My一覧リスト_MyPainting(ByVal sender As My一覧SelectList.MyButton, ByVal g As System.Drawing.Graphics, ByVal Status As FCLib.en.ボタン_表示状態, ByRef cd As FCLib.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection)
+    Private Sub クライアントForm_My一覧リスト_MyPainting(ByVal sender As MyButton, ByVal g As System.Drawing.Graphics, ByVal Status As FCLib.en.ボタン_表示状態, ByRef cd As FCLib.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection)
         ' Setting IsNoDisp means this handler draws the whole row itself.
         IsNoDisp = True    'CheckBoxは使用せず、描画処理すべてを行うため
 

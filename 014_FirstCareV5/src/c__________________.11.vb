@@ -46,7 +46,7 @@ Public Class c利用管理_居住利用_月別日付毎_一覧
         クライアントForm = Nothing
     End Sub
 
-    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As FirstCareV5.en.XXリスト表示
+    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
         Return en.XXリスト表示.リスト表示なし
     End Function
     Public Overrides Function IsDataOK(ByVal isNew As Boolean) As Boolean

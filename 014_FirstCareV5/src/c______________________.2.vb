@@ -76,7 +76,7 @@ Public Class c提供サービス計画書_基本情報_訪問介護計画書
         End Get
     End Property
 
-    Public Overrides Function サービス種類() As FirstCareV5.en.サービス種類
+    Public Overrides Function サービス種類() As en.サービス種類
         Return en.サービス種類.訪問介護
     End Function
 
