@@ -20,8 +20,20 @@ Public Class c表示用スケジュール_共通
     End Enum
 
 #Region "共有"
-    ''' <summary>Drag state of the view under the mouse; 無し when no block is being dragged.</summary>
-    Public Shared IsInDrag As FCLib.en.Mouseドラッグ状態 = FCLib.en.Mouseドラッグ状態.無し
+    ''' <summary>
+    ''' Drag state of the view under the mouse: リサイズ中 while selected blocks are dragged (their
+    ''' length kept), else 無し. Callers that clear it with False or 0 get 無し.
+    ''' </summary>
+    Public Shared Property IsInDrag As FCLib.en.Mouseドラッグ状態
+        Get
+            Return mIsInDrag
+        End Get
+        Set(value As FCLib.en.Mouseドラッグ状態)
+            If value = FCLib.en.Mouseドラッグ状態.Non Then value = FCLib.en.Mouseドラッグ状態.無し
+            mIsInDrag = value
+        End Set
+    End Property
+    Private Shared mIsInDrag As FCLib.en.Mouseドラッグ状態 = FCLib.en.Mouseドラッグ状態.無し
     ''' <summary>Blocks of the copy source, drawn faintly by every view while a copy is pending.</summary>
     Public Shared 複写元スケジュールリスト As List(Of c表示用スケジュール_共通)
 #End Region
@@ -433,8 +445,7 @@ Public Class c表示用スケジュール_共通
 
     ''' <summary>
     ''' Hit-test on a press. With is選択 the hit block becomes selected (the others too only with
-    ''' Ctrl). A left press on a block starts a drag: near its bottom edge the length changes,
-    ''' elsewhere the block moves (リサイズ中, its length kept).
+    ''' Ctrl). A left press on a block starts dragging the selected blocks (リサイズ中, lengths kept).
     ''' </summary>
     Public Function MouseDown(ByVal is選択 As Boolean, ByVal sender As Object, ByVal button As MouseButtons, ByVal x As Integer, ByVal y As Integer) As c表示用スケジュール_共通
         Dim hit As c表示用スケジュール_共通 = Findスケジュール(x, y)
@@ -448,11 +459,7 @@ Public Class c表示用スケジュール_共通
         End If
         If hit IsNot Nothing AndAlso button = MouseButtons.Left Then
             mDragX = x : mDragY = y
-            If hit.top + hit.height - 5 <= y Then
-                IsInDrag = FCLib.en.Mouseドラッグ状態.Non
-            Else
-                IsInDrag = FCLib.en.Mouseドラッグ状態.リサイズ中
-            End If
+            IsInDrag = FCLib.en.Mouseドラッグ状態.リサイズ中
         Else
             IsInDrag = FCLib.en.Mouseドラッグ状態.無し
         End If
@@ -471,12 +478,8 @@ Public Class c表示用スケジュール_共通
             If dx <> 0 OrElse dy <> 0 Then
                 For Each s As c表示用スケジュール_共通 In 表示用スケジュールリスト
                     If s Is Nothing OrElse Not Is選択状態(s) Then Continue For
-                    If IsInDrag = FCLib.en.Mouseドラッグ状態.リサイズ中 Then
-                        s.left += dx
-                        s.top += dy
-                    ElseIf s.height + dy > 0 Then
-                        s.height += dy
-                    End If
+                    s.left += dx
+                    s.top += dy
                 Next
                 mDragX = x : mDragY = y
                 If TypeOf sender Is Control Then CType(sender, Control).Refresh()
