@@ -266,7 +266,8 @@ Public Class c表示用スケジュール_共通
                 .適用開始年月 = m.対象_総合事業_適用開始年月
                 .証記載保険者番号 = m.対象_総合事業_保険者番号
                 If m.Is医療訪問看護スケジュール Then ._p吹き出し_訪問看護_サービス別 = en吹き出し_訪問看護_サービス別.医療保険用
-                If i記録ListOfリスト IsNot Nothing AndAlso m.Is通所系スケジュール Then
+                If i記録ListOfリスト IsNot Nothing AndAlso m.Is通所系スケジュール AndAlso
+                   mCashManager.認証適用後のサービス種類別自社FK_事業所List(m.対象_サービス種類) = m.FK_サービス事業所 Then
                     Dim d As Integer = fc.d日付関係.日付D_Int(m.サービス開始日時)
                     If 0 <= d AndAlso d <= UBound(i記録ListOfリスト) AndAlso i記録ListOfリスト(d) IsNot Nothing Then
                         For Each r As cデータ_サービス開始終了記録 In i記録ListOfリスト(d)
