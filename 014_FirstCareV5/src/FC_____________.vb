@@ -30,7 +30,7 @@ Partial Public Class c予定管理_スケジュール画面
         Me.mIs提供票形式で右クリックによる吹き出し表示 = False
 
         ''管理用変数初期化（小規模通所の種別）
-        Me.m小規模多機能サービス種別 = FirstCareV5.en.小規模多機能サービス種別.未定義
+        Me.m小規模多機能サービス種別 = en.小規模多機能サービス種別.未定義
 
         If Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.Cancel Then
             Dim iスケジュールリスト As List(Of c表示用スケジュール_共通) = Nothing

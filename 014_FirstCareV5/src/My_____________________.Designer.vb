@@ -132,7 +132,7 @@ Partial Class My提供サービス計画書ページ切り替え_訪問介護
         '
         Me.Name = "My提供サービス計画書ページ切り替え_訪問介護"
         Me.Size = New System.Drawing.Size(593, 42)
-        Me.タブシート_番号 = FirstCareV5.en.タブシート_番号.提供サービス計画書_訪問介護
+        Me.タブシート_番号 = en.タブシート_番号.提供サービス計画書_訪問介護
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 

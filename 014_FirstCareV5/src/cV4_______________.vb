@@ -1428,7 +1428,7 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
 
 #Region "＜enum selectタブとカテゴリ別_共通リスト表示＞"
 
-    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As FirstCareV5.en.XXリスト表示
+    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
         Return en.XXリスト表示.リスト表示なし
     End Function
 

@@ -1230,7 +1230,7 @@ Public Class c実績管理_TOP画面
     ''' </summary>
     Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
 
-        Return FirstCareV5.en.XXリスト表示.リスト表示なし
+        Return en.XXリスト表示.リスト表示なし
 
     End Function
 #End Region

@@ -549,7 +549,7 @@ EXIT_PROC:
     Private Sub makeCombo支援事業所()
         Dim combo As ComboBox
         ' The 利用者別 view filters on the support-office combo; the other views use the office combo.
-        If 実績一覧画面ID = FirstCareV5.en.実績一覧画面.利用者別一覧 Then
+        If 実績一覧画面ID = en.実績一覧画面.利用者別一覧 Then
             combo = 画面_支援事業者combo
         Else
             combo = 画面_事業所情報combo

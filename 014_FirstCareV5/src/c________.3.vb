@@ -924,7 +924,7 @@ Public Class c利用者_負担画面 : Inherits c画面_基本
     End Sub
 
     Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
-        Return FirstCareV5.en.XXリスト表示.利用者情報リスト
+        Return en.XXリスト表示.利用者情報リスト
     End Function
     Private Sub クライアントForm_rb元になる金額_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 

@@ -78,7 +78,7 @@ Public Class c印刷ダイアログ_利用者一覧
 	End Sub
 
 
-	Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As FirstCareV5.en.XXリスト表示
+	Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
 		Return en.XXリスト表示.リスト表示なし
 	End Function
 End Class

@@ -957,7 +957,7 @@ Partial Class fアサインPro実績
         '
         'My日付表示パネル1
         '
-        Me.My日付表示パネル1._MyMajorNo = FirstCareV5.en.タブボタン_番号.実績管理
+        Me.My日付表示パネル1._MyMajorNo = en.タブボタン_番号.実績管理
         Me.My日付表示パネル1._My日付 = New Date(2012, 4, 30, 22, 20, 57, 282)
         Me.My日付表示パネル1._My日付情報_表示 = True
         Me.My日付表示パネル1._My表示パターン = FirstCareV5.My日付表示パネル.en日付表示パネル_表示パターン.年月日_曜日
@@ -971,7 +971,7 @@ Partial Class fアサインPro実績
         Me.My利用者パネル1._MyIs他支援事業所 = False
         Me.My利用者パネル1._MyIs公費あり = False
         Me.My利用者パネル1._MyIs負担額減額あり = False
-        Me.My利用者パネル1._MyMajorNo = FirstCareV5.en.タブボタン_番号.TOP画面
+        Me.My利用者パネル1._MyMajorNo = en.タブボタン_番号.TOP画面
         Me.My利用者パネル1._Myケアマネージャ = ""
         Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
         Me.My利用者パネル1._My他支援事業所名 = Nothing

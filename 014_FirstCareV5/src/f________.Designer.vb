@@ -286,7 +286,7 @@ Partial Class f利用者_お薬手帳
         '
         'My日付表示パネル1
         '
-        Me.My日付表示パネル1._MyMajorNo = FirstCareV5.en.タブボタン_番号.利用者情報
+        Me.My日付表示パネル1._MyMajorNo = en.タブボタン_番号.利用者情報
         Me.My日付表示パネル1._My日付 = New Date(2018, 11, 30, 11, 51, 44, 66)
         Me.My日付表示パネル1._My日付情報_表示 = True
         Me.My日付表示パネル1._My表示パターン = FirstCareV5.My日付表示パネル.en日付表示パネル_表示パターン.年月日_曜日_時分秒

@@ -619,14 +619,14 @@ Partial Class f提供サービス計画書_H27通所介護計画書評価
         Me.My提供サービス_H27計画書ページ切り替えボタン1.Name = "My提供サービス_H27計画書ページ切り替えボタン1"
         Me.My提供サービス_H27計画書ページ切り替えボタン1.Size = New System.Drawing.Size(712, 35)
         Me.My提供サービス_H27計画書ページ切り替えボタン1.TabIndex = 258
-        Me.My提供サービス_H27計画書ページ切り替えボタン1.タブシート_番号 = FirstCareV5.en.タブシート_番号.提供サービス計画書_通所介護
+        Me.My提供サービス_H27計画書ページ切り替えボタン1.タブシート_番号 = en.タブシート_番号.提供サービス計画書_通所介護
         '
         'My利用者パネル1
         '
         Me.My利用者パネル1._MyIs他支援事業所 = False
         Me.My利用者パネル1._MyIs公費あり = False
         Me.My利用者パネル1._MyIs負担額減額あり = False
-        Me.My利用者パネル1._MyMajorNo = FirstCareV5.en.タブボタン_番号.TOP画面
+        Me.My利用者パネル1._MyMajorNo = en.タブボタン_番号.TOP画面
         Me.My利用者パネル1._Myケアマネージャ = ""
         Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
         Me.My利用者パネル1._My他支援事業所名 = Nothing
