@@ -69,7 +69,7 @@ Public Class cデータ_ガイドライン04_住居の状況
     ''' type throws InvalidCastException here. The copied user key, name and registration sequence
     ''' tie this new record to the same person and assessment as the parent.
     ''' </summary>
-    Public Sub SetParamaterTo関連データAt新規作成時(ParentData As cデータ_基本)
+    Public Sub SetParamaterTo関連データAt新規作成時(ParentData As cデータ_基本) Implements Iデータ_計画書系_新規_複写_関連データ有.SetParamaterTo関連データAt新規作成時
         Dim p As cデータ_ガイドライン00_基準
         p = ParentData
 
