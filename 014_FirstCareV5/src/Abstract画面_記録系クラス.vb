@@ -292,7 +292,8 @@ Public MustInherit Class Abstract画面_記録系クラス
                     gyo.IsUpdate = False
                     gyo.Visible = False
                 End If
-                gyo._Selected = (gyo Is _選択行)
+                ' Only a change of selection is set, so the colour a screen gave the row stays.
+                If gyo._Selected <> (gyo Is _選択行) Then gyo._Selected = (gyo Is _選択行)
             Next
             画面_Pnl追加行ベース.AutoScrollPosition = New Point(0, 表示開始桁)
         Finally
