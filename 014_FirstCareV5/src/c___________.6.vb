@@ -203,7 +203,7 @@ Public Class c予定表_職員行動予定表
 					' the previous-day fields, later to the next-day fields, and an equal date to
 					' the day's own fields.
 					If data.対象年月日 < m対象年月日 Then
-						Me.m日別_全職員データ_リスト(idx)("") = data.色 : data.色 = ""
+						Me.m日別_全職員データ_リスト(idx).前日_色("") = data.色 : data.色 = ""
 						Me.m日別_全職員データ_リスト(idx).前日_行動内容("") = data.内容 : data.内容 = ""
 						Me.m日別_全職員データ_リスト(idx).前日_公開モード = data.公開モード : data.公開モード = ""
 					ElseIf m対象年月日 < data.対象年月日 Then
