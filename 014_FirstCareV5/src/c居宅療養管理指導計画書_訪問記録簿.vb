@@ -102,9 +102,9 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
                     Dim i As Integer = .Rows.Add()
                     With .Rows(i)
                         .Tag = row
-                        If Not mAdo.isNullDate(row.訪問日) Then .Cells("訪問日").Value = FCLib.fc.d日付関係.和暦YMD(row.訪問日, False)
+                        If Not mAdo.isNullDate(row.訪問日) Then .Cells("訪問日").Value = row.訪問日.ToString("yyyy/MM/dd")
                         For Each name As String In 項目名
-                            .Cells(name).Value = CStr(CallByName(row, name, CallType.Get))
+                            .Cells(name).Value = fc.s文字関係.Null2String(row.GetType.GetField(name).GetValue(row))
                         Next
                     End With
                 Next
@@ -145,7 +145,7 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
             row.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
             row.訪問日 = d
             For Each name As String In 項目名
-                CallByName(row, name, CallType.Let, fc.s文字関係.Null2String(gr.Cells(name).Value))
+                row.GetType.GetField(name).SetValue(row, fc.s文字関係.Null2String(gr.Cells(name).Value))
             Next
             list.Add(row)
         Next

@@ -1,0 +1,53 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class f登録情報_機能訓練_訓練内容
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.My登録情報_その他情報PageButton1 = New FirstCareV5.My登録情報_その他情報PageButton()
+        Me.dgv訓練内容 = New System.Windows.Forms.DataGridView()
+        Me.SuspendLayout()
+        Me.btn保存.Location = New System.Drawing.Point(10, 10)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(90, 24)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.My登録情報_その他情報PageButton1.Location = New System.Drawing.Point(106, 10)
+        Me.My登録情報_その他情報PageButton1.Name = "My登録情報_その他情報PageButton1"
+        Me.My登録情報_その他情報PageButton1.Size = New System.Drawing.Size(600, 24)
+        Me.dgv訓練内容.Location = New System.Drawing.Point(10, 80)
+        Me.dgv訓練内容.Name = "dgv訓練内容"
+        Me.dgv訓練内容.Size = New System.Drawing.Size(960, 500)
+        '
+        'f登録情報_機能訓練_訓練内容
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(980, 600)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.My登録情報_その他情報PageButton1)
+        Me.Controls.Add(Me.dgv訓練内容)
+        Me.Name = "f登録情報_機能訓練_訓練内容"
+        Me.Text = "機能訓練 訓練内容"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents My登録情報_その他情報PageButton1 As FirstCareV5.My登録情報_その他情報PageButton
+    Friend WithEvents dgv訓練内容 As System.Windows.Forms.DataGridView
+End Class
