@@ -1,0 +1,612 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class f予定管理_TOP画面
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.btn表示内容_機能説明 = New FirstCareV5.MyButton()
+        Me.btn表示内容_設定現況 = New FirstCareV5.MyButton()
+        Me.zBase機能説明 = New System.Windows.Forms.Panel()
+        Me.zBase設定現況 = New System.Windows.Forms.Panel()
+        Me.My円グラフ1 = New FirstCareV5.My円グラフ()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.cmb対象年月 = New System.Windows.Forms.ComboBox()
+        Me.grpケアマネ進捗状況 = New System.Windows.Forms.GroupBox()
+        Me.lblケアマネ_支援事業所名 = New System.Windows.Forms.Label()
+        Me.lbl事業計 = New System.Windows.Forms.Label()
+        Me.lbl人数暫定_事業 = New System.Windows.Forms.Label()
+        Me.lbl人数暫定_要介護 = New System.Windows.Forms.Label()
+        Me.lbl人数暫定_要支援 = New System.Windows.Forms.Label()
+        Me.lbl人数未作成_事業 = New System.Windows.Forms.Label()
+        Me.lbl人数未作成_要介護 = New System.Windows.Forms.Label()
+        Me.lbl人数未作成_要支援 = New System.Windows.Forms.Label()
+        Me.lbl人数確定_事業 = New System.Windows.Forms.Label()
+        Me.lbl人数確定_要介護 = New System.Windows.Forms.Label()
+        Me.lbl人数確定_要支援 = New System.Windows.Forms.Label()
+        Me.lbl係数_全事業 = New System.Windows.Forms.Label()
+        Me.lbl係数_全事業2 = New System.Windows.Forms.Label()
+        Me.lbl係数_全要支援 = New System.Windows.Forms.Label()
+        Me.lbl係数_全要支援2 = New System.Windows.Forms.Label()
+        Me.lbl係数_暫定_事業 = New System.Windows.Forms.Label()
+        Me.lbl係数_暫定_要介護 = New System.Windows.Forms.Label()
+        Me.lbl係数_暫定_要支援 = New System.Windows.Forms.Label()
+        Me.lbl全体進捗率 = New System.Windows.Forms.Label()
+        Me.lbl全利用者数 = New System.Windows.Forms.Label()
+        Me.lbl割合暫定_事業 = New System.Windows.Forms.Label()
+        Me.lbl割合暫定_要介護 = New System.Windows.Forms.Label()
+        Me.lbl割合暫定_要支援 = New System.Windows.Forms.Label()
+        Me.lbl割合未作成_事業 = New System.Windows.Forms.Label()
+        Me.lbl割合未作成_要介護 = New System.Windows.Forms.Label()
+        Me.lbl割合未作成_要支援 = New System.Windows.Forms.Label()
+        Me.lbl割合確定_事業 = New System.Windows.Forms.Label()
+        Me.lbl割合確定_要介護 = New System.Windows.Forms.Label()
+        Me.lbl割合確定_要支援 = New System.Windows.Forms.Label()
+        Me.lbl申請中利用者コメント = New System.Windows.Forms.Label()
+        Me.lbl表示対象年月 = New System.Windows.Forms.Label()
+        Me.lbl要介護計 = New System.Windows.Forms.Label()
+        Me.lbl要支援計 = New System.Windows.Forms.Label()
+        Me.lbl見出し_確定_暫定_未作成 = New System.Windows.Forms.Label()
+        Me.panel色暫定_事業 = New System.Windows.Forms.Panel()
+        Me.panel色暫定_要介護 = New System.Windows.Forms.Panel()
+        Me.panel色暫定_要支援 = New System.Windows.Forms.Panel()
+        Me.panel色未作成_事業 = New System.Windows.Forms.Panel()
+        Me.panel色未作成_要介護 = New System.Windows.Forms.Panel()
+        Me.panel色未作成_要支援 = New System.Windows.Forms.Panel()
+        Me.panel色確定_事業 = New System.Windows.Forms.Panel()
+        Me.panel色確定_要介護 = New System.Windows.Forms.Panel()
+        Me.panel色確定_要支援 = New System.Windows.Forms.Panel()
+        Me.pic背景_機能説明 = New System.Windows.Forms.PictureBox()
+        Me.zBase全体進捗率 = New System.Windows.Forms.Panel()
+        Me.zBase棒グラフ = New System.Windows.Forms.Panel()
+        Me.zサンプル_ケアマネ行 = New System.Windows.Forms.PictureBox()
+        Me.lblゲージ = New System.Windows.Forms.Label()
+        Me.pic棒グラフ_全体進捗率 = New System.Windows.Forms.PictureBox()
+        Me.zBase機能説明.SuspendLayout()
+        Me.zBase設定現況.SuspendLayout()
+        Me.zBase全体進捗率.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pic背景_機能説明, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.zサンプル_ケアマネ行, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pic棒グラフ_全体進捗率, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'btn表示内容_機能説明
+        '
+        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 8)
+        Me.btn表示内容_機能説明.Name = "btn表示内容_機能説明"
+        Me.btn表示内容_機能説明.Size = New System.Drawing.Size(150, 28)
+        Me.btn表示内容_機能説明.Text = "表示内容_機能説明"
+        '
+        'btn表示内容_設定現況
+        '
+        Me.btn表示内容_設定現況.Location = New System.Drawing.Point(166, 8)
+        Me.btn表示内容_設定現況.Name = "btn表示内容_設定現況"
+        Me.btn表示内容_設定現況.Size = New System.Drawing.Size(150, 28)
+        Me.btn表示内容_設定現況.Text = "表示内容_設定現況"
+        '
+        'zBase機能説明
+        '
+        Me.zBase機能説明.Controls.Add(Me.PictureBox1)
+        Me.zBase機能説明.Controls.Add(Me.pic背景_機能説明)
+        Me.zBase機能説明.Location = New System.Drawing.Point(324, 8)
+        Me.zBase機能説明.Name = "zBase機能説明"
+        Me.zBase機能説明.Size = New System.Drawing.Size(60, 28)
+        '
+        'zBase設定現況
+        '
+        Me.zBase設定現況.Controls.Add(Me.My円グラフ1)
+        Me.zBase設定現況.Controls.Add(Me.cmb対象年月)
+        Me.zBase設定現況.Controls.Add(Me.grpケアマネ進捗状況)
+        Me.zBase設定現況.Controls.Add(Me.lblケアマネ_支援事業所名)
+        Me.zBase設定現況.Controls.Add(Me.lbl事業計)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数暫定_事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数暫定_要介護)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数暫定_要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数未作成_事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数未作成_要介護)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数未作成_要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数確定_事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数確定_要介護)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数確定_要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl係数_全事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl係数_全事業2)
+        Me.zBase設定現況.Controls.Add(Me.lbl係数_全要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl係数_全要支援2)
+        Me.zBase設定現況.Controls.Add(Me.lbl係数_暫定_事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl係数_暫定_要介護)
+        Me.zBase設定現況.Controls.Add(Me.lbl係数_暫定_要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl全体進捗率)
+        Me.zBase設定現況.Controls.Add(Me.lbl全利用者数)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合暫定_事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合暫定_要介護)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合暫定_要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合未作成_事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合未作成_要介護)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合未作成_要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合確定_事業)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合確定_要介護)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合確定_要支援)
+        Me.zBase設定現況.Controls.Add(Me.lbl申請中利用者コメント)
+        Me.zBase設定現況.Controls.Add(Me.lbl表示対象年月)
+        Me.zBase設定現況.Controls.Add(Me.lbl要介護計)
+        Me.zBase設定現況.Controls.Add(Me.lbl要支援計)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し_確定_暫定_未作成)
+        Me.zBase設定現況.Controls.Add(Me.panel色暫定_事業)
+        Me.zBase設定現況.Controls.Add(Me.panel色暫定_要介護)
+        Me.zBase設定現況.Controls.Add(Me.panel色暫定_要支援)
+        Me.zBase設定現況.Controls.Add(Me.panel色未作成_事業)
+        Me.zBase設定現況.Controls.Add(Me.panel色未作成_要介護)
+        Me.zBase設定現況.Controls.Add(Me.panel色未作成_要支援)
+        Me.zBase設定現況.Controls.Add(Me.panel色確定_事業)
+        Me.zBase設定現況.Controls.Add(Me.panel色確定_要介護)
+        Me.zBase設定現況.Controls.Add(Me.panel色確定_要支援)
+        Me.zBase設定現況.Controls.Add(Me.zBase全体進捗率)
+        Me.zBase設定現況.Controls.Add(Me.zBase棒グラフ)
+        Me.zBase設定現況.Controls.Add(Me.zサンプル_ケアマネ行)
+        Me.zBase設定現況.Location = New System.Drawing.Point(392, 8)
+        Me.zBase設定現況.Name = "zBase設定現況"
+        Me.zBase設定現況.Size = New System.Drawing.Size(618, 760)
+        '
+        'My円グラフ1
+        '
+        Me.My円グラフ1.Location = New System.Drawing.Point(8, 20)
+        Me.My円グラフ1.Name = "My円グラフ1"
+        Me.My円グラフ1.Size = New System.Drawing.Size(200, 200)
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        '
+        'cmb対象年月
+        '
+        Me.cmb対象年月.Location = New System.Drawing.Point(216, 20)
+        Me.cmb対象年月.Name = "cmb対象年月"
+        Me.cmb対象年月.Size = New System.Drawing.Size(200, 22)
+        '
+        'grpケアマネ進捗状況
+        '
+        Me.grpケアマネ進捗状況.Location = New System.Drawing.Point(8, 226)
+        Me.grpケアマネ進捗状況.Name = "grpケアマネ進捗状況"
+        Me.grpケアマネ進捗状況.Size = New System.Drawing.Size(300, 120)
+        Me.grpケアマネ進捗状況.Text = "ケアマネ進捗状況"
+        '
+        'lblケアマネ_支援事業所名
+        '
+        Me.lblケアマネ_支援事業所名.Location = New System.Drawing.Point(316, 226)
+        Me.lblケアマネ_支援事業所名.Name = "lblケアマネ_支援事業所名"
+        Me.lblケアマネ_支援事業所名.Size = New System.Drawing.Size(150, 20)
+        Me.lblケアマネ_支援事業所名.Text = "ケアマネ_支援事業所名"
+        '
+        'lbl事業計
+        '
+        Me.lbl事業計.Location = New System.Drawing.Point(8, 352)
+        Me.lbl事業計.Name = "lbl事業計"
+        Me.lbl事業計.Size = New System.Drawing.Size(150, 20)
+        Me.lbl事業計.Text = "事業計"
+        '
+        'lbl人数暫定_事業
+        '
+        Me.lbl人数暫定_事業.Location = New System.Drawing.Point(166, 352)
+        Me.lbl人数暫定_事業.Name = "lbl人数暫定_事業"
+        Me.lbl人数暫定_事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数暫定_事業.Text = "人数暫定_事業"
+        '
+        'lbl人数暫定_要介護
+        '
+        Me.lbl人数暫定_要介護.Location = New System.Drawing.Point(324, 352)
+        Me.lbl人数暫定_要介護.Name = "lbl人数暫定_要介護"
+        Me.lbl人数暫定_要介護.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数暫定_要介護.Text = "人数暫定_要介護"
+        '
+        'lbl人数暫定_要支援
+        '
+        Me.lbl人数暫定_要支援.Location = New System.Drawing.Point(8, 378)
+        Me.lbl人数暫定_要支援.Name = "lbl人数暫定_要支援"
+        Me.lbl人数暫定_要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数暫定_要支援.Text = "人数暫定_要支援"
+        '
+        'lbl人数未作成_事業
+        '
+        Me.lbl人数未作成_事業.Location = New System.Drawing.Point(166, 378)
+        Me.lbl人数未作成_事業.Name = "lbl人数未作成_事業"
+        Me.lbl人数未作成_事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数未作成_事業.Text = "人数未作成_事業"
+        '
+        'lbl人数未作成_要介護
+        '
+        Me.lbl人数未作成_要介護.Location = New System.Drawing.Point(324, 378)
+        Me.lbl人数未作成_要介護.Name = "lbl人数未作成_要介護"
+        Me.lbl人数未作成_要介護.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数未作成_要介護.Text = "人数未作成_要介護"
+        '
+        'lbl人数未作成_要支援
+        '
+        Me.lbl人数未作成_要支援.Location = New System.Drawing.Point(8, 404)
+        Me.lbl人数未作成_要支援.Name = "lbl人数未作成_要支援"
+        Me.lbl人数未作成_要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数未作成_要支援.Text = "人数未作成_要支援"
+        '
+        'lbl人数確定_事業
+        '
+        Me.lbl人数確定_事業.Location = New System.Drawing.Point(166, 404)
+        Me.lbl人数確定_事業.Name = "lbl人数確定_事業"
+        Me.lbl人数確定_事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数確定_事業.Text = "人数確定_事業"
+        '
+        'lbl人数確定_要介護
+        '
+        Me.lbl人数確定_要介護.Location = New System.Drawing.Point(324, 404)
+        Me.lbl人数確定_要介護.Name = "lbl人数確定_要介護"
+        Me.lbl人数確定_要介護.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数確定_要介護.Text = "人数確定_要介護"
+        '
+        'lbl人数確定_要支援
+        '
+        Me.lbl人数確定_要支援.Location = New System.Drawing.Point(8, 430)
+        Me.lbl人数確定_要支援.Name = "lbl人数確定_要支援"
+        Me.lbl人数確定_要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数確定_要支援.Text = "人数確定_要支援"
+        '
+        'lbl係数_全事業
+        '
+        Me.lbl係数_全事業.Location = New System.Drawing.Point(166, 430)
+        Me.lbl係数_全事業.Name = "lbl係数_全事業"
+        Me.lbl係数_全事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl係数_全事業.Text = "係数_全事業"
+        '
+        'lbl係数_全事業2
+        '
+        Me.lbl係数_全事業2.Location = New System.Drawing.Point(324, 430)
+        Me.lbl係数_全事業2.Name = "lbl係数_全事業2"
+        Me.lbl係数_全事業2.Size = New System.Drawing.Size(150, 20)
+        Me.lbl係数_全事業2.Text = "係数_全事業2"
+        '
+        'lbl係数_全要支援
+        '
+        Me.lbl係数_全要支援.Location = New System.Drawing.Point(8, 456)
+        Me.lbl係数_全要支援.Name = "lbl係数_全要支援"
+        Me.lbl係数_全要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl係数_全要支援.Text = "係数_全要支援"
+        '
+        'lbl係数_全要支援2
+        '
+        Me.lbl係数_全要支援2.Location = New System.Drawing.Point(166, 456)
+        Me.lbl係数_全要支援2.Name = "lbl係数_全要支援2"
+        Me.lbl係数_全要支援2.Size = New System.Drawing.Size(150, 20)
+        Me.lbl係数_全要支援2.Text = "係数_全要支援2"
+        '
+        'lbl係数_暫定_事業
+        '
+        Me.lbl係数_暫定_事業.Location = New System.Drawing.Point(324, 456)
+        Me.lbl係数_暫定_事業.Name = "lbl係数_暫定_事業"
+        Me.lbl係数_暫定_事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl係数_暫定_事業.Text = "係数_暫定_事業"
+        '
+        'lbl係数_暫定_要介護
+        '
+        Me.lbl係数_暫定_要介護.Location = New System.Drawing.Point(8, 482)
+        Me.lbl係数_暫定_要介護.Name = "lbl係数_暫定_要介護"
+        Me.lbl係数_暫定_要介護.Size = New System.Drawing.Size(150, 20)
+        Me.lbl係数_暫定_要介護.Text = "係数_暫定_要介護"
+        '
+        'lbl係数_暫定_要支援
+        '
+        Me.lbl係数_暫定_要支援.Location = New System.Drawing.Point(166, 482)
+        Me.lbl係数_暫定_要支援.Name = "lbl係数_暫定_要支援"
+        Me.lbl係数_暫定_要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl係数_暫定_要支援.Text = "係数_暫定_要支援"
+        '
+        'lbl全体進捗率
+        '
+        Me.lbl全体進捗率.Location = New System.Drawing.Point(324, 482)
+        Me.lbl全体進捗率.Name = "lbl全体進捗率"
+        Me.lbl全体進捗率.Size = New System.Drawing.Size(150, 20)
+        Me.lbl全体進捗率.Text = "全体進捗率"
+        '
+        'lbl全利用者数
+        '
+        Me.lbl全利用者数.Location = New System.Drawing.Point(8, 508)
+        Me.lbl全利用者数.Name = "lbl全利用者数"
+        Me.lbl全利用者数.Size = New System.Drawing.Size(150, 20)
+        Me.lbl全利用者数.Text = "全利用者数"
+        '
+        'lbl割合暫定_事業
+        '
+        Me.lbl割合暫定_事業.Location = New System.Drawing.Point(166, 508)
+        Me.lbl割合暫定_事業.Name = "lbl割合暫定_事業"
+        Me.lbl割合暫定_事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合暫定_事業.Text = "割合暫定_事業"
+        '
+        'lbl割合暫定_要介護
+        '
+        Me.lbl割合暫定_要介護.Location = New System.Drawing.Point(324, 508)
+        Me.lbl割合暫定_要介護.Name = "lbl割合暫定_要介護"
+        Me.lbl割合暫定_要介護.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合暫定_要介護.Text = "割合暫定_要介護"
+        '
+        'lbl割合暫定_要支援
+        '
+        Me.lbl割合暫定_要支援.Location = New System.Drawing.Point(8, 534)
+        Me.lbl割合暫定_要支援.Name = "lbl割合暫定_要支援"
+        Me.lbl割合暫定_要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合暫定_要支援.Text = "割合暫定_要支援"
+        '
+        'lbl割合未作成_事業
+        '
+        Me.lbl割合未作成_事業.Location = New System.Drawing.Point(166, 534)
+        Me.lbl割合未作成_事業.Name = "lbl割合未作成_事業"
+        Me.lbl割合未作成_事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合未作成_事業.Text = "割合未作成_事業"
+        '
+        'lbl割合未作成_要介護
+        '
+        Me.lbl割合未作成_要介護.Location = New System.Drawing.Point(324, 534)
+        Me.lbl割合未作成_要介護.Name = "lbl割合未作成_要介護"
+        Me.lbl割合未作成_要介護.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合未作成_要介護.Text = "割合未作成_要介護"
+        '
+        'lbl割合未作成_要支援
+        '
+        Me.lbl割合未作成_要支援.Location = New System.Drawing.Point(8, 560)
+        Me.lbl割合未作成_要支援.Name = "lbl割合未作成_要支援"
+        Me.lbl割合未作成_要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合未作成_要支援.Text = "割合未作成_要支援"
+        '
+        'lbl割合確定_事業
+        '
+        Me.lbl割合確定_事業.Location = New System.Drawing.Point(166, 560)
+        Me.lbl割合確定_事業.Name = "lbl割合確定_事業"
+        Me.lbl割合確定_事業.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合確定_事業.Text = "割合確定_事業"
+        '
+        'lbl割合確定_要介護
+        '
+        Me.lbl割合確定_要介護.Location = New System.Drawing.Point(324, 560)
+        Me.lbl割合確定_要介護.Name = "lbl割合確定_要介護"
+        Me.lbl割合確定_要介護.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合確定_要介護.Text = "割合確定_要介護"
+        '
+        'lbl割合確定_要支援
+        '
+        Me.lbl割合確定_要支援.Location = New System.Drawing.Point(8, 586)
+        Me.lbl割合確定_要支援.Name = "lbl割合確定_要支援"
+        Me.lbl割合確定_要支援.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合確定_要支援.Text = "割合確定_要支援"
+        '
+        'lbl申請中利用者コメント
+        '
+        Me.lbl申請中利用者コメント.Location = New System.Drawing.Point(166, 586)
+        Me.lbl申請中利用者コメント.Name = "lbl申請中利用者コメント"
+        Me.lbl申請中利用者コメント.Size = New System.Drawing.Size(150, 20)
+        Me.lbl申請中利用者コメント.Text = "申請中利用者コメント"
+        '
+        'lbl表示対象年月
+        '
+        Me.lbl表示対象年月.Location = New System.Drawing.Point(324, 586)
+        Me.lbl表示対象年月.Name = "lbl表示対象年月"
+        Me.lbl表示対象年月.Size = New System.Drawing.Size(150, 20)
+        Me.lbl表示対象年月.Text = "表示対象年月"
+        '
+        'lbl要介護計
+        '
+        Me.lbl要介護計.Location = New System.Drawing.Point(8, 612)
+        Me.lbl要介護計.Name = "lbl要介護計"
+        Me.lbl要介護計.Size = New System.Drawing.Size(150, 20)
+        Me.lbl要介護計.Text = "要介護計"
+        '
+        'lbl要支援計
+        '
+        Me.lbl要支援計.Location = New System.Drawing.Point(166, 612)
+        Me.lbl要支援計.Name = "lbl要支援計"
+        Me.lbl要支援計.Size = New System.Drawing.Size(150, 20)
+        Me.lbl要支援計.Text = "要支援計"
+        '
+        'lbl見出し_確定_暫定_未作成
+        '
+        Me.lbl見出し_確定_暫定_未作成.Location = New System.Drawing.Point(324, 612)
+        Me.lbl見出し_確定_暫定_未作成.Name = "lbl見出し_確定_暫定_未作成"
+        Me.lbl見出し_確定_暫定_未作成.Size = New System.Drawing.Size(150, 20)
+        Me.lbl見出し_確定_暫定_未作成.Text = "見出し_確定_暫定_未作成"
+        '
+        'panel色暫定_事業
+        '
+        Me.panel色暫定_事業.Location = New System.Drawing.Point(482, 612)
+        Me.panel色暫定_事業.Name = "panel色暫定_事業"
+        Me.panel色暫定_事業.Size = New System.Drawing.Size(60, 20)
+        Me.panel色暫定_事業.BackColor = Color.FromArgb(79, 129, 189)
+        '
+        'panel色暫定_要介護
+        '
+        Me.panel色暫定_要介護.Location = New System.Drawing.Point(550, 612)
+        Me.panel色暫定_要介護.Name = "panel色暫定_要介護"
+        Me.panel色暫定_要介護.Size = New System.Drawing.Size(60, 20)
+        Me.panel色暫定_要介護.BackColor = Color.FromArgb(192, 80, 77)
+        '
+        'panel色暫定_要支援
+        '
+        Me.panel色暫定_要支援.Location = New System.Drawing.Point(8, 638)
+        Me.panel色暫定_要支援.Name = "panel色暫定_要支援"
+        Me.panel色暫定_要支援.Size = New System.Drawing.Size(60, 20)
+        Me.panel色暫定_要支援.BackColor = Color.FromArgb(155, 187, 89)
+        '
+        'panel色未作成_事業
+        '
+        Me.panel色未作成_事業.Location = New System.Drawing.Point(76, 638)
+        Me.panel色未作成_事業.Name = "panel色未作成_事業"
+        Me.panel色未作成_事業.Size = New System.Drawing.Size(60, 20)
+        Me.panel色未作成_事業.BackColor = Color.FromArgb(128, 100, 162)
+        '
+        'panel色未作成_要介護
+        '
+        Me.panel色未作成_要介護.Location = New System.Drawing.Point(144, 638)
+        Me.panel色未作成_要介護.Name = "panel色未作成_要介護"
+        Me.panel色未作成_要介護.Size = New System.Drawing.Size(60, 20)
+        Me.panel色未作成_要介護.BackColor = Color.FromArgb(75, 172, 198)
+        '
+        'panel色未作成_要支援
+        '
+        Me.panel色未作成_要支援.Location = New System.Drawing.Point(212, 638)
+        Me.panel色未作成_要支援.Name = "panel色未作成_要支援"
+        Me.panel色未作成_要支援.Size = New System.Drawing.Size(60, 20)
+        Me.panel色未作成_要支援.BackColor = Color.FromArgb(247, 150, 70)
+        '
+        'panel色確定_事業
+        '
+        Me.panel色確定_事業.Location = New System.Drawing.Point(280, 638)
+        Me.panel色確定_事業.Name = "panel色確定_事業"
+        Me.panel色確定_事業.Size = New System.Drawing.Size(60, 20)
+        Me.panel色確定_事業.BackColor = Color.FromArgb(44, 77, 117)
+        '
+        'panel色確定_要介護
+        '
+        Me.panel色確定_要介護.Location = New System.Drawing.Point(348, 638)
+        Me.panel色確定_要介護.Name = "panel色確定_要介護"
+        Me.panel色確定_要介護.Size = New System.Drawing.Size(60, 20)
+        Me.panel色確定_要介護.BackColor = Color.FromArgb(119, 44, 42)
+        '
+        'panel色確定_要支援
+        '
+        Me.panel色確定_要支援.Location = New System.Drawing.Point(416, 638)
+        Me.panel色確定_要支援.Name = "panel色確定_要支援"
+        Me.panel色確定_要支援.Size = New System.Drawing.Size(60, 20)
+        Me.panel色確定_要支援.BackColor = Color.FromArgb(95, 117, 48)
+        '
+        'pic背景_機能説明
+        '
+        Me.pic背景_機能説明.Name = "pic背景_機能説明"
+        Me.pic背景_機能説明.Dock = System.Windows.Forms.DockStyle.Fill
+        '
+        'zBase全体進捗率
+        '
+        Me.zBase全体進捗率.Controls.Add(Me.lblゲージ)
+        Me.zBase全体進捗率.Controls.Add(Me.pic棒グラフ_全体進捗率)
+        Me.zBase全体進捗率.Location = New System.Drawing.Point(8, 664)
+        Me.zBase全体進捗率.Name = "zBase全体進捗率"
+        Me.zBase全体進捗率.Size = New System.Drawing.Size(274, 88)
+        '
+        'zBase棒グラフ
+        '
+        Me.zBase棒グラフ.Location = New System.Drawing.Point(290, 664)
+        Me.zBase棒グラフ.Name = "zBase棒グラフ"
+        Me.zBase棒グラフ.Size = New System.Drawing.Size(60, 20)
+        '
+        'zサンプル_ケアマネ行
+        '
+        Me.zサンプル_ケアマネ行.Location = New System.Drawing.Point(358, 664)
+        Me.zサンプル_ケアマネ行.Name = "zサンプル_ケアマネ行"
+        Me.zサンプル_ケアマネ行.Size = New System.Drawing.Size(100, 60)
+        Me.zサンプル_ケアマネ行.Visible = False
+        '
+        'lblゲージ
+        '
+        Me.lblゲージ.Location = New System.Drawing.Point(8, 20)
+        Me.lblゲージ.Name = "lblゲージ"
+        Me.lblゲージ.Size = New System.Drawing.Size(150, 20)
+        Me.lblゲージ.Text = "ゲージ"
+        '
+        'pic棒グラフ_全体進捗率
+        '
+        Me.pic棒グラフ_全体進捗率.Location = New System.Drawing.Point(166, 20)
+        Me.pic棒グラフ_全体進捗率.Name = "pic棒グラフ_全体進捗率"
+        Me.pic棒グラフ_全体進捗率.Size = New System.Drawing.Size(100, 60)
+        '
+        'f予定管理_TOP画面
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(1020, 667)
+        Me.Controls.Add(Me.btn表示内容_機能説明)
+        Me.Controls.Add(Me.btn表示内容_設定現況)
+        Me.Controls.Add(Me.zBase機能説明)
+        Me.Controls.Add(Me.zBase設定現況)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "f予定管理_TOP画面"
+        Me.ShowInTaskbar = False
+        Me.Text = "f予定管理_TOP画面"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pic背景_機能説明, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.zサンプル_ケアマネ行, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pic棒グラフ_全体進捗率, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.zBase機能説明.ResumeLayout(False)
+        Me.zBase設定現況.ResumeLayout(False)
+        Me.zBase全体進捗率.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btn表示内容_機能説明 As FirstCareV5.MyButton
+    Friend WithEvents btn表示内容_設定現況 As FirstCareV5.MyButton
+    Friend WithEvents zBase機能説明 As System.Windows.Forms.Panel
+    Friend WithEvents zBase設定現況 As System.Windows.Forms.Panel
+    Friend WithEvents My円グラフ1 As FirstCareV5.My円グラフ
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents cmb対象年月 As System.Windows.Forms.ComboBox
+    Friend WithEvents grpケアマネ進捗状況 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblケアマネ_支援事業所名 As System.Windows.Forms.Label
+    Friend WithEvents lbl事業計 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数暫定_事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数暫定_要介護 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数暫定_要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数未作成_事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数未作成_要介護 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数未作成_要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数確定_事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数確定_要介護 As System.Windows.Forms.Label
+    Friend WithEvents lbl人数確定_要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl係数_全事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl係数_全事業2 As System.Windows.Forms.Label
+    Friend WithEvents lbl係数_全要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl係数_全要支援2 As System.Windows.Forms.Label
+    Friend WithEvents lbl係数_暫定_事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl係数_暫定_要介護 As System.Windows.Forms.Label
+    Friend WithEvents lbl係数_暫定_要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl全体進捗率 As System.Windows.Forms.Label
+    Friend WithEvents lbl全利用者数 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合暫定_事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合暫定_要介護 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合暫定_要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合未作成_事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合未作成_要介護 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合未作成_要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合確定_事業 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合確定_要介護 As System.Windows.Forms.Label
+    Friend WithEvents lbl割合確定_要支援 As System.Windows.Forms.Label
+    Friend WithEvents lbl申請中利用者コメント As System.Windows.Forms.Label
+    Friend WithEvents lbl表示対象年月 As System.Windows.Forms.Label
+    Friend WithEvents lbl要介護計 As System.Windows.Forms.Label
+    Friend WithEvents lbl要支援計 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し_確定_暫定_未作成 As System.Windows.Forms.Label
+    Friend WithEvents panel色暫定_事業 As System.Windows.Forms.Panel
+    Friend WithEvents panel色暫定_要介護 As System.Windows.Forms.Panel
+    Friend WithEvents panel色暫定_要支援 As System.Windows.Forms.Panel
+    Friend WithEvents panel色未作成_事業 As System.Windows.Forms.Panel
+    Friend WithEvents panel色未作成_要介護 As System.Windows.Forms.Panel
+    Friend WithEvents panel色未作成_要支援 As System.Windows.Forms.Panel
+    Friend WithEvents panel色確定_事業 As System.Windows.Forms.Panel
+    Friend WithEvents panel色確定_要介護 As System.Windows.Forms.Panel
+    Friend WithEvents panel色確定_要支援 As System.Windows.Forms.Panel
+    Friend WithEvents pic背景_機能説明 As System.Windows.Forms.PictureBox
+    Friend WithEvents zBase全体進捗率 As System.Windows.Forms.Panel
+    Friend WithEvents zBase棒グラフ As System.Windows.Forms.Panel
+    Friend WithEvents zサンプル_ケアマネ行 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblゲージ As System.Windows.Forms.Label
+    Friend WithEvents pic棒グラフ_全体進捗率 As System.Windows.Forms.PictureBox
+End Class

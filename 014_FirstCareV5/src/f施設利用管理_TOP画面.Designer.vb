@@ -1,0 +1,267 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class f施設利用管理_TOP画面
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.btn表示内容_機能説明 = New FirstCareV5.MyButton()
+        Me.btn表示内容_統計情報 = New FirstCareV5.MyButton()
+        Me.zBase機能説明 = New System.Windows.Forms.Panel()
+        Me.zBase統計情報 = New System.Windows.Forms.Panel()
+        Me.Label101 = New System.Windows.Forms.Label()
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.Label56 = New System.Windows.Forms.Label()
+        Me.Label58 = New System.Windows.Forms.Label()
+        Me.Label62 = New System.Windows.Forms.Label()
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.Label66 = New System.Windows.Forms.Label()
+        Me.Label93 = New System.Windows.Forms.Label()
+        Me.Label95 = New System.Windows.Forms.Label()
+        Me.Label97 = New System.Windows.Forms.Label()
+        Me.My円グラフ_施設_問合せ_対応結果 = New FirstCareV5.My円グラフ()
+        Me.My円グラフ_施設_問合せ_方法 = New FirstCareV5.My円グラフ()
+        Me.Panel20 = New System.Windows.Forms.Panel()
+        Me.Panel21 = New System.Windows.Forms.Panel()
+        Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.Panel6 = New System.Windows.Forms.Panel()
+        Me.Panel7 = New System.Windows.Forms.Panel()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.lbl総合計 = New System.Windows.Forms.Label()
+        Me.zBase機能説明.SuspendLayout()
+        Me.zBase統計情報.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'btn表示内容_機能説明
+        '
+        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 8)
+        Me.btn表示内容_機能説明.Name = "btn表示内容_機能説明"
+        Me.btn表示内容_機能説明.Size = New System.Drawing.Size(150, 28)
+        Me.btn表示内容_機能説明.Text = "表示内容_機能説明"
+        '
+        'btn表示内容_統計情報
+        '
+        Me.btn表示内容_統計情報.Location = New System.Drawing.Point(166, 8)
+        Me.btn表示内容_統計情報.Name = "btn表示内容_統計情報"
+        Me.btn表示内容_統計情報.Size = New System.Drawing.Size(150, 28)
+        Me.btn表示内容_統計情報.Text = "表示内容_統計情報"
+        '
+        'zBase機能説明
+        '
+        Me.zBase機能説明.Controls.Add(Me.PictureBox1)
+        Me.zBase機能説明.Location = New System.Drawing.Point(324, 8)
+        Me.zBase機能説明.Name = "zBase機能説明"
+        Me.zBase機能説明.Size = New System.Drawing.Size(60, 28)
+        '
+        'zBase統計情報
+        '
+        Me.zBase統計情報.Controls.Add(Me.Label101)
+        Me.zBase統計情報.Controls.Add(Me.Label54)
+        Me.zBase統計情報.Controls.Add(Me.Label56)
+        Me.zBase統計情報.Controls.Add(Me.Label58)
+        Me.zBase統計情報.Controls.Add(Me.Label62)
+        Me.zBase統計情報.Controls.Add(Me.Label64)
+        Me.zBase統計情報.Controls.Add(Me.Label66)
+        Me.zBase統計情報.Controls.Add(Me.Label93)
+        Me.zBase統計情報.Controls.Add(Me.Label95)
+        Me.zBase統計情報.Controls.Add(Me.Label97)
+        Me.zBase統計情報.Controls.Add(Me.My円グラフ_施設_問合せ_対応結果)
+        Me.zBase統計情報.Controls.Add(Me.My円グラフ_施設_問合せ_方法)
+        Me.zBase統計情報.Controls.Add(Me.Panel20)
+        Me.zBase統計情報.Controls.Add(Me.Panel21)
+        Me.zBase統計情報.Controls.Add(Me.Panel5)
+        Me.zBase統計情報.Controls.Add(Me.Panel6)
+        Me.zBase統計情報.Controls.Add(Me.Panel7)
+        Me.zBase統計情報.Controls.Add(Me.lbl総合計)
+        Me.zBase統計情報.Location = New System.Drawing.Point(392, 8)
+        Me.zBase統計情報.Name = "zBase統計情報"
+        Me.zBase統計情報.Size = New System.Drawing.Size(582, 332)
+        '
+        'Label101
+        '
+        Me.Label101.Location = New System.Drawing.Point(8, 20)
+        Me.Label101.Name = "Label101"
+        Me.Label101.Size = New System.Drawing.Size(150, 20)
+        Me.Label101.Text = "Label101"
+        '
+        'Label54
+        '
+        Me.Label54.Location = New System.Drawing.Point(166, 20)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(150, 20)
+        Me.Label54.Text = "Label54"
+        '
+        'Label56
+        '
+        Me.Label56.Location = New System.Drawing.Point(324, 20)
+        Me.Label56.Name = "Label56"
+        Me.Label56.Size = New System.Drawing.Size(150, 20)
+        Me.Label56.Text = "Label56"
+        '
+        'Label58
+        '
+        Me.Label58.Location = New System.Drawing.Point(8, 46)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(150, 20)
+        Me.Label58.Text = "Label58"
+        '
+        'Label62
+        '
+        Me.Label62.Location = New System.Drawing.Point(166, 46)
+        Me.Label62.Name = "Label62"
+        Me.Label62.Size = New System.Drawing.Size(150, 20)
+        Me.Label62.Text = "Label62"
+        '
+        'Label64
+        '
+        Me.Label64.Location = New System.Drawing.Point(324, 46)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(150, 20)
+        Me.Label64.Text = "Label64"
+        '
+        'Label66
+        '
+        Me.Label66.Location = New System.Drawing.Point(8, 72)
+        Me.Label66.Name = "Label66"
+        Me.Label66.Size = New System.Drawing.Size(150, 20)
+        Me.Label66.Text = "Label66"
+        '
+        'Label93
+        '
+        Me.Label93.Location = New System.Drawing.Point(166, 72)
+        Me.Label93.Name = "Label93"
+        Me.Label93.Size = New System.Drawing.Size(150, 20)
+        Me.Label93.Text = "Label93"
+        '
+        'Label95
+        '
+        Me.Label95.Location = New System.Drawing.Point(324, 72)
+        Me.Label95.Name = "Label95"
+        Me.Label95.Size = New System.Drawing.Size(150, 20)
+        Me.Label95.Text = "Label95"
+        '
+        'Label97
+        '
+        Me.Label97.Location = New System.Drawing.Point(8, 98)
+        Me.Label97.Name = "Label97"
+        Me.Label97.Size = New System.Drawing.Size(150, 20)
+        Me.Label97.Text = "Label97"
+        '
+        'My円グラフ_施設_問合せ_対応結果
+        '
+        Me.My円グラフ_施設_問合せ_対応結果.Location = New System.Drawing.Point(166, 98)
+        Me.My円グラフ_施設_問合せ_対応結果.Name = "My円グラフ_施設_問合せ_対応結果"
+        Me.My円グラフ_施設_問合せ_対応結果.Size = New System.Drawing.Size(200, 200)
+        '
+        'My円グラフ_施設_問合せ_方法
+        '
+        Me.My円グラフ_施設_問合せ_方法.Location = New System.Drawing.Point(374, 98)
+        Me.My円グラフ_施設_問合せ_方法.Name = "My円グラフ_施設_問合せ_方法"
+        Me.My円グラフ_施設_問合せ_方法.Size = New System.Drawing.Size(200, 200)
+        '
+        'Panel20
+        '
+        Me.Panel20.Location = New System.Drawing.Point(8, 304)
+        Me.Panel20.Name = "Panel20"
+        Me.Panel20.Size = New System.Drawing.Size(60, 20)
+        Me.Panel20.BackColor = Color.FromArgb(79, 129, 189)
+        '
+        'Panel21
+        '
+        Me.Panel21.Location = New System.Drawing.Point(76, 304)
+        Me.Panel21.Name = "Panel21"
+        Me.Panel21.Size = New System.Drawing.Size(60, 20)
+        Me.Panel21.BackColor = Color.FromArgb(192, 80, 77)
+        '
+        'Panel5
+        '
+        Me.Panel5.Location = New System.Drawing.Point(144, 304)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(60, 20)
+        Me.Panel5.BackColor = Color.FromArgb(155, 187, 89)
+        '
+        'Panel6
+        '
+        Me.Panel6.Location = New System.Drawing.Point(212, 304)
+        Me.Panel6.Name = "Panel6"
+        Me.Panel6.Size = New System.Drawing.Size(60, 20)
+        Me.Panel6.BackColor = Color.FromArgb(128, 100, 162)
+        '
+        'Panel7
+        '
+        Me.Panel7.Location = New System.Drawing.Point(280, 304)
+        Me.Panel7.Name = "Panel7"
+        Me.Panel7.Size = New System.Drawing.Size(60, 20)
+        Me.Panel7.BackColor = Color.FromArgb(75, 172, 198)
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        '
+        'lbl総合計
+        '
+        Me.lbl総合計.Location = New System.Drawing.Point(348, 304)
+        Me.lbl総合計.Name = "lbl総合計"
+        Me.lbl総合計.Size = New System.Drawing.Size(150, 20)
+        Me.lbl総合計.Text = "総合計"
+        '
+        'f施設利用管理_TOP画面
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(1020, 667)
+        Me.Controls.Add(Me.btn表示内容_機能説明)
+        Me.Controls.Add(Me.btn表示内容_統計情報)
+        Me.Controls.Add(Me.zBase機能説明)
+        Me.Controls.Add(Me.zBase統計情報)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "f施設利用管理_TOP画面"
+        Me.ShowInTaskbar = False
+        Me.Text = "f施設利用管理_TOP画面"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.zBase機能説明.ResumeLayout(False)
+        Me.zBase統計情報.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents btn表示内容_機能説明 As FirstCareV5.MyButton
+    Friend WithEvents btn表示内容_統計情報 As FirstCareV5.MyButton
+    Friend WithEvents zBase機能説明 As System.Windows.Forms.Panel
+    Friend WithEvents zBase統計情報 As System.Windows.Forms.Panel
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents My円グラフ_施設_問合せ_対応結果 As FirstCareV5.My円グラフ
+    Friend WithEvents My円グラフ_施設_問合せ_方法 As FirstCareV5.My円グラフ
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl総合計 As System.Windows.Forms.Label
+End Class
