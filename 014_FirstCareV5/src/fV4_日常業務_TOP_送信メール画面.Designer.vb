@@ -35,7 +35,7 @@ Partial Public Class fV4_日常業務_TOP_送信メール画面
         Me.lbl送信ボックス_表示件数 = New System.Windows.Forms.Label()
         Me.lbl送信日時 = New System.Windows.Forms.Label()
         Me.lst送信ボックス = New FirstCareV5.MySelectList()
-        Me.lst送信先 = New FirstCareV5.MySelectList()
+        Me.lst送信先 = New FirstCareV5.MyTreeList()
         Me.pnl色 = New System.Windows.Forms.Panel()
         Me.txt内容 = New System.Windows.Forms.TextBox()
         Me.radio緑色 = New System.Windows.Forms.RadioButton()
@@ -245,7 +245,7 @@ Partial Public Class fV4_日常業務_TOP_送信メール画面
     Friend WithEvents lbl送信ボックス_表示件数 As System.Windows.Forms.Label
     Friend WithEvents lbl送信日時 As System.Windows.Forms.Label
     Friend WithEvents lst送信ボックス As FirstCareV5.MySelectList
-    Friend WithEvents lst送信先 As FirstCareV5.MySelectList
+    Friend WithEvents lst送信先 As FirstCareV5.MyTreeList
     Friend WithEvents pnl色 As System.Windows.Forms.Panel
     Friend WithEvents txt内容 As System.Windows.Forms.TextBox
     Friend WithEvents radio緑色 As System.Windows.Forms.RadioButton
