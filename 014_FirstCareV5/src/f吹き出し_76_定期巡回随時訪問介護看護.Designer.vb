@@ -47,7 +47,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.cmb資格者区分 = New System.Windows.Forms.ComboBox()
         Me.dateカレンダー = New FirstCareV5.MyCalendar()
         Me.date死亡日 = New FirstCareV5.MyDate()
-        Me.grp_その他 = New System.Windows.Forms.GroupBox()
         Me.grp_サービス提供強化加算 = New System.Windows.Forms.GroupBox()
         Me.grp_サービス種別 = New System.Windows.Forms.GroupBox()
         Me.grp_介護職員処遇改善加算 = New System.Windows.Forms.GroupBox()
@@ -67,13 +66,25 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.lbl日割り期間 = New System.Windows.Forms.Label()
         Me.panelターミナルケア = New System.Windows.Forms.Panel()
         Me.picタイトル = New System.Windows.Forms.PictureBox()
+        Me.pnl定期巡回サービス種別 = New System.Windows.Forms.Panel()
+        Me.pnl特別管理加算 = New System.Windows.Forms.Panel()
+        Me.pnl看護サービス = New System.Windows.Forms.Panel()
+        Me.pnl訪問介護看護費区分 = New System.Windows.Forms.Panel()
         Me.pnl退院時共同指導 = New System.Windows.Forms.Panel()
         Me.time終了時間 = New FirstCareV5.MyTime()
         Me.time開始時間 = New FirstCareV5.MyTime()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton16 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton17 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton20 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton21 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton22 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton23 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton6 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
         Me.chkターミナルケア = New System.Windows.Forms.CheckBox()
         Me.date退院時共同指導加算1回目_指導日 = New FirstCareV5.MyDate()
         Me.date退院時共同指導加算2回目_指導日 = New FirstCareV5.MyDate()
-        Me.pnl_その他 = New System.Windows.Forms.Panel()
         Me.pnl_サービス提供強化加算 = New System.Windows.Forms.Panel()
         Me.pnl_サービス種別 = New System.Windows.Forms.Panel()
         Me.pnl_介護職員処遇改善加算 = New System.Windows.Forms.Panel()
@@ -81,23 +92,16 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.pnl_給付単位 = New System.Windows.Forms.Panel()
         Me.pnl特定処遇改善加算 = New System.Windows.Forms.Panel()
         Me.pnl生活機能向上連携加算 = New System.Windows.Forms.Panel()
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.rdo特別管理加算Ⅰ = New System.Windows.Forms.RadioButton()
+        Me.rdo特別管理加算Ⅱ = New System.Windows.Forms.RadioButton()
         Me.RadioButton10 = New System.Windows.Forms.RadioButton()
         Me.RadioButton11 = New System.Windows.Forms.RadioButton()
         Me.RadioButton12 = New System.Windows.Forms.RadioButton()
         Me.RadioButton13 = New System.Windows.Forms.RadioButton()
         Me.RadioButton14 = New System.Windows.Forms.RadioButton()
         Me.RadioButton15 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton16 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton17 = New System.Windows.Forms.RadioButton()
         Me.RadioButton18 = New System.Windows.Forms.RadioButton()
         Me.RadioButton19 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton20 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton21 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton22 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton23 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton6 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
         Me.RadioButton8 = New System.Windows.Forms.RadioButton()
         Me.RadioButton9 = New System.Windows.Forms.RadioButton()
         Me.radioサービス種別_初期加算 = New System.Windows.Forms.RadioButton()
@@ -117,9 +121,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.radio給付単位_日割り = New System.Windows.Forms.RadioButton()
         Me.radio給付単位_１ヶ月 = New System.Windows.Forms.RadioButton()
         Me.rb処遇改善加算Ⅴ = New System.Windows.Forms.RadioButton()
-        Me.rdo特別管理加算Ⅰ = New System.Windows.Forms.RadioButton()
-        Me.rdo特別管理加算Ⅱ = New System.Windows.Forms.RadioButton()
-        Me.grp_その他.SuspendLayout()
         Me.grp_サービス提供強化加算.SuspendLayout()
         Me.grp_サービス種別.SuspendLayout()
         Me.grp_介護職員処遇改善加算.SuspendLayout()
@@ -128,8 +129,11 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.grp_生活機能向上連携加算.SuspendLayout()
         Me.grp_給付単位.SuspendLayout()
         Me.panelターミナルケア.SuspendLayout()
+        Me.pnl定期巡回サービス種別.SuspendLayout()
+        Me.pnl特別管理加算.SuspendLayout()
+        Me.pnl看護サービス.SuspendLayout()
+        Me.pnl訪問介護看護費区分.SuspendLayout()
         Me.pnl退院時共同指導.SuspendLayout()
-        Me.pnl_その他.SuspendLayout()
         Me.pnl_サービス提供強化加算.SuspendLayout()
         Me.pnl_サービス種別.SuspendLayout()
         Me.pnl_介護職員処遇改善加算.SuspendLayout()
@@ -312,18 +316,10 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.date死亡日.Name = "date死亡日"
         Me.date死亡日.Size = New System.Drawing.Size(150, 22)
         '
-        'grp_その他
-        '
-        Me.grp_その他.Controls.Add(Me.pnl_その他)
-        Me.grp_その他.Location = New System.Drawing.Point(404, 350)
-        Me.grp_その他.Name = "grp_その他"
-        Me.grp_その他.Size = New System.Drawing.Size(440, 218)
-        Me.grp_その他.Text = "その他"
-        '
         'grp_サービス提供強化加算
         '
         Me.grp_サービス提供強化加算.Controls.Add(Me.pnl_サービス提供強化加算)
-        Me.grp_サービス提供強化加算.Location = New System.Drawing.Point(8, 574)
+        Me.grp_サービス提供強化加算.Location = New System.Drawing.Point(404, 350)
         Me.grp_サービス提供強化加算.Name = "grp_サービス提供強化加算"
         Me.grp_サービス提供強化加算.Size = New System.Drawing.Size(440, 134)
         Me.grp_サービス提供強化加算.Text = "サービス提供強化加算"
@@ -331,7 +327,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         'grp_サービス種別
         '
         Me.grp_サービス種別.Controls.Add(Me.pnl_サービス種別)
-        Me.grp_サービス種別.Location = New System.Drawing.Point(456, 574)
+        Me.grp_サービス種別.Location = New System.Drawing.Point(8, 536)
         Me.grp_サービス種別.Name = "grp_サービス種別"
         Me.grp_サービス種別.Size = New System.Drawing.Size(440, 134)
         Me.grp_サービス種別.Text = "サービス種別"
@@ -339,7 +335,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         'grp_介護職員処遇改善加算
         '
         Me.grp_介護職員処遇改善加算.Controls.Add(Me.pnl_介護職員処遇改善加算)
-        Me.grp_介護職員処遇改善加算.Location = New System.Drawing.Point(8, 714)
+        Me.grp_介護職員処遇改善加算.Location = New System.Drawing.Point(456, 536)
         Me.grp_介護職員処遇改善加算.Name = "grp_介護職員処遇改善加算"
         Me.grp_介護職員処遇改善加算.Size = New System.Drawing.Size(440, 134)
         Me.grp_介護職員処遇改善加算.Text = "介護職員処遇改善加算"
@@ -347,7 +343,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         'grp_同一建物居住減算
         '
         Me.grp_同一建物居住減算.Controls.Add(Me.pnl_同一建物居住減算)
-        Me.grp_同一建物居住減算.Location = New System.Drawing.Point(456, 714)
+        Me.grp_同一建物居住減算.Location = New System.Drawing.Point(8, 676)
         Me.grp_同一建物居住減算.Name = "grp_同一建物居住減算"
         Me.grp_同一建物居住減算.Size = New System.Drawing.Size(440, 106)
         Me.grp_同一建物居住減算.Text = "同一建物居住減算"
@@ -355,7 +351,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         'grp_特定処遇改善加算
         '
         Me.grp_特定処遇改善加算.Controls.Add(Me.pnl特定処遇改善加算)
-        Me.grp_特定処遇改善加算.Location = New System.Drawing.Point(8, 854)
+        Me.grp_特定処遇改善加算.Location = New System.Drawing.Point(456, 676)
         Me.grp_特定処遇改善加算.Name = "grp_特定処遇改善加算"
         Me.grp_特定処遇改善加算.Size = New System.Drawing.Size(440, 106)
         Me.grp_特定処遇改善加算.Text = "特定処遇改善加算"
@@ -363,7 +359,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         'grp_生活機能向上連携加算
         '
         Me.grp_生活機能向上連携加算.Controls.Add(Me.pnl生活機能向上連携加算)
-        Me.grp_生活機能向上連携加算.Location = New System.Drawing.Point(456, 854)
+        Me.grp_生活機能向上連携加算.Location = New System.Drawing.Point(8, 788)
         Me.grp_生活機能向上連携加算.Name = "grp_生活機能向上連携加算"
         Me.grp_生活機能向上連携加算.Size = New System.Drawing.Size(440, 106)
         Me.grp_生活機能向上連携加算.Text = "生活機能向上連携加算"
@@ -371,77 +367,77 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         'grp_給付単位
         '
         Me.grp_給付単位.Controls.Add(Me.pnl_給付単位)
-        Me.grp_給付単位.Location = New System.Drawing.Point(8, 966)
+        Me.grp_給付単位.Location = New System.Drawing.Point(456, 788)
         Me.grp_給付単位.Name = "grp_給付単位"
         Me.grp_給付単位.Size = New System.Drawing.Size(440, 78)
         Me.grp_給付単位.Text = "給付単位"
         '
         'lblDuration
         '
-        Me.lblDuration.Location = New System.Drawing.Point(456, 966)
+        Me.lblDuration.Location = New System.Drawing.Point(8, 900)
         Me.lblDuration.Name = "lblDuration"
         Me.lblDuration.Size = New System.Drawing.Size(150, 20)
         Me.lblDuration.Text = "Duration"
         '
         'lblFrom
         '
-        Me.lblFrom.Location = New System.Drawing.Point(614, 966)
+        Me.lblFrom.Location = New System.Drawing.Point(166, 900)
         Me.lblFrom.Name = "lblFrom"
         Me.lblFrom.Size = New System.Drawing.Size(150, 20)
         Me.lblFrom.Text = "From"
         '
         'lblMsg
         '
-        Me.lblMsg.Location = New System.Drawing.Point(772, 966)
+        Me.lblMsg.Location = New System.Drawing.Point(324, 900)
         Me.lblMsg.Name = "lblMsg"
         Me.lblMsg.Size = New System.Drawing.Size(150, 20)
         Me.lblMsg.Text = "Msg"
         '
         'lblサービス種類タイトル
         '
-        Me.lblサービス種類タイトル.Location = New System.Drawing.Point(8, 1050)
+        Me.lblサービス種類タイトル.Location = New System.Drawing.Point(482, 900)
         Me.lblサービス種類タイトル.Name = "lblサービス種類タイトル"
         Me.lblサービス種類タイトル.Size = New System.Drawing.Size(150, 20)
         Me.lblサービス種類タイトル.Text = "サービス種類タイトル"
         '
         'lbl事業所名称
         '
-        Me.lbl事業所名称.Location = New System.Drawing.Point(166, 1050)
+        Me.lbl事業所名称.Location = New System.Drawing.Point(640, 900)
         Me.lbl事業所名称.Name = "lbl事業所名称"
         Me.lbl事業所名称.Size = New System.Drawing.Size(150, 20)
         Me.lbl事業所名称.Text = "事業所名称"
         '
         'lbl単位数
         '
-        Me.lbl単位数.Location = New System.Drawing.Point(324, 1050)
+        Me.lbl単位数.Location = New System.Drawing.Point(798, 900)
         Me.lbl単位数.Name = "lbl単位数"
         Me.lbl単位数.Size = New System.Drawing.Size(150, 20)
         Me.lbl単位数.Text = "単位数"
         '
         'lbl同一建物減算
         '
-        Me.lbl同一建物減算.Location = New System.Drawing.Point(482, 1050)
+        Me.lbl同一建物減算.Location = New System.Drawing.Point(8, 926)
         Me.lbl同一建物減算.Name = "lbl同一建物減算"
         Me.lbl同一建物減算.Size = New System.Drawing.Size(150, 20)
         Me.lbl同一建物減算.Text = "同一建物減算"
         '
         'lbl同一建物減算日割
         '
-        Me.lbl同一建物減算日割.Location = New System.Drawing.Point(640, 1050)
+        Me.lbl同一建物減算日割.Location = New System.Drawing.Point(166, 926)
         Me.lbl同一建物減算日割.Name = "lbl同一建物減算日割"
         Me.lbl同一建物減算日割.Size = New System.Drawing.Size(150, 20)
         Me.lbl同一建物減算日割.Text = "同一建物減算日割"
         '
         'lbl提供期間
         '
-        Me.lbl提供期間.Location = New System.Drawing.Point(798, 1050)
+        Me.lbl提供期間.Location = New System.Drawing.Point(324, 926)
         Me.lbl提供期間.Name = "lbl提供期間"
         Me.lbl提供期間.Size = New System.Drawing.Size(150, 20)
         Me.lbl提供期間.Text = "提供期間"
         '
         'lbl日割り期間
         '
-        Me.lbl日割り期間.Location = New System.Drawing.Point(8, 1076)
+        Me.lbl日割り期間.Location = New System.Drawing.Point(482, 926)
         Me.lbl日割り期間.Name = "lbl日割り期間"
         Me.lbl日割り期間.Size = New System.Drawing.Size(150, 20)
         Me.lbl日割り期間.Text = "日割り期間"
@@ -449,37 +445,135 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         'panelターミナルケア
         '
         Me.panelターミナルケア.Controls.Add(Me.chkターミナルケア)
-        Me.panelターミナルケア.Location = New System.Drawing.Point(166, 1076)
+        Me.panelターミナルケア.Location = New System.Drawing.Point(640, 926)
         Me.panelターミナルケア.Name = "panelターミナルケア"
         Me.panelターミナルケア.Size = New System.Drawing.Size(216, 50)
         '
         'picタイトル
         '
-        Me.picタイトル.Location = New System.Drawing.Point(390, 1076)
+        Me.picタイトル.Location = New System.Drawing.Point(864, 926)
         Me.picタイトル.Name = "picタイトル"
         Me.picタイトル.Size = New System.Drawing.Size(100, 60)
         Me.picタイトル.BackColor = System.Drawing.Color.FromArgb(172, 190, 204)
         Me.picタイトル.Cursor = System.Windows.Forms.Cursors.Hand
         '
+        'pnl定期巡回サービス種別
+        '
+        Me.pnl定期巡回サービス種別.Controls.Add(Me.RadioButton16)
+        Me.pnl定期巡回サービス種別.Controls.Add(Me.RadioButton17)
+        Me.pnl定期巡回サービス種別.Controls.Add(Me.RadioButton6)
+        Me.pnl定期巡回サービス種別.Location = New System.Drawing.Point(8, 992)
+        Me.pnl定期巡回サービス種別.Name = "pnl定期巡回サービス種別"
+        Me.pnl定期巡回サービス種別.Size = New System.Drawing.Size(424, 78)
+        '
+        'pnl特別管理加算
+        '
+        Me.pnl特別管理加算.Controls.Add(Me.rdo特別管理加算Ⅰ)
+        Me.pnl特別管理加算.Controls.Add(Me.rdo特別管理加算Ⅱ)
+        Me.pnl特別管理加算.Location = New System.Drawing.Point(440, 992)
+        Me.pnl特別管理加算.Name = "pnl特別管理加算"
+        Me.pnl特別管理加算.Size = New System.Drawing.Size(424, 50)
+        '
+        'pnl看護サービス
+        '
+        Me.pnl看護サービス.Controls.Add(Me.RadioButton1)
+        Me.pnl看護サービス.Controls.Add(Me.RadioButton20)
+        Me.pnl看護サービス.Controls.Add(Me.RadioButton21)
+        Me.pnl看護サービス.Location = New System.Drawing.Point(8, 1076)
+        Me.pnl看護サービス.Name = "pnl看護サービス"
+        Me.pnl看護サービス.Size = New System.Drawing.Size(424, 78)
+        '
+        'pnl訪問介護看護費区分
+        '
+        Me.pnl訪問介護看護費区分.Controls.Add(Me.RadioButton22)
+        Me.pnl訪問介護看護費区分.Controls.Add(Me.RadioButton23)
+        Me.pnl訪問介護看護費区分.Controls.Add(Me.RadioButton7)
+        Me.pnl訪問介護看護費区分.Location = New System.Drawing.Point(440, 1076)
+        Me.pnl訪問介護看護費区分.Name = "pnl訪問介護看護費区分"
+        Me.pnl訪問介護看護費区分.Size = New System.Drawing.Size(424, 78)
+        '
         'pnl退院時共同指導
         '
         Me.pnl退院時共同指導.Controls.Add(Me.date退院時共同指導加算1回目_指導日)
         Me.pnl退院時共同指導.Controls.Add(Me.date退院時共同指導加算2回目_指導日)
-        Me.pnl退院時共同指導.Location = New System.Drawing.Point(498, 1076)
+        Me.pnl退院時共同指導.Location = New System.Drawing.Point(8, 1160)
         Me.pnl退院時共同指導.Name = "pnl退院時共同指導"
         Me.pnl退院時共同指導.Size = New System.Drawing.Size(324, 50)
         '
         'time終了時間
         '
-        Me.time終了時間.Location = New System.Drawing.Point(830, 1076)
+        Me.time終了時間.Location = New System.Drawing.Point(340, 1160)
         Me.time終了時間.Name = "time終了時間"
         Me.time終了時間.Size = New System.Drawing.Size(100, 22)
         '
         'time開始時間
         '
-        Me.time開始時間.Location = New System.Drawing.Point(8, 1142)
+        Me.time開始時間.Location = New System.Drawing.Point(448, 1160)
         Me.time開始時間.Name = "time開始時間"
         Me.time開始時間.Size = New System.Drawing.Size(100, 22)
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.Location = New System.Drawing.Point(8, 20)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton1.Text = "RadioButton1"
+        '
+        'RadioButton16
+        '
+        Me.RadioButton16.Location = New System.Drawing.Point(8, 20)
+        Me.RadioButton16.Name = "RadioButton16"
+        Me.RadioButton16.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton16.Text = "RadioButton16"
+        '
+        'RadioButton17
+        '
+        Me.RadioButton17.Location = New System.Drawing.Point(216, 20)
+        Me.RadioButton17.Name = "RadioButton17"
+        Me.RadioButton17.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton17.Text = "RadioButton17"
+        '
+        'RadioButton20
+        '
+        Me.RadioButton20.Location = New System.Drawing.Point(216, 20)
+        Me.RadioButton20.Name = "RadioButton20"
+        Me.RadioButton20.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton20.Text = "RadioButton20"
+        '
+        'RadioButton21
+        '
+        Me.RadioButton21.Location = New System.Drawing.Point(8, 48)
+        Me.RadioButton21.Name = "RadioButton21"
+        Me.RadioButton21.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton21.Text = "RadioButton21"
+        '
+        'RadioButton22
+        '
+        Me.RadioButton22.Location = New System.Drawing.Point(8, 20)
+        Me.RadioButton22.Name = "RadioButton22"
+        Me.RadioButton22.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton22.Text = "RadioButton22"
+        '
+        'RadioButton23
+        '
+        Me.RadioButton23.Location = New System.Drawing.Point(216, 20)
+        Me.RadioButton23.Name = "RadioButton23"
+        Me.RadioButton23.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton23.Text = "RadioButton23"
+        '
+        'RadioButton6
+        '
+        Me.RadioButton6.Location = New System.Drawing.Point(8, 48)
+        Me.RadioButton6.Name = "RadioButton6"
+        Me.RadioButton6.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton6.Text = "RadioButton6"
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.Location = New System.Drawing.Point(8, 48)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(200, 22)
+        Me.RadioButton7.Text = "RadioButton7"
         '
         'chkターミナルケア
         '
@@ -499,23 +593,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.date退院時共同指導加算2回目_指導日.Location = New System.Drawing.Point(166, 20)
         Me.date退院時共同指導加算2回目_指導日.Name = "date退院時共同指導加算2回目_指導日"
         Me.date退院時共同指導加算2回目_指導日.Size = New System.Drawing.Size(150, 22)
-        '
-        'pnl_その他
-        '
-        Me.pnl_その他.Controls.Add(Me.RadioButton1)
-        Me.pnl_その他.Controls.Add(Me.RadioButton16)
-        Me.pnl_その他.Controls.Add(Me.RadioButton17)
-        Me.pnl_その他.Controls.Add(Me.RadioButton20)
-        Me.pnl_その他.Controls.Add(Me.RadioButton21)
-        Me.pnl_その他.Controls.Add(Me.RadioButton22)
-        Me.pnl_その他.Controls.Add(Me.RadioButton23)
-        Me.pnl_その他.Controls.Add(Me.RadioButton6)
-        Me.pnl_その他.Controls.Add(Me.RadioButton7)
-        Me.pnl_その他.Controls.Add(Me.rdo特別管理加算Ⅰ)
-        Me.pnl_その他.Controls.Add(Me.rdo特別管理加算Ⅱ)
-        Me.pnl_その他.Location = New System.Drawing.Point(8, 20)
-        Me.pnl_その他.Name = "pnl_その他"
-        Me.pnl_その他.Size = New System.Drawing.Size(424, 190)
         '
         'pnl_サービス提供強化加算
         '
@@ -586,12 +663,19 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.pnl生活機能向上連携加算.Name = "pnl生活機能向上連携加算"
         Me.pnl生活機能向上連携加算.Size = New System.Drawing.Size(424, 78)
         '
-        'RadioButton1
+        'rdo特別管理加算Ⅰ
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(8, 20)
-        Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.rdo特別管理加算Ⅰ.Location = New System.Drawing.Point(8, 20)
+        Me.rdo特別管理加算Ⅰ.Name = "rdo特別管理加算Ⅰ"
+        Me.rdo特別管理加算Ⅰ.Size = New System.Drawing.Size(200, 22)
+        Me.rdo特別管理加算Ⅰ.Text = "rdo特別管理加算Ⅰ"
+        '
+        'rdo特別管理加算Ⅱ
+        '
+        Me.rdo特別管理加算Ⅱ.Location = New System.Drawing.Point(216, 20)
+        Me.rdo特別管理加算Ⅱ.Name = "rdo特別管理加算Ⅱ"
+        Me.rdo特別管理加算Ⅱ.Size = New System.Drawing.Size(200, 22)
+        Me.rdo特別管理加算Ⅱ.Text = "rdo特別管理加算Ⅱ"
         '
         'RadioButton10
         '
@@ -635,20 +719,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.RadioButton15.Size = New System.Drawing.Size(200, 22)
         Me.RadioButton15.Text = "RadioButton15"
         '
-        'RadioButton16
-        '
-        Me.RadioButton16.Location = New System.Drawing.Point(216, 20)
-        Me.RadioButton16.Name = "RadioButton16"
-        Me.RadioButton16.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton16.Text = "RadioButton16"
-        '
-        'RadioButton17
-        '
-        Me.RadioButton17.Location = New System.Drawing.Point(8, 48)
-        Me.RadioButton17.Name = "RadioButton17"
-        Me.RadioButton17.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton17.Text = "RadioButton17"
-        '
         'RadioButton18
         '
         Me.RadioButton18.Location = New System.Drawing.Point(8, 48)
@@ -662,48 +732,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.RadioButton19.Name = "RadioButton19"
         Me.RadioButton19.Size = New System.Drawing.Size(200, 22)
         Me.RadioButton19.Text = "RadioButton19"
-        '
-        'RadioButton20
-        '
-        Me.RadioButton20.Location = New System.Drawing.Point(216, 48)
-        Me.RadioButton20.Name = "RadioButton20"
-        Me.RadioButton20.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton20.Text = "RadioButton20"
-        '
-        'RadioButton21
-        '
-        Me.RadioButton21.Location = New System.Drawing.Point(8, 76)
-        Me.RadioButton21.Name = "RadioButton21"
-        Me.RadioButton21.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton21.Text = "RadioButton21"
-        '
-        'RadioButton22
-        '
-        Me.RadioButton22.Location = New System.Drawing.Point(216, 76)
-        Me.RadioButton22.Name = "RadioButton22"
-        Me.RadioButton22.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton22.Text = "RadioButton22"
-        '
-        'RadioButton23
-        '
-        Me.RadioButton23.Location = New System.Drawing.Point(8, 104)
-        Me.RadioButton23.Name = "RadioButton23"
-        Me.RadioButton23.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton23.Text = "RadioButton23"
-        '
-        'RadioButton6
-        '
-        Me.RadioButton6.Location = New System.Drawing.Point(216, 104)
-        Me.RadioButton6.Name = "RadioButton6"
-        Me.RadioButton6.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton6.Text = "RadioButton6"
-        '
-        'RadioButton7
-        '
-        Me.RadioButton7.Location = New System.Drawing.Point(8, 132)
-        Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton7.Text = "RadioButton7"
         '
         'RadioButton8
         '
@@ -838,20 +866,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.rb処遇改善加算Ⅴ.Size = New System.Drawing.Size(200, 22)
         Me.rb処遇改善加算Ⅴ.Text = "処遇改善加算Ⅴ"
         '
-        'rdo特別管理加算Ⅰ
-        '
-        Me.rdo特別管理加算Ⅰ.Location = New System.Drawing.Point(216, 132)
-        Me.rdo特別管理加算Ⅰ.Name = "rdo特別管理加算Ⅰ"
-        Me.rdo特別管理加算Ⅰ.Size = New System.Drawing.Size(200, 22)
-        Me.rdo特別管理加算Ⅰ.Text = "rdo特別管理加算Ⅰ"
-        '
-        'rdo特別管理加算Ⅱ
-        '
-        Me.rdo特別管理加算Ⅱ.Location = New System.Drawing.Point(8, 160)
-        Me.rdo特別管理加算Ⅱ.Name = "rdo特別管理加算Ⅱ"
-        Me.rdo特別管理加算Ⅱ.Size = New System.Drawing.Size(200, 22)
-        Me.rdo特別管理加算Ⅱ.Text = "rdo特別管理加算Ⅱ"
-        '
         'f吹き出し_76_定期巡回随時訪問介護看護
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
@@ -882,7 +896,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.Controls.Add(Me.cmb資格者区分)
         Me.Controls.Add(Me.dateカレンダー)
         Me.Controls.Add(Me.date死亡日)
-        Me.Controls.Add(Me.grp_その他)
         Me.Controls.Add(Me.grp_サービス提供強化加算)
         Me.Controls.Add(Me.grp_サービス種別)
         Me.Controls.Add(Me.grp_介護職員処遇改善加算)
@@ -902,6 +915,10 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.Controls.Add(Me.lbl日割り期間)
         Me.Controls.Add(Me.panelターミナルケア)
         Me.Controls.Add(Me.picタイトル)
+        Me.Controls.Add(Me.pnl定期巡回サービス種別)
+        Me.Controls.Add(Me.pnl特別管理加算)
+        Me.Controls.Add(Me.pnl看護サービス)
+        Me.Controls.Add(Me.pnl訪問介護看護費区分)
         Me.Controls.Add(Me.pnl退院時共同指導)
         Me.Controls.Add(Me.time終了時間)
         Me.Controls.Add(Me.time開始時間)
@@ -912,7 +929,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.Text = "f吹き出し_76_定期巡回随時訪問介護看護"
         CType(Me.base背景, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picタイトル, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.grp_その他.ResumeLayout(False)
         Me.grp_サービス提供強化加算.ResumeLayout(False)
         Me.grp_サービス種別.ResumeLayout(False)
         Me.grp_介護職員処遇改善加算.ResumeLayout(False)
@@ -921,8 +937,11 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.grp_生活機能向上連携加算.ResumeLayout(False)
         Me.grp_給付単位.ResumeLayout(False)
         Me.panelターミナルケア.ResumeLayout(False)
+        Me.pnl定期巡回サービス種別.ResumeLayout(False)
+        Me.pnl特別管理加算.ResumeLayout(False)
+        Me.pnl看護サービス.ResumeLayout(False)
+        Me.pnl訪問介護看護費区分.ResumeLayout(False)
         Me.pnl退院時共同指導.ResumeLayout(False)
-        Me.pnl_その他.ResumeLayout(False)
         Me.pnl_サービス提供強化加算.ResumeLayout(False)
         Me.pnl_サービス種別.ResumeLayout(False)
         Me.pnl_介護職員処遇改善加算.ResumeLayout(False)
@@ -960,7 +979,6 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
     Friend WithEvents cmb資格者区分 As System.Windows.Forms.ComboBox
     Friend WithEvents dateカレンダー As FirstCareV5.MyCalendar
     Friend WithEvents date死亡日 As FirstCareV5.MyDate
-    Friend WithEvents grp_その他 As System.Windows.Forms.GroupBox
     Friend WithEvents grp_サービス提供強化加算 As System.Windows.Forms.GroupBox
     Friend WithEvents grp_サービス種別 As System.Windows.Forms.GroupBox
     Friend WithEvents grp_介護職員処遇改善加算 As System.Windows.Forms.GroupBox
@@ -980,13 +998,25 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
     Friend WithEvents lbl日割り期間 As System.Windows.Forms.Label
     Friend WithEvents panelターミナルケア As System.Windows.Forms.Panel
     Friend WithEvents picタイトル As System.Windows.Forms.PictureBox
+    Friend WithEvents pnl定期巡回サービス種別 As System.Windows.Forms.Panel
+    Friend WithEvents pnl特別管理加算 As System.Windows.Forms.Panel
+    Friend WithEvents pnl看護サービス As System.Windows.Forms.Panel
+    Friend WithEvents pnl訪問介護看護費区分 As System.Windows.Forms.Panel
     Friend WithEvents pnl退院時共同指導 As System.Windows.Forms.Panel
     Friend WithEvents time終了時間 As FirstCareV5.MyTime
     Friend WithEvents time開始時間 As FirstCareV5.MyTime
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton16 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton17 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton20 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton21 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton22 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton23 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
     Friend WithEvents chkターミナルケア As System.Windows.Forms.CheckBox
     Friend WithEvents date退院時共同指導加算1回目_指導日 As FirstCareV5.MyDate
     Friend WithEvents date退院時共同指導加算2回目_指導日 As FirstCareV5.MyDate
-    Friend WithEvents pnl_その他 As System.Windows.Forms.Panel
     Friend WithEvents pnl_サービス提供強化加算 As System.Windows.Forms.Panel
     Friend WithEvents pnl_サービス種別 As System.Windows.Forms.Panel
     Friend WithEvents pnl_介護職員処遇改善加算 As System.Windows.Forms.Panel
@@ -994,23 +1024,16 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
     Friend WithEvents pnl_給付単位 As System.Windows.Forms.Panel
     Friend WithEvents pnl特定処遇改善加算 As System.Windows.Forms.Panel
     Friend WithEvents pnl生活機能向上連携加算 As System.Windows.Forms.Panel
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo特別管理加算Ⅰ As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo特別管理加算Ⅱ As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton10 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton11 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton12 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton13 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton14 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton15 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton16 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton17 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton18 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton19 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton20 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton21 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton22 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton23 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton9 As System.Windows.Forms.RadioButton
     Friend WithEvents radioサービス種別_初期加算 As System.Windows.Forms.RadioButton
@@ -1030,6 +1053,4 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
     Friend WithEvents radio給付単位_日割り As System.Windows.Forms.RadioButton
     Friend WithEvents radio給付単位_１ヶ月 As System.Windows.Forms.RadioButton
     Friend WithEvents rb処遇改善加算Ⅴ As System.Windows.Forms.RadioButton
-    Friend WithEvents rdo特別管理加算Ⅰ As System.Windows.Forms.RadioButton
-    Friend WithEvents rdo特別管理加算Ⅱ As System.Windows.Forms.RadioButton
 End Class
