@@ -29,7 +29,6 @@ Partial Public Class f予定管理_TOP画面
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.cmb対象年月 = New System.Windows.Forms.ComboBox()
         Me.grpケアマネ進捗状況 = New System.Windows.Forms.GroupBox()
-        Me.lblケアマネ_支援事業所名 = New System.Windows.Forms.Label()
         Me.lbl事業計 = New System.Windows.Forms.Label()
         Me.lbl人数暫定_事業 = New System.Windows.Forms.Label()
         Me.lbl人数暫定_要介護 = New System.Windows.Forms.Label()
@@ -47,7 +46,6 @@ Partial Public Class f予定管理_TOP画面
         Me.lbl係数_暫定_事業 = New System.Windows.Forms.Label()
         Me.lbl係数_暫定_要介護 = New System.Windows.Forms.Label()
         Me.lbl係数_暫定_要支援 = New System.Windows.Forms.Label()
-        Me.lbl全体進捗率 = New System.Windows.Forms.Label()
         Me.lbl全利用者数 = New System.Windows.Forms.Label()
         Me.lbl割合暫定_事業 = New System.Windows.Forms.Label()
         Me.lbl割合暫定_要介護 = New System.Windows.Forms.Label()
@@ -62,7 +60,6 @@ Partial Public Class f予定管理_TOP画面
         Me.lbl表示対象年月 = New System.Windows.Forms.Label()
         Me.lbl要介護計 = New System.Windows.Forms.Label()
         Me.lbl要支援計 = New System.Windows.Forms.Label()
-        Me.lbl見出し_確定_暫定_未作成 = New System.Windows.Forms.Label()
         Me.panel色暫定_事業 = New System.Windows.Forms.Panel()
         Me.panel色暫定_要介護 = New System.Windows.Forms.Panel()
         Me.panel色暫定_要支援 = New System.Windows.Forms.Panel()
@@ -74,17 +71,21 @@ Partial Public Class f予定管理_TOP画面
         Me.panel色確定_要支援 = New System.Windows.Forms.Panel()
         Me.pic背景_機能説明 = New System.Windows.Forms.PictureBox()
         Me.zBase全体進捗率 = New System.Windows.Forms.Panel()
+        Me.lblケアマネ_支援事業所名 = New System.Windows.Forms.Label()
+        Me.lblゲージ = New System.Windows.Forms.Label()
+        Me.lbl全体進捗率 = New System.Windows.Forms.Label()
+        Me.lbl見出し_確定_暫定_未作成 = New System.Windows.Forms.Label()
+        Me.pic棒グラフ_全体進捗率 = New System.Windows.Forms.PictureBox()
         Me.zBase棒グラフ = New System.Windows.Forms.Panel()
         Me.zサンプル_ケアマネ行 = New System.Windows.Forms.PictureBox()
-        Me.lblゲージ = New System.Windows.Forms.Label()
-        Me.pic棒グラフ_全体進捗率 = New System.Windows.Forms.PictureBox()
         Me.zBase機能説明.SuspendLayout()
         Me.zBase設定現況.SuspendLayout()
+        Me.grpケアマネ進捗状況.SuspendLayout()
         Me.zBase全体進捗率.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pic背景_機能説明, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.zサンプル_ケアマネ行, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pic棒グラフ_全体進捗率, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.zサンプル_ケアマネ行, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'btn表示内容_機能説明
@@ -114,7 +115,6 @@ Partial Public Class f予定管理_TOP画面
         Me.zBase設定現況.Controls.Add(Me.My円グラフ1)
         Me.zBase設定現況.Controls.Add(Me.cmb対象年月)
         Me.zBase設定現況.Controls.Add(Me.grpケアマネ進捗状況)
-        Me.zBase設定現況.Controls.Add(Me.lblケアマネ_支援事業所名)
         Me.zBase設定現況.Controls.Add(Me.lbl事業計)
         Me.zBase設定現況.Controls.Add(Me.lbl人数暫定_事業)
         Me.zBase設定現況.Controls.Add(Me.lbl人数暫定_要介護)
@@ -132,7 +132,6 @@ Partial Public Class f予定管理_TOP画面
         Me.zBase設定現況.Controls.Add(Me.lbl係数_暫定_事業)
         Me.zBase設定現況.Controls.Add(Me.lbl係数_暫定_要介護)
         Me.zBase設定現況.Controls.Add(Me.lbl係数_暫定_要支援)
-        Me.zBase設定現況.Controls.Add(Me.lbl全体進捗率)
         Me.zBase設定現況.Controls.Add(Me.lbl全利用者数)
         Me.zBase設定現況.Controls.Add(Me.lbl割合暫定_事業)
         Me.zBase設定現況.Controls.Add(Me.lbl割合暫定_要介護)
@@ -147,7 +146,6 @@ Partial Public Class f予定管理_TOP画面
         Me.zBase設定現況.Controls.Add(Me.lbl表示対象年月)
         Me.zBase設定現況.Controls.Add(Me.lbl要介護計)
         Me.zBase設定現況.Controls.Add(Me.lbl要支援計)
-        Me.zBase設定現況.Controls.Add(Me.lbl見出し_確定_暫定_未作成)
         Me.zBase設定現況.Controls.Add(Me.panel色暫定_事業)
         Me.zBase設定現況.Controls.Add(Me.panel色暫定_要介護)
         Me.zBase設定現況.Controls.Add(Me.panel色暫定_要支援)
@@ -158,11 +156,10 @@ Partial Public Class f予定管理_TOP画面
         Me.zBase設定現況.Controls.Add(Me.panel色確定_要介護)
         Me.zBase設定現況.Controls.Add(Me.panel色確定_要支援)
         Me.zBase設定現況.Controls.Add(Me.zBase全体進捗率)
-        Me.zBase設定現況.Controls.Add(Me.zBase棒グラフ)
-        Me.zBase設定現況.Controls.Add(Me.zサンプル_ケアマネ行)
-        Me.zBase設定現況.Location = New System.Drawing.Point(392, 8)
+        Me.zBase設定現況.Location = New System.Drawing.Point(8, 42)
         Me.zBase設定現況.Name = "zBase設定現況"
-        Me.zBase設定現況.Size = New System.Drawing.Size(618, 760)
+        Me.zBase設定現況.Size = New System.Drawing.Size(932, 870)
+        Me.zBase設定現況.AutoScroll = True
         '
         'My円グラフ1
         '
@@ -183,308 +180,292 @@ Partial Public Class f予定管理_TOP画面
         '
         'grpケアマネ進捗状況
         '
+        Me.grpケアマネ進捗状況.Controls.Add(Me.lblケアマネ_支援事業所名)
+        Me.grpケアマネ進捗状況.Controls.Add(Me.lblゲージ)
+        Me.grpケアマネ進捗状況.Controls.Add(Me.lbl見出し_確定_暫定_未作成)
+        Me.grpケアマネ進捗状況.Controls.Add(Me.zBase棒グラフ)
+        Me.grpケアマネ進捗状況.Controls.Add(Me.zサンプル_ケアマネ行)
         Me.grpケアマネ進捗状況.Location = New System.Drawing.Point(8, 226)
         Me.grpケアマネ進捗状況.Name = "grpケアマネ進捗状況"
-        Me.grpケアマネ進捗状況.Size = New System.Drawing.Size(300, 120)
+        Me.grpケアマネ進捗状況.Size = New System.Drawing.Size(916, 260)
         Me.grpケアマネ進捗状況.Text = "ケアマネ進捗状況"
-        '
-        'lblケアマネ_支援事業所名
-        '
-        Me.lblケアマネ_支援事業所名.Location = New System.Drawing.Point(316, 226)
-        Me.lblケアマネ_支援事業所名.Name = "lblケアマネ_支援事業所名"
-        Me.lblケアマネ_支援事業所名.Size = New System.Drawing.Size(150, 20)
-        Me.lblケアマネ_支援事業所名.Text = "ケアマネ_支援事業所名"
         '
         'lbl事業計
         '
-        Me.lbl事業計.Location = New System.Drawing.Point(8, 352)
+        Me.lbl事業計.Location = New System.Drawing.Point(8, 492)
         Me.lbl事業計.Name = "lbl事業計"
         Me.lbl事業計.Size = New System.Drawing.Size(150, 20)
         Me.lbl事業計.Text = "事業計"
         '
         'lbl人数暫定_事業
         '
-        Me.lbl人数暫定_事業.Location = New System.Drawing.Point(166, 352)
+        Me.lbl人数暫定_事業.Location = New System.Drawing.Point(166, 492)
         Me.lbl人数暫定_事業.Name = "lbl人数暫定_事業"
         Me.lbl人数暫定_事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数暫定_事業.Text = "人数暫定_事業"
         '
         'lbl人数暫定_要介護
         '
-        Me.lbl人数暫定_要介護.Location = New System.Drawing.Point(324, 352)
+        Me.lbl人数暫定_要介護.Location = New System.Drawing.Point(324, 492)
         Me.lbl人数暫定_要介護.Name = "lbl人数暫定_要介護"
         Me.lbl人数暫定_要介護.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数暫定_要介護.Text = "人数暫定_要介護"
         '
         'lbl人数暫定_要支援
         '
-        Me.lbl人数暫定_要支援.Location = New System.Drawing.Point(8, 378)
+        Me.lbl人数暫定_要支援.Location = New System.Drawing.Point(8, 518)
         Me.lbl人数暫定_要支援.Name = "lbl人数暫定_要支援"
         Me.lbl人数暫定_要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数暫定_要支援.Text = "人数暫定_要支援"
         '
         'lbl人数未作成_事業
         '
-        Me.lbl人数未作成_事業.Location = New System.Drawing.Point(166, 378)
+        Me.lbl人数未作成_事業.Location = New System.Drawing.Point(166, 518)
         Me.lbl人数未作成_事業.Name = "lbl人数未作成_事業"
         Me.lbl人数未作成_事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数未作成_事業.Text = "人数未作成_事業"
         '
         'lbl人数未作成_要介護
         '
-        Me.lbl人数未作成_要介護.Location = New System.Drawing.Point(324, 378)
+        Me.lbl人数未作成_要介護.Location = New System.Drawing.Point(324, 518)
         Me.lbl人数未作成_要介護.Name = "lbl人数未作成_要介護"
         Me.lbl人数未作成_要介護.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数未作成_要介護.Text = "人数未作成_要介護"
         '
         'lbl人数未作成_要支援
         '
-        Me.lbl人数未作成_要支援.Location = New System.Drawing.Point(8, 404)
+        Me.lbl人数未作成_要支援.Location = New System.Drawing.Point(8, 544)
         Me.lbl人数未作成_要支援.Name = "lbl人数未作成_要支援"
         Me.lbl人数未作成_要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数未作成_要支援.Text = "人数未作成_要支援"
         '
         'lbl人数確定_事業
         '
-        Me.lbl人数確定_事業.Location = New System.Drawing.Point(166, 404)
+        Me.lbl人数確定_事業.Location = New System.Drawing.Point(166, 544)
         Me.lbl人数確定_事業.Name = "lbl人数確定_事業"
         Me.lbl人数確定_事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数確定_事業.Text = "人数確定_事業"
         '
         'lbl人数確定_要介護
         '
-        Me.lbl人数確定_要介護.Location = New System.Drawing.Point(324, 404)
+        Me.lbl人数確定_要介護.Location = New System.Drawing.Point(324, 544)
         Me.lbl人数確定_要介護.Name = "lbl人数確定_要介護"
         Me.lbl人数確定_要介護.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数確定_要介護.Text = "人数確定_要介護"
         '
         'lbl人数確定_要支援
         '
-        Me.lbl人数確定_要支援.Location = New System.Drawing.Point(8, 430)
+        Me.lbl人数確定_要支援.Location = New System.Drawing.Point(8, 570)
         Me.lbl人数確定_要支援.Name = "lbl人数確定_要支援"
         Me.lbl人数確定_要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数確定_要支援.Text = "人数確定_要支援"
         '
         'lbl係数_全事業
         '
-        Me.lbl係数_全事業.Location = New System.Drawing.Point(166, 430)
+        Me.lbl係数_全事業.Location = New System.Drawing.Point(166, 570)
         Me.lbl係数_全事業.Name = "lbl係数_全事業"
         Me.lbl係数_全事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl係数_全事業.Text = "係数_全事業"
         '
         'lbl係数_全事業2
         '
-        Me.lbl係数_全事業2.Location = New System.Drawing.Point(324, 430)
+        Me.lbl係数_全事業2.Location = New System.Drawing.Point(324, 570)
         Me.lbl係数_全事業2.Name = "lbl係数_全事業2"
         Me.lbl係数_全事業2.Size = New System.Drawing.Size(150, 20)
         Me.lbl係数_全事業2.Text = "係数_全事業2"
         '
         'lbl係数_全要支援
         '
-        Me.lbl係数_全要支援.Location = New System.Drawing.Point(8, 456)
+        Me.lbl係数_全要支援.Location = New System.Drawing.Point(8, 596)
         Me.lbl係数_全要支援.Name = "lbl係数_全要支援"
         Me.lbl係数_全要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl係数_全要支援.Text = "係数_全要支援"
         '
         'lbl係数_全要支援2
         '
-        Me.lbl係数_全要支援2.Location = New System.Drawing.Point(166, 456)
+        Me.lbl係数_全要支援2.Location = New System.Drawing.Point(166, 596)
         Me.lbl係数_全要支援2.Name = "lbl係数_全要支援2"
         Me.lbl係数_全要支援2.Size = New System.Drawing.Size(150, 20)
         Me.lbl係数_全要支援2.Text = "係数_全要支援2"
         '
         'lbl係数_暫定_事業
         '
-        Me.lbl係数_暫定_事業.Location = New System.Drawing.Point(324, 456)
+        Me.lbl係数_暫定_事業.Location = New System.Drawing.Point(324, 596)
         Me.lbl係数_暫定_事業.Name = "lbl係数_暫定_事業"
         Me.lbl係数_暫定_事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl係数_暫定_事業.Text = "係数_暫定_事業"
         '
         'lbl係数_暫定_要介護
         '
-        Me.lbl係数_暫定_要介護.Location = New System.Drawing.Point(8, 482)
+        Me.lbl係数_暫定_要介護.Location = New System.Drawing.Point(8, 622)
         Me.lbl係数_暫定_要介護.Name = "lbl係数_暫定_要介護"
         Me.lbl係数_暫定_要介護.Size = New System.Drawing.Size(150, 20)
         Me.lbl係数_暫定_要介護.Text = "係数_暫定_要介護"
         '
         'lbl係数_暫定_要支援
         '
-        Me.lbl係数_暫定_要支援.Location = New System.Drawing.Point(166, 482)
+        Me.lbl係数_暫定_要支援.Location = New System.Drawing.Point(166, 622)
         Me.lbl係数_暫定_要支援.Name = "lbl係数_暫定_要支援"
         Me.lbl係数_暫定_要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl係数_暫定_要支援.Text = "係数_暫定_要支援"
         '
-        'lbl全体進捗率
-        '
-        Me.lbl全体進捗率.Location = New System.Drawing.Point(324, 482)
-        Me.lbl全体進捗率.Name = "lbl全体進捗率"
-        Me.lbl全体進捗率.Size = New System.Drawing.Size(150, 20)
-        Me.lbl全体進捗率.Text = "全体進捗率"
-        '
         'lbl全利用者数
         '
-        Me.lbl全利用者数.Location = New System.Drawing.Point(8, 508)
+        Me.lbl全利用者数.Location = New System.Drawing.Point(324, 622)
         Me.lbl全利用者数.Name = "lbl全利用者数"
         Me.lbl全利用者数.Size = New System.Drawing.Size(150, 20)
         Me.lbl全利用者数.Text = "全利用者数"
         '
         'lbl割合暫定_事業
         '
-        Me.lbl割合暫定_事業.Location = New System.Drawing.Point(166, 508)
+        Me.lbl割合暫定_事業.Location = New System.Drawing.Point(8, 648)
         Me.lbl割合暫定_事業.Name = "lbl割合暫定_事業"
         Me.lbl割合暫定_事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合暫定_事業.Text = "割合暫定_事業"
         '
         'lbl割合暫定_要介護
         '
-        Me.lbl割合暫定_要介護.Location = New System.Drawing.Point(324, 508)
+        Me.lbl割合暫定_要介護.Location = New System.Drawing.Point(166, 648)
         Me.lbl割合暫定_要介護.Name = "lbl割合暫定_要介護"
         Me.lbl割合暫定_要介護.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合暫定_要介護.Text = "割合暫定_要介護"
         '
         'lbl割合暫定_要支援
         '
-        Me.lbl割合暫定_要支援.Location = New System.Drawing.Point(8, 534)
+        Me.lbl割合暫定_要支援.Location = New System.Drawing.Point(324, 648)
         Me.lbl割合暫定_要支援.Name = "lbl割合暫定_要支援"
         Me.lbl割合暫定_要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合暫定_要支援.Text = "割合暫定_要支援"
         '
         'lbl割合未作成_事業
         '
-        Me.lbl割合未作成_事業.Location = New System.Drawing.Point(166, 534)
+        Me.lbl割合未作成_事業.Location = New System.Drawing.Point(8, 674)
         Me.lbl割合未作成_事業.Name = "lbl割合未作成_事業"
         Me.lbl割合未作成_事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合未作成_事業.Text = "割合未作成_事業"
         '
         'lbl割合未作成_要介護
         '
-        Me.lbl割合未作成_要介護.Location = New System.Drawing.Point(324, 534)
+        Me.lbl割合未作成_要介護.Location = New System.Drawing.Point(166, 674)
         Me.lbl割合未作成_要介護.Name = "lbl割合未作成_要介護"
         Me.lbl割合未作成_要介護.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合未作成_要介護.Text = "割合未作成_要介護"
         '
         'lbl割合未作成_要支援
         '
-        Me.lbl割合未作成_要支援.Location = New System.Drawing.Point(8, 560)
+        Me.lbl割合未作成_要支援.Location = New System.Drawing.Point(324, 674)
         Me.lbl割合未作成_要支援.Name = "lbl割合未作成_要支援"
         Me.lbl割合未作成_要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合未作成_要支援.Text = "割合未作成_要支援"
         '
         'lbl割合確定_事業
         '
-        Me.lbl割合確定_事業.Location = New System.Drawing.Point(166, 560)
+        Me.lbl割合確定_事業.Location = New System.Drawing.Point(8, 700)
         Me.lbl割合確定_事業.Name = "lbl割合確定_事業"
         Me.lbl割合確定_事業.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合確定_事業.Text = "割合確定_事業"
         '
         'lbl割合確定_要介護
         '
-        Me.lbl割合確定_要介護.Location = New System.Drawing.Point(324, 560)
+        Me.lbl割合確定_要介護.Location = New System.Drawing.Point(166, 700)
         Me.lbl割合確定_要介護.Name = "lbl割合確定_要介護"
         Me.lbl割合確定_要介護.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合確定_要介護.Text = "割合確定_要介護"
         '
         'lbl割合確定_要支援
         '
-        Me.lbl割合確定_要支援.Location = New System.Drawing.Point(8, 586)
+        Me.lbl割合確定_要支援.Location = New System.Drawing.Point(324, 700)
         Me.lbl割合確定_要支援.Name = "lbl割合確定_要支援"
         Me.lbl割合確定_要支援.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合確定_要支援.Text = "割合確定_要支援"
         '
         'lbl申請中利用者コメント
         '
-        Me.lbl申請中利用者コメント.Location = New System.Drawing.Point(166, 586)
+        Me.lbl申請中利用者コメント.Location = New System.Drawing.Point(8, 726)
         Me.lbl申請中利用者コメント.Name = "lbl申請中利用者コメント"
         Me.lbl申請中利用者コメント.Size = New System.Drawing.Size(150, 20)
         Me.lbl申請中利用者コメント.Text = "申請中利用者コメント"
         '
         'lbl表示対象年月
         '
-        Me.lbl表示対象年月.Location = New System.Drawing.Point(324, 586)
+        Me.lbl表示対象年月.Location = New System.Drawing.Point(166, 726)
         Me.lbl表示対象年月.Name = "lbl表示対象年月"
         Me.lbl表示対象年月.Size = New System.Drawing.Size(150, 20)
         Me.lbl表示対象年月.Text = "表示対象年月"
         '
         'lbl要介護計
         '
-        Me.lbl要介護計.Location = New System.Drawing.Point(8, 612)
+        Me.lbl要介護計.Location = New System.Drawing.Point(324, 726)
         Me.lbl要介護計.Name = "lbl要介護計"
         Me.lbl要介護計.Size = New System.Drawing.Size(150, 20)
         Me.lbl要介護計.Text = "要介護計"
         '
         'lbl要支援計
         '
-        Me.lbl要支援計.Location = New System.Drawing.Point(166, 612)
+        Me.lbl要支援計.Location = New System.Drawing.Point(8, 752)
         Me.lbl要支援計.Name = "lbl要支援計"
         Me.lbl要支援計.Size = New System.Drawing.Size(150, 20)
         Me.lbl要支援計.Text = "要支援計"
         '
-        'lbl見出し_確定_暫定_未作成
-        '
-        Me.lbl見出し_確定_暫定_未作成.Location = New System.Drawing.Point(324, 612)
-        Me.lbl見出し_確定_暫定_未作成.Name = "lbl見出し_確定_暫定_未作成"
-        Me.lbl見出し_確定_暫定_未作成.Size = New System.Drawing.Size(150, 20)
-        Me.lbl見出し_確定_暫定_未作成.Text = "見出し_確定_暫定_未作成"
-        '
         'panel色暫定_事業
         '
-        Me.panel色暫定_事業.Location = New System.Drawing.Point(482, 612)
+        Me.panel色暫定_事業.Location = New System.Drawing.Point(166, 752)
         Me.panel色暫定_事業.Name = "panel色暫定_事業"
         Me.panel色暫定_事業.Size = New System.Drawing.Size(60, 20)
         Me.panel色暫定_事業.BackColor = Color.FromArgb(79, 129, 189)
         '
         'panel色暫定_要介護
         '
-        Me.panel色暫定_要介護.Location = New System.Drawing.Point(550, 612)
+        Me.panel色暫定_要介護.Location = New System.Drawing.Point(234, 752)
         Me.panel色暫定_要介護.Name = "panel色暫定_要介護"
         Me.panel色暫定_要介護.Size = New System.Drawing.Size(60, 20)
         Me.panel色暫定_要介護.BackColor = Color.FromArgb(192, 80, 77)
         '
         'panel色暫定_要支援
         '
-        Me.panel色暫定_要支援.Location = New System.Drawing.Point(8, 638)
+        Me.panel色暫定_要支援.Location = New System.Drawing.Point(302, 752)
         Me.panel色暫定_要支援.Name = "panel色暫定_要支援"
         Me.panel色暫定_要支援.Size = New System.Drawing.Size(60, 20)
         Me.panel色暫定_要支援.BackColor = Color.FromArgb(155, 187, 89)
         '
         'panel色未作成_事業
         '
-        Me.panel色未作成_事業.Location = New System.Drawing.Point(76, 638)
+        Me.panel色未作成_事業.Location = New System.Drawing.Point(370, 752)
         Me.panel色未作成_事業.Name = "panel色未作成_事業"
         Me.panel色未作成_事業.Size = New System.Drawing.Size(60, 20)
         Me.panel色未作成_事業.BackColor = Color.FromArgb(128, 100, 162)
         '
         'panel色未作成_要介護
         '
-        Me.panel色未作成_要介護.Location = New System.Drawing.Point(144, 638)
+        Me.panel色未作成_要介護.Location = New System.Drawing.Point(438, 752)
         Me.panel色未作成_要介護.Name = "panel色未作成_要介護"
         Me.panel色未作成_要介護.Size = New System.Drawing.Size(60, 20)
         Me.panel色未作成_要介護.BackColor = Color.FromArgb(75, 172, 198)
         '
         'panel色未作成_要支援
         '
-        Me.panel色未作成_要支援.Location = New System.Drawing.Point(212, 638)
+        Me.panel色未作成_要支援.Location = New System.Drawing.Point(506, 752)
         Me.panel色未作成_要支援.Name = "panel色未作成_要支援"
         Me.panel色未作成_要支援.Size = New System.Drawing.Size(60, 20)
         Me.panel色未作成_要支援.BackColor = Color.FromArgb(247, 150, 70)
         '
         'panel色確定_事業
         '
-        Me.panel色確定_事業.Location = New System.Drawing.Point(280, 638)
+        Me.panel色確定_事業.Location = New System.Drawing.Point(8, 778)
         Me.panel色確定_事業.Name = "panel色確定_事業"
         Me.panel色確定_事業.Size = New System.Drawing.Size(60, 20)
         Me.panel色確定_事業.BackColor = Color.FromArgb(44, 77, 117)
         '
         'panel色確定_要介護
         '
-        Me.panel色確定_要介護.Location = New System.Drawing.Point(348, 638)
+        Me.panel色確定_要介護.Location = New System.Drawing.Point(76, 778)
         Me.panel色確定_要介護.Name = "panel色確定_要介護"
         Me.panel色確定_要介護.Size = New System.Drawing.Size(60, 20)
         Me.panel色確定_要介護.BackColor = Color.FromArgb(119, 44, 42)
         '
         'panel色確定_要支援
         '
-        Me.panel色確定_要支援.Location = New System.Drawing.Point(416, 638)
+        Me.panel色確定_要支援.Location = New System.Drawing.Point(144, 778)
         Me.panel色確定_要支援.Name = "panel色確定_要支援"
         Me.panel色確定_要支援.Size = New System.Drawing.Size(60, 20)
         Me.panel色確定_要支援.BackColor = Color.FromArgb(95, 117, 48)
@@ -496,37 +477,59 @@ Partial Public Class f予定管理_TOP画面
         '
         'zBase全体進捗率
         '
-        Me.zBase全体進捗率.Controls.Add(Me.lblゲージ)
+        Me.zBase全体進捗率.Controls.Add(Me.lbl全体進捗率)
         Me.zBase全体進捗率.Controls.Add(Me.pic棒グラフ_全体進捗率)
-        Me.zBase全体進捗率.Location = New System.Drawing.Point(8, 664)
+        Me.zBase全体進捗率.Location = New System.Drawing.Point(8, 804)
         Me.zBase全体進捗率.Name = "zBase全体進捗率"
-        Me.zBase全体進捗率.Size = New System.Drawing.Size(274, 88)
+        Me.zBase全体進捗率.Size = New System.Drawing.Size(574, 58)
         '
-        'zBase棒グラフ
+        'lblケアマネ_支援事業所名
         '
-        Me.zBase棒グラフ.Location = New System.Drawing.Point(290, 664)
-        Me.zBase棒グラフ.Name = "zBase棒グラフ"
-        Me.zBase棒グラフ.Size = New System.Drawing.Size(60, 20)
-        '
-        'zサンプル_ケアマネ行
-        '
-        Me.zサンプル_ケアマネ行.Location = New System.Drawing.Point(358, 664)
-        Me.zサンプル_ケアマネ行.Name = "zサンプル_ケアマネ行"
-        Me.zサンプル_ケアマネ行.Size = New System.Drawing.Size(100, 60)
-        Me.zサンプル_ケアマネ行.Visible = False
+        Me.lblケアマネ_支援事業所名.Location = New System.Drawing.Point(8, 20)
+        Me.lblケアマネ_支援事業所名.Name = "lblケアマネ_支援事業所名"
+        Me.lblケアマネ_支援事業所名.Size = New System.Drawing.Size(150, 20)
+        Me.lblケアマネ_支援事業所名.Text = "ケアマネ_支援事業所名"
         '
         'lblゲージ
         '
-        Me.lblゲージ.Location = New System.Drawing.Point(8, 20)
+        Me.lblゲージ.Location = New System.Drawing.Point(166, 20)
         Me.lblゲージ.Name = "lblゲージ"
-        Me.lblゲージ.Size = New System.Drawing.Size(150, 20)
+        Me.lblゲージ.Size = New System.Drawing.Size(400, 20)
         Me.lblゲージ.Text = "ゲージ"
+        '
+        'lbl全体進捗率
+        '
+        Me.lbl全体進捗率.Location = New System.Drawing.Point(8, 20)
+        Me.lbl全体進捗率.Name = "lbl全体進捗率"
+        Me.lbl全体進捗率.Size = New System.Drawing.Size(150, 20)
+        Me.lbl全体進捗率.Text = "全体進捗率"
+        '
+        'lbl見出し_確定_暫定_未作成
+        '
+        Me.lbl見出し_確定_暫定_未作成.Location = New System.Drawing.Point(8, 46)
+        Me.lbl見出し_確定_暫定_未作成.Name = "lbl見出し_確定_暫定_未作成"
+        Me.lbl見出し_確定_暫定_未作成.Size = New System.Drawing.Size(150, 20)
+        Me.lbl見出し_確定_暫定_未作成.Text = "見出し_確定_暫定_未作成"
         '
         'pic棒グラフ_全体進捗率
         '
         Me.pic棒グラフ_全体進捗率.Location = New System.Drawing.Point(166, 20)
         Me.pic棒グラフ_全体進捗率.Name = "pic棒グラフ_全体進捗率"
-        Me.pic棒グラフ_全体進捗率.Size = New System.Drawing.Size(100, 60)
+        Me.pic棒グラフ_全体進捗率.Size = New System.Drawing.Size(400, 30)
+        '
+        'zBase棒グラフ
+        '
+        Me.zBase棒グラフ.Location = New System.Drawing.Point(8, 72)
+        Me.zBase棒グラフ.Name = "zBase棒グラフ"
+        Me.zBase棒グラフ.Size = New System.Drawing.Size(900, 150)
+        Me.zBase棒グラフ.AutoScroll = True
+        '
+        'zサンプル_ケアマネ行
+        '
+        Me.zサンプル_ケアマネ行.Location = New System.Drawing.Point(8, 228)
+        Me.zサンプル_ケアマネ行.Name = "zサンプル_ケアマネ行"
+        Me.zサンプル_ケアマネ行.Size = New System.Drawing.Size(895, 24)
+        Me.zサンプル_ケアマネ行.Visible = False
         '
         'f予定管理_TOP画面
         '
@@ -543,10 +546,11 @@ Partial Public Class f予定管理_TOP画面
         Me.Text = "f予定管理_TOP画面"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pic背景_機能説明, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.zサンプル_ケアマネ行, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pic棒グラフ_全体進捗率, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.zサンプル_ケアマネ行, System.ComponentModel.ISupportInitialize).EndInit()
         Me.zBase機能説明.ResumeLayout(False)
         Me.zBase設定現況.ResumeLayout(False)
+        Me.grpケアマネ進捗状況.ResumeLayout(False)
         Me.zBase全体進捗率.ResumeLayout(False)
         Me.ResumeLayout(False)
 
@@ -560,7 +564,6 @@ Partial Public Class f予定管理_TOP画面
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents cmb対象年月 As System.Windows.Forms.ComboBox
     Friend WithEvents grpケアマネ進捗状況 As System.Windows.Forms.GroupBox
-    Friend WithEvents lblケアマネ_支援事業所名 As System.Windows.Forms.Label
     Friend WithEvents lbl事業計 As System.Windows.Forms.Label
     Friend WithEvents lbl人数暫定_事業 As System.Windows.Forms.Label
     Friend WithEvents lbl人数暫定_要介護 As System.Windows.Forms.Label
@@ -578,7 +581,6 @@ Partial Public Class f予定管理_TOP画面
     Friend WithEvents lbl係数_暫定_事業 As System.Windows.Forms.Label
     Friend WithEvents lbl係数_暫定_要介護 As System.Windows.Forms.Label
     Friend WithEvents lbl係数_暫定_要支援 As System.Windows.Forms.Label
-    Friend WithEvents lbl全体進捗率 As System.Windows.Forms.Label
     Friend WithEvents lbl全利用者数 As System.Windows.Forms.Label
     Friend WithEvents lbl割合暫定_事業 As System.Windows.Forms.Label
     Friend WithEvents lbl割合暫定_要介護 As System.Windows.Forms.Label
@@ -593,7 +595,6 @@ Partial Public Class f予定管理_TOP画面
     Friend WithEvents lbl表示対象年月 As System.Windows.Forms.Label
     Friend WithEvents lbl要介護計 As System.Windows.Forms.Label
     Friend WithEvents lbl要支援計 As System.Windows.Forms.Label
-    Friend WithEvents lbl見出し_確定_暫定_未作成 As System.Windows.Forms.Label
     Friend WithEvents panel色暫定_事業 As System.Windows.Forms.Panel
     Friend WithEvents panel色暫定_要介護 As System.Windows.Forms.Panel
     Friend WithEvents panel色暫定_要支援 As System.Windows.Forms.Panel
@@ -605,8 +606,11 @@ Partial Public Class f予定管理_TOP画面
     Friend WithEvents panel色確定_要支援 As System.Windows.Forms.Panel
     Friend WithEvents pic背景_機能説明 As System.Windows.Forms.PictureBox
     Friend WithEvents zBase全体進捗率 As System.Windows.Forms.Panel
+    Friend WithEvents lblケアマネ_支援事業所名 As System.Windows.Forms.Label
+    Friend WithEvents lblゲージ As System.Windows.Forms.Label
+    Friend WithEvents lbl全体進捗率 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し_確定_暫定_未作成 As System.Windows.Forms.Label
+    Friend WithEvents pic棒グラフ_全体進捗率 As System.Windows.Forms.PictureBox
     Friend WithEvents zBase棒グラフ As System.Windows.Forms.Panel
     Friend WithEvents zサンプル_ケアマネ行 As System.Windows.Forms.PictureBox
-    Friend WithEvents lblゲージ As System.Windows.Forms.Label
-    Friend WithEvents pic棒グラフ_全体進捗率 As System.Windows.Forms.PictureBox
 End Class

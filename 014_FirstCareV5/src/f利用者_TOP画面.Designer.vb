@@ -233,6 +233,7 @@ Partial Public Class f利用者_TOP画面
         Me.zBase統計情報.Location = New System.Drawing.Point(392, 8)
         Me.zBase統計情報.Name = "zBase統計情報"
         Me.zBase統計情報.Size = New System.Drawing.Size(620, 1032)
+        Me.zBase統計情報.AutoScroll = True
         '
         'Label1
         '

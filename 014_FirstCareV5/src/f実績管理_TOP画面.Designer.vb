@@ -324,6 +324,7 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase統計情報.Location = New System.Drawing.Point(8, 42)
         Me.zBase統計情報.Name = "zBase統計情報"
         Me.zBase統計情報.Size = New System.Drawing.Size(620, 1520)
+        Me.zBase統計情報.AutoScroll = True
         '
         'zBase設定現況
         '
@@ -355,6 +356,7 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase設定現況.Location = New System.Drawing.Point(8, 1568)
         Me.zBase設定現況.Name = "zBase設定現況"
         Me.zBase設定現況.Size = New System.Drawing.Size(582, 384)
+        Me.zBase設定現況.AutoScroll = True
         '
         'Label25
         '

@@ -92,6 +92,7 @@ Partial Public Class f施設利用管理_TOP画面
         Me.zBase統計情報.Location = New System.Drawing.Point(392, 8)
         Me.zBase統計情報.Name = "zBase統計情報"
         Me.zBase統計情報.Size = New System.Drawing.Size(582, 332)
+        Me.zBase統計情報.AutoScroll = True
         '
         'Label101
         '
