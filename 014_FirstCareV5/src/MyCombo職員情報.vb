@@ -77,13 +77,13 @@ Public Class MyCombo職員情報_検索
         _InitCombo検索(Nothing)
     End Sub
 
-    ''' <summary>Fills the list and selects the staff member with the given code (Nothing keeps _Selected職員Key).</summary>
-    Public Sub _InitCombo検索(ByVal 選択職員Key As String)
-        Dim key As String = If(選択職員Key, _Selected職員Key)
+    ''' <summary>Fills the list with the staff the finder accepts (Nothing: all) and keeps _Selected職員Key.</summary>
+    Public Sub _InitCombo検索(ByVal finder As Finder職員情報)
+        Dim key As String = _Selected職員Key
         Me.BeginUpdate()
         Me.Items.Clear()
         If _Isリスト先頭に空行あり Then Me.Items.Add(New cComboData(If(_空行のキャプション, ""), ""))
-        Add職員(Function(rd) Is指定サービス種類の職員(rd, _指定サービス種類))
+        Add職員(Function(rd) Is指定サービス種類の職員(rd, _指定サービス種類) AndAlso (finder Is Nothing OrElse finder.IsMatch(rd)))
         Me.EndUpdate()
         _Selected職員Key = key
     End Sub
