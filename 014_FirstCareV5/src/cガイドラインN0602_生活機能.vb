@@ -1,0 +1,69 @@
+''' <summary>
+''' Guideline sheet 生活機能. Written from its dispatch line (mRun_Brivaria) and its data class
+''' cデータ_ガイドラインN0602_生活機能, in the pattern of the other guideline sheets (cガイドライン02_家族状況): it binds its
+''' plain form to DB_TBL_NAME; the base class keeps the assessment and survey lists.
+''' </summary>
+Public Class cガイドラインN0602_生活機能
+    Inherits Abstractアセスメント_ガイドライン
+
+    Private WithEvents クライアントForm As fガイドラインN0602_生活機能
+    Public Overrides Sub クライアントForm_Nothing()
+        クライアントForm = Nothing
+    End Sub
+
+    Public Overrides ReadOnly Property 画面_クライアントForm As Form
+        Get
+            Return クライアントForm
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property 画面_利用者パネル As My利用者パネル
+        Get
+            Return クライアントForm.My利用者パネル1
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property 画面_ガイドラインボタン As Myガイドラインボタン
+        Get
+            Return クライアントForm.Myガイドラインボタン1
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property 画面_アセスメントSelectList As System.Windows.Forms.ComboBox
+        Get
+            Return クライアントForm.cmbアセスメント作成日
+        End Get
+    End Property
+    Public Overrides ReadOnly Property 画面_認定調査SelectList As System.Windows.Forms.ComboBox
+        Get
+            Return クライアントForm.cmb認定調査実施日
+        End Get
+    End Property
+    Public Const DB_TBL_NAME As String = "T_アセスメント_ガイドライン0602_生活機能"
+
+    Sub New()
+
+        クライアントForm = New fガイドラインN0602_生活機能
+
+        AddHandler_Sub()
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+
+        Dim items = MyBase.CreateControlList
+
+        SetContextMenu(DB_TBL_NAME, items, "")
+        mData = New cデータ_ガイドラインN0602_生活機能(items, DB_TBL_NAME)
+    End Sub
+
+    Private mData As cデータ_ガイドラインN0602_生活機能
+    Public Overrides ReadOnly Property PropData As Abstractデータ_アセスメント_ガイドライン
+        Get
+            Return mData
+        End Get
+    End Property
+
+    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
+        Return en.XXリスト表示.利用者情報リスト
+    End Function
+
+End Class

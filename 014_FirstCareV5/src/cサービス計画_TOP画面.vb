@@ -1,0 +1,158 @@
+''' <summary>
+''' TOP page of the service plan tab. Written from its dispatch line (mRun_Brivaria) in the pattern of the
+''' other TOP pages (c施設利用管理_TOP画面): a description page and a page of the counts
+''' c統計情報.Sum合計_サービス計画書 sums (no statistics permission exists for this tab).
+''' </summary>
+Public Class cサービス計画_TOP画面
+    Inherits c画面_基本
+
+    Private WithEvents クライアントForm As fサービス計画_TOP画面
+
+    ' Counts summed by c統計情報.Sum合計_サービス計画書 and shown on the statistics page.
+    Private 人数_1ヶ月_モニタリング_今月未作成_前月作成済み As Integer
+    Private 人数_1ヶ月_モニタリング_今月_前月ともに作成済み As Integer
+    Private 人数_1ヶ月_モニタリング_前々月以前に作成 As Integer
+    Private 人数_1ヶ月_モニタリング_データなし As Integer
+    Private 人数_1ヶ月_支援経過記録_今月未作成_前月作成済み As Integer
+    Private 人数_1ヶ月_支援経過記録_今月_前月ともに作成済み As Integer
+    Private 人数_1ヶ月_支援経過記録_前々月以前に作成 As Integer
+    Private 人数_1ヶ月_支援経過記録_データなし As Integer
+    Private 人数_3ヶ月_予防サービス計画書_1ヶ月未満 As Integer
+    Private 人数_3ヶ月_予防サービス計画書_2ヶ月未満 As Integer
+    Private 人数_3ヶ月_予防サービス計画書_3ヶ月未満 As Integer
+    Private 人数_3ヶ月_予防サービス計画書_4ヶ月未満 As Integer
+    Private 人数_3ヶ月_予防サービス計画書_4ヶ月以上 As Integer
+    Private 人数_3ヶ月_予防サービス計画書_データなし As Integer
+    Private 人数_6ヶ月_居宅サービス計画書_4ヶ月未満 As Integer
+    Private 人数_6ヶ月_居宅サービス計画書_5ヶ月未満 As Integer
+    Private 人数_6ヶ月_居宅サービス計画書_6ヶ月未満 As Integer
+    Private 人数_6ヶ月_居宅サービス計画書_7ヶ月未満 As Integer
+    Private 人数_6ヶ月_居宅サービス計画書_7ヶ月以上 As Integer
+    Private 人数_6ヶ月_居宅サービス計画書_データなし As Integer
+
+    Public Sub New()
+        クライアントForm = New fサービス計画_TOP画面
+        初期処理前_コントロール非表示()
+
+        With クライアントForm
+            .PictureBox1.Image = RunNew_タブボタン_タブシート.GetTOP画面背景Image(Run.MajorNo)
+            .pic背景_機能説明.Image = RunNew_タブボタン_タブシート.Get機能説明Image(Run.MinorNo)
+
+        End With
+
+        AddHandler クライアントForm.VisibleChanged, AddressOf クライアントForm_最小化
+        AddHandler クライアントForm.btn表示内容_機能説明.Click, AddressOf クライアントForm_btn機能説明Click
+        AddHandler クライアントForm.btn表示内容_統計情報.Click, AddressOf クライアントForm_btn統計情報Click
+
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+
+        Dim lst As List(Of cItemData) = CreateControlList()
+    End Sub
+
+    Public Overrides Sub クライアントForm_Myプログラム開始()
+        ' The counts are summed first so that the statistics page shows current figures.
+        If クライアントForm.btn表示内容_統計情報.Enabled Then calc統計情報()
+        dispPage(Run.PageNo)
+        初期処理前_コントロール全表示(DirectCast(Nothing, List(Of Control)))
+    End Sub
+
+    Private Sub calc統計情報()
+        c統計情報.Sum合計_サービス計画書(人数_1ヶ月_モニタリング_今月未作成_前月作成済み, 人数_1ヶ月_モニタリング_今月_前月ともに作成済み, 人数_1ヶ月_モニタリング_前々月以前に作成, 人数_1ヶ月_モニタリング_データなし, 人数_1ヶ月_支援経過記録_今月未作成_前月作成済み, 人数_1ヶ月_支援経過記録_今月_前月ともに作成済み, 人数_1ヶ月_支援経過記録_前々月以前に作成, 人数_1ヶ月_支援経過記録_データなし, 人数_3ヶ月_予防サービス計画書_1ヶ月未満, 人数_3ヶ月_予防サービス計画書_2ヶ月未満, 人数_3ヶ月_予防サービス計画書_3ヶ月未満, 人数_3ヶ月_予防サービス計画書_4ヶ月未満, 人数_3ヶ月_予防サービス計画書_4ヶ月以上, 人数_3ヶ月_予防サービス計画書_データなし, 人数_6ヶ月_居宅サービス計画書_4ヶ月未満, 人数_6ヶ月_居宅サービス計画書_5ヶ月未満, 人数_6ヶ月_居宅サービス計画書_6ヶ月未満, 人数_6ヶ月_居宅サービス計画書_7ヶ月未満, 人数_6ヶ月_居宅サービス計画書_7ヶ月以上, 人数_6ヶ月_居宅サービス計画書_データなし)
+    End Sub
+
+    Public Overrides Sub クライアントForm_Nothing()
+        クライアントForm = Nothing
+    End Sub
+
+    Public Overrides Function Getデータ_基本() As cデータ_基本
+        ' A TOP page only reads; it has no data of its own.
+        Return Nothing
+    End Function
+
+    Public Overrides Function Getフォーム_クライアント() As Form
+        Return クライアントForm
+    End Function
+
+    Public Overrides Function IsDataOK(isNew As Boolean) As Boolean
+        Return True
+    End Function
+
+    Private Sub クライアントForm_最小化(sender As Object, e As EventArgs)
+        If クライアントForm Is Nothing Then Exit Sub
+        If クライアントForm.Visible Then
+            カテゴリ別共通リスト_通常表示()
+        Else
+            カテゴリ別共通リスト_非表示()
+        End If
+    End Sub
+
+    Private Sub クライアントForm_btn機能説明Click(sender As Object, e As EventArgs)
+        Run.PageNo = 1
+        dispPage(Run.PageNo)
+    End Sub
+
+    Private Sub クライアントForm_btn統計情報Click(sender As Object, e As EventArgs)
+        Run.PageNo = 0
+        calc統計情報()
+        dispPage(Run.PageNo)
+    End Sub
+
+    ''' <summary>
+    ''' 0 shows the statistics and 1 the description; the button of the page on screen is off.
+    ''' </summary>
+    Private Sub dispPage(ByVal pNo As Integer)
+        With クライアントForm
+            Select Case pNo
+                Case 0
+                    .btn表示内容_統計情報.Enabled = False
+                    .btn表示内容_機能説明.Enabled = True
+                    .zBase統計情報.BringToFront()
+                    showPage()
+                Case 1
+                    .btn表示内容_統計情報.Enabled = True
+                    .btn表示内容_機能説明.Enabled = False
+                    .zBase機能説明.BringToFront()
+            End Select
+        End With
+    End Sub
+
+    Private Sub showPage()
+        With クライアントForm
+            .lbl人数_1ヶ月_モニタリング_今月未作成_前月作成済み.Text = c統計情報.EditNum(人数_1ヶ月_モニタリング_今月未作成_前月作成済み, "#,##0", " 人")
+            .lbl人数_1ヶ月_モニタリング_今月_前月ともに作成済み.Text = c統計情報.EditNum(人数_1ヶ月_モニタリング_今月_前月ともに作成済み, "#,##0", " 人")
+            .lbl人数_1ヶ月_モニタリング_前々月以前に作成.Text = c統計情報.EditNum(人数_1ヶ月_モニタリング_前々月以前に作成, "#,##0", " 人")
+            .lbl人数_1ヶ月_モニタリング_データなし.Text = c統計情報.EditNum(人数_1ヶ月_モニタリング_データなし, "#,##0", " 人")
+            .lbl人数_1ヶ月_支援経過記録_今月未作成_前月作成済み.Text = c統計情報.EditNum(人数_1ヶ月_支援経過記録_今月未作成_前月作成済み, "#,##0", " 人")
+            .lbl人数_1ヶ月_支援経過記録_今月_前月ともに作成済み.Text = c統計情報.EditNum(人数_1ヶ月_支援経過記録_今月_前月ともに作成済み, "#,##0", " 人")
+            .lbl人数_1ヶ月_支援経過記録_前々月以前に作成.Text = c統計情報.EditNum(人数_1ヶ月_支援経過記録_前々月以前に作成, "#,##0", " 人")
+            .lbl人数_1ヶ月_支援経過記録_データなし.Text = c統計情報.EditNum(人数_1ヶ月_支援経過記録_データなし, "#,##0", " 人")
+            .lbl人数_3ヶ月_予防サービス計画書_1ヶ月未満.Text = c統計情報.EditNum(人数_3ヶ月_予防サービス計画書_1ヶ月未満, "#,##0", " 人")
+            .lbl人数_3ヶ月_予防サービス計画書_2ヶ月未満.Text = c統計情報.EditNum(人数_3ヶ月_予防サービス計画書_2ヶ月未満, "#,##0", " 人")
+            .lbl人数_3ヶ月_予防サービス計画書_3ヶ月未満.Text = c統計情報.EditNum(人数_3ヶ月_予防サービス計画書_3ヶ月未満, "#,##0", " 人")
+            .lbl人数_3ヶ月_予防サービス計画書_4ヶ月未満.Text = c統計情報.EditNum(人数_3ヶ月_予防サービス計画書_4ヶ月未満, "#,##0", " 人")
+            .lbl人数_3ヶ月_予防サービス計画書_4ヶ月以上.Text = c統計情報.EditNum(人数_3ヶ月_予防サービス計画書_4ヶ月以上, "#,##0", " 人")
+            .lbl人数_3ヶ月_予防サービス計画書_データなし.Text = c統計情報.EditNum(人数_3ヶ月_予防サービス計画書_データなし, "#,##0", " 人")
+            .lbl人数_6ヶ月_居宅サービス計画書_4ヶ月未満.Text = c統計情報.EditNum(人数_6ヶ月_居宅サービス計画書_4ヶ月未満, "#,##0", " 人")
+            .lbl人数_6ヶ月_居宅サービス計画書_5ヶ月未満.Text = c統計情報.EditNum(人数_6ヶ月_居宅サービス計画書_5ヶ月未満, "#,##0", " 人")
+            .lbl人数_6ヶ月_居宅サービス計画書_6ヶ月未満.Text = c統計情報.EditNum(人数_6ヶ月_居宅サービス計画書_6ヶ月未満, "#,##0", " 人")
+            .lbl人数_6ヶ月_居宅サービス計画書_7ヶ月未満.Text = c統計情報.EditNum(人数_6ヶ月_居宅サービス計画書_7ヶ月未満, "#,##0", " 人")
+            .lbl人数_6ヶ月_居宅サービス計画書_7ヶ月以上.Text = c統計情報.EditNum(人数_6ヶ月_居宅サービス計画書_7ヶ月以上, "#,##0", " 人")
+            .lbl人数_6ヶ月_居宅サービス計画書_データなし.Text = c統計情報.EditNum(人数_6ヶ月_居宅サービス計画書_データなし, "#,##0", " 人")
+        End With
+    End Sub
+
+    Public Overrides Sub bcカテゴリ別共通リスト_Refresh()
+    End Sub
+
+    Public Overrides Sub カテゴリ別共通リスト_Clicking(ByRef isCancel As Boolean)
+    End Sub
+
+    Public Overrides Sub カテゴリ別共通リスト_Click(ByVal PK_Key As String)
+    End Sub
+
+    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
+        Return en.XXリスト表示.リスト表示なし
+    End Function
+
+End Class

@@ -1,0 +1,265 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class f計画書_照会内容
+    Inherits System.Windows.Forms.Form
+
+    ' Plain form of c計画書_照会内容: the user panel, the record list, the command buttons and one input per field of cデータ_照会内容.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
+        Me.lbl作成日 = New System.Windows.Forms.Label()
+        Me.cmb作成日 = New System.Windows.Forms.ComboBox()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.btn削除 = New System.Windows.Forms.Button()
+        Me.btn印刷 = New System.Windows.Forms.Button()
+        Me.pnl項目 = New System.Windows.Forms.Panel()
+        Me.date作成年月日 = New FirstCareV5.MyDate()
+        Me.lbldate作成年月日 = New System.Windows.Forms.Label()
+        Me.txt計画書4回数 = New System.Windows.Forms.TextBox()
+        Me.lbltxt計画書4回数 = New System.Windows.Forms.Label()
+        Me.date計画書4開催日 = New FirstCareV5.MyDate()
+        Me.lbldate計画書4開催日 = New System.Windows.Forms.Label()
+        Me.txt計画書4場所 = New System.Windows.Forms.TextBox()
+        Me.lbltxt計画書4場所 = New System.Windows.Forms.Label()
+        Me.date計画書4開始時間 = New FirstCareV5.MyDate()
+        Me.lbldate計画書4開始時間 = New System.Windows.Forms.Label()
+        Me.date計画書4終了時間 = New FirstCareV5.MyDate()
+        Me.lbldate計画書4終了時間 = New System.Windows.Forms.Label()
+        Me.txt理由 = New System.Windows.Forms.TextBox()
+        Me.lbltxt理由 = New System.Windows.Forms.Label()
+        Me.pnl項目.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'My利用者パネル1
+        '
+        Me.My利用者パネル1.Name = "My利用者パネル1"
+        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 4)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
+        '
+        'lbl作成日
+        '
+        Me.lbl作成日.Name = "lbl作成日"
+        Me.lbl作成日.AutoSize = True
+        Me.lbl作成日.Location = New System.Drawing.Point(8, 70)
+        Me.lbl作成日.Text = "作成日"
+        '
+        'cmb作成日
+        '
+        Me.cmb作成日.Name = "cmb作成日"
+        Me.cmb作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb作成日.Location = New System.Drawing.Point(52, 67)
+        Me.cmb作成日.Size = New System.Drawing.Size(180, 20)
+        Me.cmb作成日.Tag = ""
+        '
+        'btn新規
+        '
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Location = New System.Drawing.Point(238, 66)
+        Me.btn新規.Size = New System.Drawing.Size(80, 24)
+        Me.btn新規.Text = "新規"
+        Me.btn新規.Tag = "新規"
+        '
+        'btn保存
+        '
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Location = New System.Drawing.Point(324, 66)
+        Me.btn保存.Size = New System.Drawing.Size(80, 24)
+        Me.btn保存.Text = "保存"
+        Me.btn保存.Tag = "保存"
+        '
+        'btn削除
+        '
+        Me.btn削除.Name = "btn削除"
+        Me.btn削除.Location = New System.Drawing.Point(410, 66)
+        Me.btn削除.Size = New System.Drawing.Size(80, 24)
+        Me.btn削除.Text = "削除"
+        Me.btn削除.Tag = "削除"
+        '
+        'btn印刷
+        '
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Location = New System.Drawing.Point(496, 66)
+        Me.btn印刷.Size = New System.Drawing.Size(80, 24)
+        Me.btn印刷.Text = "印刷"
+        Me.btn印刷.Tag = "印刷"
+        '
+        'pnl項目
+        '
+        Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.pnl項目.AutoScroll = True
+        Me.pnl項目.Location = New System.Drawing.Point(0, 96)
+        Me.pnl項目.Name = "pnl項目"
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 600)
+        '
+        'lbldate作成年月日
+        '
+        Me.lbldate作成年月日.AutoSize = True
+        Me.lbldate作成年月日.Location = New System.Drawing.Point(10, 13)
+        Me.lbldate作成年月日.Name = "lbldate作成年月日"
+        Me.lbldate作成年月日.Text = "作成年月日"
+        '
+        'date作成年月日
+        '
+        Me.date作成年月日.Name = "date作成年月日"
+        Me.date作成年月日.Location = New System.Drawing.Point(180, 10)
+        Me.date作成年月日.Size = New System.Drawing.Size(290, 19)
+        Me.date作成年月日.Tag = "作成年月日,datetime"
+        '
+        'lbltxt計画書4回数
+        '
+        Me.lbltxt計画書4回数.AutoSize = True
+        Me.lbltxt計画書4回数.Location = New System.Drawing.Point(490, 13)
+        Me.lbltxt計画書4回数.Name = "lbltxt計画書4回数"
+        Me.lbltxt計画書4回数.Text = "計画書4回数"
+        '
+        'txt計画書4回数
+        '
+        Me.txt計画書4回数.Name = "txt計画書4回数"
+        Me.txt計画書4回数.Location = New System.Drawing.Point(660, 10)
+        Me.txt計画書4回数.Size = New System.Drawing.Size(290, 19)
+        Me.txt計画書4回数.Tag = "計画書4回数,int"
+        '
+        'lbldate計画書4開催日
+        '
+        Me.lbldate計画書4開催日.AutoSize = True
+        Me.lbldate計画書4開催日.Location = New System.Drawing.Point(10, 39)
+        Me.lbldate計画書4開催日.Name = "lbldate計画書4開催日"
+        Me.lbldate計画書4開催日.Text = "計画書4開催日"
+        '
+        'date計画書4開催日
+        '
+        Me.date計画書4開催日.Name = "date計画書4開催日"
+        Me.date計画書4開催日.Location = New System.Drawing.Point(180, 36)
+        Me.date計画書4開催日.Size = New System.Drawing.Size(290, 19)
+        Me.date計画書4開催日.Tag = "計画書4開催日,datetime"
+        '
+        'lbltxt計画書4場所
+        '
+        Me.lbltxt計画書4場所.AutoSize = True
+        Me.lbltxt計画書4場所.Location = New System.Drawing.Point(490, 39)
+        Me.lbltxt計画書4場所.Name = "lbltxt計画書4場所"
+        Me.lbltxt計画書4場所.Text = "計画書4場所"
+        '
+        'txt計画書4場所
+        '
+        Me.txt計画書4場所.Name = "txt計画書4場所"
+        Me.txt計画書4場所.Location = New System.Drawing.Point(660, 36)
+        Me.txt計画書4場所.Size = New System.Drawing.Size(290, 19)
+        Me.txt計画書4場所.Tag = "計画書4場所,varchar"
+        '
+        'lbldate計画書4開始時間
+        '
+        Me.lbldate計画書4開始時間.AutoSize = True
+        Me.lbldate計画書4開始時間.Location = New System.Drawing.Point(10, 65)
+        Me.lbldate計画書4開始時間.Name = "lbldate計画書4開始時間"
+        Me.lbldate計画書4開始時間.Text = "計画書4開始時間"
+        '
+        'date計画書4開始時間
+        '
+        Me.date計画書4開始時間.Name = "date計画書4開始時間"
+        Me.date計画書4開始時間.Location = New System.Drawing.Point(180, 62)
+        Me.date計画書4開始時間.Size = New System.Drawing.Size(290, 19)
+        Me.date計画書4開始時間.Tag = "計画書4開始時間,datetime"
+        '
+        'lbldate計画書4終了時間
+        '
+        Me.lbldate計画書4終了時間.AutoSize = True
+        Me.lbldate計画書4終了時間.Location = New System.Drawing.Point(490, 65)
+        Me.lbldate計画書4終了時間.Name = "lbldate計画書4終了時間"
+        Me.lbldate計画書4終了時間.Text = "計画書4終了時間"
+        '
+        'date計画書4終了時間
+        '
+        Me.date計画書4終了時間.Name = "date計画書4終了時間"
+        Me.date計画書4終了時間.Location = New System.Drawing.Point(660, 62)
+        Me.date計画書4終了時間.Size = New System.Drawing.Size(290, 19)
+        Me.date計画書4終了時間.Tag = "計画書4終了時間,datetime"
+        '
+        'lbltxt理由
+        '
+        Me.lbltxt理由.AutoSize = True
+        Me.lbltxt理由.Location = New System.Drawing.Point(10, 91)
+        Me.lbltxt理由.Name = "lbltxt理由"
+        Me.lbltxt理由.Text = "理由"
+        '
+        'txt理由
+        '
+        Me.txt理由.Name = "txt理由"
+        Me.txt理由.Location = New System.Drawing.Point(180, 88)
+        Me.txt理由.Size = New System.Drawing.Size(290, 60)
+        Me.txt理由.Tag = "理由,varchar"
+        Me.txt理由.Multiline = True
+        Me.txt理由.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
+        'f計画書_照会内容
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.lbl作成日)
+        Me.Controls.Add(Me.cmb作成日)
+        Me.Controls.Add(Me.btn新規)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.btn削除)
+        Me.Controls.Add(Me.btn印刷)
+        Me.Controls.Add(Me.pnl項目)
+        Me.pnl項目.Controls.Add(Me.lbldate作成年月日)
+        Me.pnl項目.Controls.Add(Me.date作成年月日)
+        Me.pnl項目.Controls.Add(Me.lbltxt計画書4回数)
+        Me.pnl項目.Controls.Add(Me.txt計画書4回数)
+        Me.pnl項目.Controls.Add(Me.lbldate計画書4開催日)
+        Me.pnl項目.Controls.Add(Me.date計画書4開催日)
+        Me.pnl項目.Controls.Add(Me.lbltxt計画書4場所)
+        Me.pnl項目.Controls.Add(Me.txt計画書4場所)
+        Me.pnl項目.Controls.Add(Me.lbldate計画書4開始時間)
+        Me.pnl項目.Controls.Add(Me.date計画書4開始時間)
+        Me.pnl項目.Controls.Add(Me.lbldate計画書4終了時間)
+        Me.pnl項目.Controls.Add(Me.date計画書4終了時間)
+        Me.pnl項目.Controls.Add(Me.lbltxt理由)
+        Me.pnl項目.Controls.Add(Me.txt理由)
+        Me.Name = "f計画書_照会内容"
+        Me.Text = "照会内容"
+        Me.pnl項目.ResumeLayout(False)
+        Me.pnl項目.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents lbl作成日 As System.Windows.Forms.Label
+    Friend WithEvents cmb作成日 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents pnl項目 As System.Windows.Forms.Panel
+    Friend WithEvents date作成年月日 As FirstCareV5.MyDate
+    Friend WithEvents lbldate作成年月日 As System.Windows.Forms.Label
+    Friend WithEvents txt計画書4回数 As System.Windows.Forms.TextBox
+    Friend WithEvents lbltxt計画書4回数 As System.Windows.Forms.Label
+    Friend WithEvents date計画書4開催日 As FirstCareV5.MyDate
+    Friend WithEvents lbldate計画書4開催日 As System.Windows.Forms.Label
+    Friend WithEvents txt計画書4場所 As System.Windows.Forms.TextBox
+    Friend WithEvents lbltxt計画書4場所 As System.Windows.Forms.Label
+    Friend WithEvents date計画書4開始時間 As FirstCareV5.MyDate
+    Friend WithEvents lbldate計画書4開始時間 As System.Windows.Forms.Label
+    Friend WithEvents date計画書4終了時間 As FirstCareV5.MyDate
+    Friend WithEvents lbldate計画書4終了時間 As System.Windows.Forms.Label
+    Friend WithEvents txt理由 As System.Windows.Forms.TextBox
+    Friend WithEvents lbltxt理由 As System.Windows.Forms.Label
+End Class
