@@ -2,7 +2,7 @@ Imports FCLib
 
 ''' <summary>
 ''' サービス担当者会議の要点 of a service plan (居宅サービス計画). Written from its dispatch line (mRun_Brivaria),
-''' and c計画書_計画書1 (which calls 利用者リスト更新_担当者会議), and its data class cデータ_計画書_サービス担当者会議, in the pattern of c計画書_計画書1: the list shows the
+''' and c計画書_計画書1 (which calls 利用者リスト更新_担当者会議), and its data class cデータ_サービス担当者会議, in the pattern of c計画書_計画書1: the list shows the
 ''' user's records joined to their plan sheet 1; a new record belongs to the plan sheet 1 chosen
 ''' in the new-record dialog.
 ''' </summary>
@@ -11,7 +11,7 @@ Public Class c計画書_サービス担当者会議
 
     Private WithEvents クライアントForm As f計画書_サービス担当者会議
 
-    Private mData As cデータ_計画書_サービス担当者会議
+    Private mData As cデータ_サービス担当者会議
     Private mK1List() As cデータ_計画書_計画書1 = {}
     Private m印刷処理クラス As c印刷_サービス計画_居宅サービス計画_4_5_6
 
@@ -54,11 +54,11 @@ Public Class c計画書_サービス担当者会議
 
         Dim cItems As List(Of cItemData) = CreateControlList()
         SetContextMenu(DB_TBL_NAME, cItems, "")
-        mData = New cデータ_計画書_サービス担当者会議(cItems, DB_TBL_NAME)
+        mData = New cデータ_サービス担当者会議(cItems, DB_TBL_NAME)
     End Sub
 
     Public Overrides Sub InvokeMakeList(Optional findStr As String = "", Optional key1 As String = "", Optional key2 As String = "", Optional key3 As String = "", Optional key4 As String = "", Optional orderStr As String = "")
-        mK1List = MakeList(Of cデータ_計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1,
+        mK1List = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1,
                                                    String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")),
                                                    "[計画書番号] desc", "", Nothing)
         If mK1List Is Nothing Then mK1List = {}

@@ -2,7 +2,7 @@
 Partial Class f計画書_サービス担当者会議
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_サービス担当者会議: the user panel, the record list, the command buttons and one input per field of cデータ_計画書_サービス担当者会議.
+    ' Plain form of c計画書_サービス担当者会議: the user panel, the record list, the command buttons and one input per field of cデータ_サービス担当者会議.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
