@@ -183,12 +183,14 @@ Partial Class f利用者_公費画面
         '
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "公費情報"
+        Me.TabPage1.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPage1)
         '
         'TabPage2
         '
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Text = "サービス毎の支払い額"
+        Me.TabPage2.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPage2)
         '
         'grp制度

@@ -284,36 +284,42 @@ Partial Public Class f利用者_基本画面
         '
         Me.TabPage基本.Name = "TabPage基本"
         Me.TabPage基本.Text = "基本情報"
+        Me.TabPage基本.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPage基本)
         '
         'TabPage連絡先
         '
         Me.TabPage連絡先.Name = "TabPage連絡先"
         Me.TabPage連絡先.Text = "連絡先"
+        Me.TabPage連絡先.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPage連絡先)
         '
         'TabPage医療
         '
         Me.TabPage医療.Name = "TabPage医療"
         Me.TabPage医療.Text = "医療機関"
+        Me.TabPage医療.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPage医療)
         '
         'TabPageお支払い
         '
         Me.TabPageお支払い.Name = "TabPageお支払い"
         Me.TabPageお支払い.Text = "お支払い方法"
+        Me.TabPageお支払い.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPageお支払い)
         '
         'TabPageサービス
         '
         Me.TabPageサービス.Name = "TabPageサービス"
         Me.TabPageサービス.Text = "ご利用サービス"
+        Me.TabPageサービス.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPageサービス)
         '
         'TabPage統合利用者コード
         '
         Me.TabPage統合利用者コード.Name = "TabPage統合利用者コード"
         Me.TabPage統合利用者コード.Text = "統合利用者コード"
+        Me.TabPage統合利用者コード.AutoScroll = True
         Me.TabControl1.TabPages.Add(Me.TabPage統合利用者コード)
         '
         'grp氏名

@@ -162,12 +162,14 @@ Partial Class f維持管理_ログインユーザー設定画面
         '
         Me.Tab権限.Name = "Tab権限"
         Me.Tab権限.Text = "利用権限"
+        Me.Tab権限.AutoScroll = True
         Me.TabMain.TabPages.Add(Me.Tab権限)
         '
         'Tab利用状況
         '
         Me.Tab利用状況.Name = "Tab利用状況"
         Me.Tab利用状況.Text = "利用状況"
+        Me.Tab利用状況.AutoScroll = True
         Me.TabMain.TabPages.Add(Me.Tab利用状況)
         '
         'lbl_パスワード
