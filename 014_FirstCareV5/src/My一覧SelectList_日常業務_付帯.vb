@@ -119,8 +119,9 @@ Public Class My一覧SelectList_日常業務_付帯
     End Sub
 
     Private Sub My一覧SelectList1_Scroll(ByVal sender As Object, ByVal topListIndex As Integer)
-        ' Rows scrolled past the end of the data keep no buttons; painted rows show theirs again.
+        ' Rows scrolled past the end of the data keep no buttons; the repaint shows the rows' own.
         _ShowAllButton(False)
+        My一覧SelectList1.Refresh()
     End Sub
 
     ''' <summary>The button's place gives the data row (head row + visible row) and the column.</summary>
