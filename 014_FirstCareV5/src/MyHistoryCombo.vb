@@ -221,7 +221,7 @@ Public Class MyHistoryCombo
     ''' </summary>
     ''' <param name="hd"></param>
     ''' <remarks></remarks>
-    Public Sub _Myヒストリデータの追加_先頭固定(ByVal hd() As String)
+    Public Sub _Myヒストリデータの追加_先頭固定(ByVal ParamArray hd() As String)
         '       ①既存データを削除
         '       ②新データを追加
         Dim i As Integer
