@@ -1,0 +1,359 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class f居宅療養管理指導計画書_薬学的管理計画書
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
+        Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
+        Me.My居宅療養管理指導_計画書PageButton1 = New FirstCareV5.My居宅療養管理指導_計画書PageButton()
+        Me.btn取得 = New System.Windows.Forms.Button()
+        Me.btn月間スケジュール取得 = New System.Windows.Forms.Button()
+        Me.tb2 = New FirstCareV5.TransTextbox()
+        Me.tb3 = New FirstCareV5.TransTextbox()
+        Me.tb6 = New FirstCareV5.TransTextbox()
+        Me.tb5 = New FirstCareV5.TransTextbox()
+        Me.My訪問看護報告書_訪問日1 = New FirstCareV5.My訪問看護報告書_訪問日()
+        Me.gb2 = New System.Windows.Forms.GroupBox()
+        Me.gb3 = New System.Windows.Forms.GroupBox()
+        Me.gb5 = New System.Windows.Forms.GroupBox()
+        Me.gb4 = New System.Windows.Forms.GroupBox()
+        Me.gb6 = New System.Windows.Forms.GroupBox()
+        Me.gb7 = New System.Windows.Forms.GroupBox()
+        Me.rb服薬_良好 = New System.Windows.Forms.RadioButton()
+        Me.rb服薬_不安 = New System.Windows.Forms.RadioButton()
+        Me.hist服薬_管理者 = New FirstCareV5.MyHistoryCombo()
+        Me.rb保管_良好 = New System.Windows.Forms.RadioButton()
+        Me.rb保管_不安 = New System.Windows.Forms.RadioButton()
+        Me.hist保管_管理者 = New FirstCareV5.MyHistoryCombo()
+        Me.txt訪問日 = New System.Windows.Forms.TextBox()
+        Me.txt訪問回数 = New System.Windows.Forms.TextBox()
+        Me.rb栄養薬有 = New System.Windows.Forms.RadioButton()
+        Me.rb栄養薬無 = New System.Windows.Forms.RadioButton()
+        Me.txt訪問備考 = New System.Windows.Forms.TextBox()
+        Me.pnlRadio_服薬 = New System.Windows.Forms.Panel()
+        Me.pnlRadio_保管 = New System.Windows.Forms.Panel()
+        Me.pnlRadio_栄養薬 = New System.Windows.Forms.Panel()
+        Me.gb2.SuspendLayout()
+        Me.gb3.SuspendLayout()
+        Me.gb5.SuspendLayout()
+        Me.gb4.SuspendLayout()
+        Me.gb6.SuspendLayout()
+        Me.gb7.SuspendLayout()
+        Me.pnlRadio_服薬.SuspendLayout()
+        Me.pnlRadio_保管.SuspendLayout()
+        Me.pnlRadio_栄養薬.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'My利用者パネル1
+        '
+        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Name = "My利用者パネル1"
+        Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
+        '
+        'cmb計画作成日
+        '
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 58)
+        Me.cmb計画作成日.Name = "cmb計画作成日"
+        Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
+        '
+        'My居宅療養管理指導_計画書PageButton1
+        '
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 58)
+        Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
+        Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
+        '
+        'btn取得
+        '
+        Me.btn取得.Location = New System.Drawing.Point(448, 58)
+        Me.btn取得.Name = "btn取得"
+        Me.btn取得.Size = New System.Drawing.Size(120, 28)
+        Me.btn取得.Text = "情報提供書・記録簿から取得"
+        Me.btn取得.UseVisualStyleBackColor = True
+        '
+        'btn月間スケジュール取得
+        '
+        Me.btn月間スケジュール取得.Location = New System.Drawing.Point(10, 20)
+        Me.btn月間スケジュール取得.Name = "btn月間スケジュール取得"
+        Me.btn月間スケジュール取得.Size = New System.Drawing.Size(120, 28)
+        Me.btn月間スケジュール取得.Text = "月間スケジュール取得"
+        Me.btn月間スケジュール取得.UseVisualStyleBackColor = True
+        '
+        'tb2
+        '
+        Me.tb2.Location = New System.Drawing.Point(10, 20)
+        Me.tb2.Name = "tb2"
+        Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.Tag = "傷病名,varchar"
+        '
+        'tb3
+        '
+        Me.tb3.Location = New System.Drawing.Point(10, 20)
+        Me.tb3.Name = "tb3"
+        Me.tb3.Size = New System.Drawing.Size(560, 60)
+        Me.tb3.Tag = "経過状況,varchar"
+        '
+        'tb6
+        '
+        Me.tb6.Location = New System.Drawing.Point(10, 20)
+        Me.tb6.Name = "tb6"
+        Me.tb6.Size = New System.Drawing.Size(560, 60)
+        Me.tb6.Tag = "処方内容,varchar"
+        '
+        'tb5
+        '
+        Me.tb5.Location = New System.Drawing.Point(10, 20)
+        Me.tb5.Name = "tb5"
+        Me.tb5.Size = New System.Drawing.Size(560, 60)
+        Me.tb5.Tag = "問題点と対策,varchar"
+        '
+        'My訪問看護報告書_訪問日1
+        '
+        Me.My訪問看護報告書_訪問日1.Location = New System.Drawing.Point(138, 20)
+        Me.My訪問看護報告書_訪問日1.Name = "My訪問看護報告書_訪問日1"
+        Me.My訪問看護報告書_訪問日1.Size = New System.Drawing.Size(200, 24)
+        '
+        'gb2
+        '
+        Me.gb2.Controls.Add(Me.tb2)
+        Me.gb2.Location = New System.Drawing.Point(12, 92)
+        Me.gb2.Name = "gb2"
+        Me.gb2.Size = New System.Drawing.Size(960, 94)
+        Me.gb2.Text = "傷病名"
+        '
+        'gb3
+        '
+        Me.gb3.Controls.Add(Me.tb3)
+        Me.gb3.Location = New System.Drawing.Point(12, 192)
+        Me.gb3.Name = "gb3"
+        Me.gb3.Size = New System.Drawing.Size(960, 94)
+        Me.gb3.Text = "経過状況"
+        '
+        'gb5
+        '
+        Me.gb5.Controls.Add(Me.tb5)
+        Me.gb5.Location = New System.Drawing.Point(12, 292)
+        Me.gb5.Name = "gb5"
+        Me.gb5.Size = New System.Drawing.Size(960, 94)
+        Me.gb5.Text = "問題点と対策"
+        '
+        'gb4
+        '
+        Me.gb4.Controls.Add(Me.hist服薬_管理者)
+        Me.gb4.Controls.Add(Me.hist保管_管理者)
+        Me.gb4.Controls.Add(Me.pnlRadio_服薬)
+        Me.gb4.Controls.Add(Me.pnlRadio_保管)
+        Me.gb4.Location = New System.Drawing.Point(12, 392)
+        Me.gb4.Name = "gb4"
+        Me.gb4.Size = New System.Drawing.Size(960, 118)
+        Me.gb4.Text = "服薬状況・保管状況"
+        '
+        'gb6
+        '
+        Me.gb6.Controls.Add(Me.tb6)
+        Me.gb6.Controls.Add(Me.pnlRadio_栄養薬)
+        Me.gb6.Location = New System.Drawing.Point(12, 516)
+        Me.gb6.Name = "gb6"
+        Me.gb6.Size = New System.Drawing.Size(960, 124)
+        Me.gb6.Text = "処方内容"
+        '
+        'gb7
+        '
+        Me.gb7.Controls.Add(Me.btn月間スケジュール取得)
+        Me.gb7.Controls.Add(Me.My訪問看護報告書_訪問日1)
+        Me.gb7.Controls.Add(Me.txt訪問日)
+        Me.gb7.Controls.Add(Me.txt訪問回数)
+        Me.gb7.Controls.Add(Me.txt訪問備考)
+        Me.gb7.Location = New System.Drawing.Point(12, 646)
+        Me.gb7.Name = "gb7"
+        Me.gb7.Size = New System.Drawing.Size(960, 92)
+        Me.gb7.Text = "訪問日"
+        '
+        'rb服薬_良好
+        '
+        Me.rb服薬_良好.Location = New System.Drawing.Point(4, 2)
+        Me.rb服薬_良好.Name = "rb服薬_良好"
+        Me.rb服薬_良好.Size = New System.Drawing.Size(110, 22)
+        Me.rb服薬_良好.Text = "良好"
+        Me.rb服薬_良好.UseVisualStyleBackColor = True
+        Me.rb服薬_良好.Tag = "服薬状況,varchar,10,良好"
+        '
+        'rb服薬_不安
+        '
+        Me.rb服薬_不安.Location = New System.Drawing.Point(118, 2)
+        Me.rb服薬_不安.Name = "rb服薬_不安"
+        Me.rb服薬_不安.Size = New System.Drawing.Size(110, 22)
+        Me.rb服薬_不安.Text = "不安"
+        Me.rb服薬_不安.UseVisualStyleBackColor = True
+        Me.rb服薬_不安.Tag = "服薬状況,varchar,10,不安"
+        '
+        'hist服薬_管理者
+        '
+        Me.hist服薬_管理者.Location = New System.Drawing.Point(10, 20)
+        Me.hist服薬_管理者.Name = "hist服薬_管理者"
+        Me.hist服薬_管理者.Size = New System.Drawing.Size(260, 24)
+        Me.hist服薬_管理者.Tag = "服薬状況_管理者,varchar,50"
+        '
+        'rb保管_良好
+        '
+        Me.rb保管_良好.Location = New System.Drawing.Point(4, 2)
+        Me.rb保管_良好.Name = "rb保管_良好"
+        Me.rb保管_良好.Size = New System.Drawing.Size(110, 22)
+        Me.rb保管_良好.Text = "良好"
+        Me.rb保管_良好.UseVisualStyleBackColor = True
+        Me.rb保管_良好.Tag = "保管状況,varchar,10,良好"
+        '
+        'rb保管_不安
+        '
+        Me.rb保管_不安.Location = New System.Drawing.Point(118, 2)
+        Me.rb保管_不安.Name = "rb保管_不安"
+        Me.rb保管_不安.Size = New System.Drawing.Size(110, 22)
+        Me.rb保管_不安.Text = "不安"
+        Me.rb保管_不安.UseVisualStyleBackColor = True
+        Me.rb保管_不安.Tag = "保管状況,varchar,10,不安"
+        '
+        'hist保管_管理者
+        '
+        Me.hist保管_管理者.Location = New System.Drawing.Point(278, 20)
+        Me.hist保管_管理者.Name = "hist保管_管理者"
+        Me.hist保管_管理者.Size = New System.Drawing.Size(260, 24)
+        Me.hist保管_管理者.Tag = "保管状況_管理者,varchar,50"
+        '
+        'txt訪問日
+        '
+        Me.txt訪問日.Location = New System.Drawing.Point(346, 20)
+        Me.txt訪問日.Name = "txt訪問日"
+        Me.txt訪問日.Size = New System.Drawing.Size(260, 24)
+        Me.txt訪問日.Tag = "訪問日,varchar"
+        '
+        'txt訪問回数
+        '
+        Me.txt訪問回数.Location = New System.Drawing.Point(614, 20)
+        Me.txt訪問回数.Name = "txt訪問回数"
+        Me.txt訪問回数.Size = New System.Drawing.Size(260, 24)
+        Me.txt訪問回数.Tag = "訪問回数,varchar,10"
+        '
+        'rb栄養薬有
+        '
+        Me.rb栄養薬有.Location = New System.Drawing.Point(4, 2)
+        Me.rb栄養薬有.Name = "rb栄養薬有"
+        Me.rb栄養薬有.Size = New System.Drawing.Size(110, 22)
+        Me.rb栄養薬有.Text = "有"
+        Me.rb栄養薬有.UseVisualStyleBackColor = True
+        Me.rb栄養薬有.Tag = "栄養薬有無,varchar,10,有"
+        '
+        'rb栄養薬無
+        '
+        Me.rb栄養薬無.Location = New System.Drawing.Point(118, 2)
+        Me.rb栄養薬無.Name = "rb栄養薬無"
+        Me.rb栄養薬無.Size = New System.Drawing.Size(110, 22)
+        Me.rb栄養薬無.Text = "無"
+        Me.rb栄養薬無.UseVisualStyleBackColor = True
+        Me.rb栄養薬無.Tag = "栄養薬有無,varchar,10,無"
+        '
+        'txt訪問備考
+        '
+        Me.txt訪問備考.Location = New System.Drawing.Point(10, 54)
+        Me.txt訪問備考.Name = "txt訪問備考"
+        Me.txt訪問備考.Size = New System.Drawing.Size(260, 24)
+        Me.txt訪問備考.Tag = "訪問備考,varchar"
+        '
+        'pnlRadio_服薬
+        '
+        Me.pnlRadio_服薬.Controls.Add(Me.rb服薬_良好)
+        Me.pnlRadio_服薬.Controls.Add(Me.rb服薬_不安)
+        Me.pnlRadio_服薬.Location = New System.Drawing.Point(10, 50)
+        Me.pnlRadio_服薬.Name = "pnlRadio_服薬"
+        Me.pnlRadio_服薬.Size = New System.Drawing.Size(940, 26)
+        '
+        'pnlRadio_保管
+        '
+        Me.pnlRadio_保管.Controls.Add(Me.rb保管_良好)
+        Me.pnlRadio_保管.Controls.Add(Me.rb保管_不安)
+        Me.pnlRadio_保管.Location = New System.Drawing.Point(10, 80)
+        Me.pnlRadio_保管.Name = "pnlRadio_保管"
+        Me.pnlRadio_保管.Size = New System.Drawing.Size(940, 26)
+        '
+        'pnlRadio_栄養薬
+        '
+        Me.pnlRadio_栄養薬.Controls.Add(Me.rb栄養薬有)
+        Me.pnlRadio_栄養薬.Controls.Add(Me.rb栄養薬無)
+        Me.pnlRadio_栄養薬.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_栄養薬.Name = "pnlRadio_栄養薬"
+        Me.pnlRadio_栄養薬.Size = New System.Drawing.Size(940, 26)
+        '
+        'f居宅療養管理指導計画書_薬学的管理計画書
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.cmb計画作成日)
+        Me.Controls.Add(Me.My居宅療養管理指導_計画書PageButton1)
+        Me.Controls.Add(Me.btn取得)
+        Me.Controls.Add(Me.gb2)
+        Me.Controls.Add(Me.gb3)
+        Me.Controls.Add(Me.gb5)
+        Me.Controls.Add(Me.gb4)
+        Me.Controls.Add(Me.gb6)
+        Me.Controls.Add(Me.gb7)
+        Me.Name = "f居宅療養管理指導計画書_薬学的管理計画書"
+        Me.Text = "薬学的管理指導計画書"
+        Me.pnlRadio_栄養薬.ResumeLayout(False)
+        Me.pnlRadio_保管.ResumeLayout(False)
+        Me.pnlRadio_服薬.ResumeLayout(False)
+        Me.gb7.ResumeLayout(False)
+        Me.gb6.ResumeLayout(False)
+        Me.gb4.ResumeLayout(False)
+        Me.gb5.ResumeLayout(False)
+        Me.gb3.ResumeLayout(False)
+        Me.gb2.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
+    Friend WithEvents My居宅療養管理指導_計画書PageButton1 As FirstCareV5.My居宅療養管理指導_計画書PageButton
+    Friend WithEvents btn取得 As System.Windows.Forms.Button
+    Friend WithEvents btn月間スケジュール取得 As System.Windows.Forms.Button
+    Friend WithEvents tb2 As FirstCareV5.TransTextbox
+    Friend WithEvents tb3 As FirstCareV5.TransTextbox
+    Friend WithEvents tb6 As FirstCareV5.TransTextbox
+    Friend WithEvents tb5 As FirstCareV5.TransTextbox
+    Friend WithEvents My訪問看護報告書_訪問日1 As FirstCareV5.My訪問看護報告書_訪問日
+    Friend WithEvents gb2 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb3 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb5 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb4 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb6 As System.Windows.Forms.GroupBox
+    Friend WithEvents gb7 As System.Windows.Forms.GroupBox
+    Friend WithEvents rb服薬_良好 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb服薬_不安 As System.Windows.Forms.RadioButton
+    Friend WithEvents hist服薬_管理者 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents rb保管_良好 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb保管_不安 As System.Windows.Forms.RadioButton
+    Friend WithEvents hist保管_管理者 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents txt訪問日 As System.Windows.Forms.TextBox
+    Friend WithEvents txt訪問回数 As System.Windows.Forms.TextBox
+    Friend WithEvents rb栄養薬有 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb栄養薬無 As System.Windows.Forms.RadioButton
+    Friend WithEvents txt訪問備考 As System.Windows.Forms.TextBox
+    Friend WithEvents pnlRadio_服薬 As System.Windows.Forms.Panel
+    Friend WithEvents pnlRadio_保管 As System.Windows.Forms.Panel
+    Friend WithEvents pnlRadio_栄養薬 As System.Windows.Forms.Panel
+End Class
