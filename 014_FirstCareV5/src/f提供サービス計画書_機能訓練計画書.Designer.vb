@@ -90,6 +90,7 @@ Partial Class f提供サービス計画書_機能訓練計画書
         Me.panelプログラム.Location = New System.Drawing.Point(12, 122)
         Me.panelプログラム.Name = "panelプログラム"
         Me.panelプログラム.Size = New System.Drawing.Size(960, 424)
+        Me.panelプログラム.AutoScroll = True
         '
         'tableLayoutプログラム
         '

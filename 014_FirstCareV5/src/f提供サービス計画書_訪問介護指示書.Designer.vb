@@ -45,10 +45,16 @@ Partial Class f提供サービス計画書_訪問介護指示書
         Me.ttpGridCell = New System.Windows.Forms.ToolTip(Me.components)
         Me.tlpHeader = New System.Windows.Forms.TableLayoutPanel()
         Me.cmb作成者 = New System.Windows.Forms.ComboBox()
+        Me.tabPage指示書 = New System.Windows.Forms.TabPage()
+        Me.tabPage手順 = New System.Windows.Forms.TabPage()
         Me.pnlRadio_装着使用機器 = New System.Windows.Forms.Panel()
         Me.pnlRadio_褥瘡 = New System.Windows.Forms.Panel()
+        Me.TabControl1.SuspendLayout()
         Me.grp訪問に関する留意事項.SuspendLayout()
+        Me.grp装着_使用機器等.SuspendLayout()
         Me.grp特記事項.SuspendLayout()
+        Me.tabPage指示書.SuspendLayout()
+        Me.tabPage手順.SuspendLayout()
         Me.pnlRadio_装着使用機器.SuspendLayout()
         Me.pnlRadio_褥瘡.SuspendLayout()
         Me.SuspendLayout()
@@ -85,19 +91,22 @@ Partial Class f提供サービス計画書_訪問介護指示書
         '
         'tlpContent
         '
-        Me.tlpContent.Location = New System.Drawing.Point(12, 118)
+        Me.tlpContent.Location = New System.Drawing.Point(4, 4)
         Me.tlpContent.Name = "tlpContent"
         Me.tlpContent.Size = New System.Drawing.Size(900, 200)
+        Me.tlpContent.AutoScroll = True
         '
         'TabControl1
         '
-        Me.TabControl1.Location = New System.Drawing.Point(12, 324)
+        Me.TabControl1.Controls.Add(Me.tabPage指示書)
+        Me.TabControl1.Controls.Add(Me.tabPage手順)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 118)
         Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.Size = New System.Drawing.Size(600, 28)
+        Me.TabControl1.Size = New System.Drawing.Size(960, 488)
         '
         'btnサービス区分_prev
         '
-        Me.btnサービス区分_prev.Location = New System.Drawing.Point(620, 324)
+        Me.btnサービス区分_prev.Location = New System.Drawing.Point(4, 210)
         Me.btnサービス区分_prev.Name = "btnサービス区分_prev"
         Me.btnサービス区分_prev.Size = New System.Drawing.Size(120, 28)
         Me.btnサービス区分_prev.Text = "前へ"
@@ -105,7 +114,7 @@ Partial Class f提供サービス計画書_訪問介護指示書
         '
         'btnサービス区分_next
         '
-        Me.btnサービス区分_next.Location = New System.Drawing.Point(748, 324)
+        Me.btnサービス区分_next.Location = New System.Drawing.Point(132, 210)
         Me.btnサービス区分_next.Name = "btnサービス区分_next"
         Me.btnサービス区分_next.Size = New System.Drawing.Size(120, 28)
         Me.btnサービス区分_next.Text = "次へ"
@@ -113,7 +122,7 @@ Partial Class f提供サービス計画書_訪問介護指示書
         '
         'btn短期目標設定
         '
-        Me.btn短期目標設定.Location = New System.Drawing.Point(12, 358)
+        Me.btn短期目標設定.Location = New System.Drawing.Point(4, 4)
         Me.btn短期目標設定.Name = "btn短期目標設定"
         Me.btn短期目標設定.Size = New System.Drawing.Size(120, 28)
         Me.btn短期目標設定.Text = "短期目標設定"
@@ -153,75 +162,82 @@ Partial Class f提供サービス計画書_訪問介護指示書
         '
         'chk印刷対象_特記事項
         '
-        Me.chk印刷対象_特記事項.Location = New System.Drawing.Point(140, 358)
+        Me.chk印刷対象_特記事項.Location = New System.Drawing.Point(578, 20)
         Me.chk印刷対象_特記事項.Name = "chk印刷対象_特記事項"
         Me.chk印刷対象_特記事項.Size = New System.Drawing.Size(160, 22)
-        Me.chk印刷対象_特記事項.Text = "印刷対象 特記事項"
+        Me.chk印刷対象_特記事項.Text = "特記事項を印刷する"
         Me.chk印刷対象_特記事項.UseVisualStyleBackColor = True
         '
         'txt援助目標
         '
-        Me.txt援助目標.Location = New System.Drawing.Point(308, 358)
+        Me.txt援助目標.Location = New System.Drawing.Point(132, 4)
         Me.txt援助目標.Name = "txt援助目標"
         Me.txt援助目標.Size = New System.Drawing.Size(260, 24)
+        Me.txt援助目標.Multiline = True
         '
         'txt装着_使用機器
         '
-        Me.txt装着_使用機器.Location = New System.Drawing.Point(576, 358)
+        Me.txt装着_使用機器.Location = New System.Drawing.Point(10, 20)
         Me.txt装着_使用機器.Name = "txt装着_使用機器"
         Me.txt装着_使用機器.Size = New System.Drawing.Size(260, 24)
         '
         'txt褥瘡
         '
-        Me.txt褥瘡.Location = New System.Drawing.Point(12, 392)
+        Me.txt褥瘡.Location = New System.Drawing.Point(278, 20)
         Me.txt褥瘡.Name = "txt褥瘡"
         Me.txt褥瘡.Size = New System.Drawing.Size(260, 24)
         '
         'grp訪問に関する留意事項
         '
         Me.grp訪問に関する留意事項.Controls.Add(Me.Ttxt訪問に関する留意事項)
-        Me.grp訪問に関する留意事項.Location = New System.Drawing.Point(12, 422)
+        Me.grp訪問に関する留意事項.Location = New System.Drawing.Point(4, 38)
         Me.grp訪問に関する留意事項.Name = "grp訪問に関する留意事項"
-        Me.grp訪問に関する留意事項.Size = New System.Drawing.Size(960, 94)
+        Me.grp訪問に関する留意事項.Size = New System.Drawing.Size(940, 94)
         Me.grp訪問に関する留意事項.Text = "訪問に関する留意事項"
         '
         'grp装着_使用機器等
         '
-        Me.grp装着_使用機器等.Location = New System.Drawing.Point(12, 522)
+        Me.grp装着_使用機器等.Controls.Add(Me.txt装着_使用機器)
+        Me.grp装着_使用機器等.Controls.Add(Me.txt褥瘡)
+        Me.grp装着_使用機器等.Controls.Add(Me.pnlRadio_装着使用機器)
+        Me.grp装着_使用機器等.Controls.Add(Me.pnlRadio_褥瘡)
+        Me.grp装着_使用機器等.Location = New System.Drawing.Point(4, 138)
         Me.grp装着_使用機器等.Name = "grp装着_使用機器等"
-        Me.grp装着_使用機器等.Size = New System.Drawing.Size(960, 28)
-        Me.grp装着_使用機器等.Text = "装着 使用機器等"
+        Me.grp装着_使用機器等.Size = New System.Drawing.Size(940, 118)
+        Me.grp装着_使用機器等.Text = "装着・使用機器等"
         '
         'grp特記事項
         '
         Me.grp特記事項.Controls.Add(Me.Ttxt特記事項)
-        Me.grp特記事項.Location = New System.Drawing.Point(12, 556)
+        Me.grp特記事項.Controls.Add(Me.chk印刷対象_特記事項)
+        Me.grp特記事項.Location = New System.Drawing.Point(4, 262)
         Me.grp特記事項.Name = "grp特記事項"
-        Me.grp特記事項.Size = New System.Drawing.Size(960, 94)
+        Me.grp特記事項.Size = New System.Drawing.Size(940, 94)
         Me.grp特記事項.Text = "特記事項"
         '
         'DateS指示書作成日
         '
-        Me.DateS指示書作成日.Location = New System.Drawing.Point(12, 656)
+        Me.DateS指示書作成日.Location = New System.Drawing.Point(12, 612)
         Me.DateS指示書作成日.Name = "DateS指示書作成日"
         Me.DateS指示書作成日.Size = New System.Drawing.Size(150, 24)
         Me.DateS指示書作成日.Tag = "作成日,datetime"
         '
         'txtご本人及びご家族の希望
         '
-        Me.txtご本人及びご家族の希望.Location = New System.Drawing.Point(170, 656)
+        Me.txtご本人及びご家族の希望.Location = New System.Drawing.Point(4, 362)
         Me.txtご本人及びご家族の希望.Name = "txtご本人及びご家族の希望"
         Me.txtご本人及びご家族の希望.Size = New System.Drawing.Size(260, 24)
+        Me.txtご本人及びご家族の希望.Multiline = True
         '
         'txtサービス区分
         '
-        Me.txtサービス区分.Location = New System.Drawing.Point(438, 656)
+        Me.txtサービス区分.Location = New System.Drawing.Point(260, 210)
         Me.txtサービス区分.Name = "txtサービス区分"
         Me.txtサービス区分.Size = New System.Drawing.Size(260, 24)
         '
         'lblサービス区分表示
         '
-        Me.lblサービス区分表示.Location = New System.Drawing.Point(706, 656)
+        Me.lblサービス区分表示.Location = New System.Drawing.Point(528, 210)
         Me.lblサービス区分表示.Name = "lblサービス区分表示"
         Me.lblサービス区分表示.Size = New System.Drawing.Size(160, 20)
         Me.lblサービス区分表示.Text = "サービス区分表示"
@@ -231,32 +247,58 @@ Partial Class f提供サービス計画書_訪問介護指示書
         '
         'tlpHeader
         '
-        Me.tlpHeader.Location = New System.Drawing.Point(12, 686)
+        Me.tlpHeader.Location = New System.Drawing.Point(4, 244)
         Me.tlpHeader.Name = "tlpHeader"
         Me.tlpHeader.Size = New System.Drawing.Size(900, 200)
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(12, 892)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 612)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者,varchar,50"
+        '
+        'tabPage指示書
+        '
+        Me.tabPage指示書.Controls.Add(Me.btn短期目標設定)
+        Me.tabPage指示書.Controls.Add(Me.txt援助目標)
+        Me.tabPage指示書.Controls.Add(Me.grp訪問に関する留意事項)
+        Me.tabPage指示書.Controls.Add(Me.grp装着_使用機器等)
+        Me.tabPage指示書.Controls.Add(Me.grp特記事項)
+        Me.tabPage指示書.Controls.Add(Me.txtご本人及びご家族の希望)
+        Me.tabPage指示書.Location = New System.Drawing.Point(4, 22)
+        Me.tabPage指示書.Name = "tabPage指示書"
+        Me.tabPage指示書.Size = New System.Drawing.Size(940, 450)
+        Me.tabPage指示書.Text = "指示書"
+        '
+        'tabPage手順
+        '
+        Me.tabPage手順.Controls.Add(Me.tlpContent)
+        Me.tabPage手順.Controls.Add(Me.btnサービス区分_prev)
+        Me.tabPage手順.Controls.Add(Me.btnサービス区分_next)
+        Me.tabPage手順.Controls.Add(Me.txtサービス区分)
+        Me.tabPage手順.Controls.Add(Me.lblサービス区分表示)
+        Me.tabPage手順.Controls.Add(Me.tlpHeader)
+        Me.tabPage手順.Location = New System.Drawing.Point(4, 22)
+        Me.tabPage手順.Name = "tabPage手順"
+        Me.tabPage手順.Size = New System.Drawing.Size(940, 450)
+        Me.tabPage手順.Text = "サービス手順"
         '
         'pnlRadio_装着使用機器
         '
         Me.pnlRadio_装着使用機器.Controls.Add(Me.rdoあり_装着使用機器)
         Me.pnlRadio_装着使用機器.Controls.Add(Me.rdoなし_装着使用機器)
-        Me.pnlRadio_装着使用機器.Location = New System.Drawing.Point(12, 922)
+        Me.pnlRadio_装着使用機器.Location = New System.Drawing.Point(10, 50)
         Me.pnlRadio_装着使用機器.Name = "pnlRadio_装着使用機器"
-        Me.pnlRadio_装着使用機器.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_装着使用機器.Size = New System.Drawing.Size(920, 26)
         '
         'pnlRadio_褥瘡
         '
         Me.pnlRadio_褥瘡.Controls.Add(Me.rdoあり_褥瘡)
         Me.pnlRadio_褥瘡.Controls.Add(Me.rdoなし_褥瘡)
-        Me.pnlRadio_褥瘡.Location = New System.Drawing.Point(12, 952)
+        Me.pnlRadio_褥瘡.Location = New System.Drawing.Point(10, 80)
         Me.pnlRadio_褥瘡.Name = "pnlRadio_褥瘡"
-        Me.pnlRadio_褥瘡.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_褥瘡.Size = New System.Drawing.Size(920, 26)
         '
         'f提供サービス計画書_訪問介護指示書
         '
@@ -267,32 +309,19 @@ Partial Class f提供サービス計画書_訪問介護指示書
         Me.Controls.Add(Me.cmb指示書作成日)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供サービス計画書ページ切り替え_訪問介護1)
-        Me.Controls.Add(Me.tlpContent)
         Me.Controls.Add(Me.TabControl1)
-        Me.Controls.Add(Me.btnサービス区分_prev)
-        Me.Controls.Add(Me.btnサービス区分_next)
-        Me.Controls.Add(Me.btn短期目標設定)
-        Me.Controls.Add(Me.chk印刷対象_特記事項)
-        Me.Controls.Add(Me.txt援助目標)
-        Me.Controls.Add(Me.txt装着_使用機器)
-        Me.Controls.Add(Me.txt褥瘡)
-        Me.Controls.Add(Me.grp訪問に関する留意事項)
-        Me.Controls.Add(Me.grp装着_使用機器等)
-        Me.Controls.Add(Me.grp特記事項)
         Me.Controls.Add(Me.DateS指示書作成日)
-        Me.Controls.Add(Me.txtご本人及びご家族の希望)
-        Me.Controls.Add(Me.txtサービス区分)
-        Me.Controls.Add(Me.lblサービス区分表示)
-        Me.Controls.Add(Me.tlpHeader)
         Me.Controls.Add(Me.cmb作成者)
-        Me.Controls.Add(Me.pnlRadio_装着使用機器)
-        Me.Controls.Add(Me.pnlRadio_褥瘡)
         Me.Name = "f提供サービス計画書_訪問介護指示書"
         Me.Text = "訪問介護指示書"
         Me.pnlRadio_褥瘡.ResumeLayout(False)
         Me.pnlRadio_装着使用機器.ResumeLayout(False)
+        Me.tabPage手順.ResumeLayout(False)
+        Me.tabPage指示書.ResumeLayout(False)
         Me.grp特記事項.ResumeLayout(False)
+        Me.grp装着_使用機器等.ResumeLayout(False)
         Me.grp訪問に関する留意事項.ResumeLayout(False)
+        Me.TabControl1.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
@@ -325,6 +354,8 @@ Partial Class f提供サービス計画書_訪問介護指示書
     Friend WithEvents ttpGridCell As System.Windows.Forms.ToolTip
     Friend WithEvents tlpHeader As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents cmb作成者 As System.Windows.Forms.ComboBox
+    Friend WithEvents tabPage指示書 As System.Windows.Forms.TabPage
+    Friend WithEvents tabPage手順 As System.Windows.Forms.TabPage
     Friend WithEvents pnlRadio_装着使用機器 As System.Windows.Forms.Panel
     Friend WithEvents pnlRadio_褥瘡 As System.Windows.Forms.Panel
 End Class

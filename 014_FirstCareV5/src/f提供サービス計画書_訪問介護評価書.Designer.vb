@@ -35,9 +35,16 @@ Partial Class f提供サービス計画書_訪問介護評価書
         Me.tlpHeader_1 = New System.Windows.Forms.TableLayoutPanel()
         Me.tlpHeader_2 = New System.Windows.Forms.TableLayoutPanel()
         Me.cmb作成者 = New System.Windows.Forms.ComboBox()
+        Me.tabPage評価 = New System.Windows.Forms.TabPage()
+        Me.tabPage援助目標 = New System.Windows.Forms.TabPage()
+        Me.tabPage援助内容 = New System.Windows.Forms.TabPage()
+        Me.TabControl1.SuspendLayout()
         Me.grp総合的な評価.SuspendLayout()
         Me.grp実施後の変化_サービス要望.SuspendLayout()
         Me.grp特記事項.SuspendLayout()
+        Me.tabPage評価.SuspendLayout()
+        Me.tabPage援助目標.SuspendLayout()
+        Me.tabPage援助内容.SuspendLayout()
         Me.SuspendLayout()
         '
         'cmb評価書作成日
@@ -81,58 +88,64 @@ Partial Class f提供サービス計画書_訪問介護評価書
         '
         'tlpContent_1
         '
-        Me.tlpContent_1.Location = New System.Drawing.Point(12, 118)
+        Me.tlpContent_1.Location = New System.Drawing.Point(4, 4)
         Me.tlpContent_1.Name = "tlpContent_1"
         Me.tlpContent_1.Size = New System.Drawing.Size(900, 200)
+        Me.tlpContent_1.AutoScroll = True
         '
         'tlpContent_2
         '
-        Me.tlpContent_2.Location = New System.Drawing.Point(12, 324)
+        Me.tlpContent_2.Location = New System.Drawing.Point(4, 4)
         Me.tlpContent_2.Name = "tlpContent_2"
         Me.tlpContent_2.Size = New System.Drawing.Size(900, 200)
+        Me.tlpContent_2.AutoScroll = True
         '
         'TabControl1
         '
-        Me.TabControl1.Location = New System.Drawing.Point(12, 530)
+        Me.TabControl1.Controls.Add(Me.tabPage評価)
+        Me.TabControl1.Controls.Add(Me.tabPage援助目標)
+        Me.TabControl1.Controls.Add(Me.tabPage援助内容)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 118)
         Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.Size = New System.Drawing.Size(600, 28)
+        Me.TabControl1.Size = New System.Drawing.Size(960, 454)
         '
         'grp総合的な評価
         '
         Me.grp総合的な評価.Controls.Add(Me.Ttxt総合的な評価)
-        Me.grp総合的な評価.Location = New System.Drawing.Point(12, 564)
+        Me.grp総合的な評価.Location = New System.Drawing.Point(4, 4)
         Me.grp総合的な評価.Name = "grp総合的な評価"
-        Me.grp総合的な評価.Size = New System.Drawing.Size(960, 94)
+        Me.grp総合的な評価.Size = New System.Drawing.Size(940, 94)
         Me.grp総合的な評価.Text = "総合的な評価"
         '
         'grp実施後の変化_サービス要望
         '
         Me.grp実施後の変化_サービス要望.Controls.Add(Me.Ttxt実施後の変化_サービス要望)
-        Me.grp実施後の変化_サービス要望.Location = New System.Drawing.Point(12, 664)
+        Me.grp実施後の変化_サービス要望.Location = New System.Drawing.Point(4, 104)
         Me.grp実施後の変化_サービス要望.Name = "grp実施後の変化_サービス要望"
-        Me.grp実施後の変化_サービス要望.Size = New System.Drawing.Size(960, 94)
+        Me.grp実施後の変化_サービス要望.Size = New System.Drawing.Size(940, 94)
         Me.grp実施後の変化_サービス要望.Text = "実施後の変化・サービス要望"
         '
         'grp特記事項
         '
         Me.grp特記事項.Controls.Add(Me.Ttxt特記事項)
-        Me.grp特記事項.Location = New System.Drawing.Point(12, 764)
+        Me.grp特記事項.Controls.Add(Me.chk印刷対象_特記事項)
+        Me.grp特記事項.Location = New System.Drawing.Point(4, 204)
         Me.grp特記事項.Name = "grp特記事項"
-        Me.grp特記事項.Size = New System.Drawing.Size(960, 94)
+        Me.grp特記事項.Size = New System.Drawing.Size(940, 94)
         Me.grp特記事項.Text = "特記事項"
         '
         'chk印刷対象_特記事項
         '
-        Me.chk印刷対象_特記事項.Location = New System.Drawing.Point(12, 864)
+        Me.chk印刷対象_特記事項.Location = New System.Drawing.Point(578, 20)
         Me.chk印刷対象_特記事項.Name = "chk印刷対象_特記事項"
         Me.chk印刷対象_特記事項.Size = New System.Drawing.Size(160, 22)
-        Me.chk印刷対象_特記事項.Text = "印刷対象 特記事項"
+        Me.chk印刷対象_特記事項.Text = "特記事項を印刷する"
         Me.chk印刷対象_特記事項.UseVisualStyleBackColor = True
         Me.chk印刷対象_特記事項.Tag = "印刷対象_特記事項,bit"
         '
         'DateS評価書作成日
         '
-        Me.DateS評価書作成日.Location = New System.Drawing.Point(180, 864)
+        Me.DateS評価書作成日.Location = New System.Drawing.Point(12, 578)
         Me.DateS評価書作成日.Name = "DateS評価書作成日"
         Me.DateS評価書作成日.Size = New System.Drawing.Size(150, 24)
         Me.DateS評価書作成日.Tag = "作成日,datetime"
@@ -142,22 +155,50 @@ Partial Class f提供サービス計画書_訪問介護評価書
         '
         'tlpHeader_1
         '
-        Me.tlpHeader_1.Location = New System.Drawing.Point(12, 894)
+        Me.tlpHeader_1.Location = New System.Drawing.Point(4, 210)
         Me.tlpHeader_1.Name = "tlpHeader_1"
         Me.tlpHeader_1.Size = New System.Drawing.Size(900, 200)
         '
         'tlpHeader_2
         '
-        Me.tlpHeader_2.Location = New System.Drawing.Point(12, 1100)
+        Me.tlpHeader_2.Location = New System.Drawing.Point(4, 210)
         Me.tlpHeader_2.Name = "tlpHeader_2"
         Me.tlpHeader_2.Size = New System.Drawing.Size(900, 200)
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(12, 1306)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 578)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者,varchar,50"
+        '
+        'tabPage評価
+        '
+        Me.tabPage評価.Controls.Add(Me.grp総合的な評価)
+        Me.tabPage評価.Controls.Add(Me.grp実施後の変化_サービス要望)
+        Me.tabPage評価.Controls.Add(Me.grp特記事項)
+        Me.tabPage評価.Location = New System.Drawing.Point(4, 22)
+        Me.tabPage評価.Name = "tabPage評価"
+        Me.tabPage評価.Size = New System.Drawing.Size(940, 416)
+        Me.tabPage評価.Text = "総合評価"
+        '
+        'tabPage援助目標
+        '
+        Me.tabPage援助目標.Controls.Add(Me.tlpContent_1)
+        Me.tabPage援助目標.Controls.Add(Me.tlpHeader_1)
+        Me.tabPage援助目標.Location = New System.Drawing.Point(4, 22)
+        Me.tabPage援助目標.Name = "tabPage援助目標"
+        Me.tabPage援助目標.Size = New System.Drawing.Size(940, 416)
+        Me.tabPage援助目標.Text = "援助目標"
+        '
+        'tabPage援助内容
+        '
+        Me.tabPage援助内容.Controls.Add(Me.tlpContent_2)
+        Me.tabPage援助内容.Controls.Add(Me.tlpHeader_2)
+        Me.tabPage援助内容.Location = New System.Drawing.Point(4, 22)
+        Me.tabPage援助内容.Name = "tabPage援助内容"
+        Me.tabPage援助内容.Size = New System.Drawing.Size(940, 416)
+        Me.tabPage援助内容.Text = "援助内容"
         '
         'f提供サービス計画書_訪問介護評価書
         '
@@ -168,22 +209,18 @@ Partial Class f提供サービス計画書_訪問介護評価書
         Me.Controls.Add(Me.cmb評価書作成日)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供サービス計画書ページ切り替え_訪問介護1)
-        Me.Controls.Add(Me.tlpContent_1)
-        Me.Controls.Add(Me.tlpContent_2)
         Me.Controls.Add(Me.TabControl1)
-        Me.Controls.Add(Me.grp総合的な評価)
-        Me.Controls.Add(Me.grp実施後の変化_サービス要望)
-        Me.Controls.Add(Me.grp特記事項)
-        Me.Controls.Add(Me.chk印刷対象_特記事項)
         Me.Controls.Add(Me.DateS評価書作成日)
-        Me.Controls.Add(Me.tlpHeader_1)
-        Me.Controls.Add(Me.tlpHeader_2)
         Me.Controls.Add(Me.cmb作成者)
         Me.Name = "f提供サービス計画書_訪問介護評価書"
         Me.Text = "訪問介護評価書"
+        Me.tabPage援助内容.ResumeLayout(False)
+        Me.tabPage援助目標.ResumeLayout(False)
+        Me.tabPage評価.ResumeLayout(False)
         Me.grp特記事項.ResumeLayout(False)
         Me.grp実施後の変化_サービス要望.ResumeLayout(False)
         Me.grp総合的な評価.ResumeLayout(False)
+        Me.TabControl1.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
@@ -206,4 +243,7 @@ Partial Class f提供サービス計画書_訪問介護評価書
     Friend WithEvents tlpHeader_1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents tlpHeader_2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents cmb作成者 As System.Windows.Forms.ComboBox
+    Friend WithEvents tabPage評価 As System.Windows.Forms.TabPage
+    Friend WithEvents tabPage援助目標 As System.Windows.Forms.TabPage
+    Friend WithEvents tabPage援助内容 As System.Windows.Forms.TabPage
 End Class

@@ -333,14 +333,27 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_保険種別 = New System.Windows.Forms.Panel()
         Me.pnlRadio_本人家族 = New System.Windows.Forms.Panel()
         Me.pnlRadio_年齢区分 = New System.Windows.Forms.Panel()
+        Me.pnlフェイスシート_記録書Ⅰ.SuspendLayout()
+        Me.pnl初回訪問記録_記録書Ⅰ.SuspendLayout()
+        Me.grp初回訪問年月日.SuspendLayout()
         Me.grp訪問職種.SuspendLayout()
+        Me.grp現在の状況_寝たきり度.SuspendLayout()
+        Me.grp現在の状況_認知障害の状況.SuspendLayout()
         Me.grp主訴.SuspendLayout()
         Me.grp現病歴等.SuspendLayout()
+        Me.grpバイタル.SuspendLayout()
         Me.grp内服薬.SuspendLayout()
         Me.grp身体精神社会的状況による特記事項.SuspendLayout()
         Me.grpフィジカルアセスメント.SuspendLayout()
+        Me.grp現在利用しているサービス.SuspendLayout()
         Me.grp看護指針.SuspendLayout()
         Me.grp依頼目的.SuspendLayout()
+        Me.grp家族図.SuspendLayout()
+        Me.grp紹介先.SuspendLayout()
+        Me.grp介護の状況.SuspendLayout()
+        Me.grp医療被保証.SuspendLayout()
+        Me.grp介護被保証.SuspendLayout()
+        Me.grp公費.SuspendLayout()
         Me.grpフェイスシート_備考.SuspendLayout()
         Me.gbその他の項目.SuspendLayout()
         Me.pnlRadio_在宅サービス_主介護者.SuspendLayout()
@@ -393,91 +406,123 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'cmb脈拍
         '
-        Me.cmb脈拍.Location = New System.Drawing.Point(180, 88)
+        Me.cmb脈拍.Location = New System.Drawing.Point(10, 20)
         Me.cmb脈拍.Name = "cmb脈拍"
         Me.cmb脈拍.Size = New System.Drawing.Size(220, 24)
         '
         'cmb呼吸
         '
-        Me.cmb呼吸.Location = New System.Drawing.Point(408, 88)
+        Me.cmb呼吸.Location = New System.Drawing.Point(238, 20)
         Me.cmb呼吸.Name = "cmb呼吸"
         Me.cmb呼吸.Size = New System.Drawing.Size(220, 24)
         '
         'cmb血圧_高
         '
-        Me.cmb血圧_高.Location = New System.Drawing.Point(636, 88)
+        Me.cmb血圧_高.Location = New System.Drawing.Point(466, 20)
         Me.cmb血圧_高.Name = "cmb血圧_高"
         Me.cmb血圧_高.Size = New System.Drawing.Size(220, 24)
         '
         'cmb血圧_低
         '
-        Me.cmb血圧_低.Location = New System.Drawing.Point(12, 118)
+        Me.cmb血圧_低.Location = New System.Drawing.Point(694, 20)
         Me.cmb血圧_低.Name = "cmb血圧_低"
         Me.cmb血圧_低.Size = New System.Drawing.Size(220, 24)
         '
         'cmb体温
         '
-        Me.cmb体温.Location = New System.Drawing.Point(240, 118)
+        Me.cmb体温.Location = New System.Drawing.Point(10, 50)
         Me.cmb体温.Name = "cmb体温"
         Me.cmb体温.Size = New System.Drawing.Size(220, 24)
         '
         'cmb酸素
         '
-        Me.cmb酸素.Location = New System.Drawing.Point(468, 118)
+        Me.cmb酸素.Location = New System.Drawing.Point(238, 50)
         Me.cmb酸素.Name = "cmb酸素"
         Me.cmb酸素.Size = New System.Drawing.Size(220, 24)
         '
         'cmb体重
         '
-        Me.cmb体重.Location = New System.Drawing.Point(696, 118)
+        Me.cmb体重.Location = New System.Drawing.Point(466, 50)
         Me.cmb体重.Name = "cmb体重"
         Me.cmb体重.Size = New System.Drawing.Size(220, 24)
         '
         'cmb体重_小数点第一位
         '
-        Me.cmb体重_小数点第一位.Location = New System.Drawing.Point(12, 148)
+        Me.cmb体重_小数点第一位.Location = New System.Drawing.Point(694, 50)
         Me.cmb体重_小数点第一位.Name = "cmb体重_小数点第一位"
         Me.cmb体重_小数点第一位.Size = New System.Drawing.Size(220, 24)
         '
         'pnlフェイスシート_記録書Ⅰ
         '
-        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 178)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp依頼目的)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp家族図)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp紹介先)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp訪問前状況)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp加算)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp介護の状況)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp関連期間)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp医療被保証)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp介護被保証)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp公費)
+        Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grpフェイスシート_備考)
+        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 114)
         Me.pnlフェイスシート_記録書Ⅰ.Name = "pnlフェイスシート_記録書Ⅰ"
-        Me.pnlフェイスシート_記録書Ⅰ.Size = New System.Drawing.Size(900, 300)
+        Me.pnlフェイスシート_記録書Ⅰ.Size = New System.Drawing.Size(960, 600)
+        Me.pnlフェイスシート_記録書Ⅰ.AutoScroll = True
+        Me.pnlフェイスシート_記録書Ⅰ.Enabled = False
         '
         'pnl初回訪問記録_記録書Ⅰ
         '
-        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 484)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.My医療主たる傷病1)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp初回訪問年月日)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp訪問者)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp訪問職種)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp現在の状況_寝たきり度)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp現在の状況_認知障害の状況)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp主訴)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp現病歴等)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grpバイタル)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp居住環境)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp既往症)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp内服薬)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp身体精神社会的状況による特記事項)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grpフィジカルアセスメント)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp2ADL)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp現在利用しているサービス)
+        Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp看護指針)
+        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 114)
         Me.pnl初回訪問記録_記録書Ⅰ.Name = "pnl初回訪問記録_記録書Ⅰ"
-        Me.pnl初回訪問記録_記録書Ⅰ.Size = New System.Drawing.Size(900, 300)
+        Me.pnl初回訪問記録_記録書Ⅰ.Size = New System.Drawing.Size(960, 600)
+        Me.pnl初回訪問記録_記録書Ⅰ.AutoScroll = True
         '
         'Date公費_期間_開始
         '
-        Me.Date公費_期間_開始.Location = New System.Drawing.Point(12, 790)
+        Me.Date公費_期間_開始.Location = New System.Drawing.Point(10, 20)
         Me.Date公費_期間_開始.Name = "Date公費_期間_開始"
         Me.Date公費_期間_開始.Size = New System.Drawing.Size(150, 24)
         '
         'Date公費_期間_終了
         '
-        Me.Date公費_期間_終了.Location = New System.Drawing.Point(170, 790)
+        Me.Date公費_期間_終了.Location = New System.Drawing.Point(168, 20)
         Me.Date公費_期間_終了.Name = "Date公費_期間_終了"
         Me.Date公費_期間_終了.Size = New System.Drawing.Size(150, 24)
         '
         'btnパネル切り替え
         '
-        Me.btnパネル切り替え.Location = New System.Drawing.Point(328, 790)
+        Me.btnパネル切り替え.Location = New System.Drawing.Point(12, 712)
         Me.btnパネル切り替え.Name = "btnパネル切り替え"
         Me.btnパネル切り替え.Size = New System.Drawing.Size(200, 24)
+        Me.btnパネル切り替え._My文字列 = "フェイスシートへ"
         '
         'My医療主たる傷病1
         '
-        Me.My医療主たる傷病1.Location = New System.Drawing.Point(536, 790)
+        Me.My医療主たる傷病1.Location = New System.Drawing.Point(10, 4)
         Me.My医療主たる傷病1.Name = "My医療主たる傷病1"
         Me.My医療主たる傷病1.Size = New System.Drawing.Size(200, 24)
         '
         'MyTime初回訪問時刻
         '
-        Me.MyTime初回訪問時刻.Location = New System.Drawing.Point(744, 790)
+        Me.MyTime初回訪問時刻.Location = New System.Drawing.Point(10, 20)
         Me.MyTime初回訪問時刻.Name = "MyTime初回訪問時刻"
         Me.MyTime初回訪問時刻.Size = New System.Drawing.Size(90, 24)
         '
@@ -490,7 +535,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'Ttxtバイタル_コメント
         '
-        Me.Ttxtバイタル_コメント.Location = New System.Drawing.Point(12, 820)
+        Me.Ttxtバイタル_コメント.Location = New System.Drawing.Point(10, 80)
         Me.Ttxtバイタル_コメント.Name = "Ttxtバイタル_コメント"
         Me.Ttxtバイタル_コメント.Size = New System.Drawing.Size(560, 60)
         '
@@ -530,7 +575,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'Ttxt主介護者
         '
-        Me.Ttxt主介護者.Location = New System.Drawing.Point(12, 886)
+        Me.Ttxt主介護者.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt主介護者.Name = "Ttxt主介護者"
         Me.Ttxt主介護者.Size = New System.Drawing.Size(560, 60)
         Me.Ttxt主介護者.Tag = "主介護者,varchar"
@@ -544,13 +589,13 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'List公費情報
         '
-        Me.List公費情報.Location = New System.Drawing.Point(580, 886)
+        Me.List公費情報.Location = New System.Drawing.Point(326, 20)
         Me.List公費情報.Name = "List公費情報"
         Me.List公費情報.Size = New System.Drawing.Size(300, 100)
         '
         'btn登録_公費情報
         '
-        Me.btn登録_公費情報.Location = New System.Drawing.Point(12, 992)
+        Me.btn登録_公費情報.Location = New System.Drawing.Point(634, 20)
         Me.btn登録_公費情報.Name = "btn登録_公費情報"
         Me.btn登録_公費情報.Size = New System.Drawing.Size(120, 28)
         Me.btn登録_公費情報.Text = "登録 公費情報"
@@ -558,7 +603,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'btn編集_公費情報
         '
-        Me.btn編集_公費情報.Location = New System.Drawing.Point(140, 992)
+        Me.btn編集_公費情報.Location = New System.Drawing.Point(762, 20)
         Me.btn編集_公費情報.Name = "btn編集_公費情報"
         Me.btn編集_公費情報.Size = New System.Drawing.Size(120, 28)
         Me.btn編集_公費情報.Text = "編集 公費情報"
@@ -566,7 +611,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'btn削除_公費情報
         '
-        Me.btn削除_公費情報.Location = New System.Drawing.Point(268, 992)
+        Me.btn削除_公費情報.Location = New System.Drawing.Point(10, 126)
         Me.btn削除_公費情報.Name = "btn削除_公費情報"
         Me.btn削除_公費情報.Size = New System.Drawing.Size(120, 28)
         Me.btn削除_公費情報.Text = "削除 公費情報"
@@ -574,56 +619,56 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'txt現在利用しているサービス_その他
         '
-        Me.txt現在利用しているサービス_その他.Location = New System.Drawing.Point(396, 992)
+        Me.txt現在利用しているサービス_その他.Location = New System.Drawing.Point(10, 20)
         Me.txt現在利用しているサービス_その他.Name = "txt現在利用しているサービス_その他"
         Me.txt現在利用しているサービス_その他.Size = New System.Drawing.Size(260, 24)
         '
         'txt紹介先_その他
         '
-        Me.txt紹介先_その他.Location = New System.Drawing.Point(664, 992)
+        Me.txt紹介先_その他.Location = New System.Drawing.Point(10, 20)
         Me.txt紹介先_その他.Name = "txt紹介先_その他"
         Me.txt紹介先_その他.Size = New System.Drawing.Size(260, 24)
         Me.txt紹介先_その他.Tag = "紹介先_その他,bit"
         '
         'txt在宅サービス_主介護者
         '
-        Me.txt在宅サービス_主介護者.Location = New System.Drawing.Point(12, 1026)
+        Me.txt在宅サービス_主介護者.Location = New System.Drawing.Point(578, 20)
         Me.txt在宅サービス_主介護者.Name = "txt在宅サービス_主介護者"
         Me.txt在宅サービス_主介護者.Size = New System.Drawing.Size(260, 24)
         '
         'txt仕事内容_主介護者
         '
-        Me.txt仕事内容_主介護者.Location = New System.Drawing.Point(280, 1026)
+        Me.txt仕事内容_主介護者.Location = New System.Drawing.Point(10, 86)
         Me.txt仕事内容_主介護者.Name = "txt仕事内容_主介護者"
         Me.txt仕事内容_主介護者.Size = New System.Drawing.Size(260, 24)
         '
         'txt公費_法別番号
         '
-        Me.txt公費_法別番号.Location = New System.Drawing.Point(548, 1026)
+        Me.txt公費_法別番号.Location = New System.Drawing.Point(138, 126)
         Me.txt公費_法別番号.Name = "txt公費_法別番号"
         Me.txt公費_法別番号.Size = New System.Drawing.Size(260, 24)
         '
         'txt公費_名称
         '
-        Me.txt公費_名称.Location = New System.Drawing.Point(12, 1056)
+        Me.txt公費_名称.Location = New System.Drawing.Point(406, 126)
         Me.txt公費_名称.Name = "txt公費_名称"
         Me.txt公費_名称.Size = New System.Drawing.Size(260, 24)
         '
         'txt公費_給付率
         '
-        Me.txt公費_給付率.Location = New System.Drawing.Point(280, 1056)
+        Me.txt公費_給付率.Location = New System.Drawing.Point(10, 160)
         Me.txt公費_給付率.Name = "txt公費_給付率"
         Me.txt公費_給付率.Size = New System.Drawing.Size(260, 24)
         '
         'txt公費_公費負担者番号
         '
-        Me.txt公費_公費負担者番号.Location = New System.Drawing.Point(548, 1056)
+        Me.txt公費_公費負担者番号.Location = New System.Drawing.Point(278, 160)
         Me.txt公費_公費負担者番号.Name = "txt公費_公費負担者番号"
         Me.txt公費_公費負担者番号.Size = New System.Drawing.Size(260, 24)
         '
         'txt公費_公費受給者番号
         '
-        Me.txt公費_公費受給者番号.Location = New System.Drawing.Point(12, 1086)
+        Me.txt公費_公費受給者番号.Location = New System.Drawing.Point(546, 160)
         Me.txt公費_公費受給者番号.Name = "txt公費_公費受給者番号"
         Me.txt公費_公費受給者番号.Size = New System.Drawing.Size(260, 24)
         '
@@ -636,7 +681,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'chk現在利用しているサービス_その他
         '
-        Me.chk現在利用しているサービス_その他.Location = New System.Drawing.Point(280, 1086)
+        Me.chk現在利用しているサービス_その他.Location = New System.Drawing.Point(278, 20)
         Me.chk現在利用しているサービス_その他.Name = "chk現在利用しているサービス_その他"
         Me.chk現在利用しているサービス_その他.Size = New System.Drawing.Size(160, 22)
         Me.chk現在利用しているサービス_その他.Text = "現在利用しているサービス その他"
@@ -644,7 +689,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'chk紹介先_その他
         '
-        Me.chk紹介先_その他.Location = New System.Drawing.Point(448, 1086)
+        Me.chk紹介先_その他.Location = New System.Drawing.Point(278, 20)
         Me.chk紹介先_その他.Name = "chk紹介先_その他"
         Me.chk紹介先_その他.Size = New System.Drawing.Size(160, 22)
         Me.chk紹介先_その他.Text = "紹介先 その他"
@@ -669,261 +714,317 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'grp初回訪問年月日
         '
-        Me.grp初回訪問年月日.Location = New System.Drawing.Point(12, 1116)
+        Me.grp初回訪問年月日.Controls.Add(Me.MyTime初回訪問時刻)
+        Me.grp初回訪問年月日.Location = New System.Drawing.Point(10, 34)
         Me.grp初回訪問年月日.Name = "grp初回訪問年月日"
-        Me.grp初回訪問年月日.Size = New System.Drawing.Size(960, 28)
+        Me.grp初回訪問年月日.Size = New System.Drawing.Size(940, 58)
         Me.grp初回訪問年月日.Text = "初回訪問年月日"
         '
         'grp訪問者
         '
-        Me.grp訪問者.Location = New System.Drawing.Point(12, 1150)
+        Me.grp訪問者.Location = New System.Drawing.Point(10, 98)
         Me.grp訪問者.Name = "grp訪問者"
-        Me.grp訪問者.Size = New System.Drawing.Size(960, 28)
+        Me.grp訪問者.Size = New System.Drawing.Size(940, 28)
         Me.grp訪問者.Text = "訪問者"
         '
         'grp訪問職種
         '
         Me.grp訪問職種.Controls.Add(Me.cmb訪問職種)
-        Me.grp訪問職種.Location = New System.Drawing.Point(12, 1184)
+        Me.grp訪問職種.Location = New System.Drawing.Point(10, 132)
         Me.grp訪問職種.Name = "grp訪問職種"
-        Me.grp訪問職種.Size = New System.Drawing.Size(960, 58)
+        Me.grp訪問職種.Size = New System.Drawing.Size(940, 58)
         Me.grp訪問職種.Text = "訪問職種"
         '
         'grp現在の状況_寝たきり度
         '
-        Me.grp現在の状況_寝たきり度.Location = New System.Drawing.Point(12, 1248)
+        Me.grp現在の状況_寝たきり度.Controls.Add(Me.pnlRadio_寝たきり度)
+        Me.grp現在の状況_寝たきり度.Location = New System.Drawing.Point(10, 196)
         Me.grp現在の状況_寝たきり度.Name = "grp現在の状況_寝たきり度"
-        Me.grp現在の状況_寝たきり度.Size = New System.Drawing.Size(960, 28)
-        Me.grp現在の状況_寝たきり度.Text = "現在の状況 寝たきり度"
+        Me.grp現在の状況_寝たきり度.Size = New System.Drawing.Size(940, 58)
+        Me.grp現在の状況_寝たきり度.Text = "寝たきり度"
         '
         'grp現在の状況_認知障害の状況
         '
-        Me.grp現在の状況_認知障害の状況.Location = New System.Drawing.Point(12, 1282)
+        Me.grp現在の状況_認知障害の状況.Controls.Add(Me.pnlRadio_認知症)
+        Me.grp現在の状況_認知障害の状況.Location = New System.Drawing.Point(10, 260)
         Me.grp現在の状況_認知障害の状況.Name = "grp現在の状況_認知障害の状況"
-        Me.grp現在の状況_認知障害の状況.Size = New System.Drawing.Size(960, 28)
-        Me.grp現在の状況_認知障害の状況.Text = "現在の状況 認知障害の状況"
+        Me.grp現在の状況_認知障害の状況.Size = New System.Drawing.Size(940, 58)
+        Me.grp現在の状況_認知障害の状況.Text = "認知症の状況"
         '
         'grp主訴
         '
         Me.grp主訴.Controls.Add(Me.Ttxt主訴)
-        Me.grp主訴.Location = New System.Drawing.Point(12, 1316)
+        Me.grp主訴.Location = New System.Drawing.Point(10, 324)
         Me.grp主訴.Name = "grp主訴"
-        Me.grp主訴.Size = New System.Drawing.Size(960, 94)
+        Me.grp主訴.Size = New System.Drawing.Size(940, 94)
         Me.grp主訴.Text = "主訴"
         '
         'grp現病歴等
         '
         Me.grp現病歴等.Controls.Add(Me.Ttxt現病歴等)
-        Me.grp現病歴等.Location = New System.Drawing.Point(12, 1416)
+        Me.grp現病歴等.Location = New System.Drawing.Point(10, 424)
         Me.grp現病歴等.Name = "grp現病歴等"
-        Me.grp現病歴等.Size = New System.Drawing.Size(960, 94)
+        Me.grp現病歴等.Size = New System.Drawing.Size(940, 94)
         Me.grp現病歴等.Text = "現病歴等"
         '
         'grpバイタル
         '
-        Me.grpバイタル.Location = New System.Drawing.Point(12, 1516)
+        Me.grpバイタル.Controls.Add(Me.cmb脈拍)
+        Me.grpバイタル.Controls.Add(Me.cmb呼吸)
+        Me.grpバイタル.Controls.Add(Me.cmb血圧_高)
+        Me.grpバイタル.Controls.Add(Me.cmb血圧_低)
+        Me.grpバイタル.Controls.Add(Me.cmb体温)
+        Me.grpバイタル.Controls.Add(Me.cmb酸素)
+        Me.grpバイタル.Controls.Add(Me.cmb体重)
+        Me.grpバイタル.Controls.Add(Me.cmb体重_小数点第一位)
+        Me.grpバイタル.Controls.Add(Me.Ttxtバイタル_コメント)
+        Me.grpバイタル.Location = New System.Drawing.Point(10, 524)
         Me.grpバイタル.Name = "grpバイタル"
-        Me.grpバイタル.Size = New System.Drawing.Size(960, 28)
+        Me.grpバイタル.Size = New System.Drawing.Size(940, 154)
         Me.grpバイタル.Text = "バイタル"
         '
         'grp居住環境
         '
-        Me.grp居住環境.Location = New System.Drawing.Point(12, 1550)
+        Me.grp居住環境.Location = New System.Drawing.Point(10, 684)
         Me.grp居住環境.Name = "grp居住環境"
-        Me.grp居住環境.Size = New System.Drawing.Size(960, 28)
+        Me.grp居住環境.Size = New System.Drawing.Size(940, 28)
         Me.grp居住環境.Text = "居住環境"
         '
         'grp既往症
         '
-        Me.grp既往症.Location = New System.Drawing.Point(12, 1584)
+        Me.grp既往症.Location = New System.Drawing.Point(10, 718)
         Me.grp既往症.Name = "grp既往症"
-        Me.grp既往症.Size = New System.Drawing.Size(960, 28)
+        Me.grp既往症.Size = New System.Drawing.Size(940, 28)
         Me.grp既往症.Text = "既往症"
         '
         'grp内服薬
         '
         Me.grp内服薬.Controls.Add(Me.Ttxt内服薬)
-        Me.grp内服薬.Location = New System.Drawing.Point(12, 1618)
+        Me.grp内服薬.Location = New System.Drawing.Point(10, 752)
         Me.grp内服薬.Name = "grp内服薬"
-        Me.grp内服薬.Size = New System.Drawing.Size(960, 94)
+        Me.grp内服薬.Size = New System.Drawing.Size(940, 94)
         Me.grp内服薬.Text = "内服薬"
         '
         'grp身体精神社会的状況による特記事項
         '
         Me.grp身体精神社会的状況による特記事項.Controls.Add(Me.Ttxt身体精神社会的状況による特記事項)
-        Me.grp身体精神社会的状況による特記事項.Location = New System.Drawing.Point(12, 1718)
+        Me.grp身体精神社会的状況による特記事項.Location = New System.Drawing.Point(10, 852)
         Me.grp身体精神社会的状況による特記事項.Name = "grp身体精神社会的状況による特記事項"
-        Me.grp身体精神社会的状況による特記事項.Size = New System.Drawing.Size(960, 94)
+        Me.grp身体精神社会的状況による特記事項.Size = New System.Drawing.Size(940, 94)
         Me.grp身体精神社会的状況による特記事項.Text = "身体精神社会的状況による特記事項"
         '
         'grpフィジカルアセスメント
         '
         Me.grpフィジカルアセスメント.Controls.Add(Me.Ttxtフィジカルアセスメント)
-        Me.grpフィジカルアセスメント.Location = New System.Drawing.Point(12, 1818)
+        Me.grpフィジカルアセスメント.Location = New System.Drawing.Point(10, 952)
         Me.grpフィジカルアセスメント.Name = "grpフィジカルアセスメント"
-        Me.grpフィジカルアセスメント.Size = New System.Drawing.Size(960, 94)
+        Me.grpフィジカルアセスメント.Size = New System.Drawing.Size(940, 94)
         Me.grpフィジカルアセスメント.Text = "フィジカルアセスメント"
         '
         'grp2ADL
         '
-        Me.grp2ADL.Location = New System.Drawing.Point(12, 1918)
+        Me.grp2ADL.Location = New System.Drawing.Point(10, 1052)
         Me.grp2ADL.Name = "grp2ADL"
-        Me.grp2ADL.Size = New System.Drawing.Size(960, 28)
-        Me.grp2ADL.Text = "2ADL"
+        Me.grp2ADL.Size = New System.Drawing.Size(940, 28)
+        Me.grp2ADL.Text = "ADL"
         '
         'grp現在利用しているサービス
         '
-        Me.grp現在利用しているサービス.Location = New System.Drawing.Point(12, 1952)
+        Me.grp現在利用しているサービス.Controls.Add(Me.txt現在利用しているサービス_その他)
+        Me.grp現在利用しているサービス.Controls.Add(Me.chk現在利用しているサービス_その他)
+        Me.grp現在利用しているサービス.Location = New System.Drawing.Point(10, 1086)
         Me.grp現在利用しているサービス.Name = "grp現在利用しているサービス"
-        Me.grp現在利用しているサービス.Size = New System.Drawing.Size(960, 28)
+        Me.grp現在利用しているサービス.Size = New System.Drawing.Size(940, 58)
         Me.grp現在利用しているサービス.Text = "現在利用しているサービス"
         '
         'grp看護指針
         '
         Me.grp看護指針.Controls.Add(Me.Ttxt看護指針)
-        Me.grp看護指針.Location = New System.Drawing.Point(12, 1986)
+        Me.grp看護指針.Location = New System.Drawing.Point(10, 1150)
         Me.grp看護指針.Name = "grp看護指針"
-        Me.grp看護指針.Size = New System.Drawing.Size(960, 94)
+        Me.grp看護指針.Size = New System.Drawing.Size(940, 94)
         Me.grp看護指針.Text = "看護指針"
         '
         'grp依頼目的
         '
         Me.grp依頼目的.Controls.Add(Me.Ttxt依頼目的)
-        Me.grp依頼目的.Location = New System.Drawing.Point(12, 2086)
+        Me.grp依頼目的.Location = New System.Drawing.Point(10, 4)
         Me.grp依頼目的.Name = "grp依頼目的"
-        Me.grp依頼目的.Size = New System.Drawing.Size(960, 94)
+        Me.grp依頼目的.Size = New System.Drawing.Size(940, 94)
         Me.grp依頼目的.Text = "依頼目的"
         '
         'grp家族図
         '
-        Me.grp家族図.Location = New System.Drawing.Point(12, 2186)
+        Me.grp家族図.Controls.Add(Me.My家族図_画面用1)
+        Me.grp家族図.Location = New System.Drawing.Point(10, 104)
         Me.grp家族図.Name = "grp家族図"
-        Me.grp家族図.Size = New System.Drawing.Size(960, 28)
+        Me.grp家族図.Size = New System.Drawing.Size(940, 58)
         Me.grp家族図.Text = "家族図"
         '
         'grp紹介先
         '
-        Me.grp紹介先.Location = New System.Drawing.Point(12, 2220)
+        Me.grp紹介先.Controls.Add(Me.txt紹介先_その他)
+        Me.grp紹介先.Controls.Add(Me.chk紹介先_その他)
+        Me.grp紹介先.Location = New System.Drawing.Point(10, 168)
         Me.grp紹介先.Name = "grp紹介先"
-        Me.grp紹介先.Size = New System.Drawing.Size(960, 28)
+        Me.grp紹介先.Size = New System.Drawing.Size(940, 58)
         Me.grp紹介先.Text = "紹介先"
         '
         'grp訪問前状況
         '
-        Me.grp訪問前状況.Location = New System.Drawing.Point(12, 2254)
+        Me.grp訪問前状況.Location = New System.Drawing.Point(10, 232)
         Me.grp訪問前状況.Name = "grp訪問前状況"
-        Me.grp訪問前状況.Size = New System.Drawing.Size(960, 28)
+        Me.grp訪問前状況.Size = New System.Drawing.Size(940, 28)
         Me.grp訪問前状況.Text = "訪問前状況"
         '
         'grp加算
         '
-        Me.grp加算.Location = New System.Drawing.Point(12, 2288)
+        Me.grp加算.Location = New System.Drawing.Point(10, 266)
         Me.grp加算.Name = "grp加算"
-        Me.grp加算.Size = New System.Drawing.Size(960, 28)
+        Me.grp加算.Size = New System.Drawing.Size(940, 28)
         Me.grp加算.Text = "加算"
         '
         'grp介護の状況
         '
-        Me.grp介護の状況.Location = New System.Drawing.Point(12, 2322)
+        Me.grp介護の状況.Controls.Add(Me.Ttxt主介護者)
+        Me.grp介護の状況.Controls.Add(Me.txt在宅サービス_主介護者)
+        Me.grp介護の状況.Controls.Add(Me.txt仕事内容_主介護者)
+        Me.grp介護の状況.Controls.Add(Me.pnlRadio_在宅サービス_主介護者)
+        Me.grp介護の状況.Controls.Add(Me.pnlRadio_仕事有り)
+        Me.grp介護の状況.Location = New System.Drawing.Point(10, 300)
         Me.grp介護の状況.Name = "grp介護の状況"
-        Me.grp介護の状況.Size = New System.Drawing.Size(960, 28)
+        Me.grp介護の状況.Size = New System.Drawing.Size(940, 184)
         Me.grp介護の状況.Text = "介護の状況"
         '
         'grp関連期間
         '
-        Me.grp関連期間.Location = New System.Drawing.Point(12, 2356)
+        Me.grp関連期間.Location = New System.Drawing.Point(10, 490)
         Me.grp関連期間.Name = "grp関連期間"
-        Me.grp関連期間.Size = New System.Drawing.Size(960, 28)
+        Me.grp関連期間.Size = New System.Drawing.Size(940, 28)
         Me.grp関連期間.Text = "関連期間"
         '
         'grp医療被保証
         '
-        Me.grp医療被保証.Location = New System.Drawing.Point(12, 2390)
+        Me.grp医療被保証.Controls.Add(Me.txt給付割合)
+        Me.grp医療被保証.Controls.Add(Me.txt医療_保険者番号)
+        Me.grp医療被保証.Controls.Add(Me.txt医療_保険者名)
+        Me.grp医療被保証.Controls.Add(Me.txt医療_記号_番号)
+        Me.grp医療被保証.Controls.Add(Me.Date医療_有効期間_開始)
+        Me.grp医療被保証.Controls.Add(Me.Date医療_有効期間_終了)
+        Me.grp医療被保証.Controls.Add(Me.pnlRadio_保険種別)
+        Me.grp医療被保証.Controls.Add(Me.pnlRadio_本人家族)
+        Me.grp医療被保証.Controls.Add(Me.pnlRadio_年齢区分)
+        Me.grp医療被保証.Location = New System.Drawing.Point(10, 524)
         Me.grp医療被保証.Name = "grp医療被保証"
-        Me.grp医療被保証.Size = New System.Drawing.Size(960, 28)
-        Me.grp医療被保証.Text = "医療被保証"
+        Me.grp医療被保証.Size = New System.Drawing.Size(940, 178)
+        Me.grp医療被保証.Text = "医療保険"
         '
         'grp介護被保証
         '
-        Me.grp介護被保証.Location = New System.Drawing.Point(12, 2424)
+        Me.grp介護被保証.Controls.Add(Me.txt介護_保険者番号)
+        Me.grp介護被保証.Controls.Add(Me.txt介護_保険者名)
+        Me.grp介護被保証.Controls.Add(Me.txt介護_被保険者番号)
+        Me.grp介護被保証.Controls.Add(Me.Cmb要介護度)
+        Me.grp介護被保証.Controls.Add(Me.Date介護_有効期間_開始)
+        Me.grp介護被保証.Controls.Add(Me.Date介護_有効期間_終了)
+        Me.grp介護被保証.Location = New System.Drawing.Point(10, 708)
         Me.grp介護被保証.Name = "grp介護被保証"
-        Me.grp介護被保証.Size = New System.Drawing.Size(960, 28)
-        Me.grp介護被保証.Text = "介護被保証"
+        Me.grp介護被保証.Size = New System.Drawing.Size(940, 88)
+        Me.grp介護被保証.Text = "介護保険"
         '
         'grp公費
         '
-        Me.grp公費.Location = New System.Drawing.Point(12, 2458)
+        Me.grp公費.Controls.Add(Me.Date公費_期間_開始)
+        Me.grp公費.Controls.Add(Me.Date公費_期間_終了)
+        Me.grp公費.Controls.Add(Me.List公費情報)
+        Me.grp公費.Controls.Add(Me.btn登録_公費情報)
+        Me.grp公費.Controls.Add(Me.btn編集_公費情報)
+        Me.grp公費.Controls.Add(Me.btn削除_公費情報)
+        Me.grp公費.Controls.Add(Me.txt公費_法別番号)
+        Me.grp公費.Controls.Add(Me.txt公費_名称)
+        Me.grp公費.Controls.Add(Me.txt公費_給付率)
+        Me.grp公費.Controls.Add(Me.txt公費_公費負担者番号)
+        Me.grp公費.Controls.Add(Me.txt公費_公費受給者番号)
+        Me.grp公費.Controls.Add(Me.lbl公費_法別番号)
+        Me.grp公費.Controls.Add(Me.lbl公費_公費名称)
+        Me.grp公費.Controls.Add(Me.lbl公費_負担者番号)
+        Me.grp公費.Controls.Add(Me.lbl公費_受給者番号)
+        Me.grp公費.Controls.Add(Me.lbl公費_給付率)
+        Me.grp公費.Controls.Add(Me.lbl公費_給付率パーセント)
+        Me.grp公費.Controls.Add(Me.lbl公費_有効期間)
+        Me.grp公費.Controls.Add(Me.lbl公費_から)
+        Me.grp公費.Location = New System.Drawing.Point(10, 802)
         Me.grp公費.Name = "grp公費"
-        Me.grp公費.Size = New System.Drawing.Size(960, 28)
+        Me.grp公費.Size = New System.Drawing.Size(940, 250)
         Me.grp公費.Text = "公費"
         '
         'lbl公費_法別番号
         '
-        Me.lbl公費_法別番号.Location = New System.Drawing.Point(12, 2492)
+        Me.lbl公費_法別番号.Location = New System.Drawing.Point(10, 190)
         Me.lbl公費_法別番号.Name = "lbl公費_法別番号"
         Me.lbl公費_法別番号.Size = New System.Drawing.Size(160, 20)
         Me.lbl公費_法別番号.Text = "公費 法別番号"
         '
         'lbl公費_公費名称
         '
-        Me.lbl公費_公費名称.Location = New System.Drawing.Point(180, 2492)
+        Me.lbl公費_公費名称.Location = New System.Drawing.Point(178, 190)
         Me.lbl公費_公費名称.Name = "lbl公費_公費名称"
         Me.lbl公費_公費名称.Size = New System.Drawing.Size(160, 20)
         Me.lbl公費_公費名称.Text = "公費 公費名称"
         '
         'lbl公費_負担者番号
         '
-        Me.lbl公費_負担者番号.Location = New System.Drawing.Point(348, 2492)
+        Me.lbl公費_負担者番号.Location = New System.Drawing.Point(346, 190)
         Me.lbl公費_負担者番号.Name = "lbl公費_負担者番号"
         Me.lbl公費_負担者番号.Size = New System.Drawing.Size(160, 20)
         Me.lbl公費_負担者番号.Text = "公費 負担者番号"
         '
         'lbl公費_受給者番号
         '
-        Me.lbl公費_受給者番号.Location = New System.Drawing.Point(516, 2492)
+        Me.lbl公費_受給者番号.Location = New System.Drawing.Point(514, 190)
         Me.lbl公費_受給者番号.Name = "lbl公費_受給者番号"
         Me.lbl公費_受給者番号.Size = New System.Drawing.Size(160, 20)
         Me.lbl公費_受給者番号.Text = "公費 受給者番号"
         '
         'lbl公費_給付率
         '
-        Me.lbl公費_給付率.Location = New System.Drawing.Point(684, 2492)
+        Me.lbl公費_給付率.Location = New System.Drawing.Point(682, 190)
         Me.lbl公費_給付率.Name = "lbl公費_給付率"
         Me.lbl公費_給付率.Size = New System.Drawing.Size(160, 20)
         Me.lbl公費_給付率.Text = "公費 給付率"
         '
         'lbl公費_給付率パーセント
         '
-        Me.lbl公費_給付率パーセント.Location = New System.Drawing.Point(12, 2518)
+        Me.lbl公費_給付率パーセント.Location = New System.Drawing.Point(10, 216)
         Me.lbl公費_給付率パーセント.Name = "lbl公費_給付率パーセント"
         Me.lbl公費_給付率パーセント.Size = New System.Drawing.Size(160, 20)
-        Me.lbl公費_給付率パーセント.Text = "公費 給付率パーセント"
+        Me.lbl公費_給付率パーセント.Text = "％"
         '
         'lbl公費_有効期間
         '
-        Me.lbl公費_有効期間.Location = New System.Drawing.Point(180, 2518)
+        Me.lbl公費_有効期間.Location = New System.Drawing.Point(178, 216)
         Me.lbl公費_有効期間.Name = "lbl公費_有効期間"
         Me.lbl公費_有効期間.Size = New System.Drawing.Size(160, 20)
         Me.lbl公費_有効期間.Text = "公費 有効期間"
         '
         'lbl公費_から
         '
-        Me.lbl公費_から.Location = New System.Drawing.Point(348, 2518)
+        Me.lbl公費_から.Location = New System.Drawing.Point(346, 216)
         Me.lbl公費_から.Name = "lbl公費_から"
         Me.lbl公費_から.Size = New System.Drawing.Size(160, 20)
-        Me.lbl公費_から.Text = "公費 から"
+        Me.lbl公費_から.Text = "～"
         '
         'grpフェイスシート_備考
         '
         Me.grpフェイスシート_備考.Controls.Add(Me.Ttxtフェイスシート_備考)
-        Me.grpフェイスシート_備考.Location = New System.Drawing.Point(12, 2544)
+        Me.grpフェイスシート_備考.Location = New System.Drawing.Point(10, 1058)
         Me.grpフェイスシート_備考.Name = "grpフェイスシート_備考"
-        Me.grpフェイスシート_備考.Size = New System.Drawing.Size(960, 94)
-        Me.grpフェイスシート_備考.Text = "フェイスシート 備考"
+        Me.grpフェイスシート_備考.Size = New System.Drawing.Size(940, 94)
+        Me.grpフェイスシート_備考.Text = "備考"
         '
         'txt給付割合
         '
-        Me.txt給付割合.Location = New System.Drawing.Point(12, 2644)
+        Me.txt給付割合.Location = New System.Drawing.Point(10, 20)
         Me.txt給付割合.Name = "txt給付割合"
         Me.txt給付割合.Size = New System.Drawing.Size(260, 24)
         '
@@ -1065,7 +1166,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'DateS計画変更日
         '
-        Me.DateS計画変更日.Location = New System.Drawing.Point(280, 2644)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(220, 712)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(150, 24)
         Me.DateS計画変更日.Tag = "作成日,datetime"
@@ -1078,40 +1179,40 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'txt介護_保険者番号
         '
-        Me.txt介護_保険者番号.Location = New System.Drawing.Point(438, 2644)
+        Me.txt介護_保険者番号.Location = New System.Drawing.Point(10, 20)
         Me.txt介護_保険者番号.Name = "txt介護_保険者番号"
         Me.txt介護_保険者番号.Size = New System.Drawing.Size(260, 24)
         Me.txt介護_保険者番号.Tag = "介護_保険者番号,varchar"
         '
         'txt介護_保険者名
         '
-        Me.txt介護_保険者名.Location = New System.Drawing.Point(706, 2644)
+        Me.txt介護_保険者名.Location = New System.Drawing.Point(278, 20)
         Me.txt介護_保険者名.Name = "txt介護_保険者名"
         Me.txt介護_保険者名.Size = New System.Drawing.Size(260, 24)
         Me.txt介護_保険者名.Tag = "介護_保険者名,varchar"
         '
         'txt介護_被保険者番号
         '
-        Me.txt介護_被保険者番号.Location = New System.Drawing.Point(12, 2674)
+        Me.txt介護_被保険者番号.Location = New System.Drawing.Point(546, 20)
         Me.txt介護_被保険者番号.Name = "txt介護_被保険者番号"
         Me.txt介護_被保険者番号.Size = New System.Drawing.Size(260, 24)
         Me.txt介護_被保険者番号.Tag = "介護_被保険者番号,varchar"
         '
         'Cmb要介護度
         '
-        Me.Cmb要介護度.Location = New System.Drawing.Point(280, 2674)
+        Me.Cmb要介護度.Location = New System.Drawing.Point(10, 50)
         Me.Cmb要介護度.Name = "Cmb要介護度"
         Me.Cmb要介護度.Size = New System.Drawing.Size(220, 24)
         '
         'Date介護_有効期間_開始
         '
-        Me.Date介護_有効期間_開始.Location = New System.Drawing.Point(508, 2674)
+        Me.Date介護_有効期間_開始.Location = New System.Drawing.Point(238, 50)
         Me.Date介護_有効期間_開始.Name = "Date介護_有効期間_開始"
         Me.Date介護_有効期間_開始.Size = New System.Drawing.Size(150, 24)
         '
         'Date介護_有効期間_終了
         '
-        Me.Date介護_有効期間_終了.Location = New System.Drawing.Point(666, 2674)
+        Me.Date介護_有効期間_終了.Location = New System.Drawing.Point(396, 50)
         Me.Date介護_有効期間_終了.Name = "Date介護_有効期間_終了"
         Me.Date介護_有効期間_終了.Size = New System.Drawing.Size(150, 24)
         '
@@ -1189,42 +1290,42 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'txt医療_保険者番号
         '
-        Me.txt医療_保険者番号.Location = New System.Drawing.Point(12, 2704)
+        Me.txt医療_保険者番号.Location = New System.Drawing.Point(278, 20)
         Me.txt医療_保険者番号.Name = "txt医療_保険者番号"
         Me.txt医療_保険者番号.Size = New System.Drawing.Size(260, 24)
         Me.txt医療_保険者番号.Tag = "医療_保険者番号,varchar"
         '
         'txt医療_保険者名
         '
-        Me.txt医療_保険者名.Location = New System.Drawing.Point(280, 2704)
+        Me.txt医療_保険者名.Location = New System.Drawing.Point(546, 20)
         Me.txt医療_保険者名.Name = "txt医療_保険者名"
         Me.txt医療_保険者名.Size = New System.Drawing.Size(260, 24)
         Me.txt医療_保険者名.Tag = "医療_保険者名,varchar"
         '
         'txt医療_記号_番号
         '
-        Me.txt医療_記号_番号.Location = New System.Drawing.Point(548, 2704)
+        Me.txt医療_記号_番号.Location = New System.Drawing.Point(10, 50)
         Me.txt医療_記号_番号.Name = "txt医療_記号_番号"
         Me.txt医療_記号_番号.Size = New System.Drawing.Size(260, 24)
         Me.txt医療_記号_番号.Tag = "医療_記号_番号,varchar"
         '
         'Date医療_有効期間_開始
         '
-        Me.Date医療_有効期間_開始.Location = New System.Drawing.Point(816, 2704)
+        Me.Date医療_有効期間_開始.Location = New System.Drawing.Point(278, 50)
         Me.Date医療_有効期間_開始.Name = "Date医療_有効期間_開始"
         Me.Date医療_有効期間_開始.Size = New System.Drawing.Size(150, 24)
         Me.Date医療_有効期間_開始.Tag = "医療_有効期間_開始,datetime"
         '
         'Date医療_有効期間_終了
         '
-        Me.Date医療_有効期間_終了.Location = New System.Drawing.Point(12, 2734)
+        Me.Date医療_有効期間_終了.Location = New System.Drawing.Point(436, 50)
         Me.Date医療_有効期間_終了.Name = "Date医療_有効期間_終了"
         Me.Date医療_有効期間_終了.Size = New System.Drawing.Size(150, 24)
         Me.Date医療_有効期間_終了.Tag = "医療_有効期間_終了,datetime"
         '
         'My家族図_画面用1
         '
-        Me.My家族図_画面用1.Location = New System.Drawing.Point(170, 2734)
+        Me.My家族図_画面用1.Location = New System.Drawing.Point(10, 20)
         Me.My家族図_画面用1.Name = "My家族図_画面用1"
         Me.My家族図_画面用1.Size = New System.Drawing.Size(200, 24)
         '
@@ -1414,7 +1515,7 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.gbその他の項目.Controls.Add(Me.txt_紹介先_その他_テキスト)
         Me.gbその他の項目.Controls.Add(Me.lbl_訪問者)
         Me.gbその他の項目.Controls.Add(Me.txt_訪問者)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 2764)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 742)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 1372)
         Me.gbその他の項目.Text = "その他の項目"
@@ -2754,16 +2855,16 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         'pnlRadio_在宅サービス_主介護者
         '
         Me.pnlRadio_在宅サービス_主介護者.Controls.Add(Me.rdo在宅サービス_主介護者)
-        Me.pnlRadio_在宅サービス_主介護者.Location = New System.Drawing.Point(12, 4142)
+        Me.pnlRadio_在宅サービス_主介護者.Location = New System.Drawing.Point(10, 116)
         Me.pnlRadio_在宅サービス_主介護者.Name = "pnlRadio_在宅サービス_主介護者"
-        Me.pnlRadio_在宅サービス_主介護者.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_在宅サービス_主介護者.Size = New System.Drawing.Size(920, 26)
         '
         'pnlRadio_仕事有り
         '
         Me.pnlRadio_仕事有り.Controls.Add(Me.rdo仕事有り)
-        Me.pnlRadio_仕事有り.Location = New System.Drawing.Point(12, 4172)
+        Me.pnlRadio_仕事有り.Location = New System.Drawing.Point(10, 146)
         Me.pnlRadio_仕事有り.Name = "pnlRadio_仕事有り"
-        Me.pnlRadio_仕事有り.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_仕事有り.Size = New System.Drawing.Size(920, 26)
         '
         'pnlRadio_寝たきり度
         '
@@ -2776,9 +2877,9 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_寝たきり度.Controls.Add(Me.rdoC1_寝たきり度)
         Me.pnlRadio_寝たきり度.Controls.Add(Me.rdoC2_寝たきり度)
         Me.pnlRadio_寝たきり度.Controls.Add(Me.rdo自立_寝たきり度)
-        Me.pnlRadio_寝たきり度.Location = New System.Drawing.Point(12, 4202)
+        Me.pnlRadio_寝たきり度.Location = New System.Drawing.Point(10, 20)
         Me.pnlRadio_寝たきり度.Name = "pnlRadio_寝たきり度"
-        Me.pnlRadio_寝たきり度.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_寝たきり度.Size = New System.Drawing.Size(920, 26)
         '
         'pnlRadio_認知症
         '
@@ -2790,9 +2891,9 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_認知症.Controls.Add(Me.rdoⅣ_認知症)
         Me.pnlRadio_認知症.Controls.Add(Me.rdoM_認知症)
         Me.pnlRadio_認知症.Controls.Add(Me.rdo自立_認知症)
-        Me.pnlRadio_認知症.Location = New System.Drawing.Point(12, 4232)
+        Me.pnlRadio_認知症.Location = New System.Drawing.Point(10, 20)
         Me.pnlRadio_認知症.Name = "pnlRadio_認知症"
-        Me.pnlRadio_認知症.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_認知症.Size = New System.Drawing.Size(920, 26)
         '
         'pnlRadio_保険種別
         '
@@ -2800,26 +2901,26 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_保険種別.Controls.Add(Me.rdo国保)
         Me.pnlRadio_保険種別.Controls.Add(Me.rdo後期)
         Me.pnlRadio_保険種別.Controls.Add(Me.rdo退職者)
-        Me.pnlRadio_保険種別.Location = New System.Drawing.Point(12, 4262)
+        Me.pnlRadio_保険種別.Location = New System.Drawing.Point(10, 80)
         Me.pnlRadio_保険種別.Name = "pnlRadio_保険種別"
-        Me.pnlRadio_保険種別.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_保険種別.Size = New System.Drawing.Size(920, 26)
         '
         'pnlRadio_本人家族
         '
         Me.pnlRadio_本人家族.Controls.Add(Me.rdo本人)
         Me.pnlRadio_本人家族.Controls.Add(Me.rdo家族)
-        Me.pnlRadio_本人家族.Location = New System.Drawing.Point(12, 4292)
+        Me.pnlRadio_本人家族.Location = New System.Drawing.Point(10, 110)
         Me.pnlRadio_本人家族.Name = "pnlRadio_本人家族"
-        Me.pnlRadio_本人家族.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_本人家族.Size = New System.Drawing.Size(920, 26)
         '
         'pnlRadio_年齢区分
         '
         Me.pnlRadio_年齢区分.Controls.Add(Me.rdo６歳)
         Me.pnlRadio_年齢区分.Controls.Add(Me.rdo高齢一)
         Me.pnlRadio_年齢区分.Controls.Add(Me.rdo高齢７)
-        Me.pnlRadio_年齢区分.Location = New System.Drawing.Point(12, 4322)
+        Me.pnlRadio_年齢区分.Location = New System.Drawing.Point(10, 140)
         Me.pnlRadio_年齢区分.Name = "pnlRadio_年齢区分"
-        Me.pnlRadio_年齢区分.Size = New System.Drawing.Size(960, 26)
+        Me.pnlRadio_年齢区分.Size = New System.Drawing.Size(920, 26)
         '
         'f提供サービス計画書_訪問看護記録書Ⅰ
         '
@@ -2833,95 +2934,12 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Controls.Add(Me.cmb対象年月)
         Me.Controls.Add(Me.lbl指示期間_表示用)
         Me.Controls.Add(Me.lbl指示書種類_表示用)
-        Me.Controls.Add(Me.cmb脈拍)
-        Me.Controls.Add(Me.cmb呼吸)
-        Me.Controls.Add(Me.cmb血圧_高)
-        Me.Controls.Add(Me.cmb血圧_低)
-        Me.Controls.Add(Me.cmb体温)
-        Me.Controls.Add(Me.cmb酸素)
-        Me.Controls.Add(Me.cmb体重)
-        Me.Controls.Add(Me.cmb体重_小数点第一位)
         Me.Controls.Add(Me.pnlフェイスシート_記録書Ⅰ)
         Me.Controls.Add(Me.pnl初回訪問記録_記録書Ⅰ)
-        Me.Controls.Add(Me.Date公費_期間_開始)
-        Me.Controls.Add(Me.Date公費_期間_終了)
         Me.Controls.Add(Me.btnパネル切り替え)
-        Me.Controls.Add(Me.My医療主たる傷病1)
-        Me.Controls.Add(Me.MyTime初回訪問時刻)
-        Me.Controls.Add(Me.Ttxtバイタル_コメント)
-        Me.Controls.Add(Me.Ttxt主介護者)
-        Me.Controls.Add(Me.List公費情報)
-        Me.Controls.Add(Me.btn登録_公費情報)
-        Me.Controls.Add(Me.btn編集_公費情報)
-        Me.Controls.Add(Me.btn削除_公費情報)
-        Me.Controls.Add(Me.txt現在利用しているサービス_その他)
-        Me.Controls.Add(Me.txt紹介先_その他)
-        Me.Controls.Add(Me.txt在宅サービス_主介護者)
-        Me.Controls.Add(Me.txt仕事内容_主介護者)
-        Me.Controls.Add(Me.txt公費_法別番号)
-        Me.Controls.Add(Me.txt公費_名称)
-        Me.Controls.Add(Me.txt公費_給付率)
-        Me.Controls.Add(Me.txt公費_公費負担者番号)
-        Me.Controls.Add(Me.txt公費_公費受給者番号)
-        Me.Controls.Add(Me.chk現在利用しているサービス_その他)
-        Me.Controls.Add(Me.chk紹介先_その他)
-        Me.Controls.Add(Me.grp初回訪問年月日)
-        Me.Controls.Add(Me.grp訪問者)
-        Me.Controls.Add(Me.grp訪問職種)
-        Me.Controls.Add(Me.grp現在の状況_寝たきり度)
-        Me.Controls.Add(Me.grp現在の状況_認知障害の状況)
-        Me.Controls.Add(Me.grp主訴)
-        Me.Controls.Add(Me.grp現病歴等)
-        Me.Controls.Add(Me.grpバイタル)
-        Me.Controls.Add(Me.grp居住環境)
-        Me.Controls.Add(Me.grp既往症)
-        Me.Controls.Add(Me.grp内服薬)
-        Me.Controls.Add(Me.grp身体精神社会的状況による特記事項)
-        Me.Controls.Add(Me.grpフィジカルアセスメント)
-        Me.Controls.Add(Me.grp2ADL)
-        Me.Controls.Add(Me.grp現在利用しているサービス)
-        Me.Controls.Add(Me.grp看護指針)
-        Me.Controls.Add(Me.grp依頼目的)
-        Me.Controls.Add(Me.grp家族図)
-        Me.Controls.Add(Me.grp紹介先)
-        Me.Controls.Add(Me.grp訪問前状況)
-        Me.Controls.Add(Me.grp加算)
-        Me.Controls.Add(Me.grp介護の状況)
-        Me.Controls.Add(Me.grp関連期間)
-        Me.Controls.Add(Me.grp医療被保証)
-        Me.Controls.Add(Me.grp介護被保証)
-        Me.Controls.Add(Me.grp公費)
-        Me.Controls.Add(Me.lbl公費_法別番号)
-        Me.Controls.Add(Me.lbl公費_公費名称)
-        Me.Controls.Add(Me.lbl公費_負担者番号)
-        Me.Controls.Add(Me.lbl公費_受給者番号)
-        Me.Controls.Add(Me.lbl公費_給付率)
-        Me.Controls.Add(Me.lbl公費_給付率パーセント)
-        Me.Controls.Add(Me.lbl公費_有効期間)
-        Me.Controls.Add(Me.lbl公費_から)
-        Me.Controls.Add(Me.grpフェイスシート_備考)
-        Me.Controls.Add(Me.txt給付割合)
         Me.Controls.Add(Me.DateS計画変更日)
-        Me.Controls.Add(Me.txt介護_保険者番号)
-        Me.Controls.Add(Me.txt介護_保険者名)
-        Me.Controls.Add(Me.txt介護_被保険者番号)
-        Me.Controls.Add(Me.Cmb要介護度)
-        Me.Controls.Add(Me.Date介護_有効期間_開始)
-        Me.Controls.Add(Me.Date介護_有効期間_終了)
-        Me.Controls.Add(Me.txt医療_保険者番号)
-        Me.Controls.Add(Me.txt医療_保険者名)
-        Me.Controls.Add(Me.txt医療_記号_番号)
-        Me.Controls.Add(Me.Date医療_有効期間_開始)
-        Me.Controls.Add(Me.Date医療_有効期間_終了)
-        Me.Controls.Add(Me.My家族図_画面用1)
         Me.Controls.Add(Me.gbその他の項目)
-        Me.Controls.Add(Me.pnlRadio_在宅サービス_主介護者)
-        Me.Controls.Add(Me.pnlRadio_仕事有り)
-        Me.Controls.Add(Me.pnlRadio_寝たきり度)
-        Me.Controls.Add(Me.pnlRadio_認知症)
-        Me.Controls.Add(Me.pnlRadio_保険種別)
-        Me.Controls.Add(Me.pnlRadio_本人家族)
-        Me.Controls.Add(Me.pnlRadio_年齢区分)
+        Me.pnl初回訪問記録_記録書Ⅰ.BringToFront()
         Me.Name = "f提供サービス計画書_訪問看護記録書Ⅰ"
         Me.Text = "訪問看護記録書Ⅰ"
         Me.pnlRadio_年齢区分.ResumeLayout(False)
@@ -2933,14 +2951,27 @@ Partial Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_在宅サービス_主介護者.ResumeLayout(False)
         Me.gbその他の項目.ResumeLayout(False)
         Me.grpフェイスシート_備考.ResumeLayout(False)
+        Me.grp公費.ResumeLayout(False)
+        Me.grp介護被保証.ResumeLayout(False)
+        Me.grp医療被保証.ResumeLayout(False)
+        Me.grp介護の状況.ResumeLayout(False)
+        Me.grp紹介先.ResumeLayout(False)
+        Me.grp家族図.ResumeLayout(False)
         Me.grp依頼目的.ResumeLayout(False)
         Me.grp看護指針.ResumeLayout(False)
+        Me.grp現在利用しているサービス.ResumeLayout(False)
         Me.grpフィジカルアセスメント.ResumeLayout(False)
         Me.grp身体精神社会的状況による特記事項.ResumeLayout(False)
         Me.grp内服薬.ResumeLayout(False)
+        Me.grpバイタル.ResumeLayout(False)
         Me.grp現病歴等.ResumeLayout(False)
         Me.grp主訴.ResumeLayout(False)
+        Me.grp現在の状況_認知障害の状況.ResumeLayout(False)
+        Me.grp現在の状況_寝たきり度.ResumeLayout(False)
         Me.grp訪問職種.ResumeLayout(False)
+        Me.grp初回訪問年月日.ResumeLayout(False)
+        Me.pnl初回訪問記録_記録書Ⅰ.ResumeLayout(False)
+        Me.pnlフェイスシート_記録書Ⅰ.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
