@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class f提供サービス計画書_訪問看護記録書Ⅱ
+Partial Public Class f提供サービス計画書_訪問看護記録書Ⅱ
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
