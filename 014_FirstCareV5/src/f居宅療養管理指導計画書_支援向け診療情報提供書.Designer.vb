@@ -951,7 +951,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.cmb支援事業者.Location = New System.Drawing.Point(240, 1676)
         Me.cmb支援事業者.Name = "cmb支援事業者"
         Me.cmb支援事業者.Size = New System.Drawing.Size(220, 24)
-        Me.cmb支援事業者.Tag = "支援事業者,varchar,100"
+        Me.cmb支援事業者.Tag = "送付先名称,varchar,100"
         '
         'zip支援事業者
         '
