@@ -3,19 +3,6 @@ Imports FCLib
 Partial Public Class c登録_初期値情報画面
     Inherits c画面_基本
 
-    ''' <summary>
-    ''' Jagged arrays indexed as (service type index)(row 0 to 5), parallel to mサービス種類List.
-    ''' </summary>
-    Private mCmb全サービス種類_分類_居宅List()() As ComboBox
-    Private mCmb全サービス種類_サービス種類_居宅List()() As ComboBox
-    Private mCmb全サービス種類_分類_予防List()() As ComboBox
-    Private mCmb全サービス種類_サービス種類_予防List()() As ComboBox
-
-    Private mCmb全サービス種類_分類_居宅List_201910()() As ComboBox
-    Private mCmb全サービス種類_サービス種類_居宅List_201910()() As ComboBox
-    Private mCmb全サービス種類_分類_予防List_201910()() As ComboBox
-    Private mCmb全サービス種類_サービス種類_予防List_201910()() As ComboBox
-
     Private Sub make付帯サービスコンボ(ByVal bunruiCombo As System.Windows.Forms.ComboBox)
         ' Set while the items are rebuilt, so change handlers that test this flag can skip
         ' refill-driven events.
