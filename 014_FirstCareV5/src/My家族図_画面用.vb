@@ -2,11 +2,12 @@
 ''' On-screen family diagram. The diagram is the string kept in the 家族図 columns: one character per
 ''' cell, 20 cells a row, 14 rows (280 cells), read the same way as mBrivariaModule.PrintCell家族図
 ''' prints it. Line glyphs (─ ｜ ＝ 〒 ≧ Ⅱ ┼ ┌ ┐ ┤ ├ ┴ ┬) are drawn as lines, any other character
-''' as text. Text holds the string, so a Tag naming the column binds it like any text control.
+''' as text. Text holds the string, so a Tag naming the column binds it like any text control, and
+''' (being a plain Control, not a UserControl) its TextChanged marks the screen as edited.
 ''' When editable, a click selects a cell, a typed character replaces it and Delete/BackSpace blanks it.
 ''' </summary>
 Public Class My家族図_画面用
-    Inherits UserControl
+    Inherits Control
 
     Private Const 列数 As Integer = 20
     Private Const 行数 As Integer = 14
@@ -19,7 +20,7 @@ Public Class My家族図_画面用
     Public Sub New()
         Me.DoubleBuffered = True
         Me.BackColor = Color.White
-        Me.SetStyle(ControlStyles.Selectable, True)
+        Me.SetStyle(ControlStyles.Selectable Or ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw, True)
     End Sub
 
     ''' <summary>The diagram string (as stored in the DB).</summary>
