@@ -101,7 +101,7 @@ Public MustInherit Class My予防計画書_行パネル_基本
         mPnl追加行.SuspendLayout()
         For Each d As cデータ_基本 In rows
             If d Is Nothing Then Continue For
-            Dim r As IMultiRowControl = new行()
+            Dim r As IMultiRowControl = 行作成()
             r.GetDataClass = d
             r.Data2Screen()
             mPnl追加行.Controls.Add(r.myControl)
@@ -128,7 +128,7 @@ Public MustInherit Class My予防計画書_行パネル_基本
 
     ''' <summary>Adds an empty row after the current row (at the end when none) and makes it current.</summary>
     Public Sub 行追加(ByVal sender As Object, ByVal e As EventArgs)
-        Dim r As IMultiRowControl = new行()
+        Dim r As IMultiRowControl = 行作成()
         r.Data2Screen()
         Dim index As Integer = mPnl追加行.Controls.Count
         If m選択行 IsNot Nothing AndAlso mPnl追加行.Controls.Contains(m選択行) Then index = mPnl追加行.Controls.GetChildIndex(m選択行) + 1
@@ -171,7 +171,7 @@ Public MustInherit Class My予防計画書_行パネル_基本
         OnTextChanged(EventArgs.Empty)
     End Sub
 
-    Private Function new行() As IMultiRowControl
+    Private Function 行作成() As IMultiRowControl
         Dim r As IMultiRowControl = Create行()
         AddHandler r.Click, Sub(s, e) 行選択(r)
         AddHandler r.Enter, Sub(s, e) 行選択(r)
