@@ -55,7 +55,6 @@ Public Class MyTreeList
     Private m表示行 As New List(Of 表示行)
     Private mListIndex As Integer = -1
 
-    Public Event _MyListClick(ByVal Index As Integer, ByRef obj As FCLib.cComboData)
     Public Event _MyListDoubleClick(ByVal Index As Integer, ByRef obj As FCLib.cComboData)
 
     Public Sub New()
@@ -182,8 +181,6 @@ Public Class MyTreeList
         End If
         Me.mListIndex = i
         Me.Invalidate()
-        Dim cd As FCLib.cComboData = Me.m表示行(i).Data
-        RaiseEvent _MyListClick(i, cd)
     End Sub
 
     ''' <summary>Double-clicking an expandable row opens or closes it; any other row raises _MyListDoubleClick.</summary>

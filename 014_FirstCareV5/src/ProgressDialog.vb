@@ -61,20 +61,12 @@ Public Class ProgressDialog
         End Set
     End Property
 
-    ''' <summary>True after the cancel button was pressed.</summary>
-    Public ReadOnly Property IsCanceled As Boolean
-
     ''' <summary>True while the window is shown (from Show until it is closed or disposed).</summary>
     Public ReadOnly Property IsShowed As Boolean
         Get
             Return Not Me.IsDisposed AndAlso Me.Visible
         End Get
     End Property
-
-    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        _IsCanceled = True
-        btnCancel.Enabled = False
-    End Sub
 
     ' The work runs on the UI thread, so the window is painted here rather than by the message loop.
     Private Sub Repaint()
