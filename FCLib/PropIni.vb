@@ -103,12 +103,12 @@ Public Module PropIni
         End Set
     End Property
 
-        Public Property PrintOption個人情報印刷抑止_計画書_アセスメント等 As String
+        Public Property PrintOption個人情報印刷抑止_計画書_アセスメント等 As en.印刷_セキュリティ考慮
             Get
-                Return GetString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等")
+                Return CType(GetInt("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等"), en.印刷_セキュリティ考慮)
             End Get
-            Set(value As String)
-                SetString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等", value)
+            Set(value As en.印刷_セキュリティ考慮)
+                SetString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等", CInt(value).ToString())
             End Set
         End Property
         Public Property 計画書_居宅_署名欄 As Integer
@@ -138,12 +138,12 @@ Public Module PropIni
                 SetBool("計画書", "予防_支援計画フォント大", value)
             End Set
         End Property
-        Public Property PrintOption個人情報印刷抑止 As Boolean
+        Public Property PrintOption個人情報印刷抑止 As en.印刷_セキュリティ考慮
             Get
-                Return GetBool("印刷オプション", "個人情報印刷抑止")
+                Return CType(GetInt("印刷オプション", "個人情報印刷抑止"), en.印刷_セキュリティ考慮)
             End Get
-            Set(value As Boolean)
-                SetBool("印刷オプション", "個人情報印刷抑止", value)
+            Set(value As en.印刷_セキュリティ考慮)
+                SetString("印刷オプション", "個人情報印刷抑止", CInt(value).ToString())
             End Set
         End Property
         Public Property IsDebug_各種年月コンボ延長月数 As Integer
@@ -261,12 +261,12 @@ Public Module PropIni
                 SetBool("Debug", "その他情報タブ表示", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_要介護度_文字 As Boolean
+        Public Property CSV出力_実績データ_要介護度_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_要介護度_文字")
+                Return GetString("CSV出力", "実績データ_要介護度_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_要介護度_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_要介護度_文字", value)
             End Set
         End Property
         Public Property 支援経過記録_表示順 As Integer
@@ -1203,44 +1203,44 @@ Public Module PropIni
                 SetBool("通所介護サービス計画", "帳票種類_機能訓練その他", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_利用者有効性_文字 As Boolean
+        Public Property CSV出力_実績データ_利用者有効性_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_利用者有効性_文字")
-            End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_利用者有効性_文字", value)
-            End Set
-        End Property
-        Public Property CSV出力_実績データ_性別_文字 As Boolean
-            Get
-                Return GetBool("CSV出力", "実績データ_性別_文字")
-            End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_性別_文字", value)
-            End Set
-        End Property
-        Public Property CSV出力_実績データ_ソート1_ソート順 As String
-            Get
-                Return GetString("CSV出力", "実績データ_ソート1_ソート順")
+                Return GetString("CSV出力", "実績データ_利用者有効性_文字")
             End Get
             Set(value As String)
-                SetString("CSV出力", "実績データ_ソート1_ソート順", value)
+                SetString("CSV出力", "実績データ_利用者有効性_文字", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート2_ソート順 As String
+        Public Property CSV出力_実績データ_性別_文字 As String
             Get
-                Return GetString("CSV出力", "実績データ_ソート2_ソート順")
+                Return GetString("CSV出力", "実績データ_性別_文字")
             End Get
             Set(value As String)
-                SetString("CSV出力", "実績データ_ソート2_ソート順", value)
+                SetString("CSV出力", "実績データ_性別_文字", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート3_ソート順 As String
+        Public Property CSV出力_実績データ_ソート1_ソート順 As en.ソート順
             Get
-                Return GetString("CSV出力", "実績データ_ソート3_ソート順")
+                Return CType(GetInt("CSV出力", "実績データ_ソート1_ソート順"), en.ソート順)
             End Get
-            Set(value As String)
-                SetString("CSV出力", "実績データ_ソート3_ソート順", value)
+            Set(value As en.ソート順)
+                SetString("CSV出力", "実績データ_ソート1_ソート順", CInt(value).ToString())
+            End Set
+        End Property
+        Public Property CSV出力_実績データ_ソート2_ソート順 As en.ソート順
+            Get
+                Return CType(GetInt("CSV出力", "実績データ_ソート2_ソート順"), en.ソート順)
+            End Get
+            Set(value As en.ソート順)
+                SetString("CSV出力", "実績データ_ソート2_ソート順", CInt(value).ToString())
+            End Set
+        End Property
+        Public Property CSV出力_実績データ_ソート3_ソート順 As en.ソート順
+            Get
+                Return CType(GetInt("CSV出力", "実績データ_ソート3_ソート順"), en.ソート順)
+            End Get
+            Set(value As en.ソート順)
+                SetString("CSV出力", "実績データ_ソート3_ソート順", CInt(value).ToString())
             End Set
         End Property
         Public Property IsDebug_週間プランから週間計画 As Boolean
@@ -1430,12 +1430,15 @@ Public Module PropIni
         Public Function Get請求_選択色() As Color
             Return GetColor("色", "請求_選択色", Color.LightSkyBlue)
         End Function
-        Public Property IsDebug_利用者請求書_医療費控除対象者チェック_最終対象年月 As Boolean
+        ''' <summary>A debug end month for the 医療費控除 check; Date.MinValue (no date) when not set.</summary>
+        Public Property IsDebug_利用者請求書_医療費控除対象者チェック_最終対象年月 As Date
             Get
-                Return GetBool("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月")
+                Dim d As Date
+                If Date.TryParse(GetString("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月"), d) Then Return d
+                Return Date.MinValue
             End Get
-            Set(value As Boolean)
-                SetBool("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月", value)
+            Set(value As Date)
+                SetString("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月", If(mAdo.isNullDate(value), "", value.ToString("yyyy/MM/dd")))
             End Set
         End Property
         Public Property Is連絡メール_30日以前の送信メールを表示しない As Boolean
@@ -1637,12 +1640,12 @@ Public Module PropIni
                 SetBool("CSV出力", "実績データ_保険者_有無", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_保険者_文字 As Boolean
+        Public Property CSV出力_実績データ_保険者_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_保険者_文字")
+                Return GetString("CSV出力", "実績データ_保険者_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_保険者_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_保険者_文字", value)
             End Set
         End Property
         Public Property CSV出力_実績データ_利用者_有無 As Boolean
@@ -1653,12 +1656,12 @@ Public Module PropIni
                 SetBool("CSV出力", "実績データ_利用者_有無", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_利用者_文字 As Boolean
+        Public Property CSV出力_実績データ_利用者_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_利用者_文字")
+                Return GetString("CSV出力", "実績データ_利用者_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_利用者_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_利用者_文字", value)
             End Set
         End Property
         Public Property CSV出力_実績データ_性別_有無 As Boolean
@@ -1677,36 +1680,36 @@ Public Module PropIni
                 SetBool("CSV出力", "実績データ_事業所_有無", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_事業所_文字 As Boolean
+        Public Property CSV出力_実績データ_事業所_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_事業所_文字")
+                Return GetString("CSV出力", "実績データ_事業所_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_事業所_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_事業所_文字", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート1_フィールド名 As Boolean
+        Public Property CSV出力_実績データ_ソート1_フィールド名 As String
             Get
-                Return GetBool("CSV出力", "実績データ_ソート1_フィールド名")
+                Return GetString("CSV出力", "実績データ_ソート1_フィールド名")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_ソート1_フィールド名", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_ソート1_フィールド名", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート2_フィールド名 As Boolean
+        Public Property CSV出力_実績データ_ソート2_フィールド名 As String
             Get
-                Return GetBool("CSV出力", "実績データ_ソート2_フィールド名")
+                Return GetString("CSV出力", "実績データ_ソート2_フィールド名")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_ソート2_フィールド名", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_ソート2_フィールド名", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート3_フィールド名 As Boolean
+        Public Property CSV出力_実績データ_ソート3_フィールド名 As String
             Get
-                Return GetBool("CSV出力", "実績データ_ソート3_フィールド名")
+                Return GetString("CSV出力", "実績データ_ソート3_フィールド名")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_ソート3_フィールド名", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_ソート3_フィールド名", value)
             End Set
         End Property
         Public Property IsDebug_New居住サービス仕様 As Boolean

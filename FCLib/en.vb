@@ -173,100 +173,106 @@ Namespace en
             上下中心寄せ = 112
             センター = 113
             上寄せ = 114
+            中央左 = 115
         End Enum
+        ' c印刷_Cell.CellCopy places a copy for three directions only (LtoR_plus, HtoD_plus, 同じCell); the many
+        ' names the callers use for going right, going down or staying are those three values.
         Public Enum 印刷セル_コピー方向
-            右 = 0
-            下 = 1
-            改行 = 2
+            右 = LtoR_plus
+            下 = HtoD_plus
+            改行 = HtoD_plus
             なし = 3
             左 = 4
             上 = 5
-            同位置 = 6
-            [Right] = 7
-            [Down] = 8
-            [Same] = 9
-            行単位コピー = 10
+            同位置 = 同じCell
+            [Right] = LtoR_plus
+            [Down] = HtoD_plus
+            [Same] = 同じCell
+            行単位コピー = HtoD_plus
             下方向横位置 = 11
             下方向競合削除 = 12
-            右横 = 13
-            下_DOWN = 14
-            右_Right = 15
+            右横 = LtoR_plus
+            下_DOWN = HtoD_plus
+            右_Right = LtoR_plus
             左_LEFT = 16
-            横 = 17
-            縦 = 18
-            右へコピー = 19
+            横 = LtoR_plus
+            縦 = HtoD_plus
+            右へコピー = LtoR_plus
             左へコピー = 20
-            下へコピー = 21
-            水平 = 22
-            垂直 = 23
-            重ねる = 24
-            同じ位置 = 25
-            下へ = 26
-            右へ = 27
-            [Vertical] = 28
-            [Horizon] = 29
+            下へコピー = HtoD_plus
+            水平 = LtoR_plus
+            垂直 = HtoD_plus
+            重ねる = 同じCell
+            同じ位置 = 同じCell
+            下へ = HtoD_plus
+            右へ = LtoR_plus
+            [Vertical] = HtoD_plus
+            [Horizon] = LtoR_plus
             下_right = 30
-            下方向 = 31
-            右方向 = 32
+            下方向 = HtoD_plus
+            右方向 = LtoR_plus
             左方向 = 33
             上へコピー = 34
-            [Yoko] = 35
-            同位置へコピー = 36
-            右複写 = 37
-            同位置複写 = 38
-            下複写 = 39
-            [D] = 40
-            [R] = 41
-            横方向 = 42
-            縦方向 = 43
-            横複数 = 44
-            下複数 = 45
-            下単一 = 46
+            [Yoko] = LtoR_plus
+            同位置へコピー = 同じCell
+            右複写 = LtoR_plus
+            同位置複写 = 同じCell
+            下複写 = HtoD_plus
+            [D] = HtoD_plus
+            [R] = LtoR_plus
+            横方向 = LtoR_plus
+            縦方向 = HtoD_plus
+            横複数 = LtoR_plus
+            下複数 = HtoD_plus
+            下単一 = HtoD_plus
             右下 = 47
-            真下 = 48
+            真下 = HtoD_plus
             同じCell = 49
             [HtoD_plus] = 50
             [LtoR_plus] = 51
             [NONE] = 52
-            [Bottom] = 53
-            今居る所 = 54
-            [RetuKudari] = 55
+            [Bottom] = HtoD_plus
+            今居る所 = 同じCell
+            [RetuKudari] = HtoD_plus
             [Left] = 56
-            直下 = 57
+            直下 = HtoD_plus
             同セル_下 = 58
-            図心_右 = 59
+            図心_右 = LtoR_plus
             同セル_上 = 60
-            直下コピー = 61
+            直下コピー = HtoD_plus
             左へ = 62
-            次行 = 63
-            [Y] = 64
-            [X] = 65
-            同位置コピー = 66
-            下コピー = 67
-            右コピー = 68
-            下へ等間隔 = 69
-            右へ等間隔 = 70
-            右隣接 = 71
-            eそのまま = 72
-            e下 = 73
-            e右 = 74
-            [YPlus] = 75
-            [XPlus] = 76
-            重ね = 77
+            次行 = HtoD_plus
+            [Y] = HtoD_plus
+            [X] = LtoR_plus
+            同位置コピー = 同じCell
+            下コピー = HtoD_plus
+            右コピー = LtoR_plus
+            下へ等間隔 = HtoD_plus
+            右へ等間隔 = LtoR_plus
+            右隣接 = LtoR_plus
+            eそのまま = 同じCell
+            e下 = HtoD_plus
+            e右 = LtoR_plus
+            [YPlus] = HtoD_plus
+            [XPlus] = LtoR_plus
+            重ね = 同じCell
             [Up] = 78
-            印刷セル_コピー方向_下へ = 79
+            印刷セル_コピー方向_下へ = HtoD_plus
             印刷セル_コピー方向_上へ = 80
-            印刷セル_コピー方向_右へ = 81
-            横Plus方向 = 82
-            縦Plus方向 = 83
+            印刷セル_コピー方向_右へ = LtoR_plus
+            横Plus方向 = LtoR_plus
+            縦Plus方向 = HtoD_plus
             無し = 84
-            同じ行の次 = 85
-            左から右 = 86
+            同じ行の次 = LtoR_plus
+            左から右 = LtoR_plus
             右から左 = 87
-            ソフト右へ = 88
-            横方向へコピー = 89
-            下方向へコピー = 90
-            同じ位置へコピー = 91
+            ソフト右へ = LtoR_plus
+            横方向へコピー = LtoR_plus
+            下方向へコピー = HtoD_plus
+            同じ位置へコピー = 同じCell
+            X軸方向 = LtoR_plus
+            Y軸方向 = HtoD_plus
+            左上 = 92
         End Enum
         Public Enum スケジュール_算定単位
             月1回限度 = 0
@@ -863,6 +869,7 @@ Namespace en
             pl_月 = 22
             請求_基本_特定加算無し = 23
             請求_予定実績_両方 = 24
+            None = 25
         End Enum
         Public Enum 利用票または提供票
             提供票 = 0
@@ -1429,9 +1436,13 @@ Namespace en
             実績 = 2
             プラン = 3
         End Enum
-        Public Enum 介護
-            訪問介護看護費区分 = 0
-        End Enum
+        Public Class 介護
+            ' The 定期巡回・随時対応型訪問介護看護費 classes as the 76 screen numbers them (1: Ⅰ(1), 2: Ⅰ(2), 3: Ⅱ);
+            ' Ⅰ(2) is the one with 訪問看護サービス.
+            Public Enum 訪問介護看護費区分
+                訪問看護 = 2
+            End Enum
+        End Class
         Public Enum 請求_CSV出力_タイプ
             計画表Csv出力 = 0
             サービス提供Csv出力 = 1
