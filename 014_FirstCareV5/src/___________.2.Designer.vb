@@ -1,5 +1,60 @@
 Partial Class f登録_事業所画面
     Inherits System.Windows.Forms.Form
+    Friend WithEvents grp65_予防通所介護 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox47 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox35 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel74 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton252 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton282 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton283 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents Panel102 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton284 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton324 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel103 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton325 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton326 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel104 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton327 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton328 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel105 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton329 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton330 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents grp64_予防訪問リハ As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox38 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton242 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton243 As System.Windows.Forms.RadioButton
+    Friend WithEvents grp13_訪問看護 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox44 As System.Windows.Forms.GroupBox
+    Friend WithEvents radio13_訪問看護_施設区分_病院 As System.Windows.Forms.RadioButton
+    Friend WithEvents radio13_訪問看護_施設区分_ステーション As System.Windows.Forms.RadioButton
+    Friend WithEvents grp14_訪問リハ As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox39 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton224 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton225 As System.Windows.Forms.RadioButton
+    Friend WithEvents grp62_予防訪問入浴 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox49 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox50 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel80 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton267 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton268 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label98 As System.Windows.Forms.Label
 
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  

@@ -10,7 +10,6 @@ Imports FClib.z_others
 Partial Public Class c登録_事業所画面
     Inherits c画面_基本
 
-    Private Property クライアントForm As f登録_事業所画面
 
 
 

@@ -1,3 +1,4 @@
+Imports FCLib.en.印刷セル_コピー方向
 ''' <summary>
 ''' Physician opinion form for one client, stored in its own table. It is numbered on first save,
 ''' and saving or deleting refreshes the client summary. It prints as two pages of cell lists.

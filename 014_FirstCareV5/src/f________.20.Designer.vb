@@ -1,5 +1,33 @@
 Partial Class f登録_事業所画面
     Inherits System.Windows.Forms.Form
+    Friend WithEvents grp12_訪問入浴 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox52 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox53 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel84 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton265 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton266 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton245 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel71 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton246 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton247 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel72 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton248 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton249 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel73 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton250 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton251 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents Label166 As System.Windows.Forms.Label
 
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  
