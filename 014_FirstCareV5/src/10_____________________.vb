@@ -189,7 +189,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
             If mData.確認手段 = "" Then Me.SetTabStop(.p_確認手段)
             If mData.身体状況ADLの変化_有無 = "" Then Me.SetTabStop(.p_身体状況ADLの変化)
             If mData.介護環境1の変化_有無 = "" Then Me.SetTabStop(.p_介護環境1の変化)
-            If mData.yz = "" Then Me.SetTabStop(.p_意欲意向等の変化)
+            If mData.意欲意向等の変化_有無 = "" Then Me.SetTabStop(.p_意欲意向等の変化)
             If mData.介護環境2の変化_有無 = "" Then Me.SetTabStop(.p_介護環境2の変化)
             If mData.見直しの必要性_有無 = "" Then Me.SetTabStop(.p_見直しの必要性)
             setControl(.pnl課題目標, 0, 0, True)

@@ -91,7 +91,7 @@ Public Class rpt居宅サービス照会内容
         End With
 
         With c照会内容
-            Dim mlist As New List(Of List(Of List(Of c複数行)))
+            Dim mlist As New List(Of List(Of c複数行))
             Dim line As New List(Of c複数行)
             Dim col As New m印刷処理.c複数行
             Dim i_max行数 As Integer = 0

@@ -235,7 +235,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
 
         With クライアントForm
             InitContorols()
-            If データ_週間or月間 = en.吹き出し_週間or月間.week Then InitControls_週間() Else .dateカレンダー.Visible = True
+            If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then InitControls_週間() Else .dateカレンダー.Visible = True
         End With
 
         ' While this is set, the forced-monthly question is suppressed during display setup.
@@ -282,7 +282,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
         With クライアントForm
             ' The month view resumes the forced-monthly flag saved for this user. The week view
             ' always starts without it.
-            If データ_週間or月間 = en.吹き出し_週間or月間.month Then mIs強制で月単位の算定 = 請求_利用者情報._p予定または実績_月単位情報DBデータ.対象_61_有無_強制月単位 Else mIs強制で月単位の算定 = 無効
+            If データ_週間or月間 = en.吹き出し_週間or月間.月間 Then mIs強制で月単位の算定 = 請求_利用者情報._p予定または実績_月単位情報DBデータ.対象_61_有無_強制月単位 Else mIs強制で月単位の算定 = 無効
             Dim sm = (CType(mData.スケジュールデータ, c月間スケジュール61_予防訪問介護))
             If "" <> sm.FK_事業所 Then
                 Dim cash事業所情報 = mCashManager.Get_サービス事業所情報_PK_Key(sm.FK_事業所)
@@ -364,7 +364,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
                     Else
                         ' Reached when the user accepts or was not asked. Forced monthly billing
                         ' is recorded only in the month view.
-                        If データ_週間or月間 = en.吹き出し_週間or月間.month Then mIs強制で月単位の算定 = 有効
+                        If データ_週間or月間 = en.吹き出し_週間or月間.月間 Then mIs強制で月単位の算定 = 有効
                     End If
                 End If
             End If
@@ -532,7 +532,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
         Dim sKey As c月間スケジュール61_予防訪問介護
         sKey = CType(mData.スケジュールデータ, c月間スケジュール61_予防訪問介護)
         With クライアントForm
-            If データ_週間or月間 = en.吹き出し_週間or月間.week Then
+            If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
                 mData.s_Set月単位加算のデフォルト値_週間スケジュールリストから(sKey.FK_事業所, c吹き出し_データ_共通.en加算_定義名.種類61_生活機能向上加算,
                                                       .CheckBox1, Nothing, Nothing, Nothing, Integer.MinValue)
             Else
@@ -548,7 +548,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
     ''' </summary>
     Public Overrides Sub btnOK_Click_Extra()
         '月途中予防に関する内部データを設定する
-        If データ_週間or月間 = en.吹き出し_週間or月間.month Then
+        If データ_週間or月間 = en.吹き出し_週間or月間.月間 Then
             請求_利用者情報._p予定または実績_月単位情報DBデータ.対象_61_有無_強制月単位 = mIs強制で月単位の算定
         End If
     End Sub

@@ -119,11 +119,9 @@ Partial Public MustInherit Class Abstract画面_基本_計画書関連
     Public Overrides Sub bcShow利用者パネル(PK_Key As String)
         If Me.画面_利用者パネル Is Nothing Then
         Else
-            With mCashManager
-                Dim C As cCashRiyosya = .Get利用者情報(PK_Key)
-                With Me.画面_クライアントForm
-                    Call Set利用者パネル情報(Me.画面_利用者パネル, C, Date.MinValue)
-                End With
+            Dim C As cCashRiyosya = mCashManager.Get利用者情報(PK_Key)
+            With Me.画面_クライアントForm
+                Call Set利用者パネル情報(Me.画面_利用者パネル, C, Date.MinValue)
             End With
         End If
     End Sub

@@ -127,7 +127,7 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
                                                       mFirstCare_共通情報.Selected利用者Key, _
                                                       mViewList, _
                                                       mSelIndex, _
-                                                      PropData, PropData.GetPK_Key)
+                                                      PropData, CType(PropData, Iデータ_居宅療養管理指導計画書).GetPK_Key)
     End Sub
     Protected Overrides ReadOnly Property 印刷処理クラス As I印刷_計画書系_基本
         Get

@@ -78,16 +78,14 @@ Public MustInherit Class Abstract画面_提供サービス計画書_利用者状
     ' button's event.
     AddHandler_Sub()
 
-    With Run
-      .クライアントForm = (Me.クライアントForm)
-      .クライアントFormLoadCompeted = True
-    End With
+    Run.クライアントForm = (Me.クライアントForm)
+    Run.クライアントFormLoadCompeted = True
 
     Dim itemlist As List(Of cItemData) = MyBase.CreateControlList()
     mBrivariaModule.SetContextMenu("T_サービス計画_提供_利用者状況記録1", itemlist, "")
     mData = New cデータ_提供サービス計画書_利用者状況記録1v5(itemlist, "T_サービス計画_提供_利用者状況記録1")
 
-    クライアントForm.My提供_計画書PageButton1._タブシート_番号 = Run.MinorNo
+    クライアントForm.My提供_計画書PageButton1.タブシート_番号 = Run.MinorNo
     ' Only the second piece goes through String.Format, so "{0}" stays in the key as a placeholder
     ' for the plan key. For example, service number 2 gives "[FK_計画基準] = '{0}' And [サービス区分] = 2".
     mFindKey = "[FK_計画基準] = '{0}'" & String.Format(" And [サービス区分] = {0}", サービス種類番号)
@@ -97,7 +95,7 @@ Public MustInherit Class Abstract画面_提供サービス計画書_利用者状
     mSelIndex = 作成状況ComboLastSelectedIndex
 
     With クライアントForm
-      .My提供_計画書PageButton1._タブシート_番号 = Run.MinorNo
+      .My提供_計画書PageButton1.タブシート_番号 = Run.MinorNo
 
       ' Boxes bound to 記録3 are limited to 1000 characters, and boxes bound to 記録2 to 800. Each
       ' context menu names its table and column.

@@ -58,9 +58,7 @@ Public MustInherit Class Abstractデータ_計画書系_新規_複写_関連デ�
             Dim i関連データ = DirectCast(CObj(データ関連), cデータ_基本)
             i関連データ.SQL_TblName = argTableName
             i関連データ.SQL_Find = argSQL検索条件
-            If Not ado.Load_1レコード(i関連データ, i関連データ.GetType.GetFields) Then
-                Return False
-            End If
+            ado.Load_1レコード(i関連データ, i関連データ.GetType.GetFields)
             argList.Add(i関連データ)
         Next
         Return True

@@ -5,6 +5,19 @@ Public MustInherit Class Abstract印刷_計画書関連_作成リストあり_�
 
     Private m枠外作成年月日 As Date
 
+    ''' <summary>
+    ''' The page list of the cell printing held in m印刷処理 (PrintDataListOfList), which
+    ''' c印刷プレビュー prints from.
+    ''' </summary>
+    Protected Property Module上の印刷データ As List(Of List(Of c印刷_Cell))
+        Get
+            Return m印刷処理.PrintDataListOfList
+        End Get
+        Set(value As List(Of List(Of c印刷_Cell)))
+            m印刷処理.PrintDataListOfList = value
+        End Set
+    End Property
+
     Public Sub New(arg項目名Is対象帳票作成日 As String, ParentFom As Form, argFK_利用者 As String, argArray作成状況リスト() As cデータ_基本, argSelected作成状況リストIndex As Integer,
                     argTargetデータ As cデータ_基本, argKeyOf関連データ As Integer)
         MyBase.New(arg項目名Is対象帳票作成日, ParentFom, argFK_利用者, argArray作成状況リスト, argSelected作成状況リストIndex, argTargetデータ, argKeyOf関連データ)

@@ -257,7 +257,7 @@ Public Class c居宅療養管理指導計画書_薬学的管理計画書
 
                     ' Val reads the leading number of the service type, so "31.居宅療養管理指導" gives 31.
                     ' Only services by one of the company's own offices are marked.
-                    If mCashManager.Get自社情報().Is自社_サービス提供事業所(Val(.対象_サービス種類), .FK_サービス事業所) = True Then
+                    If mCashManager.Get自社情報().Is自社_サービス提供事業所(CInt(Val(.対象_サービス種類)), .FK_サービス事業所) = True Then
                         CalenderCtl.SetbyDate(.サービス開始日時, "○")
                     End If
                 End With

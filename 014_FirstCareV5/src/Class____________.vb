@@ -280,7 +280,7 @@ Public Class c入居管理_在所者集計表
                 If Me.Is仮登録利用者を集計に含む = False AndAlso t.予約確定フラグ = False Then
                     Continue For
                 End If
-                Dim kas As cCashRiyosya = FirstCareV5.mCashManager.Get利用者情報(t.FK_利用者)
+                Dim kas As cCashRiyosya = mCashManager.Get利用者情報(t.FK_利用者)
                 ' Certificate details are those in effect on the reference date.
                 Dim kacHokensyoInf As cCashHokensyo = kas.GetHokensyoInf(Me.基準日, False, "")
                 Dim v As New 入居者集計データ()
@@ -340,7 +340,7 @@ Public Class c入居管理_在所者集計表
                     .入居日数 = DateDiff(DateInterval.Day, .入居日, Me.基準日) + 1
 
 
-                    Dim Hokensya As cデータ_保険者 = FirstCareV5.mCashManager.Get保険者情報(kacHokensyoInf.HokensyaNo)
+                    Dim Hokensya As cデータ_保険者 = mCashManager.Get保険者情報(kacHokensyoInf.HokensyaNo)
                     .保険者名 = Hokensya.保険者名
 
                 End With
@@ -357,7 +357,7 @@ Public Class c入居管理_在所者集計表
                 If Me.Is仮登録利用者を集計に含む = False AndAlso t.予約確定フラグ = False Then
                     Continue For
                 End If
-                Dim kas As cCashRiyosya = FirstCareV5.mCashManager.Get利用者情報(t.FK_利用者)
+                Dim kas As cCashRiyosya = mCashManager.Get利用者情報(t.FK_利用者)
                 Dim k As New 退所者一覧データ()
 
                 wList.Add(k)
@@ -408,7 +408,7 @@ Public Class c入居管理_在所者集計表
 
                     ' Inclusive of both dates: the 1st to the 30th gives 30 days.
                     .退居時_入居日数 = DateDiff(DateInterval.Day, .入居日, .退居日) + 1
-                    Dim Hokensya As cデータ_保険者 = FirstCareV5.mCashManager.Get保険者情報(kacHokensyoInf.HokensyaNo)
+                    Dim Hokensya As cデータ_保険者 = mCashManager.Get保険者情報(kacHokensyoInf.HokensyaNo)
                     .退居時_保険者名 = Hokensya.保険者名
 
                 End With

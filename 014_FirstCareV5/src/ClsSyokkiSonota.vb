@@ -362,7 +362,7 @@ Public Class c吹き出し_月間_72_認知症通所介護
             Call Me.InitContorols()
             ' Weekly mode uses its own control setup, and the calendar is shown only in monthly
             ' mode.
-            If データ_週間or月間 = en.吹き出し_週間or月間.吹き出し_週間 Then
+            If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
                 Call Me.InitControls_週間()
             Else
                 .dateカレンダー.Visible = True
@@ -596,6 +596,14 @@ Public Class c吹き出し_月間_72_認知症通所介護
         Return True
     End Function
 
+    ''' <summary>
+    ''' After a provider is chosen the OK button waits: the next screen read enables it again when the
+    ''' rebuilt schedule has no error message.
+    ''' </summary>
+    Private Sub InitしたらOKDisable(ByVal jjV2 As cCashJigyosyo)
+        If Me.画面_OK_ボタン IsNot Nothing Then Me.画面_OK_ボタン.Enabled = False
+    End Sub
+
     Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As cCashJigyosyo)
         Me.m開始時間_デフォルト値 = jjV2.詳細_地域密着通所介護_開始時間
         Me.m終了時間_デフォルト値 = jjV2.詳細_地域密着通所介護_終了時間
@@ -621,7 +629,7 @@ Public Class c吹き出し_月間_72_認知症通所介護
                         '----------------------------------------------
                         org開始日時 = .サービス開始_日時
                         is更新前_初期加算表示無し = False
-                        If データ_週間or月間 = en.吹き出し_週間or月間.吹き出し_週間 Or IsNull_YMD_WeekYMD(.サービス開始_日時) Then
+                        If データ_週間or月間 = en.吹き出し_週間or月間.週間 Or IsNull_YMD_WeekYMD(.サービス開始_日時) Then
                             'no action
 
                         ElseIf Not IsNull_YMD_WeekYMD(.サービス終了_日時) Then
@@ -651,27 +659,27 @@ Public Class c吹き出し_月間_72_認知症通所介護
                 ' facility, the initial-value setting must agree as well.
                 flg個別機能訓練加算_デフォルト = (2 <= ToInt(Me.m個別機能訓練_デフォルト値))
                 If flg個別機能訓練加算_デフォルト Then
-                    If ToInt(mCashManager.mJisyaJoho.提供モード) = en.en提供モード.サービス提供モード OrElse flg自社サービス提供事業所 Then
+                    If FCLib.fc.Isサービス提供モード OrElse flg自社サービス提供事業所 Then
                         flg個別機能訓練加算_デフォルト = (2 <= mCashManager.m初期値情報.val対象_72_機能訓練)
                     End If
                 End If
                 flg入浴介助加算_デフォルト = (2 = ToInt(Me.m入浴介助_デフォルト値))
                 If flg入浴介助加算_デフォルト Then
-                    If ToInt(mCashManager.mJisyaJoho.提供モード) = en.en提供モード.サービス提供モード OrElse flg自社サービス提供事業所 Then
+                    If FCLib.fc.Isサービス提供モード OrElse flg自社サービス提供事業所 Then
                         flg入浴介助加算_デフォルト = (2 = mCashManager.m初期値情報.val対象_72_入浴)
                     End If
 
                 End If
                 flg栄養改善加算_デフォルト = (2 = ToInt(Me.m栄養マネジメント_デフォルト値))
                 If flg栄養改善加算_デフォルト Then
-                    If ToInt(mCashManager.mJisyaJoho.提供モード) = en.en提供モード.サービス提供モード OrElse flg自社サービス提供事業所 Then
+                    If FCLib.fc.Isサービス提供モード OrElse flg自社サービス提供事業所 Then
                         flg栄養改善加算_デフォルト = (2 = mCashManager.m初期値情報.val対象_72_栄養改善加算)
                     End If
 
                 End If
                 flg口腔機能向上加算_デフォルト = (2 = ToInt(Me.m口腔機能_デフォルト値))
                 If flg口腔機能向上加算_デフォルト Then
-                    If ToInt(mCashManager.mJisyaJoho.提供モード) = en.en提供モード.サービス提供モード OrElse flg自社サービス提供事業所 Then
+                    If FCLib.fc.Isサービス提供モード OrElse flg自社サービス提供事業所 Then
                         flg口腔機能向上加算_デフォルト = (2 = mCashManager.m初期値情報.val対象_72_口腔機能向上)
                     End If
                 End If
@@ -680,7 +688,7 @@ Public Class c吹き出し_月間_72_認知症通所介護
                 ' Unlike the other add-ons, this one is forced off outside service-provision mode
                 ' and outside the company's own facility, even when the facility has it.
                 If flg若年性認知症利用者受入加算_デフォルト Then
-                    If ToInt(mCashManager.mJisyaJoho.提供モード) = en.en提供モード.サービス提供モード OrElse flg自社サービス提供事業所 Then
+                    If FCLib.fc.Isサービス提供モード OrElse flg自社サービス提供事業所 Then
                         flg若年性認知症利用者受入加算_デフォルト = (mCashManager.m初期値情報.val対象_72_若年性認知症利用者受入加算)
                     Else
                         flg若年性認知症利用者受入加算_デフォルト = False
@@ -688,18 +696,18 @@ Public Class c吹き出し_月間_72_認知症通所介護
 
                 End If
 
-                .chk個別機能訓練加算.Checked = flg個別機能訓練加算_デフォルト
-                .chk入浴介助加算.Checked = flg入浴介助加算_デフォルト
-                .chk栄養マネジメント加算.Checked = flg栄養改善加算_デフォルト
-                .chk口腔機能向上加算.Checked = flg口腔機能向上加算_デフォルト
-                .chk若年性認知症ケア加算.Checked = flg若年性認知症利用者受入加算_デフォルト
+                Me.クライアントForm.chk個別機能訓練加算.Checked = flg個別機能訓練加算_デフォルト
+                Me.クライアントForm.chk入浴介助加算.Checked = flg入浴介助加算_デフォルト
+                Me.クライアントForm.chk栄養マネジメント加算.Checked = flg栄養改善加算_デフォルト
+                Me.クライアントForm.chk口腔機能向上加算.Checked = flg口腔機能向上加算_デフォルト
+                Me.クライアントForm.chk若年性認知症ケア加算.Checked = flg若年性認知症利用者受入加算_デフォルト
 
                 ' A facility with no default time leaves the current time text unchanged.
                 If Not IsNull_YMD_WeekYMD(Me.m開始時間_デフォルト値) Then
-                    .time開始時間.Text = d日付関係.時間HM(Me.m開始時間_デフォルト値)
+                    Me.クライアントForm.time開始時間.Text = d日付関係.時間HM(Me.m開始時間_デフォルト値)
                 End If
                 If Not IsNull_YMD_WeekYMD(Me.m終了時間_デフォルト値) Then
-                    .time終了時間.Text = d日付関係.時間HM(Me.m終了時間_デフォルト値)
+                    Me.クライアントForm.time終了時間.Text = d日付関係.時間HM(Me.m終了時間_デフォルト値)
                 End If
             End With
         End With
@@ -802,7 +810,7 @@ Public Class c吹き出し_月間_72_認知症通所介護
             ' Any change to the five add-on boxes recalculates the schedule and refreshes the
             ' facility list, including after a warning.
             Me.InvokeScreen2Data()
-            Call Me.m事業所リスト.RefreshJigyosyoList()
+            Call m事業所リスト.RefreshJigyosyoList()
         End With
     End Sub
 

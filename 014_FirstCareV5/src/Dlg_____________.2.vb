@@ -8,14 +8,14 @@ Public Class Dlg印刷_利用者情報_注意事項
     Private Sub Dlg印刷_利用者情報_注意事項_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         If Me._Show利用者リスト = True Then
-            Call Me.m利用者リスト.Show利用者リスト(True)
+            Call m利用者リスト.Show利用者リスト(True)
         End If
     End Sub
 
     Private Sub Dlg印刷_利用者情報_注意事項_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Same flag check as Load, so the hide on close pairs with the show.
         If Me._Show利用者リスト = True Then
-            Call Me.m利用者リスト.Show利用者リスト(False)
+            Call m利用者リスト.Show利用者リスト(False)
         End If
     End Sub
 End Class

@@ -24,6 +24,11 @@ Public Class KaigoSeriveTypeInfos
     Public Shared Function makeKaigoSeriveTypeInfo複合型サービス() As KaigoSeriveTypeInfo
         Return New KaigoSeriveTypeInfo(en.サービス種類.複合型サービス, "看護小規模多機能", "看護小規模多機能")
     End Function
+    ''' <summary>The name of the service type given by its number ("11", "13" ...); "" for an unknown one.</summary>
+    Public Shared Function IdToサービス種類名称(ByVal id As String) As String
+        Return getサービス種類情報(en.StringToenum(Of en.サービス種類)(id, True)).名称
+    End Function
+
     Public Shared Function getサービス種類情報(argサービス種類 As en.サービス種類) As KaigoSeriveTypeInfo
         Dim ret As KaigoSeriveTypeInfo = Nothing
         ' These three types are built fresh here and never read from the dictionary. They

@@ -35,7 +35,7 @@ Public Class Listデータ_提供サービス計画_H27機能訓練計画02_詳�
     Public Function SaveData(adoObj As FCLib.cAdo) As Boolean
 
         ' Plan-level values overwrite each item's own before saving.
-        For Each data In Me
+        For Each data As cデータ_提供サービス計画_H27機能訓練計画02_詳細 In Me
 
             data.FK_利用者 = Me.FK_利用者
             data.利用者_氏名 = Me.利用者_氏名
@@ -94,7 +94,7 @@ Public Class Listデータ_提供サービス計画_H27機能訓練計画02_詳�
 
     Public Function DeleteData(adoObj As FCLib.cAdo) As Boolean
 
-        For Each data In Me
+        For Each data As cデータ_提供サービス計画_H27機能訓練計画02_詳細 In Me
 
             data.FK_機能訓練計画書_基本 = Me.FK_機能訓練計画書_基本
 

@@ -673,7 +673,7 @@ Public Class c提供サービス計画書_H27機能訓練計画書評価
 
 
     End Sub
-    Public Overrides Sub データ複写後の処理_H27計画書(ByVal NewDate As Date)
+    Public Sub データ複写後の処理_H27計画書(ByVal NewDate As Date)
 
     End Sub
 

@@ -22,6 +22,8 @@ Public Class My訪問看護指示期間
         通常指示書
         特別指示書
         精神指示書
+        ' A normal instruction made under medical insurance (the instruction screen's new-record choice).
+        通常指示書_医療保険
     End Enum
 
     Public Sub New()

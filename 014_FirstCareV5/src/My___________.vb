@@ -56,7 +56,7 @@ Public Class My総合事業サービス_一覧
             ' key leaves it unticked.
             If dwData IsNot Nothing AndAlso dwData.Count = 1 Then
                 dr("算定") = True
-                Dim i算定回数 = Mid(dwData(0), 13, 2).ToInt
+                Dim i算定回数 = fc.ToInt(Mid(dwData(0), 13, 2))
                 ' A stored count of "00" is shown as 1.
                 dr("算定回数") = Math.Max(i算定回数, 1).ToString
             Else
@@ -64,7 +64,7 @@ Public Class My総合事業サービス_一覧
                 dr("算定回数") = ""
             End If
 
-            If mService.算定単位.ToInt = 2 Then
+            If fc.ToInt(mService.算定単位) = 2 Then
                 ' Only units of 2 carry the daily flag, and a prorated row shows no count.
                 Dim dwData_Hiwari = From s In list算定コード Where Mid(s, 1, 12) = mService.サービス項目コード + mService.適用開始年月 + "01"
 
@@ -257,7 +257,7 @@ Public Class My総合事業サービス_一覧
         Next
     End Sub
 
-    Private _DataList As New List(Of fcCommonDataTableV5.cデータ_登録情報_総合事業サービスコード)
+    Private _DataList As New List(Of cデータ_登録情報_総合事業サービスコード)
 
 #Region "DataGridView関連"
     Private Sub dgvサービスコード_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)

@@ -67,6 +67,8 @@ Public Class My一覧SelectList
     End Property
     Private m表示行Index As Integer = -1
 
+    ''' <summary>When True, ticking a row's check box also makes it the selected row.</summary>
+    Public Property Isチェックされたら選択行とみなす As Boolean
     Public Property _CheckBox_X As Integer
     Public Property _Button_X As Integer
 
@@ -81,6 +83,12 @@ Public Class My一覧SelectList
             Next
         End Set
     End Property
+
+    ''' <summary>Removes every row and shows the empty list.</summary>
+    Public Sub ListClear()
+        mList.Clear()
+        Refresh()
+    End Sub
 
     ''' <summary>Replaces the row at index and shows it.</summary>
     Public Sub ListUpd(ByVal item As c一覧ComboData, ByVal index As Integer)
@@ -117,6 +125,7 @@ Public Class My一覧SelectList
         If index < 0 OrElse index >= mList.Count Then Exit Sub
         Dim item As c一覧ComboData = mList(index)
         item.IsChecked = DirectCast(sender, CheckBox).Checked
+        If Isチェックされたら選択行とみなす AndAlso item.IsChecked Then MyGradSelectList1.ListIndex = index
         RaiseEvent _MyCheckBoxClick(index, item)
         mList(index) = item
         Refresh()

@@ -10,6 +10,7 @@ Public Class TransTextbox
     Friend WithEvents TextBox1 As New TextBox
     Private m行数 As Integer = 1
     Private mグループ最大行数 As Integer = 0
+    Private m入力行数 As Integer = 0
     Private mHasMaxHeight As Boolean
 
     Public Sub New()
@@ -114,8 +115,12 @@ Public Class TransTextbox
         End Get
     End Property
 
-    ''' <summary>The rows the text takes at the box's width (its own line breaks and the wrapped lines).</summary>
-    Public ReadOnly Property 入力行数() As Integer
+    ''' <summary>The rows the text takes at the box's width (its own line breaks and the wrapped lines), at
+    ''' least the rows the designer sets for the box.</summary>
+    Public Property 入力行数() As Integer
+        Set(ByVal value As Integer)
+            m入力行数 = Math.Max(0, value)
+        End Set
         Get
             Dim width As Integer = TextBox1.ClientSize.Width
             If width <= 0 Then width = Me.Width
@@ -124,7 +129,7 @@ Public Class TransTextbox
                 Dim w As Integer = TextRenderer.MeasureText(line, TextBox1.Font, New Size(Integer.MaxValue, Integer.MaxValue), TextFormatFlags.NoPadding).Width
                 rows += Math.Max(1, CInt(Math.Ceiling(w / Math.Max(1, width))))
             Next
-            Return rows
+            Return Math.Max(rows, m入力行数)
         End Get
     End Property
 

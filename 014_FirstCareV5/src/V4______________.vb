@@ -401,7 +401,7 @@ Public Class cV4_日常業務_食事摂取_利用者
       Dim exists As Boolean = False
       ' The date must also be in the displayed list, so a day hidden by the current filters fails
       ' this check too.
-      For Each data In m表示用List
+      For Each data As cデータ_食事摂取 In m表示用List
         If fc.d日付関係.西暦YMD(mData.対象年月日) = fc.d日付関係.西暦YMD(data.対象年月日) Then
           exists = True
           Exit For
@@ -1066,7 +1066,7 @@ Public Class cV4_日常業務_食事摂取_利用者
     End If
 
     Dim myIndex = -1
-    For Each data In 追加用List
+    For Each data As cデータ_食事摂取 In 追加用List
       If data Is Nothing Then Continue For
       With クライアントForm
         If .cmb基準年月.SelectedItem IsNot Nothing AndAlso

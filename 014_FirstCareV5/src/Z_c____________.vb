@@ -83,7 +83,7 @@ Public MustInherit Class Z_c提供サービス計画書_基本
         SetContextMenu(DB_TBL_NAME, mList, "")
 
         mData = New cデータ_提供サービス計画書_基本(mList, DB_TBL_NAME)
-        クライアントForm.My提供_計画書PageButton1._タブシート_番号 = Run.MinorNo
+        クライアントForm.My提供_計画書PageButton1.タブシート_番号 = Run.MinorNo
 
         With クライアントForm
             ' Only the visiting-nursing tab shows grp職業. Save, clear, load and screen-to-data all
@@ -255,14 +255,14 @@ Public MustInherit Class Z_c提供サービス計画書_基本
             '------サービス計画書
             Select Case .サービス区分
 
-                Case en_Service.訪問介護
+                Case en.サービス種類.訪問介護
                     .pCopyK11Data = New cデータ_提供サービス計画書_訪問介護計画書
                     .pCopyK11Data.LoadData("", String.Format("[FK_計画基準] = '{0}'", .PK_計画基準), "")
 
                 ' Visiting nursing loads no plan data here.
-                Case en_Service.訪問看護
+                Case en.サービス種類.訪問看護
 
-                Case en_Service.通所介護
+                Case en.サービス種類.通所介護
                     .pCopyK15DataRenew = New cデータ_提供サービス計画書_通所介護計画書
                     .pCopyK15DataRenew.LoadData("", String.Format("[FK_計画基準] = '{0}'", .PK_計画基準), "")
             End Select
@@ -334,8 +334,8 @@ Public MustInherit Class Z_c提供サービス計画書_基本
                 .cmb担当ケアマネ.ComboBox1.Text = mCashManager.Get職員情報(mRiyosya.TantosyaId).氏名 '--------------担当ケアマネ
             End If
             ' The office phone is looked up as 居宅サービス, or as 介護支援 when the insurance is 予防.
-            Dim jno As Integer = en_Service.居宅サービス
-            If mHo.IsYobo Then jno = en_Service.介護支援
+            Dim jno As Integer = en.サービス種類.居宅介護支援
+            If mHo.IsYobo Then jno = en.サービス種類.介護予防支援
             .tel支援事業所._My電話番号 = mBrivariaModule.Get事業所情報From番号(mHo.SiteiJigyosyoNo43_Jno, jno).TEL             '--------------事業所電話
 
             For Each buf As FCLib.cComboData In .Cmb要介護度.Items            '--------------要介護度
@@ -452,9 +452,9 @@ Public MustInherit Class Z_c提供サービス計画書_基本
         Dim mItem As FCLib.cComboData = クライアントForm.cmb支援事業所名.SelectedItem
         Dim cashJigyosyo As cCashJigyosyo
         ' Looks the office up as 居宅サービス first, then as 介護支援 when nothing is found.
-        cashJigyosyo = cShima共通メソッド.Get事業所情報From番号(en_Service.居宅サービス, mItem.内部キー)
+        cashJigyosyo = cShima共通メソッド.Get事業所情報From番号(en.サービス種類.居宅介護支援, mItem.内部キー)
         If cashJigyosyo.PK_サービス事業者 = "" Then
-            cashJigyosyo = cShima共通メソッド.Get事業所情報From番号(en_Service.介護支援, mItem.内部キー)
+            cashJigyosyo = cShima共通メソッド.Get事業所情報From番号(en.サービス種類.介護予防支援, mItem.内部キー)
         End If
         クライアントForm.tel支援事業所.Text = cashJigyosyo.TEL
     End Sub
@@ -525,7 +525,7 @@ Public MustInherit Class Z_c提供サービス計画書_基本
     Public Overrides Sub Click_削除ボタン(sender As System.Object, e As System.EventArgs)
         ' Only visiting nursing uses this custom delete, which removes the linked records listed
         ' in the prompt. Other services use the base delete.
-        If en_Service.訪問看護 = mサービス種別 Then
+        If en.サービス種類.訪問看護 = mサービス種別 Then
             '削除しますか？
             '削除すると指定の基本情報に対して作成した利用者状況記録など、
             '全てのデータが同時に削除されます。よろしいですか？

@@ -73,7 +73,7 @@ Public MustInherit Class Z_c提供サービス計画書_利用者状況記録
         '***************************************************************
 
         With クライアントForm
-            .My提供_計画書PageButton1._タブシート_番号 = Run.MinorNo
+            .My提供_計画書PageButton1.タブシート_番号 = Run.MinorNo
             ' Each context menu names the table that matches where InvokeScreen2Data stores the
             ' field: 記録3 for tb1 to tb3, 記録2 for tb5 to tb7.
             .tb1.TextBox1.ContextMenuStrip = New cMyContextMenu("T_サービス計画_提供_利用者状況記録3", "健康状態", "", Nothing, Nothing)

@@ -15,7 +15,7 @@ Inherits c吹き出し_画面_共通
             ByVal i中山間地域利用者リスト As List(Of String)
            )
         '2018/1/30
-        MyBase.m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
+        m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
         '2018/1/30
 
         クライアントForm = New f吹き出し_34_予防療養指導

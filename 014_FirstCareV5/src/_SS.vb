@@ -69,6 +69,15 @@ Public Class _SS(Of T)
         End Set
     End Property
 
+    ''' <summary>
+    ''' サービス種類 00 ,11,... Set (the indexer's Set under the name the callers use)
+    ''' </summary>
+    Public WriteOnly Property AddItem(ByVal iサービス種類 As String) As T
+        Set(value As T)
+            Item(iサービス種類) = value
+        End Set
+    End Property
+
     Public Function GetList_ALL(Optional isSorted As Boolean = True) As List(Of KeyValuePair(Of String, T))
         Dim rtnList As New List(Of KeyValuePair(Of String, T))
 

@@ -118,7 +118,7 @@ Partial Public Class c予定管理_スケジュール画面
 
                     ' Calendar view disables every button regardless of client or licence, and
                     ' greys the medical-expense detail button with button 13.
-                    If (mView表示形式 = en_View表示形式.カレンダー) Then
+                    If (mView表示形式 = en.View表示形式.カレンダー) Then
                         .Enabled = False
                         ._My無効_表面色 = 色_普通枠色
                         ._My無効_左上枠色 = 色_影
@@ -268,7 +268,7 @@ Partial Public Class c予定管理_スケジュール画面
                            btn短期入所_介護予防か Then
 
                             ' These types are never enabled in the weekly view.
-                            myBtn.Enabled = ボタンの有効判定 AndAlso mView表示形式 <> en_View表示形式.週間View
+                            myBtn.Enabled = ボタンの有効判定 AndAlso mView表示形式 <> en.View表示形式.スケジュール週間
 
                             ' The short-stay preventive "21" button is the exception: it is
                             ' enabled again in the weekly view when allowed.
@@ -358,7 +358,7 @@ Partial Public Class c予定管理_スケジュール画面
     ''' results mode without a main monthly record.
     ''' </summary>
     Private Sub dispサービス種類ボタン_小規模系(iサービス種類ボタン As MyButton)
-        If mView表示形式 = en_View表示形式.カレンダー Then
+        If mView表示形式 = en.View表示形式.カレンダー Then
             Exit Sub
         End If
 
@@ -382,7 +382,7 @@ Partial Public Class c予定管理_スケジュール画面
             ' 73_22 and 17 in the weekly view. This ignores the earlier enable decision.
             If 0 < m請求計算情報.保険証情報.月内_居宅支援事業所_切替り日付1 Then
 
-                If mView表示形式 = en_View表示形式.週間View AndAlso _
+                If mView表示形式 = en.View表示形式.スケジュール週間 AndAlso _
                     (iサービス種類ボタン.Equals(.btn種類_73_22) OrElse _
                      iサービス種類ボタン.Equals(.btn種類_17)) Then
                     iサービス種類ボタン.Enabled = False
@@ -433,22 +433,22 @@ Partial Public Class c予定管理_スケジュール画面
         ' sheet and calendar.
         If InStr(ボタン.Name, "週間") > 0 Then
             PageNo = 0
-            mView表示形式 = en_View表示形式.週間View
+            mView表示形式 = en.View表示形式.スケジュール週間
 
         ElseIf InStr(ボタン.Name, "月間") > 0 Then
             PageNo = 1
-            mView表示形式 = en_View表示形式.月間View
+            mView表示形式 = en.View表示形式.スケジュール月間
 
         ElseIf InStr(ボタン.Name, "提供票") > 0 Then
             PageNo = 2
-            mView表示形式 = en_View表示形式.提供票View
+            mView表示形式 = en.View表示形式.提供票
             ' Billing is recalculated only when a preferred office is set for the provision sheet.
             If "" <> m提供票_指定表示優先事業所_FK_事業所 Then
                 calc請求計算(True)
             End If
         ElseIf InStr(ボタン.Name, "カレ") > 0 Then
             PageNo = 3
-            mView表示形式 = en_View表示形式.カレンダー
+            mView表示形式 = en.View表示形式.カレンダー
         End If
 
         dispボタン_View表示形式()
@@ -466,7 +466,7 @@ Partial Public Class c予定管理_スケジュール画面
         '' RowHeader のスクロールのために使われる。
 
         Select Case mView表示形式
-            Case en_View表示形式.週間View
+            Case en.View表示形式.スケジュール週間
                 ' Weekly rows are halved to get the hour. CInt rounds halves to even, so topIndex
                 ' 3 gives 2 and 5 also gives 2.
                 mView週間_Top時間 = CInt(topIndex / 2)
@@ -476,7 +476,7 @@ Partial Public Class c予定管理_スケジュール画面
                 dispView週間(クライアントForm.My週間ビュー1._My表示ViewManager.表示用スケジュールリスト)
                 ' The monthly view is kept in step but capped at 8: a weekly top of 10 becomes 8.
                 mView月間_Top時間 = Math.Min(8, mView週間_Top時間)
-            Case en_View表示形式.月間View
+            Case en.View表示形式.スケジュール月間
                 ' topIndex 12 gives 8. The weekly top is copied from it unchanged, not doubled.
                 mView月間_Top時間 = Math.Min(8, topIndex)
                 クライアントForm.picゲージ_24時間.Refresh()

@@ -51,7 +51,7 @@ Partial Public Class c医療_請求_利用者情報
 
 
             '被保険者証
-            Dim w医療保険_被保険者証 = i利用者情報.GetHokensyoInf_IryoN(i対象年月, Nothing)
+            Dim w医療保険_被保険者証 = i利用者情報.GetHokensyoInf_IryoN(i対象年月)
             If w医療保険_被保険者証.Count = 0 Then
                 ' An inactive user with no card is reported as inactive, not as missing a card.
                 If (i利用者情報.IsYuko = False) Then

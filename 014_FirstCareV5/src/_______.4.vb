@@ -10,6 +10,11 @@ Public Class cデータ_居宅療養管理指導計画書_薬学的管理指導�
   Inherits cデータ_基本
   Implements Iデータ_居宅療養管理指導計画書
   Implements Iデータ_計画書系_新規_複写_関連データ有
+  ' The text positions the print cells take (the printer reads the names: 中央, 左, 右; 均等 is read as middle).
+  Private Const fcCOLUMN_SET_TXT_ALN_CENTER As FCLib.en.印刷セル_テキスト印刷位置 = FCLib.en.印刷セル_テキスト印刷位置.中央
+  Private Const fcCOLUMN_SET_TXT_ALN_LEFT As FCLib.en.印刷セル_テキスト印刷位置 = FCLib.en.印刷セル_テキスト印刷位置.左
+  Private Const fcCOLUMN_SET_TXT_ALN_RIGHT As FCLib.en.印刷セル_テキスト印刷位置 = FCLib.en.印刷セル_テキスト印刷位置.右
+  Private Const fcCOLUMN_SET_TXT_ALN_JUSTIFY As FCLib.en.印刷セル_テキスト印刷位置 = FCLib.en.印刷セル_テキスト印刷位置.均等
   Public FK_利用者 As String
   Public PK_計画基準 As Integer
   Public 対象年月 As String

@@ -293,8 +293,8 @@ Public Class c提供_経過記録
             gyoctl2.印刷オプション.Checked = False
         End If
 
-        gyoctl2.cmb分類.ComboBox1.Text = DecodeChar(行データ検索後リスト(n).分類, True)
-        gyoctl2.cmb場所.ComboBox1.Text = DecodeChar(行データ検索後リスト(n).場所, True)
+        gyoctl2.cmb分類.ComboBox1.Text = fc.s文字関係.DecodeChar(行データ検索後リスト(n).分類, True)
+        gyoctl2.cmb場所.ComboBox1.Text = fc.s文字関係.DecodeChar(行データ検索後リスト(n).場所, True)
 
         gyoctl2.chk写真.Checked = (行データ検索後リスト(n).写真あり = "1")
 
@@ -362,7 +362,7 @@ Public Class c提供_経過記録
             If GyoCtl2.時刻.TextBox1.Text = "  :  " Then
                 .時刻 = Nothing
             Else
-                .時刻 = FCLib.DateJp.CDate(西暦YMD(GyoCtl2.年月日._My日付) & " " & GyoCtl2.時刻.Text)
+                .時刻 = FCLib.DateJp.CDate(fc.d日付関係.西暦YMD(GyoCtl2.年月日._My日付) & " " & GyoCtl2.時刻.Text)
             End If
 
 

@@ -2,6 +2,10 @@ Imports FCLib
 
 Partial Public MustInherit Class c吹き出し_画面_共通 : Inherits c画面_基本
 
+    ' The on/off words the balloon controllers write for their Boolean flags.
+    Protected Const 有効 As Boolean = True
+    Protected Const 無効 As Boolean = False
+
     '----------------------------------------------------
     '-- データ⇒画面 へ反映中 ?
     '--  スケジュールをすべて探しているときは、制御の必要なし。
@@ -433,7 +437,8 @@ Partial Public MustInherit Class c吹き出し_画面_共通 : Inherits c画面_
     End Sub
 
     Public 画面_曜日ボタン() As MyButton
-    Public データ_週間or月間 As FCLib.en.吹き出し_週間or月間
+    ' The balloons are monthly unless a weekly one sets 週間 when it is made.
+    Public データ_週間or月間 As FCLib.en.吹き出し_週間or月間 = FCLib.en.吹き出し_週間or月間.月間
 
     Public Property _13_Is保険区分Changing As Boolean
     Private is未選択から最初の事業所情報を選択 As Boolean

@@ -1,3 +1,4 @@
+Imports FirstCareV5.FcExtensions
 Public MustInherit Class c吹き出し_月間_03_医療訪問看護
     Inherits c吹き出し_画面_共通
 
@@ -128,7 +129,7 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
         With CType(Me.mData.スケジュールデータ, c月間スケジュール13_訪問看護)
             If ._医療_訪問看護スケジュール Is Nothing Then
                 ._医療_訪問看護スケジュール = New c医療_月間DB_データ
-                Me.m月単位情報 = New c医療_請求_月単位情報()
+                Me.m月単位情報 = New c医療_請求_月単位情報(Me.mData.請求_利用者情報.FK_利用者, fc.d日付関係.西暦YM_Int(Me.mData.請求_利用者情報.請求年月_月初))
             End If
         End With
         ' The monthly record follows the active tab: plan data in schedule management, actual data
@@ -367,9 +368,9 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
 
         クライアントForm_Set療養費区分()
 
-        If en吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
+        If en.吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
             クライアントForm_Set資格者区分(en資格者コンボ区分.全員)
-        ElseIf en吹き出し_週間or月間.週間 = Me.データ_週間or月間 Then
+        ElseIf en.吹き出し_週間or月間.週間 = Me.データ_週間or月間 Then
             クライアントForm_Set資格者区分(en資格者コンボ区分.正看等と准看のみ)
         End If
         クライアントForm_Set同行者区分(en同行者コンボ区分.精神科)
@@ -1501,7 +1502,7 @@ enumera_next1:
         If c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ = 療養費区分 Then
             ' The weekly and monthly dialogs count the 3-day limit in different ways: weekdays
             ' across the whole weekly plan, or selected calendar days within each week.
-            If en吹き出し_週間or月間.週間 = Me.データ_週間or月間 Then
+            If en.吹き出し_週間or月間.週間 = Me.データ_週間or月間 Then
                 Dim list As New List(Of String)
                 For Each item As c医療_週間DB_データ In mData.医療_請求_利用者情報.DB週間予定_リスト
                     ' Weekdays are counted once each, by the first character of 曜日, across the
@@ -1520,7 +1521,7 @@ enumera_next1:
                 If 3 < list.Count Then
                     医療_エラー情報 = "精神基本療養費Ⅱは週３日限度のため、週４日目以降は登録できません"
                 End If
-            ElseIf en吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
+            ElseIf en.吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
                 Dim week As Integer = 0
                 Dim 日付_week As DateTime = FCLib.fc.d日付関係.週初日(FCLib.fc.d日付関係.月初(_入力中_開始日付))
                 Dim ym As Integer = FCLib.fc.d日付関係.西暦YM_Int(_入力中_開始日付)
@@ -1547,7 +1548,7 @@ enumera_next1:
         Dim isError As Boolean = False
         Dim 退院時共同指導加算_日 As Integer = 0
         ' Only monthly entries have calendar days; a weekly plan skips this check.
-        If en吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
+        If en.吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
             If Me.クライアントForm.chk医療_退院時共同指導加算.Checked Then
                 Dim kounichi As Integer = 0
                 ' Discharge joint guidance may be entered on one calendar day only; a second
@@ -2238,9 +2239,9 @@ enumera_next1:
                             .chk医療_延長時間加算.Enabled = False
                             .cmb医療_延長時間加算.Enabled = False
                             ' 資格区分　
-                            If en吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
+                            If en.吹き出し_週間or月間.月間 = Me.データ_週間or月間 Then
                                 クライアントForm_Set資格者区分(en資格者コンボ区分.全員)
-                            ElseIf en吹き出し_週間or月間.週間 = Me.データ_週間or月間 Then
+                            ElseIf en.吹き出し_週間or月間.週間 = Me.データ_週間or月間 Then
                                 クライアントForm_Set資格者区分(en資格者コンボ区分.正看等と准看のみ)
                             End If
 
@@ -2252,7 +2253,7 @@ enumera_next1:
                         Case c医療_月間DB_データ.en療養費区分.療養費Ⅲ, c医療_月間DB_データ.en療養費区分.精神療養費Ⅳ
                             ' 選択時:
                             クライアントForm_SetEnable基本療養費加算_医療(False)
-                            クライアントForm_SetEnableAll管理療養費加算(False, en吹き出し_週間or月間.週間 = Me.データ_週間or月間)
+                            クライアントForm_SetEnableAll管理療養費加算(False, en.吹き出し_週間or月間.週間 = Me.データ_週間or月間)
                             ' 資格区分　
                             クライアントForm_Set資格者区分(en資格者コンボ区分.不要)
 
@@ -2376,7 +2377,7 @@ enumera_next1:
                                 .cmb医療_資格者区分.SelectedItem.ToString = "人工肛門ケア・人工膀胱ケア専門看護師" Then
                                 '' がん緩和ケア専門看護師/褥瘡ケア専門看護師 選択時:
                                 クライアントForm_SetEnable基本療養費加算_医療(False)
-                                クライアントForm_SetEnable管理療養費加算_がん緩和Or褥瘡_選択時(en吹き出し_週間or月間.週間 = Me.データ_週間or月間)
+                                クライアントForm_SetEnable管理療養費加算_がん緩和Or褥瘡_選択時(en.吹き出し_週間or月間.週間 = Me.データ_週間or月間)
                             Else
                                 クライアントForm_SetEnable基本療養費加算_医療(True)
                                 If c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ <> selected療養費区分 Then
@@ -2389,14 +2390,14 @@ enumera_next1:
                                     .cmb医療_資格者区分.SelectedItem.ToString = "理学療法士等" OrElse _
                                     .cmb医療_資格者区分.SelectedItem.ToString = "作業療法士" Then
                                     ' 選択時:
-                                    クライアントForm_SetEnableAll管理療養費加算(True, en吹き出し_週間or月間.週間 = Me.データ_週間or月間)
+                                    クライアントForm_SetEnableAll管理療養費加算(True, en.吹き出し_週間or月間.週間 = Me.データ_週間or月間)
                                 ' The assistant nurse keeps special management and 24-hour
                                 ' support. The liaison guidance box is locked again after the
                                 ' shared restriction.
                                 ElseIf .cmb医療_資格者区分.SelectedItem.ToString = "准看護師" Then
                                     .chk医療_特別管理加算.Enabled = True
                                     .chk24時間対応体制加算.Enabled = True
-                                    クライアントForm_SetEnable管理療養費加算_准看護師選択時(en吹き出し_週間or月間.週間 = Me.データ_週間or月間)
+                                    クライアントForm_SetEnable管理療養費加算_准看護師選択時(en.吹き出し_週間or月間.週間 = Me.データ_週間or月間)
                                     .chk医療_在宅患者連携指導加算.Enabled = False
                                 End If
 

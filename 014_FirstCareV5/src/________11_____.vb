@@ -349,7 +349,7 @@ Partial Public Class c吹き出し_月間_11_訪問介護
         With クライアントForm
             Me.InitContorols()
 
-            If Me.データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間1 Then
+            If Me.データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間 Then
                 Me.InitControls_週間()
             Else
                 .dateカレンダー.Visible = True
@@ -670,9 +670,9 @@ Partial Public Class c吹き出し_月間_11_訪問介護
                 Exit Sub
             End If
 
-            If データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間1 Then
+            If データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間 Then
                 Dim iセット済 As Boolean = False
-                For Each v曜日ボタン As MyButton In Me.画面_曜日ボタン()
+                For Each v曜日ボタン As MyButton In Me.画面_曜日ボタン
                     If IsNothing(v曜日ボタン) Then
                     Else
                         If v曜日ボタン._MyIs選択状態 Then
@@ -912,7 +912,7 @@ Partial Public Class c吹き出し_月間_11_訪問介護
                 ' The record date is the billing month start only for a monthly schedule whose
                 ' start is set and whose end is null. Otherwise it is the schedule start.
                 Dim sc11_日付 As System.DateTime = sc11.サービス開始_日時
-                If データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間1 OrElse mAdo.isNullDate(sc11.サービス開始_日時) Then
+                If データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間 OrElse mAdo.isNullDate(sc11.サービス開始_日時) Then
                 ElseIf Not mAdo.isNullDate(sc11.サービス終了_日時) Then
                 Else
                     sc11_日付 = Me.mData.請求_利用者情報.請求年月_月初
@@ -1157,7 +1157,7 @@ Partial Public Class c吹き出し_月間_11_訪問介護
     Private Sub s_set生活機能向上加算_デフォルト値()
         Dim sc11 As c月間スケジュール11_訪問介護 = Me.mData.スケジュールデータ
         With Me.クライアントForm
-            If データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間1 Then
+            If データ_週間or月間 = fcLib.en.吹き出し_週間or月間.週間 Then
                 Me.mData.s_Set月単位加算のデフォルト値_週間スケジュールリストから(sc11.FK_事業所, c吹き出し_データ_共通.en加算_定義名.種類11_生活機能向上加算, .rb生活機能向上連携加算_なし, Nothing, .rb生活機能向上連携加算_Ⅱ, .rb生活機能向上連携加算_Ⅰ)
             Else
                 Me.mData.s_Set月単位加算のデフォルト値_月間スケジュールリストから(sc11.FK_事業所, c吹き出し_データ_共通.en加算_定義名.種類11_生活機能向上加算, .rb生活機能向上連携加算_なし, Nothing, .rb生活機能向上連携加算_Ⅱ, .rb生活機能向上連携加算_Ⅰ)

@@ -550,14 +550,14 @@ Public Class c吹き出し_月間_15_通所介護
 
             With iキャッシュ_データ
                 If .詳細_通所介護_施設区分_優先_療養型通所介護 Then
-                    If Isなし(.f_Get事象優先_事業所体制_通所介護_個別送迎体制強化加算(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所介護_個別送迎体制強化加算(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.chk個別送迎体制強化加算.Checked Then
                             errItems.Add(Edit事業所プロパティMsg(クライアントForm.chk個別送迎体制強化加算.Text, "なし"))
                             IsOK = False
                         End If
                     End If
 
-                    If Isなし(.f_Get事象優先_事業所体制_通所介護_入浴介助体制強化加算(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所介護_入浴介助体制強化加算(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.chk入浴介助体制強化加算.Checked Then
                             errItems.Add(Edit事業所プロパティMsg(クライアントForm.chk入浴介助体制強化加算.Text, "なし"))
                             IsOK = False
@@ -566,28 +566,28 @@ Public Class c吹き出し_月間_15_通所介護
 
                 Else
 
-                    If Isなし(.f_Get事象優先_事業所体制_通所介護_個別機能訓練体制(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所介護_個別機能訓練体制(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.radio個別機能訓練加算_Ⅰ.Checked OrElse クライアントForm.radio個別機能訓練加算_Ⅱ.Checked OrElse クライアントForm.radio個別機能訓練加算_ⅠとⅡ.Checked Then
                             errItems.Add(Edit事業所プロパティMsg("個別機能訓練加算", "なし"))
                             IsOK = False
                         End If
                     End If
 
-                    If Isなし(.f_Get事象優先_事業所体制_通所系_入浴介助体制(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所系_入浴介助体制(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.chk入浴介助加算.Checked Then
                             errItems.Add(Edit事業所プロパティMsg("入浴介助加算", "なし"))
                             IsOK = False
                         End If
                     End If
 
-                    If Isなし(.f_Get事象優先_事業所体制_通所系_栄養改善体制(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所系_栄養改善体制(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.chk栄養マネジメント加算.Checked Then
                             errItems.Add(Edit事業所プロパティMsg("栄養改善加算", "なし"))
                             IsOK = False
                         End If
                     End If
 
-                    If Isなし(.f_Get事象優先_事業所体制_通所系_口腔機能改善体制(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所系_口腔機能改善体制(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.chk口腔機能向上加算.Checked Then
                             errItems.Add(Edit事業所プロパティMsg("口腔機能向上加算", "なし"))
                             IsOK = False
@@ -595,13 +595,13 @@ Public Class c吹き出し_月間_15_通所介護
                     End If
 
 
-                    If Isなし(.f_Get事象優先_事業所体制_通所介護_認知症加算(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所介護_認知症加算(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.chk認知症加算.Checked Then
                             errItems.Add(Edit事業所プロパティMsg(クライアントForm.chk認知症加算.Text, "なし"))
                             IsOK = False
                         End If
                     End If
-                    If Isなし(.f_Get事象優先_事業所体制_通所系_中重度者ケア体制加算(サービス種類, 西暦月, IsSetDefaultNashi:=False)) Then
+                    If Isなし(.f_Get事象優先_事業所体制_通所系_中重度者ケア体制加算(サービス種類, 西暦月, is初期値を優先する:=False)) Then
                         If クライアントForm.chk中重度者ケア体制加算.Checked Then
                             errItems.Add(Edit事業所プロパティMsg(クライアントForm.chk中重度者ケア体制加算.Text, "なし"))
                             IsOK = False

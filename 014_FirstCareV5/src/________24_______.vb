@@ -769,14 +769,14 @@ case_eq:
 				' Days inside the service period are set True in s無効日付. Days outside it take their
 				' mark from the stored list again.
 				Dim s無効日付 = New Boolean(31) {}
-				If Not mAdo.isNullDate(.サービス開始_日時) AndAlso
-						Not mAdo.isNullDate(.サービス終了_日時) Then
+				If Not mAdo.isNullDate(CType(mData.スケジュールデータ, c月間スケジュール24_予防短期生活).サービス開始_日時) AndAlso
+						Not mAdo.isNullDate(CType(mData.スケジュールデータ, c月間スケジュール24_予防短期生活).サービス終了_日時) Then
 					For ii As Integer = 1 To 31
-						If fc.d日付関係.日付D_Int(.サービス開始_日時) <= ii AndAlso
-								ii <= fc.d日付関係.日付D_Int(.サービス終了_日時) Then
+						If fc.d日付関係.日付D_Int(CType(mData.スケジュールデータ, c月間スケジュール24_予防短期生活).サービス開始_日時) <= ii AndAlso
+								ii <= fc.d日付関係.日付D_Int(CType(mData.スケジュールデータ, c月間スケジュール24_予防短期生活).サービス終了_日時) Then
 							s無効日付(ii) = True
 						Else
-							If "1" = Mid(._s個別機能訓練_日付リスト, ii + 1, 1) Then
+							If "1" = Mid(CType(mData.スケジュールデータ, c月間スケジュール24_予防短期生活)._s個別機能訓練_日付リスト, ii + 1, 1) Then
 								m個別機能訓練用日付リスト(ii) = True
 							Else
 								m個別機能訓練用日付リスト(ii) = False

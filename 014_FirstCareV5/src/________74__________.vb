@@ -776,7 +776,7 @@ Public Class c吹き出し_月間_74_予防認知症通所介護
 
 		' Every change to these checkboxes rebuilds the schedule and refreshes the facility list.
 		Call Me.InvokeScreen2Data()
-		Me.m事業所リスト.RefreshJigyosyoList()
+		m事業所リスト.RefreshJigyosyoList()
 	End Sub
 
 

@@ -7,6 +7,8 @@ Partial Public Class dlg利用提供票別表印刷
     Dim mIs一括印刷 As Boolean
     Dim Is実績 As Boolean         'サービス提供 実績
     Dim IsFax送信モード As Boolean
+    ''' <summary> Set by ApplySettings when a batch-print check fails or the user declines; the caller clears it. </summary>
+    Public Is一括印刷_取消し As Boolean
     Dim ケアマネ名順Enabled As Boolean
     ''' <summary>
     ''' Shared fields keep their values across dialog instances for the life of the process.

@@ -447,9 +447,9 @@ Public Class c登録_ユーザログイン
     Overrides Sub bcShow利用者パネル(職員コード As String)
         Dim 対象職員 As cデータ_ログイン = mCashManager.Get職員情報(職員コード)
         With Me.クライアントForm
-            m利用者パネル情報.Set利用者パネル情報_職員(職員情報:=対象職員, lbl姓:=.lbl姓_かな, lbl名:=.lbl名_かな, _
-                                    lblKanji姓:=.lbl姓, lblKanji名:=.lbl名, _
-                                    lbl利用者負担割合:=Nothing, lblBYKEカナ:=Nothing)
+            m利用者パネル情報.Set利用者パネル情報_職員(対象職員, .lbl姓_かな, .lbl名_かな, _
+                                    .lbl姓, .lbl名, _
+                                    Nothing, Nothing)
         End With
     End Sub
 

@@ -45,10 +45,10 @@ Partial Public Class c印刷_利用提供票_別表
         Dim 実績_別表_明細行と合計行リスト = New List(Of c請求_基本)(Me.実績_別表_明細行と合計行リスト.ToArray())
 
         For Each 対象事業所情報 In 提供票対象事業所サービス種類情報Array
-            Dim _予定_別表_明細行と合計行リスト = 予定_別表_明細行と合計行リスト.Where(Function(q) q.管理_事業所番号 = 対象事業所情報.事業所番号 AndAlso q.サービス種類 = 対象事業所情報.サービス種類).ToList
-            Dim _実績_別表_明細行と合計行リスト = 実績_別表_明細行と合計行リスト.Where(Function(q) q.管理_事業所番号 = 対象事業所情報.事業所番号 AndAlso q.サービス種類 = 対象事業所情報.サービス種類).ToList
+            Dim _予定_別表_明細行と合計行リスト = 予定_別表_明細行と合計行リスト.Where(Function(q) q.事業所番号_保険外変換 = 対象事業所情報.事業所番号 AndAlso q.サービス種類 = 対象事業所情報.サービス種類).ToList
+            Dim _実績_別表_明細行と合計行リスト = 実績_別表_明細行と合計行リスト.Where(Function(q) q.事業所番号_保険外変換 = 対象事業所情報.事業所番号 AndAlso q.サービス種類 = 対象事業所情報.サービス種類).ToList
 
-            Dim _保険公費別の印刷用_提供票リスト As List(Of c請求_利用者情報.提供票_予定と実績_マージ後の１行) = Me.m請求計算情報.表示印刷用_提供票リスト.Where(Function(q) q.事業所設定_事業所番号 = 対象事業所情報.事業所番号 AndAlso q.サービス種類 = 対象事業所情報.サービス種類).ToList
+            Dim _保険公費別の印刷用_提供票リスト As List(Of c請求_利用者情報.提供票_予定と実績_マージ後の１行) = Me.m請求計算情報.表示印刷用_提供票リスト.Where(Function(q) q(False).事業所番号_保険外変換 = 対象事業所情報.事業所番号 AndAlso q(False).サービス種類 = 対象事業所情報.サービス種類).ToList
 
             ' Captured before the two Notify calls and assigned back after them, so the field
             ' keeps the same list reference from one target to the next.

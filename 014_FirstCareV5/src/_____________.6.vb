@@ -291,7 +291,7 @@ Partial Public Class c登録_事業所画面
             iCashObj.名称 = Me.mData.名称
             iCashObj.名称_フリガナ = Me.mData.名称_ﾌﾘｶﾞﾅ
 
-            Me.m利用者パネル情報.Set利用者パネル情報_事業所情報(iCashObj, .lbl名称ふりがな, .lbl名称, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+            m利用者パネル情報.Set利用者パネル情報_事業所情報(iCashObj, .lbl名称ふりがな, .lbl名称, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
 
         End With
 

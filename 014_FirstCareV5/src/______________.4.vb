@@ -152,7 +152,7 @@ Partial Public Class c予定管理_スケジュール画面
         End If
         ' An 訪問介護看護 row counts only when its fee section is 訪問看護 and 看護サービス is on. Any row whose
         ' ターミナルケア value starts with "Y" or "2" marks the month as already claimed.
-        For Each data In m請求計算情報.DB月間実績_リスト
+        For Each data As c月間DB_データ In m請求計算情報.DB月間実績_リスト
             If en.サービス種類.訪問介護看護 = data.Intサービス種類 Then
                 If en.介護.訪問介護看護費区分.訪問看護 = ToInt(data.対象_76_訪問介護看護_訪問介護看護費区分, False) AndAlso data.対象_76_訪問介護看護_看護サービス Then
                     If "Y" = Mid(data.対象_13_ターミナルケア, 1, 1) OrElse

@@ -285,7 +285,7 @@ Partial Public Class c予定管理_スケジュール画面
     Private Sub クライアントForm_btn保存_Click(sender As Object, e As EventArgs)
 
         ' 画面内容を保存する
-        Me.mCashManager.ReloadCashData(False)
+        mCashManager.ReloadCashData(False)
         Dim strPC As String = ""
         Dim dt As New DateTime
         If Me.Is他のユーザにすでに更新されているかのチェック(strPC, dt) = True Then

@@ -1173,15 +1173,15 @@ Public Class c吹き出し表示用_メソッド群
     Private Function is自社情報で総合事業の設定あり(ByVal serviceNo As String) _
                         As Boolean
         If FCLib.fc.Is居宅支援モード AndAlso _
-            mCashManager.Get自社情報().get_自己_PK_事業者リスト("AF") = "" Then
+            mCashManager.Get自社情報().自己_PK_事業者リスト("AF") = "" Then
             Return False
         End If
 
         If serviceNo = "11" OrElse serviceNo = "61" Then
-            If mCashManager.Get自社情報().get_自己_PK_事業者リスト("A1") = "" AndAlso _
-                mCashManager.Get自社情報().get_自己_PK_事業者リスト("A2") = "" AndAlso _
-                mCashManager.Get自社情報().get_自己_PK_事業者リスト("A3") = "" AndAlso _
-                mCashManager.Get自社情報().get_自己_PK_事業者リスト("A4") = "" Then
+            If mCashManager.Get自社情報().自己_PK_事業者リスト("A1") = "" AndAlso _
+                mCashManager.Get自社情報().自己_PK_事業者リスト("A2") = "" AndAlso _
+                mCashManager.Get自社情報().自己_PK_事業者リスト("A3") = "" AndAlso _
+                mCashManager.Get自社情報().自己_PK_事業者リスト("A4") = "" Then
                 Return False
             End If
         End If

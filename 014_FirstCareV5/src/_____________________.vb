@@ -372,7 +372,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
         Me.必要な理由_行InvokeScreen2Data()
         Me.提案福祉用具_行InvokeScreen2Data()
 
-        Me.m印刷処理クラス = New c印刷_サービス計画_提供サービス計画書_福祉用具(Me.クライアントForm, Me.mFirstCare_共通情報.Selected利用者Key, Me.mViewList, Me.mSelIndex, Me.mData, Me.mData.PK_福祉用具貸与計画書)
+        Me.m印刷処理クラス = New c印刷_サービス計画_提供サービス計画書_福祉用具(Me.クライアントForm, mFirstCare_共通情報.Selected利用者Key, Me.mViewList, Me.mSelIndex, Me.mData, Me.mData.PK_福祉用具貸与計画書)
 
     End Sub
 

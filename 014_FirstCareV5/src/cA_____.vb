@@ -17,7 +17,10 @@ Partial Public Class dlg利用者追加
         Dim o_return(i事業所数) As cデータ_登録_事業所
         For i = 1 To i事業所数 - 1
             Dim kido1 As String = $"14{i.ToString("00")}000000_0"
-            Dim o = (From ado In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_任意のキー("", kido1), adoObj) Select d = New cデータ_登録_事業所 With {.update_Load_data_ado = ado}).FirstOrDefault
+            Dim o As cデータ_登録_事業所 = Nothing
+            For Each ado In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_任意のキー("", kido1), adoObj)
+                o = New cデータ_登録_事業所 : o.LoadData_Ado(ado) : Exit For
+            Next
             If o Is Nothing Then
                 o = New cデータ_登録_事業所
                 With o
@@ -37,7 +40,7 @@ Partial Public Class dlg利用者追加
                     For Each sj In New SelectAppend("M_登録情報_サービス事業者", adoObj)
                         sj.Append()
                         o.SaveData_Extra(sj, False)
-                        sj.Save_1レコード(o)
+                        sj.Save_1レコード(o, Nothing)
                     Next
                 End With
             End If
@@ -72,7 +75,7 @@ Partial Public Class dlg利用者追加
             .詳細_地域密着通所介護_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -101,7 +104,7 @@ Partial Public Class dlg利用者追加
             .詳細_介護予防地域密着通所介護_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -130,7 +133,7 @@ Partial Public Class dlg利用者追加
             .詳細_介護予防通所リハ_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -162,7 +165,7 @@ Partial Public Class dlg利用者追加
             .詳細_通所リハ_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -195,7 +198,7 @@ Partial Public Class dlg利用者追加
             .詳細_通所介護_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -230,7 +233,7 @@ Partial Public Class dlg利用者追加
             .詳細_短期医療_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -265,7 +268,7 @@ Partial Public Class dlg利用者追加
             .詳細_介護予防短期医療_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -300,7 +303,7 @@ Partial Public Class dlg利用者追加
             .詳細_短期老健_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -334,7 +337,7 @@ Partial Public Class dlg利用者追加
             .詳細_介護予防短期老健_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -368,7 +371,7 @@ Partial Public Class dlg利用者追加
             .詳細_短期生活_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub
@@ -398,7 +401,7 @@ Partial Public Class dlg利用者追加
             .詳細_介護予防短期生活_介護職員処遇改善加算 = cVal._2加算Ⅱ
             For Each sj In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_更新キー(.更新キー), adoObj)
                 .SaveData_Extra(sj, False)
-                sj.Save_1レコード(i事業所情報)
+                sj.Save_1レコード(i事業所情報, Nothing)
             Next
         End With
     End Sub

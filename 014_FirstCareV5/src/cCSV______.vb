@@ -256,7 +256,7 @@ Public Class cCSV_実績データ
             End If
         End If
         sqlOrder = ""
-        kyotakuKeikakuWhere = $" From [{c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績)}] {mAdo.AdoMakeSqlWhere("", False)} {kyotakuKeikakuWhere} {sqlOrder}"
+        kyotakuKeikakuWhere = $" From [{c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績)}] {mAdo.AdoMakeSqlWhere("", False)} {kyotakuKeikakuWhere} {sqlOrder}"
         sqlFrom = $" From [T_実績管理_居宅_月間] {mAdo.AdoMakeSqlWhere("", False)} {sqlWhere}"
         ' Counts are taken before the in-memory filters. Every fetched row, kept or skipped,
         ' advances the bar by one.
@@ -470,7 +470,7 @@ Public Class cCSV_実績データ
                                 csv実績データ.生年月日 = 利用者.birth
                                 csv実績データ.年齢 = d日付関係.年齢(利用者.birth, DateTime.MinValue)
                                 csv実績データ.性別 = 利用者.seibetu
-                                csv実績データ.郵便番号 = 利用者.yubinNo()
+                                csv実績データ.郵便番号 = 利用者.yubinNo
                                 csv実績データ.住所 = 利用者.jusyo
                                 csv実績データ.TEL = 利用者.TEL
                                 csv実績データ.保険者番号 = 介保.HokensyaNo

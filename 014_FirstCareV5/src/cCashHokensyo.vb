@@ -43,6 +43,12 @@ Public Class cCashHokensyo
             m内部_KaisiBi = value
         End Set
     End Property
+    ''' <summary>The card itself read with the flag (card(False)) is its start date, as kaisiBi.</summary>
+    Default Public ReadOnly Property Item(ByVal is内部の請求用期間を使用する As Boolean) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
     Public Property syuryoBi(Optional is内部の請求用期間を使用する As Boolean = False) As Date
         Get
             ' Same precedence as kaisiBi, applied to the end dates.

@@ -255,7 +255,7 @@ Partial Public Class cデータ_登録_初期値情報_FCP連携
     ''' <summary>
     ''' リストの更新
     ''' </summary>
-    Public Sub ModifyList()
+    Public Overloads Sub ModifyList()
 
         'キー項目のチェック
         ModifyList("PK_FCP連携先")

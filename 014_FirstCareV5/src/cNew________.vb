@@ -153,10 +153,10 @@ Public Class cNew印刷_利用者一覧
                 cl一覧データ.int期限切れ月数 = -1
                 ' DateDiff counts calendar-month boundaries. With a card ending two months after
                 ' the print month the value is 2 and is kept; three months gives -1.
-                If False = FCLib.mAdo.isNullDate(c対象月の保険証.get_syuryoBi(False)) Then
-                    If 0 <= DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, c対象月の保険証.get_syuryoBi(False)) _
-                        AndAlso DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, c対象月の保険証.get_syuryoBi(False)) < 3 Then
-                        cl一覧データ.int期限切れ月数 = DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, c対象月の保険証.get_syuryoBi(False))
+                If False = FCLib.mAdo.isNullDate(c対象月の保険証.syuryoBi(False)) Then
+                    If 0 <= DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, c対象月の保険証.syuryoBi(False)) _
+                        AndAlso DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, c対象月の保険証.syuryoBi(False)) < 3 Then
+                        cl一覧データ.int期限切れ月数 = DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, c対象月の保険証.syuryoBi(False))
                     End If
                 End If
                 cl一覧データ.cl負担額減額認定証 = c負担額
@@ -365,7 +365,7 @@ Public Class cNew印刷_利用者一覧
                      int年齢,
                      str長寿お祝い,
                      clCash利用者スケジュール.cl被保険者証.Yokaigodo,
-                     FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(clCash利用者スケジュール.cl被保険者証.get_syuryoBi(False), "") & " " & IIf(0 <= clCash利用者スケジュール.int期限切れ月数, clCash利用者スケジュール.int期限切れ月数, ""),
+                     FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(clCash利用者スケジュール.cl被保険者証.syuryoBi(False), "") & " " & IIf(0 <= clCash利用者スケジュール.int期限切れ月数, clCash利用者スケジュール.int期限切れ月数, ""),
                      FCLib.fc.s文字関係.Mid_半角文字数指定(c職員情報.氏名, 11, False),
                      str段階
                      }

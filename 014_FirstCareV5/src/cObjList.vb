@@ -113,6 +113,12 @@ Public Class cObjList
         mListIndex = -1
     End Sub
 
+    ''' <summary>Empties the list (no rows, none selected) and shows it empty.</summary>
+    Public Sub ClearLines()
+        BeginUpdate()
+        EndUpdate()
+    End Sub
+
     Public Sub EndUpdate()
         With mScrl
             .Minimum = 0

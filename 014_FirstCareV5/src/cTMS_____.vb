@@ -30,12 +30,12 @@ Public Class cTMS_請求計算
 
         ' Months before 201910 use the older paid-service cache and later months the 201910 one.
         ' For example, a date in 2019-09 gives 201909, which selects the older cache.
-        If (西暦YM_Int(i対象年月日) < 201910) Then
+        If (d日付関係.西暦YM_Int(i対象年月日) < 201910) Then
             Call cデータ_登録_有料サービス.CreateCash(False)
         Else
             Call cデータ_登録_有料サービス_201910.CreateCash(False)
         End If
-        Call cデータ_居住利用.CreateCashList_居住利用一覧用リスト(西暦YM_Int(i対象年月日))
+        Call cデータ_居住利用.CreateCashList_居住利用一覧用リスト(d日付関係.西暦YM_Int(i対象年月日))
         Dim 自社 = mCashManager.Get自社情報()
 
         For Each U As cCashRiyosya In mCashManager.mRiyosya
@@ -124,8 +124,8 @@ Public Class cTMS_請求計算
                             .エラー要因 = en.請求_利用者JOB_定義.エラー_被保_なし
                             .ErrMsg = "被保険者証が存在しません"
                             If (H.HihoNo <> "") Then
-                                .ErrMsg &= "(" & 和暦簡略Dot表示YMD(H(False)) & " ～ " &
-                                        和暦簡略Dot表示YMD(H.syuryoBi(False)) & ")"
+                                .ErrMsg &= "(" & d日付関係.和暦簡略Dot表示YMD(H(False)) & " ～ " &
+                                        d日付関係.和暦簡略Dot表示YMD(H.syuryoBi(False)) & ")"
                             End If
                         End If
                     End If

@@ -8,6 +8,16 @@ Public Class cV4_吹き出し_New予約_部屋
     Inherits cV4_吹き出し_予約_共通
 
     ''' <summary>
+    ''' The long-stay service type of the 特養 editions: 54 (地域密着型介護老人福祉施設) for the small 特養
+    ''' edition, otherwise 51 (介護福祉施設).
+    ''' </summary>
+    Private ReadOnly Property 特養版_サービス種類 As Integer
+        Get
+            Return If(FCLib.fc.Is小規模特養版, 54, 51)
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Chosen by the constructors. It decides the duplicate handling, the date-change warning and
     ''' the default service rows.
     ''' </summary>

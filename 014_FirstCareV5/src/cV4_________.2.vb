@@ -342,7 +342,7 @@ Partial Public Class cV4_データ_売掛入金
     Public Shared Sub Add(iリスト As List(Of cV4_データ_売掛入金), i売掛入金データ As cV4_データ_売掛入金, Optional is強制で入れ替える As Boolean = False)
         ' Matches on user and month. The new item is appended at the end, so a sorted list is no
         ' longer sorted afterwards.
-        For Each data In iリスト
+        For Each data As cV4_データ_売掛入金 In iリスト
             With data
                 If .FK_利用者 = i売掛入金データ.FK_利用者 AndAlso .対象年月 = i売掛入金データ.対象年月 Then
                     '既にデータがあれば追加しない

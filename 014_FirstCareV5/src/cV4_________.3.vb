@@ -265,7 +265,7 @@ Partial Public Class cV4_データ_売掛入金
                 For Each io更新用_売掛入金データ In m更新用_売掛入金データ_リスト
                     If io更新用_売掛入金データ.更新キー = i更新キー Then
 
-                        iIsUpd = .Save_1レコード(io更新用_売掛入金データ, _MyPublicFieldList)
+                        .Save_1レコード(io更新用_売掛入金データ, _MyPublicFieldList) : iIsUpd = True
                         If "" <> io更新用_売掛入金データ.FK_利用者 Then
                             Dim iCashRiyosyaInfo As cCashRiyosya = mCashManager.Get利用者情報(io更新用_売掛入金データ.FK_利用者)
                             If "" <> iCashRiyosyaInfo.PK_Key Then

@@ -291,7 +291,7 @@ Partial Public Class cV4_データ_売掛入金
                 .FontSet(7, "ＭＳ ゴシック", False, False)
                 ' The YYYYMM integer is turned into the first day of that month and shown as a
                 ' Japanese era year-month.
-                .Text1 = "合 計(" & 和暦YM(西暦YM_Int2Date月初(対象年月YYYYMM_Int), False) & "分) "
+                .Text1 = "合 計(" & FCLib.fc.d日付関係.和暦YM(FCLib.fc.d日付関係.西暦YM_Int2Date月初(対象年月YYYYMM_Int), False) & "分) "
                 .NoFrame = True
                 .TextAlignH = en.印刷セル_テキスト印刷位置.右寄せ
             End With

@@ -400,7 +400,7 @@ Public Class cV4_請求_売掛入金管理
                     Continue For
                 End If
                 ' The stored result is converted to an integer before comparing with 消込み不能.
-                If FCLib.fc.ToInt(.自動引落し_振替結果, True) = c集金代行業者_0基本.en振替結果.消込み不能 Then
+                If FCLib.fc.ToInt(.自動引落し_振替結果, True) = c集金代行業者_0基本.en振替結果.消込不能 Then
                     Dim s値 As String = String.Format("{0}さん {1}分が「消込み不能」です。", .氏名, FCLib.fc.d日付関係.和暦YM(FCLib.fc.d日付関係.西暦YM_Int2Date月初(.対象年月), False))
                     s値リスト.Add(s値)
                 Else
@@ -1008,7 +1008,7 @@ Public Class cV4_請求_売掛入金管理
                     Dim oData1_請求履歴 As cCashRiyosya = mCashManager.Get利用者情報(oData1.売掛入金管理_データ.FK_利用者)
                     ' The payment method is read per month from the user data and compared by enum
                     ' name, so a later change of method only affects the months it covers.
-                    If oData1_請求履歴.get__p支払い方法(FCLib.fc.d日付関係.西暦YM_Int(Me.m対象年月1日)) <> cV4_データ_売掛入金.en支払い方法.口座自動引落.ToString Then
+                    If oData1_請求履歴._p支払い方法(FCLib.fc.d日付関係.西暦YM_Int(Me.m対象年月1日)) <> cV4_データ_売掛入金.en支払い方法.口座自動引落.ToString Then
                         '該当月に引落しせず
                         o引落しせず予定者_リスト.Add(oData1.売掛入金管理_データ)
                     Else
@@ -1123,7 +1123,7 @@ Public Class cV4_請求_売掛入金管理
                 Dim i1 As Int32 = 0
                 Dim iMsgData件数 As Int32 = 9
                 For i1 = 0 To Math.Min(o引落しせず予定者_リスト.Count - 1, iMsgData件数)
-                    Dim s支払い方法 As String = mCashManager.Get利用者情報(o引落しせず予定者_リスト(i1).FK_利用者).get__p支払い方法(FCLib.fc.d日付関係.西暦YM_Int(Me.m対象年月1日))
+                    Dim s支払い方法 As String = mCashManager.Get利用者情報(o引落しせず予定者_リスト(i1).FK_利用者)._p支払い方法(FCLib.fc.d日付関係.西暦YM_Int(Me.m対象年月1日))
                     sMsg = sMsg & vbCr & (i1 + 1) & "." & o引落しせず予定者_リスト(i1).氏名 & " さま・・・「" & s支払い方法 & "」"
                 Next
                 If i1 < o引落しせず予定者_リスト.Count Then

@@ -1055,7 +1055,7 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
         If id.日常業務_食事摂取_Is食止め OrElse _
               id.日常業務_食事摂取_Is食事箋または連絡票の退所による食止め Then
 
-            brush = 外出外泊_外泊中_文字色()
+            brush = xConst.外出外泊_外泊中_文字色()
             Dim 外泊中_外出中 As String
             ' The reason plus "中", cut to three characters. A two-character reason reads as the
             ' reason followed by "中"; a longer one loses the "中".
@@ -1091,7 +1091,7 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
 
                 If id.表示用_利用者_入居者不在 Then
                     x座標 = 304
-                    Create表示項目(cd, "不在", x座標, 外出外泊_外泊中_文字色(), False, False, 9)
+                    Create表示項目(cd, "不在", x座標, xConst.外出外泊_外泊中_文字色(), False, False, 9)
                 End If
 
             Else    '居住モード以外
@@ -1129,7 +1129,7 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
 
                 x座標 = 714
                 If id.食事管理情報_Is施設に在所していない Then
-                    Create表示項目(cd, "[外泊中]：" & fc.s文字関係.Mid_半角文字数指定(id.日常業務_食事摂取_備考, 24, True), x座標, 外出外泊_外泊中_文字色(), False, False, 9)
+                    Create表示項目(cd, "[外泊中]：" & fc.s文字関係.Mid_半角文字数指定(id.日常業務_食事摂取_備考, 24, True), x座標, xConst.外出外泊_外泊中_文字色(), False, False, 9)
                 Else
                     Create表示項目(cd, Mid(id.日常業務_食事摂取_備考, 1, 17), x座標, brushColor, False, False, 9)
                 End If

@@ -44,7 +44,7 @@ Public Class 国保連請求CSVCreator
         End If
     End Sub
 
-    Private Sub calc請求計算(ByVal job As cデータ_請求手順定義, ByRef o計算結果_利用者リスト As List(Of c請求_利用者情報), ByRef o計算エラー_利用者リスト As List(Of cデータ_請求手順_利用者別), ByRef m国保連データ_リスト As List(Of cデータ_請求_国保連), ByRef 請求計算エラーメッセージ_リスト As List(Of String), ByVal mIs包括支援_データ出力 As Boolean)
+    Friend Sub calc請求計算(ByVal job As cデータ_請求手順定義, ByRef o計算結果_利用者リスト As List(Of c請求_利用者情報), ByRef o計算エラー_利用者リスト As List(Of cデータ_請求手順_利用者別), ByRef m国保連データ_リスト As List(Of cデータ_請求_国保連), ByRef 請求計算エラーメッセージ_リスト As List(Of String), ByVal mIs包括支援_データ出力 As Boolean)
 
         Dim jobList() As cデータ_請求手順_利用者別 = cデータ_基本.MakeList(Of cデータ_請求手順_利用者別)(
                 "T_請求管理_請求手順_利用者別", String.Format("[作成番号] = '{0}'", job.作成番号), "", "", Nothing)

@@ -1531,7 +1531,7 @@ Public Class cレポート一覧
 
 
         If TypeOf (mdata) Is cデータ_機能訓練記録01_基本 Then
-            If c請求_基本.get_Is通所系OrNot(CType(mdata, cデータ_機能訓練記録01_基本).サービス種類) Then
+            If c請求_基本.Is通所系OrNot(CType(mdata, cデータ_機能訓練記録01_基本).サービス種類) Then
                 MsgBox("通所日付別で入力してください。")
             Else
                 MsgBox("編集できません。")

@@ -708,6 +708,11 @@ Partial Public Class cケア記録
         Is利用者スケジュール存在チェック = True
         Exit Function
     End Function
+    ''' <summary>Downloads the care records entered in アサインPro (the button shows only with its beta licence).</summary>
+    Private Sub クライアントForm_btnアサインPro記録データ_ダウンロード_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        アサインProダウンロード()
+    End Sub
+
     Private Sub クライアントForm_btnCsv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Using Dlg As New Dlg日常業務_ケア記録_CSV出力
             Dlg.KensakuSubform = Me.kensaku_subform

@@ -9,7 +9,7 @@ Partial Public Class cケア記録
 
 #Region "アサインPRO連携：実績データのダウンロード"
 
-    Overrides Async Sub アサインProダウンロード()
+    Async Sub アサインProダウンロード()
         Dim ErrBody As New cアサインPro_連携基本
         Dim ErrResponse = New cデータ_アサインPro_レスポンス
         Dim is利用範囲 As Boolean = False

@@ -75,7 +75,7 @@ Public Class cデータ_ガイドライン05_健康状態
     ''' <summary>
     ''' Returns a new empty instance bound to the same table.
     ''' </summary>
-    Public Function Createデータインスタンス() As cデータ_基本
+    Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_計画書系_新規_複写_関連データ有.Createデータインスタンス
         Return New cデータ_ガイドライン05_健康状態
     End Function
 

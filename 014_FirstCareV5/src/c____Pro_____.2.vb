@@ -9,9 +9,9 @@ Partial Public Class cアサインPro_連携基本
 
 
     Public Async Function GetResponse(ByVal api As String,
-                                      ByVal cloudCode As String,
+                                      ByVal res As cデータ_アサインPro_レスポンス,
                                       ByVal requestBody As String,
-                                      ByVal branch_seq As Integer) As Task(Of cデータ_アサインPro_レスポンス)
+                                      ByVal accessToken As String) As Task(Of cデータ_アサインPro_レスポンス)
 
         'Timeout on HttpClient due to specification
         Using client As New HttpClient()
@@ -52,7 +52,7 @@ Partial Public Class cアサインPro_連携基本
                 If api = My.Settings.ConfirmCloudCode AndAlso
                     Boolean.Parse(ret.data("value")) = False Then
                     'cloudCodeが未連携ならエラー
-                    SetResponse(9, "アサインProサービスに加入していません。", branch_seq, api)
+                    SetResponse(9, "アサインProサービスに加入していません。", res, api)
                 Else
                     ' Successful calls are logged only when AssignProLog is on. Calls with a
                     ' failing error code are always logged.
@@ -76,20 +76,20 @@ Partial Public Class cアサインPro_連携基本
                 ' Each handler records its code (4 request, 5 I/O, 6 timeout or cancel) and then
                 ' rethrows. TaskCanceledException has to stay ahead of the general Exception
                 ' handler.
-                SetResponse(4, ex.Message, branch_seq, api, requestBody)
+                SetResponse(4, ex.Message, res, api, requestBody)
                 Throw
             Catch ex As IO.IOException
-                SetResponse(5, ex.Message, branch_seq, api, requestBody)
+                SetResponse(5, ex.Message, res, api, requestBody)
                 Throw
 
             Catch ex As Threading.Tasks.TaskCanceledException
-                SetResponse(6, ex.Message, branch_seq, api, requestBody)
+                SetResponse(6, ex.Message, res, api, requestBody)
                 Throw
             Catch ex As Exception
                 If ex.Message = "7" Then
-                    SetResponse(7, "指定されたURLが正しくありません。", branch_seq, api, requestBody)
+                    SetResponse(7, "指定されたURLが正しくありません。", res, api, requestBody)
                 Else
-                    SetResponse(8, ex.Message, branch_seq, api, requestBody)
+                    SetResponse(8, ex.Message, res, api, requestBody)
                 End If
                 Throw
             End Try
@@ -97,9 +97,9 @@ Partial Public Class cアサインPro_連携基本
 
     End Function
     Public Async Function GetDownloadResponse(ByVal api As String,
-                                      ByVal cloudCode As String,
+                                      ByVal res As cデータ_アサインPro_レスポンスDL,
                                       ByVal settingKey As String,
-                                      ByVal branch_seq As Integer) As Task(Of cデータ_アサインPro_レスポンスDL)
+                                      ByVal accessToken As String) As Task(Of cデータ_アサインPro_レスポンスDL)
 
         'Timeout on HttpClient due to specification
         Using Client As New HttpClient()
@@ -135,20 +135,20 @@ Partial Public Class cアサインPro_連携基本
                 Return ret
 
             Catch ex As HttpRequestException
-                SetDownloadResponse(4, ex.Message, branch_seq, settingKey, api)
+                SetDownloadResponse(4, ex.Message, res, settingKey, api)
                 Throw
             Catch ex As IO.IOException
-                SetDownloadResponse(5, ex.Message, branch_seq, settingKey, api)
+                SetDownloadResponse(5, ex.Message, res, settingKey, api)
                 Throw
 
             Catch ex As Threading.Tasks.TaskCanceledException
-                SetDownloadResponse(6, ex.Message, branch_seq, settingKey, api)
+                SetDownloadResponse(6, ex.Message, res, settingKey, api)
                 Throw
             Catch ex As Exception
                 If ex.Message = "7" Then
-                    SetDownloadResponse(7, "指定されたURLが正しくありません。", branch_seq, settingKey, api)
+                    SetDownloadResponse(7, "指定されたURLが正しくありません。", res, settingKey, api)
                 Else
-                    SetDownloadResponse(8, ex.Message, branch_seq, settingKey, api)
+                    SetDownloadResponse(8, ex.Message, res, settingKey, api)
                 End If
                 Throw
             End Try
@@ -160,7 +160,7 @@ Partial Public Class cアサインPro_連携基本
     ''' unset. A download resets it to "0", and a successful upload sets "1". Starting from "1":
     ''' download, flag "0", upload, flag "1", download again, flag "0".
     ''' </summary>
-    Public Async Function 記録設定選択項目M連携(branch_seq As Integer) As Task(Of cデータ_アサインPro_レスポンス)
+    Public Async Function Upload_Download_記録設定選択項目(accessToken As String) As Task(Of cデータ_アサインPro_レスポンス)
         Dim ret As New cデータ_アサインPro_レスポンス
         Dim retDL As New cデータ_アサインPro_レスポンスDL
         Try
@@ -168,7 +168,7 @@ Partial Public Class cアサインPro_連携基本
             '記録設定選択項目M連携が行われた場合は、APから取得
             If アサインPro_M_記録設定選択項目マージ = "1" Then '{1：マージ未実施,2：マージ済},F1限定：0：マージ対象外
                 '記録設定選択項目M連携（Download）は必ず行う
-                retDL = Await Download_記録設定選択項目(branch_seq, retDL)
+                retDL = Await Download_記録設定選択項目(accessToken, retDL)
                 'エラー時（接続や認証エラー）の場合は終了する
                 If retDL.errorCode = resultEnum.WebApiErr Or retDL.errorCode = resultEnum.ServerConnectErr Then
                     ' Only WebApiErr and ServerConnectErr end the sync here. Other download codes
@@ -185,7 +185,7 @@ Partial Public Class cアサインPro_連携基本
             ' An empty string covers a column that has never been set, so that case also uploads.
             If アサインPro_M_記録設定選択項目マージ = "0" OrElse アサインPro_M_記録設定選択項目マージ = "" Then
                 '記録設定選択項目M連携（Upload）（初回）
-                ret = Await Upload_記録設定選択項目(branch_seq, ret)
+                ret = Await Upload_記録設定選択項目(accessToken, ret)
                 If ret.errorCode <> resultEnum.OK Then
                     Return ret
                 End If
@@ -195,7 +195,7 @@ Partial Public Class cアサインPro_連携基本
 
             '記録設定選択項目M連携が行われた場合は、APから取得（2回目）
             If アサインPro_M_記録設定選択項目マージ = "1" Then
-                retDL = Await Download_記録設定選択項目(branch_seq, retDL)
+                retDL = Await Download_記録設定選択項目(accessToken, retDL)
                 'エラー時（接続や認証エラー）の場合は終了する
                 If retDL.errorCode = resultEnum.WebApiErr Or retDL.errorCode = resultEnum.ServerConnectErr Then
                     ret.errorCode = retDL.errorCode
@@ -223,14 +223,14 @@ Partial Public Class cアサインPro_連携基本
 
     End Function
 
-    Public Async Function Upload_記録設定選択項目(branch_seq As Integer, ret As cデータ_アサインPro_レスポンス) As Task(Of cデータ_アサインPro_レスポンス)
+    Public Async Function Upload_記録設定選択項目(accessToken As String, ret As cデータ_アサインPro_レスポンス) As Task(Of cデータ_アサインPro_レスポンス)
         Dim data As New cデータ_アサインPro_記録設定_選択項目
         Dim json As String = data.Get記録設定_選択項目()
 
         ' When there is nothing to send, ret is returned unchanged and the flag stays as it is, so
         ' the second download is skipped.
         If Not data.IsNoDataJson(json) Then
-            ret = Await GetResponse(My.Settings.SyncDataMRecordSettingSelectItem, 事業所コード, json, branch_seq)
+            ret = Await GetResponse(My.Settings.SyncDataMRecordSettingSelectItem, ret, json, accessToken)
 
             If ret.errorCode = resultEnum.OK Then
                 UpdateアサインPro_M_記録設定選択項目マージ("1")
@@ -242,10 +242,10 @@ Partial Public Class cアサインPro_連携基本
 
     End Function
 
-    Public Async Function Download_記録設定選択項目(branch_seq As Integer, ret As cデータ_アサインPro_レスポンスDL) As Task(Of cデータ_アサインPro_レスポンスDL)
+    Public Async Function Download_記録設定選択項目(accessToken As String, ret As cデータ_アサインPro_レスポンスDL) As Task(Of cデータ_アサインPro_レスポンスDL)
         Dim dl As New cデータ_アサインPro_記録設定_選択項目_DL
 
-        ret = Await GetDownloadResponse(My.Settings.DownloadMRecordSettingSelectItem, 事業所コード, "", branch_seq)
+        ret = Await GetDownloadResponse(My.Settings.DownloadMRecordSettingSelectItem, ret, "", accessToken)
 
         If ret.errorCode = resultEnum.OK Or
            ret.errorCode = resultEnum.NoDownloadData Then

@@ -157,7 +157,7 @@ Public Class c利用者_TOP画面
     ''' </summary>
     Private Sub calc統計情報()
         Dim Riyosya As cCashRiyosya
-        For Each Riyosya In SSSS.mCashManager.mRiyosya
+        For Each Riyosya In mCashManager.mRiyosya
             If Riyosya Is Nothing OrElse Riyosya.PK_Key = "" Then Continue For
             With Riyosya
                 If .IsYuko = False Then Continue For

@@ -49,7 +49,7 @@ Public Class c維持管理_TOP画面
         '居宅単独版では左メニューを非表示にしているので、カテゴリ情報を作る必要がない
 
         Dim 共通リスト表示する As Boolean
-        If (m認証.Is居宅介護支援のみ認証() OrElse
+        If (m認証.Is居宅介護支援のみ認証 OrElse
              fc_.Is居宅介護支援のみ) Then
             共通リスト表示する = True
         Else

@@ -66,7 +66,7 @@ Public Class c登録_用具貸与
         ' Controls are enabled differently depending on whether an item is selected.
         Dim yoHojyuuRiyou As Boolean = mFirstCare_共通情報.Selected福祉用具Key <> ""
 
-        初期状態_コントロール全有効化(yoHojyuuRiyou, クライアントForm.cmb事業者)
+        初期状態_コントロール全有効化(yoHojyuuRiyou, New Control() {クライアントForm.cmb事業者})
 
 
         ' 「その他情報」ボタンを有効にする
@@ -832,7 +832,7 @@ Public Class c登録_用具貸与
         ' マスターモードで再読み込み
         Dim IsMaster As Boolean = True
         ' After the bulk update, the master and the list are reloaded so the new prices show.
-        mCashManager.Load福祉用具貸与マスター(IsMaster, #1/1/1901#)
+        mCashManager.Reload福祉用具マスター専用(IsMaster, #1/1/1901#)
         m用具貸与リスト.RenewCashAnd用具貸与List(False)
 
     End Sub

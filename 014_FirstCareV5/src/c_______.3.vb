@@ -577,7 +577,7 @@ Public Class c予定管理_一覧
 
         ''２．医療分 
         'TBL名 [医療データ]
-        For Each ado As cAdo In New SelectAll(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.予定作成), String.Format("[対象年月] = '{0}'", fc.d日付関係.西暦YM_Int(Option基準年月)), "", ado_seq)
+        For Each ado As cAdo In New SelectAll(c医療_請求_月単位情報._TBL名(en.プランまたは実績.予定作成), String.Format("[対象年月] = '{0}'", fc.d日付関係.西暦YM_Int(Option基準年月)), "", ado_seq)
             Dim data As 一覧_補助情報 = find一覧_補助情報リスト(ado.GetString("FK_利用者"))
             If data Is Nothing Then
                 data = New 一覧_補助情報
@@ -1021,17 +1021,13 @@ Public Class c予定管理_一覧
 
 #Region "アサインPro 予定情報アップロード"
     Private Sub クライアントForm_アサインProアップロードClick(sender As Object, e As EventArgs)
-        FirstCareServiceClient.Provider.Main.UploadService(
-            mFirstCare_共通情報.サービス提供事業所情報.事業所名 _
-            , クライアントForm _
-            )
+        ' The upload of the schedules (予定情報) this list's アサインPro button starts.
+        Me.アサインProアップロード()
     End Sub
 
     Private Sub クライアントForm_アサインPro利用者_各種登録情報Click(sender As Object, e As EventArgs)
-        FirstCareServiceClient.Provider.Main.UploadRegisteredInfoService(
-            mFirstCare_共通情報.サービス提供事業所情報.事業所名 _
-            , クライアントForm _
-        )
+        ' The users' registered information goes up through the dialog アサインProダウンロード opens.
+        Me.アサインProダウンロード()
     End Sub
     Private Function Makeアップロードdata(ByVal data As cデータ_アップロード, ByVal 対象データ As String, ByVal Is週間 As Boolean) As cデータ_アップロード
         Dim sql As String = getSql(対象データ)
@@ -1824,7 +1820,7 @@ Public Class c予定管理_一覧
         With pc
             .top = oTop
             If Not personData Is Nothing Then
-                .Text1 = fc.d日付関係.__和暦YMD_MyDate内部用(i週月スケジュール日時, "")
+                .Text1 = fc.d日付関係.__和暦YMD_MyDate内部用(i週月スケジュール日時.ToString(), "")
             End If
         End With
 
@@ -1832,7 +1828,7 @@ Public Class c予定管理_一覧
         With pc
             .top = oTop
             If Not personData Is Nothing Then
-                .Text1 = fc.d日付関係.__和暦YMD_MyDate内部用(i確定日時, "")
+                .Text1 = fc.d日付関係.__和暦YMD_MyDate内部用(i確定日時.ToString(), "")
             End If
 
         End With

@@ -10,6 +10,14 @@ Public Class cケア記録_印刷
   Private m記録日時タイトル As String
   Private m作成日タイトル As String
 
+  ''' <summary> Column order of make改ページデータ's group (date, category, content, recorder). </summary>
+  Public Enum Items
+    記録日時
+    分類
+    内容
+    報告者
+  End Enum
+
   Public Sub New(ByVal argタイトル As String, _
                  ByVal arg利用者データ As cCashRiyosya, _
                  ByVal arg要介護度 As String, _

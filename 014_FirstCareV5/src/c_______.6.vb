@@ -161,7 +161,7 @@ Public Class cデータ_ケア記録用_バイタル記録
             Return "バイタル記録"
         End Get
     End Property
-    ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号, Iデータ_レポート.GetString分類番号
+    ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号
         Get
             ' The category number is different in each class of this file: 3 for vitals, 4 for
             ' excretion and 5 for bathing.
@@ -194,19 +194,19 @@ Public Class cデータ_ケア記録用_バイタル記録
             Return サービス種類
         End Get
     End Property
-    ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号, Iデータ_レポート.GetIntソート用番号
+    ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号
         Get
             ' All three record types in this file return the same sort number, 1.
             Return 1
         End Get
     End Property
-    ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名, Iデータ_レポート.GetString職員名
+    ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名
         Get
             ' The staff name and the recorder name come from the same lookup.
             Return Me.GetString記録者
         End Get
     End Property
-    ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報, Iデータ_レポート.GetString分類補助情報
+    ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報
         Get
             Return String.Empty
         End Get
@@ -216,7 +216,7 @@ Public Class cデータ_ケア記録用_バイタル記録
             Return FK_利用者
         End Get
     End Property
-    ReadOnly Property GetStringソート用利用者氏名カナ() As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ, Iデータ_レポート.GetStringソート用利用者氏名カナ
+    ReadOnly Property GetStringソート用利用者氏名カナ() As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(GetString利用者キー).simeiKana)
         End Get
@@ -332,7 +332,7 @@ Public Class cデータ_ケア記録用_入浴記録
             Return "入浴記録"
         End Get
     End Property
-    ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号, Iデータ_レポート.GetString分類番号
+    ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号
         Get
             Return 5
         End Get
@@ -357,12 +357,12 @@ Public Class cデータ_ケア記録用_入浴記録
             Return サービス種類
         End Get
     End Property
-    ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号, Iデータ_レポート.GetIntソート用番号
+    ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号
         Get
             Return 1
         End Get
     End Property
-    ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名, Iデータ_レポート.GetString職員名
+    ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名
         Get
             Return Me.GetString記録者
         End Get
@@ -370,7 +370,7 @@ Public Class cデータ_ケア記録用_入浴記録
     ''' <summary>
     ''' Bathing records use 時間帯 as their subcategory. The other types return an empty string.
     ''' </summary>
-    ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報, Iデータ_レポート.GetString分類補助情報
+    ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報
         Get
             'サブカテゴリー分けのある情報はこのプロパティで設定
             Return 時間帯
@@ -381,7 +381,7 @@ Public Class cデータ_ケア記録用_入浴記録
             Return FK_利用者
         End Get
     End Property
-    ReadOnly Property GetStringソート用利用者氏名カナ() As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ, Iデータ_レポート.GetStringソート用利用者氏名カナ
+    ReadOnly Property GetStringソート用利用者氏名カナ() As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(GetString利用者キー).simeiKana)
         End Get
@@ -517,7 +517,7 @@ Public Class cデータ_ケア記録用_排泄記録
             Return "排泄記録"
         End Get
     End Property
-    ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号, Iデータ_レポート.GetString分類番号
+    ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号
         Get
             Return 4
         End Get
@@ -542,17 +542,17 @@ Public Class cデータ_ケア記録用_排泄記録
             Return サービス種類
         End Get
     End Property
-    ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号, Iデータ_レポート.GetIntソート用番号
+    ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号
         Get
             Return 1
         End Get
     End Property
-    ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名, Iデータ_レポート.GetString職員名
+    ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名
         Get
             Return Me.GetString記録者
         End Get
     End Property
-    ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報, Iデータ_レポート.GetString分類補助情報
+    ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報
         Get
             Return String.Empty
         End Get
@@ -562,7 +562,7 @@ Public Class cデータ_ケア記録用_排泄記録
             Return FK_利用者
         End Get
     End Property
-    ReadOnly Property GetStringソート用利用者氏名カナ() As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ, Iデータ_レポート.GetStringソート用利用者氏名カナ
+    ReadOnly Property GetStringソート用利用者氏名カナ() As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(GetString利用者キー).simeiKana)
         End Get

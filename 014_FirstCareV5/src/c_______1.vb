@@ -192,7 +192,7 @@ Public Class c計画書_計画書1
     Public Overrides Sub InvokeMakeList(Optional findStr As String = "", Optional key1 As String = "", Optional key2 As String = "", Optional key3 As String = "", Optional key4 As String = "", Optional orderStr As String = "")
         ' Single quotes are doubled to keep the key inside the SQL literal. The list is sorted
         ' newest plan number first.
-        mViewList = MakeList(Of cデータ_計画書_計画書1)(DB_TBL_NAME,
+        mViewList = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)(DB_TBL_NAME,
                                                    String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")),
                                                    "[計画書番号] desc", "", Nothing)
 
@@ -560,7 +560,7 @@ Public Class c計画書_計画書1
             End If
 
             .Date認定日._My日付 = h.NinteiBi
-            .Date有効FROM._My日付 = h.yukoubiTo(False)
+            .Date有効FROM._My日付 = h.kaisiBi(False)
             ' The end date is left blank when it equals the date passed to GetHokensyoInf above.
             If Date.Compare(#12/31/2099#, h.syuryoBi(False)) <> 0 Then
                 .Date有効TO._My日付 = h.syuryoBi(False)

@@ -187,13 +187,13 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         Private Shared Property _p対象年月日_出欠席記録_リスト As List(Of cデータ_サービス開始終了記録)
 
         ''' <summary>
-        ''' Passing Nothing for the date returns records for all dates. A Nothing 区分 list keeps
-        ''' every kind, while an empty array keeps none.
+        ''' Passing Nothing for the date returns records for all dates. No 区分 (or Nothing) keeps
+        ''' every kind; the callers give one 区分 or several.
         ''' </summary>
-        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, Optional i区分List() As en.サービス開始終了記録 = Nothing) As List(Of cデータ_サービス開始終了記録)
+        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, ByVal ParamArray i区分List() As en.サービス開始終了記録) As List(Of cデータ_サービス開始終了記録)
             Return f_Find出欠席記録リスト(iFK_利用者, Nothing, i区分List)
         End Function
-        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, ByVal i対象年月日 As Date, Optional i区分List() As en.サービス開始終了記録 = Nothing) As List(Of cデータ_サービス開始終了記録)
+        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, ByVal i対象年月日 As Date, ByVal ParamArray i区分List() As en.サービス開始終了記録) As List(Of cデータ_サービス開始終了記録)
             Dim o_ As New List(Of cデータ_サービス開始終了記録)
             For Each d As cデータ_サービス開始終了記録 In _p対象年月日_出欠席記録_リスト
                 If iFK_利用者 = d.FK_利用者 Then
@@ -201,7 +201,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                     i対象年月日 = fc.d日付関係.西暦YMD_Date(d.対象年月日) Then
 
                         Dim isAdd As Boolean = False
-                        If i区分List Is Nothing Then
+                        If i区分List Is Nothing OrElse i区分List.Length = 0 Then
                             isAdd = True
                         Else
                             For Each e区分 In i区分List
@@ -292,7 +292,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         ''' oIsサービス種類未設定あり is only ever set to True, never reset, so the caller must start it as
         ''' False. It is set before the date filter, so records on other dates can also set it.
         ''' </summary>
-        Public Shared Function f_Find入浴記録リスト(ByVal iFK_利用者 As String, ByVal i対象年月日 As Date, Optional ByRef oIsサービス種類未設定あり As Boolean = False) As List(Of cデータ_入浴記録)
+        Public Shared Function f_Find入浴記録リスト(ByVal iFK_利用者 As String, Optional ByVal i対象年月日 As Date = Nothing, Optional ByRef oIsサービス種類未設定あり As Boolean = False) As List(Of cデータ_入浴記録)
             With New c期間別記録用
                 .iFK_利用者 = iFK_利用者
                 Dim o_ As New List(Of cデータ_入浴記録)

@@ -2141,7 +2141,7 @@ Public Class c画面_利用者請求
            0 = i利用者請求用_一覧List.Length Then
         ElseIf Not (i利用者請求用_一覧List(0) Is Nothing) Then
 
-            Dim ado As cAdo = mLock.LockDB(Nothing)
+            Dim ado As cAdo = mLock.LockDB()
             Try
 
                 '
@@ -2738,4 +2738,25 @@ Public Class c画面_利用者請求
         Dim c As New cCSV_利用者請求データ_詳細()
         c.Exec()
     End Sub
+
+    ''' <summary>
+    ''' The users of the invoices in payment-method order (when the list shows the payment method),
+    ''' then in name-kana order, as ソート_利用者請求書 orders their invoices; Nothing first.
+    ''' </summary>
+    Private Class cソート_利用者請求書_お支払い方法
+        Implements IComparer(Of c請求_利用者情報)
+
+        Public Function Compare(x As c請求_利用者情報, y As c請求_利用者情報) As Integer Implements IComparer(Of c請求_利用者情報).Compare
+            If x Is Nothing AndAlso y Is Nothing Then Return 0
+            If x Is Nothing Then Return -1
+            If y Is Nothing Then Return 1
+            If c印刷_利用者請求_一覧表.Is支払方法_対応 Then
+                Dim r As Integer = StrComp(x.利用者請求書_お支払い方法, y.利用者請求書_お支払い方法)
+                If r <> 0 Then Return r
+            End If
+            Return StrComp(cCashComparer(Of cCashRiyosya).f_Adjustソート用_姓名(x.氏名_フリガナ),
+                           cCashComparer(Of cCashRiyosya).f_Adjustソート用_姓名(y.氏名_フリガナ))
+        End Function
+    End Class
+
 End Class

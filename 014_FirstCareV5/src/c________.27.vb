@@ -1313,4 +1313,18 @@ Partial Public Class c請求_利用者情報
         Return True
     End Function
 #End Region
+
+#Region "ターミナルケアマネジメント加算"
+    ''' <summary>
+    ''' True when the month has no actual schedule but the monthly record claims the terminal-care
+    ''' management addition (居宅介護支援_ターミナルケア加算): 様式第七 is then made without 様式第十一.
+    ''' </summary>
+    Public ReadOnly Property isターミナルケアマネジメント加算単独算定 As Boolean
+        Get
+            If DB月単位情報_実績 Is Nothing Then Return False
+            If String.IsNullOrEmpty(DB月単位情報_実績.居宅介護支援_ターミナルケア加算) Then Return False
+            Return DB月間実績_リスト Is Nothing OrElse 0 = DB月間実績_リスト.Count
+        End Get
+    End Property
+#End Region
 End Class

@@ -433,7 +433,7 @@ Public Class c登録_保険者画面
                     Dim sityoson As String = ""
                     Dim jigyosyoBangou As String = ""
 
-                    Me.mCashManager.Get_サービス事業所情報_JigyosyoNo(43, .システム当月_HihoJigyosyo43, sityoson, jigyosyoBangou, False, "", "", True)
+                    mCashManager.Get_サービス事業所情報_JigyosyoNo(43, .システム当月_HihoJigyosyo43, sityoson, jigyosyoBangou, False, "", "", True)
                     tuuti = jigyosyoBangou
 
                     ' PK_Key is stored as the item key so that a row can be traced back to its

@@ -469,9 +469,9 @@ Partial Public Class c登録_事業所画面
 
             ' The effective-date prompt applies only when an own-company 居宅介護支援 office is
             ' configured, this record is that office, and the service is still checked.
-            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(EnumサービスTYPE.居宅介護支援) AndAlso
-                mData.PK_サービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(EnumサービスTYPE.居宅介護支援) AndAlso
-                mData.サービス種類nn_種類.Item(EnumサービスTYPE.居宅介護支援) Then
+            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.居宅介護支援) AndAlso
+                mData.PK_サービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.居宅介護支援) AndAlso
+                mData.サービス種類nn_種類.Item(en.サービス種類.居宅介護支援) Then
 
                 Dim s_特定事業所加算 As String = ""
                 Dim s_特定事業所加算Ⅳ As String = ""

@@ -144,7 +144,7 @@ Partial Public Class c登録_事業所画面
             If (w事業所クAS.事業所番号 = クライアントForm.txt事業所番号.Text) Then
                 Dim wAdo As cAdo = fc.AdoObj_Seq
                 Dim w検索条件 As String = ""
-                Dim wTableName As String = c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績)
+                Dim wTableName As String = c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績)
 
                 ' If any monthly actual-billing row has an instruction period, an attending
                 ' doctor's name or a special instruction set, the clear button is disabled so

@@ -929,7 +929,7 @@ Public Class cデータ_予約情報
                     Dim obj部屋 As cデータ_NewType_登録_部屋情報 = mCashManager.Get部屋情報(.FK_部屋コード)
 
                     Dim str利用形態 = ""
-                    If fc.Is老健版 OrElse fc.Is特養版 OrElse DEBUGフラグ Then
+                    If fc.Is老健版 OrElse fc.Is特養版 OrElse fc._IsDebug() Then
                         If 0 < InStr(.利用形態, "ショート") Then
                             str利用形態 = "【ショート】"
                         Else

@@ -544,7 +544,7 @@ Public Class c簡易アセスメント
                     ' level, so the creation date must be set before this copy runs.
                     .支給限度額.Text = 請求Utility.Get支給限度額(FCLib.fc.d日付関係.西暦YM_Int(mData.作成年月日), mSelectedHoken.Yokaigodo).ToString
                     .要介護度1.Text = mSelectedHoken.Yokaigodo
-                    .要介護認定期間1_から._My日付 = mSelectedHoken.KoryokuFromBi()
+                    .要介護認定期間1_から._My日付 = mSelectedHoken.kaisiBi()
                     ' An end date equal to the lookup date passed at the top of this method is
                     ' shown as Date.MinValue rather than as that date.
                     If #12/31/2099# = mSelectedHoken.syuryoBi() Then .要介護認定期間1_まで._My日付 = Date.MinValue Else .要介護認定期間1_まで._My日付 = mSelectedHoken.syuryoBi()

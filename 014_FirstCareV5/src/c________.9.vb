@@ -2,7 +2,6 @@ Partial Public MustInherit Class c吹き出し_画面_共通
     Inherits c画面_基本
 
     Public カレンダ_日付List() As Boolean
-    Public WithEvents 画面_栄養スクリーニング前回算定年月 As Label
 
     Private Sub renew療養食加算_日付リスト()
         '各スケジュールに保存している療養食加算_日付リストを更新する
@@ -82,7 +81,7 @@ Public Class c吹き出し_画面クラス_医療訪問看護_Factory
         ' The weekday is written into the caller's schedule object after construction, so the
         ' constructor does not see this value.
         iスケジュールデータ._週間データ用_曜日 = i曜日
-        ret.データ_週間or月間 = FCLib.en.吹き出し_週間or月間.week
+        ret.データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間
         Return ret
     End Function
 End Class
@@ -91,7 +90,7 @@ Public Class c吹き出し_週間_73_小規模多機能
     Public Sub New(ByVal i介護保険_73小規模多機能 As c介護保険_73小規模多機能, ByRef riyosyaInf As c請求_利用者情報)
         MyBase.New(i介護保険_73小規模多機能, riyosyaInf, Nothing)
 
-        データ_週間or月間 = FCLib.en.吹き出し_週間or月間.week
+        データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間
     End Sub
 End Class
 Public Class c吹き出し_週間_75_予防小規模多機能
@@ -99,7 +98,7 @@ Public Class c吹き出し_週間_75_予防小規模多機能
     Public Sub New(ByVal i介護保険_73小規模多機能 As c介護保険_73小規模多機能, ByRef riyosyaInf As c請求_利用者情報)
         MyBase.New(i介護保険_73小規模多機能, riyosyaInf, Nothing)
 
-        データ_週間or月間 = FCLib.en.吹き出し_週間or月間.week
+        データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間
     End Sub
 End Class
 Public Class c吹き出し_週間_77_看護小規模多機能
@@ -107,6 +106,6 @@ Public Class c吹き出し_週間_77_看護小規模多機能
     Public Sub New(ByVal i介護保険_77複合型サービス As c介護保険_77複合型サービス, ByRef riyosyaInf As c請求_利用者情報)
         MyBase.New(i介護保険_77複合型サービス, riyosyaInf, Nothing)
 
-        データ_週間or月間 = FCLib.en.吹き出し_週間or月間.week
+        データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間
     End Sub
 End Class

@@ -768,7 +768,7 @@ Public Class c吹き出し_月間_13_訪問看護
             s死亡日 = .date死亡日._My日付
 
             '緊急時夜朝加算
-            If IsDate(.time開始時間.Text) Then
+            If Microsoft.VisualBasic.IsDate(.time開始時間.Text) Then
                 str開始時間 = 画面_text開始時間.Text
 
                 is夜朝加算時間帯 = False
@@ -786,7 +786,7 @@ Public Class c吹き出し_月間_13_訪問看護
                     .chk緊急時訪問_夜朝加算.Enabled = False
                 End If
             End If
-            If IsDate(.time終了時間.Text) Then str終了時間 = 画面_text終了時間.Text
+            If Microsoft.VisualBasic.IsDate(.time終了時間.Text) Then str終了時間 = 画面_text終了時間.Text
 
             '複数名訪問
             If .radio複数名訪問_30分未満.Checked Then
@@ -1006,7 +1006,7 @@ Public Class c吹き出し_月間_13_訪問看護
 
 
                         '緊急時訪問加算を算定しているか
-                        Dim 別の事業所FK = 請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p緊急時訪問看護加算_FK_事業所(画面スケジュール.intサービス種類)
+                        Dim 別の事業所FK = 請求_利用者情報._p予定または実績_月単位情報DBデータ._p緊急時訪問看護加算_FK_事業所(画面スケジュール.intサービス種類)
 
                         '加算をつけている同じサービス種類でひとつしか指定できない
                         If (Not Equals(別の事業所FK, "")) AndAlso (Not Equals(別の事業所FK, 画面スケジュール.FK_事業所)) Then
@@ -1051,7 +1051,7 @@ Public Class c吹き出し_月間_13_訪問看護
                         クライアントForm.cmb訪問看護_夜間深夜.Enabled = True
 
                         If mIsScreen2Dataの処理中 = False AndAlso chk_sender.Equals(クライアントForm.chk緊急時訪問_夜朝加算) Then
-                            If IsDate(画面_text開始時間.Text) AndAlso IsDate(画面_text終了時間.Text) Then
+                            If Microsoft.VisualBasic.IsDate(画面_text開始時間.Text) AndAlso Microsoft.VisualBasic.IsDate(画面_text終了時間.Text) Then
 
                                 set夜間早朝深夜加算From開始時刻()
                             End If
@@ -1066,7 +1066,7 @@ Public Class c吹き出し_月間_13_訪問看護
                     If クライアントForm.chk特別管理加算.Checked Then
 
                         If m同一時間帯以外のスケジュールあり Then
-                            Dim 別の事業所FK = 請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p特別管理加算_FK_事業所(b_画面スケジュール.intサービス種類)
+                            Dim 別の事業所FK = 請求_利用者情報._p予定または実績_月単位情報DBデータ._p特別管理加算_FK_事業所(b_画面スケジュール.intサービス種類)
 
                             '加算をつけている同じサービス種類でひとつしか指定できない
                             If (Not Equals(別の事業所FK, "")) AndAlso (Not Equals(別の事業所FK, b_画面スケジュール.FK_事業所)) Then
@@ -1146,7 +1146,7 @@ Public Class c吹き出し_月間_13_訪問看護
                 Dim mC As c月間スケジュール13_訪問看護 = mData.スケジュールデータ
 
                 'ターミナルケア算定事業所
-                Dim 別の基本単位事業所FK As String = 請求_利用者情報._p予定または実績_月単位情報DBデータ.get__pターミナルケア加算_FK_事業所(mC.intサービス種類)
+                Dim 別の基本単位事業所FK As String = 請求_利用者情報._p予定または実績_月単位情報DBデータ._pターミナルケア加算_FK_事業所(mC.intサービス種類)
 
                 '------------------------------------------------------------------------------------------6. ターミナルケア加算
                 If chk_sender.Equals(クライアントForm.chkターミナルケア) AndAlso クライアントForm.chkターミナルケア.Checked Then
@@ -1318,7 +1318,7 @@ Public Class c吹き出し_月間_13_訪問看護
 
         If mIsScreen2Dataの処理中 = True Then Exit Sub
 
-        If IsDate(画面_text開始時間.Text) AndAlso IsDate(画面_text終了時間.Text) Then
+        If Microsoft.VisualBasic.IsDate(画面_text開始時間.Text) AndAlso Microsoft.VisualBasic.IsDate(画面_text終了時間.Text) Then
             If クライアントForm.cmb訪問看護_夜間深夜.Enabled = True Then
                 set夜間早朝深夜加算From開始時刻()
             End If

@@ -412,7 +412,7 @@ Public Class c吹き出し_月間_39_予防GH短期 : Inherits c吹き出し_画
 
             ' This restores the saved night-support value. It runs while events are suppressed, so
             ' no warning or recalculation fires.
-            .chk夜間支援体制加算.ToCheckBox_あり(auData._s夜間支援体制加算)
+            cVal.ToCheckBox_あり(.chk夜間支援体制加算, auData._s夜間支援体制加算)
 
             初期表示_共通(m提供票日付リスト)
 

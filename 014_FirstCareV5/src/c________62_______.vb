@@ -13,7 +13,7 @@ Public Class c吹き出し_月間_62_予防訪問入浴
                                    ByVal iスケジュール内全事業所リスト As List(Of String))
 
         '08/07/09 INSERT START 日付はすべて押せるように(遊戯療法を別にする以上、遊戯療法を押すためにデータも作らないといけない）
-        Me.m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
+        m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
 
         ' The form must exist before the handlers are added and before CreateControlList runs,
         ' because both reach the controls through the casts on クライアントForm.
@@ -359,7 +359,7 @@ Public Class c吹き出し_月間_62_予防訪問入浴
 
         End With
         ' The office list is refreshed only after the first rebuild has run.
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
     End Sub
 
     Overrides Function InvokeScreen2Data() As Boolean
@@ -395,11 +395,11 @@ Public Class c吹き出し_月間_62_予防訪問入浴
                 .btnOK.Enabled = False
 
                 If .chk清拭.Checked Then
-                    ._s有無_清拭_部分浴 = "2.該当"
+                    CType(Me.mData.スケジュールデータ, c月間スケジュール62_予防訪問入浴)._s有無_清拭_部分浴 = "2.該当"
                 End If
 
                 If .chk職員２人.Checked Then
-                    ._s有無_2人職員 = "2.該当"
+                    CType(Me.mData.スケジュールデータ, c月間スケジュール62_予防訪問入浴)._s有無_2人職員 = "2.該当"
                 End If
 
                 'type_time開始時間

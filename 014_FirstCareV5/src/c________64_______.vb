@@ -233,7 +233,7 @@ Public Class c吹き出し_月間_64_予防訪問リハ
             InitContorols()
             ' In Monday-start weekly mode, the weekly controls are set up; otherwise the month
             ' calendar is shown.
-            If Me.データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間_月曜始まり Then
+            If Me.データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間 Then
                 Me.InitControls_週間()
             Else
                 .dateカレンダー.Visible = True

@@ -345,7 +345,7 @@ Public Class c吹き出し_月間_66_予防通所リハ
     Public Overrides Sub クライアントForm_Myプログラム開始()
         With クライアントForm
             InitContorols()     'Formデザイン時にコントロールサイズ調整がずれる為コードで調整
-            If データ_週間or月間 = en.吹き出し_週間or月間.週単位 Then
+            If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
                 InitControls_週間()
             Else
                 .dateカレンダー.Visible = True
@@ -499,14 +499,14 @@ Public Class c吹き出し_月間_66_予防通所リハ
         With クライアントForm
             '新規吹き出しの月単位情報の事業所評価のデフォルト値
             If mIs新規吹き出し Then
-                If データ_週間or月間 = en.吹き出し_週間or月間.週単位 Then
+                If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
                     For Each wp As c週間DB_データ In 請求_利用者情報().DB週間プラン_リスト
                         If wp.Intサービス種類 = スケジュール.intサービス種類 AndAlso wp.FK_サービス事業所 = スケジュール.FK_事業所 Then
                             cVal.ToCheckBox_あり(.chk事業所評価加算, wp.対象_6X_事業所評価)
                             Exit For
                         End If
                     Next
-                ElseIf データ_週間or月間 = en.吹き出し_週間or月間.月単位 Then
+                ElseIf データ_週間or月間 = en.吹き出し_週間or月間.月間 Then
                     For Each mp As c月間DB_データ In 請求_利用者情報()._p予定または実績_月間DBデータ_リスト
                         If mp.Intサービス種類 = スケジュール.intサービス種類 AndAlso mp.FK_サービス事業所 = スケジュール.FK_事業所 Then
                             cVal.ToCheckBox_あり(.chk事業所評価加算, mp.対象_6X_事業所評価)
@@ -591,7 +591,7 @@ Public Class c吹き出し_月間_66_予防通所リハ
             Dim MsgStr As String = ""
             '公費関連のチェック
             If c吹き出し_画面_共通.f_Check公費月途中と月額サービス(請求_利用者情報, .Is日割タイプ,
-                                                     mData.スケジュールデータ.intサービス種類) Then
+                                                     mData.スケジュールデータ.intサービス種類, "") Then
             Else
                 MsgStr = c吹き出し_画面_共通.f_Show公費が月途中と月額サービス_メッセージ(請求_利用者情報)
             End If
@@ -672,7 +672,7 @@ Public Class c吹き出し_月間_66_予防通所リハ
             Dim sV事業所_次の請求年月 = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(ToInt(スケジュール.サービス種類))
             Dim workDate As Date = スケジュール.サービス開始_日時
             Dim isNew_次の請求月確認 As Boolean = False
-            If データ_週間or月間 = en.吹き出し_週間or月間.週単位 OrElse mAdo.isNull_YMD_WeekYMD(スケジュール.サービス開始_日時) Then
+            If データ_週間or月間 = en.吹き出し_週間or月間.週間 OrElse mAdo.isNull_YMD_WeekYMD(スケジュール.サービス開始_日時) Then
             ElseIf mAdo.isNull_YMD_WeekYMD(スケジュール.サービス終了_日時) = False Then
             Else
                 'サービス終了日付が未入力の場合、スケジュールは次の請求月の場合もある

@@ -65,7 +65,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
     Public Sub New(ByRef iスケジュールデータ As c月間スケジュール76_定期巡回随時訪問介護看護, ByRef riyosyaInf As c請求_利用者情報, ByRef i提供票_日付リスト() As Boolean)
         MyBase.New()
 
-        Me.m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
+        m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
 
         'クライアントの*FORM"作成（自動作成によるもの以外）
         Me.クライアントForm = New f吹き出し_76_定期巡回随時訪問介護看護
@@ -546,7 +546,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
             Dim jjV2 As cCashJigyosyo
             If "" <> bpc.FK_事業所 Then
 
-                jjV2 = Me.mCashManager.Get_サービス事業所情報_PK_Key(bpc.FK_事業所)
+                jjV2 = mCashManager.Get_サービス事業所情報_PK_Key(bpc.FK_事業所)
 
                 ' mIsScreen2Dataの処理中 is still True here. So this call only loads the office
                 ' default fields and the office key, and returns before touching any control.
@@ -583,7 +583,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 ' office in the month. Initial-add-on, reduction and undefined rows are skipped.
                 ' If no such row exists, the office setting for the billing month is used.
                 Dim is当月のデータを反映 = False
-                For Each db In Me.請求_利用者情報._p予定または実績_月間DBデータ_リスト
+                For Each db As c月間DB_データ In Me.請求_利用者情報._p予定または実績_月間DBデータ_リスト
                     If db.Intサービス種類 = bpc.intサービス種類 AndAlso (bpc.FK_事業所 <> "") Then
                         If db.FK_サービス事業所 = bpc.FK_事業所 Then
                             Select Case CType(fc.ToInt(db.対象_7X_小規模多機能_サービス種別), en.定期巡回随時訪問介護看護サービス種別)
@@ -608,7 +608,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 Next
                 '前月がない場合には事業者情報の設定を使う。
                 If is当月のデータを反映 = False Then
-                    a総合事業者 = Me.mCashManager.Get_サービス事業所情報_PK_Key(bpc.FK_事業所).f_Get事象優先_事業所体制_地域密着_総合マネジメント体制強化加算(bpc.intサービス種類, fc.d日付関係.西暦YM_Int(Me.請求_利用者情報.請求年月_月初))
+                    a総合事業者 = mCashManager.Get_サービス事業所情報_PK_Key(bpc.FK_事業所).f_Get事象優先_事業所体制_地域密着_総合マネジメント体制強化加算(bpc.intサービス種類, fc.d日付関係.西暦YM_Int(Me.請求_利用者情報.請求年月_月初))
                 End If
                 If bpc.FK_事業所 IsNot Nothing Then
                     ' The first row of this office that carries the same-building reduction
@@ -756,7 +756,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
             Me.s_set退院時共同指導加算_ツールチップ()
 
         End With
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
 
 
         ' Only in service-delivery mode.
@@ -1077,7 +1077,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
 
                 ' The guidance-date and death-date checks apply only to the user's own service
                 ' offices.
-                If "" <> bpc.FK_事業所 AndAlso Me.mCashManager.mJisyaJoho.Is自社_サービス提供事業所(bpc.intサービス種類, bpc.FK_事業所) Then
+                If "" <> bpc.FK_事業所 AndAlso mCashManager.mJisyaJoho.Is自社_サービス提供事業所(bpc.intサービス種類, bpc.FK_事業所) Then
                     If Me.クライアントForm.chk退院時共同指導加算.Checked Then
                         If Me.クライアントForm.chk退院時共同指導加算_1回目.Checked Then
                             If (bpc._s指定済み_退院時共同指導加算_サービス種類_1回目 = bpc.intサービス種類) AndAlso _
@@ -1121,7 +1121,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                             If (Run.MajorNo = en.タブボタン_番号.実績管理) Then
                                 db定期 = Me.請求_利用者情報.DB月間実績_リスト
                             End If
-                            For Each db In db定期
+                            For Each db As c月間DB_データ In db定期
                                 If mData.スケジュールデータ.intサービス種類 = db.Intサービス種類 _
                                     AndAlso bpc.FK_事業所 = db.FK_サービス事業所 Then
                                     If fc.ToInt(db.対象_76_訪問介護看護_訪問介護看護費区分) = 1 OrElse fc.ToInt(db.対象_76_訪問介護看護_訪問介護看護費区分) = 2 OrElse fc.ToInt(db.対象_76_訪問介護看護_訪問介護看護費区分) = 3 Then
@@ -1220,7 +1220,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                         If (Run.MajorNo = en.タブボタン_番号.実績管理) Then
                             db定期 = Me.請求_利用者情報.DB月間実績_リスト
                         End If
-                        For Each db In db定期
+                        For Each db As c月間DB_データ In db定期
                             If mData.スケジュールデータ.intサービス種類 = db.Intサービス種類 _
                                 AndAlso bpc.FK_事業所 = db.FK_サービス事業所 Then
                                 If fc.ToInt(db.対象_7X_小規模多機能_サービス種別) = 6 OrElse _
@@ -1267,7 +1267,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                     ' daily.
                     If データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間 Then
                         Dim is日割りスケジュールがある As Boolean = False
-                        For Each db In Me.請求_利用者情報._p予定または実績_月間DBデータ_リスト
+                        For Each db As c月間DB_データ In Me.請求_利用者情報._p予定または実績_月間DBデータ_リスト
                             If db.Intサービス種類 = 76 Then
                                 If fc.ToInt(db.対象_7X_小規模多機能_サービス種別) = 1 OrElse
                                     fc.ToInt(db.対象_7X_小規模多機能_サービス種別) = 2 OrElse
@@ -1494,7 +1494,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
         End If
         If Me.IsScreen2Dataの処理中 = False Then
             Me.InvokeScreen2Data()
-            Me.m事業所リスト.RefreshJigyosyoList()
+            m事業所リスト.RefreshJigyosyoList()
         End If
     End Sub
 
@@ -1547,14 +1547,14 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 Dim chk As CheckBox = CType(sender, CheckBox)
 
                 Dim bpc As c月間スケジュール76_定期巡回随時訪問介護看護 = mData.スケジュールデータ
-                Dim 緊急時訪問看護加算_FK_事業所 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p緊急時訪問看護加算_FK_事業所(bpc.intサービス種類)
+                Dim 緊急時訪問看護加算_FK_事業所 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ._p緊急時訪問看護加算_FK_事業所(bpc.intサービス種類)
 
                 If chk Is .chk緊急時訪問加算 Then
                     If .chk緊急時訪問加算.Checked Then
                         ' Only one office per month may hold this add-on. If another office holds
                         ' it, the box is unticked and the handler ends without recalculating.
                         If Not (緊急時訪問看護加算_FK_事業所 = "" OrElse (緊急時訪問看護加算_FK_事業所 = bpc.FK_事業所)) Then
-                            Dim jjv2 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(緊急時訪問看護加算_FK_事業所)
+                            Dim jjv2 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(緊急時訪問看護加算_FK_事業所)
                             MsgBox("緊急時訪問加算は、同一月内で１ヵ所しか指定できません。" & vbCr & "(指定済み事業所【" & jjv2.GetKobetuMeisyo(fc.ToInt(bpc.サービス種類)) & "】)")
                             .chk緊急時訪問加算.Checked = False
                             Exit Sub
@@ -1574,12 +1574,12 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                     End If
                 End If
 
-                Dim 特別管理加算_FK_事業所 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p特別管理加算_FK_事業所(bpc.intサービス種類)
+                Dim 特別管理加算_FK_事業所 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ._p特別管理加算_FK_事業所(bpc.intサービス種類)
 
                 If chk Is .chk特別管理加算 Then
                     If (.chk特別管理加算.Checked) Then
                         If Not (特別管理加算_FK_事業所 = "" OrElse (特別管理加算_FK_事業所 = bpc.FK_事業所)) Then
-                            Dim jjv2 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(特別管理加算_FK_事業所)
+                            Dim jjv2 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(特別管理加算_FK_事業所)
                             MsgBox("特別管理加算は、同一月内で１ヵ所しか指定できません。" & vbCr & "(指定済み事業所【" & jjv2.GetKobetuMeisyo(fc.ToInt(bpc.サービス種類)) & "】)")
                             .chk特別管理加算.Checked = False
                             Exit Sub
@@ -1622,11 +1622,11 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                     Me.mCtl_chk退院時共同 = chk
                 End If
 
-                Dim ターミナルケア加算_FK_事業所 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.get__pターミナルケア加算_FK_事業所(bpc.intサービス種類)
+                Dim ターミナルケア加算_FK_事業所 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ._pターミナルケア加算_FK_事業所(bpc.intサービス種類)
 
                 If (chk Is .chkターミナルケア AndAlso .chkターミナルケア.Checked) Then
                     If Not (ターミナルケア加算_FK_事業所 = "" OrElse (ターミナルケア加算_FK_事業所 = bpc.FK_事業所)) Then
-                        Dim jjv2 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(ターミナルケア加算_FK_事業所)
+                        Dim jjv2 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(ターミナルケア加算_FK_事業所)
                         MsgBox("ターミナルケア加算は、１ヵ所しか指定できません。" & vbCr & "(指定済み事業所【" & jjv2.GetKobetuMeisyo(fc.ToInt(bpc.サービス種類)) & "】)")
                         .chkターミナルケア.Checked = False
                         Exit Sub
@@ -1703,7 +1703,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 (sender Is .date死亡日) OrElse _
                 (sender Is .date退院時共同指導加算2回目_指導日) Then
             Else
-                Me.m事業所リスト.RefreshJigyosyoList()
+                m事業所リスト.RefreshJigyosyoList()
             End If
 
         End With
@@ -1930,8 +1930,8 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & "- 指定なし -"
             Else
                 退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & _
-                    IIf(Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(is退院時共同指導加算_tooltip_サービス種類) = is退院時共同指導加算_tooltip_FK_事業所, "●自社●", "○他社○")
-                退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & " " & Me.mCashManager.Get_サービス事業所情報_PK_Key(is退院時共同指導加算_tooltip_FK_事業所).GetKobetuMeisyo(is退院時共同指導加算_tooltip_サービス種類)
+                    IIf(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(is退院時共同指導加算_tooltip_サービス種類) = is退院時共同指導加算_tooltip_FK_事業所, "●自社●", "○他社○")
+                退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & " " & mCashManager.Get_サービス事業所情報_PK_Key(is退院時共同指導加算_tooltip_FK_事業所).GetKobetuMeisyo(is退院時共同指導加算_tooltip_サービス種類)
                 退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & " 【" & c請求_基本.Getサービス種類名称(is退院時共同指導加算_tooltip_サービス種類, en.Getサービス種類名称_オプション.番号つき, False) & "】"
             End If
             退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & vbCrLf
@@ -1943,8 +1943,8 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & "- 指定なし -"
             Else
                 退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & _
-                    IIf(Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(is退院時共同指導加算_tooltip_サービス種類) = is退院時共同指導加算_tooltip_FK_事業所, "●自社●", "○他社○")
-                退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & " " & Me.mCashManager.Get_サービス事業所情報_PK_Key(is退院時共同指導加算_tooltip_FK_事業所).GetKobetuMeisyo(is退院時共同指導加算_tooltip_サービス種類)
+                    IIf(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(is退院時共同指導加算_tooltip_サービス種類) = is退院時共同指導加算_tooltip_FK_事業所, "●自社●", "○他社○")
+                退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & " " & mCashManager.Get_サービス事業所情報_PK_Key(is退院時共同指導加算_tooltip_FK_事業所).GetKobetuMeisyo(is退院時共同指導加算_tooltip_サービス種類)
                 退院時共同指導加算_tooltip_string = 退院時共同指導加算_tooltip_string & " 【" & c請求_基本.Getサービス種類名称(is退院時共同指導加算_tooltip_サービス種類, en.Getサービス種類名称_オプション.番号つき, False) & "】"
             End If
             .ToolTip1.SetToolTip(.chk退院時共同指導加算, 退院時共同指導加算_tooltip_string)
@@ -2192,7 +2192,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
             If (Run.MajorNo = en.タブボタン_番号.実績管理) Then
                 db定期 = Me.請求_利用者情報.DB月間実績_リスト
             End If
-            For Each db In db定期
+            For Each db As c月間DB_データ In db定期
                 If (bpc.intサービス種類 = db.Intサービス種類) AndAlso bpc.FK_事業所 = db.FK_サービス事業所 Then
 
                     Select Case CType(fc.ToInt(db.対象_7X_小規模多機能_サービス種別), en.定期巡回随時訪問介護看護サービス種別)
@@ -2302,7 +2302,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
 
         Dim result As Object = Nothing
         If Me.データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間 Then
-            For Each db In Me.請求_利用者情報.DB週間プラン_リスト
+            For Each db As c週間DB_データ In Me.請求_利用者情報.DB週間プラン_リスト
                 If (mData.スケジュールデータ.intサービス種類 = db.Intサービス種類) AndAlso db.FK_サービス事業所 = iFK_事業所 Then
                     Select Case fc.ToInt(db.対象_7X_小規模多機能_サービス種別)
                         Case 4, 6, 7
@@ -2342,7 +2342,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
             If (Run.MajorNo = en.タブボタン_番号.実績管理) Then
                 tmp_db定期 = Me.請求_利用者情報.DB月間実績_リスト
             End If
-            For Each db In tmp_db定期
+            For Each db As c月間DB_データ In tmp_db定期
                 If (mData.スケジュールデータ.intサービス種類 = db.Intサービス種類) AndAlso db.FK_サービス事業所 = iFK_事業所 Then
 
                     Select Case fc.ToInt(db.対象_7X_小規模多機能_サービス種別)
@@ -3080,7 +3080,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
     Public Overrides Sub カテゴリ別共通リスト_Clicking(ByRef isCancel As Boolean)
 
         Dim jjV2 As cCashJigyosyo
-        jjV2 = Me.mCashManager.Get_サービス事業所情報_PK_Key(Me.m事業所リスト.GetClickingされようとしている事業所Key値)
+        jjV2 = mCashManager.Get_サービス事業所情報_PK_Key(m事業所リスト.GetClickingされようとしている事業所Key値)
 
         Dim 施設区分 As String
         Dim 新規選択_Str As String

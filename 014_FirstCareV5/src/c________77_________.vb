@@ -171,13 +171,13 @@ Public Class c吹き出し_月間_77_看護小規模多機能
     ''' <summary>
     ''' This editor has no start or end day panels, so callers get Nothing.
     ''' </summary>
-    Public Overrides ReadOnly Property 画面_lbl開始日 As libmy3Dパネル.My3Dパネル
+    Public Overrides ReadOnly Property 画面_lbl開始日 As My3Dパネル
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_lbl終了日 As libmy3Dパネル.My3Dパネル
+    Public Overrides ReadOnly Property 画面_lbl終了日 As My3Dパネル
         Get
             Return Nothing
         End Get
@@ -759,13 +759,13 @@ Public Class c吹き出し_月間_77_看護小規模多機能
                     If (0 < xスケジュールデータ.dbM日割_開始日付 AndAlso 0 < xスケジュールデータ.dbM日割_終了日付) AndAlso (xスケジュールデータ.dbM日割_開始日付 < xスケジュールデータ.dbM日割_終了日付) Then
                         Dim xMスケジュールデータ As c請求_月単位情報 = 請求_利用者情報._p予定または実績_月単位情報DBデータ
                         If xMスケジュールデータ.対象_77_給付単位_日割1_開始日 = xスケジュールデータ.dbM日割_開始日付 AndAlso xMスケジュールデータ.対象_77_給付単位_日割1_終了日 = xスケジュールデータ.dbM日割_終了日付 Then
-                            Me.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, xMスケジュールデータ.対象_77_医療訪問看護減算_日割1)
+                            cVal.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, xMスケジュールデータ.対象_77_医療訪問看護減算_日割1)
                         End If
                         If xMスケジュールデータ.対象_77_給付単位_日割2_開始日 = xスケジュールデータ.dbM日割_開始日付 AndAlso xMスケジュールデータ.対象_77_給付単位_日割2_終了日 = xスケジュールデータ.dbM日割_終了日付 Then
-                            Me.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, xMスケジュールデータ.対象_77_医療訪問看護減算_日割2)
+                            cVal.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, xMスケジュールデータ.対象_77_医療訪問看護減算_日割2)
                         End If
                         If xMスケジュールデータ.対象_77_給付単位_日割3_開始日 = xスケジュールデータ.dbM日割_開始日付 AndAlso xMスケジュールデータ.対象_77_給付単位_日割3_終了日 = xスケジュールデータ.dbM日割_終了日付 Then
-                            Me.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, xMスケジュールデータ.対象_77_医療訪問看護減算_日割3)
+                            cVal.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, xMスケジュールデータ.対象_77_医療訪問看護減算_日割3)
                         End If
                     End If
                 End If
@@ -906,7 +906,7 @@ Public Class c吹き出し_月間_77_看護小規模多機能
             ' unchecked pair of radios stores the なし value.
             If Me.クライアントForm.chk特別管理加算.Checked And Not ("" = Me.mData.スケジュールデータ.FK_事業所) Then
                 xスケジュールデータ._p13看護系_特別管理加算_区分 = ""
-                xスケジュールデータ._p13看護系_特別管理加算_区分 = Me.FromRadioButton_なし_Ⅰ_Ⅱ(Nothing, Me.クライアントForm.rdo特別管理加算Ⅰ, Me.クライアントForm.rdo特別管理加算Ⅱ)
+                xスケジュールデータ._p13看護系_特別管理加算_区分 = cVal.FromRadioButton_なし_Ⅰ_Ⅱ(Nothing, Me.クライアントForm.rdo特別管理加算Ⅰ, Me.クライアントForm.rdo特別管理加算Ⅱ)
             End If
             ' is特別管理加減 is recomputed here whatever control triggered the recalculation, so a
             ' checked box with no level always gets the prompt.
@@ -1273,7 +1273,7 @@ Public Class c吹き出し_月間_77_看護小規模多機能
             ' slot 1, 2 or 3 whose start and end match exactly, checked in that order. No match
             ' leaves it at "1.なし".
             If Me.クライアントForm.radio給付単位_１ヶ月.Checked Then
-                Me.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, Isあり(Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.対象_77_医療訪問看護減算))
+                cVal.ToCheckBox_あり(Me.クライアントForm.chk医療訪問看護減算, cVal.To_1なし_or_2あり(Isあり(Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.対象_77_医療訪問看護減算)))
             ElseIf Me.クライアントForm.radio給付単位_日割り.Checked Then
                 Dim i開始日 As Integer = Me.クライアントForm.cmb日割_開始日.SelectedIndex
                 Dim i終了日 As Integer = Me.クライアントForm.cmb日割_終了日.SelectedIndex

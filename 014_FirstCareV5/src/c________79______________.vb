@@ -280,7 +280,7 @@ Public Class c吹き出し_月間_79_看護小規模多機能_短期利用
         Dim myForm As f吹き出し_79_看護小規模多機能_短期利用 = クライアントForm
         Me.InitContorols()
         Me.InitControls_小規模系短期利用(クライアントForm)
-        If データ_週間or月間 = en.吹き出し_週間or月間.週間_吹き出し Then
+        If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
             Me.InitControls_週間()
         Else
             myForm.dateカレンダー.Visible = True

@@ -546,7 +546,7 @@ Public Class c吹き出し_月間_99_保険外
                         End Select
                         ' The price is read back from the displayed label with commas removed. For
                         ' 一時金 that label holds the tax-included amount worked out from num単価本体.
-                        TK = FCLib.ToInt(Replace(.lbl料金._My文字列, ",", ""), True)
+                        TK = FCLib.fc.ToInt(Replace(.lbl料金._My文字列, ",", ""), True)
 
                         .lbl料金本体.Refresh()
                         .lbl料金.Refresh()
@@ -554,7 +554,7 @@ Public Class c吹き出し_月間_99_保険外
                         Select Case 単価計算単位
 
                             Case "3" '一時金
-                                TK = FCLib.ToInt(Replace(.num単価.TextBox1.Text.Trim, ",", ""), True)
+                                TK = FCLib.fc.ToInt(Replace(.num単価.TextBox1.Text.Trim, ",", ""), True)
 
                             Case Else '上記以外
                                 .lbl料金._My文字列 = Format(hc.金額, "##,##0")
@@ -654,7 +654,7 @@ Public Class c吹き出し_月間_99_保険外
 
                                 Case "3" '一時金
                                     TC_total = TC
-                                    TK = FCLib.ToInt(Replace(.lbl料金._My文字列, ",", ""), True)
+                                    TK = FCLib.fc.ToInt(Replace(.lbl料金._My文字列, ",", ""), True)
 
                             End Select
 
@@ -678,7 +678,7 @@ Public Class c吹き出し_月間_99_保険外
 
                                 Case "3" '一時金
                                     TC_total = TC
-                                    TK = FCLib.ToInt(Replace(.num単価.TextBox1.Text.Trim, ",", ""), True)
+                                    TK = FCLib.fc.ToInt(Replace(.num単価.TextBox1.Text.Trim, ",", ""), True)
 
                             End Select
 

@@ -682,7 +682,7 @@ Public Class c吹き出し_月間_A5_通所型サービス
 
         End With
 
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
     End Sub
 
     ''' <summary>
@@ -1030,7 +1030,7 @@ Public Class c吹き出し_月間_A5_通所型サービス
                     For Each w1 In 請求_利用者情報.DB週間プラン_リスト
                         If w1.対象_サービス種類 = w.サービス種類 AndAlso
                             w1.FK_サービス事業所 = w.FK_事業所 Then
-                            .chk事業所評価加算.ToCheckBox_あり(w1.対象_6X_事業所評価)
+                            cVal.ToCheckBox_あり(.chk事業所評価加算, w1.対象_6X_事業所評価)
                             Exit For
                         End If
                     Next
@@ -1039,7 +1039,7 @@ Public Class c吹き出し_月間_A5_通所型サービス
                     For Each w1 In 請求_利用者情報._p予定または実績_月間DBデータ_リスト
                         If w1.対象_サービス種類 = w.サービス種類 AndAlso
                             w1.FK_サービス事業所 = w.FK_事業所 Then
-                            .chk事業所評価加算.ToCheckBox_あり(w1.対象_6X_事業所評価)
+                            cVal.ToCheckBox_あり(.chk事業所評価加算, w1.対象_6X_事業所評価)
                             Exit For
                         End If
                     Next
@@ -1062,7 +1062,7 @@ Public Class c吹き出し_月間_A5_通所型サービス
             '-------------------------------
             Call InvokeScreen2Data()
 
-            Me.m事業所リスト.RefreshJigyosyoList()
+            m事業所リスト.RefreshJigyosyoList()
         End If
     End Sub
 
@@ -1118,7 +1118,7 @@ Public Class c吹き出し_月間_A5_通所型サービス
             End With
 
             Call InvokeScreen2Data()
-            Me.m事業所リスト.RefreshJigyosyoList()
+            m事業所リスト.RefreshJigyosyoList()
         End If
 
     End Sub

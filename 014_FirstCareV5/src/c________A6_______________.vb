@@ -548,10 +548,10 @@ Public Class c吹き出し_月間_A7_通所型サービス独自定率
                 i加算コードList = クライアントForm.My総合事業サービスList.get算定オプションコード()
                 '---------------------------------------------------------------------------------
 
-                If .time開始時間.Text.IsDate Then
+                If Microsoft.VisualBasic.IsDate(.time開始時間.Text) Then
                     i開始日割り = 画面_text開始時間.Text
                 End If
-                If .time終了時間.Text.IsDate Then
+                If Microsoft.VisualBasic.IsDate(.time終了時間.Text) Then
                     i終了日割り = 画面_text終了時間.Text
                 End If
 

@@ -1235,7 +1235,7 @@ Public Class c印刷_実績一覧印刷
                 Dim syozoku As Boolean
                 Dim t住所 As String = ""
                 Dim tTEL As String = ""
-                rec = mCashManager.Get_サービス事業所情報_JigyosyoNo(s, id.支援事業所番号, hh, a事業所名, syozoku, t住所, tTEL, True)
+                mCashManager.Get_サービス事業所情報_JigyosyoNo(s, id.支援事業所番号, hh, a事業所名, syozoku, t住所, tTEL, True)
 
                 cjigyoC = mCashManager.Get_サービス事業所情報_PK_Key(hh)
 
@@ -2028,7 +2028,7 @@ Public Class c印刷_実績一覧印刷
             total = total + ItiranData.課金金額リスト(i3)
         Next
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
         mGokeiKakin += total
     End Sub
 
@@ -2358,7 +2358,7 @@ Public Class c印刷_実績一覧印刷
             total = total + ItiranData.課金金額リスト(i3)
         Next
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
         mGokeiKakin += total
     End Sub
 
@@ -2748,7 +2748,7 @@ Public Class c印刷_実績一覧印刷
         Next
 
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
 
         mGokeiKakin += total
 
@@ -3294,7 +3294,7 @@ Public Class c印刷_実績一覧印刷
             total = total + ItiranData.課金金額リスト(i)
         Next
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
 
         mGokeiKakin += total
     End Sub

@@ -202,7 +202,7 @@ Public Class c登録_自社情報画面
                     Continue For
                 End If
 
-                Dim s60_boo As Boolean = cash.get_TantoService(sb)
+                Dim s60_boo As Boolean = cash.GetTantoService(sb)
                 If s60_boo Then
                     ' The entry shows the office number and its name for this service, and it is
                     ' keyed by the provider's primary key.

@@ -135,7 +135,7 @@ Public Class c印刷_利用者管理表
             '↑既にソートIdで抽出しているはずなので、ここはもう必要ないはず。 @2017/12/30
 
             aRiyosya.印刷ソート用_保険者_被保番号 = Right("000000" & hokensyoInf.HokensyaNo, 6) & Right("0000000000" & hokensyoInf.HihoNo, 10)
-            aRiyosya.印刷用_有効期間_開始 = hokensyoInf.開始日
+            aRiyosya.印刷用_有効期間_開始 = hokensyoInf.kaisiBi(False)
             aRiyosya.印刷用_有効期間_終了 = hokensyoInf.syuryoBi
             ' The label is shortened to fit the care level column.
             If hokensyoInf.Yokaigodo = "事業対象者" Then aRiyosya.印刷用_要介護度 = "事業対象" Else aRiyosya.印刷用_要介護度 = hokensyoInf.Yokaigodo

@@ -44,7 +44,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
         Call s_Setカレンダー無効日_指定要介護度の期間外(cDatポイント.サービス種類)
         ' The own-agency period limit applies only in the authenticated composite or small-scale
         ' editions, and never to 99 types.
-        If fc_.Is複合型サービス版_認証済み OrElse fc_.Is小規模多機能版_認証済み Then
+        If fc_.Is複合型サービス版_認証済み OrElse fc.Is小規模多機能版_認証済み Then
             If Mid(cDatポイント.サービス種類, 1, 2) <> "99" Then
                 Call s_Setカレンダー無効日_自社の居宅支援事業所の期間(
                                     cDatポイント.Is小規模系短期利用スケジュール,
@@ -132,7 +132,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
         m事業所リスト.JigyosyoListOptionSyurui = strサービス種類
         Call m事業所リスト.Renew事業所リスト(True)
 
-        If データ_週間or月間 = en.吹き出し_週間or月間.週間スケジュール Then
+        If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
             '省略
         Else
             ' A start year of 1 is the default Date value and is treated like a null date, so
@@ -174,7 +174,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
             ' In the weekly view with no weekday chosen, both time boxes are cleared when either
             ' time is 00:00. In the monthly view, they are cleared when the start is null or both
             ' times are 00:00.
-            If データ_週間or月間 = en.吹き出し_週間or月間.週間スケジュール Then
+            If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
                 If 週間データ用_曜日 = "" Then
                     If "00:00" = FCLib.fc.d日付関係.時間HM(cDatポイント.サービス開始_日時, False) _
                             OrElse "00:00" = FCLib.fc.d日付関係.時間HM(cDatポイント.サービス終了_日時, False) Then
@@ -286,7 +286,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
         Me.画面_lblMsg.Text = cDatポイント.ErrMsg
 
         Dim oBtn As MyButton
-        If データ_週間or月間 = en.吹き出し_週間or月間.週間スケジュール Then
+        If データ_週間or月間 = en.吹き出し_週間or月間.週間 Then
             If "" <> 週間データ用_曜日 Then
                 Call btn曜日_Click処理(週間データ用_曜日, True)
                 '再度選択方式の曜日情報をセットしなおす処理
@@ -324,7 +324,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
             画面_lbl事業所名称.ForeColor = Color.Blue
         End If
 
-        If データ_週間or月間 = en.吹き出し_週間or月間.月間スケジュール Then
+        If データ_週間or月間 = en.吹き出し_週間or月間.月間 Then
             If Me.画面_給付単位_１ヶ月 IsNot Nothing Then
                 ' On a prorated record, a start day of 99 means no days are chosen, and both
                 ' combos go to index set_default (0). Otherwise the stored days are used directly
@@ -369,7 +369,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
             End If
         End If
 
-        If PropIni_.IsDebug_提供_加減算設定画面を保留 Then
+        If FCLib.PropIni.IsDebug_提供_加減算設定画面を保留 Then
             Me.Is自社スケジュール = False
         End If
 

@@ -7,9 +7,15 @@ Partial Public MustInherit Class c吹き出し_画面_共通
   'カレンダに表示された日付の情報
   '-----------------------------------
 
-  Public WithEvents 画面_給付単位_日割り As RadioButton
-  Public WithEvents 画面_cmb日割_開始日 As ComboBox
-  Public WithEvents 画面_cmb日割_終了日 As ComboBox
+
+  ''' <summary>
+  ''' Debug trace of the provider the click is about to choose (kept for tracing one site's old
+  ''' schedules; it changes nothing).
+  ''' </summary>
+  <System.Diagnostics.Conditional("DEBUG")>
+  Private Sub 若葉台特定旧ソースデバック()
+    System.Diagnostics.Debug.WriteLine(String.Format("吹き出し 事業所選択: {0}", If(jjv2 Is Nothing, "(なし)", jjv2.PK_サービス事業者)))
+  End Sub
 
   Public Overrides Sub カテゴリ別共通リスト_Clicking(ByRef isCancel As Boolean)
 
@@ -365,7 +371,7 @@ EndOfHantei:
                   If t保険番号無し Then
                     ' For medical cover, a day fails only when it has neither an insurance card
                     ' number nor public expense, and only in the monthly view.
-                    If t公費無し AndAlso データ_週間or月間 = FCLib.en.吹き出し_週間or月間.on月間 Then
+                    If t公費無し AndAlso データ_週間or月間 = FCLib.en.吹き出し_週間or月間.月間 Then
                       画面_lblMsg.Text = d & "日は、医療の被保険者証または公費が存在しません"
                       Exit For
                     End If
@@ -376,7 +382,7 @@ EndOfHantei:
 
                 ' In the monthly view, the first day without a care level stops the loop, and days
                 ' already added are kept.
-                If "" = Me.請求_利用者情報().保険証情報.要介護リスト(d) AndAlso データ_週間or月間 = FCLib.en.吹き出し_週間or月間.on月間 Then
+                If "" = Me.請求_利用者情報().保険証情報.要介護リスト(d) AndAlso データ_週間or月間 = FCLib.en.吹き出し_週間or月間.月間 Then
 
                   If mWelnolio_PropIni.IsDebug_訪問看護_医療保険 AndAlso
                       スケジュール_請求_基本.Is保険外サービス Then
@@ -450,7 +456,7 @@ EndOfHantei:
 
               ' The weekly view keeps preventive services only on days at 要支援１, 要支援２ or 事業対象者
               ' level. Other care services skip those days.
-              If データ_週間or月間 = FCLib.en.吹き出し_週間or月間.on週間 Then
+              If データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間 Then
                 If Not Is医療訪問看護処理中 Then
 
                   If Not スケジュール_請求_基本.Is保険外サービス Then
@@ -523,7 +529,7 @@ EndOfHantei:
           画面_lblMsg.Text = "事業所を指定してください"
         End If
       ElseIf "" = 画面_lblMsg.Text Then
-        If データ_週間or月間 = FCLib.en.吹き出し_週間or月間.on週間 Then
+        If データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間 Then
           画面_lblMsg.Text = "曜日を選択してください"
         Else
           画面_lblMsg.Text = "日付を選択してください"

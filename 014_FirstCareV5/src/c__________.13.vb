@@ -68,50 +68,6 @@ Partial Public MustInherit Class c吹き出し_画面_共通
 
     Private m利用者_住所 As String
 
-    Public WithEvents 画面_サービス提供強化加算 As CheckBox
-    Public WithEvents 画面_サービス提供強化加算_なし As RadioButton
-    Public WithEvents 画面_サービス提供強化加算_Ⅰイ As RadioButton
-    Public WithEvents 画面_サービス提供強化加算_Ⅰロ As RadioButton
-    Public WithEvents 画面_サービス提供強化加算_Ⅱ As RadioButton
-    Public WithEvents 画面_サービス提供強化加算_Ⅲ As RadioButton
-    Public WithEvents 画面_中山間地域事業所 As CheckBox
-    Public WithEvents 画面_中山間地域利用者 As CheckBox
-    Public WithEvents 画面_事業所提供地域 As Panel
-    Public WithEvents 画面_減算指定_なし As RadioButton
-    Public WithEvents 画面_減算指定_職員欠員 As RadioButton
-    Public WithEvents 画面_減算指定_定員超過 As RadioButton
-    Public WithEvents 画面_若年性認知症利用者受入加算 As CheckBox
-    Public WithEvents 画面_送迎加算_なし As RadioButton
-    Public WithEvents 画面_送迎加算_送迎 As RadioButton
-    Public WithEvents 画面_短期_居住の種類 As ComboBox
-    Public WithEvents 画面_短期_ユニットケア未体制 As CheckBox
-    Public WithEvents 画面_短期_療養食加算 As CheckBox
-    Public WithEvents 画面_短期_夜勤職員の勤務条件_基準型 As RadioButton
-    Public WithEvents 画面_短期_夜勤職員の勤務条件_減算型 As RadioButton
-    Public WithEvents 画面_短期_夜勤職員の勤務条件_加算型Ⅰ As RadioButton
-    Public WithEvents 画面_短期_夜勤職員の勤務条件_加算型Ⅱ As RadioButton
-    Public WithEvents 画面_短期_夜勤職員の勤務条件_加算型Ⅲ As RadioButton
-    Public WithEvents 画面_短期_夜勤職員の勤務条件_加算型Ⅳ As RadioButton
-    Public WithEvents 画面_短期_夜勤職員配置加算 As CheckBox
-    Public WithEvents 画面_短期_認知症専門ケア加算_なし As RadioButton
-    Public WithEvents 画面_短期_認知症専門ケア加算_Ⅰ As RadioButton
-    Public WithEvents 画面_短期_認知症専門ケア加算_Ⅱ As RadioButton
-    Public WithEvents 画面_短期_重度認知症疾患療養体制加算_なし As RadioButton
-    Public WithEvents 画面_短期_重度認知症疾患療養体制加算_Ⅰ As RadioButton
-    Public WithEvents 画面_短期_重度認知症疾患療養体制加算_Ⅱ As RadioButton
-    Public WithEvents 画面_同一建物居住減算 As CheckBox
-    Public WithEvents 画面_介護職員処遇改善加算_なし As RadioButton
-    Public WithEvents 画面_介護職員処遇改善加算_Ⅰ As RadioButton
-    Public WithEvents 画面_介護職員処遇改善加算_Ⅱ As RadioButton
-    Public WithEvents 画面_介護職員処遇改善加算_Ⅲ As RadioButton
-    Public WithEvents 画面_介護職員処遇改善加算_Ⅳ As RadioButton
-    Public WithEvents 画面_介護職員処遇改善加算_Ⅴ As RadioButton
-    Public WithEvents 画面_介護職員等特定処遇改善加算_なし As RadioButton
-    Public WithEvents 画面_介護職員等特定処遇改善加算_Ⅰ As RadioButton
-    Public WithEvents 画面_介護職員等特定処遇改善加算_Ⅱ As RadioButton
-    Public WithEvents 画面_介護職員等特定処遇改善加算 As Panel
-    Public WithEvents 画面_生活機能向上連携加算 As CheckBox
-    Public WithEvents 画面_生活相談員配置等加算 As CheckBox
 
     Public Overridable Sub 事業所選択後の共通の事業所情報セット()
         '  セット前に押さえておかないと、Click Event が発生して、初回加算状態を変えてしまう？？
@@ -180,7 +136,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
             mLbl.Refresh()
             mLbl.Parent.Refresh()
             ' Takes the first entry, so the returned list needs at least one item.
-            mツールチップ用_事業所の提供地域文字列 = jjv2.Getサービス提供地域リスト(True).Item(0)
+            mツールチップ用_事業所の提供地域文字列 = jjv2.Getサービス提供地域リスト(True)(0)
             事業所情報デフォルト値_Is中山間地域利用者 = m利用者.Is中山間地域に居住 AndAlso Not mIs事業所は利用者の提供地域内
 
         End If

@@ -2,10 +2,10 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Windows.Forms
-Imports FirstCareV5.FCLib
-Imports FirstCareV5.FCLib.fc
-Imports FirstCareV5.FCLib.fc.d日付関係
-Imports FirstCareV5.FCLib.mAdo
+Imports FCLib
+Imports FCLib.fc
+Imports FCLib.fc.d日付関係
+Imports FCLib.mAdo
 
 Partial Public MustInherit Class c吹き出し_画面_共通
     Inherits c画面_基本

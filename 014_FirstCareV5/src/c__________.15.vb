@@ -3,13 +3,6 @@ Imports FCLib
 Partial Public MustInherit Class c吹き出し_画面_共通
     Inherits c画面_基本
 
-    Public WithEvents 画面_通所_送迎減算_なし As RadioButton
-    Public WithEvents 画面_通所_送迎減算_送迎 As RadioButton
-    Public WithEvents 画面_通所_送迎減算_迎えのみ As RadioButton
-    Public WithEvents 画面_通所_送迎減算_送りのみ As RadioButton
-    Public WithEvents 画面_同一建物居住減算_なし As RadioButton
-    Public WithEvents 画面_同一建物居住減算_20人以上 As RadioButton
-    Public WithEvents 画面_同一建物居住減算_50人以上 As RadioButton
 
 
 #Region "訪問系"
@@ -246,7 +239,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
         '
 
         Dim mData As c請求_基本 = スケジュール_請求_基本()
-        Dim iCash保険証 As cCashHokensyo = mCashManager.Get利用者情報(Me.請求_利用者情報.FK_利用者()).GetHokensyoInf(Me.請求_利用者情報.請求年月_月初(), False, "")
+        Dim iCash保険証 As cCashHokensyo = mCashManager.Get利用者情報(Me.請求_利用者情報.FK_利用者).GetHokensyoInf(Me.請求_利用者情報.請求年月_月初, False, "")
         '
         Dim iEnable日付() As Boolean
         Dim iBK_選択日() As Boolean
@@ -263,7 +256,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
         Me.画面_dateカレンダー._My無効日付リスト = iEnable日付
         Me.s_Setカレンダー無効日_指定要介護度の期間外(mData.サービス種類)
         iEnable日付 = Me.画面_dateカレンダー._My無効日付リスト
-        iCash保険証 = mCashManager.Get利用者情報(Me.請求_利用者情報.FK_利用者()).GetHokensyoInf(Me.請求_利用者情報.請求年月_月初(), False, "")
+        iCash保険証 = mCashManager.Get利用者情報(Me.請求_利用者情報.FK_利用者).GetHokensyoInf(Me.請求_利用者情報.請求年月_月初, False, "")
         iMap = Me.請求_利用者情報.保険証情報.月内_自社の居宅支援事業所マップ
         Dim bIs自社 As Boolean
         '

@@ -596,7 +596,7 @@ Public MustInherit Class c一覧表示_基本クラス
                         List_Button(ix).Enabled = False
                     End If
                 End If
-                List_Button(ix)._Myフォーカス_表面色 = FCLib.PropIni_.SS_FaceColorの薄くした色(List_id(ix), False)
+                List_Button(ix)._Myフォーカス_表面色 = PropIni_.SS_FaceColorの薄くした色(List_id(ix), False)
 
 
             Next
@@ -1324,7 +1324,7 @@ Public MustInherit Class c一覧表示_基本クラス
                     Exit Sub
             End Select
 
-            Using New FCLib.cWaitカーソル(Me.Getフォーム_クライアント, True) '中でlist.sortを実行
+            Using New cWaitカーソル(Me.Getフォーム_クライアント, True) '中でlist.sortを実行
 
                 '------------------------------
                 '項目の書き方を変える。

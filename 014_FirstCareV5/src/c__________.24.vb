@@ -1,3 +1,4 @@
+Imports FirstCareV5.FcExtensions
 Imports FCLib
 
 Partial Public Class c登録_初期値情報画面

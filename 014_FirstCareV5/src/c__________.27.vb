@@ -49,6 +49,15 @@ Public Class c登録_飲食品軽減税率
     End Sub
 
     ''' <summary>
+    ''' Leaves the form's place to Run: a manual start position, so showing it does not move it
+    ''' before Dispatchクライアント sets the client rectangle.
+    ''' </summary>
+    Private Sub InitializeFormSizeLocation(ByVal f As Form)
+        f.StartPosition = FormStartPosition.Manual
+    End Sub
+
+
+    ''' <summary>
     ''' 各種ハンドラの追加処理を行う
     ''' </summary>
     ''' <remarks></remarks>
@@ -268,7 +277,7 @@ Public Class c登録_飲食品軽減税率
         Me.SetForm保存ボタン(False)
         ' The cached reduced-rate data is reloaded after every save attempt, including when saved
         ' is False.
-        Me.mCashManager.Load軽減税率計算情報()
+        mCashManager.Load軽減税率計算情報()
 
         Return saved
     End Function

@@ -119,7 +119,7 @@ Public Class c利用者_公費画面
         クライアントForm.cmb保険者番号.Parent.Visible = False
         クライアントForm.cmb被保険者番号.Parent.Visible = False
 
-        Me.初期状態_コントロール全有効化()
+        Me.初期状態_コントロール全有効化(True)
 
         クライアントForm.lst公費.Parent.Enabled = (クライアントForm.lst公費.List.Count > 0)
         bcShow利用者パネル(mFirstCare_共通情報.Selected利用者Key)
@@ -362,7 +362,7 @@ Public Class c利用者_公費画面
                         If plan実績 = en.プランまたは実績.実績 Then find月間情報 = String.Format("[FK_実績_メイン] = '{0}'", i月間control.PK_XXメイン) ' T_月間スケジュール_SC.FK_実績_メイン に入っているキー
 
                         Dim i月間スケジュール_List = New List(Of c月間DB_データ)
-                        For Each ourjikkousc As cAdo In New SelectAll(c月間DB_データ.get__TBL名(plan実績), find月間情報, "", fc.AdoObj_Seq)
+                        For Each ourjikkousc As cAdo In New SelectAll(c月間DB_データ._TBL名(plan実績), find月間情報, "", fc.AdoObj_Seq)
                             Dim i月間スケジュール = New c月間DB_データ
                             i月間スケジュール.LoadData_Ado(ourjikkousc, plan実績)
                             i月間スケジュール_List.Add(i月間スケジュール)

@@ -358,28 +358,28 @@ Public Class c予防計画書_基本情報1
         ' Every copied sheet gets a new 更新キー so it does not share the source plan's key.
         mData2.更新キー = Guid.NewGuid.ToString
 
-        mData2.SaveData()
+        mData2.SaveData(True)
         mData3.FK_計画_基準 = mData.PK_計画_基準
         mData3.FK_利用者 = mData.FK_利用者
         mData3.計画変更日 = mData.計画基準日
         mData3.計画書番号 = mData.計画書番号
         mData3.更新キー = Guid.NewGuid.ToString
 
-        mData3.SaveData()
+        mData3.SaveData(True)
         mData4.FK_計画_基準 = mData.PK_計画_基準
         mData4.FK_利用者 = mData.FK_利用者
         mData4.計画変更日 = mData.計画基準日
         mData4.計画書番号 = mData.計画書番号
         mData4.更新キー = Guid.NewGuid.ToString
 
-        mData4.SaveData()
+        mData4.SaveData(True)
         mData5.FK_計画_基準 = mData.PK_計画_基準
         mData5.FK_利用者 = mData.FK_利用者
         mData5.計画変更日 = mData.計画基準日
         mData5.計画書番号 = mData.計画書番号
         mData5.更新キー = Guid.NewGuid.ToString
 
-        mData5.SaveData()
+        mData5.SaveData(True)
         ' Sheets 2 to 5 are saved on every new plan, but the weekly plan only when copying.
         If Me.Is複写 Then
             Dim wk As New List(Of c週間DB_計画書)
@@ -403,19 +403,17 @@ Public Class c予防計画書_基本情報1
                 cデータ_計画書_計画書3.計画書_週間リスト.Add(d)
             Next
 
-            mData6.SaveData()
+            mData6.SaveData(True)
         End If
     End Sub
 
     Private Sub CreateInfo()
-        With mFirstCare_共通情報
-            cr = mCashManager.Get利用者情報(.Selected利用者Key)
-            ' The same date is compared at 415. An insurance end date equal to it leaves 有効TO as
-            ' it was.
-            ch = cr.GetHokensyoInf(#12/31/2099#)
-            mCashManager.Get_サービス事業所情報_PK_Key(ch.JigyosyoNo43_Jno_1 + "_0", jjV2)
-            mCashManager.Get_サービス事業所情報_PK_Key(ch.HokatuJigyosyoNo, Houkatsu)
-        End With
+        cr = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
+        ' The same date is compared at 415. An insurance end date equal to it leaves 有効TO as
+        ' it was.
+        ch = cr.GetHokensyoInf(#12/31/2099#)
+        mCashManager.Get_サービス事業所情報_PK_Key(ch.JigyosyoNo43_Jno_1 + "_0", jjV2)
+        mCashManager.Get_サービス事業所情報_PK_Key(ch.HokatuJigyosyoNo, Houkatsu)
     End Sub
 
     Private Sub クライアントForm_現在情報複写Click(sender As System.Object, e As System.EventArgs)
@@ -453,7 +451,7 @@ Public Class c予防計画書_基本情報1
             End If
             .cmb要介護度.Text = ch.Yokaigodo
             .date認定年月日._My日付 = ch.NinteiBi
-            .Date有効FROM._My日付 = ch.Hihokensyasiteibi
+            .Date有効FROM._My日付 = ch.kaisiBi
             If ch.syuryoBi <> #12/31/2099# Then
                 .Date有効TO._My日付 = ch.syuryoBi
             End If

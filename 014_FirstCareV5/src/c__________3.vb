@@ -219,7 +219,7 @@ Public Class c計画書_居宅_計画書3
                 Dim サービス種類FCコントロールList() As MyButton = {.btn種類_11, .btn種類_12, .btn種類_13, .btn種類_14, .btn種類_15, .btn種類_16,
                                                       .btn種類_31, .btn種類_71, .btn種類_72, .btn種類_73, .btn種類_73_15, .btn種類_73_11,
                                                       .btn種類_73_21, .btn種類_78}
-                If FCLib.FC.Is複合型サービス版_認証済み Then
+                If fc_.Is複合型サービス版_認証済み Then
                     ''77 訪問リハ、居宅療養、夜間訪問、認知通所、定期巡回　適用外
                     ''     訪問看護はサービスダイアログで対応＜週間計画書２－５．２－６＞
                     ''
@@ -252,7 +252,7 @@ Public Class c計画書_居宅_計画書3
                     c.Top = w_Day_Top
                     w_Day_Top += c.Height + 4
 
-                    If FCLib.FC.Is複合型サービス版_認証済み Then
+                    If fc_.Is複合型サービス版_認証済み Then
                         ''
                         Dim sno As Integer = 77
                         If c.Equals(.btn種類_73_11) Then
@@ -567,7 +567,7 @@ Public Class c計画書_居宅_計画書3
                     Dim fc_ As String = Space(3)
                     If P.Is小規模多機能計画 Then
                         fc_ = "小:"
-                        If FCLib.FC.Is複合型サービス版_認証済み Then
+                        If Global.FirstCareV5.fc_.Is複合型サービス版_認証済み Then
                             fc_ = Replace(fc_, "小", "看")
                         End If
                     End If
@@ -924,7 +924,7 @@ Public Class c計画書_居宅_計画書3
 
             Dim sv_種類 As String = s
             If FCLib.fc.Is小規模多機能版_認証済み AndAlso Me.m小規模多機能サービス種別 <> en.小規模多機能サービス種別.未定義 Then
-                sv_種類 = Format(FCLib.c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(sv_種類)), "00")
+                sv_種類 = Format(c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(sv_種類)), "00")
             End If
             ' In the combined-service edition, 73 and 75 are merged into 77.
             If fc_.Is複合型サービス版_認証済み Then
@@ -956,7 +956,7 @@ Public Class c計画書_居宅_計画書3
                 w_message = s
                 If FCLib.fc.Is小規模多機能版_認証済み AndAlso Me.m小規模多機能サービス種別 <> en.小規模多機能サービス種別.未定義 Then
                     .小規模多機能_サービス種別 = c共通_各サービス.小規模多機能.予定管理色サービス種類To小規模多機能サービス種別(FCLib.fc.ToInt(s))
-                    w_message = Format(FCLib.c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(s)), "00")
+                    w_message = Format(c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(s)), "00")
                     .Is小規模多機能_宿泊スケジュール = (.小規模多機能_サービス種別 = en.小規模多機能サービス種別.宿泊)
                 End If
             End With
@@ -1191,7 +1191,7 @@ Public Class c計画書_居宅_計画書3
                 If FCLib.fc.Is小規模多機能版_認証済み Then
                     If Me.m小規模多機能サービス種別 <> en.小規模多機能サービス種別.未定義 Then
                         .対象_7X_小規模多機能_サービス種別 = c共通_各サービス.小規模多機能.Get小規模多機能サービス名(Me.m小規模多機能サービス種別)
-                        .対象_サービス種類 = FCLib.c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(.対象_サービス種類)).ToString
+                        .対象_サービス種類 = c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(.対象_サービス種類)).ToString
                         Me.m小規模多機能サービス種別 = FCLib.en.小規模多機能サービス種別.未定義
                         If FCLib.en.小規模多機能サービス種別.宿泊 = Me.m小規模多機能サービス種別 Then
                             clickObj.サービス開始日時 = DateJp.CDate("2099-01-01 0:00")
@@ -1221,7 +1221,7 @@ Public Class c計画書_居宅_計画書3
                 .対象_曜日 = clickObj.対象_曜日
                 .更新キー = clickObj.更新キー
                 ''
-                Dim sv As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key()
+                Dim sv As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(Nothing)
                 ''
                 FCLib.PropLog.Debug週間計画書Log("週間計画書 サービスダイアログ 表示 呼び出し直前▼▼▼▼▼▼")
                 ''複合型サービスでは訪問看護に"77"サービス種類を１つにまとめている。input frmは"73"固定なため
@@ -1598,7 +1598,7 @@ Public Class c計画書_居宅_計画書3
                         Dim w_内容 As String = String.Format(" ({0}) {1}{2}{3}", _
                                         Mid(item.対象_曜日, 1, 1), w_start, isNoT乗降, w_end, "")
 
-                        If fc_.Is小規模多機能版_認証済み Then
+                        If fc.Is小規模多機能版_認証済み Then
                             If "73" = w_サービス種類 _
                                 OrElse "75" = w_サービス種類 _
                                 OrElse "77" = w_サービス種類 Then

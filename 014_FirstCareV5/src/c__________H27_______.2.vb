@@ -298,8 +298,8 @@ Public Class c提供サービス計画書_H27通所介護計画書
                             Not String.IsNullOrWhiteSpace(d.PK_サービス事業者) AndAlso
                             Not String.IsNullOrWhiteSpace(d.有効フラグ) AndAlso
                             (
-                               d.GetTantoService(en_TantoServiceShu.予防支援) OrElse
-                               d.GetTantoService(en_TantoServiceShu.居宅介護支援)
+                               d.GetTantoService(en.サービス種類.介護予防支援) OrElse
+                               d.GetTantoService(en.サービス種類.居宅介護支援)
                             )
                 ).ToList.ForEach(Sub(d)
 
@@ -307,10 +307,10 @@ Public Class c提供サービス計画書_H27通所介護計画書
                                      ' name. An office offering 予防支援, alone or together with
                                      ' 居宅介護支援, is listed under its 予防支援 name. The key is always
                                      ' PK_サービス事業者.
-                                     If d.GetTantoService(en_TantoServiceShu.予防支援) = False And d.GetTantoService(en_TantoServiceShu.居宅介護支援) Then
-                                         .Items.Add(New cComboData(d.GetKobetuMeisyo(en_TantoServiceShu.居宅介護支援), d.PK_サービス事業者))
+                                     If d.GetTantoService(en.サービス種類.介護予防支援) = False And d.GetTantoService(en.サービス種類.居宅介護支援) Then
+                                         .Items.Add(New cComboData(d.GetKobetuMeisyo(en.サービス種類.居宅介護支援), d.PK_サービス事業者))
                                      Else
-                                         .Items.Add(New cComboData(d.GetKobetuMeisyo(en_TantoServiceShu.予防支援), d.PK_サービス事業者))
+                                         .Items.Add(New cComboData(d.GetKobetuMeisyo(en.サービス種類.介護予防支援), d.PK_サービス事業者))
                                      End If
                                  End Sub)
 
@@ -350,7 +350,7 @@ Public Class c提供サービス計画書_H27通所介護計画書
 
         ado = fc.AdoObj_Seq
 
-        Me.mData.FK_利用者 = Me.mFirstCare_共通情報.Selected利用者Key
+        Me.mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         Me.mData.利用者_氏名 = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key).simei
         Me.mData.前回作成日 = Get通所介護計画書_前回作成日(ado, mFirstCare_共通情報.Selected利用者Key)
         Me.mData.計画作成者 = PropRes.LoginUserName

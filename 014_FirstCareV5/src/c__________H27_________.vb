@@ -499,7 +499,7 @@ Public Class c提供サービス計画書_H27通所介護計画書評価
 
                 ' The evaluation text is stored through EncodeChar. The row-click path reverses
                 ' this with DecodeChar before showing it.
-                mData.mListデータ_提供内容(c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 - 1).評価_効果満足度 = EncodeChar(.tb提供内容評価.Text, True)
+                mData.mListデータ_提供内容(c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 - 1).評価_効果満足度 = fc.s文字関係.EncodeChar(.tb提供内容評価.Text, True)
             End If
 
             mData.再評価日 = .SMyDate再評価日._My日付
@@ -567,7 +567,7 @@ Public Class c提供サービス計画書_H27通所介護計画書評価
                     Case "未達成" : .rdo未達成.Checked = True
                     Case Else : .rdo達成.Checked = False : .rdo達成一部.Checked = False : .rdo未達成.Checked = False
                 End Select
-                .tb提供内容評価.Text = DecodeChar(mData.mListデータ_提供内容(c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 - 1).評価_効果満足度, True)
+                .tb提供内容評価.Text = fc.s文字関係.DecodeChar(mData.mListデータ_提供内容(c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 - 1).評価_効果満足度, True)
             End If
 
             ' The header fields are copied from the screen into mData before the base call, so the
@@ -630,7 +630,7 @@ Public Class c提供サービス計画書_H27通所介護計画書評価
                 mData.mListデータ_提供内容(c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 - 1).評価_達成 = ""
             End If
 
-            mData.mListデータ_提供内容(c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 - 1).評価_効果満足度 = DecodeChar(.tb提供内容評価.Text, True)
+            mData.mListデータ_提供内容(c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 - 1).評価_効果満足度 = fc.s文字関係.DecodeChar(.tb提供内容評価.Text, True)
         End With
 
 

@@ -159,7 +159,7 @@ Public Class cデータ_ガイドラインN0605_医療健康
     ''' <summary>
     ''' Returns a fresh, empty instance bound to this section's table name.
     ''' </summary>
-    Public Function Createデータインスタンス() As cデータ_基本
+    Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_計画書系_新規_複写_関連データ有.Createデータインスタンス
         Return New cデータ_ガイドラインN0605_医療健康()
     End Function
     ''' <summary>

@@ -115,8 +115,8 @@ Partial Public Class c医療_請求_利用者情報
                         '--------------------------------
                         '前月に跨がるスケジュールの検索
                         str前月同週SQL = Mid(.FK_メイン, 1, 9).Replace("'", "''") & FCLib.fc.d日付関係.西暦YM_Int(dt週初日)
-                        str訪問記録_TBL名 = c医療_請求_月単位情報.get__TBL名(予定または実績)
-                        str訪問記録_Key名 = c医療_月間DB_データ.get__TBL名(予定または実績)
+                        str訪問記録_TBL名 = c医療_請求_月単位情報._TBL名(予定または実績)
+                        str訪問記録_Key名 = c医療_月間DB_データ._TBL名(予定または実績)
 
                         ' B is the visit table and A is the monthly table. Rows count only when
                         ' A's state is not the one passed in as {3}, neither side is marked

@@ -930,4 +930,187 @@ Partial Public Class c印刷_利用提供票_別表
     End Sub
 
 
+    '=========================================================
+    ' Slip header (サービス利用票 / サービス提供票), written from its callers in this class and in
+    ' c印刷_提供票_実績報告 and from the attachment header (print利用提供票_別表_印刷_ヘッダと明細とフッタ): the
+    ' month, title and creation date on top, then four rows of insurance, user and office data
+    ' above the detail table, which starts at top 540.
+    '=========================================================
+
+    ''' <summary> The header of one slip page for the billing data of one user. </summary>
+    Public Sub Print利用提供票_印刷_ヘッダ(ByVal isプランまたは実績 As en.プランまたは実績, ByVal is利用票または提供票 As en.利用票または提供票,
+                                         ByVal i請求データ As c請求_利用者情報, ByVal pageDataList As List(Of c印刷_Cell), ByVal is送信票 As Boolean,
+                                         ByVal Is予防 As Boolean, ByVal is連携 As Boolean, ByVal i連携_加入者ID As String, ByVal Is事業対象者 As Boolean,
+                                         ByVal i宛先事業所名 As String)
+        s_Print利用提供票_ヘッダ(isプランまたは実績, is利用票または提供票, i請求データ, pageDataList, Is予防, Is事業対象者, is連携, i連携_加入者ID, i宛先事業所名)
+    End Sub
+
+    Friend Shared Sub s_Print利用提供票_ヘッダ(ByVal isプランまたは実績 As en.プランまたは実績, ByVal is利用票または提供票 As en.利用票または提供票,
+                                             ByVal i請求データ As c請求_利用者情報, ByVal pageDataList As List(Of c印刷_Cell),
+                                             ByVal Is予防 As Boolean, ByVal Is事業対象者 As Boolean, ByVal is連携 As Boolean, ByVal i連携_加入者ID As String,
+                                             ByVal i宛先事業所名 As String)
+        Const テーブル幅 As Integer = 2690
+        Dim 背景色 As System.Drawing.Color = System.Drawing.Color.FromArgb(212, 212, 212)
+        Dim hk As c請求_保険証情報 = i請求データ.保険証情報
+        Dim c As c印刷_Cell
+
+        ' Creation date, top right.
+        c = New c印刷_Cell()
+        pageDataList.Add(c)
+        With c
+            .Copies = 1
+            If is連携 Then .prefix = i連携_加入者ID
+            If PropRes.印刷設定_居宅サービス計画_枠外作成年月日 <> DateTime.MinValue Then
+                .Text1 = fc.d日付関係.__和暦YMD_MyDate内部用(PropRes.印刷設定_居宅サービス計画_枠外作成年月日, PropRes.印刷設定_枠外作成日タイトル)
+            Else
+                .Text1 = PropRes.印刷設定_枠外作成日タイトル & " 　　     年     月     日"
+            End If
+            .FontName = "ＭＳ ゴシック"
+            .Fontsize = 10
+            .TextAlignH = en.印刷セル_テキスト印刷位置.右側
+            .left = 2000
+            .top = 0
+            .width = 720
+            .height = 50
+            .NoFrame = True
+        End With
+
+        ' Month, top left.
+        c = New c印刷_Cell()
+        pageDataList.Add(c)
+        With c
+            .Text1 = fc.d日付関係.__和暦YM_MyDate内部用(PropRes.DlgPrintTaisyoNengetu) & "分"
+            .FontName = "ＭＳ ゴシック"
+            .Fontsize = 13
+            .FontBold = True
+            .TextAlignH = en.印刷セル_テキスト印刷位置.左側
+            .TextAlignV = en.印刷セル_テキスト印刷位置.縦中央
+            .left = If(is利用票または提供票 = en.利用票または提供票.サービス提供票 AndAlso Not String.IsNullOrEmpty(i宛先事業所名), 1000, 0)
+            .top = 70
+            .width = 0
+            .height = 0
+        End With
+
+        ' Addressee of a provider slip.
+        If is利用票または提供票 = en.利用票または提供票.サービス提供票 AndAlso Not String.IsNullOrEmpty(i宛先事業所名) Then
+            c = New c印刷_Cell()
+            pageDataList.Add(c)
+            With c
+                .Text1 = i宛先事業所名 & "　様"
+                .FontName = "ＭＳ Ｐゴシック"
+                .Fontsize = 10
+                .FontBold = True
+                .TextAlignH = en.印刷セル_テキスト印刷位置.左側
+                .WithUnderLine = 4
+                .NoFrame = True
+                .left = 0
+                .top = 70
+                .width = 0
+                .height = 0
+            End With
+        End If
+
+        ' Title.
+        c = New c印刷_Cell()
+        pageDataList.Add(c)
+        With c
+            Dim t As String
+            If is利用票または提供票 = en.利用票または提供票.サービス利用票 Then
+                t = "サービス利用票（兼居宅サービス計画）"
+            ElseIf fc.Isサービス提供モード Then
+                t = If(isプランまたは実績 = en.プランまたは実績.プラン, "サービス提供票（実績報告）", "サービス提供票（登録内容確認用）")
+            Else
+                t = "サービス提供票"
+            End If
+            If Is事業対象者 Then
+                t = "介護予防・生活支援サービス事業" & t
+            ElseIf Is予防 Then
+                t = "介護予防" & t
+            End If
+            .Text1 = t
+            .FontName = "ＭＳ ゴシック"
+            .Fontsize = 13
+            .FontBold = True
+            .TextAlignH = en.印刷セル_テキスト印刷位置.左側
+            .TextAlignV = en.印刷セル_テキスト印刷位置.縦中央
+            .left = 1400
+            .top = 70
+            .width = 0
+            .height = 0
+        End With
+
+        ' 試算 marker.
+        If CStr(PropRes.DlgPrintTaisyoPlanJotai) = "試算" Then
+            c = New c印刷_Cell()
+            pageDataList.Add(c)
+            With c
+                .FontColor = Color.Red
+                .Text1 = "【試算】"
+                .FontName = "ＭＳ ゴシック"
+                .Fontsize = 9
+                .TextAlignH = en.印刷セル_テキスト印刷位置.左側
+                .left = 10
+                .top = 30
+                .width = 0
+                .height = 0
+            End With
+        End If
+
+        ' The four rows of the header table.
+        Dim 保険者名 As String = ""
+        If mCashManager.mHokensyaJoho IsNot Nothing Then
+            For Each h As cデータ_保険者 In mCashManager.mHokensyaJoho
+                If h IsNot Nothing AndAlso h.保険者番号 = hk.保険者番号 Then 保険者名 = h.保険者名 : Exit For
+            Next
+        End If
+        Dim 要介護度 As String = If(String.IsNullOrEmpty(i請求データ.試算時の指定_要介護度), hk.月内_最高要介護度, i請求データ.試算時の指定_要介護度)
+        Dim 変更後 As String = ""
+        If hk.月途中_変更日 > 0 AndAlso hk.月末の要介護度 <> 要介護度 Then 変更後 = hk.月末の要介護度 & "　（" & hk.月途中_変更日 & "日）"
+        Dim 支援事業所 As String
+        Dim 担当者 As String
+        If Is予防 OrElse Is事業対象者 Then
+            支援事業所 = hk.月末の包括支援センター_事業所名
+            担当者 = hk.月末の包括支援センター_事業所担当者名
+        Else
+            支援事業所 = hk.月末の居宅サービス計画_事業所名
+            担当者 = hk.月末の居宅サービス計画_事業所担当者名
+        End If
+        If String.IsNullOrEmpty(担当者) Then 担当者 = i請求データ.ケアマネージャ_氏名
+
+        Dim 行 As String()() = {
+            New String() {"保険者番号", hk.保険者番号, "保険者名", 保険者名, "居宅介護支援事業者" & vbCrLf & "事業所名・担当者名", 支援事業所 & vbCrLf & 担当者},
+            New String() {"被保険者番号", m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, hk.被保険者番号, 0), "フリガナ" & vbCrLf & "被保険者氏名", i請求データ.氏名_フリガナ & vbCrLf & m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, i請求データ.氏名, 0), "届出年月日", If(FCLib.mAdo.isNullDate(hk.月末の居宅サービス計画_届出年月日), "", fc.d日付関係.和暦YMD(hk.月末の居宅サービス計画_届出年月日, False))},
+            New String() {"生年月日", If(FCLib.mAdo.isNullDate(i請求データ.生年月日), "", fc.d日付関係.和暦YMD(i請求データ.生年月日, False)), "性別", i請求データ.性別, "要介護状態区分" & vbCrLf & "（変更後・変更日）", 要介護度 & If(変更後 = "", "", vbCrLf & 変更後)},
+            New String() {"区分支給限度" & vbCrLf & "基準額", Format(hk.月内_最高支給限度額, "#,##0") & " 単位/月", "限度額" & vbCrLf & "適用期間",
+                          If(FCLib.mAdo.isNullDate(hk.月末の印刷用_認定有効期間_開始), "", fc.d日付関係.和暦YM(hk.月末の印刷用_認定有効期間_開始, False)) & " ～ " &
+                          If(FCLib.mAdo.isNullDate(hk.月末の印刷用_認定有効期間_終了), "", fc.d日付関係.和暦YM(hk.月末の印刷用_認定有効期間_終了, False)),
+                          "前月までの短期" & vbCrLf & "入所利用日数", i請求データ.短期系日数_前月までの利用日数 & " 日"}
+        }
+        Dim 幅 As Integer() = {250, 400, 250, 700, 350, 740}
+        Dim top As Integer = 150
+        For Each r As String() In 行
+            Dim left As Integer = 0
+            For k As Integer = 0 To r.Length - 1
+                c = New c印刷_Cell()
+                pageDataList.Add(c)
+                With c
+                    Dim lines As String() = Split(If(r(k), ""), vbCrLf)
+                    .Text1 = lines(0)
+                    If lines.Length > 1 Then .Text2 = lines(1)
+                    .FontName = "ＭＳ ゴシック"
+                    .Fontsize = If(k Mod 2 = 0, 8, 10)
+                    .TextAlignH = If(k Mod 2 = 0, en.印刷セル_テキスト印刷位置.中央寄せ, en.印刷セル_テキスト印刷位置.左側)
+                    .TextAlignV = en.印刷セル_テキスト印刷位置.縦中央
+                    If k Mod 2 = 0 Then .BackColor = 背景色
+                    .left = left
+                    .top = top
+                    .width = If(k = r.Length - 1, テーブル幅 - left, 幅(k))
+                    .height = 90
+                End With
+                left += 幅(k)
+            Next
+            top += 90
+        Next
+    End Sub
+
 End Class

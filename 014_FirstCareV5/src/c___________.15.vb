@@ -16,7 +16,7 @@ Partial Public Class c印刷_利用提供票_別表
                     If targetOfリスト(0)(False).FK_事業所 = iデータ(False).FK_事業所 Then
 
                         Dim c単位数の合計値_forループ = New cFor(Of c請求_利用者情報.提供票_予定と実績_マージ後の１行)(targetOfリスト)
-                        For Each data In c単位数の合計値_forループ
+                        For Each data As c請求_利用者情報.提供票_予定と実績_マージ後の１行 In c単位数の合計値_forループ
 
                             Dim iキー1 As String = ""
                             iキー1 = iキー1 & FCLib.fc.d日付関係.西暦YMD(iデータ(False).サービス開始_日時)
@@ -119,7 +119,7 @@ Partial Public Class c印刷_利用提供票_別表
                     ' Every Insert is followed by Exit For, so iteration never continues over the
                     ' list it has just changed.
                     Dim c単位数の合計値_forループ = New cFor(Of c請求_利用者情報.提供票_予定と実績_マージ後の１行)(targetOfリスト)
-                    For Each data In c単位数の合計値_forループ
+                    For Each data As c請求_利用者情報.提供票_予定と実績_マージ後の１行 In c単位数の合計値_forループ
 
 
                         ' This gives the order within a group: ordinary rows first, then

@@ -431,6 +431,25 @@ Partial Public Class c印刷_利用提供票_別表
     End Class
 
 
+    ''' <summary>
+    ''' Which sheet a page group belongs to. The TelmeVik print path names the two plan sheets by
+    ''' recipient: 利用者への交付用 is the 利用票 and 提供事業所への交付用 is the 提供票.
+    ''' </summary>
+    Public Enum 帳票種別
+        利用票
+        提供票
+        予定カレンダー
+        予定表
+        利用者への交付用 = 利用票
+        提供事業所への交付用 = 提供票
+    End Enum
+
+    ''' <summary> Main sheet or its attached table (別表). </summary>
+    Public Enum 表種別
+        本表
+        別表
+    End Enum
+
     Public Structure GroupKey
         Private ReadOnly _請求利用者情報 As c請求_利用者情報
         Private ReadOnly _帳票種別 As 帳票種別
@@ -589,11 +608,28 @@ Partial Public Class c印刷_利用提供票_別表
                 Return c請求_基本.Get予防To居宅_サービス種類_総合事業To介護(サービス種類_保険外変換)
             End Get
         End Property
+
+        Public Sub New()
+        End Sub
+
+        ''' <summary> The office (after the out-of-insurance conversion) and service type of one attachment row. </summary>
+        Public Sub New(ByVal _RC As c請求_基本)
+            PK_事業所 = _RC.FK_事業所_保険外変換
+            事業所番号 = _RC.事業所番号_保険外変換
+            サービス種類 = _RC.サービス種類
+            サービス種類_保険外変換 = _RC.サービス種類_保険外変換
+        End Sub
     End Class
 
     Public Class 提供票サービス毎印刷キー
         Public Property 事業所番号 As String
         Public Property サービス種類 As String
+
+        ''' <summary> The print key of one office and service type. </summary>
+        Public Sub New(ByVal _RC As 事業所サービス種類情報)
+            事業所番号 = _RC.事業所番号
+            サービス種類 = _RC.サービス種類
+        End Sub
     End Class
 
 End Class

@@ -657,7 +657,7 @@ Public Class c印刷_利用者月間予定表
                         End If
                         If Is複合型サービス版_認証済み Then
                             If 77 = a_dts.Intサービス種類 Then
-                                .Text1 = c共通_各サービス.小規模多機能.Get小規模多機能サービス名_略称(77, fc.ToInt(a_dts.対象_7X_小規模多機能_サービス種別))
+                                .Text1 = c共通_各サービス.小規模多機能.Get小規模多機能サービス名_略称(77, CType(fc.ToInt(a_dts.対象_7X_小規模多機能_サービス種別), en.小規模多機能サービス種別))
                                 .Text1 = Replace(.Text1, "訪介", "訪問介護")
                                 .Text1 = Replace(.Text1, "訪看", "訪問看護")
                             End If

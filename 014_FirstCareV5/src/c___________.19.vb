@@ -576,6 +576,19 @@ Partial Public Class c印刷_提供票_実績報告
     ''' Lays out one slip page of 12 service rows starting at io行数, plus the A-D unit totals. io行数
     ''' comes back advanced by the data rows placed on this page.
     ''' </summary>
+    ''' <summary>
+    ''' The header of one 実績報告 slip page: the provider slip header of c印刷_利用提供票_別表 for the
+    ''' actual records, addressed to the office of the attachment rows (when given).
+    ''' </summary>
+    Private Sub print利用提供票_印刷_ヘッダ(ByVal i請求データ As c請求_利用者情報, ByVal pageDataList As List(Of c印刷_Cell), ByVal is送信票 As Boolean,
+                                        ByVal Is予防 As Boolean, ByVal Is事業対象者 As Boolean, ByVal is連携 As Boolean, ByVal i連携_加入者ID As String,
+                                        ByVal i別表リスト As List(Of c請求_基本))
+        Dim 宛先 As String = ""
+        If i別表リスト IsNot Nothing AndAlso i別表リスト.Count > 0 Then 宛先 = c印刷_利用提供票_別表.Get宛先提供事業所名(i別表リスト)
+        c印刷_利用提供票_別表.s_Print利用提供票_ヘッダ(en.プランまたは実績.実績, en.利用票または提供票.サービス提供票, i請求データ, pageDataList,
+                                                      Is予防, Is事業対象者, is連携, i連携_加入者ID, 宛先)
+    End Sub
+
     Private Sub print利用提供票_印刷_明細(ByVal i請求データ As c請求_利用者情報,
                                 ByRef i予定と実績マージ済み_提供票リスト As List(Of c請求_利用者情報.提供票_予定と実績_マージ後の１行),
                                 ByVal pageDataList As List(Of c印刷_Cell),

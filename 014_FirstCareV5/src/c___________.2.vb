@@ -175,7 +175,7 @@ Public Class c予防計画書_支援計画表
     Public Overrides Sub InvokeMakeList(Optional ByVal findStr As String = "", Optional ByVal key1 As String = "", Optional ByVal key2 As String = "", Optional ByVal key3 As String = "", Optional ByVal key4 As String = "", Optional ByVal orderStr As String = "")
         ' The list holds the selected client's plans, highest plan number first. The arguments
         ' passed in are not used.
-        mViewList = MakeList(Of cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", String.Format("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key), "[計画書番号] desc", "", Nothing)
+        mViewList = cデータ_基本.MakeList(Of cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", String.Format("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key), "[計画書番号] desc", "", Nothing)
         MyBase.InvokeMakeList("", "", "", "", "", "")
     End Sub
     Public Overrides Function InvokeMakeListData(d As cデータ_基本) As FCLib.cComboData

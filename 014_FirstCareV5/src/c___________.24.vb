@@ -500,7 +500,7 @@ Public Class c登録_職員グループ画面
 
         'あたらしいデータ
         Dim targetAdo As FCLib.cAdo
-        targetAdo = adoObj.GetRs_Update(DB_TBL_NAME, "[更新キー] Is Null")
+        adoObj.GetRs_Update(DB_TBL_NAME, "[更新キー] Is Null") : targetAdo = adoObj
         ' Codes already matched to a row were removed above, so only new members remain here. Each
         ' gets its own GUID 更新キー. For example, members {A,B} edited to {B,C} gives: A deleted, B
         ' updated, C inserted.
@@ -625,7 +625,7 @@ Public Class c登録_職員グループ画面
         End If
         With クライアントForm
             ' A staff code already in the group is refused, so each member appears once.
-            For Each data In m全職員データ_リスト
+            For Each data As cデータ_ログイン In m全職員データ_リスト
                 If data.SyokuinCode = loginData.SyokuinCode Then
                     MsgBox("すでに、登録済みです")
                     Exit Sub

@@ -553,7 +553,7 @@ Public Class c登録_総合事業単価設定
             WhereStr += String.Format(" AND [適用期間_開始] < '{0}' ", mBeforeList(0).適用開始年月)
         End If
         Dim mFFilterList As List(Of cデータ_利用者_住所地特例) = cデータ_基本.MakeリストOf基本データ(Of cデータ_利用者_住所地特例)("M_利用者情報_住所地特例",
-                    WhereStr)
+                    WhereStr, "")
         If Not mFFilterList Is Nothing AndAlso mFFilterList.Count > 0 Then
             MsgBox("適用期間に住所地特例が設定されているため、削除できません。")
             Return False

@@ -71,7 +71,7 @@ Partial Public Class c医療_請求_利用者情報
         If "" <> iKey_プランメイン Then
             Dim StrWhere As String = String.Format("[FK_メイン] = '{0}'", iKey_プランメイン.Replace("'", "''"))
             ' Only the first monthly row is used.
-            For Each cAd In New SelectAll(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.予定), StrWhere, "", Ado)
+            For Each cAd In New SelectAll(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.予定), StrWhere, "", Ado)
                 Me.DB月単位情報_予定.LoadData_Ado(cAd)
                 Exit For
             Next
@@ -83,7 +83,7 @@ Partial Public Class c医療_請求_利用者情報
 
             Next
 
-            For Each cAd In New SelectAll(c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.予定), StrWhere, "", Ado)
+            For Each cAd In New SelectAll(c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.予定), StrWhere, "", Ado)
                 Dim o月間DB As New c医療_月間DB_データ
                 o月間DB.LoadData_Ado(cAd)
 
@@ -117,12 +117,12 @@ Partial Public Class c医療_請求_利用者情報
             ' shorter than two characters makes Substring throw.
             Dim strKeyCore$ = iKey_実績メイン.Substring(0, iKey_実績メイン.Length - 2)
             Dim StrWhere As String = String.Format(" SUBSTRING([FK_メイン],1,LEN([FK_メイン]) -2) = '{0}'", strKeyCore.Replace("'", "''"))
-            For Each cAd In New SelectAll(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), StrWhere, "", Ado)
+            For Each cAd In New SelectAll(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), StrWhere, "", Ado)
                 Me.DB月単位情報_実績.LoadData_Ado(cAd)
                 Exit For
             Next
 
-            For Each cAd In New SelectAll(c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績), StrWhere, "", Ado)
+            For Each cAd In New SelectAll(c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績), StrWhere, "", Ado)
                 Dim o月間DB As New c医療_月間DB_データ
                 o月間DB.LoadData_Ado(cAd)
 

@@ -164,7 +164,7 @@ Partial Public Class cデータ_計画書_計画書3
             While Not .EOF
                 If "" <> lastKey AndAlso .GetString("FK_プラン_メイン") <> lastKey Then Exit While
 
-                Dim w居宅_週間 As New BelriTix.[Class].c週間DB_データ()
+                Dim w居宅_週間 As New c週間DB_データ()
                 w居宅_週間.LoadData_Ado(adoObj)
                 プラン_週間リスト.Add(w居宅_週間)
                 lastKey = .GetString("FK_プラン_メイン")

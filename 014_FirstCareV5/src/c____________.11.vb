@@ -104,6 +104,23 @@ Partial Public Class c医療_請求_利用者情報
             MyClass.p医療保険組織コード = arg医療保険組織コード
 
         End Sub
+        ''' <summary>The 広域連合 (医療保険組織) code of prefecture number n (1-47); "" when unknown.</summary>
+        Public Shared Function f_Find広域連合番号(ByVal i番号 As Integer) As String
+            Dim r As c医療_広域連合 = f_Find(i番号)
+            Return If(r Is Nothing, "", r.p医療保険組織コード)
+        End Function
+        ''' <summary>The prefecture name of number n (1-47); "" when unknown.</summary>
+        Public Shared Function f_Find都道府県(ByVal i番号 As Integer) As String
+            Dim r As c医療_広域連合 = f_Find(i番号)
+            Return If(r Is Nothing, "", r.p都道府県名)
+        End Function
+        Private Shared Function f_Find(ByVal i番号 As Integer) As c医療_広域連合
+            If pArr広域連合_都道府県リスト Is Nothing Then Return Nothing
+            For Each r As c医療_広域連合 In pArr広域連合_都道府県リスト
+                If r IsNot Nothing AndAlso r.p番号 = i番号 Then Return r
+            Next
+            Return Nothing
+        End Function
     End Class
 
 

@@ -422,7 +422,7 @@ Partial Public Class c画面_請求_医療保険請求
         End If
     End Sub
 
-    Private Sub クライアントForm_My請求JOBリストClicking(sender As MyButton, ByRef isCancel As Boolean, ByRef obj As FCLib.cComboData)
+    Private Sub クライアントForm_My請求JOBリストClicking(sender As MyButton, ByRef isCancel As Boolean, ByRef obj As FCLib.cComboData, ByRef クリック直前のObj As FCLib.cComboData, ByRef クリックされようとしているObj As FCLib.cComboData)
         With クライアントForm
 
             カテゴリ別共通リスト_Clicking(isCancel)
@@ -451,7 +451,7 @@ Partial Public Class c画面_請求_医療保険請求
             mIsIgnoreValueChangeEvent = True
 
             ' The job's patient rows are the ones sharing its 作成番号.
-            mData.請求JOB_利用者List = MakeList(Of cデータ_請求手順_利用者別)("T_請求管理_請求手順_利用者別", String.Format("[作成番号] = '{0}'", mData.作成番号), "", "", Nothing)
+            mData.請求JOB_利用者List = cデータ_基本.MakeList(Of cデータ_請求手順_利用者別)("T_請求管理_請求手順_利用者別", String.Format("[作成番号] = '{0}'", mData.作成番号), "", "", Nothing)
             If "一括" = mData.一括または特定 Then
                 .radio一括.Checked = True
             Else

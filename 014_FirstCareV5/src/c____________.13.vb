@@ -198,8 +198,8 @@ Partial Public Class c画面_請求_医療保険請求
         With クライアントForm
             ' The name registered for psychiatric home nursing wins; an empty one falls back to
             ' the general name.
-            If "" <> jigyosyo.get_KobetuMeisyo(en.サービス種類.精神科訪問看護) Then
-                .txt医療印刷用_ステーション名称.Text = jigyosyo.get_KobetuMeisyo(en.サービス種類.精神科訪問看護)
+            If "" <> jigyosyo.KobetuMeisyo(en.サービス種類.精神科訪問看護) Then
+                .txt医療印刷用_ステーション名称.Text = jigyosyo.KobetuMeisyo(en.サービス種類.精神科訪問看護)
             Else
                 .txt医療印刷用_ステーション名称.Text = jigyosyo.名称
             End If
@@ -549,7 +549,7 @@ Partial Public Class c画面_請求_医療保険請求
             Dim 医療_公費情報 As cデータ_利用者_医療保険_公費 = 利用者.GetKohiInf_Iryo(#12/31/2099#, False, "")
             Dim 社保名称 As String = ""
             Dim 国保名称 As String = ""
-            Dim 介護_被保険者情報 As cデータ_被保険者情報 = Nothing
+            Dim 介護_被保険者情報 As cデータ_利用者_被保 = Nothing
 
             ' Users with neither an insured-person number nor a public-expense recipient number
             ' never enter the list.

@@ -233,7 +233,7 @@ Partial Public Class c画面_請求_医療保険請求
 
         ' Only users registered under this job's 作成番号 are billed. Quotes are doubled.
         Dim 請求対象利用者リスト = cデータ_基本.MakeList(Of cデータ_請求手順_利用者別)("T_請求管理_請求手順_利用者別",
-                                                                                              String.Format("[作成番号] = '{0}'", Replace(CStr(job.作成番号), "'", "''")))
+                                                                                              String.Format("[作成番号] = '{0}'", Replace(CStr(job.作成番号), "'", "''")), "")
         Dim 利用者リスト_ソートキー(UBound(請求対象利用者リスト)) As String
         For idx As Integer = 0 To UBound(請求対象利用者リスト)
 
@@ -330,7 +330,7 @@ Partial Public Class c画面_請求_医療保険請求
                                                job.対象年月,
                                                "<> '試算'")
 
-                adoObj.GetRs_SelectAll(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績),
+                adoObj.GetRs_SelectAll(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績),
                           whereAndOrder)
 
                 If Not adoObj.EOF Then
@@ -535,5 +535,22 @@ Partial Public Class c画面_請求_医療保険請求
         End If
     End Sub
 
-
+    ''' <summary>
+    ''' The preview's document step: each statement report (様式第四) run by Print様式第四 is put in at
+    ''' the page count recorded for it, i.e. after the converted pages made before it. Pages put in
+    ''' earlier shift the later positions.
+    ''' </summary>
+    Private Sub ajr(ByVal doc As GrapeCity.ActiveReports.Document.SectionDocument)
+        If doc Is Nothing OrElse list印刷_様式第四 Is Nothing Then Return
+        Dim i追加済み As Integer = 0
+        For Each w As 印刷_様式第四_ページ数管理 In list印刷_様式第四
+            If w.レポート Is Nothing Then Continue For
+            Dim iPos As Integer = Math.Min(w.ページ + i追加済み, doc.Pages.Count)
+            For Each pg As GrapeCity.ActiveReports.Document.Section.Page In w.レポート.Document.Pages
+                doc.Pages.Insert(iPos, pg)
+                iPos += 1
+                i追加済み += 1
+            Next
+        Next
+    End Sub
 End Class

@@ -323,7 +323,7 @@ Public Class c施設利用管理_問合せ画面
                 .Items.Add(New FCLib.cComboData("", "")) '未選択用
                 ' Staff that are no longer valid stay listed, marked *無効*, so a saved ID still has
                 ' a matching entry.
-                For Each syokuin_data In Me.mCashManager.mSyokuinJoho
+                For Each syokuin_data In mCashManager.mSyokuinJoho
                     If syokuin_data Is Nothing Then
                         Continue For
                     End If

@@ -252,9 +252,9 @@ Public Class cサービス計画_基本調査票
             .rb女性.Checked = True
          End If
          .cmb介護区分.Text = h.Yokaigodo
-         .Date有効FROM._My日付 = h.Ymd_Start          '事業所 開始日
+         .Date有効FROM._My日付 = h.kaisiBi          '事業所 開始日
          ' A MaxDate end means open-ended, so the To field is left untouched.
-         If cCalendar.MaxDate <> h.Ymd_End Then .Date有効TO._My日付 = h.Ymd_End          '     終了日
+         If cCalendar.MaxDate <> h.syuryoBi Then .Date有効TO._My日付 = h.syuryoBi          '     終了日
 
          Dim CD As cComboData, CD2 As cComboData
          ' Matches on office number, which bcInitCombo stores as the internal key. With no match,

@@ -97,7 +97,7 @@ Public Class c療養管理_在宅医療計画書
 
     Private m印刷処理クラス As c印刷_居宅療養管理指導計画書_病院診療所
     Protected Overrides Sub Create印刷処理クラスインスタンス()
-        m印刷処理クラス = New c印刷_居宅療養管理指導計画書_病院診療所(Me.クライアントForm, Me.mFirstCare_共通情報.Selected利用者Key, CType(Me.mViewList, cデータ_療養管理_在宅医療計画書()), Me.mSelIndex, Me.PropData, mData.PK_計画基準)
+        m印刷処理クラス = New c印刷_居宅療養管理指導計画書_病院診療所(Me.クライアントForm, mFirstCare_共通情報.Selected利用者Key, CType(Me.mViewList, cデータ_療養管理_在宅医療計画書()), Me.mSelIndex, Me.PropData, mData.PK_計画基準)
     End Sub
     Protected Overrides ReadOnly Property 印刷処理クラス As I印刷_計画書系_基本
         Get
@@ -211,11 +211,11 @@ Public Class c療養管理_在宅医療計画書
         If PropData.更新キー = "" Then
             Me.初期状態_コントロール全有効化(False, Me.m無視するコントロール)
             クライアントForm.cmb計画作成日.Enabled = True
-            mBtn新規.Enabled = True
-            mBtn削除.Enabled = False
+            SetForm新規ボタン(True)
+            SetForm削除ボタン(False)
         Else
-            mBtn新規.Enabled = False
-            mBtn削除.Enabled = True
+            SetForm新規ボタン(False)
+            SetForm削除ボタン(True)
         End If
     End Sub
     Public Overrides Sub bcInitCombo(combo As ComboBox)

@@ -56,7 +56,7 @@ Public Class cデータ_利用者_注意事項
         ' titles and column labels all depend on them.
         mPrintRiyosyaIsAll = RiyosyaIsAll
         mPrintBunreiSitei = BunreiSitei
-        Dim ListOfListOfList_複数行 As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim ListOfListOfList_複数行 As New List(Of List(Of m印刷処理.c複数行))
         Dim ListOfList_複数行 As New List(Of m印刷処理.c複数行)
         Dim css_固定 As m印刷処理.c複数行
         css_固定 = New m印刷処理.c複数行
@@ -571,7 +571,7 @@ Public Class cデータ_利用者_注意事項
     Public Sub Print注意事項_すべてかつ分類指定(printType As Integer, ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)), Optional ByRef RiyosyaIsAll As Boolean = False, Optional ByRef BunreiSitei As Boolean = False)
         mPrintRiyosyaIsAll = RiyosyaIsAll
         mPrintBunreiSitei = BunreiSitei
-        Dim ListOfListOfList_複数行 As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim ListOfListOfList_複数行 As New List(Of List(Of m印刷処理.c複数行))
         Dim ListOfList_複数行 As New List(Of m印刷処理.c複数行)
         Dim css_固定 As m印刷処理.c複数行
         css_固定 = New m印刷処理.c複数行

@@ -9,6 +9,14 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示 :
         月別表示_利用者毎
     End Enum
 
+    ''' <summary>Run.PageNo of this screen: 0 by date (all users), 1 by user for the month, 2 the month by date, 3 the month by user.</summary>
+    Private Enum enPageNo
+        再集計処理 = 0
+        利用者別設定 = 1
+        月別表示 = 2
+        月間利用者別 = 3
+    End Enum
+
     Private Enum en記録読込みオプション
         年月日_1日
         年月_1ヶ月
@@ -52,6 +60,14 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示 :
         名称
         初回
         一月
+        ''' <summary>Counted every time (the text column shows the count).</summary>
+        テキストのみ
+        ''' <summary>Chosen from 選択値List.</summary>
+        コンボ選択
+        ''' <summary>Counted within the month only.</summary>
+        当月のみ
+        ''' <summary>The 生活機能向上連携加算 class (Ⅰ/Ⅱ) chosen from 選択値List.</summary>
+        生活機能向上連携加算区分
     End Enum
 
 #End Region

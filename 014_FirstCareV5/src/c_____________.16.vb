@@ -48,7 +48,7 @@ Partial Public Class c予定管理_スケジュール画面
         If Is実績 AndAlso sd.Is通所系スケジュール AndAlso sd.intサービス種類 <> FCLib.en.サービス種類.介護予防通所介護 AndAlso
             sd.intサービス種類 <> FCLib.en.サービス種類.介護予防通所リハビリ AndAlso
             c請求_基本.Is総合事業サービス種類(sd.サービス種類) = False AndAlso
-            "" <> Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(sd.サービス種類) Then
+            "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(sd.サービス種類) Then
 
             Dim is混在 As Boolean = False
             Dim is入浴混在 As Boolean = False

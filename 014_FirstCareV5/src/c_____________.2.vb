@@ -1189,13 +1189,13 @@ Public Class c利用者_医療保険_公費画面
 
                         請求 = New c医療_請求_利用者情報
                         With 請求
-                            dbクエリ用.GetRs_SelectAll(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), AdoWhere, "")
+                            dbクエリ用.GetRs_SelectAll(c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン), AdoWhere, "")
                             If Not dbクエリ用.EOF Then
                                 .DB月単位情報_予定.LoadData_Ado(dbクエリ用)
 
                             End If
 
-                            dbクエリ用.GetRs_SelectAll(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), AdoWhere, "")
+                            dbクエリ用.GetRs_SelectAll(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), AdoWhere, "")
                             If Not dbクエリ用.EOF Then
                                 .DB月単位情報_実績.LoadData_Ado(dbクエリ用)
 
@@ -1236,7 +1236,7 @@ Public Class c利用者_医療保険_公費画面
                                         .DB月単位情報_実績.利用者負担額 = ._合計_利用者負担分
 
                                         AdoWhere = String.Format("[FK_メイン] = '{0}' ", Replace(.DB月単位情報_実績.FK_メイン, "'", "''"))
-                                        For Each tりょう基本情報ado In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), AdoWhere, dbクエリ用)
+                                        For Each tりょう基本情報ado In New SelectUpdate(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), AdoWhere, dbクエリ用)
                                             dbクエリ用.SetInt("請求金額", .DB月単位情報_実績.請求金額)
                                             dbクエリ用.SetInt("保険給付額", .DB月単位情報_実績.保険給付額)
                                             dbクエリ用.SetInt("公費請求額", .DB月単位情報_実績.公費請求額)

@@ -79,7 +79,7 @@ Partial Public Class c予定管理_スケジュール画面
                 Dim isUpdateOk = False
                 ' Update-or-append. Every row that matches FK_メイン is overwritten, and a new row is
                 ' appended only when none matched.
-                For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報.get__TBL名(plan_or_jisseki), String.Format("[FK_メイン] = '{0}'", 医療_請求_月単位情報.FK_メイン), adoObj)
+                For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報._TBL名(plan_or_jisseki), String.Format("[FK_メイン] = '{0}'", 医療_請求_月単位情報.FK_メイン), adoObj)
                     Dim 更新前 = New c医療_請求_月単位情報("", 0)
                     更新前.LoadData_Ado(ado)
                     Dim 更新情報Addtion = cデータ_基本.IsUpdate_フィールド新旧値リスト作成(更新前, 医療_請求_月単位情報)
@@ -90,7 +90,7 @@ Partial Public Class c予定管理_スケジュール画面
                     医療_請求_月単位情報.SaveData_Ado(ado, False)
                 Next
                 If Not isUpdateOk Then
-                    For Each ado As cAdo In New FCLib.SelectAppend(c医療_請求_月単位情報.get__TBL名(plan_or_jisseki), adoObj)
+                    For Each ado As cAdo In New FCLib.SelectAppend(c医療_請求_月単位情報._TBL名(plan_or_jisseki), adoObj)
                         ado.Append()
                         医療_請求_月単位情報.FK_メイン = jissekimain_fk
                         医療_請求_月単位情報.更新キー = System.Guid.NewGuid().ToString()
@@ -141,11 +141,11 @@ Partial Public Class c予定管理_スケジュール画面
                             is暫定HasPlan = True
                         Next
                         If Not is暫定HasPlan Then
-                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
+                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
 
                             Me.m請求計算情報_医療.kouhiTyouseigakuCollector.delete公費負担額調整(adoObj, String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン), "<プラン「試算」への変更による削除>")
 
-                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
+                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
 
                             ' Mid drops the last two characters of the plan key and "_%" is
                             ' appended, so with SQL LIKE a key "P1234501" becomes "P12345_%" and
@@ -172,7 +172,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Me.m請求計算情報_医療.DB月単位情報_予定.利用者負担額 = Me.m請求計算情報_医療._合計_利用者負担分
 
                     Dim isUpdateOk = False
-                    For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", Me.m請求計算情報_医療.DB月単位情報_予定.FK_メイン), adoObj)
+                    For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", Me.m請求計算情報_医療.DB月単位情報_予定.FK_メイン), adoObj)
                         Dim 更新前 = New c医療_請求_月単位情報("", 0)
                         更新前.LoadData_Ado(ado)
                         Dim 更新情報Addtion = cデータ_基本.IsUpdate_フィールド新旧値リスト作成(更新前, Me.m請求計算情報_医療.DB月単位情報_予定)
@@ -186,7 +186,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Next
 
                     If Not isUpdateOk Then
-                        For Each ado As cAdo In New FCLib.SelectAppend(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), adoObj)
+                        For Each ado As cAdo In New FCLib.SelectAppend(c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン), adoObj)
                             ado.Append()
                             Me.m請求計算情報_医療.DB月単位情報_予定.ログ更新情報 = cデータ_基本.f_Appendログ更新情報_ログ内容はString型("", "<新規追加>(" & mプランの確定方法.ToString & ")")
                             Me.m請求計算情報_医療.DB月単位情報_予定.SaveData_Ado(ado, False)
@@ -205,7 +205,7 @@ Partial Public Class c予定管理_スケジュール画面
                     fk_実績メインキー = Me.m請求計算情報_医療.DB月単位情報_予定.FK_メイン
 
                     ' プランの確定方法　.置き換わったタイミング で その直前の実績の請求データは削除する
-                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_利用者] = '{0}' And [対象年月] = '{1}' And [FK_メイン] <> '{2}'", mainData.FK_利用者, mainData.XX_対象年月, Me.m請求計算情報_医療.DB月単位情報_予定.FK_メイン))
+                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), String.Format("[FK_利用者] = '{0}' And [対象年月] = '{1}' And [FK_メイン] <> '{2}'", mainData.FK_利用者, mainData.XX_対象年月, Me.m請求計算情報_医療.DB月単位情報_予定.FK_メイン))
 
 
                     Me.m請求計算情報_医療.kouhiTyouseigakuCollector.delete公費負担額調整(adoObj, String.Format("[FK_利用者] = '{0}' And [対象年月] = '{1}' And [FK_メイン] <> '{2}'", mainData.FK_利用者, mainData.XX_対象年月, Me.m請求計算情報_医療.DB月単位情報_予定.FK_メイン), "<[試算→暫定→確定]時の既存の実績メインの削除>")
@@ -243,7 +243,7 @@ Partial Public Class c予定管理_スケジュール画面
                     End If
 
                     isUpdateOk = False
-                    For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", w実績.FK_メイン), adoObj)
+                    For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", w実績.FK_メイン), adoObj)
                         isUpdateOk = True
                         Dim 更新前 = New c医療_請求_月単位情報("", 0)
                         更新前.LoadData_Ado(ado)
@@ -257,7 +257,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Next
 
                     If Not isUpdateOk Then
-                        For Each ado As cAdo In New FCLib.SelectAppend(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), adoObj)
+                        For Each ado As cAdo In New FCLib.SelectAppend(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), adoObj)
                             ado.Append()
 
                             ' The append path uses mainData's key and a fresh GUID, replacing the
@@ -274,7 +274,7 @@ Partial Public Class c予定管理_スケジュール画面
 
                     ' Existing 実績 monthly rows under jissekiMain's key are deleted before the
                     ' plan's monthly rows are written again as 実績 under w実績's key.
-                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", jissekiMain.PK_XXメイン))
+                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", jissekiMain.PK_XXメイン))
                     '暫定の月間の削除(実績時間による情報は保持していくるため、暫定DBの予定項目の空番号も削除している)
                     Dim w暫定 As New List(Of c医療_月間DB_データ)
                     ' Each copied row gets a new update key so the 実績 rows do not share keys with
@@ -293,9 +293,9 @@ Partial Public Class c予定管理_スケジュール画面
             Else
                 ' With no 医療 data, plan monthly rows are removed. For 暫定 or 確定, the 実績 monthly
                 ' rows under the same key are removed as well.
-                cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
+                cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
                 If mプランの確定方法 = en.プランの確定方法.確定 OrElse mプランの確定方法 = en.プランの確定方法.暫定 Then
-                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
+                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", mainData.PK_XXメイン))
                 End If
             End If
 
@@ -313,14 +313,14 @@ Partial Public Class c予定管理_スケジュール画面
                 End If
 
                 If Not is医療データあり Then
-                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", Me.m請求計算情報_医療.DB月単位情報_実績.FK_メイン))
+                    cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", Me.m請求計算情報_医療.DB月単位情報_実績.FK_メイン))
                 Else
 
                     If "" = Me.m請求計算情報_医療.DB月単位情報_実績.更新キー Then
                         Me.m請求計算情報_医療.DB月単位情報_実績.更新キー = System.Guid.NewGuid().ToString()
                     End If
 
-                    For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", Me.m請求計算情報_医療.DB月単位情報_実績.FK_メイン), adoObj)
+                    For Each ado As cAdo In New FCLib.SelectUpdate(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", Me.m請求計算情報_医療.DB月単位情報_実績.FK_メイン), adoObj)
                         Me.m請求計算情報_医療.DB月単位情報_実績.SaveData_Ado(ado, True)
                     Next
 

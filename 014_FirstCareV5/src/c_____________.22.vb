@@ -156,7 +156,7 @@ Partial Public Class c予定管理_スケジュール画面
                                     ' The bar spans the default stay in days plus DefaultBlank,
                                     ' less one frame line. With 7 days, a 20-pixel day width and a
                                     ' 1-pixel line, it is 139 wide.
-                                    w_Days = DefaultBlank + Me.mCashManager.m初期値情報.短期生活_21_デフォルト日数
+                                    w_Days = DefaultBlank + mCashManager.m初期値情報.短期生活_21_デフォルト日数
                                     mWidth = (w_Days * クライアントForm.My月間_短期系_福祉用具ビュー1._MyDayWidth) - MyWaku_LineWidth
                                     mHeight = .Height
                                 Else

@@ -446,7 +446,7 @@ Partial Public Class c予定管理_スケジュール画面
         With クライアントForm
             If mFirstCare_共通情報.Selected利用者Key IsNot Nothing Then
 
-                Dim cash = Me.mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
+                Dim cash = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
                 Dim hoken As cCashHokensyo = cash.GetHokensyoInf(当月, False, "")
 
                 Dim iryou_list As List(Of cデータ_利用者_医療保険_被保) = cash.GetHokensyoInf_IryoN(当月)

@@ -1463,7 +1463,7 @@ Public Class c日常業務_デイスケジュール
         End If
 
         Dim ad As cAdo
-        For Each ad In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績),
+        For Each ad In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績),
                               String.Format("([サービス開始日時] Between '{0}' And '{1}' Or [サービス終了日時] Between '{0}' And '{1}')",
                                             fc.d日付関係.西暦YMDHM(i開始_YYYYMMDDHHMM), fc.d日付関係.西暦YMDHM(i終了_YYYYMMDDHHMM)), "", adoObj)
             Dim data As New c医療_月間DB_データ

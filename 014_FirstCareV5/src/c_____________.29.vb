@@ -52,8 +52,8 @@ Public Class cデータ_委託手数料_印刷用
         初回加算 = IIf(data.has初回加算, "算定", "")
         小規模多機能連携加算 = IIf(data.has小規模多機能連携加算, "算定", "")
 
-        対象年月Print = 和暦YM(対象年月)
-        対象年月CSV = 西暦YM_Int(対象年月)
+        対象年月Print = fc.d日付関係.和暦YM(対象年月)
+        対象年月CSV = fc.d日付関係.西暦YM_Int(対象年月)
         対象年月_ソート用 = 対象年月
 
     End Sub

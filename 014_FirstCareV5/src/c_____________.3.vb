@@ -1005,7 +1005,7 @@ Public Class c利用者_医療保険_被保画面
                             Exit For
                         End If
                     Next
-                    For Each rs3 As cAdo In New SelectAppend(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.プラン), rs)
+                    For Each rs3 As cAdo In New SelectAppend(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.プラン), rs)
                         rs3.Append()
                         rs3.SetString("FK_利用者", PK_RIYOSYA)
                         rs3.SetString("氏名", StrName & " " & StrOther)
@@ -1023,7 +1023,7 @@ Public Class c利用者_医療保険_被保画面
                         rs3.Update()
                         Exit For
                     Next
-                    For Each rs3 As cAdo In New SelectAppend(c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.プラン), rs)
+                    For Each rs3 As cAdo In New SelectAppend(c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.プラン), rs)
                         rs3.Append()
                         rs3.SetString("FK_利用者", PK_RIYOSYA)
                         rs3.SetString("氏名", StrName & " " & StrOther)
@@ -1097,7 +1097,7 @@ Public Class c利用者_医療保険_被保画面
                             Exit For
                         End If
                     Next
-                    For Each rs3 As cAdo In New SelectAppend(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.プラン), rs)
+                    For Each rs3 As cAdo In New SelectAppend(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.プラン), rs)
                         rs3.Append()
                         rs3.SetString("FK_利用者", PK_RIYOSYA)
                         rs3.SetString("氏名", StrName & " " & StrOther)
@@ -1115,7 +1115,7 @@ Public Class c利用者_医療保険_被保画面
                         rs3.Update()
                         Exit For
                     Next
-                    For Each rs3 As cAdo In New SelectAppend(c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.プラン), rs)
+                    For Each rs3 As cAdo In New SelectAppend(c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.プラン), rs)
                         rs3.Append()
                         rs3.SetString("FK_利用者", PK_RIYOSYA)
                         rs3.SetString("氏名", StrName & " " & StrOther)

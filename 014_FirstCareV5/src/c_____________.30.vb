@@ -109,7 +109,7 @@ Public Class cデータ_請求手順_利用者別
             条件 = String.Format("[対象年月] = '{0}' {1}", d日付関係.西暦YM_Int(i対象年月), flt_RecNo.Text("FK_利用者", True, False))
 
             'ここでＤＢから　状態が確定である一覧を取得。
-            cmd.GetRs_SelectAll(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), 条件, "")
+            cmd.GetRs_SelectAll(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), 条件, "")
             Dim ms_err As String
             Dim _fk As String
             Do Until cmd.EOF
@@ -207,7 +207,7 @@ Public Class cデータ_請求手順_利用者別
             With li
                 If li.エラー要因 = en.請求_利用者JOB_定義.エラー_なし Then
                     条件 = String.Format("[FK_メイン] Like '{0}_%'", li.FK_利用者 & "_" & d日付関係.西暦YM_Int(i対象年月))
-                    cmd.GetRs_SelectAll(c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績), 条件, "")
+                    cmd.GetRs_SelectAll(c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績), 条件, "")
                     If cmd.EOF = True Then
                         li.エラー要因 = en.請求_利用者JOB_定義.エラー_実績データ_なし
                     Else
@@ -624,7 +624,7 @@ Public Class cデータ_請求手順_利用者別
                 If MinorNo = en.タブシート_番号.請求_利用者請求 OrElse cTMS_請求計算.IsTMS_アップロード用の請求計算中() Then
                     For Each cd As cAdo In New FCLib.SelectSQL(String.Format("Select Distinct [FK_利用者] From [{0}] " _
                     & "Where [レコード削除情報] Is NULL And ([サービス開始日時] Between '{1}' And '{2}') {3}",
-                                                                    c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績), i対象年月, d日付関係.月末_最終時間(i対象年月),
+                                                                    c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績), i対象年月, d日付関係.月末_最終時間(i対象年月),
                                                                     cSql月.Text("FK_利用者", True, False)), cmd)
                         Dim mfk_利用者医療 As String = cd.GetString("FK_利用者")
                         If "" <> mfk_利用者医療 Then
@@ -878,4 +878,11 @@ Public Class cデータ_請求手順_利用者別
     Public 請求区分_様式２_区分 As Boolean
 #End Region
 
+    ''' <summary>
+    ''' True when the month claims 精神科訪問看護基本療養費（Ⅰ）or（Ⅲ） but 特記事項10 (GAF) is not set, so
+    ''' 様式第四 would lack the GAF entry.
+    ''' </summary>
+    Public Function Is未設定__GAFトレースID() As Boolean
+        Return 医療_精神療養費ⅠまたはⅢ AndAlso Not 医療_特記事項10_GAF設定済み
+    End Function
 End Class

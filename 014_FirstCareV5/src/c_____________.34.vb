@@ -114,7 +114,7 @@ Public Class c登録_旧保険外サービス画面_居住
             クライアントForm.My登録情報_保険外サービスPageButton1.Visible = False
         End If
 
-        Me.初期状態_コントロール全有効化(False, クライアントForm.My登録情報_保険外サービスPageButton1, クライアントForm.lst有料サービス, クライアントForm.chk無効も表示, クライアントForm.chk月単位を表示, クライアントForm.chk日_随時を表示)
+        Me.初期状態_コントロール全有効化(False, New Control() {クライアントForm.My登録情報_保険外サービスPageButton1, クライアントForm.lst有料サービス, クライアントForm.chk無効も表示, クライアントForm.chk月単位を表示, クライアントForm.chk日_随時を表示})
         MyBase.SetForm新規ボタン(True)
 
         Me.bcShow利用者パネル("")
@@ -484,11 +484,11 @@ Public Class c登録_旧保険外サービス画面_居住
                 combo.Items.Add(New cComboData(Format(5, "00") & ".高齢者住宅", 5))
             End If
 
-            For Each w_事業所List In Me.mCashManager.mJisyaJoho.GetList_サービス提供分のみ自社事業所_保険外サービスを含まない()
+            For Each w_事業所List In mCashManager.mJisyaJoho.GetList_サービス提供分のみ自社事業所_保険外サービスを含まない()
                 w_サービス種類 = w_事業所List.Key
                 ' Service types without an office after licensing, and preventive service types,
                 ' are not offered.
-                If "" = Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(w_サービス種類) Then
+                If "" = mCashManager.認証適用後のサービス種類別自社FK_事業所List(w_サービス種類) Then
                 ElseIf c請求_基本.Is予防サービス種類(w_サービス種類) Then
                 Else
                     combo.Items.Add(New cComboData(c請求_基本.Getサービス種類名称(w_サービス種類, en.Getサービス種類名称_オプション.番号つき, False), w_サービス種類))
@@ -545,7 +545,7 @@ Public Class c登録_旧保険外サービス画面_居住
         With data
             Const STEP_INT As Integer = 15
             'データへの応答
-            Dim w_ItemData As New c一覧ComboData(False, , , .課金コード)
+            Dim w_ItemData As New c一覧ComboData(False, "", "", .課金コード)
             Dim w_Color As Color = Color.Black
             If Not .有効フラグ Then
                 w_Color = Color.FromArgb(168, 168, 168)

@@ -129,7 +129,7 @@ Public Class c予防計画書_サービス評価表
         Dim d1 As cデータ_予防計画書_基本情報1 = CType(d, cデータ_予防計画書_基本情報1)
         ' "0#" pads the plan number to two digits, for example 3 gives "03". The item value is
         ' PK_計画_基準.
-        Return New cComboData(Format(d1.計画書番号, "0#") & "　" & 和暦YMD(d1.計画基準日, False), CStr(d1.PK_計画_基準))
+        Return New cComboData(Format(d1.計画書番号, "0#") & "　" & fc.d日付関係.和暦YMD(d1.計画基準日, False), CStr(d1.PK_計画_基準))
     End Function
     Public Overrides Sub InvokeLoadData(Optional ByVal findStr As String = "")
         MyBase.InvokeLoadData(findStr)

@@ -343,7 +343,7 @@ Partial Public Class c予定管理_スケジュール画面
         disp医療訪問看護情報()
 
         '20160328 ポータル依頼で下記の対応
-        Dim myRiyousya = Me.mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
+        Dim myRiyousya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
         Dim myHokensyo = myRiyousya.GetHokensyoInf(Me.m請求計算情報.請求年月_月初, False, "")
         ' The limit-change button is hidden only when medical insurance applies in the billing
         ' month and the insured number is empty. And evaluates both sides.

@@ -19,8 +19,8 @@ Partial Public Class cデータ_請求_利用者請求書Converter
         '此処に設定された位置の加算或は減算という事になります。
         '****************************
         o.LeftTopMargin = New Point(
-            mCashManager.m初期値情報.印刷_A4たて_左位置.Null2Int,
-            mCashManager.m初期値情報.印刷_A4たて_上位置.Null2Int)
+            mAdo.Null2Int(mCashManager.m初期値情報.印刷_A4たて_左位置),
+            mAdo.Null2Int(mCashManager.m初期値情報.印刷_A4たて_上位置))
 
         o.Is居宅版 = fc.Is居宅版
         o.Is施設版 = fc.Is施設系
@@ -160,6 +160,82 @@ Partial Public Class cデータ_請求_利用者請求書Converter
 
     End Sub
 
+    ''' <summary>
+    ''' 行ごとの請求データを帳票の明細に振り分ける。見出し行は帳票側が描くので使わない。
+    ''' 合計行の後には、その合計から求めた負担額の小計行を続ける。
+    ''' </summary>
+    Private Sub FillDetail(reportData As FcStandardReports.c利用者請求書ReportSource, seikyusyoData As cデータ_請求_利用者請求書)
+        For Each data As cデータ_請求_利用者請求書.c請求_1行分_データ In seikyusyoData.行ごとの請求データ_リスト
+            Select Case data.見出し明細情報区分
+                Case en.利用者請求書_見出し明細情報区分.明細_介護サービス
+                    If data.明細または合計 = en.利用者請求書_行区分.合計行 Then
+                        Dim w合計 = Convert介護保険合計(data, seikyusyoData.被保険者番号)
+                        reportData.介護保険サービス明細リスト.Add(w合計)
+                        reportData.介護保険サービス明細リスト.AddRange(Create介護負担小計行群(seikyusyoData, data, w合計))
+                    Else
+                        reportData.介護保険サービス明細リスト.Add(Convert介護保険明細(data))
+                    End If
+
+                Case en.利用者請求書_見出し明細情報区分.明細_医療訪問看護サービス
+                    If data.明細または合計 = en.利用者請求書_行区分.合計行 Then
+                        Dim w合計 = Convert医療保険合計(data)
+                        reportData.医療保険サービス明細リスト.Add(w合計)
+                        reportData.医療保険サービス明細リスト.AddRange(Create医療負担小計行群(seikyusyoData, data, w合計))
+                    Else
+                        reportData.医療保険サービス明細リスト.Add(Convert医療保険明細(data))
+                    End If
+
+                Case en.利用者請求書_見出し明細情報区分.明細_支給限度基準超過分
+                    Dim w単位数 As Integer? = Nothing
+                    If 0 < data.区分支給限度基準を超える単位数 Then w単位数 = data.区分支給限度基準を超える単位数
+                    reportData.保険外明細リスト.Add(Convert保険外明細(data, w単位数))
+
+                Case en.利用者請求書_見出し明細情報区分.明細_付帯サービス, en.利用者請求書_見出し明細情報区分.明細_保険外サービス
+                    reportData.保険外明細リスト.Add(Convert保険外明細(data, Nothing))
+            End Select
+        Next
+
+        '社会福祉法人軽減（食費・居住費）は保険外の末尾に差し引きで示す
+        With seikyusyoData
+            reportData.保険外明細リスト.AddRange(Create保険外小計行群(
+                .社福軽減_食費のみ_軽減額,
+                Get社会福祉法人減額Is税対象外(.社福軽減_食費のみ_単独サービス, .is社福軽減_食費のみ_単独サービス_税区分対象外, .社福軽減_食費のみ_居住サービス, .is社福軽減_食費のみ_居住サービス_税区分対象外),
+                .社福軽減_居住費のみ_軽減額,
+                Get社会福祉法人減額Is税対象外(.社福軽減_居住費のみ_単独サービス, .is社福軽減_居住費のみ_単独サービス_税区分対象外, .社福軽減_居住費のみ_居住サービス, .is社福軽減_居住費のみ_居住サービス_税区分対象外)))
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 集計欄：保険分の利用者負担と、保険外の税区分ごとの本体・消費税・小計、最後に合計。金額0の行は出さない。
+    ''' </summary>
+    Private Sub FillSummaries(reportData As FcStandardReports.c利用者請求書ReportSource, seikyusyoData As cデータ_請求_利用者請求書)
+        With seikyusyoData
+            If reportData.介護保険サービス明細リスト.Any AndAlso 0 <> .合計_利用者負担額_保険請求分 Then
+                reportData.集計リスト.Add(Create集計("介護保険サービス 利用者負担額", Nothing, Nothing, .合計_利用者負担額_保険請求分))
+            End If
+            If reportData.医療保険サービス明細リスト.Any AndAlso 0 <> .合計_利用者負担額_医療保険分 Then
+                reportData.集計リスト.Add(Create集計("医療保険サービス 利用者負担額", Nothing, Nothing, .合計_利用者負担額_医療保険分))
+            End If
+            If 0 <> .合計_保険外_課税対象_本体金額 Then
+                reportData.集計リスト.Add(Create集計("保険外 課税対象", .合計_保険外_課税対象_本体金額, .合計_保険外_課税対象_消費税額, .合計_保険外_課税対象額, True))
+            End If
+            If 0 <> .合計_保険外_軽減税率対象_本体金額 Then
+                reportData.集計リスト.Add(Create集計("保険外 軽減税率対象", .合計_保険外_軽減税率対象_本体金額, .合計_保険外_軽減税率対象_消費税額, .合計_保険外_軽減税率対象額, True))
+            End If
+            If 0 <> .合計_保険外_非課税対象額 Then
+                reportData.集計リスト.Add(Create集計("保険外 非課税", .合計_保険外_非課税対象額, Nothing, .合計_保険外_非課税対象額, True))
+            End If
+            If 0 <> .合計_保険外_税区分対象外 Then
+                reportData.集計リスト.Add(Create集計("保険外 対象外", Nothing, Nothing, .合計_保険外_税区分対象外, True))
+            End If
+            If reportData.集計リスト.Any Then
+                Dim w消費税 As Integer? = Nothing
+                If 0 <> .合計_消費税額 Then w消費税 = .合計_消費税額
+                reportData.集計リスト.Add(Create集計("合計", Nothing, w消費税, .合計_請求額))
+            End If
+        End With
+    End Sub
+
     Private Shared Function Convert明細情報区分(ByVal w区分 As en.利用者請求書_見出し明細情報区分) As FcStandardReports.c利用者請求書ReportSource.利用者請求書_見出し明細情報区分
         Return w区分
     End Function
@@ -241,7 +317,7 @@ Partial Public Class cデータ_請求_利用者請求書Converter
 
         w明細.サービス内容 = Parseサービス内容(data, i区分支給限度基準を超える単位数)
 
-        If data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_保険外サービス Then
+        If data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_保険外サービス Then
             Dim w時間, w分 As Integer
             Dim w課金時間 As String
 
@@ -265,15 +341,15 @@ Partial Public Class cデータ_請求_利用者請求書Converter
 
         End If
 
-        If data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_支給限度基準超過分 _
-        OrElse data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_付帯サービス Then
+        If data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_支給限度基準超過分 _
+        OrElse data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_付帯サービス Then
             If data.単位数単価 = 0 Then
             Else
                 w明細.数量単位 = data.回数の単位
                 w明細.単価テキスト = FormatCurrency_保険外(data.単位数単価)
             End If
 
-        ElseIf data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_保険外サービス Then
+        ElseIf data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_保険外サービス Then
             Dim w単位 As String = data.回数の単位
 
             If data.Is回数を印刷しない Then
@@ -298,9 +374,9 @@ Partial Public Class cデータ_請求_利用者請求書Converter
             w明細.税区分 = Mid(data.税区分, 1, 1)
         End If
 
-        If data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_支給限度基準超過分 Then
+        If data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_支給限度基準超過分 Then
             w明細.利用者負担額テキスト = FormatCurrency_保険外(data.利用者負担額)
-        ElseIf data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_付帯サービス OrElse data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_保険外サービス Then
+        ElseIf data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_付帯サービス OrElse data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_保険外サービス Then
             w明細.利用者負担額テキスト = FormatCurrency_保険外(data.利用者負担額)
         End If
 
@@ -505,7 +581,7 @@ Partial Public Class cデータ_請求_利用者請求書Converter
         End If
 
         Dim s As String
-        If data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_医療訪問看護サービス Then
+        If data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_医療訪問看護サービス Then
             If 0 < InStr(ss(0), "精神科基本療養費") Then
                 If 0 < InStr(ss(0), "_３人以上") Then
                     '「_２人以内」と違う表記とするため
@@ -523,8 +599,8 @@ Partial Public Class cデータ_請求_利用者請求書Converter
         s = ss(0)
         If data.補足情報 = "" _
             Then
-            If data.明細または合計 = 利用者請求書_行区分.合計行 Then
-                If data.見出し明細情報区分 = 利用者請求書_見出し明細情報区分.明細_医療訪問看護サービス Then
+            If data.明細または合計 = en.利用者請求書_行区分.合計行 Then
+                If data.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_医療訪問看護サービス Then
                     s = "【" & data.サービス名称 _
                                 .Replace(" ", "") & "】"
                 Else
@@ -536,7 +612,7 @@ Partial Public Class cデータ_請求_利用者請求書Converter
                 End If
             End If
         Else
-            If data.明細または合計 = 利用者請求書_行区分.合計行 Then
+            If data.明細または合計 = en.利用者請求書_行区分.合計行 Then
                 s = "【" & ss(0) & "】"
             Else
                 s = ss(0)

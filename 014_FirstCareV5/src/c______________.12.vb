@@ -81,7 +81,7 @@ Public Class cデータ_ケア記録用_経過記録
 		Return MyClass.GetType
 	End Function
 
-	Public ReadOnly Property GetString記録者 As String Implements Iデータ_ケア記録.GetString記録者
+	Public ReadOnly Property GetString記録者 As String Implements Iデータ_ケア記録.GetString記録者, Iデータ_レポート.GetString記録者
 		Get
 			Return mCashManager.Get職員情報(報告者).氏名
 		End Get
@@ -120,7 +120,7 @@ Public Class cデータ_ケア記録用_経過記録
 	End Property
 
 	''' <summary>ケア記録行ユーザーコントールにデータをセットするメソッド</summary>
-	Public Sub Showデータtoケア記録行Ctl(ByVal Ctl As ケア記録行表示Ctl, ByVal m検索_職種 As String) Implements Iデータ_レポート.Showデータtoケア記録行Ctl, Iデータ_ケア記録.Showデータtoケア記録行Ctl
+	Public Sub Showデータtoケア記録行Ctl(ByVal Ctl As ケア記録行表示Ctl, ByVal m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
 
 		' This must run first. The photo layout below overrides the positions ShowDataToScreen
 		' sets.
@@ -148,7 +148,7 @@ Public Class cデータ_ケア記録用_経過記録
 		Return VBT
 	End Function
 
-	Public ReadOnly Property GetString職種(arg検索中の職種 As String) As String Implements Iデータ_レポート.GetString職種, Iデータ_ケア記録.GetString職種
+	Public ReadOnly Property GetString職種(arg検索中の職種 As String) As String Implements Iデータ_ケア記録.GetString職種
 		Get
 			' An empty search job type looks up the reporter's own job type; otherwise the
 			' search value is returned unchanged.
@@ -162,19 +162,19 @@ Public Class cデータ_ケア記録用_経過記録
 		End Get
 	End Property
 
-	Public ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_レポート.GetIntソート用番号, Iデータ_ケア記録.GetIntソート用番号
+	Public ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号
 		Get
 			Return 1
 		End Get
 	End Property
 
-	Public ReadOnly Property GetString職員名() As String Implements Iデータ_レポート.GetString職員名, Iデータ_ケア記録.GetString職員名
+	Public ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名
 		Get
 			Return GetString記録者
 		End Get
 	End Property
 
-	Public ReadOnly Property GetString分類補助情報() As String Implements Iデータ_レポート.GetString分類補助情報, Iデータ_ケア記録.GetString分類補助情報
+	Public ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報
 		Get
 			Return String.Empty
 		End Get
@@ -238,7 +238,7 @@ Public Class cデータ_ケア記録用_経過記録
 	End Property
 
 	''' <summary>レポートの１行目のタイトルデータで使用する値を返すメソッド</summary>
-	Public ReadOnly Property GetString分類番号() As Integer Implements Iデータ_レポート.GetString分類番号, Iデータ_ケア記録.GetString分類番号
+	Public ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号
 		Get
 			Return 1
 		End Get

@@ -600,10 +600,10 @@ Public Class c実績管理_利用者_推移グラフ
         ' DateSerial rolls a month below one back into the previous year, so the window is the
         ' selected month plus the eleven before it. For example, month 3 minus 11 gives month 4 of
         ' the year before.
-        Dim start_month As Date = DateSerial(西暦Y_Int(kijyun_ymd), 西暦M_Int(kijyun_ymd) - 11, 1)
+        Dim start_month As Date = DateSerial(d日付関係.西暦Y_Int(kijyun_ymd), d日付関係.西暦M_Int(kijyun_ymd) - 11, 1)
 
         sqlstr = String.Format("Select [年月],[FK_サービス提供事業所番号],[サービス種類コード],Sum([訪通_当月単位数]) As [当月単位数] From [{0}] {1} [FK_利用者] = '{2}' And [年月] between '{3}' And '{4}' {5} Group By [年月], [サービス種類コード], [FK_サービス提供事業所番号] Order By [年月], [サービス種類コード]",
-                               DB_TBL_NAME, mAdo.AdoMakeSqlWhere(, False), Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), 西暦YM_Int(start_month), 西暦YM_Int(kijyun_ymd), sbt_whr)
+                               DB_TBL_NAME, mAdo.AdoMakeSqlWhere(, False), Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), d日付関係.西暦YM_Int(start_month), d日付関係.西暦YM_Int(kijyun_ymd), sbt_whr)
 
 
         月別_単位数 = New Integer(11) {}
@@ -629,7 +629,7 @@ Public Class c実績管理_利用者_推移グラフ
                         ' start at month 5 and a record at month 2 of the next year give 12 + 2 -
                         ' 5 = 9.
                         iYM = (CInt(iYM \ 100) * 12) + (iYM Mod 100)
-                        base_YM = 西暦YM_Int(start_month)
+                        base_YM = d日付関係.西暦YM_Int(start_month)
                         base_YM = (CInt(base_YM \ 100) * 12) + (base_YM Mod 100)
                         idx = iYM - base_YM
                         ' idx must stay between 0 and 11 to fit the twelve-slot arrays. The
@@ -712,7 +712,7 @@ Public Class c実績管理_利用者_推移グラフ
                     Continue For
                 End If
                 Dim ymd As Date = DateJp.CDate(DirectCast(クライアントForm.cmb対象年月.Items(kaisu), cComboData).内部キー)
-                Dim ymw As String = 和暦YM(ymd, False)
+                Dim ymw As String = d日付関係.和暦YM(ymd, False)
                 Dim rsk As cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
                 Dim hkns As cCashHokensyo = rsk.GetHokensyoInf(ymd, False, "")
                 m月別_要介護度_リスト(n).Text = hkns.Yokaigodo
@@ -741,8 +741,8 @@ Public Class c実績管理_利用者_推移グラフ
 
                 '最高基準限度額要介護度を特定
                 If hkns.Yokaigodo <> "" Then
-                    If 請求Utility.Get支給限度額(西暦YM_Int(ymd), hkns.Yokaigodo) > m最高基準限度額 Then
-                        m最高基準限度額 = 請求Utility.Get支給限度額(西暦YM_Int(ymd), hkns.Yokaigodo)
+                    If 請求Utility.Get支給限度額(d日付関係.西暦YM_Int(ymd), hkns.Yokaigodo) > m最高基準限度額 Then
+                        m最高基準限度額 = 請求Utility.Get支給限度額(d日付関係.西暦YM_Int(ymd), hkns.Yokaigodo)
                     End If
                 End If
 

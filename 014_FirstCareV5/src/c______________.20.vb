@@ -155,7 +155,7 @@ Public Class c施設利用管理_床部屋状況表示
             Dim list部屋 As New List(Of Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data)
             Dim oData As New Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data
 
-            For Each oRoomData As cデータ_NewType_登録_部屋情報 In Me.mCashManager.mRoom
+            For Each oRoomData As cデータ_NewType_登録_部屋情報 In mCashManager.mRoom
                 If oRoomData Is Nothing Then
                     Continue For
                 End If
@@ -246,7 +246,7 @@ Public Class c施設利用管理_床部屋状況表示
         Dim w_介護施設_空き部屋リスト As New List(Of String)
         Dim wショート_空き部屋リスト As New List(Of String)
         Dim w部屋コード As String
-        For Each oRoomData As cデータ_NewType_登録_部屋情報 In Me.mCashManager.mRoom
+        For Each oRoomData As cデータ_NewType_登録_部屋情報 In mCashManager.mRoom
             If oRoomData Is Nothing Then
                 Continue For
             End If

@@ -24,7 +24,7 @@ Public Class c吹き出し_月間_75_予防小規模多機能
                    i請求_利用者情報 As c請求_利用者情報, i提供票_日付リスト As Boolean())
 
         ' The company list is limited by the first two characters of the service kind.
-        c吹き出し_画面_共通.m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(i介護保険_スケジュール情報.dbサービス種類, 1, 2)
+        m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(i介護保険_スケジュール情報.dbサービス種類, 1, 2)
             クライアントForm = New f吹き出し_75_予防小規模多機能
             ' The current form must be saved before it is replaced on the next line; in the other
             ' order this form would be saved.
@@ -449,7 +449,7 @@ Public Class c吹き出し_月間_75_予防小規模多機能
             Call InvokeScreen2Data()
         End With
 
-        FirstCareV5.c吹き出し_画面_共通.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
     End Sub
     Private Sub setサービス種別コントロール()
         With クライアントForm
@@ -655,7 +655,7 @@ Public Class c吹き出し_月間_75_予防小規模多機能
         If src.Checked = False Then Return
         If mIsScreen2Dataの処理中 Then Exit Sub
         Call InvokeScreen2Data()
-        FirstCareV5.c吹き出し_画面_共通.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
     End Sub
 
     ''' <summary>
@@ -677,7 +677,7 @@ Public Class c吹き出し_月間_75_予防小規模多機能
             End If
         End With
         Call InvokeScreen2Data()
-        FirstCareV5.c吹き出し_画面_共通.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
     End Sub
 
     Private Sub AddHandler_Sub()

@@ -101,8 +101,8 @@ Public Class c登録_保険外サービス画面_居住
         If fc.Is居住モード Then
             クライアントForm.My登録情報_保険外サービスPageButton1.Visible = False
         End If
-        初期状態_コントロール全有効化(False, クライアントForm.My登録情報_保険外サービスPageButton1,
-                                    クライアントForm.lst有料サービス, クライアントForm.chk無効も表示, クライアントForm.chk月単位を表示, クライアントForm.chk日_随時を表示)
+        初期状態_コントロール全有効化(False, New Control() {クライアントForm.My登録情報_保険外サービスPageButton1,
+                                    クライアントForm.lst有料サービス, クライアントForm.chk無効も表示, クライアントForm.chk月単位を表示, クライアントForm.chk日_随時を表示})
         MyBase.SetForm新規ボタン(True)
 
         bcShow利用者パネル("")

@@ -165,7 +165,7 @@ Public Class cサービス計画_サービス利用申込み
                                               Format(data.登録seq番号, "0#"),
                                               To文字列_半角文字数桁固定(data.サービス種類, 22),
                                               To文字列_半角文字数桁固定(work, 24),
-                                              data.作成年月日.和暦YMD()
+                                              fc.d日付関係.和暦YMD(data.作成年月日)
                                               )
 
         Return New FCLib.cComboData(strList, data.更新キー)

@@ -469,7 +469,7 @@ Public Class cデータ_療養管理_在宅医療計画書
         ' patient table) is drawn here and moves RefTop below itself.
         If ThisBlockPdList.Count = 0 Then
             PrintHeader(printWidth, printDataList, RefTop, PageCount + 1)
-            m印刷処理.PrintDataListOfList().Add(printDataList)
+            m印刷処理.PrintDataListOfList.Add(printDataList)
             ThisBlockPdList.Add(printDataList)
         End If
 
@@ -486,7 +486,7 @@ Public Class cデータ_療養管理_在宅医療計画書
                 ' Because printDataList is ByRef, replacing it makes the caller continue on this
                 ' page after the loop.
                 printDataList = New List(Of c印刷_Cell)
-                m印刷処理.PrintDataListOfList().Add(printDataList)
+                m印刷処理.PrintDataListOfList.Add(printDataList)
                 ThisBlockPdList.Add(printDataList)
                 PrintHeader(printWidth, printDataList, RefTop, PageCount)
             End If
@@ -579,7 +579,7 @@ Public Class cデータ_療養管理_在宅医療計画書
                 .top = .top + 15
                 .left = printWidth / 2
                 ' The clinic name comes from the own-company cache, not from 病院名 of this record.
-                .Text1 = mCashManager.Get自社情報().get_自己_事業所名称リスト(31)
+                .Text1 = mCashManager.Get自社情報().自己_事業所名称リスト(31)
                 .height = 35
             End With
             DataCl = DataCl.CellCopy(DataCl, pdList, en.印刷セル_コピー方向.下, 1)
@@ -841,7 +841,7 @@ Public Class cデータ_療養管理_在宅医療計画書
         ' own threshold.
         If RefTop > 2080 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -968,7 +968,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print日常生活活動の状況(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2440 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -1127,7 +1127,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print日常生活自立度(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2320 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -1237,7 +1237,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print要介護度(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2560 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -1388,7 +1388,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print移動(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2480 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -1549,7 +1549,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print栄養食生活(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2480 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -1653,7 +1653,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print対処方針(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2480 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -1873,7 +1873,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print改善の見通し(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2480 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -1946,7 +1946,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print医学的管理の必要性(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2480 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -2105,7 +2105,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print介護サービス(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2480 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -2250,7 +2250,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print留意事項タイトル(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2560 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -2277,7 +2277,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print看護必要度(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2520 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -2490,7 +2490,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print同意欄(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2400 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -2563,7 +2563,7 @@ Public Class cデータ_療養管理_在宅医療計画書
     Private Sub Print病院情報(printWidth As Integer, ByRef pdList As List(Of c印刷_Cell), ByRef RefTop As Integer)
         If RefTop > 2440 Then
             pdList = New List(Of c印刷_Cell)
-            m印刷処理.PrintDataListOfList().Add(pdList)
+            m印刷処理.PrintDataListOfList.Add(pdList)
             ThisBlockPdList.Add(pdList)
             RefTop = 0
             PrintHeader(printWidth, pdList, RefTop, ThisBlockPdList.Count)
@@ -2955,7 +2955,7 @@ Public Class cデータ_療養管理_在宅医療計画書
             .Text1 = "きり状態）が見られ、専門医療を必用とする。"
         End With
 
-        m印刷処理.PrintDataListOfList().Add(pdList)
+        m印刷処理.PrintDataListOfList.Add(pdList)
 
 
     End Sub

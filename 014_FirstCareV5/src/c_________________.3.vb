@@ -281,9 +281,9 @@ Public Class c提供サービス計画書_印刷_訪問介護
         Else
             Module上の印刷データ = New List(Of List(Of c印刷_Cell))
             '印刷データの作成
-            m印刷処理 = New c印刷プレビュー(Its印刷方向, 印刷ドキュメント名)
+            Dim w印刷プレビュー As New c印刷プレビュー(Its印刷方向, 印刷ドキュメント名)
             doPrint各計画書毎の印刷(Module上の印刷データ)
-            m印刷処理.Show(Me.Module上の印刷データ)
+            w印刷プレビュー.Show(0, Me.Module上の印刷データ.Count - 1)
         End If
 
 
@@ -391,7 +391,7 @@ SetNormalComboData:
             Else
                 document_name = mデータ_計画書.利用者_氏名 & "様 利用者状況記録"
             End If
-            m印刷処理 = New BelriTix.c印刷プレビューActiveReports(BelriTix.AR_en.印刷_方向.縦, document_name, BelriTix.fcReport印刷.Get印刷設定(True, True), False, True)
+            m印刷処理 = New BelriTix.c印刷プレビューActiveReports(BelriTix.AR_en.印刷_方向.縦, document_name, fcReport印刷.Get印刷設定(True, True), False, True)
             m印刷処理.Show(arg印刷データ)
         End If
     End Sub
@@ -406,7 +406,7 @@ SetNormalComboData:
         Dim mData計画書印刷 As New cデータ_訪問介護計画書_印刷
         With mData計画書印刷
             .日常生活全般の状況 = mデータ_計画書.日常生活全般の状況
-            .xn = mデータ_計画書.理学療法士_医師等の助言
+            .助言 = mデータ_計画書.理学療法士_医師等の助言
             .is状況欄出力 = mデータ_計画書.印刷対象_状況
             .is助言欄出力 = mデータ_計画書.印刷対象_助言
             .長期目標List = mデータ_計画書.訪問介護計画書_長期目標List

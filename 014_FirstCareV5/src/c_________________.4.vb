@@ -371,7 +371,7 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
             ' If another PC has updated the record since it was loaded, message 1812 shows that PC
             ' and the time, and nothing is deleted.
             If Me.Is他のユーザにすでに更新されているかのチェック(msg_pc, msg_updDate) Then
-                Me.PropMsg.Show("1812", vbOKOnly, String.Format("更新したPC[ {0} ], 更新時間：{1}", msg_pc, fc.d日付関係.和暦YMDHM(msg_updDate)))
+                PropMsg.Show("1812", vbOKOnly, String.Format("更新したPC[ {0} ], 更新時間：{1}", msg_pc, fc.d日付関係.和暦YMDHM(msg_updDate)))
                 Exit Sub
             Else
                 ' The screen is cleared only when the delete succeeded.
@@ -564,7 +564,7 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
     Public Overrides Sub InvokeLoadData(Optional findStr As String = "")
         MyBase.InvokeLoadData(findStr)
         Dim wfind = String.Format("[FK_利用者] = '{0}' And [FK_計画基準] = {1}", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), mData.FK_計画基準)
-        Dim w計画書情報 = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問介護計画書)("T_サービス計画_提供_訪問介護計画書", wfind)
+        Dim w計画書情報 = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問介護計画書)("T_サービス計画_提供_訪問介護計画書", wfind, "")
         ' Takes the first plan matching the client and FK_計画基準; if none matches, indexing 0 fails.
         Me.pBase計画書情報 = w計画書情報(0)
         Me.pBase計画書情報.Load訪問介護計画書_援助目標行データ()
@@ -723,6 +723,26 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
         End With
     End Function
 
+
+    ''' <summary>Empties the procedure table (its rows and controls); nothing is selected afterwards.</summary>
+    Private Sub ClearGrid()
+        クライアントForm.tlpContent.RemoveRows()
+        mSelectedCell = New Point(-1, -1)
+    End Sub
+
+    ''' <summary>
+    ''' Makes the cell of the control the selection: the controls of its row take SelectedCellBackColor,
+    ''' the others the table's colour.
+    ''' </summary>
+    Private Sub ApplyControlSelection(ByVal ctrl As Control)
+        With クライアントForm.tlpContent
+            Dim pos As TableLayoutPanelCellPosition = .GetCellPosition(ctrl)
+            mSelectedCell = New Point(pos.Column, pos.Row)
+            For Each c As Control In .Controls
+                c.BackColor = If(.GetCellPosition(c).Row = pos.Row, SelectedCellBackColor, .BackColor)
+            Next
+        End With
+    End Sub
 
     ''' <summary>ヘッダーテーブルの位置を本体テーブルに連動させる</summary>
     Private Sub AdjustHeaderScroll()

@@ -44,7 +44,7 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
         ' table. The qualified one refers to the outer plan row, which correlates each plan
         ' with its goal rows. Single quotes in the key are doubled before being placed in the
         ' SQL text.
-        mKeikakusyoList = MakeList(Of cデータ_提供サービス計画書_訪問介護計画書)("T_サービス計画_提供_訪問介護計画書", _
+        mKeikakusyoList = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問介護計画書)("T_サービス計画_提供_訪問介護計画書", _
                                                     String.Format(Sql, _
                                                                   Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), _
                                                                   TBL_T_KEIKAKUSYO11_長期目標, "T_サービス計画_提供_訪問介護計画書", _
@@ -419,7 +419,7 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
             String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"))
 
         ' Newest plan first, then newest evaluation within each plan.
-        mViewList = MakeList(Of cデータ_提供サービス計画書_訪問介護評価書)(DB_TBL_NAME, whereStr, "[計画書番号] Desc, [評価書番号] Desc")
+        mViewList = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問介護評価書)(DB_TBL_NAME, whereStr, "[計画書番号] Desc, [評価書番号] Desc")
 
         MyBase.InvokeMakeList()
 
@@ -556,7 +556,7 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
             String.Format("[FK_利用者] = '{0}' And [FK_計画基準] = {1}", _
                           Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), mData.FK_計画基準)
         Dim ary() As cデータ_提供サービス計画書_訪問介護計画書 = _
-            MakeList(Of cデータ_提供サービス計画書_訪問介護計画書)("T_サービス計画_提供_訪問介護計画書", _
+            cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問介護計画書)("T_サービス計画_提供_訪問介護計画書", _
                                                     whereStr, "")
 
         'キーが重複していない(基準が違う)のでStaticにしなくてよい 
@@ -758,6 +758,44 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
     End Sub
 
     Private Shared ReadOnly SelectedCellBackColor As Color = Color.LightGoldenrodYellow
+
+    ''' <summary>Empties both tables (rows and controls); nothing is selected in either afterwards.</summary>
+    Private Sub ClearGrid()
+        With Me.クライアントForm
+            .tlpContent_1.RemoveRows()
+            .tlpContent_2.RemoveRows()
+        End With
+        mSelectedCell_1 = New Point(-1, -1)
+        mSelectedCell_2 = New Point(-1, -1)
+    End Sub
+
+    ''' <summary>Makes the cell of the control the selection of the goals table and repaints it (tlpContent_CellPaint_1 highlights it).</summary>
+    Private Sub ApplyControlSelection_1(ByVal ctrl As Control)
+        With Me.クライアントForm.tlpContent_1
+            Dim pos As TableLayoutPanelCellPosition = .GetCellPosition(ctrl)
+            mSelectedCell_1 = New Point(pos.Column, pos.Row)
+            .Invalidate()
+        End With
+    End Sub
+
+    ''' <summary>Makes the cell of the control the selection of the contents table and repaints it (tlpContent_CellPaint_2 highlights it).</summary>
+    Private Sub ApplyControlSelection_2(ByVal ctrl As Control)
+        With Me.クライアントForm.tlpContent_2
+            Dim pos As TableLayoutPanelCellPosition = .GetCellPosition(ctrl)
+            mSelectedCell_2 = New Point(pos.Column, pos.Row)
+            .Invalidate()
+        End With
+    End Sub
+
+    ''' <summary>The nearest container of the control that is a T; Nothing when there is none.</summary>
+    Private Shared Function GetParent(Of T As Control)(ByVal ctrl As Control) As T
+        Dim p As Control = If(ctrl Is Nothing, Nothing, ctrl.Parent)
+        While p IsNot Nothing
+            If TypeOf p Is T Then Return DirectCast(p, T)
+            p = p.Parent
+        End While
+        Return Nothing
+    End Function
 
 
     ''' <summary>

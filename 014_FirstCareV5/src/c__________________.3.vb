@@ -276,7 +276,7 @@ Public Class c吹き出し_画面_計画書_クライアント
         Else
             Debug週間計画書Log("週間計画書 サービスダイアログ (make種類別サービス事業所)　Enter")
             Dim WList() As String = {}
-            For Each j As cCashJigyosyo In Me.mCashManager.mJigyosyoJoho_V2
+            For Each j As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
                 If j Is Nothing Then Continue For
                 If j.GetTantoService(syurui) Then
                     ' The array starts empty (UBound -1), so the first match lands at index 0 and
@@ -292,16 +292,16 @@ Public Class c吹き出し_画面_計画書_クライアント
             If Is小規模多機能版_認証済み Then
                 If fc_.Is複合型サービス版_認証済み Then
                     If クライアントForm.hist保険外サービス_名称._Myデータ取得または設定 = "" Then
-                        If "" <> Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(77) Then
-                            Dim sjV2 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(77))
+                        If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(77) Then
+                            Dim sjV2 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(77))
                             クライアントForm.hist保険外サービス_名称._Myデータ取得または設定 = sjV2.GetKobetuMeisyo(77)
                         End If
                     End If
                 Else
                     If syurui = "73" OrElse syurui = "75" Then
                         If クライアントForm.hist保険外サービス_名称._Myデータ取得または設定 = "" Then
-                            If "" <> Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(73) Then
-                                Dim sjV2 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(73))
+                            If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(73) Then
+                                Dim sjV2 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(73))
                                 クライアントForm.hist保険外サービス_名称._Myデータ取得または設定 = sjV2.GetKobetuMeisyo(73)
                             End If
                         End If

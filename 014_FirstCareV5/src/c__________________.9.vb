@@ -16,7 +16,7 @@ Partial Public Class c予定管理_スケジュール画面
         If Not Me.is自社情報で総合事業の設定あり(serviceNo) Then Return False
         If FCLib.fc.Is居宅支援モード Then
             '居宅支援では総合事業を行わない
-            If String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("AF")) Then
+            If String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("AF")) Then
                 Return False
             End If
         End If
@@ -51,7 +51,7 @@ Partial Public Class c予定管理_スケジュール画面
 
         If FCLib.fc.Is居宅支援モード Then
             '居宅支援では総合事業を行わない
-            If String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("AF")) Then
+            If String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("AF")) Then
                 Return False
             End If
         End If
@@ -61,10 +61,10 @@ Partial Public Class c予定管理_スケジュール画面
         If Me.Is提供モード Then
             If serviceNo = "11" OrElse serviceNo = "61" Then
                 If _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A1")) AndAlso _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A2")) AndAlso _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A3")) AndAlso _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A4")) _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A1")) AndAlso _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A2")) AndAlso _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A3")) AndAlso _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A4")) _
                 Then
                     Return False
                 End If
@@ -74,10 +74,10 @@ Partial Public Class c予定管理_スケジュール画面
         If Me.Is提供モード Then
             If serviceNo = "15" OrElse serviceNo = "65" Then
                 If _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A5")) AndAlso _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A6")) AndAlso _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A7")) AndAlso _
-                    String.IsNullOrEmpty(Me.mCashManager.Get自社情報().自己_PK_事業者リスト("A8")) _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A5")) AndAlso _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A6")) AndAlso _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A7")) AndAlso _
+                    String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業者リスト("A8")) _
                 Then
                     Return False
                 End If
@@ -102,13 +102,13 @@ Partial Public Class c予定管理_スケジュール画面
             Return
         End If
 
-        Dim TimeMinute As Integer = Me.mCashManager.m初期値情報.定期巡回_76_デフォルト分数
+        Dim TimeMinute As Integer = mCashManager.m初期値情報.定期巡回_76_デフォルト分数
 
         ' The end time is the start plus the regular-round default minutes. For example, a 9:00
         ' start with a 30-minute default ends at 9:30.
         sd.サービス終了日時 = _
             DateAdd(DateInterval.Minute,
-                    Me.mCashManager.m初期値情報.定期巡回_76_デフォルト分数,
+                    mCashManager.m初期値情報.定期巡回_76_デフォルト分数,
                     sd.サービス開始日時
                 )
     End Sub
@@ -130,22 +130,22 @@ Partial Public Class c予定管理_スケジュール画面
         Dim is定期巡回連携_事業所選択 As Boolean
 
         Dim is訪問看護利用可能 As Boolean =
-            Not ("" = Me.mCashManager.Get_サービス事業所情報_PK_Key(Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13)).詳細_訪問看護_医療_ステーションコード)
+            Not ("" = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13)).詳細_訪問看護_医療_ステーションコード)
 
-        is定期巡回連携_事業所選択 = Not Me.mCashManager.f_Find訪問看護_定期巡回連携あり() Is Nothing
+        is定期巡回連携_事業所選択 = Not mCashManager.f_Find訪問看護_定期巡回連携あり() Is Nothing
 
 
         ' In provision mode, the service-13 office's own linkage flag replaces the lookup above,
         ' but only when such an office is set.
         If Me.Is提供モード Then
-            If "" <> Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13) Then
+            If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13) Then
                 Dim jigyosyo As cCashJigyosyo =
-                    Me.mCashManager.Get_サービス事業所情報_PK_Key(Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13))
+                    mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13))
                 is定期巡回連携_事業所選択 = jigyosyo.詳細_訪問看護_施設区分_定期巡回随時訪問介護看護事業所と連携
             End If
         End If
 
-        Dim ricyu As cCashRiyosya = Me.mCashManager.Get利用者情報(Me.mSelected利用者Key)
+        Dim ricyu As cCashRiyosya = mCashManager.Get利用者情報(Me.mSelected利用者Key)
 
         Dim is訪問看護_医療_介護 As Boolean = is訪問看護利用可能
         ' In the schedule view, medical billing is offered only when the medical card covers the
@@ -378,21 +378,21 @@ Partial Public Class c予定管理_スケジュール画面
 
         Select Case FCLib.fc.ToInt(iサービス種類, False)
             Case 11, 61
-                minutes = Me.mCashManager.m初期値情報.訪問介護_11_デフォルト分数
+                minutes = mCashManager.m初期値情報.訪問介護_11_デフォルト分数
             Case 12, 62
-                minutes = Me.mCashManager.m初期値情報.訪問入浴_12_デフォルト分数
+                minutes = mCashManager.m初期値情報.訪問入浴_12_デフォルト分数
             Case 13, 63
-                minutes = Me.mCashManager.m初期値情報.訪問看護_13_デフォルト分数
+                minutes = mCashManager.m初期値情報.訪問看護_13_デフォルト分数
             Case 14, 64
-                minutes = Me.mCashManager.m初期値情報.訪問リハ_14_デフォルト分数
+                minutes = mCashManager.m初期値情報.訪問リハ_14_デフォルト分数
             Case 15, 65
-                minutes = Me.mCashManager.m初期値情報.通所介護_15_デフォルト分数
+                minutes = mCashManager.m初期値情報.通所介護_15_デフォルト分数
             Case 16, 66
-                minutes = Me.mCashManager.m初期値情報.通所介護_16_デフォルト分数
+                minutes = mCashManager.m初期値情報.通所介護_16_デフォルト分数
             Case 71
-                minutes = Me.mCashManager.m初期値情報.夜間訪問_71_デフォルト分数
+                minutes = mCashManager.m初期値情報.夜間訪問_71_デフォルト分数
             Case 72, 74
-                minutes = Me.mCashManager.m初期値情報.認知通所_72_デフォルト分数
+                minutes = mCashManager.m初期値情報.認知通所_72_デフォルト分数
             Case 73
                 If FCLib.fc.Is小規模多機能版_認証済み Then
                     ' For 73 and 75 the default depends on m小規模多機能サービス種別, which is only set when a
@@ -400,36 +400,36 @@ Partial Public Class c予定管理_スケジュール画面
                     ' computed, or the previous drag's subtype is used.
                     Select Case m小規模多機能サービス種別
                         Case en.小規模多機能サービス種別.通所
-                            minutes = Me.mCashManager.m初期値情報.小規模_73_通所_デフォルト時間
+                            minutes = mCashManager.m初期値情報.小規模_73_通所_デフォルト時間
                         Case en.小規模多機能サービス種別.訪問
-                            minutes = Me.mCashManager.m初期値情報.小規模_73_訪問_デフォルト時間
+                            minutes = mCashManager.m初期値情報.小規模_73_訪問_デフォルト時間
                         Case en.小規模多機能サービス種別.複合型サービス_訪問看護
-                            minutes = Me.mCashManager.m初期値情報.複合型_77_看護_デフォルト時間
+                            minutes = mCashManager.m初期値情報.複合型_77_看護_デフォルト時間
                         Case en.小規模多機能サービス種別.宿泊, en.小規模多機能サービス種別.訪問看護特別指示減算  '宿泊・訪問看護特別指示減算はデフォルト時間なし
-                            minutes = Me.mCashManager.m初期値情報.小規模_73_デフォルト分数
+                            minutes = mCashManager.m初期値情報.小規模_73_デフォルト分数
                         Case Else
-                            minutes = Me.mCashManager.m初期値情報.小規模_73_デフォルト分数
+                            minutes = mCashManager.m初期値情報.小規模_73_デフォルト分数
                     End Select
                 Else
-                    minutes = Me.mCashManager.m初期値情報.小規模_73_デフォルト分数
+                    minutes = mCashManager.m初期値情報.小規模_73_デフォルト分数
                 End If
             Case 75
                 If FCLib.fc.Is小規模多機能版_認証済み Then
                     Select Case m小規模多機能サービス種別
                         Case en.小規模多機能サービス種別.通所
-                            minutes = Me.mCashManager.m初期値情報.小規模_75_通所_デフォルト時間
+                            minutes = mCashManager.m初期値情報.小規模_75_通所_デフォルト時間
                         Case en.小規模多機能サービス種別.訪問
-                            minutes = Me.mCashManager.m初期値情報.小規模_75_訪問_デフォルト時間
+                            minutes = mCashManager.m初期値情報.小規模_75_訪問_デフォルト時間
                         Case Else
-                            minutes = Me.mCashManager.m初期値情報.小規模_73_デフォルト分数
+                            minutes = mCashManager.m初期値情報.小規模_73_デフォルト分数
                     End Select
                 Else
-                    minutes = Me.mCashManager.m初期値情報.小規模_73_デフォルト分数
+                    minutes = mCashManager.m初期値情報.小規模_73_デフォルト分数
                 End If
             Case 31, 34
-                minutes = Me.mCashManager.m初期値情報.居宅療養_31_デフォルト分数
+                minutes = mCashManager.m初期値情報.居宅療養_31_デフォルト分数
             Case 76
-                minutes = Me.mCashManager.m初期値情報.定期巡回_76_デフォルト分数
+                minutes = mCashManager.m初期値情報.定期巡回_76_デフォルト分数
 
         End Select
 
@@ -590,7 +590,7 @@ Partial Public Class c予定管理_スケジュール画面
 
             ' Without an own office for service 13, all medical controls stay hidden regardless of
             ' the user's cards.
-            If "" = Me.mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13) Then
+            If "" = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(13) Then
                 is医療訪問看護あり = False
             End If
 

@@ -73,7 +73,7 @@ Public Class cデータ_チェックインチェックアウト記録
     End Function
 
 #Region "Iデータ_ケア記録"
-    Public ReadOnly Property GetDateソート用日付() As Date Implements Iデータ_ケア記録.GetDateソート用日付
+    Public ReadOnly Property GetDateソート用日付() As Date Implements Iデータ_ケア記録.GetDateソート用日付, Iデータ_レポート.GetDateソート用日付
         Get
             Return Me.記録日時
         End Get
@@ -93,19 +93,19 @@ Public Class cデータ_チェックインチェックアウト記録
         End Get
     End Property
 
-    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者
+    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者, Iデータ_レポート.GetString記録者
         Get
             Return Me.GetString職員名
         End Get
     End Property
 
-    Public ReadOnly Property GetString記録日時() As String Implements Iデータ_ケア記録.GetString記録日時
+    Public ReadOnly Property GetString記録日時() As String Implements Iデータ_ケア記録.GetString記録日時, Iデータ_レポート.GetString記録日時
         Get
             Return fc.d日付関係.和暦YMD(Me.記録日時) & fc.d日付関係.曜日_カッコつき1文字(Me.記録日時) & fc.d日付関係.時間HM(Me.記録日時)
         End Get
     End Property
 
-    Public ReadOnly Property GetString職員情報() As String Implements Iデータ_ケア記録.GetString職員情報
+    Public ReadOnly Property GetString職員情報() As String Implements Iデータ_ケア記録.GetString職員情報, Iデータ_レポート.GetString職員情報
         Get
             Return Me.職員コード
         End Get
@@ -125,7 +125,7 @@ Public Class cデータ_チェックインチェックアウト記録
         End Get
     End Property
 
-    Public ReadOnly Property GetString内容() As String Implements Iデータ_ケア記録.GetString内容
+    Public ReadOnly Property GetString内容() As String Implements Iデータ_ケア記録.GetString内容, Iデータ_レポート.GetString内容
         Get
             '1=チェックイン
             '2=チェックアウト
@@ -181,7 +181,7 @@ Public Class cデータ_チェックインチェックアウト記録
     ''' 一覧表示なんかの時に値が使われる
     ''' オーダー記録、申し送り、署名
     ''' </summary>
-    Public ReadOnly Property GetString分類() As String Implements Iデータ_ケア記録.GetString分類
+    Public ReadOnly Property GetString分類() As String Implements Iデータ_ケア記録.GetString分類, Iデータ_レポート.GetString分類
         Get
             '1=チェックイン
             '2=チェックアウト
@@ -246,18 +246,18 @@ Public Class cデータ_チェックインチェックアウト記録
         End Get
     End Property
 
-    Public ReadOnly Property GetString利用者キー() As String Implements Iデータ_ケア記録.GetString利用者キー
+    Public ReadOnly Property GetString利用者キー() As String Implements Iデータ_ケア記録.GetString利用者キー, Iデータ_レポート.GetString利用者キー
         Get
             Return Me.FK_利用者
         End Get
     End Property
 
-    Public ReadOnly Property Getサービス種類() As String Implements Iデータ_ケア記録.Getサービス種類
+    Public ReadOnly Property Getサービス種類() As String Implements Iデータ_ケア記録.Getサービス種類, Iデータ_レポート.Getサービス種類
         Get
             Return Me.サービス種類
         End Get
     End Property
-    Public ReadOnly Property Getサービス種類名称() As String Implements Iデータ_ケア記録.Getサービス種類名称
+    Public ReadOnly Property Getサービス種類名称() As String Implements Iデータ_ケア記録.Getサービス種類名称, Iデータ_レポート.Getサービス種類名称
         Get
             ' A null or empty service type returns early, so Split is never called on Nothing.
             If Me.Getサービス種類 Is Nothing OrElse Me.Getサービス種類.Length = 0 Then Return String.Empty
@@ -282,7 +282,7 @@ Public Class cデータ_チェックインチェックアウト記録
         End Get
     End Property
 
-    Public ReadOnly Property GetImage内容() As Image
+    Public ReadOnly Property GetImage内容() As Image Implements Iデータ_レポート.GetImage内容
         Get
             'レポート用ケア記録一覧の添付データ編集に使用するプロパティー
 
@@ -308,33 +308,33 @@ Public Class cデータ_チェックインチェックアウト記録
     ''' レポート用ケア記録一覧の掲載データ編集に使用するプロパティー
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property GetImage掲載() As Image
+    Public ReadOnly Property GetImage掲載() As Image Implements Iデータ_レポート.GetImage掲載
         Get
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property GetDateソート用掲載期限日() As Date
+    Public ReadOnly Property GetDateソート用掲載期限日() As Date Implements Iデータ_レポート.GetDateソート用掲載期限日
         Get
             ' Nothing here becomes Date's default value, not a null.
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property GetInteger掲載期間() As Integer
+    Public ReadOnly Property GetInteger掲載期間() As Integer Implements Iデータ_レポート.GetInteger掲載期間
         Get
             ' Nothing here becomes 0.
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property GetStringソート用利用者名() As String
+    Public ReadOnly Property GetStringソート用利用者名() As String Implements Iデータ_レポート.GetStringソート用利用者名
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(Me.GetString利用者キー).simeiKana)
         End Get
     End Property
 
-    Public ReadOnly Property GetString利用者名() As String
+    Public ReadOnly Property GetString利用者名() As String Implements Iデータ_レポート.GetString利用者名
         Get
             Return mCashManager.Get利用者情報(Me.GetString利用者キー).simei
         End Get

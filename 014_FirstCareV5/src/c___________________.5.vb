@@ -379,7 +379,7 @@ Public Class c登録_保険者_市町村独自加算設定
             .Text = ""
             .Items.Clear()
 
-            For Each data In mViewList
+            For Each data As cデータ_登録情報_保険者_市町村独自加算設定 In mViewList
                 Dim newItem = InvokeMakeListData(data)
                 If newItem.内部キー = "" Then
                     Continue For

@@ -744,7 +744,7 @@ Public Class c一覧表示_サービス計画_提供サービス計画
 
         ' Office keys are joined with "$", giving for example "A$B$C". With no offices the second
         ' argument is an empty string.
-        For Each d As KeyValuePair(Of String, cCashJigyosyo.cサービス種類別_事業所情報) In Me.mCashManager.mJisyaJoho.GetList_サービス提供分のみ自社事業所_保険外サービスを含まない()
+        For Each d As KeyValuePair(Of String, cCashJigyosyo.cサービス種類別_事業所情報) In mCashManager.mJisyaJoho.GetList_サービス提供分のみ自社事業所_保険外サービスを含まない()
             If Not (flg最初) Then
                 builder.Append("$")
             End If

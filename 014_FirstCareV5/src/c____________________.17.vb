@@ -175,7 +175,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
                 If aDataSet.f_Get記録区分() <> en.サービス開始終了記録.欠席 AndAlso aDataSet.f_Get記録区分() <> en.サービス開始終了記録.キャンセル Then
                     If aDataSet.f_Get記録区分() = en.サービス開始終了記録.中止 Then
-                        Dim a出欠席List = f_Find出欠席記録リスト(aDataSet.利用者キャッシュ.PK_Key, aDataSet.対象年月日, en.サービス開始終了記録.開始)
+                        Dim a出欠席List = f_Find出欠席記録リスト(aDataSet.利用者キャッシュ.PK_Key, aDataSet.対象年月日, New en.サービス開始終了記録() {en.サービス開始終了記録.開始})
                         aStartTime = If(a出欠席List.Count > 0, d日付関係.時間HM(a出欠席List(0).サービス開始日時, True), String.Empty)
                         aEndTime = String.Empty
                     End If
@@ -191,9 +191,9 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 aHead = "バイタル記録_血圧" : aIsSucces = WriteCsvField(aWriter, aHead, aBP(0))
                 aHead = "バイタル記録_血圧" : aIsSucces = WriteCsvField(aWriter, aHead, If(aBP.Length > 1, aBP(1), String.Empty))
                 aHead = "バイタル記録_脈拍" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.バイタル記録_脈拍)
-                aHead = "バイタル記録_SpO2" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.バイタル記録_SpO2_単位指定版())
-                aIsSucces = WriteCsvField_VitalKokyuTaiju(aWriter, aDataSet.バイタル記録_呼吸())
-                aIsSucces = WriteCsvField_VitalKokyuTaiju(aWriter, aDataSet.バイタル記録_体重())
+                aHead = "バイタル記録_SpO2" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.バイタル記録_SpO2_単位指定版(False))
+                aIsSucces = WriteCsvField_VitalKokyuTaiju(aWriter, aDataSet.バイタル記録_呼吸(False))
+                aIsSucces = WriteCsvField_VitalKokyuTaiju(aWriter, aDataSet.バイタル記録_体重(False))
 
                 aHead = "入浴記録" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.入浴記録_入浴方法())
                 aHead = "入浴記録" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.入浴記録_実施状況())
@@ -206,30 +206,30 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
                 aHead = "食事摂取記録_朝食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_主食("朝食"))
                 aHead = "食事摂取記録_朝食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_副食("朝食"))
-                aHead = "食事摂取記録_朝食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_汁物())
-                aHead = "食事摂取記録_朝食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_お茶類())
+                aHead = "食事摂取記録_朝食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_汁物("朝食", False))
+                aHead = "食事摂取記録_朝食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_お茶類("朝食", False))
 
                 aHead = "食事摂取記録_amおやつ" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_おやつ("amおやつ"))
-                aHead = "食事摂取記録_amおやつ" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_飲み物())
+                aHead = "食事摂取記録_amおやつ" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_飲み物("amおやつ", False))
 
                 aHead = "食事摂取記録_昼食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_主食("昼食"))
                 aHead = "食事摂取記録_昼食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_副食("昼食"))
-                aHead = "食事摂取記録_昼食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_汁物())
-                aHead = "食事摂取記録_昼食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_お茶類())
+                aHead = "食事摂取記録_昼食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_汁物("昼食", False))
+                aHead = "食事摂取記録_昼食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_お茶類("昼食", False))
 
                 aHead = "食事摂取記録_pmおやつ" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_おやつ("pmおやつ"))
-                aHead = "食事摂取記録_pmおやつ" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_飲み物())
+                aHead = "食事摂取記録_pmおやつ" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_飲み物("pmおやつ", False))
 
                 aHead = "食事摂取記録_夕食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_主食("夕食"))
                 aHead = "食事摂取記録_夕食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_副食("夕食"))
-                aHead = "食事摂取記録_夕食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_汁物())
-                aHead = "食事摂取記録_夕食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_お茶類())
+                aHead = "食事摂取記録_夕食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_汁物("夕食", False))
+                aHead = "食事摂取記録_夕食" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_お茶類("夕食", False))
 
-                aHead = "食事摂取記録_水分" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_水分_回数())
-                aHead = "食事摂取記録_水分" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_水分_摂取量())
+                aHead = "食事摂取記録_水分" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_水分_回数(False))
+                aHead = "食事摂取記録_水分" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.食事摂取記録_水分_摂取量(False))
 
-                aHead = "排泄記録_尿__便" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.排泄記録_排尿回数())
-                aHead = "排泄記録_尿__便" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.排泄記録_排便回数())
+                aHead = "排泄記録_尿__便" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.排泄記録_排尿回数(False))
+                aHead = "排泄記録_尿__便" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.排泄記録_排便回数(False))
 
                 aHead = "加減算_送迎減算" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.加減算_送迎減算)
                 aHead = "加減算_入浴加算" : aIsSucces = WriteCsvField(aWriter, aHead, aDataSet.加減算_入浴加算)

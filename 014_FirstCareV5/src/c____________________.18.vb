@@ -458,7 +458,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             = Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, 対象年月日, Nothing, True)
 
             ' Walks the list from the end, so the last entry with a value wins.
-            Dim r = New FCLib.cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
+            Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
             For Each s As cデータ_バイタル In r
                 ' Empty or zero weights are skipped, and Val also gives 0 for non-numeric
                 ' text. A weight of 62 is returned as "62.0".
@@ -476,7 +476,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 Dim list As List(Of cデータ_バイタル) _
                     = Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, 対象年月日, Nothing, True)
 
-                Dim r = New FCLib.cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
+                Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
                 For Each s As cデータ_バイタル In r
                     If "" <> s.体温 Then
                         Return String.Format("{0:#0.0}", s.体温)
@@ -491,7 +491,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 Dim list As List(Of cデータ_バイタル) _
                 = Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, 対象年月日, Nothing, True)
 
-                Dim r = New FCLib.cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
+                Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
                 For Each s As cデータ_バイタル In r
                     ' Shown when either value exists, as high over low. The missing one stays
                     ' blank.
@@ -508,7 +508,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 Dim list As List(Of cデータ_バイタル) _
                     = Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, 対象年月日, Nothing, True)
 
-                Dim r = New FCLib.cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
+                Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
                 For Each s As cデータ_バイタル In r
                     If "" <> s.脈拍 Then
                         Return s.脈拍
@@ -527,7 +527,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             Dim list As List(Of cデータ_バイタル) _
                 = Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, 対象年月日, Nothing, True)
 
-            Dim r = New FCLib.cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
+            Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
             For Each s As cデータ_バイタル In r
                 If "" <> s.酸素 Then
                     ' With is単位, a "%" is added, so 97 gives "97%".
@@ -541,7 +541,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             Dim list As List(Of cデータ_バイタル) _
                 = Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, 対象年月日, Nothing, True)
 
-            Dim r = New FCLib.cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
+            Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
             For Each s As cデータ_バイタル In r
                 If "" <> s.呼吸 Then
                     Return If(is単位, s.呼吸 & "回", s.呼吸)
@@ -554,7 +554,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             Dim list As List(Of cデータ_バイタル) _
                 = Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, 対象年月日, Nothing, True)
 
-            Dim r = New FCLib.cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
+            Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
             For Each s As cデータ_バイタル In r
                 ' Same skip rule as f_バイタル記録_体重_Forお便りノート. With is単位, 62 gives "62.0kg".
                 If "" <> s.体重 AndAlso 0 <> Val(s.体重) Then

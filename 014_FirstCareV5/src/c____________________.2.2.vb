@@ -43,9 +43,9 @@ Public Class c提供サービス計画書_印刷_訪問介護指示書
 
     Protected Overrides Sub InvokeDlg印刷Screen2Field()
         MyBase.InvokeDlg印刷Screen2Field()
-        Me.PropIni_.訪問介護指示書_管理者 = Dlg印刷_訪問介護.cmb管理者.Text
-        Me.PropIni_.訪問介護指示書_サービス提供責任者 = Dlg印刷_訪問介護.cmbサービス提供責任者.Text
-        Me.PropIni_.訪問介護指示書_利用者情報基本項目のみ = Dlg印刷_訪問介護.chk基本項目のみ.Checked
+        PropIni_.訪問介護指示書_管理者 = Dlg印刷_訪問介護.cmb管理者.Text
+        PropIni_.訪問介護指示書_サービス提供責任者 = Dlg印刷_訪問介護.cmbサービス提供責任者.Text
+        PropIni_.訪問介護指示書_利用者情報基本項目のみ = Dlg印刷_訪問介護.chk基本項目のみ.Checked
     End Sub
 
     Protected Overrides Sub InvokeLoad時Controlセット()
@@ -60,25 +60,25 @@ Public Class c提供サービス計画書_印刷_訪問介護指示書
 
             'comboboxの初期化
             .cmb管理者.Items.Clear()
-            For Each d職員 As cデータ_ログイン In Me.mCashManager.mSyokuinJoho
+            For Each d職員 As cデータ_ログイン In mCashManager.mSyokuinJoho
                 If d職員 Is Nothing OrElse d職員.IsYuko = False Then Continue For
                 .cmb管理者.Items.Add(New FCLib.cComboData(d職員.Sei & " " & d職員.Mei, d職員.SyokuinCode))
             Next
-            If Me.PropIni_.訪問介護指示書_管理者 <> String.Empty Then
-                .cmb管理者.Text = Me.PropIni_.訪問介護指示書_管理者
+            If PropIni_.訪問介護指示書_管理者 <> String.Empty Then
+                .cmb管理者.Text = PropIni_.訪問介護指示書_管理者
             End If
 
             'comboboxの初期化
             .cmbサービス提供責任者.Items.Clear()
-            For Each d職員 As cデータ_ログイン In Me.mCashManager.mSyokuinJoho
+            For Each d職員 As cデータ_ログイン In mCashManager.mSyokuinJoho
                 If d職員 Is Nothing OrElse d職員.IsYuko = False Then Continue For
                 .cmbサービス提供責任者.Items.Add(New FCLib.cComboData(d職員.Sei & " " & d職員.Mei, d職員.SyokuinCode))
             Next
-            If Me.PropIni_.訪問介護指示書_サービス提供責任者 <> String.Empty Then
-                .cmbサービス提供責任者.Text = Me.PropIni_.訪問介護指示書_サービス提供責任者
+            If PropIni_.訪問介護指示書_サービス提供責任者 <> String.Empty Then
+                .cmbサービス提供責任者.Text = PropIni_.訪問介護指示書_サービス提供責任者
             End If
 
-            .chk基本項目のみ.Checked = Me.PropIni_.訪問介護指示書_利用者情報基本項目のみ
+            .chk基本項目のみ.Checked = PropIni_.訪問介護指示書_利用者情報基本項目のみ
         End With
     End Sub
 
@@ -126,7 +126,7 @@ Public Class c提供サービス計画書_印刷_訪問介護指示書
 
         Next
 
-        Dim p印刷 As New BelriTix.c印刷プレビューActiveReports(ArReport.印刷_方向.縦, WfileName, fcReport印刷.Get印刷設定(True, True), is原寸出力:=False, isプレビュー有効:=True)
+        Dim p印刷 As New BelriTix.c印刷プレビューActiveReports(ArReport.印刷_方向.縦, WfileName, fcReport印刷.Get印刷設定(True, True), False, True)
         p印刷.Show(r)
 
     End Sub
@@ -136,7 +136,7 @@ Public Class c提供サービス計画書_印刷_訪問介護指示書
             .短期目標 = i手順情報.短期目標
             .ご本人及びご家族の希望 = Me.mデータ_計画書.本人家族の希望
             .訪問に関する留意事項 = i手順情報.訪問に関する留意事項
-            .xm = i手順情報.wy _
+            .補足事項 = i手順情報.wy _
                   & If(i手順情報.wy = "" OrElse i手順情報.wz = "", "", ":") _
                   & i手順情報.wz
             .褥瘡 = i手順情報.褥瘡 _
@@ -159,7 +159,7 @@ Public Class c提供サービス計画書_印刷_訪問介護指示書
     End Sub
     Protected Sub Save印刷ダイアログ情報To初期値情報(ByVal Field As String, ByVal Text As String)
         Dim tmpAdo As FCLib.cAdo = FCLib.fc.AdoObj_Upd
-        tmpAdo.GetRs_Update("M_初期値情報", $"[更新キー] =  '{Replace(CStr(Me.mCashManager.m初期値情報.更新キー), "'", "''")}'")
+        tmpAdo.GetRs_Update("M_初期値情報", $"[更新キー] =  '{Replace(CStr(mCashManager.m初期値情報.更新キー), "'", "''")}'")
         tmpAdo.SetString(Field, Text)
         tmpAdo.Update()
     End Sub

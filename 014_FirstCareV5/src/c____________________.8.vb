@@ -349,7 +349,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         ' Single quotes in the client key are doubled before they go into the filter string. Plans
         ' are sorted by number descending, so the newest comes first.
         Dim data計画書1() As cデータ_計画書_計画書1 = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, String.Format("[FK_利用者] = '{0}'", CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''")), "[計画書番号] desc")
-        Dim printer As New c印刷_サービス計画_居宅サービス計画_1_2_3(クライアントForm, mFirstCare_共通情報.Selected利用者Key, data計画書1, 0, en.印刷_方向.ヨコ)
+        Dim printer As New c印刷_サービス計画_居宅サービス計画_1_2_3(クライアントForm, mFirstCare_共通情報.Selected利用者Key, data計画書1, 0, en.印刷_方向.ヨコ, If(data計画書1.Length > 0, data計画書1(0), Nothing), If(data計画書1.Length > 0, data計画書1(0).FK_計画_基準, 0))
         ' The handler is attached before DoPrint, so it runs when the preset dialog loads.
         AddHandler printer.Loaded印刷ダイアログ, AddressOf EventHandlerPrinterLoaded印刷ダイアログ_支援 'チェックを入れる処理
 
@@ -409,7 +409,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
 
         Dim 計画書 As Integer = 0
         Dim data予防計画1() As cデータ_予防計画書_基本情報1 = cデータ_基本.MakeList(Of cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", String.Format("[FK_利用者] = '{0}'", CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''")), "[計画書番号] desc")
-        Dim printer As New c印刷_サービス計画_予防サービス計画(クライアントForm, mFirstCare_共通情報.Selected利用者Key, data予防計画1, 計画書)
+        Dim printer As New c印刷_サービス計画_予防サービス計画(クライアントForm, mFirstCare_共通情報.Selected利用者Key, data予防計画1, 計画書, If(data予防計画1.Length > 計画書, data予防計画1(計画書), Nothing), If(data予防計画1.Length > 計画書, data予防計画1(計画書).PK_計画_基準, 0))
         ' The handler is attached before DoPrint, so these presets apply when the dialog loads.
         AddHandler printer.Loaded印刷ダイアログ, AddressOf EventHandlerPrinterLoaded印刷ダイアログ_予防 'チェックを入れる処理
 

@@ -42,37 +42,37 @@ Public Class c提供サービス計画書_印刷_訪問介護評価書
             サービス番号 = Me.Dlg印刷_訪問介護.MyComboBox自社事業所名称リスト._SelectedIsサービス番号
             事業名称 = Me.Dlg印刷_訪問介護.MyComboBox自社事業所名称リスト._GetSelected事業所名称
         End If
-        If Not Me.mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 = サービス番号 Then
-            Me.mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 = サービス番号
+        If Not mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 = サービス番号 Then
+            mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 = サービス番号
             Save印刷ダイアログ情報To初期値情報(String.Empty, サービス番号)
         End If
 
-        If Not Me.mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 = 事業名称 Then
-            Me.mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 = 事業名称
+        If Not mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 = 事業名称 Then
+            mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 = 事業名称
             Save印刷ダイアログ情報To初期値情報(String.Empty, 事業名称)
         End If
 
         is事業印刷 = If(Me.Dlg印刷_訪問介護.chk印出力.Checked, "1", "0")
-        If Not Me.mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = is事業印刷 Then
-            Me.mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = is事業印刷
+        If Not mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = is事業印刷 Then
+            mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = is事業印刷
             Save印刷ダイアログ情報To初期値情報(String.Empty, is事業印刷)
         End If
 
-        If Not Me.mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章 = Me.Dlg印刷_訪問介護.txt評価説明欄文章.Text Then
-            Me.mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章 = Me.Dlg印刷_訪問介護.txt評価説明欄文章.Text
+        If Not mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章 = Me.Dlg印刷_訪問介護.txt評価説明欄文章.Text Then
+            mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章 = Me.Dlg印刷_訪問介護.txt評価説明欄文章.Text
             Save印刷ダイアログ情報To初期値情報("訪問介護評価書_評価説明欄文章", Me.Dlg印刷_訪問介護.txt評価説明欄文章.Text)
         End If
 
-        If Not Me.mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章 = Me.Dlg印刷_訪問介護.txt利用者欄文章.Text Then
-            Me.mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章 = Me.Dlg印刷_訪問介護.txt利用者欄文章.Text
+        If Not mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章 = Me.Dlg印刷_訪問介護.txt利用者欄文章.Text Then
+            mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章 = Me.Dlg印刷_訪問介護.txt利用者欄文章.Text
             Save印刷ダイアログ情報To初期値情報("訪問介護評価書_利用者確認欄文章", Me.Dlg印刷_訪問介護.txt利用者欄文章.Text)
         End If
 
-        If Not Me.mCashManager.m初期値情報.訪問介護評価書_その他タイトル = Me.Dlg印刷_訪問介護.txtその他タイトル.Text Then
-            Me.mCashManager.m初期値情報.訪問介護評価書_その他タイトル = Me.Dlg印刷_訪問介護.txtその他タイトル.Text
+        If Not mCashManager.m初期値情報.訪問介護評価書_その他タイトル = Me.Dlg印刷_訪問介護.txtその他タイトル.Text Then
+            mCashManager.m初期値情報.訪問介護評価書_その他タイトル = Me.Dlg印刷_訪問介護.txtその他タイトル.Text
             Save印刷ダイアログ情報To初期値情報("訪問介護評価書_その他タイトル", Me.Dlg印刷_訪問介護.txtその他タイトル.Text)
         End If
-        Me.PropIni_.訪問介護評価書_説明者 = Me.Dlg印刷_訪問介護.cmb説明者.Text
+        PropIni_.訪問介護評価書_説明者 = Me.Dlg印刷_訪問介護.cmb説明者.Text
     End Sub
     Protected Overrides Sub InvokeLoad時Controlセット()
         MyBase.InvokeLoad時Controlセット()
@@ -81,32 +81,32 @@ Public Class c提供サービス計画書_印刷_訪問介護評価書
             .lbl訪問介護評価書.Text = Format(mデータ_評価書.計画書番号, "0#") & "-" & Format(mデータ_評価書.評価書番号, "0#") & "　" & fc.d日付関係.和暦YMD(mデータ_評価書.作成日)
 
 
-            If Me.mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章 <> String.Empty Then
-                .txt評価説明欄文章.Text = Me.mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章
+            If mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章 <> String.Empty Then
+                .txt評価説明欄文章.Text = mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章
             Else
                 .txt評価説明欄文章.Text = "訪問介護計画書の実施状況の説明及び評価を行いました。"
             End If
-            If Me.mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章 <> String.Empty Then
-                .txt利用者欄文章.Text = Me.mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章
+            If mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章 <> String.Empty Then
+                .txt利用者欄文章.Text = mCashManager.m初期値情報.訪問介護評価書_利用者確認欄文章
             Else
                 .txt利用者欄文章.Text = "上記の評価について説明を受けました。"
             End If
 
 
-            If Me.mCashManager.m初期値情報.訪問介護評価書_その他タイトル <> String.Empty Then
-                .txtその他タイトル.Text = Me.mCashManager.m初期値情報.訪問介護評価書_その他タイトル
+            If mCashManager.m初期値情報.訪問介護評価書_その他タイトル <> String.Empty Then
+                .txtその他タイトル.Text = mCashManager.m初期値情報.訪問介護評価書_その他タイトル
             Else
                 .txtその他タイトル.Text = ""
             End If
 
             'comboboxの初期化
             .cmb説明者.Items.Clear()
-            For Each d職員 As cデータ_ログイン In Me.mCashManager.mSyokuinJoho
+            For Each d職員 As cデータ_ログイン In mCashManager.mSyokuinJoho
                 If d職員 Is Nothing OrElse d職員.IsYuko = False Then Continue For
                 .cmb説明者.Items.Add(New FCLib.cComboData(d職員.Sei & " " & d職員.Mei, d職員.SyokuinCode))
             Next
-            If Me.PropIni_.訪問介護評価書_説明者 <> String.Empty Then
-                .cmb説明者.Text = Me.PropIni_.訪問介護評価書_説明者
+            If PropIni_.訪問介護評価書_説明者 <> String.Empty Then
+                .cmb説明者.Text = PropIni_.訪問介護評価書_説明者
             End If
 
             .rbタイトル_訪問介護計画評価書.Checked = True
@@ -115,7 +115,7 @@ Public Class c提供サービス計画書_印刷_訪問介護評価書
             .txtその他タイトル.Enabled = False
 
             .MyComboBox自社事業所名称リスト._InitCombo_認証適用後_訪問介護()
-            .chk印出力.Checked = If(Me.mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = "0", 0, 1)
+            .chk印出力.Checked = If(mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = "0", 0, 1)
 
             '枠外作成年月日for印刷に値を設定
             .date枠外作成年月日._My日付 = Now
@@ -163,7 +163,7 @@ Public Class c提供サービス計画書_印刷_訪問介護評価書
         printObj.印刷データ_Title = PrintdataTitle
         printObj.印刷データ_基本情報 = PrintdataBase
         r.Add(printObj)
-        Dim p印刷 As New BelriTix.c印刷プレビューActiveReports(ArReport.印刷_方向.縦, WfileName, fcReport印刷.Get印刷設定(True, True), is原寸出力:=False, isプレビュー有効:=True)
+        Dim p印刷 As New BelriTix.c印刷プレビューActiveReports(ArReport.印刷_方向.縦, WfileName, fcReport印刷.Get印刷設定(True, True), False, True)
         p印刷.Show(r)
 
     End Sub
@@ -175,7 +175,7 @@ Public Class c提供サービス計画書_印刷_訪問介護評価書
             .目標評価List = mデータ_評価書.訪問介護評価書_目標List
             .サービス区分List = mデータ_計画書.訪問介護計画書_サービス区分List
             .サービス評価List = mデータ_評価書.訪問介護評価書_内容List
-            .xq = mデータ_評価書.wx
+            .補足事項 = mデータ_評価書.wx
             .特記事項 = mデータ_評価書.特記事項
             .is特記事項欄出力 = mデータ_評価書.印刷対象_特記事項
 
@@ -216,7 +216,7 @@ Public Class c提供サービス計画書_印刷_訪問介護評価書
     End Sub
     Protected Sub Save印刷ダイアログ情報To初期値情報(ByVal Field As String, ByVal Text As String)
         Dim tmpAdo As FCLib.cAdo = FCLib.fc.AdoObj_Upd
-        tmpAdo.GetRs_Update("M_初期値情報", $"[更新キー] =  '{Replace(CStr(Me.mCashManager.m初期値情報.更新キー), "'", "''")}'")
+        tmpAdo.GetRs_Update("M_初期値情報", $"[更新キー] =  '{Replace(CStr(mCashManager.m初期値情報.更新キー), "'", "''")}'")
         tmpAdo.SetString(Field, Text)
         tmpAdo.Update()
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
         With クライアントForm
             '2017/04/07 従来は.要介護度_介護保険証をそのまま表示していたが、変更履歴から帳票印字日時での要介護度を取得し表示する修正
             .cmb要介護度.Text = oHoken.Yokaigodo
-            .Date有効FROM._My日付 = oHoken.YukoKikanFrom
+            .Date有効FROM._My日付 = oHoken.kaisiBi
             If Nothing = oHoken.syuryoBi Then
                 .Date有効TO._My日付 = Nothing
             Else

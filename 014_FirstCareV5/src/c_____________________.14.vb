@@ -455,7 +455,7 @@ End Property
             Me.InvokeScreen2Data()
         End With
 
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
 
 
     End Sub
@@ -619,7 +619,7 @@ End Property
         If IsScreen2Dataの処理中 = True OrElse mIsScreen2Dataの処理中 Then
         ElseIf IsScreen2Dataの処理中 = False Then
             Me.InvokeScreen2Data()
-            Me.m事業所リスト.RefreshJigyosyoList()
+            m事業所リスト.RefreshJigyosyoList()
         End If
     End Sub
 

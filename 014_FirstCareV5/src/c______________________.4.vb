@@ -457,12 +457,12 @@ L_return:
         If PropData.更新キー = "" Then
             初期状態_コントロール全有効化(False, m無視するコントロール)
             画面_My_DataSelectList.Enabled = True
-            mBtn新規.Enabled = True
-            mBtn削除.Enabled = False
+            SetForm新規ボタン(True)
+            SetForm削除ボタン(False)
 
         Else
-            mBtn新規.Enabled = False
-            mBtn削除.Enabled = True
+            SetForm新規ボタン(False)
+            SetForm削除ボタン(True)
 
         End If
 

@@ -102,8 +102,8 @@ Public Class cデータ_サービス計画_提供サービス計画書_福祉用
     Public 確認手段 As String
     Public 身体状況ADLの変化_有無 As String
     Public 身体状況ADLの変化_内容 As String
-    Public yz As String
-    Public za As String
+    Public 意欲意向等の変化_有無 As String
+    Public 意欲意向等の変化_内容 As String
     Public 介護環境1の変化_有無 As String
     Public 介護環境1の変化_内容 As String
     Public 介護環境2の変化_有無 As String

@@ -59,7 +59,7 @@ Partial Public Class c画面_国保連or包括
         d給付管理票の結合1.特定事業所番号_指定あり = ""
         If m認証.Is包括支援版 Then
             If Run.MinorNo = en.タブシート_番号.請求_包括支援_データ出力 Then
-                d給付管理票の結合1.特定事業所番号_指定あり = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(en_介護保険サービス種類.包括支援センター)
+                d給付管理票の結合1.特定事業所番号_指定あり = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.介護予防支援)
             End If
         End If
 

@@ -58,8 +58,17 @@ Partial Public MustInherit Class c吹き出し_画面_共通
 
         Return ret
     End Function
+    ''' <summary>
+    ''' While set, ShowMsg drops its plain OK notices (questions still ask). The screens set it around
+    ''' the code that copies saved additions onto the controls, whose change events would warn.
+    ''' </summary>
+    Private mIs共通コントロール_メッセージ抑止 As Boolean
+    Protected Sub s_set共通コントロール_メッセージ抑止フラグ(ByVal is抑止 As Boolean)
+        mIs共通コントロール_メッセージ抑止 = is抑止
+    End Sub
     Function ShowMsg(msg As String, Optional button As MsgBoxStyle = MsgBoxStyle.OkOnly) As MsgBoxResult
         Dim ret As MsgBoxResult = MsgBoxResult.Ok
+        If mIs共通コントロール_メッセージ抑止 AndAlso button = MsgBoxStyle.OkOnly Then Return ret
         Select Case button
             ' SystemModal is added only for these four button styles; any other style is
             ' passed unchanged.

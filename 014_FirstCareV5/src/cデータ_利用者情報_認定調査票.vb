@@ -81,6 +81,28 @@ Public Class cデータ_利用者情報_認定調査票
     Public K4_14_自分勝手に行動する As String
     Public K4_15_話がまとまらない As String
 
+    '第5群 社会生活への適応
+    Public K5_1_薬の内服 As String
+    Public K5_2_金銭の管理 As String
+    Public K5_3_日常の意思決定 As String
+    Public K5_4_集団への不適応 As String
+    Public K5_5_買い物 As String
+    Public K5_6_簡単な調理 As String
+
+    '第6群 特別な医療(受けている処置に印)
+    Public K6_1_点滴の管理 As Boolean
+    Public K6_2_中心静脈栄養 As Boolean
+    Public K6_3_透析 As Boolean
+    Public K6_4_ストーマの処置 As Boolean
+    Public K6_5_酸素療法 As Boolean
+    Public K6_6_レスピレーター As Boolean
+    Public K6_7_気管切開の処置 As Boolean
+    Public K6_8_疼痛の介護 As Boolean
+    Public K6_9_経管栄養 As Boolean
+    Public K6_10_モニター測定 As Boolean
+    Public K6_11_じょくそうの処置 As Boolean
+    Public K6_12_カテーテル As Boolean
+
     Public Sub New()
         Me.New(Nothing, TBL_NAME)
     End Sub
@@ -115,7 +137,7 @@ Public Class cデータ_利用者情報_認定調査票
                     multi(no) = ""
                     rows.Add(New String() {no, parts(2), ""})
                 End If
-                If CBool(fi.GetValue(Me)) Then multi(no) &= parts(3)
+                If CBool(fi.GetValue(Me)) Then multi(no) &= If(parts.Length > 3, parts(3), "○")
             Else
                 rows.Add(New String() {no, String.Join("", parts, 2, parts.Length - 2), fc.s文字関係.Null2String(fi.GetValue(Me))})
             End If

@@ -7,6 +7,8 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公
     Inherits cデータ_基本
 
     Public Property _IsUpdate As Boolean
+    ''' <summary>The running number the screen lists the entry under (a property, so it is not stored).</summary>
+    Public Property pNo As Integer
 
     Public PK_記録書Ⅰ_公費 As Integer
     Public FK_記録書Ⅰ基準 As Integer

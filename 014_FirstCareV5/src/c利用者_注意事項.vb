@@ -300,8 +300,8 @@ Public Class c利用者_注意事項
             gyoctl2.印刷オプション.Checked = False
         End If
 
-        gyoctl2.cmb分類.ComboBox1.Text = DecodeChar(行データ検索後リスト(n).分類, True)
-        gyoctl2.cmb場所.ComboBox1.Text = DecodeChar(行データ検索後リスト(n).場所, True)
+        gyoctl2.cmb分類.ComboBox1.Text = fc.s文字関係.DecodeChar(行データ検索後リスト(n).分類, True)
+        gyoctl2.cmb場所.ComboBox1.Text = fc.s文字関係.DecodeChar(行データ検索後リスト(n).場所, True)
 
         gyoctl2.chk写真.Checked = (行データ検索後リスト(n).写真あり = "1")
 
@@ -369,7 +369,7 @@ Public Class c利用者_注意事項
             If GyoCtl2.時刻.TextBox1.Text = "  :  " Then
                 .時刻 = Nothing
             Else
-                .時刻 = FCLib.DateJp.CDate(西暦YMD(GyoCtl2.年月日._My日付) & " " & GyoCtl2.時刻.Text)
+                .時刻 = FCLib.DateJp.CDate(fc.d日付関係.西暦YMD(GyoCtl2.年月日._My日付) & " " & GyoCtl2.時刻.Text)
             End If
 
 

@@ -61,7 +61,7 @@ Public Class c印刷_利用者情報_注意事項_一覧
             .cmb分類.SelectedIndex = 0
 
             .combo作成者._Isリスト先頭に空行あり = True
-            .combo作成者._InitCombo検索("")
+            .combo作成者._InitCombo検索(Nothing)
             .date枠外作成年月日._My日付 = fc.d日付関係.当日(False)
             .MyComboBox自社事業所名称リスト1._InitCombo()
         End With

@@ -78,8 +78,8 @@ Public Class c提供サービス計画書_印刷_通所リハビリ
         Me.Is印刷対象_通所リハビリ計画書 = Me.Dlg印刷_通所リハビリ.chk通所介護計画書.Checked
 
         ' The delivery text is written to memory and storage only when the user changed it.
-        If Me.mCashManager.m初期値情報.通所介護計画書_交付欄文章 <> Me.Dlg印刷_通所リハビリ.txt交付欄の文章.Text Then
-            Me.mCashManager.m初期値情報.通所介護計画書_交付欄文章 = Me.Dlg印刷_通所リハビリ.txt交付欄の文章.Text
+        If mCashManager.m初期値情報.通所介護計画書_交付欄文章 <> Me.Dlg印刷_通所リハビリ.txt交付欄の文章.Text Then
+            mCashManager.m初期値情報.通所介護計画書_交付欄文章 = Me.Dlg印刷_通所リハビリ.txt交付欄の文章.Text
             Me.Save同意欄_交付欄_文章To初期値情報("通所介護計画書_交付欄文章", Me.Dlg印刷_通所リハビリ.txt交付欄の文章.Text)
         End If
     End Sub

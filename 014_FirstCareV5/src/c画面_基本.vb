@@ -55,6 +55,14 @@ Partial Public MustInherit Class c画面_基本
     ''' Buttons found by CreateControlList through their Tag (新規/保存/削除/印刷).
     ''' </summary>
     Private mCommandButtons As New Dictionary(Of String, List(Of Control))
+    ''' <summary>
+    ''' The form's 新規/保存/削除/印刷 buttons: the first of each tag CreateControlList finds; a screen may
+    ''' set its own.
+    ''' </summary>
+    Protected mBtn新規 As Button
+    Protected mBtn保存 As Button
+    Protected mBtn削除 As Button
+    Protected mBtn印刷 As Button
 #End Region
 
 #Region "各画面で必ず実装する"
@@ -522,6 +530,15 @@ Partial Public MustInherit Class c画面_基本
     Private Sub addCommandButton(ByVal ctl As Control, ByVal tag As String)
         If Not mCommandButtons.ContainsKey(tag) Then mCommandButtons.Add(tag, New List(Of Control))
         mCommandButtons(tag).Add(ctl)
+        Dim btn As Button = TryCast(ctl, Button)
+        If btn IsNot Nothing Then
+            Select Case tag
+                Case "新規" : If mBtn新規 Is Nothing Then mBtn新規 = btn
+                Case "保存" : If mBtn保存 Is Nothing Then mBtn保存 = btn
+                Case "削除" : If mBtn削除 Is Nothing Then mBtn削除 = btn
+                Case "印刷" : If mBtn印刷 Is Nothing Then mBtn印刷 = btn
+            End Select
+        End If
         Select Case tag
             Case "新規" : AddHandler ctl.Click, AddressOf Click_新規ボタン
             Case "保存" : AddHandler ctl.Click, AddressOf Click_保存ボタン

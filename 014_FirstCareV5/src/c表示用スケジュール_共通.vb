@@ -178,11 +178,17 @@ Public Class c表示用スケジュール_共通
         End Get
     End Property
 
-    Public ReadOnly Property Is小規模多機能_宿泊スケジュール As Boolean
+    ''' <summary>From the source row unless a caller set it (a block dragged from the overnight palette).</summary>
+    Public Property Is小規模多機能_宿泊スケジュール As Boolean
         Get
+            If mIs小規模多機能_宿泊.HasValue Then Return mIs小規模多機能_宿泊.Value
             Return 判定用_月間.Is小規模多機能_宿泊スケジュール
         End Get
+        Set(value As Boolean)
+            mIs小規模多機能_宿泊 = value
+        End Set
     End Property
+    Private mIs小規模多機能_宿泊 As Boolean?
 
     ''' <summary>From the source row unless a caller set it (a block built from a billing row).</summary>
     Public Property Is小規模多機能_期間あり_スケジュール As Boolean

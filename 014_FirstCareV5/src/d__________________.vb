@@ -1961,7 +1961,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
 
                             Dim 実績月単位 As FCLib.cAdo
 
-                            For Each 実績月単位 In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), _
+                            For Each 実績月単位 In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), _
                                                                      String.Format("[FK_メイン] = '{0}'", 医療キー), adoObj)
 
                                 With 医療_請求_利用者情報
@@ -2068,11 +2068,11 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                             CType({"T_予定管理_単位数管理", "FK_メイン"}, String()), _
                             CType({"T_実績管理_単位数管理", "FK_メイン"}, String()), _
                             CType({c医療_週間DB_データ._TBL名, "FK_メイン"}, String()), _
-                            CType({c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
-                            CType({c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()), _
+                            CType({c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
+                            CType({c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()), _
                             CType({c医療_請求_公費負担額調整DBデータ.TBL名(), "FK_メイン"}, String()), _
-                            CType({c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
-                            CType({c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()) _
+                            CType({c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
+                            CType({c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()) _
                            }
 
 
@@ -2086,7 +2086,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                                 Cond &= where_FK_プラン
                             End If
                         End If
-                    Case c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.予定), c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.予定), c医療_週間DB_データ._TBL名
+                    Case c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.予定), c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.予定), c医療_週間DB_データ._TBL名
                         If Not sqlNotIn.IsEmpty Then
                             Cond &= where_FK_メイン
                         End If

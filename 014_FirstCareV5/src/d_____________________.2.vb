@@ -420,7 +420,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
             For Each a2 As cAdo In New SelectAll("T_実績管理_月単位情報", String.Format("[実績_対象年月] = '{0}'", i対象年月YYYYMM_Int), "", a)
                 読み込み済みFK_利用者.Add(a2.GetString("FK_利用者"), True, "'", ",", "")
             Next
-            For Each a2 As cAdo In New SelectAll(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), String.Format("[対象年月] = '{0}'", i対象年月YYYYMM_Int), "", a)
+            For Each a2 As cAdo In New SelectAll(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), String.Format("[対象年月] = '{0}'", i対象年月YYYYMM_Int), "", a)
                 読み込み済みFK_利用者.Add(a2.GetString("FK_利用者"), True, "'", ",", "")
             Next
 

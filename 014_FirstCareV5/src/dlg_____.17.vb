@@ -220,8 +220,8 @@ Partial Public Class dlg利用者追加
                         ' names and settings already placed on it. Every block calls
                         ' SaveData_Extra before Save_1レコード on the same row.
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -242,8 +242,8 @@ Partial Public Class dlg利用者追加
                         .詳細_介護予防訪問介護_サービス提供責任者体制 = cVal._1減算なし
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -263,8 +263,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -286,8 +286,8 @@ Partial Public Class dlg利用者追加
                         .詳細_訪問入浴_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -307,8 +307,8 @@ Partial Public Class dlg利用者追加
                         .詳細_介護予防訪問入浴_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -339,8 +339,8 @@ Partial Public Class dlg利用者追加
                         .詳細_訪問看護_施設区分_定期巡回随時訪問介護看護事業所と連携 = True
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -361,8 +361,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -385,8 +385,8 @@ Partial Public Class dlg利用者追加
                         .詳細_介護予防訪問看護_特別管理 = cVal._2対応可
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -404,8 +404,8 @@ Partial Public Class dlg利用者追加
                         .詳細_介護予防訪問看護_特別管理 = cVal._2対応可
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -425,8 +425,8 @@ Partial Public Class dlg利用者追加
                         .詳細_訪問リハ_サービス提供体制強化加算 = cVal._1なし
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                     jig = jig15_事業所情報(1)
@@ -437,8 +437,8 @@ Partial Public Class dlg利用者追加
                         .詳細_H15_訪問リハ_施設区分 = "2.介護老人保健施設"
                         .詳細_訪問リハ_サービス提供体制強化加算 = cVal._1なし
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -456,8 +456,8 @@ Partial Public Class dlg利用者追加
                         .詳細_介護予防訪問リハ_サービス提供体制強化加算 = cVal._1なし
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                     jig = jig15_事業所情報(1)
@@ -468,8 +468,8 @@ Partial Public Class dlg利用者追加
                         .詳細_介護予防訪問リハ_施設区分 = "2.介護老人保健施設"
                         .詳細_介護予防訪問リハ_サービス提供体制強化加算 = cVal._1なし
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -515,8 +515,8 @@ Partial Public Class dlg利用者追加
                         .詳細_通所介護_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -546,8 +546,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -654,8 +654,8 @@ Partial Public Class dlg利用者追加
                         .詳細_夜間対応型訪問介護_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -685,8 +685,8 @@ Partial Public Class dlg利用者追加
                         .詳細_定期巡回随時訪問介護看護_介護職員処遇改善加算 = cVal._1なし
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -704,8 +704,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -721,8 +721,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -748,8 +748,8 @@ Partial Public Class dlg利用者追加
                         .詳細_小規模多機能_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -775,8 +775,8 @@ Partial Public Class dlg利用者追加
                         .詳細_介護予防小規模多機能_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -804,8 +804,8 @@ Partial Public Class dlg利用者追加
                         .詳細_複合型サービス_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -964,8 +964,8 @@ Partial Public Class dlg利用者追加
                         .詳細_短期特定施設_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -983,8 +983,8 @@ Partial Public Class dlg利用者追加
                         .詳細_短期地域密着型特定施設_介護職員処遇改善加算 = cVal._2加算Ⅱ
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -1010,8 +1010,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -1031,8 +1031,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If
@@ -1055,8 +1055,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
 
@@ -1075,8 +1075,8 @@ Partial Public Class dlg利用者追加
 
 
                         For Each dr As FCLib.cAdo In New FCLib.SelectUpdate("M_登録情報_サービス事業者", FCLib.mV4_Ado.SQL_検索_更新キー(.更新キー, False), ado)
-                            .SaveData_Extra(dr)
-                            dr.Save_1レコード(jig)
+                            .SaveData_Extra(dr, False)
+                            dr.Save_1レコード(jig, Nothing)
                         Next
                     End With
                 End If

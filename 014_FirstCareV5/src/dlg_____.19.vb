@@ -492,10 +492,10 @@ Partial Public Class dlg利用者追加
                                      New String() {"T_予定管理_単位数管理", "FK_メイン"},
                                      New String() {"T_実績管理_単位数管理", "FK_メイン"},
                                      New String() {c医療_週間DB_データ._TBL名, "FK_メイン"},
-                                     New String() {c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), "FK_メイン"},
-                                     New String() {c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), "FK_メイン"},
-                                     New String() {c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), "FK_メイン"},
-                                     New String() {c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), "FK_メイン"}
+                                     New String() {c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン), "FK_メイン"},
+                                     New String() {c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), "FK_メイン"},
+                                     New String() {c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), "FK_メイン"},
+                                     New String() {c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), "FK_メイン"}
                                      }
 
                 ' The second element of each pair names the key column to match for that table.

@@ -183,7 +183,7 @@ Partial Public Class dlg利用者追加
                 ' not extended.
                 If fc.d日付関係.西暦YM_Int(cHokensyo.syuryoBi(False)) < fc.d日付関係.西暦YM_Int(fc.d日付関係.当日(False)) Then
                     rsList.Add(cHokensyo.更新キー, "'", ",", "")
-                    Debug.Print(cRiyosya.利用者名)
+                    Debug.Print(cRiyosya.simei)
                 End If
             End If
         Next

@@ -241,8 +241,8 @@ Partial Public Class dlg利用者追加
                     Else
                         ' Fallback order: own preventive-support offices, then the 9999999999_0
                         ' placeholder.
-                        If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(Cashs_.enmサービス種類.介護予防支援) Then
-                            .地域包括支援センター事業者番号 = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(Cashs_.enmサービス種類.介護予防支援)
+                        If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.介護予防支援) Then
+                            .地域包括支援センター事業者番号 = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.介護予防支援)
                         Else
                             .地域包括支援センター事業者番号 = "9999999999_0"
                         End If
@@ -362,8 +362,8 @@ Partial Public Class dlg利用者追加
                         If myサービス事業所2 IsNot Nothing Then
                             .地域包括支援センター事業者番号 = myサービス事業所2.PK_サービス事業者
                         Else
-                            If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(Cashs_.enmサービス種類.介護予防支援) Then
-                                .地域包括支援センター事業者番号 = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(Cashs_.enmサービス種類.介護予防支援)
+                            If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.介護予防支援) Then
+                                .地域包括支援センター事業者番号 = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.介護予防支援)
                             Else
                                 .地域包括支援センター事業者番号 = "9999999999_0"
                             End If

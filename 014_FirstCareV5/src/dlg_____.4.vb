@@ -16,7 +16,7 @@ Partial Public Class dlg利用者追加
 				If InStr(fi.Name, pat) > 0 Then
 					' The number after 自己_PK_事業所_ in the field name is used as the service kind
 					' key.
-					mサービス種類_FK_事業所.Item(fc.ToInt(fi.Name.Substring(Len(pat)))) = fi.GetValue(adoObj)
+					mサービス種類_FK_事業所(fc.ToInt(fi.Name.Substring(Len(pat)))) = fi.GetValue(adoObj)
 				End If
 			Next
 		Next
@@ -26,7 +26,7 @@ Partial Public Class dlg利用者追加
 				With CType(ctl, CheckBox)
 					' Each checkbox's Text must be a service kind number. A kind that already has
 					' an office is shown checked and locked, so the toggle button leaves it alone.
-					.Checked = (mサービス種類_FK_事業所.Item(fc.ToInt(.Text)) <> "")
+					.Checked = (mサービス種類_FK_事業所(fc.ToInt(.Text)) <> "")
 					.Enabled = Not .Checked
 				End With
 			End If

@@ -19,7 +19,7 @@ Partial Public Class dlg利用者追加
 
         '   居宅介護支援事業所を追加
         For Each ado As cAdo In New SelectAll("M_登録情報_サービス事業者", "[種類43_サービス計画] = '1'", "", adoObj)
-            cashJigyosyo.LoadData_Ado(ado)
+            cashJigyosyo.LoadData_Ado(ado, ado.GetColumnList("M_登録情報_サービス事業者"))
         Next
 
         With cashJigyosyo

@@ -23,7 +23,7 @@ Partial Public Class dlg利用者追加
         ' Every row is loaded into the same object, so the last row's values win. The defaults are
         ' replaced only by a row that already has a 77 office PK.
         For Each ado As cAdo In New SelectAll("M_登録情報_自社", "", "", adoObj)
-            ado.Load_1レコード(data_登録_自社)
+            ado.Load_1レコード(data_登録_自社, Nothing)
             If "" <> data_登録_自社.自己_PK_事業所_77 Then
                 事業所番号 = data_登録_自社.自己_事業所番号_77
                 PK事業所 = data_登録_自社.自己_PK_事業所_77
@@ -34,7 +34,7 @@ Partial Public Class dlg利用者追加
         Dim data_登録_th As New cデータ_登録_事業所
         ' If no row matches, data_登録_th keeps an empty 更新キー and is built as a new record below.
         For Each ado As cAdo In New SelectAll("M_登録情報_サービス事業者", String.Format("[PK_サービス事業者] = '{0}'", Replace(PK自社, "'", "''")))
-            ado.Load_1レコード(data_登録_th)
+            ado.Load_1レコード(data_登録_th, Nothing)
         Next
 
         ' Types 43, 46, 99 and 77 are flagged whether or not the record already existed. They
@@ -83,11 +83,11 @@ Partial Public Class dlg利用者追加
             For Each ado As cAdo In New SelectAppend("M_登録情報_自社", adoObj)
                 data_登録_自社.更新キー = System.Guid.NewGuid.ToString
                 ado.Append()
-                ado.Save_1レコード(data_登録_自社)
+                ado.Save_1レコード(data_登録_自社, Nothing)
             Next ado
         Else
             For Each ado As cAdo In New SelectUpdate("M_登録情報_自社", "", adoObj)
-                ado.Save_1レコード(data_登録_自社)
+                ado.Save_1レコード(data_登録_自社, Nothing)
             Next ado
         End If
 
@@ -98,7 +98,7 @@ Partial Public Class dlg利用者追加
             For Each ado As cAdo In New SelectAppend("M_登録情報_サービス事業者", adoObj)
                 data_登録_th.更新キー = System.Guid.NewGuid.ToString
                 ado.Append()
-                ado.Save_1レコード(data_登録_th)
+                ado.Save_1レコード(data_登録_th, Nothing)
                 ' SaveData_Extra may write extra new-rule records. When it reports that it did,
                 ' Update is needed to commit them.
                 Dim has新ルール新規レコードがあれば As Boolean = False
@@ -111,7 +111,7 @@ Partial Public Class dlg利用者追加
         ' Each row replaces the previous object, so only the last office record stays loaded.
         For Each ado As cAdo In New SelectAll("M_登録情報_サービス事業者", "", "", adoObj)
             m居宅支援事業所情報 = New cCashJigyosyo
-            m居宅支援事業所情報.LoadData_Ado(ado)
+            m居宅支援事業所情報.LoadData_Ado(ado, ado.GetColumnList("M_登録情報_サービス事業者"))
         Next
 
         PropDB.FC_体験版用インストール日時 = Nothing
@@ -137,7 +137,7 @@ Partial Public Class dlg利用者追加
 
         Dim data_登録_th As New cデータ_登録_事業所
         For Each ado As cAdo In New SelectAll("M_登録情報_サービス事業者", String.Format("[PK_サービス事業者] = '{0}'", Replace(PK事業所, "'", "''")))
-            ado.Load_1レコード(data_登録_th)
+            ado.Load_1レコード(data_登録_th, Nothing)
         Next
         data_登録_th.サービス種類nn_種類(43) = True 'サービス種類まとめ
         data_登録_th.サービス種類nn_種類(14) = True 'サービス種類まとめ
@@ -170,7 +170,7 @@ Partial Public Class dlg利用者追加
                     .更新キー = System.Guid.NewGuid.ToString
                     Dim has新ルール新規レコードがあれば As Boolean = False
                     .SaveData_Extra(ado, has新ルール新規レコードがあれば)
-                    ado.Save_1レコード(data_登録_th)
+                    ado.Save_1レコード(data_登録_th, Nothing)
                 End With
             Next
         End If
@@ -184,7 +184,7 @@ Partial Public Class dlg利用者追加
         Dim data_登録_th As cデータ_登録_事業所
         Dim data_登録_自社 As New cデータ_登録_自社情報
         For Each ado As cAdo In New SelectAll("M_登録情報_自社", "", "", adoObj)
-            ado.Load_1レコード(data_登録_自社)
+            ado.Load_1レコード(data_登録_自社, Nothing)
         Next ado
         ' The 43 office PK must already be stored in 自社 info. If it is empty, the lookup and every
         ' slot assigned below use an empty PK.
@@ -194,7 +194,7 @@ Partial Public Class dlg利用者追加
         For Each ado As cAdo In New SelectAll("M_登録情報_サービス事業者", _
                                                 mV4_Ado.SQL_検索_FK_事業所(PK事業所), _
                                                 "")
-            ado.Load_1レコード(data_登録_th)
+            ado.Load_1レコード(data_登録_th, Nothing)
             For Each strFieldName As String In m事業所情報_サービス種類_項目名List
                 ' Characters 3 and 4 of each field name are parsed as the service type number. For
                 ' example, a name whose characters 3–4 are "15" sets index 15.
@@ -494,7 +494,7 @@ Partial Public Class dlg利用者追加
 
         For Each ado As cAdo In New SelectAppend("M_利用者_個人", adoObj)
             ado.Append()
-            ado.Save_1レコード(riyosyaData)
+            ado.Save_1レコード(riyosyaData, Nothing)
         Next ado
 
 

@@ -451,7 +451,7 @@ Public Class dlg本日の〆処理
 
                 list_X = lbl出欠席.Left
                 buf = Replace(表示項目.出欠席, vbCr, "")
-                Dim 出欠席記録 = c通所系日付別設定DataSet.f_Find出欠席記録リスト(表示項目.利用者キャッシュ.PK_Key, Nothing)
+                Dim 出欠席記録 = c通所系日付別設定DataSet.f_Find出欠席記録リスト(表示項目.利用者キャッシュ.PK_Key)
                 Dim 〆記録 As List(Of cデータ_サービス開始終了記録) = c通所系日付別設定DataSet.f_Find出欠席記録リスト(表示項目.利用者キャッシュ.PK_Key, _
                     en.サービス開始終了記録.〆)
 
@@ -487,7 +487,7 @@ Public Class dlg本日の〆処理
                             実績入浴区分 = 表示項目.実績スケジュール.対象_通所_入浴
                         End If
 
-                        Dim 〆記録2 As List(Of cデータ_サービス開始終了記録) = c通所系日付別設定DataSet.f_Find出欠席記録リスト(表示項目.利用者キャッシュ.PK_Key, Nothing)
+                        Dim 〆記録2 As List(Of cデータ_サービス開始終了記録) = c通所系日付別設定DataSet.f_Find出欠席記録リスト(表示項目.利用者キャッシュ.PK_Key)
 
                         ' Types 65, 66 and A5–A8 skip the add-on check and only show a time
                         ' change.
@@ -700,8 +700,7 @@ AFTER_SET_BUF:
         ' state at the moment of each call, including the OK-time validation.
         If My.Computer.Keyboard.ShiftKeyDown Then Return True
 
-        Dim sample As List(Of cデータ_サービス開始終了記録) = c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, _
-                        Nothing)
+        Dim sample As List(Of cデータ_サービス開始終了記録) = c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key)
         Dim 〆記録 As List(Of cデータ_サービス開始終了記録) = c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, _
                         en.サービス開始終了記録.〆)
 

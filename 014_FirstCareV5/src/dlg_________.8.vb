@@ -204,7 +204,7 @@ Partial Public Class dlg利用提供票別表印刷
             End If
 
             PropRes.DlgPrintCalendar = .chkCalendar.Checked
-            PropIni.PrintOptionCalendar = PropRes.DlgPrintCalendar
+            PropIni.PrintOptionCalendar = CStr(PropRes.DlgPrintCalendar)
 
             If fc._IsDebug Then
                 IsDefault利用票印刷あり = PropRes.DlgPrintRiyohyo
@@ -311,7 +311,7 @@ Partial Public Class dlg利用提供票別表印刷
 
 
             PropRes.DlgPrintSyurui99 = .chkSyurui99.Checked
-            PropIni.PrintOptionNotSyurui99 = PropRes.DlgPrintSyurui99
+            PropIni.PrintOptionNotSyurui99 = CStr(PropRes.DlgPrintSyurui99)
 
             PropRes.DlgPrintSenmonin = .chkSenmon.Checked
             PropIni.PrintOptionSenmon = PropRes.DlgPrintSenmonin
@@ -330,13 +330,13 @@ Partial Public Class dlg利用提供票別表印刷
             ' values stay unchanged.
             If .radioAmikake_1.Checked Then
                 PropRes.DlgPrintAmikake = 0
-                PropIni.PrintOptionAmikake = PropRes.DlgPrintAmikake
+                PropIni.PrintOptionAmikake = CStr(PropRes.DlgPrintAmikake)
             ElseIf .radioAmikake_2.Checked Then
                 PropRes.DlgPrintAmikake = 1
-                PropIni.PrintOptionAmikake = PropRes.DlgPrintAmikake
+                PropIni.PrintOptionAmikake = CStr(PropRes.DlgPrintAmikake)
             ElseIf .radioAmikake_3.Checked Then
                 PropRes.DlgPrintAmikake = 2
-                PropIni.PrintOptionAmikake = PropRes.DlgPrintAmikake
+                PropIni.PrintOptionAmikake = CStr(PropRes.DlgPrintAmikake)
             End If
 
             ' Cleared first so the printed care-manager fields stay blank when no staff member is

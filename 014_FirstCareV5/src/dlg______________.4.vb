@@ -187,7 +187,7 @@ LblEXIT:
                 '変更があった時のみUpdate
                 If sytyou_基本と詳細Kai定前.Count = 0 OrElse isDB_ValueChanged(sytyou_基本と詳細Kai定前(0), 編集用_機能訓練記録データ) Then
 
-                    adoobj_base_sentaku.Save_1レコード(編集用_機能訓練記録データ) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
+                    adoobj_base_sentaku.Save_1レコード(編集用_機能訓練記録データ, Nothing) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
                 End If
             Next
         Else
@@ -202,7 +202,7 @@ LblEXIT:
                 ' to fill.
                 adoObj_null.Append() '1レコード追加。重要！！
 
-                adoObj_null.Save_1レコード(編集用_機能訓練記録データ) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
+                adoObj_null.Save_1レコード(編集用_機能訓練記録データ, Nothing) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
             Next
         End If
 
@@ -235,7 +235,7 @@ LblEXIT:
                     End If
 
                     If b比較データあり Then
-                        adoobj_base_sentaku.Save_1レコード(meiseki02) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
+                        adoobj_base_sentaku.Save_1レコード(meiseki02, Nothing) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
                     End If
                 Next
             Else
@@ -254,7 +254,7 @@ LblEXIT:
                     adoObj_null.Append() '1レコード追加。重要！！
 
                     'オートナンバーと日付は全てメモリークラスを通す
-                    adoObj_null.Save_1レコード(meiseki02) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
+                    adoObj_null.Save_1レコード(meiseki02, Nothing) 'メモリークラスのゆうしゅうな所しか残す。ＣＤｂキャスト可能ならそのまま保存。
                 Next
             End If
 

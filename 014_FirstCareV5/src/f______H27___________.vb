@@ -438,6 +438,13 @@ Partial Public MustInherit Class Abstract画面_基本_H27通書介護計画書�
     Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
         Return en.XXリスト表示.利用者情報リスト
     End Function
+    ''' <summary>A new, empty instance of the screen's record class; MakeListOfNew loads the list into such instances.</summary>
+    Protected MustOverride Function Createデータ_基本インスタンス() As cデータ_基本
+
+    ''' <summary>Called after a record was copied into a new one with the new creation date; a screen that keeps the date in its record sets it here.</summary>
+    Public Overridable Sub データ複写後の処理_H27計画書(ByVal NewDate As Date)
+    End Sub
+
     Public Function MakeListOfNew(argTableName As String, argSQL検索条件 As String, argSQLソート As String) As cデータ_基本()
 
         ' Starts empty, so a query with no rows returns a zero-length array, not Nothing.

@@ -894,7 +894,7 @@ Partial Class f簡易アセスメント
         Me.My利用者パネル1._MyIs他支援事業所 = False
         Me.My利用者パネル1._MyIs公費あり = False
         Me.My利用者パネル1._MyIs負担額減額あり = False
-        Me.My利用者パネル1._MyMajorNo = BelriTix.en.タブボタン_番号.TOP画面
+        Me.My利用者パネル1._MyMajorNo = en.タブボタン_番号.TOP画面
         Me.My利用者パネル1._Myケアマネージャ = ""
         Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
         Me.My利用者パネル1._My他支援事業所名 = Nothing

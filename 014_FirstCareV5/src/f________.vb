@@ -32,7 +32,7 @@ Partial Public Class c利用者_基本画面
             Dim c As New System.Windows.Forms.Label
             ' The month shown is two months before 1 April 2018, which is February 2018. Replacing
             ' "年0" with "年" drops a leading zero in the month.
-            c.Text = Replace(fc_.d日付関係.和暦YM(fc_.d日付関係.翌月または前月(#4/1/2018#, -2), False), "年0", "年") & "末までの短期入所利用累計日数："
+            c.Text = Replace(fc.d日付関係.和暦YM(fc.d日付関係.翌月または前月(#4/1/2018#, -2), False), "年0", "年") & "末までの短期入所利用累計日数："
             クライアントForm.grpサービス開始_中止情報.Parent.Controls.Add(c)
             c.Top = 2 + クライアントForm.grpサービス開始_中止情報.Top + クライアントForm.grpサービス開始_中止情報.Height + 4
             c.Left = 150 + クライアントForm.grpサービス開始_中止情報.Left - 17
@@ -67,7 +67,7 @@ Partial Public Class c利用者_基本画面
 
             クライアントForm.lbl小規模系_開始日ガイダンス.Visible = False
 
-            If fc_.Is小規模多機能版_認証済み Then
+            If fc.Is小規模多機能版_認証済み Then
                 .MyDate2.BackColor = Color.White
                 .chk定期巡回の利用者.Visible = False
                 クライアントForm.lbl小規模系_開始日ガイダンス.Visible = True
@@ -82,7 +82,7 @@ Partial Public Class c利用者_基本画面
         End With
 
         AddHandler クライアントForm.MyButton1._MyClick, AddressOf クライアントForm_btn銀行マスターClick
-        If fc_._IsDebug Then
+        If fc._IsDebug Then
             クライアントForm.MyButton1.Visible = True
         Else
             クライアントForm.MyButton1.Visible = False
@@ -111,26 +111,26 @@ Partial Public Class c利用者_基本画面
 
         クライアントForm.txt写真Key名.Left = -1000
 
-        If fc_.Is老健版 OrElse fc_.Is特養版 OrElse fc_.Is生活介護版 Then
+        If fc.Is老健版 OrElse fc.Is特養版 OrElse fc.Is生活介護版 Then
             '表示
             For Each i As Control In クライアントForm.grpサービス開始_中止情報.Controls
                 i.Visible = True
             Next
-            クライアントForm.chk旧措置入所者.Visible = fc_.Is特養版
+            クライアントForm.chk旧措置入所者.Visible = fc.Is特養版
             クライアントForm.CheckBox24.Visible = False
 
             クライアントForm.btn施設住所から複写.Visible = False
         Else
-            クライアントForm.CheckBox14.Visible = fc_.Is高齢者住宅版_認証済み
-            クライアントForm.CheckBox24.Visible = fc_.Is高齢者住宅版_認証済み
+            クライアントForm.CheckBox14.Visible = fc.Is高齢者住宅版_認証済み
+            クライアントForm.CheckBox24.Visible = fc.Is高齢者住宅版_認証済み
 
-            クライアントForm.btn施設住所から複写.Visible = fc_.Is高齢者住宅版_認証済み
+            クライアントForm.btn施設住所から複写.Visible = fc.Is高齢者住宅版_認証済み
         End If
 
         make病院名or薬局名リスト()
 
         mご利用サービスManager = New cご利用サービス
-        mご利用サービスManager.Init(クライアントForm.RadioButton3, クライアントForm.RadioButton4, クライアントForm.GroupBox13, mCashManager.旧仕様互換のためのサービス種類別FK_事業所array(False))
+        mご利用サービスManager.Init(クライアントForm.RadioButton3, クライアントForm.RadioButton4, クライアントForm.GroupBox13, mCashManager.get_旧仕様互換のためのサービス種類別FK_事業所array(False))
 
     End Sub
 
@@ -207,7 +207,7 @@ Partial Public Class c利用者_基本画面
                 PropMsg.Show("6201", MsgBoxStyle.OkOnly, "生年月日")
                 クライアントForm.date生年月日.Focus()
                 Return False
-            ElseIf .担当者コード_利用者 = "" AndAlso fc_.Is居宅支援モード AndAlso .自立 = False Then
+            ElseIf .担当者コード_利用者 = "" AndAlso fc.Is居宅支援モード AndAlso .自立 = False Then
                 PropMsg.Show("6202", MsgBoxStyle.OkOnly, "担当者")
                 クライアントForm.MyCombo職員情報1.Focus()
                 Return False
@@ -270,7 +270,7 @@ Partial Public Class c利用者_基本画面
                         PropMsg.Show("6201", MsgBoxStyle.OkOnly, "金融機関コード")
                         クライアントForm.MyHistoryCombo4.Focus()
                         Return False
-                    ElseIf Not (fc_.s文字関係.Is全部数字(.引落とし銀行番号) AndAlso 4 = Len(.引落とし銀行番号)) Then
+                    ElseIf Not (fc.s文字関係.Is全部数字(.引落とし銀行番号) AndAlso 4 = Len(.引落とし銀行番号)) Then
                         MsgBox("金融機関コードには、4桁の数字を入力してください。")
                         ' Holding Shift while the format warning is shown lets the save continue
                         ' with the entered value. The same rule applies to the branch code,
@@ -316,7 +316,7 @@ Partial Public Class c利用者_基本画面
                         PropMsg.Show("6201", MsgBoxStyle.OkOnly, "支店コード")
                         クライアントForm.MyHistoryCombo6.Focus()
                         Return False
-                    ElseIf Not (fc_.s文字関係.Is全部数字(.引落とし銀行支店番号) AndAlso 3 = Len(.引落とし銀行支店番号)) Then
+                    ElseIf Not (fc.s文字関係.Is全部数字(.引落とし銀行支店番号) AndAlso 3 = Len(.引落とし銀行支店番号)) Then
                         MsgBox("支店コードには、3桁の数字を入力してください。")
                         If Not My.Computer.Keyboard.ShiftKeyDown Then
                             クライアントForm.MyHistoryCombo6.Focus()
@@ -342,14 +342,14 @@ Partial Public Class c利用者_基本画面
 
                     ' Accepts only 1 or 2, matching the combo items "1.普通預金" and "2.当座預金" filled
                     ' in bcInitCombo.
-                    If "" = .預金科目 OrElse (1 <> fc_.ToInt(.預金科目, False) AndAlso 2 <> fc_.ToInt(.預金科目, False)) Then
+                    If "" = .預金科目 OrElse (1 <> fc.ToInt(.預金科目, False) AndAlso 2 <> fc.ToInt(.預金科目, False)) Then
                         MsgBox("預金科目は「1.普通預金」「2.当座預金」のどちらかを選択してください。")
                         クライアントForm.cmb預金科目.Focus()
                         Return False
                     End If
                     ' For bank code "9900" the account type is forced to ordinary. The user is
                     ' told, but the save is not blocked.
-                    If "9900" = .引落とし銀行番号 AndAlso 1 <> fc_.ToInt(.預金科目, False) Then
+                    If "9900" = .引落とし銀行番号 AndAlso 1 <> fc.ToInt(.預金科目, False) Then
                         MsgBox("ゆうちょ銀行の預金科目は「1.普通預金」の固定です。")
                         .預金科目 = "1.普通預金"
                     End If
@@ -357,7 +357,7 @@ Partial Public Class c利用者_基本画面
                         PropMsg.Show("6201", MsgBoxStyle.OkOnly, "口座番号")
                         クライアントForm.TextBox15.Focus()
                         Return False
-                    ElseIf Not (fc_.s文字関係.Is全部数字(.口座番号) AndAlso 7 >= Len(.口座番号)) Then
+                    ElseIf Not (fc.s文字関係.Is全部数字(.口座番号) AndAlso 7 >= Len(.口座番号)) Then
                         MsgBox("口座番号には、1～7桁の数字を入力してください。")
                         If Not My.Computer.Keyboard.ShiftKeyDown Then
                             クライアントForm.TextBox15.Focus()
@@ -445,48 +445,48 @@ Partial Public Class c利用者_基本画面
             Dim max長文字列 As Integer = 40
             Dim msg主治医_1 As String = "「{0}」が長すぎるので、全角{1}文字までとします。" & vbCr & vbCr & "続行しますか？"
 
-            Dim s1 As String = fc_.s文字関係.EncodeChar(.主治医_病院名, True)
-            Dim sArr1 As String() = fc_.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
+            Dim s1 As String = fc.s文字関係.EncodeChar(.主治医_病院名, True)
+            Dim sArr1 As String() = fc.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
             ReDim Preserve sArr1(2)
             If sArr1(2) <> "" Then
                 If MsgBox(String.Format(msg主治医_1, "主治医１病院名", CInt(max長文字列 / 2)), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Return False
                 Else
                     ' Answering Yes keeps the first 40 half-width characters of the encoded text.
-                    .主治医_病院名 = fc_.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
+                    .主治医_病院名 = fc.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
                 End If
             End If
 
-            s1 = fc_.s文字関係.EncodeChar(.歯科医_病院名, True)
-            sArr1 = fc_.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
+            s1 = fc.s文字関係.EncodeChar(.歯科医_病院名, True)
+            sArr1 = fc.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
             ReDim Preserve sArr1(2)
             If sArr1(2) <> "" Then
                 If MsgBox(String.Format(msg主治医_1, "主治医２病院名", CInt(max長文字列 / 2)), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Return False
                 Else
-                    .歯科医_病院名 = fc_.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
+                    .歯科医_病院名 = fc.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
                 End If
             End If
 
-            s1 = fc_.s文字関係.EncodeChar(.医療情報3_病院名, True)
-            sArr1 = fc_.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
+            s1 = fc.s文字関係.EncodeChar(.医療情報3_病院名, True)
+            sArr1 = fc.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
             ReDim Preserve sArr1(2)
             If sArr1(2) <> "" Then
                 If MsgBox(String.Format(msg主治医_1, "主治医３病院名", CInt(max長文字列 / 2)), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Return False
                 Else
-                    .医療情報3_病院名 = fc_.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
+                    .医療情報3_病院名 = fc.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
                 End If
             End If
 
-            s1 = fc_.s文字関係.EncodeChar(.薬局_薬局名, True)
-            sArr1 = fc_.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
+            s1 = fc.s文字関係.EncodeChar(.薬局_薬局名, True)
+            sArr1 = fc.s文字関係.MakeSentence(s1, max長文字列 / 2, vbCrLf, False, False)
             ReDim Preserve sArr1(2)
             If sArr1(2) <> "" Then
                 If MsgBox(String.Format(msg主治医_1, "薬局名", CInt(max長文字列 / 2)), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Return False
                 Else
-                    .薬局_薬局名 = fc_.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
+                    .薬局_薬局名 = fc.s文字関係.Mid_半角文字数指定(s1, max長文字列, False)
                 End If
             End If
         End With
@@ -552,10 +552,10 @@ Partial Public Class c利用者_基本画面
                         Continue For
                     End If
 
-                    s主治医1_病院名List.Add(.GetKobetuMeisyo(31), True, , , .PK_サービス事業者)
-                    s主治医2_病院名List.Add(.GetKobetuMeisyo(31), True, , , .PK_サービス事業者)
-                    s主治医3_病院名List.Add(.GetKobetuMeisyo(31), True, , , .PK_サービス事業者)
-                    s薬局名List.Add(.GetKobetuMeisyo(31), True, , , .PK_サービス事業者)
+                    s主治医1_病院名List.Add(.GetKobetuMeisyo(31), True, "'", ",", .PK_サービス事業者)
+                    s主治医2_病院名List.Add(.GetKobetuMeisyo(31), True, "'", ",", .PK_サービス事業者)
+                    s主治医3_病院名List.Add(.GetKobetuMeisyo(31), True, "'", ",", .PK_サービス事業者)
+                    s薬局名List.Add(.GetKobetuMeisyo(31), True, "'", ",", .PK_サービス事業者)
                 End With
             Next
 
@@ -593,17 +593,17 @@ Partial Public Class c利用者_基本画面
         If "" <> cr.Syujii_ByoinMei Then
             ' The extra key has the form "recipient PK<Tab>kind". The kind text (医者, 歯科, 医3, 薬局)
             ' decides which recipient fields the click handler copies.
-            io主治医1_病院名List.Add(cr.Syujii_ByoinMei, True, , , cr.PK_Key & vbTab & "医者")
+            io主治医1_病院名List.Add(cr.Syujii_ByoinMei, True, "'", ",", cr.PK_Key & vbTab & "医者")
         End If
         If "" <> cr.歯科医_病院名 Then
-            io主治医2_病院名List.Add(cr.歯科医_病院名, True, , , cr.PK_Key & vbTab & "歯科")
+            io主治医2_病院名List.Add(cr.歯科医_病院名, True, "'", ",", cr.PK_Key & vbTab & "歯科")
         End If
         If "" <> cr.医療情報3_病院名 Then
-            io主治医3_病院名List.Add(cr.医療情報3_病院名, True, , , cr.PK_Key & vbTab & "医3")
+            io主治医3_病院名List.Add(cr.医療情報3_病院名, True, "'", ",", cr.PK_Key & vbTab & "医3")
         End If
 
         If "" <> cr.薬局_薬局名 Then
-            io薬局名List.Add(cr.薬局_薬局名, True, , , cr.PK_Key & vbTab & "薬局")
+            io薬局名List.Add(cr.薬局_薬局名, True, "'", ",", cr.PK_Key & vbTab & "薬局")
         End If
 
     End Sub
@@ -694,16 +694,16 @@ Partial Public Class c利用者_基本画面
     ''' for each entry in the city list. This happens before the mailer prompt.
     ''' </summary>
     Private Sub クライアントForm_btnEmailClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        If fc_._IsDebug Then
+        If fc._IsDebug Then
             If My.Computer.Keyboard.ShiftKeyDown Then
-                If 0 < InStr(fc_.nネットワーク関係.コンピュータ名, UCase("DEVUSER")) Then
+                If 0 < InStr(fc.nネットワーク関係.コンピュータ名, UCase("DEVUSER")) Then
                     For Each c As c医療_請求_利用者情報.c医療_政令指定都市 In c医療_請求_利用者情報.c医療_政令指定都市.pArr政令指定都市リスト
                         mData.姓 = c.pStr名称_保険者
                         mData.姓_ﾌﾘｶﾞﾅ = CStr(New IMEComp.Furigana(クライアントForm.txt姓).GetHashCode)
                         mData.名 = CStr(c.pIsひとまとめ)
-                        mData.名_ﾌﾘｶﾞﾅ = fc_.s文字関係.To半角カタカナ(CStr(c.pIsひとまとめ))
+                        mData.名_ﾌﾘｶﾞﾅ = StrConv(CStr(c.pIsひとまとめ), VbStrConv.Katakana Or VbStrConv.Narrow)
                         mData.有効フラグ = True
-                        mData.生年月日 = fc_.d日付関係.西暦YM_Int2Date月初(193001)
+                        mData.生年月日 = fc.d日付関係.西暦YM_Int2Date月初(193001)
                         mData.性別 = "男性"
                         If InvokeSaveData(True) = False Then
                             Stop
@@ -713,14 +713,14 @@ Partial Public Class c利用者_基本画面
             End If
 
             If My.Computer.Keyboard.CtrlKeyDown Then
-                If 0 < InStr(fc_.nネットワーク関係.コンピュータ名, UCase("DEVUSER")) Then
+                If 0 < InStr(fc.nネットワーク関係.コンピュータ名, UCase("DEVUSER")) Then
                     For Each c As c医療_請求_利用者情報.c医療_政令指定都市 In c医療_請求_利用者情報.c医療_政令指定都市.pArr政令指定都市リスト
                         mData.姓 = "退職者"
                         mData.姓_ﾌﾘｶﾞﾅ = "ﾀｲｼｮｸｼｬ"
                         mData.名 = c.pStr名称_保険者
                         mData.名_ﾌﾘｶﾞﾅ = CStr(New IMEComp.Furigana(クライアントForm.txt名).GetHashCode)
                         mData.有効フラグ = True
-                        mData.生年月日 = fc_.d日付関係.西暦YM_Int2Date月初(193001)
+                        mData.生年月日 = fc.d日付関係.西暦YM_Int2Date月初(193001)
                         mData.性別 = "男性"
                         If InvokeSaveData(True) = False Then
                             Stop
@@ -741,7 +741,7 @@ Partial Public Class c利用者_基本画面
         Dim i As Integer
         For i = 0 To btnArr.Length - 1
             If btnArr(i).Equals(sender) Then
-                fc_.aシステム関係.URLまたはMailで開く("mailto:" & txtArr(i).Text)
+                fc.aシステム関係.URLまたはMailで開く("mailto:" & txtArr(i).Text)
                 Exit For
             End If
         Next
@@ -1060,7 +1060,7 @@ Partial Public Class c利用者_基本画面
         ' defaults to being a resident before the screen is filled.
         If "" = mData.更新キー Then
             isNew = True
-            If fc_.Is高齢者住宅版_認証済み Then
+            If fc.Is高齢者住宅版_認証済み Then
                 mData.高齢者住宅版_入居の利用者 = True
             End If
         End If
@@ -1238,13 +1238,13 @@ Partial Public Class c利用者_基本画面
             クライアントForm.lbl送付先指定_住所と氏名情報.Text = ""
         Else
 
-            If 1 = fc_.ToInt(CType(クライアントForm.cmb請求書送付先.SelectedItem, cComboData).内部キー, False) Then
+            If 1 = fc.ToInt(CType(クライアントForm.cmb請求書送付先.SelectedItem, cComboData).内部キー, False) Then
                 クライアントForm.lbl送付先指定_郵便番号.Text = edit請求書送付先_郵便番号(クライアントForm.zip連絡先1.Text)
                 クライアントForm.lbl送付先指定_住所と氏名情報.Text = edit請求書送付先_住所など(クライアントForm.hist都道府県_連絡先1._Myデータ取得または設定, クライアントForm.hist市区町村_連絡先1._Myデータ取得または設定, クライアントForm.txt住所１_連絡先1.Text, "", クライアントForm.TextBox13.Text, クライアントForm.MyHistoryCombo5._Myデータ取得または設定)
-            ElseIf 2 = fc_.ToInt(CType(クライアントForm.cmb請求書送付先.SelectedItem, cComboData).内部キー, False) Then
+            ElseIf 2 = fc.ToInt(CType(クライアントForm.cmb請求書送付先.SelectedItem, cComboData).内部キー, False) Then
                 クライアントForm.lbl送付先指定_郵便番号.Text = edit請求書送付先_郵便番号(クライアントForm.zip連絡先2.Text)
                 クライアントForm.lbl送付先指定_住所と氏名情報.Text = edit請求書送付先_住所など(クライアントForm.hist都道府県_連絡先2._Myデータ取得または設定, クライアントForm.hist市区町村_連絡先2._Myデータ取得または設定, クライアントForm.txt住所１_連絡先2.Text, "", クライアントForm.TextBox19.Text, クライアントForm.MyHistoryCombo7._Myデータ取得または設定)
-            ElseIf 3 = fc_.ToInt(CType(クライアントForm.cmb請求書送付先.SelectedItem, cComboData).内部キー, False) Then
+            ElseIf 3 = fc.ToInt(CType(クライアントForm.cmb請求書送付先.SelectedItem, cComboData).内部キー, False) Then
                 クライアントForm.lbl送付先指定_郵便番号.Text = edit請求書送付先_郵便番号(クライアントForm.zip連絡先3.Text)
                 クライアントForm.lbl送付先指定_住所と氏名情報.Text = edit請求書送付先_住所など(クライアントForm.hist都道府県_連絡先3._Myデータ取得または設定, クライアントForm.hist市区町村_連絡先3._Myデータ取得または設定, クライアントForm.txt住所１_連絡先3.Text, "", クライアントForm.TextBox1.Text, クライアントForm.MyHistoryCombo8._Myデータ取得または設定)
             Else
@@ -1317,7 +1317,7 @@ Partial Public Class c利用者_基本画面
     Public Overrides Sub Click_新規ボタン(ByVal sender As Object, ByVal e As System.EventArgs)
         ' In debug, holding Shift opens the add dialog instead and skips the normal new-record
         ' flow.
-        If PropIni_.IsDebug_利用者追加ダイアログ表示 OrElse fc_._IsDebug Then
+        If PropIni_.IsDebug_利用者追加ダイアログ表示 OrElse fc._IsDebug Then
             If My.Computer.Keyboard.ShiftKeyDown Then
                 Dim f1 As dlg利用者追加 = New dlg利用者追加
                 f1.ShowDialog(クライアントForm)
@@ -1326,7 +1326,7 @@ Partial Public Class c利用者_基本画面
         End If
 
         '20161202 居宅支援は先にケアマネジャーが選択されているかチェック済み
-        If fc_.Is居宅支援モード Then
+        If fc.Is居宅支援モード Then
             ' In home-care support mode, a new recipient needs at least one staff member whose
             ' 職員区分43 is neither "" nor "なし" and who has a SenmonCode.
             Dim isケアマネ登録あり As Boolean = False
@@ -1355,7 +1355,7 @@ Partial Public Class c利用者_基本画面
            mClick保存ボタン_ステータス = FCLib.en.保存ボタン_ステータス.キャンセル Then
 
 
-            If fc_.Is居宅支援モード Then
+            If fc.Is居宅支援モード Then
                 Dim r1 As cデータ_ログイン = Nothing
 
                 ' The care manager is chosen automatically only when exactly one staff member has
@@ -1673,7 +1673,7 @@ Partial Public Class c利用者_基本画面
         Dim s As String = CType(sender, ComboBox).Text
         If CType(sender, Control).Parent.Equals(クライアントForm.MyHistoryCombo4) Then
             s = Mid(s, 1, 4)
-            If 4 = Len(s) AndAlso fc_.s文字関係.Is全部数字(s) Then
+            If 4 = Len(s) AndAlso fc.s文字関係.Is全部数字(s) Then
                 Dim r1 As c銀行または支店情報 = c銀行または支店情報.Find(m銀行情報リスト, s)
                 If r1 IsNot Nothing AndAlso "" <> r1.名称 AndAlso "" <> r1.カナ Then
                     クライアントForm.MyHistoryCombo4._Myデータ取得または設定 = s
@@ -1683,7 +1683,7 @@ Partial Public Class c利用者_基本画面
             End If
         Else
             s = Mid(s, 1, 3)
-            If 3 = Len(s) AndAlso fc_.s文字関係.Is全部数字(s) Then
+            If 3 = Len(s) AndAlso fc.s文字関係.Is全部数字(s) Then
                 Dim r2 As c銀行または支店情報 = c銀行または支店情報.Find(m支店情報リスト, s)
                 If r2 IsNot Nothing AndAlso "" <> r2.名称 AndAlso "" <> r2.カナ Then
                     クライアントForm.MyHistoryCombo6._Myデータ取得または設定 = s

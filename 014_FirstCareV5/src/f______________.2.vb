@@ -386,7 +386,7 @@ to_月間集計表示:
 
     Public Overrides Sub bcShow利用者パネル(ByVal PK_Key As String)
 
-        Dim dbデータ As cCashRiyosya = Me.mCashManager.Get利用者情報(PK_Key)
+        Dim dbデータ As cCashRiyosya = mCashManager.Get利用者情報(PK_Key)
         With Me.クライアントForm
             Me.m利用者パネル情報.Set利用者パネル情報(.My利用者パネル1, dbデータ, m請求計算情報.請求年月_月初)
 

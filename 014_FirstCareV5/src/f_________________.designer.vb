@@ -208,7 +208,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
     Friend WithEvents MyNum酸素療法_値 As My.FcInputParts.MyNumeric
     Friend WithEvents MyNum留置カテーテル_交換頻度 As My.FcInputParts.MyNumeric
     Friend WithEvents MyNum経管栄養_値 As My.FcInputParts.MyNumeric
-    Friend WithEvents zip主治医 As Windows.Forms.cMy郵便番号
+    Friend WithEvents zip主治医 As FirstCareV5.cMy郵便番号
     Friend WithEvents My提供サービス計画書ページ切り替え_訪問看護1 As My提供サービス計画書ページ切り替え_訪問看護
     Friend WithEvents grp訪問介護事業所への指示 As Windows.Forms.GroupBox
     Friend WithEvents grp訪問介護事業所名 As Windows.Forms.GroupBox

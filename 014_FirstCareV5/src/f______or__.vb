@@ -515,7 +515,7 @@ Partial Public Class c画面_国保連or包括
                                         FCLib.fc.fファイル関係.ファイルを削除(NewName_Path)
                                     End If
                                     NewName_Path = _
-                                        sFolder & locS & FCLib.fc.d日付関係.__和暦YYYYMM_内部用(objFmt.対象年月_開始) & _
+                                        sFolder & locS & CStr(FCLib.fc.d日付関係.西暦YM_Int(objFmt.対象年月_開始)) & _
                                         Format(i_Kjj, "00") & ".csv"
                                     If Not FCLib.fc.fファイル関係.ファイルの変名(sFolder & objFmt.ファイル名, NewName_Path) Then
                                         IsErr = True

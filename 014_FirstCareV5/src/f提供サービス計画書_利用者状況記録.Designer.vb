@@ -17,6 +17,23 @@ Partial Public Class f提供サービス計画書_利用者状況記録
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox11 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox14 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox13 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox17 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox16 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox20 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox19 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox23 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox22 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox26 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox25 = New System.Windows.Forms.GroupBox()
+        Me.btn新規 = New System.Windows.Forms.Button()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.My提供_計画書PageButton1 = New FirstCareV5.My提供_計画書PageButton()
@@ -334,71 +351,183 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.gb4.Size = New System.Drawing.Size(960, 938)
         Me.gb4.Text = "生活状態"
         '
+        'GroupBox6
+        '
+        Me.GroupBox6.Controls.Add(Me.txt歩行_必要性)
+        Me.GroupBox6.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(470, 40)
+        Me.GroupBox6.Text = "必要性"
+        '
+        'GroupBox7
+        '
+        Me.GroupBox7.Controls.Add(Me.pnlRadio_歩行)
+        Me.GroupBox7.Location = New System.Drawing.Point(578, 50)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(470, 34)
+        Me.GroupBox7.Text = "介助状態"
+        '
         'gb4_1
         '
         Me.gb4_1.Controls.Add(Me.tb4_1)
-        Me.gb4_1.Controls.Add(Me.txt歩行_必要性)
-        Me.gb4_1.Controls.Add(Me.pnlRadio_歩行)
+        Me.gb4_1.Controls.Add(Me.GroupBox6)
+        Me.gb4_1.Controls.Add(Me.GroupBox7)
         Me.gb4_1.Location = New System.Drawing.Point(10, 20)
         Me.gb4_1.Name = "gb4_1"
         Me.gb4_1.Size = New System.Drawing.Size(940, 124)
         Me.gb4_1.Text = "歩行"
         '
+        'GroupBox11
+        '
+        Me.GroupBox11.Controls.Add(Me.txt食事_必要性)
+        Me.GroupBox11.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox11.Name = "GroupBox11"
+        Me.GroupBox11.Size = New System.Drawing.Size(470, 40)
+        Me.GroupBox11.Text = "必要性"
+        '
+        'GroupBox10
+        '
+        Me.GroupBox10.Controls.Add(Me.pnlRadio_食事)
+        Me.GroupBox10.Location = New System.Drawing.Point(578, 50)
+        Me.GroupBox10.Name = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(470, 34)
+        Me.GroupBox10.Text = "介助状態"
+        '
         'gb4_2
         '
         Me.gb4_2.Controls.Add(Me.tb4_2)
-        Me.gb4_2.Controls.Add(Me.txt食事_必要性)
-        Me.gb4_2.Controls.Add(Me.pnlRadio_食事)
+        Me.gb4_2.Controls.Add(Me.GroupBox11)
+        Me.gb4_2.Controls.Add(Me.GroupBox10)
         Me.gb4_2.Location = New System.Drawing.Point(10, 150)
         Me.gb4_2.Name = "gb4_2"
         Me.gb4_2.Size = New System.Drawing.Size(940, 124)
         Me.gb4_2.Text = "食事"
         '
+        'GroupBox14
+        '
+        Me.GroupBox14.Controls.Add(Me.txt排泄_必要性)
+        Me.GroupBox14.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox14.Name = "GroupBox14"
+        Me.GroupBox14.Size = New System.Drawing.Size(470, 40)
+        Me.GroupBox14.Text = "必要性"
+        '
+        'GroupBox13
+        '
+        Me.GroupBox13.Controls.Add(Me.pnlRadio_排泄)
+        Me.GroupBox13.Location = New System.Drawing.Point(578, 50)
+        Me.GroupBox13.Name = "GroupBox13"
+        Me.GroupBox13.Size = New System.Drawing.Size(470, 34)
+        Me.GroupBox13.Text = "介助状態"
+        '
         'gb4_3
         '
         Me.gb4_3.Controls.Add(Me.tb4_3)
-        Me.gb4_3.Controls.Add(Me.txt排泄_必要性)
-        Me.gb4_3.Controls.Add(Me.pnlRadio_排泄)
+        Me.gb4_3.Controls.Add(Me.GroupBox14)
+        Me.gb4_3.Controls.Add(Me.GroupBox13)
         Me.gb4_3.Location = New System.Drawing.Point(10, 280)
         Me.gb4_3.Name = "gb4_3"
         Me.gb4_3.Size = New System.Drawing.Size(940, 124)
         Me.gb4_3.Text = "排泄"
         '
+        'GroupBox17
+        '
+        Me.GroupBox17.Controls.Add(Me.txt入浴_必要性)
+        Me.GroupBox17.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox17.Name = "GroupBox17"
+        Me.GroupBox17.Size = New System.Drawing.Size(470, 40)
+        Me.GroupBox17.Text = "必要性"
+        '
+        'GroupBox16
+        '
+        Me.GroupBox16.Controls.Add(Me.pnlRadio_入浴)
+        Me.GroupBox16.Location = New System.Drawing.Point(578, 50)
+        Me.GroupBox16.Name = "GroupBox16"
+        Me.GroupBox16.Size = New System.Drawing.Size(470, 34)
+        Me.GroupBox16.Text = "介助状態"
+        '
         'gb4_4
         '
         Me.gb4_4.Controls.Add(Me.tb4_4)
-        Me.gb4_4.Controls.Add(Me.txt入浴_必要性)
-        Me.gb4_4.Controls.Add(Me.pnlRadio_入浴)
+        Me.gb4_4.Controls.Add(Me.GroupBox17)
+        Me.gb4_4.Controls.Add(Me.GroupBox16)
         Me.gb4_4.Location = New System.Drawing.Point(10, 410)
         Me.gb4_4.Name = "gb4_4"
         Me.gb4_4.Size = New System.Drawing.Size(940, 124)
         Me.gb4_4.Text = "入浴"
         '
+        'GroupBox20
+        '
+        Me.GroupBox20.Controls.Add(Me.txt整容_必要性)
+        Me.GroupBox20.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox20.Name = "GroupBox20"
+        Me.GroupBox20.Size = New System.Drawing.Size(470, 40)
+        Me.GroupBox20.Text = "必要性"
+        '
+        'GroupBox19
+        '
+        Me.GroupBox19.Controls.Add(Me.pnlRadio_整容)
+        Me.GroupBox19.Location = New System.Drawing.Point(578, 50)
+        Me.GroupBox19.Name = "GroupBox19"
+        Me.GroupBox19.Size = New System.Drawing.Size(470, 34)
+        Me.GroupBox19.Text = "介助状態"
+        '
         'gb4_5
         '
         Me.gb4_5.Controls.Add(Me.tb4_5)
-        Me.gb4_5.Controls.Add(Me.txt整容_必要性)
-        Me.gb4_5.Controls.Add(Me.pnlRadio_整容)
+        Me.gb4_5.Controls.Add(Me.GroupBox20)
+        Me.gb4_5.Controls.Add(Me.GroupBox19)
         Me.gb4_5.Location = New System.Drawing.Point(10, 540)
         Me.gb4_5.Name = "gb4_5"
         Me.gb4_5.Size = New System.Drawing.Size(940, 124)
         Me.gb4_5.Text = "整容"
         '
+        'GroupBox23
+        '
+        Me.GroupBox23.Controls.Add(Me.txt意思疎通_必要性)
+        Me.GroupBox23.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox23.Name = "GroupBox23"
+        Me.GroupBox23.Size = New System.Drawing.Size(470, 40)
+        Me.GroupBox23.Text = "必要性"
+        '
+        'GroupBox22
+        '
+        Me.GroupBox22.Controls.Add(Me.pnlRadio_意思疎通)
+        Me.GroupBox22.Location = New System.Drawing.Point(578, 50)
+        Me.GroupBox22.Name = "GroupBox22"
+        Me.GroupBox22.Size = New System.Drawing.Size(470, 34)
+        Me.GroupBox22.Text = "介助状態"
+        '
         'gb4_6
         '
         Me.gb4_6.Controls.Add(Me.tb4_6)
-        Me.gb4_6.Controls.Add(Me.txt意思疎通_必要性)
-        Me.gb4_6.Controls.Add(Me.pnlRadio_意思疎通)
+        Me.gb4_6.Controls.Add(Me.GroupBox23)
+        Me.gb4_6.Controls.Add(Me.GroupBox22)
         Me.gb4_6.Location = New System.Drawing.Point(10, 670)
         Me.gb4_6.Name = "gb4_6"
         Me.gb4_6.Size = New System.Drawing.Size(940, 124)
         Me.gb4_6.Text = "意思疎通"
         '
+        'GroupBox26
+        '
+        Me.GroupBox26.Controls.Add(Me.txtその他_必要性)
+        Me.GroupBox26.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox26.Name = "GroupBox26"
+        Me.GroupBox26.Size = New System.Drawing.Size(470, 40)
+        Me.GroupBox26.Text = "必要性"
+        '
+        'GroupBox25
+        '
+        Me.GroupBox25.Controls.Add(Me.pnlRadio_その他)
+        Me.GroupBox25.Location = New System.Drawing.Point(578, 50)
+        Me.GroupBox25.Name = "GroupBox25"
+        Me.GroupBox25.Size = New System.Drawing.Size(470, 34)
+        Me.GroupBox25.Text = "介助状態"
+        '
         'gb4_7
         '
         Me.gb4_7.Controls.Add(Me.tb4_7)
-        Me.gb4_7.Controls.Add(Me.txtその他_必要性)
-        Me.gb4_7.Controls.Add(Me.pnlRadio_その他)
+        Me.gb4_7.Controls.Add(Me.GroupBox26)
+        Me.gb4_7.Controls.Add(Me.GroupBox25)
         Me.gb4_7.Location = New System.Drawing.Point(10, 800)
         Me.gb4_7.Name = "gb4_7"
         Me.gb4_7.Size = New System.Drawing.Size(940, 124)
@@ -634,10 +763,32 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.rbその他3.UseVisualStyleBackColor = True
         Me.rbその他3.Tag = "生活状態_その他_介助,varchar,10,全介助"
         '
+        'GroupBox3
+        '
+        Me.GroupBox3.Location = New System.Drawing.Point(12, 1864)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(380, 50)
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Location = New System.Drawing.Point(400, 1864)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(380, 50)
+        '
+        'btn新規
+        '
+        Me.btn新規.Location = New System.Drawing.Point(420, 18)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Size = New System.Drawing.Size(59, 22)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.btn新規.UseVisualStyleBackColor = True
+        '
         'grp計画作成日
         '
         Me.grp計画作成日.Controls.Add(Me.cmb計画作成日)
         Me.grp計画作成日.Controls.Add(Me.lbl選択リスト)
+        Me.grp計画作成日.Controls.Add(Me.btn新規)
         Me.grp計画作成日.Location = New System.Drawing.Point(12, 1770)
         Me.grp計画作成日.Name = "grp計画作成日"
         Me.grp計画作成日.Size = New System.Drawing.Size(960, 58)
@@ -666,49 +817,49 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         'txt歩行_必要性
         '
-        Me.txt歩行_必要性.Location = New System.Drawing.Point(578, 20)
+        Me.txt歩行_必要性.Location = New System.Drawing.Point(6, 14)
         Me.txt歩行_必要性.Name = "txt歩行_必要性"
         Me.txt歩行_必要性.Size = New System.Drawing.Size(260, 24)
         Me.txt歩行_必要性.Tag = "生活状態_歩行_必要性,varchar"
         '
         'txt食事_必要性
         '
-        Me.txt食事_必要性.Location = New System.Drawing.Point(578, 20)
+        Me.txt食事_必要性.Location = New System.Drawing.Point(6, 14)
         Me.txt食事_必要性.Name = "txt食事_必要性"
         Me.txt食事_必要性.Size = New System.Drawing.Size(260, 24)
         Me.txt食事_必要性.Tag = "生活状態_食事_必要性,varchar"
         '
         'txt排泄_必要性
         '
-        Me.txt排泄_必要性.Location = New System.Drawing.Point(578, 20)
+        Me.txt排泄_必要性.Location = New System.Drawing.Point(6, 14)
         Me.txt排泄_必要性.Name = "txt排泄_必要性"
         Me.txt排泄_必要性.Size = New System.Drawing.Size(260, 24)
         Me.txt排泄_必要性.Tag = "生活状態_排泄_必要性,varchar"
         '
         'txt入浴_必要性
         '
-        Me.txt入浴_必要性.Location = New System.Drawing.Point(578, 20)
+        Me.txt入浴_必要性.Location = New System.Drawing.Point(6, 14)
         Me.txt入浴_必要性.Name = "txt入浴_必要性"
         Me.txt入浴_必要性.Size = New System.Drawing.Size(260, 24)
         Me.txt入浴_必要性.Tag = "生活状態_入浴_必要性,varchar"
         '
         'txt整容_必要性
         '
-        Me.txt整容_必要性.Location = New System.Drawing.Point(578, 20)
+        Me.txt整容_必要性.Location = New System.Drawing.Point(6, 14)
         Me.txt整容_必要性.Name = "txt整容_必要性"
         Me.txt整容_必要性.Size = New System.Drawing.Size(260, 24)
         Me.txt整容_必要性.Tag = "生活状態_整容_必要性,varchar"
         '
         'txt意思疎通_必要性
         '
-        Me.txt意思疎通_必要性.Location = New System.Drawing.Point(578, 20)
+        Me.txt意思疎通_必要性.Location = New System.Drawing.Point(6, 14)
         Me.txt意思疎通_必要性.Name = "txt意思疎通_必要性"
         Me.txt意思疎通_必要性.Size = New System.Drawing.Size(260, 24)
         Me.txt意思疎通_必要性.Tag = "生活状態_意思疎通_必要性,varchar"
         '
         'txtその他_必要性
         '
-        Me.txtその他_必要性.Location = New System.Drawing.Point(578, 20)
+        Me.txtその他_必要性.Location = New System.Drawing.Point(6, 14)
         Me.txtその他_必要性.Name = "txtその他_必要性"
         Me.txtその他_必要性.Size = New System.Drawing.Size(260, 24)
         Me.txtその他_必要性.Tag = "生活状態_その他_必要性,varchar"
@@ -719,9 +870,9 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.pnlRadio_歩行.Controls.Add(Me.rb歩行1)
         Me.pnlRadio_歩行.Controls.Add(Me.rb歩行2)
         Me.pnlRadio_歩行.Controls.Add(Me.rb歩行3)
-        Me.pnlRadio_歩行.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_歩行.Location = New System.Drawing.Point(4, 6)
         Me.pnlRadio_歩行.Name = "pnlRadio_歩行"
-        Me.pnlRadio_歩行.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_歩行.Size = New System.Drawing.Size(460, 26)
         '
         'pnlRadio_排泄
         '
@@ -729,9 +880,9 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.pnlRadio_排泄.Controls.Add(Me.rb排泄1)
         Me.pnlRadio_排泄.Controls.Add(Me.rb排泄2)
         Me.pnlRadio_排泄.Controls.Add(Me.rb排泄3)
-        Me.pnlRadio_排泄.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_排泄.Location = New System.Drawing.Point(4, 6)
         Me.pnlRadio_排泄.Name = "pnlRadio_排泄"
-        Me.pnlRadio_排泄.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_排泄.Size = New System.Drawing.Size(460, 26)
         '
         'pnlRadio_入浴
         '
@@ -739,9 +890,9 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.pnlRadio_入浴.Controls.Add(Me.rb入浴1)
         Me.pnlRadio_入浴.Controls.Add(Me.rb入浴2)
         Me.pnlRadio_入浴.Controls.Add(Me.rb入浴3)
-        Me.pnlRadio_入浴.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_入浴.Location = New System.Drawing.Point(4, 6)
         Me.pnlRadio_入浴.Name = "pnlRadio_入浴"
-        Me.pnlRadio_入浴.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_入浴.Size = New System.Drawing.Size(460, 26)
         '
         'pnlRadio_整容
         '
@@ -749,9 +900,9 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.pnlRadio_整容.Controls.Add(Me.rb整容1)
         Me.pnlRadio_整容.Controls.Add(Me.rb整容2)
         Me.pnlRadio_整容.Controls.Add(Me.rb整容3)
-        Me.pnlRadio_整容.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_整容.Location = New System.Drawing.Point(4, 6)
         Me.pnlRadio_整容.Name = "pnlRadio_整容"
-        Me.pnlRadio_整容.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_整容.Size = New System.Drawing.Size(460, 26)
         '
         'pnlRadio_食事
         '
@@ -759,9 +910,9 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.pnlRadio_食事.Controls.Add(Me.rb食事1)
         Me.pnlRadio_食事.Controls.Add(Me.rb食事2)
         Me.pnlRadio_食事.Controls.Add(Me.rb食事3)
-        Me.pnlRadio_食事.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_食事.Location = New System.Drawing.Point(4, 6)
         Me.pnlRadio_食事.Name = "pnlRadio_食事"
-        Me.pnlRadio_食事.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_食事.Size = New System.Drawing.Size(460, 26)
         '
         'pnlRadio_意思疎通
         '
@@ -769,9 +920,9 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.pnlRadio_意思疎通.Controls.Add(Me.rb意思疎通1)
         Me.pnlRadio_意思疎通.Controls.Add(Me.rb意思疎通2)
         Me.pnlRadio_意思疎通.Controls.Add(Me.rb意思疎通3)
-        Me.pnlRadio_意思疎通.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_意思疎通.Location = New System.Drawing.Point(4, 6)
         Me.pnlRadio_意思疎通.Name = "pnlRadio_意思疎通"
-        Me.pnlRadio_意思疎通.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_意思疎通.Size = New System.Drawing.Size(460, 26)
         '
         'pnlRadio_その他
         '
@@ -779,9 +930,9 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.pnlRadio_その他.Controls.Add(Me.rbその他1)
         Me.pnlRadio_その他.Controls.Add(Me.rbその他2)
         Me.pnlRadio_その他.Controls.Add(Me.rbその他3)
-        Me.pnlRadio_その他.Location = New System.Drawing.Point(10, 86)
+        Me.pnlRadio_その他.Location = New System.Drawing.Point(4, 6)
         Me.pnlRadio_その他.Name = "pnlRadio_その他"
-        Me.pnlRadio_その他.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_その他.Size = New System.Drawing.Size(460, 26)
         '
         'f提供サービス計画書_利用者状況記録
         '
@@ -799,6 +950,8 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.Controls.Add(Me.gb5)
         Me.Controls.Add(Me.gb6)
         Me.Controls.Add(Me.gb7)
+        Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.grp計画作成日)
         Me.Controls.Add(Me.Date作成日)
         Me.Controls.Add(Me.cmb作成者)
@@ -912,4 +1065,21 @@ Partial Public Class f提供サービス計画書_利用者状況記録
     Friend WithEvents pnlRadio_食事 As System.Windows.Forms.Panel
     Friend WithEvents pnlRadio_意思疎通 As System.Windows.Forms.Panel
     Friend WithEvents pnlRadio_その他 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox26 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox25 As System.Windows.Forms.GroupBox
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
 End Class

@@ -17,6 +17,10 @@ Partial Public Class f提供サービス計画書_基本
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.lblTel緊急 = New System.Windows.Forms.Label()
+        Me.lblTel緊急_携帯 = New System.Windows.Forms.Label()
+        Me.lblTel支援事業所_携帯 = New System.Windows.Forms.Label()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.My提供_計画書PageButton1 = New FirstCareV5.My提供_計画書PageButton()
@@ -33,7 +37,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.hist職業 = New FirstCareV5.MyHistoryCombo()
         Me.cmb担当ケアマネ = New FirstCareV5.MyHistoryCombo()
         Me.txt被保険者番号 = New System.Windows.Forms.TextBox()
-        Me.zip本人 = New FirstCareV5.MyYubin()
+        Me.zip本人 = New FirstCareV5.cMy郵便番号()
         Me.hist都道府県_本人連絡先 = New FirstCareV5.MyHistoryCombo()
         Me.hist市区町村_本人連絡先 = New FirstCareV5.MyHistoryCombo()
         Me.txt住所１_本人連絡先 = New System.Windows.Forms.TextBox()
@@ -199,6 +203,9 @@ Partial Public Class f提供サービス計画書_基本
         Me.zip本人.Name = "zip本人"
         Me.zip本人.Size = New System.Drawing.Size(110, 24)
         Me.zip本人.Tag = "利用者_郵便番号,varchar,8"
+        Me.zip本人._p入力_都道府県 = Me.hist都道府県_本人連絡先
+        Me.zip本人._p入力_市区町村 = Me.hist市区町村_本人連絡先
+        Me.zip本人._p入力_住所 = Me.txt住所１_本人連絡先
         '
         'hist都道府県_本人連絡先
         '
@@ -472,6 +479,42 @@ Partial Public Class f提供サービス計画書_基本
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        '
+        'btn新規
+        '
+        Me.btn新規.Location = New System.Drawing.Point(420, 18)
+        Me.btn新規.Size = New System.Drawing.Size(59, 22)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.btn新規.UseVisualStyleBackColor = True
+        Me.btn新規.Name = "btn新規"
+        '
+        'lblTel緊急
+        '
+        Me.lblTel緊急.Location = New System.Drawing.Point(548, 262)
+        Me.lblTel緊急.Size = New System.Drawing.Size(150, 16)
+        Me.lblTel緊急.Text = "TEL"
+        Me.lblTel緊急.Name = "lblTel緊急"
+        '
+        'lblTel緊急_携帯
+        '
+        Me.lblTel緊急_携帯.Location = New System.Drawing.Point(706, 262)
+        Me.lblTel緊急_携帯.Size = New System.Drawing.Size(150, 16)
+        Me.lblTel緊急_携帯.Text = "携帯TEL"
+        Me.lblTel緊急_携帯.Visible = False
+        Me.lblTel緊急_携帯.Name = "lblTel緊急_携帯"
+        '
+        'lblTel支援事業所_携帯
+        '
+        Me.lblTel支援事業所_携帯.Location = New System.Drawing.Point(12, 294)
+        Me.lblTel支援事業所_携帯.Size = New System.Drawing.Size(150, 16)
+        Me.lblTel支援事業所_携帯.Text = "携帯TEL"
+        Me.lblTel支援事業所_携帯.Visible = False
+        Me.lblTel支援事業所_携帯.Name = "lblTel支援事業所_携帯"
+        Me.grp計画作成日.Controls.Add(Me.btn新規)
+        Me.Controls.Add(Me.lblTel緊急)
+        Me.Controls.Add(Me.lblTel緊急_携帯)
+        Me.Controls.Add(Me.lblTel支援事業所_携帯)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供_計画書PageButton1)
         Me.Controls.Add(Me.btnヘルパーアサイン)
@@ -542,7 +585,7 @@ Partial Public Class f提供サービス計画書_基本
     Friend WithEvents hist職業 As FirstCareV5.MyHistoryCombo
     Friend WithEvents cmb担当ケアマネ As FirstCareV5.MyHistoryCombo
     Friend WithEvents txt被保険者番号 As System.Windows.Forms.TextBox
-    Friend WithEvents zip本人 As FirstCareV5.MyYubin
+    Friend WithEvents zip本人 As FirstCareV5.cMy郵便番号
     Friend WithEvents hist都道府県_本人連絡先 As FirstCareV5.MyHistoryCombo
     Friend WithEvents hist市区町村_本人連絡先 As FirstCareV5.MyHistoryCombo
     Friend WithEvents txt住所１_本人連絡先 As System.Windows.Forms.TextBox
@@ -580,4 +623,8 @@ Partial Public Class f提供サービス計画書_基本
     Friend WithEvents txt_支援事業所_名称 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_保険者名 As System.Windows.Forms.Label
     Friend WithEvents txt_保険者名 As System.Windows.Forms.TextBox
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents lblTel緊急 As System.Windows.Forms.Label
+    Friend WithEvents lblTel緊急_携帯 As System.Windows.Forms.Label
+    Friend WithEvents lblTel支援事業所_携帯 As System.Windows.Forms.Label
 End Class

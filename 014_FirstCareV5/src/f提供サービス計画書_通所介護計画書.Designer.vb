@@ -21,8 +21,8 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.My提供サービス計画書ページ切り替え_通所介護1 = New FirstCareV5.My提供サービス計画書ページ切り替え_通所介護()
         Me.tb解決すべき課題 = New FirstCareV5.TransTextbox()
-        Me.tb長期目標 = New System.Windows.Forms.TextBox()
-        Me.tb短期目標 = New System.Windows.Forms.TextBox()
+        Me.tb長期目標 = New FirstCareV5.TransTextbox()
+        Me.tb短期目標 = New FirstCareV5.TransTextbox()
         Me.tb本人及び家族の希望 = New FirstCareV5.TransTextbox()
         Me.tbお願い = New FirstCareV5.TransTextbox()
         Me.tb項目1 = New FirstCareV5.TransTextbox()
@@ -898,8 +898,8 @@ Partial Public Class f提供サービス計画書_通所介護計画書
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents My提供サービス計画書ページ切り替え_通所介護1 As FirstCareV5.My提供サービス計画書ページ切り替え_通所介護
     Friend WithEvents tb解決すべき課題 As FirstCareV5.TransTextbox
-    Friend WithEvents tb長期目標 As System.Windows.Forms.TextBox
-    Friend WithEvents tb短期目標 As System.Windows.Forms.TextBox
+    Friend WithEvents tb長期目標 As FirstCareV5.TransTextbox
+    Friend WithEvents tb短期目標 As FirstCareV5.TransTextbox
     Friend WithEvents tb本人及び家族の希望 As FirstCareV5.TransTextbox
     Friend WithEvents tbお願い As FirstCareV5.TransTextbox
     Friend WithEvents tb項目1 As FirstCareV5.TransTextbox

@@ -29,7 +29,7 @@ Partial Public Class f請求_国保連or包括
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.btn委託手数料 = New System.Windows.Forms.Button()
         Me.btn給付管理票の結合 = New System.Windows.Forms.Button()
-        Me.btn請求データ保存先の指定と出力 = New System.Windows.Forms.Button()
+        Me.btn請求データ保存先の指定と出力 = New MyButton()
         Me.btn請求データ印刷_一覧 = New System.Windows.Forms.Button()
         Me.btn請求データ印刷_様式 = New System.Windows.Forms.Button()
         Me.btn請求対象として登録 = New System.Windows.Forms.Button()
@@ -558,7 +558,7 @@ Partial Public Class f請求_国保連or包括
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents btn委託手数料 As System.Windows.Forms.Button
     Friend WithEvents btn給付管理票の結合 As System.Windows.Forms.Button
-    Friend WithEvents btn請求データ保存先の指定と出力 As System.Windows.Forms.Button
+    Friend WithEvents btn請求データ保存先の指定と出力 As MyButton
     Friend WithEvents btn請求データ印刷_一覧 As System.Windows.Forms.Button
     Friend WithEvents btn請求データ印刷_様式 As System.Windows.Forms.Button
     Friend WithEvents btn請求対象として登録 As System.Windows.Forms.Button

@@ -24,7 +24,7 @@ Partial Public Class c予定管理_スケジュール画面
         ' skip this check.
         If clickObj.Is通所系スケジュール AndAlso clickObj.FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(Mid(clickObj.対象_サービス種類, 1, 2)) Then
             If is通所系サービス登録可(clickObj.サービス開始日時, True) = False Then
-                Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+                Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
                 ' A refused new entry resets the screen state; a refused edit leaves it as it was.
                 If Is新規作成 Then
                     Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
@@ -132,7 +132,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 End If
                             End If
                             MsgBox("被保険者証の届出年月日が当月ではありません。" & vbCr & "届出年月日：" & FCLib.fc.d日付関係.和暦YMD(届出年月日, False))
-                            Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+                            Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
                             Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
                             Dim Cancel基本 As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", clickObj.対象_サービス種類, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
                             Me.m吹き出し表示用データ = clickObj
@@ -213,7 +213,7 @@ Partial Public Class c予定管理_スケジュール画面
             77 = FCLib.fc.ToInt(clickObj.対象_サービス種類, False) OrElse 79 = FCLib.fc.ToInt(clickObj.対象_サービス種類, False) Then
             If m請求計算情報.保険証情報.Is予防 = True AndAlso m請求計算情報.保険証情報.Is月途中_居宅_予防 = False Then
                 MsgBox("介護予防の利用者は、" & c請求_基本.Getサービス種類名称(FCLib.fc.ToInt(clickObj.対象_サービス種類, False), en.Getサービス種類名称_オプション.番号つき, False) & "をスケジュールできません。")
-                Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+                Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
                 Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
                 Dim Cancel基本 As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", clickObj.対象_サービス種類, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
                 Me.m吹き出し表示用データ = clickObj
@@ -225,7 +225,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Dim Day As Integer = FCLib.fc.d日付関係.日付D_Int(clickObj.サービス開始日時)
                     If InStr(m請求計算情報.保険証情報.要介護リスト(Day), "要支援") > 0 Then
                         MsgBox("予防の期間は、" & c請求_基本.Getサービス種類名称(FCLib.fc.ToInt(clickObj.対象_サービス種類, False), en.Getサービス種類名称_オプション.番号つき, False) & "をスケジュールできません。")
-                        Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+                        Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
                         Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
                         Dim Cancel基本 As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", clickObj.対象_サービス種類, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
                         Me.m吹き出し表示用データ = clickObj
@@ -242,7 +242,7 @@ Partial Public Class c予定管理_スケジュール画面
 
         If is事業対象者_作成不可スケジュール(clickObj.対象_サービス種類, Is事業対象, Is医療保険_定入所系, clickObj._p吹き出し_訪問看護_サービス別) = True Then
             MsgBox("事業対象の利用者は、スケジュールできないサービス種類です。")
-            Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+            Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
             Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
             Dim Cancel基本 As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", mSyuruiFocusNo, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
             Me.m吹き出し表示用データ = clickObj
@@ -252,7 +252,7 @@ Partial Public Class c予定管理_スケジュール画面
         Else
             If "61" = clickObj.対象_サービス種類 OrElse "65" = clickObj.対象_サービス種類 Then
                 MsgBox("介護予防の利用者は、" & c請求_基本.Getサービス種類名称(FCLib.fc.ToInt(clickObj.対象_サービス種類, False), en.Getサービス種類名称_オプション.番号つき, False) & "をスケジュールできません。")
-                Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+                Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
                 Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
                 Dim Cancel基本 As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", clickObj.対象_サービス種類, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
                 Me.m吹き出し表示用データ = clickObj
@@ -304,7 +304,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Next
                     If Is一月につきが存在する Then
                         MsgBox("この行は変更できません。サービス種類ボタンから新規に作成してください。")
-                        Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+                        Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
                         Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
                         Dim Cancel基本 As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", clickObj.対象_サービス種類, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
                         Me.m吹き出し表示用データ = clickObj
@@ -424,7 +424,7 @@ Partial Public Class c予定管理_スケジュール画面
                 ' entry is refused, except when the caption matches the other-company 73 button.
                 If "" = .FK_サービス事業所 AndAlso mSyuruiCaption <> クライアントForm.btn種類_他社_73._My文字列 Then
                     MsgBox("自社で、「" & c請求_基本.Getサービス種類名称(Mid(.対象_サービス種類, 1, 2), en.Getサービス種類名称_オプション.番号つき, False) & "」のサービス提供を行っていないのでスケジュールできません。")
-                    Me.Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
+                    Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
                     Me.m吹き出しキャンセル後の処理 = FCLib.en.定義_吹き出しキャンセル後の処理.初期化
                     Dim Cancel基本 As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", clickObj.対象_サービス種類, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue)
                     Me.m吹き出し表示用データ = clickObj
@@ -799,7 +799,7 @@ LS2:
                         End If
                         Dim form9 As c吹き出し_月間_11_訪問介護 = New c吹き出し_月間_11_訪問介護(scheduleData, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), サービスコードtmp _
                             , Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(intサービス種類), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所, clist月間DB_データ, Nothing)
-                        Me.Run.Showサービス種類吹き出し(form9)
+                        Run.Showサービス種類吹き出し(form9)
 
                         '***************************************************************************************************************************
 
@@ -818,7 +818,7 @@ LS2:
                             , is中山間事業所, is中山間利用者, .対象_XX_介護職員処遇改善加算, .対象_XX_同一建物居住減算_20人以上or50人以上 _
                             , .対象_XX_介護職員等特定処遇改善加算)
                         Dim form9 As c吹き出し_月間_12_訪問入浴 = New c吹き出し_月間_12_訪問入浴(scheduleData, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所)
-                        Me.Run.Showサービス種類吹き出し(form9)
+                        Run.Showサービス種類吹き出し(form9)
 
                         '***************************************************************************************************************************
                     Case 62 '訪問入浴＿予防
@@ -835,7 +835,7 @@ LS2:
                             , .対象_XX_介護職員等特定処遇改善加算)
 
                         Dim form9 As c吹き出し_月間_62_予防訪問入浴 = New c吹き出し_月間_62_予防訪問入浴(scheduleData, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所)
-                        Me.Run.Showサービス種類吹き出し(form9)
+                        Run.Showサービス種類吹き出し(form9)
 
                         '***************************************************************************************************************************
                     Case 13 '訪問看護
@@ -923,7 +923,7 @@ LS2:
                                                     cur月間DBdata, Me.m請求計算情報._p予定または実績_月単位情報DBデータ, Nothing)
                             buttonObj._pIs吹き出し_サービス種別固定化 = Not (en.訪問看護_定期巡回用サービス種別.通常の訪問看護 = buttonObj._t訪問看護_サービス種別)
                             Dim form吹き出し13_定期巡回 As New c吹き出し_月間_13_訪問看護_定期巡回(buttonObj, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                            Me.Run.Showサービス種類吹き出し(form吹き出し13_定期巡回)
+                            Run.Showサービス種類吹き出し(form吹き出し13_定期巡回)
                             Exit Select
 
                         ElseIf clickObj._p吹き出し_訪問看護_サービス別 = c表示用スケジュール_共通.en吹き出し_訪問看護_サービス別.医療保険用 Then
@@ -978,10 +978,10 @@ LS2:
                         ' factory builds the medical popup.
                         If form医療保険モードかいな Is Nothing Then
                             Dim form吹き出し13 As New c吹き出し_月間_13_訪問看護(Form14, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(intサービス種類), lstT_スケジュール事業所, Me.m請求計算情報_医療, clist月間DB_データ, Nothing)
-                            Me.Run.Showサービス種類吹き出し(form吹き出し13)
+                            Run.Showサービス種類吹き出し(form吹き出し13)
                         Else
                             Dim form吹き出し13htmlImpl As c吹き出し_画面_共通 = c吹き出し_画面クラス_医療訪問看護_Factory.createInstance月間(Form14, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(intサービス種類), lstT_スケジュール事業所, Me.m請求計算情報_医療, clist月間DB_データ, Nothing)
-                            Me.Run.Showサービス種類吹き出し(form吹き出し13htmlImpl)
+                            Run.Showサービス種類吹き出し(form吹き出し13htmlImpl)
                         End If
                     Case 63 '訪問看護：予防給付
                         Dim val対象_13_資格者区分 As String = .対象_13_資格者区分
@@ -1063,10 +1063,10 @@ LS2:
 
                         If form医療保険モードかいな Is Nothing Then
                             Dim form吹き出し13 As New c吹き出し_月間_63_予防訪問看護(Form14, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(intサービス種類), lstT_スケジュール事業所, Me.m請求計算情報_医療, cur月単位情報data, clist月間DB_データ)
-                            Me.Run.Showサービス種類吹き出し(form吹き出し13)
+                            Run.Showサービス種類吹き出し(form吹き出し13)
                         Else
                             Dim form吹き出し13htmlImpl As c吹き出し_画面_共通 = c吹き出し_画面クラス_医療訪問看護_Factory.createInstance月間(Form14, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(intサービス種類), lstT_スケジュール事業所, Me.m請求計算情報_医療, clist月間DB_データ, Nothing)
-                            Me.Run.Showサービス種類吹き出し(form吹き出し13htmlImpl)
+                            Run.Showサービス種類吹き出し(form吹き出し13htmlImpl)
                         End If
                         '***************************************************************************************************************************
                     Case 14 'Iadd_12_021　地域区分名称　訪問看護または訪問リハビリテーションの地域区分(Ｖｅｒ.3)
@@ -1089,7 +1089,7 @@ LS2:
                             , "" _
                             , .VISIT登録番号)
                         Dim form吹き出し14 As New c吹き出し_月間_14_訪問リハ(Form予定スケジュール14, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所, clist月間DB_データ, Nothing)    '訪問リハビリテーション（Ｖｅｒ.3）12_020 add　月単位で有　ver13に未対応
-                        Me.Run.Showサービス種類吹き出し(form吹き出し14)
+                        Run.Showサービス種類吹き出し(form吹き出し14)
                         '***************************************************************************************************************************
                     Case 64
                         .対象_64_月単位_退院日 = cur月単位情報.対象_64_退院日
@@ -1106,7 +1106,7 @@ LS2:
                             , strTemp _
                             )
                         Dim form吹き出し14 As New c吹き出し_月間_64_予防訪問リハ(Form14, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所, clist月間DB_データ, Nothing)    '訪問リハビリテーション（Ｖｅｒ.3）12_020 add　月単位で有　ver13に未対応
-                        Me.Run.Showサービス種類吹き出し(form吹き出し14)
+                        Run.Showサービス種類吹き出し(form吹き出し14)
                     Case 15 '通所介護
                         Dim val通所_入浴 As String = .対象_通所_入浴
                         Dim val通所_15_機能訓練 As String = .対象_15_機能訓練
@@ -1146,7 +1146,7 @@ LS2:
                             , .対象_XX_介護職員等特定処遇改善加算, Nothing)
                         ' The last argument tells the popup whether this is a new row.
                         Dim form吹き出し15 As New c吹き出し_月間_15_通所介護(Form予定スケジュール15, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し15)
+                        Run.Showサービス種類吹き出し(form吹き出し15)
                         '***************************************************************************************************************************
                     Case 72 '認知症通所介護
                         Dim val通所_入浴 As String = .対象_通所_入浴
@@ -1173,7 +1173,7 @@ LS2:
                                 , .対象_XX_介護職員処遇改善加算, .対象_XX_生活機能向上連携加算, .対象_XX_栄養スクリーニング加算, cVal.Is該当(.対象_XX_同一建物居住減算), .FK_利用者, .対象_XX_介護職員等特定処遇改善加算, Nothing _
                                 )
                         Dim form吹き出し72 As New c吹き出し_月間_72_認知症通所介護(Form予定スケジュール72, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), (refDBdata Is Nothing))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し72)
+                        Run.Showサービス種類吹き出し(form吹き出し72)
                         '***************************************************************************************************************************
                     Case 74 '予防認知症通所介護
                         Dim val通所_入浴 As String = .対象_通所_入浴
@@ -1201,7 +1201,7 @@ LS2:
                                 , .対象_XX_介護職員処遇改善加算, .対象_XX_生活機能向上連携加算, .対象_XX_栄養スクリーニング加算, cVal.Is該当(.対象_XX_同一建物居住減算), .FK_利用者, .対象_XX_介護職員等特定処遇改善加算, Nothing _
                                 )
                         Dim form吹き出し74 As New c吹き出し_月間_74_予防認知症通所介護(Form予定スケジュール74, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), (refDBdata Is Nothing))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し74)
+                        Run.Showサービス種類吹き出し(form吹き出し74)
                         '***************************************************************************************************************************
                     Case 16 '通所リハ
 
@@ -1249,7 +1249,7 @@ LS2:
                             , .VISIT登録番号, .対象_XX_介護職員等特定処遇改善加算)
 
                         Dim form吹き出し16 As New c吹き出し_月間_16_通所リハ(Form予定スケジュール16, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing), clist月間DB_データ)    '訪問リハビリテーション（Ｖｅｒ.3）12_020 add　月単位で有   Ver9_020 add
-                        Me.Run.Showサービス種類吹き出し(form吹き出し16)
+                        Run.Showサービス種類吹き出し(form吹き出し16)
 
                         '***************************************************************************************************************************
                     Case 61
@@ -1283,7 +1283,7 @@ LS2:
                                 , .対象_XX_介護職員処遇改善加算, .Is同一建物居住減算 _
                                 )
                         Dim form吹き出し61 As New c吹き出し_月間_61_予防訪問介護(Form予定スケジュール61, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(intサービス種類), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所, clist月間DB_データ, Nothing)
-                        Me.Run.Showサービス種類吹き出し(form吹き出し61)
+                        Run.Showサービス種類吹き出し(form吹き出し61)
                         '***************************************************************************************************************************
 
                     Case 65
@@ -1316,7 +1316,7 @@ LS2:
                             , is中山間利用者, str減算指定, val若年性認知症受入, val生活機能向上グループ活動加算 _
                             , .対象_6X_選択的サービス複数実施加算, cVal.Is該当(.対象_XX_同一建物居住減算), .対象_XX_介護職員処遇改善加算, .FK_サテライト, "")
                         Dim form吹き出し65 As New c吹き出し_月間_65_予防通所介護(Form予定スケジュール65, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))    '通所介護（Ｖｅｒ.4）12_024 add　予防通所介護に算定時間数
-                        Me.Run.Showサービス種類吹き出し(form吹き出し65)
+                        Run.Showサービス種類吹き出し(form吹き出し65)
                         '***************************************************************************************************************************
 
                         Exit Select
@@ -1349,7 +1349,7 @@ LS2:
                             , .対象_XX_介護職員等特定処遇改善加算, "")
 
                         Dim form吹き出し66 As New c吹き出し_月間_66_予防通所リハ(Form予定スケジュール66, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))    '(Ver.3対応　04_012 create add　事業所等開始月減算)
-                        Me.Run.Showサービス種類吹き出し(form吹き出し66)
+                        Run.Showサービス種類吹き出し(form吹き出し66)
                         '***************************************************************************************************************************
 
                     Case 17 '福祉用具貸与
@@ -1415,7 +1415,7 @@ LS2:
                                 , .対象_サービスコード, .対象_17_貸与品の種類, .対象_17_貸与品の価格, .課金_17_運搬費, .対象_17_商品コード, .対象_17_連番 _
                                 , is中山間事業所, is中山間利用者, .対象_17_登録コード, False)    'Ver3対応(th).goto　20 create
                         Dim form吹き出し17 As New c吹き出し_月間_17_福祉用具(Form予定スケジュール17, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所)    'Ver3対応(th).goto　20 create
-                        Me.Run.Showサービス種類吹き出し(form吹き出し17)
+                        Run.Showサービス種類吹き出し(form吹き出し17)
                     Case 67 '福祉用具貸与＿予防給付
                         ' Same date rules as type 17.
                         If FCLib.mAdo.isNullDate(.サービス開始日時) Then
@@ -1469,7 +1469,7 @@ LS2:
                                 , .対象_サービスコード, .対象_17_貸与品の種類, .対象_17_貸与品の価格, .課金_17_運搬費, .対象_17_商品コード, .対象_17_連番 _
                                 , is中山間事業所, is中山間利用者, .対象_17_登録コード, False)
                         Dim form吹き出し67 As New c吹き出し_月間_67_予防福祉用具(Form予定スケジュール67, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所)
-                        Me.Run.Showサービス種類吹き出し(form吹き出し67)
+                        Run.Showサービス種類吹き出し(form吹き出し67)
                     Case 21 '短期
                         Dim form予定スケジュール21 As New c月間スケジュール21_短期生活(FCLib.fc.ToInt(.対象_サービス種類, False), True, .更新キー, j事業所, Me.m請求計算情報.公費リスト _
                                                                                 , .サービス開始日時, .サービス終了日時, 介護保険要介護度, .対象_短期_居住の種類, .対象_21_機能訓練, .対象_21_在宅中重度者受入 _
@@ -1478,7 +1478,7 @@ LS2:
                                                                                 , .対象_21_個別機能訓練加算, .対象_XX_個別機能訓練加算日付情報, .対象_21_医療連携強化加算, .対象_21_長期利用減算, .対象_XX_介護職員処遇改善加算, .対象_短期_認知症専門ケア加算, .対象_短期_生活相談員配置等加算, .対象_XX_生活機能向上連携加算, .対象_短期_共生型 _
                                                                                 , .対象_短期XX_療養食加算日付情報, .対象_短期_定員数区分, .対象_XX_介護職員等特定処遇改善加算, Nothing)
                         Dim form吹き出し21 As New c吹き出し_月間_21_短期生活(form予定スケジュール21, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト)) '短期入所生活介護（Ver.4）・短期入所療養介護（Ver.4）12-027 add　準備中
-                        Me.Run.Showサービス種類吹き出し(form吹き出し21)
+                        Run.Showサービス種類吹き出し(form吹き出し21)
                     Case 24 '予防短期
                         Dim form予定スケジュール24 As New c月間スケジュール24_予防短期生活(FCLib.fc.ToInt(.対象_サービス種類, False), True, .更新キー, j事業所, Me.m請求計算情報.公費リスト _
                                         , .サービス開始日時, .サービス終了日時, 介護保険要介護度, .対象_短期_居住の種類, .対象_21_機能訓練 _
@@ -1487,7 +1487,7 @@ LS2:
                                         , .対象_21_個別機能訓練加算, .対象_XX_個別機能訓練加算日付情報, .対象_XX_介護職員処遇改善加算, .対象_短期_認知症専門ケア加算, .対象_短期_生活相談員配置等加算, .対象_XX_生活機能向上連携加算, .対象_短期_共生型 _
                                                                                 , .対象_短期XX_療養食加算日付情報, .対象_XX_介護職員等特定処遇改善加算, Nothing)
                         Dim form吹き出し24 As New c吹き出し_月間_24_予防短期生活(form予定スケジュール24, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト)) '短期入所生活介護（Ver.4）・短期入所療養介護（Ver.4）12-027 add　準備中
-                        Me.Run.Showサービス種類吹き出し(form吹き出し24)
+                        Run.Showサービス種類吹き出し(form吹き出し24)
                     Case 22 '短期老健
 
                         Dim form予定スケジュール22 As New cNew月間スケジュール22_短期老健(FCLib.fc.ToInt(.対象_サービス種類, False), True, .更新キー, j事業所, Me.m請求計算情報.公費リスト _
@@ -1497,7 +1497,7 @@ LS2:
                                                                                     , .対象_短期_認知症専門ケア加算, .対象_22_療養体制維持特別加算Ⅱ, .対象_22_在宅復帰在宅療養支援機能加算 _
                                                                                     , .対象_短期XX_療養食加算日付情報, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し22 As New cNew吹き出し_月間_22_短期老健(form予定スケジュール22, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))  '短期入所療養介護（Ver.3）12-035 add　準備中
-                        Me.Run.Showサービス種類吹き出し(form吹き出し22)
+                        Run.Showサービス種類吹き出し(form吹き出し22)
                     Case 25 '介護予防短期老健
                         Dim form予定スケジュール25 As New cNew月間スケジュール25_予防短期老健(FCLib.fc.ToInt(.対象_サービス種類, False), True, .更新キー, j事業所, Me.m請求計算情報.公費リスト _
                                                                                         , .サービス開始日時, .サービス終了日時, 介護保険要介護度, .対象_短期_居住の種類, .対象_22_個別リハ, .対象_短期老健_個別リハ日付情報, .対象_短期_療養食, .対象_短期_送迎, .対象_短期_夜勤職員配置 _
@@ -1505,7 +1505,7 @@ LS2:
                                                                                         , .対象_22_療養体制維持特別加算Ⅰ, .対象_XX_サービス提供体制強化加算, .Is若年性認知症受入加算, .対象_XX_介護職員処遇改善加算, .対象_短期_認知症専門ケア加算 _
                                                                                         , .対象_22_療養体制維持特別加算Ⅱ, .対象_22_在宅復帰在宅療養支援機能加算, .対象_短期XX_療養食加算日付情報, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し25 As New cNew吹き出し_月間_25_予防短期老健(form予定スケジュール25, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し25)
+                        Run.Showサービス種類吹き出し(form吹き出し25)
                     Case 23 '短期療養
                         ' 施設区分 comes from the provider for the row's key, loaded again here.
                         Dim j事業所_療養 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(.FK_サービス事業所)
@@ -1518,7 +1518,7 @@ LS2:
                                                             , .対象_XX_サービス提供体制強化加算, .Is若年性認知症受入加算, .対象_短期_緊急短期入所受入加算, .対象_XX_介護職員処遇改善加算, .対象_短期_認知症専門ケア加算 _
                                                             , .対象_短期XX_療養食加算日付情報, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し23 As New c吹き出し_月間_23_短期医療(form予定スケジュール23, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト)) '短期入所療養介護（Ver.3）12-035 add　準備中
-                        Me.Run.Showサービス種類吹き出し(form吹き出し23)
+                        Run.Showサービス種類吹き出し(form吹き出し23)
                     Case 26 '介護予防短期療養
                         Dim j事業所_療養 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(.FK_サービス事業所)
                         Dim 施設区分 As String = j事業所_療養.詳細_介護予防短期医療_施設区分
@@ -1529,7 +1529,7 @@ LS2:
                                                             , .対象_短期_夜勤勤務条件基準外, .対象_短期_ユニットケア体制未整備 _
                                                             , .対象_XX_サービス提供体制強化加算, .Is若年性認知症受入加算, .対象_XX_介護職員処遇改善加算, .対象_短期_認知症専門ケア加算, .対象_短期XX_療養食加算日付情報, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し26 As New c吹き出し_月間_26_予防短期医療(form予定スケジュール26, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト)) '短期入所療養介護（Ver.3）12-035 add　準備中
-                        Me.Run.Showサービス種類吹き出し(form吹き出し26)
+                        Run.Showサービス種類吹き出し(form吹き出し26)
 
                     Case 27 '特定施設入居者生活介護＿短期利用
 
@@ -1537,14 +1537,14 @@ LS2:
                                         , .サービス開始日時, .サービス終了日時, 介護保険要介護度, .対象_27_夜間看護体制加算, .対象_短期_30日超過フラグ, .対象_XX_減算指定, .対象_XX_サービス提供体制強化加算, .Is若年性認知症受入加算 _
                                         , .対象_XX_介護職員処遇改善加算, .対象_XX_介護職員等特定処遇改善加算)     ' Ver3対応(th).goto　20 create
                         Dim form吹き出し27 As New c吹き出し_月間_27_特定施設短期(form予定スケジュール27, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))    'Ver3対応(th).goto　21 create
-                        Me.Run.Showサービス種類吹き出し(form吹き出し27)
+                        Run.Showサービス種類吹き出し(form吹き出し27)
                     Case 28 '地域密着型特定施設入居者生活介護＿短期利用
 
                         Dim form予定スケジュール28 As New c月間スケジュール28_地域密着特定施設短期(FCLib.fc.ToInt(.対象_サービス種類, False), True, .更新キー, j事業所, Me.m請求計算情報.公費リスト _
                                         , .サービス開始日時, .サービス終了日時, 介護保険要介護度, .対象_27_夜間看護体制加算, .対象_短期_30日超過フラグ, .対象_XX_減算指定, .対象_XX_サービス提供体制強化加算, .Is若年性認知症受入加算 _
                                         , .対象_XX_介護職員処遇改善加算, .対象_XX_介護職員等特定処遇改善加算)   ' Ver3対応(th).goto　20 create
                         Dim form吹き出し28 As New c吹き出し_月間_28_地域密着型特定施設短期(form予定スケジュール28, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト)) 'Ver3対応(th).goto　21 create
-                        Me.Run.Showサービス種類吹き出し(form吹き出し28)
+                        Run.Showサービス種類吹き出し(form吹き出し28)
                     Case 38
 
                         Dim form予定スケジュール38 As New c月間スケジュール38_GH短期(FCLib.fc.ToInt(.対象_サービス種類, False), True, .更新キー, j事業所, Me.m請求計算情報.公費リスト _
@@ -1552,14 +1552,14 @@ LS2:
                                 , .対象_短期_夜勤勤務条件基準外, .対象_XX_サービス提供体制強化加算, .Is若年性認知症受入加算, .対象_XX_生活機能向上連携加算 _
                                 , .対象_XX_介護職員処遇改善加算, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し38 As New c吹き出し_月間_38_GH短期(form予定スケジュール38, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し38)
+                        Run.Showサービス種類吹き出し(form吹き出し38)
                     Case 39
 
                         Dim form予定スケジュール39 As New c月間スケジュール39_予防GH短期(FCLib.fc.ToInt(.対象_サービス種類, False), True, .更新キー, j事業所, Me.m請求計算情報.公費リスト _
                                 , .サービス開始日時, .サービス終了日時, 介護保険要介護度, .対象_3X_夜間支援体制加算, .対象_短期_認知症行動心理症状緊急対応, .対象_短期_30日超過フラグ, .対象_XX_減算指定 _
                                 , .対象_短期_夜勤勤務条件基準外, .対象_XX_サービス提供体制強化加算, .Is若年性認知症受入加算, .対象_XX_生活機能向上連携加算, .対象_XX_介護職員処遇改善加算, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し39 As New c吹き出し_月間_39_予防GH短期(form予定スケジュール39, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し39)
+                        Run.Showサービス種類吹き出し(form吹き出し39)
                         '***************************************************************************************************************************
                         '月内状態変化,関係機関連携（Ver.3）
                     Case 31
@@ -1573,7 +1573,7 @@ LS2:
                                 , .対象_3X_療養管理_がん患者, .対象_3X_療養管理_医療機関または薬局の薬剤師 _
                                 , .対象_3X_療養管理_准看護師, .対象_XX_同一建物居住減算_20人以上or50人以上, .対象_3X_療養管理_サポート薬局, is中山間事業所, is中山間利用者)
                         Dim form吹き出し31 As New c吹き出し_月間_31_療養指導(form予定スケジュール31, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者)
-                        Me.Run.Showサービス種類吹き出し(form吹き出し31)
+                        Run.Showサービス種類吹き出し(form吹き出し31)
                         '***************************************************************************************************************************
                     Case 34
                         Dim val対象_3X_療養管理_資格者区分 As String = .対象_3X_療養管理_資格者区分
@@ -1586,7 +1586,7 @@ LS2:
                                 , .対象_3X_療養管理_がん患者, .対象_3X_療養管理_医療機関または薬局の薬剤師 _
                                 , .対象_3X_療養管理_准看護師, .対象_XX_同一建物居住減算_20人以上or50人以上, .対象_3X_療養管理_サポート薬局, is中山間事業所, is中山間利用者)
                         Dim form吹き出し34 As New c吹き出し_月間_34_予防療養指導(form予定スケジュール34, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域事業所, lstT_中山間地域利用者)
-                        Me.Run.Showサービス種類吹き出し(form吹き出し34)
+                        Run.Showサービス種類吹き出し(form吹き出し34)
                     Case 71
                         ' Proration writes its own day range into intDate_StartFrom and
                         ' intDate_EndBy. The row takes the range found before the Select only
@@ -1619,7 +1619,7 @@ LS2:
                             , .対象_XX_日割開始日, .対象_XX_日割終了日, str日割 _
                             , str減算指定, .対象_XX_介護職員処遇改善加算, .対象_XX_同一建物居住減算_20人以上or50人以上, .FK_利用者, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し71 As New c吹き出し_月間_71_夜間訪問介護(form予定スケジュール71, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), Is新規作成)
-                        Me.Run.Showサービス種類吹き出し(form吹き出し71)
+                        Run.Showサービス種類吹き出し(form吹き出し71)
                         '***************************************************************************************************************************
                     Case 76 '定期巡回
                         ' A new entry takes the fee category from the initial values and the
@@ -1700,7 +1700,7 @@ LS2:
                                         , .対象_XX_介護職員処遇改善加算 _
                                         , .対象_XX_生活機能向上連携加算, .対象_XX_同一建物居住減算, .FK_利用者, .対象_XX_介護職員等特定処遇改善加算)
                         Dim form吹き出し76 As New c吹き出し_月間_76_定期巡回随時訪問介護看護(form予定スケジュール76, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し76)
+                        Run.Showサービス種類吹き出し(form吹き出し76)
                         '***************************************************************************************************************************
                     Case 77 '複合型サービス
                         ' Proration is skipped only for a new 初期加算 entry.
@@ -1742,7 +1742,7 @@ LS2:
                             buttonObj._pIs吹き出し表示_初期値は日割 = False
                         End If
                         Dim form吹き出し複合型サービス As New c吹き出し_月間_77_看護小規模多機能(buttonObj, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し複合型サービス)
+                        Run.Showサービス種類吹き出し(form吹き出し複合型サービス)
                     Case 78
                         Dim val通所_入浴 As String = .対象_通所_入浴
                         Dim val通所_78_機能訓練 As String = .対象_78_機能訓練
@@ -1776,26 +1776,26 @@ LS2:
                             , .対象_通所_ADL値, .対象_通所_ADL値測定日, .対象_78_共生型, cVal.Is該当(.対象_XX_同一建物居住減算), "[FK_利用者]" _
                             , .対象_XX_介護職員等特定処遇改善加算, Nothing)
                         Dim form吹き出し78 As New c吹き出し_月間_78_地域密着型通所介護(Form予定スケジュール78, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し78)
+                        Run.Showサービス種類吹き出し(form吹き出し78)
                     Case 79 ' 看護小規模多機能型居宅介護 短期利用
                         Dim form予定スケジュール79 As New c介護保険_79看護小規模多機能_短期利用
                         DirectCast(form予定スケジュール79, c介護保険_73_75_77_共通).s_set月間スケジュール等To介護保険情報(mSelected利用者Key, Is新規作成, Me.m請求計算情報.保険証情報.要介護リスト, clist月間DB_データ, _
                                                 cur月間DBdata, Me.m請求計算情報._p予定または実績_月単位情報DBデータ, Nothing)
                         Dim form吹き出し79 As New c吹き出し_月間_79_看護小規模多機能_短期利用(form予定スケジュール79, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し79)
+                        Run.Showサービス種類吹き出し(form吹き出し79)
 
                     Case 68 ' 小規模多機能型居宅介護 短期利用
                         Dim form予定スケジュール68 As New c介護保険_68小規模多機能_短期利用
                         DirectCast(form予定スケジュール68, c介護保険_73_75_77_共通).s_set月間スケジュール等To介護保険情報(mSelected利用者Key, Is新規作成, Me.m請求計算情報.保険証情報.要介護リスト, clist月間DB_データ, _
                                                 cur月間DBdata, Me.m請求計算情報._p予定または実績_月単位情報DBデータ, Nothing)
                         Dim form吹き出し68 As New c吹き出し_月間_68_小規模多機能_短期利用(form予定スケジュール68, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し68)
+                        Run.Showサービス種類吹き出し(form吹き出し68)
                     Case 69
                         Dim form予定スケジュール69 As New c介護保険_69予防小規模多機能_短期利用
                         DirectCast(form予定スケジュール69, c介護保険_73_75_77_共通).s_set月間スケジュール等To介護保険情報(mSelected利用者Key, Is新規作成, Me.m請求計算情報.保険証情報.要介護リスト, clist月間DB_データ, _
                                                 cur月間DBdata, Me.m請求計算情報._p予定または実績_月単位情報DBデータ, Nothing)
                         Dim form吹き出し69 As New c吹き出し_月間_69_予防小規模多機能_短期利用(form予定スケジュール69, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し69)
+                        Run.Showサービス種類吹き出し(form吹き出し69)
                         '***************************************************************************************************************************
                     Case 73
                         ' Same rules as 77, except that only 初期加算 turns the proration default off.
@@ -1820,7 +1820,7 @@ LS2:
                             buttonObj._pIs吹き出し表示_初期値は日割 = False
                         End If
                         Dim form吹き出し複合型サービス As New c吹き出し_月間_73_小規模多機能(buttonObj, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し複合型サービス)
+                        Run.Showサービス種類吹き出し(form吹き出し複合型サービス)
                     Case 75
                         If Is新規作成 AndAlso en.小規模多機能サービス種別.初期加算 = m小規模多機能サービス種別 Then
                             'データ不要
@@ -1843,7 +1843,7 @@ LS2:
                             buttonObj._pIs吹き出し表示_初期値は日割 = False
                         End If
                         Dim form吹き出し複合型サービス As New c吹き出し_月間_75_予防小規模多機能(buttonObj, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(form吹き出し複合型サービス)
+                        Run.Showサービス種類吹き出し(form吹き出し複合型サービス)
                     Case 99
                         Dim val99_時間指定区分 As String = .対象_99_時間指定区分
                         ' Forced to "2.あり" only when the row's value does not start with "1" and a
@@ -1857,7 +1857,7 @@ LS2:
                             , val99_時間指定区分, .対象_99_時間重複チェック _
                             , .対象_99_単価本体, .対象_99_単価, .対象_99_保険外事業所名)
                         Dim Form吹き出し99 As New c吹き出し_月間_99_保険外(form保険外_予定, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト))
-                        Me.Run.Showサービス種類吹き出し(Form吹き出し99)
+                        Run.Showサービス種類吹き出し(Form吹き出し99)
                 End Select
                 ' The 2A, 2B and A-prefixed types are matched on the first two characters of the
                 ' type string, not on intサービス種類, so they are handled after the Select.
@@ -1873,7 +1873,7 @@ LS2:
                                                         , .対象_短期_認知症専門ケア加算, .対象_短期_重度認知症疾患療養体制加算 _
                                                         , .対象_短期XX_療養食加算日付情報, .対象_XX_介護職員等特定処遇改善加算)
                     Dim form吹き出し2A As New c吹き出し_月間_2A_短期介護院(form予定スケジュール2A, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト)) '短期入所療養介護（Ver.3）12-035 add　準備中
-                    Me.Run.Showサービス種類吹き出し(form吹き出し2A)
+                    Run.Showサービス種類吹き出し(form吹き出し2A)
                 End If
                 If "2B" = Mid(.対象_サービス種類, 1, 2) Then
                     Dim j事業所_療養 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(.FK_サービス事業所)
@@ -1888,7 +1888,7 @@ LS2:
                                                         , .対象_短期XX_療養食加算日付情報, .対象_XX_介護職員等特定処遇改善加算)
 
                     Dim form吹き出し2B As New c吹き出し_月間_2B_予防短期介護院(form予定スケジュール2B, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト)) '短期入所療養介護（Ver.3）12-035 add　準備中
-                    Me.Run.Showサービス種類吹き出し(form吹き出し2B)
+                    Run.Showサービス種類吹き出し(form吹き出し2B)
                 End If
                 If "A1" = Mid(.対象_サービス種類, 1, 2) Then   'Ver3対応(th).goto　20 create
                     Dim val_A1訪問型サービスみなし_介護費区分 As String = .対象_A1_訪問型サービスみなし_介護費区分
@@ -1918,7 +1918,7 @@ LS2:
                                 , .対象_11_生活機能向上連携加算, .対象_XX_介護職員処遇改善加算 _
                                 , .Is同一建物居住減算, .FK_利用者, .対象_XX_介護職員等特定処遇改善加算)
                     Dim form吹き出しA1 As New c吹き出し_月間_A1_訪問型サービス(form予定スケジュールA1, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(Mid(.対象_サービス種類, 1, 2)), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所, clist月間DB_データ, Nothing) 'Ver3対応(th).goto　20 create
-                    Me.Run.Showサービス種類吹き出し(form吹き出しA1)
+                    Run.Showサービス種類吹き出し(form吹き出しA1)
                 ElseIf "A2" = Mid(.対象_サービス種類, 1, 2) Then '訪問型サービス独自　　'Ver3対応(th).goto　20 create
 
                     Dim val_A2訪問型サービス独自_介護費区分 As String = .対象_A2_訪問型サービス独自_介護費区分
@@ -1945,7 +1945,7 @@ LS2:
                                 , .対象_総合事業_保険者番号, .対象_総合事業_適用開始年月, .FK_利用者 _
                                 , .対象_XX_介護職員等特定処遇改善加算, Nothing)
                     Dim form吹き出しA2 As New c吹き出し_月間_A2_訪問型サービス独自(form予定スケジュールA2, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), Me.make月間_訪問介護_訪問看護_初回加算事業所リスト(Mid(.対象_サービス種類, 1, 2)), lstT_中山間地域事業所, lstT_中山間地域利用者, lstT_スケジュール事業所, clist月間DB_データ, Nothing) 'Ver3対応(th).goto　20 create
-                    Me.Run.Showサービス種類吹き出し(form吹き出しA2)
+                    Run.Showサービス種類吹き出し(form吹き出しA2)
                 ElseIf "A5" = Mid(.対象_サービス種類, 1, 2) Then    '通所型サービス  Ver4 create
                     Dim val運動器機能向上 As String = .対象_6X_運動器機能
                     Dim val栄養改善 As String = .対象_6X_栄養改善
@@ -1997,7 +1997,7 @@ LS2:
                         , .Is通所型サービス_回数(), .FK_利用者, .FK_サテライト, .対象_XX_介護職員等特定処遇改善加算, "" _
                         , Nothing)    'Ver4 create　
                     Dim formA5 As New c吹き出し_月間_A5_通所型サービス(form予定スケジュールA5, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing), clist月間DB_データ)    'Ver4 create　
-                    Me.Run.Showサービス種類吹き出し(formA5)
+                    Run.Showサービス種類吹き出し(formA5)
                 ElseIf "A6" = Mid(.対象_サービス種類, 1, 2) Then    '通所型サービス独自  Ver4 create
                     Dim val運動器機能向上 As String = .対象_6X_運動器機能
                     Dim val栄養改善 As String = .対象_6X_栄養改善
@@ -2046,7 +2046,7 @@ LS2:
                         , .対象_XX_介護職員等特定処遇改善加算, "", .対象_通所_サービス提供体制強化加算_パターン _
                         , Nothing)    'Ver4 create　
                     Dim formA6 As New c吹き出し_月間_A6_通所型サービス独自(form予定スケジュールA6, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing), clist月間DB_データ)    'Ver4 create　
-                    Me.Run.Showサービス種類吹き出し(formA6)
+                    Run.Showサービス種類吹き出し(formA6)
                 ElseIf "A3" = Mid(.対象_サービス種類, 1, 2) Then    '総合事業独自  Ver4 create
                     Dim str_オプションコード As String = .対象_総合事業_オプションサービスコード
                     Dim str_保険者番号 As String = .対象_総合事業_保険者番号
@@ -2061,7 +2061,7 @@ LS2:
                         , str_オプションコード, str_保険者番号, date_適用開始年月 _
                         , .FK_利用者)    'Ver4 create　
                     Dim form吹き出ししA3 As New c吹き出し_月間_A3_訪問型サービス独自定率(formA3, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))    'Ver4 create
-                    Me.Run.Showサービス種類吹き出し(form吹き出ししA3)
+                    Run.Showサービス種類吹き出し(form吹き出ししA3)
                 ElseIf "A4" = Mid(.対象_サービス種類, 1, 2) Then    '総合事業独自  Ver4 create
                     Dim str_オプションコード As String = .対象_総合事業_オプションサービスコード
                     Dim str_保険者番号 As String = .対象_総合事業_保険者番号
@@ -2075,7 +2075,7 @@ LS2:
                         , str_オプションコード, str_保険者番号, date_適用開始年月 _
                         , .FK_利用者)    'Ver4 create　
                     Dim formA4すいません As New c吹き出し_月間_A4_訪問型サービス独自定額(formA4, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))    'Ver4 create
-                    Me.Run.Showサービス種類吹き出し(formA4すいません)
+                    Run.Showサービス種類吹き出し(formA4すいません)
                 ElseIf "A7" = Mid(.対象_サービス種類, 1, 2) Then    '総合事業独自  Ver4 create
                     Dim str_オプションコード As String = .対象_総合事業_オプションサービスコード
                     Dim str_保険者番号 As String = .対象_総合事業_保険者番号
@@ -2089,7 +2089,7 @@ LS2:
                         , str_オプションコード, str_保険者番号, date_適用開始年月 _
                         , .FK_利用者)    'Ver4 create　
                     Dim formA7すいません As New c吹き出し_月間_A7_通所型サービス独自定率(formA7, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))    'Ver4 create
-                    Me.Run.Showサービス種類吹き出し(formA7すいません)
+                    Run.Showサービス種類吹き出し(formA7すいません)
                 ElseIf "A8" = Mid(.対象_サービス種類, 1, 2) Then    '総合事業独自  Ver4 create
                     Dim str_オプションコード As String = .対象_総合事業_オプションサービスコード
                     Dim str_保険者番号 As String = .対象_総合事業_保険者番号
@@ -2103,7 +2103,7 @@ LS2:
                         , str_オプションコード, str_保険者番号, date_適用開始年月 _
                         , .FK_利用者)    'Ver4 create　
                     Dim formA8すいません As New c吹き出し_月間_A8_通所型サービス独自定額(formA8, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))    'Ver4 create
-                    Me.Run.Showサービス種類吹き出し(formA8すいません)
+                    Run.Showサービス種類吹き出し(formA8すいません)
                 End If
 
                 ' After the popup call, these controls are raised above the schedule shapes in

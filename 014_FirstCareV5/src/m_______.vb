@@ -255,7 +255,7 @@ Module m常駐ソフト関連
         Return My.Application.Info.DirectoryPath
 
     End Function
-    Private Function 実行時のEXEパスを追加した完全パスを作成(ByVal inPath As String) As String
+    Friend Function 実行時のEXEパスを追加した完全パスを作成(ByVal inPath As String) As String
         Dim w As String = 実行時のEXEパス()
         ' Adds a separator unless inPath already starts with "\".
         If "\" <> Mid(inPath, 1, 1) Then
@@ -266,7 +266,7 @@ Module m常駐ソフト関連
         Return w
 
     End Function
-    Private Function プログラムの起動(ByVal プログラム名_フルパス As String, Optional ByVal is終了するまで待つ As Boolean = True, Optional ByVal 起動後のウィンドウスタイル As AppWinStyle = AppWinStyle.NormalFocus) As Boolean
+    Friend Function プログラムの起動(ByVal プログラム名_フルパス As String, Optional ByVal is終了するまで待つ As Boolean = True, Optional ByVal 起動後のウィンドウスタイル As AppWinStyle = AppWinStyle.NormalFocus) As Boolean
 
         Try
             If is終了するまで待つ Then

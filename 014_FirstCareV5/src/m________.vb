@@ -272,7 +272,7 @@ Module m利用者パネル情報
         If iケアマネージャ IsNot Nothing Then
             With iケアマネージャ
                 ' The background colour follows the current tab (MajorNo).
-                .BackColor = Get背景色と枠色(MajorNo)
+                .BackColor = Run.Get背景色と枠色(MajorNo)
                 .Text = ""
                 If cr IsNot Nothing AndAlso
                     cr.PK_Key <> "" Then

@@ -135,7 +135,7 @@ Module mガイドライン_印刷
         '「通番,　　 / ,1-2,要介護認定項目,へ加筆      
         '    /,1-2,   ,1-2,      要介護基準時所要時間,の列         
         '------------------------------------------
-        For Int = 0 To a項目.Length - 1
+        For Int As Integer = 0 To a項目.Length - 1
 
             If Int = 0 Then
                 pCell = pCell.CellCopy(pdList, 印刷セル_コピー方向.右)
@@ -306,7 +306,7 @@ Module mガイドライン_印刷
 
         pCell = pWk2
         ' Columns 1 to 4 of a項目Str fill four cells placed left to right after the label.
-        For Int = 0 To a項目Str.GetLength(0) - 1
+        For Int As Integer = 0 To a項目Str.GetLength(0) - 1
 
             '0行目
             pCell = pCell.CellCopy(pdList, 印刷セル_コピー方向.ソフト右へ)
@@ -406,7 +406,7 @@ Module mガイドライン_印刷
         Dim pAll As c印刷_Cell
 
         ' a要素数 needs an entry for every heading index.
-        For Int = 0 To aStr見出し.Length - 1
+        For Int As Integer = 0 To aStr見出し.Length - 1
             pCell = pCell.CellCopy(pdList, 印刷セル_コピー方向.ソフト右へ)
             With pCell '項目
                 .NoFrame = False

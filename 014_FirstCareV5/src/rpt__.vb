@@ -98,7 +98,7 @@ Public Class cレポート_印刷
                         Dim strサービス種類 As String = str
                         ' Short-term schedule codes of the small-scale types are shown under
                         ' 短期利用介護.
-                        If c請求_基本.get_Is小規模系短期利用スケジュール(FCLib.fc.ToInt(strサービス種類, False)) Then
+                        If c請求_基本.Is小規模系短期利用スケジュール(FCLib.fc.ToInt(strサービス種類, False)) Then
                             strサービス種類 = en.サービス種類.短期利用介護
                         End If
 

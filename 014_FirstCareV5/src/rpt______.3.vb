@@ -82,7 +82,7 @@ Public Class c印刷_日常業務_レポート
             mIsOK = False
 
             Try
-                Dim pr As New BelriTix.c印刷プレビューActiveReports(0, Me.mCashManager.m初期値情報.日常業務_レポート_ファイル名, fcReport印刷.Get印刷設定(True, True), False, False)
+                Dim pr As New BelriTix.c印刷プレビューActiveReports(0, mCashManager.m初期値情報.日常業務_レポート_ファイル名, fcReport印刷.Get印刷設定(True, True), False, False)
                 Dim r As New rptレポート一覧(ReportTitle, FCLib.PropRes.LoginUserName, Now, GetSelected事業所名称, ReportTitle _
                                            , mList印刷用Impレポート, mレポート_検索条件, ReportTitle, "記録日時")
 

@@ -330,15 +330,15 @@ Partial Public Class rpt居宅サービス計画書1
             sr1.Group設定(GrapeCity.ActiveReports.SectionReportModel.GroupKeepTogether.None, False, GrapeCity.ActiveReports.SectionReportModel.RepeatStyle.All)
 
             If 現在_行数 + (strs.Length - 1 - i) <= 最大_行数 - 3 Then
-                sr1._AddRowデータ(s項目名, String.Join(vbCrLf, strs, i + 1, strs.Length - 1 - i))
+                sr1._AddRowデータ({s項目名, String.Join(vbCrLf, strs, i + 1, strs.Length - 1 - i)})
                 現在_行数 += strs.Length - 1 - i
                 i += strs.Length - 1 - i
                 Me.mサブレポートリスト.Add(sr1)
             Else
                 If 現在_行数 + (strs.Length - 1 - i) <= 最大_行数 Then
-                    sr1._AddRowデータ(s項目名, String.Join(vbCrLf, strs, i + 1, strs.Length - 1 - i), "TRUE")
+                    sr1._AddRowデータ({s項目名, String.Join(vbCrLf, strs, i + 1, strs.Length - 1 - i), "TRUE"})
                 Else
-                    sr1._AddRowデータ(s項目名, String.Join(vbCrLf, strs, i + 1, 最大_行数 - 現在_行数), "TRUE")
+                    sr1._AddRowデータ({s項目名, String.Join(vbCrLf, strs, i + 1, 最大_行数 - 現在_行数), "TRUE"})
                 End If
                 i += 最大_行数 - 現在_行数
                 現在_行数 = 0

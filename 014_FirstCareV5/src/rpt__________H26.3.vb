@@ -6,19 +6,8 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 Partial Public Class rpt訪問看護療養費明細書H26
     Inherits GrapeCity.ActiveReports.SectionReport
 
-    Private Property circle性別_男 As Shape
-    Private Property circle性別_女 As Shape
-    Private Property circle生年月日_明治 As Shape
-    Private Property circle生年月日_大正 As Shape
-    Private Property circle生年月日_昭和 As Shape
-    Private Property circle生年月日_平成 As Shape
 
-    Private Property circle給付_10割 As Shape
-    Private Property circle給付_9割 As Shape
-    Private Property circle給付_8割 As Shape
-    Private Property circle給付_7割 As Shape
 
-    Private Property txt特記事項 As GrapeCity.ActiveReports.SectionReportModel.TextBox
 
 
     Private Function create療養費_行(名称 As String, 単価 As Integer, 日数 As Integer, 合計 As Integer, 公費金額1 As Integer, 公費金額2 As Integer, Optional 療養費_項目名Length As Integer = 33, Optional str単位 As String = "日") As String
@@ -238,7 +227,7 @@ Partial Public Class rpt訪問看護療養費明細書H26
         Next
     End Sub
 
-    Private Sub drawCircleByIntValue(value As Integer, targetCirles As Shape())
+    Private Sub drawCircleByIntValue(value As Integer, ParamArray targetCirles As Shape())
         For Each s As Shape In targetCirles
             s.Visible = (CInt(s.Tag) = value)
         Next

@@ -174,12 +174,12 @@ Public Class rpt居宅サービス担当者会議
                     ' branch. For example, cnt=20 with 8 lines left: 28 is not below 25, so 5
                     ' lines go on this page with a break flag and 3 move to the next page.
                     If cnt + Data(i2).Length - 1 - kursor_start < 前回の行数 Then
-                        data_rpt_sテーブル1._AddRowデータ(midasi, String.Join(vbCrLf, Data(i2), kursor_start + 1, Data(i2).Length - 1 - kursor_start), "")
+                        data_rpt_sテーブル1._AddRowデータ({midasi, String.Join(vbCrLf, Data(i2), kursor_start + 1, Data(i2).Length - 1 - kursor_start), ""})
 
                         cnt = cnt + (Data(i2).Length - 1 - kursor_start)
                         kursor_start = kursor_start + (Data(i2).Length - 1 - kursor_start)
                     Else
-                        data_rpt_sテーブル1._AddRowデータ(midasi, String.Join(vbCrLf, Data(i2), kursor_start + 1, 前回の行数 - cnt), "True")
+                        data_rpt_sテーブル1._AddRowデータ({midasi, String.Join(vbCrLf, Data(i2), kursor_start + 1, 前回の行数 - cnt), "True"})
 
                         kursor_start = kursor_start + (前回の行数 - cnt)
                         cnt = 0

@@ -134,29 +134,6 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
     End Function
 #End Region
 
-    Private Property Lbl法人名称 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Property Txtフリガナ As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt利用者氏名 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt支援事業所 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt担当ケアマネジャー As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt介護度 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt認定期間 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt利用目標 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Lbl作成者 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Property Lbl住所 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Property LblTel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Property Txt管理番号2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式5 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式6 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式7 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式8 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式9 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt機種_型式10 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Txt管理番号 As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private WithEvents Label81 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents Label2 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents Label4 As GrapeCity.ActiveReports.SectionReportModel.Label

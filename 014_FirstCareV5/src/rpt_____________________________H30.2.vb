@@ -112,11 +112,11 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
 
         Txt支援事業所.Text = mCashManager.Get_サービス事業所情報_PK_Key(rec.支援事業所_PK_事業所キー).GetKobetuMeisyo(43)
         Txt介護度.Text = rec.介護度
-        Txt認定期間.Text = 和暦YMD(rec.認定期間_開始_年月日, False) & " ～ " & 和暦YMD_無期限対応(rec.認定期間_終了_年月日, True)
+        Txt認定期間.Text = d日付関係.和暦YMD(rec.認定期間_開始_年月日, False) & " ～ " & d日付関係.和暦YMD_無期限対応(rec.認定期間_終了_年月日, True)
         Txt担当ケアマネジャー.Text = rec.担当ケアマネジャー
         setLabel(Txt担当ケアマネジャー, Txt担当ケアマネジャー.Text, 7.5, 5, 24)
-        Txtモニタリング実施日.Text = 和暦YMD(rec.モニタリング実施日, True)
-        Txt前回実施日.Text = 和暦YMD(rec.前回実施日, True)
+        Txtモニタリング実施日.Text = d日付関係.和暦YMD(rec.モニタリング実施日, True)
+        Txt前回実施日.Text = d日付関係.和暦YMD(rec.前回実施日, True)
         ' The runs of ChrW(&H3000) keep the three boxes at the same positions whichever one is
         ' ticked. A value other than these three ticks nothing. With "他", the free text replaces
         ' the padding, so the line width varies.
@@ -166,7 +166,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
 
         Txt見直しの必要性.Text = rec.見直しの必要性_内容
 
-        Txt次回実施予定日.Text = 和暦YMD(rec.次回実施予定日, True)
+        Txt次回実施予定日.Text = d日付関係.和暦YMD(rec.次回実施予定日, True)
 
         ' 福祉用具機種選定
 

@@ -32,4 +32,10 @@ Public Module サービス計画_共通_印刷Cell
         End With
     End Sub
 
+    ''' <summary>The client's name as the care-plan sheets print it: masked by the personal-information print option
+    ''' of the plans and assessments (PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等).</summary>
+    Public Function Get個人情報保護用_利用者名(ByVal FK_利用者 As String) As String
+        Return m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, mCashManager.Get利用者情報(FK_利用者).simei, 0)
+    End Function
+
 End Module

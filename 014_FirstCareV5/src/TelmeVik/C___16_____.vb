@@ -1,3 +1,4 @@
+Imports FirstCareV5.FcExtensions
 Imports FirstCareV5
 Imports FCLib
 ''' <summary>

@@ -16,7 +16,7 @@ Imports FCLib
             '   .List表示中の月間データも全削除して、あたらしいデータで更新する
             With adoObj
                 '----- メイン
-                .GetRs_Update(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), "[FK_メイン] = '" & m請求計算情報_医療.DB月単位情報_予定.FK_メイン & "'")
+                .GetRs_Update(c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン), "[FK_メイン] = '" & m請求計算情報_医療.DB月単位情報_予定.FK_メイン & "'")
                 ' When no plan month row exists for this FK_メイン, a new one is appended as a copy
                 ' of the actual row with a fresh 更新キー. Otherwise the existing row is overwritten
                 ' from the actual row.
@@ -70,7 +70,7 @@ Imports FCLib
             ' 外部キー_請求明細_毎__日付. Unmatched rows are physically deleted. A match is removed from the
             ' to-add list, so that row stays as stored and only the remaining copies are appended
             ' below.
-            For Each objAdo In New SelectUpdate(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), "[FK_メイン] = '" & m請求計算情報_医療.DB月単位情報_予定.FK_メイン & "'", adoObj)
+            For Each objAdo In New SelectUpdate(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), "[FK_メイン] = '" & m請求計算情報_医療.DB月単位情報_予定.FK_メイン & "'", adoObj)
                 objListAdoForDelete = objAdo
                 Dim db = New c医療_月間DB_データ
                 db.LoadData_Ado(objAdo)
@@ -86,7 +86,7 @@ Imports FCLib
             ' plan detail rows existed, there is nothing to commit.
             If Not objListAdoForDelete Is Nothing Then objListAdoForDelete.Update()
             '追加
-            Dim objAdoAppend = New SelectAppend(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), adoObj).First
+            Dim objAdoAppend = New SelectAppend(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), adoObj).First
             For Each item In listプランの医療スケジュール_毎
                 objAdoAppend.Append()
                 item.FK_メイン = m請求計算情報_医療.DB月単位情報_予定.FK_メイン '見ての通り
@@ -343,12 +343,12 @@ Imports FCLib
                         Else
                             Dim fk_メイン_Cond As String = "[FK_メイン] = '" & pk_plan_main & "'"
                             '1
-                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), fk_メイン_Cond)
+                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン), fk_メイン_Cond)
                             '2
                             cデータ_基本.DeleteRowsPhysically(adoObj, c医療_週間DB_データ._TBL名, fk_メイン_Cond)
 
                             '3
-                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), fk_メイン_Cond)
+                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), fk_メイン_Cond)
                         End If
                     End If
 
@@ -366,11 +366,11 @@ Imports FCLib
                         If pk_実績_メイン <> "" Then
                             fk_請求明細Cond = String.Format("[FK_メイン] Like '{0}'", fk_請求明細Cond)
                             '1
-                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), fk_請求明細Cond)
+                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), fk_請求明細Cond)
                             Me.m請求計算情報_医療.kouhiTyouseigakuCollector.delete公費負担額調整(adoObj, fk_請求明細Cond, proc予定管理削除_Temp)
 
                             '2
-                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), fk_請求明細Cond)
+                            cデータ_基本.DeleteRowsPhysically(adoObj, c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), fk_請求明細Cond)
                         End If
                     End If
 

@@ -114,7 +114,7 @@ Public Class cデータ_サービス担当者会議
         'レコードのロック直後
         If Me.回数 = 0 Then
             ' Single quotes are doubled because the keys are placed inside quoted SQL literals.
-            Dim saiki1 As String = String.Format("[FK_利用者] = '{0}'", Replace(mVeltaTix_共通情報.Selected利用者Key, "'", "''"))
+            Dim saiki1 As String = String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"))
             ' A new record takes its plan base from 新規_データ_計画書_計画書1, so that property must be set
             ' before a new save. An existing record leaves itself out of the query by its own
             ' 更新キー.
@@ -137,7 +137,7 @@ Public Class cデータ_サービス担当者会議
         ' A new record takes its client, plan base, plan number and name from the linked plan 1
         ' record, which must be set.
         If isNew Then
-            Me.FK_利用者 = mVeltaTix_共通情報.Selected利用者Key
+            Me.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
             Me.FK_計画_基準 = Me.新規_データ_計画書_計画書1.FK_計画_基準
             Me.計画書番号 = 新規_データ_計画書_計画書1.計画書番号
             Me.姓名 = 新規_データ_計画書_計画書1.利用者_氏名
@@ -187,7 +187,7 @@ Public Class cデータ_サービス担当者会議
     Public Sub PrintKeikakusyo(printType As Integer, ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)), K1Data As cデータ_計画書_計画書1)
         Debug.Print("<<<<印刷テスト>>>>>")
 
-        Dim k2TanniList As New List(Of List(Of List(Of c複数行)))
+        Dim k2TanniList As New List(Of List(Of c複数行))
         Dim k2list As List(Of c複数行)
         Dim cv2 As c複数行
 

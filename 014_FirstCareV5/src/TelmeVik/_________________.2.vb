@@ -49,7 +49,7 @@ Public Class c印刷ダイアログ_サービス計画証明書
 
     Public Overrides Sub クライアントForm_Myプログラム開始()
         ' The selected key is kept before the next line clears the list selection.
-        mSave利用者Key = mVeltaTix_共通情報.Selected利用者Key
+        mSave利用者Key = mFirstCare_共通情報.Selected利用者Key
 
         m利用者リスト.UnSelectRiyosyaList()
 

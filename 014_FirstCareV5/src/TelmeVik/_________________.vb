@@ -1375,7 +1375,7 @@ Public Class c利用管理_居住利用_共通_全利用者
             End If
 
 
-            For Each w_ado As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(w対象年月日, w表示開始), "", fc.AdoObj_Seq)
+            For Each w_ado As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(w対象年月日, w表示開始), "", fc.AdoObj_Seq)
 
                 Dim w月間DBデータ As New c医療_月間DB_データ
                 w月間DBデータ.LoadData_Ado(w_ado)

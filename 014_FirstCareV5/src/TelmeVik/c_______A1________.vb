@@ -31,7 +31,7 @@ Imports FCLib.fc
                 Optional ByVal i月間スケジュール_リスト As List(Of c月間DB_データ) = Nothing,
                 Optional ByVal i週間スケジュール_リスト As List(Of c週間DB_データ) = Nothing)
             ' The provider list is filtered by the first two characters of the service type.
-            Me.m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
+            m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
             クライアントForm = New f吹き出し_A1_訪問型サービス
             ' The form that was current is kept before this popup's form replaces it.
             Run.SaveクライアントForm = Run.クライアントForm
@@ -397,7 +397,7 @@ Imports FCLib.fc
                     .radio訪問介護費区分_6.Enabled = False
                 End If
                 If a1サービス.FK_事業所 <> "" Then
-                    Dim jj事業所 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(a1サービス.FK_事業所)
+                    Dim jj事業所 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(a1サービス.FK_事業所)
                     クライアントForm_事業所選択後のデフォルト値を設定(jj事業所)
                 End If
                 ' This runs before the category is restored from the data, so monthly billing is

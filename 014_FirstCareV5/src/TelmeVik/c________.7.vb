@@ -55,4 +55,27 @@ Partial Public Class c利用者_基本画面
         End If
     End Function
 
+    ''' <summary>
+    ''' After a save (bc保存成功): bundles a pending TMS client ID with the saved record. It is not
+    ''' awaited; mtRenkeiTryCsuBundle reports its own failures.
+    ''' </summary>
+    Private Async Sub CallApi_Bundle()
+        Await mtRenkeiTryCsuBundle()
+    End Sub
+
+    ''' <summary>
+    ''' Clears every postcode box's "address found" flag before another recipient is loaded, so
+    ''' the flag left by the previous recipient's lookups is not read for this one.
+    ''' </summary>
+    Private Sub initialize郵便番号住所取得可能フラグ()
+        initialize郵便番号住所取得可能フラグ(クライアントForm)
+    End Sub
+
+    Private Sub initialize郵便番号住所取得可能フラグ(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is MyYubin Then CType(c, MyYubin).is郵便番号住所取得可能 = False
+            initialize郵便番号住所取得可能フラグ(c)
+        Next
+    End Sub
+
 End Class

@@ -16,7 +16,7 @@ Public Class c吹き出し_月間_12_訪問入浴
 
         ' The first two characters of the service type decide which offices the office list
         ' offers.
-        MyBase.m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
+        m事業所リスト.JigyosyoListOptionFukidasiSyurui = Mid(iスケジュールデータ.サービス種類, 1, 2)
 
 
         クライアントForm = New f吹き出し_12_訪問入浴
@@ -364,7 +364,7 @@ Public Class c吹き出し_月間_12_訪問入浴
             Me.InvokeScreen2Data()
 
         End With
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
     End Sub
 
     Public Overrides Function InvokeScreen2Data() As Boolean
@@ -429,8 +429,8 @@ Public Class c吹き出し_月間_12_訪問入浴
     Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As cCashJigyosyo)
 
         With Me.クライアントForm
-            If "" <> Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(fc.ToInt(CType(Me.mData.スケジュールデータ, c月間スケジュール12_訪問入浴).サービス種類)) Then
-                If jjV2.PK_サービス事業者 = Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(fc.ToInt(CType(Me.mData.スケジュールデータ, c月間スケジュール12_訪問入浴).サービス種類)) Then
+            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(fc.ToInt(CType(Me.mData.スケジュールデータ, c月間スケジュール12_訪問入浴).サービス種類)) Then
+                If jjV2.PK_サービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(fc.ToInt(CType(Me.mData.スケジュールデータ, c月間スケジュール12_訪問入浴).サービス種類)) Then
                 End If
             End If
             If IsScreen2Dataの処理中 Then Exit Sub

@@ -262,7 +262,7 @@ Public Class c吹き出し_月間_31_療養指導
             End If
 
             'サポート薬局
-            cVal.ToCheckBox_あり(.chkサポート薬局, cVal.Is該当(cD._sサポート薬局))
+            cVal.ToCheckBox_あり(.chkサポート薬局, cVal.To_1なし_or_2あり(cVal.Is該当(cD._sサポート薬局)))
 
             '同一建物居住減算
             Select Case ToInt(cD.対象_XX_同一建物居住減算_20人以上or50人以上)

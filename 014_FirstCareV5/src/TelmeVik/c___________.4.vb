@@ -75,7 +75,7 @@ Public Class cケア記録_データ_取得
 
         ' Progress notes and the records below load only while a resident is selected, even when
         ' all residents are targeted.
-        If Not "" = mVeltaTix_共通情報.Selected利用者Key Then
+        If Not "" = mFirstCare_共通情報.Selected利用者Key Then
             Me.Load経過記録(Of cデータ_ケア記録用_経過記録)(listImp, 分類_経過記録_名称, "支援経過内容", "報告者", "年月日", FCLib.mAdo.TBL_KAIGOSHIENKEIKA,
                                           startEndDate, FK_利用者, 経過記録分類, 報告者番号, list職種, 経過記録表示有無, 検索キーワード, p検索_キーワードリスト, 経過記録分類リスト, 経過記録場所リスト)
         End If
@@ -84,7 +84,7 @@ Public Class cケア記録_データ_取得
         '居宅支援は判断はここで終わる。
         If Not FCLib.fc.Is居宅支援モード Then
 
-            If Not "" = mVeltaTix_共通情報.Selected利用者Key Then
+            If Not "" = mFirstCare_共通情報.Selected利用者Key Then
                 Me.Loadケア記録(Of cデータ_ケア記録用_食事摂取記録)(listImp, 分類_食事水分_名称, "メモ", "職員コード", "対象年月日", "T_日常業務_食事摂取記録",
                                             startEndDate, FK_利用者, _kensaku_subform.get検索条件セット.get個別分類(分類_食事水分_名称), 報告者番号, list職種, 検索キーワード, p検索_キーワードリスト)
                 Me.Loadケア記録(Of cデータ_ケア記録用_バイタル記録)(listImp, 分類_バイタル_名称, "コメント", "職員コード", "記録日時", "T_日常業務_バイタル",
@@ -228,7 +228,7 @@ Public Class cケア記録_データ_取得
                 ' directly after it. It is built from every cached resident.
                 FK_利用者 = String.Format("[FK_利用者] IN ({0}) And", String.Join(",", lstRiyousya.ToArray))
             Case TaishoRiyoshaKbn.Selected
-                FK_利用者 = String.Format("[FK_利用者] = '{0}' And", EscapeQuote(mVeltaTix_共通情報.Selected利用者Key))
+                FK_利用者 = String.Format("[FK_利用者] = '{0}' And", EscapeQuote(mFirstCare_共通情報.Selected利用者Key))
 
         End Select
 
@@ -448,7 +448,7 @@ Public Class cケア記録_データ_取得
                                 Exit For
                             Else
                                 '他のサービス種類と異なる条件の場合、小規模系短期の表示をチェック
-                                If 10 = Fc.ToInt(サービス種類条件.番号) AndAlso cデータ_ケア記録用_課金記録.Is小規模系短期利用スケジュール(fc.ToInt(data._サービス種類)) Then
+                                If 10 = Fc.ToInt(サービス種類条件.番号) AndAlso c請求_基本.Is小規模系短期利用スケジュール(fc.ToInt(data._サービス種類)) Then
                                     argListImp.Add(dat)
                                     Exit For
                                 End If
@@ -460,7 +460,7 @@ Public Class cケア記録_データ_取得
                             argListImp.Add(dat)
                         Else
                             '他のサービス種類と異なる条件の場合、小規模系短期の表示をチェック
-                            If 10 = Fc.ToInt(_kensaku_subform.get検索条件セット.サービス種類番号) AndAlso cデータ_ケア記録用_課金記録.Is小規模系短期利用スケジュール(fc.ToInt(data._サービス種類)) Then
+                            If 10 = Fc.ToInt(_kensaku_subform.get検索条件セット.サービス種類番号) AndAlso c請求_基本.Is小規模系短期利用スケジュール(fc.ToInt(data._サービス種類)) Then
                                 argListImp.Add(dat)
                             End If
                         End If
@@ -610,7 +610,7 @@ Public Class cケア記録_データ_取得
                         ' rebuilt for each system.
                         strFind.Append(" AND PK_利用者 IN (" & String.Join(",", lstRiyousya.ToArray) & ")")
                     Case TaishoRiyoshaKbn.Selected
-                        strFind.Append(" AND PK_利用者 = '" & EscapeQuote(mVeltaTix_共通情報.Selected利用者Key) & "'")
+                        strFind.Append(" AND PK_利用者 = '" & EscapeQuote(mFirstCare_共通情報.Selected利用者Key) & "'")
                 End Select
 
                 If 検索_キーワードリスト.Count > 0 Then
@@ -829,7 +829,7 @@ Public Class cケア記録_データ_取得
 
             チェックインチェックアウト情報list = New List(Of cデータ_チェックインチェックアウト記録)(cデータ_チェックインチェックアウト記録.MakeリストOf基本データ(Of cデータ_チェックインチェックアウト記録)(チェックインチェックアウトTBL, sqlString, "", ""))
 
-            For Each data In チェックインチェックアウト情報list
+            For Each data As cデータ_チェックインチェックアウト記録 In チェックインチェックアウト情報list
                 sb.Append("'")
                 sb.Append(EscapeQuote(data.GetAP更新キー()))
                 sb.Append("'")

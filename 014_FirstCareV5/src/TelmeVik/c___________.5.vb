@@ -186,7 +186,7 @@ Partial Public Class c印刷_利用提供票_別表
             ' Other-office totals and rows with a schedule past 30 days are moved to the end.
             ' Walking from the last row and inserting at 0 keeps the moved rows in their original
             ' relative order.
-            Dim cFor = New cFor(Of c請求_基本)(Me.m別表_明細行と合計行リスト, cFor(Of c請求_基本).en処理順.最後から)
+            Dim cFor = New cFor(Of c請求_基本)(Me.m別表_明細行と合計行リスト, Global.FirstCareV5.cFor(Of c請求_基本).en処理順.最後から)
 
             For Each kihon As c請求_基本 In cFor
                 If mConst名称_他事業所計 = kihon.サービス名称 OrElse mConst名称_他事業所計_限度対象外 = kihon.サービス名称 Then

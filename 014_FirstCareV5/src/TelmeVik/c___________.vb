@@ -222,13 +222,13 @@ Public Class c計画書_活動状況リスト
         ' Each distinct row text, including an empty one, is saved once through the first box.
         For Each histCom As MyHistoryCombo In hist活動状況30分コントロールリスト
             Dim isExist As Boolean = False
-            For Each str In his
+            For Each str As String In his
                 If str = histCom._Myデータ取得または設定 Then isExist = True : Exit For
             Next
             If isExist Then Continue For
             his.Add(histCom._Myデータ取得または設定)
         Next
-        For Each str In his
+        For Each str As String In his
             hist活動状況30分コントロールリスト(0)._Myデータ保存(str)
         Next
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
         Dim lngcellWidth As Integer
 
         Dim サービス名称 As String
-        l = mCashManager.Get利用者情報(mVeltaTix_共通情報.Selected利用者Key)
+        l = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
 
         lh = New cCashHokensyo
         ' When 申込日 is null, lh stays the newly created cCashHokensyo. The insurer lookup and the

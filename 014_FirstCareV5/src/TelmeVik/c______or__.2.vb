@@ -231,7 +231,7 @@ Partial Public Class c画面_国保連or包括
             m全体_利用者リスト.Add(data)
         Next
 
-        m全体_利用者リスト.Sort(New cCashComparer(Of cデータ_請求手順_利用者別)())
+        m全体_利用者リスト.Sort(New cCashComparer(Of cデータ_請求手順_利用者別)(en.ソート順.よみがな順))
 
     End Sub
 
@@ -243,7 +243,7 @@ Partial Public Class c画面_国保連or包括
         m利用者リスト = New List(Of cデータ_請求手順_利用者別)
 
         If -1 <> iYomiIndex Then mOldYomiIndex = iYomiIndex
-        For Each data In m全体_利用者リスト
+        For Each data As cデータ_請求手順_利用者別 In m全体_利用者リスト
             If data Is Nothing Then Continue For
             If mOldYomiIndex > 1 AndAlso
                mOldYomiIndex <> fc.get__よみインデックス(data.氏名_フリガナ) + 1 Then Continue For
@@ -283,7 +283,7 @@ Partial Public Class c画面_国保連or包括
             .BeginUpdate()
             ' Error info is set on the full list, not only on the filtered rows.
             Call cデータ_請求手順_利用者別.Set請求エラー情報(t対象年月, m全体_利用者リスト)
-            For Each data In m利用者リスト
+            For Each data As cデータ_請求手順_利用者別 In m利用者リスト
                 Dim d = New cObj国保連請求_利用者一覧.ObjListData
                 With d
                     .Is他事業所 = data.Is他事業所
@@ -402,7 +402,7 @@ Partial Public Class c画面_国保連or包括
     ''' </summary>
     Private Function is請求JOBチェックOK() As Boolean
         For Each jobData In m請求JOBリスト
-            For Each data In m請求JOBリスト
+            For Each data As cデータ_請求手順定義 In m請求JOBリスト
                 If data.Equals(jobData) Then Continue For
                 If data.対象年月 = jobData.対象年月 Then MsgBox("請求計算の対象年月が重複しています。 - " & fc.d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(jobData.対象年月)) & "分" & vbCr & vbCr & "対象年月が1件のみとなるようにしてください。", MsgBoxStyle.Exclamation) : Return False
             Next

@@ -592,7 +592,7 @@ Partial Public Class c画面_国保連or包括
         End If
     End Sub
 
-    Private Sub クライアントForm_My請求JOBリストClicking(ByVal sender As MyButton, ByRef isCancel As Boolean, ByRef obj As cComboData)
+    Private Sub クライアントForm_My請求JOBリストClicking(ByVal sender As MyButton, ByRef isCancel As Boolean, ByRef obj As cComboData, ByRef クリック直前のObj As cComboData, ByRef クリックされようとしているObj As cComboData)
         With クライアントForm
             カテゴリ別共通リスト_Clicking(isCancel)
         End With

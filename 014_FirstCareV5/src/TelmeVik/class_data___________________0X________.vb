@@ -1,3 +1,4 @@
+Imports FirstCareV5.FcExtensions
 Imports FirstCareV5
 ''' <summary>
 ''' Monthly pop-up for visiting nursing on either the medical-insurance or the care-insurance

@@ -1,3 +1,4 @@
+Imports FirstCareV5.FcExtensions
 Imports FirstCareV5
 Public Class cサービス種類11_月間吹き出し表示
     Inherits c吹き出し表示_基本
@@ -56,11 +57,11 @@ Public Class cサービス種類11_月間吹き出し表示
             スケジュール2_訪問介護.サービスコード = ""
         End If
 
-        Dim is提供票_日付リスト() As Boolean = make提供票_日付リスト(日付リスト)
+        Dim is提供票_日付リスト() As Boolean = 表示用処理.make提供票_日付リスト(日付リスト)
 
         Dim frm吹出し_11_訪問介護_月間 =
             New c吹き出し_月間_11_訪問介護(
-                           スケジュール2_訪問介護, m請求計算情報, is提供票_日付リスト, スケジュールデータ.対象_サービスコード, make初回加算スケジュール実施事業所リスト(m請求計算情報.DB月間実績_リスト, サービス種類), 中山間地域事業所リスト, 中山間地域利用者リスト, 月間スケジュール事業所リスト, 月間スケジュール_リスト, Nothing)
+                           スケジュール2_訪問介護, m請求計算情報, is提供票_日付リスト, スケジュールデータ.対象_サービスコード, 表示用処理.make初回加算スケジュール実施事業所リスト(m請求計算情報.DB月間実績_リスト, サービス種類), 中山間地域事業所リスト, 中山間地域利用者リスト, 月間スケジュール事業所リスト, 月間スケジュール_リスト, Nothing)
 
         ' These controls are shown but cannot be changed in this pop-up.
         With frm吹出し_11_訪問介護_月間.クライアントForm

@@ -2003,7 +2003,7 @@ Public Class cアサインPro実績
 
         Dim 左のflag_UPDATE As Boolean = False
 
-        For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
+        For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
             Dim pre医療_請求_月単位情報 = New c医療_請求_月単位情報("", 0)
             pre医療_請求_月単位情報.LoadData_Ado(ado)
             Dim strUpdate変更ログ As List(Of String) = cデータ_基本.IsUpdate_フィールド新旧値リスト作成(pre医療_請求_月単位情報, w医療_請求_月単位情報)
@@ -2013,7 +2013,7 @@ Public Class cアサインPro実績
         Next
 
         If 左のflag_UPDATE = False Then
-            For Each ado As cAdo In New SelectAppend(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), adoObj)
+            For Each ado As cAdo In New SelectAppend(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), adoObj)
                 ado.Append()
                 w医療_請求_月単位情報.FK_メイン = wFK_メイン
                 w医療_請求_月単位情報.更新キー = Guid.NewGuid().ToString
@@ -2030,7 +2030,7 @@ Public Class cアサインPro実績
             If "" = m請求計算情報_医療.DB月単位情報_実績.更新キー Then
                 m請求計算情報_医療.DB月単位情報_実績.更新キー = Guid.NewGuid().ToString
             End If
-            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(m請求計算情報_医療.DB月単位情報_実績.FK_メイン, "'", "''")}'", adoObj)
+            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(m請求計算情報_医療.DB月単位情報_実績.FK_メイン, "'", "''")}'", adoObj)
                 m請求計算情報_医療.DB月単位情報_実績.SaveData_Ado(ado, True)
             Next
             m請求計算情報_医療.kouhiTyouseigakuCollector.save公費負担額調整(adoObj)
@@ -2070,7 +2070,7 @@ Public Class cアサインPro実績
             adoObj = AdoObj_Upd
             Dim strWhere As String = $"[更新キー] = '{Replace(更新対象_更新キー, "'", "''")}'"
             adoObj.GetRs_SelectAll("T_実績管理_医療_月間", strWhere, "")
-            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
+            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
                 Dim pre医療_請求_月単位情報 = New c医療_請求_月単位情報("", 0)
                 pre医療_請求_月単位情報.LoadData_Ado(ado)
                 Dim strUpdate変更ログ As List(Of String) = cデータ_基本.IsUpdate_フィールド新旧値リスト作成(pre医療_請求_月単位情報, w医療_請求_月単位情報)

@@ -73,8 +73,8 @@ Public Class cNew吹き出し_月間_22_短期老健
         Else
             ' With no stored day list, every day from the start day to the end day takes the same
             ' value, True only when _s個別リハ begins with "2".
-            Dim s個別 As Integer = 日付D_Int(iスケジュールデータ.サービス開始_日時)
-            Dim e個別 As Integer = 日付D_Int(iスケジュールデータ.サービス終了_日時)
+            Dim s個別 As Integer = d日付関係.日付D_Int(iスケジュールデータ.サービス開始_日時)
+            Dim e個別 As Integer = d日付関係.日付D_Int(iスケジュールデータ.サービス終了_日時)
             For i = s個別 To e個別
                 m個別リハ用日付リスト(i) = ("2" = Mid(iスケジュールデータ._s個別リハ, 1, 1))
             Next
@@ -422,7 +422,7 @@ Public Class cNew吹き出し_月間_22_短期老健
     Public Overrides Function Createサービス種類別スケジュール(ByVal サービス開始日時 As Date, ByVal サービス終了日時 As Date, jjV2 As cCashJigyosyo) As c請求_基本
         Dim ret As cNew月間スケジュール22_短期老健 = Nothing
 
-        With mData.スケジュールデータ
+        With CType(mData.スケジュールデータ, cNew月間スケジュール22_短期老健)
             ' The care level used is the one for the start date's day of the month.
             Dim i要介護度 As String = m要介護度リスト(FCLib.fc.d日付関係.日付D_Int(サービス開始日時))
             ' Arguments are positional and must stay in the order the schedule constructor
@@ -566,7 +566,7 @@ Public Class cNew吹き出し_月間_22_短期老健
         Dim is個別日リスト() As Boolean
         Dim 在宅復帰在宅療養支援機能加算 As String
         Dim Is療養食 As String
-        With mData.スケジュールデータ
+        With CType(mData.スケジュールデータ, cNew月間スケジュール22_短期老健)
             個別リハビリ = "1.なし"
             認知症ケア = "1.なし"
             療養体制維持Ⅰ = "1.なし"
@@ -646,7 +646,7 @@ Public Class cNew吹き出し_月間_22_短期老健
             For i As Integer = 1 To 31
                 ' Only days inside the service period keep their mark; all others become ".". For
                 ' a period from day 5 to day 7, only positions 6 to 8 can hold "1".
-                If (日付D_Int(.サービス開始_日時) <= i) AndAlso (日付D_Int(.サービス終了_日時) >= i) Then
+                If (d日付関係.日付D_Int(.サービス開始_日時) <= i) AndAlso (d日付関係.日付D_Int(.サービス終了_日時) >= i) Then
                     個別Str &= Mid(._s個別リハ_日付リスト, i + 1, 1)
                 Else
                     個別Str &= "."
@@ -852,8 +852,8 @@ Public Class cNew吹き出し_月間_22_短期老健
                 Exit Sub
             End If
 
-            Dim s個別 As Integer = 日付D_Int(.サービス開始_日時)
-            Dim e個別 As Integer = 日付D_Int(.サービス終了_日時)
+            Dim s個別 As Integer = d日付関係.日付D_Int(.サービス開始_日時)
+            Dim e個別 As Integer = d日付関係.日付D_Int(.サービス終了_日時)
             ' Only days from start to end inclusive are set; other days keep their current marks.
             For i As Integer = s個別 To e個別
                 m個別リハ用日付リスト(i) = True
@@ -867,7 +867,7 @@ Public Class cNew吹き出し_月間_22_短期老健
 
     End Sub
     Private Sub show個別リハ_カレンダー()
-        With mData.スケジュールデータ
+        With CType(mData.スケジュールデータ, cNew月間スケジュール22_短期老健)
             Dim キャリブレーションカレンダー As MyCalendar = クライアントForm.MyCalendar1
             ' Sized 0 To 31 to match the calendar's day indexing.
             Dim 選択不能リスト(0 To 31) As Boolean
@@ -880,7 +880,7 @@ Public Class cNew吹き出し_月間_22_短期老健
                     ' Days inside the service period go into the calendar's disabled list and keep
                     ' their current selection. Days outside reload their mark from the stored day
                     ' string.
-                    If (日付D_Int(.サービス開始_日時) <= i) AndAlso (日付D_Int(.サービス終了_日時) >= i) Then
+                    If (d日付関係.日付D_Int(.サービス開始_日時) <= i) AndAlso (d日付関係.日付D_Int(.サービス終了_日時) >= i) Then
                         選択不能リスト(i) = True
                     Else
                         '予定サービス

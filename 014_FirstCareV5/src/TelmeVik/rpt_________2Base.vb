@@ -23,7 +23,7 @@ Public Class rpt居宅サービス計画書2Base
     Private txt下線タイプ As TextBox
 
     Protected Shared ReadOnly BottomLineColor As Color = Color.Black
-    Protected Shared ReadOnly BottomLineStyle As Document.Section.PenStyles = Document.Section.PenStyles.Solid
+    Protected Shared ReadOnly BottomLineStyle As GrapeCity.ActiveReports.Document.Section.PenStyles = GrapeCity.ActiveReports.Document.Section.PenStyles.Solid
     Protected Shared ReadOnly ThickBottomLineWeight As Short = 3S
     Protected Shared ReadOnly ThinBottomLineWeight As Short = 1S
 

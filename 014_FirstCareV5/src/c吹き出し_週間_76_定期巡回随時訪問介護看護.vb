@@ -1,0 +1,17 @@
+' Written from its caller (the weekly schedule of c予定管理_スケジュール画面) and the weekly balloons beside it (c吹き出し_週間_73_小規模多機能): the monthly balloon shown for one weekday.
+
+''' <summary>
+''' The weekly form of c吹き出し_月間_76_定期巡回随時訪問介護看護: the same balloon without the days of the provision sheet; the schedule
+''' keeps the weekday it is for (_週間データ用_曜日).
+''' </summary>
+Public Class c吹き出し_週間_76_定期巡回随時訪問介護看護
+    Inherits c吹き出し_月間_76_定期巡回随時訪問介護看護
+
+    Public Sub New(ByVal i曜日 As String,
+                   ByRef iスケジュールデータ As c月間スケジュール76_定期巡回随時訪問介護看護,
+                   ByRef riyosyaInf As c請求_利用者情報)
+        MyBase.New(iスケジュールデータ, riyosyaInf, Nothing)
+        iスケジュールデータ._週間データ用_曜日 = i曜日
+        データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間
+    End Sub
+End Class

@@ -1,0 +1,27 @@
+' The issue-summary sheet report in its plainest form (rpt簡易帳票), written from its caller Abstract印刷_サービス計画_居宅サービス計画 (New(plan sheet 1, summary record)), printed as heading/content rows.
+Public Class rpt計画書_課題整理総括表
+    Inherits rpt簡易帳票
+
+    Private ReadOnly m計画書1 As cデータ_計画書_計画書1
+    Private ReadOnly m課題整理総括表 As cデータ_計画書_課題整理総括表01_基本
+
+    Public Sub New(ByVal arg計画書1 As cデータ_計画書_計画書1, ByVal arg課題整理総括表 As cデータ_計画書_課題整理総括表01_基本)
+        MyBase.New()
+        m計画書1 = arg計画書1
+        m課題整理総括表 = arg課題整理総括表
+    End Sub
+
+    Protected Overrides ReadOnly Property 帳票タイトル As String
+        Get
+            Return "課題整理総括表"
+        End Get
+    End Property
+
+    Protected Overrides Function Get行() As List(Of String())
+        Dim r As New List(Of String())
+        r.AddRange(Get項目行(m計画書1))
+        r.AddRange(Get全項目行(m課題整理総括表))
+        Return r
+    End Function
+
+End Class
