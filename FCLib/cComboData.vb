@@ -4,14 +4,18 @@
 ''' the given offset (表示テキスト情報).
 ''' </summary>
 Public Class cComboData
-    ''' <summary>One drawn column of an item.</summary>
-    Public Class ComboTextItem
-        Public 表示テキスト As String = ""
-        Public 表示位置 As Integer = 0
-        Public 表示色 As Color = Color.Black
-        ''' <summary>Drawn in a proportional font instead of the list's fixed-width one.</summary>
-        Public Isプロポーショナルフォント As Boolean = False
-    End Class
+    ''' <summary>One drawn column of an item (a value: callers fill a local one and add it).</summary>
+    Public Structure ComboTextItem
+        Public 表示テキスト As String
+        Public 表示位置 As Integer
+        Public 表示色 As Color
+        ''' <summary>The column's color was given by the caller.</summary>
+        Public Is色指定 As Boolean
+        Public Is表示テキスト太字 As Boolean
+        ''' <summary>Drawn in a proportional font of フォントサイズ instead of the list's fixed-width one.</summary>
+        Public Isプロポーショナルフォント As Boolean
+        Public フォントサイズ As Integer
+    End Structure
 
     Public 表示テキスト As String
     Public 内部キー As String
@@ -31,11 +35,11 @@ Public Class cComboData
         キー値 = rest(rest.Length - 1)
         内部キー = If(キー値 Is Nothing, "", キー値.ToString())
         If rest.Length >= 3 Then
-            表示テキスト情報 = New List(Of ComboTextItem) From {New ComboTextItem With {.表示テキスト = 表示テキスト}}
+            表示テキスト情報 = New List(Of ComboTextItem) From {New ComboTextItem With {.表示テキスト = 表示テキスト, .表示色 = Color.Black}}
             Dim x As Integer = 0
             For i As Integer = 0 To rest.Length - 3 Step 2
                 x += Global.FCLib.fc.fc.ToInt(rest(i + 1))
-                表示テキスト情報.Add(New ComboTextItem With {.表示テキスト = If(rest(i), "").ToString(), .表示位置 = x})
+                表示テキスト情報.Add(New ComboTextItem With {.表示テキスト = If(rest(i), "").ToString(), .表示位置 = x, .表示色 = Color.Black})
             Next
         End If
     End Sub
@@ -47,6 +51,12 @@ Public Class cComboData
         Return cd.内部キー
     End Function
 
+    ''' <summary>Adds a column drawn at x in the given color.</summary>
+    Public Sub _MyAddItem(ByVal text As String, ByVal is色指定 As Boolean, ByVal color As Color, ByVal x As Integer)
+        If 表示テキスト情報 Is Nothing Then 表示テキスト情報 = New List(Of ComboTextItem)
+        表示テキスト情報.Add(New ComboTextItem With {.表示テキスト = If(text, ""), .Is色指定 = is色指定, .表示色 = color, .表示位置 = x})
+    End Sub
+
     Public Overrides Function ToString() As String
         Return 表示テキスト
     End Function
@@ -54,26 +64,16 @@ End Class
 
 ''' <summary>A list row with a check box: checked state, two texts, a key, and drawn columns added by _MyAddItem.</summary>
 Public Class c一覧ComboData
+    Inherits cComboData
     Public IsChecked As Boolean
-    Public 表示テキスト As String
     Public 表示テキスト2 As String
-    Public 内部キー As String
-    Public 表示テキスト情報 As New List(Of cComboData.ComboTextItem)
 
     Public Sub New(ByVal isChecked As Boolean, ByVal text As String, ByVal text2 As String, ByVal key As Object)
+        MyBase.New(text)
         Me.IsChecked = isChecked
-        表示テキスト = If(text, "")
         表示テキスト2 = If(text2, "")
+        キー値 = key
         内部キー = If(key Is Nothing, "", key.ToString())
+        表示テキスト情報 = New List(Of cComboData.ComboTextItem)
     End Sub
-
-    ''' <summary>Adds a column drawn at x (is表示 False keeps it hidden).</summary>
-    Public Sub _MyAddItem(ByVal text As String, ByVal is表示 As Boolean, ByVal color As Color, ByVal x As Integer)
-        If Not is表示 Then Exit Sub
-        表示テキスト情報.Add(New cComboData.ComboTextItem With {.表示テキスト = If(text, ""), .表示色 = color, .表示位置 = x})
-    End Sub
-
-    Public Overrides Function ToString() As String
-        Return 表示テキスト
-    End Function
 End Class

@@ -323,12 +323,12 @@ Public Class Dlg提供サービス計画書_訪問介護計画書_援助目標
     ''' </summary>
     Private mSelChar As String
     Private Sub Event_TextBox_文字入力(sender As Object, e As System.Windows.Forms.KeyEventArgs)
-        mSelChar = f_KeyDown_テキストボックス_最大行数(sender, e, 0)
+        mSelChar = c画面_基本.f_KeyDown_テキストボックス_最大行数(sender, e, 0)
     End Sub
 
     Private Sub Event_TextBox_値変更(sender As Object, e As System.EventArgs)
         Dim isChanged As Boolean
-        f_TextChanged_テキストボックス_行数制限(sender, e, isChanged, mSelChar, 0)
+        c画面_基本.f_TextChanged_テキストボックス_行数制限(sender, e, isChanged, mSelChar, 0)
     End Sub
 
     Private Sub コントロールClick(sender As Object, e As System.EventArgs)

@@ -24,6 +24,25 @@ Public Class MySentakuCombo
         Return hd
     End Function
 
+    ''' <summary>
+    ''' Lists the categories of the progress notes (M_記録設定_選択項目, 項目名 経過記録_分類) that have sample
+    ''' sentences (rows of M_記録設定_経過記録 under 経過記録_内容), newest first: the text is the category,
+    ''' the key its 選択項目 number.
+    ''' </summary>
+    Public Sub _Myデータ読込み_経過記録文例あり()
+        Dim list As List(Of cデータ_記録設定_選択項目) = cデータ_基本.MakeリストOf基本データ(Of cデータ_記録設定_選択項目)("M_記録設定_選択項目",
+            " [項目名] = '経過記録_分類' AND EXISTS(SELECT * FROM M_記録設定_経過記録 AS B WHERE B.[選択項目] = [M_記録設定_選択項目].[選択項目] AND B.[項目名] = '経過記録_内容' AND B.[レコード削除情報] IS NULL) ",
+            " 登録seq番号 DESC ")
+        With ComboBox1
+            .BeginUpdate()
+            .Items.Clear()
+            For Each d As cデータ_記録設定_選択項目 In list
+                .Items.Add(New FCLib.cComboData(FCLib.fc.s文字関係.DecodeChar(d.値, True), CStr(d.選択項目)))
+            Next
+            .EndUpdate()
+        End With
+    End Sub
+
     Private Sub ComboBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ComboBox1.KeyPress
         If _is数値以外入力不許可 AndAlso Not Char.IsControl(e.KeyChar) AndAlso Not Char.IsDigit(e.KeyChar) Then e.Handled = True
     End Sub

@@ -281,7 +281,7 @@ Public Class My初期値情報_FCP連携
 
     Private Sub btn上へ移動_Click(sender As Object, e As EventArgs) Handles btn上へ移動.Click
         With Me.bsFCP連携
-            Dim items() = (From row As cデータ_登録_初期値情報_FCP連携 In .List).ToArray
+            Dim items() = (From row In .List.Cast(Of cデータ_登録_初期値情報_FCP連携)()).ToArray
             Dim current As cデータ_登録_初期値情報_FCP連携 = DirectCast(.Current, cデータ_登録_初期値情報_FCP連携)
             If current Is Nothing Then Return
 
@@ -301,7 +301,7 @@ Public Class My初期値情報_FCP連携
 
     Private Sub btn下へ移動_Click(sender As Object, e As EventArgs) Handles btn下へ移動.Click
         With Me.bsFCP連携
-            Dim items() = (From row As cデータ_登録_初期値情報_FCP連携 In .List).ToArray
+            Dim items() = (From row In .List.Cast(Of cデータ_登録_初期値情報_FCP連携)()).ToArray
             Dim current As cデータ_登録_初期値情報_FCP連携 = DirectCast(.Current, cデータ_登録_初期値情報_FCP連携)
             If current Is Nothing Then Return
 

@@ -188,7 +188,7 @@ Partial Public Class My記録系_行_基本
     ''' </summary>
     Public Sub 行comboデータセット()
         '新規時、報告者にデフォルト設定する
-        Dim mLast職員 As cCash職員情報 = mCashManager.Get職員情報(PropRes.LoginUserId)
+        Dim mLast職員 As cデータ_ログイン = mCashManager.Get職員情報(PropRes.LoginUserId)
         Dim FucIn利用者 As String = mLast職員.SyokuinCode
         Dim IsFound As Boolean
 

@@ -401,13 +401,13 @@ Public Class cデータ_提供サービス計画書_H27通所介護計画書
     End Sub
 
 #Region "新規作成後時処理Implementation-ITargetExecuterOf計画書系_新規時処理-通常はオーバーライドパターンを採用する"
-    Public Overridable Function 新規作成時の処理AtSaveDataLocked(adoObj As cAdo) As Boolean
+    Public Overridable Function 新規作成時の処理AtSaveDataLocked(adoObj As cAdo) As Boolean Implements ITargetExecuterOf計画書系_新規_複写_削除.新規作成時の処理AtSaveDataLocked
         Return True
     End Function
 
 #End Region
 
-    Protected Property executor新規_複写() As ExecuterOf計画書系_新規_複写_削除 Implements ITargetExecuterOf計画書系_新規_複写_削除.executor新規_複写
+    Protected Property executor新規_複写() As ExecuterOf計画書系_新規_複写_削除
 
     ''' <summary>
     ''' 新規作成時に取得しておく関連データに生成結果として，機能訓練計画書_新規_複写追加
@@ -520,7 +520,7 @@ Public Class cデータ_提供サービス計画書_H27通所介護計画書
                 Dim d次データ As New cデータ_提供サービス計画書_基本
                 d次データ.PK_計画基準 = 機能訓練01_計画基準
                 d次データ.計画書番号 = 機能訓練01_計画書番号_通所介護
-                d次データ.サービス区分 = cデータ_サービス事業所.E_サービス区分.通所介護
+                d次データ.サービス区分 = en.サービス種類.通所介護
                 d次データ.FK_利用者 = Me.FK_利用者
                 d次データ.利用者_氏名 = Me.利用者_氏名
                 d次データ.H27フォーマット = "1"

@@ -879,7 +879,7 @@ Public Class Myビュー_日常業務デイ
 
                 Else
 
-                    str全部 &= "" & vbCr & "事業所名：" & irow.get_表示用_事業所名(irow.対象_サービス種類) & " TEL：" & irow.表示用_事業所TEL
+                    str全部 &= "" & vbCr & "事業所名：" & irow.表示用_事業所名(irow.対象_サービス種類) & " TEL：" & irow.表示用_事業所TEL
 
 
                 End If
@@ -1120,7 +1120,7 @@ Public Class Myビュー_日常業務デイ
                         g3DData.文字色 = Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
                         g3DData.文字表示位置 = en.表示位置.ＭＣ
 
-                        Dim sName As String = .get_表示用_事業所名(.対象_サービス種類)
+                        Dim sName As String = .表示用_事業所名(.対象_サービス種類)
                         If .Is保険外_スケジュール Then
                             Dim iv As cデータ_登録_保険外サービスBase = Nothing
                             If fc.d日付関係.西暦YM_Int(.サービス開始日時) < 201910 Then

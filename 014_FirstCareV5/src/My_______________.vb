@@ -671,7 +671,7 @@ Public Class Myビュー_月間_短期系_福祉用具
 					 , DateSerial(d日付関係.西暦Y_Int(nengetu) _
 					 , d日付関係.西暦M_Int(nengetu) _
 					 , mokuLine) _
-					 , vbSunday, vbJanuary1)    'DatePart(Weekday）の属性として、初期曜日、最初の通年週とも省略可能
+					 , vbSunday, vbFirstJan1)    'DatePart(Weekday）の属性として、初期曜日、最初の通年週とも省略可能
 
 			Dim colorA As Color = Nothing
 			Dim colorB As Color = Nothing

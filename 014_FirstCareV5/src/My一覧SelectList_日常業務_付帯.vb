@@ -142,10 +142,16 @@ Public Class My一覧SelectList_日常業務_付帯
         Return False
     End Function
 
+    ''' <summary>The row as the events hand it on: its text and key (the list keeps c一覧ComboData rows).</summary>
+    Private Shared Function ToComboData(ByVal row As c一覧ComboData) As cComboData
+        If row Is Nothing Then Return Nothing
+        Return New cComboData(row.表示テキスト, row.内部キー)
+    End Function
+
     Private Sub Button_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim 行 As Integer, 列 As Integer
         If Not find(sender, 行, 列) Then Exit Sub
-        RaiseEvent _MyButtonClick(DirectCast(sender, MyButton), 行, My一覧SelectList1.List(行), 列)
+        RaiseEvent _MyButtonClick(DirectCast(sender, MyButton), 行, ToComboData(My一覧SelectList1.List(行)), 列)
     End Sub
 
     Private Sub Button_ShowContextMenu(ByVal sender As MyButton, ByVal x As Integer, ByVal y As Integer)
@@ -167,7 +173,7 @@ Public Class My一覧SelectList_日常業務_付帯
         Dim b As MyButton = mMenuButton
         Dim 行 As Integer, 列 As Integer
         If b Is Nothing OrElse Not find(b, 行, 列) Then Exit Sub
-        Dim cd As cComboData = My一覧SelectList1.List(行)
+        Dim cd As cComboData = ToComboData(My一覧SelectList1.List(行))
         Dim isCancel As Boolean = False
         RaiseEvent _MyポップアップメニューClicking(b, e.ClickedItem.Text, 行, cd, 列, isCancel)
         If isCancel Then Exit Sub

@@ -1100,4 +1100,25 @@ Module TableLayoutPanelExtensions
     Private Sub Event_TexBoxGotFocus_ImeOn(sender As Object, e As EventArgs)
     End Sub
 
+    ''' <summary>
+    ''' Lets a multi-line text box in a table cell grow with its text: its minimum height follows the
+    ''' lines the text takes at the box's width, so an auto-sized row grows with it.
+    ''' </summary>
+    <Extension()> _
+    Public Sub SupportAutoHeight(textBox As TextBox)
+        AddHandler textBox.TextChanged, AddressOf AdjustAutoHeight
+        AddHandler textBox.SizeChanged, AddressOf AdjustAutoHeight
+        AddHandler textBox.FontChanged, AddressOf AdjustAutoHeight
+        AdjustAutoHeight(textBox, EventArgs.Empty)
+    End Sub
+
+    Private Sub AdjustAutoHeight(sender As Object, e As EventArgs)
+        Dim t As TextBox = DirectCast(sender, TextBox)
+        Dim width As Integer = Math.Max(1, t.ClientSize.Width)
+        Dim textSize As Size = TextRenderer.MeasureText(If(t.Text, "") & "X", t.Font, New Size(width, Integer.MaxValue),
+                                                        TextFormatFlags.WordBreak Or TextFormatFlags.TextBoxControl)
+        Dim h As Integer = textSize.Height + (t.Height - t.ClientSize.Height) + 2
+        If t.MinimumSize.Height <> h Then t.MinimumSize = New Size(t.MinimumSize.Width, h)
+    End Sub
+
 End Module

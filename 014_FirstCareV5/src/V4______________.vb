@@ -218,10 +218,10 @@ Public Class cV4_日常業務_食事摂取_利用者
 
     クライアントForm.Button1.Visible = False
     初期処理前_コントロール全表示(クライアントForm.Button1)
-    初期状態_コントロール全有効化(False, _
+    初期状態_コントロール全有効化(False, New Control() { _
                                   クライアントForm.btn一覧設定, _
                                   クライアントForm.btn利用者別設定, _
-                                  クライアントForm.btn食事_朝食.Parent)
+                                  クライアントForm.btn食事_朝食.Parent})
 
     ' An empty key sends InvokeData2Screen down its new-record path.
     mData.更新キー = ""

@@ -318,7 +318,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
         sw = c通所系日付別設定DataSet.f_Findおたより帳データ(i利用者データ.利用者キャッシュ.PK_Key)
         If sw Is Nothing Then sw = New cデータ_おたより帳
-        wk文字列 = MakeSentence(DecodeChar(sw.内容, True), i全角文字数, vbCrLf, False, False)
+        wk文字列 = fc.s文字関係.MakeSentence(DecodeChar(sw.内容, True), i全角文字数, vbCrLf, False, False)
         Dim i As Integer
 
         ReDim Preserve wk文字列(4)
@@ -333,7 +333,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
         sw = c通所系日付別設定DataSet.find対象サービスの本日のおたよりデータ(i利用者データ.f_Get記録用_サービス種類(), Date.MinValue)
         If sw Is Nothing Then sw = New cデータ_おたより帳
-        wk文字列 = MakeSentence(DecodeChar(sw.内容, True), i全角文字数, vbCrLf, False, False)
+        wk文字列 = fc.s文字関係.MakeSentence(DecodeChar(sw.内容, True), i全角文字数, vbCrLf, False, False)
         ReDim Preserve wk文字列(4)
         For i = 1 To wk文字列.Length - 1
             s = s.CellCopy(pdList, en.印刷セル_コピー方向.下)

@@ -298,9 +298,9 @@ Public Class c付帯サービス設定と表示
         Me.IsUpdate = False
 
         'サービス提供年月日
-        If mAdo.isNullDate(Me.m利用者リスト.RiyosyaListOptionNengetu) = False Then
+        If mAdo.isNullDate(m利用者リスト.RiyosyaListOptionNengetu) = False Then
             For Each o As cComboData In クライアントForm.cmb基準年月.Items
-                If DateJp.CDate(o.内部キー) = Me.m利用者リスト.RiyosyaListOptionNengetu Then
+                If DateJp.CDate(o.内部キー) = m利用者リスト.RiyosyaListOptionNengetu Then
                     If o.Equals(クライアントForm.cmb基準年月.SelectedItem) Then
                         クライアントForm_cmb基準年月Click(クライアントForm.cmb基準年月, EventArgs.Empty)
                     Else
@@ -1128,7 +1128,7 @@ Public Class c付帯サービス設定と表示
                                 list予防対象 = c請求_基本.Get居宅Or予防To総合支援_サービス種類すべて("15").ToList
                             End If
                             If 0 = list予防対象.Count Then
-                                s検索条件 = Me.createQuerySearchJigyoService(s選択中_サービス種類, c請求_基本.Get居宅To予防_サービス種類(s選択中_サービス種類))
+                                s検索条件 = Me.createQuerySearchJigyoService(New String() {s選択中_サービス種類, c請求_基本.Get居宅To予防_サービス種類(s選択中_サービス種類)})
                             Else
                                 list予防対象.Insert(0, s選択中_サービス種類)
                                 If "78" <> s選択中_サービス種類 Then

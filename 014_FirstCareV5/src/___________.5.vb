@@ -58,13 +58,13 @@ Public Class cデータ_食事摂取
     ''' </summary>
     Public ReadOnly Property 本人_氏名() As String
         Get
-            Dim wKaigoDb As cCashRiyosya = MyBase.mCashManager.Get利用者情報(Me.FK_利用者)
+            Dim wKaigoDb As cCashRiyosya = mCashManager.Get利用者情報(Me.FK_利用者)
             Return wKaigoDb.simei
         End Get
     End Property
     Public ReadOnly Property 本人_フリガナ() As String
         Get
-            Dim wKaigoDb As cCashRiyosya = MyBase.mCashManager.Get利用者情報(Me.FK_利用者)
+            Dim wKaigoDb As cCashRiyosya = mCashManager.Get利用者情報(Me.FK_利用者)
             Return wKaigoDb.simeiKana
         End Get
     End Property

@@ -595,7 +595,7 @@ Partial Public Class c予定管理_スケジュール画面
                                     .Dlg制限給付値_当月単位数 = 単位数DB単位.訪通_当月単位数
                                     .Dlg区分支給限度 = 区分支給限度額
                                     .Dlg限度内単位数 = 単位数DB単位.単位数_支給限度内単位数
-                                    .Dlg制限給付値_制限給付単位数 = 月単位情報.get_サービス種類別_制限給付値(単位数DB単位.サービス種類コード)
+                                    .Dlg制限給付値_制限給付単位数 = 月単位情報.サービス種類別_制限給付値(単位数DB単位.サービス種類コード)
                                     ' The dialog's out-of-limit figure is special additions plus
                                     ' out-of-limit overage.
                                     .Dlg限度額基準外_単位数 = 単位数DB単位.単位数_特地加算や療養指導など + 単位数DB単位.単位数_限度対象外_超過分
@@ -607,7 +607,7 @@ Partial Public Class c予定管理_スケジュール画面
                                         Exit Sub
                                     End If
 
-                                    月単位情報.set_サービス種類別_制限給付値(単位数DB単位.サービス種類コード, .Dlg制限給付値_制限給付単位数)
+                                    月単位情報.サービス種類別_制限給付値(単位数DB単位.サービス種類コード) = .Dlg制限給付値_制限給付単位数
                                     単位数DB単位.自費分振分け単位数 = .Dlg制限給付値_自費分単位数
 
 
@@ -618,7 +618,7 @@ Partial Public Class c予定管理_スケジュール画面
                                     If ユニット数 Is Nothing = False Then
                                         B_IsNeed計算 = True
 
-                                        ユニット数.単位数_給付管理 = 月単位情報.get_サービス種類別_制限給付値(単位数DB単位.サービス種類コード)
+                                        ユニット数.単位数_給付管理 = 月単位情報.サービス種類別_制限給付値(単位数DB単位.サービス種類コード)
                                         ユニット数.単位数_超過分 = 単位数DB単位.自費分振分け単位数
                                         If mAdo.isNullInt(ユニット数.単位数_給付管理) = False Then
                                             ' "##,###" gives an empty string for 0, so a zero

@@ -1941,9 +1941,7 @@ Public Class c利用管理_居住利用_個人別
 
         Dim f As New c印刷プレビュー(en.印刷_方向.横, "付帯サービス一覧表")
 
-        With m印刷処理
-            .PrintDataListOfList = New List(Of List(Of c印刷_Cell))
-        End With
+        m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
         Dim prtList As New List(Of c印刷_Cell)
         Dim nowTop As Integer = 0
 
@@ -1994,7 +1992,7 @@ Public Class c利用管理_居住利用_個人別
 
         Dim basePrintCell As c印刷_Cell = Nothing
 
-        Dim pSize As Size = m印刷処理.PrintableSize
+        Dim pSize As Size = m印刷処理.PrintableSize.Size
 
         'タイトル
         basePrintCell = New c印刷_Cell

@@ -44,7 +44,7 @@ Partial Public Class c予定管理_スケジュール画面
 
             ' From here the work runs on the locked connection. It is committed only when the
             ' save succeeded; an exception leaves isOK False and the lock is cancelled.
-            ado = mLock.LockDB(Nothing)
+            ado = mLock.LockDB()
             Try
                 m請求計算情報.DB月単位情報_プラン.XX_状態 = "試算"
 
@@ -519,7 +519,7 @@ Partial Public Class c予定管理_スケジュール画面
                 Dim boh As New c月間DB_データ
                 boh.LoadData_Ado(adoObj, en.プランまたは実績.プラン)
 
-                Dim boj = DB月間予定管理プラン.FirstOrDefault(Function(x) x = boh)
+                Dim boj = DB月間予定管理プラン.FirstOrDefault(Function(x) x.更新キー = boh.更新キー)
                 If boj Is Nothing Then
                     cデータ_基本.DeleteRowsPhysically(adoObj, "T_予定管理_居宅月間", String.Format("[FK_プラン_メイン] Like '{0}' AND [更新キー] = '{1}'", Replace(boh.FK_XXメイン, "'", "''"), Replace(boh.a更新キー, "'", "''")))
                 Else

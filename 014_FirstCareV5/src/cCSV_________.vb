@@ -129,7 +129,7 @@ Public Class cCSV_利用者請求データ_詳細
             '請求金額がある場合
             '自立支援のみの場合でも、クエリで条件指定している
             cSeikyu = cデータ_請求_利用者請求書.Find(c印刷_利用者請求書.請求書データ_リスト,
-                                                    cSeikyuUserInfo.FK_利用者)
+                                                    cSeikyuuUserInfo.FK_利用者)
 
             ' Customers with no matching invoice are skipped silently and are not counted.
             If Not IsNothing(cSeikyu) Then

@@ -43,7 +43,7 @@ Public Class cCSV_訪問介護実績データ
         Dim ado As cAdo = fc.AdoObj_Seq 'DBへのアクセス
         Dim dataTable_CSV項目 As New DataTable
 
-        Dim 職員情報rows = ado.GetDataTable(sqlSb).AsEnumerable().ToList()
+        Dim 職員情報rows = ado.GetDataTable(sqlSb.ToString()).Rows.Cast(Of DataRow)().ToList()
 
         Return 職員情報rows
 
@@ -287,7 +287,7 @@ Public Class cCSV_訪問介護実績データ
         Next
 
         '(1)DataTable -> list(DataRow)に変換
-        Dim list_CSV項目 As List(Of DataRow) = dataTable_CSV項目.AsEnumerable().ToList()
+        Dim list_CSV項目 As List(Of DataRow) = dataTable_CSV項目.Rows.Cast(Of DataRow)().ToList()
         Dim count As Integer = list_CSV項目.Count
         If progressDlg.pbar進行状況 IsNot Nothing Then
             progressDlg.pbar進行状況.Value = 0

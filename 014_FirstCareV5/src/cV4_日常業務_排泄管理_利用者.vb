@@ -16,6 +16,17 @@ Public Class cV4_日常業務_排泄管理_利用者
         ''' <summary>Made by a double-click on an empty place of the view (a new record at that hour).</summary>
         Public Isダブルクリック新規 As Boolean
 
+        ''' <summary>The colour a record is drawn in: urine only, stool only, or neither.</summary>
+        Public ReadOnly Property _色 As Color
+            Get
+                Dim is尿 As Boolean = "" <> If(排尿量, "")
+                Dim is便 As Boolean = "" <> If(排便量, "")
+                If is尿 AndAlso Not is便 Then Return Color.FromArgb(&HFF, &HF0, &H8C)
+                If is便 AndAlso Not is尿 Then Return Color.FromArgb(&HD2, &HB4, &H8C)
+                Return Color.FromArgb(&HDC, &HDC, &HDC)
+            End Get
+        End Property
+
         ''' <summary>The end the views draw a record to: 20 minutes (a third of an hour row) after it.</summary>
         Public ReadOnly Property _記録終了時間 As Date
             Get

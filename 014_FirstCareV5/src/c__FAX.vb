@@ -171,7 +171,7 @@ Public Class c同報FAX
                 If result.Success = False Then
                     Dim msgb = New StringBuilder
                     msgb.AppendLine()
-                    For Each err In result.Erros
+                    For Each err As KeyValuePair(Of String, String) In result.Erros
                         msgb.AppendFormat("{0}：{1}", err.Key, err.Value)
                         msgb.AppendLine()
                     Next

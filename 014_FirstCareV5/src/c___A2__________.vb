@@ -38,9 +38,9 @@ Public Class cサービス種類A2_月間吹き出し表示
                 Dim is日割We処理 = .サービスコード名称.Contains("日割")
 
 
-                ' The pattern array is read from the month data and passed to the binding as it
+                ' The pattern number is read from the month data and passed to the binding as it
                 ' stands.
-                Dim パターン() As String = .GetA2A6訪問型通所型サービス独自_パターン()
+                Dim パターン As Integer = .GetA2A6訪問型通所型サービス独自_パターン()
 
                 Dim bind = New c月間スケジュールA2_訪問型サービス独自(.対象_サービス種類, True,
                                                             .更新キー, 事業所情報, m請求計算情報.公費リスト,

@@ -11,6 +11,9 @@ Public Class cアサインPro_連携基本
     ''' </summary>
     Private Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger("Logger_AssignPro")
 
+    ''' <summary>One HTTP client shared by the link classes (HttpClient is meant to be reused).</summary>
+    Protected Shared ReadOnly hc As New System.Net.Http.HttpClient()
+
     ''' <summary>
     ''' アップロード日時(共通)
     ''' </summary>

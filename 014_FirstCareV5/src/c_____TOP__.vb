@@ -814,7 +814,7 @@ Public Class c実績管理_TOP画面
                 ' out the previous user.
                 If (fc.Isサービス提供モード) Then
                     Dim tmp自社フラグ = mCashManager.Get自社情報.Is自社_サービス提供事業所(.GetString("サービス種類コード"), .GetString("FK_サービス提供事業所番号"))
-                    If (tmp自社フラグ = False) OrElse (mis表示サービス.Value(.GetString("サービス種類コード")) = False) Then
+                    If (tmp自社フラグ = False) OrElse (mis表示サービス(.GetString("サービス種類コード")) = False) Then
                         .MoveNext()
                         Continue Do
                     End If

@@ -11,9 +11,9 @@ Partial Public Class c実績管理_一覧
     ''' </summary>
     Public Overrides Function Get選択済みキー情報() As String
         If (Me.実績一覧画面ID = en.実績一覧画面.利用者別一覧) Then
-            Return Me.mFirstCare_共通情報.Selected利用者Key
+            Return mFirstCare_共通情報.Selected利用者Key
         Else
-            Return Me.mFirstCare_共通情報.Selected利用者Key & ControlChars.Tab & Me.mFirstCare_共通情報.Selected事業所Key
+            Return mFirstCare_共通情報.Selected利用者Key & ControlChars.Tab & mFirstCare_共通情報.Selected事業所Key
         End If
     End Function
 

@@ -9,7 +9,7 @@ Partial Public Class c予定管理_一覧
 
 #Region "アサインPro連携"
 
-    Overrides Async Sub アサインProアップロード()
+    Public Async Sub アサインProアップロード()
         Dim ErrBody As New cアサインPro_連携基本
         Dim ErrResponse = New cデータ_アサインPro_レスポンス
         Dim is利用範囲 As Boolean = False
@@ -51,7 +51,7 @@ Partial Public Class c予定管理_一覧
         fm.ShowDialog(uploadData, Option基準年月)
     End Sub
 
-    Overrides Async Sub アサインProダウンロード()
+    Public Async Sub アサインProダウンロード()
         Dim ErrBody As New cアサインPro_連携基本
         Dim ErrResponse = New cデータ_アサインPro_レスポンス
         Dim is利用範囲 As Boolean = False

@@ -497,6 +497,70 @@ Partial Public Class c提供票印刷送信
         Return MsgBox(message, Buttons)
     End Function
     ''' <summary>
+    ''' Sends, office by office, the pages of the keys whose office number is in 事業所番号リスト (the
+    ''' office's cover pages first) as one PDF to the office's FAX number. Offices not marked
+    ''' FAX送信対象 are skipped; an office without a FAX number is reported. Every failure is collected
+    ''' and shown at the end; the result is False when any office failed. modeText goes into the fax
+    ''' header, 種別 ("提" or "実") into the subject.
+    ''' </summary>
+    Private Function SendFax(Of TKey)(doc As GrapeCity.ActiveReports.Document.SectionDocument, 事業所番号リスト As List(Of String),
+                                      pageIndexesByKey As PairList(Of TKey, Integer()), 送信票PageIndexes As PairList(Of String, Integer()),
+                                      modeText As String, 種別 As String,
+                                      key事業所番号 As Func(Of TKey, String), key事業所情報 As Func(Of TKey, cCashJigyosyo),
+                                      key請求利用者 As Func(Of TKey, c請求_利用者情報)) As Boolean
+        Dim errors As New Dictionary(Of String, String)
+        Dim provider As FcFaxProvider.FaximoProvider = CreateFaximoProvider()
+        For Each 事業所番号 As String In 事業所番号リスト
+            If String.IsNullOrEmpty(事業所番号) Then Continue For
+            Dim 事業所番号Copy As String = 事業所番号
+            Dim keys As PairList(Of TKey, Integer()) = pageIndexesByKey.Where(Function(p) key事業所番号(p.Key) = 事業所番号Copy)
+            If keys.Count = 0 Then Continue For
+            Dim 事業所情報 As cCashJigyosyo = key事業所情報(keys(0).Key)
+            If 事業所情報 Is Nothing OrElse Not 事業所情報.FAX送信対象フラグ Then Continue For
+            If String.IsNullOrEmpty(事業所情報.FAX) Then
+                errors(事業所番号) = "FAX番号が登録されていません。"
+                Continue For
+            End If
+
+            Dim pages As New List(Of Integer)
+            Dim cover As Integer() = Nothing
+            If 送信票PageIndexes IsNot Nothing AndAlso 送信票PageIndexes.TryGetValue(事業所番号, cover) Then pages.AddRange(cover)
+            pages.AddRange(keys.SelectMany(Function(p) p.Value))
+            pages = pages.Distinct().OrderBy(Function(i) i).ToList()
+            If pages.Count = 0 Then Continue For
+
+            Dim 利用者数 As Integer = keys.Select(Function(p) key請求利用者(p.Key)).Where(Function(r) r IsNot Nothing).Select(Function(r) r.FK_利用者).Distinct().Count()
+            Dim fileName As String = EscapeInvalidFileNameChars(String.Format("{0}_{1}_{2:yyyyMMddHHmmss}.pdf", 種別, 事業所番号, Now))
+            Dim path As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), fileName)
+            Dim param As New FcFaxProvider.FaxSendParameter
+            Try
+                Using pdf As New GrapeCity.ActiveReports.Export.Pdf.Section.PdfExport()
+                    pdf.Export(doc, path, String.Join(",", pages.Select(Function(i) (i + 1).ToString())))
+                End Using
+                param.AddFile(path, fileName, pages.Count)
+                param.FaxNumbers = New String() {事業所情報.FAX}
+                param.Subject = String.Format("{0} {1} {2}（利用者{3}名）", 種別, 事業所番号, 事業所情報.名称, 利用者数)
+                param.HeaderText = modeText
+                Dim result As FcFaxProvider.FaxSendResult = provider.SendFax(param)
+                If Not result.Success Then
+                    For Each kv As KeyValuePair(Of String, String) In result.Erros
+                        errors(事業所番号 & " " & kv.Key) = kv.Value
+                    Next
+                End If
+            Catch ex As Exception
+                errors(事業所番号) = ex.Message
+            Finally
+                param.DeleteFiles()
+            End Try
+        Next
+        If errors.Count > 0 Then
+            ShowFaxSendError(errors)
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Each error goes on its own line as "key：value", after a blank first line.
     ''' </summary>
     Private Sub ShowFaxSendError(errors As Dictionary(Of String, String))

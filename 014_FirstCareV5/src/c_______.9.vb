@@ -257,7 +257,7 @@ Partial Public Class c実績管理_一覧
 #Region "医療データ"
             '保険
             '公費
-            For Each m As FCLib.cAdo In New c医療_請求_月単位情報.SelectAll(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.プラン), String.Format("[対象年月] = '{0}'", fc.d日付関係.西暦YM_Int(Option基準年月)), "", mAdo)
+            For Each m As FCLib.cAdo In New FCLib.SelectAll(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.プラン), String.Format("[対象年月] = '{0}'", fc.d日付関係.西暦YM_Int(Option基準年月)), "", mAdo)
                 ' Medical rows merge into the first list item with the same user key. When a
                 ' user has several care items, all medical amounts land on that first item.
                 Dim cItem As c一覧表示_データクラス = find一覧_補助情報リスト(.GetString("FK_利用者"))
@@ -485,7 +485,7 @@ Partial Public Class c実績管理_一覧
 
                 mOld_Option基準年月 = Option基準年月
 
-                Me.m利用者リスト.Select基準年月(Option基準年月)
+                m利用者リスト.Select基準年月(Option基準年月)
             End If
 
             データセット_現在情報更新()

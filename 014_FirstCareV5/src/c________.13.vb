@@ -299,7 +299,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 ' Results come back in 開始日時 order.
                 Dim WHERE = From d As cデータ_入浴記録 In _p対象年月日_入浴記録_リスト _
                             Where .ed_利用者(d) _
-                            Order By d.開始日時
+                            Order By d.入浴時刻
                 For Each d As cデータ_入浴記録 In WHERE
                     If Not Is通所系サービス種類(d.サービス種類, oIsサービス種類未設定あり) Then
                         Continue For
@@ -489,7 +489,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             If iサービス種類 = "" Then
                 oIs未設定 = True
             End If
-            Return c請求_基本.get_Is通所系OrNot(iサービス種類)
+            Return c請求_基本.Is通所系OrNot(iサービス種類)
         End Function
 
 
@@ -517,6 +517,26 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region "MakeSQL"
+
+        ''' <summary>
+        ''' The condition (for the WHERE of the monthly schedule tables) on this office's own day services:
+        ''' each day-service type the office is authorised for, with its own office (FK_サービス事業所), and
+        ''' the non-insurance services (99) when is保険外 (a master entry is shown on this screen). Types
+        ''' appear quoted ('15'), which the callers look for. No type gives a condition nothing meets.
+        ''' </summary>
+        Public Shared Function f_MakeSQL_自社サービス種類と事業所_保険外も対象とする(ByVal is保険外 As Boolean, Optional ByVal is通所リハも含む As Boolean = True) As String
+            Dim types As New List(Of String) From {"15", "65", "72", "74", "78", "A5", "A6", "A7", "A8"}
+            If is通所リハも含む Then types.AddRange(New String() {"16", "66"})
+            Dim conds As New List(Of String)
+            For Each t As String In types
+                Dim fk As String = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(t)
+                If "" = fk Then Continue For
+                conds.Add(String.Format("(SubString([対象_サービス種類], 1, 2) = '{0}' And [FK_サービス事業所] = '{1}')", t, Replace(fk, "'", "''")))
+            Next
+            If is保険外 Then conds.Add("(SubString([対象_サービス種類], 1, 2) = '99')")
+            If conds.Count = 0 Then Return "(1 = 0)"
+            Return "(" & String.Join(" Or ", conds) & ")"
+        End Function
 
         Public Shared Function f_MakeSQL_自社サービス種類と事業所(ByVal is旧保険外 As Boolean, Optional is通所リハも含む As Boolean = True) As String
             Dim b保険外を通所日付別設定で表示しない As Boolean = False

@@ -291,7 +291,7 @@ Partial Public Class c登録_事業所画面
 
             '2013/11/28変更 以前は mIsViewDisable を使ていたが、public 変数にしたので不用
 
-            If Me.Is新規 OrElse mData.更新キー = "" OrElse "9999999999" = mData.事業所番号 Then
+            If Me.Is新規作成中 OrElse mData.更新キー = "" OrElse "9999999999" = mData.事業所番号 Then
                 ' A new row, or one with no 更新キー or the 9999999999 number, is compared against
                 ' every row. Otherwise the row's own 更新キー is excluded so it does not match itself.
                 iAdo.GetRs_SelectAll(DB_TBL_NAME, String.Format("[事業所番号] = '{0}'", Replace(mData.事業所番号, "'", "''")), "")

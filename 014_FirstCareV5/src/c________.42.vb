@@ -14,6 +14,36 @@ Partial Public Class c登録_事業所画面
 
 
     ''' <summary>
+    ''' Checks the settings of every service type ticked in the service list (its rows' "nn.名称"),
+    ''' with the checks this class holds (Isサービス種類エラーチェック_Welnolio, the medical-insurance
+    ''' items of 訪問看護 and 複合型サービス). Every message found is shown at once, the row of the first
+    ''' failing type is selected, and False is returned; True when nothing is wrong. The message form
+    ''' "【section】text" is chosen here.
+    ''' </summary>
+    Private Function Isサービス種類エラーチェック() As Boolean
+        Const wMsgPtn As String = "【{0}】{1}"
+        Dim errMsg As New List(Of String)
+        Dim syurui As String = ""
+
+        For Each d As cObjList.ObjListData In mサービス種類コントロール.Items
+            If Not d.列1サービス種類 Then Continue For
+            Isサービス種類エラーチェック_Welnolio(errMsg, wMsgPtn, d.列1サービス名称, syurui)
+        Next
+
+        If 0 = errMsg.Count Then Return True
+
+        MsgBox(String.Join(vbCrLf & vbCrLf, errMsg), MsgBoxStyle.Exclamation)
+        For i As Integer = 0 To mサービス種類コントロール.Items.Count - 1
+            If Mid(mサービス種類コントロール.Items(i).列1サービス名称, 1, 2) = syurui Then
+                mサービス種類コントロール.ListIndex = i
+                Exit For
+            End If
+        Next
+        Return False
+    End Function
+
+
+    ''' <summary>
     ''' Appends one message to errMsg for each missing or invalid medical-insurance item.
     ''' Several messages can be added in a single call.
     ''' </summary>

@@ -1390,13 +1390,13 @@ Public Class c印刷_実績一覧印刷
         End With
 
         '事業所TEL,FAX
-        cjigyoC = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().get_自己_PK_事業者リスト(sikibetsuCD))
+        cjigyoC = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業者リスト(sikibetsuCD))
         ' Footer phone and fax come from the company's own office registered for this
         ' two-character type.
         cell = cell.CellCopy(cell, pageDataList, FCLib.en.印刷セル_コピー方向.右, 1)
         With cell
             .Fontsize = 9
-            .Text1 = mCashManager.Get自社情報().get_自己_事業所名称リスト(sikibetsuCD) & " TEL:" & cjigyoC.TEL & " FAX:" & cjigyoC.FAX
+            .Text1 = mCashManager.Get自社情報().自己_事業所名称リスト(sikibetsuCD) & " TEL:" & cjigyoC.TEL & " FAX:" & cjigyoC.FAX
         End With
 
         cell = cell.CellCopy(cell, pageDataList, FCLib.en.印刷セル_コピー方向.右, 1)

@@ -293,7 +293,7 @@ Partial Public Class c印刷_利用者請求書
          ' Single quotes in the user key are doubled so the key stays inside its SQL string
          ' literal.
          Dim 医療_条件 As String = String.Format("[FK_利用者] = '{0}' And [対象年月] = '{1}' ", Replace(r.FK_利用者, "'", "''"), FCLib.fc.d日付関係.西暦YM_Int(対象月初))
-         ado.GetRs_SelectAll(c医療_請求_月単位情報.get__TBL名(CType(0, FCLib.en.プランまたは実績)), 医療_条件, "")
+         ado.GetRs_SelectAll(c医療_請求_月単位情報._TBL名(CType(0, FCLib.en.プランまたは実績)), 医療_条件, "")
          If Not ado.EOF Then
             医療_FKメイン = ado.GetString("FK_メイン")
          End If

@@ -774,16 +774,26 @@ Partial Public Class c医療_請求_利用者情報
 
     Private Sub count複数名訪問看護加算_1日内の回数(ByRef i月間スケジュールList As List(Of c医療_月間DB_データ))
 
-        Dim cx As New ix
-        ' Only visits starting at 18:00 or later or before 08:00 are grouped, keyed by the value
-        ' of _訪問看護基本療養費Ⅰ加算_管理療養費 together with FK_メイン.
-        i月間スケジュールList.Where(Function(lp1) Is複数名訪問看護加算_対象事業所の場合(lp1)) _
+        ' Only visits starting at 18:00 or later or before 08:00 are grouped, by day together with
+        ' FK_メイン. Within a group the visits are numbered in start-time order: "1", "2", and "3" for the
+        ' third and later ones (get複数名訪問加算コードby回数_* picks the code by it).
+        For Each grp In i月間スケジュールList.Where(Function(lp1) Is複数名訪問看護加算_対象事業所の場合(lp1)) _
             .Where(Function(lp1) lp1.サービス開始日時.Hour >= 18 OrElse 8 > lp1.サービス開始日時.Hour) _
-            .GroupBy(Function(lp1) New iw(Of Integer, String)(lp1._訪問看護基本療養費Ⅰ加算_管理療養費.Value, lp1.FK_メイン)) _
-            .ToList.ForEach(AddressOf cx.cbp)
+            .GroupBy(Function(lp1) New With {Key .日 = lp1.サービス開始日時.Date, Key .FK_メイン = lp1.FK_メイン}).ToList
+            Dim n As Integer = 0
+            For Each v As c医療_月間DB_データ In grp.OrderBy(Function(x) x.サービス開始日時)
+                n += 1
+                v._複数名訪問看護加算_1日内回数 = CStr(Math.Min(n, 3))
+            Next
+        Next
 
     End Sub
 
+
+    ''' <summary>True for a visit that claims the multi-person visiting addition (複数名訪問看護加算).</summary>
+    Private Shared Function Is複数名訪問看護加算_対象事業所の場合(ByVal i As c医療_月間DB_データ) As Boolean
+        Return i IsNot Nothing AndAlso Not String.IsNullOrEmpty(i._複数名訪問看護加算)
+    End Function
 
     ''' <summary>
     ''' Builds one billing entry from the visit and appends it to the plan or actual list. It always

@@ -57,7 +57,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
         '-------------------------------------------
         Dim i計 As Integer = 0
         Dim lst項目 = f_get加減算_項目List(f_get選択中_サービス種類)
-        Dim cfor = New cFor(Of c加減算_項目)(lst項目, cFor(Of c加減算_項目).en処理順.先頭から)
+        Dim cfor = New Global.FirstCareV5.cFor(Of c加減算_項目)(lst項目, Global.FirstCareV5.cFor(Of c加減算_項目).en処理順.先頭から)
         For Each a項目 As c加減算_項目 In cfor
             Dim i月計 As Integer = 0
             '----------------------------
@@ -127,7 +127,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
         Dim sa名称(lst項目.Length - 1) As String
 
 
-        Dim cfor = New cFor(Of c加減算_項目)(lst項目, cFor(Of c加減算_項目).en処理順.先頭から)
+        Dim cfor = New Global.FirstCareV5.cFor(Of c加減算_項目)(lst項目, Global.FirstCareV5.cFor(Of c加減算_項目).en処理順.先頭から)
         For Each a項目 As c加減算_項目 In cfor
             ia月計(cfor._pInt処理中Index) = 0
             '----------------------------

@@ -263,7 +263,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
             ' A user is selected only when the list has rows and the row has a non-blank key.
             If 0 < 表示データリスト.Count AndAlso "" <> 表示データリスト(Index).利用者キャッシュデータ.PK_Key Then
                 m利用者リスト.UnSelectRiyosyaList()
-                Me.mFirstCare_共通情報.Selected利用者Key = 表示データリスト(Index).利用者キャッシュデータ.PK_Key
+                mFirstCare_共通情報.Selected利用者Key = 表示データリスト(Index).利用者キャッシュデータ.PK_Key
             End If
         End If
     End Sub

@@ -381,25 +381,21 @@ Partial Public Class c予定管理_スケジュール画面
 
         If i月間DB_リスト Is Nothing Then Return False
 
-        For Each gr As IGrouping(Of es(Of String), c月間DB_データ) In i月間DB_リスト.Where(Function(f) True).GroupBy(Function(row) New es(Of String)(row.Intサービス種類)).OrderBy(Function(g) g.Key.サービス種類)
-
-
-            If gr.Key.サービス種類.Contains("A1") OrElse
-                gr.Key.サービス種類.Contains("A2") Then
-                If gr.Count(Function(r) r.Is回数単位 = True) >= 1 AndAlso
-                    gr.Count(Function(r) r.Is月単位 = True OrElse 0 < r.日割日数) >= 1 Then
-
-                    MsgBox(c請求_基本.Getサービス種類名称(gr.Key.サービス種類, en.Getサービス種類名称_オプション.番号つき, False) & vbCrLf & errorText)
-                    Return True
-                End If
-            ElseIf gr.Key.サービス種類.Contains("A5") OrElse
-                gr.Key.サービス種類.Contains("A6") Then
-                If gr.Count(Function(r) r.Is回数単位 = True) >= 1 AndAlso
-                    gr.Count(Function(r) r.Is月単位 = True OrElse 0 < r.日割日数) >= 1 Then
-
-                    MsgBox(c請求_基本.Getサービス種類名称(gr.Key.サービス種類, en.Getサービス種類名称_オプション.番号つき, False) & vbCrLf & errorText)
-                    Return True
-                End If
+        ' A1/A2 and A5/A6 rows of one type may not mix per-visit rows with monthly (or pro-rated)
+        ' ones; c月間DB_データ's list checks tell both.
+        For Each sサービス種類 As String In New String() {"A1", "A2", "A5", "A6"}
+            Dim is回数単位 As Boolean
+            Dim is月単位 As Boolean
+            If "A1" = sサービス種類 OrElse "A2" = sサービス種類 Then
+                is回数単位 = c月間DB_データ.isA1A2_回数単位を含む(i月間DB_リスト, sサービス種類)
+                is月単位 = c月間DB_データ.isA1A2_月単位Or日割を含む(i月間DB_リスト, sサービス種類)
+            Else
+                is回数単位 = c月間DB_データ.isA5A6_回数単位を含む(i月間DB_リスト, sサービス種類)
+                is月単位 = c月間DB_データ.isA5A6_月単位Or日割を含む(i月間DB_リスト, sサービス種類)
+            End If
+            If is回数単位 AndAlso is月単位 Then
+                MsgBox(c請求_基本.Getサービス種類名称(sサービス種類, en.Getサービス種類名称_オプション.番号つき, False) & vbCrLf & errorText)
+                Return True
             End If
         Next
 

@@ -114,13 +114,13 @@ Partial Public Class c予定管理_スケジュール画面
                 c請求_月単位情報.s_Set訪問看護_２回超スケジュール(.DB月間プラン_リスト)
 
                 .Make初期_日割情報(.DB月間プラン_リスト, .DB月単位情報_プラン)
-                For Each o月間DB_データ As FCLib.FirstCareV5.c月間DB_データ In .DB月間プラン_リスト
+                For Each o月間DB_データ As c月間DB_データ In .DB月間プラン_リスト
                     .Makeサービス種類別スケジュール_リスト追加(.DB月単位情報_プラン, o月間DB_データ, en_予実.プラン, False, False)
                 Next
                 ' Copies the service code and name back onto the DB row with the same 更新キー. Only
                 ' the first matching row is updated.
                 For Each m請求予定 As c請求_基本 In m請求計算情報.予定_月間スケジュールリスト
-                    For Each dr As FCLib.FirstCareV5.c月間DB_データ In .DB月間プラン_リスト
+                    For Each dr As c月間DB_データ In .DB月間プラン_リスト
                         If m請求予定.更新キー = dr.更新キー Then
                             dr.対象_サービスコード = m請求予定.サービスコード
                             dr.対象_サービスコード名称 = m請求予定.サービス名称
@@ -172,11 +172,11 @@ Partial Public Class c予定管理_スケジュール画面
 
                 .Make初期_日割情報(.DB月間実績_リスト, .DB月単位情報_実績)
 
-                For Each o月間DB_データ As FCLib.FirstCareV5.c月間DB_データ In .DB月間実績_リスト
+                For Each o月間DB_データ As c月間DB_データ In .DB月間実績_リスト
                     .Makeサービス種類別スケジュール_リスト追加(.DB月単位情報_実績, o月間DB_データ, en_予実.実績, False, False)
                 Next
                 For Each m請求実績 As c請求_基本 In .実績_月間スケジュールリスト
-                    For Each dr As FCLib.FirstCareV5.c月間DB_データ In .DB月間実績_リスト
+                    For Each dr As c月間DB_データ In .DB月間実績_リスト
                         If m請求実績.更新キー = dr.更新キー Then
                             dr.対象_サービスコード = m請求実績.サービスコード
                             dr.対象_サービスコード名称 = m請求実績.サービス名称

@@ -425,7 +425,7 @@ Partial Public Class c予定管理_スケジュール画面
         Dim colorBlue As System.Drawing.Color = System.Drawing.Color.FromArgb(38, 161, 242)
 
         '明るいほうのブルーを塗りつぶし
-        draw四角形_塗りつぶし(g, 0, 0, pic.Width, pic.Height, colorBlue, colorBlue, 1)
+        fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, 0, pic.Width, pic.Height, colorBlue, colorBlue, 1)
 
         Dim Left As Integer = 0
 
@@ -440,8 +440,8 @@ Partial Public Class c予定管理_スケジュール画面
                     Case en.View表示形式.スケジュール月間_小さめ
 
                         ' Fixed x positions at 232 and 884 are used for the small monthly view.
-                        draw点(g, 232, 0, System.Drawing.Color.White)
-                        draw点(g, 884, 0, System.Drawing.Color.White)
+                        fc.gグラフィック関係.draw点(g, 232, 0, System.Drawing.Color.White)
+                        fc.gグラフィック関係.draw点(g, 884, 0, System.Drawing.Color.White)
 
                     Case Else
                         '　月間ビューの上段　下段
@@ -449,12 +449,12 @@ Partial Public Class c予定管理_スケジュール画面
 
                             Left = .pic曜日_日付ゲージ.Left - 1
 
-                            draw点(g, Left, 0, System.Drawing.Color.FromArgb(209, 210, 179))
-                            draw点(g, Left + 1, 0, System.Drawing.Color.White)
+                            fc.gグラフィック関係.draw点(g, Left, 0, System.Drawing.Color.FromArgb(209, 210, 179))
+                            fc.gグラフィック関係.draw点(g, Left + 1, 0, System.Drawing.Color.White)
 
                             Left = .pic計画活動_提供回数.Left + 1
 
-                            draw点(g, Left, 0, System.Drawing.Color.White)
+                            fc.gグラフィック関係.draw点(g, Left, 0, System.Drawing.Color.White)
                         End If
                 End Select
             End With

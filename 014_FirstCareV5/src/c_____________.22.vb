@@ -222,7 +222,7 @@ Partial Public Class c予定管理_スケジュール画面
                             ' widened preview stays centred under the pointer rather than hanging
                             ' off the original grab spot.
                             mDragSyuruiStartXY.X = .Width / 2
-                            mSyuruiFaceColor = Me.PropIni_.SS_FaceColor(mSyuruiFocusNo, FCLib.en.定義_透明度.不透明, False)
+                            mSyuruiFaceColor = PropIni_.SS_FaceColor(mSyuruiFocusNo, FCLib.en.定義_透明度.不透明, False)
                             btnドラッグ中サービス種類.Refresh()
                         End If
                     Else

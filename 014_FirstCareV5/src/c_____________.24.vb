@@ -679,7 +679,7 @@ Partial Public Class c予定管理_スケジュール画面
     End Function
 
     Private Sub クライアントForm_btn締め一括削除_Click(sender As Object, e As EventArgs) Handles クライアントForm.btn締め一括削除_Click
-        If String.IsNullOrEmpty(Me.m利用者リスト.mClick利用者_内部キー) Then
+        If String.IsNullOrEmpty(m利用者リスト.mClick利用者_内部キー) Then
             MsgBox("一括削除対象の利用者を選択してください。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If

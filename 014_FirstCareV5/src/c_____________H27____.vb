@@ -178,8 +178,8 @@ Public Class c提供サービス計画書_印刷_H27機能訓練
         End If
 
         ' When neither form-type flag is "1", as on first use, the individual form is selected.
-        Dim k機能訓練計画書_個別 As Boolean = If(PropIni.通所介護サービス計画_帳票種類_機能訓練 = "1", True, False)
-        Dim k機能訓練計画書_その他 As Boolean = If(PropIni.通所介護サービス計画_帳票種類_機能訓練その他 = "1", True, False)
+        Dim k機能訓練計画書_個別 As Boolean = PropIni.通所介護サービス計画_帳票種類_機能訓練
+        Dim k機能訓練計画書_その他 As Boolean = PropIni.通所介護サービス計画_帳票種類_機能訓練その他
         If k機能訓練計画書_個別 = False AndAlso k機能訓練計画書_その他 = False Then
             k機能訓練計画書_個別 = True
         End If
@@ -288,8 +288,8 @@ Public Class c提供サービス計画書_印刷_H27機能訓練
         Call prv.Show(k印刷レポートList)
 
         ' Dialog choices are written back only after the preview call returns without error.
-        FCLib.PropIni.通所介護サービス計画_帳票種類_機能訓練 = If(Dlg印刷_H27機能訓練.rb帳票種類_個別機能訓練.Checked = True, "1", "0")
-        FCLib.PropIni.通所介護サービス計画_帳票種類_機能訓練その他 = If(Dlg印刷_H27機能訓練.rb帳票種類_その他.Checked = True, "1", "0")
+        FCLib.PropIni.通所介護サービス計画_帳票種類_機能訓練 = Dlg印刷_H27機能訓練.rb帳票種類_個別機能訓練.Checked
+        FCLib.PropIni.通所介護サービス計画_帳票種類_機能訓練その他 = Dlg印刷_H27機能訓練.rb帳票種類_その他.Checked
 
         PropIni_.Is利用者同意欄文章_印刷 = If(Dlg印刷_H27機能訓練.chk同意欄.Checked = True, "1", "0")
         PropIni_.Is交付欄文章_印刷 = If(Dlg印刷_H27機能訓練.chk交付欄.Checked = True, "1", "0")

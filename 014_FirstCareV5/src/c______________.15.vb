@@ -342,7 +342,7 @@ Public Class c実績管理_事業者_推移グラフ
             '== コントロール初期化(有効化) ==
 
             Dim is事業所選択あり As Boolean = ("" <> mFirstCare_共通情報.Selected事業所Key)
-            MyBase.初期状態_コントロール全有効化(is事業所選択あり, _
+            MyBase.初期状態_コントロール全有効化(is事業所選択あり, New Control() { _
                 .chk訪問介護, .chk訪問入浴, .chk訪問看護, .chk訪問リハ, .chk通所介護, .chk通所リハ, .chk用具貸与, _
                 .chk短期生活, .chk短期老健, .chk短期医療, .chk短期医療院, _
                 .chk療養管理, .chkGH短期, .chk特定短期, .chk地域特定短期, .chk夜間訪問, .chk認知通所, .chk小規模多, _
@@ -351,7 +351,7 @@ Public Class c実績管理_事業者_推移グラフ
                 .chk複合型サービス, _
                 .chk小規模_短期利用, _
                 .chk看護小規模_短期利用, _
-                .chk地域通所)
+                .chk地域通所})
             .btn利用者別推移.Enabled = PropRes.IsUser推移グラフ_利用者別
             .btn自社実績推移.Enabled = PropRes.IsUser推移グラフ_自社実績推移
 

@@ -852,7 +852,7 @@ Public Class c実績管理_利用者_推移グラフ
                     For Each n As Integer In d.月別_単位数
                         ' "##,###" formats zero as an empty string, so a month with no units pads
                         ' out to blanks and is left unpainted.
-                        cd._MyAddItem(To文字列_半角文字数桁固定(Format(n, "##,###"), 7, False), True, Color.Black, l)
+                        cd._MyAddItem(fc.s文字関係.To文字列_半角文字数桁固定(Format(n, "##,###"), 7, False), True, Color.Black, l)
                         l += siz
                     Next
                     .ListAdd(cd)
@@ -867,7 +867,7 @@ Public Class c実績管理_利用者_推移グラフ
         Dim siz As Integer
         IsNoDisp = True
 
-        draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面暗色, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面明色)
+        fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面暗色, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面明色)
 
         'サービス種類名で色の一覧
         'パネル色を取得する
@@ -875,22 +875,22 @@ Public Class c実績管理_利用者_推移グラフ
         ' Cell 0 is the service label, cell 1 the office name and cells 2 to 13 the twelve months,
         ' in the order they were added in InvokeData2Screen.
         With cd.表示テキスト情報(0)
-            draw四角形_塗りつぶし(g, .表示位置, 0, 60, sender.Height - 1, c, c, 1)
-            draw文字列(g, .表示位置, 2, .表示テキスト)
+            fc.gグラフィック関係.draw四角形_塗りつぶし(g, .表示位置, 0, 60, sender.Height - 1, c, c, 1)
+            fc.gグラフィック関係.draw文字列(g, .表示位置, 2, .表示テキスト)
         End With
         'サービス事業所名
         With cd.表示テキスト情報(1)
             ' The office name cell is filled up to where the first month cell starts.
-            draw四角形_塗りつぶし(g, .表示位置, 0, cd.表示テキスト情報(2).表示位置, sender.Height - 1, c, c, 1)
-            draw文字列(g, .表示位置, 2, .表示テキスト)
+            fc.gグラフィック関係.draw四角形_塗りつぶし(g, .表示位置, 0, cd.表示テキスト情報(2).表示位置, sender.Height - 1, c, c, 1)
+            fc.gグラフィック関係.draw文字列(g, .表示位置, 2, .表示テキスト)
         End With
         siz = cd.表示テキスト情報(3).表示位置 - cd.表示テキスト情報(2).表示位置
         For n As Integer = 2 To 2 + 11
             With cd.表示テキスト情報(n)
                 ' Blank month cells keep only the gradient background.
                 If "" <> Trim(.表示テキスト) Then
-                    draw四角形_塗りつぶし(g, .表示位置, 0, .表示位置 + siz, sender.Height - 1, c, c, 1)
-                    draw文字列(g, .表示位置, 2, .表示テキスト)
+                    fc.gグラフィック関係.draw四角形_塗りつぶし(g, .表示位置, 0, .表示位置 + siz, sender.Height - 1, c, c, 1)
+                    fc.gグラフィック関係.draw文字列(g, .表示位置, 2, .表示テキスト)
                 End If
             End With
         Next

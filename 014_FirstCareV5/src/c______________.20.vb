@@ -358,7 +358,7 @@ Public Class c施設利用管理_床部屋状況表示
 
         w_data.文字表示X座標 = 0
         w_data.文字表示Topマージン = 1
-        w_data.文字フォント = fc.gグラフィック関係.drawフォント作成("ＭＳ ゴシック", 16, Is太字指定:=False)
+        w_data.文字フォント = fc.gグラフィック関係.drawフォント作成("ＭＳ ゴシック", 16, False)
 
         ' Collection is 1-based. Item 1 is read before Clear, then re-added after the edited
         ' entry.

@@ -161,7 +161,7 @@ Public MustInherit Class cデータ_登録_保険外サービスBase
     Exit Function
   End Function
 
-  Public ReadOnly Property Is対象_サービス種類(iサービス種類 As String) As Boolean
+  Default Public ReadOnly Property Is対象_サービス種類(iサービス種類 As String) As Boolean
     Get
       Dim wNo As Integer = fc.ToInt(iサービス種類, False)
 

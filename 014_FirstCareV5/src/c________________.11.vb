@@ -63,7 +63,7 @@ Public Class cデータ_ケア記録用_食事摂取記録
 		End Get
 	End Property
 
-	Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者
+	Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者, Iデータ_レポート.GetString記録者
 		Get
 			Return mCashManager.Get職員情報(職員コード).氏名
 		End Get
@@ -156,20 +156,20 @@ Public Class cデータ_ケア記録用_食事摂取記録
 	End Property
 
 	''' <summary>レポートの１行目のタイトルデータで使用する値を返すメソッド</summary>
-	Public ReadOnly Property GetString分類番号() As Integer Implements Iデータ_レポート.GetString分類番号, Iデータ_ケア記録.GetString分類番号
+	Public ReadOnly Property GetString分類番号() As Integer Implements Iデータ_ケア記録.GetString分類番号
 		Get
 			' The progress note uses 1, billing 0 and this class 2.
 			Return 2 ' 食事　の情報区分
 		End Get
 	End Property
-	Public ReadOnly Property GetString職種(ByVal arg検索中の職種 As String) As String Implements Iデータ_レポート.GetString職種, Iデータ_ケア記録.GetString職種
+	Public ReadOnly Property GetString職種(ByVal arg検索中の職種 As String) As String Implements Iデータ_ケア記録.GetString職種
 		Get
 			Return IIf("" = arg検索中の職種, mCashManager.Get職員情報(GetString職員情報).職種(True), arg検索中の職種)
 		End Get
 	End Property
 
 	''' <summary>ケア記録行ユーザーコントールにデータをセットするメソッド</summary>
-	Public Sub Showデータtoケア記録行Ctl(ByVal Ctl As ケア記録行表示Ctl, ByVal m検索_職種 As String) Implements Iデータ_レポート.Showデータtoケア記録行Ctl, Iデータ_ケア記録.Showデータtoケア記録行Ctl
+	Public Sub Showデータtoケア記録行Ctl(ByVal Ctl As ケア記録行表示Ctl, ByVal m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
 		Ctl.ShowDataToScreen(Me, m検索_職種)
 
 	End Sub
@@ -237,19 +237,19 @@ Public Class cデータ_ケア記録用_食事摂取記録
 		End Get
 	End Property
 
-	Public ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号, Iデータ_レポート.GetIntソート用番号
+	Public ReadOnly Property GetIntソート用番号() As Integer Implements Iデータ_ケア記録.GetIntソート用番号
 		Get
 			Return 1
 		End Get
 	End Property
 
-	Public ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名, Iデータ_レポート.GetString職員名
+	Public ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名
 		Get
 			Return GetString記録者
 		End Get
 	End Property
 
-	Public ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報, Iデータ_レポート.GetString分類補助情報
+	Public ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報
 		Get
 			' Unlike the progress and billing records, this returns the meal category instead
 			' of an empty string.

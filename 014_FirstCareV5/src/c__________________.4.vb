@@ -112,7 +112,7 @@ Public Class c印刷_サービス計画_予防サービス計画
                 End If
 
                 Dim S As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(T.包括_名称)
-                Wk週間計画表.Print週間計画書(T.利用者氏名, T.利用者性別, T.計画基準日, T.計画書番号, S.GetKobetuMeisyo(cCashJigyosyo.en個別名称.包括_入所系_作成者), m印刷処理.PrintDataListOfList)
+                Wk週間計画表.Print週間計画書(T.利用者氏名, T.利用者性別, T.計画基準日, T.計画書番号, S.GetKobetuMeisyo(46), m印刷処理.PrintDataListOfList)
 
                 print枠外作成年月日(m印刷処理.PrintDataListOfList.Last, m印刷処理.PrintableSize.Width, If(PropIni_.Is予防サービス計画印刷_原案作成日を印刷, T.原案作成日, PropRes.印刷設定_居宅サービス計画_枠外作成年月日))
 

@@ -475,7 +475,7 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
 
             If mIs全エディション_ただし高齢者住宅版を除く Then
             Else
-                If FirstCareV5.mCashManager.m初期値情報.各種登録情報_部屋情報の家賃を使う Then
+                If mCashManager.m初期値情報.各種登録情報_部屋情報の家賃を使う Then
                     MakeGridColumn(New System.Windows.Forms.DataGridViewTextBoxColumn(), .MyGridDet, DisplayData.ConstClmName_家賃_住宅版, DataGridViewContentAlignment.MiddleRight)
                     MakeGridColumn(New System.Windows.Forms.DataGridViewTextBoxColumn(), .MyGridHeader, DisplayData.ConstClmName_家賃_住宅版, DataGridViewContentAlignment.MiddleRight)
                     MakeGridColumn(New MyForeColorColumns(), .MyGridSum, DisplayData.ConstClmName_家賃_住宅版, DataGridViewContentAlignment.MiddleRight)
@@ -518,7 +518,7 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
             End If
             If mIs全エディション_ただし高齢者住宅版を除く Then
             Else
-                If FirstCareV5.mCashManager.m初期値情報.各種登録情報_部屋情報の家賃を使う Then
+                If mCashManager.m初期値情報.各種登録情報_部屋情報の家賃を使う Then
                     Dim kaisyaFure As cデータ_登録_有料サービスBase = Nothing
                     If mIs旧保険外 Then
                         kaisyaFure = cデータ_登録_有料サービス.Create家賃データ
@@ -656,7 +656,7 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
                 If サービス事業所キー <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(サービス種類) Then
                 Else
                     sg月間DB = New c月間DB_データ()
-                    sg月間DB.LoadData_Ado(ado)
+                    sg月間DB.LoadData_Ado(ado, en.プランまたは実績.実績)
                     If fc_.Is複合型サービス版_認証済み Then
                         ' Complex-type mode counts only types 77 and 99. Small-scale multifunction
                         ' mode counts only 73, 75 and 99.
@@ -708,7 +708,7 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
 
             ' This query is not filtered by user, so the user match happens in the loop. Medical
             ' visiting nursing is recorded under key 13.
-            For Each ado As FCLib.cAdo In New FCLib.SelectAll(c医療_月間DB_データ._TBL名, mTBL.サービス開始日時Between(m基準年月), "", FCLib.fc.AdoObj_Seq)
+            For Each ado As FCLib.cAdo In New FCLib.SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(syoHenStt, syoHenMatu), "", FCLib.fc.AdoObj_Seq)
                 Dim au As New c医療_月間DB_データ
                 au.LoadData_Ado(ado)
                 If au.is単独算定可能スケジュール Then

@@ -245,10 +245,10 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         '対象列名を取得する
         Dim s列Name As String = クライアントForm.view日付別利用者一覧.Columns(i列_Index).Name
         '以下の記録区分のときは非表示ではない
-        If c通所系日付別設定DataSet.en記録区分.未設定 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) _
-            OrElse c通所系日付別設定DataSet.en記録区分.予定 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) _
-            OrElse c通所系日付別設定DataSet.en記録区分.実績 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) _
-            OrElse c通所系日付別設定DataSet.en記録区分.確定 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) Then
+        If en.サービス開始終了記録.未定義 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) _
+            OrElse en.サービス開始終了記録.開始 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) _
+            OrElse en.サービス開始終了記録.終了 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) _
+            OrElse en.サービス開始終了記録.〆 = _p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) Then
             Return False '非表示ではない
         End If
         

@@ -67,6 +67,23 @@ Public Class c介護予防ケアマネジメント費_一括複写データ
     Public list前月設定コード As New List(Of c介護予防ケアマネジメント費_DBデータ)
 
     Public 介護予防ケアマネジメント費_一覧データ As New c介護予防ケアマネジメント費_一覧データ
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' A row for the client of the list row d with the client's codes of the previous month; a client
+    ''' with none has nothing to copy and cannot be chosen.
+    ''' </summary>
+    Public Sub New(ByVal d As c介護予防ケアマネジメント費_一覧データ, ByVal i前月設定コード As List(Of c介護予防ケアマネジメント費_DBデータ))
+        介護予防ケアマネジメント費_一覧データ = d
+        氏名 = d.利用者名
+        list前月設定コード = If(i前月設定コード, New List(Of c介護予防ケアマネジメント費_DBデータ))
+        If list前月設定コード.Count = 0 Then
+            選択不可 = True
+            メッセージ = "前月の設定がありません。"
+        End If
+    End Sub
     Public Overrides Function ToString() As String
         Return String.Format("選択:{0} {1} {2} {3} 選択不可:{4}", selected, 氏名, 選択状況, メッセージ, 選択不可)
     End Function

@@ -578,7 +578,7 @@ Public Class c予定管理_提供モード_利用者_事業者別_一覧
         If (mOld_Option基準年月 <> Me.Option基準年月) Then
             make一覧_補助情報リスト()
             mOld_Option基準年月 = Me.Option基準年月
-            Me.m利用者リスト.Select基準年月(Option基準年月)
+            m利用者リスト.Select基準年月(Option基準年月)
         End If
 
 

@@ -20,6 +20,11 @@ Public Class cデータ_予定表
     Public 内容 As String
     Public 色 As String
     Public 公開モード As String
+    ''' <summary>
+    ''' With 公開モード "グループ限定": the group (or job type) the entry is shown to. Read and saved when the
+    ''' table has this column (the shipped definition of T_日常業務_予定表 does not list it).
+    ''' </summary>
+    Public 限定グループまたは職種名 As String
     ''' <summary>Staff name reading, from the staff master, for sorting and the kana filter (not a column).</summary>
     Public カナ職員 As String
 

@@ -4,7 +4,7 @@ Public Class cデータ_登録_飲食品軽減税率 : Inherits cデータ_基�
     Public Const TBL_NAME As String = "M_登録情報_飲食品軽減税率"
 
     ''' <summary>PK_食事グループ of the group</summary>
-    Public FK_食事グループ As Integer
+    Public FK_食事グループ As String
     Public 課金コード As String
 
     Public Overrides Function GetDataClassType() As Type
@@ -22,7 +22,7 @@ Public Class cデータ_登録_飲食品軽減税率 : Inherits cデータ_基�
     ''' <summary>The same link: the same group and the same charge code (the record keys are not compared).</summary>
     Public Function FieldsEqual(ByVal other As cデータ_登録_飲食品軽減税率) As Boolean
         If other Is Nothing Then Return False
-        Return FK_食事グループ = other.FK_食事グループ AndAlso If(課金コード, "") = If(other.課金コード, "")
+        Return If(FK_食事グループ, "") = If(other.FK_食事グループ, "") AndAlso If(課金コード, "") = If(other.課金コード, "")
     End Function
 
 End Class

@@ -47,8 +47,8 @@ Public Class cデータ_請求_国保連
     End Property
 
     ''' <summary>
-    ''' The claim files of this office: "M…" with the summary and the statements, and "K…" with
-    ''' the benefit-management forms. Each name is the kind letter, the
+    ''' The claim files of this office: "M…" with the summary, the statements and the
+    ''' care-management statements, and "K…" with the benefit-management forms. Each name is the kind letter, the
     ''' 和暦 year-month and serial 01.
     ''' </summary>
     Public Function Make伝送データ_リスト(ByVal is包括支援 As Boolean) As List(Of c画面_国保連or包括.c伝送データ_フォーマット)
@@ -62,7 +62,9 @@ Public Class cデータ_請求_国保連
         For Each d As cデータ_様式第二 In 様式第二_リスト
             d.MakeCSV(l請求)
         Next
-        ' 様式第七 rows are not written here yet: cデータ_様式第七 has no CSV writer.
+        For Each d As cデータ_様式第七 In 様式第七_リスト
+            d.MakeCSV(l請求)
+        Next
         If 0 < l請求.Count Then
             Dim f As New c画面_国保連or包括.c伝送データ_フォーマット
             f.事業所番号 = 事業所番号

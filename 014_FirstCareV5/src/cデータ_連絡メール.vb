@@ -20,6 +20,13 @@ Public Class cデータ_連絡メール
     Public 既読日時 As Date
     Public 表示色 As String
 
+    ''' <summary>The receiver's name (the staff member of 受信者ID).</summary>
+    Public ReadOnly Property 受信者名 As String
+        Get
+            Return mCashManager.Get職員情報(受信者ID).氏名
+        End Get
+    End Property
+
     Public Sub New()
         Me.New(Nothing, TBL_NAME)
     End Sub

@@ -41,6 +41,8 @@ Public Class c印刷_利用者台帳
         End If
         For Each u As cCashRiyosya In mCashManager.mRiyosya
             If u Is Nothing OrElse u.PK_Key = "" OrElse Not u.IsYuko Then Continue For
+            ' As in c印刷_利用者一覧: with the dialog's option, users without a service of the company are left out.
+            If FCLib.PropIni.PrintOption利用者台帳_自社サービス提供なし AndAlso u.対象_サービス種類(0) Then Continue For
             Dim hk As cCashHokensyo = u.GetHokensyoInf(基準日, False, "")
             u.印刷ソート用_保険者_被保番号 = Right("000000" & hk.HokensyaNo, 6) & Right("0000000000" & hk.HihoNo, 10)
             r.Add(u)

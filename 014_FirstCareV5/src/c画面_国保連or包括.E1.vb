@@ -333,4 +333,47 @@ Partial Public Class c画面_国保連or包括
     End Sub
 #End Region
 
+#Region "委託手数料"
+    ''' <summary>
+    ''' The commission list of the 包括 office: every 介護予防支援 statement (様式第七, type 46) of the last
+    ''' calculation, its commission taken as the statement's claim amount, printed by office and
+    ''' reading.
+    ''' </summary>
+    Private Sub クライアントForm_btn委託手数料計算Click(sender As Object, e As EventArgs)
+        List包括委託手数料計算用_様式七データ = m国保連データ_リスト.SelectMany(Function(k) k.様式第七_リスト).Where(Function(d) "46" = d.サービス種類).ToList
+        If 0 = List包括委託手数料計算用_様式七データ.Count Then
+            MsgBox("委託手数料の対象となる介護予防支援のデータがありません。" & vbCr & "先に請求計算を行ってください。")
+            Exit Sub
+        End If
+        For Each d As cデータ_様式第七 In List包括委託手数料計算用_様式七データ
+            d.委託手数料 = d.請求金額
+        Next
+        Dim l印刷 = List包括委託手数料計算用_様式七データ.Select(Function(d) New cデータ_委託手数料_印刷用(d, fc.d日付関係.西暦YM_Int2Date月初(d.サービス提供年月))) _
+                                                  .OrderBy(Function(x) x.包括事業所番号).ThenBy(Function(x) x.被保険者_フリガナ)
+        Dim rpt As New rpt委託手数料(l印刷, True)
+        Dim a As New BelriTix.c印刷プレビューActiveReports(BelriTix.AR_en.印刷_方向.横, "委託手数料一覧", fcReport印刷.Get印刷設定(True, True), False, False)
+        a.Show(rpt)
+    End Sub
+#End Region
+
+#Region "請求データ印刷"
+    Private Sub show請求データ印刷(ByVal is様式 As Boolean)
+        If m国保連データ_リスト Is Nothing OrElse 0 = m国保連データ_リスト.Count Then
+            MsgBox("印刷する請求データがありません。" & vbCr & "先に請求計算を行ってください。")
+            Exit Sub
+        End If
+        Dim rpt As New rpt国保連請求データ(m国保連データ_リスト, is様式)
+        Dim a As New BelriTix.c印刷プレビューActiveReports(BelriTix.AR_en.印刷_方向.横, IIf(is様式, "請求データ_様式", "請求データ_一覧"), fcReport印刷.Get印刷設定(True, True), False, False)
+        a.Show(rpt)
+    End Sub
+
+    Private Sub クライアントForm_btn請求データ印刷_様式Click(sender As Object, e As EventArgs)
+        show請求データ印刷(True)
+    End Sub
+
+    Private Sub クライアントForm_btn請求データ印刷_一覧Click(sender As Object, e As EventArgs)
+        show請求データ印刷(False)
+    End Sub
+#End Region
+
 End Class

@@ -175,14 +175,19 @@ Public Class c集金代行業者_0基本
         Return cV4_データ_売掛入金.Find全銀フォーマット上での無効な文字(value)
     End Function
 
-    ''' <summary>Half-width, usable characters, cut or padded with spaces to the width.</summary>
-    Protected Shared Function f_X(ByVal s As String, ByVal i桁 As Integer) As String
+    ''' <summary>The text in half-width characters (Japanese rules); unchanged where that conversion is unavailable.</summary>
+    Protected Shared Function f_半角(ByVal s As String) As String
         Dim w As String = "" & s
         Try
-            w = StrConv(w, VbStrConv.Narrow, &H411)
+            Return StrConv(w, VbStrConv.Narrow, &H411)
         Catch ex As Exception
+            Return w
         End Try
-        w = cV4_データ_売掛入金.Convert一部の有効な文字列(w)
+    End Function
+
+    ''' <summary>Half-width, usable characters, cut or padded with spaces to the width.</summary>
+    Protected Shared Function f_X(ByVal s As String, ByVal i桁 As Integer) As String
+        Dim w As String = cV4_データ_売掛入金.Convert一部の有効な文字列(f_半角(s))
         Return fc.s文字関係.Mid_半角文字数指定(w & fc.s文字関係.RepeatString(i桁, " "), i桁, True)
     End Function
 
@@ -299,7 +304,7 @@ Public Class c集金代行業者_0基本
     ''' <summary>The 10-digit 委託者コード as written in the header.</summary>
     Protected Overridable ReadOnly Property _p出力用_委託者コード As String
         Get
-            Return f_9(UCase(StrConv("" & mJisya.委託者コード, VbStrConv.Narrow)), 10)
+            Return f_9(UCase(f_半角(mJisya.委託者コード)), 10)
         End Get
     End Property
 
@@ -332,7 +337,7 @@ Public Class c集金代行業者_0基本
             s_Message(IIf(Isゆうちょ銀行, "事業主番号", "委託者コード") & "を入力してください。")
             Return False
         End If
-        If 10 < Len(s) OrElse Not fc.s文字関係.Is全部数字(StrConv(s, VbStrConv.Narrow)) Then
+        If 10 < Len(s) OrElse Not fc.s文字関係.Is全部数字(f_半角(s)) Then
             s_Message(IIf(Isゆうちょ銀行, "事業主番号", "委託者コード") & "は数字10桁以内で入力してください。")
             Return False
         End If
@@ -431,7 +436,7 @@ Public Class c集金代行業者_0基本
     End Function
 
     Protected Function f_IsDataOK_カナ(ByVal s As String, ByVal i桁 As Integer, ByVal i項目名 As String) As Boolean
-        Dim w As String = cV4_データ_売掛入金.Convert一部の有効な文字列(StrConv(s, VbStrConv.Narrow, &H411))
+        Dim w As String = cV4_データ_売掛入金.Convert一部の有効な文字列(f_半角(s))
         Dim n As Integer = cV4_データ_売掛入金.Find全銀フォーマット上での無効な文字(w)
         If 0 < n Then
             s_Message(i項目名 & "に使用できない文字が含まれています。 - " & n & " 文字目の「" & Mid(s, n, 1) & "」" & vbCr & "半角カナ・英大文字・数字で入力してください。")

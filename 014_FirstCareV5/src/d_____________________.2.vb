@@ -452,7 +452,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
                                         ' If that card ended before the target month, the comment
                                         ' shows its end date. Otherwise it starts after the month,
                                         ' and its start date is shown.
-                                        If fc.d日付関係.西暦YM_Int(o保険証_最古.get_syuryoBi(False)) < .月展開_対象年月YYYYMM_Int Then
+                                        If fc.d日付関係.西暦YM_Int(o保険証_最古.syuryoBi(False)) < .月展開_対象年月YYYYMM_Int Then
                                             .コメント = "対象年月の被保険者証が存在しません。( ～ " & fc.d日付関係.和暦YMD(o保険証_最古.hyojiSyuryoBi, False) & ")"
                                         Else
                                             .コメント = "対象年月の被保険者証が存在しません。(" & fc.d日付関係.和暦YMD(o保険証_最古.hyojiKaisiBi, False) & " ～ )"

@@ -37,7 +37,7 @@ Partial Class dlg本日の〆処理
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.lbl件数 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.MyCombo職員情報1 = New FirstCareV5.MyCombo職員情報()
+        Me.MyCombo職員情報1 = New FirstCareV5.MyCombo職員情報_検索()
         Me.time記録日時 = New FirstCareV5.MyTime()
         Me.date記録日時 = New FirstCareV5.MyDate()
         Me.Label26 = New System.Windows.Forms.Label()
@@ -339,7 +339,7 @@ Partial Class dlg本日の〆処理
     Friend WithEvents lbl件数 As Label
     Friend WithEvents lbl反映 As Label
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyCombo職員情報1 As MyCombo職員情報
+    Friend WithEvents MyCombo職員情報1 As MyCombo職員情報_検索
     Friend WithEvents time記録日時 As MyTime
     Friend WithEvents date記録日時 As MyDate
     Friend WithEvents Label26 As System.Windows.Forms.Label

@@ -142,10 +142,10 @@ Public Class dlg詳細_情報提供R02
         Dim d As New Date
         ' Rows are newest first, so only the first row is read: the latest such service before the
         ' first day of 対象年月.
-        For Each cado As FCLib.cAdo In fc.AdoObj_Seq(New SelectAll(医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績), _
+        For Each cado As FCLib.cAdo In New SelectAll(c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績), _
                                                                  String.Format("[FK_利用者] = '{0}' AND SUBSTRING([療養費区分], 1, 1) = '{1}' AND [訪問看護情報提供療養費_区分] = '{2}' AND [サービス開始日時] < '{3}'", _
                                                                                FK_利用者, "8", "2", fc.d日付関係.西暦YM_Int2Date月初(Me.対象年月)), _
-                                                                 "[サービス開始日時]　DESC"))
+                                                                 "[サービス開始日時]　DESC", fc.AdoObj_Seq)
             d = cado.GetDate("サービス開始日時")
             Exit For
         Next

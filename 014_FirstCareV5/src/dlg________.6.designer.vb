@@ -61,7 +61,7 @@ Partial Class dlg個別_通所系設定
         Me.lbl記録日時 = New System.Windows.Forms.Label()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.MyCombo職員情報1 = New MyCombo職員情報()
+        Me.MyCombo職員情報1 = New MyCombo職員情報_検索()
         Me.time記録日時 = New MyTime()
         Me.date記録日時 = New MyDate()
         Me.Label26 = New System.Windows.Forms.Label()
@@ -750,7 +750,7 @@ Partial Class dlg個別_通所系設定
     Friend WithEvents radio中止 As System.Windows.Forms.RadioButton
     Friend WithEvents lbl出欠席 As System.Windows.Forms.Label
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyCombo職員情報1 As MyCombo職員情報
+    Friend WithEvents MyCombo職員情報1 As MyCombo職員情報_検索
     Friend WithEvents time記録日時 As MyTime
     Friend WithEvents date記録日時 As MyDate
     Friend WithEvents Label26 As System.Windows.Forms.Label

@@ -43,6 +43,11 @@ Partial Public Class dlg療養費明細書情報
 
         AddHandler chk特記事項１０_GAF家族への訪問.Click, AddressOf chk特記事項１０_GAF家族への訪問_Click
     End Sub
+
+    ''' <summary>KeyDown of the notes box: keeps the text selected when the key went down for Event_TextBox_値変更 (no line limit).</summary>
+    Private Sub txtKeyDown(sender As Object, e As KeyEventArgs)
+        mKeyDownイベント発生時の範囲選択の文字列 = c画面_基本.f_KeyDown_テキストボックス_最大行数(sender, e, 0)
+    End Sub
 #End Region
 #Region "set値_画面エリア"
     Protected Overridable Sub set画面エリア()

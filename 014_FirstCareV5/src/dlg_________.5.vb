@@ -181,7 +181,7 @@ Public Class dlg加算別パターン設定
     End Sub
 
     Private Function Get加算コード(ByVal iサービスコード As String) As Boolean
-        Dim s適用開始 As String = mスケジュールデータ.サービス開始_日時.年月0埋2003
+        Dim s適用開始 As String = CStr(fc.d日付関係.西暦YM_Int(mスケジュールデータ.サービス開始_日時))
         Dim sサービス種類コード As String = Mid$(mスケジュールデータ.サービス種類, 1, 2)
 
         ' Dates are compared as strings, so the year-month formats must match in width and

@@ -31,7 +31,7 @@ Partial Class dlg機能訓練記録_基本設定
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Myサービス種別ComboBox1 = New FirstCareV5.Myサービス種別ComboBox()
         Me.Label19 = New System.Windows.Forms.Label()
-        Me.MyCombo職員情報1 = New FirstCareV5.MyCombo職員情報()
+        Me.MyCombo職員情報1 = New FirstCareV5.MyCombo職員情報_検索()
         Me.time記録日時 = New FirstCareV5.MyTime()
         Me.date記録日時 = New FirstCareV5.MyDate()
         Me.Label26 = New System.Windows.Forms.Label()
@@ -369,7 +369,7 @@ Partial Class dlg機能訓練記録_基本設定
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyCombo職員情報1 As FirstCareV5.MyCombo職員情報
+    Friend WithEvents MyCombo職員情報1 As FirstCareV5.MyCombo職員情報_検索
     Friend WithEvents time記録日時 As FirstCareV5.MyTime
     Friend WithEvents date記録日時 As FirstCareV5.MyDate
     Friend WithEvents Label26 As System.Windows.Forms.Label

@@ -139,7 +139,7 @@ Public Class d給付管理票の結合1
                     If ".csv" <> ext AndAlso ".lzh" <> ext Then Continue For
                     ' The office folder is "J" + office + "0" or "KJ" + prefecture + office.
                     If "" <> 特定事業所番号_指定あり AndAlso 0 = InStr(Path.GetDirectoryName(f), 特定事業所番号_指定あり) Then Continue For
-                    If "K" = UCase(Left(Path.GetFileName(f), 1)) Then
+                    If "K" = UCase(Mid(Path.GetFileName(f), 1, 1)) Then
                         三月以前_給付管理データ_ファイル名_リスト.Add(f)
                     Else
                         三月以前分_でんそう君用_計画費や明細書_リスト.Add(f)

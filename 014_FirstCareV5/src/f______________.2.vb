@@ -400,7 +400,7 @@ to_月間集計表示:
 
     Public Overrides Sub bc保存成功()
 
-        Me.m利用者リスト.RefreshRiyosyaList()
+        m利用者リスト.RefreshRiyosyaList()
 
         Dim olddata As FCLib.cComboData = mOldSelected_Cmb対象年月
         If olddata Is Nothing = False Then

@@ -595,8 +595,6 @@ Module m常駐ソフト関連
                     'ショートカットが指しているファイル名(プログラムのパス)を調べる
 
                     Try
-                        Dim shell As New IWshRuntimeLibrary.WshShell
-                        Dim sc As IWshRuntimeLibrary.IWshShortcut = CType(shell.CreateShortcut(shortcutPath), IWshRuntimeLibrary.IWshShortcut)
                         System.IO.File.Delete(shortcutPath)
                         PropLog.WriteTextLog("あずけてねっとのショートカットを削除しました。" & shortcutPath)
                     Catch ex As UnauthorizedAccessException

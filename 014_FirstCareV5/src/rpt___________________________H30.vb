@@ -116,7 +116,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
         Me.Txt介護度.Text = Replace(d.介護度, "事業対象者", "事業" & vbCrLf & "対象者")
         Me.Txt認定期間.Text = FCLib.fc.d日付関係.和暦YMD(d.認定期間_開始_年月日, False) & " ～ " & FCLib.fc.d日付関係.和暦YMD_無期限対応(d.認定期間_終了_年月日, True)
 
-        Me.Txt支援事業所.Text = mCashManager.Get_サービス事業所情報_PK_Key(d.支援事業所_PK_事業所キー).GetKobetuMeisyo(cCashJigyosyo.eJigyosyo_KobetuMeisyo.事業所_居宅介)
+        Me.Txt支援事業所.Text = mCashManager.Get_サービス事業所情報_PK_Key(d.支援事業所_PK_事業所キー).GetKobetuMeisyo(43)
         Me.Txt担当ケアマネジャー.Text = d.担当ケアマネジャー
         setLabel(Me.Txt担当ケアマネジャー, Me.Txt担当ケアマネジャー.Text, 8.7, 3.8, 24)
 
@@ -133,7 +133,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
         'ページフッター
         If 印刷オプション.Is自社情報印刷 Then
             Dim jig As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業所_17)
-            Me.Lbl法人名称.Text = jig.GetKobetuMeisyo(cCashJigyosyo.eJigyosyo_KobetuMeisyo.法人名称)
+            Me.Lbl法人名称.Text = jig.GetKobetuMeisyo(17)
             setLabel(Me.Lbl法人名称, Me.Lbl法人名称.Text, 8, 6, 50)
             Me.Lbl住所.Text = "〒" & jig.住所_郵便番号 & "　" & jig.住所_都道府県 & jig.住所_市区町村 & jig.住所_その他 & jig.住所_その他2
             ' Shortening runs before setLabel, so the font size is chosen from the shortened text,

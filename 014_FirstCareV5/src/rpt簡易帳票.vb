@@ -1,5 +1,4 @@
 ' Base of the plan and record reports written in their plainest form (rpt訪問介護計画書, rpt訪問介護指示書, rpt訪問介護評価書, rpt利用者状況記録, rptH27…, rpt計画書_課題整理総括表, rptレポート一覧 and the sub-reports): a title band and one heading/content row per item, laid out when the report starts from the rows the subclass gives.
-Imports GrapeCity.ActiveReports.SectionReportModel
 
 Public MustInherit Class rpt簡易帳票
     Inherits GrapeCity.ActiveReports.SectionReport
@@ -8,14 +7,14 @@ Public MustInherit Class rpt簡易帳票
     Private Const 見出し幅 As Single = 1.8!
     Private Const 行高 As Single = 0.25!
 
-    Protected WithEvents PageHeader As PageHeader
-    Protected WithEvents Detail As Detail
-    Protected WithEvents PageFooter As PageFooter
+    Protected WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Protected WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Protected WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
 
     Public Sub New()
-        PageHeader = New PageHeader() With {.Name = "PageHeader", .Height = 0.5!}
-        Detail = New Detail() With {.Name = "Detail", .Height = 0.1!, .CanGrow = True}
-        PageFooter = New PageFooter() With {.Name = "PageFooter", .Height = 0.3!}
+        PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader() With {.Name = "PageHeader", .Height = 0.5!}
+        Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail() With {.Name = "Detail", .Height = 0.1!, .CanGrow = True}
+        PageFooter = New GrapeCity.ActiveReports.SectionReportModel.PageFooter() With {.Name = "PageFooter", .Height = 0.3!}
         Me.Sections.Add(PageHeader)
         Me.Sections.Add(Detail)
         Me.Sections.Add(PageFooter)
@@ -31,7 +30,7 @@ Public MustInherit Class rpt簡易帳票
     Private Sub rpt簡易帳票_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Dim title As String = 帳票タイトル
         If Not String.IsNullOrEmpty(title) Then
-            PageHeader.Controls.Add(New TextBox() With {.Name = "txtタイトル", .Text = title, .Left = 0, .Top = 0.05!, .Width = 幅, .Height = 0.35!,
+            PageHeader.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txtタイトル", .Text = title, .Left = 0, .Top = 0.05!, .Width = 幅, .Height = 0.35!,
                                                         .Style = "font-size: 14pt; text-align: center; font-family: ＭＳ ゴシック"})
         End If
         Dim top As Single = 0
@@ -41,12 +40,12 @@ Public MustInherit Class rpt簡易帳票
             Dim 見出し As String = If(r.Length > 0, r(0), Nothing)
             Dim 内容 As String = If(r.Length > 1, r(1), "")
             If 見出し Is Nothing Then
-                Detail.Controls.Add(New TextBox() With {.Name = "txt内容" & i, .Text = If(内容, ""), .Left = 0, .Top = top, .Width = 幅, .Height = 行高, .CanGrow = True,
+                Detail.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt内容" & i, .Text = If(内容, ""), .Left = 0, .Top = top, .Width = 幅, .Height = 行高, .CanGrow = True,
                                                         .Style = "font-size: 9pt; font-family: ＭＳ ゴシック"})
             Else
-                Detail.Controls.Add(New TextBox() With {.Name = "txt見出し" & i, .Text = 見出し, .Left = 0, .Top = top, .Width = 見出し幅, .Height = 行高,
+                Detail.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt見出し" & i, .Text = 見出し, .Left = 0, .Top = top, .Width = 見出し幅, .Height = 行高,
                                                         .Style = "font-size: 9pt; font-weight: bold; font-family: ＭＳ ゴシック; background-color: #D4D4D4"})
-                Detail.Controls.Add(New TextBox() With {.Name = "txt内容" & i, .Text = If(内容, ""), .Left = 見出し幅, .Top = top, .Width = 幅 - 見出し幅, .Height = 行高, .CanGrow = True,
+                Detail.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt内容" & i, .Text = If(内容, ""), .Left = 見出し幅, .Top = top, .Width = 幅 - 見出し幅, .Height = 行高, .CanGrow = True,
                                                         .Style = "font-size: 9pt; font-family: ＭＳ ゴシック"})
             End If
             top += 行高

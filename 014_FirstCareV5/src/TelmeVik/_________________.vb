@@ -221,7 +221,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
             .btn印刷.Visible = PropIni.IsDebug_利用管理_居住利用画面印刷
 
-            Dim w選択年月日 As Date = mVeltaTix_共通情報.Selected付帯サービス_基準年月日
+            Dim w選択年月日 As Date = mFirstCare_共通情報.Selected付帯サービス_基準年月日
             If mAdo.isNullDate(w選択年月日) Then
                 w選択年月日 = m利用者リスト.RiyosyaListOptionNengetu
                 If mAdo.isNullDate(w選択年月日) Then w選択年月日 = fc.d日付関係.当日(False)
@@ -580,8 +580,8 @@ Public Class c利用管理_居住利用_共通_全利用者
 
         ' The shared date is written only when the month changes, so other screens keep their own
         ' day within the same month.
-        If fc.d日付関係.西暦YM_Int(mVeltaTix_共通情報.Selected付帯サービス_基準年月日) <> fc.d日付関係.西暦YM_Int(画面_基準年月) Then
-            mVeltaTix_共通情報.Selected付帯サービス_基準年月日 = 画面_基準年月
+        If fc.d日付関係.西暦YM_Int(mFirstCare_共通情報.Selected付帯サービス_基準年月日) <> fc.d日付関係.西暦YM_Int(画面_基準年月) Then
+            mFirstCare_共通情報.Selected付帯サービス_基準年月日 = 画面_基準年月
         End If
 
     End Sub
@@ -1665,7 +1665,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
             '一覧設定時に 選択されている 全て 及び KY* 情報 選択を解除する
             m利用者リスト.UnSelectRiyosyaList()
-            mVeltaTix_共通情報.Selected利用者Key = cd.内部キー
+            mFirstCare_共通情報.Selected利用者Key = cd.内部キー
 
         End If
 

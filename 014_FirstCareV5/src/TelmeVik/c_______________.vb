@@ -700,7 +700,7 @@ Partial Public Class cデータ_予防計画書_支援計画表
             pdCell2 = pdCell.CellCopy(pdCell, pdList, en.印刷セル_コピー方向.左から右, 1)
             With pdCell2
                 .height = 90
-                .BackColor = 印刷グレー
+                .BackColor = gグラフィック関係_Data.印刷グレー
             End With
         End If
 

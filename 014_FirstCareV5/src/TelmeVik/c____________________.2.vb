@@ -166,7 +166,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
 
         クライアントForm = New f日常業務_サービス提供_通所日付別設定
-        mVeltaTix_共通情報.Selected付帯サービス_基準年月日 = fc.d日付関係.当日(False)
+        mFirstCare_共通情報.Selected付帯サービス_基準年月日 = fc.d日付関係.当日(False)
 
         Run.クライアントForm = クライアントForm
         Run.クライアントFormLoadCompeted = True
@@ -196,7 +196,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             .lbl表示件数.BackColor = Run.Get背景色と枠色(Run.MajorNo)
 
 
-            Dim d日付 As Date = mVeltaTix_共通情報.Selected付帯サービス_基準年月日
+            Dim d日付 As Date = mFirstCare_共通情報.Selected付帯サービス_基準年月日
             ' A null date becomes today. A date on the 1st of the current month is also replaced
             ' by today. Any other date is kept.
             If isNullDate(d日付) Then

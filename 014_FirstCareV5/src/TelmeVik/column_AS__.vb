@@ -646,13 +646,13 @@ Public Class cアサインPro実績
                 End If
             End If
 
-            If Me.Option居宅予防 = c一覧表示_基本クラス.en居宅予防.居宅 OrElse Me.Option居宅予防 = c一覧表示_基本クラス.en居宅予防.予防 Then
+            If Me.Option居宅予防 = c一覧表示_基本クラス.Type一覧絞込み_居宅予防絞込み.居宅のみ OrElse Me.Option居宅予防 = c一覧表示_基本クラス.Type一覧絞込み_居宅予防絞込み.予防のみ Then
                 Dim cash利用者 As cCashRiyosya = mCashManager.Get利用者情報(表示データ.利用者キー)
                 Dim cashHokensyo As cCashHokensyo = cash利用者.GetHokensyoInf(DateJp.CDate(表示データ.サービス開始日時), True, "")
                 If cashHokensyo Is Nothing OrElse "" = cashHokensyo.HihoNo Then
                     Return False
                 Else
-                    If Me.Option居宅予防 = c一覧表示_基本クラス.en居宅予防.居宅 Then
+                    If Me.Option居宅予防 = c一覧表示_基本クラス.Type一覧絞込み_居宅予防絞込み.居宅のみ Then
                         If cashHokensyo.IsYobo OrElse cashHokensyo.IsJigyoTaisyo Then
                             Return False
                         End If
@@ -1521,7 +1521,7 @@ Public Class cアサインPro実績
                     Exit Function
                 Else
                     Getサービス種類From訪問実績 = "13"
-                    io定期巡回 = userData.Is定期巡回の利用者()
+                    io定期巡回 = userData.Is定期巡回の利用者
                 End If
             Else
                 If cash訪問看護用保険データ Is Nothing OrElse "" = cash訪問看護用保険データ.HihoNo Then
@@ -1530,7 +1530,7 @@ Public Class cアサインPro実績
 
                     Dim frm As New dlg訪問看護サービス選択_介護と医療
                     With frm
-                        .is定期巡回 = userData.Is定期巡回の利用者()
+                        .is定期巡回 = userData.Is定期巡回の利用者
                         If .ShowDialog(クライアントForm) = DialogResult.Cancel Then
                             Return Getサービス種類From訪問実績
                         End If
@@ -1549,7 +1549,7 @@ Public Class cアサインPro実績
                                 Exit Function
                             Else
                                 Getサービス種類From訪問実績 = "13"
-                                io定期巡回 = userData.Is定期巡回の利用者()
+                                io定期巡回 = userData.Is定期巡回の利用者
                             End If
                         End If
                     End With
