@@ -103,12 +103,12 @@ Public Module PropIni
         End Set
     End Property
 
-        Public Property PrintOption個人情報印刷抑止_計画書_アセスメント等 As String
+        Public Property PrintOption個人情報印刷抑止_計画書_アセスメント等 As en.印刷_セキュリティ考慮
             Get
-                Return GetString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等")
+                Return CType(GetInt("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等"), en.印刷_セキュリティ考慮)
             End Get
-            Set(value As String)
-                SetString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等", value)
+            Set(value As en.印刷_セキュリティ考慮)
+                SetString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等", CInt(value).ToString())
             End Set
         End Property
         Public Property 計画書_居宅_署名欄 As Integer
@@ -138,12 +138,12 @@ Public Module PropIni
                 SetBool("計画書", "予防_支援計画フォント大", value)
             End Set
         End Property
-        Public Property PrintOption個人情報印刷抑止 As Boolean
+        Public Property PrintOption個人情報印刷抑止 As en.印刷_セキュリティ考慮
             Get
-                Return GetBool("印刷オプション", "個人情報印刷抑止")
+                Return CType(GetInt("印刷オプション", "個人情報印刷抑止"), en.印刷_セキュリティ考慮)
             End Get
-            Set(value As Boolean)
-                SetBool("印刷オプション", "個人情報印刷抑止", value)
+            Set(value As en.印刷_セキュリティ考慮)
+                SetString("印刷オプション", "個人情報印刷抑止", CInt(value).ToString())
             End Set
         End Property
         Public Property IsDebug_各種年月コンボ延長月数 As Integer
@@ -1430,12 +1430,15 @@ Public Module PropIni
         Public Function Get請求_選択色() As Color
             Return GetColor("色", "請求_選択色", Color.LightSkyBlue)
         End Function
-        Public Property IsDebug_利用者請求書_医療費控除対象者チェック_最終対象年月 As Boolean
+        ''' <summary>A debug end month for the 医療費控除 check; Date.MinValue (no date) when not set.</summary>
+        Public Property IsDebug_利用者請求書_医療費控除対象者チェック_最終対象年月 As Date
             Get
-                Return GetBool("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月")
+                Dim d As Date
+                If Date.TryParse(GetString("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月"), d) Then Return d
+                Return Date.MinValue
             End Get
-            Set(value As Boolean)
-                SetBool("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月", value)
+            Set(value As Date)
+                SetString("Debug", "利用者請求書_医療費控除対象者チェック_最終対象年月", If(mAdo.isNullDate(value), "", value.ToString("yyyy/MM/dd")))
             End Set
         End Property
         Public Property Is連絡メール_30日以前の送信メールを表示しない As Boolean

@@ -22,7 +22,7 @@ Public Module PropRes
     Public Property DlgPrintAmikake As Integer
     Public Property Is小多機能サービス種別表示 As Boolean
     Public Property SQL_DbName As String
-    Public Property IsDlgPrintSecretType As Boolean
+    Public Property IsDlgPrintSecretType As en.印刷_セキュリティ考慮
     Public Property DlgPrintBy1CopyByJigyosyo As Boolean
     Public Property DlgPrintJissekiItiran17 As Boolean
     Public Property IsSQL_Server_ログイン成功 As Boolean
