@@ -261,12 +261,12 @@ Public Module PropIni
                 SetBool("Debug", "その他情報タブ表示", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_要介護度_文字 As Boolean
+        Public Property CSV出力_実績データ_要介護度_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_要介護度_文字")
+                Return GetString("CSV出力", "実績データ_要介護度_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_要介護度_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_要介護度_文字", value)
             End Set
         End Property
         Public Property 支援経過記録_表示順 As Integer
@@ -1203,44 +1203,44 @@ Public Module PropIni
                 SetBool("通所介護サービス計画", "帳票種類_機能訓練その他", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_利用者有効性_文字 As Boolean
+        Public Property CSV出力_実績データ_利用者有効性_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_利用者有効性_文字")
-            End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_利用者有効性_文字", value)
-            End Set
-        End Property
-        Public Property CSV出力_実績データ_性別_文字 As Boolean
-            Get
-                Return GetBool("CSV出力", "実績データ_性別_文字")
-            End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_性別_文字", value)
-            End Set
-        End Property
-        Public Property CSV出力_実績データ_ソート1_ソート順 As String
-            Get
-                Return GetString("CSV出力", "実績データ_ソート1_ソート順")
+                Return GetString("CSV出力", "実績データ_利用者有効性_文字")
             End Get
             Set(value As String)
-                SetString("CSV出力", "実績データ_ソート1_ソート順", value)
+                SetString("CSV出力", "実績データ_利用者有効性_文字", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート2_ソート順 As String
+        Public Property CSV出力_実績データ_性別_文字 As String
             Get
-                Return GetString("CSV出力", "実績データ_ソート2_ソート順")
+                Return GetString("CSV出力", "実績データ_性別_文字")
             End Get
             Set(value As String)
-                SetString("CSV出力", "実績データ_ソート2_ソート順", value)
+                SetString("CSV出力", "実績データ_性別_文字", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート3_ソート順 As String
+        Public Property CSV出力_実績データ_ソート1_ソート順 As en.ソート順
             Get
-                Return GetString("CSV出力", "実績データ_ソート3_ソート順")
+                Return CType(GetInt("CSV出力", "実績データ_ソート1_ソート順"), en.ソート順)
             End Get
-            Set(value As String)
-                SetString("CSV出力", "実績データ_ソート3_ソート順", value)
+            Set(value As en.ソート順)
+                SetString("CSV出力", "実績データ_ソート1_ソート順", CInt(value).ToString())
+            End Set
+        End Property
+        Public Property CSV出力_実績データ_ソート2_ソート順 As en.ソート順
+            Get
+                Return CType(GetInt("CSV出力", "実績データ_ソート2_ソート順"), en.ソート順)
+            End Get
+            Set(value As en.ソート順)
+                SetString("CSV出力", "実績データ_ソート2_ソート順", CInt(value).ToString())
+            End Set
+        End Property
+        Public Property CSV出力_実績データ_ソート3_ソート順 As en.ソート順
+            Get
+                Return CType(GetInt("CSV出力", "実績データ_ソート3_ソート順"), en.ソート順)
+            End Get
+            Set(value As en.ソート順)
+                SetString("CSV出力", "実績データ_ソート3_ソート順", CInt(value).ToString())
             End Set
         End Property
         Public Property IsDebug_週間プランから週間計画 As Boolean
@@ -1640,12 +1640,12 @@ Public Module PropIni
                 SetBool("CSV出力", "実績データ_保険者_有無", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_保険者_文字 As Boolean
+        Public Property CSV出力_実績データ_保険者_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_保険者_文字")
+                Return GetString("CSV出力", "実績データ_保険者_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_保険者_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_保険者_文字", value)
             End Set
         End Property
         Public Property CSV出力_実績データ_利用者_有無 As Boolean
@@ -1656,12 +1656,12 @@ Public Module PropIni
                 SetBool("CSV出力", "実績データ_利用者_有無", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_利用者_文字 As Boolean
+        Public Property CSV出力_実績データ_利用者_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_利用者_文字")
+                Return GetString("CSV出力", "実績データ_利用者_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_利用者_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_利用者_文字", value)
             End Set
         End Property
         Public Property CSV出力_実績データ_性別_有無 As Boolean
@@ -1680,36 +1680,36 @@ Public Module PropIni
                 SetBool("CSV出力", "実績データ_事業所_有無", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_事業所_文字 As Boolean
+        Public Property CSV出力_実績データ_事業所_文字 As String
             Get
-                Return GetBool("CSV出力", "実績データ_事業所_文字")
+                Return GetString("CSV出力", "実績データ_事業所_文字")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_事業所_文字", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_事業所_文字", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート1_フィールド名 As Boolean
+        Public Property CSV出力_実績データ_ソート1_フィールド名 As String
             Get
-                Return GetBool("CSV出力", "実績データ_ソート1_フィールド名")
+                Return GetString("CSV出力", "実績データ_ソート1_フィールド名")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_ソート1_フィールド名", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_ソート1_フィールド名", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート2_フィールド名 As Boolean
+        Public Property CSV出力_実績データ_ソート2_フィールド名 As String
             Get
-                Return GetBool("CSV出力", "実績データ_ソート2_フィールド名")
+                Return GetString("CSV出力", "実績データ_ソート2_フィールド名")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_ソート2_フィールド名", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_ソート2_フィールド名", value)
             End Set
         End Property
-        Public Property CSV出力_実績データ_ソート3_フィールド名 As Boolean
+        Public Property CSV出力_実績データ_ソート3_フィールド名 As String
             Get
-                Return GetBool("CSV出力", "実績データ_ソート3_フィールド名")
+                Return GetString("CSV出力", "実績データ_ソート3_フィールド名")
             End Get
-            Set(value As Boolean)
-                SetBool("CSV出力", "実績データ_ソート3_フィールド名", value)
+            Set(value As String)
+                SetString("CSV出力", "実績データ_ソート3_フィールド名", value)
             End Set
         End Property
         Public Property IsDebug_New居住サービス仕様 As Boolean

@@ -403,7 +403,9 @@ Partial Class c予定管理_スケジュール画面
                 ._MyDayHeight = h
 
 
-                .LoadData(monthList.Where(Function(p) p.s内容 <> enスケジュール_内容.計画または予定_短期入所 Or p.s内容 <> enスケジュール_内容.計画_短期入所).ToList)
+                ' The first commit filtered with "not short-stay plan Or not short-stay plan-or-schedule", which
+                ' every schedule meets, so the calendar gets the whole list.
+                .LoadData(monthList.ToList)
 
                 ._Myエラー月表示 = m請求計算情報.Is保険証期限切れ
 

@@ -388,7 +388,7 @@ to_月間集計表示:
 
         Dim dbデータ As cCashRiyosya = mCashManager.Get利用者情報(PK_Key)
         With Me.クライアントForm
-            Me.m利用者パネル情報.Set利用者パネル情報(.My利用者パネル1, dbデータ, m請求計算情報.請求年月_月初)
+            m利用者パネル情報.Set利用者パネル情報(.My利用者パネル1, dbデータ, m請求計算情報.請求年月_月初)
 
             Call dispBtnターミナルケア算定()
 
