@@ -1436,9 +1436,13 @@ Namespace en
             実績 = 2
             プラン = 3
         End Enum
-        Public Enum 介護
-            訪問介護看護費区分 = 0
-        End Enum
+        Public Class 介護
+            ' The 定期巡回・随時対応型訪問介護看護費 classes as the 76 screen numbers them (1: Ⅰ(1), 2: Ⅰ(2), 3: Ⅱ);
+            ' Ⅰ(2) is the one with 訪問看護サービス.
+            Public Enum 訪問介護看護費区分
+                訪問看護 = 2
+            End Enum
+        End Class
         Public Enum 請求_CSV出力_タイプ
             計画表Csv出力 = 0
             サービス提供Csv出力 = 1

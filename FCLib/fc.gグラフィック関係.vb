@@ -6,6 +6,9 @@ Public Structure g3D_Data
     Public 明影色 As Color
     Public 暗影色 As Color
     Public Isグラデーション As Boolean
+    ' The gradient's start and end colours; when not given, the gradient runs from 明影色 to 表面色.
+    Public 開始_暗影色 As Color
+    Public 終了_明影色 As Color
     ''' <summary>Pressed look: the dark edge on the top and left.</summary>
     Public Is凹み As Boolean
     Public 文字列 As String
@@ -46,7 +49,7 @@ Namespace fc
             Public Shared Sub draw3D矩形(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal d3 As g3D_Data)
                 Dim r As New Rectangle(x1, y1, Math.Max(0, x2 - x1), Math.Max(0, y2 - y1))
                 If d3.Isグラデーション Then
-                    draw四角形_グラデーション(g, x1, y1, x2, y2, d3.明影色, d3.表面色)
+                    draw四角形_グラデーション(g, x1, y1, x2, y2, If(d3.開始_暗影色.IsEmpty, d3.明影色, d3.開始_暗影色), If(d3.終了_明影色.IsEmpty, d3.表面色, d3.終了_明影色))
                 Else
                     Using b As New SolidBrush(d3.表面色)
                         g.FillRectangle(b, r)
@@ -118,6 +121,23 @@ Namespace fc
                         g.DrawLine(If(p2.Y < p1.Y OrElse (p2.Y = p1.Y AndAlso p2.X > p1.X), pl, pd), p1, p2)
                     Next
                 End Using
+            End Sub
+
+            ''' <summary>A four-point button with its caption (is文字列表示) and its lit/shaded edges (is枠線);
+            ''' font, when given, replaces the caption's font. The two flags' meaning is chosen: no file says more.</summary>
+            Public Shared Sub draw3D多角形_ボタン(ByVal g As Graphics, ByVal p1 As Point, ByVal p2 As Point, ByVal p3 As Point, ByVal p4 As Point, ByVal d3 As g3D_Data, ByVal is文字列表示 As Boolean, ByVal is枠線 As Boolean, ByVal font As Font)
+                Dim points As Point() = {p1, p2, p3, p4}
+                If is枠線 Then
+                    draw3D多角形_ボタン(g, points, d3)
+                Else
+                    Using b As New SolidBrush(d3.表面色)
+                        g.FillPolygon(b, points)
+                    End Using
+                End If
+                If Not is文字列表示 Then Exit Sub
+                If font IsNot Nothing Then d3.文字フォント = font
+                Dim x1 As Integer = points.Min(Function(p) p.X), y1 As Integer = points.Min(Function(p) p.Y)
+                DrawCaption(g, x1, y1, points.Max(Function(p) p.X), points.Max(Function(p) p.Y), d3)
             End Sub
 
             ''' <summary>The caption position for a ContentAlignment number (0 is centred).</summary>

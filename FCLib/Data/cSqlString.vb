@@ -57,6 +57,11 @@ Partial Public Class cSqlString
     Return mValues.IndexOf(value)
   End Function
 
+  ''' <summary>The item itself when it is in the list, else "".</summary>
+  Public Function Find(ByVal value As String) As String
+    Return If(IsFind(value), value, "")
+  End Function
+
   Public Function IsFind(ByVal value As String) As Boolean
     Return 0 <= mValues.IndexOf(value)
   End Function
