@@ -1131,4 +1131,11 @@ Module PropIni_
             FCLib.PropIni.SetString("印刷オプション", "訪問介護指示書_利用者情報基本項目のみ", str, "firstCare.ini")
         End Set
     End Property
+    ''' <summary>
+    ''' The service type preset for the small-multifunction user filter (11 訪問, 13 看護, 15 通い, 21 宿泊), or 0
+    ''' for none. No file fixes where it is kept: the plainest choice, firstCare.ini [サービス種類] 初期セット, is read.
+    ''' </summary>
+    Public Function Getサービス種類_初期セット() As Integer
+        Return FCLib.PropIni.GetInt("サービス種類", "初期セット", "firstCare.ini")
+    End Function
 End Module

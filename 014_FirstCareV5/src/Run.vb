@@ -11,6 +11,8 @@ Module Run
     Public 事業所リストForm As f事業所リスト
     Public 用具貸与リストForm As f用具貸与リスト
     Public Isクローズボタン押下 As Boolean
+    ''' <summary>Set True by a screen once it has started normally, so that its data is also saved when FirstCare ends (no reader yet).</summary>
+    Public ProcessEndIsDataSave As Boolean
     ''' <summary>True once the start-up version check has run; the notice page is then not loaded (ShowMIB).</summary>
     Public Is起動時アップデートチェック済み As Boolean = False
     Public Is利用者リスト_メインフレームと連動 As Boolean

@@ -8,6 +8,7 @@ Public Class TransTextbox
     Inherits System.Windows.Forms.UserControl
 
     Friend WithEvents TextBox1 As New TextBox
+    Friend ToolTip1 As New ToolTip
     Private m行数 As Integer = 1
     Private mグループ最大行数 As Integer = 0
     Private m入力行数 As Integer = 0

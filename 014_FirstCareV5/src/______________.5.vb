@@ -582,7 +582,7 @@ Partial Public Class c予定管理_スケジュール画面
                 If String.IsNullOrEmpty(.PK_単位数管理) Then
                     ' An empty PK is filled from 行継続チェック用キー_String using the client's simei
                     ' from the cache.
-                    .PK_単位数管理 = .行継続チェック用キー_String(cash_prev.simei)
+                    .PK_単位数管理 = .New_PK_単位数管理(cash_prev.simei)
                 End If
 
 

@@ -58,7 +58,7 @@ Public Class c記録系データ_日常業務_報告連絡
     Public Sub Print報告連絡(arg印刷事業所名称 As String, ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)))
 
         '１レコードの印刷行のリスト
-        Dim PointListOfList As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim PointListOfList As New List(Of List(Of m印刷処理.c複数行))
         '１レコードの印刷行　作業用
         Dim PointList As New List(Of m印刷処理.c複数行)
         'カラム毎の位置 作業用

@@ -587,4 +587,18 @@ Partial Public Class c週間DB_データ
         End Get
     End Property
 #End Region
+
+    ''' <summary>
+    ''' 新規に作る場合の仮キー（複写・月展開で新しい週間行に付ける）。居宅月間の New_PK_XX居宅月間 と同じ形：
+    ''' FK_プラン_メイン＿氏名（半角20文字まで）＿GUIDの先頭6文字。
+    ''' </summary>
+    Default Public ReadOnly Property New_PK_プラン_居宅週間(ByVal i氏名 As String) As String
+        Get
+            Call fc._Assert(("" <> Me.FK_プラン_メイン), "(居宅週間) FK_プラン_メイン が、未設定")
+            Dim iguid As String = Mid(Guid.NewGuid.ToString(), 1, 6)
+            Dim iName = fc.s文字関係.EncodeChar(i氏名, True)
+            Dim iKey = fc.s文字関係.Mid_半角文字数指定(iName, 20, False)
+            Return "" & Me.FK_プラン_メイン & "_" & iKey & "_" & iguid
+        End Get
+    End Property
 End Class

@@ -477,4 +477,110 @@ Partial Public Class c月間DB_データ
         End Get
     End Property
 #End Region
+
+#Region "月単位・日付グループ（期間チェック用）"
+    ''' <summary>
+    ''' 期間チェック（初期加算30日超え、同一建物日割と月単位の重複など）でスケジュールをまとめる単位。
+    ''' サービス開始日時の年月（yyyyMM）で、同じ月のスケジュールが一つのグループになる。
+    ''' </summary>
+    Public ReadOnly Property 日付グループID As String
+        Get
+            Return fc.d日付関係.西暦YM_Int(Me.サービス開始日時).ToString("000000")
+        End Get
+    End Property
+
+    ''' <summary>並べ替え用：サービスを提供し始める日（サービス開始日時の日付部分）。</summary>
+    Public ReadOnly Property サービス提供開始日 As Date
+        Get
+            Return Me.サービス開始日時.Date
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 給付額（サービスコードの適用開始年月）の判定に使う日時。日割のスケジュールは日割開始日、
+    ''' それ以外はサービス開始日時。
+    ''' </summary>
+    Public ReadOnly Property サービス_給付額開始日時 As Date
+        Get
+            If 0 < Me.対象_XX_日割開始日 AndAlso Not mAdo.isNullDate(Me.サービス開始日時) Then
+                Return New Date(Me.サービス開始日時.Year, Me.サービス開始日時.Month, Math.Min(Me.対象_XX_日割開始日, Date.DaysInMonth(Me.サービス開始日時.Year, Me.サービス開始日時.Month)))
+            End If
+            Return Me.サービス開始日時
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 定期巡回（76）の同一建物減算（日割）行なら、その日割開始日。それ以外は0。
+    ''' </summary>
+    Public ReadOnly Property 対象_81_定期巡回_同一建物_日割 As Integer
+        Get
+            If Me.Is地域密着型_7X_同一建物減算日割行 Then
+                Return Math.Max(Me.対象_XX_日割開始日, 1)
+            End If
+            Return 0
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 月単位で算定するスケジュール（日割ではないもの）。小規模系・定期巡回・複合型（en.月単位_サービス種類）、
+    ''' 訪問型A1/A2・通所型A5/A6の月単位、総合事業独自定率定額の月単位。
+    ''' </summary>
+    Public ReadOnly Property Is月単位 As Boolean
+        Get
+            If 0 < Me.対象_XX_日割開始日 Then Return False
+            If System.Enum.IsDefined(GetType(en.月単位_サービス種類), Me.Intサービス種類) Then Return True
+            Select Case Me.サービス種類
+                Case "A1", "A2"
+                    Return Me.Is訪問型サービスA1A2_月単位()
+                Case "A5", "A6"
+                    Return Me.Is通所型サービスA5A6_月単位()
+                Case "A3", "A4", "A7", "A8"
+                    Return Me.Is総合事業独自定率定額_月単位()
+            End Select
+            Return False
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 本体サービスを持たず、月単位の減算だけを表す独立行（Is地域密着型_7X_減算独立行）。
+    ''' </summary>
+    Public ReadOnly Property Is月単位のみ As Boolean
+        Get
+            Return Me.Is地域密着型_7X_減算独立行
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 本体サービスとは別に算定されるスケジュール（単独算定可能な加算行）。通所型の区分を
+    ''' 他の行から取るときに除く。
+    ''' </summary>
+    Public ReadOnly Property Is外部算定 As Boolean
+        Get
+            Return Me.Is単独算定可能スケジュール
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' 日付を持たない（システムが置いた空の日付の）スケジュール。利用者の情報を他の行へ反映するときに除く。
+    ''' </summary>
+    Public ReadOnly Property Isシステム日付 As Boolean
+        Get
+            Return mAdo.isNullDate(Me.サービス開始日時)
+        End Get
+    End Property
+
+    ''' <summary>DBから読み込まれ、削除されていない実績（アサイン情報の引継ぎ元になる）。</summary>
+    Public ReadOnly Property IsサービスDB実績_ある As Boolean
+        Get
+            Return Me.IsLoad AndAlso Not Me.Is削除済みスケジュール
+        End Get
+    End Property
+
+    ''' <summary>医療保険の訪問看護（レセプト）の行。医療訪問看護の色で描く。</summary>
+    Public ReadOnly Property Is訪看レセプトの行 As Boolean
+        Get
+            Return Me.Is医療訪問看護スケジュール
+        End Get
+    End Property
+#End Region
 End Class

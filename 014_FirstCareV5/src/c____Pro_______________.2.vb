@@ -15,7 +15,7 @@ Partial Public Class cアサインPro_利用者_各種情報アップロード
     'アサインPro 利用者 各種情報アップロード
     '
     '
-    Public Async Function Connect(ByVal staffRow As cUsersRow, ByVal userRow As cUsersRow) As Task(Of cデータ_アサインPro_レスポンス)
+    Public Async Function Connect(ByVal staffRow As List(Of String), ByVal userRow As List(Of String)) As Task(Of cデータ_アサインPro_レスポンス)
         ' Sends each data set in a fixed order and returns at the first response that is not OK.
         ' Sets after a failed step are not sent in that run, and the upload time is not stored.
         Dim ret_response As cデータ_アサインPro_レスポンス

@@ -3,18 +3,13 @@ Public Class cアサインPro_利用者_各種情報アップロード : Inherit
     Public responseResult As cデータ_アサインPro_レスポンス
 
     ''' <summary>
-    ''' Builds the request from the given user and staff keys, then POSTs it to the users endpoint
-    ''' and returns the service's response.
+    ''' Uploads the given users' and staff's data and returns the service's response.
     ''' </summary>
     Public Async Function Upload利用者_各種情報(ByVal 利用者キーlist As List(Of String), ByVal 職員キーlist As List(Of String)) As Task(Of cデータ_アサインPro_レスポンス)
 
-        Const API_NAME = "/api/dvdr/v1/evvavik/users"
-
-        Dim request_data As cデータ_アサインPro_Upload利用者_各種情報 = Await Get_リクエスト_利用者_各種情報(利用者キーlist, 職員キーlist)
-
-        Dim response As cデータ_アサインPro_レスポンス = Await PostHttp(Of cデータ_アサインPro_Upload利用者_各種情報, cデータ_アサインPro_レスポンス)(API_NAME, request_data)
-
-        Return response
+        ' The users endpoint's request class and its POST helper are not in the project; the upload goes
+        ' through Connect, which sends the same users' and staff's data set by set.
+        Return Await Connect(職員キーlist, 利用者キーlist)
 
     End Function
     

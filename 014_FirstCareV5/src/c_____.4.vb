@@ -429,6 +429,15 @@ Partial Public Class c請求_基本
 
     Public Is共生型行 As Boolean = False
     Public _s共生型 As String
+    ''' <summary>
+    ''' 共生型の区分（_s共生型）で同じ組になる行を結ぶ値（公費分単位を組の行から取るときに照合する）。
+    ''' この版には設定する処理がなく、空のまま（照合する行は見つからない）。
+    ''' </summary>
+    Public _同行カウント As String = ""
+    ''' <summary>
+    ''' 行の保険者の種類（"01" の行が組の相手になる）。この版には設定する処理がなく、空のまま。
+    ''' </summary>
+    Public 保険者種類 As String = ""
     Public 対象_XX_サービス提供体制強化 As String = ""
     Public 対象_XX_中山間地域事業所 As String = ""
 

@@ -123,6 +123,10 @@ Public Class c医療_月間DB_データ
     Public 情報提供療養費2_情報提供先の名称 As String
     Public 特別管理加算特例 As String
 
+    ' 請求明細との対応（実績からプランへの上書きで、既存の明細行と照合する）
+    Public 外部キー_請求明細 As String
+    Public 外部キー_請求明細_毎__日付 As Date
+
     Public Property Is既存スケジュール As Boolean '■ロードすると自動でTrueになる
     Public Property Is新規スケジュール As Boolean '■新規作成するとデフォルトでTrueになる
 

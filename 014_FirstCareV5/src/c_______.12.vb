@@ -451,7 +451,7 @@ Partial Public Class c実績管理_一覧
                 ' from name to the final narrow column.
                 pdList.Add(New c印刷_Cell)
                 With pdList(pdList.Count - 1)
-                    .FrameBold = c印刷_Cell.en_FrameBold.install
+                    .FrameBold = 4 '実線(太)
                     .left = cellName.left
                     .width = (cellJihiYusen.left + cellJihiYusen.width) - cellName.left
                     .top = oldTopY
@@ -696,7 +696,7 @@ Partial Public Class c実績管理_一覧
         With cellWk
             .left = oCellName.left
             .width = (oCellJihiYusen.left + oCellJihiYusen.width) - .left
-            .FrameBold = c印刷_Cell.en_FrameBold.install
+            .FrameBold = 4 '実線(太)
             oTop = .top + .height
         End With
 

@@ -95,7 +95,7 @@ Partial Public Class c実績管理_一覧
             Dim d負担金額_合計 As Integer
 
             Dim d実績金額_保険内外税業表 As _SS(Of Integer) = New _SS(Of Integer)(True)
-            Dim d実績金額_保険内外税課否表 As List(Of Integer) = Nothing
+            Dim d実績金額_保険内外税課否表 As List(Of c単位数管理DB_データ) = Nothing
 
             DB利用者情報.Sum単位数_金額(別表リスト, d実績金額_保険内外税業表, d実績金額_保険内外税課否表, d単位数計_保険, d単位数計_保険_限度単位を含まない, d単位数計_公費, d単位数計_公費_限度単位を含まない, d実績金額_保険, d実績金額_保険_公費, d実績金額_公費, d負担金額_保険, d負担金額_保険_公費, d負担金額_公費, d負担金額_合計, False, Integer.MinValue, Nothing)
 
@@ -527,14 +527,14 @@ EXIT_PROC:
     ''' <returns>IEnumerable(Of c一覧表示_データクラス)</returns>
     ''' <remarks>該当実績データ存在時は、存在する実績データより検索。</remarks>
     Private Function create一覧表示_データリスト(ByVal iFK_利用者 As String, ByVal iFK_事業者 As String, ByVal iサービス種類 As String, ByVal iサービスコード As String) As c一覧表示_データクラス
-        Dim 一覧表示仮データリスト = From X In m一覧表示_データリスト Where X.表示用_FK_利用者 = iFK_利用者 And X.表示用_FK_事業所 = iFK_事業者 And X.表示用_サービス種類 = iサービス種類 And X.表示用_サービスコード = iサービスコード
+        Dim 一覧表示仮データリスト = From X In m一覧表示_データリスト Where X.内部キー_FK_利用者 = iFK_利用者 And X.内部キー_FK_事業者 = iFK_事業者 And X.表示用_サービス種類 = iサービス種類 And X.総合事業_定率定額_サービスコード = iサービスコード
 
         ' An empty instance is returned instead of Nothing, so callers get an object on no match.
         If 一覧表示仮データリスト.FirstOrDefault Is Nothing Then
             Return New c一覧表示_データクラス()
         Else
             If {"A3", "A4", "A7", "A8"}.Contains(一覧表示仮データリスト.FirstOrDefault.表示用_サービス種類) Then
-                一覧表示仮データリスト = From X In 一覧表示仮データリスト Where X.表示用_サービスコード = iサービスコード
+                一覧表示仮データリスト = From X In 一覧表示仮データリスト Where X.総合事業_定率定額_サービスコード = iサービスコード
             End If
         End If
 

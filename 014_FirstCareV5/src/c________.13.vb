@@ -172,7 +172,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 End If
 
                 ' This returns the earliest record by 日付.
-                Dim oおたより帳データ = (From d As cデータ_おたより帳 In WHERE Order By d.FieldList.SQL(en一覧用DB_TBL._cデータ_おたより帳_, d.日付)).FirstOrDefault
+                Dim oおたより帳データ = (From d As cデータ_おたより帳 In WHERE Order By d.対象年月日).FirstOrDefault
                 If oおたより帳データ IsNot Nothing Then Return oおたより帳データ
 
                 If "78" = .serviceNo Then
@@ -492,6 +492,69 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             Return c請求_基本.Is通所系OrNot(iサービス種類)
         End Function
 
+
+        ''' <summary>
+        ''' Reads, for the days p開始年月日 to p終了年月日 (both included), the records and schedules the day rows are
+        ''' made from: the おたより帳, 出欠席, vital, bath, training and meal/excretion records of those days, the
+        ''' training plans whose period takes in a day, and the weekly, planned and actual schedules of the own
+        ''' day services (f_MakeSQL_自社サービス種類と事業所). The lists are replaced, not added to.
+        ''' </summary>
+        Public Shared Sub s_Create記録データ_リスト(ByVal p開始年月日 As Date, ByVal p終了年月日 As Date)
+            Dim dFrom As String = p開始年月日.Date.ToString("yyyy/MM/dd 00:00:00")
+            Dim dTo As String = p終了年月日.Date.ToString("yyyy/MM/dd 23:59:59")
+            Dim 日付条件 As Func(Of String, String) = Function(col) SQL_検索_任意のキー_Between(col, dFrom, dTo)
+
+            _pおたより帳データ_リスト = load記録(Of cデータ_おたより帳)(cデータ_おたより帳._TBL名, 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_出欠席記録_リスト = load記録(Of cデータ_サービス開始終了記録)(cデータ_サービス開始終了記録._TBL名, 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_バイタル記録_リスト = load記録(Of cデータ_バイタル)("T_日常業務_バイタル", 日付条件("記録日時"), "[記録日時]")
+            _p対象年月日_入浴記録_リスト = load記録(Of cデータ_入浴記録)("T_日常業務_入浴記録", 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_機能訓練計画書_リスト = load記録(Of cデータ_提供サービス計画_機能訓練計画01_基本)(cデータ_提供サービス計画_機能訓練計画01_基本.TBL_NAME(),
+                SQL_検索_任意のキー_両方の範囲内("開始日", "終了日", dFrom, dTo, True), "[開始日]")
+            _p対象年月日_機能訓練記録_リスト = load記録(Of cデータ_機能訓練記録01_基本)(cデータ_機能訓練記録01_基本._TBL名, 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_食事摂取記録_リスト = load記録(Of cデータ_食事摂取)("T_日常業務_食事摂取記録", 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_排泄記録_リスト = load記録(Of cデータ_排泄管理)("T_日常業務_排泄記録", 日付条件("記録日時"), "[記録日時]")
+
+            ' Services from 2019-10 on take the 201910 non-insurance master, as f_自費サービス名称 does.
+            Dim サービス条件 As String = f_MakeSQL_自社サービス種類と事業所(p開始年月日 < fc.d日付関係.西暦YM_Int2Date月初(201910), True)
+
+            ' The weekly plan of a month is kept under FK_プラン_メイン "<user>_<YYYYMM>_<n>"; each row is tagged with
+            ' its month, as f_find週間スケジュール compares 対象年月 and weekday.
+            _p対象曜日_週間スケジュール_リスト = New List(Of c週間DB_データ)
+            Dim m As Date = fc.d日付関係.月初(p開始年月日)
+            Do While m <= p終了年月日
+                Dim ym As Integer = fc.d日付関係.西暦YM_Int(m)
+                For Each ado As cAdo In New SelectAll("T_予定管理_居宅週間", String.Format("[FK_プラン_メイン] Like '%[_]{0}[_]%' And {1}", ym, サービス条件), "[FK_利用者]", Nothing)
+                    Dim w As New c週間DB_データ()
+                    w.LoadData_Ado(ado)
+                    w._対象年月 = ym
+                    _p対象曜日_週間スケジュール_リスト.Add(w)
+                Next
+                m = m.AddMonths(1)
+            Loop
+
+            _p対象年月日_予定スケジュール_リスト = load月間(en.プランまたは実績.プラン, "T_予定管理_居宅月間", 日付条件("サービス開始日時") & " And " & サービス条件)
+            _p対象年月日_実績スケジュール_リスト = load月間(en.プランまたは実績.実績, "T_実績管理_居宅_月間", 日付条件("サービス開始日時") & " And " & サービス条件)
+        End Sub
+
+        Private Shared Function load記録(Of T As {cデータ_基本, New})(ByVal tableName As String, ByVal where As String, ByVal order As String) As List(Of T)
+            Dim list As New List(Of T)
+            For Each ado As cAdo In New SelectAll(tableName, where, order, Nothing)
+                Dim d As New T()
+                d.LoadData_Ado(ado)
+                list.Add(d)
+            Next
+            Return list
+        End Function
+
+        Private Shared Function load月間(ByVal kind As en.プランまたは実績, ByVal tableName As String, ByVal where As String) As List(Of c月間DB_データ)
+            Dim list As New List(Of c月間DB_データ)
+            For Each ado As cAdo In New SelectAll(tableName, where, "[サービス開始日時]", Nothing)
+                Dim d As New c月間DB_データ()
+                d.LoadData_Ado(ado, kind)
+                list.Add(d)
+            Next
+            Return list
+        End Function
 
         ''' <summary>
         ''' These lists are Shared, so clearing them affects every instance. Each list must already

@@ -510,6 +510,23 @@ Partial Public Class c請求_月単位情報
 
     End Function
 
+    ''' <summary>
+    ''' 全ての公開フィールドと、キー・年月・状態を iOrgデータ から写す（PK_XXメインと更新キーも上書きされる）。
+    ''' 日割情報の対応表は写さず、次に使うときに作り直される。
+    ''' </summary>
+    Public Sub Clone(ByVal iOrgデータ As c請求_月単位情報)
+        If UBound(mPublicFieldList) < 0 Then
+            mPublicFieldList = mClassPool.GetClassPool(Me.GetType())
+        End If
+        For Each Fld As Reflection.FieldInfo In mPublicFieldList
+            Fld.SetValue(Me, Fld.GetValue(iOrgデータ))
+        Next
+        Me.PK_XXメイン = iOrgデータ.PK_XXメイン
+        Me.XX_対象年月 = iOrgデータ.XX_対象年月
+        Me.XX_状態 = iOrgデータ.XX_状態
+        Me.Is自社 = iOrgデータ.Is自社
+    End Sub
+
 #Region "スタティック ------------------------"
 
     Public Shared Function Find(inList As List(Of c請求_月単位情報) _

@@ -310,7 +310,7 @@ Partial Public Class c予定管理_スケジュール画面
                                    "の医療被保険者証がありません" & _
                                    IIf(限度額認定証の有効期限切れ, _
                                        vbCr & " 最新の被保険者証(" & _
-                                       和暦YMD(創作(False), False) & _
+                                       和暦YMD(創作.kaisiBi(False), False) & _
                                        " ～ " & _
                                        和暦YMD(創作.syuryoBi(False), False) & _
                                        ")", ""))
@@ -426,7 +426,7 @@ Partial Public Class c予定管理_スケジュール画面
                                        ")", "") & _
                                    IIf(限度額認定証の有効期限切れ, _
                                        vbCr & " 最新の医療被保険者証(" & _
-                                       和暦YMD(創作(False), False) & _
+                                       和暦YMD(創作.kaisiBi(False), False) & _
                                        " ～ " & _
                                        和暦YMD(創作.syuryoBi(False), False) & _
                                        ")", ""))

@@ -269,7 +269,7 @@ Partial Public Class c予定管理_スケジュール画面
                     wNewデータ = New c月間DB_データ
                     With wNewデータ
                         .Clone(wDB月間データ)
-                        .PK_XX居宅月間 = .Item(Me.m請求計算情報.氏名)
+                        .PK_XX居宅月間 = .New_PK_XX居宅月間(Me.m請求計算情報.氏名)
                         .サービス開始日時 = clickObj.サービス開始_日時
                         .サービス終了日時 = clickObj.サービス終了_日時
                         Dim w日付D As Integer = fc.d日付関係.日付D_Int(clickObj.サービス開始_日時)
@@ -600,7 +600,7 @@ Partial Public Class c予定管理_スケジュール画面
 
                             End If
                             .Is提供票で仮の新規スケジュール = True
-                            .PK_XX居宅月間 = .Item(Me.m請求計算情報.氏名)
+                            .PK_XX居宅月間 = .New_PK_XX居宅月間(Me.m請求計算情報.氏名)
                         End With
                         If Me.Isプラン Then
                             Me.m請求計算情報.DB月間プラン_リスト.Add(wNewデータ)

@@ -226,7 +226,7 @@ Partial Public Class c予定管理_スケジュール画面
                         For Each c As c月間DB_データ In c月間
                             If (FCLib.fc.ToInt(c.対象_サービス種類, False) = FirstCareHelper.en.サービス種類.訪問介護 OrElse FCLib.fc.ToInt(c.対象_サービス種類, False) = FirstCareHelper.en.サービス種類.介護予防訪問介護) Then
                                 If FCLib.fc.ToInt(c.対象_サービス種類, False) = FCLib.fc.ToInt(sd.サービス種類, False) AndAlso c.FK_サービス事業所 = sd.FK_事業所 Then
-                                    If FCLib.fc.ToInt(c.対象_11_初回加算, False) = FirstCareHelper.en.初回加算.算定する Then
+                                    If FCLib.fc.ToInt(c.対象_11_初回加算, False) = 2 Then '2.あり(算定する)
                                         Exit For
                                     End If
                                 End If
@@ -349,7 +349,7 @@ Partial Public Class c予定管理_スケジュール画面
                             strCheck = scheInterface.I初回加算用_訪問看護_初回加算
                     End Select
                 End If
-                If en初回加算.算定する = FCLib.fc.ToInt(strCheck, False) Then
+                If 2 = FCLib.fc.ToInt(strCheck, False) Then '2.あり(算定する)
                     sqls.Add(scheInterface.I初回加算用_FK_サービス事業所, True, "", ",", "")
                 End If
             End If
@@ -387,7 +387,7 @@ Partial Public Class c予定管理_スケジュール画面
                 If syurui = Mid(.対象_サービス種類, 1, 2) Then
                     ' Counts a provider only when its remote-area provider addition is set to
                     ' 算定する.
-                    If FirstCareHelper.en中山間地域.算定する = FCLib.fc.ToInt(.対象_XX_中山間地域事業所加算, False) Then
+                    If 2 = FCLib.fc.ToInt(.対象_XX_中山間地域事業所加算, False) Then '2.あり(算定する)
                         sqls.Add(.FK_サービス事業所, True, "", ",", "")
                     End If
                 End If
@@ -423,7 +423,7 @@ Partial Public Class c予定管理_スケジュール画面
                 If syurui = Mid(.対象_サービス種類, 1, 2) Then
                     ' Same as the provider list, but tested on the remote-area user addition
                     ' field.
-                    If FirstCareHelper.en中山間地域利用者.算定する = FCLib.fc.ToInt(.対象_XX_中山間地域利用者加算, False) Then
+                    If 2 = FCLib.fc.ToInt(.対象_XX_中山間地域利用者加算, False) Then '2.あり(算定する)
                         sqls.Add(.FK_サービス事業所, True, "", ",", "")
                     End If
                 End If

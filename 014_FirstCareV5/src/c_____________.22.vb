@@ -9,6 +9,11 @@ Partial Public Class c予定管理_スケジュール画面
 
     '---サービス種類---------------------------------------------
 
+    ' Preview sizes for the short-stay drag: no extra blank days are added to the default stay (plainest
+    ' choice, no file fixes it), and one frame-line pixel is taken off the width.
+    Private Const DefaultBlank As Integer = 0
+    Private Const MyWaku_LineWidth As Integer = 1
+
     Private Sub btnドラッグ中サービス種類_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnドラッグ中サービス種類.MouseMove
         With btnドラッグ中サービス種類
             Dim iWeekMode As Integer

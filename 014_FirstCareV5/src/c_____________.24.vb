@@ -636,6 +636,14 @@ Partial Public Class c予定管理_スケジュール画面
         End Get
     End Property
 
+    ''' <summary>
+    ''' True when the management row's 適用開始年月 (second argument) falls in or before the month of the first
+    ''' argument; only year and month are compared.
+    ''' </summary>
+    Private Shared Function 適用開始年月_is_less_equal(ByVal i基準日時 As Date, ByVal i適用開始年月 As Date) As Boolean
+        Return Format(i適用開始年月, "yyyyMM") <= Format(i基準日時, "yyyyMM")
+    End Function
+
     ''' <param name="isJigyoTaiysyo">総合事業で使っています。　当り前だけど</param>
     Private Function is事業対象者_作成不可スケジュール(
         ByVal serviceNo As String,

@@ -145,8 +145,8 @@ Partial Public Class c予定管理_スケジュール画面
         ' The controls are shown only when the debug flag is on and the entry for service type 26
         ' is non-empty. Otherwise they are always hidden.
         If mWelnolio_PropIni.IsDebug_訪問看護_医療保険 = True Then
-            クライアントForm.btn_療養費明細情報.Visible = If(mCashManager.認証後のサービス種類_訪問事業所(26) = "", False, True)
-            クライアントForm.grp医療訪問看護情報.Visible = If(mCashManager.認証後のサービス種類_訪問事業所(26) = "", False, True)
+            クライアントForm.btn_療養費明細情報.Visible = If(mCashManager.認証適用後のサービス種類別自社FK_事業所List(26) = "", False, True)
+            クライアントForm.grp医療訪問看護情報.Visible = If(mCashManager.認証適用後のサービス種類別自社FK_事業所List(26) = "", False, True)
         Else
             クライアントForm.btn_療養費明細情報.Visible = False
             クライアントForm.grp医療訪問看護情報.Visible = False

@@ -163,8 +163,8 @@ Public Class cサービス計画_サービス利用申込み
 
         Dim strList As String = String.Format("{0}　{1}：{2}　{3}",
                                               Format(data.登録seq番号, "0#"),
-                                              To文字列_半角文字数桁固定(data.サービス種類, 22),
-                                              To文字列_半角文字数桁固定(work, 24),
+                                              fc.s文字関係.To文字列_半角文字数桁固定(data.サービス種類, 22),
+                                              fc.s文字関係.To文字列_半角文字数桁固定(work, 24),
                                               fc.d日付関係.和暦YMD(data.作成年月日)
                                               )
 

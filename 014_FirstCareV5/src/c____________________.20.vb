@@ -274,4 +274,18 @@ Public Class cデータ_登録情報_総合事業サービスコード
     End Function
 
 
+    ''' <summary>
+    ''' Whether this code may be used for a client of the given care level: for 要支援１, 要支援２ and 事業対象者
+    ''' only when that level's 実施区分 is 2 (the rule the care-level check of the plan list uses); any other
+    ''' level is not restricted by these columns.
+    ''' </summary>
+    Public Function is被保険者要介護度が対象である(ByVal i要介護度 As String) As Boolean
+        Select Case i要介護度
+            Case "要支援１" : Return 2 = FCLib.fc.ToInt(要支援１受給者実施区分, False)
+            Case "要支援２" : Return 2 = FCLib.fc.ToInt(要支援２受給者実施区分, False)
+            Case "事業対象者" : Return 2 = FCLib.fc.ToInt(事業対象者実施区分, False)
+        End Select
+        Return True
+    End Function
+
 End Class

@@ -10,4 +10,18 @@ Partial Public Class c単位数管理DB_データ
         End Get
     End Property
 
+    ''' <summary>
+    ''' 区分支給限度基準額の管理を受ける介護給付サービスの記録（限度対象外の加算の超過分を合計行へ割り振る対象）。
+    ''' 保険外（99）、居宅療養管理指導（31・34、限度額の対象外）、総合事業の独自定率・定額（別の処理
+    ''' s_Calc_総合事業独自定率定額_支給限度対象外_超過 で扱う）は除く。
+    ''' </summary>
+    Public ReadOnly Property Is支給限度対象外加算サービス As Boolean
+        Get
+            Dim w種類 As String = Left(サービス種類コード, 2)
+            If "99" = w種類 OrElse "31" = w種類 OrElse "34" = w種類 Then Return False
+            If c請求_基本.is総合事業_独自定率サービス(w種類) OrElse c請求_基本.is総合事業_独自定額サービス(w種類) Then Return False
+            Return "" <> w種類
+        End Get
+    End Property
+
 End Class

@@ -812,7 +812,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                 For y As Integer = 0 To 除外保険外リスト.Count - 1
                     月展開.前月以前_週間スケジュール_リスト.Remove(除外保険外リスト(y))
                 Next
-                cnt保険外単独 = 除外保険外リスト.GroupBy(Function(d As c週間DB_データ) New fx(Of String)(d.更新キー)).Count
+                cnt保険外単独 = 除外保険外リスト.GroupBy(Function(d As c週間DB_データ) d.更新キー).Count
                 除外保険外リスト.Clear()
             End If
 
@@ -2218,7 +2218,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                             .対象_13_初回加算 = "1.なし"
                             .対象_13_退院時共同指導加算 = "1.なし"
                             .対象_13_退院時共同指導加算_指導日 = Nothing
-                            .対象_13_介護連携強化加算_初回_Choice = "1.なし"
+                            .対象_13_介護連携強化加算 = "1.なし"
                             .対象_13_介護連携強化加算_出席日 = Nothing
 
                         End If

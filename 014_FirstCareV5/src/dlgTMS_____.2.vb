@@ -16,7 +16,7 @@ Partial Public Class dlgTMS利用者検索
     ''' already exists in the local M_利用者_個人 table. Every early return leaves the grid as it
     ''' was.
     ''' </summary>
-    Private Async Sub btnSearch_ClickAsync(sender As Object, e As EventArgs) Handles btnSearch.Click
+    Private Async Sub btnSearch_ClickAsync(sender As Object, e As EventArgs) Handles btn検索.Click
         Me.ChangeMode(Me.MODE_SEARCH)
 
         ' Both name fields are required because the local duplicate check below always matches

@@ -44,7 +44,9 @@ Public Class dlgTMS利用者検索
         txt姓.Focus()
     End Sub
 
-    Private Async Sub btn検索_Click(sender As Object, e As EventArgs) Handles btn検索.Click
+    ' Older search by the list call; the search button runs btnSearch_ClickAsync, whose result columns the
+    ' caller reads, so this one is not wired to it.
+    Private Async Sub btn検索_Click(sender As Object, e As EventArgs)
 
         Dim hBase As FcTmgModel.DataModel.TMSModel.V1000000.Renkei.OutRange_Get
 

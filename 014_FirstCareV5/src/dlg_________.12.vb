@@ -244,35 +244,6 @@ Public Class dlg職員情報_登録更新
     End Sub
 
     ''' <summary>
-    ''' 職員情報の取得
-    ''' </summary>
-    ''' <returns></returns>
-    ''' <remarks></remarks>
-    Private Async Function GetStaffInfoResponse() As Task(Of FcTmgProvider.RenkeiModels.GetStaffInfo_Response)
-
-        Return Await Task.Run(Function()
-                                  Dim st As New Stopwatch()
-
-                                  st.Start()
-
-                                  'Requestメッセージクラス作成
-                                  Dim obj As New FcTmgProvider.RenkeiModels.GetStaffInfo_Request
-
-                                  'APIデータ取得
-                                  Dim dto As FcTmgProvider.RenkeiModels.GetStaffInfo_Response = CType(FcTmgProvider.FcTmgRenkeiProvider.GetApiData(obj), FcTmgProvider.RenkeiModels.GetStaffInfo_Response)
-
-                                  st.Stop()
-
-                                  ' The elapsed time of the API call is logged.
-                                  mFcFileLogger.Info(st.Elapsed.ToString)
-
-                                  Return dto
-
-                              End Function)
-
-    End Function
-
-    ''' <summary>
     ''' 性別の入力法則に外れる値が入った際のエラーメッセージを設定します。
     ''' </summary>
     ''' <param name="staffId">職員コード</param>

@@ -19,8 +19,8 @@ Module fcReport印刷
                     .ヘッダーレイアウト = BelriTix.レポート_base.レポート_Baseレイアウト.em_ヘッダーレイアウト.なし
                     .フッターレイアウト = BelriTix.レポート_base.レポート_Baseレイアウト.em_フッターレイアウト.なし
                 Case fc_レイアウトパターン.ノーマル_作成者なし
-                    .ヘッダーレイアウト = BelriTix.レポート_base.レポート_Baseレイアウト.em_ヘッダーレイアウト.ノーマル
-                    .フッターレイアウト = BelriTix.レポート_base.レポート_Baseレイアウト.em_フッターレイアウト.ノーマル
+                    .ヘッダーレイアウト = BelriTix.レポート_base.レポート_Baseレイアウト.em_ヘッダーレイアウト.通常
+                    .フッターレイアウト = BelriTix.レポート_base.レポート_Baseレイアウト.em_フッターレイアウト.通常
 
                     .Txtヘッダ中央.Text = 帳票名
                     .Txtフッタ左.Text = mCashManager.Get自社情報().事業所名称

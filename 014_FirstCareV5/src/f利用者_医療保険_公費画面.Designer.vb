@@ -161,7 +161,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton1.Location = New System.Drawing.Point(10, 20)
         Me.RadioButton1.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Text = "1."
+        Me.RadioButton1.Text = "1.戦傷病者 療養給付"
         Me.RadioButton1.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton1)
         '
@@ -170,7 +170,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton2.Location = New System.Drawing.Point(170, 20)
         Me.RadioButton2.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Text = "2."
+        Me.RadioButton2.Text = "2.戦傷病者 更生医療"
         Me.RadioButton2.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton2)
         '
@@ -179,7 +179,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton3.Location = New System.Drawing.Point(330, 20)
         Me.RadioButton3.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Text = "3."
+        Me.RadioButton3.Text = "3.原爆 認定疾病"
         Me.RadioButton3.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton3)
         '
@@ -188,7 +188,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton4.Location = New System.Drawing.Point(490, 20)
         Me.RadioButton4.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Text = "4."
+        Me.RadioButton4.Text = "4.医療観察法"
         Me.RadioButton4.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton4)
         '
@@ -197,7 +197,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton5.Location = New System.Drawing.Point(650, 20)
         Me.RadioButton5.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton5.Name = "RadioButton5"
-        Me.RadioButton5.Text = "5."
+        Me.RadioButton5.Text = "5.結核 入院"
         Me.RadioButton5.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton5)
         '
@@ -206,7 +206,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton6.Location = New System.Drawing.Point(810, 20)
         Me.RadioButton6.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton6.Name = "RadioButton6"
-        Me.RadioButton6.Text = "6."
+        Me.RadioButton6.Text = "6.精神通院医療"
         Me.RadioButton6.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton6)
         '
@@ -215,7 +215,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton7.Location = New System.Drawing.Point(10, 48)
         Me.RadioButton7.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Text = "7."
+        Me.RadioButton7.Text = "7.更生医療"
         Me.RadioButton7.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton7)
         '
@@ -224,7 +224,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton8.Location = New System.Drawing.Point(170, 48)
         Me.RadioButton8.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton8.Name = "RadioButton8"
-        Me.RadioButton8.Text = "8."
+        Me.RadioButton8.Text = "8.育成医療"
         Me.RadioButton8.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton8)
         '
@@ -233,7 +233,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton9.Location = New System.Drawing.Point(330, 48)
         Me.RadioButton9.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton9.Name = "RadioButton9"
-        Me.RadioButton9.Text = "9."
+        Me.RadioButton9.Text = "9.療養介護医療"
         Me.RadioButton9.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton9)
         '
@@ -242,7 +242,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton10.Location = New System.Drawing.Point(490, 48)
         Me.RadioButton10.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton10.Name = "RadioButton10"
-        Me.RadioButton10.Text = "10."
+        Me.RadioButton10.Text = "10.原爆 一般疾病"
         Me.RadioButton10.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton10)
         '
@@ -251,7 +251,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton11.Location = New System.Drawing.Point(650, 48)
         Me.RadioButton11.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton11.Name = "RadioButton11"
-        Me.RadioButton11.Text = "11."
+        Me.RadioButton11.Text = "11.難病法 特定医療"
         Me.RadioButton11.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton11)
         '
@@ -260,7 +260,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton12.Location = New System.Drawing.Point(810, 48)
         Me.RadioButton12.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton12.Name = "RadioButton12"
-        Me.RadioButton12.Text = "12."
+        Me.RadioButton12.Text = "12.特定疾患治療"
         Me.RadioButton12.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton12)
         '
@@ -269,7 +269,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton13.Location = New System.Drawing.Point(10, 76)
         Me.RadioButton13.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton13.Name = "RadioButton13"
-        Me.RadioButton13.Text = "13."
+        Me.RadioButton13.Text = "13.小児慢性特定疾病"
         Me.RadioButton13.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton13)
         '
@@ -278,7 +278,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton14.Location = New System.Drawing.Point(170, 76)
         Me.RadioButton14.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton14.Name = "RadioButton14"
-        Me.RadioButton14.Text = "14."
+        Me.RadioButton14.Text = "14.肝炎治療"
         Me.RadioButton14.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton14)
         '
@@ -287,7 +287,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton15.Location = New System.Drawing.Point(330, 76)
         Me.RadioButton15.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton15.Name = "RadioButton15"
-        Me.RadioButton15.Text = "15."
+        Me.RadioButton15.Text = "15.児童福祉法措置"
         Me.RadioButton15.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton15)
         '
@@ -296,7 +296,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton16.Location = New System.Drawing.Point(490, 76)
         Me.RadioButton16.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton16.Name = "RadioButton16"
-        Me.RadioButton16.Text = "16."
+        Me.RadioButton16.Text = "16.石綿健康被害"
         Me.RadioButton16.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton16)
         '
@@ -305,7 +305,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton17.Location = New System.Drawing.Point(650, 76)
         Me.RadioButton17.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton17.Name = "RadioButton17"
-        Me.RadioButton17.Text = "17."
+        Me.RadioButton17.Text = "17.中国残留邦人等"
         Me.RadioButton17.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton17)
         '
@@ -314,7 +314,7 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton19.Location = New System.Drawing.Point(810, 76)
         Me.RadioButton19.Size = New System.Drawing.Size(150, 23)
         Me.RadioButton19.Name = "RadioButton19"
-        Me.RadioButton19.Text = "18."
+        Me.RadioButton19.Text = "18.生活保護"
         Me.RadioButton19.UseVisualStyleBackColor = True
         Me.grp制度.Controls.Add(Me.RadioButton19)
         '

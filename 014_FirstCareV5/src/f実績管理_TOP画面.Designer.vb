@@ -39,6 +39,7 @@ Partial Public Class f実績管理_TOP画面
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.cmb対象年月 = New System.Windows.Forms.ComboBox()
         Me.grp介護支援専門員１人当たりの平均給付管理件数 = New System.Windows.Forms.GroupBox()
+        Me.grp事業所状況 = New System.Windows.Forms.GroupBox()
         Me.lbl人数_その他家族と同居など = New System.Windows.Forms.Label()
         Me.lbl人数_ひとり暮らし = New System.Windows.Forms.Label()
         Me.lbl人数_チェックなし = New System.Windows.Forms.Label()
@@ -216,6 +217,7 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase統計情報.Controls.Add(Me.PictureBox2)
         Me.zBase統計情報.Controls.Add(Me.cmb対象年月)
         Me.zBase統計情報.Controls.Add(Me.grp介護支援専門員１人当たりの平均給付管理件数)
+        Me.zBase統計情報.Controls.Add(Me.grp事業所状況)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_その他家族と同居など)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_ひとり暮らし)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_一部あり)
@@ -1372,6 +1374,7 @@ Partial Public Class f実績管理_TOP画面
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents cmb対象年月 As System.Windows.Forms.ComboBox
     Friend WithEvents grp介護支援専門員１人当たりの平均給付管理件数 As System.Windows.Forms.GroupBox
+    Friend WithEvents grp事業所状況 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl人数_その他家族と同居など As System.Windows.Forms.Label
     Friend WithEvents lbl人数_ひとり暮らし As System.Windows.Forms.Label
     Friend WithEvents lbl人数_チェックなし As System.Windows.Forms.Label

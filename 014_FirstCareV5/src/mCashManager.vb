@@ -517,6 +517,11 @@ Namespace Global.FCLib
             Return 実績事象の値(i年月日, Function(w) If(w.Get中山間事業所(iサービス種類), ""))
         End Function
 
+        ''' <summary>the サービス提供体制強化加算 event of a service type for the month (is自社 doesn't change the lookup)</summary>
+        Public Function GetJissekiJisyo_Inf_サービス提供体制強化(ByVal iサービス種類 As Integer, ByVal is自社 As Boolean, ByVal i年月日 As Date) As String
+            Return 実績事象の値(i年月日, Function(w) If(w.Getサービス提供体制強化(iサービス種類), ""))
+        End Function
+
         ''' <summary>訪問介護's 特定事業所加算 event for the month</summary>
         Public Function GetJissekiJisyo_Inf_11_特定事業所加算(ByVal i年月日 As Date) As String
             Return 実績事象の値(i年月日, Function(w) If(0 < InStr(w.Jisyo, "欠員"), "", If(w.GetTaisyoService(11), "")))
@@ -614,9 +619,10 @@ Namespace Global.FCLib
 
     End Module
 
-    ''' <summary>The dates of M_登録情報_祝祭日 (column 年月日), for the calendars' holiday shading.</summary>
+    ''' <summary>The dates of M_登録情報_祝祭日 (column 年月日), for the calendars' holiday shading, and their コメント as the name.</summary>
     Public Class cHoliday
         Private mDays As New HashSet(Of Date)
+        Private mNames As New Dictionary(Of Date, String)
         Private mIsLoaded As Boolean
 
         Public ReadOnly Property IsLoaded As Boolean
@@ -627,19 +633,29 @@ Namespace Global.FCLib
 
         Public Sub Load(ByVal adoObj As cAdo)
             Dim days As New HashSet(Of Date)
+            Dim names As New Dictionary(Of Date, String)
             adoObj.GetRs_SelectAll("M_登録情報_祝祭日", "", "")
             Do While Not adoObj.EOF
                 Dim d As Date = adoObj.GetDate("年月日")
-                If Not isNullDate(d) Then days.Add(d.Date)
+                If Not isNullDate(d) Then days.Add(d.Date) : names(d.Date) = adoObj.GetString("コメント")
                 adoObj.MoveNext()
             Loop
             mDays = days
+            mNames = names
             mIsLoaded = True
         End Sub
 
         Public Function IsHoliday(ByVal d As Date) As Boolean
             If Not mIsLoaded Then mCashManager.ReloadCashData(False)
             Return mDays.Contains(d.Date)
+        End Function
+
+        ''' <summary>The registered コメント of the holiday on d (time ignored); "" when d is no holiday.</summary>
+        Public Function GetHolidayName(ByVal d As Date) As String
+            If Not mIsLoaded Then mCashManager.ReloadCashData(False)
+            Dim name As String = Nothing
+            If mNames.TryGetValue(d.Date, name) AndAlso name IsNot Nothing Then Return name
+            Return ""
         End Function
     End Class
 
