@@ -33,7 +33,7 @@ Partial Public Class BackupClient
         If Not String.IsNullOrEmpty(errorMessage) Then Throw New Exception(errorMessage)
     End Function
 
-    Private Async Function GetServerExePathAsync() As Task(Of String)
+    Public Async Function GetServerExePathAsync() As Task(Of String)
         Dim serverPath = Await BackupRestoreDao.GetServerDirectoryAsync(fcExeAssembly_).ConfigureAwait(False)
         ' If the server lookup finds no path, BackupExePathNeeded handlers may supply one. An
         ' empty answer ends the backup or restore with an exception.

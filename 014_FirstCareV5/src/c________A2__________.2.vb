@@ -146,6 +146,203 @@ Public Class c月間スケジュールA2_訪問型サービス独自
     End Function
 
 
+    ''' <summary>
+    ''' Built like A1's constructor, with the A2 differences: the pattern number picks the first-visit and
+    ''' function-improvement code sets (searched from the pattern down, as A6 does), the code comes from
+    ''' Get_A2_ServiceCode with the insurer number, and the master is read on i基準日 when one is given
+    ''' (weekly rows carry a placeholder date, so their callers pass the billing month's end).
+    ''' </summary>
+    Public Sub New(ByVal iサービス種類_番号 As String,
+                   ByVal isErrAssertなし As Boolean,
+                   ByVal i更新キー As String,
+                   ByVal iCash事業所情報 As cCashJigyosyo,
+                   ByVal i公費リスト As List(Of c請求_公費情報),
+                   ByVal i要介護度 As String,
+                   ByVal iサービス開始_日時 As Date,
+                   ByVal iサービス終了_日時 As Date,
+                   ByVal iパターン As Integer,
+                   ByVal i訪問介護費区分 As String,
+                   ByVal i有無_初回加算 As String,
+                   ByVal i有無_給付単位_日割り As Boolean,
+                   ByVal i日割_開始日 As Integer,
+                   ByVal i日割_終了日 As Integer,
+                   ByRef i日割_月間リスト() As String,
+                   ByVal iIs中山間地域事業所 As Boolean,
+                   ByVal iIs中山間地域利用者 As Boolean,
+                   ByVal iサービス提供責任者減算 As String,
+                   ByVal i生活機能向上連携加算 As String,
+                   ByVal i処遇改善加算 As String,
+                   ByVal iIs同一建物居住減算 As Boolean,
+                   ByVal i対象_総合事業_保険者番号 As String,
+                   ByVal i対象_総合事業_適用開始年月 As Date,
+                   ByVal iFK_利用者 As String,
+                   ByVal i特定処遇改善加算 As String,
+                   ByVal i基準日 As Date)
+        MyBase.New(i更新キー, iCash事業所情報.PK_サービス事業者, iCash事業所情報.事業所番号, iCash事業所情報.地域区分, "6.総合事業", iCash事業所情報.GetMeisyoByService _
+        , iCash事業所情報.GetKobetuMeisyo(iサービス種類_番号), iCash事業所情報.名称, iCash事業所情報.住所_郵便番号, iCash事業所情報.住所_都道府県 & iCash事業所情報.住所_市区町村 & iCash事業所情報.住所_その他 & iCash事業所情報.住所_その他2, iCash事業所情報.TEL, iCash事業所情報.FAX _
+        , iCash事業所情報.GetKobetuWaribiki(iサービス種類_番号), "", iCash事業所情報.GetKobetuTokutiKasan(iサービス種類_番号) _
+        , iIs中山間地域事業所, iIs中山間地域利用者, "", False _
+        , i処遇改善加算, i特定処遇改善加算, iIs同一建物居住減算, en.送迎減算.不明 _
+        , "", iサービス種類_番号, iFK_利用者, iサービス開始_日時, i対象_総合事業_保険者番号, i対象_総合事業_適用開始年月, iCash事業所情報)
+
+        ' The master and the add-on codes are read on the reference date when one is given.
+        Dim d基準日 As Date = If(mAdo.isNullDate(i基準日), iサービス開始_日時, i基準日)
+
+        With Me
+            .サービス開始_日時 = iサービス開始_日時
+            .サービス終了_日時 = iサービス終了_日時
+
+            Dim _strサービス名称 As String = ""
+            Dim _strサービスコード As String = ""
+            Dim ErrMsg4 As String = ""
+            Dim intサービス単位数 As Integer = 0
+
+            ._s訪問介護費区分 = i訪問介護費区分
+            ._要介護度 = i要介護度
+            ._sパターン = iパターン
+            ._sパターン_初回加算 = iパターン
+            ._sパターン_生活機能向上加算 = iパターン
+            ._対象_総合事業_保険者番号 = i対象_総合事業_保険者番号
+            ._対象_総合事業_適用開始年月 = i対象_総合事業_適用開始年月
+
+            ' As in A1: Ⅰ to Ⅲ bill once a month, Ⅳ, Ⅴ, Ⅵ and 短時間 are count types.
+            If Mid(._s訪問介護費区分, 2, 1) = "Ⅰ" OrElse Mid(._s訪問介護費区分, 2, 1) = "Ⅱ" OrElse Mid(._s訪問介護費区分, 2, 1) = "Ⅲ" Then
+                .算定単位 = en.スケジュール_算定単位.月1回限度
+            ElseIf Mid(._s訪問介護費区分, 2, 1) = "Ⅳ" Then
+                .算定単位 = en.スケジュール_算定単位.月4回限度
+                .Is回数タイプ = True
+            ElseIf Mid(._s訪問介護費区分, 2, 1) = "Ⅴ" Then
+                .算定単位 = en.スケジュール_算定単位.月8回限度
+                .Is回数タイプ = True
+            ElseIf Mid(._s訪問介護費区分, 2, 1) = "Ⅵ" Then
+                .算定単位 = en.スケジュール_算定単位.月12回限度
+                .Is回数タイプ = True
+            ElseIf Mid(._s訪問介護費区分, 2, 3) = "短時間" Then
+                .算定単位 = en.スケジュール_算定単位.月22回限度
+                .Is回数タイプ = True
+            End If
+
+            ._s有無_初回加算 = i有無_初回加算
+            ._s生活機能向上連携加算 = i生活機能向上連携加算
+            ._s有無_サービス提供責任者減算 = iサービス提供責任者減算
+
+            ' Pro-rating is kept only for Ⅰ to Ⅲ or when there is no fee class, as in A1.
+            If i訪問介護費区分 Is Nothing _
+                OrElse Mid(i訪問介護費区分, 2, 1) = "Ⅰ" _
+                OrElse Mid(i訪問介護費区分, 2, 1) = "Ⅱ" _
+                OrElse Mid(i訪問介護費区分, 2, 1) = "Ⅲ" Then
+                .Is日割タイプ = i有無_給付単位_日割り
+            Else
+                .Is日割タイプ = False
+            End If
+            If .Is日割タイプ Then
+                .日割_日数 = i日割_終了日 - i日割_開始日 + 1
+                If i日割_開始日 = 0 Then .日割_日数 = 0
+                .日割_サービス開始日付 = i日割_開始日
+                .日割_サービス終了日付 = i日割_終了日
+            End If
+            .日割_月間リスト = i日割_月間リスト
+
+            ErrMsg = ""
+            Dim bエラー_事業所未指定 As Boolean = "" = iCash事業所情報.PK_サービス事業者
+            Dim bErrサービス開始日時 As Boolean = mAdo.isNullDate(iサービス開始_日時)
+            Dim bErrサービス終了日時 As Boolean = mAdo.isNullDate(iサービス終了_日時) OrElse Date.Compare(iサービス開始_日時, iサービス終了_日時) >= 0
+            Dim bErr_訪問介護費区分 As Boolean = "" = i訪問介護費区分
+            Dim bErr_訪問介護費_I_IIと要介護度不一致 As Boolean = (i要介護度 = "要支援１" AndAlso Mid(i訪問介護費区分, 2, 1) = "Ⅲ") _
+                                                                OrElse (i要介護度 = "要支援１" AndAlso Mid(i訪問介護費区分, 2, 1) = "Ⅵ")
+            Dim bErrパターン As Boolean = (iパターン <= 0)
+
+            If isErrAssertなし Then
+                If bエラー_事業所未指定 Then ErrMsg = "事業所を指定してください" : Exit Sub
+                If bErrサービス開始日時 Then ErrMsg = "開始時間を指定してください" : Exit Sub
+                If bErrサービス終了日時 Then ErrMsg = "終了時間を指定してください" : Exit Sub
+                If bErr_訪問介護費区分 Then ErrMsg = "訪問介護費区分を選択してください" : Exit Sub
+                If bErr_訪問介護費_I_IIと要介護度不一致 Then ErrMsg = "訪問介護費区分と要介護度の関係が不正です" : Exit Sub
+                If bErrパターン Then ErrMsg = "パターンを選択してください" : Exit Sub
+            Else
+                If bエラー_事業所未指定 Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_事業所未指定)
+                If bErrサービス開始日時 Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス開始_日時)
+                If bErrサービス終了日時 Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス終了_日時)
+                If bErr_訪問介護費区分 Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_予防訪問_訪問介護費区分と要介護度の関連)
+            End If
+
+            Ver4対応_サービスコード.Get_A2_ServiceCode(._s訪問介護費区分, .日割_日数, iパターン, ._s有無_サービス提供責任者減算, iIs同一建物居住減算, .サービス開始_日時, .サービス終了_日時 _
+                                                        , _strサービス名称, _strサービスコード, ErrMsg4, i対象_総合事業_保険者番号)
+            If isErrAssertなし And ErrMsg4 <> "" Then
+                ErrMsg = ErrMsg4
+                Exit Sub
+            End If
+            If "" = _strサービスコード Then
+                Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービスコード)
+            End If
+
+            .サービス名称 = _strサービス名称
+            .サービスコード = _strサービスコード
+
+            Dim d適用開始年月 As Date = Nothing
+            Ver4対応_サービスコード.GetKaigoMasterNameAndTanniSu(d基準日, Mid(.サービス種類, 1, 2) & _strサービスコード, _strサービス名称, intサービス単位数, d適用開始年月, i対象_総合事業_保険者番号)
+            If Not mAdo.isNullDate(d適用開始年月) Then ._対象_総合事業_適用開始年月 = d適用開始年月
+            If "" = _strサービス名称 Then
+                Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス名称取得不可)
+            End If
+            If 0 = intサービス単位数 Then
+                Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス単位数取得不可)
+            End If
+            .サービス単位数 = intサービス単位数
+
+            If 0.0 <> iCash事業所情報.GetKobetuWaribiki(iサービス種類_番号) Then
+                .摘要 = iCash事業所情報.GetKobetuWaribiki(iサービス種類_番号) & "%"
+            End If
+
+            Dim 公費リスト調整済み As List(Of c請求_公費情報) = Adj公費リスト(iサービス種類_番号, i公費リスト)
+
+            Dim iNen As Integer = fc.d日付関係.西暦Y_Int(.サービス開始_日時)
+            Dim iTuki As Integer = fc.d日付関係.西暦M_Int(.サービス開始_日時)
+            Dim _日割_開始_日時 As Date = .サービス開始_日時
+            Dim _日割_終了_日時 As Date = .サービス終了_日時
+            If .Is日割タイプ Then
+                If 0 = mAdo.Null2Int(i日割_開始日) Then
+                    _日割_開始_日時 = Nothing
+                Else
+                    _日割_開始_日時 = DateSerial(iNen, iTuki, i日割_開始日)
+                End If
+                If 0 = mAdo.Null2Int(i日割_終了日) Then
+                    _日割_終了_日時 = Nothing
+                Else
+                    _日割_終了_日時 = DateSerial(iNen, iTuki, i日割_終了日)
+                End If
+            End If
+            Call Add明細行_日付リスト(Me, _日割_開始_日時, _日割_終了_日時, , 公費リスト調整済み)
+            .利用提供票用集計キー = .事業所番号 & ".1.1." & .サービス種類 & "." & .サービスコード & "." & fc.d日付関係.時間HM(サービス開始_日時, False) & "." & fc.d日付関係.時間HM(サービス終了_日時, False)
+            .画面表示用ソートキー = "1." & fc.d日付関係.時間HM(サービス開始_日時, False) & "." & fc.d日付関係.時間HM(サービス終了_日時, False) _
+                & "." & iサービス種類_番号 & "." & Format(mAdo.Null2Int(i日割_開始日), "00") & "." & .FK_事業所
+            Dim strSvcCodeKubetu As String = ".1.2."
+
+            ' オプション行（パターン別コード）
+            Dim cpcl As New cA2訪問型サービス_パターン別コード
+            Dim Ipattern As Integer = Math.Min(Math.Max(iパターン - 1, 0), 4)
+            Dim ptnCode As String = ""
+            ' 初回加算: a first character of "2" means billed.
+            If "2" = Mid(i有無_初回加算, 1, 1) Then
+                ptnCode = cpcl.初回加算List(Ipattern)
+                Searchオプション行("A2", cpcl.初回加算List, Ipattern, ptnCode, ._sパターン_初回加算)
+                Me._オプション行リスト.Add(New c請求_基本(Me, ptnCode, .事業所番号 & strSvcCodeKubetu & .サービス種類 & "." & ptnCode, en.スケジュール_算定単位.月1回限度, Nothing, Nothing, True))
+                Add明細行_日付リスト(Me._オプション行リスト(Me._オプション行リスト.Count - 1), .サービス開始_日時, .サービス終了_日時, , 公費リスト調整済み, True)
+                Me._オプション行リスト(Me._オプション行リスト.Count - 1).摘要 = .摘要
+            End If
+            ' 生活機能向上連携加算: 2 selects Ⅱ and 3 selects Ⅰ; below 2 adds no row.
+            If fc.ToInt(i生活機能向上連携加算) >= 2 Then
+                Dim list生活 As String() = If(fc.ToInt(i生活機能向上連携加算) = 3, cpcl.生活機能向上加算ListⅠ, cpcl.生活機能向上加算ListⅡ)
+                ptnCode = list生活(Ipattern)
+                Searchオプション行("A2", list生活, Ipattern, ptnCode, ._sパターン_生活機能向上加算)
+                Me._オプション行リスト.Add(New c請求_基本(Me, ptnCode, .事業所番号 & strSvcCodeKubetu & .サービス種類 & "." & ptnCode, en.スケジュール_算定単位.一月につき, Nothing, Nothing, True))
+                Add明細行_日付リスト(Me._オプション行リスト(Me._オプション行リスト.Count - 1), .サービス開始_日時, .サービス終了_日時, , 公費リスト調整済み, True)
+                Me._オプション行リスト(Me._オプション行リスト.Count - 1).摘要 = .摘要
+            End If
+        End With
+
+    End Sub
+
     Public Overrides Function Getオプション行リスト(i行番号 As Integer) As c請求_基本
         If 0 <= i行番号 AndAlso i行番号 < _オプション行リスト.Count Then
             Return _オプション行リスト(i行番号)

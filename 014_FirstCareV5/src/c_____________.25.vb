@@ -178,6 +178,45 @@ Partial Public Class c予定管理_スケジュール画面
     End Sub
 
     ''' <summary>
+    ''' Opens the 療養費明細書 info of the month on the medical month info being edited (the actual one in 実績, the
+    ''' plan one otherwise). On OK the dialog has copied its entries into it; it is marked changed, so the screen's
+    ''' save writes it (InvokeSaveDataExtractedFor医療).
+    ''' </summary>
+    Private Sub クライアントForm_btn_療養費明細情報_ボタン_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim w月単位 As c医療_請求_月単位情報 = If(Is実績, m請求計算情報_医療.DB月単位情報_実績, m請求計算情報_医療.DB月単位情報_予定)
+        dlg療養費明細書情報.d月単位Data = w月単位
+        Using dlg As New dlg療養費明細書情報
+            dlg.d対象年月 = fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初)
+            dlg.dSelected利用者Key = mSelected利用者Key
+            dlg.dIs実績 = Is実績
+            dlg.dIsプラン = Not Is実績
+            dlg.Is指示書期間チェック = AddressOf Is医療スケジュールが指示書期間内
+            If dlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                w月単位.Is療養費明細Update = True
+                Me.IsUpdate = True
+            End If
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' True when every medical row of the month (actual rows when is実績, plan rows otherwise) starts on a day within
+    ''' one of the instruction periods of w月単位, the regular ones or the psychiatric ones.
+    ''' </summary>
+    Private Function Is医療スケジュールが指示書期間内(ByVal w月単位 As c医療_請求_月単位情報, ByVal is実績 As Boolean) As Boolean
+        Dim 月初 As Date = fc.d日付関係.月初(m請求計算情報.請求年月_月初)
+        Dim 月末 As Date = fc.d日付関係.月末_最終時間(月初)
+        Dim c指示 As New c医療_スケジュール指示期間内Checker
+        c指示.check月展開後の月に指示期間存在(月初, 月末, w月単位.指示期間_開始, w月単位.指示期間_終了, w月単位.指示期間２_開始, w月単位.指示期間２_終了, w月単位.特別指示１_開始, w月単位.特別指示１_終了, w月単位.特別指示２_開始, w月単位.特別指示２_終了)
+        Dim c精神 As New c医療_スケジュール指示期間内Checker
+        c精神.check月展開後の月に指示期間存在(月初, 月末, w月単位.精神指示期間_開始, w月単位.精神指示期間_終了, w月単位.精神指示期間２_開始, w月単位.精神指示期間２_終了, w月単位.精神特別指示１_開始, w月単位.精神特別指示１_終了, w月単位.精神特別指示２_開始, w月単位.精神特別指示２_終了)
+        For Each d As c医療_月間DB_データ In If(is実績, m請求計算情報_医療.DB月間実績_リスト, m請求計算情報_医療.DB月間予定_リスト)
+            If d Is Nothing Then Continue For
+            If Not (c指示.isスケジュールが指示期間内(d.サービス開始日時) OrElse c精神.isスケジュールが指示期間内(d.サービス開始日時)) Then Return False
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Copies each monthly add-on only when the source holds it (a positive number after
     ''' FCLib.fc.ToInt, or True). A flag already set on toSd is never cleared, so applying several
     ''' sources in turn keeps every flag that any of them set.

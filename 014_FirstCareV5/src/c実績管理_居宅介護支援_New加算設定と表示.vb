@@ -28,6 +28,8 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
     }
 
     Private mIs表示中 As Boolean
+    ''' <summary>The month combo's index of the rows shown.</summary>
+    Private m表示中の年月Index As Integer = -1
 
     Public Sub New()
         クライアントForm = New f実績管理_居宅介護支援_New加算設定と表示()
@@ -86,20 +88,21 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
         Return fc.d日付関係.西暦YM_Int(FCLib.DateJp.CDate(cd.内部キー))
     End Function
 
-    ''' <summary>The choice whose first character is the stored value; なし for an empty value.</summary>
+    ''' <summary>The choice whose first character is the stored value; なし for an empty value, and the value itself when no choice has it.</summary>
     Private Shared Function To選択肢(ByVal value As String, ByVal choices As String()) As String
         Dim v As String = Mid(If(value, ""), 1, 1)
         If v = "" Then v = "1"
         For Each s In choices
             If Mid(s, 1, 1) = v Then Return s
         Next
-        Return choices(0)
+        Return v & ".(設定値)"
     End Function
 
     Public Overrides Sub InvokeData2Screen()
         If クライアントForm Is Nothing Then Exit Sub
         Dim 対象年月 As Integer = Get対象年月()
         mIs表示中 = True
+        m表示中の年月Index = クライアントForm.cmb基準年月.SelectedIndex
         Try
             With クライアントForm.DataGridView1
                 .Rows.Clear()
@@ -109,7 +112,11 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
                     Dim u As cCashRiyosya = mCashManager.Get利用者情報(ado.GetString("FK_利用者"))
                     Dim r As New List(Of Object) From {ado.GetString("更新キー"), If(u Is Nothing, "", u.simei)}
                     For Each k In m加算項目
-                        r.Add(To選択肢(ado.GetString(k.Item1), k.Item3))
+                        Dim v As String = To選択肢(ado.GetString(k.Item1), k.Item3)
+                        ' A stored value with no choice here is kept as it is, so saving the row does not change it.
+                        Dim col As DataGridViewComboBoxColumn = DirectCast(.Columns(k.Item1), DataGridViewComboBoxColumn)
+                        If Not col.Items.Contains(v) Then col.Items.Add(v)
+                        r.Add(v)
                     Next
                     rows.Add(r.ToArray())
                 Next
@@ -129,7 +136,13 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
         If mIs表示中 Then Exit Sub
         Dim isCancel As Boolean = False
         カテゴリ別共通リスト_Clicking(isCancel)
-        If isCancel Then Exit Sub
+        If isCancel Then
+            ' Staying with the unsaved changes: the month shown is chosen again.
+            mIs表示中 = True
+            クライアントForm.cmb基準年月.SelectedIndex = m表示中の年月Index
+            mIs表示中 = False
+            Exit Sub
+        End If
         InvokeData2Screen()
     End Sub
 

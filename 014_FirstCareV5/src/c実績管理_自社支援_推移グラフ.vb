@@ -318,9 +318,9 @@ Public Class c実績管理_自社支援_推移グラフ
                chks(78).Enabled = False
                chks(78).Checked = False
 
-               Dim サービス種類 As String
-               For Each v As KeyValuePair(Of String, cCashJigyosyo.cサービス種類別_事業所情報) In mCashManager.mJisyaJoho.GetList_サービス提供分のみ自社事業所_保険外サービスを含む()
-                   サービス種類 = v.Key
+               ' The users of a support office may use any provider, so every type the load marked is
+               ' enabled, whether or not this company provides it.
+               For Each サービス種類 As String In New String() {"11", "12", "13", "14", "15", "16", "17", "31", "71", "72", "76", "78"}
                    If m自社提供サービス種類List(サービス種類) AndAlso chks(サービス種類) IsNot Nothing Then
                        chks(サービス種類).Enabled = True
                    End If

@@ -12,6 +12,8 @@ Public Class c請求_履歴一覧
 
     Private mData As New cデータ_請求履歴
     Private mList As New List(Of cデータ_請求履歴)
+    ''' <summary>The month combo's index of the list shown.</summary>
+    Private m表示中の年月Index As Integer = -1
 
     Public Sub New()
         クライアントForm = New f請求_履歴一覧()
@@ -82,7 +84,13 @@ Public Class c請求_履歴一覧
         If IsData2Screen処理中 Then Exit Sub
         Dim isCancel As Boolean = False
         カテゴリ別共通リスト_Clicking(isCancel)
-        If isCancel Then Exit Sub
+        If isCancel Then
+            ' Staying with the unsaved changes: the month shown is chosen again.
+            IsData2Screen処理中 = True
+            クライアントForm.cmb対象年月.SelectedIndex = m表示中の年月Index
+            IsData2Screen処理中 = False
+            Exit Sub
+        End If
         InvokeData2Screen()
     End Sub
 
@@ -91,6 +99,7 @@ Public Class c請求_履歴一覧
         Dim last As Boolean = IsData2Screen処理中
         IsData2Screen処理中 = True
         Try
+            m表示中の年月Index = クライアントForm.cmb対象年月.SelectedIndex
             mList.Clear()
             Dim d As Date = Get対象年月()
             If d <> Date.MinValue Then
@@ -120,6 +129,12 @@ Public Class c請求_履歴一覧
         Dim last As Boolean = IsData2Screen処理中
         IsData2Screen処理中 = True
         Try
+            If isCancel Then
+                ' Staying on the edited record: its row is chosen again.
+                Dim i As Integer = mList.IndexOf(mData)
+                If 0 <= i Then クライアントForm.DataGridView1.CurrentCell = クライアントForm.DataGridView1.Rows(i).Cells("請求対象年月")
+                Exit Sub
+            End If
             Show選択行()
         Finally
             IsData2Screen処理中 = last
@@ -156,8 +171,9 @@ Public Class c請求_履歴一覧
     End Function
 
     Public Overrides Sub bc保存成功()
-        Dim row As DataGridViewRow = クライアントForm.DataGridView1.CurrentRow
-        If row IsNot Nothing Then row.Cells("メモ").Value = mData.メモ
+        ' The saved record's own row (a save asked for on leaving it runs after the selection moved).
+        Dim i As Integer = mList.IndexOf(mData)
+        If 0 <= i Then クライアントForm.DataGridView1.Rows(i).Cells("メモ").Value = mData.メモ
     End Sub
 
 End Class

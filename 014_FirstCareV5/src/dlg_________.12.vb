@@ -8,7 +8,10 @@ Public Class dlg職員情報_登録更新
     Private mUPDATE_USER As String  '　更新者名
     Private mLOG_INFO As String     '　更新ログ情報（この情報を元に画面を更新するか判定します）
 
-    Private Async Sub dlg職員情報_登録更新_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    ' The older import flow: dlg住所録_Shown (the .13 part) runs the import now, so this one is not wired to Load
+    ' (both would start bw). mSVR_NOW is the stamp it writes.
+    Private mSVR_NOW As String
+    Private Async Sub dlg職員情報_登録更新_Load(sender As Object, e As EventArgs)
 
         'エラー時に内容を出力するため、例外エラーは自前で処理を行います。
         Dim r As FcTmgProvider.RenkeiModels.GetStaffInfo_Response

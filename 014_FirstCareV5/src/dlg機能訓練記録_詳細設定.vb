@@ -94,8 +94,8 @@ Public Class dlg機能訓練記録_詳細設定
         mEdit = 機能訓練記録_詳細.Clone()
         Dim master = mEdit._p機能訓練マスター
         lbl訓練内容.Text = fc.d日付関係.和暦YMD(対象年月日, False) & "　" & If(master Is Nothing, "", master.ToString)
-        rdo実施.Checked = Left(fc.s文字関係.Null2String(mEdit.実施状況), 1) = CStr(CInt(cデータ_機能訓練記録02_詳細.enum実施状況.実施する))
-        rdo中止.Checked = Left(fc.s文字関係.Null2String(mEdit.実施状況), 1) = CStr(CInt(cデータ_機能訓練記録02_詳細.enum実施状況.中止する))
+        rdo実施.Checked = Microsoft.VisualBasic.Left(fc.s文字関係.Null2String(mEdit.実施状況), 1) = CStr(CInt(cデータ_機能訓練記録02_詳細.enum実施状況.実施する))
+        rdo中止.Checked = Microsoft.VisualBasic.Left(fc.s文字関係.Null2String(mEdit.実施状況), 1) = CStr(CInt(cデータ_機能訓練記録02_詳細.enum実施状況.中止する))
         txt中止理由.Text = fc.s文字関係.Null2String(mEdit.中止理由)
         txt報告者.Text = fc.s文字関係.Null2String(mEdit.報告者)
         time開始時刻.Text = HM(mEdit.開始時刻)

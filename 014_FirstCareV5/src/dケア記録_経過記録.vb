@@ -79,9 +79,9 @@ Public Class dケア記録_経過記録
         If mdata Is Nothing Then mdata = New cデータ_ケア記録用_経過記録
         With mdata
             If Is新規 AndAlso "" = If(.FK_利用者, "") Then .FK_利用者 = If(mFirstCare_共通情報.Selected利用者Key, "")
-            Dim when As Date = If(mAdo.isNullDate(.年月日), Date.Now, .年月日.Date.Add(If(mAdo.isNullDate(.時刻), Date.Now.TimeOfDay, .時刻.TimeOfDay)))
+            Dim 記録時 As Date = If(mAdo.isNullDate(.年月日), Date.Now, .年月日.Date.Add(If(mAdo.isNullDate(.時刻), Date.Now.TimeOfDay, .時刻.TimeOfDay)))
             lbl利用者.Text = "利用者：" & mCashManager.Get利用者情報(.FK_利用者).simei
-            dtp記録日時.Value = when
+            dtp記録日時.Value = 記録時
             cmb職員.Items.Clear()
             cmb職員.Items.Add(New cComboData("", ""))
             Dim s職員 As String = If("" = If(.報告者, ""), PropRes.LoginUserId, .報告者)

@@ -21,8 +21,8 @@ Public Class rpt入居管理_入居者集計表
         Dim addRow = Sub(name As String, rows As IEnumerable(Of 入居者集計データ))
                          Dim n As Integer = rows.Count
                          t.Rows.Add(name, CStr(n),
-                                    CStr(rows.Count(Function(r) "男" = Left(If(r.性別, ""), 1))),
-                                    CStr(rows.Count(Function(r) "女" = Left(If(r.性別, ""), 1))),
+                                    CStr(rows.Count(Function(r) "男" = Microsoft.VisualBasic.Left(If(r.性別, ""), 1))),
+                                    CStr(rows.Count(Function(r) "女" = Microsoft.VisualBasic.Left(If(r.性別, ""), 1))),
                                     If(n = 0, "", rows.Average(Function(r) r.年齢).ToString("0.0")),
                                     If(n = 0, "", rows.Average(Function(r) r.入居日数).ToString("0.0")))
                      End Sub

@@ -2,9 +2,9 @@
 Imports System.Data
 
 ''' <summary>
-''' Address labels: one label per row of the data table (〒 郵便番号, 住所, 宛名 様, and the user's name when
-''' the label is addressed to someone else). The sheet is the plainest one, A4 landscape with 3 x 4 labels
-''' (no sheet size is named anywhere); 印刷開始位置 leaves that many minus one labels of the first sheet blank.
+''' Address labels: one label per row of the data table (〒 郵便番号, 住所, 宛名, and the user's name). The
+''' sheet is the plainest one, A4 landscape with 3 x 4 labels (no sheet size is named anywhere); each detail
+''' line holds one row of labels. 印刷開始位置 leaves that many minus one labels of the first sheet blank.
 ''' </summary>
 Public Class rpt宛名ラベル
     Inherits GrapeCity.ActiveReports.SectionReport
@@ -15,10 +15,8 @@ Public Class rpt宛名ラベル
     Private Const 用紙高さ As Single = 8.267716!
 
     Private WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
-    Private txt郵便番号 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private txt住所 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private txt宛名 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private txtご利用者名 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+
+    Private Shared ReadOnly 項目() As String = {"郵便番号", "住所", "宛名", "ご利用者名"}
 
     Private ReadOnly m都道府県省略 As Boolean
     Private ReadOnly m明朝体 As Boolean
@@ -31,33 +29,30 @@ Public Class rpt宛名ラベル
         InitializeComponent()
     End Sub
 
+    ''' <summary>One detail line is one row of labels: 列数 labels side by side, their fields named 項目_1 .. 項目_列数.</summary>
     Private Sub InitializeComponent()
         Dim w As Single = 用紙幅 / 列数
         Dim h As Single = 用紙高さ / 行数
         Dim font As String = If(m明朝体, "ＭＳ 明朝", "ＭＳ ゴシック")
         Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
-        Me.txt郵便番号 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
-        Me.txt住所 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
-        Me.txt宛名 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
-        Me.txtご利用者名 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
-        Me.txt郵便番号.Name = "txt郵便番号" : Me.txt郵便番号.DataField = "郵便番号"
-        Me.txt郵便番号.Left = 0.25! : Me.txt郵便番号.Top = 0.2! : Me.txt郵便番号.Width = w - 0.5! : Me.txt郵便番号.Height = 0.25!
-        Me.txt郵便番号.Style = "font-family: """ & font & """; font-size: 10pt"
-        Me.txt住所.Name = "txt住所" : Me.txt住所.DataField = "住所"
-        Me.txt住所.Left = 0.25! : Me.txt住所.Top = 0.5! : Me.txt住所.Width = w - 0.5! : Me.txt住所.Height = 0.6!
-        Me.txt住所.Style = "font-family: """ & font & """; font-size: 10pt"
-        Me.txt宛名.Name = "txt宛名" : Me.txt宛名.DataField = "宛名"
-        Me.txt宛名.Left = 0.25! : Me.txt宛名.Top = 1.15! : Me.txt宛名.Width = w - 0.5! : Me.txt宛名.Height = 0.35!
-        Me.txt宛名.Style = "font-family: """ & font & """; font-size: 13pt"
-        Me.txtご利用者名.Name = "txtご利用者名" : Me.txtご利用者名.DataField = "ご利用者名"
-        Me.txtご利用者名.Left = 0.25! : Me.txtご利用者名.Top = 1.55! : Me.txtご利用者名.Width = w - 0.5! : Me.txtご利用者名.Height = 0.25!
-        Me.txtご利用者名.Style = "font-family: """ & font & """; font-size: 9pt"
-        Me.Detail.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.txt郵便番号, Me.txt住所, Me.txt宛名, Me.txtご利用者名})
+        Dim tops() As Single = {0.2!, 0.5!, 1.15!, 1.55!}
+        Dim heights() As Single = {0.25!, 0.6!, 0.35!, 0.25!}
+        Dim sizes() As String = {"10pt", "10pt", "13pt", "9pt"}
+        For col As Integer = 1 To 列数
+            For i As Integer = 0 To 項目.Length - 1
+                Dim tb As New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+                tb.Name = "txt" & 項目(i) & "_" & col
+                tb.DataField = 項目(i) & "_" & col
+                tb.Left = (col - 1) * w + 0.25!
+                tb.Top = tops(i)
+                tb.Width = w - 0.5!
+                tb.Height = heights(i)
+                tb.Style = "font-family: """ & font & """; font-size: " & sizes(i)
+                Me.Detail.Controls.Add(tb)
+            Next
+        Next
         Me.Detail.Name = "Detail"
         Me.Detail.Height = h
-        Me.Detail.ColumnCount = 列数
-        Me.Detail.ColumnSpacing = 0.0!
-        Me.Detail.ColumnDirection = GrapeCity.ActiveReports.SectionReportModel.ColumnDirection.AcrossDown
         Me.Detail.CanGrow = False
         Me.PageSettings.DefaultPaperSize = False
         Me.PageSettings.Margins.Bottom = 0.0!
@@ -70,20 +65,41 @@ Public Class rpt宛名ラベル
         Me.Sections.Add(Me.Detail)
     End Sub
 
-    ''' <summary>Pads the label table with blank labels for the start position and drops the prefecture when asked.</summary>
-    Private Sub rpt宛名ラベル_DataInitialize(sender As Object, e As EventArgs) Handles MyBase.DataInitialize
+    ''' <summary>
+    ''' Turns the label table (one label per row) into label rows of 列数, after 印刷開始位置 - 1 blank labels,
+    ''' putting 〒 before the postcode and dropping the prefecture when asked.
+    ''' </summary>
+    Private Sub rpt宛名ラベル_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         Dim src As DataTable = TryCast(Me.DataSource, DataTable)
         If src Is Nothing Then Return
-        Dim t As DataTable = src.Clone()
+        Dim labels As New List(Of String())
         For i As Integer = 1 To m印刷開始位置 - 1
-            t.Rows.Add(t.NewRow())
+            labels.Add(New String() {"", "", "", ""})
         Next
         For Each r As DataRow In src.Rows
-            Dim n As DataRow = t.NewRow()
-            n.ItemArray = r.ItemArray
-            If m都道府県省略 AndAlso t.Columns.Contains("住所") Then n("住所") = 都道府県を除く(If(TryCast(r("住所"), String), ""))
-            If t.Columns.Contains("郵便番号") AndAlso "" <> If(TryCast(r("郵便番号"), String), "") Then n("郵便番号") = "〒" & CStr(r("郵便番号"))
-            t.Rows.Add(n)
+            Dim v(項目.Length - 1) As String
+            For i As Integer = 0 To 項目.Length - 1
+                v(i) = If(src.Columns.Contains(項目(i)) AndAlso Not IsDBNull(r(項目(i))), CStr(r(項目(i))), "")
+            Next
+            If "" <> v(0) Then v(0) = "〒" & v(0)
+            If m都道府県省略 Then v(1) = 都道府県を除く(v(1))
+            labels.Add(v)
+        Next
+        Dim t As New DataTable
+        For col As Integer = 1 To 列数
+            For Each name As String In 項目
+                t.Columns.Add(name & "_" & col, GetType(String))
+            Next
+        Next
+        For start As Integer = 0 To labels.Count - 1 Step 列数
+            Dim row As DataRow = t.NewRow()
+            For col As Integer = 0 To 列数 - 1
+                If start + col >= labels.Count Then Exit For
+                For i As Integer = 0 To 項目.Length - 1
+                    row(項目(i) & "_" & (col + 1)) = labels(start + col)(i)
+                Next
+            Next
+            t.Rows.Add(row)
         Next
         Me.DataSource = t
     End Sub

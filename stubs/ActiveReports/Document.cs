@@ -34,7 +34,13 @@ namespace GrapeCity.ActiveReports.Document.Section
         public float Right { get; set; } = 1f;
     }
 
-    public class BookmarksCollection : List<string> { }
+    /// <summary>A bookmark a group header set on the page it starts on.</summary>
+    public class Bookmark
+    {
+        public Bookmark(string label) { Label = label; }
+        public string Label { get; }
+    }
+    public class BookmarksCollection : List<Bookmark> { }
 
     /// <summary>One page: Draw* calls record operations in inches from the page's top-left corner,
     /// using the pen, font and colours set on the page at the time of the call.</summary>

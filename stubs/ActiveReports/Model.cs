@@ -67,6 +67,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
     public enum SummaryFunc { Sum, Avg, Count, Min, Max, Var, VarP, StdDev, StdDevP, DSum, DAvg, DCount, DVar, DVarP, DStdDev, DStdDevP }
     public enum SummaryRunning { None, Group, All }
     public enum ColumnLayout { Default }
+    public enum ColumnDirection { DownAcross, AcrossDown }
 
     /// <summary>A control of a section; sizes and places are in inches from the section's top-left corner.</summary>
     public abstract class ARControl : Component, ISupportInitialize
@@ -557,6 +558,9 @@ namespace GrapeCity.ActiveReports.SectionReportModel
 
     public class Detail : Section
     {
+        /// <summary>Details side by side in this many columns (labels); Place fills them across, then down.</summary>
+        public int ColumnCount { get; set; } = 1;
+        public ColumnDirection ColumnDirection { get; set; }
         public float ColumnSpacing { get; set; }
         public bool RepeatToFill { get; set; }
     }

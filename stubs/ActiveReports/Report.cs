@@ -235,10 +235,27 @@ namespace GrapeCity.ActiveReports
         private void Place(Section s)
         {
             var page = subMode ? subPage : CurrentPage;
-            if (page != null) s.Paint(page, left, y, this);
+            var d = s as Detail;
+            if (d == null || d.ColumnCount <= 1 || column == 0 || y != columnY) column = 0;
+            float x = left;
+            if (d != null && d.ColumnCount > 1)
+            {
+                // Multi-column details (label sheets): across the row, then down; the row's height is the detail's.
+                x += column * ((PrintWidth - d.ColumnSpacing * (d.ColumnCount - 1)) / d.ColumnCount + d.ColumnSpacing);
+                if (column > 0) y = columnY - s.LaidHeight;
+            }
+            if (page != null)
+            {
+                s.Paint(page, x, y, this);
+                var gh = s as GroupHeader;
+                if (gh != null && !string.IsNullOrEmpty(gh.Bookmark)) page.Bookmarks.Add(new Bookmark(gh.Bookmark));
+            }
             y += s.LaidHeight;
+            if (d != null && d.ColumnCount > 1) { column = (column + 1) % d.ColumnCount; columnY = y; }
             printedOnPage = true;
         }
+        private int column;
+        private float columnY;
 
         private void StartPage()
         {
