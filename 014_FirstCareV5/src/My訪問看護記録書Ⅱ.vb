@@ -198,7 +198,7 @@ Public Class My訪問看護記録書Ⅱ
         pListバイタルデータ.Clear()
         Dim d As cデータ_バイタル = Nothing
         If FK_バイタル <> "" Then
-            Dim sl As New SelectAll("T_日常業務_バイタル", String.Format("[訪問看護記録書Ⅱキー] = '{0}'", Replace(FK_バイタル, "'", "''")), "", adoObj)
+            Dim sl As New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("訪問看護記録書Ⅱキー", FK_バイタル), "", adoObj)
             For Each a As cAdo In sl
                 d = New cデータ_バイタル
                 a.Load_1レコード(d, cデータ_バイタル.MyPublicFieldList)

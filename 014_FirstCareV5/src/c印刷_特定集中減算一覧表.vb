@@ -71,9 +71,9 @@ Public Class c印刷_特定集中減算一覧表
 
         ' Records of the period, as the results summary reads them (not deleted, not 請求外).
         Dim ad As FCLib.cAdo = FCLib.fc.AdoObj_Upd
-        Dim sql As String = String.Format("Select P.* From [{0}] P Inner Join [{1}] M On M.[レコード削除情報] Is Null And M.[請求外フラグ] Is Null And M.[{2}] = P.[{3}] {4} And P.[サービス開始日時] Between '{5}' And '{6}'",
+        Dim sql As String = String.Format("Select P.* From [{0}] P Inner Join [{1}] M On M.[レコード削除情報] Is Null And M.[請求外フラグ] Is Null And M.[{2}] = P.[{3}] {4} And {5}",
                   "T_実績管理_居宅_月間", "T_実績管理_月単位情報", "PK_実績_メイン", "FK_実績_メイン", FCLib.mAdo.AdoMakeSqlWhere("P", True),
-                  d開始.ToString("yyyy/MM/dd HH:mm:ss"), d終了.ToString("yyyy/MM/dd HH:mm:ss"))
+                  mV4_Ado.SQL_検索_任意のキー_Between("P.[サービス開始日時]", d開始.ToString("yyyy/MM/dd HH:mm:ss"), d終了.ToString("yyyy/MM/dd HH:mm:ss")))
         ad.GetRs(sql)
         Dim total As Integer = ad.RecordCount
         formx.pbar進行状況.Maximum = Math.Max(1, total)

@@ -1624,7 +1624,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                         End If
                     End If
 
-                    .前月以前_月単位メイン.set__p日割り_情報(-1, Nothing)
+                    .前月以前_月単位メイン._p日割り_情報(-1) = Nothing
 
                     If .Is週間で小規模多機能スケジュールあり AndAlso 0 < .同一要介護内の区分変更日 Then
                         If "要支援" = Mid(.要介護度_日別(.当月_月末日付), 1, 3) Then

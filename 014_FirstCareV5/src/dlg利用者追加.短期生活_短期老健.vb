@@ -152,7 +152,7 @@ Partial Public Class dlg利用者追加
                             .対象_XX_介護職員処遇改善加算 = 加算情報(0)
                             .対象_XX_サービス提供体制強化加算 = 加算情報(1)
                             .対象_サービス種類 = サービス種類名
-                            .対象_短期_居住の種類 = m短期_居住の種類(i居住)
+                            ' 対象_短期_居住の種類 is read back from the code name, so it is not set here.
                             ' One-day stay on day 1, as the other short-stay creators make.
                             .サービス開始日時 = FCLib.fc.d日付関係.西暦YM_Int2Date日指定(i作成年月, 1)
                             .サービス終了日時 = Me.set指定日を23時59分59秒付きにする(FCLib.fc.d日付関係.西暦YM_Int2Date日指定(i作成年月, 1))

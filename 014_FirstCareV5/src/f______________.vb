@@ -1018,4 +1018,14 @@ Partial Public Class c予定管理_スケジュール画面
 #End Region
 
 
+    ''' <summary>A monthly plan row of the 総合事業 通所型サービス (A5).</summary>
+    Private Shared Function Is月間プラン_A5通所型サービス(ByVal d As c月間DB_データ) As Boolean
+        Return d IsNot Nothing AndAlso "A5" = Left(If(d.対象_サービス種類, ""), 2)
+    End Function
+
+    ''' <summary>A monthly plan row of the 総合事業 通所型サービス独自 (A6).</summary>
+    Private Shared Function Is月間プラン_A6通所型サービス独自(ByVal d As c月間DB_データ) As Boolean
+        Return d IsNot Nothing AndAlso "A6" = Left(If(d.対象_サービス種類, ""), 2)
+    End Function
+
 End Class

@@ -37,6 +37,9 @@ Partial Public Class f吹き出し_13_訪問看護
         Me.chkターミナルケア = New System.Windows.Forms.CheckBox()
         Me.chkリハビリ2超 = New System.Windows.Forms.CheckBox()
         Me.chk初回加算 = New System.Windows.Forms.CheckBox()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.chk看護体制強化加算 = New System.Windows.Forms.CheckBox()
         Me.chk特別管理加算 = New System.Windows.Forms.CheckBox()
         Me.chk看護介護職員連携加算 = New System.Windows.Forms.CheckBox()
         Me.chk緊急時訪問_夜朝加算 = New System.Windows.Forms.CheckBox()
@@ -508,6 +511,26 @@ Partial Public Class f吹き出し_13_訪問看護
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoScroll = True
+        '
+        'Label22
+        '
+        Me.Label22.Location = New System.Drawing.Point(8, 600)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(200, 22)
+        Me.Label22.Text = "初回加算"
+        '
+        'Panel5
+        '
+        Me.Panel5.Location = New System.Drawing.Point(8, 626)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(200, 22)
+        '
+        'chk看護体制強化加算
+        '
+        Me.chk看護体制強化加算.Location = New System.Drawing.Point(8, 652)
+        Me.chk看護体制強化加算.Name = "chk看護体制強化加算"
+        Me.chk看護体制強化加算.Size = New System.Drawing.Size(200, 22)
+        Me.chk看護体制強化加算.Text = "看護体制強化加算"
         Me.ClientSize = New System.Drawing.Size(1000, 754)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.CheckBox4)
@@ -524,6 +547,9 @@ Partial Public Class f吹き出し_13_訪問看護
         Me.Controls.Add(Me.chkターミナルケア)
         Me.Controls.Add(Me.chkリハビリ2超)
         Me.Controls.Add(Me.chk初回加算)
+        Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.chk看護体制強化加算)
         Me.Controls.Add(Me.chk特別管理加算)
         Me.Controls.Add(Me.chk看護介護職員連携加算)
         Me.Controls.Add(Me.chk緊急時訪問_夜朝加算)
@@ -586,6 +612,9 @@ Partial Public Class f吹き出し_13_訪問看護
     Friend WithEvents chkターミナルケア As System.Windows.Forms.CheckBox
     Friend WithEvents chkリハビリ2超 As System.Windows.Forms.CheckBox
     Friend WithEvents chk初回加算 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents chk看護体制強化加算 As System.Windows.Forms.CheckBox
     Friend WithEvents chk特別管理加算 As System.Windows.Forms.CheckBox
     Friend WithEvents chk看護介護職員連携加算 As System.Windows.Forms.CheckBox
     Friend WithEvents chk緊急時訪問_夜朝加算 As System.Windows.Forms.CheckBox
