@@ -4,25 +4,43 @@
 Partial Public Class c医療_請求_利用者情報
 
     ''' <summary>
-    ''' The medical lines of the user bill, from the statements the last Calc医療_請求計算_利用者請求書など made: one heading
-    ''' line first, then per statement a detail line for each fee item with an amount and a total line. The amounts are the
-    ''' same fields, and the same selection of them, that the calculation adds into the billed amount.
+    ''' The medical lines of the user bill, from the statements the last Calc医療_請求計算_利用者請求書など made, laid out
+    ''' like the bill's other sections: a blank heading line first (the caller moves it to the end as the spacer before
+    ''' the next section, or drops it when the bill has nothing else), the "■" section title, the column heading, then per
+    ''' statement a detail line for each fee item with an amount and the statement's total line. The amounts are the same
+    ''' fields, and the same selection of them, that the calculation adds into the billed amount.
     ''' </summary>
     Public Function Make医療_利用者請求書_明細行リスト() As List(Of cデータ_請求_利用者請求書.c請求_1行分_データ)
         Dim oリスト As New List(Of cデータ_請求_利用者請求書.c請求_1行分_データ)
+        Dim m保険請求リスト As List(Of cデータ_医療_保険請求) = m一利用者の中の開始日別_医療データ_リスト(0)
+        If m保険請求リスト Is Nothing Then m保険請求リスト = New List(Of cデータ_医療_保険請求)
 
-        Dim 見出し As New cデータ_請求_利用者請求書.c請求_1行分_データ
-        With 見出し
-            .見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.見出し_医療訪問看護サービス
+        Dim 見出し行 As New cデータ_請求_利用者請求書.c請求_1行分_データ
+        With 見出し行
             .明細または合計 = en.利用者請求書_行区分.明細行
-            .サービス名称 = "医療訪問看護サービス"
-            .補足情報 = ""
+            .見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.見出し_ヘッダ
+            .サービス名称 = ""
         End With
-        oリスト.Add(見出し)
+        oリスト.Add(見出し行)
 
-        If m一利用者の中の開始日別_医療データ_リスト(0) Is Nothing Then Return oリスト
+        見出し行 = New cデータ_請求_利用者請求書.c請求_1行分_データ
+        With 見出し行
+            .明細または合計 = en.利用者請求書_行区分.明細行
+            .見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.見出し_ヘッダ
+            .サービス名称 = "■医療保険サービス（訪問看護）"
+            ' The copay share (10 less the benefit rate in tenths) is shown only when every statement has the same one.
+            Dim 給付割合リスト As List(Of Integer) = m保険請求リスト.Select(Function(r) r.給付割合).Distinct.ToList
+            If 1 = 給付割合リスト.Count AndAlso 0 < 給付割合リスト(0) AndAlso 給付割合リスト(0) <= 10 Then
+                .サービス名称 &= "　(利用者負担割合：" & (10 - 給付割合リスト(0)).ToString() & "割)"
+            End If
+        End With
+        oリスト.Add(見出し行)
 
-        For Each m保険請求 As cデータ_医療_保険請求 In m一利用者の中の開始日別_医療データ_リスト(0)
+        見出し行 = New cデータ_請求_利用者請求書.c請求_1行分_データ
+        見出し行.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.見出し_医療訪問看護サービス
+        oリスト.Add(見出し行)
+
+        For Each m保険請求 As cデータ_医療_保険請求 In m保険請求リスト
             oリスト.AddRange(make医療_明細行(m保険請求))
             oリスト.Add(make医療_合計行(m保険請求))
         Next
