@@ -1912,7 +1912,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
 
 
                 'データの更新
-                Dim 月展開モード As c請求_ReCalculator.月展開モード_予定または両方 = If(mIs実績にも反映, c請求_ReCalculator.月展開モード_予定または両方.両方, c請求_ReCalculator.月展開モード_予定または両方.予定)
+                Dim 月展開モード As c請求_ReCalculator.月展開モード_予定または両方 = If(mIs実績にも反映, c請求_ReCalculator.月展開モード_予定または両方.予定と実績, c請求_ReCalculator.月展開モード_予定または両方.プランのみ)
 
                 c請求_ReCalculator.s_Calc請求計算(選択済み_FK_利用者_リスト.ToArray, fc.d日付関係.西暦YM_Int2Date月初(対象年月YYYYMM_Int), -1, dlg進行状況, 月展開モード, Nothing, Nothing)
 

@@ -1,5 +1,4 @@
 ' Written from its caller (the 各種登録情報 TOP's 保険外サービス一括複写 button: New(login user, today as yyyyMMdd), ShowDialog, then the 課金情報 / 有料サービス情報 caches are stamped), the old masters (cデータ_登録_保険外サービス: M_登録情報_保険外サービス, cデータ_登録_有料サービス: M_登録情報_居住サービス, prices shown "円（税込み）") and the masters from 2019-10 (cデータ_登録_保険外サービス_201910 / cデータ_登録_有料サービス_201910: 金額_本体 + 税区分 → 金額), d令和元年10月保険外情報警告 and mMaintenance's 税込み金額再計算 patches.
-Imports FCLib
 
 Namespace Global.一括登録ツール
 
