@@ -44,7 +44,7 @@ Partial Public Class c予定管理_スケジュール画面
 
             ' From here the work runs on the locked connection. It is committed only when the
             ' save succeeded; an exception leaves isOK False and the lock is cancelled.
-            ado = mLock.LockDB(Nothing)
+            ado = mLock.LockDB()
             Try
                 m請求計算情報.DB月単位情報_プラン.XX_状態 = "試算"
 
@@ -285,7 +285,7 @@ Partial Public Class c予定管理_スケジュール画面
     Private Sub クライアントForm_btn保存_Click(sender As Object, e As EventArgs)
 
         ' 画面内容を保存する
-        Me.mCashManager.ReloadCashData(False)
+        mCashManager.ReloadCashData(False)
         Dim strPC As String = ""
         Dim dt As New DateTime
         If Me.Is他のユーザにすでに更新されているかのチェック(strPC, dt) = True Then
@@ -519,7 +519,7 @@ Partial Public Class c予定管理_スケジュール画面
                 Dim boh As New c月間DB_データ
                 boh.LoadData_Ado(adoObj, en.プランまたは実績.プラン)
 
-                Dim boj = DB月間予定管理プラン.FirstOrDefault(Function(x) x = boh)
+                Dim boj = DB月間予定管理プラン.FirstOrDefault(Function(x) x.更新キー = boh.更新キー)
                 If boj Is Nothing Then
                     cデータ_基本.DeleteRowsPhysically(adoObj, "T_予定管理_居宅月間", String.Format("[FK_プラン_メイン] Like '{0}' AND [更新キー] = '{1}'", Replace(boh.FK_XXメイン, "'", "''"), Replace(boh.a更新キー, "'", "''")))
                 Else
@@ -582,7 +582,7 @@ Partial Public Class c予定管理_スケジュール画面
                 If String.IsNullOrEmpty(.PK_単位数管理) Then
                     ' An empty PK is filled from 行継続チェック用キー_String using the client's simei
                     ' from the cache.
-                    .PK_単位数管理 = .行継続チェック用キー_String(cash_prev.simei)
+                    .PK_単位数管理 = .New_PK_単位数管理(cash_prev.simei)
                 End If
 
 

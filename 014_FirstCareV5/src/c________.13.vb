@@ -172,7 +172,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 End If
 
                 ' This returns the earliest record by 日付.
-                Dim oおたより帳データ = (From d As cデータ_おたより帳 In WHERE Order By d.FieldList.SQL(en一覧用DB_TBL._cデータ_おたより帳_, d.日付)).FirstOrDefault
+                Dim oおたより帳データ = (From d As cデータ_おたより帳 In WHERE Order By d.対象年月日).FirstOrDefault
                 If oおたより帳データ IsNot Nothing Then Return oおたより帳データ
 
                 If "78" = .serviceNo Then
@@ -187,13 +187,13 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         Private Shared Property _p対象年月日_出欠席記録_リスト As List(Of cデータ_サービス開始終了記録)
 
         ''' <summary>
-        ''' Passing Nothing for the date returns records for all dates. A Nothing 区分 list keeps
-        ''' every kind, while an empty array keeps none.
+        ''' Passing Nothing for the date returns records for all dates. No 区分 (or Nothing) keeps
+        ''' every kind; the callers give one 区分 or several.
         ''' </summary>
-        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, Optional i区分List() As en.サービス開始終了記録 = Nothing) As List(Of cデータ_サービス開始終了記録)
+        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, ByVal ParamArray i区分List() As en.サービス開始終了記録) As List(Of cデータ_サービス開始終了記録)
             Return f_Find出欠席記録リスト(iFK_利用者, Nothing, i区分List)
         End Function
-        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, ByVal i対象年月日 As Date, Optional i区分List() As en.サービス開始終了記録 = Nothing) As List(Of cデータ_サービス開始終了記録)
+        Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String, ByVal i対象年月日 As Date, ByVal ParamArray i区分List() As en.サービス開始終了記録) As List(Of cデータ_サービス開始終了記録)
             Dim o_ As New List(Of cデータ_サービス開始終了記録)
             For Each d As cデータ_サービス開始終了記録 In _p対象年月日_出欠席記録_リスト
                 If iFK_利用者 = d.FK_利用者 Then
@@ -201,7 +201,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                     i対象年月日 = fc.d日付関係.西暦YMD_Date(d.対象年月日) Then
 
                         Dim isAdd As Boolean = False
-                        If i区分List Is Nothing Then
+                        If i区分List Is Nothing OrElse i区分List.Length = 0 Then
                             isAdd = True
                         Else
                             For Each e区分 In i区分List
@@ -292,14 +292,14 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         ''' oIsサービス種類未設定あり is only ever set to True, never reset, so the caller must start it as
         ''' False. It is set before the date filter, so records on other dates can also set it.
         ''' </summary>
-        Public Shared Function f_Find入浴記録リスト(ByVal iFK_利用者 As String, ByVal i対象年月日 As Date, Optional ByRef oIsサービス種類未設定あり As Boolean = False) As List(Of cデータ_入浴記録)
+        Public Shared Function f_Find入浴記録リスト(ByVal iFK_利用者 As String, Optional ByVal i対象年月日 As Date = Nothing, Optional ByRef oIsサービス種類未設定あり As Boolean = False) As List(Of cデータ_入浴記録)
             With New c期間別記録用
                 .iFK_利用者 = iFK_利用者
                 Dim o_ As New List(Of cデータ_入浴記録)
                 ' Results come back in 開始日時 order.
                 Dim WHERE = From d As cデータ_入浴記録 In _p対象年月日_入浴記録_リスト _
                             Where .ed_利用者(d) _
-                            Order By d.開始日時
+                            Order By d.入浴時刻
                 For Each d As cデータ_入浴記録 In WHERE
                     If Not Is通所系サービス種類(d.サービス種類, oIsサービス種類未設定あり) Then
                         Continue For
@@ -489,9 +489,72 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             If iサービス種類 = "" Then
                 oIs未設定 = True
             End If
-            Return c請求_基本.get_Is通所系OrNot(iサービス種類)
+            Return c請求_基本.Is通所系OrNot(iサービス種類)
         End Function
 
+
+        ''' <summary>
+        ''' Reads, for the days p開始年月日 to p終了年月日 (both included), the records and schedules the day rows are
+        ''' made from: the おたより帳, 出欠席, vital, bath, training and meal/excretion records of those days, the
+        ''' training plans whose period takes in a day, and the weekly, planned and actual schedules of the own
+        ''' day services (f_MakeSQL_自社サービス種類と事業所). The lists are replaced, not added to.
+        ''' </summary>
+        Public Shared Sub s_Create記録データ_リスト(ByVal p開始年月日 As Date, ByVal p終了年月日 As Date)
+            Dim dFrom As String = p開始年月日.Date.ToString("yyyy/MM/dd 00:00:00")
+            Dim dTo As String = p終了年月日.Date.ToString("yyyy/MM/dd 23:59:59")
+            Dim 日付条件 As Func(Of String, String) = Function(col) SQL_検索_任意のキー_Between(col, dFrom, dTo)
+
+            _pおたより帳データ_リスト = load記録(Of cデータ_おたより帳)(cデータ_おたより帳._TBL名, 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_出欠席記録_リスト = load記録(Of cデータ_サービス開始終了記録)(cデータ_サービス開始終了記録._TBL名, 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_バイタル記録_リスト = load記録(Of cデータ_バイタル)("T_日常業務_バイタル", 日付条件("記録日時"), "[記録日時]")
+            _p対象年月日_入浴記録_リスト = load記録(Of cデータ_入浴記録)("T_日常業務_入浴記録", 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_機能訓練計画書_リスト = load記録(Of cデータ_提供サービス計画_機能訓練計画01_基本)(cデータ_提供サービス計画_機能訓練計画01_基本.TBL_NAME(),
+                SQL_検索_任意のキー_両方の範囲内("開始日", "終了日", dFrom, dTo, True), "[開始日]")
+            _p対象年月日_機能訓練記録_リスト = load記録(Of cデータ_機能訓練記録01_基本)(cデータ_機能訓練記録01_基本._TBL名, 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_食事摂取記録_リスト = load記録(Of cデータ_食事摂取)("T_日常業務_食事摂取記録", 日付条件("対象年月日"), "[対象年月日]")
+            _p対象年月日_排泄記録_リスト = load記録(Of cデータ_排泄管理)("T_日常業務_排泄記録", 日付条件("記録日時"), "[記録日時]")
+
+            ' Services from 2019-10 on take the 201910 non-insurance master, as f_自費サービス名称 does.
+            Dim サービス条件 As String = f_MakeSQL_自社サービス種類と事業所(p開始年月日 < fc.d日付関係.西暦YM_Int2Date月初(201910), True)
+
+            ' The weekly plan of a month is kept under FK_プラン_メイン "<user>_<YYYYMM>_<n>"; each row is tagged with
+            ' its month, as f_find週間スケジュール compares 対象年月 and weekday.
+            _p対象曜日_週間スケジュール_リスト = New List(Of c週間DB_データ)
+            Dim m As Date = fc.d日付関係.月初(p開始年月日)
+            Do While m <= p終了年月日
+                Dim ym As Integer = fc.d日付関係.西暦YM_Int(m)
+                For Each ado As cAdo In New SelectAll("T_予定管理_居宅週間", String.Format("[FK_プラン_メイン] Like '%[_]{0}[_]%' And {1}", ym, サービス条件), "[FK_利用者]", Nothing)
+                    Dim w As New c週間DB_データ()
+                    w.LoadData_Ado(ado)
+                    w._対象年月 = ym
+                    _p対象曜日_週間スケジュール_リスト.Add(w)
+                Next
+                m = m.AddMonths(1)
+            Loop
+
+            _p対象年月日_予定スケジュール_リスト = load月間(en.プランまたは実績.プラン, "T_予定管理_居宅月間", 日付条件("サービス開始日時") & " And " & サービス条件)
+            _p対象年月日_実績スケジュール_リスト = load月間(en.プランまたは実績.実績, "T_実績管理_居宅_月間", 日付条件("サービス開始日時") & " And " & サービス条件)
+        End Sub
+
+        Private Shared Function load記録(Of T As {cデータ_基本, New})(ByVal tableName As String, ByVal where As String, ByVal order As String) As List(Of T)
+            Dim list As New List(Of T)
+            For Each ado As cAdo In New SelectAll(tableName, where, order, Nothing)
+                Dim d As New T()
+                d.LoadData_Ado(ado)
+                list.Add(d)
+            Next
+            Return list
+        End Function
+
+        Private Shared Function load月間(ByVal kind As en.プランまたは実績, ByVal tableName As String, ByVal where As String) As List(Of c月間DB_データ)
+            Dim list As New List(Of c月間DB_データ)
+            For Each ado As cAdo In New SelectAll(tableName, where, "[サービス開始日時]", Nothing)
+                Dim d As New c月間DB_データ()
+                d.LoadData_Ado(ado, kind)
+                list.Add(d)
+            Next
+            Return list
+        End Function
 
         ''' <summary>
         ''' These lists are Shared, so clearing them affects every instance. Each list must already
@@ -517,6 +580,26 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region "MakeSQL"
+
+        ''' <summary>
+        ''' The condition (for the WHERE of the monthly schedule tables) on this office's own day services:
+        ''' each day-service type the office is authorised for, with its own office (FK_サービス事業所), and
+        ''' the non-insurance services (99) when is保険外 (a master entry is shown on this screen). Types
+        ''' appear quoted ('15'), which the callers look for. No type gives a condition nothing meets.
+        ''' </summary>
+        Public Shared Function f_MakeSQL_自社サービス種類と事業所_保険外も対象とする(ByVal is保険外 As Boolean, Optional ByVal is通所リハも含む As Boolean = True) As String
+            Dim types As New List(Of String) From {"15", "65", "72", "74", "78", "A5", "A6", "A7", "A8"}
+            If is通所リハも含む Then types.AddRange(New String() {"16", "66"})
+            Dim conds As New List(Of String)
+            For Each t As String In types
+                Dim fk As String = mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(t)
+                If "" = fk Then Continue For
+                conds.Add(String.Format("(SubString([対象_サービス種類], 1, 2) = '{0}' And [FK_サービス事業所] = '{1}')", t, Replace(fk, "'", "''")))
+            Next
+            If is保険外 Then conds.Add("(SubString([対象_サービス種類], 1, 2) = '99')")
+            If conds.Count = 0 Then Return "(1 = 0)"
+            Return "(" & String.Join(" Or ", conds) & ")"
+        End Function
 
         Public Shared Function f_MakeSQL_自社サービス種類と事業所(ByVal is旧保険外 As Boolean, Optional is通所リハも含む As Boolean = True) As String
             Dim b保険外を通所日付別設定で表示しない As Boolean = False

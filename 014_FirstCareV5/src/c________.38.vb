@@ -291,7 +291,7 @@ Partial Public Class c登録_事業所画面
 
             '2013/11/28変更 以前は mIsViewDisable を使ていたが、public 変数にしたので不用
 
-            If Me.Is新規 OrElse mData.更新キー = "" OrElse "9999999999" = mData.事業所番号 Then
+            If Me.Is新規作成中 OrElse mData.更新キー = "" OrElse "9999999999" = mData.事業所番号 Then
                 ' A new row, or one with no 更新キー or the 9999999999 number, is compared against
                 ' every row. Otherwise the row's own 更新キー is excluded so it does not match itself.
                 iAdo.GetRs_SelectAll(DB_TBL_NAME, String.Format("[事業所番号] = '{0}'", Replace(mData.事業所番号, "'", "''")), "")
@@ -469,9 +469,9 @@ Partial Public Class c登録_事業所画面
 
             ' The effective-date prompt applies only when an own-company 居宅介護支援 office is
             ' configured, this record is that office, and the service is still checked.
-            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(EnumサービスTYPE.居宅介護支援) AndAlso
-                mData.PK_サービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(EnumサービスTYPE.居宅介護支援) AndAlso
-                mData.サービス種類nn_種類.Item(EnumサービスTYPE.居宅介護支援) Then
+            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.居宅介護支援) AndAlso
+                mData.PK_サービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(en.サービス種類.居宅介護支援) AndAlso
+                mData.サービス種類nn_種類.Item(en.サービス種類.居宅介護支援) Then
 
                 Dim s_特定事業所加算 As String = ""
                 Dim s_特定事業所加算Ⅳ As String = ""

@@ -1235,7 +1235,7 @@ Public Class c印刷_実績一覧印刷
                 Dim syozoku As Boolean
                 Dim t住所 As String = ""
                 Dim tTEL As String = ""
-                rec = mCashManager.Get_サービス事業所情報_JigyosyoNo(s, id.支援事業所番号, hh, a事業所名, syozoku, t住所, tTEL, True)
+                mCashManager.Get_サービス事業所情報_JigyosyoNo(s, id.支援事業所番号, hh, a事業所名, syozoku, t住所, tTEL, True)
 
                 cjigyoC = mCashManager.Get_サービス事業所情報_PK_Key(hh)
 
@@ -1390,13 +1390,13 @@ Public Class c印刷_実績一覧印刷
         End With
 
         '事業所TEL,FAX
-        cjigyoC = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().get_自己_PK_事業者リスト(sikibetsuCD))
+        cjigyoC = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業者リスト(sikibetsuCD))
         ' Footer phone and fax come from the company's own office registered for this
         ' two-character type.
         cell = cell.CellCopy(cell, pageDataList, FCLib.en.印刷セル_コピー方向.右, 1)
         With cell
             .Fontsize = 9
-            .Text1 = mCashManager.Get自社情報().get_自己_事業所名称リスト(sikibetsuCD) & " TEL:" & cjigyoC.TEL & " FAX:" & cjigyoC.FAX
+            .Text1 = mCashManager.Get自社情報().自己_事業所名称リスト(sikibetsuCD) & " TEL:" & cjigyoC.TEL & " FAX:" & cjigyoC.FAX
         End With
 
         cell = cell.CellCopy(cell, pageDataList, FCLib.en.印刷セル_コピー方向.右, 1)
@@ -2028,7 +2028,7 @@ Public Class c印刷_実績一覧印刷
             total = total + ItiranData.課金金額リスト(i3)
         Next
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
         mGokeiKakin += total
     End Sub
 
@@ -2358,7 +2358,7 @@ Public Class c印刷_実績一覧印刷
             total = total + ItiranData.課金金額リスト(i3)
         Next
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
         mGokeiKakin += total
     End Sub
 
@@ -2748,7 +2748,7 @@ Public Class c印刷_実績一覧印刷
         Next
 
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
 
         mGokeiKakin += total
 
@@ -3294,7 +3294,7 @@ Public Class c印刷_実績一覧印刷
             total = total + ItiranData.課金金額リスト(i)
         Next
 
-        total += Null2Long(ItiranData.交通費送迎費)
+        total += FCLib.mAdo.Null2Int(ItiranData.交通費送迎費)
 
         mGokeiKakin += total
     End Sub

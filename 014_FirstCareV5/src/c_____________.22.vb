@@ -9,6 +9,11 @@ Partial Public Class c予定管理_スケジュール画面
 
     '---サービス種類---------------------------------------------
 
+    ' Preview sizes for the short-stay drag: no extra blank days are added to the default stay (plainest
+    ' choice, no file fixes it), and one frame-line pixel is taken off the width.
+    Private Const DefaultBlank As Integer = 0
+    Private Const MyWaku_LineWidth As Integer = 1
+
     Private Sub btnドラッグ中サービス種類_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnドラッグ中サービス種類.MouseMove
         With btnドラッグ中サービス種類
             Dim iWeekMode As Integer
@@ -156,7 +161,7 @@ Partial Public Class c予定管理_スケジュール画面
                                     ' The bar spans the default stay in days plus DefaultBlank,
                                     ' less one frame line. With 7 days, a 20-pixel day width and a
                                     ' 1-pixel line, it is 139 wide.
-                                    w_Days = DefaultBlank + Me.mCashManager.m初期値情報.短期生活_21_デフォルト日数
+                                    w_Days = DefaultBlank + mCashManager.m初期値情報.短期生活_21_デフォルト日数
                                     mWidth = (w_Days * クライアントForm.My月間_短期系_福祉用具ビュー1._MyDayWidth) - MyWaku_LineWidth
                                     mHeight = .Height
                                 Else
@@ -222,7 +227,7 @@ Partial Public Class c予定管理_スケジュール画面
                             ' widened preview stays centred under the pointer rather than hanging
                             ' off the original grab spot.
                             mDragSyuruiStartXY.X = .Width / 2
-                            mSyuruiFaceColor = Me.PropIni_.SS_FaceColor(mSyuruiFocusNo, FCLib.en.定義_透明度.不透明, False)
+                            mSyuruiFaceColor = PropIni_.SS_FaceColor(mSyuruiFocusNo, FCLib.en.定義_透明度.不透明, False)
                             btnドラッグ中サービス種類.Refresh()
                         End If
                     Else

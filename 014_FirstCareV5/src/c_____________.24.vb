@@ -446,7 +446,7 @@ Partial Public Class c予定管理_スケジュール画面
         With クライアントForm
             If mFirstCare_共通情報.Selected利用者Key IsNot Nothing Then
 
-                Dim cash = Me.mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
+                Dim cash = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
                 Dim hoken As cCashHokensyo = cash.GetHokensyoInf(当月, False, "")
 
                 Dim iryou_list As List(Of cデータ_利用者_医療保険_被保) = cash.GetHokensyoInf_IryoN(当月)
@@ -636,6 +636,14 @@ Partial Public Class c予定管理_スケジュール画面
         End Get
     End Property
 
+    ''' <summary>
+    ''' True when the management row's 適用開始年月 (second argument) falls in or before the month of the first
+    ''' argument; only year and month are compared.
+    ''' </summary>
+    Private Shared Function 適用開始年月_is_less_equal(ByVal i基準日時 As Date, ByVal i適用開始年月 As Date) As Boolean
+        Return Format(i適用開始年月, "yyyyMM") <= Format(i基準日時, "yyyyMM")
+    End Function
+
     ''' <param name="isJigyoTaiysyo">総合事業で使っています。　当り前だけど</param>
     Private Function is事業対象者_作成不可スケジュール(
         ByVal serviceNo As String,
@@ -679,7 +687,7 @@ Partial Public Class c予定管理_スケジュール画面
     End Function
 
     Private Sub クライアントForm_btn締め一括削除_Click(sender As Object, e As EventArgs) Handles クライアントForm.btn締め一括削除_Click
-        If String.IsNullOrEmpty(Me.m利用者リスト.mClick利用者_内部キー) Then
+        If String.IsNullOrEmpty(m利用者リスト.mClick利用者_内部キー) Then
             MsgBox("一括削除対象の利用者を選択してください。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If

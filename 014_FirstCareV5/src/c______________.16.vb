@@ -600,10 +600,10 @@ Public Class c実績管理_利用者_推移グラフ
         ' DateSerial rolls a month below one back into the previous year, so the window is the
         ' selected month plus the eleven before it. For example, month 3 minus 11 gives month 4 of
         ' the year before.
-        Dim start_month As Date = DateSerial(西暦Y_Int(kijyun_ymd), 西暦M_Int(kijyun_ymd) - 11, 1)
+        Dim start_month As Date = DateSerial(d日付関係.西暦Y_Int(kijyun_ymd), d日付関係.西暦M_Int(kijyun_ymd) - 11, 1)
 
         sqlstr = String.Format("Select [年月],[FK_サービス提供事業所番号],[サービス種類コード],Sum([訪通_当月単位数]) As [当月単位数] From [{0}] {1} [FK_利用者] = '{2}' And [年月] between '{3}' And '{4}' {5} Group By [年月], [サービス種類コード], [FK_サービス提供事業所番号] Order By [年月], [サービス種類コード]",
-                               DB_TBL_NAME, mAdo.AdoMakeSqlWhere(, False), Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), 西暦YM_Int(start_month), 西暦YM_Int(kijyun_ymd), sbt_whr)
+                               DB_TBL_NAME, mAdo.AdoMakeSqlWhere(, False), Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), d日付関係.西暦YM_Int(start_month), d日付関係.西暦YM_Int(kijyun_ymd), sbt_whr)
 
 
         月別_単位数 = New Integer(11) {}
@@ -629,7 +629,7 @@ Public Class c実績管理_利用者_推移グラフ
                         ' start at month 5 and a record at month 2 of the next year give 12 + 2 -
                         ' 5 = 9.
                         iYM = (CInt(iYM \ 100) * 12) + (iYM Mod 100)
-                        base_YM = 西暦YM_Int(start_month)
+                        base_YM = d日付関係.西暦YM_Int(start_month)
                         base_YM = (CInt(base_YM \ 100) * 12) + (base_YM Mod 100)
                         idx = iYM - base_YM
                         ' idx must stay between 0 and 11 to fit the twelve-slot arrays. The
@@ -712,7 +712,7 @@ Public Class c実績管理_利用者_推移グラフ
                     Continue For
                 End If
                 Dim ymd As Date = DateJp.CDate(DirectCast(クライアントForm.cmb対象年月.Items(kaisu), cComboData).内部キー)
-                Dim ymw As String = 和暦YM(ymd, False)
+                Dim ymw As String = d日付関係.和暦YM(ymd, False)
                 Dim rsk As cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
                 Dim hkns As cCashHokensyo = rsk.GetHokensyoInf(ymd, False, "")
                 m月別_要介護度_リスト(n).Text = hkns.Yokaigodo
@@ -741,8 +741,8 @@ Public Class c実績管理_利用者_推移グラフ
 
                 '最高基準限度額要介護度を特定
                 If hkns.Yokaigodo <> "" Then
-                    If 請求Utility.Get支給限度額(西暦YM_Int(ymd), hkns.Yokaigodo) > m最高基準限度額 Then
-                        m最高基準限度額 = 請求Utility.Get支給限度額(西暦YM_Int(ymd), hkns.Yokaigodo)
+                    If 請求Utility.Get支給限度額(d日付関係.西暦YM_Int(ymd), hkns.Yokaigodo) > m最高基準限度額 Then
+                        m最高基準限度額 = 請求Utility.Get支給限度額(d日付関係.西暦YM_Int(ymd), hkns.Yokaigodo)
                     End If
                 End If
 
@@ -852,7 +852,7 @@ Public Class c実績管理_利用者_推移グラフ
                     For Each n As Integer In d.月別_単位数
                         ' "##,###" formats zero as an empty string, so a month with no units pads
                         ' out to blanks and is left unpainted.
-                        cd._MyAddItem(To文字列_半角文字数桁固定(Format(n, "##,###"), 7, False), True, Color.Black, l)
+                        cd._MyAddItem(fc.s文字関係.To文字列_半角文字数桁固定(Format(n, "##,###"), 7, False), True, Color.Black, l)
                         l += siz
                     Next
                     .ListAdd(cd)
@@ -867,7 +867,7 @@ Public Class c実績管理_利用者_推移グラフ
         Dim siz As Integer
         IsNoDisp = True
 
-        draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面暗色, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面明色)
+        fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面暗色, クライアントForm.My一覧SelectList1.MyGradSelectList1._My通常_表面明色)
 
         'サービス種類名で色の一覧
         'パネル色を取得する
@@ -875,22 +875,22 @@ Public Class c実績管理_利用者_推移グラフ
         ' Cell 0 is the service label, cell 1 the office name and cells 2 to 13 the twelve months,
         ' in the order they were added in InvokeData2Screen.
         With cd.表示テキスト情報(0)
-            draw四角形_塗りつぶし(g, .表示位置, 0, 60, sender.Height - 1, c, c, 1)
-            draw文字列(g, .表示位置, 2, .表示テキスト)
+            fc.gグラフィック関係.draw四角形_塗りつぶし(g, .表示位置, 0, 60, sender.Height - 1, c, c, 1)
+            fc.gグラフィック関係.draw文字列(g, .表示位置, 2, .表示テキスト)
         End With
         'サービス事業所名
         With cd.表示テキスト情報(1)
             ' The office name cell is filled up to where the first month cell starts.
-            draw四角形_塗りつぶし(g, .表示位置, 0, cd.表示テキスト情報(2).表示位置, sender.Height - 1, c, c, 1)
-            draw文字列(g, .表示位置, 2, .表示テキスト)
+            fc.gグラフィック関係.draw四角形_塗りつぶし(g, .表示位置, 0, cd.表示テキスト情報(2).表示位置, sender.Height - 1, c, c, 1)
+            fc.gグラフィック関係.draw文字列(g, .表示位置, 2, .表示テキスト)
         End With
         siz = cd.表示テキスト情報(3).表示位置 - cd.表示テキスト情報(2).表示位置
         For n As Integer = 2 To 2 + 11
             With cd.表示テキスト情報(n)
                 ' Blank month cells keep only the gradient background.
                 If "" <> Trim(.表示テキスト) Then
-                    draw四角形_塗りつぶし(g, .表示位置, 0, .表示位置 + siz, sender.Height - 1, c, c, 1)
-                    draw文字列(g, .表示位置, 2, .表示テキスト)
+                    fc.gグラフィック関係.draw四角形_塗りつぶし(g, .表示位置, 0, .表示位置 + siz, sender.Height - 1, c, c, 1)
+                    fc.gグラフィック関係.draw文字列(g, .表示位置, 2, .表示テキスト)
                 End If
             End With
         Next

@@ -812,7 +812,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                 For y As Integer = 0 To 除外保険外リスト.Count - 1
                     月展開.前月以前_週間スケジュール_リスト.Remove(除外保険外リスト(y))
                 Next
-                cnt保険外単独 = 除外保険外リスト.GroupBy(Function(d As c週間DB_データ) New fx(Of String)(d.更新キー)).Count
+                cnt保険外単独 = 除外保険外リスト.GroupBy(Function(d As c週間DB_データ) d.更新キー).Count
                 除外保険外リスト.Clear()
             End If
 
@@ -1624,7 +1624,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                         End If
                     End If
 
-                    .前月以前_月単位メイン.set__p日割り_情報(-1, Nothing)
+                    .前月以前_月単位メイン._p日割り_情報(-1) = Nothing
 
                     If .Is週間で小規模多機能スケジュールあり AndAlso 0 < .同一要介護内の区分変更日 Then
                         If "要支援" = Mid(.要介護度_日別(.当月_月末日付), 1, 3) Then
@@ -1912,7 +1912,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
 
 
                 'データの更新
-                Dim 月展開モード As c請求_ReCalculator.月展開モード_予定または両方 = If(mIs実績にも反映, c請求_ReCalculator.月展開モード_予定または両方.両方, c請求_ReCalculator.月展開モード_予定または両方.予定)
+                Dim 月展開モード As c請求_ReCalculator.月展開モード_予定または両方 = If(mIs実績にも反映, c請求_ReCalculator.月展開モード_予定または両方.予定と実績, c請求_ReCalculator.月展開モード_予定または両方.プランのみ)
 
                 c請求_ReCalculator.s_Calc請求計算(選択済み_FK_利用者_リスト.ToArray, fc.d日付関係.西暦YM_Int2Date月初(対象年月YYYYMM_Int), -1, dlg進行状況, 月展開モード, Nothing, Nothing)
 
@@ -1961,7 +1961,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
 
                             Dim 実績月単位 As FCLib.cAdo
 
-                            For Each 実績月単位 In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), _
+                            For Each 実績月単位 In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), _
                                                                      String.Format("[FK_メイン] = '{0}'", 医療キー), adoObj)
 
                                 With 医療_請求_利用者情報
@@ -2068,11 +2068,11 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                             CType({"T_予定管理_単位数管理", "FK_メイン"}, String()), _
                             CType({"T_実績管理_単位数管理", "FK_メイン"}, String()), _
                             CType({c医療_週間DB_データ._TBL名, "FK_メイン"}, String()), _
-                            CType({c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
-                            CType({c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()), _
+                            CType({c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
+                            CType({c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()), _
                             CType({c医療_請求_公費負担額調整DBデータ.TBL名(), "FK_メイン"}, String()), _
-                            CType({c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
-                            CType({c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()) _
+                            CType({c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.予定), "FK_メイン"}, String()), _
+                            CType({c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.実績), "FK_メイン"}, String()) _
                            }
 
 
@@ -2086,7 +2086,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                                 Cond &= where_FK_プラン
                             End If
                         End If
-                    Case c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.予定), c医療_月間DB_データ.get__TBL名(FCLib.en.プランまたは実績.予定), c医療_週間DB_データ._TBL名
+                    Case c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.予定), c医療_月間DB_データ._TBL名(FCLib.en.プランまたは実績.予定), c医療_週間DB_データ._TBL名
                         If Not sqlNotIn.IsEmpty Then
                             Cond &= where_FK_メイン
                         End If
@@ -2218,7 +2218,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                             .対象_13_初回加算 = "1.なし"
                             .対象_13_退院時共同指導加算 = "1.なし"
                             .対象_13_退院時共同指導加算_指導日 = Nothing
-                            .対象_13_介護連携強化加算_初回_Choice = "1.なし"
+                            .対象_13_介護連携強化加算 = "1.なし"
                             .対象_13_介護連携強化加算_出席日 = Nothing
 
                         End If

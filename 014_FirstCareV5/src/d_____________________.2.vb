@@ -420,7 +420,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
             For Each a2 As cAdo In New SelectAll("T_実績管理_月単位情報", String.Format("[実績_対象年月] = '{0}'", i対象年月YYYYMM_Int), "", a)
                 読み込み済みFK_利用者.Add(a2.GetString("FK_利用者"), True, "'", ",", "")
             Next
-            For Each a2 As cAdo In New SelectAll(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), String.Format("[対象年月] = '{0}'", i対象年月YYYYMM_Int), "", a)
+            For Each a2 As cAdo In New SelectAll(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), String.Format("[対象年月] = '{0}'", i対象年月YYYYMM_Int), "", a)
                 読み込み済みFK_利用者.Add(a2.GetString("FK_利用者"), True, "'", ",", "")
             Next
 
@@ -452,7 +452,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
                                         ' If that card ended before the target month, the comment
                                         ' shows its end date. Otherwise it starts after the month,
                                         ' and its start date is shown.
-                                        If fc.d日付関係.西暦YM_Int(o保険証_最古.get_syuryoBi(False)) < .月展開_対象年月YYYYMM_Int Then
+                                        If fc.d日付関係.西暦YM_Int(o保険証_最古.syuryoBi(False)) < .月展開_対象年月YYYYMM_Int Then
                                             .コメント = "対象年月の被保険者証が存在しません。( ～ " & fc.d日付関係.和暦YMD(o保険証_最古.hyojiSyuryoBi, False) & ")"
                                         Else
                                             .コメント = "対象年月の被保険者証が存在しません。(" & fc.d日付関係.和暦YMD(o保険証_最古.hyojiKaisiBi, False) & " ～ )"

@@ -8,7 +8,10 @@ Public Class dlg職員情報_登録更新
     Private mUPDATE_USER As String  '　更新者名
     Private mLOG_INFO As String     '　更新ログ情報（この情報を元に画面を更新するか判定します）
 
-    Private Async Sub dlg職員情報_登録更新_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    ' The older import flow: dlg住所録_Shown (the .13 part) runs the import now, so this one is not wired to Load
+    ' (both would start bw). mSVR_NOW is the stamp it writes.
+    Private mSVR_NOW As String
+    Private Async Sub dlg職員情報_登録更新_Load(sender As Object, e As EventArgs)
 
         'エラー時に内容を出力するため、例外エラーは自前で処理を行います。
         Dim r As FcTmgProvider.RenkeiModels.GetStaffInfo_Response
@@ -242,35 +245,6 @@ Public Class dlg職員情報_登録更新
         Terminate(msg, isError)
 
     End Sub
-
-    ''' <summary>
-    ''' 職員情報の取得
-    ''' </summary>
-    ''' <returns></returns>
-    ''' <remarks></remarks>
-    Private Async Function GetStaffInfoResponse() As Task(Of FcTmgProvider.RenkeiModels.GetStaffInfo_Response)
-
-        Return Await Task.Run(Function()
-                                  Dim st As New Stopwatch()
-
-                                  st.Start()
-
-                                  'Requestメッセージクラス作成
-                                  Dim obj As New FcTmgProvider.RenkeiModels.GetStaffInfo_Request
-
-                                  'APIデータ取得
-                                  Dim dto As FcTmgProvider.RenkeiModels.GetStaffInfo_Response = CType(FcTmgProvider.FcTmgRenkeiProvider.GetApiData(obj), FcTmgProvider.RenkeiModels.GetStaffInfo_Response)
-
-                                  st.Stop()
-
-                                  ' The elapsed time of the API call is logged.
-                                  mFcFileLogger.Info(st.Elapsed.ToString)
-
-                                  Return dto
-
-                              End Function)
-
-    End Function
 
     ''' <summary>
     ''' 性別の入力法則に外れる値が入った際のエラーメッセージを設定します。

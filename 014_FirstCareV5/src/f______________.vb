@@ -590,7 +590,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 .対象_13_区分_特別管理, .対象_13_夜朝_深夜加算, val緊急時訪問, val特別管理, val月単位情報.対象_13_特別管理加算区分,
                                 val月単位情報.対象_XX_退院時共同指導加算_FK_事業所_1回目, val月単位情報.対象_XX_退院時共同指導加算_サービス種類_1回目, val月単位情報.対象_XX_退院時共同指導加算_摘要_指導日_1回目,
                                 val月単位情報.対象_XX_退院時共同指導加算_FK_事業所_2回目, val月単位情報.対象_XX_退院時共同指導加算_サービス種類_2回目, val月単位情報.対象_XX_退院時共同指導加算_摘要_指導日_2回目,
-                                "", strサービス提供体制, is中山間地域事業所, is中山間地域利用者, .対象_13_初回加算, .対象_13_加算区分, .対象_13_看護体制強化加算, .対象_13_一日での２回超, .対象_13_強制でリハビリ2超, .対象_XX_同一建物居住減算_20人以上or50人以上, .対象_13_介護連携強化加算_出席日, .FK_サテライト, c医療月間データ)
+                                "", strサービス提供体制, is中山間地域事業所, is中山間地域利用者, .対象_13_初回加算, .対象_13_介護連携強化加算, .対象_13_看護体制強化加算, .対象_13_一日での２回超, .対象_13_強制でリハビリ2超, .対象_XX_同一建物居住減算_20人以上or50人以上, .対象_13_介護連携強化加算_出席日, .FK_サテライト, c医療月間データ)
                             ' A c医療月間データ left by the helper selects the medical nursing dialog
                             ' from the factory; otherwise the standard care-insurance dialog is
                             ' shown.
@@ -1017,5 +1017,15 @@ Partial Public Class c予定管理_スケジュール画面
 
 #End Region
 
+
+    ''' <summary>A monthly plan row of the 総合事業 通所型サービス (A5).</summary>
+    Private Shared Function Is月間プラン_A5通所型サービス(ByVal d As c月間DB_データ) As Boolean
+        Return d IsNot Nothing AndAlso "A5" = Left(If(d.対象_サービス種類, ""), 2)
+    End Function
+
+    ''' <summary>A monthly plan row of the 総合事業 通所型サービス独自 (A6).</summary>
+    Private Shared Function Is月間プラン_A6通所型サービス独自(ByVal d As c月間DB_データ) As Boolean
+        Return d IsNot Nothing AndAlso "A6" = Left(If(d.対象_サービス種類, ""), 2)
+    End Function
 
 End Class

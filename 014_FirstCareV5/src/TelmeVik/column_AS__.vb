@@ -646,13 +646,13 @@ Public Class cアサインPro実績
                 End If
             End If
 
-            If Me.Option居宅予防 = c一覧表示_基本クラス.en居宅予防.居宅 OrElse Me.Option居宅予防 = c一覧表示_基本クラス.en居宅予防.予防 Then
+            If Me.Option居宅予防 = c一覧表示_基本クラス.Type一覧絞込み_居宅予防絞込み.居宅のみ OrElse Me.Option居宅予防 = c一覧表示_基本クラス.Type一覧絞込み_居宅予防絞込み.予防のみ Then
                 Dim cash利用者 As cCashRiyosya = mCashManager.Get利用者情報(表示データ.利用者キー)
                 Dim cashHokensyo As cCashHokensyo = cash利用者.GetHokensyoInf(DateJp.CDate(表示データ.サービス開始日時), True, "")
                 If cashHokensyo Is Nothing OrElse "" = cashHokensyo.HihoNo Then
                     Return False
                 Else
-                    If Me.Option居宅予防 = c一覧表示_基本クラス.en居宅予防.居宅 Then
+                    If Me.Option居宅予防 = c一覧表示_基本クラス.Type一覧絞込み_居宅予防絞込み.居宅のみ Then
                         If cashHokensyo.IsYobo OrElse cashHokensyo.IsJigyoTaisyo Then
                             Return False
                         End If
@@ -1521,7 +1521,7 @@ Public Class cアサインPro実績
                     Exit Function
                 Else
                     Getサービス種類From訪問実績 = "13"
-                    io定期巡回 = userData.Is定期巡回の利用者()
+                    io定期巡回 = userData.Is定期巡回の利用者
                 End If
             Else
                 If cash訪問看護用保険データ Is Nothing OrElse "" = cash訪問看護用保険データ.HihoNo Then
@@ -1530,7 +1530,7 @@ Public Class cアサインPro実績
 
                     Dim frm As New dlg訪問看護サービス選択_介護と医療
                     With frm
-                        .is定期巡回 = userData.Is定期巡回の利用者()
+                        .is定期巡回 = userData.Is定期巡回の利用者
                         If .ShowDialog(クライアントForm) = DialogResult.Cancel Then
                             Return Getサービス種類From訪問実績
                         End If
@@ -1549,7 +1549,7 @@ Public Class cアサインPro実績
                                 Exit Function
                             Else
                                 Getサービス種類From訪問実績 = "13"
-                                io定期巡回 = userData.Is定期巡回の利用者()
+                                io定期巡回 = userData.Is定期巡回の利用者
                             End If
                         End If
                     End With
@@ -2003,7 +2003,7 @@ Public Class cアサインPro実績
 
         Dim 左のflag_UPDATE As Boolean = False
 
-        For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
+        For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
             Dim pre医療_請求_月単位情報 = New c医療_請求_月単位情報("", 0)
             pre医療_請求_月単位情報.LoadData_Ado(ado)
             Dim strUpdate変更ログ As List(Of String) = cデータ_基本.IsUpdate_フィールド新旧値リスト作成(pre医療_請求_月単位情報, w医療_請求_月単位情報)
@@ -2013,7 +2013,7 @@ Public Class cアサインPro実績
         Next
 
         If 左のflag_UPDATE = False Then
-            For Each ado As cAdo In New SelectAppend(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), adoObj)
+            For Each ado As cAdo In New SelectAppend(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), adoObj)
                 ado.Append()
                 w医療_請求_月単位情報.FK_メイン = wFK_メイン
                 w医療_請求_月単位情報.更新キー = Guid.NewGuid().ToString
@@ -2030,7 +2030,7 @@ Public Class cアサインPro実績
             If "" = m請求計算情報_医療.DB月単位情報_実績.更新キー Then
                 m請求計算情報_医療.DB月単位情報_実績.更新キー = Guid.NewGuid().ToString
             End If
-            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(m請求計算情報_医療.DB月単位情報_実績.FK_メイン, "'", "''")}'", adoObj)
+            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(m請求計算情報_医療.DB月単位情報_実績.FK_メイン, "'", "''")}'", adoObj)
                 m請求計算情報_医療.DB月単位情報_実績.SaveData_Ado(ado, True)
             Next
             m請求計算情報_医療.kouhiTyouseigakuCollector.save公費負担額調整(adoObj)
@@ -2070,7 +2070,7 @@ Public Class cアサインPro実績
             adoObj = AdoObj_Upd
             Dim strWhere As String = $"[更新キー] = '{Replace(更新対象_更新キー, "'", "''")}'"
             adoObj.GetRs_SelectAll("T_実績管理_医療_月間", strWhere, "")
-            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
+            For Each ado As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), $"[FK_メイン] = '{Replace(w医療_請求_月単位情報.FK_メイン, "'", "''")}'", adoObj)
                 Dim pre医療_請求_月単位情報 = New c医療_請求_月単位情報("", 0)
                 pre医療_請求_月単位情報.LoadData_Ado(ado)
                 Dim strUpdate変更ログ As List(Of String) = cデータ_基本.IsUpdate_フィールド新旧値リスト作成(pre医療_請求_月単位情報, w医療_請求_月単位情報)
