@@ -26,8 +26,9 @@ Option Strict Off
 ' Public-expense self-pay amounts (負担金額_公費１/２) are left to m_Fix公費負担金額_医療, which the caller runs.
 Partial Public Class c医療_請求_利用者情報
 
-    ' Visit-day symbols, in the order of the six symbols the report settings offer (○ △ ◎ ◇ □ ▽):
-    ' visit day, two visits, three or more, special instruction period, long visit, multi-person visit.
+    ' Visit-day symbols. The six symbols are the ones the report's symbol settings use (○ △ ◎ ◇ □ ▽, see
+    ' rpt訪問看護療養費明細書H26.testCreate訪問日); pairing them in that order with visit day, two visits, three or
+    ' more, special instruction period, long visit and multi-person visit is the plainest choice, no file fixes it.
     Private Const 記号_実施日 As String = "○"
     Private Const 記号_２回 As String = "△"
     Private Const 記号_３回 As String = "◎"
@@ -249,7 +250,8 @@ Partial Public Class c医療_請求_利用者情報
         '--- totals
         If has重複 Then o.請求金額_重複時期有の公費 = w重複公費金額
         If "" <> o.記号_番号 AndAlso 0 < o.給付割合 Then
-            ' Insurance share as the data class computes it (給付割合 in tenths), the rest is the copay.
+            ' Insurance share as the data class computes it (給付割合 in tenths), the rest is the copay; the
+            ' 一部負担金 is rounded to 10 yen (健康保険法 第75条, 10円未満四捨五入) with the data class's own helper.
             o.負担金額_保険 = o.請求金額_保険 - Fix(o.請求金額_保険 * o.給付割合 / 10)
             o.一部負担金 = cデータ_医療_保険請求._p利用者負担額調整_四捨五入(o.負担金額_保険)
         End If
