@@ -293,12 +293,12 @@ Public Module PropIni
                 SetBool("印刷オプション", "利用者請求書_ご利用日カレンダーを印刷する", value)
             End Set
         End Property
-        Public Property 売掛入金管理_自動引落しText書出しフォルダ名 As Boolean
+        Public Property 売掛入金管理_自動引落しText書出しフォルダ名 As String
             Get
-                Return GetBool("売掛入金管理", "自動引落しText書出しフォルダ名")
+                Return GetString("売掛入金管理", "自動引落しText書出しフォルダ名")
             End Get
-            Set(value As Boolean)
-                SetBool("売掛入金管理", "自動引落しText書出しフォルダ名", value)
+            Set(value As String)
+                SetString("売掛入金管理", "自動引落しText書出しフォルダ名", value)
             End Set
         End Property
         Public Property 予防支援計画表_確認印印刷しない As Boolean
@@ -339,12 +339,12 @@ Public Module PropIni
                 SetBool("計画書", "予防_利用者同意欄印刷", value)
             End Set
         End Property
-        Public Property 訪問看護計画報告_代筆者の続柄 As Boolean
+        Public Property 訪問看護計画報告_代筆者の続柄 As String
             Get
-                Return GetBool("訪問看護計画報告", "代筆者の続柄")
+                Return GetString("訪問看護計画報告", "代筆者の続柄")
             End Get
-            Set(value As Boolean)
-                SetBool("訪問看護計画報告", "代筆者の続柄", value)
+            Set(value As String)
+                SetString("訪問看護計画報告", "代筆者の続柄", value)
             End Set
         End Property
         Public Property Print請求_五十音ソート As Boolean
@@ -374,12 +374,12 @@ Public Module PropIni
                 SetString("日常業務", "報告連絡_表示順", value.ToString())
             End Set
         End Property
-        Public Property 請求オプション_CD_R出力フォルダ As Boolean
+        Public Property 請求オプション_CD_R出力フォルダ As String
             Get
-                Return GetBool("請求オプション", "CD_R出力フォルダ")
+                Return GetString("請求オプション", "CD_R出力フォルダ")
             End Get
-            Set(value As Boolean)
-                SetBool("請求オプション", "CD_R出力フォルダ", value)
+            Set(value As String)
+                SetString("請求オプション", "CD_R出力フォルダ", value)
             End Set
         End Property
         Public Property PrintOption利用者台帳_自社サービス提供なし As Boolean
@@ -505,20 +505,20 @@ Public Module PropIni
         Public Function Get他社スケジュール_文字色() As Color
             Return GetColor("色", "他社スケジュール_文字色", Color.Black)
         End Function
-        Public Property 通所介護サービス計画_帳票種類_通所介護 As Boolean
+        Public Property 通所介護サービス計画_帳票種類_通所介護 As String
             Get
-                Return GetBool("通所介護サービス計画", "帳票種類_通所介護")
+                Return GetString("通所介護サービス計画", "帳票種類_通所介護")
             End Get
-            Set(value As Boolean)
-                SetBool("通所介護サービス計画", "帳票種類_通所介護", value)
+            Set(value As String)
+                SetString("通所介護サービス計画", "帳票種類_通所介護", value)
             End Set
         End Property
-        Public Property 通所介護サービス計画_帳票種類_地域通所 As Boolean
+        Public Property 通所介護サービス計画_帳票種類_地域通所 As String
             Get
-                Return GetBool("通所介護サービス計画", "帳票種類_地域通所")
+                Return GetString("通所介護サービス計画", "帳票種類_地域通所")
             End Get
-            Set(value As Boolean)
-                SetBool("通所介護サービス計画", "帳票種類_地域通所", value)
+            Set(value As String)
+                SetString("通所介護サービス計画", "帳票種類_地域通所", value)
             End Set
         End Property
         Public Property Printカレンダ_認知症印刷抑止 As Boolean
@@ -619,12 +619,12 @@ Public Module PropIni
                 SetBool("予防支援計画表", "A3行整列", value)
             End Set
         End Property
-        Public Property IniLoginUserName As Boolean
+        Public Property IniLoginUserName As String
             Get
-                Return GetBool("Login", "UserName")
+                Return GetString("Login", "UserName")
             End Get
-            Set(value As Boolean)
-                SetBool("Login", "UserName", value)
+            Set(value As String)
+                SetString("Login", "UserName", value)
             End Set
         End Property
         Public Property IsDebug_高齢者専用住宅版_認証済み As Boolean
@@ -739,12 +739,12 @@ Public Module PropIni
                 SetString("訪問看護計画報告", "代筆理由", value)
             End Set
         End Property
-        Public Property 画面_居宅療養管理計画書_初期表示 As Boolean
+        Public Property 画面_居宅療養管理計画書_初期表示 As String
             Get
-                Return GetBool("画面", "居宅療養管理計画書_初期表示")
+                Return GetString("画面", "居宅療養管理計画書_初期表示")
             End Get
-            Set(value As Boolean)
-                SetBool("画面", "居宅療養管理計画書_初期表示", value)
+            Set(value As String)
+                SetString("画面", "居宅療養管理計画書_初期表示", value)
             End Set
         End Property
         Public Property Is提供票画面の実績回数の表示 As Boolean
@@ -891,12 +891,12 @@ Public Module PropIni
                 SetBool("Debug", "連絡票タブ表示", value)
             End Set
         End Property
-        Public Property 通所介護サービス計画_帳票種類_第一号通所事業 As Boolean
+        Public Property 通所介護サービス計画_帳票種類_第一号通所事業 As String
             Get
-                Return GetBool("通所介護サービス計画", "帳票種類_第一号通所事業")
+                Return GetString("通所介護サービス計画", "帳票種類_第一号通所事業")
             End Get
-            Set(value As Boolean)
-                SetBool("通所介護サービス計画", "帳票種類_第一号通所事業", value)
+            Set(value As String)
+                SetString("通所介護サービス計画", "帳票種類_第一号通所事業", value)
             End Set
         End Property
         Public Property 請求オプション_伝送による請求 As Boolean
@@ -1371,12 +1371,12 @@ Public Module PropIni
                 SetBool("印刷オプション", "利用者請求書_領収日空欄元号印字", value)
             End Set
         End Property
-        Public Property PrintOption日常業務_デイスケジュール_印刷開始時間 As Boolean
+        Public Property PrintOption日常業務_デイスケジュール_印刷開始時間 As String
             Get
-                Return GetBool("印刷オプション", "日常業務_デイスケジュール_印刷開始時間")
+                Return GetString("印刷オプション", "日常業務_デイスケジュール_印刷開始時間")
             End Get
-            Set(value As Boolean)
-                SetBool("印刷オプション", "日常業務_デイスケジュール_印刷開始時間", value)
+            Set(value As String)
+                SetString("印刷オプション", "日常業務_デイスケジュール_印刷開始時間", value)
             End Set
         End Property
         Public Property 画面_日常業務_デイスケジュール_表示順 As Integer
@@ -1419,12 +1419,12 @@ Public Module PropIni
                 SetBool("Debug", "実績一覧完全印刷対応", value)
             End Set
         End Property
-        Public Property 日常業務_FAX連絡票_都道府県出力 As Boolean
+        Public Property 日常業務_FAX連絡票_都道府県出力 As String
             Get
-                Return GetBool("日常業務", "FAX連絡票_都道府県出力")
+                Return GetString("日常業務", "FAX連絡票_都道府県出力")
             End Get
-            Set(value As Boolean)
-                SetBool("日常業務", "FAX連絡票_都道府県出力", value)
+            Set(value As String)
+                SetString("日常業務", "FAX連絡票_都道府県出力", value)
             End Set
         End Property
         Public Function Get請求_選択色() As Color
