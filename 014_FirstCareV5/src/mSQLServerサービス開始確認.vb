@@ -11,6 +11,9 @@ Module mSQLServerサービス開始確認
 
     ''' <summary>True when the service runs, or was started within a few seconds.</summary>
     Public Function IsSQL_Serverサービス中(ByVal serviceName As String, Optional ByVal is開始メッセージ抑止 As Boolean = False) As Boolean
+        ' Only SQL Server runs as a Windows service; another provider the .config names (the SQL Server stand-in here)
+        ' has none to start.
+        If cAdo.ProviderName() <> "System.Data.SqlClient" Then Return True
         Try
             Using sc As New ServiceController(serviceName)
                 If sc.Status = ServiceControllerStatus.Running Then Return True
