@@ -227,6 +227,7 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
     End If
 
     Dim Field As Reflection.FieldInfo : For Each Field In mPublicFieldList
+      If Field.IsLiteral Then Continue For ' a data class's Public Const (its table name) can't be set
       With Field
         If .FieldType.Equals(GetType(String)) Then
           .SetValue(Me, "")

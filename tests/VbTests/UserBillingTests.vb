@@ -1,7 +1,7 @@
 Imports FirstCareV5
 
 ''' <summary>014's per-user billing (c請求_利用者情報): the welfare-only recalculation and the send sheet's units.</summary>
-Public Class BillingTests
+Public Class UserBillingTests
 
     <Fact>
     Public Sub 生保単独_PersonalChargeIsTakenOnceInListOrderAndAPerTypeChargeWins()
