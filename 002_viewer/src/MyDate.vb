@@ -778,7 +778,7 @@ Public Class MyDate
             targetDate = FCLib.DateJp.CDate(TextBox1.Text)
         End If
 
-        mPopupCalendar = New MyDateForCalendar(targetDate)
+        mPopupCalendar = New MyDateForCalendar(targetDate, True)
         Dim pictureBoxPoint As New Point(PictureBox1.Left, PictureBox1.Top)
         ' This places the popup's left edge under the button and its top just below this control.
         pictureBoxPoint = Me.PointToScreen(pictureBoxPoint)

@@ -32,8 +32,9 @@ Public Class cFC利用者情報データ
             End While
             Call .GetRs("Select * From [M_利用者情報_被保険者証] Where [レコード削除情報] Is Null")
             While Not .EOF
-                m証リスト.Add(New c被保険者証 With {.FK_利用者 = .GetString("FK_利用者"), .被保険者番号 = .GetString("被保険者番号"), .保険者番号 = .GetString("保険者番号"),
-                                                   .開始 = .GetDate("認定の有効期間_開始"), .終了 = .GetDate("認定の有効期間_終了")})
+                Dim rs = fc.AdoObj_Seq
+                m証リスト.Add(New c被保険者証 With {.FK_利用者 = rs.GetString("FK_利用者"), .被保険者番号 = rs.GetString("被保険者番号"), .保険者番号 = rs.GetString("保険者番号"),
+                                                   .開始 = rs.GetDate("認定の有効期間_開始"), .終了 = rs.GetDate("認定の有効期間_終了")})
                 .MoveNext()
             End While
         End With

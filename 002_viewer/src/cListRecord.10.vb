@@ -635,4 +635,14 @@ Partial Public Class cListRecord
         Next
     End Sub
 
+    ''' <summary>A detail record (02, or 14 under 住所地特例) of a 総合事業 独自定率/定額 service (A3, A4, A7, A8).</summary>
+    Private Function IsA3A4A7A8明細(ByVal r As cRecord) As Boolean
+        Return (r._レコード種別コード = "02" OrElse r._レコード種別コード = "14") AndAlso r.isA3A4A7A8
+    End Function
+
+    ''' <summary>A detail record (02 or 14) of any other service type.</summary>
+    Private Function IsA3A4A7A8以外明細(ByVal r As cRecord) As Boolean
+        Return (r._レコード種別コード = "02" OrElse r._レコード種別コード = "14") AndAlso Not r.isA3A4A7A8
+    End Function
+
 End Class

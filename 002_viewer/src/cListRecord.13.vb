@@ -310,7 +310,7 @@ Partial Public Class cListRecord
                     .Text1 = W年
                 Else
                     ' With no start date, the era of the billing month 年月 is shown instead.
-                    .Text1 = Get元号(FC.fc.d日付関係.ParseYYYYMM(年月))
+                    .Text1 = Get元号(fc.d日付関係.ParseYYYYMM(年月))
                 End If
             End If
             .width = 120
@@ -424,7 +424,7 @@ Partial Public Class cListRecord
                 .Text1 = Mid(和暦YM(Y_年月日), 1, 2)
             Else
                 ' With no stop date, the era of the billing month 年月 is shown instead.
-                .Text1 = Get元号(FC.fc.d日付関係.ParseYYYYMM(年月))
+                .Text1 = Get元号(fc.d日付関係.ParseYYYYMM(年月))
             End If
             .width = 120
         End With

@@ -62,7 +62,7 @@ Partial Public Class cListRecord
 
 ' --- 様式二（一般）用
         Dim i一覧表印刷_縦位置 As Integer
-        Dim c印刷明細 As c印刷_明細
+        Dim c印刷明細 As List(Of c印刷_Cell)
         Dim s交換情報識別番号 As String = ""
         Dim s保険者番号 As String = ""
 

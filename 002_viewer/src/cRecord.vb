@@ -848,7 +848,7 @@ Public Class cRecord
         _証記載保険者番号 = csvdata(6)
         _被保険者番号 = csvdata(7)
         サービス種類コード = csvdata(8)
-        サービス名称 = mComSub.Get_サービス種類名称(Mid(csvdata(8), 1, 2))
+        サービス名称 = c請求_基本.Getサービス種類名称(Mid(csvdata(8), 1, 2), en.Getサービス種類名称_オプション.番号なし)
         サービス実日数 = Val(csvdata(9))
         計画単位数_OR_外部利用型給付上限単位数 = Val(csvdata(10))
         限度額管理対象単位数_OR_外部利用型上限管理対象単位数 = Val(csvdata(11))
@@ -1071,7 +1071,7 @@ Public Class cRecord
         サービス種類コード = csvdata(20)
         ' The service type name is looked up only when the type code is non-blank.
         If "" <> csvdata(20) Then
-            サービス種類名 = mComSub.Get_サービス種類名称(Mid(csvdata(20), 1, 2))
+            サービス種類名 = c請求_基本.Getサービス種類名称(Mid(csvdata(20), 1, 2), en.Getサービス種類名称_オプション.番号なし)
         End If
         サービス事業所名 = FC事業所情報データ.Get事業所情報FromNo(サービス事業所番号, サービス種類コード).Get個別名称(Mid(サービス種類コード, 1, 2))
         給付計画単位数_日数 = csvdata(21)

@@ -13,6 +13,8 @@ Module m共通情報
     Public Is一覧印刷 As Boolean
     Public Is一覧印刷_医療分 As Boolean
     Public printWidth As Integer
+    ''' <summary>The top the forms' headers are laid out from (their cells start at printTop + 30); nothing moves it, so 0.</summary>
+    Public printTop As Integer
     Public 起動時データパス As String
     Public 伝送データパス As String
     Public FC事業所情報データ As cFC事業所データ

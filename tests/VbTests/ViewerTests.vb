@@ -4,7 +4,22 @@ Imports _請求viewer
 ''' <summary>002's billing viewer: the CSV check and the grouping of records into forms.</summary>
 Public Class ViewerTests
 
+    ''' <summary>The offices and users the viewer reads come from a database made from 014's schema script.</summary>
+    Private Shared ReadOnly DbName As String = NewDatabase()
+
+    Private Shared Function NewDatabase() As String
+        PropRes.SQL_DbName = "TEST_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        fc._AdoObj_CloseAll()
+        Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
+        mSchema.UpdateSqlSchema(New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版"), Nothing, Nothing)
+        Return PropRes.SQL_DbName
+    End Function
+
     Private Shared Function NewScreen() As c請求viewer_メイン画面
+        If PropRes.SQL_DbName <> DbName Then
+            PropRes.SQL_DbName = DbName
+            fc._AdoObj_CloseAll()
+        End If
         PropRes.IsFC起動 = False
         m共通情報.FC事業所情報データ = New cFC事業所データ
         m共通情報.FC利用者情報データ = New cFC利用者情報データ
