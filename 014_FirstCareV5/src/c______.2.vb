@@ -87,7 +87,8 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
 
           Dim tmpStr As String = ""
           tmpStr = String.Format("{0},{1},{2},{3}", itemName, sqlType, sqlSize, "")
-          cItemData.Add(mItemList, Nothing, "", tmpStr, pubField) '全て登録する
+          ' Once per field: the constructors and MakeList ask again for fields the (pooled, shared) list holds.
+          If Not mItemList.Exists(Function(x) x.FI_項目 Is pubField AndAlso x.DB_項目名 = itemName) Then cItemData.Add(mItemList, Nothing, "", tmpStr, pubField) '全て登録する
           Exit Sub  'サブルーチン完了
         End If
         If InStr(DbFieldName, "_表示用") > 0 Or

@@ -4,7 +4,8 @@
 // UPDATE T ... FROM T JOIN x ON c becomes UPDATE T ... FROM x WHERE c; an UPDATE through a CTE over one table updates the table; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
 // "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE -> DELETE FROM; in table
 // definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
-// and uniqueidentifier columns compare without case.
+// and uniqueidentifier columns compare without case; a name with kana that no table or column has finds the one
+// that differs from it only in width (Japanese_CI_AS).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -185,7 +186,49 @@ namespace SqlServerStandIn
             UpdateFromJoin(t);
             TopToLimit(t);
             PlusToConcat(t, conn);
+            if (!ddl) WidthInsensitiveNames(t, conn);
             return string.Concat(t.Select(x => x.Text));
+        }
+
+        static readonly System.Runtime.CompilerServices.ConditionalWeakTable<SqliteConnection, Tuple<long, HashSet<string>, Dictionary<string, string>>> names =
+            new System.Runtime.CompilerServices.ConditionalWeakTable<SqliteConnection, Tuple<long, HashSet<string>, Dictionary<string, string>>>();
+
+        static string Fold(string name) { return name.Normalize(NormalizationForm.FormKC).ToLowerInvariant(); }
+
+        /// <summary>
+        /// SQL Server resolves names by the database's collation, Japanese_CI_AS, which ignores width: a [名称_フリガナ]
+        /// finds the column [名称_ﾌﾘｶﾞﾅ]. A bracketed name with kana that no table or column has exactly becomes the
+        /// one that matches it but for width.
+        /// </summary>
+        static void WidthInsensitiveNames(List<T> t, SqliteConnection conn)
+        {
+            if (conn == null || !t.Any(x => x.Kind == K.Id && x.Name.Any(c => (c >= '\u30A0' && c <= '\u30FF') || (c >= '\uFF61' && c <= '\uFF9F')))) return;
+            long version;
+            using (var cmd = conn.CreateCommand()) { cmd.CommandText = "PRAGMA schema_version"; version = Convert.ToInt64(cmd.ExecuteScalar()); }
+            Tuple<long, HashSet<string>, Dictionary<string, string>> known;
+            if (!names.TryGetValue(conn, out known) || known.Item1 != version)
+            {
+                var exact = new HashSet<string>();
+                var all = new Dictionary<string, string>();
+                using (var cmd = conn.CreateCommand())
+                {
+                    cmd.CommandText = "SELECT m.name, p.name FROM sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table'";
+                    using (var rd = cmd.ExecuteReader())
+                        while (rd.Read())
+                            foreach (var n in new[] { Convert.ToString(rd.GetValue(0)), Convert.ToString(rd.GetValue(1)) })
+                            {
+                                exact.Add(n.ToLowerInvariant());
+                                if (!all.ContainsKey(Fold(n))) all[Fold(n)] = n;
+                            }
+                }
+                known = Tuple.Create(version, exact, all);
+                names.Remove(conn);
+                names.Add(conn, known);
+            }
+            string actual;
+            foreach (var x in t)
+                if (x.Kind == K.Id && !known.Item2.Contains(x.Name.ToLowerInvariant()) && known.Item3.TryGetValue(Fold(x.Name), out actual))
+                    x.Text = "[" + actual + "]";
         }
 
         /// <summary>
