@@ -26,15 +26,18 @@ Public Class cListRiyosyaRecords
     End Sub
     Public ReadOnly Property _My様式七_明細List() As cRecord()
         Get
+            ' A local array: _My様式七_明細List(No) here would call this property again, not index its result.
+            Dim list As cRecord() = New cRecord(-1) {}
             Dim No As Integer = 0
             For Each rd In Me.ListOfRecord
-                ReDim Preserve _My様式七_明細List(No)
-                _My様式七_明細List(No) = rd
+                ReDim Preserve list(No)
+                list(No) = rd
                 No += 1
             Next
             ' The result always has nine slots (0–8). Three records leave slots 3–8 as Nothing;
             ' records beyond the ninth are dropped.
-            ReDim Preserve _My様式七_明細List(8)
+            ReDim Preserve list(8)
+            Return list
         End Get
     End Property
     Public ReadOnly Property _My様式七_明細番号99レコード() As cRecord

@@ -552,6 +552,8 @@ Public Class cRecord
         Dim RetName As String = ""
         Dim w_Tanisu As Integer
         Dim pRetShironame As String = ""
+        ' A line without a service code (a 99 total line) names nothing: the master has no kind "".
+        If pStrサービスコード = "" Then Return RetName
         '200904以降か？
         If Val(_サービス提供年月) >= 200904 Then
             '//指定された年月に有効な コード内容チェクを行う
@@ -574,7 +576,7 @@ Public Class cRecord
             ' The month must be 01 to 12, because DateTime throws on anything else.
             Dim w_men As New DateTime(w_iSVR_Nendo, w_iSVR_Month, 1)
             '200904以降か？
-            Ver4対応_サービスコード.GetKaigoMasterNameAndTanniSu(w_men, pStrサービスコード, RetName, w_Tanisu, pSnHokenNo)
+            Ver4対応_サービスコード.GetKaigoMasterNameAndTanniSu(w_men, pStrサービスコード, RetName, w_Tanisu, 証記載保険者番号:=pSnHokenNo)
         ElseIf Val(_サービス提供年月) >= 200604 Then
             m_V2ServiceCode.GetKaigoMasterNameAndTanniSu_V2(pStrサービスコード, RetName, w_Tanisu, pRetShironame)
         End If

@@ -64,4 +64,19 @@ Public Class ViewerTests
         Assert.Equal(2, groups(0)._MyList利用者毎.Count)
     End Sub
 
+    <Fact>
+    Public Sub Form7_TotalLineWithoutServiceCodeReadsAndTheDetailListHasNineSlots()
+        NewScreen()
+        Dim f = "2,2,8124,1370100022,1,202504,131011,1090,0000000001,,,19400115,1,23,20240401,20260331,20240401,99,,,,,1076,11727,00000001,".Split(","c)
+        Dim total As New cRecord
+        total.SetRecord(f)
+        Assert.Equal("", total.サービス名称)
+        Dim user As New cListRiyosyaRecords(total)
+        user.ListOfRecord.Add(total)
+        Dim slots = user._My様式七_明細List
+        Assert.Equal(9, slots.Length)
+        Assert.Same(total, slots(1))
+        Assert.Null(slots(2))
+    End Sub
+
 End Class
