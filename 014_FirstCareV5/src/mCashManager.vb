@@ -304,7 +304,7 @@ Namespace Global.FCLib
             Dim list As New List(Of cCashJigyosyo)
             Dim dic As New Dictionary(Of String, cCashJigyosyo)
             Dim cols As New List(Of String)(adoObj.GetColumnList("M_登録情報_サービス事業者"))
-            adoObj.GetRs_SelectAll("M_登録情報_サービス事業者", "", "[名称_フリガナ]")
+            adoObj.GetRs_SelectAll("M_登録情報_サービス事業者", "", "[名称_ﾌﾘｶﾞﾅ]")
             Do While Not adoObj.EOF
                 Dim j As New cCashJigyosyo
                 j.LoadData_Ado(adoObj, cols)
