@@ -76,6 +76,7 @@ Module mログイン
             PropRes.LoginUserId = .SyokuinCode
             PropRes.LoginUserName = Trim(.Sei & " " & .Mei)
             PropRes.IsUserAdmin = .Is権限_Admin
+            PropRes.請求権限 = New c請求権限(user)
             PropRes.IsUserRun43 = .Is権限_居宅介護支援
             PropRes.IsUserRunNot43 = .Is権限_サービス提供
             PropRes.IsUser居住モード = .Is権限_居住
