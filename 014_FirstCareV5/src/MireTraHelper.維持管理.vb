@@ -1,5 +1,4 @@
 ' The あずけてねっと steps of the maintenance TOP screen (c維持管理_TOP画面: setting and immediate backup buttons), written from that screen's calls, FcMireTra's licence checks and its command line (FcMireTra_Server.exe Setting / Backup ShowProgress [SkipUpload], run on the server machine).
-Imports FCLib
 
 Partial Module MireTraHelper
 

@@ -1,5 +1,4 @@
 ' Written from the uses of My訪問看護記録書Ⅱ / My訪問看護記録書Ⅱ_提供S計画 in c提供サービス計画書_訪問看護記録書Ⅱ, the record class cデータ_提供サービス計画書_訪問看護記録書Ⅱ, the vital class cデータ_バイタル and s_Set訪問職種 of the 記録書Ⅰ screen.
-Imports FCLib
 
 ''' <summary>
 ''' The body panel of a 訪問看護記録書Ⅱ: visit date and times, visitor, vitals (kept in T_日常業務_バイタル
@@ -225,7 +224,7 @@ Public Class My訪問看護記録書Ⅱ
         d.訪問看護記録書Ⅱキー = FK_バイタル
         d.FK_利用者 = FK_利用者
         d.記録日時 = Date訪問日._My日付
-        If IsDate(Time訪問日時_開始.Text) Then d.記録日時 = d.記録日時.Date.Add(CDate(Time訪問日時_開始.Text).TimeOfDay)
+        If DateJpModule.IsDate(Time訪問日時_開始.Text) Then d.記録日時 = d.記録日時.Date.Add(CDate(Time訪問日時_開始.Text).TimeOfDay)
         d.血圧_高 = cmb血圧_高.Text
         d.血圧_低 = cmb血圧_低.Text
         d.脈拍 = cmb脈拍.Text

@@ -1,5 +1,4 @@
 ' Written from its one caller (dlg職員情報_登録更新: the date and time put before an error message, cst.JpDateStr(cst.NowDate.ToString("yyyyMM")) & cst.NowTime.ToString("HH:mm")).
-Imports FCLib
 
 ''' <summary>
 ''' The current date and time, taken once when the instance is made, and the Japanese-era text of a

@@ -1,6 +1,5 @@
 ' Written from its dispatch line (mRun_Brivaria: 健康管理 排泄管理 page 0), the view it fills (Myビュー_日常業務_排泄一覧),
 ' the one-resident page beside it (cV4_日常業務_排泄管理_利用者, page 1) and the care-record dialog of an excretion record.
-Imports FCLib
 
 ''' <summary>
 ''' 健康管理 排泄管理, all residents: the excretion records (T_日常業務_排泄記録) of one day, one row per resident in

@@ -1,5 +1,4 @@
 ' Written from its dispatch line (mRun_Brivaria: 健康管理 排泄管理 page 1), the views that draw its records (Myビュー_日常業務_排泄管理, Myビュー_日常業務_排泄一覧), cデータ_排泄管理 and the care-record dialog of an excretion record (dケア記録_排泄).
-Imports FCLib
 
 ''' <summary>
 ''' 健康管理 排泄管理, one resident: the excretion records (T_日常業務_排泄記録) of the resident chosen in the

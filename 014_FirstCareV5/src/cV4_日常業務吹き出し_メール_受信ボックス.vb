@@ -1,5 +1,4 @@
 ' Written from its callers (the 日常業務 TOP mail screens: a double-clicked mail, its 更新キー in Run.利用者一覧リスト付き_ダイアログ_補足情報, opened through Run.Show利用者一覧リスト付き_ダイアログ) and the balloon close sequence of c日常業務吹き出し_共通.
-Imports FCLib
 
 ''' <summary>Shows one staff mail (連絡メール): sender, time sent, title and text.</summary>
 Public Class cV4_日常業務吹き出し_メール_受信ボックス

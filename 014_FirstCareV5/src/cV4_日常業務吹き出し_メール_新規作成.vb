@@ -1,5 +1,4 @@
 ' Written from its caller (cV4_日常業務_TOP_送信メール画面: the new-mail button opens it through Run.Show利用者一覧リスト付き_ダイアログ and reads its list again when it closes), the balloon close sequence of c日常業務吹き出し_共通 and cデータ_連絡メール_グループ.メール_グループ送信.
-Imports FCLib
 
 ''' <summary>
 ''' Writes a new staff mail (連絡メール): a group, a title and the text. 送信 sends it to every member of

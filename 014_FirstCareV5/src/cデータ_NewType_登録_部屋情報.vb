@@ -1,5 +1,4 @@
 ' Written from its callers (mCashManager.mRoom / Get部屋情報 readers, the room views, 施設利用管理) and the M_登録情報_部屋 columns.
-Imports FCLib
 
 ''' <summary>
 ''' One room of M_登録情報_部屋: its コード (a reservation's FK_部屋コード is this code, "." and the bed

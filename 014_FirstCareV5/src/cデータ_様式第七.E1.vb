@@ -1,7 +1,6 @@
 ' Written from the callers of cデータ_様式第七 (Calc請求計算, 国保連請求CSVCreator and c_______.8: Add; the TMS invoice step and cデータ_委託手数料_印刷用: the fields) and c伝送データ_様式第七_サービス計画費, whose 項番 fields give the columns; units come from the 介護保険 master (国保連サービスコード).
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' One 居宅サービス計画費 / 介護予防サービス計画費 statement (様式第七) of one user: the care-management

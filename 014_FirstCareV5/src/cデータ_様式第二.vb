@@ -1,7 +1,6 @@
 ' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c_______.8: Add様式第二_利用者; the user-invoice calculation: 集計行 / 社会福祉法人行) and the record classes c伝送データ_02_明細情報 / c伝送データ_10_集計情報 / c伝送データ_12_社会福祉法人, whose 項番 fields give the columns.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' One 介護給付費明細書 (様式第二, 第二の二 for 予防, 第二の三 for 総合事業) of one user at one office,

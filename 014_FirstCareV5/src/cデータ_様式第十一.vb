@@ -1,7 +1,6 @@
 ' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c_______.8: Add) and c伝送データ_様式第十一_給付管理票, whose 項番 fields give the columns.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' One 給付管理票 (様式第十一) of one user, made by the own care-management office: one line per

@@ -1,5 +1,4 @@
 ' A staff record of M_登録情報_職員, written from its callers (the sample care manager dlg利用者追加 appends, the staff lists of the plan screens) and the column names cAssignProData reads.
-Imports FCLib
 
 Public Class cデータ_登録_職員
     Inherits cデータ_基本

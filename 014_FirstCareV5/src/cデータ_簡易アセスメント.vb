@@ -1,5 +1,4 @@
 ' The main part of cデータ_簡易アセスメント (T_アセスメント_簡易アセスメント): the record's keys and the face-sheet and assessment-sheet fields the print parts read, written from the screen f簡易アセスメント's Tags ("寝返り,varchar,10,自立", check boxes as Boolean), the print parts and the callers c簡易アセスメント and c印刷_アセスメント_簡易アセスメント.
-Imports FCLib
 
 Partial Public Class cデータ_簡易アセスメント
     Inherits cデータ_基本

@@ -1,7 +1,6 @@
 ' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c画面_国保連or包括.Output請求ファイル, cデータ_様式第一.MakeCSV_様式第一データ, c_______.8) and the 伝送データ record classes whose 項番 fields give the CSV columns.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' The claim of one office for one month: the summary (様式第一), the statements (様式第二), the

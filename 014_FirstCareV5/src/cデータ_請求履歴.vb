@@ -1,5 +1,4 @@
 ' One row of the billing history (T_請求管理_請求履歴一覧), written from its caller c画面_利用者請求.make請求履歴 (who was billed for which month, and that the list was printed); the other history writers set their 出力済み flags on the row directly.
-Imports FCLib
 
 Public Class cデータ_請求履歴
     Inherits cデータ_基本

@@ -1,7 +1,6 @@
 ' Written from its caller (c医療_前月からの一括スケジュール複写Manager.check前月のスケジュール) and the instruction periods of c医療_請求_月単位情報.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' Holds the instruction periods (指示期間, 指示期間２, 特別指示１, 特別指示２) that reach into a target month, then tells

@@ -1,7 +1,6 @@
 ' Written from its caller (the schedule screen's createプラン_メイン and its copy dialog) and the batch version beside it, c医療_前月からの一括スケジュール複写Manager.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' Copies one person's previous-month home-nursing schedules under medical insurance into the new month's plan:

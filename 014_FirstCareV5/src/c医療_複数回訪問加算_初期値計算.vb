@@ -2,7 +2,6 @@
 ' 難病複数回訪問加算 / 精神科複数回訪問加算 and their 同一建物 choice (from 2020/04), and the billing count of same-day visits.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' Initial values of the multiple-visit additions for a medical visiting-nursing schedule not saved yet: when another

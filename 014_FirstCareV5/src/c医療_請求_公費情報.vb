@@ -6,7 +6,6 @@
 ' 優先区分 "公費" for the schemes paid by the state ahead of the insurance (13, 14, 18, 30), "医療保険" for the others.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 Public Class c医療_請求_公費情報
 

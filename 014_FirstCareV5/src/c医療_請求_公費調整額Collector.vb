@@ -1,7 +1,6 @@
 ' Written from its callers (c医療_請求_利用者情報, the medical claim screen, the public-expense adjustment dialog, the schedule screens that delete or save it) and its row class c医療_請求_公費負担額調整DBデータ (table T_実績管理_医療_公費負担額).
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' The public-expense amounts a user typed in for one month (公費1/公費2 負担額), one row per medical

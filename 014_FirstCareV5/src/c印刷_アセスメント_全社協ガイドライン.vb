@@ -1,5 +1,4 @@
 ' Written from its caller (f2アセスメント_一覧表示's ガイドライン印刷), its sibling c印刷_アセスメント_簡易アセスメント, the dialog Dlg印刷_アセスメント_全社協ガイドライン and the printer c印刷_アセスメント_全社協ガイドライン_実行メソッド.
-Imports FCLib
 
 ''' <summary>
 ''' Print class of the 全社協ガイドライン assessment: the dialog lists the user's assessments by 作成番号 and

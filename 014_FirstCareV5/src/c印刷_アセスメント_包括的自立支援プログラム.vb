@@ -1,5 +1,4 @@
 ' Written from its caller (f2アセスメント_一覧表示's 包括的自立支援印刷), its sibling c印刷_アセスメント_簡易アセスメント and the sheet printer Abstractアセスメント_包括的自立支援プログラム.GoPrint.
-Imports FCLib
 
 ''' <summary>
 ''' Print class of the 包括的自立支援プログラム assessment: the dialog lists the user's 在宅の検討 records by

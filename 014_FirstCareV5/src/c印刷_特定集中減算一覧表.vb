@@ -3,7 +3,6 @@
 ' periods 3/1-8/31 (前期) and 9/1-end of February (後期); kinds 訪問介護, 通所介護, 地域密着型通所介護, 福祉用具貸与;
 ' 減算 when one provider takes more than 80% of the plans that hold the kind. The rule counts by 法人; the
 ' program keeps no 法人 of an office, so the count here is by office (事業所).
-Imports FCLib
 
 ''' <summary>
 ''' Works out, for the chosen half-year, how the plans of each kind are shared among the providers: a

@@ -1,5 +1,4 @@
 ' Written from its caller (the monthly schedule list) and its schedule class: the 23 balloon (c吹き出し_月間_23_短期医療) with this type's schedule.
-Imports FCLib
 
 ''' <summary>
 ''' 短期入所療養介護（病院・診療所等：23）の月間の吹き出し。画面の値は c吹き出し_画面_共通 がスケジュールへ書き、

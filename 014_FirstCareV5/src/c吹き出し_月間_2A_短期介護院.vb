@@ -1,5 +1,4 @@
 ' Written from its caller (the monthly schedule list) and its schedule class: the 23 balloon (c吹き出し_月間_23_短期医療) with this type's schedule.
-Imports FCLib
 
 ''' <summary>短期入所療養介護（介護医療院：2A）の月間の吹き出し。重度認知症疾患療養体制加算を選べる。</summary>
 Public Class c吹き出し_月間_2A_短期介護院

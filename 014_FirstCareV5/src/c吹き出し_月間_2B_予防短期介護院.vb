@@ -1,5 +1,4 @@
 ' Written from its caller (the monthly schedule list) and its schedule class: the 23 balloon (c吹き出し_月間_23_短期医療) with this type's schedule.
-Imports FCLib
 
 ''' <summary>介護予防短期入所療養介護（介護医療院：2B）の月間の吹き出し。日帰りと緊急短期入所受入加算はない。</summary>
 Public Class c吹き出し_月間_2B_予防短期介護院

@@ -1,5 +1,4 @@
 ' Written from Run.vb (the 実績管理_加算と表示 sheet, page 0 in 居宅支援モード; page 1 is c実績管理_介護予防ケアマネジメント費設定), the 居宅介護支援 fields of c請求_月単位情報 (T_実績管理_月単位情報) and how c請求_月単位情報.Make加算減算_文字列 and the 43 unit calculation in c統計情報 read them ("1" なし, 2.. the kinds).
-Imports FCLib
 
 ''' <summary>
 ''' 居宅介護支援の加算設定と表示: for the chosen month, one row per user with a 居宅介護支援 record in

@@ -2,10 +2,8 @@
 Option Strict Off
 Option Explicit On
 
-Imports FCLib
 Imports FcStandardReports
 Imports log4net
-Imports System.Linq
 
 
 Public Class c実績管理_自社支援_推移グラフ

@@ -1,5 +1,4 @@
 ' Written from Run.vb (the 請求_TMS_アップロード sheet, titled "TMS アップロード" with the TMS option and "売上データ出力" without it), its form f請求_TMS (list headers, 開始年月 "から一年間", "対象年月で最新のみ表示", the buttons), cTMS_請求計算, cデータ_TMS_アップロード用_売上情報データ, cデータ_TMS_DB格納用 (table T_請求管理_売上情報CSV), cTMS売上情報_CSV一覧_Row and the list dialog dlgCSV_データ一覧 (which calls s_SaveCSV_DataToFile).
-Imports FCLib
 
 ''' <summary>
 ''' 売上データ出力 / TMS アップロード: makes the month's sales data from the users' billing

@@ -2,7 +2,6 @@
 Option Strict Off
 Option Explicit On
 Imports System.IO
-Imports FCLib
 
 Partial Public Class c画面_国保連or包括
 

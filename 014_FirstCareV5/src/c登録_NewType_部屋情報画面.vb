@@ -1,5 +1,4 @@
 ' Written from its dispatch lines (Run.vb, 各種登録情報 in 居住 mode), the callers of Get建物名称, the M_登録情報_部屋 columns and the holiday screen of the same page set (c登録_祝祭日画面_).
-Imports FCLib
 
 ''' <summary>
 ''' 各種登録情報 その他情報 page 1 in residential (居住) mode: the rooms (M_登録情報_部屋), one per grid row

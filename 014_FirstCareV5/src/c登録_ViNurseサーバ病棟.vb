@@ -1,5 +1,4 @@
 ' Written from Run.vb (各種登録情報 その他情報 page 0 in 居住モード when ViNurse is enabled in firstCare.ini), its form f登録_ViNurseサーバ病棟 (the ward panel ucViNurse病棟 and the page buttons) and the sibling screens of that page set (祝祭日, 部屋情報). No table or server call for the wards is written anywhere, so the screen shows the panel and keeps the user from leaving it with unsaved changes; it saves nothing of its own.
-Imports FCLib
 
 ''' <summary>
 ''' 各種登録情報 その他情報: the wards (病棟) of the ViNurse server, in the panel MyViNurse病棟.

@@ -1,5 +1,4 @@
 ' Written from Run.vb (各種登録情報_職員, with the staff list beside it), c登録_ユーザログイン (the login screen of the same M_登録情報_職員 rows, which also calls Get職員_担当サービス), the data class cデータ_登録_職員 and the form f登録_職員画面.
-Imports FCLib
 
 ''' <summary>
 ''' 各種登録情報 職員: one staff member of M_登録情報_職員 (code, name, reading, valid flag and the

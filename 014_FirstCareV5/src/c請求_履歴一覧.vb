@@ -1,5 +1,4 @@
 ' Written from Run.vb (the 請求_履歴一覧 sheet), the data class cデータ_請求履歴 (table T_請求管理_請求履歴一覧) and its writer in the users' billing screen (each output of 利用者請求書 leaves a row: month, 請求先, 内容, 該当者数, メモ and the users in コメント).
-Imports FCLib
 
 ''' <summary>
 ''' 請求 履歴一覧: the outputs recorded for a billing month, newest first. The users of the chosen

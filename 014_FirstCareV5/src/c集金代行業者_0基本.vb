@@ -1,7 +1,6 @@
 ' Written from its callers (cV4_データ_売掛入金 .2/.3/.6/.7, cV4_請求_売掛入金管理, c登録_自社情報画面, the user-basics screen) and the 120-byte 全銀 account-transfer layout those callers check.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' The collection agent (集金代行業者) for automatic bank debit: writes the request text (header,

@@ -1,7 +1,6 @@
 ' Written from c登録_自社情報画面 (the 【汎用】 group: コード区分, 新規コード, 顧客番号上14桁) and the checks of c集金代行業者_0基本 that name 汎用.
 Option Strict Off
 Option Explicit On
-Imports FCLib
 
 ''' <summary>
 ''' The generic agent: the code kind and the new-code of the text, and the upper 14 digits of every

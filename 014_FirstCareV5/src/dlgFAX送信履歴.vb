@@ -1,5 +1,4 @@
 ' Written from its callers (Create(Of FAX種別提供票別表 / FAX種別実績報告 / FAX種別同報) then ShowDialog), the subjects the senders give their faxes ("提 …", "実 …", "msgId|同|…") and the fax service's send list (faximoAPIFS getSendList).
-Imports FCLib
 
 ''' <summary>
 ''' Send history of one kind of fax: the fax service's send list for a period, keeping the faxes whose

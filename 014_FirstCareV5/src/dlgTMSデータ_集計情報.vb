@@ -1,5 +1,4 @@
 ' Written from its callers (dlgCSV_データ一覧's 集計 button hands it the run's records; cTMS売上情報_集計.s_sum統計情報 totals them into a list of its cTMS_統計情報, 13 categories in 集計idx order and a grand-total row last).
-Imports FCLib
 
 ''' <summary>
 ''' The totals of one run of sales data by category (サービス提供費, 居宅介護支援費, ... 消費税) and

@@ -1,5 +1,4 @@
 ' Written from its caller (c日常業務_サービス提供_通所系日付別設定's おたより帳印刷 button: 対象年月日 and 表示利用者_リスト in; on OK the list holds the users to print).
-Imports FCLib
 
 ''' <summary>
 ''' Chooses whose おたより帳 (contact notebook) of the month is printed: the day's users, all ticked first.

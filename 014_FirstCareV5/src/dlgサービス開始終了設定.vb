@@ -1,5 +1,4 @@
 ' Written from its caller (c日常業務_サービス提供_通所系日付別設定: Is本日の始まり, 対象年月日, 表示利用者_リスト, then ShowDialog; OK or Retry rebuilds the day) and the single-user record dialog dlg個別_通所系設定 (開始/終了 records in cデータ_サービス開始終了記録).
-Imports FCLib
 
 ''' <summary>
 ''' Sets 開始 (start of the day) or 終了 (end of the day) at once for the day's users of the day-care date
@@ -99,7 +98,7 @@ Public Class dlgサービス開始終了設定
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         If lst利用者.CheckedIndices.Count = 0 Then MsgBox("利用者を選択してください。") : Return
         If "" = MyCombo職員情報1._Selected職員Key Then MsgBox("職員を選択してください。") : Return
-        If Not IsDate(time記録日時.Text) Then MsgBox("記録時刻を入力してください。") : Return
+        If Not DateJpModule.IsDate(time記録日時.Text) Then MsgBox("記録時刻を入力してください。") : Return
         If c日常業務_サービス提供_通所系日付別設定.NeedToReload(対象年月日) Then
             Me.DialogResult = DialogResult.Retry
             Me.Close()

@@ -1,5 +1,4 @@
 ' The order of a user's other medical public expenses in its plainest form, written from its caller c利用者_医療保険_公費画面 (which fills list法別番号_その他公費 with the 法別番号, labelled "番号 (名称)") and from cCashRiyosya.GetKohiInf_IryoN, which reads the order back from M_利用者_個人.医療保険_公費優先度 (EncodeChar'd, comma-separated, element 0 unused; position t gives 優先度 t + 20).
-Imports FCLib
 
 Public Class dlg優先度設定２_医療保険
     Inherits System.Windows.Forms.Form

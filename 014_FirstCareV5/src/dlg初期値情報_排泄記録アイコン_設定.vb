@@ -1,5 +1,4 @@
 ' Written from its callers on the record-settings screen (New("") adds a set, New(更新キー) edits the clicked row; the list is redrawn after the dialog) and the record class cデータ_記録設定_排泄アイコン (table M_記録設定_排泄アイコン), whose フィールド1-6 the list draws as 大小中 / 左右内.
-Imports FCLib
 
 ''' <summary>
 ''' Adds, edits or deletes one excretion-icon set: its name, the values it enters (排泄用具, 排尿量, 排尿形態,

@@ -1,5 +1,4 @@
 ' Written from its one caller (the user-invoice screen's 医療費控除再計算 handler: ShowDialog, then the Shared Is画面_再計算が必要 disables CSV and printing) and the year list of its sibling dlg訪問介護初回加算_チェック (initControls).
-Imports FCLib
 
 ''' <summary>
 ''' Asks for the year whose 医療費控除 amounts are to be worked out again. OK marks the invoice screen as

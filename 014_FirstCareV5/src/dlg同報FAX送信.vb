@@ -1,5 +1,4 @@
 ' Written from its caller (c日常業務_TOP's 同報FAX送信 button: New, ShowDialog) and what c同報FAX needs set before ShowPreview / Send (送信元事業所情報, 送信元事業所名, 送信元Is施設, 送信者名, タイトル, コメント, 送信先事業所Array).
-Imports FCLib
 
 ''' <summary>
 ''' Broadcast fax: the sender office and name, a title and a comment, and the destination offices

@@ -1,5 +1,4 @@
 ' The confirmation of the users whose billing is reflected into 売掛入金管理, in its plainest form, written from its caller c画面_利用者請求: it shows the queued rows of 利用者_売掛入金データ_追加リスト and _更新リスト, all checked; on OK the rows left unchecked are taken out of those lists (the caller puts the users no longer listed back to their saved data), on Cancel nothing is reflected.
-Imports FCLib
 
 Public Class dlg売掛入金管理への反映
     Inherits System.Windows.Forms.Form

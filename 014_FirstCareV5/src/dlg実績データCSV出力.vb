@@ -1,5 +1,4 @@
 ' Written from its callers (c実績管理_一覧: shown before the CSV is made, then its SaveFileDialog1) and cCSV_実績データ, which fills its controls and reads the conditions from its DlgCsv* members.
-Imports FCLib
 
 ''' <summary>
 ''' The conditions of the 実績データ CSV: service type, care/prevention, a period (months from a base

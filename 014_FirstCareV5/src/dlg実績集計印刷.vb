@@ -1,5 +1,4 @@
 ' Written from its caller (c実績管理_一覧: InitControls, then ShowDialog; on OK c印刷_実績集計印刷 runs) and the Shared settings c印刷_実績集計印刷 reads.
-Imports FCLib
 
 ''' <summary>
 ''' The options of the 実績集計表: the first month and the number of months, the print date, the kinds of

@@ -1,5 +1,4 @@
 ' Written from its caller (dlg機能訓練記録_基本設定's detail grid: 対象年月日, 機能訓練記録_詳細, 機能訓練計画書_基本 in; Cancel, or OK with the edited line in 機能訓練記録_詳細, or 削除_機能訓練記録_詳細 set) and the line class cデータ_機能訓練記録02_詳細.
-Imports FCLib
 
 ''' <summary>
 ''' Records one training line of the day: done (2.実施) or stopped (3.中止) and why, reporter, start and end
@@ -110,7 +109,7 @@ Public Class dlg機能訓練記録_詳細設定
     End Sub
 
     Private Function ToTime(ByVal s As String) As DateTime
-        If Not IsDate(s) Then Return Nothing
+        If Not DateJpModule.IsDate(s) Then Return Nothing
         Return 対象年月日.Date.Add(CDate(s).TimeOfDay)
     End Function
 

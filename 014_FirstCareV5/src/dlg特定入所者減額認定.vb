@@ -1,7 +1,6 @@
 ' Written from its caller (c利用者_負担 screen: 食費 in, 第n段階 and the five daily limits out) and the stage test of the user list (食費 300 / 390 / 650 = 第1 / 2 / 3段階).
 ' The limits are the public scheme's 特定入所者介護サービス費 負担限度額 (daily, yen) in force from 2016-08-01 to 2021-07-31
 ' (the period whose 食費 the stage test above uses); from 2021-08 stage 3 is split and these amounts no longer hold.
-Imports FCLib
 
 ''' <summary>
 ''' Picks the 負担限度額認定 stage of a user and returns that stage's daily limits: 食費, 従来型個室 (個室),

@@ -1,5 +1,4 @@
 ' Written from its caller (c実績管理_一覧: InitControls, ShowDialog; on OK the Shared choices of c印刷_特定集中減算一覧表 go to PropIni and the list is worked out) and its sibling dlg実績集計印刷.
-Imports FCLib
 
 ''' <summary>
 ''' Options of the 特定事業所集中減算 list: the judgement period (前期 March-August, 後期 September-February),

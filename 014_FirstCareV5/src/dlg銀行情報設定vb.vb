@@ -1,5 +1,4 @@
 ' Written from its caller (c利用者_基本画面's 銀行マスター button), which hands over the screen's bank-account controls and the names an account holder may be taken from, and selects auto-debit when the dialog returns OK.
-Imports FCLib
 
 ''' <summary>
 ''' Enters a user's bank account for auto-debit: bank and branch (code, kana, kanji), deposit kind,

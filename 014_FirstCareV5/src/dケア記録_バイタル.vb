@@ -1,5 +1,4 @@
 ' Written from its callers (cデータ_ケア記録用_バイタル記録.CreateDlgケア記録: 設定画面ID, Is新規, mdata; the day-service by-date screen: Is通所日付別画面から呼び出し, 通所日付別画面の対象年月日) and the fields of cデータ_バイタル.
-Imports FCLib
 
 ''' <summary>
 ''' The care-record dialog of one vital record: when, by whom, temperature, pulse, breathing, blood pressure, SpO2, weight and a comment. OK saves the record, 削除 deletes it; both return OK so the

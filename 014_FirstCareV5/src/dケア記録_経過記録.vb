@@ -1,5 +1,4 @@
 ' Written from its caller (cデータ_ケア記録用_経過記録.CreateDlgケア記録: New(設定画面ID), Is新規, mdata), its siblings dケア記録_入浴 / dケア記録_バイタル and the fields of cデータ_ケア記録用_経過記録 (支援経過内容 kept encoded, shown through DecodeChar).
-Imports FCLib
 
 ''' <summary>
 ''' The care-record dialog of one progress record: date and time, reporter, place, kind, the text and

@@ -1,5 +1,4 @@
 ' Written from its callers (cデータ_ケア記録用_課金記録.CreateDlgケア記録: 設定画面ID, Is新規, mdata; the other care-record dialogs and screens, which set the Shared 課金画面用* members and Is続けて課金を登録 to go on to a charge), cデータ_居住利用 and the non-insurance service master (M_登録情報_保険外サービス_201910).
-Imports FCLib
 
 ''' <summary>
 ''' The care-record dialog of one charge (a row of T_実績管理_居住サービス割当): when, by whom, which

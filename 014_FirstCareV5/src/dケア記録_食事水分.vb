@@ -1,5 +1,4 @@
 ' Written from its callers (cデータ_ケア記録用_食事摂取記録.CreateDlgケア記録: 設定画面ID, Is新規, mdata; the day-service by-date screen: Is通所日付別画面から呼び出し, 通所日付別画面の対象年月日) and the fields of cデータ_食事摂取.
-Imports FCLib
 
 ''' <summary>
 ''' The care-record dialog of one meal and fluid record: when, by whom, which meal, how much of the staple, side dishes, soup and tea, the snack and drink, other fluids and a memo. OK saves the record, 削除 deletes it; both return OK so the

@@ -1,5 +1,4 @@
 ' Written from its caller (cレポート一覧.Click_設定) and what 発行 reads: M_初期値情報 日常業務_レポート_ファイル名 / _ファイル名_日付形式 and PropIni.日常業務_レポート_保存フォルダ; laid out like d文字色説明設定.
-Imports FCLib
 
 ''' <summary>
 ''' Sets where the daily-work report files go: the file name (M_初期値情報 日常業務_レポート_ファイル名), the

@@ -1,5 +1,4 @@
 ' Written from its callers on c登録_総合事業サービスコード画面 (New(file) after choosing a CSV, New() for "標準マスタから取り込み"; any result but Cancel reloads the screen) and the record class cデータ_登録情報_総合事業サービスコード (table M_登録情報_総合事業サービスコード).
-Imports FCLib
 
 ''' <summary>
 ''' Imports a 総合事業 service-code CSV into M_登録情報_総合事業サービスコード. Each data line holds, in

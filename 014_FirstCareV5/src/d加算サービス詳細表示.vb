@@ -1,5 +1,4 @@
 ' Written from its caller (c付帯サービス設定と表示: a double-clicked row of the by-date list or of the monthly by-resident list).
-Imports FCLib
 
 ''' <summary>Shows the extra (付帯) services of one row of the 付帯サービス list: by date, or a resident's month.</summary>
 Public Class d加算サービス詳細表示

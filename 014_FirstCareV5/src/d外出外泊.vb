@@ -1,5 +1,4 @@
 ' Written from its callers (cV4_日常業務_外出外泊: new and edit entries, the save of the notices; the views' colours), cデータ_外出外泊 and mBrivariaModule.DB経過記録や注意事項への保存Proc.
-Imports FCLib
 
 ''' <summary>
 ''' The dialog of one 外出外泊 entry (外出, 外泊, 受診 or 面会) of a resident: its period, whether the

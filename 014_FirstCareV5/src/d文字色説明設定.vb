@@ -1,5 +1,4 @@
 ' Written from its caller (the day schedule shows the four colour captions) and where they are kept (M_初期値情報 日常業務_黒/青/緑/赤, read by the day schedule's readDB値).
-Imports FCLib
 
 ''' <summary>
 ''' Edits what the four text colours of the day schedule mean (M_初期値情報 日常業務_黒, _青, _緑, _赤). OK

@@ -2,7 +2,6 @@
 Option Strict Off
 Option Explicit On
 Imports System.IO
-Imports FCLib
 
 ''' <summary>
 ''' Before a claim is output, gathers the benefit-management files (給付管理票, names starting with

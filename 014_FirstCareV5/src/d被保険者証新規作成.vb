@@ -1,5 +1,4 @@
 ' The new-certificate dialog of c利用者_被保画面 in its plainest form, written from its callers: it hands back the template the screen copies into a new certificate (仮の被保険者証データ) — the certificate chosen in the list, or a provisional one for a user whose application is still pending — and holds the reserved codes the registration screens protect. Prefix仮保険者番号 / 名 are the "999999" 「(仮)保険者」 c利用者_被保画面 refuses to mark 認定済; Prefix仮事業所番号_自己作成 is the all-zero office number c登録_事業所画面 calls reserved by the system; the provisional insured-number prefix is chosen here (the callers only fix that it is not digits and is compared without case), and is filled to the 10 characters the screen requires with the time of day.
-Imports FCLib
 
 Public Class d被保険者証新規作成
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,4 @@
 ' Written from its caller (c維持管理_TOP's 認証番号再設定: btn体験版試用 hidden, ShowDialog, Cancel leaves, MireTraScheduled read, otherwise the program restarts) and the licence checks of m認証 (Check認証番号の妥当性 through FcLicense).
-Imports FCLib
 
 ''' <summary>
 ''' Enters a new licence number (認証番号) for the office number the licence was issued for. OK stores

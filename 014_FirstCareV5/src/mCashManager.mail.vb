@@ -1,5 +1,4 @@
 ' Written from the callers of mCashManager.メール着信_設定 (the 日常業務 TOP mail screens, after a mail is read or the inbox is read again) and the tab button's mail icon (RunNew_タブボタン_タブシート.Myタブボタン_メールアイコン表示, fc._メール着信モード).
-Imports FCLib
 
 Namespace Global.FCLib
     Partial Public Module mCashManager

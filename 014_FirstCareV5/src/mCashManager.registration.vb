@@ -1,5 +1,4 @@
 ' Written from the callers of the registration screens (c登録_TOP画面, the insurer screens, c登録_総合事業単価設定): the insurer number behind the insurer list's key, the holiday records, the 2019-10 charges' update date and the reload of the 総合事業 unit prices, in the manner of mCashManager.vb and mCashManager.maint.vb. It also holds the reduced-rate food groups (Load軽減税率計算情報).
-Imports FCLib
 Imports FirstCareV5
 
 Namespace Global.FCLib

@@ -1,5 +1,4 @@
 ' Written from the callers of mCashManager.mRoom, mRoomDate, Get部屋情報 and Load部屋情報 (Run.vb, the room views), following the masters of mCashManager.frame.vb.
-Imports FCLib
 Imports FirstCareV5
 
 Namespace Global.FCLib

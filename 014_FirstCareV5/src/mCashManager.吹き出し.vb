@@ -1,5 +1,4 @@
 ' mCashManager's look-ups for the balloons: a 保険外サービス's 課金コード by its 更新キー (保険外 balloon) and the 訪問看護 office linked with a 定期巡回 one (訪問看護 service choice).
-Imports FCLib
 
 Namespace Global.FCLib
     Partial Public Module mCashManager

@@ -1,5 +1,4 @@
 ' mCashManager's staff list for the staff combo boxes, written from its callers in dlg利用提供票別表印刷 (Get職員_氏名リスト(True, True, False): the care managers in charge, the caller adding its own "（指定なし）" row).
-Imports FCLib
 
 Namespace Global.FCLib
     Partial Public Module mCashManager

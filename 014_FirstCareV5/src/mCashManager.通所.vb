@@ -1,5 +1,4 @@
 ' Written from its callers (the day-service by-date screen: the 通所介護 note and record finders treat 15 as 72 when the office runs only 認知症対応型通所介護).
-Imports FCLib
 
 Namespace Global.FCLib
     Partial Public Module mCashManager

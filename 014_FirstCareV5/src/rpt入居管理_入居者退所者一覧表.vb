@@ -1,5 +1,4 @@
 ' Written from its callers in c入居管理_在所者集計表 (New(list of 入居者集計データ or of 退所者一覧データ, 基準日, 印刷日付, 事業所名, 事業所番号)) and the fields of those two row classes.
-Imports System.Data
 
 ''' <summary>
 ''' The list of residents on 基準日 (入居者集計データ) or of residents who moved out (退所者一覧データ): one line

@@ -1,5 +1,4 @@
 ' Written from its caller in c入居管理_在所者集計表 (New(list of 入居者集計データ, 基準日, 印刷日付, 事業所名, 事業所番号)) and the fields of 入居者集計データ.
-Imports System.Data
 
 ''' <summary>
 ''' The summary of residents on 基準日: per care level (要介護度印刷) the number of residents, men and women,

@@ -1,5 +1,4 @@
 ' Written for the two reports of c入居管理_在所者集計表 (rpt入居管理_入居者集計表, rpt入居管理_入居者退所者一覧表), which share a landscape A4 page: a title with 基準日, 印刷日付 and the office, column heads, and one detail line per row of a table.
-Imports System.Data
 
 ''' <summary>
 ''' A landscape A4 list: the page header shows the title, the office (name and number), 基準日 and

@@ -1,5 +1,4 @@
 ' Written from its caller (c利用者_一覧's 宛名ラベル印刷: New rpt宛名ラベル(options), DataSource = d宛名ラベル印刷.GetResult's table with FK_利用者, 郵便番号, 住所, 宛名, ご利用者名; shown landscape without margins) and the options it passes (都道府県省略, 明朝体, 印刷開始位置).
-Imports System.Data
 
 ''' <summary>
 ''' Address labels: one label per row of the data table (〒 郵便番号, 住所, 宛名, and the user's name). The

@@ -1,5 +1,4 @@
 ' Written from its caller (the 福祉用具貸与品情報 list's 新価格一括登録 button: New(login user, today as yyyyMMdd), ShowDialog, then the equipment master is read again) and the equipment record cデータ_登録_用具貸与 (M_登録情報_福祉用具: 価格, 価格_201910 and their start months).
-Imports FCLib
 
 Namespace Global.一括登録ツール
 
