@@ -35,4 +35,12 @@ Partial Public Class _fプログラム開始
         WebBrowser1.Visible = True
         WebBrowser1.BringToFront()
     End Sub
+
+    ''' <summary>
+    ''' Under Mono the MDI client's window rises over its siblings when a screen is shown in it, and
+    ''' would hide the tab-button strip that stands over the client area; the strip is put back on top.
+    ''' </summary>
+    Private Sub _fプログラム開始_MdiChildActivate(sender As Object, e As EventArgs) Handles Me.MdiChildActivate
+        zBaseタブボタン.BringToFront()
+    End Sub
 End Class
