@@ -5,7 +5,8 @@
 // "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE -> DELETE FROM; in table
 // definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
 // and uniqueidentifier columns compare without case; a name with kana that no table or column has finds the one
-// that differs from it only in width (Japanese_CI_AS).
+// that differs from it only in width (Japanese_CI_AS); an index takes its table's name before its own, and a batch of
+// CREATE/DROP INDEX statements is split by ";"; INSERT ... SELECT with no column list takes the items' aliases as its columns.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -97,7 +98,7 @@ namespace SqlServerStandIn
             sql = System.Text.RegularExpressions.Regex.Replace(sql, @"(?im)^\s*GO\s*$", ";");
             sql = UpdateThroughCte(sql);
             var t = Tokenize(sql);
-            bool ddl = t.Any(x => x.Is("TABLE")) && t.Any(x => x.Is("CREATE") || x.Is("ALTER"));
+            bool ddl = t.Any(x => x.Is("TABLE") || x.Is("INDEX")) && t.Any(x => x.Is("CREATE") || x.Is("ALTER"));
 
             for (int i = 0; i < t.Count; i++)
             {
@@ -182,6 +183,8 @@ namespace SqlServerStandIn
                 }
             }
 
+            IndexStatements(t);
+            InsertSelectAliases(t);
             BeginEndBlocks(t);
             UpdateFromJoin(t);
             TopToLimit(t);
@@ -229,6 +232,57 @@ namespace SqlServerStandIn
             foreach (var x in t)
                 if (x.Kind == K.Id && !known.Item2.Contains(x.Name.ToLowerInvariant()) && known.Item3.TryGetValue(Fold(x.Name), out actual))
                     x.Text = "[" + actual + "]";
+        }
+
+        /// <summary>
+        /// CREATE INDEX i ON t, DROP INDEX t.i and DROP INDEX i ON t name the index [t.i] (SQL Server's index names are
+        /// per table, SQLite's per database); IF EXISTS(...) DROP INDEX -> DROP INDEX IF EXISTS; each statement of a
+        /// batch of them ends with ";".
+        /// </summary>
+        static void IndexStatements(List<T> t)
+        {
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (!t[i].Is("INDEX")) continue;
+                int k = Prev(t, i);
+                while (At(t, k, "UNIQUE")) k = Prev(t, k);
+                int a = Next(t, i), n = Next(t, a);
+                if (At(t, k, "CREATE") && At(t, n, "ON"))
+                    t[a].Text = "[" + t[Next(t, n)].Name + "." + t[a].Name + "]";
+                else if (At(t, k, "DROP") && At(t, n, "."))
+                { t[a].Text = "[" + t[a].Name + "." + t[Next(t, n)].Name + "]"; Blank(t, n, Next(t, n)); }
+                else if (At(t, k, "DROP") && At(t, n, "ON"))
+                { t[a].Text = "[" + t[Next(t, n)].Name + "." + t[a].Name + "]"; Blank(t, n, Next(t, n)); }
+                else continue;
+                int p = Prev(t, k);
+                if (At(t, p, ")") && At(t, Prev(t, OpenOf(t, p)), "EXISTS") && At(t, Prev(t, Prev(t, OpenOf(t, p))), "IF"))
+                { int f = Prev(t, Prev(t, OpenOf(t, p))); Blank(t, f, p); t[i].Text += " IF EXISTS"; p = Prev(t, f); }
+                if (p >= 0 && !t[p].Is(";")) t[k].Text = ";" + t[k].Text;
+            }
+        }
+
+        /// <summary>
+        /// INSERT INTO T SELECT e1 a1, ..., en an FROM ... with no column list and every item named -> INSERT INTO T ([a1], ...,
+        /// [an]) SELECT ...: the aliases name the server's columns, whose order the stand-in's tables need not have.
+        /// </summary>
+        static void InsertSelectAliases(List<T> t)
+        {
+            int ins = Next(t, -1), table = Next(t, ins);
+            if (!At(t, ins, "INSERT")) return;
+            if (At(t, table, "INTO")) table = Next(t, table);
+            int sel = Next(t, table);
+            if (!At(t, sel, "SELECT")) return;
+            var names = new List<string>();
+            for (int i = Next(t, sel), depth = 0, last = sel; i < t.Count; last = t[i].Kind == K.Ws ? last : i, i++)
+            {
+                if (t[i].Is("(")) depth++; else if (t[i].Is(")")) depth--;
+                if (depth != 0 || !(t[i].Is(",") || t[i].Is("FROM"))) continue;
+                int p = Prev(t, last);
+                if (!(t[last].Kind == K.Word || t[last].Kind == K.Id) || p <= sel || t[p].Is(",") || t[p].Kind == K.Sym && !t[p].Is(")")) return;
+                names.Add("[" + t[last].Name + "]");
+                if (t[i].Is("FROM")) break;
+            }
+            if (names.Count > 0) t[table].Text += " (" + string.Join(", ", names) + ")";
         }
 
         /// <summary>
