@@ -244,7 +244,10 @@ Namespace fc
                     Return Fail(Of Long)("ファイルのサイズを取得", ex)
                 End Try
             End Function
+            ''' <summary>Names are matched without case, as on Windows (DoMaintenance asks for "FirstCareV5.EXE").</summary>
             Public Shared Function ファイルの更新日を取得(ByVal ファイルフルパス As String) As Date
+                Dim dir As String = Path.GetDirectoryName(ファイルフルパス)
+                If Not File.Exists(ファイルフルパス) AndAlso Directory.Exists(dir) Then ファイルフルパス = If(Directory.GetFiles(dir).FirstOrDefault(Function(f) String.Equals(Path.GetFileName(f), Path.GetFileName(ファイルフルパス), StringComparison.OrdinalIgnoreCase)), ファイルフルパス)
                 Return File.GetLastWriteTime(ファイルフルパス)
             End Function
             Public Shared Function ファイルの作成日を取得(ByVal ファイルフルパス As String) As Date
