@@ -133,6 +133,7 @@ Partial Module mMaintenance
     End Function
 
     Private Function Get処理済フラグ(ByVal adoObj As cAdo, ByVal 管理情報TBL_更新フィールド名 As String) As Boolean
+        If "" = 管理情報TBL_更新フィールド名 Then Return False ' no flag (Patch_スケジュール論理削除To物理削除 runs each start)
         Dim sql As String = String.Format("Select [{0}] From [{1}]", 管理情報TBL_更新フィールド名, "K_管理情報")
         adoObj.GetRs(sql)
         If Mid(adoObj.GetString(管理情報TBL_更新フィールド名), 1, 1) = "済" Then
@@ -142,6 +143,7 @@ Partial Module mMaintenance
     End Function
 
     Private Sub Set処理済フラグ(ByVal adoObj As cAdo, ByVal 管理情報TBL_更新フィールド名 As String)
+        If "" = 管理情報TBL_更新フィールド名 Then Exit Sub
         Dim sql As String
         sql = String.Format("update [{0}] Set [{1}] = '{2}'", "K_管理情報", 管理情報TBL_更新フィールド名, "済," & fc.d日付関係.西暦YMDHMS(adoObj.GetObjDate(True)))
         adoObj.ExecCmd(sql, False)
