@@ -591,6 +591,8 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
   Public Overridable Function LoadData_Ado(ByVal adoObj As FCLib.cAdo) As Boolean
     'レコードにエントリが無い場合、クラスのフィールドはClearDataによって
     'DB_Field用（表示用を含む）クラスの初期化値でリセットされているものとする
+    ' A class made without a table name (cデータ_サテライト情報) takes the table of the recordset it reads.
+    If "" = SQL_TblName Then SQL_TblName = adoObj.TableName
     If mItemList.Count = 0 Then Call initData(Nothing)
     更新キー = adoObj.GetString("更新キー")
     最終更新日 = adoObj.GetDate("レコード更新情報")
