@@ -421,6 +421,8 @@ Partial Public Class cAdo
   End Property
 
   Private Function Value(ByVal col As String) As Object
+    ' Callers name a column bare or bracketed as in SQL ("[更新キー]").
+    If col.StartsWith("[") AndAlso col.EndsWith("]") Then col = col.Substring(1, col.Length - 2)
     If EOF OrElse Not mTable.Columns.Contains(col) Then
       Debug.Print("cAdo: no value for [" & col & "] (" & mTableName & ")")
       Return DBNull.Value
