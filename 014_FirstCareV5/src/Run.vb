@@ -216,6 +216,9 @@ Module Run
         ' and the start call.
         If クライアントClass IsNot Nothing Then
             If クライアントForm IsNot Nothing Then
+                ' Enabled again first: Mono ignores Close on a disabled form, and the old screen
+                ' would stay in the MDI client over the new one.
+                クライアントForm.Enabled = True
                 クライアントForm.Close()
             End If
             クライアントClass.クライアントForm_Nothing()

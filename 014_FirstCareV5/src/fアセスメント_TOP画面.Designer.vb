@@ -261,6 +261,7 @@ Partial Class fアセスメント_TOP画面
         Me.Controls.Add(Me.btn表示内容_機能説明)
         Me.Controls.Add(Me.zBase統計情報)
         Me.Controls.Add(Me.zBase機能説明)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "fアセスメント_TOP画面"
         Me.Text = "アセスメント"
         Me.zBase機能説明.ResumeLayout(False)

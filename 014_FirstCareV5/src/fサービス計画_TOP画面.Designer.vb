@@ -441,6 +441,7 @@ Partial Class fサービス計画_TOP画面
         Me.Controls.Add(Me.btn表示内容_機能説明)
         Me.Controls.Add(Me.zBase統計情報)
         Me.Controls.Add(Me.zBase機能説明)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "fサービス計画_TOP画面"
         Me.Text = "居宅サービス計画"
         Me.zBase機能説明.ResumeLayout(False)
