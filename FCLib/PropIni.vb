@@ -269,12 +269,12 @@ Public Module PropIni
                 SetString("CSV出力", "実績データ_要介護度_文字", value)
             End Set
         End Property
-        Public Property 支援経過記録_表示順 As Integer
+        Public Property 支援経過記録_表示順 As String
             Get
-                Return GetInt("支援経過記録", "表示順")
+                Return GetString("支援経過記録", "表示順")
             End Get
-            Set(value As Integer)
-                SetString("支援経過記録", "表示順", value.ToString())
+            Set(value As String)
+                SetString("支援経過記録", "表示順", value)
             End Set
         End Property
         Public Property Print月一サービス_実回数印刷 As Boolean
