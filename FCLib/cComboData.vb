@@ -1,7 +1,7 @@
 ''' <summary>
-''' A combo or list item: the text shown (ToString) and the key behind it (内部キー). An item with
-''' columns is built as (text1, text2, width1, text3, width2, ..., key): each further text is drawn at
-''' the given offset (表示テキスト情報).
+''' A combo or list item: the text shown (ToString) and the key behind it (内部キー). The text is the
+''' first column of 表示テキスト情報; an item with columns is built as (text1, text2, width1, text3,
+''' width2, ..., key): each further text is drawn at the given offset.
 ''' </summary>
 Public Class cComboData
     ''' <summary>One drawn column of an item (a value: callers fill a local one and add it).</summary>
@@ -28,6 +28,7 @@ Public Class cComboData
     End Sub
     Public Sub New(ByVal text As String, ByVal ParamArray rest() As Object)
         表示テキスト = If(text, "")
+        表示テキスト情報 = New List(Of ComboTextItem) From {New ComboTextItem With {.表示テキスト = 表示テキスト, .表示色 = Color.Black}}
         If rest Is Nothing OrElse rest.Length = 0 Then
             内部キー = 表示テキスト
             Exit Sub
@@ -35,7 +36,6 @@ Public Class cComboData
         キー値 = rest(rest.Length - 1)
         内部キー = If(キー値 Is Nothing, "", キー値.ToString())
         If rest.Length >= 3 Then
-            表示テキスト情報 = New List(Of ComboTextItem) From {New ComboTextItem With {.表示テキスト = 表示テキスト, .表示色 = Color.Black}}
             Dim x As Integer = 0
             For i As Integer = 0 To rest.Length - 3 Step 2
                 x += Global.FCLib.fc.fc.ToInt(rest(i + 1))
