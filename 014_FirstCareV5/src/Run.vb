@@ -216,6 +216,9 @@ Module Run
         ' and the start call.
         If クライアントClass IsNot Nothing Then
             If クライアントForm IsNot Nothing Then
+                ' Mono's Form ignores a close while the form is disabled (just above), which would
+                ' leave the old screen standing over the new one.
+                クライアントForm.Enabled = True
                 クライアントForm.Close()
             End If
             クライアントClass.クライアントForm_Nothing()
