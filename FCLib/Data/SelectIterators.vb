@@ -1,6 +1,6 @@
 ''' <summary>
 ''' For Each over the rows of a select: each pass gets the cAdo on the next row. With no cAdo given, a read-only
-''' one of its own is used.
+''' one of its own is used. With no table name, where is the whole SQL text.
 ''' </summary>
 Public Class SelectAll
   Implements IEnumerable(Of cAdo)
@@ -9,7 +9,7 @@ Public Class SelectAll
 
   Public Sub New(ByVal tableName As String, Optional ByVal where As String = "", Optional ByVal order As String = "", Optional ByVal adoObj As cAdo = Nothing)
     mRs = If(adoObj, New cAdo(True))
-    mRs.GetRs_SelectAll(tableName, where, order)
+    If tableName Is Nothing Then mRs.GetRs(where) Else mRs.GetRs_SelectAll(tableName, where, order)
   End Sub
 
   Protected Sub New(ByVal adoObj As cAdo)
