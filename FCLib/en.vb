@@ -2,7 +2,8 @@
 ' the code relies on where it casts, stores or counts them (サービス種類 and 月単位_サービス種類 are the
 ' 介護保険 service-type codes; 定義_透明度 is an alpha value; 保険外サービス_課金単位 the stored
 ' 料金計算単位 code, 1 回, 2 日, 3 月; 印刷_方向's portrait names 0 and landscape names 1, as 012's
-' AR_en.印刷_方向), else the names' order.
+' AR_en.印刷_方向; タブボタン_番号's and タブシート_番号's 非初期化 is below zero, the list renewals'
+' "keep the current tab" value), else the names' order.
 Namespace en
     Public Module en
 
