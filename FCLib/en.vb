@@ -2,7 +2,8 @@
 ' the code relies on where it casts, stores or counts them (サービス種類 and 月単位_サービス種類 are the
 ' 介護保険 service-type codes; 定義_透明度 is an alpha value; 保険外サービス_課金単位 the stored
 ' 料金計算単位 code, 1 回, 2 日, 3 月; 印刷_方向's portrait names 0 and landscape names 1, as 012's
-' AR_en.印刷_方向), else the names' order.
+' AR_en.印刷_方向; タブボタン_番号 and タブシート_番号's 非初期化 is negative, the "keep the current tab" value the
+' list renewals test with >= 0), else the names' order.
 Namespace en
     Public Module en
 
@@ -351,7 +352,7 @@ Namespace en
             実績管理 = 3
             利用管理 = 4
             利用者情報 = 5
-            非初期化 = 6
+            非初期化 = -1
             TOP画面 = 7
             アセスメント = 8
             入居状況管理 = 9
@@ -370,7 +371,7 @@ Namespace en
             提供サービス計画書_訪問看護 = 3
             実績管理_月間個人実績 = 4
             予定管理_月間個人予定 = 5
-            非初期化 = 6
+            非初期化 = -1
             実績管理_付帯サービス = 7
             実績管理_加算と表示 = 8
             利用者情報_基本 = 9
