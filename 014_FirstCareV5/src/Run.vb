@@ -216,6 +216,8 @@ Module Run
         ' and the start call.
         If クライアントClass IsNot Nothing Then
             If クライアントForm IsNot Nothing Then
+                ' Disabled above; Mono's Form ignores a close while it is disabled, so it is enabled again first.
+                クライアントForm.Enabled = True
                 クライアントForm.Close()
             End If
             クライアントClass.クライアントForm_Nothing()
