@@ -35,6 +35,7 @@ Partial Class f請求_TOP画面
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(980, 600)
         Me.Controls.Add(Me.pic背景_機能説明)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f請求_TOP画面"
         Me.Text = "請求 TOP"
         CType(Me.pic背景_機能説明, System.ComponentModel.ISupportInitialize).EndInit()
