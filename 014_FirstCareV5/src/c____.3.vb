@@ -328,7 +328,8 @@ Public Class cレポート一覧
             col.Name = strArry(Colindex)            ' カラム名
             col.DataPropertyName = strArry(Colindex)
             col.HeaderText = strArryHeader(Colindex)
-            col.Width = strArryWidth(Colindex)      ' 幅
+            ' The hidden columns' 0 is raised to the minimum width, as .NET does (Mono refuses it).
+            col.Width = Math.Max(strArryWidth(Colindex), col.MinimumWidth)      ' 幅
             col.DefaultCellStyle.Alignment = strArryAlignment(Colindex)    ' アライメント
             col.HeaderCell.Style.Alignment = strArryHeaderAlignment(Colindex)
 
