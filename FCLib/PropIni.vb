@@ -366,12 +366,12 @@ Public Module PropIni
                 SetBool("印刷オプション", "利用提供票_福祉用具で商品名を印刷", value)
             End Set
         End Property
-        Public Property 日常業務_報告連絡_表示順 As Integer
+        Public Property 日常業務_報告連絡_表示順 As String
             Get
-                Return GetInt("日常業務", "報告連絡_表示順")
+                Return GetString("日常業務", "報告連絡_表示順")
             End Get
-            Set(value As Integer)
-                SetString("日常業務", "報告連絡_表示順", value.ToString())
+            Set(value As String)
+                SetString("日常業務", "報告連絡_表示順", value)
             End Set
         End Property
         Public Property 請求オプション_CD_R出力フォルダ As String
