@@ -489,12 +489,16 @@ Partial Public MustInherit Class c画面_基本
     ''' <summary>
     ''' Walks the form (or the given parent) and makes one item per control whose Tag names a
     ''' DB field ("項目名[,型,長さ,...]"); buttons tagged 新規/保存/削除/印刷 are wired to the
-    ''' Click_*ボタン routines instead.
+    ''' Click_*ボタン routines instead. The tagged combo boxes are filled first (the screen's
+    ''' bcInitCombo), before any change handler is attached.
     ''' </summary>
     Public Function CreateControlList(Optional ByVal parent As Control = Nothing) As List(Of cItemData)
         Dim itemList As New List(Of cItemData)
         If parent Is Nothing Then parent = Getフォーム_クライアント()
         If parent Is Nothing Then Return itemList
+        For Each ctl As Control In mComSub.GetChildControlsList(parent, True)
+            If TypeOf ctl Is ComboBox AndAlso fc.s文字関係.Null2String(ctl.Tag) <> "" Then bcInitCombo(DirectCast(ctl, ComboBox))
+        Next
         For Each ctl As Control In mComSub.GetChildControlsList(parent, True)
             AddControl_List(ctl, fc.s文字関係.Null2String(ctl.Tag), itemList)
         Next
