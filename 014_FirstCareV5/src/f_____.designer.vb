@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f利用者請求
     Inherits System.Windows.Forms.Form
 

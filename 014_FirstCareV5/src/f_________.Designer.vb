@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f登録_自社情報画面
     Inherits System.Windows.Forms.Form
 
