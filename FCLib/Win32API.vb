@@ -2,8 +2,9 @@ Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' The Windows functions the parts call (network browsing, window focus, combo messages, the LHA
-''' archiver DLL). They exist on Windows only; elsewhere a call fails with DllNotFoundException /
-''' EntryPointNotFoundException, and the callers' jobs that need them need Windows.
+''' archiver DLL). Window focus and the combo drop-down are done with WinForms, so they work wherever
+''' the forms run; the others exist on Windows only (elsewhere a call fails with DllNotFoundException;
+''' cLZH reports that as a missing install, and nothing calls the network browsing).
 ''' </summary>
 Public Class Win32API
     <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Auto)>
@@ -23,7 +24,22 @@ Public Class Win32API
     Public Declare Function WNetCloseEnum Lib "mpr.dll" (ByVal hEnum As IntPtr) As Integer
     Public Declare Auto Sub MoveMemory_NETRESOURCE Lib "kernel32.dll" Alias "RtlMoveMemory" (ByRef dest As NETRESOURCE, ByVal src As Byte(), ByVal size As Integer)
     Public Declare Auto Function lstrcpy Lib "kernel32.dll" (ByVal dest As String, ByVal src As String) As IntPtr
-    Public Declare Function SetForegroundWindow Lib "user32.dll" (ByVal hWnd As IntPtr) As Boolean
-    Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As Integer, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+
+    ''' <summary>Brings the form whose window this is to the front and activates it.</summary>
+    Public Shared Function SetForegroundWindow(ByVal hWnd As IntPtr) As Boolean
+        Dim f = TryCast(Control.FromHandle(hWnd), Form)
+        If f Is Nothing Then Return False
+        f.Activate()
+        Return True
+    End Function
+
+    Private Const CB_SHOWDROPDOWN As Integer = &H14F
+    ''' <summary>The one message the callers send: CB_SHOWDROPDOWN opens (wParam nonzero) or closes a combo's list.</summary>
+    Public Shared Function SendMessage(ByVal hWnd As Integer, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+        Dim combo = TryCast(Control.FromHandle(New IntPtr(hWnd)), ComboBox)
+        If msg <> CB_SHOWDROPDOWN OrElse combo Is Nothing Then Return 0
+        combo.DroppedDown = (wParam <> 0)
+        Return 1
+    End Function
     Public Declare Ansi Function Unlha Lib "unlha32.dll" (ByVal hwnd As Integer, ByVal szCmdLine As String, ByVal szOutput As String, ByVal dwSize As Integer) As Integer
 End Class

@@ -45,7 +45,7 @@ namespace CsTests
             PropRes.SQL_DbName = "TEST_" + Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper();
             fc._AdoObj_CloseAll();
             Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, false));
-            var schema = new ResourceManager("FirstCareV5.Resources", Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版");
+            var schema = new ResourceManager("FirstCareV5.Resources", Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版");
             Assert.True(mSchema.CreateFirstCareTables(schema));
 
             // The office's login as 014 keeps it; the password is left empty (a stored one is encrypted with the key

@@ -9,7 +9,7 @@ Imports FCLib
 ''' </summary>
 Public Class DataLayerTests
 
-    Private Shared ReadOnly Schema As String = New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版")
+    Private Shared ReadOnly Schema As String = New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版")
 
     Shared Sub New()
         NewDatabase()

@@ -11,7 +11,7 @@ Imports FcMireTra
 Public Class FcMireTraTests
     Implements IClassFixture(Of S3StandInFixture)
 
-    Private Shared ReadOnly Schema As String = New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版")
+    Private Shared ReadOnly Schema As String = New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版")
 
     Public Sub New(fixture As S3StandInFixture)
         ' S3Upload reads its endpoint from the program's .config; under the test host it is set on the part's settings,
@@ -28,7 +28,7 @@ Public Class FcMireTraTests
         Do Until File.Exists(Path.Combine(root, "stubs", "start-s3.sh"))
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
         Loop
-        Dim exe = Path.Combine(root, "003_FcMireTra", "src", "bin", "Debug", "FcMireTra.exe")
+        Dim exe = Path.Combine(root, "003_FcMireTra", "src", "bin", "Debug", "FcMireTra_Server.exe")
         Dim info As New ProcessStartInfo("mono", $"""{exe}"" {String.Join(" ", args)}") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
             .WorkingDirectory = Path.GetTempPath()}

@@ -11,7 +11,7 @@ Public Class ViewerTests
         PropRes.SQL_DbName = "TEST_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         fc._AdoObj_CloseAll()
         Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
-        mSchema.UpdateSqlSchema(New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV5")).GetString("CreateTable_SQL_V6_居宅版"), Nothing, Nothing)
+        mSchema.UpdateSqlSchema(New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版"), Nothing, Nothing)
         Return PropRes.SQL_DbName
     End Function
 
