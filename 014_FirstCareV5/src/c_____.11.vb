@@ -215,10 +215,10 @@ Partial Public Class c請求_基本
 
                 c単位数管理DB_データ.Calc当月単位数(d合算対象外の提供票リスト, i単位数管理DB_リスト)
 
-                ' Per-type limits are auto-calculated only when this shared value is negative
-                ' and own-user calculation is on.
+                ' Per-type limits are auto-calculated only when this shared value is negative,
+                ' own-user calculation is on and the month has unit records (one a scheduled service).
                 If 0 > c印刷_利用者請求書.利用者請求書_計算中_訪問介護の自費制限単位数 Then
-                    If is自社利用者による制限給付値自動計算あり Then
+                    If is自社利用者による制限給付値自動計算あり AndAlso 0 < i単位数管理DB_リスト.Count Then
                         c単位数管理DB_データ.Calcサービス種類別_制限給付値(d合算対象外の提供票リスト, i月内_最高区分支給限度額, i単位数管理DB_リスト)
                     End If
                 End If

@@ -27,9 +27,9 @@ Partial Public Class c請求_利用者情報
 
     ReadOnly Property 短期系日数_当月単独連続利用日数() As Integer
         Get
-            ' The first element is left out of the maximum. If the list holds one element or none,
-            ' Max runs on an empty sequence and throws.
-            Return CInt(m短期系日数_当月連続利用日数List.Skip(1).Max)
+            ' The first element is left out of the maximum. The list stays empty for a month with no
+            ' valid card (Calc当月分短期利用日数 leaves before counting), which has no run: 0.
+            Return CInt(m短期系日数_当月連続利用日数List.Skip(1).DefaultIfEmpty().Max)
         End Get
     End Property
 

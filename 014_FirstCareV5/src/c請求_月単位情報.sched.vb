@@ -26,7 +26,7 @@ Partial Public Class c請求_月単位情報
     Public Shared Function Get自費_優先_指定事業所番号Array(ByVal i自費_優先_指定事業所番号 As String) As String()
         Dim ret As New List(Of String)
         For Each line As String In Split(i自費_優先_指定事業所番号 & "", vbCrLf)
-            If "" <> Replace(Replace(line, "&c_", ""), ",", "").Trim() Then ret.Add(line)
+            If "" <> Trim(Replace(Replace(line, "&c_", ""), ",", "")) Then ret.Add(line)
         Next
         Return ret.ToArray()
     End Function
