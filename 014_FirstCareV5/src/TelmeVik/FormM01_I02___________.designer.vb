@@ -1,4 +1,5 @@
 Imports FirstCareV5
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dlg利用提供票別表印刷
     Inherits System.Windows.Forms.Form
 
