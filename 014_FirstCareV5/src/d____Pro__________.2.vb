@@ -1,17 +1,12 @@
-Public Class dアサインPro予定情報アップロード
+Partial Public Class dアサインPro予定情報アップロード
 
-    Private アップロードdata As cデータ_アップロード
     Private upload週間予定data As cデータ_アサインPro_週間予定データ
     Private upload月間予定data As cデータ_アサインPro_月間予定データ
 
-    Public Shadows Function ShowDialog(dtアップロードdata As cデータ_アップロード, Optional 基準年月 As Date = Nothing) As DialogResult
-        Me.アップロードdata = dtアップロードdata
-
-        Return MyBase.ShowDialog()
-    End Function
 #Region "アップロード処理"
 
-    Private Async Sub btn実行_Click(sender As Object, e As EventArgs) Handles btn実行.Click
+    ''' <summary>The built form's upload button is OK_Button (this older copy's layout called it btn実行).</summary>
+    Private Async Sub btn実行_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         Dim result As DialogResult
         Dim _responseResult As cデータ_アサインPro_レスポンス
         Dim strResult As String = ""

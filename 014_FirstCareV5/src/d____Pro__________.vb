@@ -1,6 +1,6 @@
 Imports FCLib
 
-Public Class dアサインPro予定情報アップロード
+Partial Public Class dアサインPro予定情報アップロード
 
     Public アップロードdata As New cデータ_アップロード
     Public dt基準年月 As Date
@@ -172,9 +172,5 @@ Public Class dアサインPro予定情報アップロード
         Else
             e.AdvancedBorderStyle.Top = Me.MyDataGridView1.AdvancedCellBorderStyle.Top
         End If
-    End Sub
-
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-
     End Sub
 End Class

@@ -1,4 +1,4 @@
-Public Class d利用者情報_各種登録情報のアップロード
+Partial Public Class d利用者情報_各種登録情報のアップロード
 
     Public Sub New()
         ' この呼び出しは、Windows フォーム デザイナで必要です。
@@ -10,7 +10,9 @@ Public Class d利用者情報_各種登録情報のアップロード
     '' <summary>
     '' 利用者情報-各種登録情報アップロード処理
     '' </summary>
-    Private Async Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    ''' <remarks>The built form's upload button is OK_Button (this older copy's layout called it Button1); its
+    ''' start and finish notices are shown here around the upload, the finish one on success only.</remarks>
+    Private Async Sub Button1_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
 
         Dim result As DialogResult
         result = MessageBox.Show("データのアップロードを開始します。よろしいですか？",
@@ -23,7 +25,7 @@ Public Class d利用者情報_各種登録情報のアップロード
 
         Try
             Me.Cursor = Cursors.WaitCursor
-
+            Dim 開始通知 As Task = ToastMaker.Show処理中(2000, $"{Me.Text},を開始します", Nothing, caption:=Me.Text)
 
             Dim cls As New cアサインPro_利用者_各種情報アップロード
 
@@ -60,6 +62,7 @@ Public Class d利用者情報_各種登録情報のアップロード
             msg = ""
             If res.errorCode = resultEnum.OK Then
                 msg = "対象データのアップロードが成功しました。"
+                Dim 完了通知 As Task = ToastMaker.ShowInfomation(3000, $"{Me.Text},が完了しました。", caption:=Me.Text)
             ElseIf res.errorCode = resultEnum.NoUploadData Then
                 msg = "アップロード対象のデータがありません。"
             ElseIf res.errorCode = resultEnum.WebApiErr OrElse
@@ -71,6 +74,7 @@ Public Class d利用者情報_各種登録情報のアップロード
 
             Dim result2 As DialogResult
             result2 = MessageBox.Show(msg, "アップロード結果", MessageBoxButtons.OK)
+            If res.errorCode = resultEnum.OK Then Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default

@@ -5,7 +5,7 @@ Option Infer Off
 Imports FirstCareV5.FCLib
 Imports FirstCareV5.PropIni
 
-Public Class d利用者情報_各種登録情報のアップロード
+Partial Public Class d利用者情報_各種登録情報のアップロード
     Public 利用者キーlist As New List(Of String)
     Public 職員キーlist As New List(Of String)
 
@@ -280,17 +280,6 @@ Public Class d利用者情報_各種登録情報のアップロード
         MyBase.ShowDialog()
     End Sub
 
-    ''' <summary>
-    ''' The dialog closes with OK only after both toasts have been awaited.
-    ''' </summary>
-    Private Async Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
-        Await ToastMaker.Show処理中(2000, $"{Me.Text},を開始します", Nothing, caption:=Me.Text)
-        Await ToastMaker.ShowInfomation(3000, $"{Me.Text},が完了しました。", caption:=Me.Text)
-
-
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
-    End Sub
     Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
