@@ -53,7 +53,7 @@ Public Class cアサインPro連携_TOP画面 : Inherits c画面_基本
         ' list.
         AddHandler クライアントForm.VisibleChanged, AddressOf クライアントForm_最小化
         AddHandler クライアントForm.Button1.Click, AddressOf クライアントForm_アップロードClick
-        AddHandler クライアントForm.Button2.Click, AddressOf クライアントForm_ダウンロードClick
+        AddHandler クライアントForm.Button2.Click, AddressOf button3_Click
         AddHandler クライアントForm.Button3.Click, AddressOf クライアントForm_ヘルパーアサイン起動Click
 
         AddHandler クライアントForm.Shown, AddressOf クライアントForm_Shown
@@ -82,21 +82,14 @@ Public Class cアサインPro連携_TOP画面 : Inherits c画面_基本
         End If
 
     End Sub
-    Private Async Sub クライアントForm_ダウンロードClick(sender As Object, e As EventArgs)
-        Dim アサインPro記録データダウンロード As New cアサインPro_記録データダウンロード
-        Dim res As cデータ_アサインPro_レスポンスDL
-
-        res = Await アサインPro記録データダウンロード.Download記録データ()
-
-    End Sub
     Private Sub クライアントForm_ヘルパーアサイン起動Click(sender As Object, e As EventArgs)
 
         Call RunNew_タブボタン_タブシート.ヘルパーアサインの起動()
 
     End Sub
 
-    Private Async Sub クライアントForm_Shown(sender As Object, e As EventArgs)
-
+    Private Sub クライアントForm_Shown(sender As Object, e As EventArgs)
+        画面の初期化()
     End Sub
 
 #End Region
