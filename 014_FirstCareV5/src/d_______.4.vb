@@ -12,8 +12,10 @@ Partial Public Class d宛名ラベル印刷
 
         c統計情報.MakeCombo基準年月(CmbKijunNengetsu, 0, DateTime.MinValue)
         ' Position 0 is inserted after the month list is built, with a value of Nothing meaning no
-        ' month filter.
+        ' month filter; the month MakeCombo基準年月 chose (基準年月) stays chosen.
+        Dim 基準年月 As Object = CmbKijunNengetsu.SelectedItem
         CmbKijunNengetsu.Items.Insert(0, New cComboData("（指定なし）", Nothing))
+        CmbKijunNengetsu.SelectedItem = 基準年月
         c統計情報.MakeCombo基準年月(CmbKijunbi, 0, DateTime.MinValue)
         CmbKijunbi.Items.Insert(0, New cComboData("（指定なし）", Nothing))
         CmbKijunbi.SelectedIndex = 0
@@ -162,6 +164,8 @@ Partial Public Class d宛名ラベル印刷
         cmb備考ユニット名等.SelectedItem = cmb備考ユニット名等.Items(0)
 
         With DgvRiyosha
+            ' Only the designed columns below are bound (a generated column per table column would show them all).
+            .AutoGenerateColumns = False
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False
             ' Rows to print are picked through the 選択 checkbox column, not through row selection.

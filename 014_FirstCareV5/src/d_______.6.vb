@@ -351,8 +351,8 @@ Partial Class d宛名ラベル印刷
             If MyBtn予防.Visible AndAlso MyBtn予防._MyIs選択状態 Then grp.Add("[予防] <> ''")
             If MyBtn事業.Visible AndAlso MyBtn事業._MyIs選択状態 Then grp.Add("[事業] <> ''")
             If grp.Count > 0 Then conds.Add("(" & String.Join(" OR ", grp) & ")")
-            If MyCmbBtn介護医療.Visible AndAlso MyCmbBtn介護医療.SelectedItem IsNot Nothing Then
-                Select Case CStr(MyCmbBtn介護医療.SelectedItem.内部キー)
+            If MyCmbBtn介護医療.Visible Then
+                Select Case m介護医療
                     Case "kaigo"
                         conds.Add("([居宅] <> '' OR [予防] <> '' OR [事業] <> '')")
                     Case "iryo"
@@ -403,9 +403,42 @@ Partial Class d宛名ラベル印刷
     Private Sub フィルタ_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles CmbService.SelectedIndexChanged, CmbTantosha.SelectedIndexChanged, txt氏名.TextChanged,
                                                                                cmbフロア.SelectedIndexChanged, cmb備考ユニット名等.SelectedIndexChanged,
                                                                                MyBtn居宅._MyClick, MyBtn居宅._MyUnClick, MyBtn予防._MyClick, MyBtn予防._MyUnClick,
-                                                                               MyBtn事業._MyClick, MyBtn事業._MyUnClick, MyCmbBtn介護医療.SelectedIndexChanged
+                                                                               MyBtn事業._MyClick, MyBtn事業._MyUnClick
         If isLoad Then Return
         SelectRiyoshaData()
+    End Sub
+
+    ''' <summary> The item picked on 介護と医療 (its key: kaigo, iryo, or "" for both), which the list follows. </summary>
+    Private m介護医療 As String = ""
+
+    ''' <summary> 介護と医療 / 介護のみ / 医療のみ: the list follows the picked item as the button takes it. </summary>
+    Private Sub MyCmbBtn介護医療__My項目選択_Clicking(ByVal sender As MyComboButton, ByVal cd As cComboData, ByVal i行idx As Integer, ByRef isCancel As Boolean) Handles MyCmbBtn介護医療._My項目選択_Clicking
+        m介護医療 = If(cd Is Nothing, "", CStr(cd.内部キー))
+        If isLoad Then Return
+        SelectRiyoshaData()
+    End Sub
+
+    ''' <summary>
+    ''' 宛名を指定する: the list shows the chosen address set's columns (宛名, 〒, 住所 of 請求先, 利用者本人 or 連絡先１-３; the
+    ''' designer shows 請求先's), and the labels print that address (CreatePrintData reads the same choice).
+    ''' </summary>
+    Private Sub Rbtn宛名_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RbtnSeikyusaki.CheckedChanged, RbtnRiyosha.CheckedChanged,
+                                                                                       RbtnRenrakusaki1.CheckedChanged, RbtnRenrakusaki2.CheckedChanged, RbtnRenrakusaki3.CheckedChanged
+        Dim rbtn As RadioButton = DirectCast(sender, RadioButton)
+        If Not rbtn.Checked Then Return
+        Dim 宛名 As String = "_" & rbtn.Name.Substring("Rbtn".Length)
+        For Each clm As DataGridViewColumn In DgvRiyosha.Columns
+            If clm.Name.StartsWith("Clm") AndAlso clm.Name.Contains("_") Then clm.Visible = clm.Name.EndsWith(宛名)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Another month, or another start or length of the period, reloads the list (the two radio buttons reload it
+    ''' themselves after resetting the combos they disable).
+    ''' </summary>
+    Private Sub 対象期間_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles CmbKijunNengetsu.SelectedIndexChanged, CmbKijunbi.SelectedIndexChanged, CmbKikan.SelectedIndexChanged
+        If isLoad OrElse Not DirectCast(sender, ComboBox).Enabled Then Return
+        GetData()
     End Sub
 
     Private Sub MySelectYomi1_Selected(ByVal Index As Integer) Handles MySelectYomi1._MySelectYomi
