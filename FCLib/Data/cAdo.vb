@@ -442,10 +442,10 @@ Partial Public Class cAdo
     Return fc.s文字関係.DecodeChar(GetString(col))
   End Function
 
-  ''' <summary>Integer.MinValue stands for NULL (see mAdo.isNullInt).</summary>
+  ''' <summary>Integer.MinValue stands for NULL (see mAdo.isNullInt); so does a blank text (a flag query's ' ' for "not set").</summary>
   Public Function GetInt(ByVal col As String) As Integer
     Dim v As Object = Value(col)
-    If IsDBNull(v) OrElse v Is Nothing OrElse "" = Convert.ToString(v) Then Return Integer.MinValue
+    If IsDBNull(v) OrElse v Is Nothing OrElse "" = Trim(Convert.ToString(v)) Then Return Integer.MinValue
     Return CInt(v)
   End Function
 
