@@ -2,7 +2,7 @@
 // SUBSTRING and Japanese names pass as they are; [dbo]. / master.dbo. / ON [PRIMARY] / WITH (NOLOCK) / N'' go;
 // TOP n becomes LIMIT n; ISNULL -> IFNULL; FORMAT -> the stand-in's; BEGIN ... END blocks lose their keywords;
 // UPDATE T ... FROM T JOIN x ON c becomes UPDATE T ... FROM x WHERE c; an UPDATE through a CTE over one table updates the table; LEFT/RIGHT, CONVERT and CAST become the stand-in's functions;
-// "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE -> DELETE FROM; in table
+// "+" between strings becomes "||"; OBJECT_ID looks in sqlite_master; TRUNCATE TABLE and DELETE T -> DELETE FROM; in table
 // definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
 // and uniqueidentifier columns compare without case; a name with kana that no table or column has finds the one
 // that differs from it only in width (Japanese_CI_AS); an index takes its table's name before its own, and a batch of
@@ -118,6 +118,8 @@ namespace SqlServerStandIn
                 if (x.Is("FORMAT") && At(t, n, "(")) { x.Text = "tsql_format"; continue; }
                 if ((x.Is("LEFT") || x.Is("RIGHT")) && At(t, n, "(")) { x.Text = "tsql_" + x.Text.ToLowerInvariant(); continue; }
                 if (x.Is("TRUNCATE") && At(t, n, "TABLE")) { x.Text = "DELETE"; t[n].Text = "FROM"; continue; }
+                // DELETE [T] WHERE ...: T-SQL's FROM is optional, SQLite's is not.
+                if (!ddl && x.Is("DELETE") && n < t.Count && (t[n].Kind == K.Id || t[n].Kind == K.Word) && !t[n].Is("FROM")) { x.Text = "DELETE FROM"; continue; }
                 if ((x.Is("DATEDIFF") || x.Is("DATEADD")) && At(t, n, "("))
                 {
                     int p = Next(t, n);
