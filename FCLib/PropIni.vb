@@ -170,12 +170,12 @@ Public Module PropIni
                 SetBool("印刷オプション", "医療保険請求_様式四_Is公費の負担金額を記載_0円でも記載", value)
             End Set
         End Property
-        Public Property 計画書_療養管理指導_控印刷 As Integer
+        Public Property 計画書_療養管理指導_控印刷 As String
             Get
-                Return GetInt("計画書", "療養管理指導_控印刷")
+                Return GetString("計画書", "療養管理指導_控印刷")
             End Get
-            Set(value As Integer)
-                SetString("計画書", "療養管理指導_控印刷", value.ToString())
+            Set(value As String)
+                SetString("計画書", "療養管理指導_控印刷", value)
             End Set
         End Property
         Public Property Is印刷_週間計画書_サービス事業所名なし As Boolean
@@ -218,12 +218,12 @@ Public Module PropIni
                 SetBool("Debug", "平成24年1月から表示", value)
             End Set
         End Property
-        Public Property 提供経過記録_表示順 As Integer
+        Public Property 提供経過記録_表示順 As String
             Get
-                Return GetInt("提供経過記録", "表示順")
+                Return GetString("提供経過記録", "表示順")
             End Get
-            Set(value As Integer)
-                SetString("提供経過記録", "表示順", value.ToString())
+            Set(value As String)
+                SetString("提供経過記録", "表示順", value)
             End Set
         End Property
         Public Property Is保存確認メッセージなし As Boolean
@@ -242,12 +242,12 @@ Public Module PropIni
                 SetBool("計画書", "居宅_担当者会議出席者捺印", value)
             End Set
         End Property
-        Public Property FAX連絡票_表示順 As Integer
+        Public Property FAX連絡票_表示順 As String
             Get
-                Return GetInt("FAX連絡票", "表示順")
+                Return GetString("FAX連絡票", "表示順")
             End Get
-            Set(value As Integer)
-                SetString("FAX連絡票", "表示順", value.ToString())
+            Set(value As String)
+                SetString("FAX連絡票", "表示順", value)
             End Set
         End Property
         Public Function Get他社スケジュール_明影色() As Color
@@ -587,7 +587,8 @@ Public Module PropIni
         End Property
         Public Property PrintOptionAmikake As String
             Get
-                Return GetString("印刷オプション", "Amikake")
+                Dim s As String = GetString("印刷オプション", "Amikake")
+                Return If(s = "", "0", s)
             End Get
             Set(value As String)
                 SetString("印刷オプション", "Amikake", value)
@@ -699,12 +700,12 @@ Public Module PropIni
                 SetBool("Debug", "保険外サービス事業所名_入力あり", value)
             End Set
         End Property
-        Public Property 印刷倍率 As Integer
+        Public Property 印刷倍率 As String
             Get
-                Return GetInt("設定", "印刷倍率")
+                Return GetString("設定", "印刷倍率")
             End Get
-            Set(value As Integer)
-                SetString("設定", "印刷倍率", value.ToString())
+            Set(value As String)
+                SetString("設定", "印刷倍率", value)
             End Set
         End Property
         Public Property PrintOption売掛入金管理印刷_一覧表で0円は印刷する As Boolean
@@ -763,12 +764,12 @@ Public Module PropIni
                 SetBool("Debug", "Ver4請求対象年月6月分", value)
             End Set
         End Property
-        Public Property IsDebug_複数公費で利用者負担1円を公費請求する As Boolean
+        Public Property IsDebug_複数公費で利用者負担1円を公費請求する As Integer
             Get
-                Return GetBool("Debug", "複数公費で利用者負担1円を公費請求する")
+                Return GetInt("Debug", "複数公費で利用者負担1円を公費請求する")
             End Get
-            Set(value As Boolean)
-                SetBool("Debug", "複数公費で利用者負担1円を公費請求する", value)
+            Set(value As Integer)
+                SetString("Debug", "複数公費で利用者負担1円を公費請求する", value.ToString())
             End Set
         End Property
         Public Property Is予定一覧_前月からの一括月展開 As Boolean
@@ -1037,7 +1038,8 @@ Public Module PropIni
         End Property
         Public Property PrintOptionCalendar As String
             Get
-                Return GetString("印刷オプション", "Calendar")
+                Dim s As String = GetString("印刷オプション", "Calendar")
+                Return If(s = "", "False", s)
             End Get
             Set(value As String)
                 SetString("印刷オプション", "Calendar", value)
@@ -1085,7 +1087,8 @@ Public Module PropIni
         End Property
         Public Property PrintOptionNotSyurui99 As String
             Get
-                Return GetString("印刷オプション", "NotSyurui99")
+                Dim s As String = GetString("印刷オプション", "NotSyurui99")
+                Return If(s = "", "False", s)
             End Get
             Set(value As String)
                 SetString("印刷オプション", "NotSyurui99", value)
@@ -1115,20 +1118,24 @@ Public Module PropIni
                 SetBool("設定", "予定実績画面で退院時共同指導加算チェックなし", value)
             End Set
         End Property
-        Public Property サーバーからのEXE最新更新日 As String
+        Public Property サーバーからのEXE最新更新日 As Date
             Get
-                Return GetString("設定", "サーバーからのEXE最新更新日")
+                Dim d As Date
+                If Date.TryParse(GetString("設定", "サーバーからのEXE最新更新日"), d) Then Return d
+                Return Date.MinValue
             End Get
-            Set(value As String)
-                SetString("設定", "サーバーからのEXE最新更新日", value)
+            Set(value As Date)
+                SetString("設定", "サーバーからのEXE最新更新日", value.ToString("yyyy/MM/dd HH:mm:ss"))
             End Set
         End Property
-        Public Property 売掛入金管理_年額レポート_開始年月1日 As String
+        Public Property 売掛入金管理_年額レポート_開始年月1日 As Date
             Get
-                Return GetString("売掛入金管理", "年額レポート_開始年月1日")
+                Dim d As Date
+                If Date.TryParse(GetString("売掛入金管理", "年額レポート_開始年月1日"), d) Then Return d
+                Return Date.MinValue
             End Get
-            Set(value As String)
-                SetString("売掛入金管理", "年額レポート_開始年月1日", value)
+            Set(value As Date)
+                SetString("売掛入金管理", "年額レポート_開始年月1日", value.ToString("yyyy/MM/dd HH:mm:ss"))
             End Set
         End Property
         Public Property 訪問看護計画報告_国書式印刷 As Boolean
@@ -1173,7 +1180,7 @@ Public Module PropIni
         End Property
         Public Property Is居宅サービス計画書_AR印刷 As Boolean
             Get
-                Return GetBool("居宅サービス計画書", "AR印刷")
+                Return GetString("居宅サービス計画書", "AR印刷") = "" OrElse GetBool("居宅サービス計画書", "AR印刷")
             End Get
             Set(value As Boolean)
                 SetBool("居宅サービス計画書", "AR印刷", value)
