@@ -166,7 +166,7 @@ Partial Public Class My記録系_行_基本
             With itm
                 If .内部キー = mFirstCare_共通情報.Selected利用者Key Then
                     '利用者名と報告者名が一致した場合それを選択する
-                    画面_利用者名.SelectedIndex = index
+                    mCombo.SelectedIndex = index
 
 
                     IsFound = True
