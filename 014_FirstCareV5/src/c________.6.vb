@@ -232,7 +232,7 @@ Public Class c簡易アセスメント
 
     Private Sub アセスメント_印刷(ByVal argPrinter As Abstract印刷_アセスメント)
         AddHandler argPrinter.Loaded印刷ダイアログ, AddressOf EventHandlerLoaded印刷ダイアログ
-        argPrinter.DoPrint()
+        argPrinter.Show印刷Dialog()
     End Sub
     Private Sub EventHandlerLoaded印刷ダイアログ(sender As Object, e As EventArgs)
         With AbstractDlg印刷_アセスメント

@@ -319,7 +319,7 @@ Public Class cアセスメント_一覧表示
         ' The handler must be attached before DoPrint, or the dialog's load event is missed and
         ' the date combo stays disabled.
         AddHandler argPrinter.Loaded印刷ダイアログ, AddressOf EventHandlerLoaded印刷ダイアログ
-        argPrinter.DoPrint()
+        argPrinter.Show印刷Dialog()
     End Sub
     Private Sub EventHandlerLoaded印刷ダイアログ(sender As Object, e As EventArgs)
         With AbstractDlg印刷_アセスメント
