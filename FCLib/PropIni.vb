@@ -1386,12 +1386,12 @@ Public Module PropIni
                 SetString("印刷オプション", "日常業務_デイスケジュール_印刷開始時間", value)
             End Set
         End Property
-        Public Property 画面_日常業務_デイスケジュール_表示順 As Integer
+        Public Property 画面_日常業務_デイスケジュール_表示順 As String
             Get
-                Return GetInt("画面", "日常業務_デイスケジュール_表示順")
+                Return GetString("画面", "日常業務_デイスケジュール_表示順")
             End Get
-            Set(value As Integer)
-                SetString("画面", "日常業務_デイスケジュール_表示順", value.ToString())
+            Set(value As String)
+                SetString("画面", "日常業務_デイスケジュール_表示順", value)
             End Set
         End Property
         Public Property PrintOption日常業務_デイスケジュール_タイトル As String
