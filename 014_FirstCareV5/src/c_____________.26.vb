@@ -217,6 +217,7 @@ Public Class c日常業務_デイスケジュール
             'リアルタイムを表示
             .Timer1.Interval = 1000
             .Timer1.Enabled = True
+            クライアントForm_タイマー(Nothing, Nothing)
 
             'イベントリストの再作成・セット
             Renewイベントリスト()
