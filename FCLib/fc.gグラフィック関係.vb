@@ -33,8 +33,9 @@ Namespace fc
         Public Class gグラフィック関係
             Inherits Global.BelriTix.c印刷関連
 
-            ''' <summary>Nothing to prepare: the helpers keep no state.</summary>
+            ''' <summary>Screen drawing is in pixels: the millimetre unit the print helpers share stays off except while a page prints.</summary>
             Public Shared Shadows Sub Init()
+                Is単位_ミリ = False
             End Sub
 
             ''' <summary>A rectangle from (x1,y1) to (x2,y2) shaded from the first colour at the top to the second at the bottom.</summary>
