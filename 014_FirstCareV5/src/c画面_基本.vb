@@ -470,7 +470,7 @@ Partial Public MustInherit Class c画面_基本
         Dim frm As Form = Getフォーム_クライアント()
         If frm Is Nothing Then Exit Sub
         For Each ctl As Control In frm.Controls
-            ctl.Visible = (i除外コントロール Is Nothing) OrElse Not i除外コントロール.Contains(ctl)
+            If (i除外コントロール Is Nothing) OrElse Not i除外コントロール.Contains(ctl) Then ctl.Visible = True
         Next
     End Sub
 
