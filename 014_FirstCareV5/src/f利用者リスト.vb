@@ -63,6 +63,7 @@ Public Class f利用者リスト
         Addヘッダ(Me.chk被保証要確認者, 108, 124, 128, "被保険者証要確認")
         Me.Name = "f利用者リスト"
         Me.Text = "利用者リスト"
+        Me.ClientSize = New System.Drawing.Size(240, 668)
         Me.ResumeLayout(False)
     End Sub
 End Class
