@@ -137,6 +137,8 @@ namespace GrapeCity.ActiveReports
                     if (e.EOF && (FetchData != null || index > 0)) break;
                 }
                 index++;
+                // The fetched record binds the detail's fields too: a group header's Format may read them.
+                if (detail != null) foreach (var c in detail.Controls) c.Bind(this);
 
                 // Group breaks: the first level whose key changed closes from the inside out and reopens.
                 int changed = -1;
