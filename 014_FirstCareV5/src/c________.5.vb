@@ -359,17 +359,20 @@ Public Class c利用者_お薬手帳
                     ' row's button shows its own Value "ユーザー削除" instead of the column's
                     ' "ユーザー登録".
                     .Cells(セル名_ユーザー登録) = New DataGridViewButtonCell   'テキストボックスセルから変換
+                    If .Cells.Count > .DataGridView.Columns.Count Then .Cells.RemoveAt(.Cells(セル名_ユーザー登録).ColumnIndex + 1) 'Mono's Cells(name) = inserts the new cell before the old one
                     .Cells(セル名_ユーザー登録).Value = "ユーザー削除"
                 Else
                     .Cells(セル名_ユーザー登録状況).Value = ""
                     ' For unregistered users the button cell is swapped for a text cell, so
                     ' there is no pharmacy button, only "---".
                     .Cells(セル名_かかりつけ薬局一覧) = New DataGridViewTextBoxCell
+                    If .Cells.Count > .DataGridView.Columns.Count Then .Cells.RemoveAt(.Cells(セル名_かかりつけ薬局一覧).ColumnIndex + 1) 'Mono's Cells(name) = inserts the new cell before the old one
                     .Cells(セル名_かかりつけ薬局一覧).Value = "---"
                     ' The medicine list keeps its button while GetMemberIdAll still returns an
                     ' ID, even if GetMemberId returned none.
                     If お薬情報表示 = False Then
                         .Cells(セル名_お薬手帳一覧) = New DataGridViewTextBoxCell
+                        If .Cells.Count > .DataGridView.Columns.Count Then .Cells.RemoveAt(.Cells(セル名_お薬手帳一覧).ColumnIndex + 1) 'Mono's Cells(name) = inserts the new cell before the old one
                         .Cells(セル名_お薬手帳一覧).Value = "---"
                     End If
                 End If
