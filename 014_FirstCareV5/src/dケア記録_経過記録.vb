@@ -115,6 +115,8 @@ Public Class dケア記録_経過記録
             .強調印字オプション = If(chk強調印字.Checked, "1", "")
             .印刷オプション = If(chk印刷.Checked, "1", "")
             If Is新規 AndAlso "" = If(.設定画面ID, "") Then .設定画面ID = m設定画面ID
+            ' A record made in 居宅支援 mode is the care manager's (43), which that mode's search looks for.
+            If Is新規 AndAlso fc.Is居宅支援モード Then .サービス種類 = "43"
         End With
         Return mdata.SaveData(Is新規)
     End Function
