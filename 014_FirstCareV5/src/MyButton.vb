@@ -704,6 +704,16 @@ Public Class MyButton
                                 Exit Sub
                         End If
                         If Me.mIsKeepPushDown Then
+                                ' A push button asks its _MyClicking handlers on release, as the other types do on the press;
+                                ' a cancel leaves it unclicked.
+                                Dim isCancel As Boolean = False
+                                RaiseEvent _MyClicking(Me, isCancel)
+                                If isCancel Then
+                                        Me.mIsKeepPushDown = False
+                                        Me.mIsSelected = False
+                                        Me.PictureBox1.Refresh()
+                                        Exit Sub
+                                End If
                                 raiseEventClick(False)
                         End If
                 End If
