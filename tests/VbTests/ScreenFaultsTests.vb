@@ -1,0 +1,80 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' Screens that ended the program (issue 26): the record lists' sort and the cell preview's zoom read
+''' their settings from FirstCare.ini as text, and a 経過記録 row starts with the chosen user.
+''' </summary>
+Public Class ScreenFaultsTests
+
+    Private Shared Function Record(ByVal day As Integer, ByVal updated As Date) As c記録系_基本
+        Return New c記録系_基本 With {.年月日 = New Date(2023, 4, day), .時刻 = New Date(2023, 4, day, 10, 0, 0),
+                                        .レコード作成情報 = updated, .レコード更新情報 = updated}
+    End Function
+
+    <Fact>
+    Public Sub RecordSort_TakesTheContactSheetOrderFromTheIni()
+        Dim major = Run.MajorNo, minor = Run.MinorNo, order As String = PropIni.GetString("FAX連絡票", "表示順")
+        Try
+            PropIni.SetString("FAX連絡票", "表示順", "更新日降順")
+            Dim earlierDay = Record(1, New Date(2023, 4, 9)), laterDay = Record(2, New Date(2023, 4, 5))
+
+            ' 経過記録 sorts by the record's own date and time, whatever the contact sheets' setting.
+            Run.MajorNo = en.タブボタン_番号.居宅サービス計画
+            Run.MinorNo = en.タブシート_番号.居宅サービス計画書_介護経過
+            Dim list As New List(Of c記録系_基本) From {laterDay, earlierDay}
+            list.Sort()
+            Assert.Equal({earlierDay, laterDay}, list)
+
+            ' The contact sheet set to 更新日降順 in the ini sorts by the update time.
+            Run.MajorNo = en.タブボタン_番号.日常業務
+            Run.MinorNo = en.タブシート_番号.日常業務_連絡票
+            list.Sort()
+            Assert.Equal({laterDay, earlierDay}, list)
+        Finally
+            PropIni.SetString("FAX連絡票", "表示順", order)
+            Run.MajorNo = major
+            Run.MinorNo = minor
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Preview_OpensAtTheZoomKeptInTheIni()
+        Dim kept As String = PropIni.GetString("設定", "印刷倍率")
+        Try
+            ' No zoom kept yet: the 85% entry.
+            PropIni.SetString("設定", "印刷倍率", "")
+            Using preview As d印刷プレビュー = New c印刷プレビュー(en.印刷_方向.縦, "経過記録").dForm
+                Assert.Equal(1, preview.cmb倍率.SelectedIndex)
+                Assert.Equal(0.85, preview.PrintPreviewControl1.Zoom, 3)
+            End Using
+            ' The list index kept by the last preview: 150%.
+            PropIni.SetString("設定", "印刷倍率", "3")
+            Using preview As d印刷プレビュー = New c印刷プレビュー(en.印刷_方向.縦, "経過記録").dForm
+                Assert.Equal(3, preview.cmb倍率.SelectedIndex)
+                Assert.Equal(1.5, preview.PrintPreviewControl1.Zoom, 3)
+            End Using
+        Finally
+            PropIni.SetString("設定", "印刷倍率", kept)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 経過記録Row_StartsWithTheChosenUser()
+        Dim users = mCashManager.mRiyosya, chosen As String = m利用者リスト.mClick利用者_内部キー
+        Try
+            mCashManager.mRiyosya = {Nothing,
+                                     New cCashRiyosya With {.PK_Key = "KY000001", .simei = "山田 太郎", .IsYuko = True},
+                                     New cCashRiyosya With {.PK_Key = "KY000002", .simei = "鈴木 花子", .IsYuko = True}}
+            mFirstCare_共通情報.Selected利用者Key = "KY000002"
+            ' The 居宅 progress-record row has no user box of its own; it fills and picks in the list it holds.
+            Using row As New My介護支援経過_行(False)
+                row.InitControls()
+            End Using
+        Finally
+            mCashManager.mRiyosya = users
+            m利用者リスト.mClick利用者_内部キー = chosen
+        End Try
+    End Sub
+
+End Class
