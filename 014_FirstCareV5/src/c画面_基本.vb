@@ -12,7 +12,8 @@ Partial Public MustInherit Class c画面_基本
 
 #Region "状態"
     ''' <summary>
-    ''' True while the screen holds changes that are not saved yet.
+    ''' True while the screen holds changes that are not saved yet; a change enables 保存 (the
+    ''' screens grey it out on 新規 until the first edit).
     ''' </summary>
     Private mIsUpdate As Boolean
     Public Overridable Property IsUpdate() As Boolean
@@ -21,6 +22,7 @@ Partial Public MustInherit Class c画面_基本
         End Get
         Set(ByVal value As Boolean)
             mIsUpdate = value
+            If value Then SetForm保存ボタン(True)
         End Set
     End Property
 
@@ -41,7 +43,8 @@ Partial Public MustInherit Class c画面_基本
     Public IsData2Screen処理中 As Boolean
 
     ''' <summary>
-    ''' True between Click_新規ボタン and the next successful save or selection.
+    ''' True between Click_新規ボタン and the next successful save or selection. A record with no
+    ''' 更新キー (a new or copied one, as the screens' own 新規 routines leave it) saves as new too.
     ''' </summary>
     Protected Property Is新規作成中 As Boolean
 
@@ -305,7 +308,6 @@ Partial Public MustInherit Class c画面_基本
         End If
         m新規作成ダイアログ_Closeステータス = en.保存ボタン_ステータス.OK
 
-        Notifyカテゴリ別共通リスト_非選択状態()
         If isNeedClear Then
             InvokeClearData()
         Else
@@ -325,12 +327,11 @@ Partial Public MustInherit Class c画面_基本
     ''' キャンセル (not saved on request), 処理を中断 (a check refused) or 保存対象なし.
     ''' </summary>
     Public Overridable Sub Click_保存ボタン(ByVal sender As Object, ByVal e As EventArgs)
-        Dim isNew As Boolean = Is新規作成中
-
         If Getデータ_基本() Is Nothing Then
             mClick保存ボタン_ステータス = en.保存ボタン_ステータス.保存対象なし
             Exit Sub
         End If
+        Dim isNew As Boolean = Is新規作成中 OrElse "" = Getデータ_基本().更新キー
         If sender Is Nothing AndAlso Not mIs保存確認済み Then
             If MsgBox("データが変更されています。保存しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then
                 mClick保存ボタン_ステータス = en.保存ボタン_ステータス.キャンセル
@@ -475,13 +476,15 @@ Partial Public MustInherit Class c画面_基本
     End Sub
 
     ''' <summary>
-    ''' Enables (or disables) every control of the form except the given ones.
+    ''' Enables (or disables) every control of the form except the given ones. Disabling leaves the
+    ''' 新規 buttons as they are, so a screen with no record yet can start one.
     ''' </summary>
     Public Overridable Sub 初期状態_コントロール全有効化(ByVal isEnable As Boolean, Optional ByVal i無視するコントロールリスト() As Control = Nothing)
         Dim frm As Form = Getフォーム_クライアント()
         If frm Is Nothing Then Exit Sub
         For Each ctl As Control In mComSub.GetChildControlsList(frm, False)
             If i無視するコントロールリスト IsNot Nothing AndAlso Array.IndexOf(i無視するコントロールリスト, ctl) >= 0 Then Continue For
+            If Not isEnable AndAlso "新規" = fc.s文字関係.Null2String(ctl.Tag) Then Continue For
             ctl.Enabled = isEnable
         Next
     End Sub
