@@ -74,6 +74,13 @@ Public Class c登録_職員画面
         show担当する介護サービス()
     End Sub
 
+    ''' <summary>An emptied record (新規, or after a delete) lets go of the staff member chosen in the list, as the other registers do.</summary>
+    Public Overrides Function InvokeClearData() As Boolean
+        MyBase.InvokeClearData()
+        Notifyカテゴリ別共通リスト_非選択状態()
+        Return True
+    End Function
+
     ''' <summary>
     ''' The colour a service label takes for a staff member's 職員区分 of that service: blue when
     ''' the member works in it, silver when the class is empty or なし.
@@ -119,9 +126,10 @@ Public Class c登録_職員画面
                 クライアントForm.txt職員名称_姓.Focus()
                 Return False
             End If
-            ' The code is the key of the staff list: another record may not hold it.
+            ' The code is the key of the staff list: another record may not hold it (an unknown code
+            ' comes back as an empty entry).
             Dim other As cデータ_ログイン = mCashManager.Get職員情報(.職員コード)
-            If other IsNot Nothing AndAlso (isNew OrElse .職員コード <> mFirstCare_共通情報.Selected職員Key) Then
+            If "" <> other.SyokuinCode AndAlso (isNew OrElse .職員コード <> mFirstCare_共通情報.Selected職員Key) Then
                 Call PropMsg.Show("8101", MsgBoxStyle.OkOnly, "職員コード[" & .職員コード & "]")
                 クライアントForm.txt職員コード.Focus()
                 Return False

@@ -33,7 +33,6 @@ Namespace Global.FCLib
 
         Public EmptyCashRiyosya As New cCashRiyosya
         Public EmptyCashJigyosyo As New cCashJigyosyo
-        Private mEmpty職員 As New cデータ_ログイン
 
         Public IsCash更新あり_利用者情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
         Public IsCash更新あり_事業所情報 As en.キャッシュ更新状態 = en.キャッシュ更新状態._キャッシュ更新なし
@@ -541,13 +540,14 @@ Namespace Global.FCLib
         End Sub
 #End Region
 
-        ''' <summary>The cached staff member by 職員コード; an empty entry for an unknown code.</summary>
+        ''' <summary>The cached staff member by 職員コード; for an unknown code an empty entry of the caller's own
+        ''' (SyokuinCode ""), since callers write into it (the tab bar puts the login id there).</summary>
         Public Function Get職員情報(ByVal i職員コード As String) As cデータ_ログイン
             EnsureLoaded()
             For Each s In mSyokuinJoho
                 If s.SyokuinCode = i職員コード Then Return s
             Next
-            Return mEmpty職員
+            Return New cデータ_ログイン
         End Function
 
         ''' <summary>The cached insurer by 保険者番号; an empty entry for an unknown number.</summary>
