@@ -280,6 +280,8 @@ Partial Public Class c登録_事業所画面
         mData.サービス種類nn_種類.Clear()
         mData.サービス種類nn_名称.Clear()
         mData.サービス種類nn_ランク.Clear()
+        ' The rows come back empty (every type unchecked), so a new office can pick its types.
+        initサービス種類コントロール()
         With クライアントForm
             .アイコン自社.Visible = False
             show非表示_サービス種類()

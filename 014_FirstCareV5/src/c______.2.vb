@@ -1037,8 +1037,8 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
   ''' Example: "住所〒" becomes "住所_郵番" and converts back again.
   ''' </summary>
   Public Shared Function Convertフィールド名(ByVal i変換モード As en.フィールド名_変換モード, ByVal iフィールド名 As String) As String
-    Dim oDBVal() As String = {"〒", "①", "②", "③", "●", "■"}
-    Dim oPubVal() As String = {"_郵番", "_丸1", "_丸2", "_丸3", "_黒丸", "黒四角_"}
+    Dim oDBVal() As String = {"〒", "①", "②", "③", "●", "■", "・"}
+    Dim oPubVal() As String = {"_郵番", "_丸1", "_丸2", "_丸3", "_黒丸", "黒四角_", "_中黒_"}
     '可能なものを置き換えて返す。
 
     Dim i As Integer

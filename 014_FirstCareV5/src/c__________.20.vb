@@ -995,7 +995,7 @@ Public Class cデータ_登録_事業所
     Public 詳細_短期生活_定員数区分 As String '2018.04
     Public 詳細_短期生活_介護ロボットの導入 As String '2018.04
     Public 詳細_短期生活_認知症専門ケア加算 As String '2018.04
-    Public avl As String '2018.04
+    Public 詳細_短期老健_在宅復帰_中黒_在宅療養支援機能加算 As String '2018.04
     Public 詳細_短期老健_認知症専門ケア加算 As String '2018.04
     Public 詳細_短期老健_療養体制維持特別加算Ⅱ As String '2018.04
     Public 詳細_短期医療_食堂の有無 As String '2018.04
@@ -1009,7 +1009,7 @@ Public Class cデータ_登録_事業所
     Public 詳細_介護予防短期生活_生活相談員配置等加算 As String '2018.04
     Public 詳細_介護予防短期生活_生活機能向上連携加算 As String '2018.04
     Public 詳細_介護予防短期生活_認知症専門ケア加算 As String '2018.04
-    Public avm As String '2018.04
+    Public 詳細_介護予防短期老健_在宅復帰_中黒_在宅療養支援機能加算 As String '2018.04
     Public 詳細_介護予防短期老健_認知症専門ケア加算 As String '2018.04
     Public 詳細_介護予防短期老健_療養体制維持特別加算Ⅱ As String '2018.04
     Public 詳細_介護予防短期医療_食堂の有無 As String '2018.04
