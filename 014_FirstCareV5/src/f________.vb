@@ -966,8 +966,8 @@ Partial Public Class c利用者_基本画面
     End Sub
 
     ''' <summary>
-    ''' Fills a combo from keywords in its Tag; the first matching keyword wins. A "担当者" tag matches
-    ''' an empty branch, so its items are left as they are.
+    ''' Fills a combo from keywords in its Tag; the first matching keyword wins. The "担当者" combo is
+    ''' the staff drop-down (MyCombo職員情報), filled with the valid staff.
     ''' </summary>
     Public Overrides Sub bcInitCombo(ByVal combo As System.Windows.Forms.ComboBox)
 
@@ -1007,6 +1007,7 @@ Partial Public Class c利用者_基本画面
                 .Items.Add(New cComboData("連絡先2", "2.連絡先2"))
                 .Items.Add(New cComboData("連絡先3", "3.連絡先3"))
             ElseIf 0 < InStr(s1, "担当者") Then
+                CType(combo, MyCombo職員情報)._InitCombo()
             ElseIf 0 < InStr(s1, "預金科目") Then
                 .Items.Clear()
                 .Items.Add(New cComboData("1.普通預金", "1.普通預金"))
