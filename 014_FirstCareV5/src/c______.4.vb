@@ -7,7 +7,8 @@ Partial Public Class c保険者別単価
 	Public 保険者名 As String
 
 	Private Shared aList As List(Of c保険者別単価)
-       Private Shared 保険者単価(,) As String
+       ' The table of insurers (number, name, 地域区分) ships with no rows: an insurer it does not hold gets no default 総合事業 unit row.
+       Private Shared 保険者単価(,) As String = New String(-1, 2) {}
 
        Private Shared Sub setList()
 
