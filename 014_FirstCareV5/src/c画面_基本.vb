@@ -294,6 +294,8 @@ Partial Public MustInherit Class c画面_基本
     Public Overridable Sub Click_新規ボタン(ByVal sender As Object, ByVal e As EventArgs)
         If Not Is新規作成の許可あり Then Exit Sub
         Dim isCancel As Boolean = False
+        ' 再表示: nothing was pending; キャンセル: pending changes were let go (a save sets its own outcome).
+        mClick保存ボタン_ステータス = If(IsUpdate, en.保存ボタン_ステータス.キャンセル, en.保存ボタン_ステータス.再表示)
         カテゴリ別共通リスト_Clicking(isCancel)
         If isCancel Then
             m新規作成ダイアログ_Closeステータス = en.保存ボタン_ステータス.Click_Cancel
