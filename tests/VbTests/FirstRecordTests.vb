@@ -4,7 +4,8 @@ Imports FirstCareV5
 ''' <summary>
 ''' The first record of a register (issue 24) through c画面_基本 on DataLayerTests' database: the 職員 screen opened
 ''' with no staff member chosen, as Run.DispatchPage opens 各種登録情報 職員 next to the staff list; its 新規, 保存 and
-''' staff-code check; and the office record's detail fields whose DB names hold a "・".
+''' staff-code check; the first plan of a user (計画書1), whose own 新規 leaves the record without a key, saved as
+''' new and reopened; and the office record's detail fields whose DB names hold a "・".
 ''' </summary>
 Partial Public Class DataLayerTests
 
@@ -93,6 +94,59 @@ Partial Public Class DataLayerTests
             Assert.Equal("二重", mCashManager.Get職員情報("FR11").Sei)
         Finally
             CloseStaffScreen(screen)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PlanScreen_NewPlanOfTheFirstUserIsSavedAsNewAndReopened()
+        For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("PK_利用者", "KYFR0001")
+            rec.SetString("姓", "計画")
+            rec.SetString("名", "一")
+            rec.SetBoolean("有効フラグ", True)
+        Next
+        mCashManager.ReloadCashData(True)
+        ' As Run.DispatchPage(居宅サービス計画, 居宅計画書, 0) after the frame made the user list; the user is chosen.
+        Run.MajorNo = en.タブボタン_番号.居宅サービス計画
+        Run.MinorNo = en.タブシート_番号.居宅サービス計画書_居宅計画書
+        Run.PageNo = 0
+        If Run.利用者リストForm Is Nothing Then Run.利用者リストForm = New f利用者リスト()
+        m利用者リスト.RenewRiyosyaList(, , , True)
+        Run.Is利用者リスト座標初期化済み = True ' placed once beside the main frame, which no test makes
+        mFirstCare_共通情報.Selected利用者Key = "KYFR0001"
+        Dim screen As New c計画書_計画書1()
+        Run.クライアントClass = screen
+        Dim form = DirectCast(Run.クライアントForm, f計画書_計画書1)
+        form.Show()
+        screen.クライアントForm_Myプログラム開始()
+        Try
+            ' No plan yet: 新規 starts the first one (its dialog answered OK, as a user would).
+            Assert.Equal(0, form.cmb計画作成日.Items.Count)
+            Assert.True(form.btn新規.Enabled)
+            Using ok As New Timer With {.Interval = 300, .Enabled = True}
+                AddHandler ok.Tick, Sub() Application.OpenForms.OfType(Of d島村_新規作成_基本Dlg)().ToList().ForEach(Sub(d) d.OK_Button.PerformClick())
+                form.btn新規.PerformClick()
+            End Using
+            ' The plan screens grey 保存 out on 新規 and leave the record without a key; an edit opens it again.
+            form.txt居宅S計画1_意向.Text = "自宅で暮らしたい"
+            Assert.True(form.btn保存.Enabled)
+            ClickClosingMessages(form.btn保存)
+            Assert.Equal(en.保存ボタン_ステータス.保存成功, SaveStatus.GetValue(screen))
+
+            Dim plans = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)(c計画書_計画書1.DB_TBL_NAME, "[FK_利用者] = 'KYFR0001'", "", "", Nothing)
+            Assert.Single(plans)
+            Assert.Equal("自宅で暮らしたい", plans(0).意向)
+            ' Reopened: the screen lists the plan and shows it.
+            screen.クライアントForm_Myプログラム開始()
+            Assert.Equal(1, form.cmb計画作成日.Items.Count)
+            Assert.Equal("自宅で暮らしたい", form.txt居宅S計画1_意向.Text)
+        Finally
+            form.Close()
+            screen.クライアントForm_Nothing()
+            Run.クライアントForm = Nothing
+            Run.クライアントClass = Nothing
+            mFirstCare_共通情報.Selected利用者Key = ""
         End Try
     End Sub
 
