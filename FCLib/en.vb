@@ -1506,10 +1506,13 @@ Namespace en
             外枠二重線 = 1
         End Enum
         Public Enum 利用者請求書領収書タイトル
-            請求書 = 0
-            請求書控 = 1
-            領収書 = 2
-            領収書控 = 3
+            介護のみ = 0
+            保険外サービスのみ = 1
+            介護と保険外サービス = 2
+            医療のみ = 3
+            介護と医療 = 4
+            医療と保険外サービス = 5
+            介護と医療と保険外サービス = 6
         End Enum
         Public Enum CaretPosition
             [OUT_LEFT] = 0
