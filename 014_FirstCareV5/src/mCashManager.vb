@@ -350,12 +350,13 @@ Namespace Global.FCLib
                 End If
                 adoObj.MoveNext()
             Loop
-            mRiyosya = mDicRiyosya.Values.ToArray()
+            ' slot 0 stays empty: the loaders and the list builders read the users from index 1
+            mRiyosya = (New cCashRiyosya() {Nothing}).Concat(mDicRiyosya.Values).ToArray()
             mRiyosyaDate = started
 
             ' the loaders take 1-based indexes into the whole list
             Dim idx As New List(Of Integer) From {0}
-            For i As Integer = 0 To mRiyosya.Length - 1
+            For i As Integer = 1 To mRiyosya.Length - 1
                 If loaded.Contains(mRiyosya(i)) OrElse mRiyosya(i).PK_Key = iFK_利用者 Then idx.Add(i)
             Next
             If idx.Count > 1 Then
