@@ -3,7 +3,8 @@
 ' 介護保険 service-type codes; 定義_透明度 is an alpha value; 保険外サービス_課金単位 the stored
 ' 料金計算単位 code, 1 回, 2 日, 3 月; 印刷_方向's portrait names 0 and landscape names 1, as 012's
 ' AR_en.印刷_方向; タブボタン_番号's and タブシート_番号's 非初期化 is below zero, the list renewals'
-' "keep the current tab" value), else the names' order.
+' "keep the current tab" value; 吹き出し_戻り値.保存して次へ is OK's value, the result the dialogs' callers
+' act on), else the names' order.
 Namespace en
     Public Module en
 
@@ -1082,7 +1083,7 @@ Namespace en
         End Enum
         Public Enum 吹き出し_戻り値
             開かれたまま = 0
-            保存して次へ = 1
+            保存して次へ = 2
             [OK] = 2
             [Delete] = 3
             閉じる = 4
