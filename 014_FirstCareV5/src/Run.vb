@@ -750,6 +750,7 @@ Module Run
             利用者リストForm.TopMost = True
             '
             With クライアントForm
+                クライアントForm_初期ClientSize = .ClientSize
                 .Show(SaveクライアントForm)
                 Dim ciSize As Size = クライアントForm_初期ClientSize
                 Dim tmpXY座標 = mFirstCare_共通情報.サービス種類吹き出し_XY座標(0)
@@ -872,6 +873,7 @@ Module Run
             c表示用スケジュール_共通.IsInDrag = False
             '
             With クライアントForm
+                クライアントForm_初期ClientSize = .ClientSize
                 Dim cIsize As Size = クライアントForm_初期ClientSize
                 Dim tmpサービス種類 As String = m事業所リスト.JigyosyoListOptionSyurui
                 ' An empty service type falls back to the "計画" key when looking up the saved
@@ -1003,6 +1005,7 @@ Module Run
                 メインフレームForm.Enabled = False
             End If
             With クライアントForm
+                クライアントForm_初期ClientSize = .ClientSize
                 .Show(SaveクライアントForm)
                 Dim cIsize As Size = クライアントForm_初期ClientSize
                 Dim tmpXY座標 = mFirstCare_共通情報.サービス種類吹き出し_XY座標(m事業所リスト.JigyosyoListOptionSyurui)
