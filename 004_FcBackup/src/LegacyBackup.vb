@@ -49,6 +49,8 @@ Friend Class LegacyBackup
 
     Public Function DoExtBackup(backupFullPath As String, lblMsg As System.Windows.Forms.Label, pbar進行状況 As System.Windows.Forms.ProgressBar, is強制終了 As Func(Of Boolean)) As Boolean
         LoggerHelper.WriteInfo("バックアップを開始します。")
+        ' The file and folder are split at "\" below; the save dialog gives "/" under Mono (MONO_IOMAP maps "\" back).
+        backupFullPath = backupFullPath.Replace("/"c, "\"c)
 
         '拡張子分割
         Dim ext As String = ""
@@ -91,8 +93,6 @@ Friend Class LegacyBackup
                 Return False
         End Select
 
-        ' backupFullPath must contain a backslash; without one the length is -1 and Mid
-        ' throws.
         Dim backupFolder As String = Mid(backupFullPath, 1, InStrRev(backupFullPath, "\") - 1)
         If Not fc.fファイル関係.Isフォルダが存在(backupFolder) Then
             fc.fファイル関係.フォルダを作成(backupFolder)
