@@ -4,7 +4,11 @@
 ' 料金計算単位 code, 1 回, 2 日, 3 月; 印刷_方向's portrait names 0 and landscape names 1, as 012's
 ' AR_en.印刷_方向; タブボタン_番号's and タブシート_番号's 非初期化 is below zero, the list renewals'
 ' "keep the current tab" value; 吹き出し_戻り値.保存して次へ is OK's value, the result the dialogs' callers
-' act on), else the names' order.
+' act on; 請求_初期DB読込み_オプション.すべて is the 5 利用者請求's calculation casts, the load of plans and
+' actuals that 新規作成 shares; プランまたは実績's actual names are the 0 its readers cast and test (実績管理, 実 pick
+' the actual tables as 実績 does), its plan names share プラン's value, 元データ stands apart; 送迎加算_タイプ's
+' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test), else the names'
+' order.
 Namespace en
     Public Module en
 
@@ -299,19 +303,19 @@ Namespace en
             日割月額料金 = 19
         End Enum
         Public Enum プランまたは実績
-            予定 = 0
+            予定 = 1
             プラン = 1
-            実績 = 2
-            予定プラン = 3
-            計画 = 4
-            実績管理 = 5
-            プラン管理 = 6
-            予 = 7
-            実 = 8
+            実績 = 0
+            予定プラン = 1
+            計画 = 1
+            実績管理 = 0
+            プラン管理 = 1
+            予 = 1
+            実 = 0
             元データ = 9
-            予定作成 = 10
-            印刷_プラン = 11
-            作成中の予定 = 12
+            予定作成 = 1
+            印刷_プラン = 1
+            作成中の予定 = 1
         End Enum
         Public Enum 送迎減算
             不明 = 0
@@ -864,7 +868,7 @@ Namespace en
             サービス計画書 = 15
             月単位_試算前 = 16
             週間等 = 17
-            すべて = 18
+            すべて = 5
             月単位_試算後 = 19
             月単位 = 20
             基本情報 = 21
@@ -974,7 +978,7 @@ Namespace en
         End Enum
         Public Enum 送迎加算_タイプ
             なし = 0
-            [Null] = 1
+            [Null] = 0
             片道 = 2
             往復 = 3
             その他 = 4
@@ -982,7 +986,7 @@ Namespace en
             お迎え加算 = 6
             お迎え_お送り加算 = 7
             お送り加算 = 8
-            送迎加算なし = 9
+            送迎加算なし = 0
             送迎片道_迎え = 10
             送迎往復 = 11
             送迎片道_送り = 12
