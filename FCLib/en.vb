@@ -217,7 +217,7 @@ Namespace en
             下_right = 30
             下方向 = HtoD_plus
             右方向 = LtoR_plus
-            左方向 = 33
+            左方向 = LtoR_plus
             上へコピー = 34
             [Yoko] = LtoR_plus
             同位置へコピー = 同じCell
