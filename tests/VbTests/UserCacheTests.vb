@@ -32,17 +32,26 @@ Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub UserCache_TheFirstUserHasItsCardAsTheOthersDo()
-        AddUserWithCard("UC000001", "あ", "1000000001")
-        AddUserWithCard("UC000002", "い", "1000000002")
+        ' A database of its own, so that these are the only users and the first of them leads the cache.
+        Dim dbName As String = PropRes.SQL_DbName
+        Try
+            NewDatabase()
+            mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
+            AddUserWithCard("UC000001", "あ", "1000000001")
+            AddUserWithCard("UC000002", "い", "1000000002")
 
-        mCashManager.ReloadCashData(True)
+            mCashManager.ReloadCashData(True)
 
-        Dim cached = mCashManager.mRiyosya.Where(Function(r) r IsNot Nothing AndAlso r.PK_Key.StartsWith("UC")).ToList()
-        Assert.Equal(2, cached.Count)
-        Assert.Same(cached(0), mCashManager.mRiyosya.First(Function(r) r IsNot Nothing))
-        For Each r In cached
-            Assert.Equal("10000000" & Right(r.PK_Key, 2), r.GetHokensyoInf(#3/1/2021#, False, "").HihoNo)
-        Next
+            Dim cached = mCashManager.mRiyosya.Where(Function(r) r IsNot Nothing AndAlso "" <> r.PK_Key).ToList()
+            Assert.Equal({"UC000001", "UC000002"}, cached.Select(Function(r) r.PK_Key))
+            For Each r In cached
+                Assert.Equal("10000000" & Right(r.PK_Key, 2), r.GetHokensyoInf(#3/1/2021#, False, "").HihoNo)
+            Next
+        Finally
+            PropRes.SQL_DbName = dbName
+            fc._AdoObj_CloseAll()
+            mCashManager.ReloadCashData(True)
+        End Try
     End Sub
 
 End Class
