@@ -302,8 +302,9 @@ Partial Public MustInherit Class c吹き出し_画面_共通 : Inherits c画面_
         frm.Region = rgn
 
         '後始末
+        ' Only the path: the form keeps the region it was given and clips each paint to it (under
+        ' Mono a disposed region ended the first paint of every balloon).
         rPath.Dispose()
-        rgn.Dispose()
 
     End Sub
 
