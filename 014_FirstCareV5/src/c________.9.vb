@@ -1,7 +1,8 @@
 Partial Public MustInherit Class c吹き出し_画面_共通
     Inherits c画面_基本
 
-    Public カレンダ_日付List() As Boolean
+    ' Days 1 to 31 (slot 0 unused): 初期表示_共通 fills it and hands it to the calendar.
+    Public カレンダ_日付List(31) As Boolean
 
     Private Sub renew療養食加算_日付リスト()
         '各スケジュールに保存している療養食加算_日付リストを更新する
