@@ -786,7 +786,9 @@ Namespace en
             グラデーション = 36
             スイッチOFF中 = 37
             日付ボタン = 38
-            選択式ボタン = 39
+            ' A calendar's days of the shown month: toggled like a check button (MyCalendar handles the
+            ' _MyUnClick only a check button raises, and its multi-day balloons keep each day ticked).
+            選択式ボタン = チェック
             [OutButton] = 40
             コメントボタン = 41
             色反転タイプA = 42
