@@ -1098,8 +1098,9 @@ Namespace en
             閉じる = 4
             内部使用変更_20130212 = 5
             キャンセル = 6
-            [Cancel] = 7
-            [Commit] = 8
+            ' The schedule screen reads a balloon's OK as Commit and its own cancel (キャンセル) as Cancel.
+            [Cancel] = キャンセル
+            [Commit] = [OK]
             キャンセル_削除 = 9
             削除選択 = 10
             確定 = 11
