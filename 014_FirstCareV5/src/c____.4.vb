@@ -188,7 +188,7 @@ Partial Public Class cケア記録
                                                    , kensaku_subform.get検索条件セット)
 
                 End With
-                mPrinter.DoPrint()
+                mPrinter.Show印刷Dialog()
             End If
         End With
     End Sub

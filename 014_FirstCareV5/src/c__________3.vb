@@ -772,7 +772,7 @@ Public Class c計画書_居宅_計画書3
 
             Dim p As New c印刷_サービス計画_居宅サービス計画_1_2_3(クライアントForm, mFirstCare_共通情報.Selected利用者Key, mViewList, Me.クライアントForm.cmb計画作成日.SelectedIndex, FCLib.en.印刷_方向.横, Me.mData, Me.mData.FK_計画_基準)
             AddHandler p.Loaded印刷ダイアログ, AddressOf Printer_Loaded印刷ダイアログ_居宅
-            p.DoPrint()
+            p.Show印刷Dialog()
         End If
         Return True
     End Function

@@ -570,7 +570,7 @@ Public Class c一覧表示_サービス計画_提供サービス計画
         If p IsNot Nothing Then
             ' Every print dialog from this screen has its date combo enabled once it loads.
             AddHandler p.Loaded印刷ダイアログ, AddressOf EventHandlerLoaded計画書_印刷ダイアログ
-            p.DoPrint()
+            p.Show印刷Dialog()
         End If
     End Sub
 

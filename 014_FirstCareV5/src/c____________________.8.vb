@@ -353,7 +353,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         ' The handler is attached before DoPrint, so it runs when the preset dialog loads.
         AddHandler printer.Loaded印刷ダイアログ, AddressOf EventHandlerPrinterLoaded印刷ダイアログ_支援 'チェックを入れる処理
 
-        printer.DoPrint()
+        printer.Show印刷Dialog()
 
 
     End Sub
