@@ -12,6 +12,7 @@ Public Class ケア記録行表示Ctl
         BackColor = Drawing.Color.White
 
         rtxt内容.Text = "1" & vbCrLf & "2"
+        Dim hWnd As IntPtr = rtxt内容.Handle 'Mono places the lines only in a box that has its window (Windows makes it in GetPositionFromCharIndex)
         FontHeight = rtxt内容.GetPositionFromCharIndex(rtxt内容.GetFirstCharIndexFromLine(1)).Y - rtxt内容.GetPositionFromCharIndex(rtxt内容.GetFirstCharIndexFromLine(0)).Y
         rtxt内容.Text = ""
 
