@@ -739,8 +739,8 @@ Namespace en
             実績報告用_印刷_サービス種類_事業所_時間順 = 2
         End Enum
         Public Enum ButtonType
-            押し続け = 0
-            ボタン = 1
+            ボタン = 0
+            押し続け = 1
             一般 = 2
             ENTER時にフォーカスを次へ移動 = 3
             Click時にフォーカスを自身へ = 4
