@@ -34,6 +34,7 @@ Public MustInherit Class Abstract印刷_計画書関連_基本
     End Property
 
     Protected Overrides Sub InvokeLoad時Controlセット()
+        MyBase.InvokeLoad時Controlセット()
         With Dlg印刷_計画書関連_基本
             .lbl利用者.Text = Ger表示利用者氏名(mFK_利用者)
             Set個人情報抑止ラジオボタンFromIni(.rb個人情報保護用_虫食い, .rb個人情報保護用_塗り潰し, .rb個人情報保護用_なし)
