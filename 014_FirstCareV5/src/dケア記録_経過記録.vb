@@ -2,7 +2,8 @@
 
 ''' <summary>
 ''' The care-record dialog of one progress record: date and time, reporter, place, kind, the text and
-''' the print options. OK saves the record, 削除 deletes it; both return OK so the caller reads its list again.
+''' the print options. OK saves the record, 削除 deletes it, レポートとして保存 posts it on the レポート screen for a
+''' chosen period and saves it; each returns OK so the caller reads its list again.
 ''' </summary>
 Public Class dケア記録_経過記録
     Inherits System.Windows.Forms.Form
@@ -21,6 +22,7 @@ Public Class dケア記録_経過記録
     Friend WithEvents chk強調印字 As System.Windows.Forms.CheckBox
     Friend WithEvents chk印刷 As System.Windows.Forms.CheckBox
     Friend WithEvents btn削除 As System.Windows.Forms.Button
+    Friend WithEvents btnレポート As System.Windows.Forms.Button
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnキャンセル As System.Windows.Forms.Button
 
@@ -40,6 +42,7 @@ Public Class dケア記録_経過記録
         Me.chk強調印字 = New System.Windows.Forms.CheckBox
         Me.chk印刷 = New System.Windows.Forms.CheckBox
         Me.btn削除 = New System.Windows.Forms.Button
+        Me.btnレポート = New System.Windows.Forms.Button
         Me.btnOK = New System.Windows.Forms.Button
         Me.btnキャンセル = New System.Windows.Forms.Button
         Me.SuspendLayout()
@@ -61,9 +64,10 @@ Public Class dケア記録_経過記録
         Me.chk強調印字.Text = "強調して印字する" : Me.chk強調印字.AutoSize = True : Me.chk強調印字.Location = New System.Drawing.Point(80, 310)
         Me.chk印刷.Text = "経過記録に印刷する" : Me.chk印刷.AutoSize = True : Me.chk印刷.Location = New System.Drawing.Point(240, 310)
         Me.btn削除.Text = "削除" : Me.btn削除.Location = New System.Drawing.Point(12, 340) : Me.btn削除.Size = New System.Drawing.Size(75, 23)
+        Me.btnレポート.Location = New System.Drawing.Point(180, 340) : Me.btnレポート.Size = New System.Drawing.Size(150, 23)
         Me.btnOK.Text = "OK" : Me.btnOK.Location = New System.Drawing.Point(344, 340) : Me.btnOK.Size = New System.Drawing.Size(75, 23)
         Me.btnキャンセル.Text = "キャンセル" : Me.btnキャンセル.Location = New System.Drawing.Point(425, 340) : Me.btnキャンセル.Size = New System.Drawing.Size(75, 23)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbl利用者, Me.txt内容, Me.chk強調印字, Me.chk印刷, Me.btn削除, Me.btnOK, Me.btnキャンセル})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbl利用者, Me.txt内容, Me.chk強調印字, Me.chk印刷, Me.btn削除, Me.btnレポート, Me.btnOK, Me.btnキャンセル})
         Me.ClientSize = New System.Drawing.Size(512, 374)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False : Me.MinimizeBox = False : Me.ShowInTaskbar = False
@@ -98,6 +102,7 @@ Public Class dケア記録_経過記録
             chk印刷.Checked = Is新規 OrElse "1" = If(.印刷オプション, "")
         End With
         btn削除.Visible = Not Is新規
+        btnレポート.Text = If(mAdo.isNullDate(mdata.掲載期限日), "レポートとして保存", "レポート期間を変更")
     End Sub
 
     Private Function Save() As Boolean
@@ -125,6 +130,18 @@ Public Class dケア記録_経過記録
         If Not Save() Then Exit Sub
         Me.DialogResult = DialogResult.OK
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' As the 機能訓練記録 dialog's: the period chosen posts the record on the レポート screen until its deadline
+    ''' (期間_選択項目, 掲載期限日, which that screen searches on), then the record is saved.
+    ''' </summary>
+    Private Sub btnレポート_Click(sender As Object, e As EventArgs) Handles btnレポート.Click
+        Dim dlg As New dレポート期間設定(mdata.掲載期限日)
+        If dlg.ShowDialog(Me) = DialogResult.Cancel Then Exit Sub
+        mdata.期間_選択項目 = dlg.通知_選択項目
+        mdata.掲載期限日 = dlg.通知期限
+        btnOK_Click(sender, e)
     End Sub
 
     Private Sub btn削除_Click(sender As Object, e As EventArgs) Handles btn削除.Click
