@@ -1184,7 +1184,7 @@ Public Class cレポート一覧
                     displayList.Add(ListImpレポート(i))
                 Next
 
-                .dgv申し送り.DataSource = displayList
+                .dgv申し送り.DataSource = displayList.ToArray() 'bound by its element type, the interface (Mono binds a List by its first item's class, the group row, whose properties fail on the records)
 
                 Dim sp As Integer = m表示行数 * (m現在表示ページ - 1) + 1
                 Dim ep As Integer = Math.Min(m表示行数 * m現在表示ページ, ListImpレポート.Count)
@@ -1583,7 +1583,7 @@ Public Class cレポート一覧
             mページ内相対位置 = e.RowIndex
 
             Dim dd As List(Of Iデータ_レポート)
-            dd = CType(.dgv申し送り.DataSource, List(Of Iデータ_レポート))
+            dd = displayList
 
             ' The record builds its own edit dialog. The screen ID is passed as the enum's numeric
             ' text.
