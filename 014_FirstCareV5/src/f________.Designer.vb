@@ -155,6 +155,7 @@ Partial Class f利用者_お薬手帳
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(0, 12)
         Me.Label2.TabIndex = 501
+        Me.Label2.Visible = False 'empty: Mono stacks a zero-width window's later siblings above the earlier ones, and the backdrop PictureBox1 then covered the list, the date panel and 薬局登録
         '
         'btnお薬情報ダウンロード
         '
