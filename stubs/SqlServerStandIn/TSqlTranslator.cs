@@ -36,7 +36,7 @@ namespace SqlServerStandIn
             {
                 char c = s[i];
                 int st = i;
-                if (char.IsWhiteSpace(c)) { while (i < s.Length && char.IsWhiteSpace(s[i])) i++; r.Add(new T(K.Ws, s.Substring(st, i - st).Replace('\u3000', ' '))); } // SQL Server takes the ideographic space as a space; SQLite does not
+                if (char.IsWhiteSpace(c)) { while (i < s.Length && char.IsWhiteSpace(s[i])) i++; r.Add(new T(K.Ws, s.Substring(st, i - st).Replace('\u3000', ' ').Replace('\u00A0', ' '))); } // SQL Server takes the ideographic and the no-break space as a space; SQLite does not
                 else if (c == '-' && i + 1 < s.Length && s[i + 1] == '-') { while (i < s.Length && s[i] != '\n') i++; r.Add(new T(K.Ws, " ")); }
                 else if (c == '/' && i + 1 < s.Length && s[i + 1] == '*') { int e = s.IndexOf("*/", i + 2, StringComparison.Ordinal); i = e < 0 ? s.Length : e + 2; r.Add(new T(K.Ws, " ")); }
                 else if (c == '\'' || ((c == 'N' || c == 'n') && i + 1 < s.Length && s[i + 1] == '\'' && (i == 0 || !IsWordChar(s[i - 1]))))
