@@ -76,7 +76,8 @@ Public Class cItemData
     End Sub
 
     ''' <summary>Shows the field's value in the item's control (check box inverted by 反, a radio button
-    ''' checked when the value equals its radio value, a date/time control through its value).</summary>
+    ''' checked when the value equals its radio value, a date/time control through its value, a combo by
+    ''' selecting the cComboData item whose key is the value, else through its text).</summary>
     Public Shared Sub DispVal(ByVal item As cItemData, ByVal data As Object)
         Dim ctl As Control = item.画面_コントロール
         If ctl Is Nothing OrElse item.FI_項目 Is Nothing Then Exit Sub
@@ -91,17 +92,27 @@ Public Class cItemData
             If TypeOf v Is Integer AndAlso CInt(v) <> Integer.MinValue Then DirectCast(ctl, NumericUpDown).Value = CInt(v)
         ElseIf DateProperty(ctl) IsNot Nothing AndAlso TypeOf v Is Date Then
             DateProperty(ctl).SetValue(ctl, v, Nothing)
-        ElseIf TypeOf v Is Integer Then
-            ctl.Text = If(CInt(v) = Integer.MinValue, "", CInt(v).ToString)
-        ElseIf TypeOf v Is Date Then
-            ctl.Text = If(CDate(v) = Date.MinValue, "", CDate(v).ToString)
         Else
-            ctl.Text = Convert.ToString(v)
+            Dim s As String
+            If TypeOf v Is Integer Then
+                s = If(CInt(v) = Integer.MinValue, "", CInt(v).ToString)
+            ElseIf TypeOf v Is Date Then
+                s = If(CDate(v) = Date.MinValue, "", CDate(v).ToString)
+            Else
+                s = Convert.ToString(v)
+            End If
+            Dim keyItem As cComboData = ComboItemByKey(ctl, s)
+            If keyItem IsNot Nothing Then
+                DirectCast(ctl, ComboBox).SelectedItem = keyItem
+            Else
+                ctl.Text = s
+            End If
         End If
     End Sub
 
-    ''' <summary>Reads the item's control back into the field (the reverse of DispVal); an unchecked radio
-    ''' button leaves the field alone, so the checked one of a group sets it.</summary>
+    ''' <summary>Reads the item's control back into the field (the reverse of DispVal: a combo's selected
+    ''' cComboData gives its key); an unchecked radio button leaves the field alone, so the checked one of a
+    ''' group sets it.</summary>
     Public Shared Sub ReadVal(ByVal item As cItemData, ByVal data As Object)
         Dim ctl As Control = item.画面_コントロール
         If ctl Is Nothing OrElse item.FI_項目 Is Nothing Then Exit Sub
@@ -118,6 +129,8 @@ Public Class cItemData
             v = CInt(DirectCast(ctl, NumericUpDown).Value)
         ElseIf DateProperty(ctl) IsNot Nothing Then
             v = DateProperty(ctl).GetValue(ctl, Nothing)
+        ElseIf TypeOf ctl Is ComboBox AndAlso TypeOf DirectCast(ctl, ComboBox).SelectedItem Is cComboData Then
+            v = DirectCast(DirectCast(ctl, ComboBox).SelectedItem, cComboData).内部キー
         Else
             v = ctl.Text
         End If
@@ -131,6 +144,16 @@ Public Class cItemData
             item.SetValue(data, If(IsDate(v), CDate(v), Date.MinValue))
         End If
     End Sub
+
+    ''' <summary>The combo's cComboData item whose key (内部キー) is the value, or Nothing.</summary>
+    Private Shared Function ComboItemByKey(ByVal ctl As Control, ByVal value As String) As cComboData
+        If Not TypeOf ctl Is ComboBox Then Return Nothing
+        For Each o As Object In DirectCast(ctl, ComboBox).Items
+            Dim cd As cComboData = TryCast(o, cComboData)
+            If cd IsNot Nothing AndAlso cd.内部キー = value Then Return cd
+        Next
+        Return Nothing
+    End Function
 
     ''' <summary>The date property of the program's own date/time controls (_My日付).</summary>
     Private Shared Function DateProperty(ByVal ctl As Control) As Reflection.PropertyInfo
