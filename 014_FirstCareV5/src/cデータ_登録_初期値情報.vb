@@ -781,10 +781,20 @@ Public Class cデータ_登録_初期値情報 : Inherits cデータ_基本
   Public Sub New()
     MyClass.New(Nothing, TBL_NAME)
   End Sub
-  ''' <summary>The table holds one row: it is selected by a non-null 更新キー.</summary>
+  ''' <summary>
+  ''' The table holds one row: it is selected by a non-null 更新キー. Besides the screen's tagged controls, the
+  ''' values its code puts into the data (the 付帯サービス 課金情報 of each service type, the 通所日付別設定 tree,
+  ''' the record count and the A4 print offsets) are items, so they are read and saved with the row.
+  ''' </summary>
   Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
     MyBase.New(itemList, tblName)
     Me.SQL_Find = "[更新キー] Is Not Null"
+    For Each f As Reflection.FieldInfo In GetType(cデータ_登録_初期値情報).GetFields()
+      If 0 < InStr(f.Name, "_課金情報") OrElse f.Name.StartsWith("通所日付別設定_表示有無_") OrElse
+         f.Name = "介護経過記録読込み件数" OrElse f.Name.StartsWith("印刷_A4") Then
+        ModifyList(f.Name)
+      End If
+    Next
   End Sub
 #End Region
 
