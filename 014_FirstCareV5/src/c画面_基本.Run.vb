@@ -4,7 +4,14 @@
 ''' </summary>
 Partial Public MustInherit Class c画面_基本
 
+    ''' <summary>
+    ''' The side lists first take what a save left in the cache (IsCash更新あり_*: rows added, removed or
+    ''' renamed), then the frame redraws the screen's list.
+    ''' </summary>
     Private Sub OnNotifyカテゴリ別共通リスト_Refresh()
+        m利用者リスト.RenewCashAndRiyosyaList(False)
+        m職員リスト.RenewCashAndSyokuinList(False)
+        m事業所リスト.RenewCashAndJigyosyoList(False)
         Run.クライアントClass_Invokeカテゴリ別共通リスト_Refresh()
     End Sub
 

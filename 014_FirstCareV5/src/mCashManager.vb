@@ -8,6 +8,7 @@ Namespace Global.FCLib
     ''' initial settings, holidays), loaded from the database through fc.AdoObj_Seq and kept in memory.
     ''' K_管理情報 holds one update stamp per master; Update管理情報_* writes the stamp after a save and
     ''' ReloadCashData reloads each master whose stamp differs from the one held (or all with isRefresh).
+    ''' A reload raises the master's IsCash更新あり_* flag with the value its side list's キャッシュ自動更新 takes.
     ''' Callers name it mCashManager and FCLib.mCashManager, so it sits in Namespace FCLib inside 014.
     ''' </summary>
     Public Module mCashManager
@@ -93,7 +94,7 @@ Namespace Global.FCLib
         Public Sub Update管理情報_職員情報(ByVal adoObj As cAdo)
             mSyokuinJohoDate = Write管理情報Stamp(adoObj, "職員情報_更新日")
             Load職員情報(adoObj)
-            IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
+            IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり_並び順に変更なし
         End Sub
 
         Public Sub Update管理情報_自社情報(ByVal adoObj As cAdo)
@@ -106,7 +107,7 @@ Namespace Global.FCLib
             Load事業所情報(adoObj)
             ' the own office's per-service entries point at the offices just reloaded
             Load自社情報(adoObj)
-            IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
+            IsCash更新あり_事業所情報 = en.キャッシュ更新状態._一部更新
         End Sub
 
         Public Sub Update管理情報_保険者情報(ByVal adoObj As cAdo)
@@ -145,7 +146,7 @@ Namespace Global.FCLib
         ''' </summary>
         Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = False)
             Load利用者情報(adoObj, is全件 OrElse mRiyosya.Length = 0, iFK_利用者)
-            IsCash更新あり_利用者情報 = en.キャッシュ更新状態.更新あり
+            IsCash更新あり_利用者情報 = en.キャッシュ更新状態.利用者情報を更新
         End Sub
 #End Region
 
@@ -175,7 +176,7 @@ Namespace Global.FCLib
 
             d = Read管理情報Stamp(adoObj, "職員情報_更新日")
             If isRefresh OrElse d <> mSyokuinJohoDate Then
-                If mIsLoaded Then IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり
+                If mIsLoaded Then IsCash更新あり_職員情報 = en.キャッシュ更新状態.更新あり_並び順に変更なし
                 Load職員情報(adoObj)
                 mSyokuinJohoDate = d
             End If
@@ -214,7 +215,7 @@ Namespace Global.FCLib
             Dim is事業所 As Boolean = False
             d = Read管理情報Stamp(adoObj, "サービス事業所情報_更新日")
             If isRefresh OrElse d <> mJigyosyoJohoDate Then
-                If mIsLoaded Then IsCash更新あり_事業所情報 = en.キャッシュ更新状態.更新あり
+                If mIsLoaded Then IsCash更新あり_事業所情報 = en.キャッシュ更新状態._一部更新
                 Load事業所情報(adoObj)
                 mJigyosyoJohoDate = d
                 is事業所 = True
