@@ -538,9 +538,14 @@ Namespace en
             週単位 = 11
             月単位 = 12
         End Enum
+        ''' <summary>
+        ''' A button's look. MyButton raises 0 (通常), ボタン押_選択中, ボタン_フォーカス中 and ボタン_使用不可; the list
+        ''' that paints its rows (MyGradSelectList) reads them as 通常, マウス押下中, フォーカス and 非表示中, so those
+        ''' names share the values.
+        ''' </summary>
         Public Enum ボタン_表示状態
-            選択 = 0
-            通常 = 1
+            選択 = 1
+            通常 = 0
             マウスオーバー = 2
             選択中 = 3
             選択フォーカス = 4
@@ -582,9 +587,9 @@ Namespace en
             [Selected] = 40
             アクティブ = 41
             フォーカス中 = 42
-            ボタン押_選択中 = 43
-            ボタン_フォーカス中 = 44
-            ボタン_使用不可 = 45
+            ボタン押_選択中 = マウス押下中
+            ボタン_フォーカス中 = フォーカス
+            ボタン_使用不可 = 非表示中
         End Enum
         Public Enum キャッシュ更新状態
             _キャッシュ更新なし = 0

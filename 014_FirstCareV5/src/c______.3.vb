@@ -186,9 +186,8 @@ Public Class c利用者_一覧
 
 
     Public Overrides Sub クライアントForm_Myプログラム開始()
-        Call MyBase.クライアントForm_Myプログラム開始()
-
-        ' The list click handler and the initial data list are set up only when Is初回のみ実行 is False.
+        ' The list click handler and the initial data list are set up only when Is初回のみ実行 is False,
+        ' before the base start sets it and draws the rows from the data list.
         ' Errors here show a message instead of stopping startup.
         If Is初回のみ実行 = False Then
             Try
@@ -198,6 +197,8 @@ Public Class c利用者_一覧
                 MsgBox("利用者一覧：New で、エラーが発生しました。- " & ex.Message)
             End Try
         End If
+
+        Call MyBase.クライアントForm_Myプログラム開始()
 
         Me.クライアントForm.Cursor = Cursors.Default
     End Sub
