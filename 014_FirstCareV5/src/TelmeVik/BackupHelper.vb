@@ -63,9 +63,10 @@ Friend Module BackupHelper
         If backupIdx >= 0 Then
 
             '--- 実行ファイルパスを除去する
+            ' The values after -backup, up to the next switch.
             Dim optionAry = My.Application.CommandLineArgs.Skip(backupIdx + 1).TakeWhile(
             Function([option])
-                Return [option].StartsWith("-")
+                Return Not [option].StartsWith("-")
             End Function).ToArray()
 
 
