@@ -5,13 +5,15 @@
 Partial Public MustInherit Class c画面_基本
 
     ''' <summary>
-    ''' The side lists first take what a save left in the cache (IsCash更新あり_*: rows added, removed or
-    ''' renamed), then the frame redraws the screen's list.
+    ''' The screen's side list first takes what a save left in the cache (IsCash更新あり_*: rows added,
+    ''' removed or renamed), then the frame redraws it.
     ''' </summary>
     Private Sub OnNotifyカテゴリ別共通リスト_Refresh()
-        m利用者リスト.RenewCashAndRiyosyaList(False)
-        m職員リスト.RenewCashAndSyokuinList(False)
-        m事業所リスト.RenewCashAndJigyosyoList(False)
+        Select Case 選択タブとカテゴリ別_共通リスト表示()
+            Case en.XXリスト表示.利用者情報リスト : m利用者リスト.RenewCashAndRiyosyaList(False)
+            Case en.XXリスト表示.職員情報リスト : m職員リスト.RenewCashAndSyokuinList(False)
+            Case en.XXリスト表示.事業所情報リスト : m事業所リスト.RenewCashAndJigyosyoList(False)
+        End Select
         Run.クライアントClass_Invokeカテゴリ別共通リスト_Refresh()
     End Sub
 

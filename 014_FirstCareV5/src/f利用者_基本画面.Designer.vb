@@ -32,6 +32,8 @@ Partial Public Class f利用者_基本画面
         Me.TabPageサービス = New System.Windows.Forms.TabPage()
         Me.TabPage統合利用者コード = New System.Windows.Forms.TabPage()
         Me.grp氏名 = New System.Windows.Forms.GroupBox()
+        Me.lbl氏名 = New System.Windows.Forms.Label()
+        Me.lblふりがな = New System.Windows.Forms.Label()
         Me.txt姓 = New System.Windows.Forms.TextBox()
         Me.txt名 = New System.Windows.Forms.TextBox()
         Me.txt姓_かな = New System.Windows.Forms.TextBox()
@@ -330,34 +332,50 @@ Partial Public Class f利用者_基本画面
         Me.grp氏名.Text = "氏名"
         Me.TabPage基本.Controls.Add(Me.grp氏名)
         '
+        'lbl氏名
+        '
+        Me.lbl氏名.Location = New System.Drawing.Point(10, 24)
+        Me.lbl氏名.Name = "lbl氏名"
+        Me.lbl氏名.Text = "氏名"
+        Me.lbl氏名.AutoSize = True
+        Me.grp氏名.Controls.Add(Me.lbl氏名)
+        '
+        'lblふりがな
+        '
+        Me.lblふりがな.Location = New System.Drawing.Point(10, 52)
+        Me.lblふりがな.Name = "lblふりがな"
+        Me.lblふりがな.Text = "ふりがな"
+        Me.lblふりがな.AutoSize = True
+        Me.grp氏名.Controls.Add(Me.lblふりがな)
+        '
         'txt姓
         '
-        Me.txt姓.Location = New System.Drawing.Point(10, 20)
-        Me.txt姓.Size = New System.Drawing.Size(150, 23)
+        Me.txt姓.Location = New System.Drawing.Point(70, 20)
+        Me.txt姓.Size = New System.Drawing.Size(125, 23)
         Me.txt姓.Name = "txt姓"
         Me.txt姓.Tag = "姓,varchar,20"
         Me.grp氏名.Controls.Add(Me.txt姓)
         '
         'txt名
         '
-        Me.txt名.Location = New System.Drawing.Point(170, 20)
-        Me.txt名.Size = New System.Drawing.Size(150, 23)
+        Me.txt名.Location = New System.Drawing.Point(205, 20)
+        Me.txt名.Size = New System.Drawing.Size(125, 23)
         Me.txt名.Name = "txt名"
         Me.txt名.Tag = "名,varchar,20"
         Me.grp氏名.Controls.Add(Me.txt名)
         '
         'txt姓_かな
         '
-        Me.txt姓_かな.Location = New System.Drawing.Point(10, 48)
-        Me.txt姓_かな.Size = New System.Drawing.Size(150, 23)
+        Me.txt姓_かな.Location = New System.Drawing.Point(70, 48)
+        Me.txt姓_かな.Size = New System.Drawing.Size(125, 23)
         Me.txt姓_かな.Name = "txt姓_かな"
         Me.txt姓_かな.Tag = "姓_ﾌﾘｶﾞﾅ,varchar,40"
         Me.grp氏名.Controls.Add(Me.txt姓_かな)
         '
         'txt名_かな
         '
-        Me.txt名_かな.Location = New System.Drawing.Point(170, 48)
-        Me.txt名_かな.Size = New System.Drawing.Size(150, 23)
+        Me.txt名_かな.Location = New System.Drawing.Point(205, 48)
+        Me.txt名_かな.Size = New System.Drawing.Size(125, 23)
         Me.txt名_かな.Name = "txt名_かな"
         Me.txt名_かな.Tag = "名_ﾌﾘｶﾞﾅ,varchar,40"
         Me.grp氏名.Controls.Add(Me.txt名_かな)
@@ -1988,6 +2006,8 @@ Partial Public Class f利用者_基本画面
     Friend WithEvents txt名 As System.Windows.Forms.TextBox
     Friend WithEvents txt姓_かな As System.Windows.Forms.TextBox
     Friend WithEvents txt名_かな As System.Windows.Forms.TextBox
+    Friend WithEvents lbl氏名 As System.Windows.Forms.Label
+    Friend WithEvents lblふりがな As System.Windows.Forms.Label
     Friend WithEvents lbl生年月日 As System.Windows.Forms.Label
     Friend WithEvents date生年月日 As FirstCareV5.MyDate
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton

@@ -217,7 +217,7 @@ Partial Class f登録_職員画面
         'lbl姓_かな
         '
         Me.lbl姓_かな.Name = "lbl姓_かな"
-        Me.lbl姓_かな.Location = New System.Drawing.Point(20, 10)
+        Me.lbl姓_かな.Location = New System.Drawing.Point(20, 42)
         Me.lbl姓_かな.Size = New System.Drawing.Size(120, 14)
         Me.lbl姓_かな.TabIndex = 1
         Me.lbl姓_かな.Text = ""
@@ -226,7 +226,7 @@ Partial Class f登録_職員画面
         'lbl名_かな
         '
         Me.lbl名_かな.Name = "lbl名_かな"
-        Me.lbl名_かな.Location = New System.Drawing.Point(150, 10)
+        Me.lbl名_かな.Location = New System.Drawing.Point(150, 42)
         Me.lbl名_かな.Size = New System.Drawing.Size(120, 14)
         Me.lbl名_かな.TabIndex = 2
         Me.lbl名_かな.Text = ""
@@ -235,7 +235,7 @@ Partial Class f登録_職員画面
         'lbl姓
         '
         Me.lbl姓.Name = "lbl姓"
-        Me.lbl姓.Location = New System.Drawing.Point(20, 26)
+        Me.lbl姓.Location = New System.Drawing.Point(20, 58)
         Me.lbl姓.Size = New System.Drawing.Size(120, 20)
         Me.lbl姓.TabIndex = 3
         Me.lbl姓.Text = ""
@@ -244,7 +244,7 @@ Partial Class f登録_職員画面
         'lbl名
         '
         Me.lbl名.Name = "lbl名"
-        Me.lbl名.Location = New System.Drawing.Point(150, 26)
+        Me.lbl名.Location = New System.Drawing.Point(150, 58)
         Me.lbl名.Size = New System.Drawing.Size(120, 20)
         Me.lbl名.TabIndex = 4
         Me.lbl名.Text = ""
@@ -253,8 +253,8 @@ Partial Class f登録_職員画面
         'btn新規
         '
         Me.btn新規.Name = "btn新規"
-        Me.btn新規.Location = New System.Drawing.Point(700, 16)
-        Me.btn新規.Size = New System.Drawing.Size(90, 30)
+        Me.btn新規.Location = New System.Drawing.Point(640, 45)
+        Me.btn新規.Size = New System.Drawing.Size(74, 22)
         Me.btn新規.TabIndex = 5
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
@@ -263,8 +263,8 @@ Partial Class f登録_職員画面
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(800, 16)
-        Me.btn保存.Size = New System.Drawing.Size(90, 30)
+        Me.btn保存.Location = New System.Drawing.Point(720, 45)
+        Me.btn保存.Size = New System.Drawing.Size(74, 22)
         Me.btn保存.TabIndex = 6
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
@@ -273,8 +273,8 @@ Partial Class f登録_職員画面
         'btn削除
         '
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Location = New System.Drawing.Point(900, 16)
-        Me.btn削除.Size = New System.Drawing.Size(90, 30)
+        Me.btn削除.Location = New System.Drawing.Point(800, 45)
+        Me.btn削除.Size = New System.Drawing.Size(74, 22)
         Me.btn削除.TabIndex = 7
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
@@ -283,8 +283,8 @@ Partial Class f登録_職員画面
         'TabControl1
         '
         Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.Location = New System.Drawing.Point(12, 60)
-        Me.TabControl1.Size = New System.Drawing.Size(990, 640)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 80)
+        Me.TabControl1.Size = New System.Drawing.Size(990, 620)
         Me.TabControl1.TabIndex = 0
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "基本情報"
