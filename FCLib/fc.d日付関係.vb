@@ -251,9 +251,14 @@ Namespace fc
                 If Is無期限(d) Then Return prefix & 無期限
                 Return __和暦YMD_印刷用_年号の後に空白無し(d, prefix, NullDate時のパターン)
             End Function
-            ''' <summary>The text is a date in the MyDate era form (" 令和 06年04月01日", "令和6年4月1日").</summary>
+            ''' <summary>
+            ''' The text is a date in the MyDate era form (" 令和 06年04月01日", "令和6年4月1日") that lies within its era:
+            ''' MyDate moves a date before its era's first day or past its last day (平成31年05月01日) into the era it falls in.
+            ''' </summary>
             Public Shared Function __Is和暦日付_MyDate内部用(ByVal s As String) As Boolean
-                Return Global.FCLib.DateJp.TryParse(s, Nothing)
+                Dim d As Date
+                If Not Global.FCLib.DateJp.TryParse(s, d) OrElse d < JCal.MinSupportedDateTime Then Return False
+                Return s.Trim().StartsWith(Get元号(d))
             End Function
             ''' <summary>"午前 9:05" / "午後 1:30" ("" for a null date).</summary>
             Public Shared Function convertDateToString午前午後12時間表記(ByVal d As Date) As String
