@@ -971,10 +971,9 @@ Module m事業所リスト
                     比較条件サービス種類_必要な場合は包括支援 = 比較条件サービス種類
                 End If
 
-                ' This is parsed as (有効フラグ <> "1") = (Not JigyosyoListOptionYuko). With Yuko True,
-                ' a provider whose flag is "1" is dropped. With Yuko False, one whose flag is
-                ' anything but "1" is dropped.
-                If .有効フラグ <> "1" = Not JigyosyoListOptionYuko Then
+                ' A provider whose validity (有効フラグ "1") differs from the option is dropped, as the
+                ' user list does: with Yuko True the invalid ones, with Yuko False the valid ones.
+                If (.有効フラグ <> "1") = JigyosyoListOptionYuko Then
                     Is有効マスター = False
 
                 ElseIf m全サービス種類指定時のID <> サービス種類 _

@@ -49,7 +49,7 @@ Partial Public Class cCashJigyosyo
 
     Public ReadOnly Property Dicサービス種類別_事業所情報 As _SS(Of cサービス種類別_事業所情報)
         Get
-            If mDicサービス種類別_事業所情報 Is Nothing Then mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(True)
+            If mDicサービス種類別_事業所情報 Is Nothing Then mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(False)
             Return mDicサービス種類別_事業所情報
         End Get
     End Property
@@ -92,7 +92,7 @@ Partial Public Class cCashJigyosyo
             End If
         Next
 
-        mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(True)
+        mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(False)
         Dim done As New HashSet(Of String)
         For Each col As String In iColumns
             If Not col.StartsWith("種類") OrElse col.Length < 6 OrElse col.Substring(4, 1) <> "_" Then Continue For
