@@ -1345,7 +1345,7 @@ Namespace en
             後期高齢者 = 2
         End Enum
         Public Enum よみインデックス
-            あ = 0
+            あ = 1
         End Enum
         Public Enum 総合事業_サービスコード_算定回数制限期間
             半年間 = 0

@@ -201,13 +201,14 @@ Namespace fc
 
             Private Const よみ表 As String = "あいうえおぁぃぅぇぉゔ|かきくけこがぎぐげご|さしすせそざじずぜぞ|たちつてとだぢづでどっ|なにぬねの|はひふへほばびぶべぼぱぴぷぺぽ|まみむめも|やゆよゃゅょ|らりるれろ|わをんゎ"
 
-            ''' <summary>The kana row a reading starts in (あ行 0 ... わ行 9), katakana and half-width too; -1 for none.</summary>
+            ''' <summary>The kana row a reading starts in (あ行 1 ... わ行 10, as the reading tabs MySelectYomi number them),
+            ''' katakana and half-width too; -1 for none.</summary>
             Public Shared Function よみIndex(ByVal よみ As String) As Integer
                 If String.IsNullOrEmpty(よみ) Then Return -1
                 Dim c As String = To全角ひらがな(よみ.Substring(0, Math.Min(2, よみ.Length))).Substring(0, 1)
                 Dim rows() As String = よみ表.Split("|"c)
                 For i As Integer = 0 To rows.Length - 1
-                    If rows(i).Contains(c) Then Return i
+                    If rows(i).Contains(c) Then Return i + 1
                 Next
                 Return -1
             End Function

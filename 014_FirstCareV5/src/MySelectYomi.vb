@@ -2,8 +2,9 @@ Imports FCLib
 
 ''' <summary>
 ''' The reading-index strip of the name lists: 全 (index 0, every reading) and the kana rows あ…わ
-''' (indexes 1 to 10). Clicking a button selects it and raises _MySelectYomi; _よみIndex is the
-''' selected index. Hosts may paint the buttons through _MyPaintingButton.
+''' (indexes 1 to 10). Clicking a button selects it and raises _MySelectYomi with the index plus one
+''' (1 every reading, 2 あ行 ... 11 わ行, as the lists' handlers read it); _よみIndex is the selected
+''' index. Hosts may paint the buttons through _MyPaintingButton.
 ''' </summary>
 Public Class MySelectYomi
     Inherits System.Windows.Forms.UserControl
@@ -43,7 +44,7 @@ Public Class MySelectYomi
             mButtons(i)._MyIs選択状態 = (i = Index)
             mButtons(i).Refresh()
         Next
-        RaiseEvent _MySelectYomi(Index)
+        RaiseEvent _MySelectYomi(Index + 1)
     End Sub
 
     Public Sub SetBackColor(ByVal color As Color)
