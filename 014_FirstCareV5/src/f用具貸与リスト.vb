@@ -29,4 +29,9 @@ Public Class f用具貸与リスト
         Me.Text = "用具貸与リスト"
         Me.ResumeLayout(False)
     End Sub
+
+    ''' <summary>Each row is drawn by m用具貸与リスト (Disp行情報) from the record it stands for, so a row follows the cache.</summary>
+    Private Sub MyNameList1__My行情報_Painting(ByVal sender As MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As FCLib.en.ボタン_表示状態, ByRef cd As FCLib.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._My行情報_Painting
+        m用具貸与リスト.Disp行情報(sender, Index, g, Status, cd, IsNoDisp)
+    End Sub
 End Class
