@@ -52,8 +52,8 @@ Partial Public Class DataLayerTests
             Assert.Equal(25, read.介護経過記録読込み件数)
             Assert.Equal(3, read.印刷_A4たて_上位置)
         Finally
-            ' the table holds one row: a row made here goes again
-            If isNew Then fc.AdoObj_Upd.ReflectDeleteToDB(cデータ_登録_初期値情報.TBL_NAME, String.Format("[更新キー] = '{0}'", data.更新キー))
+            ' the table holds one row: a row made here goes again (not only marked deleted: the screens read its first row)
+            If isNew Then fc.AdoObj_Upd.ExecCmd(String.Format("DELETE FROM [{0}] WHERE [更新キー] = '{1}'", cデータ_登録_初期値情報.TBL_NAME, data.更新キー))
         End Try
     End Sub
 
