@@ -13,6 +13,7 @@ Partial Public MustInherit Class c画面_基本
             Case en.XXリスト表示.利用者情報リスト : m利用者リスト.RenewCashAndRiyosyaList(False)
             Case en.XXリスト表示.職員情報リスト : m職員リスト.RenewCashAndSyokuinList(False)
             Case en.XXリスト表示.事業所情報リスト : m事業所リスト.RenewCashAndJigyosyoList(False)
+            Case en.XXリスト表示.保険者情報リスト : m保険者リスト.RenewCashAndHokensyaList(False)
         End Select
         Run.クライアントClass_Invokeカテゴリ別共通リスト_Refresh()
     End Sub
