@@ -232,9 +232,10 @@ Namespace Global.FCLib
 #End Region
 
 #Region "loaders"
+        ''' <summary>The staff in reading order: the staff list puts each under its kana row as they come.</summary>
         Private Sub Load職員情報(ByVal adoObj As cAdo)
             Dim list As New List(Of cデータ_ログイン)
-            adoObj.GetRs_SelectAll("M_登録情報_職員", "", "[職員コード]")
+            adoObj.GetRs_SelectAll("M_登録情報_職員", "", "[職員名称_姓F], [職員名称_名F], [職員コード]")
             Do While Not adoObj.EOF
                 Dim w As New cデータ_ログイン
                 w.LoadData_Ado(adoObj)
