@@ -54,8 +54,10 @@ Partial Public Class cCashJigyosyo
         End Get
     End Property
 
-    ''' <summary>The entry of the service type (first two characters); Get初期データ when the office has none.</summary>
+    ''' <summary>The entry of the service type (first two characters); Get初期データ when the office has none; for no
+    ''' type ("" or the office list's 全サービス) the office under its own name.</summary>
     Public Function get__Find事業所情報(ByVal iサービス種類 As String) As cサービス種類別_事業所情報
+        If "" = iサービス種類 OrElse m事業所リスト.m全サービス種類指定時のID = iサービス種類 Then Return New cサービス種類別_事業所情報("", 事業所番号, 名称, 0, "")
         Dim w As cサービス種類別_事業所情報 = Dicサービス種類別_事業所情報(Mid(iサービス種類, 1, 2))
         If w Is Nothing Then w = cサービス種類別_事業所情報.Get初期データ()
         Return w
