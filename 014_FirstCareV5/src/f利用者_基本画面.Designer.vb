@@ -247,8 +247,8 @@ Partial Public Class f利用者_基本画面
         '
         'btn新規作成
         '
-        Me.btn新規作成.Location = New System.Drawing.Point(640, 8)
-        Me.btn新規作成.Size = New System.Drawing.Size(110, 23)
+        Me.btn新規作成.Location = New System.Drawing.Point(600, 8)
+        Me.btn新規作成.Size = New System.Drawing.Size(90, 23)
         Me.btn新規作成.Name = "btn新規作成"
         Me.btn新規作成.Tag = "新規"
         Me.btn新規作成.Text = "新規作成"
@@ -257,8 +257,8 @@ Partial Public Class f利用者_基本画面
         '
         'btn保存
         '
-        Me.btn保存.Location = New System.Drawing.Point(760, 8)
-        Me.btn保存.Size = New System.Drawing.Size(110, 23)
+        Me.btn保存.Location = New System.Drawing.Point(700, 8)
+        Me.btn保存.Size = New System.Drawing.Size(90, 23)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Tag = "保存"
         Me.btn保存.Text = "保存"
@@ -267,8 +267,8 @@ Partial Public Class f利用者_基本画面
         '
         'btn削除
         '
-        Me.btn削除.Location = New System.Drawing.Point(880, 8)
-        Me.btn削除.Size = New System.Drawing.Size(110, 23)
+        Me.btn削除.Location = New System.Drawing.Point(800, 8)
+        Me.btn削除.Size = New System.Drawing.Size(90, 23)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.Tag = "削除"
         Me.btn削除.Text = "削除"
@@ -277,8 +277,8 @@ Partial Public Class f利用者_基本画面
         '
         'TabControl1
         '
-        Me.TabControl1.Location = New System.Drawing.Point(10, 42)
-        Me.TabControl1.Size = New System.Drawing.Size(980, 670)
+        Me.TabControl1.Location = New System.Drawing.Point(10, 80)
+        Me.TabControl1.Size = New System.Drawing.Size(980, 632)
         Me.TabControl1.Name = "TabControl1"
         Me.Controls.Add(Me.TabControl1)
         '
