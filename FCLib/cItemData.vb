@@ -110,9 +110,9 @@ Public Class cItemData
         End If
     End Sub
 
-    ''' <summary>Reads the item's control back into the field (the reverse of DispVal: a combo's selected
-    ''' cComboData gives its key); an unchecked radio button leaves the field alone, so the checked one of a
-    ''' group sets it.</summary>
+    ''' <summary>Reads the item's control back into the field (the reverse of DispVal: a list-only combo's
+    ''' selected cComboData gives its key, a combo the user can type into gives its text); an unchecked radio
+    ''' button leaves the field alone, so the checked one of a group sets it.</summary>
     Public Shared Sub ReadVal(ByVal item As cItemData, ByVal data As Object)
         Dim ctl As Control = item.画面_コントロール
         If ctl Is Nothing OrElse item.FI_項目 Is Nothing Then Exit Sub
@@ -129,7 +129,7 @@ Public Class cItemData
             v = CInt(DirectCast(ctl, NumericUpDown).Value)
         ElseIf DateProperty(ctl) IsNot Nothing Then
             v = DateProperty(ctl).GetValue(ctl, Nothing)
-        ElseIf TypeOf ctl Is ComboBox AndAlso TypeOf DirectCast(ctl, ComboBox).SelectedItem Is cComboData Then
+        ElseIf TypeOf ctl Is ComboBox AndAlso TypeOf DirectCast(ctl, ComboBox).SelectedItem Is cComboData AndAlso DirectCast(ctl, ComboBox).DropDownStyle = ComboBoxStyle.DropDownList Then
             v = DirectCast(DirectCast(ctl, ComboBox).SelectedItem, cComboData).内部キー
         Else
             v = ctl.Text

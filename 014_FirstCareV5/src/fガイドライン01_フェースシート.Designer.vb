@@ -1133,6 +1133,7 @@ Partial Class fガイドライン01_フェースシート
         'ctl_相談受付者_担当者ID
         '
         Me.ctl_相談受付者_担当者ID.Tag = "相談受付者_担当者ID,varchar"
+        Me.ctl_相談受付者_担当者ID.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ctl_相談受付者_担当者ID.Location = New System.Drawing.Point(190, 525)
         Me.ctl_相談受付者_担当者ID.Size = New System.Drawing.Size(250, 20)
         Me.ctl_相談受付者_担当者ID.Name = "ctl_相談受付者_担当者ID"

@@ -618,6 +618,7 @@ Partial Public Class f予防計画書_基本情報1
         'cmb作成担当者
         '
         Me.cmb作成担当者.Tag = "計画作成者コード,varchar"
+        Me.cmb作成担当者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb作成担当者.Location = New System.Drawing.Point(190, 275)
         Me.cmb作成担当者.Size = New System.Drawing.Size(250, 20)
         Me.cmb作成担当者.Name = "cmb作成担当者"
@@ -654,6 +655,7 @@ Partial Public Class f予防計画書_基本情報1
         'cmb地域包括
         '
         Me.cmb地域包括.Tag = "包括_名称,varchar"
+        Me.cmb地域包括.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb地域包括.Location = New System.Drawing.Point(190, 305)
         Me.cmb地域包括.Size = New System.Drawing.Size(250, 20)
         Me.cmb地域包括.Name = "cmb地域包括"
@@ -718,6 +720,7 @@ Partial Public Class f予防計画書_基本情報1
         'cmb計画作成事業所
         '
         Me.cmb計画作成事業所.Tag = "支援事業所_番号,varchar"
+        Me.cmb計画作成事業所.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb計画作成事業所.Location = New System.Drawing.Point(190, 365)
         Me.cmb計画作成事業所.Size = New System.Drawing.Size(250, 20)
         Me.cmb計画作成事業所.Name = "cmb計画作成事業所"

@@ -442,6 +442,7 @@ Partial Public Class f利用者_基本画面
         Me.MyCombo職員情報1.Size = New System.Drawing.Size(200, 23)
         Me.MyCombo職員情報1.Name = "MyCombo職員情報1"
         Me.MyCombo職員情報1.Tag = "担当者コード_利用者,varchar,20"
+        Me.MyCombo職員情報1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.grp氏名.Controls.Add(Me.MyCombo職員情報1)
         '
         'lbl世帯類型

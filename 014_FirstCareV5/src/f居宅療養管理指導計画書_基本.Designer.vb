@@ -258,6 +258,7 @@ Partial Public Class f居宅療養管理指導計画書_基本
         Me.cmb保険者.Name = "cmb保険者"
         Me.cmb保険者.Size = New System.Drawing.Size(220, 24)
         Me.cmb保険者.Tag = "保険者番号,varchar,10"
+        Me.cmb保険者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'Date有効FROM
         '
@@ -279,6 +280,7 @@ Partial Public Class f居宅療養管理指導計画書_基本
         Me.cmb事業所情報.Name = "cmb事業所情報"
         Me.cmb事業所情報.Size = New System.Drawing.Size(220, 24)
         Me.cmb事業所情報.Tag = "自社_事業所番号,varchar,10"
+        Me.cmb事業所情報.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'zip自社
         '

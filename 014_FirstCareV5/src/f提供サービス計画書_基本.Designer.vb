@@ -175,6 +175,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
         Me.cmb支援事業所名.Size = New System.Drawing.Size(220, 24)
         Me.cmb支援事業所名.Tag = "支援事業所_番号,varchar,10"
+        Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'hist職業
         '
@@ -318,6 +319,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.cmb保険者.Name = "cmb保険者"
         Me.cmb保険者.Size = New System.Drawing.Size(220, 24)
         Me.cmb保険者.Tag = "保険者番号,varchar,10"
+        Me.cmb保険者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'Date有効FROM
         '

@@ -149,6 +149,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         Me.MyCombo職員情報_検索1.Name = "MyCombo職員情報_検索1"
         Me.MyCombo職員情報_検索1.Size = New System.Drawing.Size(200, 24)
         Me.MyCombo職員情報_検索1.Tag = "作成者,varchar,50"
+        Me.MyCombo職員情報_検索1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'DateS計画変更日
         '

@@ -480,6 +480,7 @@ Partial Class f計画書_計画書1
         'cmb計画作成者
         '
         Me.cmb計画作成者.Tag = "計画作成者コード,varchar"
+        Me.cmb計画作成者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb計画作成者.Location = New System.Drawing.Point(120, 173)
         Me.cmb計画作成者.Size = New System.Drawing.Size(150, 20)
         Me.cmb計画作成者.Name = "cmb計画作成者"
@@ -535,6 +536,7 @@ Partial Class f計画書_計画書1
         'cmb支援事業所名
         '
         Me.cmb支援事業所名.Tag = "支援事業所_番号,varchar"
+        Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb支援事業所名.Location = New System.Drawing.Point(120, 201)
         Me.cmb支援事業所名.Size = New System.Drawing.Size(150, 20)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
