@@ -1129,6 +1129,7 @@ Module Run
         Else
             m利用者リスト.RenewRiyosyaList(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, True)
         End If
+        m職員リスト.RenewSyokuinList(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, True)
 
         With メインフレームForm
             ' The frame stays hidden while its controls and border style change, then is shown
