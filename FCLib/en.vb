@@ -182,29 +182,32 @@ Namespace en
             中央左 = 115
         End Enum
         ' c印刷_Cell.CellCopy places a copy for three directions only (LtoR_plus, HtoD_plus, 同じCell); the many
-        ' names the callers use for going right, going down or staying are those three values.
+        ' names the callers use for going right, going down or staying are those three values. The left, up and
+        ' none names (左, 上, なし, 左へ …) stay on the cell, which their callers then shift; 同セル_下, 下方向横位置,
+        ' 下_right and Left go down (the next line of a column); in the two files that use them, 右_Right and 左から右
+        ' stay (the text laid in a frame) while 左_LEFT and 右から左 go right (the next column).
         Public Enum 印刷セル_コピー方向
             右 = LtoR_plus
             下 = HtoD_plus
             改行 = HtoD_plus
-            なし = 3
-            左 = 4
-            上 = 5
+            なし = 同じCell
+            左 = 同じCell
+            上 = 同じCell
             同位置 = 同じCell
             [Right] = LtoR_plus
             [Down] = HtoD_plus
             [Same] = 同じCell
             行単位コピー = HtoD_plus
-            下方向横位置 = 11
-            下方向競合削除 = 12
+            下方向横位置 = HtoD_plus
+            下方向競合削除 = 同じCell
             右横 = LtoR_plus
             下_DOWN = HtoD_plus
-            右_Right = LtoR_plus
-            左_LEFT = 16
+            右_Right = 同じCell
+            左_LEFT = LtoR_plus
             横 = LtoR_plus
             縦 = HtoD_plus
             右へコピー = LtoR_plus
-            左へコピー = 20
+            左へコピー = 同じCell
             下へコピー = HtoD_plus
             水平 = LtoR_plus
             垂直 = HtoD_plus
@@ -214,11 +217,11 @@ Namespace en
             右へ = LtoR_plus
             [Vertical] = HtoD_plus
             [Horizon] = LtoR_plus
-            下_right = 30
+            下_right = HtoD_plus
             下方向 = HtoD_plus
             右方向 = LtoR_plus
             左方向 = LtoR_plus
-            上へコピー = 34
+            上へコピー = 同じCell
             [Yoko] = LtoR_plus
             同位置へコピー = 同じCell
             右複写 = LtoR_plus
@@ -231,22 +234,22 @@ Namespace en
             横複数 = LtoR_plus
             下複数 = HtoD_plus
             下単一 = HtoD_plus
-            右下 = 47
+            右下 = 同じCell
             真下 = HtoD_plus
             同じCell = 49
             [HtoD_plus] = 50
             [LtoR_plus] = 51
-            [NONE] = 52
+            [NONE] = 同じCell
             [Bottom] = HtoD_plus
             今居る所 = 同じCell
             [RetuKudari] = HtoD_plus
-            [Left] = 56
+            [Left] = HtoD_plus
             直下 = HtoD_plus
-            同セル_下 = 58
+            同セル_下 = HtoD_plus
             図心_右 = LtoR_plus
-            同セル_上 = 60
+            同セル_上 = 同じCell
             直下コピー = HtoD_plus
-            左へ = 62
+            左へ = 同じCell
             次行 = HtoD_plus
             [Y] = HtoD_plus
             [X] = LtoR_plus
@@ -262,23 +265,23 @@ Namespace en
             [YPlus] = HtoD_plus
             [XPlus] = LtoR_plus
             重ね = 同じCell
-            [Up] = 78
+            [Up] = 同じCell
             印刷セル_コピー方向_下へ = HtoD_plus
-            印刷セル_コピー方向_上へ = 80
+            印刷セル_コピー方向_上へ = 同じCell
             印刷セル_コピー方向_右へ = LtoR_plus
             横Plus方向 = LtoR_plus
             縦Plus方向 = HtoD_plus
-            無し = 84
+            無し = 同じCell
             同じ行の次 = LtoR_plus
-            左から右 = LtoR_plus
-            右から左 = 87
+            左から右 = 同じCell
+            右から左 = LtoR_plus
             ソフト右へ = LtoR_plus
             横方向へコピー = LtoR_plus
             下方向へコピー = HtoD_plus
             同じ位置へコピー = 同じCell
             X軸方向 = LtoR_plus
             Y軸方向 = HtoD_plus
-            左上 = 92
+            左上 = 同じCell
         End Enum
         Public Enum スケジュール_算定単位
             月1回限度 = 0
