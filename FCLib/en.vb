@@ -7,8 +7,9 @@
 ' act on; 請求_初期DB読込み_オプション.すべて is the 5 利用者請求's calculation casts, the load of plans and
 ' actuals that 新規作成 shares; プランまたは実績's actual names are the 0 its readers cast and test (実績管理, 実 pick
 ' the actual tables as 実績 does), its plan names share プラン's value, 元データ stands apart; 送迎加算_タイプ's
-' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test), else the names'
-' order.
+' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test; 保存ボタン_ステータス's
+' 保存おこなった, 保存完了, 保存済み, 保存 and 更新完了 are 保存成功, the one outcome of a save the screens test under
+' those names and c画面_基本's save reports), else the names' order.
 Namespace en
     Public Module en
 
@@ -622,7 +623,7 @@ Namespace en
             イベント保存失敗 = 3
             [Click_Cancel] = 4
             オプション指定なし = 5
-            保存完了 = 6
+            保存完了 = 保存成功
             キャンセル = 7
             再表示 = 8
             該当なし = 9
@@ -632,11 +633,11 @@ Namespace en
             初期値_何もしていない = 13
             初期状態 = 14
             更新する又はしないを選択した = 15
-            更新完了 = 16
-            保存 = 17
+            更新完了 = 保存成功
+            保存 = 保存成功
             ステータスチェックなし = 18
             保存されていない = 19
-            保存済み = 20
+            保存済み = 保存成功
             更新あり_セーブ = 21
             通常 = 22
             キャンセル選択 = 23
@@ -646,7 +647,7 @@ Namespace en
             [OK] = 27
             [Errorr] = 28
             指定なし = 29
-            保存おこなった = 30
+            保存おこなった = 保存成功
             なし = 31
             中止 = 32
             [NONE] = 33
