@@ -518,7 +518,7 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
                                                         Reftop, target.作成日, 印刷タイプ,
                                                         Is印刷オプション_国指定書式に無いデータ印刷無し,
                                                         Is印刷オプション_ヘッダー印刷無し, is事業所控えを印刷する,
-                                                        target.対象年月_計画書, target.xx, target_指示書,
+                                                        target.対象年月_計画書, target.定期巡回随時対応型訪問介護_中黒_看護計画書として作成, target_指示書,
                                                         Is印刷オプション_見出し網掛け指定)
 
         target.PrintKeikakusyo(データ_基本情報_訪問看護用, printwidth, tmp印刷List, Reftop, 印刷タイプ,
@@ -631,7 +631,7 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
                                                        Reftop, target.作成日, 印刷タイプ,
                                                        Is印刷オプション_国指定書式に無いデータ印刷無し,
                                                        Is印刷オプション_ヘッダー印刷無し,
-                                                       is事業所控えを印刷する, 0, target.xs, Nothing, Is印刷オプション_見出し網掛け指定)
+                                                       is事業所控えを印刷する, 0, target.定期巡回随時対応型訪問介護_中黒_看護計画書として作成, Nothing, Is印刷オプション_見出し網掛け指定)
 
         target.Print訪問看護報告書(データ_基本情報_訪問看護用, printwidth, tmp印刷List, Reftop, 印刷タイプ, データ_指示書_訪問看護用.指示書番号,
                                     Is印刷オプション_ヘッダー印刷無し, Is印刷オプション_国指定書式に無いデータ印刷無し, Is印刷オプション_旧フォーマットで印刷, データ_指示書_訪問看護用, Is印刷オプション_見出し網掛け指定)

@@ -706,8 +706,8 @@ Partial Public Class cCashJigyosyo
     Public 詳細_短期老健_療養体制維持特別加算Ⅱ As String
     Public 詳細_介護予防短期老健_療養体制維持特別加算Ⅱ As String
 
-    Public rn As String 'ソート用(今はしてないけど)
-    Public ro As String 'ソート用(今はしてないけど)
+    Public 詳細_短期老健_在宅復帰_中黒_在宅療養支援機能加算 As String 'ソート用(今はしてないけど)
+    Public 詳細_介護予防短期老健_在宅復帰_中黒_在宅療養支援機能加算 As String 'ソート用(今はしてないけど)
 
     Public 詳細_短期医療_認知症専門ケア加算 As String
     Public 詳細_介護予防短期医療_認知症専門ケア加算 As String

@@ -74,21 +74,23 @@ Partial Public Class cCashJigyosyo
     End Property
 
     ''' <summary>
-    ''' One row of M_登録情報_サービス事業者: each public field takes the column of its name; for each service type
+    ''' One row of M_登録情報_サービス事業者: each public field takes the column of its name (as cデータ_基本 names it:
+    ''' _中黒_ for 「・」 and the like); for each service type
     ''' NN the flag column 種類NN_(type name) ("1" = provided), 種類NN_名称 (the type's own name, else 名称) and
     ''' 種類NN_割引_(type name) give the per-type entry.
     ''' </summary>
     Public Sub LoadData_Ado(ByVal adoObj As cAdo, ByVal iColumns As IList(Of String))
         For Each f In GetType(cCashJigyosyo).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-            If Not iColumns.Contains(f.Name) Then Continue For
+            Dim col As String = cデータ_基本.Convertフィールド名(en.フィールド名_変換モード.To_DBフィールド名, f.Name)
+            If Not iColumns.Contains(col) Then Continue For
             If f.FieldType Is GetType(String) Then
-                f.SetValue(Me, adoObj.GetString(f.Name))
+                f.SetValue(Me, adoObj.GetString(col))
             ElseIf f.FieldType Is GetType(Boolean) Then
-                f.SetValue(Me, adoObj.GetBoolean(f.Name))
+                f.SetValue(Me, adoObj.GetBoolean(col))
             ElseIf f.FieldType Is GetType(Integer) Then
-                f.SetValue(Me, adoObj.GetInt(f.Name))
+                f.SetValue(Me, adoObj.GetInt(col))
             ElseIf f.FieldType Is GetType(Date) Then
-                f.SetValue(Me, adoObj.GetDate(f.Name))
+                f.SetValue(Me, adoObj.GetDate(col))
             End If
         Next
 

@@ -42,7 +42,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
     ''' Printed as the body of the "病状・治療 状況" block on the psychiatric sheet, wrapped at 35
     ''' characters per line.
     ''' </summary>
-    Public xu As String
+    Public 精神_病状_中黒_治療状態 As String
 
 
     Public 精神_病名告知 As String

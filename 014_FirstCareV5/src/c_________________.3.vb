@@ -71,9 +71,9 @@ Public Class c提供サービス計画書_印刷_訪問介護
             Exit Sub
         End If
 
-        Dlg印刷_訪問介護.rbタイトル_介護予防訪問介護計画書.Enabled = listKeikakusyoData(Dlg印刷_訪問介護.cmb対象帳票作成日.SelectedIndex).ww = False
+        Dlg印刷_訪問介護.rbタイトル_介護予防訪問介護計画書.Enabled = listKeikakusyoData(Dlg印刷_訪問介護.cmb対象帳票作成日.SelectedIndex).定期巡回随時対応型訪問介護_中黒_看護計画書として作成 = False
 
-        Dlg印刷_訪問介護.rbタイトル_その他.Enabled = listKeikakusyoData(Dlg印刷_訪問介護.cmb対象帳票作成日.SelectedIndex).ww = False
+        Dlg印刷_訪問介護.rbタイトル_その他.Enabled = listKeikakusyoData(Dlg印刷_訪問介護.cmb対象帳票作成日.SelectedIndex).定期巡回随時対応型訪問介護_中黒_看護計画書として作成 = False
 
         If Dlg印刷_訪問介護.rbタイトル_その他.Enabled = False Then
             Dlg印刷_訪問介護.lblタイトル_その他.ForeColor = Color.DarkGray
@@ -313,7 +313,7 @@ SetNormalComboData:
         Dim xIndex As Integer = 0
         If Me.Is印刷対象_訪問介護計画書 Then
             Dim listタイトル As New List(Of String)
-            If mデータ_計画書.ww Then
+            If mデータ_計画書.定期巡回随時対応型訪問介護_中黒_看護計画書として作成 Then
                 listタイトル.Add("定期巡回・随時対応型")
                 listタイトル.Add("訪問介護看護計画書")
             Else
@@ -326,9 +326,9 @@ SetNormalComboData:
 
             データ_基本情報.PrintKeikakusyoHeader(xMAXINDEX,
                   list印刷データ, xIndex, listタイトル,
-                      Not mデータ_計画書.ww AndAlso Dlg印刷_訪問介護.rbタイトル_介護予防訪問介護計画書.Checked,
+                      Not mデータ_計画書.定期巡回随時対応型訪問介護_中黒_看護計画書として作成 AndAlso Dlg印刷_訪問介護.rbタイトル_介護予防訪問介護計画書.Checked,
                       mデータ_計画書.作成日,
-                      Not mデータ_計画書.ww AndAlso Dlg印刷_訪問介護.rbタイトル_その他.Checked)
+                      Not mデータ_計画書.定期巡回随時対応型訪問介護_中黒_看護計画書として作成 AndAlso Dlg印刷_訪問介護.rbタイトル_その他.Checked)
 
             mデータ_計画書.PrintKeikakusyo(データ_基本情報, xMAXINDEX, list印刷データ, xIndex)
 
@@ -346,7 +346,7 @@ SetNormalComboData:
 
 
             Dim title As String
-            If mデータ_計画書.ww Then
+            If mデータ_計画書.定期巡回随時対応型訪問介護_中黒_看護計画書として作成 Then
                 title = "定期巡回・随時対応型訪問介護看護計画書"
             Else
                 If Dlg印刷_訪問介護.rbタイトル_その他.Checked Then

@@ -617,7 +617,7 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
             .Ttxt訪問に関する留意事項._MyText = w手順.訪問に関する留意事項
             .rdoあり_装着使用機器.Checked = (w手順.wy = "あり")
             .rdoなし_装着使用機器.Checked = (w手順.wy = "なし")
-            .txt装着_使用機器.Text = w手順.wz
+            .txt装着_使用機器.Text = w手順.装着_中黒_使用機器_内容
             .rdoあり_褥瘡.Checked = (w手順.褥瘡 = "あり")
             .rdoなし_褥瘡.Checked = (w手順.褥瘡 = "なし")
             .txt褥瘡.Text = w手順.褥瘡_内容
@@ -641,7 +641,7 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
                 w手順.訪問に関する留意事項 = .Ttxt訪問に関する留意事項._MyText
                 ' If neither radio button is checked, an empty string is stored.
                 w手順.wy = If(.rdoあり_装着使用機器.Checked, "あり", If(.rdoなし_装着使用機器.Checked, "なし", ""))
-                w手順.wz = .txt装着_使用機器.Text
+                w手順.装着_中黒_使用機器_内容 = .txt装着_使用機器.Text
                 w手順.褥瘡 = If(.rdoあり_褥瘡.Checked, "あり", If(.rdoなし_褥瘡.Checked, "なし", ""))
                 w手順.褥瘡_内容 = .txt褥瘡.Text
                 w手順.特記事項 = .Ttxt特記事項._MyText

@@ -53,7 +53,7 @@ Public Class cデータ_提供サービス計画書_訪問看護報告書
     Public 衛生材料等が必要な処置の有無 As String '有、無
     Public 変更内容 As String
 
-    Public xs As Boolean
+    Public 定期巡回随時対応型訪問介護_中黒_看護計画書として作成 As Boolean
 
     Public GAF尺度判定値 As String
     Public GAF尺度判定日 As Date
@@ -1752,7 +1752,7 @@ Public Class cデータ_提供サービス計画書_訪問看護報告書
 
             ' The office name comes from key 76 when xs is set and that key is present. Otherwise
             ' it comes from key 13.
-            If xs AndAlso Not String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業所_76) Then
+            If 定期巡回随時対応型訪問介護_中黒_看護計画書として作成 AndAlso Not String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業所_76) Then
                 bf = fc.s文字関係.MakeSentence(mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業所_76).GetKobetuMeisyo(76), 25, vbCrLf, False, False)
             Else
                 bf = fc.s文字関係.MakeSentence(mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業所_13).GetKobetuMeisyo(13), 25, vbCrLf, False, False)

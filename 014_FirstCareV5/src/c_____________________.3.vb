@@ -7,7 +7,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
     Public PK_指示書基準 As Integer
     Public FK_計画基準 As Integer
     Public 利用者_氏名 As String
-    Public xt As String
+    Public 病状_中黒_治療状態 As String
     Public 主治医_病院名1 As String
     Public 主治医_病院名2 As String
     Public 主治医_医師名 As String
@@ -38,7 +38,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
     Public 精神_複数名訪問理由_その他内容 As String
     Public 指示書区分 As String
     Private m印刷_現在の状況ブロック_見出し横幅 As Integer = 40
-    Public xv As Boolean
+    Public 定期巡回_中黒_随時対応型訪問介護看護事業所宛で作成する As Boolean
     Private Int1ページ目書き込み行 As Integer = 0
     Private Int2ページ目以降行数 As Integer = 65
     Private m一行当たりの文字数_薬剤_薬剤名 As Integer = 10

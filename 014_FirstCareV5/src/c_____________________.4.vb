@@ -138,7 +138,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         wInfo = New m印刷処理.c複数行
         wInfo.見出し = m印刷処理.MakeSentence(" 病状・治療  状態", 20)
         ' The condition text is wrapped at the 35-character width of i1Row在宅患者点滴指示_文字数.
-        wInfo.本文 = m印刷処理.MakeSentence(xt, i1Row在宅患者点滴指示_文字数)
+        wInfo.本文 = m印刷処理.MakeSentence(病状_中黒_治療状態, i1Row在宅患者点滴指示_文字数)
 
         ReDim Preserve wInfo.見出し(wInfo.行数)
         ReDim Preserve wInfo.本文(wInfo.行数)

@@ -194,9 +194,9 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.右寄せ
             .top += 20
             Dim M() As String
-            ' The name comes from the office with key 76 only when xv is set and that key is
+            ' The name comes from the office with key 76 only when 定期巡回_中黒_随時対応型訪問介護看護事業所宛で作成する is set and that key is
             ' non-empty; otherwise key 13 is used.
-            If xv = True Then
+            If 定期巡回_中黒_随時対応型訪問介護看護事業所宛で作成する = True Then
                 If String.IsNullOrEmpty(mCashManager.Get自社情報.自己_PK_事業所_76) = False Then
                     M = FCLib.fc.s文字関係.MakeSentence(mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報.自己_PK_事業所_76).GetKobetuMeisyo(76), 25, vbCrLf, False, False)
                 Else

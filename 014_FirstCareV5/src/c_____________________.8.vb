@@ -71,7 +71,7 @@ Public Class cデータ_提供サービス計画書_訪問看護計画書
     Public IsH26年度版様式 As Boolean
 
     Public 衛生材料等が必要な処置の有無 As String
-    Public xx As Boolean
+    Public 定期巡回随時対応型訪問介護_中黒_看護計画書として作成 As Boolean
 
     Public Property _pCls処置の内容リスト() As System.Collections.Generic.List(Of cデータ_提供サービス計画書_訪問看護計画書_処置の内容)
     Public Property _pCls_DELETE処置の内容リスト() As System.Collections.Generic.List(Of cデータ_提供サービス計画書_訪問看護計画書_処置の内容)
@@ -2297,7 +2297,7 @@ Public Class cデータ_提供サービス計画書_訪問看護計画書
         Dim ary自己事業所名() As String
         ' The 76 office record is used only when xx is set and that key is present; otherwise the
         ' 13 record is used.
-        If xx = True AndAlso Not String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業所_76) Then
+        If 定期巡回随時対応型訪問介護_中黒_看護計画書として作成 = True AndAlso Not String.IsNullOrEmpty(mCashManager.Get自社情報().自己_PK_事業所_76) Then
             ary自己事業所名 = FCLib.fc.s文字関係.MakeSentence(mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業所_76).GetKobetuMeisyo(76), 25, vbCrLf, False, False)
         Else
             ary自己事業所名 = FCLib.fc.s文字関係.MakeSentence(mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業所_13).GetKobetuMeisyo(13), 25, vbCrLf, False, False)

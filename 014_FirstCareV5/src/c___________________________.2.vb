@@ -100,7 +100,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         iList印刷すべき複数行 = New List(Of c複数行)
         oneStrTemp = New c複数行
         oneStrTemp.見出し = MakeSentence(" 病状・治療  状況", 20, vbCrLf, False)
-        oneStrTemp.本文 = MakeSentence(xu, l_1行当たりの文字数_傷病名の次の次以降, vbCrLf, False)
+        oneStrTemp.本文 = MakeSentence(精神_病状_中黒_治療状態, l_1行当たりの文字数_傷病名の次の次以降, vbCrLf, False)
         ReDim Preserve oneStrTemp.見出し(oneStrTemp.行数)
         ReDim Preserve oneStrTemp.本文(oneStrTemp.行数)
         iList印刷すべき複数行.Add(oneStrTemp)

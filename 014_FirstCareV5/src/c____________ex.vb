@@ -22,7 +22,7 @@ Public Class cデータ_提供サービス計画書_訪問介護計画書
     Public サービス内容 As String
     Public 派遣曜日時間 As String
     Public 評価 As String
-    Public ww As Boolean
+    Public 定期巡回随時対応型訪問介護_中黒_看護計画書として作成 As Boolean
     Public 日常生活全般の状況 As String
     Public 理学療法士_医師等の助言 As String
     Public 特記事項 As String
@@ -854,7 +854,7 @@ Public Class cデータ_提供サービス計画書_訪問介護計画書
             ' When ww is set, the office name and telephone number come from the office under
             ' 自己_PK_事業所_76; otherwise they come from 自己_PK_事業所_11. The name cell and the
             ' contact cell must follow the same branch.
-            If ww Then
+            If 定期巡回随時対応型訪問介護_中黒_看護計画書として作成 Then
                 .Text1 = (mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報.自己_PK_事業所_76)).GetKobetuMeisyo(76) & Space(4) & "印"
 
             Else
@@ -870,7 +870,7 @@ Public Class cデータ_提供サービス計画書_訪問介護計画書
 
         事業所連絡先 = 事業所名称.CellCopy(事業所名称, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With 事業所連絡先
-            If ww Then
+            If 定期巡回随時対応型訪問介護_中黒_看護計画書として作成 Then
                 .Text1 = "事業所連絡先" & Space(2) & mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報.自己_PK_事業所_76).TEL
 
             Else

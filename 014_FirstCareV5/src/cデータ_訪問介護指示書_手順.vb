@@ -17,9 +17,9 @@ Public Class cデータ_訪問介護指示書_手順
     Public 手順 As String
     Public 短期目標 As String
     Public 訪問に関する留意事項 As String
-    ''' <summary>装着・使用機器 あり/なし, and the equipment (wz).</summary>
+    ''' <summary>装着・使用機器 あり/なし, and the equipment (装着_中黒_使用機器_内容).</summary>
     Public wy As String
-    Public wz As String
+    Public 装着_中黒_使用機器_内容 As String
     Public 褥瘡 As String
     Public 褥瘡_内容 As String
     Public 特記事項 As String
