@@ -118,7 +118,7 @@ Public Class c印刷_利用者台帳
             .FontName = "ＭＳ ゴシック"
             .Fontsize = size
             .Text1 = text
-            .TextAlignH = If(center OrElse (noFrame AndAlso size >= 15), 印刷セル_テキスト印刷位置.中央寄せ, 印刷セル_テキスト印刷位置.左寄せ)
+            .TextAlignH = If(center OrElse (noFrame AndAlso size >= 15), 印刷セル_テキスト印刷位置.真ん中, 印刷セル_テキスト印刷位置.左寄せ)
             .TextAlignV = 印刷セル_テキスト印刷位置.上下中央
             .NoFrame = noFrame
             .left = left

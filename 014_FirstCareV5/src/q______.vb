@@ -1489,6 +1489,8 @@ Jump強制的に２行印刷:
             End If
         End If
 
+        ' Each alignment above leaves y_Top at the foot of the first line; draw文字列 draws a line from its top.
+        y_Top -= Fix(sizeMeasure.Height)
         fc.gグラフィック関係_印刷専用.draw文字列(e.Graphics, x_Left + cellData.AdjTextLeft, y_Top + cellData.AdjTextTop, k1, cellData.FontColor, newFont)
         Dim iySplitHeight As Integer
         Dim ixSplitWidth As Integer
