@@ -49,13 +49,15 @@ Partial Public Class cCashJigyosyo
 
     Public ReadOnly Property Dicサービス種類別_事業所情報 As _SS(Of cサービス種類別_事業所情報)
         Get
-            If mDicサービス種類別_事業所情報 Is Nothing Then mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(True)
+            If mDicサービス種類別_事業所情報 Is Nothing Then mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(False)
             Return mDicサービス種類別_事業所情報
         End Get
     End Property
 
-    ''' <summary>The entry of the service type (first two characters); Get初期データ when the office has none.</summary>
+    ''' <summary>The entry of the service type (first two characters); Get初期データ when the office has none; for no
+    ''' type ("" or the office list's 全サービス) the office under its own name.</summary>
     Public Function get__Find事業所情報(ByVal iサービス種類 As String) As cサービス種類別_事業所情報
+        If "" = iサービス種類 OrElse m事業所リスト.m全サービス種類指定時のID = iサービス種類 Then Return New cサービス種類別_事業所情報("", 事業所番号, 名称, 0, "")
         Dim w As cサービス種類別_事業所情報 = Dicサービス種類別_事業所情報(Mid(iサービス種類, 1, 2))
         If w Is Nothing Then w = cサービス種類別_事業所情報.Get初期データ()
         Return w
@@ -74,25 +76,27 @@ Partial Public Class cCashJigyosyo
     End Property
 
     ''' <summary>
-    ''' One row of M_登録情報_サービス事業者: each public field takes the column of its name; for each service type
+    ''' One row of M_登録情報_サービス事業者: each public field takes the column of its name (as cデータ_基本 names it:
+    ''' _中黒_ for 「・」 and the like); for each service type
     ''' NN the flag column 種類NN_(type name) ("1" = provided), 種類NN_名称 (the type's own name, else 名称) and
     ''' 種類NN_割引_(type name) give the per-type entry.
     ''' </summary>
     Public Sub LoadData_Ado(ByVal adoObj As cAdo, ByVal iColumns As IList(Of String))
         For Each f In GetType(cCashJigyosyo).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-            If Not iColumns.Contains(f.Name) Then Continue For
+            Dim col As String = cデータ_基本.Convertフィールド名(en.フィールド名_変換モード.To_DBフィールド名, f.Name)
+            If Not iColumns.Contains(col) Then Continue For
             If f.FieldType Is GetType(String) Then
-                f.SetValue(Me, adoObj.GetString(f.Name))
+                f.SetValue(Me, adoObj.GetString(col))
             ElseIf f.FieldType Is GetType(Boolean) Then
-                f.SetValue(Me, adoObj.GetBoolean(f.Name))
+                f.SetValue(Me, adoObj.GetBoolean(col))
             ElseIf f.FieldType Is GetType(Integer) Then
-                f.SetValue(Me, adoObj.GetInt(f.Name))
+                f.SetValue(Me, adoObj.GetInt(col))
             ElseIf f.FieldType Is GetType(Date) Then
-                f.SetValue(Me, adoObj.GetDate(f.Name))
+                f.SetValue(Me, adoObj.GetDate(col))
             End If
         Next
 
-        mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(True)
+        mDicサービス種類別_事業所情報 = New _SS(Of cサービス種類別_事業所情報)(False)
         Dim done As New HashSet(Of String)
         For Each col As String In iColumns
             If Not col.StartsWith("種類") OrElse col.Length < 6 OrElse col.Substring(4, 1) <> "_" Then Continue For

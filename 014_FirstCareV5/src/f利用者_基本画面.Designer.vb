@@ -32,6 +32,8 @@ Partial Public Class f利用者_基本画面
         Me.TabPageサービス = New System.Windows.Forms.TabPage()
         Me.TabPage統合利用者コード = New System.Windows.Forms.TabPage()
         Me.grp氏名 = New System.Windows.Forms.GroupBox()
+        Me.lbl氏名 = New System.Windows.Forms.Label()
+        Me.lblふりがな = New System.Windows.Forms.Label()
         Me.txt姓 = New System.Windows.Forms.TextBox()
         Me.txt名 = New System.Windows.Forms.TextBox()
         Me.txt姓_かな = New System.Windows.Forms.TextBox()
@@ -245,8 +247,8 @@ Partial Public Class f利用者_基本画面
         '
         'btn新規作成
         '
-        Me.btn新規作成.Location = New System.Drawing.Point(640, 8)
-        Me.btn新規作成.Size = New System.Drawing.Size(110, 23)
+        Me.btn新規作成.Location = New System.Drawing.Point(600, 8)
+        Me.btn新規作成.Size = New System.Drawing.Size(90, 23)
         Me.btn新規作成.Name = "btn新規作成"
         Me.btn新規作成.Tag = "新規"
         Me.btn新規作成.Text = "新規作成"
@@ -255,8 +257,8 @@ Partial Public Class f利用者_基本画面
         '
         'btn保存
         '
-        Me.btn保存.Location = New System.Drawing.Point(760, 8)
-        Me.btn保存.Size = New System.Drawing.Size(110, 23)
+        Me.btn保存.Location = New System.Drawing.Point(700, 8)
+        Me.btn保存.Size = New System.Drawing.Size(90, 23)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Tag = "保存"
         Me.btn保存.Text = "保存"
@@ -265,8 +267,8 @@ Partial Public Class f利用者_基本画面
         '
         'btn削除
         '
-        Me.btn削除.Location = New System.Drawing.Point(880, 8)
-        Me.btn削除.Size = New System.Drawing.Size(110, 23)
+        Me.btn削除.Location = New System.Drawing.Point(800, 8)
+        Me.btn削除.Size = New System.Drawing.Size(90, 23)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.Tag = "削除"
         Me.btn削除.Text = "削除"
@@ -275,8 +277,8 @@ Partial Public Class f利用者_基本画面
         '
         'TabControl1
         '
-        Me.TabControl1.Location = New System.Drawing.Point(10, 42)
-        Me.TabControl1.Size = New System.Drawing.Size(980, 670)
+        Me.TabControl1.Location = New System.Drawing.Point(10, 80)
+        Me.TabControl1.Size = New System.Drawing.Size(980, 632)
         Me.TabControl1.Name = "TabControl1"
         Me.Controls.Add(Me.TabControl1)
         '
@@ -330,34 +332,50 @@ Partial Public Class f利用者_基本画面
         Me.grp氏名.Text = "氏名"
         Me.TabPage基本.Controls.Add(Me.grp氏名)
         '
+        'lbl氏名
+        '
+        Me.lbl氏名.Location = New System.Drawing.Point(10, 24)
+        Me.lbl氏名.Name = "lbl氏名"
+        Me.lbl氏名.Text = "氏名"
+        Me.lbl氏名.AutoSize = True
+        Me.grp氏名.Controls.Add(Me.lbl氏名)
+        '
+        'lblふりがな
+        '
+        Me.lblふりがな.Location = New System.Drawing.Point(10, 52)
+        Me.lblふりがな.Name = "lblふりがな"
+        Me.lblふりがな.Text = "ふりがな"
+        Me.lblふりがな.AutoSize = True
+        Me.grp氏名.Controls.Add(Me.lblふりがな)
+        '
         'txt姓
         '
-        Me.txt姓.Location = New System.Drawing.Point(10, 20)
-        Me.txt姓.Size = New System.Drawing.Size(150, 23)
+        Me.txt姓.Location = New System.Drawing.Point(70, 20)
+        Me.txt姓.Size = New System.Drawing.Size(125, 23)
         Me.txt姓.Name = "txt姓"
         Me.txt姓.Tag = "姓,varchar,20"
         Me.grp氏名.Controls.Add(Me.txt姓)
         '
         'txt名
         '
-        Me.txt名.Location = New System.Drawing.Point(170, 20)
-        Me.txt名.Size = New System.Drawing.Size(150, 23)
+        Me.txt名.Location = New System.Drawing.Point(205, 20)
+        Me.txt名.Size = New System.Drawing.Size(125, 23)
         Me.txt名.Name = "txt名"
         Me.txt名.Tag = "名,varchar,20"
         Me.grp氏名.Controls.Add(Me.txt名)
         '
         'txt姓_かな
         '
-        Me.txt姓_かな.Location = New System.Drawing.Point(10, 48)
-        Me.txt姓_かな.Size = New System.Drawing.Size(150, 23)
+        Me.txt姓_かな.Location = New System.Drawing.Point(70, 48)
+        Me.txt姓_かな.Size = New System.Drawing.Size(125, 23)
         Me.txt姓_かな.Name = "txt姓_かな"
         Me.txt姓_かな.Tag = "姓_ﾌﾘｶﾞﾅ,varchar,40"
         Me.grp氏名.Controls.Add(Me.txt姓_かな)
         '
         'txt名_かな
         '
-        Me.txt名_かな.Location = New System.Drawing.Point(170, 48)
-        Me.txt名_かな.Size = New System.Drawing.Size(150, 23)
+        Me.txt名_かな.Location = New System.Drawing.Point(205, 48)
+        Me.txt名_かな.Size = New System.Drawing.Size(125, 23)
         Me.txt名_かな.Name = "txt名_かな"
         Me.txt名_かな.Tag = "名_ﾌﾘｶﾞﾅ,varchar,40"
         Me.grp氏名.Controls.Add(Me.txt名_かな)
@@ -424,6 +442,7 @@ Partial Public Class f利用者_基本画面
         Me.MyCombo職員情報1.Size = New System.Drawing.Size(200, 23)
         Me.MyCombo職員情報1.Name = "MyCombo職員情報1"
         Me.MyCombo職員情報1.Tag = "担当者コード_利用者,varchar,20"
+        Me.MyCombo職員情報1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.grp氏名.Controls.Add(Me.MyCombo職員情報1)
         '
         'lbl世帯類型
@@ -1988,6 +2007,8 @@ Partial Public Class f利用者_基本画面
     Friend WithEvents txt名 As System.Windows.Forms.TextBox
     Friend WithEvents txt姓_かな As System.Windows.Forms.TextBox
     Friend WithEvents txt名_かな As System.Windows.Forms.TextBox
+    Friend WithEvents lbl氏名 As System.Windows.Forms.Label
+    Friend WithEvents lblふりがな As System.Windows.Forms.Label
     Friend WithEvents lbl生年月日 As System.Windows.Forms.Label
     Friend WithEvents date生年月日 As FirstCareV5.MyDate
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
