@@ -679,33 +679,36 @@ Namespace en
             レポート = 2
         End Enum
         Public Enum View表示形式
-            ビューなし = 0
-            スケジュール週間 = 1
-            スケジュール月間 = 2
+            ' The schedule screen's four views, each under the names its parts use: the format buttons
+            ' (週間, 月間, カレンダー, 提供票, in that order as 0 to 3), dispViewMain (月間_日単位, 月間,
+            ' 月間_カレンダー, 提供票) and the layout parts (スケジュール週間, スケジュール月間, ビューなし, 月間_リスト).
+            スケジュール週間 = 0
+            スケジュール月間 = 1
+            ビューなし = 2
             月間_リスト = 3
             日ごとのメモリ無し_請求書モード = 4
-            スケジュール月間_小さめ = 5
-            スケジュール月間_標準 = 6
+            スケジュール月間_小さめ = 月間_リスト
+            スケジュール月間_標準 = スケジュール月間
             スケジュール = 7
-            カレンダー = 8
+            カレンダー = ビューなし
             週間スケジュール = 9
             月間スケジュール = 10
             月間カレンダー = 11
             月間ビュー = 12
             週間ビュー = 13
             フレーム = 14
-            月間_日単位 = 15
-            月間 = 16
-            月間_カレンダー = 17
-            提供票 = 18
+            月間_日単位 = スケジュール週間
+            月間 = スケジュール月間
+            月間_カレンダー = ビューなし
+            提供票 = 月間_リスト
             スケジュール表示 = 19
             予定実績表示 = 20
-            提供票表示 = 21
+            提供票表示 = 月間_リスト
             標準入力モード = 22
             枠のみ = 23
             その他 = 24
             介護量のみ = 25
-            週間 = 26
+            週間 = スケジュール週間
             月間_期間あり福祉用具 = 27
             提供票表右 = 28
             月間_短期系 = 29
@@ -792,7 +795,9 @@ Namespace en
             グラデーション = 36
             スイッチOFF中 = 37
             日付ボタン = 38
-            選択式ボタン = 39
+            ' A calendar's days of the shown month: toggled like a check button (MyCalendar handles the
+            ' _MyUnClick only a check button raises, and its multi-day balloons keep each day ticked).
+            選択式ボタン = チェック
             [OutButton] = 40
             コメントボタン = 41
             色反転タイプA = 42
@@ -1102,8 +1107,9 @@ Namespace en
             閉じる = 4
             内部使用変更_20130212 = 5
             キャンセル = 6
-            [Cancel] = 7
-            [Commit] = 8
+            ' The schedule screen reads a balloon's OK as Commit and its own cancel (キャンセル) as Cancel.
+            [Cancel] = キャンセル
+            [Commit] = [OK]
             キャンセル_削除 = 9
             削除選択 = 10
             確定 = 11
