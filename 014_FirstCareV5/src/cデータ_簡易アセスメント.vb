@@ -163,6 +163,14 @@ Partial Public Class cデータ_簡易アセスメント
         ModifyList("作成モード")
     End Sub
 
+    ''' <summary>A new sheet takes the next 作成番号 among its user's sheets, as the guideline numbers its rows.</summary>
+    Public Overrides Function SaveData_Lock直後(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+        If isNew Then
+            作成番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, SQL_TblName, "作成番号", False, String.Format("[FK_利用者] = '{0}'", Replace(FK_利用者, "'", "''")))
+        End If
+        Return True
+    End Function
+
     ''' <summary>
     ''' Adds the sheet's pages to argPrintDataListOfList: フェースシート 1 and 2, then アセスメントシート 1 and 2.
     ''' With Isフェースシートのみ (the new layout) only the face sheets are added; the assessment pages
