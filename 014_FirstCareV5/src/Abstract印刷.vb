@@ -123,7 +123,7 @@ Public MustInherit Class Abstract印刷_ダイアログ
 
     Private Sub Dlg印刷_Load(ByVal sender As Object, ByVal e As EventArgs)
         InvokeLoad時Controlセット()
-        RaiseEvent Loaded印刷ダイアログ(Me, EventArgs.Empty)
+        RaiseEvent Loaded印刷ダイアログ(sender, EventArgs.Empty)
     End Sub
 
     ''' <summary>
