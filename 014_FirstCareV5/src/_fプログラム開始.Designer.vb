@@ -93,7 +93,7 @@ Partial Class _fプログラム開始
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "_fプログラム開始"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.zBaseステータス.ResumeLayout(False)
         Me.ResumeLayout(False)
 

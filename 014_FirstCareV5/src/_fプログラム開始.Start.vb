@@ -37,6 +37,8 @@ Partial Class _fプログラム開始
         Run.Initキャッシュ_スケジュール情報空読み()
 
         Run.メインフレームForm = Me
+        ' Where the frame stood when it was last closed (Run keeps it at closing); the side lists open right of it.
+        Me.Location = PropIni.起動時の座標
         Run.Start()
 
         Dim major As en.タブボタン_番号

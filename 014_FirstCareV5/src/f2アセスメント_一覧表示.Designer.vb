@@ -180,6 +180,7 @@ Partial Class f2アセスメント_一覧表示
         'f2アセスメント_一覧表示
         '
         Me.ClientSize = New System.Drawing.Size(910, 610)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "アセスメント一覧"
         Me.Name = "f2アセスメント_一覧表示"
         Me.ResumeLayout(False)

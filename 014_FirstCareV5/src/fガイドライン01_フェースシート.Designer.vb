@@ -1700,6 +1700,7 @@ Partial Class fガイドライン01_フェースシート
         'fガイドライン01_フェースシート
         '
         Me.ClientSize = New System.Drawing.Size(960, 662)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "ガイドライン01_フェースシート"
         Me.Name = "fガイドライン01_フェースシート"
         Me.ResumeLayout(False)

@@ -1055,6 +1055,7 @@ Partial Class fガイドライン02_家族状況
         'fガイドライン02_家族状況
         '
         Me.ClientSize = New System.Drawing.Size(960, 615)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "ガイドライン02_家族状況"
         Me.Name = "fガイドライン02_家族状況"
         Me.ResumeLayout(False)

@@ -1615,6 +1615,7 @@ Partial Class fガイドライン03_サービス利用
         'fガイドライン03_サービス利用
         '
         Me.ClientSize = New System.Drawing.Size(960, 615)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "ガイドライン03_サービス利用"
         Me.Name = "fガイドライン03_サービス利用"
         Me.ResumeLayout(False)

@@ -895,6 +895,7 @@ Partial Class fガイドライン04_住居の状況
         'fガイドライン04_住居の状況
         '
         Me.ClientSize = New System.Drawing.Size(960, 615)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "ガイドライン04_住居の状況"
         Me.Name = "fガイドライン04_住居の状況"
         Me.ResumeLayout(False)

@@ -343,6 +343,7 @@ Partial Class fガイドラインN0603_認知精神
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.lblアセスメント作成日)
         Me.Controls.Add(Me.cmbアセスメント作成日)

@@ -2586,6 +2586,7 @@ Partial Class fサービス計画_サービス利用申込み
         'fサービス計画_サービス利用申込み
         '
         Me.ClientSize = New System.Drawing.Size(1075, 625)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "サービス利用申込み"
         Me.Name = "fサービス計画_サービス利用申込み"
         Me.ResumeLayout(False)

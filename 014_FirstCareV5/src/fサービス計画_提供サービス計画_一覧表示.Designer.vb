@@ -305,6 +305,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'fサービス計画_提供サービス計画_一覧表示
         '
         Me.ClientSize = New System.Drawing.Size(960, 615)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "提供サービス計画一覧"
         Me.Name = "fサービス計画_提供サービス計画_一覧表示"
         Me.ResumeLayout(False)

@@ -32,6 +32,7 @@ Partial Class fリハビリテーション実施計画書
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Name = "fリハビリテーション実施計画書"
         Me.Text = "リハビリテーション実施計画書"

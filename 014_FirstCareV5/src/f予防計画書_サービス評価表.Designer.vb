@@ -383,6 +383,7 @@ Partial Class f予防計画書_サービス評価表
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(960, 680)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f予防計画書_サービス評価表"
         Me.Text = "予防計画書 サービス評価表"
         Me.ResumeLayout(False)

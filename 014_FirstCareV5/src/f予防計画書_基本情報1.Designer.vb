@@ -2068,6 +2068,7 @@ Partial Public Class f予防計画書_基本情報1
         'f予防計画書_基本情報1
         '
         Me.ClientSize = New System.Drawing.Size(960, 615)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f予防計画書_基本情報1"
         Me.Text = "介護予防サービス・支援計画書 基本情報1"
         Me.Panel項目.ResumeLayout(False)

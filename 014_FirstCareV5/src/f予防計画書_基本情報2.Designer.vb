@@ -855,6 +855,7 @@ Partial Class f予防計画書_基本情報2
         'f予防計画書_基本情報2
         '
         Me.ClientSize = New System.Drawing.Size(960, 615)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "予防計画書_基本情報2"
         Me.Name = "f予防計画書_基本情報2"
         Me.ResumeLayout(False)

@@ -407,6 +407,7 @@ Partial Class f予防計画書_支援計画表
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(960, 680)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f予防計画書_支援計画表"
         Me.Text = "予防計画書 支援計画表"
         Me.ResumeLayout(False)

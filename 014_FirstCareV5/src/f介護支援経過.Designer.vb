@@ -221,6 +221,7 @@ Partial Class f介護支援経過
         'f介護支援経過
         '
         Me.ClientSize = New System.Drawing.Size(880, 660)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "経過記録"
         Me.Name = "f介護支援経過"
         Me.ResumeLayout(False)

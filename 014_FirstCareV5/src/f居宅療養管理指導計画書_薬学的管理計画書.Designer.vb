@@ -301,6 +301,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.My居宅療養管理指導_計画書PageButton1)

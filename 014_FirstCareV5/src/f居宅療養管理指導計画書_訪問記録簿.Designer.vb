@@ -65,6 +65,7 @@ Partial Class f居宅療養管理指導計画書_訪問記録簿
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(980, 600)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.btn新規)

@@ -162,6 +162,7 @@ Partial Class f居宅療養管理指導計画書_診療情報提供書
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(980, 600)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.lblDate作成年月日)
         Me.Controls.Add(Me.lblDate有効期間開始)
         Me.Controls.Add(Me.lblDate有効期間終了)

@@ -34,6 +34,7 @@ Partial Class f提供サービス計画書_TOP
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(980, 600)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.pic背景_機能説明)
         Me.Name = "f提供サービス計画書_TOP"
         Me.Text = "提供サービス計画書 TOP"

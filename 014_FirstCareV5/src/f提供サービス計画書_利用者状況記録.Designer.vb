@@ -940,6 +940,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供_計画書PageButton1)
         Me.Controls.Add(Me.btnヘルパーアサイン)

@@ -306,6 +306,7 @@ Partial Public Class f提供サービス計画書_訪問介護指示書
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.cmb指示書作成日)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供サービス計画書ページ切り替え_訪問介護1)

@@ -898,6 +898,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供_計画書PageButton1)

@@ -449,6 +449,7 @@ Partial Class f計画書_居宅_週間
         'f計画書_居宅_週間
         '
         Me.ClientSize = New System.Drawing.Size(980, 705)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "週間サービス計画表"
         Me.Name = "f計画書_居宅_週間"
         Me.ResumeLayout(False)

@@ -710,6 +710,7 @@ Partial Class f計画書_計画書1
         'f計画書_計画書1
         '
         Me.ClientSize = New System.Drawing.Size(975, 630)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "居宅サービス計画書(1)"
         Me.Name = "f計画書_計画書1"
         Me.ResumeLayout(False)
