@@ -38,7 +38,7 @@ Partial Class f2アセスメント_一覧表示
         'MyBtn居宅
         '
         Me.MyBtn居宅._My文字列 = "居宅"
-        Me.MyBtn居宅.Location = New System.Drawing.Point(10, 8)
+        Me.MyBtn居宅.Location = New System.Drawing.Point(10, 38)
         Me.MyBtn居宅.Size = New System.Drawing.Size(80, 26)
         Me.MyBtn居宅.Name = "MyBtn居宅"
         Me.MyBtn居宅.TabIndex = 0
@@ -47,7 +47,7 @@ Partial Class f2アセスメント_一覧表示
         'MyBtn予防
         '
         Me.MyBtn予防._My文字列 = "予防"
-        Me.MyBtn予防.Location = New System.Drawing.Point(95, 8)
+        Me.MyBtn予防.Location = New System.Drawing.Point(95, 38)
         Me.MyBtn予防.Size = New System.Drawing.Size(80, 26)
         Me.MyBtn予防.Name = "MyBtn予防"
         Me.MyBtn予防.TabIndex = 1
@@ -56,7 +56,7 @@ Partial Class f2アセスメント_一覧表示
         'Label担当者
         '
         Me.Label担当者.Text = "担当者"
-        Me.Label担当者.Location = New System.Drawing.Point(185, 13)
+        Me.Label担当者.Location = New System.Drawing.Point(185, 43)
         Me.Label担当者.Size = New System.Drawing.Size(50, 18)
         Me.Label担当者.Name = "Label担当者"
         Me.Label担当者.TabIndex = 2
@@ -65,7 +65,7 @@ Partial Class f2アセスメント_一覧表示
         'cmb担当者
         '
         Me.cmb担当者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb担当者.Location = New System.Drawing.Point(240, 10)
+        Me.cmb担当者.Location = New System.Drawing.Point(240, 40)
         Me.cmb担当者.Size = New System.Drawing.Size(150, 20)
         Me.cmb担当者.Name = "cmb担当者"
         Me.cmb担当者.TabIndex = 3
@@ -74,7 +74,7 @@ Partial Class f2アセスメント_一覧表示
         'Label対象年月
         '
         Me.Label対象年月.Text = "対象年月"
-        Me.Label対象年月.Location = New System.Drawing.Point(400, 13)
+        Me.Label対象年月.Location = New System.Drawing.Point(400, 43)
         Me.Label対象年月.Size = New System.Drawing.Size(60, 18)
         Me.Label対象年月.Name = "Label対象年月"
         Me.Label対象年月.TabIndex = 4
@@ -83,7 +83,7 @@ Partial Class f2アセスメント_一覧表示
         'cmb対象年月
         '
         Me.cmb対象年月.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb対象年月.Location = New System.Drawing.Point(465, 10)
+        Me.cmb対象年月.Location = New System.Drawing.Point(465, 40)
         Me.cmb対象年月.Size = New System.Drawing.Size(130, 20)
         Me.cmb対象年月.Name = "cmb対象年月"
         Me.cmb対象年月.TabIndex = 5
@@ -92,7 +92,7 @@ Partial Class f2アセスメント_一覧表示
         'chk無効
         '
         Me.chk無効.Text = "無効も表示"
-        Me.chk無効.Location = New System.Drawing.Point(605, 12)
+        Me.chk無効.Location = New System.Drawing.Point(605, 42)
         Me.chk無効.Size = New System.Drawing.Size(90, 18)
         Me.chk無効.Name = "chk無効"
         Me.chk無効.TabIndex = 6
@@ -101,7 +101,7 @@ Partial Class f2アセスメント_一覧表示
         'lbl表示件数
         '
         Me.lbl表示件数.Text = ""
-        Me.lbl表示件数.Location = New System.Drawing.Point(700, 13)
+        Me.lbl表示件数.Location = New System.Drawing.Point(700, 43)
         Me.lbl表示件数.Size = New System.Drawing.Size(120, 18)
         Me.lbl表示件数.Name = "lbl表示件数"
         Me.lbl表示件数.TabIndex = 7
@@ -109,7 +109,7 @@ Partial Class f2アセスメント_一覧表示
         '
         'MySelectYomi1
         '
-        Me.MySelectYomi1.Location = New System.Drawing.Point(10, 40)
+        Me.MySelectYomi1.Location = New System.Drawing.Point(10, 70)
         Me.MySelectYomi1.Size = New System.Drawing.Size(30, 520)
         Me.MySelectYomi1.Name = "MySelectYomi1"
         Me.MySelectYomi1.TabIndex = 8
@@ -118,7 +118,7 @@ Partial Class f2アセスメント_一覧表示
         '標準アセスメント
         '
         Me.標準アセスメント.Text = "標準アセスメント"
-        Me.標準アセスメント.Location = New System.Drawing.Point(359, 45)
+        Me.標準アセスメント.Location = New System.Drawing.Point(359, 75)
         Me.標準アセスメント.Size = New System.Drawing.Size(100, 18)
         Me.標準アセスメント.Name = "標準アセスメント"
         Me.標準アセスメント.TabIndex = 9
@@ -127,7 +127,7 @@ Partial Class f2アセスメント_一覧表示
         'ガイドライン
         '
         Me.ガイドライン.Text = "ガイドライン"
-        Me.ガイドライン.Location = New System.Drawing.Point(459, 45)
+        Me.ガイドライン.Location = New System.Drawing.Point(459, 75)
         Me.ガイドライン.Size = New System.Drawing.Size(100, 18)
         Me.ガイドライン.Name = "ガイドライン"
         Me.ガイドライン.TabIndex = 10
@@ -136,7 +136,7 @@ Partial Class f2アセスメント_一覧表示
         '包括的自立支援
         '
         Me.包括的自立支援.Text = "包括的自立支援"
-        Me.包括的自立支援.Location = New System.Drawing.Point(659, 45)
+        Me.包括的自立支援.Location = New System.Drawing.Point(659, 75)
         Me.包括的自立支援.Size = New System.Drawing.Size(100, 18)
         Me.包括的自立支援.Name = "包括的自立支援"
         Me.包括的自立支援.TabIndex = 11
@@ -144,7 +144,7 @@ Partial Class f2アセスメント_一覧表示
         '
         'My一覧SelectList1
         '
-        Me.My一覧SelectList1.Location = New System.Drawing.Point(45, 65)
+        Me.My一覧SelectList1.Location = New System.Drawing.Point(45, 95)
         Me.My一覧SelectList1.Size = New System.Drawing.Size(850, 495)
         Me.My一覧SelectList1.Name = "My一覧SelectList1"
         Me.My一覧SelectList1.TabIndex = 12
@@ -153,7 +153,7 @@ Partial Class f2アセスメント_一覧表示
         'btn簡易アセスメント
         '
         Me.btn簡易アセスメント.Text = "標準アセスメント印刷"
-        Me.btn簡易アセスメント.Location = New System.Drawing.Point(45, 570)
+        Me.btn簡易アセスメント.Location = New System.Drawing.Point(45, 600)
         Me.btn簡易アセスメント.Size = New System.Drawing.Size(150, 28)
         Me.btn簡易アセスメント.Name = "btn簡易アセスメント"
         Me.btn簡易アセスメント.TabIndex = 13
@@ -162,7 +162,7 @@ Partial Class f2アセスメント_一覧表示
         'btnガイドライン
         '
         Me.btnガイドライン.Text = "ガイドライン印刷"
-        Me.btnガイドライン.Location = New System.Drawing.Point(200, 570)
+        Me.btnガイドライン.Location = New System.Drawing.Point(200, 600)
         Me.btnガイドライン.Size = New System.Drawing.Size(150, 28)
         Me.btnガイドライン.Name = "btnガイドライン"
         Me.btnガイドライン.TabIndex = 14
@@ -171,7 +171,7 @@ Partial Class f2アセスメント_一覧表示
         'btn包括的自立支援
         '
         Me.btn包括的自立支援.Text = "包括的自立支援印刷"
-        Me.btn包括的自立支援.Location = New System.Drawing.Point(355, 570)
+        Me.btn包括的自立支援.Location = New System.Drawing.Point(355, 600)
         Me.btn包括的自立支援.Size = New System.Drawing.Size(150, 28)
         Me.btn包括的自立支援.Name = "btn包括的自立支援"
         Me.btn包括的自立支援.TabIndex = 15

@@ -188,7 +188,7 @@ Partial Class fガイドライン01_フェースシート
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 0
@@ -197,7 +197,7 @@ Partial Class fガイドライン01_フェースシート
         'Label作成日
         '
         Me.Label作成日.Text = "アセスメント作成日"
-        Me.Label作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label作成日.Name = "Label作成日"
         Me.Label作成日.TabIndex = 1
@@ -206,7 +206,7 @@ Partial Class fガイドライン01_フェースシート
         'cmbアセスメント作成日
         '
         Me.cmbアセスメント作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmbアセスメント作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmbアセスメント作成日.Name = "cmbアセスメント作成日"
         Me.cmbアセスメント作成日.TabIndex = 2
@@ -215,7 +215,7 @@ Partial Class fガイドライン01_フェースシート
         'Label認定調査
         '
         Me.Label認定調査.Text = "認定調査実施日"
-        Me.Label認定調査.Location = New System.Drawing.Point(520, 35)
+        Me.Label認定調査.Location = New System.Drawing.Point(520, 68)
         Me.Label認定調査.Size = New System.Drawing.Size(100, 18)
         Me.Label認定調査.Name = "Label認定調査"
         Me.Label認定調査.TabIndex = 3
@@ -224,7 +224,7 @@ Partial Class fガイドライン01_フェースシート
         'cmb認定調査実施日
         '
         Me.cmb認定調査実施日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb認定調査実施日.Location = New System.Drawing.Point(625, 32)
+        Me.cmb認定調査実施日.Location = New System.Drawing.Point(625, 65)
         Me.cmb認定調査実施日.Size = New System.Drawing.Size(180, 20)
         Me.cmb認定調査実施日.Name = "cmb認定調査実施日"
         Me.cmb認定調査実施日.TabIndex = 4
@@ -234,7 +234,7 @@ Partial Class fガイドライン01_フェースシート
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(815, 5)
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.TabIndex = 5
@@ -244,7 +244,7 @@ Partial Class fガイドライン01_フェースシート
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(880, 5)
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.TabIndex = 6
@@ -254,7 +254,7 @@ Partial Class fガイドライン01_フェースシート
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(815, 32)
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.TabIndex = 7
@@ -264,7 +264,7 @@ Partial Class fガイドライン01_フェースシート
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(880, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.TabIndex = 8
@@ -272,7 +272,7 @@ Partial Class fガイドライン01_フェースシート
         '
         'Myガイドラインボタン1
         '
-        Me.Myガイドラインボタン1.Location = New System.Drawing.Point(10, 70)
+        Me.Myガイドラインボタン1.Location = New System.Drawing.Point(10, 108)
         Me.Myガイドラインボタン1.Size = New System.Drawing.Size(940, 25)
         Me.Myガイドラインボタン1.Name = "Myガイドラインボタン1"
         Me.Myガイドラインボタン1.TabIndex = 9
@@ -281,7 +281,7 @@ Partial Class fガイドライン01_フェースシート
         'NamePanel
         '
         Me.NamePanel.Text = ""
-        Me.NamePanel.Location = New System.Drawing.Point(10, 100)
+        Me.NamePanel.Location = New System.Drawing.Point(10, 138)
         Me.NamePanel.Size = New System.Drawing.Size(200, 18)
         Me.NamePanel.Name = "NamePanel"
         Me.NamePanel.TabIndex = 10
@@ -290,7 +290,7 @@ Partial Class fガイドライン01_フェースシート
         'NameKanaPanel
         '
         Me.NameKanaPanel.Text = ""
-        Me.NameKanaPanel.Location = New System.Drawing.Point(215, 100)
+        Me.NameKanaPanel.Location = New System.Drawing.Point(215, 138)
         Me.NameKanaPanel.Size = New System.Drawing.Size(200, 18)
         Me.NameKanaPanel.Name = "NameKanaPanel"
         Me.NameKanaPanel.TabIndex = 11
@@ -299,7 +299,7 @@ Partial Class fガイドライン01_フェースシート
         'lbl_本人年齢
         '
         Me.lbl_本人年齢.Text = "  歳"
-        Me.lbl_本人年齢.Location = New System.Drawing.Point(420, 100)
+        Me.lbl_本人年齢.Location = New System.Drawing.Point(420, 138)
         Me.lbl_本人年齢.Size = New System.Drawing.Size(60, 18)
         Me.lbl_本人年齢.Name = "lbl_本人年齢"
         Me.lbl_本人年齢.TabIndex = 12
@@ -308,7 +308,7 @@ Partial Class fガイドライン01_フェースシート
         'lbl_連絡先年齢
         '
         Me.lbl_連絡先年齢.Text = "  歳"
-        Me.lbl_連絡先年齢.Location = New System.Drawing.Point(485, 100)
+        Me.lbl_連絡先年齢.Location = New System.Drawing.Point(485, 138)
         Me.lbl_連絡先年齢.Size = New System.Drawing.Size(60, 18)
         Me.lbl_連絡先年齢.Name = "lbl_連絡先年齢"
         Me.lbl_連絡先年齢.TabIndex = 13
@@ -317,7 +317,7 @@ Partial Class fガイドライン01_フェースシート
         'lbl_相談者年齢
         '
         Me.lbl_相談者年齢.Text = "  歳"
-        Me.lbl_相談者年齢.Location = New System.Drawing.Point(550, 100)
+        Me.lbl_相談者年齢.Location = New System.Drawing.Point(550, 133)
         Me.lbl_相談者年齢.Size = New System.Drawing.Size(60, 18)
         Me.lbl_相談者年齢.Name = "lbl_相談者年齢"
         Me.lbl_相談者年齢.TabIndex = 14
@@ -326,7 +326,7 @@ Partial Class fガイドライン01_フェースシート
         'btn現在情報取得
         '
         Me.btn現在情報取得.Text = "現在情報取得"
-        Me.btn現在情報取得.Location = New System.Drawing.Point(10, 122)
+        Me.btn現在情報取得.Location = New System.Drawing.Point(10, 160)
         Me.btn現在情報取得.Size = New System.Drawing.Size(110, 24)
         Me.btn現在情報取得.Name = "btn現在情報取得"
         Me.btn現在情報取得.TabIndex = 15
@@ -335,7 +335,7 @@ Partial Class fガイドライン01_フェースシート
         'btn連絡先1_連絡先
         '
         Me.btn連絡先1_連絡先.Text = "連絡先1→連絡先"
-        Me.btn連絡先1_連絡先.Location = New System.Drawing.Point(125, 122)
+        Me.btn連絡先1_連絡先.Location = New System.Drawing.Point(125, 160)
         Me.btn連絡先1_連絡先.Size = New System.Drawing.Size(130, 24)
         Me.btn連絡先1_連絡先.Name = "btn連絡先1_連絡先"
         Me.btn連絡先1_連絡先.TabIndex = 16
@@ -344,7 +344,7 @@ Partial Class fガイドライン01_フェースシート
         'btn連絡先2_連絡先
         '
         Me.btn連絡先2_連絡先.Text = "連絡先2→連絡先"
-        Me.btn連絡先2_連絡先.Location = New System.Drawing.Point(260, 122)
+        Me.btn連絡先2_連絡先.Location = New System.Drawing.Point(260, 160)
         Me.btn連絡先2_連絡先.Size = New System.Drawing.Size(130, 24)
         Me.btn連絡先2_連絡先.Name = "btn連絡先2_連絡先"
         Me.btn連絡先2_連絡先.TabIndex = 17
@@ -353,7 +353,7 @@ Partial Class fガイドライン01_フェースシート
         'btn連絡先1_相談者
         '
         Me.btn連絡先1_相談者.Text = "連絡先1→相談者"
-        Me.btn連絡先1_相談者.Location = New System.Drawing.Point(395, 122)
+        Me.btn連絡先1_相談者.Location = New System.Drawing.Point(395, 160)
         Me.btn連絡先1_相談者.Size = New System.Drawing.Size(130, 24)
         Me.btn連絡先1_相談者.Name = "btn連絡先1_相談者"
         Me.btn連絡先1_相談者.TabIndex = 18
@@ -362,7 +362,7 @@ Partial Class fガイドライン01_フェースシート
         'btn連絡先2_相談者
         '
         Me.btn連絡先2_相談者.Text = "連絡先2→相談者"
-        Me.btn連絡先2_相談者.Location = New System.Drawing.Point(530, 122)
+        Me.btn連絡先2_相談者.Location = New System.Drawing.Point(530, 160)
         Me.btn連絡先2_相談者.Size = New System.Drawing.Size(130, 24)
         Me.btn連絡先2_相談者.Name = "btn連絡先2_相談者"
         Me.btn連絡先2_相談者.TabIndex = 19
@@ -372,8 +372,8 @@ Partial Class fガイドライン01_フェースシート
         '
         Me.Panel項目.AutoScroll = True
         Me.Panel項目.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel項目.Location = New System.Drawing.Point(10, 152)
-        Me.Panel項目.Size = New System.Drawing.Size(940, 500)
+        Me.Panel項目.Location = New System.Drawing.Point(10, 190)
+        Me.Panel項目.Size = New System.Drawing.Size(940, 470)
         Me.Panel項目.Name = "Panel項目"
         Me.Panel項目.TabIndex = 20
         Me.Controls.Add(Me.Panel項目)

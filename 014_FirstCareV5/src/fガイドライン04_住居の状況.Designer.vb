@@ -108,7 +108,7 @@ Partial Class fガイドライン04_住居の状況
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 0
@@ -117,7 +117,7 @@ Partial Class fガイドライン04_住居の状況
         'Label作成日
         '
         Me.Label作成日.Text = "アセスメント作成日"
-        Me.Label作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label作成日.Name = "Label作成日"
         Me.Label作成日.TabIndex = 1
@@ -126,7 +126,7 @@ Partial Class fガイドライン04_住居の状況
         'cmbアセスメント作成日
         '
         Me.cmbアセスメント作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmbアセスメント作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmbアセスメント作成日.Name = "cmbアセスメント作成日"
         Me.cmbアセスメント作成日.TabIndex = 2
@@ -135,7 +135,7 @@ Partial Class fガイドライン04_住居の状況
         'Label認定調査
         '
         Me.Label認定調査.Text = "認定調査実施日"
-        Me.Label認定調査.Location = New System.Drawing.Point(520, 35)
+        Me.Label認定調査.Location = New System.Drawing.Point(520, 68)
         Me.Label認定調査.Size = New System.Drawing.Size(100, 18)
         Me.Label認定調査.Name = "Label認定調査"
         Me.Label認定調査.TabIndex = 3
@@ -144,7 +144,7 @@ Partial Class fガイドライン04_住居の状況
         'cmb認定調査実施日
         '
         Me.cmb認定調査実施日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb認定調査実施日.Location = New System.Drawing.Point(625, 32)
+        Me.cmb認定調査実施日.Location = New System.Drawing.Point(625, 65)
         Me.cmb認定調査実施日.Size = New System.Drawing.Size(180, 20)
         Me.cmb認定調査実施日.Name = "cmb認定調査実施日"
         Me.cmb認定調査実施日.TabIndex = 4
@@ -154,7 +154,7 @@ Partial Class fガイドライン04_住居の状況
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(815, 5)
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.TabIndex = 5
@@ -164,7 +164,7 @@ Partial Class fガイドライン04_住居の状況
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(880, 5)
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.TabIndex = 6
@@ -174,7 +174,7 @@ Partial Class fガイドライン04_住居の状況
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(815, 32)
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.TabIndex = 7
@@ -184,7 +184,7 @@ Partial Class fガイドライン04_住居の状況
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(880, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.TabIndex = 8
@@ -192,7 +192,7 @@ Partial Class fガイドライン04_住居の状況
         '
         'Myガイドラインボタン1
         '
-        Me.Myガイドラインボタン1.Location = New System.Drawing.Point(10, 70)
+        Me.Myガイドラインボタン1.Location = New System.Drawing.Point(10, 108)
         Me.Myガイドラインボタン1.Size = New System.Drawing.Size(940, 25)
         Me.Myガイドラインボタン1.Name = "Myガイドラインボタン1"
         Me.Myガイドラインボタン1.TabIndex = 9
@@ -202,7 +202,7 @@ Partial Class fガイドライン04_住居の状況
         '
         Me.Panel項目.AutoScroll = True
         Me.Panel項目.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel項目.Location = New System.Drawing.Point(10, 105)
+        Me.Panel項目.Location = New System.Drawing.Point(10, 143)
         Me.Panel項目.Size = New System.Drawing.Size(940, 500)
         Me.Panel項目.Name = "Panel項目"
         Me.Panel項目.TabIndex = 10

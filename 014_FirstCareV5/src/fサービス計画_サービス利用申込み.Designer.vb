@@ -266,7 +266,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 0
@@ -275,7 +275,7 @@ Partial Class fサービス計画_サービス利用申込み
         'Label申込作成日
         '
         Me.Label申込作成日.Text = "申込作成日"
-        Me.Label申込作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label申込作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label申込作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label申込作成日.Name = "Label申込作成日"
         Me.Label申込作成日.TabIndex = 1
@@ -284,7 +284,7 @@ Partial Class fサービス計画_サービス利用申込み
         'cmb申込作成日
         '
         Me.cmb申込作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb申込作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmb申込作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb申込作成日.Size = New System.Drawing.Size(300, 20)
         Me.cmb申込作成日.Name = "cmb申込作成日"
         Me.cmb申込作成日.TabIndex = 2
@@ -294,7 +294,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(935, 5)
+        Me.btn新規.Location = New System.Drawing.Point(935, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.TabIndex = 3
@@ -304,7 +304,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(1000, 5)
+        Me.btn保存.Location = New System.Drawing.Point(1000, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.TabIndex = 4
@@ -314,7 +314,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(935, 32)
+        Me.btn削除.Location = New System.Drawing.Point(935, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.TabIndex = 5
@@ -324,7 +324,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(1000, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(1000, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.TabIndex = 6
@@ -334,7 +334,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl訪問介護.Text = "訪問介護"
         Me.lbl訪問介護.ForeColor = System.Drawing.Color.Gray
-        Me.lbl訪問介護.Location = New System.Drawing.Point(10, 72)
+        Me.lbl訪問介護.Location = New System.Drawing.Point(10, 108)
         Me.lbl訪問介護.Size = New System.Drawing.Size(78, 18)
         Me.lbl訪問介護.Name = "lbl訪問介護"
         Me.lbl訪問介護.TabIndex = 7
@@ -344,7 +344,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl訪問入浴介護.Text = "訪問入浴"
         Me.lbl訪問入浴介護.ForeColor = System.Drawing.Color.Gray
-        Me.lbl訪問入浴介護.Location = New System.Drawing.Point(90, 72)
+        Me.lbl訪問入浴介護.Location = New System.Drawing.Point(90, 108)
         Me.lbl訪問入浴介護.Size = New System.Drawing.Size(78, 18)
         Me.lbl訪問入浴介護.Name = "lbl訪問入浴介護"
         Me.lbl訪問入浴介護.TabIndex = 8
@@ -354,7 +354,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl訪問看護.Text = "訪問看護"
         Me.lbl訪問看護.ForeColor = System.Drawing.Color.Gray
-        Me.lbl訪問看護.Location = New System.Drawing.Point(170, 72)
+        Me.lbl訪問看護.Location = New System.Drawing.Point(170, 108)
         Me.lbl訪問看護.Size = New System.Drawing.Size(78, 18)
         Me.lbl訪問看護.Name = "lbl訪問看護"
         Me.lbl訪問看護.TabIndex = 9
@@ -364,7 +364,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl訪問リハビリ.Text = "訪問リハ"
         Me.lbl訪問リハビリ.ForeColor = System.Drawing.Color.Gray
-        Me.lbl訪問リハビリ.Location = New System.Drawing.Point(250, 72)
+        Me.lbl訪問リハビリ.Location = New System.Drawing.Point(250, 108)
         Me.lbl訪問リハビリ.Size = New System.Drawing.Size(78, 18)
         Me.lbl訪問リハビリ.Name = "lbl訪問リハビリ"
         Me.lbl訪問リハビリ.TabIndex = 10
@@ -374,7 +374,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl通所介護.Text = "通所介護"
         Me.lbl通所介護.ForeColor = System.Drawing.Color.Gray
-        Me.lbl通所介護.Location = New System.Drawing.Point(330, 72)
+        Me.lbl通所介護.Location = New System.Drawing.Point(330, 108)
         Me.lbl通所介護.Size = New System.Drawing.Size(78, 18)
         Me.lbl通所介護.Name = "lbl通所介護"
         Me.lbl通所介護.TabIndex = 11
@@ -384,7 +384,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl通所リハビリ.Text = "通所リハ"
         Me.lbl通所リハビリ.ForeColor = System.Drawing.Color.Gray
-        Me.lbl通所リハビリ.Location = New System.Drawing.Point(410, 72)
+        Me.lbl通所リハビリ.Location = New System.Drawing.Point(410, 108)
         Me.lbl通所リハビリ.Size = New System.Drawing.Size(78, 18)
         Me.lbl通所リハビリ.Name = "lbl通所リハビリ"
         Me.lbl通所リハビリ.TabIndex = 12
@@ -394,7 +394,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl福祉用具.Text = "福祉用具"
         Me.lbl福祉用具.ForeColor = System.Drawing.Color.Gray
-        Me.lbl福祉用具.Location = New System.Drawing.Point(490, 72)
+        Me.lbl福祉用具.Location = New System.Drawing.Point(490, 108)
         Me.lbl福祉用具.Size = New System.Drawing.Size(78, 18)
         Me.lbl福祉用具.Name = "lbl福祉用具"
         Me.lbl福祉用具.TabIndex = 13
@@ -404,7 +404,7 @@ Partial Class fサービス計画_サービス利用申込み
         '
         Me.lbl短期入所.Text = "短期入所"
         Me.lbl短期入所.ForeColor = System.Drawing.Color.Gray
-        Me.lbl短期入所.Location = New System.Drawing.Point(570, 72)
+        Me.lbl短期入所.Location = New System.Drawing.Point(570, 105)
         Me.lbl短期入所.Size = New System.Drawing.Size(78, 18)
         Me.lbl短期入所.Name = "lbl短期入所"
         Me.lbl短期入所.TabIndex = 14
@@ -413,7 +413,7 @@ Partial Class fサービス計画_サービス利用申込み
         'Panelスクロール
         '
         Me.Panelスクロール.AutoScroll = True
-        Me.Panelスクロール.Location = New System.Drawing.Point(10, 95)
+        Me.Panelスクロール.Location = New System.Drawing.Point(10, 131)
         Me.Panelスクロール.Size = New System.Drawing.Size(1050, 520)
         Me.Panelスクロール.Name = "Panelスクロール"
         Me.Panelスクロール.TabIndex = 15

@@ -50,7 +50,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'MyBtn居宅
         '
         Me.MyBtn居宅._My文字列 = "居宅"
-        Me.MyBtn居宅.Location = New System.Drawing.Point(10, 8)
+        Me.MyBtn居宅.Location = New System.Drawing.Point(10, 38)
         Me.MyBtn居宅.Size = New System.Drawing.Size(80, 26)
         Me.MyBtn居宅.Name = "MyBtn居宅"
         Me.MyBtn居宅.TabIndex = 0
@@ -59,7 +59,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'MyBtn予防
         '
         Me.MyBtn予防._My文字列 = "予防"
-        Me.MyBtn予防.Location = New System.Drawing.Point(95, 8)
+        Me.MyBtn予防.Location = New System.Drawing.Point(95, 38)
         Me.MyBtn予防.Size = New System.Drawing.Size(80, 26)
         Me.MyBtn予防.Name = "MyBtn予防"
         Me.MyBtn予防.TabIndex = 1
@@ -68,7 +68,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'Label対象年月
         '
         Me.Label対象年月.Text = "対象年月"
-        Me.Label対象年月.Location = New System.Drawing.Point(185, 13)
+        Me.Label対象年月.Location = New System.Drawing.Point(185, 43)
         Me.Label対象年月.Size = New System.Drawing.Size(60, 18)
         Me.Label対象年月.Name = "Label対象年月"
         Me.Label対象年月.TabIndex = 2
@@ -77,7 +77,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'cmb対象年月
         '
         Me.cmb対象年月.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb対象年月.Location = New System.Drawing.Point(250, 10)
+        Me.cmb対象年月.Location = New System.Drawing.Point(250, 40)
         Me.cmb対象年月.Size = New System.Drawing.Size(130, 20)
         Me.cmb対象年月.Name = "cmb対象年月"
         Me.cmb対象年月.TabIndex = 3
@@ -86,7 +86,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'chk無効
         '
         Me.chk無効.Text = "無効も表示"
-        Me.chk無効.Location = New System.Drawing.Point(390, 12)
+        Me.chk無効.Location = New System.Drawing.Point(390, 42)
         Me.chk無効.Size = New System.Drawing.Size(90, 18)
         Me.chk無効.Name = "chk無効"
         Me.chk無効.TabIndex = 4
@@ -95,7 +95,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'lbl表示件数
         '
         Me.lbl表示件数.Text = ""
-        Me.lbl表示件数.Location = New System.Drawing.Point(490, 13)
+        Me.lbl表示件数.Location = New System.Drawing.Point(490, 43)
         Me.lbl表示件数.Size = New System.Drawing.Size(120, 18)
         Me.lbl表示件数.Name = "lbl表示件数"
         Me.lbl表示件数.TabIndex = 5
@@ -104,7 +104,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn訪問介護11
         '
         Me.btn訪問介護11._My文字列 = "訪問介護"
-        Me.btn訪問介護11.Location = New System.Drawing.Point(10, 40)
+        Me.btn訪問介護11.Location = New System.Drawing.Point(10, 70)
         Me.btn訪問介護11.Size = New System.Drawing.Size(82, 26)
         Me.btn訪問介護11.Name = "btn訪問介護11"
         Me.btn訪問介護11.TabIndex = 6
@@ -113,7 +113,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn訪問入浴12
         '
         Me.btn訪問入浴12._My文字列 = "訪問入浴"
-        Me.btn訪問入浴12.Location = New System.Drawing.Point(95, 40)
+        Me.btn訪問入浴12.Location = New System.Drawing.Point(95, 70)
         Me.btn訪問入浴12.Size = New System.Drawing.Size(82, 26)
         Me.btn訪問入浴12.Name = "btn訪問入浴12"
         Me.btn訪問入浴12.TabIndex = 7
@@ -122,7 +122,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn訪問看護13
         '
         Me.btn訪問看護13._My文字列 = "訪問看護"
-        Me.btn訪問看護13.Location = New System.Drawing.Point(180, 40)
+        Me.btn訪問看護13.Location = New System.Drawing.Point(180, 70)
         Me.btn訪問看護13.Size = New System.Drawing.Size(82, 26)
         Me.btn訪問看護13.Name = "btn訪問看護13"
         Me.btn訪問看護13.TabIndex = 8
@@ -131,7 +131,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn訪問リハ14
         '
         Me.btn訪問リハ14._My文字列 = "訪問リハ"
-        Me.btn訪問リハ14.Location = New System.Drawing.Point(265, 40)
+        Me.btn訪問リハ14.Location = New System.Drawing.Point(265, 70)
         Me.btn訪問リハ14.Size = New System.Drawing.Size(82, 26)
         Me.btn訪問リハ14.Name = "btn訪問リハ14"
         Me.btn訪問リハ14.TabIndex = 9
@@ -140,7 +140,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn通所介護15
         '
         Me.btn通所介護15._My文字列 = "通所介護"
-        Me.btn通所介護15.Location = New System.Drawing.Point(350, 40)
+        Me.btn通所介護15.Location = New System.Drawing.Point(350, 70)
         Me.btn通所介護15.Size = New System.Drawing.Size(82, 26)
         Me.btn通所介護15.Name = "btn通所介護15"
         Me.btn通所介護15.TabIndex = 10
@@ -149,7 +149,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn通所リハ16
         '
         Me.btn通所リハ16._My文字列 = "通所リハ"
-        Me.btn通所リハ16.Location = New System.Drawing.Point(435, 40)
+        Me.btn通所リハ16.Location = New System.Drawing.Point(435, 70)
         Me.btn通所リハ16.Size = New System.Drawing.Size(82, 26)
         Me.btn通所リハ16.Name = "btn通所リハ16"
         Me.btn通所リハ16.TabIndex = 11
@@ -158,7 +158,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn福祉用具17
         '
         Me.btn福祉用具17._My文字列 = "福祉用具"
-        Me.btn福祉用具17.Location = New System.Drawing.Point(520, 40)
+        Me.btn福祉用具17.Location = New System.Drawing.Point(520, 70)
         Me.btn福祉用具17.Size = New System.Drawing.Size(82, 26)
         Me.btn福祉用具17.Name = "btn福祉用具17"
         Me.btn福祉用具17.TabIndex = 12
@@ -167,7 +167,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn療養管理31
         '
         Me.btn療養管理31._My文字列 = "療養管理"
-        Me.btn療養管理31.Location = New System.Drawing.Point(605, 40)
+        Me.btn療養管理31.Location = New System.Drawing.Point(605, 70)
         Me.btn療養管理31.Size = New System.Drawing.Size(82, 26)
         Me.btn療養管理31.Name = "btn療養管理31"
         Me.btn療養管理31.TabIndex = 13
@@ -176,7 +176,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn認知通所72
         '
         Me.btn認知通所72._My文字列 = "認知通所"
-        Me.btn認知通所72.Location = New System.Drawing.Point(690, 40)
+        Me.btn認知通所72.Location = New System.Drawing.Point(690, 70)
         Me.btn認知通所72.Size = New System.Drawing.Size(82, 26)
         Me.btn認知通所72.Name = "btn認知通所72"
         Me.btn認知通所72.TabIndex = 14
@@ -185,7 +185,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn夜間訪問71
         '
         Me.btn夜間訪問71._My文字列 = "夜間訪問"
-        Me.btn夜間訪問71.Location = New System.Drawing.Point(775, 40)
+        Me.btn夜間訪問71.Location = New System.Drawing.Point(775, 70)
         Me.btn夜間訪問71.Size = New System.Drawing.Size(82, 26)
         Me.btn夜間訪問71.Name = "btn夜間訪問71"
         Me.btn夜間訪問71.TabIndex = 15
@@ -193,7 +193,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '
         'MySelectYomi1
         '
-        Me.MySelectYomi1.Location = New System.Drawing.Point(10, 75)
+        Me.MySelectYomi1.Location = New System.Drawing.Point(10, 105)
         Me.MySelectYomi1.Size = New System.Drawing.Size(30, 490)
         Me.MySelectYomi1.Name = "MySelectYomi1"
         Me.MySelectYomi1.TabIndex = 16
@@ -202,7 +202,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '提供サービス計画
         '
         Me.提供サービス計画.Text = "提供サービス計画"
-        Me.提供サービス計画.Location = New System.Drawing.Point(460, 80)
+        Me.提供サービス計画.Location = New System.Drawing.Point(460, 110)
         Me.提供サービス計画.Size = New System.Drawing.Size(120, 18)
         Me.提供サービス計画.Name = "提供サービス計画"
         Me.提供サービス計画.TabIndex = 17
@@ -211,7 +211,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '提供サービス報告
         '
         Me.提供サービス報告.Text = "提供サービス報告"
-        Me.提供サービス報告.Location = New System.Drawing.Point(595, 80)
+        Me.提供サービス報告.Location = New System.Drawing.Point(595, 110)
         Me.提供サービス報告.Size = New System.Drawing.Size(120, 18)
         Me.提供サービス報告.Name = "提供サービス報告"
         Me.提供サービス報告.TabIndex = 18
@@ -221,7 +221,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '
         Me.訪問看護_指示書.Text = "指示書_開始"
         Me.訪問看護_指示書.Visible = False
-        Me.訪問看護_指示書.Location = New System.Drawing.Point(445, 80)
+        Me.訪問看護_指示書.Location = New System.Drawing.Point(445, 110)
         Me.訪問看護_指示書.Size = New System.Drawing.Size(75, 18)
         Me.訪問看護_指示書.Name = "訪問看護_指示書"
         Me.訪問看護_指示書.TabIndex = 19
@@ -231,7 +231,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '
         Me.訪問看護_指示書_終了.Text = "指示書_終了"
         Me.訪問看護_指示書_終了.Visible = False
-        Me.訪問看護_指示書_終了.Location = New System.Drawing.Point(525, 80)
+        Me.訪問看護_指示書_終了.Location = New System.Drawing.Point(525, 110)
         Me.訪問看護_指示書_終了.Size = New System.Drawing.Size(75, 18)
         Me.訪問看護_指示書_終了.Name = "訪問看護_指示書_終了"
         Me.訪問看護_指示書_終了.TabIndex = 20
@@ -241,7 +241,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '
         Me.訪問看護_情報提供書.Text = "情報提供書"
         Me.訪問看護_情報提供書.Visible = False
-        Me.訪問看護_情報提供書.Location = New System.Drawing.Point(730, 80)
+        Me.訪問看護_情報提供書.Location = New System.Drawing.Point(730, 110)
         Me.訪問看護_情報提供書.Size = New System.Drawing.Size(90, 18)
         Me.訪問看護_情報提供書.Name = "訪問看護_情報提供書"
         Me.訪問看護_情報提供書.TabIndex = 21
@@ -251,7 +251,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '
         Me.機能訓練計画書加算Ⅰ.Text = "機能訓練加算Ⅰ"
         Me.機能訓練計画書加算Ⅰ.Visible = False
-        Me.機能訓練計画書加算Ⅰ.Location = New System.Drawing.Point(580, 80)
+        Me.機能訓練計画書加算Ⅰ.Location = New System.Drawing.Point(580, 110)
         Me.機能訓練計画書加算Ⅰ.Size = New System.Drawing.Size(100, 18)
         Me.機能訓練計画書加算Ⅰ.Name = "機能訓練計画書加算Ⅰ"
         Me.機能訓練計画書加算Ⅰ.TabIndex = 22
@@ -261,7 +261,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '
         Me.機能訓練計画書加算Ⅱ.Text = "機能訓練加算Ⅱ"
         Me.機能訓練計画書加算Ⅱ.Visible = False
-        Me.機能訓練計画書加算Ⅱ.Location = New System.Drawing.Point(715, 80)
+        Me.機能訓練計画書加算Ⅱ.Location = New System.Drawing.Point(715, 110)
         Me.機能訓練計画書加算Ⅱ.Size = New System.Drawing.Size(100, 18)
         Me.機能訓練計画書加算Ⅱ.Name = "機能訓練計画書加算Ⅱ"
         Me.機能訓練計画書加算Ⅱ.TabIndex = 23
@@ -270,7 +270,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '提供経過記録
         '
         Me.提供経過記録.Text = "提供経過記録"
-        Me.提供経過記録.Location = New System.Drawing.Point(820, 80)
+        Me.提供経過記録.Location = New System.Drawing.Point(820, 110)
         Me.提供経過記録.Size = New System.Drawing.Size(90, 18)
         Me.提供経過記録.Name = "提供経過記録"
         Me.提供経過記録.TabIndex = 24
@@ -278,7 +278,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         '
         'My一覧SelectList1
         '
-        Me.My一覧SelectList1.Location = New System.Drawing.Point(45, 100)
+        Me.My一覧SelectList1.Location = New System.Drawing.Point(45, 130)
         Me.My一覧SelectList1.Size = New System.Drawing.Size(900, 465)
         Me.My一覧SelectList1.Name = "My一覧SelectList1"
         Me.My一覧SelectList1.TabIndex = 25
@@ -287,7 +287,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn提供印刷
         '
         Me.btn提供印刷.Text = "計画書印刷"
-        Me.btn提供印刷.Location = New System.Drawing.Point(45, 575)
+        Me.btn提供印刷.Location = New System.Drawing.Point(45, 605)
         Me.btn提供印刷.Size = New System.Drawing.Size(150, 28)
         Me.btn提供印刷.Name = "btn提供印刷"
         Me.btn提供印刷.TabIndex = 26
@@ -296,7 +296,7 @@ Partial Class fサービス計画_提供サービス計画_一覧表示
         'btn帳票フォーマット出力
         '
         Me.btn帳票フォーマット出力.Text = "帳票フォーマット出力"
-        Me.btn帳票フォーマット出力.Location = New System.Drawing.Point(200, 575)
+        Me.btn帳票フォーマット出力.Location = New System.Drawing.Point(200, 605)
         Me.btn帳票フォーマット出力.Size = New System.Drawing.Size(150, 28)
         Me.btn帳票フォーマット出力.Name = "btn帳票フォーマット出力"
         Me.btn帳票フォーマット出力.TabIndex = 27

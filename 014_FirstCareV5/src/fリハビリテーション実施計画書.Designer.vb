@@ -24,7 +24,7 @@ Partial Class fリハビリテーション実施計画書
         'My利用者パネル1
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 4)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
         '
         'fリハビリテーション実施計画書

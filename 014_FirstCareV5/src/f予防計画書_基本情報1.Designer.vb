@@ -225,7 +225,7 @@ Partial Public Class f予防計画書_基本情報1
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 0
@@ -234,7 +234,7 @@ Partial Public Class f予防計画書_基本情報1
         'Label計画作成日
         '
         Me.Label計画作成日.Text = "計画作成日"
-        Me.Label計画作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label計画作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label計画作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label計画作成日.Name = "Label計画作成日"
         Me.Label計画作成日.TabIndex = 1
@@ -243,7 +243,7 @@ Partial Public Class f予防計画書_基本情報1
         'cmb計画作成日
         '
         Me.cmb計画作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.TabIndex = 2
@@ -253,7 +253,7 @@ Partial Public Class f予防計画書_基本情報1
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(815, 5)
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.TabIndex = 3
@@ -263,7 +263,7 @@ Partial Public Class f予防計画書_基本情報1
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(880, 5)
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.TabIndex = 4
@@ -273,7 +273,7 @@ Partial Public Class f予防計画書_基本情報1
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(815, 32)
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.TabIndex = 5
@@ -283,7 +283,7 @@ Partial Public Class f予防計画書_基本情報1
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(880, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.TabIndex = 6
@@ -291,8 +291,8 @@ Partial Public Class f予防計画書_基本情報1
         '
         'My予防_計画書PageButton1
         '
-        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(10, 70)
-        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(940, 25)
+        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
+        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(620, 42)
         Me.My予防_計画書PageButton1.Name = "My予防_計画書PageButton1"
         Me.My予防_計画書PageButton1.TabIndex = 7
         Me.Controls.Add(Me.My予防_計画書PageButton1)
@@ -301,7 +301,7 @@ Partial Public Class f予防計画書_基本情報1
         '
         Me.Panel項目.AutoScroll = True
         Me.Panel項目.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel項目.Location = New System.Drawing.Point(10, 105)
+        Me.Panel項目.Location = New System.Drawing.Point(10, 160)
         Me.Panel項目.Size = New System.Drawing.Size(940, 500)
         Me.Panel項目.Name = "Panel項目"
         Me.Panel項目.TabIndex = 8

@@ -104,7 +104,7 @@ Partial Class f予防計画書_基本情報2
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 0
@@ -113,7 +113,7 @@ Partial Class f予防計画書_基本情報2
         'Label計画作成日
         '
         Me.Label計画作成日.Text = "計画作成日"
-        Me.Label計画作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label計画作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label計画作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label計画作成日.Name = "Label計画作成日"
         Me.Label計画作成日.TabIndex = 1
@@ -122,7 +122,7 @@ Partial Class f予防計画書_基本情報2
         'cmb計画作成日
         '
         Me.cmb計画作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.TabIndex = 2
@@ -132,7 +132,7 @@ Partial Class f予防計画書_基本情報2
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(815, 5)
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.TabIndex = 3
@@ -142,7 +142,7 @@ Partial Class f予防計画書_基本情報2
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(880, 5)
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.TabIndex = 4
@@ -152,7 +152,7 @@ Partial Class f予防計画書_基本情報2
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(815, 32)
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.TabIndex = 5
@@ -162,7 +162,7 @@ Partial Class f予防計画書_基本情報2
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(880, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.TabIndex = 6
@@ -170,8 +170,8 @@ Partial Class f予防計画書_基本情報2
         '
         'My予防_計画書PageButton1
         '
-        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(10, 70)
-        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(940, 25)
+        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
+        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(620, 42)
         Me.My予防_計画書PageButton1.Name = "My予防_計画書PageButton1"
         Me.My予防_計画書PageButton1.TabIndex = 7
         Me.Controls.Add(Me.My予防_計画書PageButton1)
@@ -180,7 +180,7 @@ Partial Class f予防計画書_基本情報2
         '
         Me.Panel項目.AutoScroll = True
         Me.Panel項目.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel項目.Location = New System.Drawing.Point(10, 105)
+        Me.Panel項目.Location = New System.Drawing.Point(10, 160)
         Me.Panel項目.Size = New System.Drawing.Size(940, 500)
         Me.Panel項目.Name = "Panel項目"
         Me.Panel項目.TabIndex = 8

@@ -64,7 +64,7 @@ Partial Class f予防計画書_支援計画表
         'My利用者パネル1
         '
         Me.My利用者パネル1.TabIndex = 0
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.Controls.Add(Me.My利用者パネル1)
@@ -72,7 +72,7 @@ Partial Class f予防計画書_支援計画表
         'Label計画作成日
         '
         Me.Label計画作成日.Text = "計画作成日"
-        Me.Label計画作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label計画作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label計画作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label計画作成日.Name = "Label計画作成日"
         Me.Controls.Add(Me.Label計画作成日)
@@ -80,7 +80,7 @@ Partial Class f予防計画書_支援計画表
         'cmb計画作成日
         '
         Me.cmb計画作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.Controls.Add(Me.cmb計画作成日)
@@ -89,7 +89,7 @@ Partial Class f予防計画書_支援計画表
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(815, 5)
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.Controls.Add(Me.btn新規)
@@ -98,7 +98,7 @@ Partial Class f予防計画書_支援計画表
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(880, 5)
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.Controls.Add(Me.btn保存)
@@ -107,7 +107,7 @@ Partial Class f予防計画書_支援計画表
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(815, 32)
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.Controls.Add(Me.btn削除)
@@ -116,22 +116,22 @@ Partial Class f予防計画書_支援計画表
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(880, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.Controls.Add(Me.btn印刷)
         '
         'My予防_計画書PageButton1
         '
-        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(10, 70)
-        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(940, 25)
+        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
+        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(620, 42)
         Me.My予防_計画書PageButton1.Name = "My予防_計画書PageButton1"
         Me.Controls.Add(Me.My予防_計画書PageButton1)
         '
         'btn行追加
         '
         Me.btn行追加.Text = "行追加"
-        Me.btn行追加.Location = New System.Drawing.Point(10, 100)
+        Me.btn行追加.Location = New System.Drawing.Point(10, 155)
         Me.btn行追加.Size = New System.Drawing.Size(90, 24)
         Me.btn行追加.Name = "btn行追加"
         Me.Controls.Add(Me.btn行追加)
@@ -139,7 +139,7 @@ Partial Class f予防計画書_支援計画表
         'btn行削除
         '
         Me.btn行削除.Text = "行削除"
-        Me.btn行削除.Location = New System.Drawing.Point(105, 100)
+        Me.btn行削除.Location = New System.Drawing.Point(105, 155)
         Me.btn行削除.Size = New System.Drawing.Size(90, 24)
         Me.btn行削除.Name = "btn行削除"
         Me.Controls.Add(Me.btn行削除)
@@ -147,7 +147,7 @@ Partial Class f予防計画書_支援計画表
         'btn上移動
         '
         Me.btn上移動.Text = "上へ"
-        Me.btn上移動.Location = New System.Drawing.Point(200, 100)
+        Me.btn上移動.Location = New System.Drawing.Point(200, 155)
         Me.btn上移動.Size = New System.Drawing.Size(90, 24)
         Me.btn上移動.Name = "btn上移動"
         Me.Controls.Add(Me.btn上移動)
@@ -155,7 +155,7 @@ Partial Class f予防計画書_支援計画表
         'btn下移動
         '
         Me.btn下移動.Text = "下へ"
-        Me.btn下移動.Location = New System.Drawing.Point(295, 100)
+        Me.btn下移動.Location = New System.Drawing.Point(295, 155)
         Me.btn下移動.Size = New System.Drawing.Size(90, 24)
         Me.btn下移動.Name = "btn下移動"
         Me.Controls.Add(Me.btn下移動)
@@ -166,8 +166,8 @@ Partial Class f予防計画書_支援計画表
         Me.Panelメイン.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
         Me.Panelメイン.WrapContents = False
         Me.Panelメイン.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panelメイン.Location = New System.Drawing.Point(10, 130)
-        Me.Panelメイン.Size = New System.Drawing.Size(940, 540)
+        Me.Panelメイン.Location = New System.Drawing.Point(10, 185)
+        Me.Panelメイン.Size = New System.Drawing.Size(940, 475)
         Me.Panelメイン.Name = "Panelメイン"
         Me.Controls.Add(Me.Panelメイン)
         '

@@ -27,28 +27,28 @@ Partial Class f包括的自立支援プログラム_ケアチェック表5
         'My利用者パネル1
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 4)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
         '
         'lblアセスメント作成日
         '
         Me.lblアセスメント作成日.Name = "lblアセスメント作成日"
         Me.lblアセスメント作成日.AutoSize = True
-        Me.lblアセスメント作成日.Location = New System.Drawing.Point(8, 70)
+        Me.lblアセスメント作成日.Location = New System.Drawing.Point(8, 108)
         Me.lblアセスメント作成日.Text = "作成日"
         '
         'cmbアセスメント作成日
         '
         Me.cmbアセスメント作成日.Name = "cmbアセスメント作成日"
         Me.cmbアセスメント作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(52, 67)
+        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(52, 105)
         Me.cmbアセスメント作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmbアセスメント作成日.Tag = ""
         '
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(238, 66)
+        Me.btn保存.Location = New System.Drawing.Point(238, 104)
         Me.btn保存.Size = New System.Drawing.Size(80, 24)
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"

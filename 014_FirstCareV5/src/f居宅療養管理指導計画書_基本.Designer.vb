@@ -80,38 +80,38 @@ Partial Public Class f居宅療養管理指導計画書_基本
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 58)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My居宅療養管理指導_計画書PageButton1
         '
-        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 58)
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
         Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
         Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btn切り替え
         '
-        Me.btn切り替え.Location = New System.Drawing.Point(448, 58)
+        Me.btn切り替え.Location = New System.Drawing.Point(448, 88)
         Me.btn切り替え.Name = "btn切り替え"
         Me.btn切り替え.Size = New System.Drawing.Size(200, 24)
         '
         'cmb主治医_病院名
         '
-        Me.cmb主治医_病院名.Location = New System.Drawing.Point(656, 58)
+        Me.cmb主治医_病院名.Location = New System.Drawing.Point(656, 88)
         Me.cmb主治医_病院名.Name = "cmb主治医_病院名"
         Me.cmb主治医_病院名.Size = New System.Drawing.Size(220, 24)
         Me.cmb主治医_病院名.Tag = "病院名,varchar,100"
         '
         'btn複写
         '
-        Me.btn複写.Location = New System.Drawing.Point(12, 88)
+        Me.btn複写.Location = New System.Drawing.Point(12, 118)
         Me.btn複写.Name = "btn複写"
         Me.btn複写.Size = New System.Drawing.Size(120, 28)
         Me.btn複写.Text = "複写"
@@ -119,7 +119,7 @@ Partial Public Class f居宅療養管理指導計画書_基本
         '
         'btn主治医
         '
-        Me.btn主治医.Location = New System.Drawing.Point(140, 88)
+        Me.btn主治医.Location = New System.Drawing.Point(140, 118)
         Me.btn主治医.Name = "btn主治医"
         Me.btn主治医.Size = New System.Drawing.Size(120, 28)
         Me.btn主治医.Text = "主治医から取得"
@@ -127,7 +127,7 @@ Partial Public Class f居宅療養管理指導計画書_基本
         '
         'btn歯科医
         '
-        Me.btn歯科医.Location = New System.Drawing.Point(268, 88)
+        Me.btn歯科医.Location = New System.Drawing.Point(268, 118)
         Me.btn歯科医.Name = "btn歯科医"
         Me.btn歯科医.Size = New System.Drawing.Size(120, 28)
         Me.btn歯科医.Text = "歯科医から取得"
@@ -135,203 +135,203 @@ Partial Public Class f居宅療養管理指導計画書_基本
         '
         'cmb担当者
         '
-        Me.cmb担当者.Location = New System.Drawing.Point(396, 88)
+        Me.cmb担当者.Location = New System.Drawing.Point(396, 118)
         Me.cmb担当者.Name = "cmb担当者"
         Me.cmb担当者.Size = New System.Drawing.Size(220, 24)
         Me.cmb担当者.Tag = "自社_担当者,varchar,50"
         '
         'zip本人
         '
-        Me.zip本人.Location = New System.Drawing.Point(624, 88)
+        Me.zip本人.Location = New System.Drawing.Point(624, 118)
         Me.zip本人.Name = "zip本人"
         Me.zip本人.Size = New System.Drawing.Size(110, 24)
         Me.zip本人.Tag = "利用者住所_郵便番号,varchar,8"
         '
         'hist都道府県_本人
         '
-        Me.hist都道府県_本人.Location = New System.Drawing.Point(12, 122)
+        Me.hist都道府県_本人.Location = New System.Drawing.Point(12, 152)
         Me.hist都道府県_本人.Name = "hist都道府県_本人"
         Me.hist都道府県_本人.Size = New System.Drawing.Size(260, 24)
         Me.hist都道府県_本人.Tag = "利用者住所_都道府県,varchar,24"
         '
         'hist市区町村_本人
         '
-        Me.hist市区町村_本人.Location = New System.Drawing.Point(280, 122)
+        Me.hist市区町村_本人.Location = New System.Drawing.Point(280, 152)
         Me.hist市区町村_本人.Name = "hist市区町村_本人"
         Me.hist市区町村_本人.Size = New System.Drawing.Size(260, 24)
         Me.hist市区町村_本人.Tag = "利用者住所_市区町村,varchar,24"
         '
         'txt本人_住所_その他1
         '
-        Me.txt本人_住所_その他1.Location = New System.Drawing.Point(548, 122)
+        Me.txt本人_住所_その他1.Location = New System.Drawing.Point(548, 152)
         Me.txt本人_住所_その他1.Name = "txt本人_住所_その他1"
         Me.txt本人_住所_その他1.Size = New System.Drawing.Size(260, 24)
         Me.txt本人_住所_その他1.Tag = "利用者住所_その他,varchar"
         '
         'txt本人_住所_その他2
         '
-        Me.txt本人_住所_その他2.Location = New System.Drawing.Point(12, 152)
+        Me.txt本人_住所_その他2.Location = New System.Drawing.Point(12, 182)
         Me.txt本人_住所_その他2.Name = "txt本人_住所_その他2"
         Me.txt本人_住所_その他2.Size = New System.Drawing.Size(260, 24)
         Me.txt本人_住所_その他2.Tag = "利用者住所_その他2,varchar"
         '
         'tel本人
         '
-        Me.tel本人.Location = New System.Drawing.Point(280, 152)
+        Me.tel本人.Location = New System.Drawing.Point(280, 182)
         Me.tel本人.Name = "tel本人"
         Me.tel本人.Size = New System.Drawing.Size(150, 24)
         Me.tel本人.Tag = "利用者TEL,varchar,20"
         '
         'txt医師名
         '
-        Me.txt医師名.Location = New System.Drawing.Point(438, 152)
+        Me.txt医師名.Location = New System.Drawing.Point(438, 182)
         Me.txt医師名.Name = "txt医師名"
         Me.txt医師名.Size = New System.Drawing.Size(260, 24)
         Me.txt医師名.Tag = "主治医師名,varchar,50"
         '
         'zip主治医
         '
-        Me.zip主治医.Location = New System.Drawing.Point(706, 152)
+        Me.zip主治医.Location = New System.Drawing.Point(706, 182)
         Me.zip主治医.Name = "zip主治医"
         Me.zip主治医.Size = New System.Drawing.Size(110, 24)
         Me.zip主治医.Tag = "病院住所_郵便番号,varchar,8"
         '
         'hist都道府県_主治医
         '
-        Me.hist都道府県_主治医.Location = New System.Drawing.Point(12, 182)
+        Me.hist都道府県_主治医.Location = New System.Drawing.Point(12, 212)
         Me.hist都道府県_主治医.Name = "hist都道府県_主治医"
         Me.hist都道府県_主治医.Size = New System.Drawing.Size(260, 24)
         Me.hist都道府県_主治医.Tag = "病院住所_都道府県,varchar,24"
         '
         'hist市区町村_主治医
         '
-        Me.hist市区町村_主治医.Location = New System.Drawing.Point(280, 182)
+        Me.hist市区町村_主治医.Location = New System.Drawing.Point(280, 212)
         Me.hist市区町村_主治医.Name = "hist市区町村_主治医"
         Me.hist市区町村_主治医.Size = New System.Drawing.Size(260, 24)
         Me.hist市区町村_主治医.Tag = "病院住所_市区町村,varchar,24"
         '
         'txt住所１_主治医
         '
-        Me.txt住所１_主治医.Location = New System.Drawing.Point(548, 182)
+        Me.txt住所１_主治医.Location = New System.Drawing.Point(548, 212)
         Me.txt住所１_主治医.Name = "txt住所１_主治医"
         Me.txt住所１_主治医.Size = New System.Drawing.Size(260, 24)
         Me.txt住所１_主治医.Tag = "病院住所_その他,varchar"
         '
         'tel主治医
         '
-        Me.tel主治医.Location = New System.Drawing.Point(816, 182)
+        Me.tel主治医.Location = New System.Drawing.Point(816, 212)
         Me.tel主治医.Name = "tel主治医"
         Me.tel主治医.Size = New System.Drawing.Size(150, 24)
         Me.tel主治医.Tag = "病院TEL,varchar,20"
         '
         'fax主治医
         '
-        Me.fax主治医.Location = New System.Drawing.Point(12, 212)
+        Me.fax主治医.Location = New System.Drawing.Point(12, 242)
         Me.fax主治医.Name = "fax主治医"
         Me.fax主治医.Size = New System.Drawing.Size(150, 24)
         Me.fax主治医.Tag = "病院FAX,varchar,20"
         '
         'txt被保険者番号
         '
-        Me.txt被保険者番号.Location = New System.Drawing.Point(170, 212)
+        Me.txt被保険者番号.Location = New System.Drawing.Point(170, 242)
         Me.txt被保険者番号.Name = "txt被保険者番号"
         Me.txt被保険者番号.Size = New System.Drawing.Size(260, 24)
         Me.txt被保険者番号.Tag = "被保険者番号,varchar,10"
         '
         'cmb支援事業所名
         '
-        Me.cmb支援事業所名.Location = New System.Drawing.Point(438, 212)
+        Me.cmb支援事業所名.Location = New System.Drawing.Point(438, 242)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
         Me.cmb支援事業所名.Size = New System.Drawing.Size(220, 24)
         Me.cmb支援事業所名.Tag = "支援事業者,varchar,100"
         '
         'Cmb要介護度
         '
-        Me.Cmb要介護度.Location = New System.Drawing.Point(666, 212)
+        Me.Cmb要介護度.Location = New System.Drawing.Point(666, 242)
         Me.Cmb要介護度.Name = "Cmb要介護度"
         Me.Cmb要介護度.Size = New System.Drawing.Size(220, 24)
         Me.Cmb要介護度.Tag = "要介護度,varchar,10"
         '
         'cmb保険者
         '
-        Me.cmb保険者.Location = New System.Drawing.Point(12, 242)
+        Me.cmb保険者.Location = New System.Drawing.Point(12, 272)
         Me.cmb保険者.Name = "cmb保険者"
         Me.cmb保険者.Size = New System.Drawing.Size(220, 24)
         Me.cmb保険者.Tag = "保険者番号,varchar,10"
         '
         'Date有効FROM
         '
-        Me.Date有効FROM.Location = New System.Drawing.Point(240, 242)
+        Me.Date有効FROM.Location = New System.Drawing.Point(240, 272)
         Me.Date有効FROM.Name = "Date有効FROM"
         Me.Date有効FROM.Size = New System.Drawing.Size(150, 24)
         Me.Date有効FROM.Tag = "認定有効期間開始,datetime"
         '
         'Date有効TO
         '
-        Me.Date有効TO.Location = New System.Drawing.Point(398, 242)
+        Me.Date有効TO.Location = New System.Drawing.Point(398, 272)
         Me.Date有効TO.Name = "Date有効TO"
         Me.Date有効TO.Size = New System.Drawing.Size(150, 24)
         Me.Date有効TO.Tag = "認定有効期間終了,datetime"
         '
         'cmb事業所情報
         '
-        Me.cmb事業所情報.Location = New System.Drawing.Point(556, 242)
+        Me.cmb事業所情報.Location = New System.Drawing.Point(556, 272)
         Me.cmb事業所情報.Name = "cmb事業所情報"
         Me.cmb事業所情報.Size = New System.Drawing.Size(220, 24)
         Me.cmb事業所情報.Tag = "自社_事業所番号,varchar,10"
         '
         'zip自社
         '
-        Me.zip自社.Location = New System.Drawing.Point(784, 242)
+        Me.zip自社.Location = New System.Drawing.Point(784, 272)
         Me.zip自社.Name = "zip自社"
         Me.zip自社.Size = New System.Drawing.Size(110, 24)
         Me.zip自社.Tag = "自社住所_郵便番号,varchar,8"
         '
         'hist都道府県_自社
         '
-        Me.hist都道府県_自社.Location = New System.Drawing.Point(12, 272)
+        Me.hist都道府県_自社.Location = New System.Drawing.Point(12, 302)
         Me.hist都道府県_自社.Name = "hist都道府県_自社"
         Me.hist都道府県_自社.Size = New System.Drawing.Size(260, 24)
         Me.hist都道府県_自社.Tag = "自社住所_都道府県,varchar,24"
         '
         'hist市区町村_自社
         '
-        Me.hist市区町村_自社.Location = New System.Drawing.Point(280, 272)
+        Me.hist市区町村_自社.Location = New System.Drawing.Point(280, 302)
         Me.hist市区町村_自社.Name = "hist市区町村_自社"
         Me.hist市区町村_自社.Size = New System.Drawing.Size(260, 24)
         Me.hist市区町村_自社.Tag = "自社住所_市区町村,varchar,24"
         '
         'txt自社_住所_その他1
         '
-        Me.txt自社_住所_その他1.Location = New System.Drawing.Point(548, 272)
+        Me.txt自社_住所_その他1.Location = New System.Drawing.Point(548, 302)
         Me.txt自社_住所_その他1.Name = "txt自社_住所_その他1"
         Me.txt自社_住所_その他1.Size = New System.Drawing.Size(260, 24)
         Me.txt自社_住所_その他1.Tag = "自社住所_その他,varchar"
         '
         'txt自社_住所_その他2
         '
-        Me.txt自社_住所_その他2.Location = New System.Drawing.Point(12, 302)
+        Me.txt自社_住所_その他2.Location = New System.Drawing.Point(12, 332)
         Me.txt自社_住所_その他2.Name = "txt自社_住所_その他2"
         Me.txt自社_住所_その他2.Size = New System.Drawing.Size(260, 24)
         Me.txt自社_住所_その他2.Tag = "自社住所_その他2,varchar"
         '
         'tel自社
         '
-        Me.tel自社.Location = New System.Drawing.Point(280, 302)
+        Me.tel自社.Location = New System.Drawing.Point(280, 332)
         Me.tel自社.Name = "tel自社"
         Me.tel自社.Size = New System.Drawing.Size(150, 24)
         Me.tel自社.Tag = "自社_TEL,varchar,20"
         '
         'fax自社
         '
-        Me.fax自社.Location = New System.Drawing.Point(438, 302)
+        Me.fax自社.Location = New System.Drawing.Point(438, 332)
         Me.fax自社.Name = "fax自社"
         Me.fax自社.Size = New System.Drawing.Size(150, 24)
         Me.fax自社.Tag = "自社_FAX,varchar,20"
         '
         'btn印刷
         '
-        Me.btn印刷.Location = New System.Drawing.Point(596, 302)
+        Me.btn印刷.Location = New System.Drawing.Point(596, 332)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(120, 28)
         Me.btn印刷.Text = "印刷"
@@ -360,7 +360,7 @@ Partial Public Class f居宅療養管理指導計画書_基本
         Me.gbその他の項目.Controls.Add(Me.txt_第2公費受給者番号)
         Me.gbその他の項目.Controls.Add(Me.lbl_自社_事業所名称)
         Me.gbその他の項目.Controls.Add(Me.txt_自社_事業所名称)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 336)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 366)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 178)
         Me.gbその他の項目.Text = "その他の項目"

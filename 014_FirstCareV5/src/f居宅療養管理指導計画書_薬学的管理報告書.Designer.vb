@@ -66,25 +66,25 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 58)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My居宅療養管理指導_計画書PageButton1
         '
-        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 58)
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
         Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
         Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btn取得
         '
-        Me.btn取得.Location = New System.Drawing.Point(448, 58)
+        Me.btn取得.Location = New System.Drawing.Point(448, 88)
         Me.btn取得.Name = "btn取得"
         Me.btn取得.Size = New System.Drawing.Size(120, 28)
         Me.btn取得.Text = "計画書から取得"
@@ -149,7 +149,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 92)
+        Me.gb2.Location = New System.Drawing.Point(12, 122)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "傷病名"
@@ -157,7 +157,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         'gb3
         '
         Me.gb3.Controls.Add(Me.tb3)
-        Me.gb3.Location = New System.Drawing.Point(12, 192)
+        Me.gb3.Location = New System.Drawing.Point(12, 222)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 94)
         Me.gb3.Text = "症状・治療の経過状況"
@@ -165,7 +165,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         'gb5
         '
         Me.gb5.Controls.Add(Me.tb5)
-        Me.gb5.Location = New System.Drawing.Point(12, 292)
+        Me.gb5.Location = New System.Drawing.Point(12, 322)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 94)
         Me.gb5.Text = "訪問時の状況・状態"
@@ -176,7 +176,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         Me.gb4.Controls.Add(Me.hist保管_管理者)
         Me.gb4.Controls.Add(Me.pnlRadio_服薬)
         Me.gb4.Controls.Add(Me.pnlRadio_保管)
-        Me.gb4.Location = New System.Drawing.Point(12, 392)
+        Me.gb4.Location = New System.Drawing.Point(12, 422)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 118)
         Me.gb4.Text = "服薬状況・保管状況"
@@ -184,7 +184,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         'gb6
         '
         Me.gb6.Controls.Add(Me.tb6)
-        Me.gb6.Location = New System.Drawing.Point(12, 516)
+        Me.gb6.Location = New System.Drawing.Point(12, 546)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 94)
         Me.gb6.Text = "薬剤から考えられる問題点と対策"
@@ -192,7 +192,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         'gb7
         '
         Me.gb7.Controls.Add(Me.tb7)
-        Me.gb7.Location = New System.Drawing.Point(12, 616)
+        Me.gb7.Location = New System.Drawing.Point(12, 646)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 94)
         Me.gb7.Text = "医師への連絡"
@@ -201,7 +201,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         '
         Me.gb8.Controls.Add(Me.tb8)
         Me.gb8.Controls.Add(Me.pnlRadio_栄養薬)
-        Me.gb8.Location = New System.Drawing.Point(12, 716)
+        Me.gb8.Location = New System.Drawing.Point(12, 746)
         Me.gb8.Name = "gb8"
         Me.gb8.Size = New System.Drawing.Size(960, 124)
         Me.gb8.Text = "処方内容"
@@ -213,7 +213,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理報告書
         Me.gb9.Controls.Add(Me.txt訪問回数)
         Me.gb9.Controls.Add(Me.txt訪問日)
         Me.gb9.Controls.Add(Me.txt訪問備考)
-        Me.gb9.Location = New System.Drawing.Point(12, 846)
+        Me.gb9.Location = New System.Drawing.Point(12, 876)
         Me.gb9.Name = "gb9"
         Me.gb9.Size = New System.Drawing.Size(960, 92)
         Me.gb9.Text = "訪問日"

@@ -60,25 +60,25 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 58)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My居宅療養管理指導_計画書PageButton1
         '
-        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 58)
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
         Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
         Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btn取得
         '
-        Me.btn取得.Location = New System.Drawing.Point(448, 58)
+        Me.btn取得.Location = New System.Drawing.Point(448, 88)
         Me.btn取得.Name = "btn取得"
         Me.btn取得.Size = New System.Drawing.Size(120, 28)
         Me.btn取得.Text = "情報提供書・記録簿から取得"
@@ -129,7 +129,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 92)
+        Me.gb2.Location = New System.Drawing.Point(12, 122)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "傷病名"
@@ -137,7 +137,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         'gb3
         '
         Me.gb3.Controls.Add(Me.tb3)
-        Me.gb3.Location = New System.Drawing.Point(12, 192)
+        Me.gb3.Location = New System.Drawing.Point(12, 222)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 94)
         Me.gb3.Text = "経過状況"
@@ -145,7 +145,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         'gb5
         '
         Me.gb5.Controls.Add(Me.tb5)
-        Me.gb5.Location = New System.Drawing.Point(12, 292)
+        Me.gb5.Location = New System.Drawing.Point(12, 322)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 94)
         Me.gb5.Text = "問題点と対策"
@@ -156,7 +156,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.gb4.Controls.Add(Me.hist保管_管理者)
         Me.gb4.Controls.Add(Me.pnlRadio_服薬)
         Me.gb4.Controls.Add(Me.pnlRadio_保管)
-        Me.gb4.Location = New System.Drawing.Point(12, 392)
+        Me.gb4.Location = New System.Drawing.Point(12, 422)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 118)
         Me.gb4.Text = "服薬状況・保管状況"
@@ -165,7 +165,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         '
         Me.gb6.Controls.Add(Me.tb6)
         Me.gb6.Controls.Add(Me.pnlRadio_栄養薬)
-        Me.gb6.Location = New System.Drawing.Point(12, 516)
+        Me.gb6.Location = New System.Drawing.Point(12, 546)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 124)
         Me.gb6.Text = "処方内容"
@@ -177,7 +177,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.gb7.Controls.Add(Me.txt訪問日)
         Me.gb7.Controls.Add(Me.txt訪問回数)
         Me.gb7.Controls.Add(Me.txt訪問備考)
-        Me.gb7.Location = New System.Drawing.Point(12, 646)
+        Me.gb7.Location = New System.Drawing.Point(12, 676)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 92)
         Me.gb7.Text = "訪問日"

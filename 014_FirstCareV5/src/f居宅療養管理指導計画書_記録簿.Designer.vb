@@ -64,25 +64,25 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 58)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My居宅療養管理指導_計画書PageButton1
         '
-        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 58)
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
         Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
         Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btn病歴取得
         '
-        Me.btn病歴取得.Location = New System.Drawing.Point(448, 58)
+        Me.btn病歴取得.Location = New System.Drawing.Point(448, 88)
         Me.btn病歴取得.Name = "btn病歴取得"
         Me.btn病歴取得.Size = New System.Drawing.Size(120, 28)
         Me.btn病歴取得.Text = "病歴取得"
@@ -154,7 +154,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb1
         '
         Me.gb1.Controls.Add(Me.tb1)
-        Me.gb1.Location = New System.Drawing.Point(12, 92)
+        Me.gb1.Location = New System.Drawing.Point(12, 122)
         Me.gb1.Name = "gb1"
         Me.gb1.Size = New System.Drawing.Size(960, 94)
         Me.gb1.Text = "傷病名"
@@ -162,7 +162,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 192)
+        Me.gb2.Location = New System.Drawing.Point(12, 222)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "処方内容"
@@ -170,7 +170,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb3
         '
         Me.gb3.Controls.Add(Me.tb3)
-        Me.gb3.Location = New System.Drawing.Point(12, 292)
+        Me.gb3.Location = New System.Drawing.Point(12, 322)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 94)
         Me.gb3.Text = "体質・副作用歴"
@@ -181,7 +181,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.gb4.Controls.Add(Me.hist保管_管理者)
         Me.gb4.Controls.Add(Me.pnlRadio_服薬)
         Me.gb4.Controls.Add(Me.pnlRadio_保管)
-        Me.gb4.Location = New System.Drawing.Point(12, 392)
+        Me.gb4.Location = New System.Drawing.Point(12, 422)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 118)
         Me.gb4.Text = "服薬状況・保管状況"
@@ -189,7 +189,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb5
         '
         Me.gb5.Controls.Add(Me.tb5)
-        Me.gb5.Location = New System.Drawing.Point(12, 516)
+        Me.gb5.Location = New System.Drawing.Point(12, 546)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 94)
         Me.gb5.Text = "併用薬"
@@ -197,7 +197,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb6
         '
         Me.gb6.Controls.Add(Me.tb6)
-        Me.gb6.Location = New System.Drawing.Point(12, 616)
+        Me.gb6.Location = New System.Drawing.Point(12, 646)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 94)
         Me.gb6.Text = "相談事項"
@@ -205,7 +205,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb7
         '
         Me.gb7.Controls.Add(Me.tb7)
-        Me.gb7.Location = New System.Drawing.Point(12, 716)
+        Me.gb7.Location = New System.Drawing.Point(12, 746)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 94)
         Me.gb7.Text = "既往歴及び家族歴"
@@ -213,7 +213,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb8
         '
         Me.gb8.Controls.Add(Me.tb8)
-        Me.gb8.Location = New System.Drawing.Point(12, 816)
+        Me.gb8.Location = New System.Drawing.Point(12, 846)
         Me.gb8.Name = "gb8"
         Me.gb8.Size = New System.Drawing.Size(960, 94)
         Me.gb8.Text = "指導上の注意"
@@ -221,7 +221,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb9
         '
         Me.gb9.Controls.Add(Me.tb9)
-        Me.gb9.Location = New System.Drawing.Point(12, 916)
+        Me.gb9.Location = New System.Drawing.Point(12, 946)
         Me.gb9.Name = "gb9"
         Me.gb9.Size = New System.Drawing.Size(960, 94)
         Me.gb9.Text = "調剤上の注意"
@@ -229,7 +229,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb10
         '
         Me.gb10.Controls.Add(Me.tb10)
-        Me.gb10.Location = New System.Drawing.Point(12, 1016)
+        Me.gb10.Location = New System.Drawing.Point(12, 1046)
         Me.gb10.Name = "gb10"
         Me.gb10.Size = New System.Drawing.Size(960, 94)
         Me.gb10.Text = "その他"

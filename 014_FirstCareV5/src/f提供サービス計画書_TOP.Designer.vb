@@ -23,7 +23,7 @@ Partial Class f提供サービス計画書_TOP
         'pic背景_機能説明
         '
         Me.pic背景_機能説明.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.pic背景_機能説明.Location = New System.Drawing.Point(0, 0)
+        Me.pic背景_機能説明.Location = New System.Drawing.Point(0, 38)
         Me.pic背景_機能説明.Name = "pic背景_機能説明"
         Me.pic背景_機能説明.Size = New System.Drawing.Size(980, 600)
         Me.pic背景_機能説明.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom

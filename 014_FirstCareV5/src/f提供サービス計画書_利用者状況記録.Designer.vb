@@ -148,19 +148,19 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'My提供_計画書PageButton1
         '
-        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 58)
+        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 88)
         Me.My提供_計画書PageButton1.Name = "My提供_計画書PageButton1"
         Me.My提供_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btnヘルパーアサイン
         '
-        Me.btnヘルパーアサイン.Location = New System.Drawing.Point(220, 58)
+        Me.btnヘルパーアサイン.Location = New System.Drawing.Point(220, 88)
         Me.btnヘルパーアサイン.Name = "btnヘルパーアサイン"
         Me.btnヘルパーアサイン.Size = New System.Drawing.Size(120, 28)
         Me.btnヘルパーアサイン.Text = "ヘルパーアサイン"
@@ -316,7 +316,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb1
         '
         Me.gb1.Controls.Add(Me.tb1)
-        Me.gb1.Location = New System.Drawing.Point(12, 92)
+        Me.gb1.Location = New System.Drawing.Point(12, 122)
         Me.gb1.Name = "gb1"
         Me.gb1.Size = New System.Drawing.Size(960, 94)
         Me.gb1.Text = "1"
@@ -324,7 +324,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 192)
+        Me.gb2.Location = New System.Drawing.Point(12, 222)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "2"
@@ -332,7 +332,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb3
         '
         Me.gb3.Controls.Add(Me.tb3)
-        Me.gb3.Location = New System.Drawing.Point(12, 292)
+        Me.gb3.Location = New System.Drawing.Point(12, 322)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 94)
         Me.gb3.Text = "3"
@@ -346,7 +346,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.gb4.Controls.Add(Me.gb4_5)
         Me.gb4.Controls.Add(Me.gb4_6)
         Me.gb4.Controls.Add(Me.gb4_7)
-        Me.gb4.Location = New System.Drawing.Point(12, 392)
+        Me.gb4.Location = New System.Drawing.Point(12, 422)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 938)
         Me.gb4.Text = "生活状態"
@@ -536,7 +536,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb5
         '
         Me.gb5.Controls.Add(Me.tb5)
-        Me.gb5.Location = New System.Drawing.Point(12, 1336)
+        Me.gb5.Location = New System.Drawing.Point(12, 1366)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 94)
         Me.gb5.Text = "5"
@@ -545,7 +545,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         Me.gb6.Controls.Add(Me.gb6_1)
         Me.gb6.Controls.Add(Me.gb6_2)
-        Me.gb6.Location = New System.Drawing.Point(12, 1436)
+        Me.gb6.Location = New System.Drawing.Point(12, 1466)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 228)
         Me.gb6.Text = "6"
@@ -569,7 +569,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb7
         '
         Me.gb7.Controls.Add(Me.tb7)
-        Me.gb7.Location = New System.Drawing.Point(12, 1670)
+        Me.gb7.Location = New System.Drawing.Point(12, 1700)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 94)
         Me.gb7.Text = "7"
@@ -765,13 +765,13 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         'GroupBox3
         '
-        Me.GroupBox3.Location = New System.Drawing.Point(12, 1864)
+        Me.GroupBox3.Location = New System.Drawing.Point(12, 1894)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(380, 50)
         '
         'GroupBox1
         '
-        Me.GroupBox1.Location = New System.Drawing.Point(400, 1864)
+        Me.GroupBox1.Location = New System.Drawing.Point(400, 1894)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(380, 50)
         '
@@ -789,7 +789,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.grp計画作成日.Controls.Add(Me.cmb計画作成日)
         Me.grp計画作成日.Controls.Add(Me.lbl選択リスト)
         Me.grp計画作成日.Controls.Add(Me.btn新規)
-        Me.grp計画作成日.Location = New System.Drawing.Point(12, 1770)
+        Me.grp計画作成日.Location = New System.Drawing.Point(12, 1800)
         Me.grp計画作成日.Name = "grp計画作成日"
         Me.grp計画作成日.Size = New System.Drawing.Size(960, 58)
         Me.grp計画作成日.Text = "計画作成日"
@@ -803,14 +803,14 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         'Date作成日
         '
-        Me.Date作成日.Location = New System.Drawing.Point(12, 1834)
+        Me.Date作成日.Location = New System.Drawing.Point(12, 1864)
         Me.Date作成日.Name = "Date作成日"
         Me.Date作成日.Size = New System.Drawing.Size(150, 24)
         Me.Date作成日.Tag = "作成日,datetime"
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(170, 1834)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 1864)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者,varchar,50"

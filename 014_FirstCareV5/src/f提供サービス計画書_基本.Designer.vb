@@ -88,19 +88,19 @@ Partial Public Class f提供サービス計画書_基本
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'My提供_計画書PageButton1
         '
-        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 58)
+        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 88)
         Me.My提供_計画書PageButton1.Name = "My提供_計画書PageButton1"
         Me.My提供_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btnヘルパーアサイン
         '
-        Me.btnヘルパーアサイン.Location = New System.Drawing.Point(220, 58)
+        Me.btnヘルパーアサイン.Location = New System.Drawing.Point(220, 88)
         Me.btnヘルパーアサイン.Name = "btnヘルパーアサイン"
         Me.btnヘルパーアサイン.Size = New System.Drawing.Size(120, 28)
         Me.btnヘルパーアサイン.Text = "ヘルパーアサイン"
@@ -109,21 +109,21 @@ Partial Public Class f提供サービス計画書_基本
         'grp職業
         '
         Me.grp職業.Controls.Add(Me.hist職業)
-        Me.grp職業.Location = New System.Drawing.Point(12, 92)
+        Me.grp職業.Location = New System.Drawing.Point(12, 122)
         Me.grp職業.Name = "grp職業"
         Me.grp職業.Size = New System.Drawing.Size(960, 58)
         Me.grp職業.Text = "職業"
         '
         'DateS計画変更日
         '
-        Me.DateS計画変更日.Location = New System.Drawing.Point(12, 156)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(12, 186)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(150, 24)
         Me.DateS計画変更日.Tag = "計画基準日,datetime"
         '
         'btn複写
         '
-        Me.btn複写.Location = New System.Drawing.Point(170, 156)
+        Me.btn複写.Location = New System.Drawing.Point(170, 186)
         Me.btn複写.Name = "btn複写"
         Me.btn複写.Size = New System.Drawing.Size(120, 28)
         Me.btn複写.Text = "複写"
@@ -131,7 +131,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn緊急連絡先1
         '
-        Me.btn緊急連絡先1.Location = New System.Drawing.Point(298, 156)
+        Me.btn緊急連絡先1.Location = New System.Drawing.Point(298, 186)
         Me.btn緊急連絡先1.Name = "btn緊急連絡先1"
         Me.btn緊急連絡先1.Size = New System.Drawing.Size(120, 28)
         Me.btn緊急連絡先1.Text = "緊急連絡先1"
@@ -139,7 +139,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn緊急連絡先2
         '
-        Me.btn緊急連絡先2.Location = New System.Drawing.Point(426, 156)
+        Me.btn緊急連絡先2.Location = New System.Drawing.Point(426, 186)
         Me.btn緊急連絡先2.Name = "btn緊急連絡先2"
         Me.btn緊急連絡先2.Size = New System.Drawing.Size(120, 28)
         Me.btn緊急連絡先2.Text = "緊急連絡先2"
@@ -147,7 +147,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn主治医
         '
-        Me.btn主治医.Location = New System.Drawing.Point(554, 156)
+        Me.btn主治医.Location = New System.Drawing.Point(554, 186)
         Me.btn主治医.Name = "btn主治医"
         Me.btn主治医.Size = New System.Drawing.Size(120, 28)
         Me.btn主治医.Text = "主治医"
@@ -155,7 +155,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn主治医２
         '
-        Me.btn主治医２.Location = New System.Drawing.Point(682, 156)
+        Me.btn主治医２.Location = New System.Drawing.Point(682, 186)
         Me.btn主治医２.Name = "btn主治医２"
         Me.btn主治医２.Size = New System.Drawing.Size(120, 28)
         Me.btn主治医２.Text = "主治医２"
@@ -163,7 +163,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn主治医３
         '
-        Me.btn主治医３.Location = New System.Drawing.Point(810, 156)
+        Me.btn主治医３.Location = New System.Drawing.Point(810, 186)
         Me.btn主治医３.Name = "btn主治医３"
         Me.btn主治医３.Size = New System.Drawing.Size(120, 28)
         Me.btn主治医３.Text = "主治医３"
@@ -171,7 +171,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'cmb支援事業所名
         '
-        Me.cmb支援事業所名.Location = New System.Drawing.Point(12, 190)
+        Me.cmb支援事業所名.Location = New System.Drawing.Point(12, 220)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
         Me.cmb支援事業所名.Size = New System.Drawing.Size(220, 24)
         Me.cmb支援事業所名.Tag = "支援事業所_番号,varchar,10"
@@ -185,21 +185,21 @@ Partial Public Class f提供サービス計画書_基本
         '
         'cmb担当ケアマネ
         '
-        Me.cmb担当ケアマネ.Location = New System.Drawing.Point(240, 190)
+        Me.cmb担当ケアマネ.Location = New System.Drawing.Point(240, 220)
         Me.cmb担当ケアマネ.Name = "cmb担当ケアマネ"
         Me.cmb担当ケアマネ.Size = New System.Drawing.Size(260, 24)
         Me.cmb担当ケアマネ.Tag = "支援事業所_ケアマネ,varchar,50"
         '
         'txt被保険者番号
         '
-        Me.txt被保険者番号.Location = New System.Drawing.Point(508, 190)
+        Me.txt被保険者番号.Location = New System.Drawing.Point(508, 220)
         Me.txt被保険者番号.Name = "txt被保険者番号"
         Me.txt被保険者番号.Size = New System.Drawing.Size(260, 24)
         Me.txt被保険者番号.Tag = "被保険者番号,varchar,10"
         '
         'zip本人
         '
-        Me.zip本人.Location = New System.Drawing.Point(776, 190)
+        Me.zip本人.Location = New System.Drawing.Point(776, 220)
         Me.zip本人.Name = "zip本人"
         Me.zip本人.Size = New System.Drawing.Size(110, 24)
         Me.zip本人.Tag = "利用者_郵便番号,varchar,8"
@@ -209,195 +209,195 @@ Partial Public Class f提供サービス計画書_基本
         '
         'hist都道府県_本人連絡先
         '
-        Me.hist都道府県_本人連絡先.Location = New System.Drawing.Point(12, 220)
+        Me.hist都道府県_本人連絡先.Location = New System.Drawing.Point(12, 250)
         Me.hist都道府県_本人連絡先.Name = "hist都道府県_本人連絡先"
         Me.hist都道府県_本人連絡先.Size = New System.Drawing.Size(260, 24)
         Me.hist都道府県_本人連絡先.Tag = "本人連絡先_都道府県,varchar,24"
         '
         'hist市区町村_本人連絡先
         '
-        Me.hist市区町村_本人連絡先.Location = New System.Drawing.Point(280, 220)
+        Me.hist市区町村_本人連絡先.Location = New System.Drawing.Point(280, 250)
         Me.hist市区町村_本人連絡先.Name = "hist市区町村_本人連絡先"
         Me.hist市区町村_本人連絡先.Size = New System.Drawing.Size(260, 24)
         Me.hist市区町村_本人連絡先.Tag = "本人連絡先_市区町村,varchar,24"
         '
         'txt住所１_本人連絡先
         '
-        Me.txt住所１_本人連絡先.Location = New System.Drawing.Point(548, 220)
+        Me.txt住所１_本人連絡先.Location = New System.Drawing.Point(548, 250)
         Me.txt住所１_本人連絡先.Name = "txt住所１_本人連絡先"
         Me.txt住所１_本人連絡先.Size = New System.Drawing.Size(260, 24)
         Me.txt住所１_本人連絡先.Tag = "利用者_住所1,varchar"
         '
         'MyTel1
         '
-        Me.MyTel1.Location = New System.Drawing.Point(816, 220)
+        Me.MyTel1.Location = New System.Drawing.Point(816, 250)
         Me.MyTel1.Name = "MyTel1"
         Me.MyTel1.Size = New System.Drawing.Size(150, 24)
         Me.MyTel1.Tag = "利用者_TEL,varchar,20"
         '
         'cmb緊急_氏名
         '
-        Me.cmb緊急_氏名.Location = New System.Drawing.Point(12, 250)
+        Me.cmb緊急_氏名.Location = New System.Drawing.Point(12, 280)
         Me.cmb緊急_氏名.Name = "cmb緊急_氏名"
         Me.cmb緊急_氏名.Size = New System.Drawing.Size(260, 24)
         Me.cmb緊急_氏名.Tag = "緊急連絡先_氏名,varchar,50"
         '
         'cmb緊急_続柄
         '
-        Me.cmb緊急_続柄.Location = New System.Drawing.Point(280, 250)
+        Me.cmb緊急_続柄.Location = New System.Drawing.Point(280, 280)
         Me.cmb緊急_続柄.Name = "cmb緊急_続柄"
         Me.cmb緊急_続柄.Size = New System.Drawing.Size(260, 24)
         Me.cmb緊急_続柄.Tag = "緊急連絡先_続柄,varchar,20"
         '
         'zip緊急
         '
-        Me.zip緊急.Location = New System.Drawing.Point(548, 250)
+        Me.zip緊急.Location = New System.Drawing.Point(548, 280)
         Me.zip緊急.Name = "zip緊急"
         Me.zip緊急.Size = New System.Drawing.Size(110, 24)
         Me.zip緊急.Tag = "緊急連絡先_郵便番号,varchar,8"
         '
         'hist都道府県_緊急
         '
-        Me.hist都道府県_緊急.Location = New System.Drawing.Point(666, 250)
+        Me.hist都道府県_緊急.Location = New System.Drawing.Point(666, 280)
         Me.hist都道府県_緊急.Name = "hist都道府県_緊急"
         Me.hist都道府県_緊急.Size = New System.Drawing.Size(260, 24)
         Me.hist都道府県_緊急.Tag = "緊急連絡先_住所1,varchar"
         '
         'hist市区町村_緊急
         '
-        Me.hist市区町村_緊急.Location = New System.Drawing.Point(12, 280)
+        Me.hist市区町村_緊急.Location = New System.Drawing.Point(12, 310)
         Me.hist市区町村_緊急.Name = "hist市区町村_緊急"
         Me.hist市区町村_緊急.Size = New System.Drawing.Size(260, 24)
         Me.hist市区町村_緊急.Tag = "緊急連絡先_住所2,varchar"
         '
         'txt緊急住所
         '
-        Me.txt緊急住所.Location = New System.Drawing.Point(280, 280)
+        Me.txt緊急住所.Location = New System.Drawing.Point(280, 310)
         Me.txt緊急住所.Name = "txt緊急住所"
         Me.txt緊急住所.Size = New System.Drawing.Size(260, 24)
         Me.txt緊急住所.Tag = "緊急連絡先_住所3,varchar"
         '
         'tel緊急
         '
-        Me.tel緊急.Location = New System.Drawing.Point(548, 280)
+        Me.tel緊急.Location = New System.Drawing.Point(548, 310)
         Me.tel緊急.Name = "tel緊急"
         Me.tel緊急.Size = New System.Drawing.Size(150, 24)
         Me.tel緊急.Tag = "緊急連絡先_TEL,varchar,20"
         '
         'tel緊急_携帯
         '
-        Me.tel緊急_携帯.Location = New System.Drawing.Point(706, 280)
+        Me.tel緊急_携帯.Location = New System.Drawing.Point(706, 310)
         Me.tel緊急_携帯.Name = "tel緊急_携帯"
         Me.tel緊急_携帯.Size = New System.Drawing.Size(150, 24)
         Me.tel緊急_携帯.Tag = "緊急連絡先_携帯TEL,varchar,20"
         '
         'tel支援事業所_携帯
         '
-        Me.tel支援事業所_携帯.Location = New System.Drawing.Point(12, 310)
+        Me.tel支援事業所_携帯.Location = New System.Drawing.Point(12, 340)
         Me.tel支援事業所_携帯.Name = "tel支援事業所_携帯"
         Me.tel支援事業所_携帯.Size = New System.Drawing.Size(150, 24)
         Me.tel支援事業所_携帯.Tag = "支援事業所_携帯TEL,varchar,20"
         '
         'tel支援事業所
         '
-        Me.tel支援事業所.Location = New System.Drawing.Point(170, 310)
+        Me.tel支援事業所.Location = New System.Drawing.Point(170, 340)
         Me.tel支援事業所.Name = "tel支援事業所"
         Me.tel支援事業所.Size = New System.Drawing.Size(150, 24)
         Me.tel支援事業所.Tag = "支援事業所_TEL,varchar,20"
         '
         'Cmb要介護度
         '
-        Me.Cmb要介護度.Location = New System.Drawing.Point(328, 310)
+        Me.Cmb要介護度.Location = New System.Drawing.Point(328, 340)
         Me.Cmb要介護度.Name = "Cmb要介護度"
         Me.Cmb要介護度.Size = New System.Drawing.Size(220, 24)
         Me.Cmb要介護度.Tag = "要介護度,varchar,10"
         '
         'cmb保険者
         '
-        Me.cmb保険者.Location = New System.Drawing.Point(556, 310)
+        Me.cmb保険者.Location = New System.Drawing.Point(556, 340)
         Me.cmb保険者.Name = "cmb保険者"
         Me.cmb保険者.Size = New System.Drawing.Size(220, 24)
         Me.cmb保険者.Tag = "保険者番号,varchar,10"
         '
         'Date有効FROM
         '
-        Me.Date有効FROM.Location = New System.Drawing.Point(784, 310)
+        Me.Date有効FROM.Location = New System.Drawing.Point(784, 340)
         Me.Date有効FROM.Name = "Date有効FROM"
         Me.Date有効FROM.Size = New System.Drawing.Size(150, 24)
         Me.Date有効FROM.Tag = "認定有効期間開始,datetime"
         '
         'Date有効TO
         '
-        Me.Date有効TO.Location = New System.Drawing.Point(12, 340)
+        Me.Date有効TO.Location = New System.Drawing.Point(12, 370)
         Me.Date有効TO.Name = "Date有効TO"
         Me.Date有効TO.Size = New System.Drawing.Size(150, 24)
         Me.Date有効TO.Tag = "認定有効期間終了,datetime"
         '
         'My家族図_画面用1
         '
-        Me.My家族図_画面用1.Location = New System.Drawing.Point(170, 340)
+        Me.My家族図_画面用1.Location = New System.Drawing.Point(170, 370)
         Me.My家族図_画面用1.Name = "My家族図_画面用1"
         Me.My家族図_画面用1.Size = New System.Drawing.Size(200, 24)
         '
         'MyHistoryCombo1
         '
-        Me.MyHistoryCombo1.Location = New System.Drawing.Point(378, 340)
+        Me.MyHistoryCombo1.Location = New System.Drawing.Point(378, 370)
         Me.MyHistoryCombo1.Name = "MyHistoryCombo1"
         Me.MyHistoryCombo1.Size = New System.Drawing.Size(260, 24)
         Me.MyHistoryCombo1.Tag = "主治医_病院名1,varchar,100"
         '
         'hist主治医師名
         '
-        Me.hist主治医師名.Location = New System.Drawing.Point(646, 340)
+        Me.hist主治医師名.Location = New System.Drawing.Point(646, 370)
         Me.hist主治医師名.Name = "hist主治医師名"
         Me.hist主治医師名.Size = New System.Drawing.Size(260, 24)
         Me.hist主治医師名.Tag = "主治医_医師名,varchar,50"
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(12, 370)
+        Me.TextBox11.Location = New System.Drawing.Point(12, 400)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(260, 24)
         Me.TextBox11.Tag = "主治医_病院名2,varchar,100"
         '
         'tel主治医
         '
-        Me.tel主治医.Location = New System.Drawing.Point(280, 370)
+        Me.tel主治医.Location = New System.Drawing.Point(280, 400)
         Me.tel主治医.Name = "tel主治医"
         Me.tel主治医.Size = New System.Drawing.Size(150, 24)
         Me.tel主治医.Tag = "主治医_TEL,varchar,20"
         '
         'fax主治医
         '
-        Me.fax主治医.Location = New System.Drawing.Point(438, 370)
+        Me.fax主治医.Location = New System.Drawing.Point(438, 400)
         Me.fax主治医.Name = "fax主治医"
         Me.fax主治医.Size = New System.Drawing.Size(150, 24)
         Me.fax主治医.Tag = "主治医_FAX,varchar,20"
         '
         'zip主治医
         '
-        Me.zip主治医.Location = New System.Drawing.Point(596, 370)
+        Me.zip主治医.Location = New System.Drawing.Point(596, 400)
         Me.zip主治医.Name = "zip主治医"
         Me.zip主治医.Size = New System.Drawing.Size(110, 24)
         Me.zip主治医.Tag = "主治医住所_郵便番号,varchar,8"
         '
         'hist都道府県_主治医
         '
-        Me.hist都道府県_主治医.Location = New System.Drawing.Point(12, 400)
+        Me.hist都道府県_主治医.Location = New System.Drawing.Point(12, 430)
         Me.hist都道府県_主治医.Name = "hist都道府県_主治医"
         Me.hist都道府県_主治医.Size = New System.Drawing.Size(260, 24)
         Me.hist都道府県_主治医.Tag = "主治医住所_都道府県,varchar,24"
         '
         'hist市区町村_主治医
         '
-        Me.hist市区町村_主治医.Location = New System.Drawing.Point(280, 400)
+        Me.hist市区町村_主治医.Location = New System.Drawing.Point(280, 430)
         Me.hist市区町村_主治医.Name = "hist市区町村_主治医"
         Me.hist市区町村_主治医.Size = New System.Drawing.Size(260, 24)
         Me.hist市区町村_主治医.Tag = "主治医住所_市区町村,varchar,24"
         '
         'txt住所１_主治医
         '
-        Me.txt住所１_主治医.Location = New System.Drawing.Point(548, 400)
+        Me.txt住所１_主治医.Location = New System.Drawing.Point(548, 430)
         Me.txt住所１_主治医.Name = "txt住所１_主治医"
         Me.txt住所１_主治医.Size = New System.Drawing.Size(260, 24)
         Me.txt住所１_主治医.Tag = "主治医住所_その他,varchar"
@@ -406,7 +406,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp計画作成日.Controls.Add(Me.cmb計画作成日)
         Me.grp計画作成日.Controls.Add(Me.lbl選択リスト)
-        Me.grp計画作成日.Location = New System.Drawing.Point(12, 430)
+        Me.grp計画作成日.Location = New System.Drawing.Point(12, 460)
         Me.grp計画作成日.Name = "grp計画作成日"
         Me.grp計画作成日.Size = New System.Drawing.Size(960, 58)
         Me.grp計画作成日.Text = "計画作成日"
@@ -426,7 +426,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.gbその他の項目.Controls.Add(Me.txt_支援事業所_名称)
         Me.gbその他の項目.Controls.Add(Me.lbl_保険者名)
         Me.gbその他の項目.Controls.Add(Me.txt_保険者名)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 494)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 524)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 88)
         Me.gbその他の項目.Text = "その他の項目"
@@ -492,14 +492,14 @@ Partial Public Class f提供サービス計画書_基本
         '
         'lblTel緊急
         '
-        Me.lblTel緊急.Location = New System.Drawing.Point(548, 262)
+        Me.lblTel緊急.Location = New System.Drawing.Point(548, 292)
         Me.lblTel緊急.Size = New System.Drawing.Size(150, 16)
         Me.lblTel緊急.Text = "TEL"
         Me.lblTel緊急.Name = "lblTel緊急"
         '
         'lblTel緊急_携帯
         '
-        Me.lblTel緊急_携帯.Location = New System.Drawing.Point(706, 262)
+        Me.lblTel緊急_携帯.Location = New System.Drawing.Point(706, 292)
         Me.lblTel緊急_携帯.Size = New System.Drawing.Size(150, 16)
         Me.lblTel緊急_携帯.Text = "携帯TEL"
         Me.lblTel緊急_携帯.Visible = False
@@ -507,7 +507,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'lblTel支援事業所_携帯
         '
-        Me.lblTel支援事業所_携帯.Location = New System.Drawing.Point(12, 294)
+        Me.lblTel支援事業所_携帯.Location = New System.Drawing.Point(12, 324)
         Me.lblTel支援事業所_携帯.Size = New System.Drawing.Size(150, 16)
         Me.lblTel支援事業所_携帯.Text = "携帯TEL"
         Me.lblTel支援事業所_携帯.Visible = False

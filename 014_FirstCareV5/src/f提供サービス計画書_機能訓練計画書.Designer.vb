@@ -44,19 +44,19 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 12)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 42)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'btn印刷
         '
-        Me.btn印刷.Location = New System.Drawing.Point(12, 88)
+        Me.btn印刷.Location = New System.Drawing.Point(12, 164)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(120, 28)
         Me.btn印刷.Text = "印刷"
@@ -65,7 +65,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         'btn行追加
         '
-        Me.btn行追加.Location = New System.Drawing.Point(140, 88)
+        Me.btn行追加.Location = New System.Drawing.Point(140, 164)
         Me.btn行追加.Name = "btn行追加"
         Me.btn行追加.Size = New System.Drawing.Size(120, 28)
         Me.btn行追加.Text = "行追加"
@@ -79,7 +79,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         'My提供サービス計画書ページ切り替え_通所介護1
         '
-        Me.My提供サービス計画書ページ切り替え_通所介護1.Location = New System.Drawing.Point(268, 88)
+        Me.My提供サービス計画書ページ切り替え_通所介護1.Location = New System.Drawing.Point(268, 164)
         Me.My提供サービス計画書ページ切り替え_通所介護1.Name = "My提供サービス計画書ページ切り替え_通所介護1"
         Me.My提供サービス計画書ページ切り替え_通所介護1.Size = New System.Drawing.Size(200, 24)
         '
@@ -87,7 +87,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         Me.panelプログラム.Controls.Add(Me.tlp個別メニューHeader)
         Me.panelプログラム.Controls.Add(Me.tableLayoutプログラム)
-        Me.panelプログラム.Location = New System.Drawing.Point(12, 122)
+        Me.panelプログラム.Location = New System.Drawing.Point(12, 198)
         Me.panelプログラム.Name = "panelプログラム"
         Me.panelプログラム.Size = New System.Drawing.Size(960, 424)
         Me.panelプログラム.AutoScroll = True
@@ -100,7 +100,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         'btn行削除
         '
-        Me.btn行削除.Location = New System.Drawing.Point(12, 552)
+        Me.btn行削除.Location = New System.Drawing.Point(12, 628)
         Me.btn行削除.Name = "btn行削除"
         Me.btn行削除.Size = New System.Drawing.Size(120, 28)
         Me.btn行削除.Text = "行削除"
@@ -108,7 +108,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         'btn上移動
         '
-        Me.btn上移動.Location = New System.Drawing.Point(140, 552)
+        Me.btn上移動.Location = New System.Drawing.Point(140, 628)
         Me.btn上移動.Name = "btn上移動"
         Me.btn上移動.Size = New System.Drawing.Size(120, 28)
         Me.btn上移動.Text = "上へ"
@@ -116,7 +116,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         'btn下移動
         '
-        Me.btn下移動.Location = New System.Drawing.Point(268, 552)
+        Me.btn下移動.Location = New System.Drawing.Point(268, 628)
         Me.btn下移動.Name = "btn下移動"
         Me.btn下移動.Size = New System.Drawing.Size(120, 28)
         Me.btn下移動.Text = "下へ"
@@ -124,35 +124,35 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         '
         'MyDate2
         '
-        Me.MyDate2.Location = New System.Drawing.Point(396, 552)
+        Me.MyDate2.Location = New System.Drawing.Point(396, 628)
         Me.MyDate2.Name = "MyDate2"
         Me.MyDate2.Size = New System.Drawing.Size(150, 24)
         Me.MyDate2.Tag = "開始日,datetime"
         '
         'MyDate3
         '
-        Me.MyDate3.Location = New System.Drawing.Point(554, 552)
+        Me.MyDate3.Location = New System.Drawing.Point(554, 628)
         Me.MyDate3.Name = "MyDate3"
         Me.MyDate3.Size = New System.Drawing.Size(150, 24)
         Me.MyDate3.Tag = "終了日,datetime"
         '
         'lbl登録件数
         '
-        Me.lbl登録件数.Location = New System.Drawing.Point(712, 552)
+        Me.lbl登録件数.Location = New System.Drawing.Point(712, 628)
         Me.lbl登録件数.Name = "lbl登録件数"
         Me.lbl登録件数.Size = New System.Drawing.Size(160, 20)
         Me.lbl登録件数.Text = "登録件数"
         '
         'MyCombo職員情報_検索1
         '
-        Me.MyCombo職員情報_検索1.Location = New System.Drawing.Point(12, 586)
+        Me.MyCombo職員情報_検索1.Location = New System.Drawing.Point(12, 662)
         Me.MyCombo職員情報_検索1.Name = "MyCombo職員情報_検索1"
         Me.MyCombo職員情報_検索1.Size = New System.Drawing.Size(200, 24)
         Me.MyCombo職員情報_検索1.Tag = "作成者,varchar,50"
         '
         'DateS計画変更日
         '
-        Me.DateS計画変更日.Location = New System.Drawing.Point(220, 586)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(220, 662)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(150, 24)
         Me.DateS計画変更日.Tag = "作成日,datetime"
@@ -163,7 +163,7 @@ Partial Public Class f提供サービス計画書_機能訓練計画書
         Me.gbその他の項目.Controls.Add(Me.txt_初回評価)
         Me.gbその他の項目.Controls.Add(Me.lbl_特記事項)
         Me.gbその他の項目.Controls.Add(Me.txt_特記事項)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 616)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 692)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 58)
         Me.gbその他の項目.Text = "その他の項目"

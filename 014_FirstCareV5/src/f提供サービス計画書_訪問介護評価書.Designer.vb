@@ -49,19 +49,19 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         '
         'cmb評価書作成日
         '
-        Me.cmb評価書作成日.Location = New System.Drawing.Point(12, 12)
+        Me.cmb評価書作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb評価書作成日.Name = "cmb評価書作成日"
         Me.cmb評価書作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 42)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'My提供サービス計画書ページ切り替え_訪問介護1
         '
-        Me.My提供サービス計画書ページ切り替え_訪問介護1.Location = New System.Drawing.Point(12, 88)
+        Me.My提供サービス計画書ページ切り替え_訪問介護1.Location = New System.Drawing.Point(12, 164)
         Me.My提供サービス計画書ページ切り替え_訪問介護1.Name = "My提供サービス計画書ページ切り替え_訪問介護1"
         Me.My提供サービス計画書ページ切り替え_訪問介護1.Size = New System.Drawing.Size(200, 24)
         '
@@ -105,7 +105,7 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         Me.TabControl1.Controls.Add(Me.tabPage評価)
         Me.TabControl1.Controls.Add(Me.tabPage援助目標)
         Me.TabControl1.Controls.Add(Me.tabPage援助内容)
-        Me.TabControl1.Location = New System.Drawing.Point(12, 118)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 194)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.Size = New System.Drawing.Size(960, 454)
         '
@@ -145,7 +145,7 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         '
         'DateS評価書作成日
         '
-        Me.DateS評価書作成日.Location = New System.Drawing.Point(12, 578)
+        Me.DateS評価書作成日.Location = New System.Drawing.Point(12, 654)
         Me.DateS評価書作成日.Name = "DateS評価書作成日"
         Me.DateS評価書作成日.Size = New System.Drawing.Size(150, 24)
         Me.DateS評価書作成日.Tag = "作成日,datetime"
@@ -167,7 +167,7 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(170, 578)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 654)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者,varchar,50"

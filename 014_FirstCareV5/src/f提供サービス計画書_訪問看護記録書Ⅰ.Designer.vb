@@ -367,39 +367,39 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb記録書Ⅰリスト
         '
-        Me.cmb記録書Ⅰリスト.Location = New System.Drawing.Point(12, 58)
+        Me.cmb記録書Ⅰリスト.Location = New System.Drawing.Point(12, 88)
         Me.cmb記録書Ⅰリスト.Name = "cmb記録書Ⅰリスト"
         Me.cmb記録書Ⅰリスト.Size = New System.Drawing.Size(220, 24)
         '
         'My提供サービス計画書ページ切り替え_訪問看護1
         '
-        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(240, 58)
+        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(240, 88)
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Name = "My提供サービス計画書ページ切り替え_訪問看護1"
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Size = New System.Drawing.Size(200, 24)
         '
         'cmb対象年月
         '
-        Me.cmb対象年月.Location = New System.Drawing.Point(448, 58)
+        Me.cmb対象年月.Location = New System.Drawing.Point(448, 88)
         Me.cmb対象年月.Name = "cmb対象年月"
         Me.cmb対象年月.Size = New System.Drawing.Size(220, 24)
         Me.cmb対象年月.Tag = "対象年月,datetime"
         '
         'lbl指示期間_表示用
         '
-        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(676, 58)
+        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(676, 88)
         Me.lbl指示期間_表示用.Name = "lbl指示期間_表示用"
         Me.lbl指示期間_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示期間_表示用.Text = "指示期間 表示用"
         '
         'lbl指示書種類_表示用
         '
-        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(12, 88)
+        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(12, 118)
         Me.lbl指示書種類_表示用.Name = "lbl指示書種類_表示用"
         Me.lbl指示書種類_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示書種類_表示用.Text = "指示書種類 表示用"
@@ -465,9 +465,9 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp介護被保証)
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp公費)
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grpフェイスシート_備考)
-        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 114)
+        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 144)
         Me.pnlフェイスシート_記録書Ⅰ.Name = "pnlフェイスシート_記録書Ⅰ"
-        Me.pnlフェイスシート_記録書Ⅰ.Size = New System.Drawing.Size(960, 600)
+        Me.pnlフェイスシート_記録書Ⅰ.Size = New System.Drawing.Size(960, 516)
         Me.pnlフェイスシート_記録書Ⅰ.AutoScroll = True
         Me.pnlフェイスシート_記録書Ⅰ.Enabled = False
         '
@@ -490,9 +490,9 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp2ADL)
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp現在利用しているサービス)
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp看護指針)
-        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 114)
+        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 144)
         Me.pnl初回訪問記録_記録書Ⅰ.Name = "pnl初回訪問記録_記録書Ⅰ"
-        Me.pnl初回訪問記録_記録書Ⅰ.Size = New System.Drawing.Size(960, 600)
+        Me.pnl初回訪問記録_記録書Ⅰ.Size = New System.Drawing.Size(960, 516)
         Me.pnl初回訪問記録_記録書Ⅰ.AutoScroll = True
         '
         'Date公費_期間_開始
@@ -509,7 +509,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'btnパネル切り替え
         '
-        Me.btnパネル切り替え.Location = New System.Drawing.Point(12, 712)
+        Me.btnパネル切り替え.Location = New System.Drawing.Point(12, 742)
         Me.btnパネル切り替え.Name = "btnパネル切り替え"
         Me.btnパネル切り替え.Size = New System.Drawing.Size(200, 24)
         Me.btnパネル切り替え._My文字列 = "フェイスシートへ"
@@ -1166,7 +1166,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'DateS計画変更日
         '
-        Me.DateS計画変更日.Location = New System.Drawing.Point(220, 712)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(220, 742)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(150, 24)
         Me.DateS計画変更日.Tag = "作成日,datetime"
@@ -1515,7 +1515,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.gbその他の項目.Controls.Add(Me.txt_紹介先_その他_テキスト)
         Me.gbその他の項目.Controls.Add(Me.lbl_訪問者)
         Me.gbその他の項目.Controls.Add(Me.txt_訪問者)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 742)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 772)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 1372)
         Me.gbその他の項目.Text = "その他の項目"

@@ -29,45 +29,45 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅱ
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb記録書Ⅱリスト
         '
-        Me.cmb記録書Ⅱリスト.Location = New System.Drawing.Point(12, 58)
+        Me.cmb記録書Ⅱリスト.Location = New System.Drawing.Point(12, 88)
         Me.cmb記録書Ⅱリスト.Name = "cmb記録書Ⅱリスト"
         Me.cmb記録書Ⅱリスト.Size = New System.Drawing.Size(220, 24)
         '
         'My提供サービス計画書ページ切り替え_訪問看護1
         '
-        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(240, 58)
+        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(240, 88)
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Name = "My提供サービス計画書ページ切り替え_訪問看護1"
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Size = New System.Drawing.Size(200, 24)
         '
         'cmb対象年月
         '
-        Me.cmb対象年月.Location = New System.Drawing.Point(448, 58)
+        Me.cmb対象年月.Location = New System.Drawing.Point(448, 88)
         Me.cmb対象年月.Name = "cmb対象年月"
         Me.cmb対象年月.Size = New System.Drawing.Size(220, 24)
         '
         'lbl指示期間_表示用
         '
-        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(676, 58)
+        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(676, 88)
         Me.lbl指示期間_表示用.Name = "lbl指示期間_表示用"
         Me.lbl指示期間_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示期間_表示用.Text = "指示期間 表示用"
         '
         'lbl指示書種類_表示用
         '
-        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(12, 88)
+        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(12, 118)
         Me.lbl指示書種類_表示用.Name = "lbl指示書種類_表示用"
         Me.lbl指示書種類_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示書種類_表示用.Text = "指示書種類 表示用"
         '
         'My訪問看護記録書Ⅱ_提供S計画
         '
-        Me.My訪問看護記録書Ⅱ_提供S計画.Location = New System.Drawing.Point(180, 88)
+        Me.My訪問看護記録書Ⅱ_提供S計画.Location = New System.Drawing.Point(180, 118)
         Me.My訪問看護記録書Ⅱ_提供S計画.Name = "My訪問看護記録書Ⅱ_提供S計画"
         Me.My訪問看護記録書Ⅱ_提供S計画.Size = New System.Drawing.Size(200, 24)
         '

@@ -127,19 +127,19 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 12)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 42)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'My提供_計画書PageButton1
         '
-        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 88)
+        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 164)
         Me.My提供_計画書PageButton1.Name = "My提供_計画書PageButton1"
         Me.My提供_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
@@ -421,7 +421,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gb援助目標.Controls.Add(Me.gb長期目標)
         Me.gb援助目標.Controls.Add(Me.gb短期目標)
         Me.gb援助目標.Controls.Add(Me.gbお願い)
-        Me.gb援助目標.Location = New System.Drawing.Point(12, 118)
+        Me.gb援助目標.Location = New System.Drawing.Point(12, 194)
         Me.gb援助目標.Name = "gb援助目標"
         Me.gb援助目標.Size = New System.Drawing.Size(960, 456)
         Me.gb援助目標.Text = "援助目標"
@@ -461,7 +461,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gb個別援助内容.Controls.Add(Me.lbl午前)
         Me.gb個別援助内容.Controls.Add(Me.lbl日中)
         Me.gb個別援助内容.Controls.Add(Me.lbl午後)
-        Me.gb個別援助内容.Location = New System.Drawing.Point(12, 580)
+        Me.gb個別援助内容.Location = New System.Drawing.Point(12, 656)
         Me.gb個別援助内容.Name = "gb個別援助内容"
         Me.gb個別援助内容.Size = New System.Drawing.Size(960, 648)
         Me.gb個別援助内容.Text = "個別援助内容"
@@ -471,7 +471,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gb評価.Controls.Add(Me.tb評価)
         Me.gb評価.Controls.Add(Me.Date評価年月日)
         Me.gb評価.Controls.Add(Me.cmb評価者)
-        Me.gb評価.Location = New System.Drawing.Point(12, 1234)
+        Me.gb評価.Location = New System.Drawing.Point(12, 1310)
         Me.gb評価.Name = "gb評価"
         Me.gb評価.Size = New System.Drawing.Size(960, 124)
         Me.gb評価.Text = "評価"
@@ -496,35 +496,35 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gbプログラム.Controls.Add(Me.time16)
         Me.gbプログラム.Controls.Add(Me.time開始)
         Me.gbプログラム.Controls.Add(Me.time終了)
-        Me.gbプログラム.Location = New System.Drawing.Point(12, 1364)
+        Me.gbプログラム.Location = New System.Drawing.Point(12, 1440)
         Me.gbプログラム.Name = "gbプログラム"
         Me.gbプログラム.Size = New System.Drawing.Size(960, 88)
         Me.gbプログラム.Text = "プログラム（時刻）"
         '
         'Date作成日
         '
-        Me.Date作成日.Location = New System.Drawing.Point(12, 1458)
+        Me.Date作成日.Location = New System.Drawing.Point(12, 1534)
         Me.Date作成日.Name = "Date作成日"
         Me.Date作成日.Size = New System.Drawing.Size(150, 24)
         Me.Date作成日.Tag = "作成年月日,datetime"
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(170, 1458)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 1534)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者名,varchar,50"
         '
         'cmb報酬区分_最低時間
         '
-        Me.cmb報酬区分_最低時間.Location = New System.Drawing.Point(398, 1458)
+        Me.cmb報酬区分_最低時間.Location = New System.Drawing.Point(398, 1534)
         Me.cmb報酬区分_最低時間.Name = "cmb報酬区分_最低時間"
         Me.cmb報酬区分_最低時間.Size = New System.Drawing.Size(220, 24)
         Me.cmb報酬区分_最低時間.Tag = "報酬区分_最低時間,varchar,10"
         '
         'cmb報酬区分_最高時間
         '
-        Me.cmb報酬区分_最高時間.Location = New System.Drawing.Point(626, 1458)
+        Me.cmb報酬区分_最高時間.Location = New System.Drawing.Point(626, 1534)
         Me.cmb報酬区分_最高時間.Name = "cmb報酬区分_最高時間"
         Me.cmb報酬区分_最高時間.Size = New System.Drawing.Size(220, 24)
         Me.cmb報酬区分_最高時間.Tag = "報酬区分_最高時間,varchar,10"
@@ -586,7 +586,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gbその他の項目.Controls.Add(Me.chk_Is利用予定_金)
         Me.gbその他の項目.Controls.Add(Me.chk_Is利用予定_土)
         Me.gbその他の項目.Controls.Add(Me.chk_Is利用予定_日)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1488)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1564)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 326)
         Me.gbその他の項目.Text = "その他の項目"

@@ -125,19 +125,19 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 12)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 42)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'My提供サービス計画書ページ切り替え_通所介護1
         '
-        Me.My提供サービス計画書ページ切り替え_通所介護1.Location = New System.Drawing.Point(12, 88)
+        Me.My提供サービス計画書ページ切り替え_通所介護1.Location = New System.Drawing.Point(12, 164)
         Me.My提供サービス計画書ページ切り替え_通所介護1.Name = "My提供サービス計画書ページ切り替え_通所介護1"
         Me.My提供サービス計画書ページ切り替え_通所介護1.Size = New System.Drawing.Size(200, 24)
         '
@@ -405,7 +405,7 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         Me.gb援助目標.Controls.Add(Me.gb長期目標)
         Me.gb援助目標.Controls.Add(Me.gb短期目標)
         Me.gb援助目標.Controls.Add(Me.gbお願い)
-        Me.gb援助目標.Location = New System.Drawing.Point(12, 118)
+        Me.gb援助目標.Location = New System.Drawing.Point(12, 194)
         Me.gb援助目標.Name = "gb援助目標"
         Me.gb援助目標.Size = New System.Drawing.Size(960, 456)
         Me.gb援助目標.Text = "援助目標"
@@ -445,7 +445,7 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         Me.gb個別援助内容.Controls.Add(Me.lbl午前)
         Me.gb個別援助内容.Controls.Add(Me.lbl日中)
         Me.gb個別援助内容.Controls.Add(Me.lbl午後)
-        Me.gb個別援助内容.Location = New System.Drawing.Point(12, 580)
+        Me.gb個別援助内容.Location = New System.Drawing.Point(12, 656)
         Me.gb個別援助内容.Name = "gb個別援助内容"
         Me.gb個別援助内容.Size = New System.Drawing.Size(960, 648)
         Me.gb個別援助内容.Text = "個別援助内容"
@@ -455,7 +455,7 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         Me.gb評価.Controls.Add(Me.tb評価)
         Me.gb評価.Controls.Add(Me.Date評価年月日)
         Me.gb評価.Controls.Add(Me.cmb評価者)
-        Me.gb評価.Location = New System.Drawing.Point(12, 1234)
+        Me.gb評価.Location = New System.Drawing.Point(12, 1310)
         Me.gb評価.Name = "gb評価"
         Me.gb評価.Size = New System.Drawing.Size(960, 124)
         Me.gb評価.Text = "評価"
@@ -480,35 +480,35 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         Me.gbプログラム.Controls.Add(Me.time16)
         Me.gbプログラム.Controls.Add(Me.time開始)
         Me.gbプログラム.Controls.Add(Me.time終了)
-        Me.gbプログラム.Location = New System.Drawing.Point(12, 1364)
+        Me.gbプログラム.Location = New System.Drawing.Point(12, 1440)
         Me.gbプログラム.Name = "gbプログラム"
         Me.gbプログラム.Size = New System.Drawing.Size(960, 88)
         Me.gbプログラム.Text = "プログラム（時刻）"
         '
         'Date作成日
         '
-        Me.Date作成日.Location = New System.Drawing.Point(12, 1458)
+        Me.Date作成日.Location = New System.Drawing.Point(12, 1534)
         Me.Date作成日.Name = "Date作成日"
         Me.Date作成日.Size = New System.Drawing.Size(150, 24)
         Me.Date作成日.Tag = "作成日,datetime"
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(170, 1458)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 1534)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者,varchar,50"
         '
         'cmb報酬区分1
         '
-        Me.cmb報酬区分1.Location = New System.Drawing.Point(398, 1458)
+        Me.cmb報酬区分1.Location = New System.Drawing.Point(398, 1534)
         Me.cmb報酬区分1.Name = "cmb報酬区分1"
         Me.cmb報酬区分1.Size = New System.Drawing.Size(220, 24)
         Me.cmb報酬区分1.Tag = "報酬区分1,varchar,10"
         '
         'cmb報酬区分2
         '
-        Me.cmb報酬区分2.Location = New System.Drawing.Point(626, 1458)
+        Me.cmb報酬区分2.Location = New System.Drawing.Point(626, 1534)
         Me.cmb報酬区分2.Name = "cmb報酬区分2"
         Me.cmb報酬区分2.Size = New System.Drawing.Size(220, 24)
         Me.cmb報酬区分2.Tag = "報酬区分2,varchar,10"
@@ -568,7 +568,7 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         Me.gbその他の項目.Controls.Add(Me.chk_利用予定_金)
         Me.gbその他の項目.Controls.Add(Me.chk_利用予定_土)
         Me.gbその他の項目.Controls.Add(Me.chk_利用予定_日)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1488)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1564)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 324)
         Me.gbその他の項目.Text = "その他の項目"

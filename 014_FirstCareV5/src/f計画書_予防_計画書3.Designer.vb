@@ -35,28 +35,28 @@ Partial Class f計画書_予防_計画書3
         'My利用者パネル1
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 4)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
         '
         'lbl計画作成日
         '
         Me.lbl計画作成日.Name = "lbl計画作成日"
         Me.lbl計画作成日.AutoSize = True
-        Me.lbl計画作成日.Location = New System.Drawing.Point(8, 70)
+        Me.lbl計画作成日.Location = New System.Drawing.Point(8, 108)
         Me.lbl計画作成日.Text = "計画"
         '
         'cmb計画作成日
         '
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb計画作成日.Location = New System.Drawing.Point(40, 67)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(40, 105)
         Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb計画作成日.Tag = ""
         '
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(226, 66)
+        Me.btn保存.Location = New System.Drawing.Point(226, 104)
         Me.btn保存.Size = New System.Drawing.Size(80, 24)
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
@@ -64,7 +64,7 @@ Partial Class f計画書_予防_計画書3
         'btn印刷
         '
         Me.btn印刷.Name = "btn印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(312, 66)
+        Me.btn印刷.Location = New System.Drawing.Point(312, 104)
         Me.btn印刷.Size = New System.Drawing.Size(80, 24)
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
@@ -72,16 +72,16 @@ Partial Class f計画書_予防_計画書3
         'My予防_計画書PageButton1
         '
         Me.My予防_計画書PageButton1.Name = "My予防_計画書PageButton1"
-        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(8, 94)
-        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(940, 25)
+        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(8, 132)
+        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(620, 42)
         '
         'pnl項目
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 124)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 179)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 600)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 481)
         '
         'lbltxt主な日常生活上の活動
         '

@@ -64,7 +64,7 @@ Partial Class f計画書_居宅_週間
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 0
@@ -73,7 +73,7 @@ Partial Class f計画書_居宅_週間
         'Label計画作成日
         '
         Me.Label計画作成日.Text = "計画作成日"
-        Me.Label計画作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label計画作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label計画作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label計画作成日.Name = "Label計画作成日"
         Me.Label計画作成日.TabIndex = 1
@@ -82,7 +82,7 @@ Partial Class f計画書_居宅_週間
         'cmb計画作成日
         '
         Me.cmb計画作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Size = New System.Drawing.Size(200, 20)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.TabIndex = 2
@@ -92,7 +92,7 @@ Partial Class f計画書_居宅_週間
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(835, 5)
+        Me.btn新規.Location = New System.Drawing.Point(835, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.TabIndex = 3
@@ -102,7 +102,7 @@ Partial Class f計画書_居宅_週間
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(900, 5)
+        Me.btn保存.Location = New System.Drawing.Point(900, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.TabIndex = 4
@@ -112,7 +112,7 @@ Partial Class f計画書_居宅_週間
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(835, 32)
+        Me.btn削除.Location = New System.Drawing.Point(835, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.TabIndex = 5
@@ -122,7 +122,7 @@ Partial Class f計画書_居宅_週間
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(900, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(900, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.TabIndex = 6
@@ -132,7 +132,7 @@ Partial Class f計画書_居宅_週間
         '
         Me.btn週間から.Text = "週間プランから"
         Me.btn週間から.Visible = False
-        Me.btn週間から.Location = New System.Drawing.Point(700, 32)
+        Me.btn週間から.Location = New System.Drawing.Point(700, 65)
         Me.btn週間から.Size = New System.Drawing.Size(60, 24)
         Me.btn週間から.Name = "btn週間から"
         Me.btn週間から.TabIndex = 7
@@ -141,7 +141,7 @@ Partial Class f計画書_居宅_週間
         'chkサービス事業所名を表示
         '
         Me.chkサービス事業所名を表示.Text = "事業所名"
-        Me.chkサービス事業所名を表示.Location = New System.Drawing.Point(520, 40)
+        Me.chkサービス事業所名を表示.Location = New System.Drawing.Point(520, 73)
         Me.chkサービス事業所名を表示.Size = New System.Drawing.Size(90, 18)
         Me.chkサービス事業所名を表示.Name = "chkサービス事業所名を表示"
         Me.chkサービス事業所名を表示.TabIndex = 8
@@ -150,7 +150,7 @@ Partial Class f計画書_居宅_週間
         'chkサービス提供時間を表示
         '
         Me.chkサービス提供時間を表示.Text = "提供時間"
-        Me.chkサービス提供時間を表示.Location = New System.Drawing.Point(610, 40)
+        Me.chkサービス提供時間を表示.Location = New System.Drawing.Point(610, 73)
         Me.chkサービス提供時間を表示.Size = New System.Drawing.Size(90, 18)
         Me.chkサービス提供時間を表示.Name = "chkサービス提供時間を表示"
         Me.chkサービス提供時間を表示.TabIndex = 9
@@ -159,7 +159,7 @@ Partial Class f計画書_居宅_週間
         'lbl週間スケジュール_件数
         '
         Me.lbl週間スケジュール_件数.Text = ""
-        Me.lbl週間スケジュール_件数.Location = New System.Drawing.Point(520, 75)
+        Me.lbl週間スケジュール_件数.Location = New System.Drawing.Point(520, 108)
         Me.lbl週間スケジュール_件数.Size = New System.Drawing.Size(200, 18)
         Me.lbl週間スケジュール_件数.Name = "lbl週間スケジュール_件数"
         Me.lbl週間スケジュール_件数.TabIndex = 10
@@ -449,6 +449,7 @@ Partial Class f計画書_居宅_週間
         'f計画書_居宅_週間
         '
         Me.ClientSize = New System.Drawing.Size(980, 705)
+        Me.AutoScroll = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "週間サービス計画表"
         Me.Name = "f計画書_居宅_週間"

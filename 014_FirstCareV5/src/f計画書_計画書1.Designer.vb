@@ -88,7 +88,7 @@ Partial Class f計画書_計画書1
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 5)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 0
@@ -97,7 +97,7 @@ Partial Class f計画書_計画書1
         'Label計画作成日
         '
         Me.Label計画作成日.Text = "計画作成日"
-        Me.Label計画作成日.Location = New System.Drawing.Point(520, 10)
+        Me.Label計画作成日.Location = New System.Drawing.Point(520, 43)
         Me.Label計画作成日.Size = New System.Drawing.Size(100, 18)
         Me.Label計画作成日.Name = "Label計画作成日"
         Me.Label計画作成日.TabIndex = 1
@@ -106,7 +106,7 @@ Partial Class f計画書_計画書1
         'cmb計画作成日
         '
         Me.cmb計画作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 7)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Size = New System.Drawing.Size(200, 20)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.TabIndex = 2
@@ -116,7 +116,7 @@ Partial Class f計画書_計画書1
         '
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
-        Me.btn新規.Location = New System.Drawing.Point(835, 5)
+        Me.btn新規.Location = New System.Drawing.Point(835, 38)
         Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.TabIndex = 3
@@ -126,7 +126,7 @@ Partial Class f計画書_計画書1
         '
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
-        Me.btn保存.Location = New System.Drawing.Point(900, 5)
+        Me.btn保存.Location = New System.Drawing.Point(900, 38)
         Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.TabIndex = 4
@@ -136,7 +136,7 @@ Partial Class f計画書_計画書1
         '
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
-        Me.btn削除.Location = New System.Drawing.Point(835, 32)
+        Me.btn削除.Location = New System.Drawing.Point(835, 65)
         Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.TabIndex = 5
@@ -146,7 +146,7 @@ Partial Class f計画書_計画書1
         '
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(900, 32)
+        Me.btn印刷.Location = New System.Drawing.Point(900, 65)
         Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.TabIndex = 6
@@ -155,7 +155,7 @@ Partial Class f計画書_計画書1
         'btn複写
         '
         Me.btn複写.Text = "利用者情報を取得"
-        Me.btn複写.Location = New System.Drawing.Point(520, 35)
+        Me.btn複写.Location = New System.Drawing.Point(520, 68)
         Me.btn複写.Size = New System.Drawing.Size(150, 24)
         Me.btn複写.Name = "btn複写"
         Me.btn複写.TabIndex = 7
@@ -164,7 +164,7 @@ Partial Class f計画書_計画書1
         'lbl_Name
         '
         Me.lbl_Name.Text = ""
-        Me.lbl_Name.Location = New System.Drawing.Point(680, 40)
+        Me.lbl_Name.Location = New System.Drawing.Point(680, 73)
         Me.lbl_Name.Size = New System.Drawing.Size(150, 18)
         Me.lbl_Name.Name = "lbl_Name"
         Me.lbl_Name.TabIndex = 8
@@ -172,8 +172,8 @@ Partial Class f計画書_計画書1
         '
         'My居宅_計画書PageButton1
         '
-        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 70)
-        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(950, 25)
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(647, 42)
         Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
         Me.My居宅_計画書PageButton1.TabIndex = 9
         Me.Controls.Add(Me.My居宅_計画書PageButton1)
@@ -182,8 +182,8 @@ Partial Class f計画書_計画書1
         '
         Me.Panelメイン.AutoScroll = True
         Me.Panelメイン.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panelメイン.Location = New System.Drawing.Point(10, 100)
-        Me.Panelメイン.Size = New System.Drawing.Size(955, 520)
+        Me.Panelメイン.Location = New System.Drawing.Point(10, 155)
+        Me.Panelメイン.Size = New System.Drawing.Size(955, 505)
         Me.Panelメイン.Name = "Panelメイン"
         Me.Panelメイン.TabIndex = 10
         Me.Controls.Add(Me.Panelメイン)

@@ -31,28 +31,28 @@ Partial Class f計画書_計画書2
         'My利用者パネル1
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 4)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
         '
         'lbl計画作成日
         '
         Me.lbl計画作成日.Name = "lbl計画作成日"
         Me.lbl計画作成日.AutoSize = True
-        Me.lbl計画作成日.Location = New System.Drawing.Point(8, 70)
+        Me.lbl計画作成日.Location = New System.Drawing.Point(8, 108)
         Me.lbl計画作成日.Text = "計画"
         '
         'cmb計画作成日
         '
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb計画作成日.Location = New System.Drawing.Point(40, 67)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(40, 105)
         Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb計画作成日.Tag = ""
         '
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(226, 66)
+        Me.btn保存.Location = New System.Drawing.Point(226, 104)
         Me.btn保存.Size = New System.Drawing.Size(80, 24)
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
@@ -60,7 +60,7 @@ Partial Class f計画書_計画書2
         'btn印刷
         '
         Me.btn印刷.Name = "btn印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(312, 66)
+        Me.btn印刷.Location = New System.Drawing.Point(312, 104)
         Me.btn印刷.Size = New System.Drawing.Size(80, 24)
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
@@ -69,9 +69,9 @@ Partial Class f計画書_計画書2
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 96)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 134)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 600)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 526)
         '
         'dgv計画書2
         '

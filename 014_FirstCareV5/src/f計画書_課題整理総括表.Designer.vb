@@ -45,28 +45,28 @@ Partial Class f計画書_課題整理総括表
         'My利用者パネル1
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 4)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
         '
         'lbl作成日
         '
         Me.lbl作成日.Name = "lbl作成日"
         Me.lbl作成日.AutoSize = True
-        Me.lbl作成日.Location = New System.Drawing.Point(8, 70)
+        Me.lbl作成日.Location = New System.Drawing.Point(8, 108)
         Me.lbl作成日.Text = "計画書"
         '
         'cmb作成日
         '
         Me.cmb作成日.Name = "cmb作成日"
         Me.cmb作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb作成日.Location = New System.Drawing.Point(52, 67)
+        Me.cmb作成日.Location = New System.Drawing.Point(52, 105)
         Me.cmb作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb作成日.Tag = ""
         '
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(238, 66)
+        Me.btn保存.Location = New System.Drawing.Point(238, 104)
         Me.btn保存.Size = New System.Drawing.Size(80, 24)
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
@@ -74,7 +74,7 @@ Partial Class f計画書_課題整理総括表
         'btn削除
         '
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Location = New System.Drawing.Point(324, 66)
+        Me.btn削除.Location = New System.Drawing.Point(324, 104)
         Me.btn削除.Size = New System.Drawing.Size(80, 24)
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
@@ -82,7 +82,7 @@ Partial Class f計画書_課題整理総括表
         'btn印刷
         '
         Me.btn印刷.Name = "btn印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(410, 66)
+        Me.btn印刷.Location = New System.Drawing.Point(410, 104)
         Me.btn印刷.Size = New System.Drawing.Size(80, 24)
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
@@ -91,9 +91,9 @@ Partial Class f計画書_課題整理総括表
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 96)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 134)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 600)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 526)
         '
         'lbltxt阻害要因1
         '
