@@ -144,7 +144,7 @@ Namespace Global.FCLib
         ''' all users when is全件) and marks the user cache as updated for the lists that show it.
         ''' </summary>
         Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = False)
-            Load利用者情報(adoObj, is全件 OrElse mRiyosya.Length = 0, iFK_利用者)
+            Load利用者情報(adoObj, is全件 OrElse mRiyosya.Length <= 1, iFK_利用者)
             IsCash更新あり_利用者情報 = en.キャッシュ更新状態.更新あり
         End Sub
 #End Region
@@ -350,12 +350,13 @@ Namespace Global.FCLib
                 End If
                 adoObj.MoveNext()
             Loop
-            mRiyosya = mDicRiyosya.Values.ToArray()
+            ' index 0 stays empty: the loaders below and the list's readers take it 1-based
+            mRiyosya = New cCashRiyosya() {Nothing}.Concat(mDicRiyosya.Values).ToArray()
             mRiyosyaDate = started
 
             ' the loaders take 1-based indexes into the whole list
             Dim idx As New List(Of Integer) From {0}
-            For i As Integer = 0 To mRiyosya.Length - 1
+            For i As Integer = 1 To mRiyosya.Length - 1
                 If loaded.Contains(mRiyosya(i)) OrElse mRiyosya(i).PK_Key = iFK_利用者 Then idx.Add(i)
             Next
             If idx.Count > 1 Then
