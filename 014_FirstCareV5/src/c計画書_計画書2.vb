@@ -2,12 +2,14 @@ Imports FCLib
 
 ''' <summary>
 ''' Plan sheet 2 (居宅サービス計画書(2)) of a service plan. Written from its dispatch line
-''' (mRun_Brivaria) and the sheet-2 rows cデータ_計画書_計画書1 loads with its plan
-''' (計画書2_詳細行データ, cデータ_計画書2_詳細), in the pattern of c計画書_計画書1: the list shows the
-''' user's plan sheets 1 and the rows of the chosen plan are edited in a grid, one row per line of
-''' the sheet; saving writes the rows (renumbered in grid order) and deletes the removed ones. A
-''' plan kept in the new (tree) format is shown but not edited here. Sheet 2 belongs to its plan
-''' sheet 1, so this screen has no new or delete of its own.
+''' (mRun_Brivaria) and the sheet-2 rows cデータ_計画書_計画書1 loads with its plan, in the pattern of
+''' c計画書_計画書1: the list shows the user's plan sheets 1 and the rows of the chosen plan are edited
+''' in the row editor the code holds (My詳細行_計画書2, one per line of the sheet, stacked in pnl項目).
+''' An old-format plan keeps its rows (計画書2_詳細行データ); a plan in the new (tree) format shows one
+''' line per issue, its first chain of goals, support content and service, and saves each line back
+''' into that chain as 計画書1 turns old rows into issues (Upgrade計画書2To新形式). Saving renumbers the
+''' lines in their order and deletes the removed ones. Sheet 2 belongs to its plan sheet 1, so this
+''' screen has no new or delete of its own.
 ''' </summary>
 Public Class c計画書_計画書2
     Inherits Abstract画面_基本_計画書関連
@@ -17,8 +19,9 @@ Public Class c計画書_計画書2
     Private mData As cデータ_計画書_計画書1
     Private m印刷処理クラス As c印刷_サービス計画_居宅サービス計画_1_2_3
 
-    ''' <summary>Grid columns, in order, and the row fields they show.</summary>
-    Private Shared ReadOnly m列項目() As String = {"課題_見出し", "課題", "長期目標", "長期目標_期間", "短期目標", "短期目標_期間", "サービス内容", "サービス種別", "提供事業所", "頻度", "期間"}
+    ''' <summary>The lines of the sheet, in order, and the one chosen for 行削除.</summary>
+    Private ReadOnly m行 As New List(Of My詳細行_計画書2)
+    Private m選択行 As My詳細行_計画書2
 
     Public Overrides Sub クライアントForm_Nothing()
         クライアントForm = Nothing
@@ -51,20 +54,9 @@ Public Class c計画書_計画書2
     Public Sub New()
         クライアントForm = New f計画書_計画書2
 
-        With クライアントForm.dgv計画書2
-            .Columns.Clear()
-            For Each name As String In m列項目
-                Dim col As New DataGridViewTextBoxColumn
-                col.Name = name
-                col.HeaderText = name
-                col.DefaultCellStyle.WrapMode = DataGridViewTriState.True
-                .Columns.Add(col)
-            Next
-        End With
-
         AddHandler_Sub()
-        AddHandler クライアントForm.dgv計画書2.CellValueChanged, AddressOf Event_値変更
-        AddHandler クライアントForm.dgv計画書2.RowsRemoved, AddressOf Event_値変更
+        AddHandler クライアントForm.btn行追加.Click, Sub() m選択行 = 行追加(New cデータ_計画書2_詳細)
+        AddHandler クライアントForm.btn行削除.Click, AddressOf btn行削除_Click
         Run.クライアントForm = Me.クライアントForm
         Run.クライアントFormLoadCompeted = True
 
@@ -92,63 +84,122 @@ Public Class c計画書_計画書2
     End Function
 
     ''' <summary>
-    ''' Shows the plan's sheet-2 rows; a plan in the new format is shown read-only, one line per
-    ''' support content of its issues.
+    ''' Shows the plan's sheet-2 lines in the row editor: the old-format rows, or one line per issue
+    ''' of the new format.
     ''' </summary>
     Public Overrides Sub InvokeData2Screen()
         Dim wasData2Screen As Boolean = IsData2Screen処理中
         IsData2Screen処理中 = True
         Try
-            With クライアントForm.dgv計画書2
-                .Rows.Clear()
-                If mData.計画書2_課題List IsNot Nothing AndAlso Not mData.計画書2Is旧形式 Then
-                    .ReadOnly = True
-                    .AllowUserToAddRows = False
-                    For Each k As cデータ_計画書2_詳細01_課題 In mData.計画書2_課題List
-                        For Each d As cデータ_計画書2Base In k.EnumerateDescendants
-                            .Rows.Add(d.ToString)
-                        Next
-                    Next
-                Else
-                    .ReadOnly = False
-                    .AllowUserToAddRows = True
-                    If mData.計画書2_詳細行データ IsNot Nothing Then
-                        For Each d As cデータ_計画書2_詳細 In mData.計画書2_詳細行データ
-                            .Rows.Add(d.課題_見出し, d.課題, d.長期目標, d.長期目標_期間, d.短期目標, d.短期目標_期間, d.サービス内容, d.サービス種別, d.提供事業所, d.頻度, d.期間)
-                        Next
-                    End If
-                End If
-            End With
+            クライアントForm.pnl項目.Controls.Clear()
+            m行.Clear()
+            m選択行 = Nothing
+            If mData.計画書2_課題List IsNot Nothing AndAlso Not mData.計画書2Is旧形式 Then
+                For Each k As cデータ_計画書2_詳細01_課題 In mData.計画書2_課題List
+                    行追加(課題To行(k))
+                Next
+            ElseIf mData.計画書2_詳細行データ IsNot Nothing Then
+                For Each d As cデータ_計画書2_詳細 In mData.計画書2_詳細行データ
+                    行追加(d)
+                Next
+            End If
         Finally
             IsData2Screen処理中 = wasData2Screen
         End Try
         IsUpdate = False
     End Sub
 
+    ''' <summary>One line of the editor showing d; its edits mark the screen as changed.</summary>
+    Private Function 行追加(ByVal d As cデータ_計画書2_詳細) As My詳細行_計画書2
+        Dim gyo As New My詳細行_計画書2
+        cデータ_基本.CopyTo(d, gyo.mData)
+        gyo.Data2Screen()
+        gyo.Left = 10
+        AddHandler gyo.値変更, AddressOf Event_値変更
+        AddHandler gyo.SizeChanged, Sub() 行配置()
+        For Each c As Control In gyo.Controls
+            AddHandler c.Enter, Sub() 行選択(gyo)
+        Next
+        m行.Add(gyo)
+        クライアントForm.pnl項目.Controls.Add(gyo)
+        行配置()
+        If Not IsData2Screen処理中 Then IsUpdate = True
+        Return gyo
+    End Function
+
+    ''' <summary>Stacks the lines in their order, each under the one above.</summary>
+    Private Sub 行配置()
+        Dim top As Integer = クライアントForm.pnl項目.AutoScrollPosition.Y
+        For Each gyo As My詳細行_計画書2 In m行
+            gyo.Top = top
+            top += gyo.Height
+        Next
+    End Sub
+
+    Private Sub 行選択(ByVal gyo As My詳細行_計画書2)
+        m選択行 = gyo
+        For Each g As My詳細行_計画書2 In m行
+            If g._Selected <> (g Is gyo) Then g._Selected = (g Is gyo)
+        Next
+    End Sub
+
+    Private Sub btn行削除_Click(sender As Object, e As EventArgs)
+        If m選択行 Is Nothing Then Exit Sub
+        m行.Remove(m選択行)
+        クライアントForm.pnl項目.Controls.Remove(m選択行)
+        m選択行 = Nothing
+        行配置()
+        IsUpdate = True
+    End Sub
+
+    ''' <summary>A new-format issue as one line: its text and the first goal, content and service under it.</summary>
+    Private Shared Function 課題To行(ByVal k As cデータ_計画書2_詳細01_課題) As cデータ_計画書2_詳細
+        Dim d As New cデータ_計画書2_詳細
+        d.課題 = k.課題
+        Dim l = k.長期目標List.FirstOrDefault()
+        If l Is Nothing Then Return d
+        d.長期目標 = l.長期目標 : d.長期目標_期間 = l.長期目標_期間
+        Dim t = l.短期目標List.FirstOrDefault()
+        If t Is Nothing Then Return d
+        d.短期目標 = t.短期目標 : d.短期目標_期間 = t.短期目標_期間
+        Dim n = t.援助内容List.FirstOrDefault()
+        If n Is Nothing Then Return d
+        d.サービス内容 = n.サービス内容
+        Dim v = n.サービス種別List.FirstOrDefault()
+        If v Is Nothing Then Return d
+        d.サービス種別 = v.サービス種別 : d.提供事業所 = v.提供事業所 : d.頻度 = v.頻度 : d.期間 = v.期間
+        Return d
+    End Function
+
     ''' <summary>
-    ''' Saves the grid's rows as the plan's sheet-2 rows: existing rows are updated in grid order,
-    ''' added ones inserted, and rows beyond the grid deleted. The plan sheet 1 itself is not
-    ''' written.
+    ''' Saves the lines as the plan's sheet 2: old-format rows are updated in line order, added ones
+    ''' inserted and rows beyond the lines deleted; in the new format each line is written into its
+    ''' issue's first chain (a new issue with one of each level for an added line), as
+    ''' Upgrade計画書2To新形式 maps a row, and the issues beyond the lines are deleted with their
+    ''' children. The plan sheet 1 itself is not written.
     ''' </summary>
     Public Overrides Function InvokeSaveData(isNew As Boolean) As Boolean
-        If mData.計画書2_課題List IsNot Nothing AndAlso Not mData.計画書2Is旧形式 Then Return True
+        Dim lines As New List(Of cデータ_計画書2_詳細)
+        For Each gyo As My詳細行_計画書2 In m行
+            gyo.Screen2Data()
+            lines.Add(DirectCast(gyo.mData, cデータ_計画書2_詳細))
+        Next
+        If mData.計画書2_課題List IsNot Nothing AndAlso Not mData.計画書2Is旧形式 Then Return Save新形式(lines)
+
         Dim old As New List(Of cデータ_計画書2_詳細)
         If mData.計画書2_詳細行データ IsNot Nothing Then old.AddRange(mData.計画書2_詳細行データ.Where(Function(d) d.更新キー <> ""))
         Dim rows As New List(Of cデータ_計画書2_詳細)
         Dim no As Integer = 0
-        For Each r As DataGridViewRow In クライアントForm.dgv計画書2.Rows
-            If r.IsNewRow Then Continue For
+        For Each line As cデータ_計画書2_詳細 In lines
             Dim d As cデータ_計画書2_詳細 = If(no < old.Count, old(no), New cデータ_計画書2_詳細)
+            Dim key As String = d.更新キー
+            cデータ_基本.CopyTo(line, d)
+            d.更新キー = key
             no += 1
             d.FK_計画_基準 = mData.FK_計画_基準
             d.FK_利用者 = mData.FK_利用者
             d.姓名 = mData.利用者_氏名
             d.計画書2番号 = no
-            d.課題_見出し = CellText(r, 0) : d.課題 = CellText(r, 1)
-            d.長期目標 = CellText(r, 2) : d.長期目標_期間 = CellText(r, 3)
-            d.短期目標 = CellText(r, 4) : d.短期目標_期間 = CellText(r, 5)
-            d.サービス内容 = CellText(r, 6) : d.サービス種別 = CellText(r, 7)
-            d.提供事業所 = CellText(r, 8) : d.頻度 = CellText(r, 9) : d.期間 = CellText(r, 10)
             If Not d.SaveData(d.更新キー = "") Then Return False
             rows.Add(d)
         Next
@@ -160,8 +211,42 @@ Public Class c計画書_計画書2
         Return True
     End Function
 
-    Private Shared Function CellText(r As DataGridViewRow, i As Integer) As String
-        Return fc.s文字関係.Null2String(r.Cells(i).Value)
+    Private Function Save新形式(ByVal lines As List(Of cデータ_計画書2_詳細)) As Boolean
+        Dim old As List(Of cデータ_計画書2_詳細01_課題) = mData.計画書2_課題List
+        Dim issues As New List(Of cデータ_計画書2_詳細01_課題)
+        For i As Integer = 0 To lines.Count - 1
+            Dim d As cデータ_計画書2_詳細 = lines(i)
+            Dim k As cデータ_計画書2_詳細01_課題 = If(i < old.Count, old(i), cデータ_計画書2_詳細01_課題.CreateWithDescendants(mData.FK_計画_基準, mData.FK_利用者))
+            If Not k.長期目標List.Any Then k.AddNewChildWithDescendants()
+            k.FK_計画_基準 = mData.FK_計画_基準
+            k.FK_利用者 = mData.FK_利用者
+            k.姓名 = mData.姓名
+            k.表示順 = i + 1
+            k.課題 = d.課題_見出し & If(String.IsNullOrEmpty(d.課題_見出し), "", vbCrLf) & d.課題
+            With k.長期目標List(0)
+                .長期目標 = d.長期目標 : .長期目標_期間 = d.長期目標_期間
+                If Not .短期目標List.Any Then .AddNewChildWithDescendants()
+                With .短期目標List(0)
+                    .短期目標 = d.短期目標 : .短期目標_期間 = d.短期目標_期間
+                    If Not .援助内容List.Any Then .AddNewChildWithDescendants()
+                    With .援助内容List(0)
+                        .サービス内容 = d.サービス内容
+                        If Not .サービス種別List.Any Then .AddNewChildWithDescendants()
+                        With .サービス種別List(0)
+                            .サービス種別 = d.サービス種別 : .提供事業所 = d.提供事業所 : .頻度 = d.頻度 : .期間 = d.期間
+                        End With
+                    End With
+                End With
+            End With
+            If Not k.SaveDataHierarchyWithNewFk(String.IsNullOrEmpty(k.更新キー), "", "") Then Return False
+            issues.Add(k)
+        Next
+        For i As Integer = lines.Count To old.Count - 1
+            If Not old(i).DeleteData() Then Return False
+        Next
+        mData.計画書2_課題List = issues
+        利用者リスト更新()
+        Return True
     End Function
 
     Protected Overrides Sub 印刷処理クラス_ダイアログLoad(sender As Object, e As EventArgs)
