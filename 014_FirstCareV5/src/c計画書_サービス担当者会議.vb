@@ -83,6 +83,29 @@ Public Class c計画書_サービス担当者会議
         mData.開催日 = NewDate
     End Sub
 
+    ''' <summary>
+    ''' The attendees are the lines of the 出席者 box: kept CR-separated, as the prints split them, and
+    ''' one by one in 出席者Str for the attendee history the save writes.
+    ''' </summary>
+    Public Overrides Function InvokeScreen2Data() As Boolean
+        If Not MyBase.InvokeScreen2Data() Then Return False
+        Dim lines() As String = Split(Replace(fc.s文字関係.Null2String(mData.出席者), vbLf, ""), vbCr)
+        mData.出席者 = Join(lines, vbCr)
+        mData.出席者Str = lines.Where(Function(s) Trim(s) <> "").ToList
+        Return True
+    End Function
+
+    Public Overrides Sub InvokeData2Screen()
+        Dim wasData2Screen As Boolean = IsData2Screen処理中
+        IsData2Screen処理中 = True
+        Try
+            MyBase.InvokeData2Screen()
+            クライアントForm.txt出席者.Text = Replace(Replace(fc.s文字関係.Null2String(mData.出席者), vbLf, ""), vbCr, vbCrLf)
+        Finally
+            IsData2Screen処理中 = wasData2Screen
+        End Try
+    End Sub
+
     Protected Overrides Sub 印刷処理クラス_ダイアログLoad(sender As Object, e As EventArgs)
     End Sub
 

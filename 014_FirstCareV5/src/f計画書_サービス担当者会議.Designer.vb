@@ -28,9 +28,9 @@ Partial Class f計画書_サービス担当者会議
         Me.pnl項目 = New System.Windows.Forms.Panel()
         Me.date開催日 = New FirstCareV5.MyDate()
         Me.lbldate開催日 = New System.Windows.Forms.Label()
-        Me.date開始時間 = New FirstCareV5.MyDate()
+        Me.time開始時間 = New FirstCareV5.MyTime()
         Me.lbldate開始時間 = New System.Windows.Forms.Label()
-        Me.date終了時間 = New FirstCareV5.MyDate()
+        Me.time終了時間 = New FirstCareV5.MyTime()
         Me.lbldate終了時間 = New System.Windows.Forms.Label()
         Me.txt場所 = New System.Windows.Forms.TextBox()
         Me.lbltxt場所 = New System.Windows.Forms.Label()
@@ -131,12 +131,12 @@ Partial Class f計画書_サービス担当者会議
         Me.lbldate開始時間.Name = "lbldate開始時間"
         Me.lbldate開始時間.Text = "開始時間"
         '
-        'date開始時間
+        'time開始時間
         '
-        Me.date開始時間.Name = "date開始時間"
-        Me.date開始時間.Location = New System.Drawing.Point(660, 10)
-        Me.date開始時間.Size = New System.Drawing.Size(290, 19)
-        Me.date開始時間.Tag = "開始時間,datetime"
+        Me.time開始時間.Name = "time開始時間"
+        Me.time開始時間.Location = New System.Drawing.Point(660, 10)
+        Me.time開始時間.Size = New System.Drawing.Size(38, 19)
+        Me.time開始時間.Tag = "開始時間,datetime"
         '
         'lbldate終了時間
         '
@@ -145,12 +145,12 @@ Partial Class f計画書_サービス担当者会議
         Me.lbldate終了時間.Name = "lbldate終了時間"
         Me.lbldate終了時間.Text = "終了時間"
         '
-        'date終了時間
+        'time終了時間
         '
-        Me.date終了時間.Name = "date終了時間"
-        Me.date終了時間.Location = New System.Drawing.Point(180, 36)
-        Me.date終了時間.Size = New System.Drawing.Size(290, 19)
-        Me.date終了時間.Tag = "終了時間,datetime"
+        Me.time終了時間.Name = "time終了時間"
+        Me.time終了時間.Location = New System.Drawing.Point(180, 36)
+        Me.time終了時間.Size = New System.Drawing.Size(38, 19)
+        Me.time終了時間.Tag = "終了時間,datetime"
         '
         'lbltxt場所
         '
@@ -277,9 +277,9 @@ Partial Class f計画書_サービス担当者会議
         Me.pnl項目.Controls.Add(Me.lbldate開催日)
         Me.pnl項目.Controls.Add(Me.date開催日)
         Me.pnl項目.Controls.Add(Me.lbldate開始時間)
-        Me.pnl項目.Controls.Add(Me.date開始時間)
+        Me.pnl項目.Controls.Add(Me.time開始時間)
         Me.pnl項目.Controls.Add(Me.lbldate終了時間)
-        Me.pnl項目.Controls.Add(Me.date終了時間)
+        Me.pnl項目.Controls.Add(Me.time終了時間)
         Me.pnl項目.Controls.Add(Me.lbltxt場所)
         Me.pnl項目.Controls.Add(Me.txt場所)
         Me.pnl項目.Controls.Add(Me.lbltxt出席者)
@@ -313,9 +313,9 @@ Partial Class f計画書_サービス担当者会議
     Friend WithEvents pnl項目 As System.Windows.Forms.Panel
     Friend WithEvents date開催日 As FirstCareV5.MyDate
     Friend WithEvents lbldate開催日 As System.Windows.Forms.Label
-    Friend WithEvents date開始時間 As FirstCareV5.MyDate
+    Friend WithEvents time開始時間 As FirstCareV5.MyTime
     Friend WithEvents lbldate開始時間 As System.Windows.Forms.Label
-    Friend WithEvents date終了時間 As FirstCareV5.MyDate
+    Friend WithEvents time終了時間 As FirstCareV5.MyTime
     Friend WithEvents lbldate終了時間 As System.Windows.Forms.Label
     Friend WithEvents txt場所 As System.Windows.Forms.TextBox
     Friend WithEvents lbltxt場所 As System.Windows.Forms.Label
