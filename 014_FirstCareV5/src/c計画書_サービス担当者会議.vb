@@ -74,6 +74,8 @@ Public Class c計画書_サービス担当者会議
         mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         mData.新規_データ_計画書_計画書1 = NewK1Data
         mData.開催日 = NewDate
+        ' No number yet: the save gives the next meeting number of the plan (SaveData_Lock直後).
+        mData.回数 = 0
     End Sub
 
     Public Overrides Sub 新規作成のデータ複写後の処理()
@@ -81,6 +83,7 @@ Public Class c計画書_サービス担当者会議
         ' A copy is saved as a new record of the plan sheet 1 chosen in the dialog.
         mData.新規_データ_計画書_計画書1 = NewK1Data
         mData.開催日 = NewDate
+        mData.回数 = 0
     End Sub
 
     ''' <summary>
@@ -89,7 +92,7 @@ Public Class c計画書_サービス担当者会議
     ''' </summary>
     Public Overrides Function InvokeScreen2Data() As Boolean
         If Not MyBase.InvokeScreen2Data() Then Return False
-        Dim lines() As String = Split(Replace(fc.s文字関係.Null2String(mData.出席者), vbLf, ""), vbCr)
+        Dim lines() As String = Split(Replace(Replace(fc.s文字関係.Null2String(mData.出席者), vbCrLf, vbLf), vbCr, vbLf), vbLf)
         mData.出席者 = Join(lines, vbCr)
         mData.出席者Str = lines.Where(Function(s) Trim(s) <> "").ToList
         Return True
@@ -100,7 +103,7 @@ Public Class c計画書_サービス担当者会議
         IsData2Screen処理中 = True
         Try
             MyBase.InvokeData2Screen()
-            クライアントForm.txt出席者.Text = Replace(Replace(fc.s文字関係.Null2String(mData.出席者), vbLf, ""), vbCr, vbCrLf)
+            クライアントForm.txt出席者.Text = Join(Split(Replace(Replace(fc.s文字関係.Null2String(mData.出席者), vbCrLf, vbLf), vbCr, vbLf), vbLf), vbCrLf)
         Finally
             IsData2Screen処理中 = wasData2Screen
         End Try

@@ -671,13 +671,17 @@ Partial Public Class cAdo
 
   ''' <summary>
   ''' For a select joined to other tables: loads the columns that the select names as table.column or
-  ''' table_column for the given table.
+  ''' table_column for the given table, the record's 更新キー too (as Load_1レコード does).
   ''' </summary>
   Public Sub Load_1レコードForLeftJoinSQL(ByVal obj As Object, ByVal tableName As String)
     For Each f As Reflection.FieldInfo In PublicFields(obj, Nothing)
       For Each col As String In {tableName & "." & ColumnName(f), tableName & "_" & ColumnName(f)}
         If mTable.Columns.Contains(col) Then LoadField(obj, f, col) : Exit For
       Next
+    Next
+    Dim p As Reflection.PropertyInfo = obj.GetType().GetProperty("更新キー")
+    For Each col As String In {tableName & "." & "更新キー", tableName & "_" & "更新キー"}
+      If p IsNot Nothing AndAlso p.CanWrite AndAlso mTable.Columns.Contains(col) Then p.SetValue(obj, GetString(col), Nothing) : Exit For
     Next
   End Sub
 

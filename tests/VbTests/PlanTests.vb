@@ -30,6 +30,53 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub Plan_MeetingKeepsItsAttendeeLinesAndIsListedWithItsNumber()
+        mFirstCare_共通情報.Selected利用者Key = "MT1"
+        Dim plan As New cデータ_計画書_計画書1
+        plan.ClearData()
+        plan.FK_利用者 = "MT1"
+        plan.S計画変更日 = New Date(2023, 4, 1)
+        Assert.True(plan.SaveData(True))
+
+        ' As 担当者会議's 新規 and 保存 make a meeting of the plan: the box's lines are read into the record.
+        Run.MajorNo = en.タブボタン_番号.居宅サービス計画
+        If Run.利用者リストForm Is Nothing Then Run.利用者リストForm = New f利用者リスト()
+        Dim screen As New c計画書_サービス担当者会議()
+        Run.クライアントClass = screen
+        Dim form = DirectCast(Run.クライアントForm, f計画書_サービス担当者会議)
+        Dim keys As New List(Of String)
+        Try
+            For Each attendees In {"山田 太郎" & vbCrLf & "佐藤 花子", "鈴木 一郎" & vbLf & vbLf & "田中 次郎"}
+                screen.InvokeClearData()
+                screen.Invoke新規作成時DataSet(New Date(2023, 4, 10), plan, "", Nothing)
+                form.txt出席者.Text = attendees
+                Assert.True(screen.InvokeScreen2Data())
+                Assert.True(screen.PropData.SaveData(True))
+                keys.Add(screen.PropData.更新キー)
+            Next
+        Finally
+            form.Close()
+            screen.クライアントForm_Nothing()
+            Run.クライアントForm = Nothing
+            Run.クライアントClass = Nothing
+        End Try
+
+        Dim saved As New cデータ_サービス担当者会議
+        Assert.True(saved.LoadDataBy更新キー(keys(1)))
+        Assert.Equal("鈴木 一郎" & vbCr & vbCr & "田中 次郎", saved.出席者)
+        Dim history As New List(Of String)
+        For Each rec As cAdo In New SelectAll("M_履歴", "[項目名] = '担当者会議（出席者）'", "[登録seq番号]", Nothing)
+            history.Add(rec.GetString("値"))
+        Next
+        Assert.Equal({"山田 太郎", "佐藤 花子", "鈴木 一郎", "田中 次郎"}, history)
+
+        ' The list joins each meeting to its plan, keyed by the meeting, newest number first.
+        Dim listed = Abstractデータ_サービス計画_居宅サービス計画_4_5_6.getViewListLeftJoin居宅サービス計画書1(New cデータ_サービス担当者会議, mAdo.TBL_KEIKAKUSYO_4, "T_サービス計画_居宅_計画書4.回数 desc").Cast(Of cデータ_サービス担当者会議).ToArray()
+        Assert.Equal({keys(1), keys(0)}, listed.Select(Function(m) m.更新キー))
+        Assert.Equal({2, 1}, listed.Select(Function(m) m.回数))
+    End Sub
+
+    <Fact>
     Public Sub Plan_EveryUserOfTheCacheHoldsItsInsuranceCard()
         ' What 計画書1's 新規 copies (被保険者番号, 要介護度) comes from the cached user's card.
         For Each u In {"CU1", "CU2"}

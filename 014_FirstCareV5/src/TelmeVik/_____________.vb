@@ -71,6 +71,8 @@ Public Class cデータ_サービス担当者会議
         ModifyList("FK_計画_基準")
         ModifyList("計画書番号")
         ModifyList("姓名")
+        ' The meeting number SaveData_Lock直後 gives a new record is saved with it (the screen shows it in its list).
+        ModifyList("回数")
 
     End Sub
 
