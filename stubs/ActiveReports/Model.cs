@@ -257,7 +257,10 @@ namespace GrapeCity.ActiveReports.SectionReportModel
 
         internal override void Bind(SectionReport report)
         {
-            if (string.IsNullOrEmpty(DataField) || SummaryType == SummaryType.PageCount) return;
+            // A page count reads, while the report runs, the pages laid out so far (the report's code compares it in
+            // its page footer); it is drawn as the total once the run knows it (DisplayText).
+            if (SummaryType == SummaryType.PageCount) { Value = report.PageNumber; text = Formatted(Value); return; }
+            if (string.IsNullOrEmpty(DataField)) return;
             if (SummaryType != SummaryType.None) { Value = Aggregate(); text = Formatted(Value); return; }
             if (!report.Fields.Contains(DataField)) return;
             var v = report.Fields[DataField].Value;
