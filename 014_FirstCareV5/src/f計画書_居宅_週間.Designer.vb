@@ -30,6 +30,13 @@ Partial Class f計画書_居宅_週間
         Me.lbl週間スケジュール_件数 = New System.Windows.Forms.Label()
         Me.baseビュー = New System.Windows.Forms.Panel()
         Me.pic曜日_日付ゲージ = New System.Windows.Forms.PictureBox()
+        Me.lbl曜日0 = New System.Windows.Forms.Label()
+        Me.lbl曜日1 = New System.Windows.Forms.Label()
+        Me.lbl曜日2 = New System.Windows.Forms.Label()
+        Me.lbl曜日3 = New System.Windows.Forms.Label()
+        Me.lbl曜日4 = New System.Windows.Forms.Label()
+        Me.lbl曜日5 = New System.Windows.Forms.Label()
+        Me.lbl曜日6 = New System.Windows.Forms.Label()
         Me.picゲージ_24時間 = New System.Windows.Forms.PictureBox()
         Me.My週間ビュー1 = New FirstCareV5.Myビュー_週間_スケジュール()
         Me.Panel週間スケジュール = New System.Windows.Forms.Panel()
@@ -167,7 +174,7 @@ Partial Class f計画書_居宅_週間
         '
         'baseビュー
         '
-        Me.baseビュー.Location = New System.Drawing.Point(10, 130)
+        Me.baseビュー.Location = New System.Drawing.Point(10, 148)
         Me.baseビュー.Size = New System.Drawing.Size(700, 420)
         Me.baseビュー.Name = "baseビュー"
         Me.baseビュー.TabIndex = 11
@@ -176,10 +183,73 @@ Partial Class f計画書_居宅_週間
         'pic曜日_日付ゲージ
         '
         Me.pic曜日_日付ゲージ.Location = New System.Drawing.Point(40, 0)
-        Me.pic曜日_日付ゲージ.Size = New System.Drawing.Size(660, 20)
+        Me.pic曜日_日付ゲージ.Size = New System.Drawing.Size(546, 20)
         Me.pic曜日_日付ゲージ.Name = "pic曜日_日付ゲージ"
         Me.pic曜日_日付ゲージ.TabIndex = 0
         Me.baseビュー.Controls.Add(Me.pic曜日_日付ゲージ)
+        '
+        'lbl曜日0
+        '
+        Me.lbl曜日0.Location = New System.Drawing.Point(0, 2)
+        Me.lbl曜日0.Size = New System.Drawing.Size(78, 16)
+        Me.lbl曜日0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl曜日0.Text = "月"
+        Me.lbl曜日0.Name = "lbl曜日0"
+        Me.pic曜日_日付ゲージ.Controls.Add(Me.lbl曜日0)
+        '
+        'lbl曜日1
+        '
+        Me.lbl曜日1.Location = New System.Drawing.Point(78, 2)
+        Me.lbl曜日1.Size = New System.Drawing.Size(78, 16)
+        Me.lbl曜日1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl曜日1.Text = "火"
+        Me.lbl曜日1.Name = "lbl曜日1"
+        Me.pic曜日_日付ゲージ.Controls.Add(Me.lbl曜日1)
+        '
+        'lbl曜日2
+        '
+        Me.lbl曜日2.Location = New System.Drawing.Point(156, 2)
+        Me.lbl曜日2.Size = New System.Drawing.Size(78, 16)
+        Me.lbl曜日2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl曜日2.Text = "水"
+        Me.lbl曜日2.Name = "lbl曜日2"
+        Me.pic曜日_日付ゲージ.Controls.Add(Me.lbl曜日2)
+        '
+        'lbl曜日3
+        '
+        Me.lbl曜日3.Location = New System.Drawing.Point(234, 2)
+        Me.lbl曜日3.Size = New System.Drawing.Size(78, 16)
+        Me.lbl曜日3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl曜日3.Text = "木"
+        Me.lbl曜日3.Name = "lbl曜日3"
+        Me.pic曜日_日付ゲージ.Controls.Add(Me.lbl曜日3)
+        '
+        'lbl曜日4
+        '
+        Me.lbl曜日4.Location = New System.Drawing.Point(312, 2)
+        Me.lbl曜日4.Size = New System.Drawing.Size(78, 16)
+        Me.lbl曜日4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl曜日4.Text = "金"
+        Me.lbl曜日4.Name = "lbl曜日4"
+        Me.pic曜日_日付ゲージ.Controls.Add(Me.lbl曜日4)
+        '
+        'lbl曜日5
+        '
+        Me.lbl曜日5.Location = New System.Drawing.Point(390, 2)
+        Me.lbl曜日5.Size = New System.Drawing.Size(78, 16)
+        Me.lbl曜日5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl曜日5.Text = "土"
+        Me.lbl曜日5.Name = "lbl曜日5"
+        Me.pic曜日_日付ゲージ.Controls.Add(Me.lbl曜日5)
+        '
+        'lbl曜日6
+        '
+        Me.lbl曜日6.Location = New System.Drawing.Point(468, 2)
+        Me.lbl曜日6.Size = New System.Drawing.Size(78, 16)
+        Me.lbl曜日6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl曜日6.Text = "日"
+        Me.lbl曜日6.Name = "lbl曜日6"
+        Me.pic曜日_日付ゲージ.Controls.Add(Me.lbl曜日6)
         '
         'picゲージ_24時間
         '
@@ -192,14 +262,14 @@ Partial Class f計画書_居宅_週間
         'My週間ビュー1
         '
         Me.My週間ビュー1.Location = New System.Drawing.Point(40, 20)
-        Me.My週間ビュー1.Size = New System.Drawing.Size(660, 400)
+        Me.My週間ビュー1.Size = New System.Drawing.Size(546, 400)
         Me.My週間ビュー1.Name = "My週間ビュー1"
         Me.My週間ビュー1.TabIndex = 2
         Me.baseビュー.Controls.Add(Me.My週間ビュー1)
         '
         'Panel週間スケジュール
         '
-        Me.Panel週間スケジュール.Location = New System.Drawing.Point(720, 130)
+        Me.Panel週間スケジュール.Location = New System.Drawing.Point(720, 148)
         Me.Panel週間スケジュール.Size = New System.Drawing.Size(250, 327)
         Me.Panel週間スケジュール.Name = "Panel週間スケジュール"
         Me.Panel週間スケジュール.TabIndex = 12
@@ -216,7 +286,7 @@ Partial Class f計画書_居宅_週間
         'grp訪問系
         '
         Me.grp訪問系.Text = "訪問系"
-        Me.grp訪問系.Location = New System.Drawing.Point(720, 460)
+        Me.grp訪問系.Location = New System.Drawing.Point(720, 478)
         Me.grp訪問系.Size = New System.Drawing.Size(250, 90)
         Me.grp訪問系.Name = "grp訪問系"
         Me.grp訪問系.TabIndex = 13
@@ -288,7 +358,7 @@ Partial Class f計画書_居宅_週間
         'grp通所系
         '
         Me.grp通所系.Text = "通所系"
-        Me.grp通所系.Location = New System.Drawing.Point(720, 555)
+        Me.grp通所系.Location = New System.Drawing.Point(720, 573)
         Me.grp通所系.Size = New System.Drawing.Size(250, 90)
         Me.grp通所系.Name = "grp通所系"
         Me.grp通所系.TabIndex = 14
@@ -369,7 +439,7 @@ Partial Class f計画書_居宅_週間
         'grpその他
         '
         Me.grpその他.Text = "その他"
-        Me.grpその他.Location = New System.Drawing.Point(720, 650)
+        Me.grpその他.Location = New System.Drawing.Point(720, 668)
         Me.grpその他.Size = New System.Drawing.Size(250, 45)
         Me.grpその他.Name = "grpその他"
         Me.grpその他.TabIndex = 15
@@ -396,7 +466,7 @@ Partial Class f計画書_居宅_週間
         'Label主な日常生活
         '
         Me.Label主な日常生活.Text = "主な日常生活上の活動"
-        Me.Label主な日常生活.Location = New System.Drawing.Point(10, 555)
+        Me.Label主な日常生活.Location = New System.Drawing.Point(10, 573)
         Me.Label主な日常生活.Size = New System.Drawing.Size(300, 18)
         Me.Label主な日常生活.Name = "Label主な日常生活"
         Me.Label主な日常生活.TabIndex = 16
@@ -405,7 +475,7 @@ Partial Class f計画書_居宅_週間
         'base主な日常生活上の活動
         '
         Me.base主な日常生活上の活動.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.base主な日常生活上の活動.Location = New System.Drawing.Point(10, 575)
+        Me.base主な日常生活上の活動.Location = New System.Drawing.Point(10, 593)
         Me.base主な日常生活上の活動.Size = New System.Drawing.Size(330, 120)
         Me.base主な日常生活上の活動.Name = "base主な日常生活上の活動"
         Me.base主な日常生活上の活動.TabIndex = 17
@@ -413,7 +483,7 @@ Partial Class f計画書_居宅_週間
         '
         'scrl主な日常生活上の活動
         '
-        Me.scrl主な日常生活上の活動.Location = New System.Drawing.Point(342, 575)
+        Me.scrl主な日常生活上の活動.Location = New System.Drawing.Point(342, 593)
         Me.scrl主な日常生活上の活動.Size = New System.Drawing.Size(17, 120)
         Me.scrl主な日常生活上の活動.Name = "scrl主な日常生活上の活動"
         Me.scrl主な日常生活上の活動.TabIndex = 18
@@ -430,7 +500,7 @@ Partial Class f計画書_居宅_週間
         'Label週単位以外
         '
         Me.Label週単位以外.Text = "週単位以外のサービス"
-        Me.Label週単位以外.Location = New System.Drawing.Point(370, 555)
+        Me.Label週単位以外.Location = New System.Drawing.Point(370, 573)
         Me.Label週単位以外.Size = New System.Drawing.Size(300, 18)
         Me.Label週単位以外.Name = "Label週単位以外"
         Me.Label週単位以外.TabIndex = 19
@@ -440,7 +510,7 @@ Partial Class f計画書_居宅_週間
         '
         Me.txt居宅S計画3_週単位以外のサービス.Multiline = True
         Me.txt居宅S計画3_週単位以外のサービス.Tag = "週単位以外のサービス,varchar"
-        Me.txt居宅S計画3_週単位以外のサービス.Location = New System.Drawing.Point(370, 575)
+        Me.txt居宅S計画3_週単位以外のサービス.Location = New System.Drawing.Point(370, 593)
         Me.txt居宅S計画3_週単位以外のサービス.Size = New System.Drawing.Size(340, 120)
         Me.txt居宅S計画3_週単位以外のサービス.Name = "txt居宅S計画3_週単位以外のサービス"
         Me.txt居宅S計画3_週単位以外のサービス.TabIndex = 20
@@ -471,6 +541,13 @@ Partial Class f計画書_居宅_週間
     Friend WithEvents lbl週間スケジュール_件数 As System.Windows.Forms.Label
     Friend WithEvents baseビュー As System.Windows.Forms.Panel
     Friend WithEvents pic曜日_日付ゲージ As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl曜日0 As System.Windows.Forms.Label
+    Friend WithEvents lbl曜日1 As System.Windows.Forms.Label
+    Friend WithEvents lbl曜日2 As System.Windows.Forms.Label
+    Friend WithEvents lbl曜日3 As System.Windows.Forms.Label
+    Friend WithEvents lbl曜日4 As System.Windows.Forms.Label
+    Friend WithEvents lbl曜日5 As System.Windows.Forms.Label
+    Friend WithEvents lbl曜日6 As System.Windows.Forms.Label
     Friend WithEvents picゲージ_24時間 As System.Windows.Forms.PictureBox
     Friend WithEvents My週間ビュー1 As FirstCareV5.Myビュー_週間_スケジュール
     Friend WithEvents Panel週間スケジュール As System.Windows.Forms.Panel
