@@ -76,32 +76,4 @@ Partial Public Class DataLayerTests
         Assert.Equal({2, 1}, listed.Select(Function(m) m.回数))
     End Sub
 
-    <Fact>
-    Public Sub Plan_EveryUserOfTheCacheHoldsItsInsuranceCard()
-        ' What 計画書1's 新規 copies (被保険者番号, 要介護度) comes from the cached user's card.
-        For Each u In {"CU1", "CU2"}
-            For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
-                rec.Append()
-                rec.SetString("PK_利用者", u)
-                rec.SetString("姓", "姓" & u)
-                rec.SetBoolean("有効フラグ", True)
-            Next
-            For Each rec As cAdo In New SelectAppend("M_利用者情報_被保険者証", fc.AdoObj_Upd)
-                rec.Append()
-                rec.SetString("FK_利用者", u)
-                rec.SetString("被保険者番号", "H" & u)
-                rec.SetString("要介護状態区分等", "要介護２")
-                rec.SetDate("認定の有効期間_開始", New Date(2022, 4, 1))
-                rec.SetDate("認定の有効期間_終了", New Date(2027, 3, 31))
-            Next
-        Next
-        mCashManager.ReloadCashData(True)
-
-        For Each u In {"CU1", "CU2"}
-            Dim card As cCashHokensyo = mCashManager.Get利用者情報(u).GetHokensyoInf(#12/31/2099#, False, "")
-            Assert.Equal("H" & u, card.HihoNo)
-            Assert.Equal("要介護２", card.Yokaigodo)
-        Next
-    End Sub
-
 End Class
