@@ -89,6 +89,8 @@ Public Class cItemData
             If TypeOf v Is Date AndAlso CDate(v) > DateTimePicker.MinimumDateTime Then DirectCast(ctl, DateTimePicker).Value = CDate(v)
         ElseIf TypeOf ctl Is NumericUpDown Then
             If TypeOf v Is Integer AndAlso CInt(v) <> Integer.MinValue Then DirectCast(ctl, NumericUpDown).Value = CInt(v)
+        ElseIf TextProperty(ctl) IsNot Nothing AndAlso TypeOf v Is String Then
+            TextProperty(ctl).SetValue(ctl, v, Nothing)
         ElseIf DateProperty(ctl) IsNot Nothing AndAlso TypeOf v Is Date Then
             DateProperty(ctl).SetValue(ctl, v, Nothing)
         ElseIf TypeOf v Is Integer Then
@@ -116,6 +118,8 @@ Public Class cItemData
             v = DirectCast(ctl, DateTimePicker).Value
         ElseIf TypeOf ctl Is NumericUpDown Then
             v = CInt(DirectCast(ctl, NumericUpDown).Value)
+        ElseIf TextProperty(ctl) IsNot Nothing Then
+            v = TextProperty(ctl).GetValue(ctl, Nothing)
         ElseIf DateProperty(ctl) IsNot Nothing Then
             v = DateProperty(ctl).GetValue(ctl, Nothing)
         Else
@@ -131,6 +135,14 @@ Public Class cItemData
             item.SetValue(data, If(IsDate(v), CDate(v), Date.MinValue))
         End If
     End Sub
+
+    ''' <summary>The text property of the program's own history combos (_Myデータ取得または設定; their Text is the
+    ''' user control's own, not the combo's).</summary>
+    Private Shared Function TextProperty(ByVal ctl As Control) As Reflection.PropertyInfo
+        Dim p As Reflection.PropertyInfo = ctl.GetType.GetProperty("_Myデータ取得または設定")
+        If p IsNot Nothing AndAlso p.PropertyType Is GetType(String) Then Return p
+        Return Nothing
+    End Function
 
     ''' <summary>The date property of the program's own date/time controls (_My日付).</summary>
     Private Shared Function DateProperty(ByVal ctl As Control) As Reflection.PropertyInfo

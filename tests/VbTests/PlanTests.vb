@@ -30,6 +30,23 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub Plan_AHistoryComboFieldIsReadAndShownThroughItsValue()
+        ' As 計画書1 binds the user's 都道府県 (a MyHistoryCombo tagged 利用者住所_都道府県) to its record.
+        Dim combo As New MyHistoryCombo
+        Dim items As New List(Of cItemData)
+        cItemData.Add(items, combo, "MyHistoryCombo", "利用者住所_都道府県,varchar", Nothing)
+        Dim plan As New cデータ_計画書_計画書1(items, mAdo.TBL_KEIKAKUSYO_1)
+
+        combo._Myデータ取得または設定 = "東京都"
+        plan.Screen2Data()
+        Assert.Equal("東京都", plan.利用者住所_都道府県)
+
+        plan.利用者住所_都道府県 = "大阪府"
+        plan.Data2Screen()
+        Assert.Equal("大阪府", combo._Myデータ取得または設定)
+    End Sub
+
+    <Fact>
     Public Sub Plan_MeetingKeepsItsAttendeeLinesAndIsListedWithItsNumber()
         mFirstCare_共通情報.Selected利用者Key = "MT1"
         Dim plan As New cデータ_計画書_計画書1
