@@ -260,6 +260,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb1.Location = New System.Drawing.Point(10, 20)
         Me.tb1.Name = "tb1"
         Me.tb1.Size = New System.Drawing.Size(560, 60)
+        Me.tb1.行数 = 5
         Me.tb1.Tag = "主たる病名,varchar"
         '
         'tb2
@@ -267,6 +268,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb2.Location = New System.Drawing.Point(10, 20)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.行数 = 5
         Me.tb2.Tag = "服薬留意事項,varchar"
         '
         'tb7
@@ -274,6 +276,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb7.Location = New System.Drawing.Point(10, 20)
         Me.tb7.Name = "tb7"
         Me.tb7.Size = New System.Drawing.Size(560, 60)
+        Me.tb7.行数 = 5
         Me.tb7.Tag = "訪問診療計画,varchar"
         '
         'tb8
@@ -281,6 +284,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb8.Location = New System.Drawing.Point(10, 20)
         Me.tb8.Name = "tb8"
         Me.tb8.Size = New System.Drawing.Size(560, 60)
+        Me.tb8.行数 = 5
         Me.tb8.Tag = "変化,varchar"
         '
         'tb10_1
@@ -288,6 +292,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb10_1.Location = New System.Drawing.Point(10, 20)
         Me.tb10_1.Name = "tb10_1"
         Me.tb10_1.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_1.行数 = 5
         Me.tb10_1.Tag = "留意事項_血圧,varchar"
         '
         'tb10_2
@@ -295,6 +300,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb10_2.Location = New System.Drawing.Point(10, 20)
         Me.tb10_2.Name = "tb10_2"
         Me.tb10_2.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_2.行数 = 5
         Me.tb10_2.Tag = "留意事項_嚥下,varchar"
         '
         'tb10_3
@@ -302,6 +308,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb10_3.Location = New System.Drawing.Point(10, 20)
         Me.tb10_3.Name = "tb10_3"
         Me.tb10_3.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_3.行数 = 5
         Me.tb10_3.Tag = "留意事項_摂食,varchar"
         '
         'tb10_4
@@ -309,6 +316,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb10_4.Location = New System.Drawing.Point(10, 20)
         Me.tb10_4.Name = "tb10_4"
         Me.tb10_4.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_4.行数 = 5
         Me.tb10_4.Tag = "留意事項_移動,varchar"
         '
         'tb10_5
@@ -316,6 +324,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb10_5.Location = New System.Drawing.Point(10, 20)
         Me.tb10_5.Name = "tb10_5"
         Me.tb10_5.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_5.行数 = 5
         Me.tb10_5.Tag = "留意事項_その他,varchar"
         '
         'tb14
@@ -323,6 +332,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.tb14.Location = New System.Drawing.Point(10, 20)
         Me.tb14.Name = "tb14"
         Me.tb14.Size = New System.Drawing.Size(560, 60)
+        Me.tb14.行数 = 5
         Me.tb14.Tag = "その他,varchar"
         '
         'gb1

@@ -226,6 +226,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb2.Location = New System.Drawing.Point(10, 20)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.行数 = 5
         Me.tb2.Tag = "傷病名,varchar"
         '
         'tb6
@@ -233,6 +234,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb6.Location = New System.Drawing.Point(10, 20)
         Me.tb6.Name = "tb6"
         Me.tb6.Size = New System.Drawing.Size(560, 60)
+        Me.tb6.行数 = 5
         Me.tb6.Tag = "変化,varchar"
         '
         'tb10_1
@@ -240,6 +242,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb10_1.Location = New System.Drawing.Point(10, 20)
         Me.tb10_1.Name = "tb10_1"
         Me.tb10_1.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_1.行数 = 5
         Me.tb10_1.Tag = "留意事項_血圧,varchar"
         '
         'tb10_2
@@ -247,6 +250,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb10_2.Location = New System.Drawing.Point(10, 20)
         Me.tb10_2.Name = "tb10_2"
         Me.tb10_2.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_2.行数 = 5
         Me.tb10_2.Tag = "留意事項_嚥下,varchar"
         '
         'tb10_3
@@ -254,6 +258,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb10_3.Location = New System.Drawing.Point(10, 20)
         Me.tb10_3.Name = "tb10_3"
         Me.tb10_3.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_3.行数 = 5
         Me.tb10_3.Tag = "留意事項_摂食,varchar"
         '
         'tb10_4
@@ -261,6 +266,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb10_4.Location = New System.Drawing.Point(10, 20)
         Me.tb10_4.Name = "tb10_4"
         Me.tb10_4.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_4.行数 = 5
         Me.tb10_4.Tag = "留意事項_移動,varchar"
         '
         'tb10_5
@@ -268,6 +274,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb10_5.Location = New System.Drawing.Point(10, 20)
         Me.tb10_5.Name = "tb10_5"
         Me.tb10_5.Size = New System.Drawing.Size(560, 60)
+        Me.tb10_5.行数 = 5
         Me.tb10_5.Tag = "留意事項_その他,varchar"
         '
         'tb8
@@ -275,6 +282,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb8.Location = New System.Drawing.Point(10, 20)
         Me.tb8.Name = "tb8"
         Me.tb8.Size = New System.Drawing.Size(560, 60)
+        Me.tb8.行数 = 5
         Me.tb8.Tag = "問題点等,varchar"
         '
         'tb9
@@ -282,6 +290,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.tb9.Location = New System.Drawing.Point(10, 20)
         Me.tb9.Name = "tb9"
         Me.tb9.Size = New System.Drawing.Size(560, 60)
+        Me.tb9.行数 = 5
         Me.tb9.Tag = "一言アドバイス,varchar"
         '
         'gb2

@@ -97,6 +97,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.tb2.Location = New System.Drawing.Point(10, 20)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.行数 = 5
         Me.tb2.Tag = "傷病名,varchar"
         '
         'tb3
@@ -104,6 +105,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.tb3.Location = New System.Drawing.Point(10, 20)
         Me.tb3.Name = "tb3"
         Me.tb3.Size = New System.Drawing.Size(560, 60)
+        Me.tb3.行数 = 5
         Me.tb3.Tag = "経過状況,varchar"
         '
         'tb6
@@ -111,6 +113,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.tb6.Location = New System.Drawing.Point(10, 20)
         Me.tb6.Name = "tb6"
         Me.tb6.Size = New System.Drawing.Size(560, 60)
+        Me.tb6.行数 = 5
         Me.tb6.Tag = "処方内容,varchar"
         '
         'tb5
@@ -118,6 +121,7 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.tb5.Location = New System.Drawing.Point(10, 20)
         Me.tb5.Name = "tb5"
         Me.tb5.Size = New System.Drawing.Size(560, 60)
+        Me.tb5.行数 = 5
         Me.tb5.Tag = "問題点と対策,varchar"
         '
         'My訪問看護報告書_訪問日1

@@ -93,6 +93,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb1.Location = New System.Drawing.Point(10, 20)
         Me.tb1.Name = "tb1"
         Me.tb1.Size = New System.Drawing.Size(560, 60)
+        Me.tb1.行数 = 5
         Me.tb1.Tag = "傷病名,varchar"
         '
         'tb2
@@ -100,6 +101,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb2.Location = New System.Drawing.Point(10, 20)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.行数 = 5
         Me.tb2.Tag = "処方内容,varchar"
         '
         'tb3
@@ -107,6 +109,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb3.Location = New System.Drawing.Point(10, 20)
         Me.tb3.Name = "tb3"
         Me.tb3.Size = New System.Drawing.Size(560, 60)
+        Me.tb3.行数 = 5
         Me.tb3.Tag = "体質_副作用歴,varchar"
         '
         'tb5
@@ -114,6 +117,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb5.Location = New System.Drawing.Point(10, 20)
         Me.tb5.Name = "tb5"
         Me.tb5.Size = New System.Drawing.Size(560, 60)
+        Me.tb5.行数 = 5
         Me.tb5.Tag = "併用薬,varchar"
         '
         'tb6
@@ -121,6 +125,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb6.Location = New System.Drawing.Point(10, 20)
         Me.tb6.Name = "tb6"
         Me.tb6.Size = New System.Drawing.Size(560, 60)
+        Me.tb6.行数 = 5
         Me.tb6.Tag = "相談事項,varchar"
         '
         'tb7
@@ -128,6 +133,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb7.Location = New System.Drawing.Point(10, 20)
         Me.tb7.Name = "tb7"
         Me.tb7.Size = New System.Drawing.Size(560, 60)
+        Me.tb7.行数 = 5
         Me.tb7.Tag = "既往歴及び家族歴,varchar"
         '
         'tb8
@@ -135,6 +141,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb8.Location = New System.Drawing.Point(10, 20)
         Me.tb8.Name = "tb8"
         Me.tb8.Size = New System.Drawing.Size(560, 60)
+        Me.tb8.行数 = 5
         Me.tb8.Tag = "指導上の注意,varchar"
         '
         'tb9
@@ -142,6 +149,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb9.Location = New System.Drawing.Point(10, 20)
         Me.tb9.Name = "tb9"
         Me.tb9.Size = New System.Drawing.Size(560, 60)
+        Me.tb9.行数 = 5
         Me.tb9.Tag = "調剤上の注意,varchar"
         '
         'tb10
@@ -149,6 +157,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb10.Location = New System.Drawing.Point(10, 20)
         Me.tb10.Name = "tb10"
         Me.tb10.Size = New System.Drawing.Size(560, 60)
+        Me.tb10.行数 = 5
         Me.tb10.Tag = "その他,varchar"
         '
         'gb1

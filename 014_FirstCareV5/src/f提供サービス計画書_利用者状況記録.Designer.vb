@@ -171,48 +171,56 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb1.Location = New System.Drawing.Point(10, 20)
         Me.tb1.Name = "tb1"
         Me.tb1.Size = New System.Drawing.Size(560, 60)
+        Me.tb1.行数 = 5
         '
         'tb2
         '
         Me.tb2.Location = New System.Drawing.Point(10, 20)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.行数 = 5
         '
         'tb3
         '
         Me.tb3.Location = New System.Drawing.Point(10, 20)
         Me.tb3.Name = "tb3"
         Me.tb3.Size = New System.Drawing.Size(560, 60)
+        Me.tb3.行数 = 5
         '
         'tb5
         '
         Me.tb5.Location = New System.Drawing.Point(10, 20)
         Me.tb5.Name = "tb5"
         Me.tb5.Size = New System.Drawing.Size(560, 60)
+        Me.tb5.行数 = 5
         '
         'tb6_1
         '
         Me.tb6_1.Location = New System.Drawing.Point(10, 20)
         Me.tb6_1.Name = "tb6_1"
         Me.tb6_1.Size = New System.Drawing.Size(560, 60)
+        Me.tb6_1.行数 = 5
         '
         'tb6_2
         '
         Me.tb6_2.Location = New System.Drawing.Point(10, 20)
         Me.tb6_2.Name = "tb6_2"
         Me.tb6_2.Size = New System.Drawing.Size(560, 60)
+        Me.tb6_2.行数 = 5
         '
         'tb7
         '
         Me.tb7.Location = New System.Drawing.Point(10, 20)
         Me.tb7.Name = "tb7"
         Me.tb7.Size = New System.Drawing.Size(560, 60)
+        Me.tb7.行数 = 5
         '
         'tb4_1
         '
         Me.tb4_1.Location = New System.Drawing.Point(10, 20)
         Me.tb4_1.Name = "tb4_1"
         Me.tb4_1.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_1.行数 = 5
         Me.tb4_1.Tag = "生活状態_歩行,varchar"
         '
         'tb4_2
@@ -220,6 +228,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_2.Location = New System.Drawing.Point(10, 20)
         Me.tb4_2.Name = "tb4_2"
         Me.tb4_2.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_2.行数 = 5
         Me.tb4_2.Tag = "生活状態_食事,varchar"
         '
         'tb4_3
@@ -227,6 +236,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_3.Location = New System.Drawing.Point(10, 20)
         Me.tb4_3.Name = "tb4_3"
         Me.tb4_3.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_3.行数 = 5
         Me.tb4_3.Tag = "生活状態_排泄,varchar"
         '
         'tb4_4
@@ -234,6 +244,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_4.Location = New System.Drawing.Point(10, 20)
         Me.tb4_4.Name = "tb4_4"
         Me.tb4_4.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_4.行数 = 5
         Me.tb4_4.Tag = "生活状態_入浴,varchar"
         '
         'tb4_5
@@ -241,6 +252,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_5.Location = New System.Drawing.Point(10, 20)
         Me.tb4_5.Name = "tb4_5"
         Me.tb4_5.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_5.行数 = 5
         Me.tb4_5.Tag = "生活状態_整容,varchar"
         '
         'tb4_6
@@ -248,6 +260,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_6.Location = New System.Drawing.Point(10, 20)
         Me.tb4_6.Name = "tb4_6"
         Me.tb4_6.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_6.行数 = 5
         Me.tb4_6.Tag = "生活状態_意思疎通,varchar"
         '
         'tb4_7
@@ -255,6 +268,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_7.Location = New System.Drawing.Point(10, 20)
         Me.tb4_7.Name = "tb4_7"
         Me.tb4_7.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_7.行数 = 5
         Me.tb4_7.Tag = "生活状態_その他,varchar"
         '
         'rb援助_無_歩行

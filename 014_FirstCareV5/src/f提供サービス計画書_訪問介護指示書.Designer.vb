@@ -82,12 +82,14 @@ Partial Public Class f提供サービス計画書_訪問介護指示書
         Me.Ttxt訪問に関する留意事項.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt訪問に関する留意事項.Name = "Ttxt訪問に関する留意事項"
         Me.Ttxt訪問に関する留意事項.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt訪問に関する留意事項.行数 = 5
         '
         'Ttxt特記事項
         '
         Me.Ttxt特記事項.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt特記事項.Name = "Ttxt特記事項"
         Me.Ttxt特記事項.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt特記事項.行数 = 5
         '
         'tlpContent
         '

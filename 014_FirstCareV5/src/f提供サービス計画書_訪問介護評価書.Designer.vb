@@ -70,6 +70,7 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         Me.Ttxt総合的な評価.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt総合的な評価.Name = "Ttxt総合的な評価"
         Me.Ttxt総合的な評価.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt総合的な評価.行数 = 5
         Me.Ttxt総合的な評価.Tag = "総合的な評価,varchar"
         '
         'Ttxt実施後の変化_サービス要望
@@ -77,6 +78,7 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         Me.Ttxt実施後の変化_サービス要望.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt実施後の変化_サービス要望.Name = "Ttxt実施後の変化_サービス要望"
         Me.Ttxt実施後の変化_サービス要望.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt実施後の変化_サービス要望.行数 = 5
         Me.Ttxt実施後の変化_サービス要望.Tag = "wx,varchar"
         '
         'Ttxt特記事項
@@ -84,6 +86,7 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         Me.Ttxt特記事項.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt特記事項.Name = "Ttxt特記事項"
         Me.Ttxt特記事項.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt特記事項.行数 = 5
         Me.Ttxt特記事項.Tag = "特記事項,varchar"
         '
         'tlpContent_1

@@ -531,6 +531,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt主訴.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt主訴.Name = "Ttxt主訴"
         Me.Ttxt主訴.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt主訴.行数 = 5
         Me.Ttxt主訴.Tag = "主訴,varchar"
         '
         'Ttxtバイタル_コメント
@@ -538,12 +539,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxtバイタル_コメント.Location = New System.Drawing.Point(10, 80)
         Me.Ttxtバイタル_コメント.Name = "Ttxtバイタル_コメント"
         Me.Ttxtバイタル_コメント.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtバイタル_コメント.行数 = 5
         '
         'Ttxt内服薬
         '
         Me.Ttxt内服薬.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt内服薬.Name = "Ttxt内服薬"
         Me.Ttxt内服薬.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt内服薬.行数 = 5
         Me.Ttxt内服薬.Tag = "内服薬,varchar"
         '
         'Ttxt身体精神社会的状況による特記事項
@@ -551,12 +554,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt身体精神社会的状況による特記事項.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt身体精神社会的状況による特記事項.Name = "Ttxt身体精神社会的状況による特記事項"
         Me.Ttxt身体精神社会的状況による特記事項.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt身体精神社会的状況による特記事項.行数 = 5
         '
         'Ttxtフィジカルアセスメント
         '
         Me.Ttxtフィジカルアセスメント.Location = New System.Drawing.Point(10, 20)
         Me.Ttxtフィジカルアセスメント.Name = "Ttxtフィジカルアセスメント"
         Me.Ttxtフィジカルアセスメント.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtフィジカルアセスメント.行数 = 5
         Me.Ttxtフィジカルアセスメント.Tag = "フィジカルアセスメント,varchar"
         '
         'Ttxt看護指針
@@ -564,6 +569,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt看護指針.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt看護指針.Name = "Ttxt看護指針"
         Me.Ttxt看護指針.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt看護指針.行数 = 5
         Me.Ttxt看護指針.Tag = "看護指針,varchar"
         '
         'Ttxt依頼目的
@@ -571,6 +577,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt依頼目的.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt依頼目的.Name = "Ttxt依頼目的"
         Me.Ttxt依頼目的.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt依頼目的.行数 = 5
         Me.Ttxt依頼目的.Tag = "依頼目的,varchar"
         '
         'Ttxt主介護者
@@ -578,6 +585,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt主介護者.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt主介護者.Name = "Ttxt主介護者"
         Me.Ttxt主介護者.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt主介護者.行数 = 5
         Me.Ttxt主介護者.Tag = "主介護者,varchar"
         '
         'Ttxtフェイスシート_備考
@@ -585,6 +593,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxtフェイスシート_備考.Location = New System.Drawing.Point(10, 20)
         Me.Ttxtフェイスシート_備考.Name = "Ttxtフェイスシート_備考"
         Me.Ttxtフェイスシート_備考.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtフェイスシート_備考.行数 = 5
         Me.Ttxtフェイスシート_備考.Tag = "フェイスシート_備考,varchar"
         '
         'List公費情報
@@ -677,6 +686,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt現病歴等.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt現病歴等.Name = "Ttxt現病歴等"
         Me.Ttxt現病歴等.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt現病歴等.行数 = 5
         Me.Ttxt現病歴等.Tag = "現病歴等,varchar"
         '
         'chk現在利用しているサービス_その他

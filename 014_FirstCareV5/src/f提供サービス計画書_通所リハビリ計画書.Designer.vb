@@ -148,6 +148,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb解決すべき課題.Location = New System.Drawing.Point(10, 20)
         Me.tb解決すべき課題.Name = "tb解決すべき課題"
         Me.tb解決すべき課題.Size = New System.Drawing.Size(560, 60)
+        Me.tb解決すべき課題.行数 = 5
         Me.tb解決すべき課題.Tag = "解決すべき課題,varchar"
         '
         'tb長期目標
@@ -169,6 +170,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb本人及び家族の希望.Location = New System.Drawing.Point(10, 20)
         Me.tb本人及び家族の希望.Name = "tb本人及び家族の希望"
         Me.tb本人及び家族の希望.Size = New System.Drawing.Size(560, 60)
+        Me.tb本人及び家族の希望.行数 = 5
         Me.tb本人及び家族の希望.Tag = "本人家族の希望,varchar"
         '
         'tbお願い
@@ -176,6 +178,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tbお願い.Location = New System.Drawing.Point(10, 20)
         Me.tbお願い.Name = "tbお願い"
         Me.tbお願い.Size = New System.Drawing.Size(560, 60)
+        Me.tbお願い.行数 = 5
         Me.tbお願い.Tag = "お願い,varchar"
         '
         'tb項目1
@@ -183,6 +186,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb項目1.Location = New System.Drawing.Point(10, 20)
         Me.tb項目1.Name = "tb項目1"
         Me.tb項目1.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目1.行数 = 5
         Me.tb項目1.Tag = "項目_午前,varchar"
         '
         'tb項目2
@@ -190,6 +194,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb項目2.Location = New System.Drawing.Point(10, 86)
         Me.tb項目2.Name = "tb項目2"
         Me.tb項目2.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目2.行数 = 5
         Me.tb項目2.Tag = "項目_日中,varchar"
         '
         'tb項目3
@@ -197,6 +202,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb項目3.Location = New System.Drawing.Point(10, 152)
         Me.tb項目3.Name = "tb項目3"
         Me.tb項目3.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目3.行数 = 5
         Me.tb項目3.Tag = "項目_午後,varchar"
         '
         'tb内容1
@@ -204,6 +210,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb内容1.Location = New System.Drawing.Point(10, 218)
         Me.tb内容1.Name = "tb内容1"
         Me.tb内容1.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容1.行数 = 5
         Me.tb内容1.Tag = "内容_午前,varchar"
         '
         'tb内容2
@@ -211,6 +218,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb内容2.Location = New System.Drawing.Point(10, 284)
         Me.tb内容2.Name = "tb内容2"
         Me.tb内容2.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容2.行数 = 5
         Me.tb内容2.Tag = "内容_日中,varchar"
         '
         'tb内容3
@@ -218,6 +226,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb内容3.Location = New System.Drawing.Point(10, 350)
         Me.tb内容3.Name = "tb内容3"
         Me.tb内容3.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容3.行数 = 5
         Me.tb内容3.Tag = "内容_午後,varchar"
         '
         'tb留意事項1
@@ -225,6 +234,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb留意事項1.Location = New System.Drawing.Point(10, 416)
         Me.tb留意事項1.Name = "tb留意事項1"
         Me.tb留意事項1.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項1.行数 = 5
         Me.tb留意事項1.Tag = "留意事項_午前,varchar"
         '
         'tb留意事項2
@@ -232,6 +242,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb留意事項2.Location = New System.Drawing.Point(10, 482)
         Me.tb留意事項2.Name = "tb留意事項2"
         Me.tb留意事項2.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項2.行数 = 5
         Me.tb留意事項2.Tag = "留意事項_日中,varchar"
         '
         'tb留意事項3
@@ -239,6 +250,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb留意事項3.Location = New System.Drawing.Point(10, 548)
         Me.tb留意事項3.Name = "tb留意事項3"
         Me.tb留意事項3.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項3.行数 = 5
         Me.tb留意事項3.Tag = "留意事項_午後,varchar"
         '
         'tb評価
@@ -246,6 +258,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb評価.Location = New System.Drawing.Point(10, 20)
         Me.tb評価.Name = "tb評価"
         Me.tb評価.Size = New System.Drawing.Size(560, 60)
+        Me.tb評価.行数 = 5
         Me.tb評価.Tag = "評価,varchar"
         '
         'time1

@@ -146,90 +146,105 @@ Partial Public Class f提供サービス計画書_通所介護計画書
         Me.tb解決すべき課題.Location = New System.Drawing.Point(10, 20)
         Me.tb解決すべき課題.Name = "tb解決すべき課題"
         Me.tb解決すべき課題.Size = New System.Drawing.Size(560, 60)
+        Me.tb解決すべき課題.行数 = 5
         '
         'tb長期目標
         '
         Me.tb長期目標.Location = New System.Drawing.Point(10, 20)
         Me.tb長期目標.Name = "tb長期目標"
         Me.tb長期目標.Size = New System.Drawing.Size(260, 24)
+        Me.tb長期目標.行数 = 2
         '
         'tb短期目標
         '
         Me.tb短期目標.Location = New System.Drawing.Point(10, 20)
         Me.tb短期目標.Name = "tb短期目標"
         Me.tb短期目標.Size = New System.Drawing.Size(260, 24)
+        Me.tb短期目標.行数 = 2
         '
         'tb本人及び家族の希望
         '
         Me.tb本人及び家族の希望.Location = New System.Drawing.Point(10, 20)
         Me.tb本人及び家族の希望.Name = "tb本人及び家族の希望"
         Me.tb本人及び家族の希望.Size = New System.Drawing.Size(560, 60)
+        Me.tb本人及び家族の希望.行数 = 5
         '
         'tbお願い
         '
         Me.tbお願い.Location = New System.Drawing.Point(10, 20)
         Me.tbお願い.Name = "tbお願い"
         Me.tbお願い.Size = New System.Drawing.Size(560, 60)
+        Me.tbお願い.行数 = 5
         '
         'tb項目1
         '
         Me.tb項目1.Location = New System.Drawing.Point(10, 20)
         Me.tb項目1.Name = "tb項目1"
         Me.tb項目1.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目1.行数 = 5
         '
         'tb項目2
         '
         Me.tb項目2.Location = New System.Drawing.Point(10, 86)
         Me.tb項目2.Name = "tb項目2"
         Me.tb項目2.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目2.行数 = 5
         '
         'tb項目3
         '
         Me.tb項目3.Location = New System.Drawing.Point(10, 152)
         Me.tb項目3.Name = "tb項目3"
         Me.tb項目3.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目3.行数 = 5
         '
         'tb内容1
         '
         Me.tb内容1.Location = New System.Drawing.Point(10, 218)
         Me.tb内容1.Name = "tb内容1"
         Me.tb内容1.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容1.行数 = 5
         '
         'tb内容2
         '
         Me.tb内容2.Location = New System.Drawing.Point(10, 284)
         Me.tb内容2.Name = "tb内容2"
         Me.tb内容2.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容2.行数 = 5
         '
         'tb内容3
         '
         Me.tb内容3.Location = New System.Drawing.Point(10, 350)
         Me.tb内容3.Name = "tb内容3"
         Me.tb内容3.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容3.行数 = 5
         '
         'tb留意事項1
         '
         Me.tb留意事項1.Location = New System.Drawing.Point(10, 416)
         Me.tb留意事項1.Name = "tb留意事項1"
         Me.tb留意事項1.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項1.行数 = 5
         '
         'tb留意事項2
         '
         Me.tb留意事項2.Location = New System.Drawing.Point(10, 482)
         Me.tb留意事項2.Name = "tb留意事項2"
         Me.tb留意事項2.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項2.行数 = 5
         '
         'tb留意事項3
         '
         Me.tb留意事項3.Location = New System.Drawing.Point(10, 548)
         Me.tb留意事項3.Name = "tb留意事項3"
         Me.tb留意事項3.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項3.行数 = 5
         '
         'tb評価
         '
         Me.tb評価.Location = New System.Drawing.Point(10, 20)
         Me.tb評価.Name = "tb評価"
         Me.tb評価.Size = New System.Drawing.Size(560, 60)
+        Me.tb評価.行数 = 5
         Me.tb評価.Tag = "評価,varchar"
         '
         'time1

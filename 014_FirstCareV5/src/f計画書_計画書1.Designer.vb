@@ -630,6 +630,7 @@ Partial Class f計画書_計画書1
         Me.txt居宅S計画1_意向.Tag = "意向,varchar"
         Me.txt居宅S計画1_意向.Location = New System.Drawing.Point(8, 15)
         Me.txt居宅S計画1_意向.Size = New System.Drawing.Size(884, 75)
+        Me.txt居宅S計画1_意向.行数 = 6
         Me.txt居宅S計画1_意向.Name = "txt居宅S計画1_意向"
         Me.txt居宅S計画1_意向.TabIndex = 0
         Me.gb意向.Controls.Add(Me.txt居宅S計画1_意向)
@@ -648,6 +649,7 @@ Partial Class f計画書_計画書1
         Me.txt居宅S計画1_意見.Tag = "意見,varchar"
         Me.txt居宅S計画1_意見.Location = New System.Drawing.Point(8, 15)
         Me.txt居宅S計画1_意見.Size = New System.Drawing.Size(884, 75)
+        Me.txt居宅S計画1_意見.行数 = 6
         Me.txt居宅S計画1_意見.Name = "txt居宅S計画1_意見"
         Me.txt居宅S計画1_意見.TabIndex = 0
         Me.gb意見.Controls.Add(Me.txt居宅S計画1_意見)
@@ -666,6 +668,7 @@ Partial Class f計画書_計画書1
         Me.txt居宅S計画1_方針.Tag = "方針,varchar"
         Me.txt居宅S計画1_方針.Location = New System.Drawing.Point(8, 15)
         Me.txt居宅S計画1_方針.Size = New System.Drawing.Size(884, 75)
+        Me.txt居宅S計画1_方針.行数 = 6
         Me.txt居宅S計画1_方針.Name = "txt居宅S計画1_方針"
         Me.txt居宅S計画1_方針.TabIndex = 0
         Me.gb方針.Controls.Add(Me.txt居宅S計画1_方針)
@@ -684,6 +687,7 @@ Partial Class f計画書_計画書1
         Me.txt居宅S計画1_ケアマネ特記.Tag = "ケアマネ特記,varchar"
         Me.txt居宅S計画1_ケアマネ特記.Location = New System.Drawing.Point(8, 15)
         Me.txt居宅S計画1_ケアマネ特記.Size = New System.Drawing.Size(884, 75)
+        Me.txt居宅S計画1_ケアマネ特記.行数 = 6
         Me.txt居宅S計画1_ケアマネ特記.Name = "txt居宅S計画1_ケアマネ特記"
         Me.txt居宅S計画1_ケアマネ特記.TabIndex = 0
         Me.gb特記事項.Controls.Add(Me.txt居宅S計画1_ケアマネ特記)
