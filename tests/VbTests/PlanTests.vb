@@ -30,6 +30,20 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub Plan_APrintCellCopiedUpOrNowhereStaysOnItsSourceCell()
+        ' As 予防 基本情報1's print places its header texts: a copy made "上"/"なし"/"左" and then moved by an
+        ' offset starts on the cell it was copied from (a copy placed nowhere fell to 0,0 and overprinted the header).
+        Dim cells As New List(Of c印刷_Cell)
+        Dim source As New c印刷_Cell With {.left = 100, .top = 200, .width = 50, .height = 30}
+        cells.Add(source)
+        For Each direction In {en.印刷セル_コピー方向.上, en.印刷セル_コピー方向.なし, en.印刷セル_コピー方向.左}
+            Dim copy As c印刷_Cell = source.CellCopy(cells, direction)
+            Assert.Equal({100, 200}, {copy.left, copy.top})
+        Next
+        Assert.Equal({100, 230}, {source.CellCopy(cells, en.印刷セル_コピー方向.下).left, source.CellCopy(cells, en.印刷セル_コピー方向.下).top})
+    End Sub
+
+    <Fact>
     Public Sub Plan_AHistoryComboFieldIsReadAndShownThroughItsValue()
         ' As 計画書1 binds the user's 都道府県 (a MyHistoryCombo tagged 利用者住所_都道府県) to its record.
         Dim combo As New MyHistoryCombo
