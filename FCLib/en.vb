@@ -7,7 +7,8 @@
 ' act on; 請求_初期DB読込み_オプション.すべて is the 5 利用者請求's calculation casts, the load of plans and
 ' actuals that 新規作成 shares; プランまたは実績's actual names are the 0 its readers cast and test (実績管理, 実 pick
 ' the actual tables as 実績 does), its plan names share プラン's value, 元データ stands apart; 送迎加算_タイプ's
-' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test), else the names'
+' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test; 印刷セル_コピー方向's
+' names that copy nowhere, left or up stay on the source cell, 同じCell, as CellCopy knows no other), else the names'
 ' order.
 Namespace en
     Public Module en
