@@ -7,8 +7,13 @@
 ' act on; 請求_初期DB読込み_オプション.すべて is the 5 利用者請求's calculation casts, the load of plans and
 ' actuals that 新規作成 shares; プランまたは実績's actual names are the 0 its readers cast and test (実績管理, 実 pick
 ' the actual tables as 実績 does), its plan names share プラン's value, 元データ stands apart; 送迎加算_タイプ's
-' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test; 印刷セル_コピー方向's
-' names that copy nowhere, left or up stay on the source cell, 同じCell, as CellCopy knows no other), else the names'
+' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test; the weekly plan's
+' dialog answers OK, 削除 or (left open when closed) Closeアプリ終了, which 週間計画表 reads as 確定, 削除選択 and
+' キャンセル_削除 (吹き出し_戻り値); 印刷セル_コピー方向's
+' names that copy nowhere, left or up stay on the source cell, 同じCell, as CellCopy knows no other; ボタン_状態's
+' 選択中_Checked, the state 週間計画表 gives a dropped block, is the view's 選択中 its time conversion looks for, and
+' 通常, the state the screens clear a block to, the views' unselected ボタン_未チェック; ButtonType.半トグルボタン, the
+' weekday buttons that are picked and unpicked in the weekly plan's dialog, is MyButton's toggling チェック), else the names'
 ' order.
 Namespace en
     Public Module en
@@ -779,7 +784,7 @@ Namespace en
             [NomalType] = 31
             フォーカス版 = 32
             [lnkbtn] = 33
-            半トグルボタン = 34
+            半トグルボタン = チェック
             戻るボタン = 35
             グラデーション = 36
             スイッチOFF中 = 37
@@ -1015,13 +1020,13 @@ Namespace en
             選択状態 = 1
             選択された_新しい_ボタンを前へ = 2
             普通_背景ﾎﾞﾀﾝ = 3
-            通常 = 4
+            通常 = ボタン_未チェック
             選択中 = 5
             button_nomal_状態 = 6
             [None] = 7
             初期 = 8
             ボタン状態_Checked = 9
-            選択中_Checked = 10
+            選択中_Checked = 選択中
             ボタン_未チェック = 11
         End Enum
         Public Enum 定義_透明度
@@ -1096,9 +1101,9 @@ Namespace en
             キャンセル = 6
             [Cancel] = 7
             [Commit] = 8
-            キャンセル_削除 = 9
-            削除選択 = 10
-            確定 = 11
+            キャンセル_削除 = Closeアプリ終了
+            削除選択 = 削除
+            確定 = [OK]
             Closeアプリ終了 = 12
             削除 = 13
             なし = 14
