@@ -30,6 +30,23 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub Plan_AServiceDroppedOnTheWeekTakesTheDayAndTimeOfItsPlace()
+        ' As 週間計画表 drops a service button on its view: a provisional block marked as dropped, placed on
+        ' Monday's column two hours below the view's top hour, becomes Monday 9:00-10:00.
+        Dim view As New Myビュー_週間_スケジュール
+        view._MyTop時間 = 7
+        view.LoadData(New List(Of c表示用スケジュール_共通))
+        Dim block = c表示用スケジュール_共通.Create仮作成_表示用スケジュール("11", "KY1", "", New Date(2026, 12, 15), New Date(2026, 12, 15), "")
+        block.left = 0 : block.top = 4 * view._MyTimeHeight : block.width = view._MyTimeWidth : block.height = 2 * view._MyTimeHeight
+        block.Isボタン_状態 = en.ボタン_状態.選択中_Checked
+        view._My表示ViewManager.表示用スケジュールリスト.Add(block)
+
+        Assert.Same(block, view.Calcドット数To時間())
+        Assert.Equal("月曜日", block.対象_曜日)
+        Assert.Equal({9, 10}, {block.サービス開始日時.Hour, block.サービス終了日時.Hour})
+    End Sub
+
+    <Fact>
     Public Sub Plan_APrintCellCopiedUpOrNowhereStaysOnItsSourceCell()
         ' As 予防 基本情報1's print places its header texts: a copy made "上"/"なし"/"左" and then moved by an
         ' offset starts on the cell it was copied from (a copy placed nowhere fell to 0,0 and overprinted the header).
