@@ -2,7 +2,7 @@
 Partial Class f計画書_モニタリング評価
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_モニタリング評価: the user panel, the record list, the command buttons and one input per field of cデータ_モニタリング評価.
+    ' Plain form of c計画書_モニタリング評価: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of cデータ_モニタリング評価.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -18,6 +18,7 @@ Partial Class f計画書_モニタリング評価
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.My居宅_計画書PageButton1 = New FirstCareV5.My居宅_計画書PageButton()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.lbl作成日 = New System.Windows.Forms.Label()
         Me.cmb作成日 = New System.Windows.Forms.ComboBox()
@@ -120,9 +121,9 @@ Partial Class f計画書_モニタリング評価
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 134)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 180)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 526)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 480)
         '
         'lbldate作成年月日
         '
@@ -349,7 +350,7 @@ Partial Class f計画書_モニタリング評価
         Me.lbltxtvi.AutoSize = True
         Me.lbltxtvi.Location = New System.Drawing.Point(490, 301)
         Me.lbltxtvi.Name = "lbltxtvi"
-        Me.lbltxtvi.Text = "vi"
+        Me.lbltxtvi.Text = "連絡調整の必要性"
         '
         'txtvi
         '
@@ -374,6 +375,12 @@ Partial Class f計画書_モニタリング評価
         Me.txt評価_考察.Multiline = True
         Me.txt評価_考察.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         '
+        'My居宅_計画書PageButton1
+        '
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(647, 42)
+        Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
+        '
         'f計画書_モニタリング評価
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
@@ -381,6 +388,7 @@ Partial Class f計画書_モニタリング評価
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.My居宅_計画書PageButton1)
         Me.Controls.Add(Me.lbl作成日)
         Me.Controls.Add(Me.cmb作成日)
         Me.Controls.Add(Me.btn新規)
@@ -432,6 +440,7 @@ Partial Class f計画書_モニタリング評価
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents My居宅_計画書PageButton1 As FirstCareV5.My居宅_計画書PageButton
     Friend WithEvents lbl作成日 As System.Windows.Forms.Label
     Friend WithEvents cmb作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents btn新規 As System.Windows.Forms.Button

@@ -2,7 +2,7 @@
 Partial Class f計画書_計画書2
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_計画書2: the user panel, the plan list, the command buttons, the column headings and the panel the sheet's rows (My詳細行_計画書2) are stacked in.
+    ' Plain form of c計画書_計画書2: the user panel, the plan list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has), the column headings and the panel the sheet's rows (My詳細行_計画書2) are stacked in.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -18,6 +18,7 @@ Partial Class f計画書_計画書2
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.My居宅_計画書PageButton1 = New FirstCareV5.My居宅_計画書PageButton()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.lbl計画作成日 = New System.Windows.Forms.Label()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
@@ -93,7 +94,7 @@ Partial Class f計画書_計画書2
         'pnl見出し
         '
         Me.pnl見出し.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.pnl見出し.Location = New System.Drawing.Point(0, 134)
+        Me.pnl見出し.Location = New System.Drawing.Point(0, 180)
         Me.pnl見出し.Name = "pnl見出し"
         Me.pnl見出し.Size = New System.Drawing.Size(1000, 20)
         Me.pnl見出し.Controls.Add(Me.lbl見出し0)
@@ -141,9 +142,15 @@ Partial Class f計画書_計画書2
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 156)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 202)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 504)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 458)
+        '
+        'My居宅_計画書PageButton1
+        '
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(647, 42)
+        Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
         '
         'f計画書_計画書2
         '
@@ -152,6 +159,7 @@ Partial Class f計画書_計画書2
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.My居宅_計画書PageButton1)
         Me.Controls.Add(Me.lbl計画作成日)
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.btn保存)
@@ -171,6 +179,7 @@ Partial Class f計画書_計画書2
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents My居宅_計画書PageButton1 As FirstCareV5.My居宅_計画書PageButton
     Friend WithEvents lbl計画作成日 As System.Windows.Forms.Label
     Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents btn保存 As System.Windows.Forms.Button

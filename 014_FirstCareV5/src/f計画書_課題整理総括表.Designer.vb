@@ -2,7 +2,7 @@
 Partial Class f計画書_課題整理総括表
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_課題整理総括表: the user panel, the plan list, the command buttons and one input per field of the sheet.
+    ' Plain form of c計画書_課題整理総括表: the user panel, the plan list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of the sheet.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -18,6 +18,7 @@ Partial Class f計画書_課題整理総括表
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.My居宅_計画書PageButton1 = New FirstCareV5.My居宅_計画書PageButton()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.lbl作成日 = New System.Windows.Forms.Label()
         Me.cmb作成日 = New System.Windows.Forms.ComboBox()
@@ -91,9 +92,9 @@ Partial Class f計画書_課題整理総括表
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 134)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 180)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 526)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 480)
         '
         'lbltxt阻害要因1
         '
@@ -195,6 +196,12 @@ Partial Class f計画書_課題整理総括表
         Me.txt意向.Multiline = True
         Me.txt意向.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         '
+        'My居宅_計画書PageButton1
+        '
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(647, 42)
+        Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
+        '
         'f計画書_課題整理総括表
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
@@ -202,6 +209,7 @@ Partial Class f計画書_課題整理総括表
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.My居宅_計画書PageButton1)
         Me.Controls.Add(Me.lbl作成日)
         Me.Controls.Add(Me.cmb作成日)
         Me.Controls.Add(Me.btn保存)
@@ -232,6 +240,7 @@ Partial Class f計画書_課題整理総括表
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents My居宅_計画書PageButton1 As FirstCareV5.My居宅_計画書PageButton
     Friend WithEvents lbl作成日 As System.Windows.Forms.Label
     Friend WithEvents cmb作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents btn保存 As System.Windows.Forms.Button
