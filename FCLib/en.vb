@@ -13,7 +13,10 @@
 ' names that copy nowhere, left or up stay on the source cell, 同じCell, as CellCopy knows no other; ボタン_状態's
 ' 選択中_Checked, the state 週間計画表 gives a dropped block, is the view's 選択中 its time conversion looks for, and
 ' 通常, the state the screens clear a block to, the views' unselected ボタン_未チェック; ButtonType.半トグルボタン, the
-' weekday buttons that are picked and unpicked in the weekly plan's dialog, is MyButton's toggling チェック), else the names'
+' weekday buttons that are picked and unpicked in the weekly plan's dialog, is MyButton's toggling チェック;
+' ボタン_表示状態: a MyButton paints in the state 0 (its plain state, 通常 and the 非選択/未使用 its painters test),
+' ボタン押_選択中 (選択中, マウス押下中, 選択フォーカス), ボタン_フォーカス中 (フォーカス, マウスオーバー, 選択ハイライト) or
+' ボタン_使用不可 (使用不可, 非表示中), the names its _MyPainting handlers test), else the names'
 ' order.
 Namespace en
     Public Module en
@@ -550,15 +553,15 @@ Namespace en
             月単位 = 12
         End Enum
         Public Enum ボタン_表示状態
-            選択 = 0
-            通常 = 1
-            マウスオーバー = 2
-            選択中 = 3
-            選択フォーカス = 4
-            使用不可 = 5
-            未使用 = 6
-            選択ハイライト = 7
-            フォーカス = 8
+            選択 = 1
+            通常 = 0
+            マウスオーバー = ボタン_フォーカス中
+            選択中 = ボタン押_選択中
+            選択フォーカス = ボタン押_選択中
+            使用不可 = ボタン_使用不可
+            未使用 = 通常
+            選択ハイライト = ボタン_フォーカス中
+            フォーカス = ボタン_フォーカス中
             フォーカス以外 = 9
             押された = 10
             通常_選択中 = 11
@@ -579,15 +582,15 @@ Namespace en
             [SELECT2] = 26
             [DISABLED] = 27
             クリック済み = 28
-            非表示中 = 29
-            マウス押下中 = 30
+            非表示中 = ボタン_使用不可
+            マウス押下中 = ボタン押_選択中
             [disable] = 31
             marking反転 = 32
             [norml] = 33
             範囲終端 = 34
             [DisabledAndUnPushed] = 35
             [MouseOver] = 36
-            非選択 = 37
+            非選択 = 通常
             [Focus] = 38
             [Clicked] = 39
             [Selected] = 40

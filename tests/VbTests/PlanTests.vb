@@ -1,4 +1,4 @@
-Imports FCLib
+﻿Imports FCLib
 Imports FirstCareV5
 
 ''' <summary>Assessments and plans (issue 30), on DataLayerTests' database.</summary>
@@ -44,6 +44,24 @@ Partial Public Class DataLayerTests
         Assert.Same(block, view.Calcドット数To時間())
         Assert.Equal("月曜日", block.対象_曜日)
         Assert.Equal({9, 10}, {block.サービス開始日時.Hour, block.サービス終了日時.Hour})
+    End Sub
+
+    <Fact>
+    Public Sub Plan_AListRowInItsPlainStateIsPaintedAsPlain()
+        ' As 一覧表示 and the side lists paint their rows: a MyButton not pressed, hovered or disabled hands its
+        ' _MyPainting handlers the state they draw a plain row for (一覧表示's rows came out as pressed, grey and
+        ' without text, the user list's all grey).
+        Dim row As New MyButton With {.Size = New Size(200, 20)}
+        Dim seen As New List(Of en.ボタン_表示状態)
+        AddHandler row._MyPainting, Sub(sender As MyButton, g As Graphics, status As en.ボタン_表示状態, ByRef isNoDisp As Boolean, ByRef g3dList As Collection) seen.Add(status)
+        Using f As New Form
+            f.Controls.Add(row)
+            f.Show()
+            row.Refresh()
+            Application.DoEvents()
+        End Using
+        Assert.NotEmpty(seen)
+        Assert.Equal(en.ボタン_表示状態.通常, seen(0))
     End Sub
 
     <Fact>
