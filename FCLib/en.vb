@@ -9,7 +9,18 @@
 ' the actual tables as 実績 does), its plan names share プラン's value, 元データ stands apart; 送迎加算_タイプ's
 ' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test; 保存ボタン_ステータス's
 ' 保存おこなった, 保存完了, 保存済み, 保存 and 更新完了 are 保存成功, the one outcome of a save the screens test under
-' those names and c画面_基本's save reports), else the names' order.
+' those names and c画面_基本's save reports);
+' the weekly plan's
+' dialog answers OK, 削除 or (left open when closed) Closeアプリ終了, which 週間計画表 reads as 確定, 削除選択 and
+' キャンセル_削除 (吹き出し_戻り値), and the schedule screen reads a balloon's OK as Commit, its cancel as Cancel;
+' 印刷セル_コピー方向's names each take the one of CellCopy's three directions their callers need; ボタン_状態's
+' 選択中_Checked, the state 週間計画表 gives a dropped block, is the view's 選択中 its time conversion looks for, and
+' 通常, the state the screens clear a block to, the views' unselected ボタン_未チェック; ButtonType.半トグルボタン, the
+' weekday buttons that are picked and unpicked in the weekly plan's dialog, is MyButton's toggling チェック;
+' ボタン_表示状態: a MyButton paints in the state 0 (its plain state, 通常 and the 非選択/未使用 its painters test),
+' ボタン押_選択中 (選択中, マウス押下中, 選択フォーカス), ボタン_フォーカス中 (フォーカス, マウスオーバー, 選択ハイライト) or
+' ボタン_使用不可 (使用不可, 非表示中), the names its _MyPainting handlers test), else the names'
+' order.
 Namespace en
     Public Module en
 
@@ -547,21 +558,16 @@ Namespace en
             週単位 = 11
             月単位 = 12
         End Enum
-        ''' <summary>
-        ''' A button's look. MyButton raises 0 (通常), ボタン押_選択中, ボタン_フォーカス中 and ボタン_使用不可; the list
-        ''' that paints its rows (MyGradSelectList) reads them as 通常, マウス押下中, フォーカス and 非表示中, so those
-        ''' names share the values.
-        ''' </summary>
         Public Enum ボタン_表示状態
             選択 = 1
             通常 = 0
-            マウスオーバー = 2
-            選択中 = 3
-            選択フォーカス = 4
-            使用不可 = 5
-            未使用 = 6
-            選択ハイライト = 7
-            フォーカス = 8
+            マウスオーバー = ボタン_フォーカス中
+            選択中 = ボタン押_選択中
+            選択フォーカス = ボタン押_選択中
+            使用不可 = ボタン_使用不可
+            未使用 = 通常
+            選択ハイライト = ボタン_フォーカス中
+            フォーカス = ボタン_フォーカス中
             フォーカス以外 = 9
             押された = 10
             通常_選択中 = 11
@@ -582,23 +588,23 @@ Namespace en
             [SELECT2] = 26
             [DISABLED] = 27
             クリック済み = 28
-            非表示中 = 29
-            マウス押下中 = 30
+            非表示中 = ボタン_使用不可
+            マウス押下中 = ボタン押_選択中
             [disable] = 31
             marking反転 = 32
             [norml] = 33
             範囲終端 = 34
             [DisabledAndUnPushed] = 35
             [MouseOver] = 36
-            非選択 = 37
+            非選択 = 通常
             [Focus] = 38
             [Clicked] = 39
             [Selected] = 40
             アクティブ = 41
             フォーカス中 = 42
-            ボタン押_選択中 = マウス押下中
-            ボタン_フォーカス中 = フォーカス
-            ボタン_使用不可 = 非表示中
+            ボタン押_選択中 = 43
+            ボタン_フォーカス中 = 44
+            ボタン_使用不可 = 45
         End Enum
         Public Enum キャッシュ更新状態
             _キャッシュ更新なし = 0
@@ -790,7 +796,7 @@ Namespace en
             [NomalType] = 31
             フォーカス版 = 32
             [lnkbtn] = 33
-            半トグルボタン = 34
+            半トグルボタン = チェック
             戻るボタン = 35
             グラデーション = 36
             スイッチOFF中 = 37
@@ -1028,13 +1034,13 @@ Namespace en
             選択状態 = 1
             選択された_新しい_ボタンを前へ = 2
             普通_背景ﾎﾞﾀﾝ = 3
-            通常 = 4
+            通常 = ボタン_未チェック
             選択中 = 5
             button_nomal_状態 = 6
             [None] = 7
             初期 = 8
             ボタン状態_Checked = 9
-            選択中_Checked = 10
+            選択中_Checked = 選択中
             ボタン_未チェック = 11
         End Enum
         Public Enum 定義_透明度
@@ -1110,9 +1116,9 @@ Namespace en
             ' The schedule screen reads a balloon's OK as Commit and its own cancel (キャンセル) as Cancel.
             [Cancel] = キャンセル
             [Commit] = [OK]
-            キャンセル_削除 = 9
-            削除選択 = 10
-            確定 = 11
+            キャンセル_削除 = Closeアプリ終了
+            削除選択 = 削除
+            確定 = [OK]
             Closeアプリ終了 = 12
             削除 = 13
             なし = 14

@@ -74,6 +74,8 @@ Public Class c計画書_サービス担当者会議
         mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         mData.新規_データ_計画書_計画書1 = NewK1Data
         mData.開催日 = NewDate
+        ' No number yet: the save gives the next meeting number of the plan (SaveData_Lock直後).
+        mData.回数 = 0
     End Sub
 
     Public Overrides Sub 新規作成のデータ複写後の処理()
@@ -81,6 +83,30 @@ Public Class c計画書_サービス担当者会議
         ' A copy is saved as a new record of the plan sheet 1 chosen in the dialog.
         mData.新規_データ_計画書_計画書1 = NewK1Data
         mData.開催日 = NewDate
+        mData.回数 = 0
+    End Sub
+
+    ''' <summary>
+    ''' The attendees are the lines of the 出席者 box: kept CR-separated, as the prints split them, and
+    ''' one by one in 出席者Str for the attendee history the save writes.
+    ''' </summary>
+    Public Overrides Function InvokeScreen2Data() As Boolean
+        If Not MyBase.InvokeScreen2Data() Then Return False
+        Dim lines() As String = Split(Replace(Replace(fc.s文字関係.Null2String(mData.出席者), vbCrLf, vbLf), vbCr, vbLf), vbLf)
+        mData.出席者 = Join(lines, vbCr)
+        mData.出席者Str = lines.Where(Function(s) Trim(s) <> "").ToList
+        Return True
+    End Function
+
+    Public Overrides Sub InvokeData2Screen()
+        Dim wasData2Screen As Boolean = IsData2Screen処理中
+        IsData2Screen処理中 = True
+        Try
+            MyBase.InvokeData2Screen()
+            クライアントForm.txt出席者.Text = Join(Split(Replace(Replace(fc.s文字関係.Null2String(mData.出席者), vbCrLf, vbLf), vbCr, vbLf), vbLf), vbCrLf)
+        Finally
+            IsData2Screen処理中 = wasData2Screen
+        End Try
     End Sub
 
     Protected Overrides Sub 印刷処理クラス_ダイアログLoad(sender As Object, e As EventArgs)

@@ -49,7 +49,7 @@ Partial Class f介護支援経過
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(10, 45)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.TabIndex = 1
@@ -221,6 +221,7 @@ Partial Class f介護支援経過
         'f介護支援経過
         '
         Me.ClientSize = New System.Drawing.Size(880, 660)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Text = "経過記録"
         Me.Name = "f介護支援経過"
         Me.ResumeLayout(False)

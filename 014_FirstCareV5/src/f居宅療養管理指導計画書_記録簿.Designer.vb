@@ -64,25 +64,25 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 58)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My居宅療養管理指導_計画書PageButton1
         '
-        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 58)
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
         Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
         Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btn病歴取得
         '
-        Me.btn病歴取得.Location = New System.Drawing.Point(448, 58)
+        Me.btn病歴取得.Location = New System.Drawing.Point(448, 88)
         Me.btn病歴取得.Name = "btn病歴取得"
         Me.btn病歴取得.Size = New System.Drawing.Size(120, 28)
         Me.btn病歴取得.Text = "病歴取得"
@@ -93,6 +93,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb1.Location = New System.Drawing.Point(10, 20)
         Me.tb1.Name = "tb1"
         Me.tb1.Size = New System.Drawing.Size(560, 60)
+        Me.tb1.行数 = 5
         Me.tb1.Tag = "傷病名,varchar"
         '
         'tb2
@@ -100,6 +101,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb2.Location = New System.Drawing.Point(10, 20)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.行数 = 5
         Me.tb2.Tag = "処方内容,varchar"
         '
         'tb3
@@ -107,6 +109,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb3.Location = New System.Drawing.Point(10, 20)
         Me.tb3.Name = "tb3"
         Me.tb3.Size = New System.Drawing.Size(560, 60)
+        Me.tb3.行数 = 5
         Me.tb3.Tag = "体質_副作用歴,varchar"
         '
         'tb5
@@ -114,6 +117,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb5.Location = New System.Drawing.Point(10, 20)
         Me.tb5.Name = "tb5"
         Me.tb5.Size = New System.Drawing.Size(560, 60)
+        Me.tb5.行数 = 5
         Me.tb5.Tag = "併用薬,varchar"
         '
         'tb6
@@ -121,6 +125,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb6.Location = New System.Drawing.Point(10, 20)
         Me.tb6.Name = "tb6"
         Me.tb6.Size = New System.Drawing.Size(560, 60)
+        Me.tb6.行数 = 5
         Me.tb6.Tag = "相談事項,varchar"
         '
         'tb7
@@ -128,6 +133,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb7.Location = New System.Drawing.Point(10, 20)
         Me.tb7.Name = "tb7"
         Me.tb7.Size = New System.Drawing.Size(560, 60)
+        Me.tb7.行数 = 5
         Me.tb7.Tag = "既往歴及び家族歴,varchar"
         '
         'tb8
@@ -135,6 +141,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb8.Location = New System.Drawing.Point(10, 20)
         Me.tb8.Name = "tb8"
         Me.tb8.Size = New System.Drawing.Size(560, 60)
+        Me.tb8.行数 = 5
         Me.tb8.Tag = "指導上の注意,varchar"
         '
         'tb9
@@ -142,6 +149,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb9.Location = New System.Drawing.Point(10, 20)
         Me.tb9.Name = "tb9"
         Me.tb9.Size = New System.Drawing.Size(560, 60)
+        Me.tb9.行数 = 5
         Me.tb9.Tag = "調剤上の注意,varchar"
         '
         'tb10
@@ -149,12 +157,13 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.tb10.Location = New System.Drawing.Point(10, 20)
         Me.tb10.Name = "tb10"
         Me.tb10.Size = New System.Drawing.Size(560, 60)
+        Me.tb10.行数 = 5
         Me.tb10.Tag = "その他,varchar"
         '
         'gb1
         '
         Me.gb1.Controls.Add(Me.tb1)
-        Me.gb1.Location = New System.Drawing.Point(12, 92)
+        Me.gb1.Location = New System.Drawing.Point(12, 122)
         Me.gb1.Name = "gb1"
         Me.gb1.Size = New System.Drawing.Size(960, 94)
         Me.gb1.Text = "傷病名"
@@ -162,7 +171,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 192)
+        Me.gb2.Location = New System.Drawing.Point(12, 222)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "処方内容"
@@ -170,7 +179,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb3
         '
         Me.gb3.Controls.Add(Me.tb3)
-        Me.gb3.Location = New System.Drawing.Point(12, 292)
+        Me.gb3.Location = New System.Drawing.Point(12, 322)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 94)
         Me.gb3.Text = "体質・副作用歴"
@@ -181,7 +190,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.gb4.Controls.Add(Me.hist保管_管理者)
         Me.gb4.Controls.Add(Me.pnlRadio_服薬)
         Me.gb4.Controls.Add(Me.pnlRadio_保管)
-        Me.gb4.Location = New System.Drawing.Point(12, 392)
+        Me.gb4.Location = New System.Drawing.Point(12, 422)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 118)
         Me.gb4.Text = "服薬状況・保管状況"
@@ -189,7 +198,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb5
         '
         Me.gb5.Controls.Add(Me.tb5)
-        Me.gb5.Location = New System.Drawing.Point(12, 516)
+        Me.gb5.Location = New System.Drawing.Point(12, 546)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 94)
         Me.gb5.Text = "併用薬"
@@ -197,7 +206,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb6
         '
         Me.gb6.Controls.Add(Me.tb6)
-        Me.gb6.Location = New System.Drawing.Point(12, 616)
+        Me.gb6.Location = New System.Drawing.Point(12, 646)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 94)
         Me.gb6.Text = "相談事項"
@@ -205,7 +214,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb7
         '
         Me.gb7.Controls.Add(Me.tb7)
-        Me.gb7.Location = New System.Drawing.Point(12, 716)
+        Me.gb7.Location = New System.Drawing.Point(12, 746)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 94)
         Me.gb7.Text = "既往歴及び家族歴"
@@ -213,7 +222,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb8
         '
         Me.gb8.Controls.Add(Me.tb8)
-        Me.gb8.Location = New System.Drawing.Point(12, 816)
+        Me.gb8.Location = New System.Drawing.Point(12, 846)
         Me.gb8.Name = "gb8"
         Me.gb8.Size = New System.Drawing.Size(960, 94)
         Me.gb8.Text = "指導上の注意"
@@ -221,7 +230,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb9
         '
         Me.gb9.Controls.Add(Me.tb9)
-        Me.gb9.Location = New System.Drawing.Point(12, 916)
+        Me.gb9.Location = New System.Drawing.Point(12, 946)
         Me.gb9.Name = "gb9"
         Me.gb9.Size = New System.Drawing.Size(960, 94)
         Me.gb9.Text = "調剤上の注意"
@@ -229,7 +238,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb10
         '
         Me.gb10.Controls.Add(Me.tb10)
-        Me.gb10.Location = New System.Drawing.Point(12, 1016)
+        Me.gb10.Location = New System.Drawing.Point(12, 1046)
         Me.gb10.Name = "gb10"
         Me.gb10.Size = New System.Drawing.Size(960, 94)
         Me.gb10.Text = "その他"
@@ -306,6 +315,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.My居宅療養管理指導_計画書PageButton1)

@@ -148,19 +148,19 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'My提供_計画書PageButton1
         '
-        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 58)
+        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 88)
         Me.My提供_計画書PageButton1.Name = "My提供_計画書PageButton1"
         Me.My提供_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
         'btnヘルパーアサイン
         '
-        Me.btnヘルパーアサイン.Location = New System.Drawing.Point(220, 58)
+        Me.btnヘルパーアサイン.Location = New System.Drawing.Point(220, 88)
         Me.btnヘルパーアサイン.Name = "btnヘルパーアサイン"
         Me.btnヘルパーアサイン.Size = New System.Drawing.Size(120, 28)
         Me.btnヘルパーアサイン.Text = "ヘルパーアサイン"
@@ -171,48 +171,56 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb1.Location = New System.Drawing.Point(10, 20)
         Me.tb1.Name = "tb1"
         Me.tb1.Size = New System.Drawing.Size(560, 60)
+        Me.tb1.行数 = 5
         '
         'tb2
         '
         Me.tb2.Location = New System.Drawing.Point(10, 20)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(560, 60)
+        Me.tb2.行数 = 5
         '
         'tb3
         '
         Me.tb3.Location = New System.Drawing.Point(10, 20)
         Me.tb3.Name = "tb3"
         Me.tb3.Size = New System.Drawing.Size(560, 60)
+        Me.tb3.行数 = 5
         '
         'tb5
         '
         Me.tb5.Location = New System.Drawing.Point(10, 20)
         Me.tb5.Name = "tb5"
         Me.tb5.Size = New System.Drawing.Size(560, 60)
+        Me.tb5.行数 = 5
         '
         'tb6_1
         '
         Me.tb6_1.Location = New System.Drawing.Point(10, 20)
         Me.tb6_1.Name = "tb6_1"
         Me.tb6_1.Size = New System.Drawing.Size(560, 60)
+        Me.tb6_1.行数 = 5
         '
         'tb6_2
         '
         Me.tb6_2.Location = New System.Drawing.Point(10, 20)
         Me.tb6_2.Name = "tb6_2"
         Me.tb6_2.Size = New System.Drawing.Size(560, 60)
+        Me.tb6_2.行数 = 5
         '
         'tb7
         '
         Me.tb7.Location = New System.Drawing.Point(10, 20)
         Me.tb7.Name = "tb7"
         Me.tb7.Size = New System.Drawing.Size(560, 60)
+        Me.tb7.行数 = 5
         '
         'tb4_1
         '
         Me.tb4_1.Location = New System.Drawing.Point(10, 20)
         Me.tb4_1.Name = "tb4_1"
         Me.tb4_1.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_1.行数 = 5
         Me.tb4_1.Tag = "生活状態_歩行,varchar"
         '
         'tb4_2
@@ -220,6 +228,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_2.Location = New System.Drawing.Point(10, 20)
         Me.tb4_2.Name = "tb4_2"
         Me.tb4_2.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_2.行数 = 5
         Me.tb4_2.Tag = "生活状態_食事,varchar"
         '
         'tb4_3
@@ -227,6 +236,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_3.Location = New System.Drawing.Point(10, 20)
         Me.tb4_3.Name = "tb4_3"
         Me.tb4_3.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_3.行数 = 5
         Me.tb4_3.Tag = "生活状態_排泄,varchar"
         '
         'tb4_4
@@ -234,6 +244,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_4.Location = New System.Drawing.Point(10, 20)
         Me.tb4_4.Name = "tb4_4"
         Me.tb4_4.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_4.行数 = 5
         Me.tb4_4.Tag = "生活状態_入浴,varchar"
         '
         'tb4_5
@@ -241,6 +252,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_5.Location = New System.Drawing.Point(10, 20)
         Me.tb4_5.Name = "tb4_5"
         Me.tb4_5.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_5.行数 = 5
         Me.tb4_5.Tag = "生活状態_整容,varchar"
         '
         'tb4_6
@@ -248,6 +260,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_6.Location = New System.Drawing.Point(10, 20)
         Me.tb4_6.Name = "tb4_6"
         Me.tb4_6.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_6.行数 = 5
         Me.tb4_6.Tag = "生活状態_意思疎通,varchar"
         '
         'tb4_7
@@ -255,6 +268,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.tb4_7.Location = New System.Drawing.Point(10, 20)
         Me.tb4_7.Name = "tb4_7"
         Me.tb4_7.Size = New System.Drawing.Size(560, 60)
+        Me.tb4_7.行数 = 5
         Me.tb4_7.Tag = "生活状態_その他,varchar"
         '
         'rb援助_無_歩行
@@ -316,7 +330,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb1
         '
         Me.gb1.Controls.Add(Me.tb1)
-        Me.gb1.Location = New System.Drawing.Point(12, 92)
+        Me.gb1.Location = New System.Drawing.Point(12, 122)
         Me.gb1.Name = "gb1"
         Me.gb1.Size = New System.Drawing.Size(960, 94)
         Me.gb1.Text = "1"
@@ -324,7 +338,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 192)
+        Me.gb2.Location = New System.Drawing.Point(12, 222)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "2"
@@ -332,7 +346,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb3
         '
         Me.gb3.Controls.Add(Me.tb3)
-        Me.gb3.Location = New System.Drawing.Point(12, 292)
+        Me.gb3.Location = New System.Drawing.Point(12, 322)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 94)
         Me.gb3.Text = "3"
@@ -346,7 +360,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.gb4.Controls.Add(Me.gb4_5)
         Me.gb4.Controls.Add(Me.gb4_6)
         Me.gb4.Controls.Add(Me.gb4_7)
-        Me.gb4.Location = New System.Drawing.Point(12, 392)
+        Me.gb4.Location = New System.Drawing.Point(12, 422)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 938)
         Me.gb4.Text = "生活状態"
@@ -536,7 +550,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb5
         '
         Me.gb5.Controls.Add(Me.tb5)
-        Me.gb5.Location = New System.Drawing.Point(12, 1336)
+        Me.gb5.Location = New System.Drawing.Point(12, 1366)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 94)
         Me.gb5.Text = "5"
@@ -545,7 +559,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         Me.gb6.Controls.Add(Me.gb6_1)
         Me.gb6.Controls.Add(Me.gb6_2)
-        Me.gb6.Location = New System.Drawing.Point(12, 1436)
+        Me.gb6.Location = New System.Drawing.Point(12, 1466)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 228)
         Me.gb6.Text = "6"
@@ -569,7 +583,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         'gb7
         '
         Me.gb7.Controls.Add(Me.tb7)
-        Me.gb7.Location = New System.Drawing.Point(12, 1670)
+        Me.gb7.Location = New System.Drawing.Point(12, 1700)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 94)
         Me.gb7.Text = "7"
@@ -765,13 +779,13 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         'GroupBox3
         '
-        Me.GroupBox3.Location = New System.Drawing.Point(12, 1864)
+        Me.GroupBox3.Location = New System.Drawing.Point(12, 1894)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(380, 50)
         '
         'GroupBox1
         '
-        Me.GroupBox1.Location = New System.Drawing.Point(400, 1864)
+        Me.GroupBox1.Location = New System.Drawing.Point(400, 1894)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(380, 50)
         '
@@ -789,7 +803,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.grp計画作成日.Controls.Add(Me.cmb計画作成日)
         Me.grp計画作成日.Controls.Add(Me.lbl選択リスト)
         Me.grp計画作成日.Controls.Add(Me.btn新規)
-        Me.grp計画作成日.Location = New System.Drawing.Point(12, 1770)
+        Me.grp計画作成日.Location = New System.Drawing.Point(12, 1800)
         Me.grp計画作成日.Name = "grp計画作成日"
         Me.grp計画作成日.Size = New System.Drawing.Size(960, 58)
         Me.grp計画作成日.Text = "計画作成日"
@@ -803,14 +817,14 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         '
         'Date作成日
         '
-        Me.Date作成日.Location = New System.Drawing.Point(12, 1834)
+        Me.Date作成日.Location = New System.Drawing.Point(12, 1864)
         Me.Date作成日.Name = "Date作成日"
         Me.Date作成日.Size = New System.Drawing.Size(150, 24)
         Me.Date作成日.Tag = "作成日,datetime"
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(170, 1834)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 1864)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者,varchar,50"
@@ -940,6 +954,7 @@ Partial Public Class f提供サービス計画書_利用者状況記録
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供_計画書PageButton1)
         Me.Controls.Add(Me.btnヘルパーアサイン)

@@ -367,39 +367,39 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 12)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'cmb記録書Ⅰリスト
         '
-        Me.cmb記録書Ⅰリスト.Location = New System.Drawing.Point(12, 58)
+        Me.cmb記録書Ⅰリスト.Location = New System.Drawing.Point(12, 88)
         Me.cmb記録書Ⅰリスト.Name = "cmb記録書Ⅰリスト"
         Me.cmb記録書Ⅰリスト.Size = New System.Drawing.Size(220, 24)
         '
         'My提供サービス計画書ページ切り替え_訪問看護1
         '
-        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(240, 58)
+        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(240, 88)
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Name = "My提供サービス計画書ページ切り替え_訪問看護1"
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Size = New System.Drawing.Size(200, 24)
         '
         'cmb対象年月
         '
-        Me.cmb対象年月.Location = New System.Drawing.Point(448, 58)
+        Me.cmb対象年月.Location = New System.Drawing.Point(448, 88)
         Me.cmb対象年月.Name = "cmb対象年月"
         Me.cmb対象年月.Size = New System.Drawing.Size(220, 24)
         Me.cmb対象年月.Tag = "対象年月,datetime"
         '
         'lbl指示期間_表示用
         '
-        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(676, 58)
+        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(676, 88)
         Me.lbl指示期間_表示用.Name = "lbl指示期間_表示用"
         Me.lbl指示期間_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示期間_表示用.Text = "指示期間 表示用"
         '
         'lbl指示書種類_表示用
         '
-        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(12, 88)
+        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(12, 118)
         Me.lbl指示書種類_表示用.Name = "lbl指示書種類_表示用"
         Me.lbl指示書種類_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示書種類_表示用.Text = "指示書種類 表示用"
@@ -465,9 +465,9 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp介護被保証)
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp公費)
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grpフェイスシート_備考)
-        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 114)
+        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 144)
         Me.pnlフェイスシート_記録書Ⅰ.Name = "pnlフェイスシート_記録書Ⅰ"
-        Me.pnlフェイスシート_記録書Ⅰ.Size = New System.Drawing.Size(960, 600)
+        Me.pnlフェイスシート_記録書Ⅰ.Size = New System.Drawing.Size(960, 516)
         Me.pnlフェイスシート_記録書Ⅰ.AutoScroll = True
         Me.pnlフェイスシート_記録書Ⅰ.Enabled = False
         '
@@ -490,9 +490,9 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp2ADL)
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp現在利用しているサービス)
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp看護指針)
-        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 114)
+        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 144)
         Me.pnl初回訪問記録_記録書Ⅰ.Name = "pnl初回訪問記録_記録書Ⅰ"
-        Me.pnl初回訪問記録_記録書Ⅰ.Size = New System.Drawing.Size(960, 600)
+        Me.pnl初回訪問記録_記録書Ⅰ.Size = New System.Drawing.Size(960, 516)
         Me.pnl初回訪問記録_記録書Ⅰ.AutoScroll = True
         '
         'Date公費_期間_開始
@@ -509,7 +509,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'btnパネル切り替え
         '
-        Me.btnパネル切り替え.Location = New System.Drawing.Point(12, 712)
+        Me.btnパネル切り替え.Location = New System.Drawing.Point(12, 742)
         Me.btnパネル切り替え.Name = "btnパネル切り替え"
         Me.btnパネル切り替え.Size = New System.Drawing.Size(200, 24)
         Me.btnパネル切り替え._My文字列 = "フェイスシートへ"
@@ -531,6 +531,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt主訴.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt主訴.Name = "Ttxt主訴"
         Me.Ttxt主訴.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt主訴.行数 = 5
         Me.Ttxt主訴.Tag = "主訴,varchar"
         '
         'Ttxtバイタル_コメント
@@ -538,12 +539,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxtバイタル_コメント.Location = New System.Drawing.Point(10, 80)
         Me.Ttxtバイタル_コメント.Name = "Ttxtバイタル_コメント"
         Me.Ttxtバイタル_コメント.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtバイタル_コメント.行数 = 5
         '
         'Ttxt内服薬
         '
         Me.Ttxt内服薬.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt内服薬.Name = "Ttxt内服薬"
         Me.Ttxt内服薬.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt内服薬.行数 = 5
         Me.Ttxt内服薬.Tag = "内服薬,varchar"
         '
         'Ttxt身体精神社会的状況による特記事項
@@ -551,12 +554,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt身体精神社会的状況による特記事項.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt身体精神社会的状況による特記事項.Name = "Ttxt身体精神社会的状況による特記事項"
         Me.Ttxt身体精神社会的状況による特記事項.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt身体精神社会的状況による特記事項.行数 = 5
         '
         'Ttxtフィジカルアセスメント
         '
         Me.Ttxtフィジカルアセスメント.Location = New System.Drawing.Point(10, 20)
         Me.Ttxtフィジカルアセスメント.Name = "Ttxtフィジカルアセスメント"
         Me.Ttxtフィジカルアセスメント.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtフィジカルアセスメント.行数 = 5
         Me.Ttxtフィジカルアセスメント.Tag = "フィジカルアセスメント,varchar"
         '
         'Ttxt看護指針
@@ -564,6 +569,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt看護指針.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt看護指針.Name = "Ttxt看護指針"
         Me.Ttxt看護指針.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt看護指針.行数 = 5
         Me.Ttxt看護指針.Tag = "看護指針,varchar"
         '
         'Ttxt依頼目的
@@ -571,6 +577,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt依頼目的.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt依頼目的.Name = "Ttxt依頼目的"
         Me.Ttxt依頼目的.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt依頼目的.行数 = 5
         Me.Ttxt依頼目的.Tag = "依頼目的,varchar"
         '
         'Ttxt主介護者
@@ -578,6 +585,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt主介護者.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt主介護者.Name = "Ttxt主介護者"
         Me.Ttxt主介護者.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt主介護者.行数 = 5
         Me.Ttxt主介護者.Tag = "主介護者,varchar"
         '
         'Ttxtフェイスシート_備考
@@ -585,6 +593,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxtフェイスシート_備考.Location = New System.Drawing.Point(10, 20)
         Me.Ttxtフェイスシート_備考.Name = "Ttxtフェイスシート_備考"
         Me.Ttxtフェイスシート_備考.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtフェイスシート_備考.行数 = 5
         Me.Ttxtフェイスシート_備考.Tag = "フェイスシート_備考,varchar"
         '
         'List公費情報
@@ -677,6 +686,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt現病歴等.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt現病歴等.Name = "Ttxt現病歴等"
         Me.Ttxt現病歴等.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt現病歴等.行数 = 5
         Me.Ttxt現病歴等.Tag = "現病歴等,varchar"
         '
         'chk現在利用しているサービス_その他
@@ -1166,7 +1176,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'DateS計画変更日
         '
-        Me.DateS計画変更日.Location = New System.Drawing.Point(220, 712)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(220, 742)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(150, 24)
         Me.DateS計画変更日.Tag = "作成日,datetime"
@@ -1515,7 +1525,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.gbその他の項目.Controls.Add(Me.txt_紹介先_その他_テキスト)
         Me.gbその他の項目.Controls.Add(Me.lbl_訪問者)
         Me.gbその他の項目.Controls.Add(Me.txt_訪問者)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 742)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 772)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 1372)
         Me.gbその他の項目.Text = "その他の項目"
@@ -2928,6 +2938,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.cmb記録書Ⅰリスト)
         Me.Controls.Add(Me.My提供サービス計画書ページ切り替え_訪問看護1)

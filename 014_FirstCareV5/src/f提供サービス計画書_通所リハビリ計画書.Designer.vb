@@ -127,19 +127,19 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 12)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(12, 42)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
         '
         'My提供_計画書PageButton1
         '
-        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 88)
+        Me.My提供_計画書PageButton1.Location = New System.Drawing.Point(12, 164)
         Me.My提供_計画書PageButton1.Name = "My提供_計画書PageButton1"
         Me.My提供_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
         '
@@ -148,6 +148,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb解決すべき課題.Location = New System.Drawing.Point(10, 20)
         Me.tb解決すべき課題.Name = "tb解決すべき課題"
         Me.tb解決すべき課題.Size = New System.Drawing.Size(560, 60)
+        Me.tb解決すべき課題.行数 = 5
         Me.tb解決すべき課題.Tag = "解決すべき課題,varchar"
         '
         'tb長期目標
@@ -169,6 +170,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb本人及び家族の希望.Location = New System.Drawing.Point(10, 20)
         Me.tb本人及び家族の希望.Name = "tb本人及び家族の希望"
         Me.tb本人及び家族の希望.Size = New System.Drawing.Size(560, 60)
+        Me.tb本人及び家族の希望.行数 = 5
         Me.tb本人及び家族の希望.Tag = "本人家族の希望,varchar"
         '
         'tbお願い
@@ -176,6 +178,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tbお願い.Location = New System.Drawing.Point(10, 20)
         Me.tbお願い.Name = "tbお願い"
         Me.tbお願い.Size = New System.Drawing.Size(560, 60)
+        Me.tbお願い.行数 = 5
         Me.tbお願い.Tag = "お願い,varchar"
         '
         'tb項目1
@@ -183,6 +186,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb項目1.Location = New System.Drawing.Point(10, 20)
         Me.tb項目1.Name = "tb項目1"
         Me.tb項目1.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目1.行数 = 5
         Me.tb項目1.Tag = "項目_午前,varchar"
         '
         'tb項目2
@@ -190,6 +194,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb項目2.Location = New System.Drawing.Point(10, 86)
         Me.tb項目2.Name = "tb項目2"
         Me.tb項目2.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目2.行数 = 5
         Me.tb項目2.Tag = "項目_日中,varchar"
         '
         'tb項目3
@@ -197,6 +202,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb項目3.Location = New System.Drawing.Point(10, 152)
         Me.tb項目3.Name = "tb項目3"
         Me.tb項目3.Size = New System.Drawing.Size(560, 60)
+        Me.tb項目3.行数 = 5
         Me.tb項目3.Tag = "項目_午後,varchar"
         '
         'tb内容1
@@ -204,6 +210,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb内容1.Location = New System.Drawing.Point(10, 218)
         Me.tb内容1.Name = "tb内容1"
         Me.tb内容1.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容1.行数 = 5
         Me.tb内容1.Tag = "内容_午前,varchar"
         '
         'tb内容2
@@ -211,6 +218,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb内容2.Location = New System.Drawing.Point(10, 284)
         Me.tb内容2.Name = "tb内容2"
         Me.tb内容2.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容2.行数 = 5
         Me.tb内容2.Tag = "内容_日中,varchar"
         '
         'tb内容3
@@ -218,6 +226,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb内容3.Location = New System.Drawing.Point(10, 350)
         Me.tb内容3.Name = "tb内容3"
         Me.tb内容3.Size = New System.Drawing.Size(560, 60)
+        Me.tb内容3.行数 = 5
         Me.tb内容3.Tag = "内容_午後,varchar"
         '
         'tb留意事項1
@@ -225,6 +234,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb留意事項1.Location = New System.Drawing.Point(10, 416)
         Me.tb留意事項1.Name = "tb留意事項1"
         Me.tb留意事項1.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項1.行数 = 5
         Me.tb留意事項1.Tag = "留意事項_午前,varchar"
         '
         'tb留意事項2
@@ -232,6 +242,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb留意事項2.Location = New System.Drawing.Point(10, 482)
         Me.tb留意事項2.Name = "tb留意事項2"
         Me.tb留意事項2.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項2.行数 = 5
         Me.tb留意事項2.Tag = "留意事項_日中,varchar"
         '
         'tb留意事項3
@@ -239,6 +250,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb留意事項3.Location = New System.Drawing.Point(10, 548)
         Me.tb留意事項3.Name = "tb留意事項3"
         Me.tb留意事項3.Size = New System.Drawing.Size(560, 60)
+        Me.tb留意事項3.行数 = 5
         Me.tb留意事項3.Tag = "留意事項_午後,varchar"
         '
         'tb評価
@@ -246,6 +258,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.tb評価.Location = New System.Drawing.Point(10, 20)
         Me.tb評価.Name = "tb評価"
         Me.tb評価.Size = New System.Drawing.Size(560, 60)
+        Me.tb評価.行数 = 5
         Me.tb評価.Tag = "評価,varchar"
         '
         'time1
@@ -421,7 +434,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gb援助目標.Controls.Add(Me.gb長期目標)
         Me.gb援助目標.Controls.Add(Me.gb短期目標)
         Me.gb援助目標.Controls.Add(Me.gbお願い)
-        Me.gb援助目標.Location = New System.Drawing.Point(12, 118)
+        Me.gb援助目標.Location = New System.Drawing.Point(12, 194)
         Me.gb援助目標.Name = "gb援助目標"
         Me.gb援助目標.Size = New System.Drawing.Size(960, 456)
         Me.gb援助目標.Text = "援助目標"
@@ -461,7 +474,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gb個別援助内容.Controls.Add(Me.lbl午前)
         Me.gb個別援助内容.Controls.Add(Me.lbl日中)
         Me.gb個別援助内容.Controls.Add(Me.lbl午後)
-        Me.gb個別援助内容.Location = New System.Drawing.Point(12, 580)
+        Me.gb個別援助内容.Location = New System.Drawing.Point(12, 656)
         Me.gb個別援助内容.Name = "gb個別援助内容"
         Me.gb個別援助内容.Size = New System.Drawing.Size(960, 648)
         Me.gb個別援助内容.Text = "個別援助内容"
@@ -471,7 +484,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gb評価.Controls.Add(Me.tb評価)
         Me.gb評価.Controls.Add(Me.Date評価年月日)
         Me.gb評価.Controls.Add(Me.cmb評価者)
-        Me.gb評価.Location = New System.Drawing.Point(12, 1234)
+        Me.gb評価.Location = New System.Drawing.Point(12, 1310)
         Me.gb評価.Name = "gb評価"
         Me.gb評価.Size = New System.Drawing.Size(960, 124)
         Me.gb評価.Text = "評価"
@@ -496,35 +509,35 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gbプログラム.Controls.Add(Me.time16)
         Me.gbプログラム.Controls.Add(Me.time開始)
         Me.gbプログラム.Controls.Add(Me.time終了)
-        Me.gbプログラム.Location = New System.Drawing.Point(12, 1364)
+        Me.gbプログラム.Location = New System.Drawing.Point(12, 1440)
         Me.gbプログラム.Name = "gbプログラム"
         Me.gbプログラム.Size = New System.Drawing.Size(960, 88)
         Me.gbプログラム.Text = "プログラム（時刻）"
         '
         'Date作成日
         '
-        Me.Date作成日.Location = New System.Drawing.Point(12, 1458)
+        Me.Date作成日.Location = New System.Drawing.Point(12, 1534)
         Me.Date作成日.Name = "Date作成日"
         Me.Date作成日.Size = New System.Drawing.Size(150, 24)
         Me.Date作成日.Tag = "作成年月日,datetime"
         '
         'cmb作成者
         '
-        Me.cmb作成者.Location = New System.Drawing.Point(170, 1458)
+        Me.cmb作成者.Location = New System.Drawing.Point(170, 1534)
         Me.cmb作成者.Name = "cmb作成者"
         Me.cmb作成者.Size = New System.Drawing.Size(220, 24)
         Me.cmb作成者.Tag = "作成者名,varchar,50"
         '
         'cmb報酬区分_最低時間
         '
-        Me.cmb報酬区分_最低時間.Location = New System.Drawing.Point(398, 1458)
+        Me.cmb報酬区分_最低時間.Location = New System.Drawing.Point(398, 1534)
         Me.cmb報酬区分_最低時間.Name = "cmb報酬区分_最低時間"
         Me.cmb報酬区分_最低時間.Size = New System.Drawing.Size(220, 24)
         Me.cmb報酬区分_最低時間.Tag = "報酬区分_最低時間,varchar,10"
         '
         'cmb報酬区分_最高時間
         '
-        Me.cmb報酬区分_最高時間.Location = New System.Drawing.Point(626, 1458)
+        Me.cmb報酬区分_最高時間.Location = New System.Drawing.Point(626, 1534)
         Me.cmb報酬区分_最高時間.Name = "cmb報酬区分_最高時間"
         Me.cmb報酬区分_最高時間.Size = New System.Drawing.Size(220, 24)
         Me.cmb報酬区分_最高時間.Tag = "報酬区分_最高時間,varchar,10"
@@ -586,7 +599,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.gbその他の項目.Controls.Add(Me.chk_Is利用予定_金)
         Me.gbその他の項目.Controls.Add(Me.chk_Is利用予定_土)
         Me.gbその他の項目.Controls.Add(Me.chk_Is利用予定_日)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1488)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1564)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 326)
         Me.gbその他の項目.Text = "その他の項目"
@@ -898,6 +911,7 @@ Partial Public Class f提供サービス計画書_通所リハビリ計画書
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供_計画書PageButton1)

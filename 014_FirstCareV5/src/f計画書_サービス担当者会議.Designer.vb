@@ -2,7 +2,7 @@
 Partial Class f計画書_サービス担当者会議
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_サービス担当者会議: the user panel, the record list, the command buttons and one input per field of cデータ_サービス担当者会議.
+    ' Plain form of c計画書_サービス担当者会議: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of cデータ_サービス担当者会議.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -18,6 +18,7 @@ Partial Class f計画書_サービス担当者会議
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.My居宅_計画書PageButton1 = New FirstCareV5.My居宅_計画書PageButton()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.lbl作成日 = New System.Windows.Forms.Label()
         Me.cmb作成日 = New System.Windows.Forms.ComboBox()
@@ -28,9 +29,9 @@ Partial Class f計画書_サービス担当者会議
         Me.pnl項目 = New System.Windows.Forms.Panel()
         Me.date開催日 = New FirstCareV5.MyDate()
         Me.lbldate開催日 = New System.Windows.Forms.Label()
-        Me.date開始時間 = New FirstCareV5.MyDate()
+        Me.time開始時間 = New FirstCareV5.MyTime()
         Me.lbldate開始時間 = New System.Windows.Forms.Label()
-        Me.date終了時間 = New FirstCareV5.MyDate()
+        Me.time終了時間 = New FirstCareV5.MyTime()
         Me.lbldate終了時間 = New System.Windows.Forms.Label()
         Me.txt場所 = New System.Windows.Forms.TextBox()
         Me.lbltxt場所 = New System.Windows.Forms.Label()
@@ -52,28 +53,28 @@ Partial Class f計画書_サービス担当者会議
         'My利用者パネル1
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 4)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
         '
         'lbl作成日
         '
         Me.lbl作成日.Name = "lbl作成日"
         Me.lbl作成日.AutoSize = True
-        Me.lbl作成日.Location = New System.Drawing.Point(8, 70)
+        Me.lbl作成日.Location = New System.Drawing.Point(8, 108)
         Me.lbl作成日.Text = "作成日"
         '
         'cmb作成日
         '
         Me.cmb作成日.Name = "cmb作成日"
         Me.cmb作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb作成日.Location = New System.Drawing.Point(52, 67)
+        Me.cmb作成日.Location = New System.Drawing.Point(52, 105)
         Me.cmb作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb作成日.Tag = ""
         '
         'btn新規
         '
         Me.btn新規.Name = "btn新規"
-        Me.btn新規.Location = New System.Drawing.Point(238, 66)
+        Me.btn新規.Location = New System.Drawing.Point(238, 104)
         Me.btn新規.Size = New System.Drawing.Size(80, 24)
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
@@ -81,7 +82,7 @@ Partial Class f計画書_サービス担当者会議
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(324, 66)
+        Me.btn保存.Location = New System.Drawing.Point(324, 104)
         Me.btn保存.Size = New System.Drawing.Size(80, 24)
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
@@ -89,7 +90,7 @@ Partial Class f計画書_サービス担当者会議
         'btn削除
         '
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Location = New System.Drawing.Point(410, 66)
+        Me.btn削除.Location = New System.Drawing.Point(410, 104)
         Me.btn削除.Size = New System.Drawing.Size(80, 24)
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
@@ -97,7 +98,7 @@ Partial Class f計画書_サービス担当者会議
         'btn印刷
         '
         Me.btn印刷.Name = "btn印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(496, 66)
+        Me.btn印刷.Location = New System.Drawing.Point(496, 104)
         Me.btn印刷.Size = New System.Drawing.Size(80, 24)
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
@@ -106,9 +107,9 @@ Partial Class f計画書_サービス担当者会議
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 96)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 180)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 600)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 480)
         '
         'lbldate開催日
         '
@@ -131,12 +132,12 @@ Partial Class f計画書_サービス担当者会議
         Me.lbldate開始時間.Name = "lbldate開始時間"
         Me.lbldate開始時間.Text = "開始時間"
         '
-        'date開始時間
+        'time開始時間
         '
-        Me.date開始時間.Name = "date開始時間"
-        Me.date開始時間.Location = New System.Drawing.Point(660, 10)
-        Me.date開始時間.Size = New System.Drawing.Size(290, 19)
-        Me.date開始時間.Tag = "開始時間,datetime"
+        Me.time開始時間.Name = "time開始時間"
+        Me.time開始時間.Location = New System.Drawing.Point(660, 10)
+        Me.time開始時間.Size = New System.Drawing.Size(38, 19)
+        Me.time開始時間.Tag = "開始時間,datetime"
         '
         'lbldate終了時間
         '
@@ -145,12 +146,12 @@ Partial Class f計画書_サービス担当者会議
         Me.lbldate終了時間.Name = "lbldate終了時間"
         Me.lbldate終了時間.Text = "終了時間"
         '
-        'date終了時間
+        'time終了時間
         '
-        Me.date終了時間.Name = "date終了時間"
-        Me.date終了時間.Location = New System.Drawing.Point(180, 36)
-        Me.date終了時間.Size = New System.Drawing.Size(290, 19)
-        Me.date終了時間.Tag = "終了時間,datetime"
+        Me.time終了時間.Name = "time終了時間"
+        Me.time終了時間.Location = New System.Drawing.Point(180, 36)
+        Me.time終了時間.Size = New System.Drawing.Size(38, 19)
+        Me.time終了時間.Tag = "終了時間,datetime"
         '
         'lbltxt場所
         '
@@ -260,12 +261,20 @@ Partial Class f計画書_サービス担当者会議
         Me.txt残された課題.Multiline = True
         Me.txt残された課題.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         '
+        'My居宅_計画書PageButton1
+        '
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(647, 42)
+        Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
+        '
         'f計画書_サービス担当者会議
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.My居宅_計画書PageButton1)
         Me.Controls.Add(Me.lbl作成日)
         Me.Controls.Add(Me.cmb作成日)
         Me.Controls.Add(Me.btn新規)
@@ -276,9 +285,9 @@ Partial Class f計画書_サービス担当者会議
         Me.pnl項目.Controls.Add(Me.lbldate開催日)
         Me.pnl項目.Controls.Add(Me.date開催日)
         Me.pnl項目.Controls.Add(Me.lbldate開始時間)
-        Me.pnl項目.Controls.Add(Me.date開始時間)
+        Me.pnl項目.Controls.Add(Me.time開始時間)
         Me.pnl項目.Controls.Add(Me.lbldate終了時間)
-        Me.pnl項目.Controls.Add(Me.date終了時間)
+        Me.pnl項目.Controls.Add(Me.time終了時間)
         Me.pnl項目.Controls.Add(Me.lbltxt場所)
         Me.pnl項目.Controls.Add(Me.txt場所)
         Me.pnl項目.Controls.Add(Me.lbltxt出席者)
@@ -303,6 +312,7 @@ Partial Class f計画書_サービス担当者会議
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents My居宅_計画書PageButton1 As FirstCareV5.My居宅_計画書PageButton
     Friend WithEvents lbl作成日 As System.Windows.Forms.Label
     Friend WithEvents cmb作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents btn新規 As System.Windows.Forms.Button
@@ -312,9 +322,9 @@ Partial Class f計画書_サービス担当者会議
     Friend WithEvents pnl項目 As System.Windows.Forms.Panel
     Friend WithEvents date開催日 As FirstCareV5.MyDate
     Friend WithEvents lbldate開催日 As System.Windows.Forms.Label
-    Friend WithEvents date開始時間 As FirstCareV5.MyDate
+    Friend WithEvents time開始時間 As FirstCareV5.MyTime
     Friend WithEvents lbldate開始時間 As System.Windows.Forms.Label
-    Friend WithEvents date終了時間 As FirstCareV5.MyDate
+    Friend WithEvents time終了時間 As FirstCareV5.MyTime
     Friend WithEvents lbldate終了時間 As System.Windows.Forms.Label
     Friend WithEvents txt場所 As System.Windows.Forms.TextBox
     Friend WithEvents lbltxt場所 As System.Windows.Forms.Label

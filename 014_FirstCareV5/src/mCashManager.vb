@@ -144,7 +144,7 @@ Namespace Global.FCLib
         ''' all users when is全件) and marks the user cache as updated for the lists that show it.
         ''' </summary>
         Public Sub Update管理情報_利用者基本(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, Optional ByVal is全件 As Boolean = False)
-            Load利用者情報(adoObj, is全件 OrElse mRiyosya.Length = 0, iFK_利用者)
+            Load利用者情報(adoObj, is全件 OrElse mRiyosya.Length <= 1, iFK_利用者)
             IsCash更新あり_利用者情報 = en.キャッシュ更新状態.利用者情報を更新
         End Sub
 #End Region
