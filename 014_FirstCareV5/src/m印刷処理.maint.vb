@@ -13,7 +13,7 @@ Partial Module m印刷処理
         pd.DefaultPageSettings.Landscape = (direction = FCLib.en.印刷_方向.横 OrElse IsA3)
         If IsA3 Then
             PrintableSize = New Rectangle(0, 0, 4200 - 100, 2970 - 100)
-        ElseIf pd.DefaultPageSettings.Landscape Then
+        ElseIf direction = FCLib.en.印刷_方向.横 Then
             PrintableSize = New Rectangle(0, 0, 2970 - 100, 2100 - 100)
         Else
             PrintableSize = New Rectangle(0, 0, 2100 - 100, 2970 - 100)
