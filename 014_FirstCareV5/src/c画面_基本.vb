@@ -355,6 +355,7 @@ Partial Public MustInherit Class c画面_基本
         mClick保存ボタン_ステータス = en.保存ボタン_ステータス.保存成功
         Is新規作成中 = False
         IsUpdate = False
+        SetForm新規ボタン(True)
         SetForm削除ボタン(True)
         bc保存成功()
         Notifyカテゴリ別共通リスト_Refresh()
