@@ -1261,6 +1261,7 @@ Module RunNew_タブボタン_タブシート
                 tabシート_left += (xタブボタン.Width - 4)
                 x前のタブボタン = xタブボタン
             Next
+            タブボタン_モード切替_再表示()
             .zBaseタブボタン.BringToFront()
             .zBaseタブボタン.Refresh()
 
