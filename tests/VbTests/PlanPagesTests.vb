@@ -10,7 +10,8 @@ Partial Public Class DataLayerTests
     <Fact>
     Public Sub Preview_DrawsItsPageWithNoPrinterInstalled()
         ' As the page view draws a page: the document's page settings, a preview controller, then ページ描画.
-        Dim pages = m印刷処理.PrintDataListOfList
+        ' Drawing a page through PrintMain leaves IsPreview and Is単位_ミリ changed: put back for the other print tests.
+        Dim pages = m印刷処理.PrintDataListOfList, previewing As Boolean = m印刷処理.IsPreview, mm As Boolean = fc.gグラフィック関係_印刷専用.Is単位_ミリ
         Try
             Using preview As d印刷プレビュー = New c印刷プレビュー(en.印刷_方向.縦, "診療情報提供書").dForm
                 m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell)) From {
@@ -26,6 +27,8 @@ Partial Public Class DataLayerTests
             End Using
         Finally
             m印刷処理.PrintDataListOfList = pages
+            m印刷処理.IsPreview = previewing
+            fc.gグラフィック関係_印刷専用.Is単位_ミリ = mm
         End Try
     End Sub
 
