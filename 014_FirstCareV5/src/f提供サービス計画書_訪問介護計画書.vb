@@ -92,7 +92,7 @@ Partial Public Class f提供サービス計画書_訪問介護計画書
         '
         Me.My提供サービス計画書ページ切り替え_訪問介護1.Location = New System.Drawing.Point(10, 108)
         Me.My提供サービス計画書ページ切り替え_訪問介護1.Name = "My提供サービス計画書ページ切り替え_訪問介護1"
-        Me.My提供サービス計画書ページ切り替え_訪問介護1.Size = New System.Drawing.Size(355, 42)
+        Me.My提供サービス計画書ページ切り替え_訪問介護1.Size = New System.Drawing.Size(593, 42)
         '
         'Panel項目
         '
