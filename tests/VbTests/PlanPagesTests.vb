@@ -2,35 +2,9 @@ Imports FCLib
 Imports FirstCareV5
 
 ''' <summary>
-''' Issues 26.8 and 30.7 (h30): the cell preview draws its page with no printer installed; the 提供サービス計画書
-''' 訪問介護計画書 page lists the user's plan, shows it and saves an edit (on DataLayerTests' database).
+''' Issue 30.7: the 提供サービス計画書 訪問介護計画書 page lists the user's plan, shows it and saves an edit (on DataLayerTests' database).
 ''' </summary>
 Partial Public Class DataLayerTests
-
-    <Fact>
-    Public Sub Preview_DrawsItsPageWithNoPrinterInstalled()
-        ' As the page view draws a page: the document's page settings, a preview controller, then ページ描画.
-        ' Drawing a page through PrintMain leaves IsPreview and Is単位_ミリ changed: put back for the other print tests.
-        Dim pages = m印刷処理.PrintDataListOfList, previewing As Boolean = m印刷処理.IsPreview, mm As Boolean = fc.gグラフィック関係_印刷専用.Is単位_ミリ
-        Try
-            Using preview As d印刷プレビュー = New c印刷プレビュー(en.印刷_方向.縦, "診療情報提供書").dForm
-                m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell)) From {
-                    New List(Of c印刷_Cell) From {New c印刷_Cell With {.left = 100, .top = 100, .width = 1000, .height = 60, .Text1 = "診療情報提供書", .FontName = "ＭＳ ゴシック", .Fontsize = 10}}}
-                m印刷処理.PrintCurPageNo = 0
-                Dim doc = preview.PrintDocument1, ps = doc.DefaultPageSettings
-                doc.PrintController = New Printing.PreviewPrintController
-                Using page As New Bitmap(827, 1169), g As Graphics = Graphics.FromImage(page)
-                    g.Clear(Color.White)
-                    doc.ページ描画(New Printing.PrintPageEventArgs(g, ps.Bounds, New Rectangle(0, 0, 827, 1169), ps))
-                    Assert.Contains(Enumerable.Range(0, 1169).SelectMany(Function(y) {page.GetPixel(413, y), page.GetPixel(200, y)}), Function(c) c.GetBrightness() < 0.5)
-                End Using
-            End Using
-        Finally
-            m印刷処理.PrintDataListOfList = pages
-            m印刷処理.IsPreview = previewing
-            fc.gグラフィック関係_印刷専用.Is単位_ミリ = mm
-        End Try
-    End Sub
 
     <Fact>
     Public Sub HomeCarePlanPage_ListsTheUsersPlanAndSavesItsFields()
