@@ -140,6 +140,7 @@ Module m保険者リスト
     ''' 描画処理（保険者リスト）
     ''' </summary>
     Sub Disp行情報(ByVal sender As MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As FCLib.en.ボタン_表示状態, ByRef cd As FCLib.cComboData, ByRef isNoDisp As Boolean)
+        isNoDisp = True
         With cd
             ' A leading tab marks a kana header row built by make保険者リスト. It is drawn as a header
             ' and never as an insurer.
