@@ -278,6 +278,7 @@ Partial Public Class f居宅療養管理指導計画書_基本
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
         Me.cmb支援事業所名.Size = New System.Drawing.Size(220, 24)
         Me.cmb支援事業所名.Tag = "支援事業者,varchar,100"
+        Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'Cmb要介護度
         '
