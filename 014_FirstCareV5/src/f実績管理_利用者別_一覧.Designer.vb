@@ -61,12 +61,16 @@ Partial Class f実績管理_利用者別_一覧
         Me.btn利用者別一覧.Location = New System.Drawing.Point(620, 8)
         Me.btn利用者別一覧.Name = "btn利用者別一覧"
         Me.btn利用者別一覧.Size = New System.Drawing.Size(110, 26)
+        Me.btn利用者別一覧._My文字列 = "利用者別一覧"
+        Me.btn利用者別一覧._MyIs選択状態 = True
         Me.btn利用者_事業所別一覧.Location = New System.Drawing.Point(734, 8)
         Me.btn利用者_事業所別一覧.Name = "btn利用者_事業所別一覧"
         Me.btn利用者_事業所別一覧.Size = New System.Drawing.Size(130, 26)
+        Me.btn利用者_事業所別一覧._My文字列 = "利用者／事業所別一覧"
         Me.btn事業所_利用者別一覧.Location = New System.Drawing.Point(868, 8)
         Me.btn事業所_利用者別一覧.Name = "btn事業所_利用者別一覧"
         Me.btn事業所_利用者別一覧.Size = New System.Drawing.Size(130, 26)
+        Me.btn事業所_利用者別一覧._My文字列 = "事業所／利用者別一覧"
         Me.grp絞込み条件.Location = New System.Drawing.Point(8, 52)
         Me.grp絞込み条件.Name = "grp絞込み条件"
         Me.grp絞込み条件.Size = New System.Drawing.Size(1000, 52)
@@ -81,9 +85,11 @@ Partial Class f実績管理_利用者別_一覧
         Me.MyBtn居宅.Location = New System.Drawing.Point(520, 70)
         Me.MyBtn居宅.Name = "MyBtn居宅"
         Me.MyBtn居宅.Size = New System.Drawing.Size(60, 24)
+        Me.MyBtn居宅._My文字列 = "居宅"
         Me.MyBtn予防.Location = New System.Drawing.Point(584, 70)
         Me.MyBtn予防.Name = "MyBtn予防"
         Me.MyBtn予防.Size = New System.Drawing.Size(60, 24)
+        Me.MyBtn予防._My文字列 = "予防"
         Me.chk無効.Location = New System.Drawing.Point(650, 72)
         Me.chk無効.Name = "chk無効"
         Me.chk無効.Size = New System.Drawing.Size(60, 20)
@@ -174,9 +180,11 @@ Partial Class f実績管理_利用者別_一覧
         Me.btn提供票FAX送信.Location = New System.Drawing.Point(16, 680)
         Me.btn提供票FAX送信.Name = "btn提供票FAX送信"
         Me.btn提供票FAX送信.Size = New System.Drawing.Size(130, 26)
+        Me.btn提供票FAX送信._My文字列 = "提供票（実績報告）FAX送信"
         Me.btnFAX送信履歴.Location = New System.Drawing.Point(152, 680)
         Me.btnFAX送信履歴.Name = "btnFAX送信履歴"
         Me.btnFAX送信履歴.Size = New System.Drawing.Size(130, 26)
+        Me.btnFAX送信履歴._My文字列 = "FAX送信履歴"
         '
         'f実績管理_利用者別_一覧
         '
@@ -188,7 +196,6 @@ Partial Class f実績管理_利用者別_一覧
         Me.Controls.Add(Me.btn利用者別一覧)
         Me.Controls.Add(Me.btn利用者_事業所別一覧)
         Me.Controls.Add(Me.btn事業所_利用者別一覧)
-        Me.Controls.Add(Me.grp絞込み条件)
         Me.Controls.Add(Me.cmb対象年月)
         Me.Controls.Add(Me.MySelectYomi1)
         Me.Controls.Add(Me.MyBtn居宅)
@@ -196,6 +203,7 @@ Partial Class f実績管理_利用者別_一覧
         Me.Controls.Add(Me.chk無効)
         Me.Controls.Add(Me.lbl担当者指定)
         Me.Controls.Add(Me.cmb担当者)
+        Me.Controls.Add(Me.grp絞込み条件)
         Me.Controls.Add(Me.lbl見出し_担当者)
         Me.Controls.Add(Me.lbl見出し_加算_減算)
         Me.Controls.Add(Me.lbl見出し_更新日時)
