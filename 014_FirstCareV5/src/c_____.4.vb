@@ -240,7 +240,8 @@ Partial Public Class c請求_基本
         End Get
     End Property
 
-    Public エラーコード As en.請求_基本_エラーコード
+    ' Starts as エラー_なし: Set請求_基本_エラーコード keeps the first error only while the code is still エラー_なし.
+    Public エラーコード As en.請求_基本_エラーコード = en.請求_基本_エラーコード.エラー_なし
     Public Sub Set請求_基本_エラーコード(errCode As en.請求_基本_エラーコード)
         ' Only the first error code is kept. Later calls are ignored until エラーコード is set back to
         ' エラー_なし, so the message reflects the earliest failure.
