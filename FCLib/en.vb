@@ -1460,8 +1460,9 @@ Namespace en
         Public Enum 提供票_ボタン表示
             予定表示 = 0
             実績表示 = 1
-            実績 = 2
-            プラン = 3
+            ' The schedule screen sets the 提供票 view by these names, which the view reads as 実績表示/予定表示.
+            実績 = 実績表示
+            プラン = 予定表示
         End Enum
         Public Class 介護
             ' The 定期巡回・随時対応型訪問介護看護費 classes as the 76 screen numbers them (1: Ⅰ(1), 2: Ⅰ(2), 3: Ⅱ);
