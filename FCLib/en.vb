@@ -873,7 +873,8 @@ Namespace en
             明細ヘッダー_transfer伴う保険証改訂のみ = 0
             作成済データを読込み = 1
             Null_作成済データを消去して読込み = 2
-            対象年月指定 = 3
+            ' A month's data picked on the schedule screens is loaded whole, as すべて (loadDB tests only its own names).
+            対象年月指定 = すべて
             試算_旧データ作成 = 4
             新規作成 = 5
             対象者のみ = 6
@@ -1149,10 +1150,11 @@ Namespace en
         Public Enum プラン_状態
             試算 = 0
             確定 = 1
-            プラン = 2
-            実績 = 3
-            請求 = 4
-            計画 = 5
+            ' The month lists ask Find for a month's entry by プラン/請求 and for its 試算 entry by 実績/計画; Find tests 確定/試算.
+            プラン = 確定
+            実績 = 試算
+            請求 = 確定
+            計画 = 試算
             サービス済み = 6
             暫定 = 7
         End Enum
