@@ -329,6 +329,7 @@ Partial Class f予定管理_スケジュール_画面
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(76, 26)
         Me.btn印刷.Text = "印刷"
+        Me.btn印刷.Tag = "印刷"
         '
         'btn保存
         '
