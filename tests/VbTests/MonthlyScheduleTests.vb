@@ -1,0 +1,67 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' 予定管理 月間個人予定 reopening a saved month: the month list finds the saved plan month, and the month's
+''' services are read back through the schedule load's own query, against a database made from 014's schema.
+''' </summary>
+Public Class MonthlyScheduleTests
+
+    Private Shared ReadOnly Schema As String = New Global.System.Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版")
+
+    Shared Sub New()
+        PropRes.SQL_DbName = "TEST_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        fc._AdoObj_CloseAll()
+        Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
+        mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub A_saved_plan_month_is_listed_and_its_visits_read_back()
+        ' The month as 月間個人予定 saves it: its 月単位情報 row (暫定) and two visits of 身体介護３ on the 3rd and 10th.
+        For Each rec As cAdo In New SelectAppend("T_予定管理_月単位情報", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("PK_プラン_メイン", "KY9_202304_0")
+            rec.SetString("FK_利用者", "KY9")
+            rec.SetInt("ケアプラン_対象年月", 202304)
+            rec.SetString("ケアプラン_状態", "暫定")
+        Next
+        For Each day As Integer In {3, 10}
+            For Each rec As cAdo In New SelectAppend("T_予定管理_居宅月間", fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("FK_プラン_メイン", "KY9_202304_0")
+                rec.SetString("FK_利用者", "KY9")
+                rec.SetString("FK_サービス事業所", "1310100011_0")
+                rec.SetString("対象_サービス種類", "11.訪問介護")
+                rec.SetString("対象_サービスコード", "1145")
+                rec.SetDate("サービス開始日時", New Date(2023, 4, day, 10, 0, 0))
+                rec.SetDate("サービス終了日時", New Date(2023, 4, day, 11, 0, 0))
+            Next
+        Next
+
+        ' The month list (予定管理's 対象年月 combo) takes the saved row as the month's entry, not as (なし).
+        Dim months As New List(Of c請求_月単位情報)
+        For Each rec As cAdo In New SelectAll("T_予定管理_月単位情報", "[FK_利用者] = 'KY9'", "", Nothing)
+            Dim m As New c請求_月単位情報("KY9", 0)
+            m.LoadData_Ado(rec, en.プランまたは実績.プラン)
+            months.Add(m)
+        Next
+        Dim month As c請求_月単位情報 = c請求_月単位情報.Find(months.ToArray(), New Date(2023, 4, 1), en.プラン_状態.プラン)
+        Assert.NotNull(month)
+        Assert.Equal("暫定", month.XX_状態)
+        Assert.Null(c請求_月単位情報.Find(months.ToArray(), New Date(2023, 4, 1), en.プラン_状態.実績))
+
+        ' The schedule load reads the month's visits by its own query: two visits, on the 3rd and the 10th.
+        Dim visits As New List(Of c月間DB_データ)
+        Dim ado As cAdo = fc.AdoObj_Seq
+        ado.GetRs(c月間DB_データ.MakeSQL_月間スケジュール("T_予定管理_居宅月間", "KY9", 202304, " <> '試算'"))
+        Do While Not ado.EOF
+            Dim v As New c月間DB_データ
+            v.LoadData_Ado(ado, en.プランまたは実績.プラン)
+            visits.Add(v)
+            ado.MoveNext()
+        Loop
+        Assert.Equal({3, 10}, visits.Select(Function(v) v.サービス開始日時.Day).OrderBy(Function(d) d).ToArray())
+        Assert.All(visits, Sub(v) Assert.Equal("KY9_202304_0", v.FK_XXメイン))
+    End Sub
+End Class
