@@ -27,9 +27,11 @@ Public Class PrintAlignmentTests
                 g.Clear(Color.White)
                 g.PageUnit = GraphicsUnit.Display
                 m印刷処理.PrintableSize = New Rectangle(0, 0, 2000, 2870)
+                fc.gグラフィック関係_印刷専用.Is単位_ミリ = True   ' as PrintMain draws a page
                 Try
                     m印刷処理.printCell(New Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 850, 1200), New Rectangle(0, 0, 850, 1200), New Printing.PageSettings()), cell)
                 Finally
+                    fc.gグラフィック関係_印刷専用.Is単位_ミリ = False
                     m印刷処理.PrintableSize = area
                 End Try
             End Using
