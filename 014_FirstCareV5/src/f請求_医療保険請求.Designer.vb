@@ -85,9 +85,9 @@ Partial Public Class f請求_医療保険請求
         '
         'base対象者リスト
         '
-        Me.base対象者リスト.Location = New System.Drawing.Point(484, 8)
+        Me.base対象者リスト.Location = New System.Drawing.Point(0, 0)
         Me.base対象者リスト.Name = "base対象者リスト"
-        Me.base対象者リスト.Size = New System.Drawing.Size(100, 60)
+        Me.base対象者リスト.Size = New System.Drawing.Size(482, 60)
         '
         'base対象者リスト_行
         '
@@ -96,6 +96,7 @@ Partial Public Class f請求_医療保険請求
         Me.base対象者リスト_行.Controls.Add(Me.lbl公費負担額編集有無01)
         Me.base対象者リスト_行.Controls.Add(Me.lbl氏名01)
         Me.base対象者リスト_行.Controls.Add(Me.lbl記号番号01)
+        Me.base対象者リスト_行.Controls.Add(Me.base対象者リスト)
         Me.base対象者リスト_行.Location = New System.Drawing.Point(8, 74)
         Me.base対象者リスト_行.Name = "base対象者リスト_行"
         Me.base対象者リスト_行.Size = New System.Drawing.Size(482, 74)
@@ -383,7 +384,6 @@ Partial Public Class f請求_医療保険請求
         Me.ClientSize = New System.Drawing.Size(1020, 667)
         Me.Controls.Add(Me.MySelectYomi1)
         Me.Controls.Add(Me.base1)
-        Me.Controls.Add(Me.base対象者リスト)
         Me.Controls.Add(Me.base対象者リスト_行)
         Me.Controls.Add(Me.btn_csv読込保守)
         Me.Controls.Add(Me.btn削除)
