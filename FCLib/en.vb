@@ -5,9 +5,9 @@
 ' AR_en.印刷_方向; タブボタン_番号's and タブシート_番号's 非初期化 is below zero, the list renewals'
 ' "keep the current tab" value; 吹き出し_戻り値.保存して次へ is OK's value, the result the dialogs' callers
 ' act on; 請求_初期DB読込み_オプション.すべて is the 5 利用者請求's calculation casts, the load of plans and
-' actuals that 新規作成 shares, and 請求_基本_特定加算無し 基本情報's 21, the actuals-only load the 国保連 claim
-' calculation reads; プランまたは実績's actual names are the 0 its readers cast and test (実績管理, 実 pick
-' the actual tables as 実績 does), its plan names share プラン's value, 元データ stands apart; 送迎加算_タイプ's
+' actuals that 新規作成 shares, and 請求_基本_特定加算無し and 請求計算時 基本情報's 21, the actuals-only load the
+' 国保連 claim calculation and the サービス計画証明書 read; プランまたは実績's actual names are the 0 its readers
+' cast and test (実績管理, 実 pick the actual tables as 実績 does), its plan names share プラン's value, 元データ stands apart; 送迎加算_タイプ's
 ' Null, a line's default, is なし and 送迎加算なし, the no-transport value the date lists test; 保存ボタン_ステータス's
 ' 保存おこなった, 保存完了, 保存済み, 保存 and 更新完了 are 保存成功, the one outcome of a save the screens test under
 ' those names and c画面_基本's save reports);
@@ -885,7 +885,7 @@ Namespace en
             月単位dataと利用者基本DB情報 = 11
             週間予定DB読込 = 12
             月間予定実績読込 = 13
-            請求計算時 = 14
+            請求計算時 = 21
             サービス計画書 = 15
             月単位_試算前 = 16
             週間等 = 17
