@@ -89,7 +89,7 @@ Partial Public Class f請求_国保連or包括
         '
         'MySelectYomi1
         '
-        Me.MySelectYomi1.Location = New System.Drawing.Point(8, 8)
+        Me.MySelectYomi1.Location = New System.Drawing.Point(8, 34)
         Me.MySelectYomi1.Name = "MySelectYomi1"
         Me.MySelectYomi1.Size = New System.Drawing.Size(400, 40)
         '
@@ -101,9 +101,9 @@ Partial Public Class f請求_国保連or包括
         '
         'base対象者リスト
         '
-        Me.base対象者リスト.Location = New System.Drawing.Point(484, 8)
+        Me.base対象者リスト.Location = New System.Drawing.Point(0, 0)
         Me.base対象者リスト.Name = "base対象者リスト"
-        Me.base対象者リスト.Size = New System.Drawing.Size(100, 60)
+        Me.base対象者リスト.Size = New System.Drawing.Size(588, 60)
         '
         'base対象者リスト_行
         '
@@ -112,9 +112,10 @@ Partial Public Class f請求_国保連or包括
         Me.base対象者リスト_行.Controls.Add(Me.lbl氏名01)
         Me.base対象者リスト_行.Controls.Add(Me.lbl被保番号01)
         Me.base対象者リスト_行.Controls.Add(Me.pnl区分01)
+        Me.base対象者リスト_行.Controls.Add(Me.base対象者リスト)
         Me.base対象者リスト_行.Location = New System.Drawing.Point(8, 74)
         Me.base対象者リスト_行.Name = "base対象者リスト_行"
-        Me.base対象者リスト_行.Size = New System.Drawing.Size(598, 134)
+        Me.base対象者リスト_行.Size = New System.Drawing.Size(588, 240)
         '
         'btnValderiaProgress
         '
@@ -132,91 +133,91 @@ Partial Public Class f請求_国保連or包括
         '
         'btn委託手数料
         '
-        Me.btn委託手数料.Location = New System.Drawing.Point(8, 214)
+        Me.btn委託手数料.Location = New System.Drawing.Point(324, 330)
         Me.btn委託手数料.Name = "btn委託手数料"
         Me.btn委託手数料.Size = New System.Drawing.Size(150, 28)
         Me.btn委託手数料.Text = "委託手数料"
         '
         'btn給付管理票の結合
         '
-        Me.btn給付管理票の結合.Location = New System.Drawing.Point(166, 214)
+        Me.btn給付管理票の結合.Location = New System.Drawing.Point(166, 330)
         Me.btn給付管理票の結合.Name = "btn給付管理票の結合"
         Me.btn給付管理票の結合.Size = New System.Drawing.Size(150, 28)
         Me.btn給付管理票の結合.Text = "給付管理票の結合"
         '
         'btn請求データ保存先の指定と出力
         '
-        Me.btn請求データ保存先の指定と出力.Location = New System.Drawing.Point(324, 214)
+        Me.btn請求データ保存先の指定と出力.Location = New System.Drawing.Point(640, 364)
         Me.btn請求データ保存先の指定と出力.Name = "btn請求データ保存先の指定と出力"
         Me.btn請求データ保存先の指定と出力.Size = New System.Drawing.Size(150, 28)
         Me.btn請求データ保存先の指定と出力.Text = "請求データ保存先の指定と出力"
         '
         'btn請求データ印刷_一覧
         '
-        Me.btn請求データ印刷_一覧.Location = New System.Drawing.Point(482, 214)
+        Me.btn請求データ印刷_一覧.Location = New System.Drawing.Point(166, 364)
         Me.btn請求データ印刷_一覧.Name = "btn請求データ印刷_一覧"
         Me.btn請求データ印刷_一覧.Size = New System.Drawing.Size(150, 28)
         Me.btn請求データ印刷_一覧.Text = "請求データ印刷_一覧"
         '
         'btn請求データ印刷_様式
         '
-        Me.btn請求データ印刷_様式.Location = New System.Drawing.Point(640, 214)
+        Me.btn請求データ印刷_様式.Location = New System.Drawing.Point(324, 364)
         Me.btn請求データ印刷_様式.Name = "btn請求データ印刷_様式"
         Me.btn請求データ印刷_様式.Size = New System.Drawing.Size(150, 28)
         Me.btn請求データ印刷_様式.Text = "請求データ印刷_様式"
         '
         'btn請求対象として登録
         '
-        Me.btn請求対象として登録.Location = New System.Drawing.Point(798, 214)
+        Me.btn請求対象として登録.Location = New System.Drawing.Point(8, 330)
         Me.btn請求対象として登録.Name = "btn請求対象として登録"
         Me.btn請求対象として登録.Size = New System.Drawing.Size(150, 28)
         Me.btn請求対象として登録.Text = "請求対象として登録"
         '
         'btn請求計算
         '
-        Me.btn請求計算.Location = New System.Drawing.Point(8, 248)
+        Me.btn請求計算.Location = New System.Drawing.Point(8, 364)
         Me.btn請求計算.Name = "btn請求計算"
         Me.btn請求計算.Size = New System.Drawing.Size(150, 28)
         Me.btn請求計算.Text = "請求計算"
         '
         'btn選択先へ出力
         '
-        Me.btn選択先へ出力.Location = New System.Drawing.Point(166, 248)
+        Me.btn選択先へ出力.Location = New System.Drawing.Point(482, 364)
         Me.btn選択先へ出力.Name = "btn選択先へ出力"
         Me.btn選択先へ出力.Size = New System.Drawing.Size(150, 28)
         Me.btn選択先へ出力.Text = "選択先へ出力"
         '
         'chk委託先専門員番号の省略
         '
-        Me.chk委託先専門員番号の省略.Location = New System.Drawing.Point(324, 248)
+        Me.chk委託先専門員番号の省略.Location = New System.Drawing.Point(632, 406)
         Me.chk委託先専門員番号の省略.Name = "chk委託先専門員番号の省略"
         Me.chk委託先専門員番号の省略.Size = New System.Drawing.Size(200, 22)
         Me.chk委託先専門員番号の省略.Text = "委託先専門員番号の省略"
         '
         'chk様式11
         '
-        Me.chk様式11.Location = New System.Drawing.Point(532, 248)
+        Me.chk様式11.Location = New System.Drawing.Point(8, 406)
         Me.chk様式11.Name = "chk様式11"
         Me.chk様式11.Size = New System.Drawing.Size(200, 22)
         Me.chk様式11.Text = "様式11"
         '
         'chk様式2_3_6_8
         '
-        Me.chk様式2_3_6_8.Location = New System.Drawing.Point(740, 248)
+        Me.chk様式2_3_6_8.Location = New System.Drawing.Point(424, 406)
         Me.chk様式2_3_6_8.Name = "chk様式2_3_6_8"
         Me.chk様式2_3_6_8.Size = New System.Drawing.Size(200, 22)
         Me.chk様式2_3_6_8.Text = "様式2_3_6_8"
         '
         'chk様式7
         '
-        Me.chk様式7.Location = New System.Drawing.Point(8, 282)
+        Me.chk様式7.Location = New System.Drawing.Point(216, 406)
         Me.chk様式7.Name = "chk様式7"
         Me.chk様式7.Size = New System.Drawing.Size(200, 22)
         Me.chk様式7.Text = "様式7"
         '
         'cmb請求対象年月
         '
-        Me.cmb請求対象年月.Location = New System.Drawing.Point(216, 282)
+        Me.cmb請求対象年月.Location = New System.Drawing.Point(8, 436)
         Me.cmb請求対象年月.Name = "cmb請求対象年月"
         Me.cmb請求対象年月.Size = New System.Drawing.Size(200, 22)
         '
@@ -228,7 +229,7 @@ Partial Public Class f請求_国保連or包括
         Me.grpデータ出力先の選択.Controls.Add(Me.radioファーストケア伝送へ引き継ぎ)
         Me.grpデータ出力先の選択.Controls.Add(Me.radio国保連伝送ソフトへ引継ぎ)
         Me.grpデータ出力先の選択.Controls.Add(Me.radio国保連伝送ソフトへ引継ぎ_インターネット請求)
-        Me.grpデータ出力先の選択.Location = New System.Drawing.Point(424, 282)
+        Me.grpデータ出力先の選択.Location = New System.Drawing.Point(424, 436)
         Me.grpデータ出力先の選択.Name = "grpデータ出力先の選択"
         Me.grpデータ出力先の選択.Size = New System.Drawing.Size(424, 106)
         Me.grpデータ出力先の選択.Text = "データ出力先の選択"
@@ -243,7 +244,7 @@ Partial Public Class f請求_国保連or包括
         Me.grp請求データ出力先の状態.Controls.Add(Me.cmbドライブ_国保連)
         Me.grp請求データ出力先の状態.Controls.Add(Me.lstフォルダ内容)
         Me.grp請求データ出力先の状態.Controls.Add(Me.lst国保連ファイル)
-        Me.grp請求データ出力先の状態.Location = New System.Drawing.Point(8, 394)
+        Me.grp請求データ出力先の状態.Location = New System.Drawing.Point(8, 548)
         Me.grp請求データ出力先の状態.Name = "grp請求データ出力先の状態"
         Me.grp請求データ出力先の状態.Size = New System.Drawing.Size(524, 296)
         Me.grp請求データ出力先の状態.Text = "請求データ出力先の状態"
@@ -252,49 +253,49 @@ Partial Public Class f請求_国保連or包括
         '
         Me.grp請求計算対象の登録と計算.Controls.Add(Me.btn請求計算対象の登録と計算)
         Me.grp請求計算対象の登録と計算.Controls.Add(Me.cmb事業所番号)
-        Me.grp請求計算対象の登録と計算.Location = New System.Drawing.Point(540, 394)
+        Me.grp請求計算対象の登録と計算.Location = New System.Drawing.Point(8, 466)
         Me.grp請求計算対象の登録と計算.Name = "grp請求計算対象の登録と計算"
         Me.grp請求計算対象の登録と計算.Size = New System.Drawing.Size(374, 56)
         Me.grp請求計算対象の登録と計算.Text = "請求計算対象の登録と計算"
         '
         'lbl提供数
         '
-        Me.lbl提供数.Location = New System.Drawing.Point(8, 696)
+        Me.lbl提供数.Location = New System.Drawing.Point(8, 850)
         Me.lbl提供数.Name = "lbl提供数"
         Me.lbl提供数.Size = New System.Drawing.Size(150, 20)
         Me.lbl提供数.Text = "提供数"
         '
         'lbl給付数
         '
-        Me.lbl給付数.Location = New System.Drawing.Point(166, 696)
+        Me.lbl給付数.Location = New System.Drawing.Point(166, 850)
         Me.lbl給付数.Name = "lbl給付数"
         Me.lbl給付数.Size = New System.Drawing.Size(150, 20)
         Me.lbl給付数.Text = "給付数"
         '
         'lbl表示利用者数
         '
-        Me.lbl表示利用者数.Location = New System.Drawing.Point(324, 696)
+        Me.lbl表示利用者数.Location = New System.Drawing.Point(324, 850)
         Me.lbl表示利用者数.Name = "lbl表示利用者数"
         Me.lbl表示利用者数.Size = New System.Drawing.Size(150, 20)
         Me.lbl表示利用者数.Text = "表示利用者数"
         '
         'lbl計画数
         '
-        Me.lbl計画数.Location = New System.Drawing.Point(482, 696)
+        Me.lbl計画数.Location = New System.Drawing.Point(482, 850)
         Me.lbl計画数.Name = "lbl計画数"
         Me.lbl計画数.Size = New System.Drawing.Size(150, 20)
         Me.lbl計画数.Text = "計画数"
         '
         'lbl選択利用者数
         '
-        Me.lbl選択利用者数.Location = New System.Drawing.Point(640, 696)
+        Me.lbl選択利用者数.Location = New System.Drawing.Point(640, 850)
         Me.lbl選択利用者数.Name = "lbl選択利用者数"
         Me.lbl選択利用者数.Size = New System.Drawing.Size(150, 20)
         Me.lbl選択利用者数.Text = "選択利用者数"
         '
         'lst請求JOB
         '
-        Me.lst請求JOB.Location = New System.Drawing.Point(8, 722)
+        Me.lst請求JOB.Location = New System.Drawing.Point(540, 548)
         Me.lst請求JOB.Name = "lst請求JOB"
         Me.lst請求JOB.Size = New System.Drawing.Size(300, 150)
         '
@@ -302,15 +303,15 @@ Partial Public Class f請求_国保連or包括
         '
         Me.pnl_請求計算対象.Controls.Add(Me.radio一括)
         Me.pnl_請求計算対象.Controls.Add(Me.radio個別)
-        Me.pnl_請求計算対象.Location = New System.Drawing.Point(316, 722)
+        Me.pnl_請求計算対象.Location = New System.Drawing.Point(540, 704)
         Me.pnl_請求計算対象.Name = "pnl_請求計算対象"
         Me.pnl_請求計算対象.Size = New System.Drawing.Size(424, 50)
         '
         'scrl対象者リスト
         '
-        Me.scrl対象者リスト.Location = New System.Drawing.Point(748, 722)
+        Me.scrl対象者リスト.Location = New System.Drawing.Point(596, 74)
         Me.scrl対象者リスト.Name = "scrl対象者リスト"
-        Me.scrl対象者リスト.Size = New System.Drawing.Size(150, 22)
+        Me.scrl対象者リスト.Size = New System.Drawing.Size(17, 22)
         '
         'btnMO_フロッピィ再表示
         '
@@ -349,10 +350,10 @@ Partial Public Class f請求_国保連or包括
         '
         'chk提供費01
         '
-        Me.chk提供費01.Location = New System.Drawing.Point(8, 20)
+        Me.chk提供費01.Location = New System.Drawing.Point(530, 1)
         Me.chk提供費01.Name = "chk提供費01"
-        Me.chk提供費01.Size = New System.Drawing.Size(200, 22)
-        Me.chk提供費01.Text = "提供費01"
+        Me.chk提供費01.Size = New System.Drawing.Size(56, 18)
+        Me.chk提供費01.Text = "提供費"
         '
         'chk複数メディア分割
         '
@@ -363,10 +364,10 @@ Partial Public Class f請求_国保連or包括
         '
         'chk計画費01
         '
-        Me.chk計画費01.Location = New System.Drawing.Point(216, 20)
+        Me.chk計画費01.Location = New System.Drawing.Point(474, 1)
         Me.chk計画費01.Name = "chk計画費01"
-        Me.chk計画費01.Size = New System.Drawing.Size(200, 22)
-        Me.chk計画費01.Text = "計画費01"
+        Me.chk計画費01.Size = New System.Drawing.Size(56, 18)
+        Me.chk計画費01.Text = "計画費"
         '
         'cmbドライブ_国保連
         '
@@ -382,17 +383,17 @@ Partial Public Class f請求_国保連or包括
         '
         'lbl氏名01
         '
-        Me.lbl氏名01.Location = New System.Drawing.Point(424, 20)
+        Me.lbl氏名01.Location = New System.Drawing.Point(4, 3)
         Me.lbl氏名01.Name = "lbl氏名01"
-        Me.lbl氏名01.Size = New System.Drawing.Size(150, 20)
-        Me.lbl氏名01.Text = "氏名01"
+        Me.lbl氏名01.Size = New System.Drawing.Size(130, 15)
+        Me.lbl氏名01.Text = ""
         '
         'lbl被保番号01
         '
-        Me.lbl被保番号01.Location = New System.Drawing.Point(8, 48)
+        Me.lbl被保番号01.Location = New System.Drawing.Point(138, 3)
         Me.lbl被保番号01.Name = "lbl被保番号01"
-        Me.lbl被保番号01.Size = New System.Drawing.Size(150, 20)
-        Me.lbl被保番号01.Text = "被保番号01"
+        Me.lbl被保番号01.Size = New System.Drawing.Size(90, 15)
+        Me.lbl被保番号01.Text = ""
         '
         'lstフォルダ内容
         '
@@ -412,9 +413,9 @@ Partial Public Class f請求_国保連or包括
         Me.pnl区分01.Controls.Add(Me.radio修正01)
         Me.pnl区分01.Controls.Add(Me.radio取消01)
         Me.pnl区分01.Controls.Add(Me.radio新規01)
-        Me.pnl区分01.Location = New System.Drawing.Point(166, 48)
+        Me.pnl区分01.Location = New System.Drawing.Point(232, 0)
         Me.pnl区分01.Name = "pnl区分01"
-        Me.pnl区分01.Size = New System.Drawing.Size(424, 78)
+        Me.pnl区分01.Size = New System.Drawing.Size(240, 20)
         '
         'radioCD_R用データ作成
         '
@@ -474,31 +475,31 @@ Partial Public Class f請求_国保連or包括
         '
         'radioなし01
         '
-        Me.radioなし01.Location = New System.Drawing.Point(8, 20)
+        Me.radioなし01.Location = New System.Drawing.Point(180, 1)
         Me.radioなし01.Name = "radioなし01"
-        Me.radioなし01.Size = New System.Drawing.Size(200, 22)
-        Me.radioなし01.Text = "なし01"
+        Me.radioなし01.Size = New System.Drawing.Size(58, 18)
+        Me.radioなし01.Text = "なし"
         '
         'radio修正01
         '
-        Me.radio修正01.Location = New System.Drawing.Point(216, 20)
+        Me.radio修正01.Location = New System.Drawing.Point(60, 1)
         Me.radio修正01.Name = "radio修正01"
-        Me.radio修正01.Size = New System.Drawing.Size(200, 22)
-        Me.radio修正01.Text = "修正01"
+        Me.radio修正01.Size = New System.Drawing.Size(58, 18)
+        Me.radio修正01.Text = "修正"
         '
         'radio取消01
         '
-        Me.radio取消01.Location = New System.Drawing.Point(8, 48)
+        Me.radio取消01.Location = New System.Drawing.Point(120, 1)
         Me.radio取消01.Name = "radio取消01"
-        Me.radio取消01.Size = New System.Drawing.Size(200, 22)
-        Me.radio取消01.Text = "取消01"
+        Me.radio取消01.Size = New System.Drawing.Size(58, 18)
+        Me.radio取消01.Text = "取消"
         '
         'radio新規01
         '
-        Me.radio新規01.Location = New System.Drawing.Point(216, 48)
+        Me.radio新規01.Location = New System.Drawing.Point(0, 1)
         Me.radio新規01.Name = "radio新規01"
-        Me.radio新規01.Size = New System.Drawing.Size(200, 22)
-        Me.radio新規01.Text = "新規01"
+        Me.radio新規01.Size = New System.Drawing.Size(58, 18)
+        Me.radio新規01.Text = "新規"
         '
         'f請求_国保連or包括
         '
@@ -507,7 +508,6 @@ Partial Public Class f請求_国保連or包括
         Me.ClientSize = New System.Drawing.Size(1020, 667)
         Me.Controls.Add(Me.MySelectYomi1)
         Me.Controls.Add(Me.base1)
-        Me.Controls.Add(Me.base対象者リスト)
         Me.Controls.Add(Me.base対象者リスト_行)
         Me.Controls.Add(Me.btnValderiaProgress)
         Me.Controls.Add(Me.btn削除)
