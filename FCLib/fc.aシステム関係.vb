@@ -55,7 +55,9 @@ Namespace fc
             ''' <summary>Starts a program (a command line); is終了するまで待つ waits for it, keeping the window painted. A failed start ends the program.</summary>
             Public Shared Function プログラムの起動(ByVal プログラム名_フルパス As String, Optional ByVal is終了するまで待つ As Boolean = True, Optional ByVal 起動後のウィンドウスタイル As AppWinStyle = AppWinStyle.NormalFocus) As Boolean
                 Try
-                    Dim id As Integer = Shell(プログラム名_フルパス, 起動後のウィンドウスタイル, False)
+                    ' The callers join the program's folder and name with "\"; elsewhere than Windows the started program
+                    ' takes its own folder (where its assemblies are) from that path, so it is given with this system's separator.
+                    Dim id As Integer = Shell(プログラム名_フルパス.Replace("\"c, Path.DirectorySeparatorChar), 起動後のウィンドウスタイル, False)
                     If is終了するまで待つ Then
                         Dim p As Process = Nothing
                         Try
