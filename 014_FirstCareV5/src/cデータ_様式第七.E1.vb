@@ -203,14 +203,15 @@ Partial Public Class cデータ_様式第七
     End Sub
 #End Region
 
-    ''' <summary>Adds one record per line (項番01-23 of c伝送データ_様式第七_サービス計画費).</summary>
+    ''' <summary>Adds one record per line (項番01-23 of c伝送データ_様式第七_サービス計画費, and 項番24 摘要, empty, which the
+    ''' viewer reads as the last item of an 8124 line).</summary>
     Public Sub MakeCSV(ByVal o出力リスト As List(Of String))
         Dim n As Integer = 0
         For Each m As c明細 In 明細_リスト
             n += 1
             Dim v As Object() = {交換情報識別番号, 事業所番号, "1", サービス提供年月, 保険者番号, 単位数単価, 被保険者番号, 公費負担者番号, 公費受給者番号,
                                  YMD(生年月日), 性別, 要介護状態区分, YMD(認定有効期間_開始), YMD(認定有効期間_終了), YMD(届出年月日), n,
-                                 サービス種類 & m.サービスコード, m.単位数, m.回数, m.サービス単位数, サービス単位数合計, 請求金額, 担当介護支援専門員番号}
+                                 サービス種類 & m.サービスコード, m.単位数, m.回数, m.サービス単位数, サービス単位数合計, 請求金額, 担当介護支援専門員番号, ""}
             o出力リスト.Add(String.Join(",", v.Select(Function(x) """" & If(x Is Nothing, "", x.ToString) & """")))
         Next
     End Sub
