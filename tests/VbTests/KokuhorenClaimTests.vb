@@ -1,0 +1,101 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' The 国保連 claim's calculation (国保連請求CSVCreator.calc請求計算, what 請求計算 runs for each registered job) on
+''' DataLayerTests' database: the users registered for the month are billed from their month's actuals.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    Private Shared Sub AddActuals(user As String, month As Date)
+        Dim main As String = user & "_" & Format(month, "yyyyMM") & "_0"
+        For Each rec As cAdo In New SelectAppend("T_実績管理_月単位情報", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("FK_利用者", user)
+            rec.SetString("PK_実績_メイン", main)
+            rec.SetString("保険者番号", "131011")
+            rec.SetInt("実績_対象年月", CInt(Format(month, "yyyyMM")))
+            rec.SetString("実績_状態", "確定")
+            rec.SetString("居宅介護支援費", "431002")
+        Next
+        For Each rec As cAdo In New SelectAppend("T_実績管理_単位数管理", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("PK_単位数管理", main & "_1310100011_0_11")
+            rec.SetString("FK_メイン", main)
+            rec.SetString("FK_利用者", user)
+            rec.SetString("FK_サービス提供事業所番号", "1310100011_0")
+            rec.SetString("サービス種類コード", "11")
+            rec.SetString("実績_状態", "確定")
+            rec.SetInt("年月", CInt(Format(month, "yyyyMM")))
+        Next
+        For Each day As Integer In {5, 12}
+            For Each rec As cAdo In New SelectAppend("T_実績管理_居宅_月間", fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("FK_サービス事業所", "1310100011_0")
+                rec.SetString("FK_利用者", user)
+                rec.SetString("FK_実績_メイン", main)
+                rec.SetDate("サービス開始日時", month.AddDays(day - 1).AddHours(10))
+                rec.SetDate("サービス終了日時", month.AddDays(day - 1).AddHours(10.75))
+                rec.SetDate("スケジュール_サービス開始日時", month.AddDays(day - 1).AddHours(10))
+                rec.SetDate("スケジュール_サービス終了日時", month.AddDays(day - 1).AddHours(10.75))
+                rec.SetString("対象_サービスコード", "1001")
+                rec.SetString("対象_サービス種類", "11")
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub KokuhorenClaim_TheRegisteredUsersAreBilledFromTheirMonthsActuals()
+        Dim dbName As String = PropRes.SQL_DbName
+        Try
+            NewDatabase()
+            mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
+            For Each rec As cAdo In New SelectAppend("M_登録情報_サービス事業者", fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("PK_サービス事業者", "1310100011_0")
+                rec.SetString("事業所番号", "1310100011")
+                rec.SetString("名称", "みどりケア")
+                rec.SetString("種類11_訪問介護", "1")
+                rec.SetString("種類43_サービス計画", "1")
+                rec.SetString("有効フラグ", "1")
+            Next
+            ' The office is the company's own for both services (自社情報's combos, which the trial licence greys out).
+            For Each rec As cAdo In New SelectAppend("M_登録情報_自社", fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("自己_PK_事業所_11", "1310100011_0")
+                rec.SetString("自己_PK_事業所_43", "1310100011_0")
+            Next
+            AddUserWithCard("KC000001", "あ", "0000000001")
+            AddUserWithCard("KC000002", "い", "0000000002")
+            ' The job 請求対象として登録 saves for 令和03年03月: both users with every form chosen.
+            Dim job As New cデータ_請求手順定義() With {.作成番号 = 1, .対象年月 = 202103}
+            For Each user In {"KC000001", "KC000002"}
+                AddActuals(user, #3/1/2021#)
+                For Each rec As cAdo In New SelectAppend("T_請求管理_請求手順_利用者別", fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("FK_利用者", user)
+                    rec.SetInt("作成番号", 1)
+                    rec.SetString("保険者番号", "131011")
+                    rec.SetString("被保険者番号", "000000000" & Right(user, 1))
+                    rec.SetString("請求区分_様式１１_タイプ", "新規")
+                    rec.SetString("請求区分_様式２_区分", "1")
+                    rec.SetString("請求区分_様式７_区分", "1")
+                Next
+            Next
+            mCashManager.ReloadCashData(True)
+
+            Dim billed As New List(Of c請求_利用者情報), failed As New List(Of cデータ_請求手順_利用者別)
+            Dim data As New List(Of cデータ_請求_国保連), messages As New List(Of String)
+            Call New 国保連請求CSVCreator().calc請求計算(job, billed, failed, data, messages, False)
+
+            Assert.Empty(failed)
+            Assert.Equal({"KC000001", "KC000002"}, billed.Select(Function(u) u.FK_利用者).OrderBy(Function(k) k))
+            Assert.All(billed, Sub(u) Assert.Equal(2, u.DB月間実績_リスト.Count))
+        Finally
+            PropRes.SQL_DbName = dbName
+            fc._AdoObj_CloseAll()
+            mCashManager.ReloadCashData(True)
+        End Try
+    End Sub
+
+End Class
