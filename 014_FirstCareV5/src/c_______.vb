@@ -135,8 +135,9 @@ Public Class c印刷プレビュー
     End Sub
     Private Sub PrintDocument1_QueryPageSettings(sender As Object, e As System.Drawing.Printing.QueryPageSettingsEventArgs)
         ' Mono's preview draws each page on a bitmap of the paper's width and height whatever Landscape says, so a
-        ' landscape page came out portrait and cut at the right: the preview takes the paper turned instead.
-        If dForm.PrintDocument1.PrintController.IsPreview AndAlso e.PageSettings.Landscape Then
+        ' landscape page came out portrait and cut at the right: the preview takes the paper turned instead. With no
+        ' printer the page view has turned it already (from the page's bounds), and Landscape is not to be read then.
+        If dForm.PrintDocument1.PrintController.IsPreview AndAlso dForm.PrintDocument1.PrinterSettings.IsValid AndAlso e.PageSettings.Landscape Then
             Dim paper As System.Drawing.Printing.PaperSize = e.PageSettings.PaperSize
             e.PageSettings.Landscape = False
             e.PageSettings.PaperSize = New System.Drawing.Printing.PaperSize(paper.PaperName, paper.Height, paper.Width)
