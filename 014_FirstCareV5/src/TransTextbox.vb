@@ -147,6 +147,12 @@ Public Class TransTextbox
         OnTextChanged(e)
     End Sub
 
+    ''' <summary>Mono gives the inner box its one-line height when its window is made inside a box already
+    ''' shown (a row added to a visible list): it fills the box again.</summary>
+    Private Sub TextBox1_HandleCreated(sender As Object, e As EventArgs) Handles TextBox1.HandleCreated
+        PerformLayout()
+    End Sub
+
     Private Sub TextBox1_Click(sender As Object, e As EventArgs) Handles TextBox1.Click
         OnClick(e)
     End Sub
