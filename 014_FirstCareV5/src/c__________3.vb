@@ -1220,6 +1220,8 @@ Public Class c計画書_居宅_計画書3
                 .サービス終了日時 = clickObj.サービス終了日時
                 .対象_曜日 = clickObj.対象_曜日
                 .更新キー = clickObj.更新キー
+                ' A service just dropped on the view is a new entry: it gets its own key, as a cloned entry does.
+                If .更新キー = "" Then .更新キー = System.Guid.NewGuid.ToString
                 ''
                 Dim sv As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(Nothing)
                 ''
