@@ -9,9 +9,10 @@ Partial Public Class cデータ_予防計画書_支援計画表
     Public 包括_意見 As String
     Public 総合的な方針 As String
 
-    Private _詳細_アセスメント行データ() As cデータ_予防支援計画_アセスメント行
-    Private _詳細_目標行データ() As cデータ_予防支援計画_目標行
-    Private _詳細_ポイント行データ() As cデータ_予防支援計画_ポイント行
+    ' A plan not yet loaded has no rows (LoadData reads them), as the screen's 新規 and page opening show it.
+    Private _詳細_アセスメント行データ() As cデータ_予防支援計画_アセスメント行 = {}
+    Private _詳細_目標行データ() As cデータ_予防支援計画_目標行 = {}
+    Private _詳細_ポイント行データ() As cデータ_予防支援計画_ポイント行 = {}
 
     Private AsesuWidthDbl As Integer
     Private IyokuWidthDbl As Integer
