@@ -61,7 +61,8 @@ Public Class c計画書_計画書2
         Run.クライアントFormLoadCompeted = True
 
         Dim cItems As List(Of cItemData) = CreateControlList()
-        mData = New cデータ_計画書_計画書1(cItems, mAdo.TBL_KEIKAKUSYO_1)
+        ' The form binds no field (its list holds the command buttons only): the plan is read whole, as its print takes it.
+        mData = New cデータ_計画書_計画書1(Nothing, mAdo.TBL_KEIKAKUSYO_1)
     End Sub
 
     Public Overrides ReadOnly Property Is新規作成の許可あり As Boolean
