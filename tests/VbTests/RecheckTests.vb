@@ -59,14 +59,21 @@ Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub CellPreview_DrawsALandscapePageTurnedWithNoPrinterInstalled()
-        Using preview As d印刷プレビュー = New c印刷プレビュー(en.印刷_方向.横, "利用者一覧").dForm
-            Dim view As cページプレビュー = preview.PrintPreviewControl1
-            view.Size = New Size(800, 600)
-            Using bmp As New Bitmap(800, 600)
-                view.DrawToBitmap(bmp, New Rectangle(0, 0, 800, 600))
+        ' Drawing the page leaves IsPreview and Is単位_ミリ changed: put back for the other print tests.
+        Dim previewing As Boolean = m印刷処理.IsPreview, mm As Boolean = fc.gグラフィック関係_印刷専用.Is単位_ミリ
+        Try
+            Using preview As d印刷プレビュー = New c印刷プレビュー(en.印刷_方向.横, "利用者一覧").dForm
+                Dim view As cページプレビュー = preview.PrintPreviewControl1
+                view.Size = New Size(800, 600)
+                Using bmp As New Bitmap(800, 600)
+                    view.DrawToBitmap(bmp, New Rectangle(0, 0, 800, 600))
+                End Using
+                Assert.True(view.AutoScrollMinSize.Width > view.AutoScrollMinSize.Height)
             End Using
-            Assert.True(view.AutoScrollMinSize.Width > view.AutoScrollMinSize.Height)
-        End Using
+        Finally
+            m印刷処理.IsPreview = previewing
+            fc.gグラフィック関係_印刷専用.Is単位_ミリ = mm
+        End Try
     End Sub
 
 End Class
