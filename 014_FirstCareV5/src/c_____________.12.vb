@@ -482,11 +482,11 @@ Partial Public Class c予定管理_スケジュール画面
                     If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                         If .radio確定_変更があるスケジュールのみ更新.Checked Then
-                            mプランの確定方法 = en.プランの確定方法.変更がある実績のみ更新
+                            mプランの確定方法 = en.プランの確定方法.予定_変更だけ更新
                         ElseIf .radio確定_実績は変更せず.Checked Then
                             mプランの確定方法 = en.プランの確定方法.確定は変更するが_実績は生成しない
                         ElseIf .radio確定_再作成.Checked Then
-                            mプランの確定方法 = en.プランの確定方法.プランから実績を再作成
+                            mプランの確定方法 = en.プランの確定方法.すべて更新_実績を再作成
                         End If
 
                         ' ロックが変化していたら、更新する
