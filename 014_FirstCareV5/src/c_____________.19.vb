@@ -1430,6 +1430,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Next
 
                     .区分支給限度基準額 = 前月区分支給限度基準額
+                    編集中月単位(-1) = Integer.MinValue
 
                     ' Proration is reset for every service kind, so the new plan starts
                     ' unprorated.
