@@ -64,4 +64,31 @@ Public Class MonthlyScheduleTests
         Assert.Equal({3, 10}, visits.Select(Function(v) v.サービス開始日時.Day).OrderBy(Function(d) d).ToArray())
         Assert.All(visits, Sub(v) Assert.Equal("KY9_202304_0", v.FK_XXメイン))
     End Sub
+    <Fact>
+    Public Sub A_new_plan_month_has_no_per_type_benefit_limit()
+        ' 月間個人予定 makes a month that has no saved row through its own createプラン_メイン; its per-type limits
+        ' (種類_XX_制限給付単位数) are saved with the month and, read back, cap each service type's insured units.
+        For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("PK_利用者", "KY8")
+            rec.SetString("姓", "新月")
+            rec.SetString("名", "花子")
+            rec.SetString("有効フラグ", "1")
+        Next
+        mCashManager.ReloadCashData(True)
+        Dim screen As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(c予定管理_スケジュール画面))
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        Dim calc As New c請求_利用者情報(en.請求計算方式.利用提供票別表_方式)
+        calc.FK_利用者 = "KY8"
+        calc.請求年月_月初 = New Date(2023, 4, 1)
+        GetType(c予定管理_スケジュール画面).GetField("mSelected利用者Key", flags).SetValue(screen, "KY8")
+        GetType(c予定管理_スケジュール画面).GetField("mCmb対象年月リスト", flags).SetValue(screen, New List(Of c請求_月単位情報))
+        GetType(c予定管理_スケジュール画面).GetField("m請求計算情報_医療", flags).SetValue(screen, New c医療_請求_利用者情報)
+        GetType(c予定管理_スケジュール画面).GetProperty("m請求計算情報", flags).SetValue(screen, calc, Nothing)
+
+        Dim month = CType(GetType(c予定管理_スケジュール画面).GetMethod("createプラン_メイン", flags).Invoke(screen, Nothing), c請求_月単位情報)
+
+        Assert.NotNull(month)
+        Assert.True(mAdo.isNullInt(month.サービス種類別_制限給付値("11")))
+    End Sub
 End Class
