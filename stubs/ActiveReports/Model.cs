@@ -6,6 +6,7 @@ using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
 using GrapeCity.ActiveReports.Document.Section;
 
 namespace GrapeCity.ActiveReports.Controls
@@ -523,15 +524,26 @@ namespace GrapeCity.ActiveReports.SectionReportModel
         internal void Layout(SectionReport report, float designHeight, Dictionary<ARControl, float> designHeights)
         {
             Height = designHeight;
+            UndoShifts();
             foreach (var c in Controls) { float h; if (designHeights.TryGetValue(c, out h)) c.Height = h; }
             foreach (var c in Controls) c.Bind(report);
             OnFormat();
             float bottom = 0f;
-            foreach (var c in Controls)
+            // A control that grew moves the controls below its bottom down by its growth (they keep their
+            // gaps); the move lasts for this pass only.
+            var grown = new List<KeyValuePair<ARControl, float>>();
+            foreach (var c in Controls.OrderBy(c => c.Top))
             {
                 if (!c.Visible || c is CrossSectionLine) continue;
+                float top = c.Top, shift = 0f;
+                foreach (var g in grown)
+                    if (top >= g.Key.Top - shifts[g.Key] + g.Value - 0.001f) shift = Math.Max(shift, shifts[g.Key] + g.Key.Height - g.Value);
+                shifts[c] = shift;
+                c.Top = top + shift;
+                var h0 = c.Height;
                 var need = c.NeededHeight(report);
                 if (Math.Abs(need - c.Height) > 0.0001f) c.Height = need;
+                if (c.Height > h0 + 0.0001f) grown.Add(new KeyValuePair<ARControl, float>(c, h0));
                 bottom = Math.Max(bottom, c.Top + c.Height);
             }
             LaidHeight = Height;
@@ -555,6 +567,14 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             }
             foreach (var c in Controls) if (c.Visible) c.Paint(page, x, y, report);
             OnAfterPrint();
+            UndoShifts();
+        }
+
+        private readonly Dictionary<ARControl, float> shifts = new Dictionary<ARControl, float>();
+        private void UndoShifts()
+        {
+            foreach (var kv in shifts) kv.Key.Top -= kv.Value;
+            shifts.Clear();
         }
 
     }

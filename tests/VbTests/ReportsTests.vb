@@ -100,4 +100,21 @@ Public Class ReportsTests
         Assert.Equal(1.26F, rpt.PageSettings.Margins.Left, 3)
         Assert.Equal(0F, rpt.PageSettings.Margins.Right, 3)
     End Sub
+
+    <Fact>
+    Public Sub CanGrowTextBox_PushesTheControlBelowItDown()
+        ' A narrow text box with long text grows; the label under it keeps its 0.1-inch gap below it.
+        Dim rpt As New SectionReport
+        Dim detail As New SectionReportModel.Detail With {.Height = 0.5F}
+        Dim tb As New SectionReportModel.TextBox With {.Left = 0, .Top = 0, .Width = 1.0F, .Height = 0.2F, .Text = StrDup(60, "あ")}
+        Dim lbl As New SectionReportModel.Label With {.Left = 0, .Top = 0.3F, .Width = 1.0F, .Height = 0.2F, .Text = "下"}
+        detail.Controls.Add(tb)
+        detail.Controls.Add(lbl)
+        rpt.Sections.Add(detail)
+        Dim gap As Single = -1
+        AddHandler detail.AfterPrint, Sub() gap = lbl.Top - (tb.Top + tb.Height)
+        rpt.Run()
+        Assert.True(tb.Height > 1.0F)
+        Assert.Equal(0.1F, gap, 3)
+    End Sub
 End Class
