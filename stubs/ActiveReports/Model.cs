@@ -448,6 +448,19 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             laid = null;
             PaintBorder(page, x, y);
         }
+        /// <summary>Paints the subreport's sections whose tops (in its parent section) lie in [start, end).</summary>
+        internal void PaintRows(Page page, float x, float y, SectionReport report, float start, float end, bool last)
+        {
+            if (laid == null) NeededHeight(report);
+            var ops = laid.Ops; float ox = x + Left, oy = y + Top;
+            foreach (var r in Report.SubRows)
+            {
+                if (Top + r.Top < start - 0.0001f || Top + r.Top >= end - 0.0001f) continue;
+                var row = r;
+                page.Ops.Add((g, t) => { var t2 = t.Offset(ox, oy); for (int i = row.OpStart; i < row.OpEnd; i++) ops[i](g, t2); });
+            }
+            if (last) laid = null;
+        }
     }
 
     /// <summary>A vertical line from its section down (drawn within the section it sits in).</summary>
@@ -568,6 +581,21 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             foreach (var c in Controls) if (c.Visible) c.Paint(page, x, y, report);
             OnAfterPrint();
             UndoShifts();
+        }
+
+        /// <summary>Paints the part of the section whose controls' tops lie in [start, end), the section's top at y
+        /// (a section split over pages); Before/AfterPrint with the first/last part.</summary>
+        internal void PaintPart(Page page, float x, float y, SectionReport report, float start, float end, bool first, bool last)
+        {
+            if (first) { CurrentLocation = new PointF(x, y); OnBeforePrint(); }
+            foreach (var c in Controls)
+            {
+                if (!c.Visible) continue;
+                var sr = c as SubReport;
+                if (sr != null && sr.Report != null) { sr.PaintRows(page, x, y, report, start, end, last); continue; }
+                if (c.Top >= start - 0.0001f && c.Top < end - 0.0001f) c.Paint(page, x, y, report);
+            }
+            if (last) { OnAfterPrint(); UndoShifts(); }
         }
 
         private readonly Dictionary<ARControl, float> shifts = new Dictionary<ARControl, float>();

@@ -75,11 +75,17 @@ namespace GrapeCity.ActiveReports
         {
             subMode = true;
             subPage = new Page { Width = width, Height = 1000f };
+            SubRows.Clear();
             Execute();
             height = y;
             subMode = false;
             return subPage;
         }
+
+        /// <summary>The sections a subreport run laid, in order: where each starts, its height, its drawing
+        /// operations and whether it asks for a new page after it (the parent breaks its page there).</summary>
+        internal class SubRow { public float Top, Height; public int OpStart, OpEnd; public bool BreakAfter; }
+        internal readonly List<SubRow> SubRows = new List<SubRow>();
 
         private T Find<T>() where T : Section { return Sections.OfType<T>().FirstOrDefault(); }
 
@@ -226,12 +232,67 @@ namespace GrapeCity.ActiveReports
                 if (breakPending && !(s is GroupFooter && !printedOnPage)) BreakPage();
                 breakPending = false;
                 if ((s.NewPage == NewPage.Before || s.NewPage == NewPage.BeforeAfter) && printedOnPage) BreakPage();
-                if (y + s.LaidHeight > bodyBottom + 0.0001f && printedOnPage) BreakPage();
+                // A section holding subreports flows over pages from where it starts (PlaceSplit).
+                if (y + s.LaidHeight > bodyBottom + 0.0001f && printedOnPage && (s.KeepTogether || !s.Controls.OfType<SubReport>().Any(c => c.Visible && c.Report != null && c.Report.SubRows.Count > 0))) BreakPage();
                 if (s is GroupFooter && ((GroupFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
                 if (s is ReportFooter && ((ReportFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
             }
+            else if ((s.NewPage == NewPage.Before || s.NewPage == NewPage.BeforeAfter) && SubRows.Count > 0) SubRows[SubRows.Count - 1].BreakAfter = true;
+            if (!subMode && PlaceSplit(s)) return;
             Place(s);
             if (!subMode && (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter)) breakPending = true;
+            if (subMode && (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter) && SubRows.Count > 0) SubRows[SubRows.Count - 1].BreakAfter = true;
+        }
+
+        /// <summary>A section holding subreports that do not fit below y, or whose sections ask for new pages, flows
+        /// over pages: it splits between the subreports' sections; each of its other controls prints on the page
+        /// its top falls on.</summary>
+        private bool PlaceSplit(Section s)
+        {
+            var subs = s.Controls.OfType<SubReport>().Where(c => c.Visible && c.Report != null && c.Report.SubRows.Count > 0).OrderBy(c => c.Top).ToList();
+            if (subs.Count == 0) return false;
+            if (!(y + s.LaidHeight > bodyBottom + 0.0001f) && !subs.Any(c => c.Report.SubRows.Any(r => r.BreakAfter))) return false;
+            // Split points in the section's own coordinates, each with the section's origin on its page.
+            var starts = new List<float> { 0f };
+            var origins = new List<float> { y };
+            float origin = y, segStart = 0f;
+            for (int i = 0; i < subs.Count; i++)
+            {
+                var rows = subs[i].Report.SubRows;
+                for (int j = 0; j < rows.Count; j++)
+                {
+                    float top = subs[i].Top + rows[j].Top, bottom = top + rows[j].Height;
+                    if (origin + bottom > bodyBottom + 0.0001f && top > segStart + 0.0001f)
+                    {
+                        segStart = top; origin = bodyTopAfterBreak() - top;
+                        starts.Add(segStart); origins.Add(origin);
+                    }
+                    bool lastRow = i == subs.Count - 1 && j == rows.Count - 1;
+                    if (rows[j].BreakAfter && !lastRow)
+                    {
+                        segStart = bottom; origin = bodyTopAfterBreak() - bottom;
+                        starts.Add(segStart); origins.Add(origin);
+                    }
+                }
+            }
+            for (int k = 0; k < starts.Count; k++)
+            {
+                if (k > 0) BreakPage();
+                float o = k == 0 ? origins[0] : y - starts[k];
+                float end = k + 1 < starts.Count ? starts[k + 1] : float.MaxValue;
+                s.PaintPart(CurrentPage, left, o, this, k == 0 ? float.MinValue : starts[k], end, k == 0, k == starts.Count - 1);
+                if (k == starts.Count - 1) y = o + s.LaidHeight;
+            }
+            printedOnPage = true;
+            if (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter) breakPending = true;
+            return true;
+        }
+
+        /// <summary>Where the body of the next page starts (margin and page header).</summary>
+        private float bodyTopAfterBreak()
+        {
+            var ph = Find<PageHeader>();
+            return PageSettings.Margins.Top + (ph != null && ph.Visible ? ph.Height : 0f);
         }
 
         private void Place(Section s)
@@ -246,12 +307,14 @@ namespace GrapeCity.ActiveReports
                 x += column * ((PrintWidth - d.ColumnSpacing * (d.ColumnCount - 1)) / d.ColumnCount + d.ColumnSpacing);
                 if (column > 0) y = columnY - s.LaidHeight;
             }
+            if (subMode) SubRows.Add(new SubRow { Top = y, Height = s.LaidHeight, OpStart = page.Ops.Count });
             if (page != null)
             {
                 s.Paint(page, x, y, this);
                 var gh = s as GroupHeader;
                 if (gh != null && !string.IsNullOrEmpty(gh.Bookmark)) page.Bookmarks.Add(new Bookmark(gh.Bookmark));
             }
+            if (subMode) SubRows[SubRows.Count - 1].OpEnd = page.Ops.Count;
             y += s.LaidHeight;
             if (d != null && d.ColumnCount > 1) { column = (column + 1) % d.ColumnCount; columnY = y; }
             printedOnPage = true;

@@ -117,4 +117,15 @@ Public Class ReportsTests
         Assert.True(tb.Height > 1.0F)
         Assert.Equal(0.1F, gap, 3)
     End Sub
+
+    <Fact>
+    Public Sub SubReport_FlowsOverPagesAndKeepsItsPageBreaks()
+        ' The table's rows 3, 6 and 9 end a page (as a report of its own: 4 pages); run inside a detail it does the same.
+        Dim rpt As New SectionReport
+        Dim detail As New SectionReportModel.Detail With {.Height = 0.2F}
+        detail.Controls.Add(New SectionReportModel.SubReport With {.Top = 0.1F, .Width = 2.0F, .Height = 0, .Report = New rpt_sテーブル(Table(10, 3), Layout())})
+        rpt.Sections.Add(detail)
+        rpt.Run()
+        Assert.Equal(4, rpt.Document.Pages.Count)
+    End Sub
 End Class
