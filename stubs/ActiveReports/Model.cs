@@ -204,7 +204,9 @@ namespace GrapeCity.ActiveReports.SectionReportModel
         {
             var p = Padding;
             var w = Math.Max(0.01f, Width - (p.Left + p.Right) / 72f);
-            var size = Painter.Measure(DisplayText(report) ?? "", EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w);
+            // The page count stands as a mark until the run ends: it is measured as a number (the mark's control
+            // characters wrapped in a narrow box, grew the page footer and lifted it over the body).
+            var size = Painter.Measure((DisplayText(report) ?? "").Replace(SectionReport.PageCountMark, "0"), EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w);
             return size.Height + (p.Top + p.Bottom) / 72f;
         }
 

@@ -128,4 +128,16 @@ Public Class ReportsTests
         rpt.Run()
         Assert.Equal(4, rpt.Document.Pages.Count)
     End Sub
+
+    <Fact>
+    Public Sub PageCountBox_KeepsThePageFooterAtThePageBottom()
+        ' A narrow page-count box (n of "1 / n") must not grow the footer up over the body.
+        Dim rpt As New SectionReport
+        rpt.Sections.Add(New SectionReportModel.Detail With {.Height = 0.2F})
+        Dim footer As New SectionReportModel.PageFooter With {.Height = 0.25F}
+        footer.Controls.Add(New SectionReportModel.TextBox With {.Width = 0.2F, .Height = 0.2F, .SummaryType = SectionReportModel.SummaryType.PageCount})
+        rpt.Sections.Add(footer)
+        rpt.Run()
+        Assert.Equal(rpt.Document.Pages(0).Height - rpt.PageSettings.Margins.Bottom - 0.25F, footer.CurrentLocation.Y, 3)
+    End Sub
 End Class
