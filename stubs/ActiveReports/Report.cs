@@ -232,8 +232,11 @@ namespace GrapeCity.ActiveReports
                 if (breakPending && !(s is GroupFooter && !printedOnPage)) BreakPage();
                 breakPending = false;
                 if ((s.NewPage == NewPage.Before || s.NewPage == NewPage.BeforeAfter) && printedOnPage) BreakPage();
-                // A section holding subreports flows over pages from where it starts (PlaceSplit).
-                if (y + s.LaidHeight > bodyBottom + 0.0001f && printedOnPage && (s.KeepTogether || !s.Controls.OfType<SubReport>().Any(c => c.Visible && c.Report != null && c.Report.SubRows.Count > 0))) BreakPage();
+                // A section holding subreports flows over pages from where it starts (PlaceSplit); kept together, it
+                // moves whole to the next page when it fits there and asks for no breaks of its own.
+                var subs = s.Controls.OfType<SubReport>().Where(c => c.Visible && c.Report != null && c.Report.SubRows.Count > 0).ToList();
+                bool flows = subs.Count > 0 && (!s.KeepTogether || s.LaidHeight > bodyBottom - bodyTop || subs.Any(c => c.Report.SubRows.Any(r => r.BreakAfter)));
+                if (y + s.LaidHeight > bodyBottom + 0.0001f && printedOnPage && !flows) BreakPage();
                 if (s is GroupFooter && ((GroupFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
                 if (s is ReportFooter && ((ReportFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
             }
