@@ -6,6 +6,7 @@ using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
 using GrapeCity.ActiveReports.Document.Section;
 
 namespace GrapeCity.ActiveReports.Controls
@@ -203,7 +204,9 @@ namespace GrapeCity.ActiveReports.SectionReportModel
         {
             var p = Padding;
             var w = Math.Max(0.01f, Width - (p.Left + p.Right) / 72f);
-            var size = Painter.Measure(DisplayText(report) ?? "", EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w);
+            // The page count stands as a mark until the run ends: it is measured as a number (the mark's control
+            // characters wrapped in a narrow box, grew the page footer and lifted it over the body).
+            var size = Painter.Measure((DisplayText(report) ?? "").Replace(SectionReport.PageCountMark, "0"), EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w);
             return size.Height + (p.Top + p.Bottom) / 72f;
         }
 
@@ -447,6 +450,19 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             laid = null;
             PaintBorder(page, x, y);
         }
+        /// <summary>Paints the subreport's sections whose tops (in its parent section) lie in [start, end).</summary>
+        internal void PaintRows(Page page, float x, float y, SectionReport report, float start, float end, bool last)
+        {
+            if (laid == null) NeededHeight(report);
+            var ops = laid.Ops; float ox = x + Left, oy = y + Top;
+            foreach (var r in Report.SubRows)
+            {
+                if (Top + r.Top < start - 0.0001f || Top + r.Top >= end - 0.0001f) continue;
+                var row = r;
+                page.Ops.Add((g, t) => { var t2 = t.Offset(ox, oy); for (int i = row.OpStart; i < row.OpEnd; i++) ops[i](g, t2); });
+            }
+            if (last) laid = null;
+        }
     }
 
     /// <summary>A vertical line from its section down (drawn within the section it sits in).</summary>
@@ -523,15 +539,26 @@ namespace GrapeCity.ActiveReports.SectionReportModel
         internal void Layout(SectionReport report, float designHeight, Dictionary<ARControl, float> designHeights)
         {
             Height = designHeight;
+            UndoShifts();
             foreach (var c in Controls) { float h; if (designHeights.TryGetValue(c, out h)) c.Height = h; }
             foreach (var c in Controls) c.Bind(report);
             OnFormat();
             float bottom = 0f;
-            foreach (var c in Controls)
+            // A control that grew moves the controls below its bottom down by its growth (they keep their
+            // gaps); the move lasts for this pass only.
+            var grown = new List<KeyValuePair<ARControl, float>>();
+            foreach (var c in Controls.OrderBy(c => c.Top))
             {
                 if (!c.Visible || c is CrossSectionLine) continue;
+                float top = c.Top, shift = 0f;
+                foreach (var g in grown)
+                    if (top >= g.Key.Top - shifts[g.Key] + g.Value - 0.001f) shift = Math.Max(shift, shifts[g.Key] + g.Key.Height - g.Value);
+                shifts[c] = shift;
+                c.Top = top + shift;
+                var h0 = c.Height;
                 var need = c.NeededHeight(report);
                 if (Math.Abs(need - c.Height) > 0.0001f) c.Height = need;
+                if (c.Height > h0 + 0.0001f) grown.Add(new KeyValuePair<ARControl, float>(c, h0));
                 bottom = Math.Max(bottom, c.Top + c.Height);
             }
             LaidHeight = Height;
@@ -555,6 +582,29 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             }
             foreach (var c in Controls) if (c.Visible) c.Paint(page, x, y, report);
             OnAfterPrint();
+            UndoShifts();
+        }
+
+        /// <summary>Paints the part of the section whose controls' tops lie in [start, end), the section's top at y
+        /// (a section split over pages); Before/AfterPrint with the first/last part.</summary>
+        internal void PaintPart(Page page, float x, float y, SectionReport report, float start, float end, bool first, bool last)
+        {
+            if (first) { CurrentLocation = new PointF(x, y); OnBeforePrint(); }
+            foreach (var c in Controls)
+            {
+                if (!c.Visible) continue;
+                var sr = c as SubReport;
+                if (sr != null && sr.Report != null) { sr.PaintRows(page, x, y, report, start, end, last); continue; }
+                if (c.Top >= start - 0.0001f && c.Top < end - 0.0001f) c.Paint(page, x, y, report);
+            }
+            if (last) { OnAfterPrint(); UndoShifts(); }
+        }
+
+        private readonly Dictionary<ARControl, float> shifts = new Dictionary<ARControl, float>();
+        private void UndoShifts()
+        {
+            foreach (var kv in shifts) kv.Key.Top -= kv.Value;
+            shifts.Clear();
         }
 
     }

@@ -100,4 +100,44 @@ Public Class ReportsTests
         Assert.Equal(1.26F, rpt.PageSettings.Margins.Left, 3)
         Assert.Equal(0F, rpt.PageSettings.Margins.Right, 3)
     End Sub
+
+    <Fact>
+    Public Sub CanGrowTextBox_PushesTheControlBelowItDown()
+        ' A narrow text box with long text grows; the label under it keeps its 0.1-inch gap below it.
+        Dim rpt As New SectionReport
+        Dim detail As New SectionReportModel.Detail With {.Height = 0.5F}
+        Dim tb As New SectionReportModel.TextBox With {.Left = 0, .Top = 0, .Width = 1.0F, .Height = 0.2F, .Text = StrDup(60, "あ")}
+        Dim lbl As New SectionReportModel.Label With {.Left = 0, .Top = 0.3F, .Width = 1.0F, .Height = 0.2F, .Text = "下"}
+        detail.Controls.Add(tb)
+        detail.Controls.Add(lbl)
+        rpt.Sections.Add(detail)
+        Dim gap As Single = -1
+        AddHandler detail.AfterPrint, Sub() gap = lbl.Top - (tb.Top + tb.Height)
+        rpt.Run()
+        Assert.True(tb.Height > 1.0F)
+        Assert.Equal(0.1F, gap, 3)
+    End Sub
+
+    <Fact>
+    Public Sub SubReport_FlowsOverPagesAndKeepsItsPageBreaks()
+        ' The table's rows 3, 6 and 9 end a page (as a report of its own: 4 pages); run inside a detail it does the same.
+        Dim rpt As New SectionReport
+        Dim detail As New SectionReportModel.Detail With {.Height = 0.2F}
+        detail.Controls.Add(New SectionReportModel.SubReport With {.Top = 0.1F, .Width = 2.0F, .Height = 0, .Report = New rpt_sテーブル(Table(10, 3), Layout())})
+        rpt.Sections.Add(detail)
+        rpt.Run()
+        Assert.Equal(4, rpt.Document.Pages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PageCountBox_KeepsThePageFooterAtThePageBottom()
+        ' A narrow page-count box (n of "1 / n") must not grow the footer up over the body.
+        Dim rpt As New SectionReport
+        rpt.Sections.Add(New SectionReportModel.Detail With {.Height = 0.2F})
+        Dim footer As New SectionReportModel.PageFooter With {.Height = 0.25F}
+        footer.Controls.Add(New SectionReportModel.TextBox With {.Width = 0.2F, .Height = 0.2F, .SummaryType = SectionReportModel.SummaryType.PageCount})
+        rpt.Sections.Add(footer)
+        rpt.Run()
+        Assert.Equal(rpt.Document.Pages(0).Height - rpt.PageSettings.Margins.Bottom - 0.25F, footer.CurrentLocation.Y, 3)
+    End Sub
 End Class
