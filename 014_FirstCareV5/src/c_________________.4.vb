@@ -67,6 +67,21 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
 
 
 #Region "クラス内共通関数"
+    Public Sub New()
+        クライアントForm = New f提供サービス計画書_訪問介護指示書
+        ReDim m無視するコントロール(0)
+        m無視するコントロール(0) = クライアントForm.My提供サービス計画書ページ切り替え_訪問介護1
+        AddHandler_Sub()
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+        Dim itemlist As List(Of cItemData) = MyBase.CreateControlList()
+        mBrivariaModule.SetContextMenu(DB_TBL_NAME, itemlist, "")
+        mData = New cデータ_提供サービス計画書_訪問介護指示書(itemlist, DB_TBL_NAME)
+        ' The 手順 boxes are tagged after the list above: their columns are the 手順 table's.
+        Set手順関連Controls()
+        mSelIndex = 訪問介護指示書作成状況ComboLastSelectedIndex
+    End Sub
+
     Public Overrides ReadOnly Property PropData As cデータ_基本
         Get
             Return Me.mData
@@ -583,6 +598,8 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
     End Sub
     Public Overrides Sub InvokeData2Screen()
         MyBase.InvokeData2Screen()
+        ' The page opens cleared (InvokeClearData shows the empty data) before any plan is chosen.
+        If pBase計画書情報 Is Nothing Then Exit Sub
 
         With クライアントForm
             .txtご本人及びご家族の希望.Text = Me.pBase計画書情報.本人家族の希望

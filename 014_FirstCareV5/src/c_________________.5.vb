@@ -63,6 +63,20 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
         cash.LoadData_訪問介護評価書()
     End Sub
 
+    Public Sub New()
+        クライアントForm = New f提供サービス計画書_訪問介護評価書
+        ReDim m無視するコントロール(0)
+        m無視するコントロール(0) = クライアントForm.My提供サービス計画書ページ切り替え_訪問介護1
+        mGroupBottomRowColumns = New Dictionary(Of Integer, Integer)
+        AddHandler_Sub()
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+        Dim itemlist As List(Of cItemData) = MyBase.CreateControlList()
+        mBrivariaModule.SetContextMenu(DB_TBL_NAME, itemlist, "")
+        mData = New cデータ_提供サービス計画書_訪問介護評価書(itemlist, DB_TBL_NAME)
+        mSelIndex = 訪問介護評価書作成状況ComboLastSelectedIndex
+    End Sub
+
 #Region " プロパティー "
 
     Public Overrides ReadOnly Property PropData() As cデータ_基本
@@ -573,6 +587,8 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
 
     Public Overrides Sub InvokeData2Screen()
         MyBase.InvokeData2Screen()
+        ' The page opens cleared (InvokeClearData shows the empty data) before any plan is chosen.
+        If pBase計画書情報 Is Nothing Then Exit Sub
 
         ' While this flag is set, Event_値変更_MyDate ignores the change events fired by building
         ' the grids.

@@ -18,6 +18,10 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.cmb評価書作成日 = New System.Windows.Forms.ComboBox()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.btn削除 = New System.Windows.Forms.Button()
+        Me.btn印刷 = New System.Windows.Forms.Button()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.My提供サービス計画書ページ切り替え_訪問介護1 = New FirstCareV5.My提供サービス計画書ページ切り替え_訪問介護()
         Me.Ttxt総合的な評価 = New FirstCareV5.TransTextbox()
@@ -53,6 +57,42 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         Me.cmb評価書作成日.Name = "cmb評価書作成日"
         Me.cmb評価書作成日.Size = New System.Drawing.Size(220, 24)
         '
+        'btn新規
+        '
+        Me.btn新規.Location = New System.Drawing.Point(240, 88)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Size = New System.Drawing.Size(60, 24)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.btn新規.UseVisualStyleBackColor = True
+        '
+        'btn保存
+        '
+        Me.btn保存.Location = New System.Drawing.Point(306, 88)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(60, 24)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.btn保存.UseVisualStyleBackColor = True
+        '
+        'btn削除
+        '
+        Me.btn削除.Location = New System.Drawing.Point(372, 88)
+        Me.btn削除.Name = "btn削除"
+        Me.btn削除.Size = New System.Drawing.Size(60, 24)
+        Me.btn削除.Tag = "削除"
+        Me.btn削除.Text = "削除"
+        Me.btn削除.UseVisualStyleBackColor = True
+        '
+        'btn印刷
+        '
+        Me.btn印刷.Location = New System.Drawing.Point(438, 88)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(60, 24)
+        Me.btn印刷.Tag = "印刷"
+        Me.btn印刷.Text = "印刷"
+        Me.btn印刷.UseVisualStyleBackColor = True
+        '
         'My利用者パネル1
         '
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
@@ -63,7 +103,7 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         '
         Me.My提供サービス計画書ページ切り替え_訪問介護1.Location = New System.Drawing.Point(12, 164)
         Me.My提供サービス計画書ページ切り替え_訪問介護1.Name = "My提供サービス計画書ページ切り替え_訪問介護1"
-        Me.My提供サービス計画書ページ切り替え_訪問介護1.Size = New System.Drawing.Size(200, 24)
+        Me.My提供サービス計画書ページ切り替え_訪問介護1.Size = New System.Drawing.Size(593, 24)
         '
         'Ttxt総合的な評価
         '
@@ -211,6 +251,10 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.cmb評価書作成日)
+        Me.Controls.Add(Me.btn新規)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.btn削除)
+        Me.Controls.Add(Me.btn印刷)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.My提供サービス計画書ページ切り替え_訪問介護1)
         Me.Controls.Add(Me.TabControl1)
@@ -230,6 +274,10 @@ Partial Public Class f提供サービス計画書_訪問介護評価書
     End Sub
 
     Friend WithEvents cmb評価書作成日 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents My提供サービス計画書ページ切り替え_訪問介護1 As FirstCareV5.My提供サービス計画書ページ切り替え_訪問介護
     Friend WithEvents Ttxt総合的な評価 As FirstCareV5.TransTextbox
