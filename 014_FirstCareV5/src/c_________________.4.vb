@@ -80,6 +80,8 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
         ' The 手順 boxes are tagged after the list above: their columns are the 手順 table's.
         Set手順関連Controls()
         mSelIndex = 訪問介護指示書作成状況ComboLastSelectedIndex
+        ' The list's items carry PK_指示書基準 (InvokeMakeListData), not 更新キー.
+        mFindKey = "[PK_指示書基準] = {0}"
         ' The user the page opens with: the side list's click loads it only when the user changes.
         m_LoadKeikakusyoList()
     End Sub

@@ -75,6 +75,8 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
         mBrivariaModule.SetContextMenu(DB_TBL_NAME, itemlist, "")
         mData = New cデータ_提供サービス計画書_訪問介護評価書(itemlist, DB_TBL_NAME)
         mSelIndex = 訪問介護評価書作成状況ComboLastSelectedIndex
+        ' The list's items carry PK_評価書基準 (InvokeMakeListData), not 更新キー.
+        mFindKey = "[PK_評価書基準] = {0}"
         ' The user the page opens with: the side list's click loads it only when the user changes.
         m_LoadKeikakusyoList()
     End Sub
