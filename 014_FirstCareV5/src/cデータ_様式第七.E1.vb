@@ -139,6 +139,11 @@ Partial Public Class cデータ_様式第七
             Dim j As cCashJigyosyo = mCashManager.get自社_居宅介護支援事業者()
             If j IsNot Nothing Then f.事業所番号 = j.事業所番号
         End If
+        ' The card gives no unit price: the own office of the service type gives it by its 地域区分.
+        If 0 = f.単位数単価 Then
+            Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(f.サービス種類))
+            If j IsNot Nothing Then f.単位数単価 = c請求_基本.Get単位数単価(f.サービス種類, j.地域区分)
+        End If
         f.サービス提供年月 = fc.d日付関係.西暦YM_Int(rd.請求年月_月初)
         f.FK_利用者 = rd.FK_利用者
         f.被保険者_氏名 = rd.氏名
@@ -204,17 +209,42 @@ Partial Public Class cデータ_様式第七
 #End Region
 
     ''' <summary>Adds one record per line (項番01-23 of c伝送データ_様式第七_サービス計画費, and 項番24 摘要, empty, which the
-    ''' viewer reads as the last item of an 8124 line).</summary>
+    ''' viewer reads as the last item of an 8124 line). The lines are numbered 01, 02 …; the last is 99 and alone carries
+    ''' the total units and the amount, where the viewer takes the person and the totals from.</summary>
     Public Sub MakeCSV(ByVal o出力リスト As List(Of String))
         Dim n As Integer = 0
         For Each m As c明細 In 明細_リスト
             n += 1
+            Dim is99 As Boolean = (n = 明細_リスト.Count)
             Dim v As Object() = {交換情報識別番号, 事業所番号, "1", サービス提供年月, 保険者番号, 単位数単価, 被保険者番号, 公費負担者番号, 公費受給者番号,
-                                 YMD(生年月日), 性別, 要介護状態区分, YMD(認定有効期間_開始), YMD(認定有効期間_終了), YMD(届出年月日), n,
-                                 サービス種類 & m.サービスコード, m.単位数, m.回数, m.サービス単位数, サービス単位数合計, 請求金額, 担当介護支援専門員番号, ""}
+                                 YMD(生年月日), f_性別コード(性別), f_要介護状態区分コード(要介護状態区分), YMD(認定有効期間_開始), YMD(認定有効期間_終了), YMD(届出年月日),
+                                 If(is99, "99", Format(n, "00")), サービス種類 & m.サービスコード, m.単位数, m.回数, m.サービス単位数,
+                                 If(is99, CStr(サービス単位数合計), ""), If(is99, CStr(請求金額), ""), 担当介護支援専門員番号, ""}
             o出力リスト.Add(String.Join(",", v.Select(Function(x) """" & If(x Is Nothing, "", x.ToString) & """")))
         Next
     End Sub
+
+    ''' <summary>The sex as the claim records code it: 1 male, 2 female (the value as kept when it is neither).</summary>
+    Friend Shared Function f_性別コード(ByVal v As String) As String
+        Select Case Mid(Trim("" & v), 1, 1)
+            Case "男" : Return "1"
+            Case "女" : Return "2"
+        End Select
+        Return "" & v
+    End Function
+
+    ''' <summary>The care level as the claim records code it: 要支援１/２ 12/13, 要介護１-５ 21-25, 経過的要介護 11, 非該当 01
+    ''' (the value as kept when it is none of them).</summary>
+    Friend Shared Function f_要介護状態区分コード(ByVal v As String) As String
+        Dim s As String = Trim("" & v)
+        If 0 < InStr(s, "経過") Then Return "11"
+        If 0 < InStr(s, "非該当") Then Return "01"
+        Dim d As Integer = InStr("１２３４５", Right(s, 1))
+        If 0 = d Then d = InStr("12345", Right(s, 1))
+        If 0 < d AndAlso 0 < InStr(s, "要支援") Then Return CStr(11 + d)
+        If 0 < d AndAlso 0 < InStr(s, "要介護") Then Return CStr(20 + d)
+        Return s
+    End Function
 
     Private Shared Function YMD(ByVal d As Date) As String
         If d = Date.MinValue OrElse d.Year < 1900 Then Return ""
