@@ -199,7 +199,8 @@ Namespace Global.FcStandardReports
         Private Sub grpHeader_Format(sender As Object, e As EventArgs) Handles grpHeader.Format
             Dim s As c利用者請求書ReportSource = p現在のReportSource
             Dim is領収書 As Boolean = s.Is領収書
-            txt文書名.Text = s.文書名
+            ' The heading names what is billed, then the document, as the cell print heads it ("{0}　{1}").
+            txt文書名.Text = If("" <> s.文書対象, s.文書対象 & "　", "") & s.文書名
             txt郵便番号.Text = If("" <> s.送付先_郵便番号, "〒" & s.送付先_郵便番号, "")
             txt住所.Text = s.送付先_住所
             txt宛名.Text = If("" <> s.送付先_宛名, s.送付先_宛名, s.利用者氏名) & " 様"

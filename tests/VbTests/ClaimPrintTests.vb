@@ -40,3 +40,17 @@ Partial Public Class ViewerTests
     End Sub
 
 End Class
+
+''' <summary>利用者請求's bill as its preview lays it out.</summary>
+Public Class UserBillPrintTests
+
+    <Fact>
+    Public Sub UserBill_HeadingCarriesTheTitleBeforeTheDocumentName()
+        ' The title GetTitle chose (the row's saved title) and the copy's document name, as the converter and the print fill them.
+        Dim bill As New FcStandardReports.c利用者請求書ReportSource With {.文書名 = "請求書", .文書対象 = "介護サービスご利用料", .利用者氏名 = "佐藤 花江"}
+        Dim rpt As New FcStandardReports.rpt利用者請求書(New List(Of FcStandardReports.c利用者請求書ReportSource) From {bill}, New FcStandardReports.c利用者請求書PrintOption)
+        rpt.Run()
+        Assert.Equal("介護サービスご利用料　請求書", DirectCast(rpt.Sections("grpHeader").Controls("txt文書名"), GrapeCity.ActiveReports.SectionReportModel.TextBox).Text)
+    End Sub
+
+End Class
