@@ -57,6 +57,14 @@ Public Class cデータ_様式第二
     Public 要介護状態区分 As String = ""
     Public 認定有効期間_開始 As Date
     Public 認定有効期間_終了 As Date
+    Public 公費負担者番号 As String = ""
+    Public 公費受給者番号 As String = ""
+    Public 公費給付率 As Integer
+    ''' <summary>1 居宅介護支援事業所, 2 自己作成, 3 介護予防支援事業所 (the card's 居宅サービス計画 office).</summary>
+    Public 居宅サービス計画作成区分コード As String = ""
+    Public 居宅サービス計画事業所番号 As String = ""
+    ''' <summary>In percent (90).</summary>
+    Public 保険給付率 As Integer
 
     Public 明細_リスト As New List(Of c明細)
     Public 集計_リスト As New List(Of c集計)
@@ -180,6 +188,13 @@ Public Class cデータ_様式第二
                 f.要介護状態区分 = rd.保険証情報.月末の要介護度
                 f.認定有効期間_開始 = rd.保険証情報.認定有効期間_開始
                 f.認定有効期間_終了 = rd.保険証情報.認定有効期間_終了
+                f.居宅サービス計画事業所番号 = rd.保険証情報.月末の居宅サービス計画_事業所番号
+                f.居宅サービス計画作成区分コード = If("" = f.居宅サービス計画事業所番号, "2", If(rd.保険証情報.Is予防Or事業, "3", "1"))
+                If 0 < rd.公費リスト.Count Then
+                    f.公費負担者番号 = rd.公費リスト(0).公費負担者番号
+                    f.公費受給者番号 = rd.公費リスト(0).公費受給者番号
+                    f.公費給付率 = rd.公費リスト(0).公費の給付率
+                End If
                 d.Add(r.事業所番号, f)
             End If
 
@@ -197,6 +212,7 @@ Public Class cデータ_様式第二
                 s.公費1_単位数合計 = r.公費含む区分支給限度基準内単位数(1)
                 s.公費1_請求額 = r.公費請求額(0)
                 s.公費1_本人負担額 = r.公費本人負担額(0)
+                f.保険給付率 = CInt(If(r.保険給付率 <= 1, r.保険給付率 * 100, r.保険給付率))
                 f.集計_リスト.Add(s)
             Else
                 Dim m As New c明細
@@ -247,7 +263,14 @@ Public Class cデータ_様式第二
     ''' <summary>Adds the basic record (01), the detail records (02) and the summary records (10) of this form.</summary>
     Public Sub MakeCSV(ByVal o出力リスト As List(Of String))
         Dim id As String = 交換情報識別番号
-        o出力リスト.Add(Q(id, "01", サービス提供年月, 事業所番号, 保険者番号, 被保険者番号, YMD(生年月日), 性別, 要介護状態区分, YMD(認定有効期間_開始), YMD(認定有効期間_終了)))
+        ' The basic record in the viewer's columns: 公費1-3, the person in codes, the plan office, the rates and the totals.
+        o出力リスト.Add(Q(id, "01", サービス提供年月, 事業所番号, 保険者番号, 被保険者番号, 公費負担者番号, 公費受給者番号, "", "", "", "",
+                        YMD(生年月日), cデータ_様式第七.f_性別コード(性別), cデータ_様式第七.f_要介護状態区分コード(要介護状態区分), "", YMD(認定有効期間_開始), YMD(認定有効期間_終了),
+                        居宅サービス計画作成区分コード, 居宅サービス計画事業所番号, "", "", "", "", "", "", "", "",
+                        保険給付率, If("" = 公費負担者番号, "", CStr(公費給付率)), "", "",
+                        集計_リスト.Sum(Function(s) s.保険_単位数合計), 集計_リスト.Sum(Function(s) s.保険_請求額), 集計_リスト.Sum(Function(s) s.保険_利用者負担額), 0, 0, 0,
+                        集計_リスト.Sum(Function(s) s.公費1_単位数合計), 集計_リスト.Sum(Function(s) s.公費1_請求額), 集計_リスト.Sum(Function(s) s.公費1_本人負担額), 0, 0, 0,
+                        0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0))
         For Each m As c明細 In 明細_リスト
             o出力リスト.Add(Q(id, "02", サービス提供年月, 事業所番号, 保険者番号, 被保険者番号, m.サービス種類コード, m.サービス項目コード,
                             m.単位数, m.日数または回数, m.公費1_日数または回数, 0, 0, m.サービス単位数, m.公費1_サービス単位数, 0, 0, m.摘要))
@@ -256,7 +279,7 @@ Public Class cデータ_様式第二
             o出力リスト.Add(Q(id, "10", サービス提供年月, 事業所番号, 保険者番号, 被保険者番号, s.サービス種類コード, s.サービス実日数,
                             s.計画単位数, s.限度額管理対象単位数, s.限度額管理対象外単位数, "00", Format(s.短期入所実日数, "00"),
                             s.保険_単位数合計, s.保険_単位数単価, s.保険_請求額, s.保険_利用者負担額,
-                            s.公費1_単位数合計, s.公費1_請求額, s.公費1_本人負担額, 0, 0, 0, 0, 0, 0))
+                            s.公費1_単位数合計, s.公費1_請求額, s.公費1_本人負担額, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0))
         Next
         For Each r As c社会福祉法人 In 社会福祉法人_リスト
             o出力リスト.Add(Q(id, "12", サービス提供年月, 事業所番号, 保険者番号, 被保険者番号, r.軽減率, r.サービス種類コード,

@@ -94,15 +94,18 @@ Public Class cデータ_様式第十一
         Return True
     End Function
 
-    ''' <summary>Adds one record per detail line (項番01-27 of c伝送データ_様式第十一_給付管理票).</summary>
+    ''' <summary>Adds one record per detail line (項番01-27 of c伝送データ_様式第十一_給付管理票), numbered 01, 02 …, then the
+    ''' 99 line with the totals (no service), which closes the user's form in the viewer.</summary>
     Public Sub MakeCSV(ByVal o出力リスト As List(Of String), ByVal i作成日 As Date)
         Dim n As Integer = 0
-        For Each m As c明細 In 明細_リスト
+        For Each m As c明細 In 明細_リスト.Concat({Nothing})
             n += 1
-            Dim v As Object() = {交換情報識別番号, 対象年月, 保険者番号, 事業所番号, 作成区分コード, Format(i作成日, "yyyyMMdd"), 種別区分コード, n,
-                                 被保険者番号, IIf(生年月日 = Date.MinValue, "", Format(生年月日, "yyyyMMdd")), 性別, 要介護状態区分,
+            Dim is99 As Boolean = m Is Nothing
+            Dim v As Object() = {交換情報識別番号, 対象年月, 保険者番号, 事業所番号, 作成区分コード, Format(i作成日, "yyyyMMdd"), 種別区分コード, If(is99, "99", Format(n, "00")),
+                                 被保険者番号, IIf(生年月日 = Date.MinValue, "", Format(生年月日, "yyyyMMdd")), cデータ_様式第七.f_性別コード(性別), cデータ_様式第七.f_要介護状態区分コード(要介護状態区分),
                                  限度額適用期間_開始, 限度額適用期間_終了, 支給限度額, 居宅サービス計画作成区分コード,
-                                 m.サービス事業所番号, "", m.サービス種類コード, m.給付計画単位数, 0, 0, 0, 給付計画合計単位数,
+                                 If(is99, "", m?.サービス事業所番号), If(is99, "", "1"), If(is99, "", m?.サービス種類コード), If(is99, "", CStr(m?.給付計画単位数)), "",
+                                 If(is99, CStr(給付計画合計単位数), ""), If(is99, "0", ""), If(is99, CStr(給付計画合計単位数), ""),
                                  担当介護支援専門員番号, "", ""}
             o出力リスト.Add(String.Join(",", v.Select(Function(x) """" & If(x Is Nothing, "", x.ToString) & """")))
         Next

@@ -83,7 +83,7 @@ Public Class cデータ_請求_国保連
             Dim f As New c画面_国保連or包括.c伝送データ_フォーマット
             f.事業所番号 = 事業所番号
             f.ファイル名 = "K" & sYM & "01.csv"
-            f.データ種別 = cデータ_様式第十一.交換情報識別番号
+            f.データ種別 = "821"   ' the control record's kind of a 給付管理票 file (001 takes only 821)
             f.Is様式第十一 = True
             f.対象年月_開始 = 請求対象年月
             f.対象年月List.Add(請求対象年月)
