@@ -277,7 +277,7 @@ Public Class cデータ_計画書_課題整理総括表01_基本
 	Public Function InsertNew状況事実(index As Integer, 現在選択肢 As cデータ_計画書_課題整理総括表02_詳細_状況事実.現在_選択肢) As cデータ_計画書_課題整理総括表02_詳細_状況事実
 		Dim d As New cデータ_計画書_課題整理総括表02_詳細_状況事実
 		d.FK_計画_基準 = Me.FK_計画_基準
-		d.状況事実_詳細番号 = Me.状況事実List.Max(Function(i) i.状況事実_詳細番号) + 1
+		d.状況事実_詳細番号 = Me.状況事実List.Select(Function(i) i.状況事実_詳細番号).DefaultIfEmpty().Max() + 1
 		' New rows take the next detail number as their display order, so after a reload they sort
 		' after existing rows.
 		d.表示順 = d.状況事実_詳細番号
@@ -296,7 +296,7 @@ Public Class cデータ_計画書_課題整理総括表01_基本
 	Public Function InsertNew備考(index As Integer) As cデータ_計画書_課題整理総括表02_詳細_状況事実_備考
 		Dim d As New cデータ_計画書_課題整理総括表02_詳細_状況事実_備考
 		d.FK_計画_基準 = Me.FK_計画_基準
-		d.備考_詳細番号 = Me.備考List.Max(Function(i) i.備考_詳細番号) + 1
+		d.備考_詳細番号 = Me.備考List.Select(Function(i) i.備考_詳細番号).DefaultIfEmpty().Max() + 1
 		If index < 0 Then
 			Me.備考List.Add(d)
 		Else
@@ -311,7 +311,7 @@ Public Class cデータ_計画書_課題整理総括表01_基本
 	Public Function InsertNew見通し(index As Integer) As cデータ_計画書_課題整理総括表03_詳細_見通し
 		Dim d As New cデータ_計画書_課題整理総括表03_詳細_見通し
 		d.FK_計画_基準 = Me.FK_計画_基準
-		d.見通し_詳細番号 = Me.見通しList.Max(Function(i) i.見通し_詳細番号) + 1
+		d.見通し_詳細番号 = Me.見通しList.Select(Function(i) i.見通し_詳細番号).DefaultIfEmpty().Max() + 1
 		If index < 0 Then
 			Me.見通しList.Add(d)
 		Else
@@ -326,7 +326,7 @@ Public Class cデータ_計画書_課題整理総括表01_基本
 	Public Function InsertNew課題(index As Integer) As cデータ_計画書_課題整理総括表04_詳細_課題
 		Dim d As New cデータ_計画書_課題整理総括表04_詳細_課題
 		d.FK_計画_基準 = Me.FK_計画_基準
-		d.課題_詳細番号 = Me.課題List.Max(Function(i) i.課題_詳細番号) + 1
+		d.課題_詳細番号 = Me.課題List.Select(Function(i) i.課題_詳細番号).DefaultIfEmpty().Max() + 1
 		If index < 0 Then
 			Me.課題List.Add(d)
 		Else
