@@ -218,6 +218,7 @@ Public Class cデータ_照会内容
                 d.FK_計画_基準 = Me.FK_計画_基準
                 d.FK_利用者 = Me.FK_利用者
                 d.基本seq番号 = Me.基本seq番号
+                seq += 1 : d.詳細seq番号 = seq
                 ' A new header has a fresh 基本seq番号, so any key carried by the rows is dropped and
                 ' every row is inserted.
                 If isNew Then

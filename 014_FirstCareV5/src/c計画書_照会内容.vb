@@ -49,6 +49,11 @@ Public Class c計画書_照会内容
         クライアントForm = New f計画書_照会内容
 
         AddHandler_Sub()
+        For Each row In 詳細行Controls()
+            For Each t In row
+                AddHandler t.TextChanged, AddressOf Event_値変更
+            Next
+        Next
         Run.クライアントForm = Me.クライアントForm
         Run.クライアントFormLoadCompeted = True
 
@@ -64,6 +69,67 @@ Public Class c計画書_照会内容
         If mK1List Is Nothing Then mK1List = {}
         makeViewList居宅サービス計画_4_5_6(mData, mK1List, DB_TBL_NAME, "T_サービス計画_居宅_計画書5_基本.計画書番号 desc, T_サービス計画_居宅_計画書5_基本.基本seq番号 desc")
         MyBase.InvokeMakeList("", "", "", "", "", "")
+    End Sub
+
+    ''' <summary>The form's detail rows, top to bottom, each as 照会先, 照会年月日, 照会内容, 回答者氏名, 回答年月日, 回答内容 of 詳細行データ(row).</summary>
+    Private Function 詳細行Controls() As TextBox()()
+        With クライアントForm
+            Return {New TextBox() {.txt照会先1, .txt照会年月日1, .txt照会内容1, .txt回答者氏名1, .txt回答年月日1, .txt回答内容1},
+                    New TextBox() {.txt照会先2, .txt照会年月日2, .txt照会内容2, .txt回答者氏名2, .txt回答年月日2, .txt回答内容2},
+                    New TextBox() {.txt照会先3, .txt照会年月日3, .txt照会内容3, .txt回答者氏名3, .txt回答年月日3, .txt回答内容3}}
+        End With
+    End Function
+
+    Public Overrides Sub InvokeData2Screen()
+        MyBase.InvokeData2Screen()
+        Dim last As Boolean = IsData2Screen処理中
+        IsData2Screen処理中 = True
+        Try
+            Dim rows = 詳細行Controls()
+            For i As Integer = 0 To rows.Length - 1
+                Dim d As cデータ_照会内容_詳細 = If(mData.詳細行データ IsNot Nothing AndAlso i < mData.詳細行データ.Length, mData.詳細行データ(i), New cデータ_照会内容_詳細)
+                rows(i)(0).Text = d.照会先 : rows(i)(1).Text = d.照会年月日ver3 : rows(i)(2).Text = d.照会内容
+                rows(i)(3).Text = d.回答者氏名 : rows(i)(4).Text = d.回答年月日ver3 : rows(i)(5).Text = d.回答内容
+            Next
+        Finally
+            IsData2Screen処理中 = last
+        End Try
+        IsUpdate = False
+    End Sub
+
+    ''' <summary>The detail rows go back into 詳細行データ in their order (a record read with fewer rows gets the missing ones).</summary>
+    Public Overrides Function InvokeScreen2Data() As Boolean
+        If Not MyBase.InvokeScreen2Data() Then Return False
+        Dim rows = 詳細行Controls()
+        Dim list As New List(Of cデータ_照会内容_詳細)
+        If mData.詳細行データ IsNot Nothing Then list.AddRange(mData.詳細行データ)
+        For i As Integer = 0 To rows.Length - 1
+            If list.Count <= i Then list.Add(New cデータ_照会内容_詳細)
+            Dim d As cデータ_照会内容_詳細 = list(i)
+            d.照会先 = rows(i)(0).Text : d.照会年月日ver3 = rows(i)(1).Text : d.照会内容 = rows(i)(2).Text
+            d.回答者氏名 = rows(i)(3).Text : d.回答年月日ver3 = rows(i)(4).Text : d.回答内容 = rows(i)(5).Text
+        Next
+        mData.詳細行データ = list.ToArray
+        Return True
+    End Function
+
+    ''' <summary>The detail rows (untagged, so the base passes them by) are enabled and greyed with the record's fields.</summary>
+    Public Overrides Sub InvokeEnabledControls(ByRef itemList As List(Of cItemData), isEnabled As Boolean)
+        MyBase.InvokeEnabledControls(itemList, isEnabled)
+        詳細行Enabled(isEnabled)
+    End Sub
+
+    Public Overrides Sub 初期状態_コントロール全有効化(isEnable As Boolean, Optional i無視するコントロールリスト() As Control = Nothing)
+        MyBase.初期状態_コントロール全有効化(isEnable, i無視するコントロールリスト)
+        詳細行Enabled(isEnable)
+    End Sub
+
+    Private Sub 詳細行Enabled(isEnabled As Boolean)
+        For Each row In 詳細行Controls()
+            For Each t In row
+                t.Enabled = isEnabled
+            Next
+        Next
     End Sub
 
     Public Overrides Function InvokeMakeListData(d As cデータ_基本) As FCLib.cComboData

@@ -2,7 +2,7 @@
 Partial Class f計画書_照会内容
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_照会内容: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of cデータ_照会内容.
+    ' Plain form of c計画書_照会内容: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has), one input per field of cデータ_照会内容, and the three detail rows cデータ_照会内容 holds (照会先 … 回答内容 of cデータ_照会内容_詳細, read and written by the screen).
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -41,6 +41,30 @@ Partial Class f計画書_照会内容
         Me.lbldate計画書4終了時間 = New System.Windows.Forms.Label()
         Me.txt理由 = New System.Windows.Forms.TextBox()
         Me.lbltxt理由 = New System.Windows.Forms.Label()
+        Me.lbl行_照会先 = New System.Windows.Forms.Label()
+        Me.lbl行_照会年月日 = New System.Windows.Forms.Label()
+        Me.lbl行_照会内容 = New System.Windows.Forms.Label()
+        Me.lbl行_回答者氏名 = New System.Windows.Forms.Label()
+        Me.lbl行_回答年月日 = New System.Windows.Forms.Label()
+        Me.lbl行_回答内容 = New System.Windows.Forms.Label()
+        Me.txt照会先1 = New System.Windows.Forms.TextBox()
+        Me.txt照会年月日1 = New System.Windows.Forms.TextBox()
+        Me.txt照会内容1 = New System.Windows.Forms.TextBox()
+        Me.txt回答者氏名1 = New System.Windows.Forms.TextBox()
+        Me.txt回答年月日1 = New System.Windows.Forms.TextBox()
+        Me.txt回答内容1 = New System.Windows.Forms.TextBox()
+        Me.txt照会先2 = New System.Windows.Forms.TextBox()
+        Me.txt照会年月日2 = New System.Windows.Forms.TextBox()
+        Me.txt照会内容2 = New System.Windows.Forms.TextBox()
+        Me.txt回答者氏名2 = New System.Windows.Forms.TextBox()
+        Me.txt回答年月日2 = New System.Windows.Forms.TextBox()
+        Me.txt回答内容2 = New System.Windows.Forms.TextBox()
+        Me.txt照会先3 = New System.Windows.Forms.TextBox()
+        Me.txt照会年月日3 = New System.Windows.Forms.TextBox()
+        Me.txt照会内容3 = New System.Windows.Forms.TextBox()
+        Me.txt回答者氏名3 = New System.Windows.Forms.TextBox()
+        Me.txt回答年月日3 = New System.Windows.Forms.TextBox()
+        Me.txt回答内容3 = New System.Windows.Forms.TextBox()
         Me.pnl項目.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -205,6 +229,168 @@ Partial Class f計画書_照会内容
         Me.txt理由.Multiline = True
         Me.txt理由.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         '
+        'lbl行_照会先
+        '
+        Me.lbl行_照会先.AutoSize = True
+        Me.lbl行_照会先.Location = New System.Drawing.Point(10, 160)
+        Me.lbl行_照会先.Name = "lbl行_照会先"
+        Me.lbl行_照会先.Text = "照会先"
+        '
+        'lbl行_照会年月日
+        '
+        Me.lbl行_照会年月日.AutoSize = True
+        Me.lbl行_照会年月日.Location = New System.Drawing.Point(135, 160)
+        Me.lbl行_照会年月日.Name = "lbl行_照会年月日"
+        Me.lbl行_照会年月日.Text = "照会年月日"
+        '
+        'lbl行_照会内容
+        '
+        Me.lbl行_照会内容.AutoSize = True
+        Me.lbl行_照会内容.Location = New System.Drawing.Point(230, 160)
+        Me.lbl行_照会内容.Name = "lbl行_照会内容"
+        Me.lbl行_照会内容.Text = "照会内容"
+        '
+        'lbl行_回答者氏名
+        '
+        Me.lbl行_回答者氏名.AutoSize = True
+        Me.lbl行_回答者氏名.Location = New System.Drawing.Point(485, 160)
+        Me.lbl行_回答者氏名.Name = "lbl行_回答者氏名"
+        Me.lbl行_回答者氏名.Text = "回答者氏名"
+        '
+        'lbl行_回答年月日
+        '
+        Me.lbl行_回答年月日.AutoSize = True
+        Me.lbl行_回答年月日.Location = New System.Drawing.Point(590, 160)
+        Me.lbl行_回答年月日.Name = "lbl行_回答年月日"
+        Me.lbl行_回答年月日.Text = "回答年月日"
+        '
+        'lbl行_回答内容
+        '
+        Me.lbl行_回答内容.AutoSize = True
+        Me.lbl行_回答内容.Location = New System.Drawing.Point(685, 160)
+        Me.lbl行_回答内容.Name = "lbl行_回答内容"
+        Me.lbl行_回答内容.Text = "回答内容"
+        '
+        'txt照会先1
+        '
+        Me.txt照会先1.Location = New System.Drawing.Point(10, 178)
+        Me.txt照会先1.Name = "txt照会先1"
+        Me.txt照会先1.Size = New System.Drawing.Size(120, 19)
+        '
+        'txt照会年月日1
+        '
+        Me.txt照会年月日1.Location = New System.Drawing.Point(135, 178)
+        Me.txt照会年月日1.Name = "txt照会年月日1"
+        Me.txt照会年月日1.Size = New System.Drawing.Size(90, 19)
+        '
+        'txt照会内容1
+        '
+        Me.txt照会内容1.Location = New System.Drawing.Point(230, 178)
+        Me.txt照会内容1.Name = "txt照会内容1"
+        Me.txt照会内容1.Size = New System.Drawing.Size(250, 64)
+        Me.txt照会内容1.Multiline = True
+        Me.txt照会内容1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
+        'txt回答者氏名1
+        '
+        Me.txt回答者氏名1.Location = New System.Drawing.Point(485, 178)
+        Me.txt回答者氏名1.Name = "txt回答者氏名1"
+        Me.txt回答者氏名1.Size = New System.Drawing.Size(100, 19)
+        '
+        'txt回答年月日1
+        '
+        Me.txt回答年月日1.Location = New System.Drawing.Point(590, 178)
+        Me.txt回答年月日1.Name = "txt回答年月日1"
+        Me.txt回答年月日1.Size = New System.Drawing.Size(90, 19)
+        '
+        'txt回答内容1
+        '
+        Me.txt回答内容1.Location = New System.Drawing.Point(685, 178)
+        Me.txt回答内容1.Name = "txt回答内容1"
+        Me.txt回答内容1.Size = New System.Drawing.Size(250, 64)
+        Me.txt回答内容1.Multiline = True
+        Me.txt回答内容1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
+        'txt照会先2
+        '
+        Me.txt照会先2.Location = New System.Drawing.Point(10, 246)
+        Me.txt照会先2.Name = "txt照会先2"
+        Me.txt照会先2.Size = New System.Drawing.Size(120, 19)
+        '
+        'txt照会年月日2
+        '
+        Me.txt照会年月日2.Location = New System.Drawing.Point(135, 246)
+        Me.txt照会年月日2.Name = "txt照会年月日2"
+        Me.txt照会年月日2.Size = New System.Drawing.Size(90, 19)
+        '
+        'txt照会内容2
+        '
+        Me.txt照会内容2.Location = New System.Drawing.Point(230, 246)
+        Me.txt照会内容2.Name = "txt照会内容2"
+        Me.txt照会内容2.Size = New System.Drawing.Size(250, 64)
+        Me.txt照会内容2.Multiline = True
+        Me.txt照会内容2.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
+        'txt回答者氏名2
+        '
+        Me.txt回答者氏名2.Location = New System.Drawing.Point(485, 246)
+        Me.txt回答者氏名2.Name = "txt回答者氏名2"
+        Me.txt回答者氏名2.Size = New System.Drawing.Size(100, 19)
+        '
+        'txt回答年月日2
+        '
+        Me.txt回答年月日2.Location = New System.Drawing.Point(590, 246)
+        Me.txt回答年月日2.Name = "txt回答年月日2"
+        Me.txt回答年月日2.Size = New System.Drawing.Size(90, 19)
+        '
+        'txt回答内容2
+        '
+        Me.txt回答内容2.Location = New System.Drawing.Point(685, 246)
+        Me.txt回答内容2.Name = "txt回答内容2"
+        Me.txt回答内容2.Size = New System.Drawing.Size(250, 64)
+        Me.txt回答内容2.Multiline = True
+        Me.txt回答内容2.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
+        'txt照会先3
+        '
+        Me.txt照会先3.Location = New System.Drawing.Point(10, 314)
+        Me.txt照会先3.Name = "txt照会先3"
+        Me.txt照会先3.Size = New System.Drawing.Size(120, 19)
+        '
+        'txt照会年月日3
+        '
+        Me.txt照会年月日3.Location = New System.Drawing.Point(135, 314)
+        Me.txt照会年月日3.Name = "txt照会年月日3"
+        Me.txt照会年月日3.Size = New System.Drawing.Size(90, 19)
+        '
+        'txt照会内容3
+        '
+        Me.txt照会内容3.Location = New System.Drawing.Point(230, 314)
+        Me.txt照会内容3.Name = "txt照会内容3"
+        Me.txt照会内容3.Size = New System.Drawing.Size(250, 64)
+        Me.txt照会内容3.Multiline = True
+        Me.txt照会内容3.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
+        'txt回答者氏名3
+        '
+        Me.txt回答者氏名3.Location = New System.Drawing.Point(485, 314)
+        Me.txt回答者氏名3.Name = "txt回答者氏名3"
+        Me.txt回答者氏名3.Size = New System.Drawing.Size(100, 19)
+        '
+        'txt回答年月日3
+        '
+        Me.txt回答年月日3.Location = New System.Drawing.Point(590, 314)
+        Me.txt回答年月日3.Name = "txt回答年月日3"
+        Me.txt回答年月日3.Size = New System.Drawing.Size(90, 19)
+        '
+        'txt回答内容3
+        '
+        Me.txt回答内容3.Location = New System.Drawing.Point(685, 314)
+        Me.txt回答内容3.Name = "txt回答内容3"
+        Me.txt回答内容3.Size = New System.Drawing.Size(250, 64)
+        Me.txt回答内容3.Multiline = True
+        Me.txt回答内容3.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
         'My居宅_計画書PageButton1
         '
         Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
@@ -240,6 +426,30 @@ Partial Class f計画書_照会内容
         Me.pnl項目.Controls.Add(Me.date計画書4終了時間)
         Me.pnl項目.Controls.Add(Me.lbltxt理由)
         Me.pnl項目.Controls.Add(Me.txt理由)
+        Me.pnl項目.Controls.Add(Me.lbl行_照会先)
+        Me.pnl項目.Controls.Add(Me.lbl行_照会年月日)
+        Me.pnl項目.Controls.Add(Me.lbl行_照会内容)
+        Me.pnl項目.Controls.Add(Me.lbl行_回答者氏名)
+        Me.pnl項目.Controls.Add(Me.lbl行_回答年月日)
+        Me.pnl項目.Controls.Add(Me.lbl行_回答内容)
+        Me.pnl項目.Controls.Add(Me.txt照会先1)
+        Me.pnl項目.Controls.Add(Me.txt照会年月日1)
+        Me.pnl項目.Controls.Add(Me.txt照会内容1)
+        Me.pnl項目.Controls.Add(Me.txt回答者氏名1)
+        Me.pnl項目.Controls.Add(Me.txt回答年月日1)
+        Me.pnl項目.Controls.Add(Me.txt回答内容1)
+        Me.pnl項目.Controls.Add(Me.txt照会先2)
+        Me.pnl項目.Controls.Add(Me.txt照会年月日2)
+        Me.pnl項目.Controls.Add(Me.txt照会内容2)
+        Me.pnl項目.Controls.Add(Me.txt回答者氏名2)
+        Me.pnl項目.Controls.Add(Me.txt回答年月日2)
+        Me.pnl項目.Controls.Add(Me.txt回答内容2)
+        Me.pnl項目.Controls.Add(Me.txt照会先3)
+        Me.pnl項目.Controls.Add(Me.txt照会年月日3)
+        Me.pnl項目.Controls.Add(Me.txt照会内容3)
+        Me.pnl項目.Controls.Add(Me.txt回答者氏名3)
+        Me.pnl項目.Controls.Add(Me.txt回答年月日3)
+        Me.pnl項目.Controls.Add(Me.txt回答内容3)
         Me.Name = "f計画書_照会内容"
         Me.Text = "照会内容"
         Me.pnl項目.ResumeLayout(False)
@@ -272,4 +482,28 @@ Partial Class f計画書_照会内容
     Friend WithEvents lbldate計画書4終了時間 As System.Windows.Forms.Label
     Friend WithEvents txt理由 As System.Windows.Forms.TextBox
     Friend WithEvents lbltxt理由 As System.Windows.Forms.Label
+    Friend WithEvents lbl行_照会先 As System.Windows.Forms.Label
+    Friend WithEvents lbl行_照会年月日 As System.Windows.Forms.Label
+    Friend WithEvents lbl行_照会内容 As System.Windows.Forms.Label
+    Friend WithEvents lbl行_回答者氏名 As System.Windows.Forms.Label
+    Friend WithEvents lbl行_回答年月日 As System.Windows.Forms.Label
+    Friend WithEvents lbl行_回答内容 As System.Windows.Forms.Label
+    Friend WithEvents txt照会先1 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会年月日1 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会内容1 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答者氏名1 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答年月日1 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答内容1 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会先2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会年月日2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会内容2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答者氏名2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答年月日2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答内容2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会先3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会年月日3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt照会内容3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答者氏名3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答年月日3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt回答内容3 As System.Windows.Forms.TextBox
 End Class
