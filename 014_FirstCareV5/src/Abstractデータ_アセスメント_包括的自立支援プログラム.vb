@@ -18,6 +18,8 @@ Public MustInherit Class Abstractデータ_アセスメント_包括的自立支
         Me.ModifyList("FK_利用者")
         Me.ModifyList("利用者氏名")
         Me.ModifyList("登録seq番号")
+        ' 作成番号, the number 新規作成時の処理AtSaveDataLocked gives the main record (在宅の検討); the check sheets have none.
+        Me.ModifyList("作成番号")
     End Sub
 
     ''' <summary>
