@@ -46,11 +46,21 @@ Public Class cデータ_様式第十一
         Dim s As String = Trim("" & r.サービス種類)
         If "" = s OrElse "43" = s OrElse "46" = s Then Return False
         If Char.IsDigit(s(0)) AndAlso 0 = fc.ToInt(s, False) Then Return False
-        Return r.Is合計行 AndAlso 0 < r.公費含む区分支給限度基準内単位数(0)
+        Return r.Is合計行 AndAlso 0 < 計画単位数(r)
     End Function
 
     ''' <summary>
-    ''' Makes the user's 給付管理票 for the own care-management office and adds it to that office's
+    ''' The planned units of a 別表 total row. The claim (国保連請求CSVCreator) builds its 別表 in プラン mode, where
+    ''' the total row keeps them in 公費含む種類支給限度基準内単位数 and leaves 公費含む区分支給限度基準内単位数 at 0;
+    ''' built from actuals (the certificate path) they stand in 公費含む区分支給限度基準内単位数.
+    ''' </summary>
+    Private Shared Function 計画単位数(ByVal r As c請求_基本) As Integer
+        If 0 < r.公費含む区分支給限度基準内単位数(0) Then Return r.公費含む区分支給限度基準内単位数(0)
+        Return r.公費含む種類支給限度基準内単位数(0)
+    End Function
+
+    ''' <summary>
+    ''' Makes the user's 給付管理票 for the own care-management office (46 for a 要支援 user when there is one, else 43) and adds it to that office's
     ''' entry. i作成区分 is the job's kind ("1.新規", "新規", ...); its leading digit is used, 1 when
     ''' there is none. o作成した and the result are True when a form was made.
     ''' </summary>
@@ -59,7 +69,9 @@ Public Class cデータ_様式第十一
         o作成した = False
         If rd Is Nothing OrElse i別表リスト Is Nothing OrElse io国保連データ_リスト Is Nothing Then Return False
 
+        ' A 要支援 (or 事業対象者) user's form is the own 介護予防支援 (46) office's where there is one, as the 包括支援請求 tab claims it.
         Dim j As cCashJigyosyo = mCashManager.get自社_居宅介護支援事業者()
+        If rd.保険証情報.Is予防Or事業 AndAlso mCashManager.has自社_介護予防支援事業() Then j = mCashManager.get自社_介護予防支援事業者()
         If j Is Nothing OrElse "" = j.事業所番号 Then Return False
 
         Dim f As New cデータ_様式第十一
@@ -85,7 +97,7 @@ Public Class cデータ_様式第十一
                 m = New c明細 With {.サービス事業所番号 = r.事業所番号, .サービス種類コード = r.サービス種類}
                 f.明細_リスト.Add(m)
             End If
-            m.給付計画単位数 += r.公費含む区分支給限度基準内単位数(0)
+            m.給付計画単位数 += 計画単位数(r)
         Next
         If 0 = f.明細_リスト.Count Then Return False
 

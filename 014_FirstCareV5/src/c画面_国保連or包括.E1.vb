@@ -8,6 +8,13 @@ Partial Public Class c画面_国保連or包括
     ''' <summary>The merge dialog's shared file lists are read through this member (it stays Nothing).</summary>
     Private d給付管理票の結合1 As d給付管理票の結合1
 
+    ''' <summary>The claim files of the last calculation, which the merge dialog adds the older 給付管理票 records to.</summary>
+    Friend ReadOnly Property 伝送データ_リスト As List(Of c伝送データ_フォーマット)
+        Get
+            Return m伝送データ_リスト
+        End Get
+    End Property
+
 #Region "伝送データ（国保連へ渡す１ファイル分）"
     ''' <summary>
     ''' One claim file for one office: the data records of one kind (給付費明細書, 給付管理票, ...)
@@ -185,6 +192,10 @@ Partial Public Class c画面_国保連or包括
             .lst国保連ファイル.Enabled = True
             .grpデータ出力先の選択.Enabled = (0 < m伝送データ_リスト.Count)
             .grp請求データ出力先の状態.Enabled = (0 < m伝送データ_リスト.Count)
+            ' The prints and the commission list (greyed by dispページ) read the claim data made here.
+            .btn請求データ印刷_様式.Enabled = (0 < m伝送データ_リスト.Count)
+            .btn請求データ印刷_一覧.Enabled = (0 < m伝送データ_リスト.Count)
+            .btn委託手数料.Enabled = (0 < m伝送データ_リスト.Count)
         End With
         クライアントForm_radio請求オプション_Click(Nothing, Nothing)
     End Sub

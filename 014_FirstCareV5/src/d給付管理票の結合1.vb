@@ -4,10 +4,11 @@ Option Explicit On
 Imports System.IO
 
 ''' <summary>
-''' Before a claim is output, gathers the benefit-management files (給付管理票, names starting with
-''' "K") that the previous version made for earlier months in the chosen destination, so that the
-''' output replaces them with the merged data. Other claim files found there (計画費・明細書) are
-''' listed separately.
+''' Before a claim is output, merges the benefit-management files (給付管理票, names starting with
+''' "K") that the previous version made for earlier months in the chosen destination into the
+''' claim's own 給付管理票 file of the same office (named K + earliest month + "_99.csv", the name
+''' the output gives merged data), and lists them so that the output deletes them. Other claim
+''' files found there (計画費・明細書) are listed separately.
 ''' </summary>
 Public Class d給付管理票の結合1
     Inherits System.Windows.Forms.Form
@@ -24,6 +25,9 @@ Public Class d給付管理票の結合1
 
     ''' <summary>The previous version's folder for the internet transmission.</summary>
     Public スマート伝送フォルダ As String = ""
+
+    ''' <summary>The claim files the merged records go into; the open claim screen's when not set.</summary>
+    Public 伝送データ_リスト As List(Of c画面_国保連or包括.c伝送データ_フォーマット)
 
     Friend WithEvents lblメッセージ As System.Windows.Forms.Label
     Friend WithEvents grp出力先 As System.Windows.Forms.GroupBox
@@ -139,7 +143,7 @@ Public Class d給付管理票の結合1
                     ' The office folder is "J" + office + "0" or "KJ" + prefecture + office.
                     If "" <> 特定事業所番号_指定あり AndAlso 0 = InStr(Path.GetDirectoryName(f), 特定事業所番号_指定あり) Then Continue For
                     If "K" = UCase(Mid(Path.GetFileName(f), 1, 1)) Then
-                        三月以前_給付管理データ_ファイル名_リスト.Add(f)
+                        If ".csv" = ext AndAlso 結合(f) Then 三月以前_給付管理データ_ファイル名_リスト.Add(f)
                     Else
                         三月以前分_でんそう君用_計画費や明細書_リスト.Add(f)
                     End If
@@ -155,5 +159,45 @@ Public Class d給付管理票の結合1
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' Adds the records of an older 給付管理票 file for months before the claim month to the claim's
+    ''' 給付管理票 file of its office (made when the claim has none), ahead of the claim's own.
+    ''' False when the file holds no such record (it is then left as it is).
+    ''' </summary>
+    Private Function 結合(ByVal iFile As String) As Boolean
+        If 伝送データ_リスト Is Nothing AndAlso TypeOf Run.クライアントClass Is c画面_国保連or包括 Then 伝送データ_リスト = CType(Run.クライアントClass, c画面_国保連or包括).伝送データ_リスト
+        If 伝送データ_リスト Is Nothing Then Return False
+        Dim s事業所 As String = ""
+        Dim l行 As New List(Of String)
+        Dim l月 As New List(Of Integer)
+        For Each s As String In File.ReadAllLines(iFile, System.Text.Encoding.GetEncoding("shift_jis"))
+            Dim v() As String = s.Split(","c)
+            If "1" = v(0) AndAlso 7 < v.Length Then s事業所 = v(7).Trim(Chr(34))
+            If "2" <> v(0) OrElse v.Length < 4 Then Continue For
+            ' A data record: kind, number, then the form's own fields (交換情報識別番号, 対象年月 ...).
+            Dim i月 As Integer = fc.ToInt(v(3).Trim(Chr(34)), False)
+            If 請求対象年月YYYYMM_Int <= i月 Then Continue For
+            l行.Add(Mid(s, Len(v(0)) + Len(v(1)) + 3))
+            If Not l月.Contains(i月) Then l月.Add(i月)
+        Next
+        If "" = s事業所 OrElse 0 = l行.Count Then Return False
+        If "" <> 特定事業所番号_指定あり AndAlso 0 = InStr(特定事業所番号_指定あり, s事業所) Then Return False
+
+        Dim fmt As c画面_国保連or包括.c伝送データ_フォーマット = 伝送データ_リスト.Find(Function(x) x.Is様式第十一 AndAlso x.事業所番号 = s事業所)
+        If fmt Is Nothing Then
+            fmt = New c画面_国保連or包括.c伝送データ_フォーマット With {.事業所番号 = s事業所, .データ種別 = cデータ_様式第十一.交換情報識別番号, .Is様式第十一 = True,
+                                                                     .対象年月_開始 = fc.d日付関係.西暦YM_Int2Date月初(請求対象年月YYYYMM_Int)}
+            伝送データ_リスト.Add(fmt)
+        End If
+        fmt.データ行_リスト.InsertRange(0, l行)
+        For Each i月 As Integer In l月
+            Dim d As Date = fc.d日付関係.西暦YM_Int2Date月初(i月)
+            If Not fmt.対象年月List.Contains(d) Then fmt.対象年月List.Add(d)
+            If d < fmt.対象年月_開始 Then fmt.対象年月_開始 = d
+        Next
+        fmt.ファイル名 = "K" & Format(fmt.対象年月_開始, "yyyyMM") & "_99.csv"
+        Return True
+    End Function
 
 End Class

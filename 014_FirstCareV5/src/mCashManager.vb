@@ -575,6 +575,11 @@ Namespace Global.FCLib
             Return Get_サービス事業所情報_PK_Key(get_認証適用後のサービス種類別自社FK_事業所List("43"))
         End Function
 
+        ''' <summary>The own office that runs 介護予防支援 (46), the 包括 center.</summary>
+        Public Function get自社_介護予防支援事業者() As cCashJigyosyo
+            Return Get_サービス事業所情報_PK_Key(get_認証適用後のサービス種類別自社FK_事業所List("46"))
+        End Function
+
         Public Function has自社_介護予防支援事業() As Boolean
             Return "" <> get_認証適用後のサービス種類別自社FK_事業所List("46")
         End Function
