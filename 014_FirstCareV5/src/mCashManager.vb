@@ -351,8 +351,9 @@ Namespace Global.FCLib
                 End If
                 adoObj.MoveNext()
             Loop
-            ' slot 0 stays empty: the loaders and the list builders read the users from index 1
-            mRiyosya = (New cCashRiyosya() {Nothing}).Concat(mDicRiyosya.Values).ToArray()
+            ' slot 0 stays empty: the loaders and the list builders read the users from index 1, in kana order
+            ' (make利用者リスト puts each under its kana row's heading as it walks them)
+            mRiyosya = (New cCashRiyosya() {Nothing}).Concat(mDicRiyosya.Values.OrderBy(Function(r) r.YomiIndex).ThenBy(Function(r) r.KanaSei).ThenBy(Function(r) r.KanaMei).ThenBy(Function(r) r.PK_Key)).ToArray()
             mRiyosyaDate = started
 
             ' the loaders take 1-based indexes into the whole list
