@@ -907,7 +907,8 @@ Namespace en
             提供票 = 0
             サービス利用票 = 1
             サービス提供票 = 2
-            利用票 = 3
+            ' the callers pass 利用票 where the titles and columns test サービス利用票: one sheet
+            利用票 = サービス利用票
         End Enum
         Public Enum 印刷_ソート順
             氏名順 = 0
