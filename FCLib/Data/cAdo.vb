@@ -524,7 +524,9 @@ Partial Public Class cAdo
   End Sub
 
   Public Sub SetBoolean(ByVal col As String, ByVal v As Boolean)
-    SetValue(col, If(v, "1", "0"))
+    ' 有効フラグ's readers take a row as valid when the flag is set ([有効フラグ] Is Not Null, 有効フラグ <> ""):
+    ' its False is NULL
+    SetValue(col, If(v, "1", If(col = "有効フラグ", Nothing, "0")))
   End Sub
 
   Public Sub SetDate(ByVal col As String, ByVal v As Date)
