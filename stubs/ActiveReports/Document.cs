@@ -60,6 +60,8 @@ namespace GrapeCity.ActiveReports.Document.Section
         public TextJustify TextJustify { get; set; }
         public bool VerticalText { get; set; }
         public WrapMode WrapMode { get; set; } = WrapMode.WordWrap;
+        /// <summary>Text drawn next keeps to its rectangle (a text box that does not grow): the lines below it are left out.</summary>
+        internal bool ClipText;
         public BookmarksCollection Bookmarks { get; } = new BookmarksCollection();
         /// <summary>Page count of the run that made the page (stands where a control shows the page count).</summary>
         internal int TotalPages;
@@ -71,7 +73,7 @@ namespace GrapeCity.ActiveReports.Document.Section
         {
             var s = Snapshot();
             Texts.Add(text);
-            Ops.Add((g, t) => Painter.Text(g, t, text != null && text.Contains(SectionReport.PageCountMark) ? text.Replace(SectionReport.PageCountMark, TotalPages.ToString()) : text, bounds, s.font, s.fore, s.back, s.align, s.valign, s.vertical, s.wrap));
+            Ops.Add((g, t) => Painter.Text(g, t, text != null && text.Contains(SectionReport.PageCountMark) ? text.Replace(SectionReport.PageCountMark, TotalPages.ToString()) : text, bounds, s.font, s.fore, s.back, s.align, s.valign, s.vertical, s.wrap, s.clip));
         }
         public void DrawRect(float x, float y, float width, float height) { DrawRect(new RectangleF(x, y, width, height)); }
         public void DrawRect(RectangleF bounds)
@@ -137,14 +139,21 @@ namespace GrapeCity.ActiveReports.Document.Section
         private struct State
         {
             public Font font; public Color fore, back; public PenStyles pen; public float penWidth;
-            public TextAlignment align; public VerticalTextAlignment valign; public bool vertical; public WrapMode wrap;
+            public TextAlignment align; public VerticalTextAlignment valign; public bool vertical; public WrapMode wrap; public bool clip;
+        }
+        /// <summary>The font as measured (FontMap): a clone loses the name the report gave it (Mono keeps no
+        /// OriginalFontName), and would be drawn in another family than the one its text was measured in.</summary>
+        private static Font Kept(Font f)
+        {
+            var r = FontMap.Resolve(f);
+            return ReferenceEquals(r, f) ? (Font)f.Clone() : r;
         }
         private State Snapshot()
         {
             return new State
             {
-                font = (Font)Font.Clone(), fore = ForeColor, back = BackColor, pen = PenStyle, penWidth = PenWidth,
-                align = TextAlignment, valign = VerticalTextAlignment, vertical = VerticalText, wrap = WrapMode
+                font = Kept(Font), fore = ForeColor, back = BackColor, pen = PenStyle, penWidth = PenWidth,
+                align = TextAlignment, valign = VerticalTextAlignment, vertical = VerticalText, wrap = WrapMode, clip = ClipText
             };
         }
     }

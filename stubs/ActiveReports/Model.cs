@@ -235,7 +235,10 @@ namespace GrapeCity.ActiveReports.SectionReportModel
                 page.DrawRect(new RectangleF(x + Left, y + Top, Width, Height));
                 page.BackColor = Color.Transparent;
             }
+            // A text box that does not grow keeps its text to its box, as the library clips it.
+            page.ClipText = this is TextBox && !((TextBox)this).CanGrow;
             page.DrawText(text, r);
+            page.ClipText = false;
             PaintBorder(page, x, y);
         }
     }
@@ -318,6 +321,13 @@ namespace GrapeCity.ActiveReports.SectionReportModel
     public class Label : TextControl
     {
         internal override float NeededHeight(SectionReport report) { return Height; }
+        /// <summary>A bound label shows the record's value in place of its design text.</summary>
+        internal override void Bind(SectionReport report)
+        {
+            if (string.IsNullOrEmpty(DataField) || !report.Fields.Contains(DataField)) return;
+            var v = report.Fields[DataField].Value;
+            Text = v == null || v is DBNull ? "" : Convert.ToString(v);
+        }
     }
 
     /// <summary>Page number / page count and similar texts: FormatString with {PageNumber} and {PageCount}.</summary>
@@ -446,6 +456,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             {
                 var ops = laid.Ops; float ox = x + Left, oy = y + Top;
                 page.Ops.Add((g, t) => { var t2 = t.Offset(ox, oy); foreach (var op in ops) op(g, t2); });
+                page.Texts.AddRange(laid.Texts);
             }
             laid = null;
             PaintBorder(page, x, y);
@@ -460,6 +471,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
                 if (Top + r.Top < start - 0.0001f || Top + r.Top >= end - 0.0001f) continue;
                 var row = r;
                 page.Ops.Add((g, t) => { var t2 = t.Offset(ox, oy); for (int i = row.OpStart; i < row.OpEnd; i++) ops[i](g, t2); });
+                page.Texts.AddRange(laid.Texts.Skip(row.TextStart).Take(row.TextEnd - row.TextStart));
             }
             if (last) laid = null;
         }

@@ -101,7 +101,7 @@ namespace GrapeCity.ActiveReports
                 }
         }
 
-        public static void Text(Graphics g, Tx t, string text, RectangleF r, Font font, Color fore, Color back, TextAlignment align, VerticalTextAlignment valign, bool vertical, WrapMode wrap)
+        public static void Text(Graphics g, Tx t, string text, RectangleF r, Font font, Color fore, Color back, TextAlignment align, VerticalTextAlignment valign, bool vertical, WrapMode wrap, bool clip = false)
         {
             r = t.R(r);
             if (back.A != 0)
@@ -121,6 +121,17 @@ namespace GrapeCity.ActiveReports
                     if (w <= r.Width * 1.12f + 1f) wrap = WrapMode.NoWrap;
                 }
                 var sf = Format(align, valign, vertical, wrap);
+                if (clip && !vertical)
+                {
+                    // Clipped by whole lines (libgdiplus drops clip-regioned text on printer surfaces): the lines
+                    // that fit in the box, at least the first.
+                    float line = g.MeasureString("あ", f, new PointF(0, 0), sf).Height;
+                    int chars, lines;
+                    sf.FormatFlags |= StringFormatFlags.LineLimit;
+                    g.MeasureString(text, f, new SizeF(wrap == WrapMode.NoWrap ? 100000f : r.Width, Math.Max(r.Height, line) + 0.5f), sf, out chars, out lines);
+                    sf.FormatFlags &= ~StringFormatFlags.LineLimit;
+                    if (chars > 0 && chars < text.Length) text = text.Substring(0, chars).TrimEnd('\r', '\n');
+                }
                 // Not clipped: libgdiplus drops clipped text on printer surfaces; the layout rectangle bounds it.
                 g.DrawString(text, f, b, r, sf);
             }

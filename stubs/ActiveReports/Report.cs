@@ -76,7 +76,13 @@ namespace GrapeCity.ActiveReports
             subMode = true;
             subPage = new Page { Width = width, Height = 1000f };
             SubRows.Clear();
-            Execute();
+            // Code that draws on the top report's page at a section's CurrentLocation draws, while the subreport
+            // runs, on the subreport's own page in its coordinates: it is placed with the subreport's rows.
+            var outer = new List<SectionReport>();
+            for (var r = ParentReport; r != null && r != this && !outer.Contains(r); r = r.ParentReport) outer.Add(r);
+            var kept = outer.Select(r => r.CurrentPage).ToList();
+            try { Execute(); }
+            finally { for (int i = 0; i < outer.Count; i++) outer[i].CurrentPage = kept[i]; }
             height = y;
             subMode = false;
             return subPage;
@@ -84,7 +90,7 @@ namespace GrapeCity.ActiveReports
 
         /// <summary>The sections a subreport run laid, in order: where each starts, its height, its drawing
         /// operations and whether it asks for a new page after it (the parent breaks its page there).</summary>
-        internal class SubRow { public float Top, Height; public int OpStart, OpEnd; public bool BreakAfter; }
+        internal class SubRow { public float Top, Height; public int OpStart, OpEnd, TextStart, TextEnd; public bool BreakAfter; }
         internal readonly List<SubRow> SubRows = new List<SubRow>();
 
         private T Find<T>() where T : Section { return Sections.OfType<T>().FirstOrDefault(); }
@@ -310,14 +316,14 @@ namespace GrapeCity.ActiveReports
                 x += column * ((PrintWidth - d.ColumnSpacing * (d.ColumnCount - 1)) / d.ColumnCount + d.ColumnSpacing);
                 if (column > 0) y = columnY - s.LaidHeight;
             }
-            if (subMode) SubRows.Add(new SubRow { Top = y, Height = s.LaidHeight, OpStart = page.Ops.Count });
+            if (subMode) SubRows.Add(new SubRow { Top = y, Height = s.LaidHeight, OpStart = page.Ops.Count, TextStart = page.Texts.Count });
             if (page != null)
             {
                 s.Paint(page, x, y, this);
                 var gh = s as GroupHeader;
                 if (gh != null && !string.IsNullOrEmpty(gh.Bookmark)) page.Bookmarks.Add(new Bookmark(gh.Bookmark));
             }
-            if (subMode) SubRows[SubRows.Count - 1].OpEnd = page.Ops.Count;
+            if (subMode) { SubRows[SubRows.Count - 1].OpEnd = page.Ops.Count; SubRows[SubRows.Count - 1].TextEnd = page.Texts.Count; }
             y += s.LaidHeight;
             if (d != null && d.ColumnCount > 1) { column = (column + 1) % d.ColumnCount; columnY = y; }
             printedOnPage = true;
@@ -327,7 +333,13 @@ namespace GrapeCity.ActiveReports
 
         private void StartPage()
         {
-            if (subMode) { y = 0; left = 0; bodyBottom = float.MaxValue; return; }
+            if (subMode)
+            {
+                y = 0; left = 0; bodyBottom = float.MaxValue; CurrentPage = subPage;
+                var seen = new HashSet<SectionReport>();
+                for (var r = ParentReport; r != null && r != this && seen.Add(r); r = r.ParentReport) r.CurrentPage = subPage;
+                return;
+            }
             PageNumber++;
             Page page;
             // Pages the report made itself (ReportStart) are used in order before new ones are added.
@@ -412,7 +424,13 @@ namespace GrapeCity.ActiveReports
             else if (row != null)
             {
                 foreach (var p in row.GetType().GetProperties())
-                    if (p.GetIndexParameters().Length == 0) Fields.Add(p.Name).Value = p.GetValue(row, null);
+                    if (p.GetIndexParameters().Length == 0)
+                    {
+                        // A property that fails to read (one the report binds to no control) leaves its field empty.
+                        object v;
+                        try { v = p.GetValue(row, null); } catch (System.Reflection.TargetInvocationException) { v = null; }
+                        Fields.Add(p.Name).Value = v;
+                    }
                 foreach (var f in row.GetType().GetFields()) Fields.Add(f.Name).Value = f.GetValue(row);
             }
         }
