@@ -60,4 +60,43 @@ Partial Public Class DataLayerTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub MonitoringPreview_MarksOnlyTheOptionTheRowPicks()
+        Dim row As New cデータ_モニタリング_サービス評価行 With {.サービス評価項目 = "訪問介護", .実施状況 = "計画通り", .満足度_本人 = "2", .満足度_家族 = ""}
+        Dim rpt As New rpt_sサービス実施状況({row})
+        rpt.Run()
+        Assert.Equal(2, DrawnTexts(rpt).Where(Function(t) t = "○").Count())
+    End Sub
+
+    <Fact>
+    Public Sub ConsentBox_TextThatDoesNotGrowStaysInItsBox()
+        ' Two lines in a box one line and a half high: the second stays out, the band below stays blank.
+        Dim rpt As New rpt_s居宅サービス居閏_同意欄_同意("上記の内容について交付及び説明を受け同意いたします。")
+        rpt.Run()
+        Dim toBitmap = GetType(Document.Section.Page).GetMethod("ToBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using bmp = DirectCast(toBitmap.Invoke(rpt.Document.Pages(0), New Object() {100.0F}), Bitmap)
+            Dim top = CInt((rpt.PageSettings.Margins.Top + 0.4) * 100), left = CInt(rpt.PageSettings.Margins.Left * 100)
+            For y = top To top + 30
+                For x = left To left + 320
+                    Assert.True(bmp.GetPixel(x, y).GetBrightness() > 0.5, $"ink at {x},{y}")
+                Next
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CellPreviewAmount_StaysOnOneLineAtThePdfResolution()
+        ' 002's lists draw amounts as labels sized to their text; the PDF draws pages at 200 dpi.
+        Dim rpt As New BelriTix.rpt印刷プレビュー変換(Drawing.Printing.PaperKind.A4, False)
+        rpt.draw文字列(100, 100, "¥1,105")
+        rpt.Run()
+        Dim toBitmap = GetType(Document.Section.Page).GetMethod("ToBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using bmp = DirectCast(toBitmap.Invoke(rpt.Document.Pages(0), New Object() {200.0F}), Bitmap)
+            Dim ink = Function(y As Integer) Enumerable.Range(0, 400).Any(Function(x) bmp.GetPixel(x, y).GetBrightness() < 0.5)
+            Dim top = Enumerable.Range(0, 400).First(ink)
+            ' A 9-point line is under 0.2 inch: nothing from there to where a second line would end.
+            Assert.False(Enumerable.Range(top + 40, 40).Any(ink))
+        End Using
+    End Sub
+
 End Class
