@@ -1,4 +1,4 @@
-' Base of the plan and record reports written in their plainest form (rpt訪問介護計画書, rpt訪問介護指示書, rpt訪問介護評価書, rpt利用者状況記録, rptH27…, rpt計画書_課題整理総括表, rptレポート一覧 and the sub-reports): a title band and one heading/content row per item, laid out when the report starts from the rows the subclass gives.
+' Base of the plan and record reports written in their plainest form (rpt訪問介護計画書, rpt訪問介護指示書, rpt訪問介護評価書, rpt利用者状況記録, rptH27…, rpt計画書_課題整理総括表, rptレポート一覧): a title band (and a line under it) on every page, then one heading/content row per item the subclass gives, each its own Detail, so that the rows flow over pages.
 
 Public MustInherit Class rpt簡易帳票
     Inherits GrapeCity.ActiveReports.SectionReport
@@ -10,11 +10,23 @@ Public MustInherit Class rpt簡易帳票
     Protected WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
     Protected WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
     Protected WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Private ReadOnly txt見出し As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private ReadOnly txt内容 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private ReadOnly txt全幅 As GrapeCity.ActiveReports.SectionReportModel.TextBox
 
     Public Sub New()
-        PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader() With {.Name = "PageHeader", .Height = 0.5!}
-        Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail() With {.Name = "Detail", .Height = 0.1!, .CanGrow = True}
+        PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader() With {.Name = "PageHeader", .Height = 0.75!}
+        Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail() With {.Name = "Detail", .Height = 行高, .CanGrow = True}
         PageFooter = New GrapeCity.ActiveReports.SectionReportModel.PageFooter() With {.Name = "PageFooter", .Height = 0.3!}
+        txt見出し = New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt見出し", .DataField = "見出し", .Left = 0, .Top = 0, .Width = 見出し幅, .Height = 行高,
+                                                        .Style = "font-size: 9pt; font-weight: bold; font-family: ＭＳ ゴシック; background-color: #D4D4D4"}
+        txt内容 = New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt内容", .DataField = "内容", .Left = 見出し幅, .Top = 0, .Width = 幅 - 見出し幅, .Height = 行高, .CanGrow = True,
+                                                        .Style = "font-size: 9pt; font-family: ＭＳ ゴシック"}
+        txt全幅 = New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt全幅", .DataField = "内容", .Left = 0, .Top = 0, .Width = 幅, .Height = 行高, .CanGrow = True,
+                                                        .Style = "font-size: 9pt; font-weight: bold; font-family: ＭＳ ゴシック"}
+        Detail.Controls.AddRange({txt見出し, txt内容, txt全幅})
+        PageFooter.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.ReportInfo() With {.Name = "txtページ", .FormatString = "{PageNumber} / {PageCount}", .Left = 幅 - 1.2!, .Top = 0.05!, .Width = 1.2!, .Height = 0.2!,
+                                                        .Style = "font-size: 9pt; text-align: right; font-family: ＭＳ ゴシック"})
         Me.Sections.Add(PageHeader)
         Me.Sections.Add(Detail)
         Me.Sections.Add(PageFooter)
@@ -24,34 +36,100 @@ Public MustInherit Class rpt簡易帳票
     ''' <summary> The title printed at the top of every page ("" prints none). </summary>
     Protected MustOverride ReadOnly Property 帳票タイトル As String
 
+    ''' <summary> A line printed under the title on every page (whom and when the sheet is for); "" prints none. </summary>
+    Protected Overridable ReadOnly Property 帳票副題 As String
+        Get
+            Return ""
+        End Get
+    End Property
+
     ''' <summary> The rows of the report: heading and content; a Nothing heading spans the full width. </summary>
     Protected MustOverride Function Get行() As List(Of String())
 
     Private Sub rpt簡易帳票_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Dim title As String = 帳票タイトル
-        If Not String.IsNullOrEmpty(title) Then
+        If Not String.IsNullOrEmpty(title) AndAlso PageHeader.Controls("txtタイトル") Is Nothing Then
             PageHeader.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txtタイトル", .Text = title, .Left = 0, .Top = 0.05!, .Width = 幅, .Height = 0.35!,
                                                         .Style = "font-size: 14pt; text-align: center; font-family: ＭＳ ゴシック"})
         End If
-        Dim top As Single = 0
-        Dim i As Integer = 0
+        Dim 副題 As String = 帳票副題
+        If Not String.IsNullOrEmpty(副題) AndAlso PageHeader.Controls("txt副題") Is Nothing Then
+            PageHeader.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt副題", .Text = 副題, .Left = 0, .Top = 0.45!, .Width = 幅, .Height = 0.25!, .CanGrow = False,
+                                                        .Style = "font-size: 9pt; text-align: right; font-family: ＭＳ ゴシック"})
+        End If
+        ' One record per row: pages break between them.
+        Dim t As New DataTable
+        t.Columns.Add("見出し", GetType(String))
+        t.Columns.Add("内容", GetType(String))
         For Each r As String() In Get行()
             If r Is Nothing Then Continue For
-            Dim 見出し As String = If(r.Length > 0, r(0), Nothing)
-            Dim 内容 As String = If(r.Length > 1, r(1), "")
-            If 見出し Is Nothing Then
-                Detail.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt内容" & i, .Text = If(内容, ""), .Left = 0, .Top = top, .Width = 幅, .Height = 行高, .CanGrow = True,
-                                                        .Style = "font-size: 9pt; font-family: ＭＳ ゴシック"})
-            Else
-                Detail.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt見出し" & i, .Text = 見出し, .Left = 0, .Top = top, .Width = 見出し幅, .Height = 行高,
-                                                        .Style = "font-size: 9pt; font-weight: bold; font-family: ＭＳ ゴシック; background-color: #D4D4D4"})
-                Detail.Controls.Add(New GrapeCity.ActiveReports.SectionReportModel.TextBox() With {.Name = "txt内容" & i, .Text = If(内容, ""), .Left = 見出し幅, .Top = top, .Width = 幅 - 見出し幅, .Height = 行高, .CanGrow = True,
-                                                        .Style = "font-size: 9pt; font-family: ＭＳ ゴシック"})
-            End If
-            top += 行高
-            i += 1
+            t.Rows.Add(If(r.Length > 0 AndAlso r(0) IsNot Nothing, CObj(r(0)), DBNull.Value), If(r.Length > 1, If(r(1), ""), ""))
         Next
+        Me.DataSource = t
     End Sub
+
+    Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
+        Dim 全幅 As Boolean = IsDBNull(Fields("見出し").Value) OrElse Fields("見出し").Value Is Nothing
+        txt全幅.Visible = 全幅
+        txt見出し.Visible = Not 全幅
+        txt内容.Visible = Not 全幅
+    End Sub
+
+    Private Sub Detail_BeforePrint(sender As Object, e As EventArgs) Handles Detail.BeforePrint
+        ' The heading's shading runs down beside its grown content.
+        txt見出し.Height = Math.Max(行高, txt内容.Height)
+    End Sub
+
+    ''' <summary> A sheet's title data as the line under its title: the user, the sheet's number, date and author. </summary>
+    Protected Shared Function Get副題(ByVal t As cデータ_Title訪問介護_印刷) As String
+        If t Is Nothing Then Return ""
+        Return String.Join("　", {t.タイトル利用者, t.作成No, If(String.IsNullOrEmpty(t.作成年月日), "", "作成日 " & t.作成年月日),
+                                 If(String.IsNullOrEmpty(t.作成者), "", "作成者 " & t.作成者)}.Where(Function(x) Not String.IsNullOrEmpty(x)))
+    End Function
+
+    ''' <summary> The user's basic information under its own heading: each filled text field, by its name. </summary>
+    Protected Shared Function Get基本情報行(ByVal o As cデータ_サービス計画_基本情報_印刷) As List(Of String())
+        Dim r As New List(Of String())
+        If o Is Nothing Then Return r
+        r.Add(New String() {Nothing, "■基本情報"})
+        For Each f As System.Reflection.FieldInfo In o.GetType().GetFields(System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.Instance)
+            If f.FieldType IsNot GetType(String) Then Continue For
+            Dim v As String = CStr(f.GetValue(o))
+            If Not String.IsNullOrEmpty(v) Then r.Add(New String() {f.Name.Replace("_", "・"), v})
+        Next
+        Return r
+    End Function
+
+    ''' <summary> A visiting-care plan's goals: each long-term goal and its short-term goals, with their periods. </summary>
+    Protected Shared Function Get援助目標行(ByVal goals As List(Of cデータ_訪問介護計画書_援助目標01_長期目標)) As List(Of String())
+        Dim r As New List(Of String())
+        r.Add(New String() {Nothing, "■援助目標"})
+        If goals Is Nothing Then Return r
+        For Each g In goals
+            r.Add(New String() {"長期目標", g.長期目標 & If(String.IsNullOrEmpty(g.長期目標_期間), "", vbCrLf & "（" & g.長期目標_期間 & "）")})
+            For Each st In g.短期目標List
+                r.Add(New String() {"　短期目標", st.短期目標 & If(String.IsNullOrEmpty(st.短期目標_期間), "", vbCrLf & "（" & st.短期目標_期間 & "）")})
+            Next
+        Next
+        Return r
+    End Function
+
+    ''' <summary> A visiting-care plan's services: each service's type and name, days and time, helper, notes and contents. </summary>
+    Protected Shared Function Get援助内容行(ByVal services As List(Of cデータ_訪問介護計画書_援助内容01_サービス区分)) As List(Of String())
+        Dim r As New List(Of String())
+        r.Add(New String() {Nothing, "■援助内容"})
+        If services Is Nothing Then Return r
+        For Each s In services
+            r.Add(New String() {"サービス区分", String.Join("　", {s.サービス区分, s.サービス名称}.Where(Function(x) Not String.IsNullOrEmpty(x)))})
+            r.Add(New String() {"　派遣曜日・時間", String.Join("　", {s.派遣曜日, s.サービス提供時間}.Where(Function(x) Not String.IsNullOrEmpty(x)))})
+            If Not String.IsNullOrEmpty(s.訪問予定ヘルパー) Then r.Add(New String() {"　訪問予定ヘルパー", s.訪問予定ヘルパー})
+            For Each c In s.サービス内容List
+                r.Add(New String() {"　サービス内容", c.サービス内容 & If(String.IsNullOrEmpty(c.所要時間), "", "（" & c.所要時間 & "）")})
+            Next
+            If Not String.IsNullOrEmpty(s.留意事項) Then r.Add(New String() {"　留意事項", s.留意事項})
+        Next
+        Return r
+    End Function
 
     ''' <summary> The public string, number, date and Boolean fields of an object as rows (for list items). </summary>
     Protected Shared Function Get項目行(ByVal o As Object) As List(Of String())
