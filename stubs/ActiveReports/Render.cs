@@ -2,6 +2,7 @@
 // (Graphics in inches) and substitutes an installed CJK family for the Windows fonts the reports name.
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Drawing.Text;
@@ -110,27 +111,49 @@ namespace GrapeCity.ActiveReports
             using (var f = Scaled(font, t.S, g.PageUnit))
             using (var b = new SolidBrush(fore))
             {
-                // Glyph widths differ a little between the measuring and the drawing resolution: a line that
-                // was measured to fit is not wrapped for a few percent.
-                if (wrap != WrapMode.NoWrap && !vertical && text.IndexOf('\n') < 0)
+                // Glyph widths differ a little between the measuring and the drawing resolution: lines that
+                // were measured to fit are not wrapped for a few percent.
+                if (wrap != WrapMode.NoWrap && !vertical)
                 {
-                    float w;
-                    // Printer surfaces measure in their own scale: there the layout measure decides.
-                    if (g.PageUnit == GraphicsUnit.Point) w = Measure(text, font, 0f).Width * t.S;
-                    else using (var one = Format(align, valign, false, WrapMode.NoWrap)) w = g.MeasureString(text, f, new PointF(0, 0), one).Width;
+                    float w = 0f;
+                    foreach (var line in text.Split('\n'))
+                    {
+                        var l = line.TrimEnd('\r');
+                        // Printer surfaces measure in their own scale: there the layout measure decides.
+                        if (g.PageUnit == GraphicsUnit.Point) w = Math.Max(w, Measure(l, font, 0f).Width * t.S);
+                        else using (var one = Format(align, valign, false, WrapMode.NoWrap)) w = Math.Max(w, g.MeasureString(l, f, new PointF(0, 0), one).Width);
+                    }
                     if (w <= r.Width * 1.12f + 1f) wrap = WrapMode.NoWrap;
                 }
                 var sf = Format(align, valign, vertical, wrap);
                 if (clip && !vertical)
                 {
-                    // Clipped by whole lines (libgdiplus drops clip-regioned text on printer surfaces): the lines
-                    // that fit in the box, at least the first.
-                    float line = g.MeasureString("あ", f, new PointF(0, 0), sf).Height;
-                    int chars, lines;
-                    sf.FormatFlags |= StringFormatFlags.LineLimit;
-                    g.MeasureString(text, f, new SizeF(wrap == WrapMode.NoWrap ? 100000f : r.Width, Math.Max(r.Height, line) + 0.5f), sf, out chars, out lines);
-                    sf.FormatFlags &= ~StringFormatFlags.LineLimit;
-                    if (chars > 0 && chars < text.Length) text = text.Substring(0, chars).TrimEnd('\r', '\n');
+                    // Kept to the box (libgdiplus drops clip-regioned text on printer surfaces). Lines are laid at the
+                    // pitch of the reports' fonts (one em) where the CJK family's taller lines would not fit: as many
+                    // lines as fit at that pitch, at least the first; the rest is left out.
+                    float line = g.MeasureString("あ", f, new PointF(0, 0), sf).Height, em = f.Size;
+                    if (wrap == WrapMode.NoWrap)
+                    {
+                        var lines = text.Split('\n').Select(l => l.TrimEnd('\r')).ToList();
+                        if (lines.Count * line > r.Height + 0.5f)
+                        {
+                            int keep = Math.Max(1, Math.Min(lines.Count, (int)Math.Floor((r.Height + 0.5f) / em)));
+                            float pitch = keep > 1 ? Math.Min(line, Math.Max(em, (r.Height - line) / (keep - 1))) : line;
+                            float block = pitch * (keep - 1) + line;
+                            float y0 = valign == VerticalTextAlignment.Middle ? r.Y + (r.Height - block) / 2 : valign == VerticalTextAlignment.Bottom ? r.Bottom - block : r.Y;
+                            sf.LineAlignment = StringAlignment.Near;
+                            for (int i = 0; i < keep; i++) g.DrawString(lines[i], f, b, new RectangleF(r.X, y0 + i * pitch, r.Width, line), sf);
+                            return;
+                        }
+                    }
+                    else
+                    {
+                        int chars, filled;
+                        sf.FormatFlags |= StringFormatFlags.LineLimit;
+                        g.MeasureString(text, f, new SizeF(r.Width, Math.Max(r.Height, line) + 0.5f), sf, out chars, out filled);
+                        sf.FormatFlags &= ~StringFormatFlags.LineLimit;
+                        if (chars > 0 && chars < text.Length) text = text.Substring(0, chars).TrimEnd('\r', '\n');
+                    }
                 }
                 // Not clipped: libgdiplus drops clipped text on printer surfaces; the layout rectangle bounds it.
                 g.DrawString(text, f, b, r, sf);
