@@ -76,8 +76,10 @@ Public MustInherit Class rpt簡易帳票
     End Sub
 
     Private Sub Detail_BeforePrint(sender As Object, e As EventArgs) Handles Detail.BeforePrint
-        ' The heading's shading runs down beside its grown content.
-        txt見出し.Height = Math.Max(行高, txt内容.Height)
+        ' Heading and content take the taller one's height: the heading's shading runs down beside its content.
+        Dim h As Single = Math.Max(txt見出し.Height, txt内容.Height)
+        txt見出し.Height = h
+        txt内容.Height = h
     End Sub
 
     ''' <summary> A sheet's title data as the line under its title: the user, the sheet's number, date and author. </summary>
