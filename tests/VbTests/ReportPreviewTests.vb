@@ -1,0 +1,119 @@
+Imports FCLib
+Imports FirstCareV5
+Imports GrapeCity.ActiveReports
+
+''' <summary>
+''' Issue 38/40 report previews (h56), on DataLayerTests' database: 計画書2 and the evaluation sheet lay out each goal
+''' with its services; a monitoring row marks the option its value picks; a text box that does not grow keeps to it.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    ''' <summary> The texts a run drew on its pages (as the preview's search finds them). </summary>
+    Private Shared Function DrawnTexts(rpt As SectionReport) As List(Of String)
+        Dim f = GetType(Document.Section.Page).GetField("Texts", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return rpt.Document.Pages.SelectMany(Function(p) DirectCast(f.GetValue(p), List(Of String))).ToList()
+    End Function
+
+    ''' <summary> One need with two long-term goals, each with a short-term goal, a support content and a service. </summary>
+    Private Shared Function PlanWithTwoGoals() As cデータ_計画書_計画書1
+        Dim plan As New cデータ_計画書_計画書1
+        Dim need = cデータ_計画書2_詳細01_課題.CreateWithDescendants(1, "U1")
+        need.課題 = "歩行が不安定"
+        need.AddNewChildWithDescendants()
+        For i = 1 To 2
+            Dim goal = need.長期目標List(i - 1)
+            goal.長期目標 = "長期目標" & i
+            Dim st = goal.短期目標List(0)
+            st.短期目標 = "短期目標" & i
+            st.援助内容List(0).サービス内容 = "サービス内容" & i
+            st.援助内容List(0).サービス種別List(0).サービス種別 = "訪問介護" & i
+            st.援助内容List(0).サービス種別List(0).頻度 = "週" & i & "回"
+        Next
+        plan.計画書2_課題List = New List(Of cデータ_計画書2_詳細01_課題) From {need}
+        Return plan
+    End Function
+
+    <Fact>
+    Public Sub Plan2Preview_LaysOutEachGoalWithItsShortTermGoalAndServices()
+        Dim rpt As New rpt居宅サービス計画書2(PlanWithTwoGoals())
+        rpt.Run()
+        Dim texts = DrawnTexts(rpt)
+        For Each t In {"長期目標1", "長期目標2", "短期目標2", "サービス内容2", "訪問介護2", "週2回"}
+            Assert.Contains(t, texts)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub EvaluationPreview_LaysOutEachServiceWithItsResult()
+        Dim plan = PlanWithTwoGoals()
+        Dim sheet As New cデータ_計画書_評価表
+        For Each svc In plan.計画書2_課題List.SelectMany(Function(d) d.長期目標List).SelectMany(Function(d) d.短期目標List).SelectMany(Function(d) d.援助内容List).SelectMany(Function(d) d.サービス種別List)
+            sheet.詳細List.Add(New cデータ_計画書_評価表_詳細 With {.FK_計画_基準 = svc.FK_計画_基準, .課題_詳細番号 = svc.課題_詳細番号, .長期目標_詳細番号 = svc.長期目標_詳細番号,
+                               .短期目標_詳細番号 = svc.短期目標_詳細番号, .援助内容_詳細番号 = svc.援助内容_詳細番号, .サービス種別_詳細番号 = svc.サービス種別_詳細番号, .結果 = "○", .コメント = svc.サービス種別 & "の評価"})
+        Next
+        plan.Include評価表詳細(sheet)
+        Dim rpt As New rpt計画書_評価表(plan, sheet)
+        rpt.Run()
+        Dim texts = DrawnTexts(rpt)
+        For Each t In {"短期目標2", "サービス内容2", "訪問介護2", "訪問介護2の評価"}
+            Assert.Contains(t, texts)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MonitoringPreview_MarksOnlyTheOptionTheRowPicks()
+        Dim row As New cデータ_モニタリング_サービス評価行 With {.サービス評価項目 = "訪問介護", .実施状況 = "計画通り", .満足度_本人 = "2", .満足度_家族 = ""}
+        Dim rpt As New rpt_sサービス実施状況({row})
+        rpt.Run()
+        Assert.Equal(2, DrawnTexts(rpt).Where(Function(t) t = "○").Count())
+    End Sub
+
+    <Fact>
+    Public Sub ConsentBox_TextThatDoesNotGrowStaysInItsBox()
+        ' Two lines in a box one line and a half high: the second stays out, the band below stays blank.
+        Dim rpt As New rpt_s居宅サービス居閏_同意欄_同意("上記の内容について交付及び説明を受け同意いたします。")
+        rpt.Run()
+        Dim toBitmap = GetType(Document.Section.Page).GetMethod("ToBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using bmp = DirectCast(toBitmap.Invoke(rpt.Document.Pages(0), New Object() {100.0F}), Bitmap)
+            Dim top = CInt((rpt.PageSettings.Margins.Top + 0.4) * 100), left = CInt(rpt.PageSettings.Margins.Left * 100)
+            For y = top To top + 30
+                For x = left To left + 320
+                    Assert.True(bmp.GetPixel(x, y).GetBrightness() > 0.5, $"ink at {x},{y}")
+                Next
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CellPreviewAmount_StaysOnOneLineAtThePdfResolution()
+        ' 002's lists draw amounts as labels sized to their text; the PDF draws pages at 200 dpi.
+        Dim rpt As New BelriTix.rpt印刷プレビュー変換(Drawing.Printing.PaperKind.A4, False)
+        rpt.draw文字列(100, 100, "¥1,105")
+        rpt.Run()
+        Dim toBitmap = GetType(Document.Section.Page).GetMethod("ToBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using bmp = DirectCast(toBitmap.Invoke(rpt.Document.Pages(0), New Object() {200.0F}), Bitmap)
+            Dim ink = Function(y As Integer) Enumerable.Range(0, 400).Any(Function(x) bmp.GetPixel(x, y).GetBrightness() < 0.5)
+            Dim top = Enumerable.Range(0, 400).First(ink)
+            ' A 9-point line is under 0.2 inch: nothing from there to where a second line would end.
+            Assert.False(Enumerable.Range(top + 40, 40).Any(ink))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HomeCarePlanPreview_FlowsItsOwnFieldsOverPages()
+        Dim services As New List(Of cデータ_訪問介護計画書_援助内容01_サービス区分)
+        For i = 1 To 30
+            services.Add(New cデータ_訪問介護計画書_援助内容01_サービス区分 With {.サービス区分 = "身体介護", .サービス名称 = "入浴介助" & i, .派遣曜日 = "月", .留意事項 = "留意事項" & i})
+        Next
+        Dim rpt As New rpt訪問介護計画書 With {
+            .印刷データ = New cデータ_訪問介護計画書_印刷 With {.長期目標List = New List(Of cデータ_訪問介護計画書_援助目標01_長期目標), .サービス区分List = services, .特記事項 = "特記", .is特記事項欄出力 = True},
+            .印刷データ_Title = New cデータ_Title訪問介護_印刷("訪問介護計画書", "U1", "01", #4/1/2023#, "職員A", 2)}
+        rpt.Run()
+        Dim texts = DrawnTexts(rpt)
+        Assert.True(rpt.Document.Pages.Count > 1)
+        Assert.Contains("留意事項30", texts)
+        Assert.DoesNotContain("is特記事項欄出力", texts)
+        Assert.True(texts.IndexOf("留意事項30") < texts.IndexOf("特記"))
+    End Sub
+
+End Class
