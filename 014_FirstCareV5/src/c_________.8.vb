@@ -23,6 +23,32 @@ Partial Public Class c日常業務_業務日誌
 
     Private m印刷処理クラス As c印刷_日常業務_業務日誌
 
+    Public Sub New()
+        クライアントForm = New f日常業務_日誌
+
+        AddHandler_Sub()
+        AddHandler クライアントForm.btn日誌参照._MyClick, AddressOf btn日誌参照Click
+        AddHandler クライアントForm.btn日誌作成._MyClick, Sub(sender, e) btn日誌入力Click(sender, e)
+        AddHandler クライアントForm.btnひな型作成._MyClick, AddressOf btnひな型作成Click
+        AddHandler クライアントForm.btn日誌参照._MyClicking, AddressOf btn作成モードClicking
+        AddHandler クライアントForm.btn日誌作成._MyClicking, AddressOf btn作成モードClicking
+        AddHandler クライアントForm.btnひな型作成._MyClicking, AddressOf btn作成モードClicking
+        AddHandler クライアントForm.Date対象年月日._MyTextChanged, AddressOf クライアントForm_Data対象日Changed
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+
+        Dim cItems As List(Of cItemData) = CreateControlList()
+        SetContextMenu(DB_TBL_NAME, cItems, "")
+        mData = New cデータ_日常業務_日誌_基本(cItems, DB_TBL_NAME)
+
+        m対象日上段位置 = クライアントForm.pnl作成状況.Location
+        m対象日下段位置 = New Point(クライアントForm.pnl作成状況.Left, クライアントForm.Pnl行編集.Top)
+        m現在選択ユーザデータ = mCashManager.Get職員情報(PropRes.LoginUserId)
+        m日誌参照時Selected職員Key = m現在選択ユーザデータ.SyokuinCode
+        p閲覧許可MsgFlg = True
+        btn日誌入力Click(Nothing, Nothing, True)
+    End Sub
+
 
     ''' <summary> 印刷中かどうかのフラグ</summary>
     Private IsPrint As Boolean

@@ -114,6 +114,7 @@ Partial Class f日常業務_日誌
         '
         Me.btn日誌参照.Location = New System.Drawing.Point(166, 34)
         Me.btn日誌参照.Name = "btn日誌参照"
+        Me.btn日誌参照._My文字列 = "職員日誌参照"
         Me.btn日誌参照.Size = New System.Drawing.Size(150, 20)
         Me.btn日誌参照.TabIndex = 7
         '
@@ -121,6 +122,7 @@ Partial Class f日常業務_日誌
         '
         Me.btn日誌作成.Location = New System.Drawing.Point(324, 34)
         Me.btn日誌作成.Name = "btn日誌作成"
+        Me.btn日誌作成._My文字列 = "日誌作成"
         Me.btn日誌作成.Size = New System.Drawing.Size(150, 20)
         Me.btn日誌作成.TabIndex = 8
         '
@@ -128,6 +130,7 @@ Partial Class f日常業務_日誌
         '
         Me.btnひな型作成.Location = New System.Drawing.Point(482, 34)
         Me.btnひな型作成.Name = "btnひな型作成"
+        Me.btnひな型作成._My文字列 = "ひな型作成"
         Me.btnひな型作成.Size = New System.Drawing.Size(150, 20)
         Me.btnひな型作成.TabIndex = 9
         '
