@@ -107,7 +107,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         Me.lst問合せ.Location = New System.Drawing.Point(8, 262)
         Me.lst問合せ.Name = "lst問合せ"
-        Me.lst問合せ.Size = New System.Drawing.Size(940, 200)
+        Me.lst問合せ.Size = New System.Drawing.Size(940, 110)
         Me.lst問合せ.TabIndex = 1
         '
         'chk全表示
@@ -120,7 +120,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(8, 468)
+        Me.PictureBox5.Location = New System.Drawing.Point(8, 376)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(940, 24)
         Me.PictureBox5.TabIndex = 3
@@ -507,14 +507,14 @@ Partial Class f施設利用管理_問い合わせ
         Me.Panel1.Controls.Add(Me.lblサービス種類)
         Me.Panel1.Controls.Add(Me.baseサービス種類)
         Me.Panel1.Controls.Add(Me.base居住用_サービス種類)
-        Me.Panel1.Location = New System.Drawing.Point(8, 498)
+        Me.Panel1.Location = New System.Drawing.Point(8, 404)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(940, 170)
+        Me.Panel1.Size = New System.Drawing.Size(940, 150)
         Me.Panel1.TabIndex = 48
         '
         'lblサービス種類
         '
-        Me.lblサービス種類.Location = New System.Drawing.Point(8, 16)
+        Me.lblサービス種類.Location = New System.Drawing.Point(8, 4)
         Me.lblサービス種類.Name = "lblサービス種類"
         Me.lblサービス種類.Size = New System.Drawing.Size(150, 20)
         Me.lblサービス種類.TabIndex = 49
@@ -539,17 +539,17 @@ Partial Class f施設利用管理_問い合わせ
         Me.baseサービス種類.Controls.Add(Me.chk種類_71)
         Me.baseサービス種類.Controls.Add(Me.chk種類_72)
         Me.baseサービス種類.Controls.Add(Me.chk種類_73)
-        Me.baseサービス種類.Location = New System.Drawing.Point(166, 16)
+        Me.baseサービス種類.Location = New System.Drawing.Point(166, 4)
         Me.baseサービス種類.Name = "baseサービス種類"
-        Me.baseサービス種類.Size = New System.Drawing.Size(640, 150)
+        Me.baseサービス種類.Size = New System.Drawing.Size(640, 145)
         Me.baseサービス種類.TabIndex = 50
         '
         'base居住用_サービス種類
         '
         Me.base居住用_サービス種類.Controls.Add(Me.cmb苦情対象サービス種類)
-        Me.base居住用_サービス種類.Location = New System.Drawing.Point(324, 16)
+        Me.base居住用_サービス種類.Location = New System.Drawing.Point(324, 4)
         Me.base居住用_サービス種類.Name = "base居住用_サービス種類"
-        Me.base居住用_サービス種類.Size = New System.Drawing.Size(640, 150)
+        Me.base居住用_サービス種類.Size = New System.Drawing.Size(600, 145)
         Me.base居住用_サービス種類.TabIndex = 51
         '
         'chk種類_11
@@ -716,9 +716,9 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt問合せ_内容
         '
-        Me.txt問合せ_内容.Location = New System.Drawing.Point(8, 674)
+        Me.txt問合せ_内容.Location = New System.Drawing.Point(8, 558)
         Me.txt問合せ_内容.Name = "txt問合せ_内容"
-        Me.txt問合せ_内容.Size = New System.Drawing.Size(940, 120)
+        Me.txt問合せ_内容.Size = New System.Drawing.Size(940, 76)
         Me.txt問合せ_内容.TabIndex = 70
         Me.txt問合せ_内容.Multiline = True
         Me.txt問合せ_内容.ImeMode = System.Windows.Forms.ImeMode.On
