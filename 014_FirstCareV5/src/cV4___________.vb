@@ -43,8 +43,8 @@ Public MustInherit Class cV4_吹き出し_予約_共通
         Dim path = make吹き出し輪郭(0, 0, frm.Width, frm.Height)
         Dim rg As New Region(path)
         frm.Region = rg
+        ' Only the path: the form keeps the region it was given (Mono clips each paint to it).
         path.Dispose()
-        rg.Dispose()
     End Sub
 
     ''' <summary>
