@@ -449,15 +449,13 @@ Public Class c利用者_お薬手帳
         '------------------------------------------
         Return True
     End Function
-    Public Async Sub お薬手帳起動(ByVal clickText As String, Optional ByVal pk_riyosya As String = "")
-    End Sub
 
 
     Private Sub btnお薬情報ダウンロード_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        お薬手帳起動("お薬情報ダウンロード")
+        お薬情報CellClickAsync("お薬情報ダウンロード", "")
     End Sub
     Private Sub btn薬局登録_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        お薬手帳起動("薬局登録")
+        お薬情報CellClickAsync("薬局登録", "")
     End Sub
     Private Sub dgv利用者一覧_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
 
@@ -475,7 +473,7 @@ Public Class c利用者_お薬手帳
         If クライアントForm.dgv利用者一覧.Item(0, e.RowIndex).Value IsNot Nothing Then
             pharmacy = クライアントForm.dgv利用者一覧.Item(0, e.RowIndex).Value.ToString
         End If
-        お薬手帳起動(userId, pharmacy)
+        お薬情報CellClickAsync(userId, pharmacy)
     End Sub
 
     Private filter性別 As String
