@@ -107,7 +107,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         Me.lst問合せ.Location = New System.Drawing.Point(8, 262)
         Me.lst問合せ.Name = "lst問合せ"
-        Me.lst問合せ.Size = New System.Drawing.Size(940, 110)
+        Me.lst問合せ.Size = New System.Drawing.Size(940, 80)
         Me.lst問合せ.TabIndex = 1
         '
         'chk全表示
@@ -120,7 +120,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(8, 376)
+        Me.PictureBox5.Location = New System.Drawing.Point(8, 346)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(940, 24)
         Me.PictureBox5.TabIndex = 3
@@ -507,7 +507,7 @@ Partial Class f施設利用管理_問い合わせ
         Me.Panel1.Controls.Add(Me.lblサービス種類)
         Me.Panel1.Controls.Add(Me.baseサービス種類)
         Me.Panel1.Controls.Add(Me.base居住用_サービス種類)
-        Me.Panel1.Location = New System.Drawing.Point(8, 404)
+        Me.Panel1.Location = New System.Drawing.Point(8, 374)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(940, 150)
         Me.Panel1.TabIndex = 48
@@ -716,9 +716,9 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt問合せ_内容
         '
-        Me.txt問合せ_内容.Location = New System.Drawing.Point(8, 558)
+        Me.txt問合せ_内容.Location = New System.Drawing.Point(8, 528)
         Me.txt問合せ_内容.Name = "txt問合せ_内容"
-        Me.txt問合せ_内容.Size = New System.Drawing.Size(940, 76)
+        Me.txt問合せ_内容.Size = New System.Drawing.Size(940, 72)
         Me.txt問合せ_内容.TabIndex = 70
         Me.txt問合せ_内容.Multiline = True
         Me.txt問合せ_内容.ImeMode = System.Windows.Forms.ImeMode.On
