@@ -1134,7 +1134,8 @@ Namespace en
             吹き出し_OK = 18
             吹き出し_削除 = 19
             閉じる_新規 = 20
-            保存 = 21
+            ' The 空床管理 screen saves a room reservation on 保存, which its balloon's OK sets.
+            保存 = [OK]
             追加 = 22
             [Print] = 23
             ok_プレビュー = 0
