@@ -1090,7 +1090,8 @@ Namespace en
             指定なし = 8
             単男性 = 9
             単女性 = 10
-            _未定義 = 11
+            ' 空床管理's (指定なし) sets _未定義 and its view shows every bed for 未設定: one value.
+            _未定義 = 17
             男性のみ = 12
             女性のみ = 13
             男女共用 = 14
