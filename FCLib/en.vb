@@ -1096,7 +1096,8 @@ Namespace en
             指定なし = 8
             単男性 = 9
             単女性 = 10
-            _未定義 = 11
+            ' 空床管理's (指定なし) sets _未定義 and its view shows every bed for 未設定: one value.
+            _未定義 = 17
             男性のみ = 12
             女性のみ = 13
             男女共用 = 14
@@ -1140,7 +1141,8 @@ Namespace en
             吹き出し_OK = 18
             吹き出し_削除 = 19
             閉じる_新規 = 20
-            保存 = 21
+            ' The 空床管理 screen saves a room reservation on 保存, which its balloon's OK sets.
+            保存 = [OK]
             追加 = 22
             [Print] = 23
             ok_プレビュー = 0
