@@ -45,7 +45,8 @@ End Class
 ''' through I印刷_計画書系_基本.DoPrint (or DoPrint) it makes the dialog (Create印刷Dialog), lets the
 ''' subclass preset it (Init印刷Dialog, InvokeLoad時Controlセット, then Loaded印刷ダイアログ for the
 ''' caller) and shows it over the parent form. OK reads the dialog back (InvokeDlg印刷Screen2Field)
-''' and prints through DoPrint; Cancel prints nothing.
+''' and prints through DoPrint; Cancel prints nothing. The dialog is also made when the printer is
+''' made, so a printer whose own DoPrint its caller calls directly reads the dialog's presets.
 ''' </summary>
 Public MustInherit Class Abstract印刷_ダイアログ
     Inherits Abstract印刷
@@ -58,6 +59,7 @@ Public MustInherit Class Abstract印刷_ダイアログ
 
     Public Sub New(ByVal ParentFom As Form)
         mParentForm = ParentFom
+        Create印刷Dialog()
     End Sub
 
     Protected MustOverride ReadOnly Property Dlg印刷() As AbstractDlg印刷_ダイアログ

@@ -30,6 +30,8 @@ Imports FCLib.Crypt
 
     Public Sub New(ByVal ParentFom As System.Windows.Forms.Form)
       MyBase.New(ParentFom)
+      ' The office a printer called without its dialog prints is the one the dialog would preset.
+      InvokeLoad時Controlセット()
     End Sub
 
     Protected Overrides Sub InvokeLoad時Controlセット()

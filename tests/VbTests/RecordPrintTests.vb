@@ -1,0 +1,35 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' 日常業務's record prints (issue 40): the レポート list's 発行, called as its button calls it, without its dialog shown.
+''' </summary>
+Public Class RecordPrintTests
+
+    Shared Sub New()
+        PropRes.SQL_DbName = "TEST_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        fc._AdoObj_CloseAll()
+        Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
+        mSchema.UpdateSqlSchema(New Global.System.Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版"), Nothing, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub Report_IssuesItsRecordsWithoutItsDialogShown()
+        Dim record As New cデータ_ケア記録用_経過記録 With {.年月日 = New Date(2023, 4, 3), .時刻 = New Date(2023, 4, 3, 9, 30, 0),
+                                                          .姓名 = "記録 花子", .報告者 = "admin", .分類 = "食事", .支援経過内容 = "朝食を全量摂取"}
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "report_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            ' cレポート一覧's 発行: the printer made with the file name, date form and folder, then DoPrint.
+            Dim printer As New c印刷_日常業務_レポート(Nothing, New List(Of Iデータ_レポート) From {record},
+                                                  New cレポート_データ_検索条件.検索条件, "レポート", cファイル名_共通.en_日付形式.西暦, folder)
+            printer.DoPrint()
+            Assert.Equal(DialogResult.OK, printer.PrintDialogResult)
+            Assert.True(printer.IsOK)
+            Assert.Single(IO.Directory.GetFiles(folder, "レポート*.pdf"))
+        Finally
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+End Class
