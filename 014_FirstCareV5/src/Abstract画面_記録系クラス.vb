@@ -332,7 +332,8 @@ Public MustInherit Class Abstract画面_記録系クラス
     End Sub
 
     ''' <summary>
-    ''' Writes every edited row on the page back into its data and marks that data for saving.
+    ''' Writes every edited row on the page back into its data and marks that data for saving; the row
+    ''' takes the data's key (a new sheet's row was cleared of it), which the print finds its record by.
     ''' </summary>
     Public Sub 行Screen2Data()
         For Each gyo As My記録系_行_基本 In m行コントロール
@@ -341,6 +342,7 @@ Public MustInherit Class Abstract画面_記録系クラス
             If n >= 行データ検索後リスト.Count Then Continue For
             Dim d As c記録系_基本 = 行データ検索後リスト(n)
             Invoke行Screen2Data(d, gyo)
+            gyo._更新キー = d.更新キー
             d.IsUpdate = True
         Next
     End Sub
