@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The page bar of the 居宅療養管理指導 (療養指導) sheet: one button per page in mRun_Brivaria's
-''' order (基本情報 0 … 主治医意見書 8); the current page's button is off.
+''' order (基本情報 0 … 主治医意見書 8), in its group box; the current page's button is off. The eight after
+''' 基本情報 are narrower, in a smaller type, so that all nine fit the sheet's width.
 ''' </summary>
 Public Class My居宅療養管理指導_計画書PageButton
     Inherits Abstract提供サービス計画書ページ切り替えボタン
@@ -15,16 +16,17 @@ Public Class My居宅療養管理指導_計画書PageButton
     Protected Overrides Sub AddButtonList()
         ButtonList.Add(btn基本情報)
         btn利用者状況.Visible = False
-        Dim x As Integer = btn基本情報.Right + 6
+        Dim x As Integer = btn基本情報.Right + 4
         For Each caption As String In PageCaptions
             Dim b As New MyButton
             b.Name = "btn" & caption
             b._My文字列 = caption
-            b.SetBounds(x, btn基本情報.Top, btn基本情報.Width, btn基本情報.Height)
+            b.SetBounds(x, btn基本情報.Top, 100, btn基本情報.Height)
+            b._My文字列フォント = New Font(Font.FontFamily, 8)
             b.TabStop = False
-            Controls.Add(b)
+            GroupBox1.Controls.Add(b)
             ButtonList.Add(b)
-            x = b.Right + 6
+            x = b.Right + 4
         Next
         Me.Width = Math.Max(Me.Width, x)
         Me.TabStop = False

@@ -23,7 +23,7 @@ Public Class My療養管理_医師向け_計画書PageButton
             b.Name = "btn" & PageCaptions(i)
             b._My文字列 = PageCaptions(i)
             b.TabStop = False
-            Controls.Add(b)
+            GroupBox1.Controls.Add(b)
             ButtonList.Add(b)
             If i + 1 < 医師向け先頭ページ Then
                 b.Visible = False

@@ -17,6 +17,9 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.btn削除 = New System.Windows.Forms.Button()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
         Me.My療養管理_医師向け_計画書PageButton1 = New FirstCareV5.My療養管理_医師向け_計画書PageButton()
@@ -231,27 +234,54 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.pnlRadio_移動留意.SuspendLayout()
         Me.SuspendLayout()
         '
+        'btn新規
+        '
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Size = New System.Drawing.Size(60, 24)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.btn新規.UseVisualStyleBackColor = True
+        '
+        'btn保存
+        '
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(60, 24)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.btn保存.UseVisualStyleBackColor = True
+        '
+        'btn削除
+        '
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
+        Me.btn削除.Name = "btn削除"
+        Me.btn削除.Size = New System.Drawing.Size(60, 24)
+        Me.btn削除.Tag = "削除"
+        Me.btn削除.Text = "削除"
+        Me.btn削除.UseVisualStyleBackColor = True
+        '
         'My利用者パネル1
         '
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Name = "cmb計画作成日"
-        Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
+        Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         '
         'My療養管理_医師向け_計画書PageButton1
         '
-        Me.My療養管理_医師向け_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
+        Me.My療養管理_医師向け_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
         Me.My療養管理_医師向け_計画書PageButton1.Name = "My療養管理_医師向け_計画書PageButton1"
-        Me.My療養管理_医師向け_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
+        Me.My療養管理_医師向け_計画書PageButton1.Size = New System.Drawing.Size(940, 42)
         '
         'btn切り替え
         '
-        Me.btn切り替え.Location = New System.Drawing.Point(448, 88)
+        Me.btn切り替え.Location = New System.Drawing.Point(520, 66)
         Me.btn切り替え.Name = "btn切り替え"
         Me.btn切り替え.Size = New System.Drawing.Size(200, 24)
         '
@@ -338,7 +368,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         'gb1
         '
         Me.gb1.Controls.Add(Me.tb1)
-        Me.gb1.Location = New System.Drawing.Point(12, 118)
+        Me.gb1.Location = New System.Drawing.Point(12, 158)
         Me.gb1.Name = "gb1"
         Me.gb1.Size = New System.Drawing.Size(960, 94)
         Me.gb1.Text = "主たる病名"
@@ -346,7 +376,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         'gb3
         '
         Me.gb3.Controls.Add(Me.pnlRadio_寝たきり度)
-        Me.gb3.Location = New System.Drawing.Point(12, 218)
+        Me.gb3.Location = New System.Drawing.Point(12, 258)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 58)
         Me.gb3.Text = "寝たきり度"
@@ -354,7 +384,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         'gb5
         '
         Me.gb5.Controls.Add(Me.pnlRadio_自立度)
-        Me.gb5.Location = New System.Drawing.Point(12, 282)
+        Me.gb5.Location = New System.Drawing.Point(12, 322)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 58)
         Me.gb5.Text = "認知症高齢者の日常生活自立度"
@@ -367,7 +397,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.gb4.Controls.Add(Me.pnlRadio_入浴)
         Me.gb4.Controls.Add(Me.pnlRadio_更衣)
         Me.gb4.Controls.Add(Me.pnlRadio_整容)
-        Me.gb4.Location = New System.Drawing.Point(12, 346)
+        Me.gb4.Location = New System.Drawing.Point(12, 386)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 208)
         Me.gb4.Text = "ADL"
@@ -375,7 +405,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         'gb7
         '
         Me.gb7.Controls.Add(Me.tb7)
-        Me.gb7.Location = New System.Drawing.Point(12, 560)
+        Me.gb7.Location = New System.Drawing.Point(12, 600)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 94)
         Me.gb7.Text = "訪問診療計画"
@@ -383,7 +413,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 660)
+        Me.gb2.Location = New System.Drawing.Point(12, 700)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "服薬留意事項"
@@ -391,7 +421,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         'gb8
         '
         Me.gb8.Controls.Add(Me.tb8)
-        Me.gb8.Location = New System.Drawing.Point(12, 760)
+        Me.gb8.Location = New System.Drawing.Point(12, 800)
         Me.gb8.Name = "gb8"
         Me.gb8.Size = New System.Drawing.Size(960, 94)
         Me.gb8.Text = "変化"
@@ -447,7 +477,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.gb10.Controls.Add(Me.gb10_3)
         Me.gb10.Controls.Add(Me.gb10_4)
         Me.gb10.Controls.Add(Me.gb10_5)
-        Me.gb10.Location = New System.Drawing.Point(12, 860)
+        Me.gb10.Location = New System.Drawing.Point(12, 900)
         Me.gb10.Name = "gb10"
         Me.gb10.Size = New System.Drawing.Size(960, 648)
         Me.gb10.Text = "留意事項"
@@ -467,21 +497,21 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.gb11.Controls.Add(Me.chk訪問診療)
         Me.gb11.Controls.Add(Me.chkその他)
         Me.gb11.Controls.Add(Me.txtその他_内容)
-        Me.gb11.Location = New System.Drawing.Point(12, 1514)
+        Me.gb11.Location = New System.Drawing.Point(12, 1554)
         Me.gb11.Name = "gb11"
         Me.gb11.Size = New System.Drawing.Size(960, 114)
         Me.gb11.Text = "介護サービス"
         '
         'gb12
         '
-        Me.gb12.Location = New System.Drawing.Point(12, 1634)
+        Me.gb12.Location = New System.Drawing.Point(12, 1674)
         Me.gb12.Name = "gb12"
         Me.gb12.Size = New System.Drawing.Size(960, 28)
         Me.gb12.Text = "訪問看護"
         '
         'gb13
         '
-        Me.gb13.Location = New System.Drawing.Point(12, 1668)
+        Me.gb13.Location = New System.Drawing.Point(12, 1708)
         Me.gb13.Name = "gb13"
         Me.gb13.Size = New System.Drawing.Size(960, 28)
         Me.gb13.Text = "介助"
@@ -489,37 +519,37 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         'gb14
         '
         Me.gb14.Controls.Add(Me.tb14)
-        Me.gb14.Location = New System.Drawing.Point(12, 1702)
+        Me.gb14.Location = New System.Drawing.Point(12, 1742)
         Me.gb14.Name = "gb14"
         Me.gb14.Size = New System.Drawing.Size(960, 94)
         Me.gb14.Text = "その他"
         '
         'btn印刷
         '
-        Me.btn印刷.Location = New System.Drawing.Point(12, 1802)
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
         Me.btn印刷.Name = "btn印刷"
-        Me.btn印刷.Size = New System.Drawing.Size(120, 28)
+        Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.UseVisualStyleBackColor = True
         Me.btn印刷.Tag = "印刷"
         '
         'Cmb要介護度
         '
-        Me.Cmb要介護度.Location = New System.Drawing.Point(140, 1802)
+        Me.Cmb要介護度.Location = New System.Drawing.Point(140, 1842)
         Me.Cmb要介護度.Name = "Cmb要介護度"
         Me.Cmb要介護度.Size = New System.Drawing.Size(220, 24)
         Me.Cmb要介護度.Tag = "要介護度,varchar,10"
         '
         'Date有効FROM
         '
-        Me.Date有効FROM.Location = New System.Drawing.Point(368, 1802)
+        Me.Date有効FROM.Location = New System.Drawing.Point(368, 1842)
         Me.Date有効FROM.Name = "Date有効FROM"
         Me.Date有効FROM.Size = New System.Drawing.Size(150, 24)
         Me.Date有効FROM.Tag = "認定有効期間開始,datetime"
         '
         'Date有効TO
         '
-        Me.Date有効TO.Location = New System.Drawing.Point(526, 1802)
+        Me.Date有効TO.Location = New System.Drawing.Point(526, 1842)
         Me.Date有効TO.Name = "Date有効TO"
         Me.Date有効TO.Size = New System.Drawing.Size(150, 24)
         Me.Date有効TO.Tag = "認定有効期間終了,datetime"
@@ -1028,7 +1058,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         '
         'cmb医師名
         '
-        Me.cmb医師名.Location = New System.Drawing.Point(684, 1802)
+        Me.cmb医師名.Location = New System.Drawing.Point(684, 1842)
         Me.cmb医師名.Name = "cmb医師名"
         Me.cmb医師名.Size = New System.Drawing.Size(220, 24)
         Me.cmb医師名.Tag = "医師名,varchar,50"
@@ -1114,7 +1144,7 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.gbその他の項目.Controls.Add(Me.chk_医学的管理_その他)
         Me.gbその他の項目.Controls.Add(Me.lbl_医学的管理_その他_内容)
         Me.gbその他の項目.Controls.Add(Me.txt_医学的管理_その他_内容)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1836)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1876)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 558)
         Me.gbその他の項目.Text = "その他の項目"
@@ -1869,6 +1899,9 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.btn新規)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.My療養管理_医師向け_計画書PageButton1)
         Me.Controls.Add(Me.btn切り替え)
@@ -1925,6 +1958,9 @@ Partial Public Class f居宅療養管理指導計画書_在宅医療計画書
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents My療養管理_医師向け_計画書PageButton1 As FirstCareV5.My療養管理_医師向け_計画書PageButton
     Friend WithEvents btn切り替え As FirstCareV5.MyButton

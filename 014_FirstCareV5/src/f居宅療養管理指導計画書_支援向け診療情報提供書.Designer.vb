@@ -17,6 +17,10 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.btn削除 = New System.Windows.Forms.Button()
+        Me.btn印刷 = New System.Windows.Forms.Button()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
         Me.My療養管理_医師向け_計画書PageButton1 = New FirstCareV5.My療養管理_医師向け_計画書PageButton()
@@ -187,37 +191,73 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.pnlRadio_移動留意.SuspendLayout()
         Me.SuspendLayout()
         '
+        'btn新規
+        '
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Size = New System.Drawing.Size(60, 24)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.btn新規.UseVisualStyleBackColor = True
+        '
+        'btn保存
+        '
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(60, 24)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.btn保存.UseVisualStyleBackColor = True
+        '
+        'btn削除
+        '
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
+        Me.btn削除.Name = "btn削除"
+        Me.btn削除.Size = New System.Drawing.Size(60, 24)
+        Me.btn削除.Tag = "削除"
+        Me.btn削除.Text = "削除"
+        Me.btn削除.UseVisualStyleBackColor = True
+        '
+        'btn印刷
+        '
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(60, 24)
+        Me.btn印刷.Tag = "印刷"
+        Me.btn印刷.Text = "印刷"
+        Me.btn印刷.UseVisualStyleBackColor = True
+        '
         'My利用者パネル1
         '
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Name = "cmb計画作成日"
-        Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
+        Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         '
         'My療養管理_医師向け_計画書PageButton1
         '
-        Me.My療養管理_医師向け_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
+        Me.My療養管理_医師向け_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
         Me.My療養管理_医師向け_計画書PageButton1.Name = "My療養管理_医師向け_計画書PageButton1"
-        Me.My療養管理_医師向け_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
+        Me.My療養管理_医師向け_計画書PageButton1.Size = New System.Drawing.Size(940, 42)
         '
         'btn事業所情報から取得
         '
-        Me.btn事業所情報から取得.Location = New System.Drawing.Point(448, 88)
+        Me.btn事業所情報から取得.Location = New System.Drawing.Point(520, 66)
         Me.btn事業所情報から取得.Name = "btn事業所情報から取得"
-        Me.btn事業所情報から取得.Size = New System.Drawing.Size(120, 28)
+        Me.btn事業所情報から取得.Size = New System.Drawing.Size(120, 24)
         Me.btn事業所情報から取得.Text = "事業所情報から取得"
         Me.btn事業所情報から取得.UseVisualStyleBackColor = True
         '
         'btn計画書から取得
         '
-        Me.btn計画書から取得.Location = New System.Drawing.Point(576, 88)
+        Me.btn計画書から取得.Location = New System.Drawing.Point(648, 66)
         Me.btn計画書から取得.Name = "btn計画書から取得"
-        Me.btn計画書から取得.Size = New System.Drawing.Size(120, 28)
+        Me.btn計画書から取得.Size = New System.Drawing.Size(120, 24)
         Me.btn計画書から取得.Text = "計画書から取得"
         Me.btn計画書から取得.UseVisualStyleBackColor = True
         '
@@ -296,7 +336,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 122)
+        Me.gb2.Location = New System.Drawing.Point(12, 162)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "傷病名"
@@ -304,7 +344,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         'gb3
         '
         Me.gb3.Controls.Add(Me.pnlRadio_寝たきり度)
-        Me.gb3.Location = New System.Drawing.Point(12, 222)
+        Me.gb3.Location = New System.Drawing.Point(12, 262)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 58)
         Me.gb3.Text = "寝たきり度"
@@ -317,7 +357,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.gb4.Controls.Add(Me.pnlRadio_入浴)
         Me.gb4.Controls.Add(Me.pnlRadio_更衣)
         Me.gb4.Controls.Add(Me.pnlRadio_整容)
-        Me.gb4.Location = New System.Drawing.Point(12, 286)
+        Me.gb4.Location = New System.Drawing.Point(12, 326)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 208)
         Me.gb4.Text = "ADL"
@@ -325,7 +365,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         'gb5
         '
         Me.gb5.Controls.Add(Me.pnlRadio_自立度)
-        Me.gb5.Location = New System.Drawing.Point(12, 500)
+        Me.gb5.Location = New System.Drawing.Point(12, 540)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 58)
         Me.gb5.Text = "認知症高齢者の日常生活自立度"
@@ -335,7 +375,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.gb6.Controls.Add(Me.tb6)
         Me.gb6.Controls.Add(Me.gb6_1)
         Me.gb6.Controls.Add(Me.gb6_2)
-        Me.gb6.Location = New System.Drawing.Point(12, 564)
+        Me.gb6.Location = New System.Drawing.Point(12, 604)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 162)
         Me.gb6.Text = "変化"
@@ -369,7 +409,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.gb7.Controls.Add(Me.chk訪問診療)
         Me.gb7.Controls.Add(Me.chkその他)
         Me.gb7.Controls.Add(Me.txtその他_内容)
-        Me.gb7.Location = New System.Drawing.Point(12, 732)
+        Me.gb7.Location = New System.Drawing.Point(12, 772)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 114)
         Me.gb7.Text = "勧め上げる介護サービス"
@@ -381,7 +421,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.gb10.Controls.Add(Me.gb10_3)
         Me.gb10.Controls.Add(Me.gb10_4)
         Me.gb10.Controls.Add(Me.gb10_5)
-        Me.gb10.Location = New System.Drawing.Point(12, 852)
+        Me.gb10.Location = New System.Drawing.Point(12, 892)
         Me.gb10.Name = "gb10"
         Me.gb10.Size = New System.Drawing.Size(960, 648)
         Me.gb10.Text = "留意事項"
@@ -433,7 +473,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         'gb8
         '
         Me.gb8.Controls.Add(Me.tb8)
-        Me.gb8.Location = New System.Drawing.Point(12, 1506)
+        Me.gb8.Location = New System.Drawing.Point(12, 1546)
         Me.gb8.Name = "gb8"
         Me.gb8.Size = New System.Drawing.Size(960, 94)
         Me.gb8.Text = "問題点等"
@@ -441,14 +481,14 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         'gb9
         '
         Me.gb9.Controls.Add(Me.tb9)
-        Me.gb9.Location = New System.Drawing.Point(12, 1606)
+        Me.gb9.Location = New System.Drawing.Point(12, 1646)
         Me.gb9.Name = "gb9"
         Me.gb9.Size = New System.Drawing.Size(960, 94)
         Me.gb9.Text = "一言アドバイス"
         '
         'cmb担当者
         '
-        Me.cmb担当者.Location = New System.Drawing.Point(12, 1706)
+        Me.cmb担当者.Location = New System.Drawing.Point(12, 1746)
         Me.cmb担当者.Name = "cmb担当者"
         Me.cmb担当者.Size = New System.Drawing.Size(220, 24)
         Me.cmb担当者.Tag = "医師名,varchar,50"
@@ -957,63 +997,63 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         '
         'cmb支援事業者
         '
-        Me.cmb支援事業者.Location = New System.Drawing.Point(240, 1706)
+        Me.cmb支援事業者.Location = New System.Drawing.Point(240, 1746)
         Me.cmb支援事業者.Name = "cmb支援事業者"
         Me.cmb支援事業者.Size = New System.Drawing.Size(220, 24)
         Me.cmb支援事業者.Tag = "送付先名称,varchar,100"
         '
         'zip支援事業者
         '
-        Me.zip支援事業者.Location = New System.Drawing.Point(468, 1706)
+        Me.zip支援事業者.Location = New System.Drawing.Point(468, 1746)
         Me.zip支援事業者.Name = "zip支援事業者"
         Me.zip支援事業者.Size = New System.Drawing.Size(110, 24)
         Me.zip支援事業者.Tag = "送付先住所_郵便番号,varchar,8"
         '
         'hist都道府県_支援事業者
         '
-        Me.hist都道府県_支援事業者.Location = New System.Drawing.Point(586, 1706)
+        Me.hist都道府県_支援事業者.Location = New System.Drawing.Point(586, 1746)
         Me.hist都道府県_支援事業者.Name = "hist都道府県_支援事業者"
         Me.hist都道府県_支援事業者.Size = New System.Drawing.Size(260, 24)
         Me.hist都道府県_支援事業者.Tag = "送付先住所_都道府県,varchar,24"
         '
         'hist市区町村_支援事業者
         '
-        Me.hist市区町村_支援事業者.Location = New System.Drawing.Point(12, 1736)
+        Me.hist市区町村_支援事業者.Location = New System.Drawing.Point(12, 1776)
         Me.hist市区町村_支援事業者.Name = "hist市区町村_支援事業者"
         Me.hist市区町村_支援事業者.Size = New System.Drawing.Size(260, 24)
         Me.hist市区町村_支援事業者.Tag = "送付先住所_市区町村,varchar,24"
         '
         'txt支援事業者_住所_その他1
         '
-        Me.txt支援事業者_住所_その他1.Location = New System.Drawing.Point(280, 1736)
+        Me.txt支援事業者_住所_その他1.Location = New System.Drawing.Point(280, 1776)
         Me.txt支援事業者_住所_その他1.Name = "txt支援事業者_住所_その他1"
         Me.txt支援事業者_住所_その他1.Size = New System.Drawing.Size(260, 24)
         Me.txt支援事業者_住所_その他1.Tag = "送付先住所_その他,varchar"
         '
         'txt支援事業者_住所_その他2
         '
-        Me.txt支援事業者_住所_その他2.Location = New System.Drawing.Point(548, 1736)
+        Me.txt支援事業者_住所_その他2.Location = New System.Drawing.Point(548, 1776)
         Me.txt支援事業者_住所_その他2.Name = "txt支援事業者_住所_その他2"
         Me.txt支援事業者_住所_その他2.Size = New System.Drawing.Size(260, 24)
         Me.txt支援事業者_住所_その他2.Tag = "送付先住所_その他2,varchar"
         '
         'tel支援事業者
         '
-        Me.tel支援事業者.Location = New System.Drawing.Point(816, 1736)
+        Me.tel支援事業者.Location = New System.Drawing.Point(816, 1776)
         Me.tel支援事業者.Name = "tel支援事業者"
         Me.tel支援事業者.Size = New System.Drawing.Size(150, 24)
         Me.tel支援事業者.Tag = "送付先TEL,varchar,20"
         '
         'fax支援事業者
         '
-        Me.fax支援事業者.Location = New System.Drawing.Point(12, 1766)
+        Me.fax支援事業者.Location = New System.Drawing.Point(12, 1806)
         Me.fax支援事業者.Name = "fax支援事業者"
         Me.fax支援事業者.Size = New System.Drawing.Size(150, 24)
         Me.fax支援事業者.Tag = "送付先FAX,varchar,20"
         '
         'hist支援事業者_担当者
         '
-        Me.hist支援事業者_担当者.Location = New System.Drawing.Point(170, 1766)
+        Me.hist支援事業者_担当者.Location = New System.Drawing.Point(170, 1806)
         Me.hist支援事業者_担当者.Name = "hist支援事業者_担当者"
         Me.hist支援事業者_担当者.Size = New System.Drawing.Size(260, 24)
         Me.hist支援事業者_担当者.Tag = "送付先担当者,varchar,50"
@@ -1052,7 +1092,7 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.gbその他の項目.Controls.Add(Me.txt_病院TEL)
         Me.gbその他の項目.Controls.Add(Me.lbl_病院FAX)
         Me.gbその他の項目.Controls.Add(Me.txt_病院FAX)
-        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1796)
+        Me.gbその他の項目.Location = New System.Drawing.Point(12, 1836)
         Me.gbその他の項目.Name = "gbその他の項目"
         Me.gbその他の項目.Size = New System.Drawing.Size(960, 268)
         Me.gbその他の項目.Text = "その他の項目"
@@ -1404,6 +1444,10 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.btn新規)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.btn削除)
+        Me.Controls.Add(Me.btn印刷)
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.My療養管理_医師向け_計画書PageButton1)
         Me.Controls.Add(Me.btn事業所情報から取得)
@@ -1462,6 +1506,10 @@ Partial Public Class f居宅療養管理指導計画書_支援向け診療情報
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents My療養管理_医師向け_計画書PageButton1 As FirstCareV5.My療養管理_医師向け_計画書PageButton
     Friend WithEvents btn事業所情報から取得 As System.Windows.Forms.Button

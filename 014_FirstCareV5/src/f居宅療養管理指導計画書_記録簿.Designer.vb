@@ -17,6 +17,10 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.btn削除 = New System.Windows.Forms.Button()
+        Me.btn印刷 = New System.Windows.Forms.Button()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
         Me.My居宅療養管理指導_計画書PageButton1 = New FirstCareV5.My居宅療養管理指導_計画書PageButton()
@@ -62,29 +66,65 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.pnlRadio_保管.SuspendLayout()
         Me.SuspendLayout()
         '
+        'btn新規
+        '
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Size = New System.Drawing.Size(60, 24)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.btn新規.UseVisualStyleBackColor = True
+        '
+        'btn保存
+        '
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(60, 24)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.btn保存.UseVisualStyleBackColor = True
+        '
+        'btn削除
+        '
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
+        Me.btn削除.Name = "btn削除"
+        Me.btn削除.Size = New System.Drawing.Size(60, 24)
+        Me.btn削除.Tag = "削除"
+        Me.btn削除.Text = "削除"
+        Me.btn削除.UseVisualStyleBackColor = True
+        '
+        'btn印刷
+        '
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(60, 24)
+        Me.btn印刷.Tag = "印刷"
+        Me.btn印刷.Text = "印刷"
+        Me.btn印刷.UseVisualStyleBackColor = True
+        '
         'My利用者パネル1
         '
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         '
         'cmb計画作成日
         '
-        Me.cmb計画作成日.Location = New System.Drawing.Point(12, 88)
+        Me.cmb計画作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb計画作成日.Name = "cmb計画作成日"
-        Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
+        Me.cmb計画作成日.Size = New System.Drawing.Size(180, 20)
         '
         'My居宅療養管理指導_計画書PageButton1
         '
-        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(240, 88)
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
         Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
-        Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(200, 24)
+        Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(940, 42)
         '
         'btn病歴取得
         '
-        Me.btn病歴取得.Location = New System.Drawing.Point(448, 88)
+        Me.btn病歴取得.Location = New System.Drawing.Point(520, 66)
         Me.btn病歴取得.Name = "btn病歴取得"
-        Me.btn病歴取得.Size = New System.Drawing.Size(120, 28)
+        Me.btn病歴取得.Size = New System.Drawing.Size(120, 24)
         Me.btn病歴取得.Text = "病歴取得"
         Me.btn病歴取得.UseVisualStyleBackColor = True
         '
@@ -163,7 +203,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb1
         '
         Me.gb1.Controls.Add(Me.tb1)
-        Me.gb1.Location = New System.Drawing.Point(12, 122)
+        Me.gb1.Location = New System.Drawing.Point(12, 162)
         Me.gb1.Name = "gb1"
         Me.gb1.Size = New System.Drawing.Size(960, 94)
         Me.gb1.Text = "傷病名"
@@ -171,7 +211,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb2
         '
         Me.gb2.Controls.Add(Me.tb2)
-        Me.gb2.Location = New System.Drawing.Point(12, 222)
+        Me.gb2.Location = New System.Drawing.Point(12, 262)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(960, 94)
         Me.gb2.Text = "処方内容"
@@ -179,7 +219,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb3
         '
         Me.gb3.Controls.Add(Me.tb3)
-        Me.gb3.Location = New System.Drawing.Point(12, 322)
+        Me.gb3.Location = New System.Drawing.Point(12, 362)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(960, 94)
         Me.gb3.Text = "体質・副作用歴"
@@ -190,7 +230,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.gb4.Controls.Add(Me.hist保管_管理者)
         Me.gb4.Controls.Add(Me.pnlRadio_服薬)
         Me.gb4.Controls.Add(Me.pnlRadio_保管)
-        Me.gb4.Location = New System.Drawing.Point(12, 422)
+        Me.gb4.Location = New System.Drawing.Point(12, 462)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(960, 118)
         Me.gb4.Text = "服薬状況・保管状況"
@@ -198,7 +238,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb5
         '
         Me.gb5.Controls.Add(Me.tb5)
-        Me.gb5.Location = New System.Drawing.Point(12, 546)
+        Me.gb5.Location = New System.Drawing.Point(12, 586)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(960, 94)
         Me.gb5.Text = "併用薬"
@@ -206,7 +246,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb6
         '
         Me.gb6.Controls.Add(Me.tb6)
-        Me.gb6.Location = New System.Drawing.Point(12, 646)
+        Me.gb6.Location = New System.Drawing.Point(12, 686)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(960, 94)
         Me.gb6.Text = "相談事項"
@@ -214,7 +254,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb7
         '
         Me.gb7.Controls.Add(Me.tb7)
-        Me.gb7.Location = New System.Drawing.Point(12, 746)
+        Me.gb7.Location = New System.Drawing.Point(12, 786)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(960, 94)
         Me.gb7.Text = "既往歴及び家族歴"
@@ -222,7 +262,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb8
         '
         Me.gb8.Controls.Add(Me.tb8)
-        Me.gb8.Location = New System.Drawing.Point(12, 846)
+        Me.gb8.Location = New System.Drawing.Point(12, 886)
         Me.gb8.Name = "gb8"
         Me.gb8.Size = New System.Drawing.Size(960, 94)
         Me.gb8.Text = "指導上の注意"
@@ -230,7 +270,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb9
         '
         Me.gb9.Controls.Add(Me.tb9)
-        Me.gb9.Location = New System.Drawing.Point(12, 946)
+        Me.gb9.Location = New System.Drawing.Point(12, 986)
         Me.gb9.Name = "gb9"
         Me.gb9.Size = New System.Drawing.Size(960, 94)
         Me.gb9.Text = "調剤上の注意"
@@ -238,7 +278,7 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         'gb10
         '
         Me.gb10.Controls.Add(Me.tb10)
-        Me.gb10.Location = New System.Drawing.Point(12, 1046)
+        Me.gb10.Location = New System.Drawing.Point(12, 1086)
         Me.gb10.Name = "gb10"
         Me.gb10.Size = New System.Drawing.Size(960, 94)
         Me.gb10.Text = "その他"
@@ -317,6 +357,10 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.btn新規)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.btn削除)
+        Me.Controls.Add(Me.btn印刷)
         Me.Controls.Add(Me.cmb計画作成日)
         Me.Controls.Add(Me.My居宅療養管理指導_計画書PageButton1)
         Me.Controls.Add(Me.btn病歴取得)
@@ -349,6 +393,10 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents My居宅療養管理指導_計画書PageButton1 As FirstCareV5.My居宅療養管理指導_計画書PageButton
     Friend WithEvents btn病歴取得 As System.Windows.Forms.Button
