@@ -50,17 +50,19 @@ Partial Public Class f施設利用管理_TOP画面
         '
         'btn表示内容_機能説明
         '
-        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 8)
+        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 46)
         Me.btn表示内容_機能説明.Name = "btn表示内容_機能説明"
         Me.btn表示内容_機能説明.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_機能説明.Text = "表示内容_機能説明"
+        Me.btn表示内容_機能説明._My文字列 = "機能説明"
         '
         'btn表示内容_統計情報
         '
-        Me.btn表示内容_統計情報.Location = New System.Drawing.Point(166, 8)
+        Me.btn表示内容_統計情報.Location = New System.Drawing.Point(166, 46)
         Me.btn表示内容_統計情報.Name = "btn表示内容_統計情報"
         Me.btn表示内容_統計情報.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_統計情報.Text = "表示内容_統計情報"
+        Me.btn表示内容_統計情報._My文字列 = "統計情報"
         '
         'zBase機能説明
         '
