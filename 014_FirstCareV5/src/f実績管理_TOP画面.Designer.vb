@@ -27,6 +27,17 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase機能説明 = New System.Windows.Forms.Panel()
         Me.zBase統計情報 = New System.Windows.Forms.Panel()
         Me.zBase設定現況 = New System.Windows.Forms.Panel()
+        Me.lbl見出し1 = New System.Windows.Forms.Label()
+        Me.lbl見出し2 = New System.Windows.Forms.Label()
+        Me.lbl見出し3 = New System.Windows.Forms.Label()
+        Me.lbl見出し4 = New System.Windows.Forms.Label()
+        Me.lbl見出し5 = New System.Windows.Forms.Label()
+        Me.lbl見出し6 = New System.Windows.Forms.Label()
+        Me.lbl見出し7 = New System.Windows.Forms.Label()
+        Me.lbl見出し8 = New System.Windows.Forms.Label()
+        Me.lbl見出し9 = New System.Windows.Forms.Label()
+        Me.lbl見出し10 = New System.Windows.Forms.Label()
+        Me.lbl見出し11 = New System.Windows.Forms.Label()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Myサービス種類ボタン1 = New FirstCareV5.Myサービス種類ボタン()
         Me.My円グラフ_世帯類型比率 = New FirstCareV5.My円グラフ()
@@ -223,7 +234,7 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase統計情報.Controls.Add(Me.grp事業所状況)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_その他家族と同居など)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_ひとり暮らし)
-        Me.zBase統計情報.Controls.Add(Me.lbl人数_一部あり)
+        Me.zBase設定現況.Controls.Add(Me.lbl人数_一部あり)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_前年同月_事業)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_前年同月_合計)
         Me.zBase統計情報.Controls.Add(Me.lbl人数_前年同月_要介護1)
@@ -252,7 +263,7 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase統計情報.Controls.Add(Me.lbl全利用者数)
         Me.zBase統計情報.Controls.Add(Me.lbl割合_その他家族と同居など)
         Me.zBase統計情報.Controls.Add(Me.lbl割合_ひとり暮らし)
-        Me.zBase統計情報.Controls.Add(Me.lbl割合_一部あり)
+        Me.zBase設定現況.Controls.Add(Me.lbl割合_一部あり)
         Me.zBase統計情報.Controls.Add(Me.lbl割合_一部報告)
         Me.zBase統計情報.Controls.Add(Me.lbl割合_前年同月_事業)
         Me.zBase統計情報.Controls.Add(Me.lbl割合_前年同月_要介護1)
@@ -302,7 +313,7 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase統計情報.Controls.Add(Me.lbl給付管理延べ件数)
         Me.zBase統計情報.Controls.Add(Me.panel色_その他家族と同居など)
         Me.zBase統計情報.Controls.Add(Me.panel色_ひとり暮らし)
-        Me.zBase統計情報.Controls.Add(Me.panel色_一部あり)
+        Me.zBase設定現況.Controls.Add(Me.panel色_一部あり)
         Me.zBase統計情報.Controls.Add(Me.panel色_一部報告)
         Me.zBase統計情報.Controls.Add(Me.panel色_前年同月_事業)
         Me.zBase統計情報.Controls.Add(Me.panel色_前年同月_要介護1)
@@ -339,14 +350,14 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase設定現況.Controls.Add(Me.lbl人数_チェック状況データなし)
         Me.zBase設定現況.Controls.Add(Me.lbl人数_全チェック)
         Me.zBase設定現況.Controls.Add(Me.lbl人数_暫定状態)
-        Me.zBase設定現況.Controls.Add(Me.lbl人数_未設定)
+        Me.zBase統計情報.Controls.Add(Me.lbl人数_未設定)
         Me.zBase設定現況.Controls.Add(Me.lbl人数_確定状態)
         Me.zBase設定現況.Controls.Add(Me.lbl人数_設定状況データなし)
         Me.zBase設定現況.Controls.Add(Me.lbl割合_チェックなし)
         Me.zBase設定現況.Controls.Add(Me.lbl割合_チェック状況データなし)
         Me.zBase設定現況.Controls.Add(Me.lbl割合_全チェック)
         Me.zBase設定現況.Controls.Add(Me.lbl割合_暫定状態)
-        Me.zBase設定現況.Controls.Add(Me.lbl割合_未設定)
+        Me.zBase統計情報.Controls.Add(Me.lbl割合_未設定)
         Me.zBase設定現況.Controls.Add(Me.lbl割合_確定状態)
         Me.zBase設定現況.Controls.Add(Me.lbl割合_設定状況データなし)
         Me.zBase設定現況.Controls.Add(Me.lbl暫定状態)
@@ -356,8 +367,19 @@ Partial Public Class f実績管理_TOP画面
         Me.zBase設定現況.Controls.Add(Me.panel色_チェック状況データなし)
         Me.zBase設定現況.Controls.Add(Me.panel色_全チェック)
         Me.zBase設定現況.Controls.Add(Me.panel色_暫定状態)
-        Me.zBase設定現況.Controls.Add(Me.panel色_未設定)
+        Me.zBase統計情報.Controls.Add(Me.panel色_未設定)
         Me.zBase設定現況.Controls.Add(Me.panel色_確定状態)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し1)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し2)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し3)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し4)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し5)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し6)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し7)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し8)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し9)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し10)
+        Me.zBase設定現況.Controls.Add(Me.lbl見出し11)
         Me.zBase設定現況.Location = New System.Drawing.Point(8, 1568)
         Me.zBase設定現況.Name = "zBase設定現況"
         Me.zBase設定現況.Size = New System.Drawing.Size(582, 384)
@@ -384,9 +406,9 @@ Partial Public Class f実績管理_TOP画面
         '
         'My円グラフ_利用者実施チェック状況
         '
-        Me.My円グラフ_利用者実施チェック状況.Location = New System.Drawing.Point(8, 20)
+        Me.My円グラフ_利用者実施チェック状況.Location = New System.Drawing.Point(480, 108)
         Me.My円グラフ_利用者実施チェック状況.Name = "My円グラフ_利用者実施チェック状況"
-        Me.My円グラフ_利用者実施チェック状況.Size = New System.Drawing.Size(200, 200)
+        Me.My円グラフ_利用者実施チェック状況.Size = New System.Drawing.Size(180, 180)
         '
         'My円グラフ_前年同月
         '
@@ -400,11 +422,99 @@ Partial Public Class f実績管理_TOP画面
         Me.My円グラフ_基準年月.Name = "My円グラフ_基準年月"
         Me.My円グラフ_基準年月.Size = New System.Drawing.Size(200, 200)
         '
+        'lbl見出し1
+        '
+        Me.lbl見出し1.Location = New System.Drawing.Point(8, 84)
+        Me.lbl見出し1.Name = "lbl見出し1"
+        Me.lbl見出し1.Size = New System.Drawing.Size(300, 20)
+        Me.lbl見出し1.Text = "実績状態の設定状況"
+        Me.lbl見出し1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl見出し2
+        '
+        Me.lbl見出し2.Location = New System.Drawing.Point(320, 108)
+        Me.lbl見出し2.Name = "lbl見出し2"
+        Me.lbl見出し2.Size = New System.Drawing.Size(50, 20)
+        Me.lbl見出し2.Text = "人数"
+        Me.lbl見出し2.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'lbl見出し3
+        '
+        Me.lbl見出し3.Location = New System.Drawing.Point(376, 108)
+        Me.lbl見出し3.Name = "lbl見出し3"
+        Me.lbl見出し3.Size = New System.Drawing.Size(56, 20)
+        Me.lbl見出し3.Text = "割合"
+        Me.lbl見出し3.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'lbl見出し4
+        '
+        Me.lbl見出し4.Location = New System.Drawing.Point(220, 180)
+        Me.lbl見出し4.Name = "lbl見出し4"
+        Me.lbl見出し4.Size = New System.Drawing.Size(96, 20)
+        Me.lbl見出し4.Text = "データなし"
+        Me.lbl見出し4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl見出し5
+        '
+        Me.lbl見出し5.Location = New System.Drawing.Point(480, 84)
+        Me.lbl見出し5.Name = "lbl見出し5"
+        Me.lbl見出し5.Size = New System.Drawing.Size(300, 20)
+        Me.lbl見出し5.Text = "利用者ごとの実施チェック状況"
+        Me.lbl見出し5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl見出し6
+        '
+        Me.lbl見出し6.Location = New System.Drawing.Point(792, 108)
+        Me.lbl見出し6.Name = "lbl見出し6"
+        Me.lbl見出し6.Size = New System.Drawing.Size(50, 20)
+        Me.lbl見出し6.Text = "人数"
+        Me.lbl見出し6.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'lbl見出し7
+        '
+        Me.lbl見出し7.Location = New System.Drawing.Point(848, 108)
+        Me.lbl見出し7.Name = "lbl見出し7"
+        Me.lbl見出し7.Size = New System.Drawing.Size(56, 20)
+        Me.lbl見出し7.Text = "割合"
+        Me.lbl見出し7.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'lbl見出し8
+        '
+        Me.lbl見出し8.Location = New System.Drawing.Point(692, 132)
+        Me.lbl見出し8.Name = "lbl見出し8"
+        Me.lbl見出し8.Size = New System.Drawing.Size(96, 20)
+        Me.lbl見出し8.Text = "全チェック"
+        Me.lbl見出し8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl見出し9
+        '
+        Me.lbl見出し9.Location = New System.Drawing.Point(692, 156)
+        Me.lbl見出し9.Name = "lbl見出し9"
+        Me.lbl見出し9.Size = New System.Drawing.Size(96, 20)
+        Me.lbl見出し9.Text = "一部チェック"
+        Me.lbl見出し9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl見出し10
+        '
+        Me.lbl見出し10.Location = New System.Drawing.Point(692, 180)
+        Me.lbl見出し10.Name = "lbl見出し10"
+        Me.lbl見出し10.Size = New System.Drawing.Size(96, 20)
+        Me.lbl見出し10.Text = "チェックなし"
+        Me.lbl見出し10.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl見出し11
+        '
+        Me.lbl見出し11.Location = New System.Drawing.Point(692, 204)
+        Me.lbl見出し11.Name = "lbl見出し11"
+        Me.lbl見出し11.Size = New System.Drawing.Size(96, 20)
+        Me.lbl見出し11.Text = "データなし"
+        Me.lbl見出し11.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
         'My円グラフ_実績状態設定状況
         '
-        Me.My円グラフ_実績状態設定状況.Location = New System.Drawing.Point(216, 20)
+        Me.My円グラフ_実績状態設定状況.Location = New System.Drawing.Point(8, 108)
         Me.My円グラフ_実績状態設定状況.Name = "My円グラフ_実績状態設定状況"
-        Me.My円グラフ_実績状態設定状況.Size = New System.Drawing.Size(200, 200)
+        Me.My円グラフ_実績状態設定状況.Size = New System.Drawing.Size(180, 180)
         '
         'My円グラフ_提供事業所実績報告確認状況
         '
@@ -452,30 +562,34 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl人数_チェックなし
         '
-        Me.lbl人数_チェックなし.Location = New System.Drawing.Point(424, 20)
+        Me.lbl人数_チェックなし.Location = New System.Drawing.Point(792, 180)
         Me.lbl人数_チェックなし.Name = "lbl人数_チェックなし"
-        Me.lbl人数_チェックなし.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数_チェックなし.Size = New System.Drawing.Size(50, 20)
+        Me.lbl人数_チェックなし.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl人数_チェックなし.Text = "人数_チェックなし"
         '
         'lbl人数_チェック状況データなし
         '
-        Me.lbl人数_チェック状況データなし.Location = New System.Drawing.Point(8, 226)
+        Me.lbl人数_チェック状況データなし.Location = New System.Drawing.Point(792, 204)
         Me.lbl人数_チェック状況データなし.Name = "lbl人数_チェック状況データなし"
-        Me.lbl人数_チェック状況データなし.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数_チェック状況データなし.Size = New System.Drawing.Size(50, 20)
+        Me.lbl人数_チェック状況データなし.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl人数_チェック状況データなし.Text = "人数_チェック状況データなし"
         '
         'lbl人数_一部あり
         '
-        Me.lbl人数_一部あり.Location = New System.Drawing.Point(166, 764)
+        Me.lbl人数_一部あり.Location = New System.Drawing.Point(792, 156)
         Me.lbl人数_一部あり.Name = "lbl人数_一部あり"
-        Me.lbl人数_一部あり.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数_一部あり.Size = New System.Drawing.Size(50, 20)
+        Me.lbl人数_一部あり.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl人数_一部あり.Text = "人数_一部あり"
         '
         'lbl人数_全チェック
         '
-        Me.lbl人数_全チェック.Location = New System.Drawing.Point(166, 226)
+        Me.lbl人数_全チェック.Location = New System.Drawing.Point(792, 132)
         Me.lbl人数_全チェック.Name = "lbl人数_全チェック"
-        Me.lbl人数_全チェック.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数_全チェック.Size = New System.Drawing.Size(50, 20)
+        Me.lbl人数_全チェック.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl人数_全チェック.Text = "人数_全チェック"
         '
         'lbl人数_前年同月_事業
@@ -627,30 +741,33 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl人数_暫定状態
         '
-        Me.lbl人数_暫定状態.Location = New System.Drawing.Point(324, 226)
+        Me.lbl人数_暫定状態.Location = New System.Drawing.Point(320, 156)
         Me.lbl人数_暫定状態.Name = "lbl人数_暫定状態"
-        Me.lbl人数_暫定状態.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数_暫定状態.Size = New System.Drawing.Size(50, 20)
+        Me.lbl人数_暫定状態.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl人数_暫定状態.Text = "人数_暫定状態"
         '
         'lbl人数_未設定
         '
-        Me.lbl人数_未設定.Location = New System.Drawing.Point(8, 252)
+        Me.lbl人数_未設定.Location = New System.Drawing.Point(620, 1440)
         Me.lbl人数_未設定.Name = "lbl人数_未設定"
         Me.lbl人数_未設定.Size = New System.Drawing.Size(150, 20)
         Me.lbl人数_未設定.Text = "人数_未設定"
         '
         'lbl人数_確定状態
         '
-        Me.lbl人数_確定状態.Location = New System.Drawing.Point(166, 252)
+        Me.lbl人数_確定状態.Location = New System.Drawing.Point(320, 132)
         Me.lbl人数_確定状態.Name = "lbl人数_確定状態"
-        Me.lbl人数_確定状態.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数_確定状態.Size = New System.Drawing.Size(50, 20)
+        Me.lbl人数_確定状態.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl人数_確定状態.Text = "人数_確定状態"
         '
         'lbl人数_設定状況データなし
         '
-        Me.lbl人数_設定状況データなし.Location = New System.Drawing.Point(324, 252)
+        Me.lbl人数_設定状況データなし.Location = New System.Drawing.Point(320, 180)
         Me.lbl人数_設定状況データなし.Name = "lbl人数_設定状況データなし"
-        Me.lbl人数_設定状況データなし.Size = New System.Drawing.Size(150, 20)
+        Me.lbl人数_設定状況データなし.Size = New System.Drawing.Size(50, 20)
+        Me.lbl人数_設定状況データなし.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl人数_設定状況データなし.Text = "人数_設定状況データなし"
         '
         'lbl件数_一部報告
@@ -704,23 +821,26 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl割合_チェックなし
         '
-        Me.lbl割合_チェックなし.Location = New System.Drawing.Point(8, 278)
+        Me.lbl割合_チェックなし.Location = New System.Drawing.Point(848, 180)
         Me.lbl割合_チェックなし.Name = "lbl割合_チェックなし"
-        Me.lbl割合_チェックなし.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合_チェックなし.Size = New System.Drawing.Size(56, 20)
+        Me.lbl割合_チェックなし.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl割合_チェックなし.Text = "割合_チェックなし"
         '
         'lbl割合_チェック状況データなし
         '
-        Me.lbl割合_チェック状況データなし.Location = New System.Drawing.Point(166, 278)
+        Me.lbl割合_チェック状況データなし.Location = New System.Drawing.Point(848, 204)
         Me.lbl割合_チェック状況データなし.Name = "lbl割合_チェック状況データなし"
-        Me.lbl割合_チェック状況データなし.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合_チェック状況データなし.Size = New System.Drawing.Size(56, 20)
+        Me.lbl割合_チェック状況データなし.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl割合_チェック状況データなし.Text = "割合_チェック状況データなし"
         '
         'lbl割合_一部あり
         '
-        Me.lbl割合_一部あり.Location = New System.Drawing.Point(8, 1024)
+        Me.lbl割合_一部あり.Location = New System.Drawing.Point(848, 156)
         Me.lbl割合_一部あり.Name = "lbl割合_一部あり"
-        Me.lbl割合_一部あり.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合_一部あり.Size = New System.Drawing.Size(56, 20)
+        Me.lbl割合_一部あり.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl割合_一部あり.Text = "割合_一部あり"
         '
         'lbl割合_一部報告
@@ -732,9 +852,10 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl割合_全チェック
         '
-        Me.lbl割合_全チェック.Location = New System.Drawing.Point(324, 278)
+        Me.lbl割合_全チェック.Location = New System.Drawing.Point(848, 132)
         Me.lbl割合_全チェック.Name = "lbl割合_全チェック"
-        Me.lbl割合_全チェック.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合_全チェック.Size = New System.Drawing.Size(56, 20)
+        Me.lbl割合_全チェック.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl割合_全チェック.Text = "割合_全チェック"
         '
         'lbl割合_前年同月_事業
@@ -865,9 +986,10 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl割合_暫定状態
         '
-        Me.lbl割合_暫定状態.Location = New System.Drawing.Point(8, 304)
+        Me.lbl割合_暫定状態.Location = New System.Drawing.Point(376, 156)
         Me.lbl割合_暫定状態.Name = "lbl割合_暫定状態"
-        Me.lbl割合_暫定状態.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合_暫定状態.Size = New System.Drawing.Size(56, 20)
+        Me.lbl割合_暫定状態.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl割合_暫定状態.Text = "割合_暫定状態"
         '
         'lbl割合_未報告
@@ -879,7 +1001,7 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl割合_未設定
         '
-        Me.lbl割合_未設定.Location = New System.Drawing.Point(166, 304)
+        Me.lbl割合_未設定.Location = New System.Drawing.Point(620, 1466)
         Me.lbl割合_未設定.Name = "lbl割合_未設定"
         Me.lbl割合_未設定.Size = New System.Drawing.Size(150, 20)
         Me.lbl割合_未設定.Text = "割合_未設定"
@@ -893,16 +1015,18 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl割合_確定状態
         '
-        Me.lbl割合_確定状態.Location = New System.Drawing.Point(324, 304)
+        Me.lbl割合_確定状態.Location = New System.Drawing.Point(376, 132)
         Me.lbl割合_確定状態.Name = "lbl割合_確定状態"
-        Me.lbl割合_確定状態.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合_確定状態.Size = New System.Drawing.Size(56, 20)
+        Me.lbl割合_確定状態.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl割合_確定状態.Text = "割合_確定状態"
         '
         'lbl割合_設定状況データなし
         '
-        Me.lbl割合_設定状況データなし.Location = New System.Drawing.Point(8, 330)
+        Me.lbl割合_設定状況データなし.Location = New System.Drawing.Point(376, 180)
         Me.lbl割合_設定状況データなし.Name = "lbl割合_設定状況データなし"
-        Me.lbl割合_設定状況データなし.Size = New System.Drawing.Size(150, 20)
+        Me.lbl割合_設定状況データなし.Size = New System.Drawing.Size(56, 20)
+        Me.lbl割合_設定状況データなし.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lbl割合_設定状況データなし.Text = "割合_設定状況データなし"
         '
         'lbl勤務時間延べ時間数
@@ -1005,9 +1129,9 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl暫定状態
         '
-        Me.lbl暫定状態.Location = New System.Drawing.Point(166, 330)
+        Me.lbl暫定状態.Location = New System.Drawing.Point(220, 156)
         Me.lbl暫定状態.Name = "lbl暫定状態"
-        Me.lbl暫定状態.Size = New System.Drawing.Size(150, 20)
+        Me.lbl暫定状態.Size = New System.Drawing.Size(96, 20)
         Me.lbl暫定状態.Text = "暫定状態"
         '
         'lbl無効利用者コメント_統計情報
@@ -1019,9 +1143,9 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl無効利用者コメント_設定現況
         '
-        Me.lbl無効利用者コメント_設定現況.Location = New System.Drawing.Point(324, 330)
+        Me.lbl無効利用者コメント_設定現況.Location = New System.Drawing.Point(8, 300)
         Me.lbl無効利用者コメント_設定現況.Name = "lbl無効利用者コメント_設定現況"
-        Me.lbl無効利用者コメント_設定現況.Size = New System.Drawing.Size(150, 20)
+        Me.lbl無効利用者コメント_設定現況.Size = New System.Drawing.Size(600, 20)
         Me.lbl無効利用者コメント_設定現況.Text = "無効利用者コメント_設定現況"
         '
         'lbl男性人数_基準年月_事業
@@ -1096,9 +1220,9 @@ Partial Public Class f実績管理_TOP画面
         '
         'lbl確定状態
         '
-        Me.lbl確定状態.Location = New System.Drawing.Point(8, 356)
+        Me.lbl確定状態.Location = New System.Drawing.Point(220, 132)
         Me.lbl確定状態.Name = "lbl確定状態"
-        Me.lbl確定状態.Size = New System.Drawing.Size(150, 20)
+        Me.lbl確定状態.Size = New System.Drawing.Size(96, 20)
         Me.lbl確定状態.Text = "確定状態"
         '
         'lbl給付管理延べ件数
@@ -1124,23 +1248,23 @@ Partial Public Class f実績管理_TOP画面
         '
         'panel色_チェックなし
         '
-        Me.panel色_チェックなし.Location = New System.Drawing.Point(166, 356)
+        Me.panel色_チェックなし.Location = New System.Drawing.Point(672, 182)
         Me.panel色_チェックなし.Name = "panel色_チェックなし"
-        Me.panel色_チェックなし.Size = New System.Drawing.Size(60, 20)
+        Me.panel色_チェックなし.Size = New System.Drawing.Size(16, 16)
         Me.panel色_チェックなし.BackColor = Color.FromArgb(155, 187, 89)
         '
         'panel色_チェック状況データなし
         '
-        Me.panel色_チェック状況データなし.Location = New System.Drawing.Point(234, 356)
+        Me.panel色_チェック状況データなし.Location = New System.Drawing.Point(672, 206)
         Me.panel色_チェック状況データなし.Name = "panel色_チェック状況データなし"
-        Me.panel色_チェック状況データなし.Size = New System.Drawing.Size(60, 20)
+        Me.panel色_チェック状況データなし.Size = New System.Drawing.Size(16, 16)
         Me.panel色_チェック状況データなし.BackColor = Color.FromArgb(128, 100, 162)
         '
         'panel色_一部あり
         '
-        Me.panel色_一部あり.Location = New System.Drawing.Point(8, 1440)
+        Me.panel色_一部あり.Location = New System.Drawing.Point(672, 158)
         Me.panel色_一部あり.Name = "panel色_一部あり"
-        Me.panel色_一部あり.Size = New System.Drawing.Size(60, 20)
+        Me.panel色_一部あり.Size = New System.Drawing.Size(16, 16)
         Me.panel色_一部あり.BackColor = Color.FromArgb(75, 172, 198)
         '
         'panel色_一部報告
@@ -1152,9 +1276,9 @@ Partial Public Class f実績管理_TOP画面
         '
         'panel色_全チェック
         '
-        Me.panel色_全チェック.Location = New System.Drawing.Point(302, 356)
+        Me.panel色_全チェック.Location = New System.Drawing.Point(672, 134)
         Me.panel色_全チェック.Name = "panel色_全チェック"
-        Me.panel色_全チェック.Size = New System.Drawing.Size(60, 20)
+        Me.panel色_全チェック.Size = New System.Drawing.Size(16, 16)
         Me.panel色_全チェック.BackColor = Color.FromArgb(44, 77, 117)
         '
         'panel色_前年同月_事業
@@ -1285,9 +1409,9 @@ Partial Public Class f実績管理_TOP画面
         '
         'panel色_暫定状態
         '
-        Me.panel色_暫定状態.Location = New System.Drawing.Point(370, 356)
+        Me.panel色_暫定状態.Location = New System.Drawing.Point(200, 158)
         Me.panel色_暫定状態.Name = "panel色_暫定状態"
-        Me.panel色_暫定状態.Size = New System.Drawing.Size(60, 20)
+        Me.panel色_暫定状態.Size = New System.Drawing.Size(16, 16)
         Me.panel色_暫定状態.BackColor = Color.FromArgb(247, 150, 70)
         '
         'panel色_未報告
@@ -1299,16 +1423,16 @@ Partial Public Class f実績管理_TOP画面
         '
         'panel色_未設定
         '
-        Me.panel色_未設定.Location = New System.Drawing.Point(438, 356)
+        Me.panel色_未設定.Location = New System.Drawing.Point(620, 1414)
         Me.panel色_未設定.Name = "panel色_未設定"
         Me.panel色_未設定.Size = New System.Drawing.Size(60, 20)
         Me.panel色_未設定.BackColor = Color.FromArgb(119, 44, 42)
         '
         'panel色_確定状態
         '
-        Me.panel色_確定状態.Location = New System.Drawing.Point(506, 356)
+        Me.panel色_確定状態.Location = New System.Drawing.Point(200, 134)
         Me.panel色_確定状態.Name = "panel色_確定状態"
-        Me.panel色_確定状態.Size = New System.Drawing.Size(60, 20)
+        Me.panel色_確定状態.Size = New System.Drawing.Size(16, 16)
         Me.panel色_確定状態.BackColor = Color.FromArgb(95, 117, 48)
         '
         'pic背景_機能説明
@@ -1365,6 +1489,17 @@ Partial Public Class f実績管理_TOP画面
     Friend WithEvents zBase機能説明 As System.Windows.Forms.Panel
     Friend WithEvents zBase統計情報 As System.Windows.Forms.Panel
     Friend WithEvents zBase設定現況 As System.Windows.Forms.Panel
+    Friend WithEvents lbl見出し1 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し2 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し3 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し4 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し5 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し6 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し7 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し8 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し9 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し10 As System.Windows.Forms.Label
+    Friend WithEvents lbl見出し11 As System.Windows.Forms.Label
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents Myサービス種類ボタン1 As FirstCareV5.Myサービス種類ボタン
     Friend WithEvents My円グラフ_世帯類型比率 As FirstCareV5.My円グラフ

@@ -33,9 +33,9 @@ Partial Class f請求_履歴一覧
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(16, 16)
+        Me.Label1.Location = New System.Drawing.Point(16, 82)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(77, 12)
+        Me.Label1.Size = New System.Drawing.Size(77, 20)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "請求対象年月"
         '
@@ -43,7 +43,7 @@ Partial Class f請求_履歴一覧
         '
         Me.cmb対象年月.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb対象年月.FormattingEnabled = True
-        Me.cmb対象年月.Location = New System.Drawing.Point(100, 12)
+        Me.cmb対象年月.Location = New System.Drawing.Point(100, 82)
         Me.cmb対象年月.Name = "cmb対象年月"
         Me.cmb対象年月.Size = New System.Drawing.Size(120, 20)
         Me.cmb対象年月.TabIndex = 1
@@ -51,9 +51,9 @@ Partial Class f請求_履歴一覧
         'lbl表示件数
         '
         Me.lbl表示件数.AutoSize = True
-        Me.lbl表示件数.Location = New System.Drawing.Point(240, 16)
+        Me.lbl表示件数.Location = New System.Drawing.Point(240, 82)
         Me.lbl表示件数.Name = "lbl表示件数"
-        Me.lbl表示件数.Size = New System.Drawing.Size(0, 12)
+        Me.lbl表示件数.Size = New System.Drawing.Size(0, 20)
         Me.lbl表示件数.TabIndex = 2
         '
         'DataGridView1
@@ -63,7 +63,7 @@ Partial Class f請求_履歴一覧
         Me.DataGridView1.MultiSelect = False
         Me.DataGridView1.RowHeadersVisible = False
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGridView1.Location = New System.Drawing.Point(16, 44)
+        Me.DataGridView1.Location = New System.Drawing.Point(16, 114)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(964, 360)
         Me.DataGridView1.TabIndex = 3
@@ -71,15 +71,15 @@ Partial Class f請求_履歴一覧
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(16, 414)
+        Me.Label2.Location = New System.Drawing.Point(16, 480)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(41, 12)
+        Me.Label2.Size = New System.Drawing.Size(41, 20)
         Me.Label2.TabIndex = 4
         Me.Label2.Text = "対象者"
         '
         'txtコメント
         '
-        Me.txtコメント.Location = New System.Drawing.Point(16, 430)
+        Me.txtコメント.Location = New System.Drawing.Point(16, 500)
         Me.txtコメント.Multiline = True
         Me.txtコメント.Name = "txtコメント"
         Me.txtコメント.ReadOnly = True
@@ -90,15 +90,15 @@ Partial Class f請求_履歴一覧
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(510, 414)
+        Me.Label3.Location = New System.Drawing.Point(510, 480)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(23, 12)
+        Me.Label3.Size = New System.Drawing.Size(23, 20)
         Me.Label3.TabIndex = 6
         Me.Label3.Text = "メモ"
         '
         'txtメモ
         '
-        Me.txtメモ.Location = New System.Drawing.Point(510, 430)
+        Me.txtメモ.Location = New System.Drawing.Point(510, 500)
         Me.txtメモ.Multiline = True
         Me.txtメモ.Name = "txtメモ"
         Me.txtメモ.Size = New System.Drawing.Size(470, 110)
@@ -106,7 +106,7 @@ Partial Class f請求_履歴一覧
         '
         'btn保存
         '
-        Me.btn保存.Location = New System.Drawing.Point(880, 550)
+        Me.btn保存.Location = New System.Drawing.Point(880, 620)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(100, 30)
         Me.btn保存.TabIndex = 8
@@ -117,7 +117,7 @@ Partial Class f請求_履歴一覧
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(996, 600)
+        Me.ClientSize = New System.Drawing.Size(996, 670)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.cmb対象年月)
         Me.Controls.Add(Me.lbl表示件数)
