@@ -50,20 +50,20 @@ Partial Class fガイドライン07_全体のまとめ
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
-        Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(500, 60)
         '
         'lblアセスメント作成日
         '
         Me.lblアセスメント作成日.Name = "lblアセスメント作成日"
         Me.lblアセスメント作成日.AutoSize = True
-        Me.lblアセスメント作成日.Location = New System.Drawing.Point(8, 108)
+        Me.lblアセスメント作成日.Location = New System.Drawing.Point(520, 43)
         Me.lblアセスメント作成日.Text = "作成日"
         '
         'cmbアセスメント作成日
         '
         Me.cmbアセスメント作成日.Name = "cmbアセスメント作成日"
         Me.cmbアセスメント作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(52, 105)
+        Me.cmbアセスメント作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmbアセスメント作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmbアセスメント作成日.Tag = ""
         '
@@ -71,62 +71,62 @@ Partial Class fガイドライン07_全体のまとめ
         '
         Me.lbl認定調査実施日.Name = "lbl認定調査実施日"
         Me.lbl認定調査実施日.AutoSize = True
-        Me.lbl認定調査実施日.Location = New System.Drawing.Point(238, 108)
+        Me.lbl認定調査実施日.Location = New System.Drawing.Point(520, 68)
         Me.lbl認定調査実施日.Text = "認定調査"
         '
         'cmb認定調査実施日
         '
         Me.cmb認定調査実施日.Name = "cmb認定調査実施日"
         Me.cmb認定調査実施日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb認定調査実施日.Location = New System.Drawing.Point(294, 105)
+        Me.cmb認定調査実施日.Location = New System.Drawing.Point(625, 65)
         Me.cmb認定調査実施日.Size = New System.Drawing.Size(180, 20)
         Me.cmb認定調査実施日.Tag = ""
         '
         'btn新規
         '
         Me.btn新規.Name = "btn新規"
-        Me.btn新規.Location = New System.Drawing.Point(480, 104)
-        Me.btn新規.Size = New System.Drawing.Size(80, 24)
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
+        Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
         '
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(566, 104)
-        Me.btn保存.Size = New System.Drawing.Size(80, 24)
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
+        Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
         '
         'btn削除
         '
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Location = New System.Drawing.Point(652, 104)
-        Me.btn削除.Size = New System.Drawing.Size(80, 24)
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
+        Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
         '
         'btn印刷
         '
         Me.btn印刷.Name = "btn印刷"
-        Me.btn印刷.Location = New System.Drawing.Point(738, 104)
-        Me.btn印刷.Size = New System.Drawing.Size(80, 24)
+        Me.btn印刷.Location = New System.Drawing.Point(880, 65)
+        Me.btn印刷.Size = New System.Drawing.Size(60, 24)
         Me.btn印刷.Text = "印刷"
         Me.btn印刷.Tag = "印刷"
         '
         'Myガイドラインボタン1
         '
         Me.Myガイドラインボタン1.Name = "Myガイドラインボタン1"
-        Me.Myガイドラインボタン1.Location = New System.Drawing.Point(8, 132)
+        Me.Myガイドラインボタン1.Location = New System.Drawing.Point(10, 108)
         Me.Myガイドラインボタン1.Size = New System.Drawing.Size(940, 25)
         '
         'pnl項目
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 162)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 138)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 498)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 522)
         '
         'lbltxt安全確保
         '
