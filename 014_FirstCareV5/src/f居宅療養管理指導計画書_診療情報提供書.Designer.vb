@@ -68,9 +68,9 @@ Partial Class f居宅療養管理指導計画書_診療情報提供書
         Me.btn印刷.Size = New System.Drawing.Size(90, 24)
         Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Text = "印刷"
-        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(10, 102)
+        Me.My居宅療養管理指導_計画書PageButton1.Location = New System.Drawing.Point(10, 98)
         Me.My居宅療養管理指導_計画書PageButton1.Name = "My居宅療養管理指導_計画書PageButton1"
-        Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(600, 24)
+        Me.My居宅療養管理指導_計画書PageButton1.Size = New System.Drawing.Size(940, 42)
         Me.lblDate作成年月日.Location = New System.Drawing.Point(10, 142)
         Me.lblDate作成年月日.Name = "lblDate作成年月日"
         Me.lblDate作成年月日.Size = New System.Drawing.Size(130, 24)
