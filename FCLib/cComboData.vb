@@ -62,7 +62,9 @@ Public Class cComboData
     End Function
 End Class
 
-''' <summary>A list row with a check box: checked state, two texts, a key, and drawn columns added by _MyAddItem.</summary>
+''' <summary>A list row with a check box: checked state, two texts, a key, and drawn columns: the second text is
+''' column 0 (at x 0; 推移グラフ's rows carry their service label there, and the rows' readers count their
+''' columns from 1 after it), then the columns added by _MyAddItem.</summary>
 Public Class c一覧ComboData
     Inherits cComboData
     Public IsChecked As Boolean
@@ -74,6 +76,6 @@ Public Class c一覧ComboData
         表示テキスト2 = If(text2, "")
         キー値 = key
         内部キー = If(key Is Nothing, "", key.ToString())
-        表示テキスト情報 = New List(Of cComboData.ComboTextItem)
+        表示テキスト情報 = New List(Of cComboData.ComboTextItem) From {New cComboData.ComboTextItem With {.表示テキスト = 表示テキスト2, .表示色 = Color.Black}}
     End Sub
 End Class

@@ -4,7 +4,8 @@
 ' 料金計算単位 code, 1 回, 2 日, 3 月; 印刷_方向's portrait names 0 and landscape names 1, as 012's
 ' AR_en.印刷_方向; タブボタン_番号's and タブシート_番号's 非初期化 is below zero, the list renewals'
 ' "keep the current tab" value; 吹き出し_戻り値.保存して次へ is OK's value, the result the dialogs' callers
-' act on, and ok_プレビュー the 0 実績管理 一覧 prints on when its print dialogs close; 請求_初期DB読込み_オプション.すべて is
+' act on, and Print too (予定管理 一覧's batch print dialog closes on OK, its screen prints on Print), and
+' ok_プレビュー the 0 実績管理 一覧 prints on when its print dialogs close; 請求_初期DB読込み_オプション.すべて is
 ' the 5 利用者請求's calculation casts, the load of plans and actuals that 新規作成 shares, and 請求_基本_特定加算無し
 ' and 請求計算時 基本情報's 21, the actuals-only load the 国保連 claim calculation and the サービス計画証明書 read;
 ' プランまたは実績's actual names are the 0 its readers cast and test (実績管理, 実 pick the actual tables as 実績
@@ -1136,7 +1137,7 @@ Namespace en
             閉じる_新規 = 20
             保存 = 21
             追加 = 22
-            [Print] = 23
+            [Print] = [OK]
             ok_プレビュー = 0
             OK_してください = 25
             OK_削除して新規作成画面を開いてください = 26

@@ -111,6 +111,10 @@ Public MustInherit Class c一覧表示_基本クラス
         End If
         ' Controls must be filled and wired before the first reload, which rebuilds every row.
         Me.InitContorols()
+        ' The month combo, just made, shows the oldest month where it has no item for 画面_基準年月 (a
+        ' month past the list's end, such as today's): the data read at construction are then for a month
+        ' not shown, so they are read for the shown month as a month change does.
+        If Me.画面_基準年月combo IsNot Nothing Then クライアントForm_基準年月リスト_Click(Me.画面_基準年月combo, EventArgs.Empty)
         Me.Reload画面上のリスト(True)
 
         If 画面_請求対象年月combo IsNot Nothing Then

@@ -227,6 +227,7 @@ Partial Class f実績管理_利用者別_一覧
         Me.Controls.Add(Me.grpNetFax)
         Me.Controls.Add(Me.btn提供票FAX送信)
         Me.Controls.Add(Me.btnFAX送信履歴)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f実績管理_利用者別_一覧"
         Me.Text = "実績管理 利用者別一覧"
         Me.ResumeLayout(False)

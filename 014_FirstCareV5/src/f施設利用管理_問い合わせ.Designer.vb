@@ -779,6 +779,7 @@ Partial Class f施設利用管理_問い合わせ
         Me.Controls.Add(Me.btn印刷)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.txt問合せ_内容)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f施設利用管理_問い合わせ"
         Me.Text = "問い合わせ・苦情受付"
         Me.ResumeLayout(False)
