@@ -168,6 +168,8 @@ Public Class c居宅療養管理指導計画書_薬学的管理計画書
             MyBase.InvokeData2Screen()
             With Me.クライアントForm
                 Dim dateValue As cComboData = CType(Me.クライアントForm.cmb計画作成日.SelectedItem, cComboData)
+                ' The start's clear shows the empty record before the month list is made; the month is shown once one is selected.
+                If dateValue Is Nothing Then Exit Sub
 
                 '#2962
                 Dim mDate = DateJp.CDate(Left(dateValue.内部キー, 4) & "/" & Mid(dateValue.内部キー, 5, 2) & "/01 00:00:00") '20210127
