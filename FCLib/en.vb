@@ -207,7 +207,8 @@ Namespace en
         ' names the callers use for going right, going down or staying are those three values. The left, up and
         ' none names (左, 上, なし, 左へ …) stay on the cell, which their callers then shift; 同セル_下, 下方向横位置,
         ' 下_right and Left go down (the next line of a column); in the two files that use them, 右_Right and 左から右
-        ' stay (the text laid in a frame) while 左_LEFT and 右から左 go right (the next column).
+        ' stay (the text laid in a frame) while 左_LEFT and 右から左 go right (the next column); Yoko, used by the
+        ' pharmacist's report alone, stays (its text laid in the frame just made).
         Public Enum 印刷セル_コピー方向
             右 = LtoR_plus
             下 = HtoD_plus
@@ -244,7 +245,7 @@ Namespace en
             右方向 = LtoR_plus
             左方向 = LtoR_plus
             上へコピー = 同じCell
-            [Yoko] = LtoR_plus
+            [Yoko] = 同じCell
             同位置へコピー = 同じCell
             右複写 = LtoR_plus
             同位置複写 = 同じCell
