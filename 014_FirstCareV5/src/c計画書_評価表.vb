@@ -47,6 +47,7 @@ Public Class c計画書_評価表
 
     Public Sub New()
         クライアントForm = New f計画書_評価表
+        AddHandler クライアントForm.dgv評価.CellValueChanged, AddressOf dgv評価_CellValueChanged
 
         AddHandler_Sub()
         Run.クライアントForm = Me.クライアントForm
@@ -74,6 +75,45 @@ Public Class c計画書_評価表
         mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         mData.新規_データ_計画書_計画書1 = NewK1Data
         mData.評価日 = NewDate
+    End Sub
+
+    Public Overrides Sub InvokeData2Screen()
+        MyBase.InvokeData2Screen()
+        詳細行表示()
+    End Sub
+
+    ''' <summary>
+    ''' Lays out the plan's 計画書2 in dgv評価, one row per サービス種別 line; each row carries that line's
+    ''' evaluation detail (Find詳細, or a new child of the sheet), whose 結果 and コメント the row edits.
+    ''' A new sheet reads the plan chosen in the new-record dialog.
+    ''' </summary>
+    Private Sub 詳細行表示()
+        Dim k1 As New cデータ_計画書_計画書1
+        k1.FK_計画_基準 = If(mData.更新キー = "" AndAlso mData.新規_データ_計画書_計画書1 IsNot Nothing, mData.新規_データ_計画書_計画書1.FK_計画_基準, mData.FK_計画_基準)
+        k1.Load計画書2_詳細行データ()
+        m詳細行表示中 = True
+        クライアントForm.dgv評価.Rows.Clear()
+        For Each d長期 In k1.計画書2_課題List.SelectMany(Function(d) d.長期目標List)
+            For Each d短期 In d長期.短期目標List
+                For Each d援助 In d短期.援助内容List
+                    For Each d種別 In d援助.サービス種別List
+                        Dim d詳細 = If(mData.Find詳細(d種別), cデータ_計画書_評価表_詳細.CreateAsChild(mData, d種別))
+                        Dim ix = クライアントForm.dgv評価.Rows.Add(d長期.長期目標, d短期.短期目標, d援助.サービス内容, d種別.サービス種別, d種別.提供事業所, d詳細.結果, d詳細.コメント)
+                        クライアントForm.dgv評価.Rows(ix).Tag = d詳細
+                    Next
+                Next
+            Next
+        Next
+        m詳細行表示中 = False
+    End Sub
+    Private m詳細行表示中 As Boolean
+
+    Private Sub dgv評価_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+        If m詳細行表示中 OrElse e.RowIndex < 0 Then Exit Sub
+        Dim d詳細 = DirectCast(クライアントForm.dgv評価.Rows(e.RowIndex).Tag, cデータ_計画書_評価表_詳細)
+        Dim v = CStr(If(クライアントForm.dgv評価.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, ""))
+        If クライアントForm.dgv評価.Columns(e.ColumnIndex).Name = "結果" Then d詳細.結果 = v Else d詳細.コメント = v
+        IsUpdate = True
     End Sub
 
     Public Overrides Sub 新規作成のデータ複写後の処理()

@@ -2,7 +2,8 @@
 Partial Class f計画書_評価表
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_評価表: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of cデータ_計画書_評価表.
+    ' Plain form of c計画書_評価表: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of cデータ_計画書_評価表, and the grid dgv評価 in which c計画書_評価表 lays out the
+    ' plan's 計画書2 (one row per サービス種別 line) with its 結果 and コメント.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -29,6 +30,7 @@ Partial Class f計画書_評価表
         Me.pnl項目 = New System.Windows.Forms.Panel()
         Me.date評価日 = New FirstCareV5.MyDate()
         Me.lbldate評価日 = New System.Windows.Forms.Label()
+        Me.dgv評価 = New System.Windows.Forms.DataGridView()
         Me.pnl項目.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -107,6 +109,27 @@ Partial Class f計画書_評価表
         Me.date評価日.Size = New System.Drawing.Size(290, 19)
         Me.date評価日.Tag = "評価日,datetime"
         '
+        'dgv評価
+        '
+        Me.dgv評価.Name = "dgv評価"
+        Me.dgv評価.Location = New System.Drawing.Point(10, 40)
+        Me.dgv評価.Size = New System.Drawing.Size(975, 420)
+        Me.dgv評価.AllowUserToAddRows = False
+        Me.dgv評価.AllowUserToDeleteRows = False
+        Me.dgv評価.RowHeadersVisible = False
+        Me.dgv評価.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
+        Me.dgv評価.DefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        For Each col As String() In {New String() {"長期目標", "160"}, New String() {"短期目標", "160"}, New String() {"サービス内容", "180"},
+                                     New String() {"サービス種別", "110"}, New String() {"提供事業所", "110"}, New String() {"結果", "50"}, New String() {"コメント", "180"}}
+            Dim c As New System.Windows.Forms.DataGridViewTextBoxColumn()
+            c.Name = col(0)
+            c.HeaderText = col(0)
+            c.Width = CInt(col(1))
+            c.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+            c.ReadOnly = col(0) <> "結果" AndAlso col(0) <> "コメント"
+            Me.dgv評価.Columns.Add(c)
+        Next
+        '
         'My居宅_計画書PageButton1
         '
         Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
@@ -130,6 +153,7 @@ Partial Class f計画書_評価表
         Me.Controls.Add(Me.pnl項目)
         Me.pnl項目.Controls.Add(Me.lbldate評価日)
         Me.pnl項目.Controls.Add(Me.date評価日)
+        Me.pnl項目.Controls.Add(Me.dgv評価)
         Me.Name = "f計画書_評価表"
         Me.Text = "評価表"
         Me.pnl項目.ResumeLayout(False)
@@ -150,4 +174,5 @@ Partial Class f計画書_評価表
     Friend WithEvents pnl項目 As System.Windows.Forms.Panel
     Friend WithEvents date評価日 As FirstCareV5.MyDate
     Friend WithEvents lbldate評価日 As System.Windows.Forms.Label
+    Friend WithEvents dgv評価 As System.Windows.Forms.DataGridView
 End Class
