@@ -47,6 +47,8 @@ Public Class c計画書_モニタリング評価
 
     Public Sub New()
         クライアントForm = New f計画書_モニタリング評価
+        AddHandler クライアントForm.dgvサービス評価.CellValueChanged, AddressOf dgv詳細_CellValueChanged
+        AddHandler クライアントForm.dgv目標別評価.CellValueChanged, AddressOf dgv詳細_CellValueChanged
 
         AddHandler_Sub()
         Run.クライアントForm = Me.クライアントForm
@@ -74,6 +76,41 @@ Public Class c計画書_モニタリング評価
         mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         mData.新規_データ_計画書_計画書1 = NewK1Data
         mData.作成年月日 = NewDate
+    End Sub
+
+    Public Overrides Sub InvokeData2Screen()
+        MyBase.InvokeData2Screen()
+        詳細行表示()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the sheet's detail rows (詳細_サービス評価行データ, 詳細_目標別評価行データ) in the two grids, one
+    ''' row each, numbered by its place; a cell edit writes the field its column names and marks the screen as edited.
+    ''' </summary>
+    Private Sub 詳細行表示()
+        m詳細行表示中 = True
+        For Each g In {New With {.dgv = クライアントForm.dgvサービス評価, .rows = DirectCast(mData.詳細_サービス評価行データ, Object())},
+                       New With {.dgv = クライアントForm.dgv目標別評価, .rows = DirectCast(mData.詳細_目標別評価行データ, Object())}}
+            g.dgv.Rows.Clear()
+            For Each d In If(g.rows, {})
+                Dim ix = g.dgv.Rows.Add()
+                g.dgv.Rows(ix).Tag = d
+                DirectCast(d, Iデータ_複数行入力クラス).表示用ソート番号 = ix + 1 ' the row's place is its detail number, as the rows are saved
+                For Each c As DataGridViewColumn In g.dgv.Columns
+                    g.dgv.Rows(ix).Cells(c.Index).Value = d.GetType.GetField(c.Name).GetValue(d)
+                Next
+            Next
+        Next
+        m詳細行表示中 = False
+    End Sub
+    Private m詳細行表示中 As Boolean
+
+    Private Sub dgv詳細_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+        If m詳細行表示中 OrElse e.RowIndex < 0 Then Exit Sub
+        Dim dgv = DirectCast(sender, DataGridView)
+        Dim d = dgv.Rows(e.RowIndex).Tag
+        d.GetType.GetField(dgv.Columns(e.ColumnIndex).Name).SetValue(d, CStr(If(dgv.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, "")))
+        IsUpdate = True
     End Sub
 
     Public Overrides Sub 新規作成のデータ複写後の処理()

@@ -2,7 +2,8 @@
 Partial Class f計画書_モニタリング評価
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_モニタリング評価: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of cデータ_モニタリング評価.
+    ' Plain form of c計画書_モニタリング評価: the user panel, the record list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of cデータ_モニタリング評価, and a grid
+    ' for each of its detail row lists (サービス評価行, 目標別評価行).
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -61,6 +62,8 @@ Partial Class f計画書_モニタリング評価
         Me.lbltxtvi = New System.Windows.Forms.Label()
         Me.txt評価_考察 = New System.Windows.Forms.TextBox()
         Me.lbltxt評価_考察 = New System.Windows.Forms.Label()
+        Me.dgvサービス評価 = New System.Windows.Forms.DataGridView()
+        Me.dgv目標別評価 = New System.Windows.Forms.DataGridView()
         Me.pnl項目.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -375,6 +378,31 @@ Partial Class f計画書_モニタリング評価
         Me.txt評価_考察.Multiline = True
         Me.txt評価_考察.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         '
+        'dgvサービス評価, dgv目標別評価: one row per detail row of cデータ_モニタリング評価; a column's Name is the row class's field
+        '
+        For Each g As Object() In {New Object() {Me.dgvサービス評価, 385, 130, New String() {"サービス評価項目", "サービス評価項目", "200", "実施状況", "実施状況 (計画通り/計画通りでない)", "170", "満足度_本人", "満足度 本人 (1.満足 2.やや不満 3.不満)", "150", "満足度_家族", "満足度 家族 (1 2 3)", "120", "備考", "備考（改善要望など）", "300"}},
+                                   New Object() {Me.dgv目標別評価, 525, 150, New String() {"課題_見出し", "課題 見出し", "90", "課題", "生活全般の解決すべき課題", "150", "評価内容", "長期・短期目標／ｻｰﾋﾞｽ内容", "160", "達成状況", "達成状況 (1.達成 2.前進 3.維持 4.後退 5.その他)", "170", "今後の対応", "今後の対応 (1.維持 2.変更 3.終結 4.その他)", "160", "所見", "所見", "210"}}}
+            Dim dgv = DirectCast(g(0), System.Windows.Forms.DataGridView)
+            dgv.Name = If(dgv Is Me.dgvサービス評価, "dgvサービス評価", "dgv目標別評価")
+            dgv.Location = New System.Drawing.Point(10, CInt(g(1)))
+            dgv.Size = New System.Drawing.Size(975, CInt(g(2)))
+            dgv.AllowUserToAddRows = False
+            dgv.AllowUserToDeleteRows = False
+            dgv.RowHeadersVisible = False
+            dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+            dgv.ColumnHeadersDefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+            Dim cols = DirectCast(g(3), String())
+            For i = 0 To cols.Length - 1 Step 3
+                Dim c As New System.Windows.Forms.DataGridViewTextBoxColumn()
+                c.Name = cols(i)
+                c.HeaderText = cols(i + 1)
+                c.Width = CInt(cols(i + 2))
+                c.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+                dgv.Columns.Add(c)
+            Next
+            Me.pnl項目.Controls.Add(dgv)
+        Next
+        '
         'My居宅_計画書PageButton1
         '
         Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
@@ -482,4 +510,6 @@ Partial Class f計画書_モニタリング評価
     Friend WithEvents lbltxtvi As System.Windows.Forms.Label
     Friend WithEvents txt評価_考察 As System.Windows.Forms.TextBox
     Friend WithEvents lbltxt評価_考察 As System.Windows.Forms.Label
+    Friend WithEvents dgvサービス評価 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv目標別評価 As System.Windows.Forms.DataGridView
 End Class
