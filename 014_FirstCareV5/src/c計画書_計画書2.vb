@@ -185,7 +185,9 @@ Public Class c計画書_計画書2
             gyo.Screen2Data()
             lines.Add(DirectCast(gyo.mData, cデータ_計画書2_詳細))
         Next
-        If mData.計画書2_課題List IsNot Nothing AndAlso Not mData.計画書2Is旧形式 Then Return Save新形式(lines)
+        ' A sheet with no rows yet is written in the new format (goal/service tree, which 評価表 reads), as 計画書1 makes it,
+        ' unless the setting keeps the old format.
+        If mData.計画書2_課題List IsNot Nothing AndAlso (Not mData.計画書2Is旧形式 OrElse (Not If(mData.計画書2_詳細行データ, {}).Any AndAlso Not mBrivariaModule.Is計画書2を旧形式で作成)) Then Return Save新形式(lines)
 
         Dim old As New List(Of cデータ_計画書2_詳細)
         If mData.計画書2_詳細行データ IsNot Nothing Then old.AddRange(mData.計画書2_詳細行データ.Where(Function(d) d.更新キー <> ""))
