@@ -105,7 +105,7 @@ Partial Public Class cCashJigyosyo
             If Not col.StartsWith("種類") OrElse col.Length < 6 OrElse col.Substring(4, 1) <> "_" Then Continue For
             Dim nn As String = col.Substring(2, 2)
             Dim rest As String = col.Substring(5)
-            If rest.StartsWith("コメント") OrElse rest.StartsWith("割引") OrElse rest = "名称" Then Continue For
+            If rest.StartsWith("コメント") OrElse rest.StartsWith("割引") OrElse rest = "名称" OrElse rest.EndsWith("_名称") Then Continue For
             If Not done.Add(nn) Then Continue For
 
             Dim w名称 As String = 名称
