@@ -29,7 +29,7 @@ Partial Class f実績管理_居宅介護支援_New加算設定と表示
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(16, 16)
+        Me.Label1.Location = New System.Drawing.Point(16, 54)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(53, 12)
         Me.Label1.TabIndex = 0
@@ -39,7 +39,7 @@ Partial Class f実績管理_居宅介護支援_New加算設定と表示
         '
         Me.cmb基準年月.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb基準年月.FormattingEnabled = True
-        Me.cmb基準年月.Location = New System.Drawing.Point(80, 12)
+        Me.cmb基準年月.Location = New System.Drawing.Point(80, 50)
         Me.cmb基準年月.Name = "cmb基準年月"
         Me.cmb基準年月.Size = New System.Drawing.Size(120, 20)
         Me.cmb基準年月.TabIndex = 1
@@ -47,7 +47,7 @@ Partial Class f実績管理_居宅介護支援_New加算設定と表示
         'lbl表示件数
         '
         Me.lbl表示件数.AutoSize = True
-        Me.lbl表示件数.Location = New System.Drawing.Point(220, 16)
+        Me.lbl表示件数.Location = New System.Drawing.Point(220, 54)
         Me.lbl表示件数.Name = "lbl表示件数"
         Me.lbl表示件数.Size = New System.Drawing.Size(0, 12)
         Me.lbl表示件数.TabIndex = 2
@@ -55,7 +55,7 @@ Partial Class f実績管理_居宅介護支援_New加算設定と表示
         'btn保存
         '
         Me.btn保存.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btn保存.Location = New System.Drawing.Point(880, 8)
+        Me.btn保存.Location = New System.Drawing.Point(880, 46)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(100, 28)
         Me.btn保存.TabIndex = 3
@@ -69,10 +69,10 @@ Partial Class f実績管理_居宅介護支援_New加算設定と表示
         Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridView1.Location = New System.Drawing.Point(16, 44)
+        Me.DataGridView1.Location = New System.Drawing.Point(16, 82)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersVisible = False
-        Me.DataGridView1.Size = New System.Drawing.Size(964, 540)
+        Me.DataGridView1.Size = New System.Drawing.Size(964, 502)
         Me.DataGridView1.TabIndex = 4
         '
         'f実績管理_居宅介護支援_New加算設定と表示
