@@ -12,8 +12,8 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
     Private WithEvents クライアントForm As f実績管理_居宅介護支援_New加算設定と表示
 
     ''' <summary>
-    ''' The columns: field of T_実績管理_月単位情報, header, and the choices. A choice's first
-    ''' character is the stored value ("1" or empty is なし).
+    ''' The columns: field of T_実績管理_月単位情報, header, and the choices. A choice's text
+    ''' before its "." is the stored value ("1" or empty is なし).
     ''' </summary>
     Private Shared ReadOnly m加算項目 As Tuple(Of String, String, String())() = {
         Tuple.Create("居宅介護支援_初回加算", "初回加算", New String() {"1.なし", "2.あり"}),
@@ -25,6 +25,24 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
         Tuple.Create("看護小規模連携加算", "看護小規模多機能型居宅介護事業所連携加算", New String() {"1.なし", "2.あり"}),
         Tuple.Create("居宅介護支援_ターミナルケア加算", "ターミナルケアマネジメント加算", New String() {"1.なし", "2.あり"})
     }
+
+    ''' <summary>The month's 居宅介護支援費 (the 43 code 様式第七 takes: 43 and the item code) and the additions.</summary>
+    Private ReadOnly m項目 As Tuple(Of String, String, String())() =
+        {Tuple.Create("居宅介護支援費", "居宅介護支援費", 居宅介護支援費_選択肢())}.Concat(m加算項目).ToArray()
+
+    ''' <summary>None, then the 43 rows of the 介護保険 master but its 加算/減算 rows (4xxx, the other columns'), as "43code.name".</summary>
+    Private Shared Function 居宅介護支援費_選択肢() As String()
+        Dim l As New List(Of String) From {".なし"}
+        Dim rows As String() = Nothing
+        Dim d = 国保連サービスコード.get介護保険マスタDictionary()
+        If d IsNot Nothing AndAlso d.TryGetValue("43", rows) Then
+            For Each r As String In rows
+                Dim f As String() = Split(r, ",", 3)
+                If 3 = f.Length AndAlso Not f(0).StartsWith("4") Then l.Add("43" & f(0) & "." & f(2))
+            Next
+        End If
+        Return l.ToArray()
+    End Function
 
     Private mIs表示中 As Boolean
     ''' <summary>The month combo's index of the rows shown.</summary>
@@ -40,7 +58,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
             .Columns.Clear()
             .Columns.Add(New DataGridViewTextBoxColumn With {.Name = "更新キー", .Visible = False})
             .Columns.Add(New DataGridViewTextBoxColumn With {.Name = "利用者名", .HeaderText = "利用者名", .ReadOnly = True, .Width = 140})
-            For Each k In m加算項目
+            For Each k In m項目
                 Dim c As New DataGridViewComboBoxColumn With {.Name = k.Item1, .HeaderText = k.Item2, .Width = 110, .FlatStyle = FlatStyle.Flat}
                 c.Items.AddRange(k.Item3)
                 .Columns.Add(c)
@@ -87,12 +105,12 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
         Return fc.d日付関係.西暦YM_Int(FCLib.DateJp.CDate(cd.内部キー))
     End Function
 
-    ''' <summary>The choice whose first character is the stored value; なし for an empty value, and the value itself when no choice has it.</summary>
+    ''' <summary>The choice whose text before its "." is the stored value; the first (なし) for an empty value, and the value itself when no choice has it.</summary>
     Private Shared Function To選択肢(ByVal value As String, ByVal choices As String()) As String
-        Dim v As String = Mid(If(value, ""), 1, 1)
-        If v = "" Then v = "1"
+        Dim v As String = If(value, "")
+        If v = "" Then Return choices(0)
         For Each s In choices
-            If Mid(s, 1, 1) = v Then Return s
+            If Split(s, ".")(0) = v Then Return s
         Next
         Return v & ".(設定値)"
     End Function
@@ -110,7 +128,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
                 For Each ado As cAdo In New SelectAll(DB_TBL_NAME, String.Format("[実績_対象年月] = {0}", 対象年月), "[FK_利用者]", fc.AdoObj_Seq)
                     Dim u As cCashRiyosya = mCashManager.Get利用者情報(ado.GetString("FK_利用者"))
                     Dim r As New List(Of Object) From {ado.GetString("更新キー"), If(u Is Nothing, "", u.simei)}
-                    For Each k In m加算項目
+                    For Each k In m項目
                         Dim v As String = To選択肢(ado.GetString(k.Item1), k.Item3)
                         ' A stored value with no choice here is kept as it is, so saving the row does not change it.
                         Dim col As DataGridViewComboBoxColumn = DirectCast(.Columns(k.Item1), DataGridViewComboBoxColumn)
@@ -184,8 +202,8 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
             Dim key As String = CStr(row.Cells("更新キー").Value)
             If String.IsNullOrEmpty(key) Then Continue For
             For Each ado As cAdo In New SelectUpdate(DB_TBL_NAME, String.Format("[更新キー] = '{0}'", Replace(key, "'", "''")))
-                For Each k In m加算項目
-                    ado.SetString(k.Item1, Mid(CStr(row.Cells(k.Item1).Value), 1, 1))
+                For Each k In m項目
+                    ado.SetString(k.Item1, Split(CStr(row.Cells(k.Item1).Value), ".")(0))
                 Next
             Next
             row.Tag = Nothing
