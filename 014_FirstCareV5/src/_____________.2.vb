@@ -226,22 +226,17 @@ Partial Public Class c予定管理_スケジュール画面
                     Call m制限給付ボタン_List(i事業所別単位数Index).Refresh()
 
                     With m実施チェックボックス_List(i事業所別単位数Index)
-                        ' Hidden before Checked is set so that the CheckedChanged handler, which
+                        ' Each mode binds the box to a different flag. This choice must match
+                        ' the write-back in the CheckedChanged handler, or a click would
+                        ' update a different flag than the one shown.
+                        Dim is実施 As Boolean = If(fc.Is居宅支援モード, lst事業所別_単位数.実施チェック, If(Me.Isプラン, lst事業所別_単位数.受取チェック, lst事業所別_単位数.サービス提供_実績確認))
+                        ' Hidden before Checked changes so that the CheckedChanged handler, which
                         ' exits for an invisible box, does not write this repaint back to the unit
-                        ' records or set IsUpdate.
-                        .Visible = False
-                        If fc.Is居宅支援モード = True Then
-                            ' Each mode binds the box to a different flag. This choice must match
-                            ' the write-back in the CheckedChanged handler, or a click would
-                            ' update a different flag than the one shown.
-                            .Checked = lst事業所別_単位数.実施チェック
-                        Else
-                            If Me.Isプラン = True Then
-                                .Checked = lst事業所別_単位数.受取チェック
-                            Else
-                                .Checked = lst事業所別_単位数.サービス提供_実績確認
-                            End If
-                        End If
+                        ' records or set IsUpdate. Hidden only then: hiding a shown box repaints
+                        ' this list, which painted it again without end (a first user picked on
+                        ' 月間個人実績 never left its start's DoEvents).
+                        If .Checked <> is実施 Then .Visible = False
+                        .Checked = is実施
                         ' Checkbox is shown only on the actual screen or in service-provision
                         ' mode.
                         .Visible = Me.Is実績 = True OrElse fc.Isサービス提供モード = True
