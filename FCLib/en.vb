@@ -894,8 +894,10 @@ Namespace en
             請求_確定_複写するDBのみ = 9
             請求_DB再読込 = 10
             月単位dataと利用者基本DB情報 = 11
-            週間予定DB読込 = 12
-            月間予定実績読込 = 13
+            ' The batch 利用／提供票 print (its only caller) loads with 週間予定DB読込 Or 月間予定実績読込 (実績: the first
+            ' alone) and prints the plans loadDB reads: both are すべて (weekly and monthly; 12 Or 13 read none).
+            週間予定DB読込 = すべて
+            月間予定実績読込 = すべて
             請求計算時 = 21
             サービス計画書 = 15
             月単位_試算前 = 16
