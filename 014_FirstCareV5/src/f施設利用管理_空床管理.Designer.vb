@@ -49,6 +49,7 @@ Partial Class f施設利用管理_空床管理
         Me.dateカレンダー.Name = "dateカレンダー"
         Me.dateカレンダー.Size = New System.Drawing.Size(220, 160)
         Me.dateカレンダー.TabIndex = 1
+        Me.dateカレンダー._MyIs月固定 = False
         '
         'cmbフロア
         '
