@@ -5,7 +5,7 @@ Imports FCLib
 ''' (mRun_Brivaria, 療養指導 page 8) and its data class cデータ_主治医意見書, in the pattern of the
 ''' plan screens (c療養管理_在宅医療計画書): the list shows the user's opinions newest first; the
 ''' data class numbers a new one when it is saved. The data class has no print class, so the
-''' screen has no print button.
+''' screen has no print button. The doctor's page bar leads to its sibling sheets, as on those sheets.
 ''' </summary>
 Public Class c主治医意見書
     Inherits c画面_基本
@@ -26,6 +26,7 @@ Public Class c主治医意見書
 
         AddHandler クライアントForm.VisibleChanged, AddressOf クライアントForm_最小化
         AddHandler クライアントForm.cmb作成日.SelectedIndexChanged, AddressOf クライアントForm_作成日リストSelected
+        AddHandler クライアントForm.My療養管理_医師向け_計画書PageButton1._MyButtonsClicking, AddressOf クライアントForm_計画書PageButtonsCliking
 
         Run.クライアントForm = クライアントForm
         Run.クライアントFormLoadCompeted = True
@@ -47,7 +48,7 @@ Public Class c主治医意見書
                 ' The list is newest first; the remembered row is kept while it exists.
                 .SelectedIndex = Math.Min(mSelIndex, .Items.Count - 1)
             Else
-                初期状態_コントロール全有効化(False)
+                初期状態_コントロール全有効化(False, {クライアントForm.My療養管理_医師向け_計画書PageButton1})
             End If
         End With
         IsUpdate = False
@@ -194,6 +195,15 @@ Public Class c主治医意見書
         mIs画面切替え直前 = True
         MyBase.カテゴリ別共通リスト_Clicking(isCancel)
         mIs画面切替え直前 = False
+    End Sub
+
+    ''' <summary>
+    ''' A page change first settles unsaved changes; a cancel keeps this page.
+    ''' </summary>
+    Private Sub クライアントForm_計画書PageButtonsCliking(ByVal sender As MyButton, ByRef isCancel As Boolean)
+        Dim chgFlg As Boolean
+        カテゴリ別共通リスト_Clicking(chgFlg)
+        クライアントForm.My療養管理_医師向け_計画書PageButton1.変更フラグ = chgFlg
     End Sub
 
     Public Overrides Sub カテゴリ別共通リスト_Click(ByVal PK_Riyosya As String)

@@ -2,7 +2,7 @@
 Partial Class f主治医意見書
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c主治医意見書: the user panel, the record list, the command buttons and one input per field of cデータ_主治医意見書.
+    ' Plain form of c主治医意見書: the user panel, the record list, the command buttons, the doctor's page bar (as its sibling sheets) and one input per field of cデータ_主治医意見書.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -24,6 +24,7 @@ Partial Class f主治医意見書
         Me.btn新規 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
         Me.btn削除 = New System.Windows.Forms.Button()
+        Me.My療養管理_医師向け_計画書PageButton1 = New FirstCareV5.My療養管理_医師向け_計画書PageButton()
         Me.pnl項目 = New System.Windows.Forms.Panel()
         Me.date記入年月日 = New FirstCareV5.MyDate()
         Me.lbldate記入年月日 = New System.Windows.Forms.Label()
@@ -290,54 +291,60 @@ Partial Class f主治医意見書
         '
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
-        Me.My利用者パネル1.Size = New System.Drawing.Size(760, 56)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(500, 56)
         '
         'lbl作成日
         '
         Me.lbl作成日.Name = "lbl作成日"
         Me.lbl作成日.AutoSize = True
-        Me.lbl作成日.Location = New System.Drawing.Point(8, 108)
+        Me.lbl作成日.Location = New System.Drawing.Point(578, 44)
         Me.lbl作成日.Text = "作成日"
         '
         'cmb作成日
         '
         Me.cmb作成日.Name = "cmb作成日"
         Me.cmb作成日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb作成日.Location = New System.Drawing.Point(52, 105)
+        Me.cmb作成日.Location = New System.Drawing.Point(625, 40)
         Me.cmb作成日.Size = New System.Drawing.Size(180, 20)
         Me.cmb作成日.Tag = ""
         '
         'btn新規
         '
         Me.btn新規.Name = "btn新規"
-        Me.btn新規.Location = New System.Drawing.Point(238, 104)
-        Me.btn新規.Size = New System.Drawing.Size(80, 24)
+        Me.btn新規.Location = New System.Drawing.Point(815, 38)
+        Me.btn新規.Size = New System.Drawing.Size(60, 24)
         Me.btn新規.Text = "新規"
         Me.btn新規.Tag = "新規"
         '
         'btn保存
         '
         Me.btn保存.Name = "btn保存"
-        Me.btn保存.Location = New System.Drawing.Point(324, 104)
-        Me.btn保存.Size = New System.Drawing.Size(80, 24)
+        Me.btn保存.Location = New System.Drawing.Point(880, 38)
+        Me.btn保存.Size = New System.Drawing.Size(60, 24)
         Me.btn保存.Text = "保存"
         Me.btn保存.Tag = "保存"
         '
         'btn削除
         '
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Location = New System.Drawing.Point(410, 104)
-        Me.btn削除.Size = New System.Drawing.Size(80, 24)
+        Me.btn削除.Location = New System.Drawing.Point(815, 65)
+        Me.btn削除.Size = New System.Drawing.Size(60, 24)
         Me.btn削除.Text = "削除"
         Me.btn削除.Tag = "削除"
+        '
+        'My療養管理_医師向け_計画書PageButton1
+        '
+        Me.My療養管理_医師向け_計画書PageButton1.Location = New System.Drawing.Point(10, 108)
+        Me.My療養管理_医師向け_計画書PageButton1.Name = "My療養管理_医師向け_計画書PageButton1"
+        Me.My療養管理_医師向け_計画書PageButton1.Size = New System.Drawing.Size(940, 42)
         '
         'pnl項目
         '
         Me.pnl項目.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnl項目.AutoScroll = True
-        Me.pnl項目.Location = New System.Drawing.Point(0, 134)
+        Me.pnl項目.Location = New System.Drawing.Point(0, 150)
         Me.pnl項目.Name = "pnl項目"
-        Me.pnl項目.Size = New System.Drawing.Size(1000, 526)
+        Me.pnl項目.Size = New System.Drawing.Size(1000, 510)
         '
         'lbldate記入年月日
         '
@@ -2249,6 +2256,7 @@ Partial Class f主治医意見書
         Me.Controls.Add(Me.btn新規)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.btn削除)
+        Me.Controls.Add(Me.My療養管理_医師向け_計画書PageButton1)
         Me.Controls.Add(Me.pnl項目)
         Me.pnl項目.Controls.Add(Me.lbldate記入年月日)
         Me.pnl項目.Controls.Add(Me.date記入年月日)
@@ -2523,6 +2531,7 @@ Partial Class f主治医意見書
     Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
+    Friend WithEvents My療養管理_医師向け_計画書PageButton1 As FirstCareV5.My療養管理_医師向け_計画書PageButton
     Friend WithEvents pnl項目 As System.Windows.Forms.Panel
     Friend WithEvents date記入年月日 As FirstCareV5.MyDate
     Friend WithEvents lbldate記入年月日 As System.Windows.Forms.Label

@@ -17,7 +17,6 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.btn新規 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.btn印刷 = New System.Windows.Forms.Button()
@@ -61,15 +60,6 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.pnlRadio_保管.SuspendLayout()
         Me.pnlRadio_栄養薬.SuspendLayout()
         Me.SuspendLayout()
-        '
-        'btn新規
-        '
-        Me.btn新規.Location = New System.Drawing.Point(815, 38)
-        Me.btn新規.Name = "btn新規"
-        Me.btn新規.Size = New System.Drawing.Size(60, 24)
-        Me.btn新規.Tag = "新規"
-        Me.btn新規.Text = "新規"
-        Me.btn新規.UseVisualStyleBackColor = True
         '
         'btn保存
         '
@@ -347,7 +337,6 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
-        Me.Controls.Add(Me.btn新規)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btn印刷)
@@ -376,7 +365,6 @@ Partial Public Class f居宅療養管理指導計画書_薬学的管理計画書
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
-    Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents btn印刷 As System.Windows.Forms.Button

@@ -17,7 +17,6 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.btn新規 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.btn印刷 = New System.Windows.Forms.Button()
@@ -65,15 +64,6 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.pnlRadio_服薬.SuspendLayout()
         Me.pnlRadio_保管.SuspendLayout()
         Me.SuspendLayout()
-        '
-        'btn新規
-        '
-        Me.btn新規.Location = New System.Drawing.Point(815, 38)
-        Me.btn新規.Name = "btn新規"
-        Me.btn新規.Size = New System.Drawing.Size(60, 24)
-        Me.btn新規.Tag = "新規"
-        Me.btn新規.Text = "新規"
-        Me.btn新規.UseVisualStyleBackColor = True
         '
         'btn保存
         '
@@ -357,7 +347,6 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
-        Me.Controls.Add(Me.btn新規)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btn印刷)
@@ -393,7 +382,6 @@ Partial Public Class f居宅療養管理指導計画書_記録簿
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
-    Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents btn印刷 As System.Windows.Forms.Button

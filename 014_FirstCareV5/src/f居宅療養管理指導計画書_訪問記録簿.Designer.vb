@@ -18,7 +18,6 @@ Partial Class f居宅療養管理指導計画書_訪問記録簿
     Private Sub InitializeComponent()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
-        Me.btn新規 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.btn印刷 = New System.Windows.Forms.Button()
@@ -31,11 +30,6 @@ Partial Class f居宅療養管理指導計画書_訪問記録簿
         Me.cmb計画作成日.Location = New System.Drawing.Point(376, 72)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
-        Me.btn新規.Location = New System.Drawing.Point(602, 38)
-        Me.btn新規.Name = "btn新規"
-        Me.btn新規.Size = New System.Drawing.Size(90, 24)
-        Me.btn新規.Tag = "新規"
-        Me.btn新規.Text = "新規"
         Me.btn保存.Location = New System.Drawing.Point(698, 38)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(90, 24)
@@ -68,7 +62,6 @@ Partial Class f居宅療養管理指導計画書_訪問記録簿
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.cmb計画作成日)
-        Me.Controls.Add(Me.btn新規)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btn印刷)
@@ -82,7 +75,6 @@ Partial Class f居宅療養管理指導計画書_訪問記録簿
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
-    Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents btn印刷 As System.Windows.Forms.Button

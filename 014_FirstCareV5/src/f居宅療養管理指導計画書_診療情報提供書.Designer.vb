@@ -27,7 +27,6 @@ Partial Class f居宅療養管理指導計画書_診療情報提供書
         Me.lbltb特記事項 = New System.Windows.Forms.Label()
         Me.My利用者パネル1 = New FirstCareV5.My利用者パネル()
         Me.cmb計画作成日 = New System.Windows.Forms.ComboBox()
-        Me.btn新規 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.btn印刷 = New System.Windows.Forms.Button()
@@ -48,11 +47,6 @@ Partial Class f居宅療養管理指導計画書_診療情報提供書
         Me.cmb計画作成日.Location = New System.Drawing.Point(376, 72)
         Me.cmb計画作成日.Name = "cmb計画作成日"
         Me.cmb計画作成日.Size = New System.Drawing.Size(220, 24)
-        Me.btn新規.Location = New System.Drawing.Point(602, 38)
-        Me.btn新規.Name = "btn新規"
-        Me.btn新規.Size = New System.Drawing.Size(90, 24)
-        Me.btn新規.Tag = "新規"
-        Me.btn新規.Text = "新規"
         Me.btn保存.Location = New System.Drawing.Point(698, 38)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(90, 24)
@@ -174,7 +168,6 @@ Partial Class f居宅療養管理指導計画書_診療情報提供書
         Me.Controls.Add(Me.lbltb特記事項)
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.cmb計画作成日)
-        Me.Controls.Add(Me.btn新規)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btn印刷)
@@ -205,7 +198,6 @@ Partial Class f居宅療養管理指導計画書_診療情報提供書
     Friend WithEvents lbltb特記事項 As System.Windows.Forms.Label
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
-    Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
