@@ -233,7 +233,7 @@ Public Class cデータ_主治医意見書
         ' Numbers are assigned only to new records, so an edited form keeps its plan number and
         ' creation number.
         If isNew Then
-            Me.FK_計画基準 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, "T_サービス計画_療養管理_病院_主治医意見書", "PK_計画基準", True, "")
+            Me.FK_計画基準 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, "T_サービス計画_療養管理_病院_主治医意見書", "FK_計画基準", True, "")
             ' The creation number is counted per client. The filter limits the lookup to rows with
             ' the selected client's key. Quotes are doubled so a key containing an apostrophe
             ' still forms a valid filter. The leading "" turns a Nothing key into an empty string.
