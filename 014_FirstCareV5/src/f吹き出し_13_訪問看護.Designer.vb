@@ -260,6 +260,7 @@ Partial Public Class f吹き出し_13_訪問看護
         '
         'cmb資格者区分
         '
+        Me.cmb資格者区分.Items.AddRange(New Object() {"", "00.正看護師", "01.准看護師", "02.理学/作業療法士 又は 言語聴覚士"})
         Me.cmb資格者区分.Location = New System.Drawing.Point(740, 200)
         Me.cmb資格者区分.Name = "cmb資格者区分"
         Me.cmb資格者区分.Size = New System.Drawing.Size(150, 22)
