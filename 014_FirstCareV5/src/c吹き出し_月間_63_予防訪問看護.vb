@@ -30,4 +30,20 @@ Public Class c吹き出し_月間_63_予防訪問看護
             Return m月単位情報
         End Get
     End Property
+
+    ' The 13 balloon builds a c月間スケジュール13_訪問看護; the close of a 63 balloon (c請求_月単位情報) reads a
+    ' c月間スケジュール63_予防訪問看護, so the 63 balloon makes that from the same values.
+    Overrides Function Createサービス種類別スケジュール(ByVal サービス開始日時 As Date, ByVal サービス終了日時 As Date, jjV2 As cCashJigyosyo) As c請求_基本
+        Dim s As c月間スケジュール13_訪問看護 = mData.スケジュールデータ
+        Return New c月間スケジュール63_予防訪問看護(fc.ToInt(s.サービス種類), True, s.更新キー, jjV2, mData.請求_利用者情報.公費リスト,
+            サービス開始日時, サービス終了日時, クライアントForm.cmb訪問看護_夜間深夜.selected区分, s._s資格者区分,
+            s._s有無_二人訪問, s._s有無_二人訪問_30分未満, s._s複数訪問, s._s有無_時間延長,
+            s._s有無_緊急時訪問看護, s._s特別管理加算区分, s._s有無_緊急時夜朝加算,
+            s._s指定済み_緊急時訪問加算_FK_事業所, s._s指定済み_特別管理加算_FK_事業所, s._s指定済み_特別管理加算_区分,
+            s._s指定済み_退院時共同指導加算_FK_事業所_1回目, s._s指定済み_退院時共同指導加算_サービス種類_1回目, s._s摘要_指導加算_指導日_1回目,
+            s._s指定済み_退院時共同指導加算_FK_事業所_2回目, s._s指定済み_退院時共同指導加算_サービス種類_2回目, s._s摘要_指導加算_指導日_2回目,
+            s.対象_XX_サービス提供体制強化, s.Is中山間地域_事業所加算, s.Is中山間地域_利用者加算, s._s有無_初回加算,
+            s._s有無_看護体制強化加算, s._s有無_一日で２回超, s._s有無_強制でリハビリ2超,
+            加算_同一建物居住減算_20人以上Or50人以上, s.FK_サテライト, s._医療_訪問看護スケジュール)
+    End Function
 End Class
