@@ -510,11 +510,10 @@ Module Run
                                 If FCLib.fc.Is居住モード = True Then
                                     PageNo = 1
                                     Dispatchクライアント(New c登録_保険外サービス画面_居住())
-                                    m保険外サービスリスト.Renew保険外サービスリスト(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
                                 Else
                                     Dispatchクライアント(New c登録_保険外サービス画面())
-                                    m保険外サービスリスト.Renew保険外サービスリスト(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
                                 End If
+                                m保険外サービスリスト.Renew保険外サービスリスト(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
                             Case 1
                                 Dispatchクライアント(New c登録_保険外サービス画面_居住())
                         End Select

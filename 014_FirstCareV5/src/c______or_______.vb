@@ -54,6 +54,7 @@ Partial Public Class c画面_国保連or包括
         fc給付管理票の結合.radioTMS.Checked = クライアントForm.radioTMSへ引き継ぎ.Checked
 
         fc給付管理票の結合.スマート伝送フォルダ = get前Verファーストケア伝送フォルダ名()
+        fc給付管理票の結合.伝送データ_リスト = m伝送データ_リスト
 
         ' Reset every time so a value left by an earlier run is not reused.
         d給付管理票の結合1.特定事業所番号_指定あり = ""

@@ -8,13 +8,6 @@ Partial Public Class c画面_国保連or包括
     ''' <summary>The merge dialog's shared file lists are read through this member (it stays Nothing).</summary>
     Private d給付管理票の結合1 As d給付管理票の結合1
 
-    ''' <summary>The claim files of the last calculation, which the merge dialog adds the older 給付管理票 records to.</summary>
-    Friend ReadOnly Property 伝送データ_リスト As List(Of c伝送データ_フォーマット)
-        Get
-            Return m伝送データ_リスト
-        End Get
-    End Property
-
 #Region "伝送データ（国保連へ渡す１ファイル分）"
     ''' <summary>
     ''' One claim file for one office: the data records of one kind (給付費明細書, 給付管理票, ...)

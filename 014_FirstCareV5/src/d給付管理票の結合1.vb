@@ -26,7 +26,7 @@ Public Class d給付管理票の結合1
     ''' <summary>The previous version's folder for the internet transmission.</summary>
     Public スマート伝送フォルダ As String = ""
 
-    ''' <summary>The claim files the merged records go into; the open claim screen's when not set.</summary>
+    ''' <summary>The claim files the merged records go into (the claim screen's last calculation).</summary>
     Public 伝送データ_リスト As List(Of c画面_国保連or包括.c伝送データ_フォーマット)
 
     Friend WithEvents lblメッセージ As System.Windows.Forms.Label
@@ -166,7 +166,6 @@ Public Class d給付管理票の結合1
     ''' False when the file holds no such record (it is then left as it is).
     ''' </summary>
     Private Function 結合(ByVal iFile As String) As Boolean
-        If 伝送データ_リスト Is Nothing AndAlso TypeOf Run.クライアントClass Is c画面_国保連or包括 Then 伝送データ_リスト = CType(Run.クライアントClass, c画面_国保連or包括).伝送データ_リスト
         If 伝送データ_リスト Is Nothing Then Return False
         Dim s事業所 As String = ""
         Dim l行 As New List(Of String)
