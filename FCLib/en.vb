@@ -1497,7 +1497,7 @@ Namespace en
             包括フォルダー = 3
         End Enum
         Public Enum サービスcode
-            居宅介護支援 = 0
+            居宅介護支援 = 43
         End Enum
         Public Enum e複合型サービス種別
             機能強化型_1_訪問看護サテライト未整備減算 = 0

@@ -375,6 +375,7 @@ SetNormalComboData:
             Report.印刷データ = データ計画書
             Report.印刷データ_Title = 印刷データ_Title
             Report.印刷データ_基本情報 = 印刷データ_基本情報
+            Report.計画書 = mデータ_計画書
 
             arg印刷データ.Add(Report)
 

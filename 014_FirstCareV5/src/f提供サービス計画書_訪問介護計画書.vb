@@ -6,6 +6,8 @@ Partial Public Class f提供サービス計画書_訪問介護計画書
 
     Public Sub New()
         InitializeComponent()
+        ' Each text box keeps its designed rows and scrolls its text (grown to its text, it lay over the fields below).
+        For Each t In Panel項目.Controls.OfType(Of TransTextbox)() : t._hasMaxHeight = True : t.ScrollBars = ScrollBars.Vertical : Next
     End Sub
 
     Private components As System.ComponentModel.IContainer

@@ -102,20 +102,6 @@ Public MustInherit Class rpt簡易帳票
         Return r
     End Function
 
-    ''' <summary> A visiting-care plan's goals: each long-term goal and its short-term goals, with their periods. </summary>
-    Protected Shared Function Get援助目標行(ByVal goals As List(Of cデータ_訪問介護計画書_援助目標01_長期目標)) As List(Of String())
-        Dim r As New List(Of String())
-        r.Add(New String() {Nothing, "■援助目標"})
-        If goals Is Nothing Then Return r
-        For Each g In goals
-            r.Add(New String() {"長期目標", g.長期目標 & If(String.IsNullOrEmpty(g.長期目標_期間), "", vbCrLf & "（" & g.長期目標_期間 & "）")})
-            For Each st In g.短期目標List
-                r.Add(New String() {"　短期目標", st.短期目標 & If(String.IsNullOrEmpty(st.短期目標_期間), "", vbCrLf & "（" & st.短期目標_期間 & "）")})
-            Next
-        Next
-        Return r
-    End Function
-
     ''' <summary> A visiting-care plan's services: each service's type and name, days and time, helper, notes and contents. </summary>
     Protected Shared Function Get援助内容行(ByVal services As List(Of cデータ_訪問介護計画書_援助内容01_サービス区分)) As List(Of String())
         Dim r As New List(Of String())

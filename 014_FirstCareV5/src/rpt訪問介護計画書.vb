@@ -7,6 +7,8 @@ Public Class rpt訪問介護計画書
     Public 印刷データ As cデータ_訪問介護計画書_印刷
     Public 印刷データ_Title As cデータ_Title訪問介護_印刷
     Public 印刷データ_基本情報 As cデータ_サービス計画_基本情報_印刷
+    ''' <summary> The plan as its screen saves it: its goal, services and days print from its own columns. </summary>
+    Public 計画書 As cデータ_提供サービス計画書_訪問介護計画書
 
     Protected Overrides ReadOnly Property 帳票タイトル As String
         Get
@@ -26,10 +28,10 @@ Public Class rpt訪問介護計画書
         If d IsNot Nothing Then
             If d.is状況欄出力 Then r.Add(New String() {"日常生活全般の状況", d.日常生活全般の状況})
             If d.is助言欄出力 Then r.Add(New String() {"理学療法士・医師等の助言", d.助言})
-            r.AddRange(Get援助目標行(d.長期目標List))
+            r.Add(New String() {"援助目標", 計画書?.援助目標})
             r.Add(New String() {"ご本人及びご家族の希望", d.ご本人及びご家族の希望})
             r.Add(New String() {"ご本人及びご家族様へのお願い", d.ご本人及びご家族様へのお願い})
-            r.AddRange(Get援助内容行(d.サービス区分List))
+            r.AddRange({New String() {"サービス区分", 計画書?.サービス区分}, New String() {"サービス内容", 計画書?.サービス内容}, New String() {"派遣曜日・時間", 計画書?.派遣曜日時間}})
             r.Add(New String() {Nothing, "■週間予定"})
             For Each w In d.週間予定List
                 If String.IsNullOrEmpty(w.サービス名称) Then Continue For

@@ -101,19 +101,19 @@ Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub HomeCarePlanPreview_FlowsItsOwnFieldsOverPages()
-        Dim services As New List(Of cデータ_訪問介護計画書_援助内容01_サービス区分)
-        For i = 1 To 30
-            services.Add(New cデータ_訪問介護計画書_援助内容01_サービス区分 With {.サービス区分 = "身体介護", .サービス名称 = "入浴介助" & i, .派遣曜日 = "月", .留意事項 = "留意事項" & i})
+        Dim week As New List(Of cデータ_訪問介護計画書_印刷.cデータ_週間予定表)
+        For i = 1 To 40
+            week.Add(New cデータ_訪問介護計画書_印刷.cデータ_週間予定表 With {.サービス名称 = "入浴介助" & i, .月 = True})
         Next
         Dim rpt As New rpt訪問介護計画書 With {
-            .印刷データ = New cデータ_訪問介護計画書_印刷 With {.長期目標List = New List(Of cデータ_訪問介護計画書_援助目標01_長期目標), .サービス区分List = services, .特記事項 = "特記", .is特記事項欄出力 = True},
+            .印刷データ = New cデータ_訪問介護計画書_印刷 With {.週間予定List = week, .特記事項 = "特記", .is特記事項欄出力 = True},
             .印刷データ_Title = New cデータ_Title訪問介護_印刷("訪問介護計画書", "U1", "01", #4/1/2023#, "職員A", 2)}
         rpt.Run()
         Dim texts = DrawnTexts(rpt)
         Assert.True(rpt.Document.Pages.Count > 1)
-        Assert.Contains("留意事項30", texts)
+        Assert.Contains("入浴介助40", texts)
         Assert.DoesNotContain("is特記事項欄出力", texts)
-        Assert.True(texts.IndexOf("留意事項30") < texts.IndexOf("特記"))
+        Assert.True(texts.IndexOf("入浴介助40") < texts.IndexOf("特記"))
     End Sub
 
 End Class

@@ -1,0 +1,86 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' Issue 45 (1, 3), on DataLayerTests' database: the 訪問介護計画書 prints the goal, services and days its screen saves,
+''' its goal box keeps its place; 居宅 mode's 標準アセスメント offers the staff with 居宅介護支援 duties.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    <Fact>
+    Public Sub HomeCarePlanPrint_ShowsTheGoalServicesAndDaysTheScreenSaved()
+        Dim made As New cデータ_提供サービス計画書_訪問介護計画書
+        made.ClearData()
+        made.FK_利用者 = "KYCP01"
+        made.FK_計画基準 = 45
+        made.計画書番号 = 1
+        made.作成日 = New Date(2023, 4, 1)
+        Assert.True(made.SaveData(True))
+        Run.MajorNo = en.タブボタン_番号.居宅サービス計画
+        Run.MinorNo = en.タブシート_番号.提供サービス計画書_訪問介護
+        Run.PageNo = 2
+        If Run.利用者リストForm Is Nothing Then Run.利用者リストForm = New f利用者リスト()
+        Dim screen As New c提供サービス計画書_訪問介護計画書()
+        Run.クライアントClass = screen
+        Dim form = DirectCast(Run.クライアントForm, f提供サービス計画書_訪問介護計画書)
+        Dim goal = String.Join(vbCrLf, Enumerable.Range(1, 45).Select(Function(i) "援助目標" & i & "行目"))
+        Try
+            mFirstCare_共通情報.Selected利用者Key = "KYCP01"
+            screen.InvokeMakeList()
+            form.cmb計画作成日.SelectedIndex = 0
+            screen.クライアントForm_DataListSelected(form.cmb計画作成日, EventArgs.Empty)
+            form.Ttxt援助目標._MyText = goal
+            form.Ttxtサービス区分._MyText = "身体介護"
+            form.Ttxtサービス内容._MyText = "入浴介助"
+            form.Ttxt派遣曜日時間._MyText = "月・木 10:00～11:00"
+            ' The 45 lines scroll in the box: it does not grow over the box below.
+            Assert.True(form.Ttxt援助目標.Bottom <= form.Ttxt本人家族の希望.Top)
+            Assert.True(screen.InvokeScreen2Data())
+            Assert.True(screen.PropData.SaveData(False))
+        Finally
+            form.Close()
+            screen.クライアントForm_Nothing()
+            Run.クライアントForm = Nothing
+            Run.クライアントClass = Nothing
+        End Try
+
+        ' As the print loads the plan and hands it to the report.
+        Dim saved As New cデータ_提供サービス計画書_訪問介護計画書
+        Assert.True(saved.LoadData("", "[FK_計画基準] = 45", ""))
+        Dim rpt As New rpt訪問介護計画書 With {.印刷データ = New cデータ_訪問介護計画書_印刷, .計画書 = saved}
+        rpt.Run()
+        Dim texts = DrawnTexts(rpt)
+        For Each t In {"援助目標1行目", "援助目標45行目", "身体介護", "入浴介助", "月・木 10:00～11:00"}
+            Assert.Contains(texts, Function(x) x IsNot Nothing AndAlso x.Contains(t))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StandardAssessment_OffersTheStaffWithCareManagementDutiesIn居宅Mode()
+        OnOwnDatabase(
+            Sub()
+                AddStaff("S001", "青木", "太郎", "あおき")
+                AddStaff("S002", "佐藤", "美紀", "さとう")
+                For Each rec As cAdo In New SelectUpdate("M_登録情報_職員", "[職員コード] = 'S001'", fc.AdoObj_Upd)
+                    rec.SetString("種類43_サービス計画", "1")
+                Next
+                mCashManager.ReloadCashData(True)
+                fc.Is居宅支援モード = True
+                Run.MajorNo = en.タブボタン_番号.アセスメント
+                If Run.利用者リストForm Is Nothing Then Run.利用者リストForm = New f利用者リスト()
+                Dim screen As New c簡易アセスメント()
+                Dim form = DirectCast(Run.クライアントForm, f簡易アセスメント)
+                Try
+                    screen.InvokeData2Screen()
+                    For Each combo In {form.cmb作成者, form.cmb受付対応者}
+                        Assert.Equal({"青木 太郎"}, combo.ComboBox1.Items.Cast(Of cComboData)().Select(Function(c) c.内部キー))
+                    Next
+                Finally
+                    form.Close()
+                    screen.クライアントForm_Nothing()
+                    Run.クライアントForm = Nothing
+                End Try
+            End Sub)
+    End Sub
+
+End Class
