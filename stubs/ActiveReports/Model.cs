@@ -200,14 +200,20 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             return new RectangleF(x + Left + p.Left / 72f, y + Top + p.Top / 72f, Math.Max(0, Width - (p.Left + p.Right) / 72f), Math.Max(0, Height - (p.Top + p.Bottom) / 72f));
         }
 
-        internal float TextHeight(SectionReport report)
+        internal float TextHeight(SectionReport report, string text = null)
         {
             var p = Padding;
             var w = Math.Max(0.01f, Width - (p.Left + p.Right) / 72f);
             // The page count stands as a mark until the run ends: it is measured as a number (the mark's control
             // characters wrapped in a narrow box, grew the page footer and lifted it over the body).
-            var size = Painter.Measure((DisplayText(report) ?? "").Replace(SectionReport.PageCountMark, "0"), EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w);
+            var size = Painter.Measure((text ?? DisplayText(report) ?? "").Replace(SectionReport.PageCountMark, "0"), EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w);
             return size.Height + (p.Top + p.Bottom) / 72f;
+        }
+        /// <summary>How many characters of text fill whole lines of the box at this height.</summary>
+        internal int Fit(string text, float height, SectionReport report)
+        {
+            var p = Padding;
+            return Painter.Fit(text, EffectiveFont(report), Math.Max(0.01f, Width - (p.Left + p.Right) / 72f), height - (p.Top + p.Bottom) / 72f);
         }
 
         internal override void Paint(Page page, float x, float y, SectionReport report)
@@ -580,12 +586,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
 
         internal void Paint(Page page, float x, float y, SectionReport report)
         {
-            CurrentLocation = new PointF(x, y);
-            OnBeforePrint();
-            // BeforePrint may change control heights: the band takes in what grew.
-            float bottom = 0f;
-            foreach (var c in Controls) if (c.Visible && !(c is CrossSectionLine)) bottom = Math.Max(bottom, c.Top + c.Height);
-            if (CanGrow && bottom > LaidHeight) LaidHeight = bottom;
+            Prepare(x, y);
             if (BackColor.A != 0)
             {
                 page.BackColor = BackColor; page.PenStyle = PenStyles.Transparent;
@@ -595,6 +596,37 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             foreach (var c in Controls) if (c.Visible) c.Paint(page, x, y, report);
             OnAfterPrint();
             UndoShifts();
+        }
+
+        internal void Prepare(float x, float y)
+        {
+            CurrentLocation = new PointF(x, y);
+            OnBeforePrint();
+            // BeforePrint may change control heights: the band takes in what grew.
+            float bottom = 0f;
+            foreach (var c in Controls) if (c.Visible && !(c is CrossSectionLine)) bottom = Math.Max(bottom, c.Top + c.Height);
+            if (CanGrow && bottom > LaidHeight) LaidHeight = bottom;
+        }
+        internal void Finish() { OnAfterPrint(); UndoShifts(); }
+
+        /// <summary>Paints the slice [a, b) of a section split over pages, the slice's top at y: the controls whose
+        /// tops lie in it, and of each growing text box running through it the lines of its rest that fit there.</summary>
+        internal void PaintSlice(Page page, float x, float y, SectionReport report, float a, float b, Dictionary<TextBox, string> rest)
+        {
+            foreach (var c in Controls.ToList())
+            {
+                var tb = c as TextBox; string t;
+                if (!c.Visible || c.Top >= b - 0.0001f) continue;
+                if (tb == null || !rest.TryGetValue(tb, out t)) { if (c.Top >= a - 0.0001f) c.Paint(page, x, y - a, report); continue; }
+                if (tb.Top + tb.Height <= a + 0.0001f) continue;
+                float top = tb.Top, h = tb.Height, t0 = Math.Max(top, a);
+                int n = top + h <= b + 0.0001f ? t.Length : tb.Fit(t, b - t0 + 0.01f, report);
+                string text = tb.Text; object v = tb.Value;
+                tb.Top = t0; tb.Height = Math.Min(top + h, b) - t0; tb.Text = t.Substring(0, n).TrimEnd('\r', '\n');
+                tb.Paint(page, x, y - a, report);
+                tb.Top = top; tb.Height = h; tb.Text = text; tb.Value = v;
+                rest[tb] = t.Substring(n).StartsWith("\r\n") ? t.Substring(n + 2) : t.Substring(n).StartsWith("\n") ? t.Substring(n + 1) : t.Substring(n);
+            }
         }
 
         /// <summary>Paints the part of the section whose controls' tops lie in [start, end), the section's top at y

@@ -102,6 +102,23 @@ namespace GrapeCity.ActiveReports
                 }
         }
 
+        /// <summary>How many characters of text fill whole lines of a box this wide and high (inches).</summary>
+        public static int Fit(string text, Font font, float width, float height)
+        {
+            if (string.IsNullOrEmpty(text) || height <= 0) return 0;
+            lock (measureBmp)
+                using (var g = Graphics.FromImage(measureBmp))
+                using (var f = Scaled(font, MeasureDpi))
+                using (var sf = Format(TextAlignment.Left, VerticalTextAlignment.Top, false, WrapMode.WordWrap))
+                {
+                    int chars, lines;
+                    g.PageUnit = GraphicsUnit.Pixel;
+                    sf.FormatFlags |= StringFormatFlags.LineLimit;
+                    g.MeasureString(text, f, new SizeF(width * MeasureDpi, height * MeasureDpi), sf, out chars, out lines);
+                    return chars;
+                }
+        }
+
         public static void Text(Graphics g, Tx t, string text, RectangleF r, Font font, Color fore, Color back, TextAlignment align, VerticalTextAlignment valign, bool vertical, WrapMode wrap, bool clip = false)
         {
             r = t.R(r);

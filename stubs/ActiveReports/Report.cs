@@ -242,6 +242,7 @@ namespace GrapeCity.ActiveReports
                 // moves whole to the next page when it fits there and asks for no breaks of its own.
                 var subs = s.Controls.OfType<SubReport>().Where(c => c.Visible && c.Report != null && c.Report.SubRows.Count > 0).ToList();
                 bool flows = subs.Count > 0 && (!s.KeepTogether || s.LaidHeight > bodyBottom - bodyTop || subs.Any(c => c.Report.SubRows.Any(r => r.BreakAfter)));
+                if (!flows && PlaceGrown(s)) return;
                 if (y + s.LaidHeight > bodyBottom + 0.0001f && printedOnPage && !flows) BreakPage();
                 if (s is GroupFooter && ((GroupFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
                 if (s is ReportFooter && ((ReportFooter)s).PrintAtBottom) y = Math.Max(y, bodyBottom - s.LaidHeight);
@@ -292,6 +293,37 @@ namespace GrapeCity.ActiveReports
                 s.PaintPart(CurrentPage, left, o, this, k == 0 ? float.MinValue : starts[k], end, k == 0, k == starts.Count - 1);
                 if (k == starts.Count - 1) y = o + s.LaidHeight;
             }
+            printedOnPage = true;
+            if (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter) breakPending = true;
+            return true;
+        }
+
+        /// <summary>A section that grew and does not fit below y (not kept together) is split at a line of its growing
+        /// text boxes: each page takes what fits above its footer, the rest goes on the next page.</summary>
+        private bool PlaceGrown(Section s)
+        {
+            if (s.KeepTogether || !s.CanGrow || s.LaidHeight <= s.Height + 0.0001f || y + s.LaidHeight <= bodyBottom + 0.0001f) return false;
+            s.Prepare(left, y);
+            var rest = s.Controls.OfType<TextBox>().Where(c => c.Visible && c.CanGrow && !c.VerticalText).ToDictionary(c => c, c => c.Text);
+            for (float from = 0f; ; )
+            {
+                float end = from + bodyBottom - y, cut = end;
+                if (s.LaidHeight <= end + 0.0001f) { s.PaintSlice(CurrentPage, left, y, this, from, float.MaxValue, rest); y += s.LaidHeight - from; break; }
+                // The cut lies under the last whole line of each text running through the page's end.
+                foreach (var kv in rest.Where(kv => kv.Key.Top < end && kv.Key.Top + kv.Key.Height > end))
+                {
+                    float t0 = Math.Max(kv.Key.Top, from);
+                    int n = kv.Key.Fit(kv.Value, end - t0, this);
+                    if (n < kv.Value.Length) cut = Math.Min(cut, n == 0 ? t0 : t0 + kv.Key.TextHeight(this, kv.Value.Substring(0, n).TrimEnd('\r', '\n')));
+                }
+                if (cut <= from + 0.0001f && printedOnPage) { BreakPage(); continue; }
+                if (cut <= from + 0.0001f) cut = end;
+                s.PaintSlice(CurrentPage, left, y, this, from, cut, rest);
+                printedOnPage = true;
+                BreakPage();
+                from = cut;
+            }
+            s.Finish();
             printedOnPage = true;
             if (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter) breakPending = true;
             return true;
