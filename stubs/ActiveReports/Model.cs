@@ -206,7 +206,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             var w = Math.Max(0.01f, Width - (p.Left + p.Right) / 72f);
             // The page count stands as a mark until the run ends: it is measured as a number (the mark's control
             // characters wrapped in a narrow box, grew the page footer and lifted it over the body).
-            var size = Painter.Measure((text ?? DisplayText(report) ?? "").Replace(SectionReport.PageCountMark, "0"), EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w);
+            var size = Painter.Measure((text ?? DisplayText(report) ?? "").Replace(SectionReport.PageCountMark, "0"), EffectiveFont(report), WrapMode == WrapMode.NoWrap ? 0f : w, true);
             return size.Height + (p.Top + p.Bottom) / 72f;
         }
         /// <summary>How many characters of text fill whole lines of the box at this height.</summary>

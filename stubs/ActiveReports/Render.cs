@@ -85,16 +85,17 @@ namespace GrapeCity.ActiveReports
 
         private const float MeasureDpi = 960f;
 
-        /// <summary>Text size in inches; width 0 means no wrapping.</summary>
-        public static SizeF Measure(string text, Font font, float width)
+        /// <summary>Text size in inches; width 0 means no wrapping; asDrawn: lines Text leaves unwrapped are not wrapped.</summary>
+        public static SizeF Measure(string text, Font font, float width, bool asDrawn = false)
         {
             lock (measureBmp)
                 using (var g = Graphics.FromImage(measureBmp))
                 using (var f = Scaled(font, MeasureDpi))
                 {
                     g.PageUnit = GraphicsUnit.Pixel;
-                    var sf = Format(TextAlignment.Left, VerticalTextAlignment.Top, false, width > 0 ? WrapMode.WordWrap : WrapMode.NoWrap);
                     var s = string.IsNullOrEmpty(text) ? " " : text;
+                    if (asDrawn && width > 0 && Unwrapped(g, f, s, width)) width = 0;
+                    var sf = Format(TextAlignment.Left, VerticalTextAlignment.Top, false, width > 0 ? WrapMode.WordWrap : WrapMode.NoWrap);
                     var size = width > 0 ? g.MeasureString(s, f, new SizeF(width * MeasureDpi, 100000f), sf) : g.MeasureString(s, f, new PointF(0, 0), sf);
                     size = new SizeF(size.Width / MeasureDpi, size.Height / MeasureDpi);
                     if (string.IsNullOrEmpty(text)) size.Width = 0;
@@ -111,12 +112,30 @@ namespace GrapeCity.ActiveReports
                 using (var f = Scaled(font, MeasureDpi))
                 using (var sf = Format(TextAlignment.Left, VerticalTextAlignment.Top, false, WrapMode.WordWrap))
                 {
-                    int chars, lines;
+                    int chars, lines, n = 0;
                     g.PageUnit = GraphicsUnit.Pixel;
+                    if (Unwrapped(g, f, text, width))
+                    {
+                        // Drawn unwrapped: as many of its lines as the height holds.
+                        for (int i = text.IndexOf('\n'); ; i = text.IndexOf('\n', i + 1))
+                        {
+                            if (g.MeasureString(text.Substring(0, i < 0 ? text.Length : i).TrimEnd('\r'), f, new PointF(0, 0), sf).Height > height * MeasureDpi) break;
+                            n = i < 0 ? text.Length : i + 1;
+                            if (i < 0) break;
+                        }
+                        return n;
+                    }
                     sf.FormatFlags |= StringFormatFlags.LineLimit;
                     g.MeasureString(text, f, new SizeF(width * MeasureDpi, height * MeasureDpi), sf, out chars, out lines);
                     return chars;
                 }
+        }
+
+        /// <summary>Whether Text draws the text unwrapped in a box this wide (inches): each line within 12% of it.</summary>
+        private static bool Unwrapped(Graphics g, Font f, string s, float width)
+        {
+            using (var one = Format(TextAlignment.Left, VerticalTextAlignment.Top, false, WrapMode.NoWrap))
+                return s.Split('\n').All(l => g.MeasureString(l.TrimEnd('\r'), f, new PointF(0, 0), one).Width <= width * MeasureDpi * 1.12f + 1f);
         }
 
         public static void Text(Graphics g, Tx t, string text, RectangleF r, Font font, Color fore, Color back, TextAlignment align, VerticalTextAlignment valign, bool vertical, WrapMode wrap, bool clip = false)

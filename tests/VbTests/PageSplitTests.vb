@@ -13,19 +13,22 @@ Public Class PageSplitTests
 
     <Fact>
     Public Sub PageSplit_AGrowingRowCarriesItsLinesOverThePageBreak()
-        Dim lines = Enumerable.Range(1, 60).Select(Function(i) $"{i:00}行目 日常生活の様子を記す。食事は自分で摂るが、移動には見守りが要る。").ToList()
+        ' 60 lines of 46 characters (the 2,831 characters of a sheet), each a little wider than the box: drawn unwrapped.
+        Dim lines = Enumerable.Range(1, 60).Select(Function(i) $"{i:00}行目：朝は七時に起床し、洗面と更衣は声かけで自分で行う。昼食後は居間で過ごし、夕方に近所").ToList()
         Dim rpt As New rpt計画書_課題整理総括表(Nothing, New cデータ_計画書_課題整理総括表01_基本 With {.意向 = String.Join(vbCrLf, lines)})
         rpt.Run()
         ' The row's pieces, page by page, hold its 60 lines in order, each once.
         Dim pieces = rpt.Document.Pages.Select(Function(p) Texts(p).FirstOrDefault(Function(t) t.Contains("行目"))).Where(Function(t) t IsNot Nothing).ToList()
         Assert.True(pieces.Count > 1)
         Assert.Equal(lines, String.Join(vbCrLf, pieces).Split({vbCrLf}, StringSplitOptions.None))
-        ' Page 1 has no ink between its body and the paper's edge left of the page number (the footer's place).
+        ' Page 1's text runs down to its footer (the last 0.3 inch above it has ink), none below it (left of the page number).
         Dim page = rpt.Document.Pages(0)
         Dim toBitmap = GetType(Document.Section.Page).GetMethod("ToBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Using bmp = DirectCast(toBitmap.Invoke(page, New Object() {50.0F}), Drawing.Bitmap)
-            Dim top = CInt((page.Height - rpt.PageSettings.Margins.Bottom - 0.3F) * 50) + 1
-            Assert.False(Enumerable.Range(top, bmp.Height - top).Any(Function(yy) Enumerable.Range(CInt((rpt.PageSettings.Margins.Left + 1.8F) * 50), 200).Any(Function(x) bmp.GetPixel(x, yy).GetBrightness() < 0.5)))
+            Dim footer = CInt((page.Height - rpt.PageSettings.Margins.Bottom - 0.3F) * 50)
+            Dim ink = Function(yy As Integer) Enumerable.Range(CInt((rpt.PageSettings.Margins.Left + 1.9F) * 50), 190).Any(Function(x) bmp.GetPixel(x, yy).GetBrightness() < 0.5)
+            Assert.True(Enumerable.Range(footer - 15, 15).Any(ink))
+            Assert.False(Enumerable.Range(footer + 1, bmp.Height - footer - 1).Any(ink))
         End Using
     End Sub
 
