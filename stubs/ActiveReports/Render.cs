@@ -191,6 +191,14 @@ namespace GrapeCity.ActiveReports
                         if (chars > 0 && chars < text.Length) text = text.Substring(0, chars).TrimEnd('\r', '\n');
                     }
                 }
+                if (!clip && wrap == WrapMode.NoWrap && !vertical && valign == VerticalTextAlignment.Top && text.Contains("\n"))
+                {
+                    // Lines at the pitch the layout measured (a small scale rounds each line up): none falls off the box.
+                    float pitch = Measure("あ", font, 0f).Height * t.S;
+                    var lines = text.Split('\n');
+                    for (int i = 0; i < lines.Length; i++) g.DrawString(lines[i].TrimEnd('\r'), f, b, new RectangleF(r.X, r.Y + i * pitch, r.Width, pitch * 2), sf);
+                    return;
+                }
                 // Not clipped: libgdiplus drops clipped text on printer surfaces; the layout rectangle bounds it.
                 g.DrawString(text, f, b, r, sf);
             }
