@@ -76,7 +76,7 @@ Partial Public Class cCashJigyosyo
     End Property
 
     ''' <summary>
-    ''' One row of M_登録情報_サービス事業者: each public field takes the column of its name (as cデータ_基本 names it:
+    ''' One row of M_登録情報_サービス事業者: each field (public or not, as the fiscal-year 施設区分 fields) takes the column of its name (as cデータ_基本 names it:
     ''' _中黒_ for 「・」 and the like); for each service type
     ''' NN the flag column 種類NN_(type name) ("1" = provided), 種類NN_名称 (the type's own name, else 名称) and
     ''' 種類NN_割引_(type name) give the per-type entry. A field written in full-width kana or letters takes the column
@@ -84,7 +84,7 @@ Partial Public Class cCashJigyosyo
     ''' </summary>
     Public Sub LoadData_Ado(ByVal adoObj As cAdo, ByVal iColumns As IList(Of String))
         Dim widthFree As List(Of String) = iColumns.Select(Function(c) c.Normalize(Text.NormalizationForm.FormKC)).ToList()
-        For Each f In GetType(cCashJigyosyo).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        For Each f In GetType(cCashJigyosyo).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Dim col As String = cデータ_基本.Convertフィールド名(en.フィールド名_変換モード.To_DBフィールド名, f.Name)
             If Not iColumns.Contains(col) AndAlso widthFree.Contains(col.Normalize(Text.NormalizationForm.FormKC)) Then col = iColumns(widthFree.IndexOf(col.Normalize(Text.NormalizationForm.FormKC)))
             If Not iColumns.Contains(col) Then Continue For

@@ -300,7 +300,7 @@ Namespace Global.FCLib
             m初期値情報 = w
         End Sub
 
-        ''' <summary>M_登録情報_サービス事業者, each row through cCashJigyosyo.LoadData_Ado.</summary>
+        ''' <summary>M_登録情報_サービス事業者, each row through cCashJigyosyo.LoadData_Ado; then the offices' history rows (cデータ_登録_事業所_履歴管理.cacheList), newest first.</summary>
         Private Sub Load事業所情報(ByVal adoObj As cAdo)
             Dim list As New List(Of cCashJigyosyo)
             Dim dic As New Dictionary(Of String, cCashJigyosyo)
@@ -317,6 +317,15 @@ Namespace Global.FCLib
             Loop
             mDicJigyosyo = dic
             mJigyosyoJoho_V2 = list.ToArray()
+            Dim hist As New List(Of cデータ_登録_事業所_履歴管理)
+            adoObj.GetRs_SelectAll(cデータ_登録_事業所_履歴管理.TBL_NAME, "", "[適用開始日] DESC, [レコード更新情報] DESC")
+            Do While Not adoObj.EOF
+                Dim h As New cデータ_登録_事業所_履歴管理
+                h.LoadData_Ado(adoObj)
+                hist.Add(h)
+                adoObj.MoveNext()
+            Loop
+            cデータ_登録_事業所_履歴管理.cacheList = hist
         End Sub
 
         Private Sub Load自社情報(ByVal adoObj As cAdo)

@@ -687,7 +687,8 @@ Partial Public Class cAdo
     Next
   End Sub
 
-  ''' <summary>Copies the object's public fields into the current row's columns of the same names.</summary>
+  ''' <summary>Copies the object's public fields into the current row's columns of the same names and writes the
+  ''' row (Update), as the callers that look a row up, Append it when missing and save it with no Update expect.</summary>
   Public Sub Save_1レコード(ByVal obj As Object, ByVal fields As Reflection.FieldInfo())
     For Each f As Reflection.FieldInfo In PublicFields(obj, fields)
       Dim col As String = ColumnName(f)
@@ -703,6 +704,7 @@ Partial Public Class cAdo
         SetValue(col, v)
       End If
     Next
+    Update()
   End Sub
 
   ''' <summary>Inserts the object as a new row of its SQL_TblName table.</summary>

@@ -1,0 +1,27 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' The office cache's 通所介護 施設区分 (what the 通所介護 balloon checks), after 事業所情報 saves an office with its
+''' fiscal-year 施設区分 and a history row (適用開始日別), on DataLayerTests' database.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    <Fact>
+    Public Sub OfficeCache_GivesThe通所介護施設区分SetOn事業所情報()
+        Dim saved As New cデータ_登録_事業所
+        saved.ClearData()
+        saved.事業所番号 = "1399999915"
+        saved.名称 = "施設区分テスト"
+        saved.詳細_通所介護_平成30年度_施設区分 = "4.通常規模型事業所"
+        saved.updateList通所介護_施設区分履歴情報.Add(New cデータ_登録_事業所_履歴管理 With {.サービス種類 = "15", .項目ID = "施設区分",
+            .適用開始日 = #10/1/2018#, .項目内容 = "7.大規模型事業所（Ⅱ）", .編集用_更新フラグ = True})
+        saved.SaveData(True)
+        mCashManager.ReloadCashData(True)
+
+        Dim office As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(saved.PK_サービス事業者)
+        Assert.Equal("4.通常規模型事業所", office.詳細_通所介護_施設区分(#4/1/2018#, False))
+        Assert.Equal("7.大規模型事業所（Ⅱ）", office.f_Get事象優先_事業所体制_施設区分("15", 201810, #10/15/2018#))
+    End Sub
+
+End Class
