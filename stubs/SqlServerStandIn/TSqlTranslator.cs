@@ -117,6 +117,8 @@ namespace SqlServerStandIn
                 if (x.Is("ISNULL") && At(t, n, "(")) { x.Text = "IFNULL"; continue; }
                 if (x.Is("FORMAT") && At(t, n, "(")) { x.Text = "tsql_format"; continue; }
                 if ((x.Is("LEFT") || x.Is("RIGHT")) && At(t, n, "(")) { x.Text = "tsql_" + x.Text.ToLowerInvariant(); continue; }
+                // SUBSTRING(...) = 15: SQL Server takes the text as a number there; SQLite holds no text equal to a number.
+                if (x.Is("SUBSTRING") && At(t, n, "(")) { int e = Next(t, Close(t, n)), v = Next(t, e); if (At(t, e, "=") && v < t.Count && t[v].Kind == K.Num) { t[v].Kind = K.Str; t[v].Text = "'" + t[v].Text + "'"; } continue; }
                 if (x.Is("TRUNCATE") && At(t, n, "TABLE")) { x.Text = "DELETE"; t[n].Text = "FROM"; continue; }
                 // DELETE [T] WHERE ...: T-SQL's FROM is optional, SQLite's is not.
                 if (!ddl && x.Is("DELETE") && n < t.Count && (t[n].Kind == K.Id || t[n].Kind == K.Word) && !t[n].Is("FROM")) { x.Text = "DELETE FROM"; continue; }

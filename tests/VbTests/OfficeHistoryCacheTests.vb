@@ -22,6 +22,8 @@ Partial Public Class DataLayerTests
         Dim office As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(saved.PK_サービス事業者)
         Assert.Equal("4.通常規模型事業所", office.詳細_通所介護_施設区分(#4/1/2018#, False))
         Assert.Equal("7.大規模型事業所（Ⅱ）", office.f_Get事象優先_事業所体制_施設区分("15", 201810, #10/15/2018#))
+        ' 事業所情報 shows the office's history rows again (its list asks for サービス種類 = 15 as a number).
+        Assert.Equal("7.大規模型事業所（Ⅱ）", Assert.Single(cデータ_登録_事業所_履歴管理.makeList通所介護_施設区分_履歴情報(saved.PK_サービス事業者)).施設区分)
     End Sub
 
 End Class
