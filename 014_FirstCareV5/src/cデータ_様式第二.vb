@@ -5,7 +5,7 @@ Option Explicit On
 ''' <summary>
 ''' One 介護給付費明細書 (様式第二, 第二の二 for 予防, 第二の三 for 総合事業) of one user at one office,
 ''' made from the user's computed 別表 rows: the detail rows (service code, units, count) and one
-''' summary row per service type with the amounts the 別表 already holds.
+''' summary row per service type with the amounts the 別表 holds (made from its units where プラン mode leaves them out).
 ''' </summary>
 Public Class cデータ_様式第二
 
@@ -202,7 +202,8 @@ Public Class cデータ_様式第二
                 Dim s As New c集計
                 s.サービス種類コード = r.サービス種類
                 s.サービス実日数 = r.サービス実日数
-                s.限度額管理対象単位数 = r.公費含む区分支給限度基準内単位数(0)
+                ' In プラン mode (the claim's 別表) the total row keeps its units in 公費含む種類支給限度基準内単位数.
+                s.限度額管理対象単位数 = If(0 < r.公費含む区分支給限度基準内単位数(0), r.公費含む区分支給限度基準内単位数(0), r.公費含む種類支給限度基準内単位数(0))
                 s.限度額管理対象外単位数 = r.公費含む区分支給限度対象外_単位数(0)
                 s.計画単位数 = s.限度額管理対象単位数
                 s.保険_単位数合計 = s.限度額管理対象単位数 + s.限度額管理対象外単位数
@@ -213,8 +214,14 @@ Public Class cデータ_様式第二
                 s.公費1_請求額 = r.公費請求額(0)
                 s.公費1_本人負担額 = r.公費本人負担額(0)
                 f.保険給付率 = CInt(If(r.保険給付率 <= 1, r.保険給付率 * 100, r.保険給付率))
+                If 0 = r.費用総額 Then ' プラン mode leaves the amounts at 0: made as the 別表 makes them (units × unit price, the rate's share)
+                    Dim i費用 As Integer = Fix(s.保険_単位数合計 * r.単位数単価 / 100.0#)
+                    s.保険_請求額 = Fix(i費用 * f.保険給付率 / 100.0#)
+                    s.保険_利用者負担額 = i費用 - s.保険_請求額
+                End If
                 f.集計_リスト.Add(s)
-            Else
+            End If
+            If r.Is明細行 Then ' a type's only detail row is its total row too
                 Dim m As New c明細
                 m.サービス種類コード = r.サービス種類
                 Dim sCode As String = Trim("" & r.サービスコード)

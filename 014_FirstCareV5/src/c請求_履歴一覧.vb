@@ -153,7 +153,7 @@ Public Class c請求_履歴一覧
             Exit Sub
         End If
         mData = mList(row.Index)
-        クライアントForm.txtコメント.Text = mData.コメント
+        クライアントForm.txtコメント.Text = fc.s文字関係.DecodeChar(mData.コメント, True)
         クライアントForm.txtメモ.Text = mData.メモ
         クライアントForm.txtメモ.Enabled = True
         クライアントForm.btn保存.Enabled = True
