@@ -586,7 +586,7 @@ Partial Public Class fNew吹き出し_25_予防短期老健
         Me.Controls.Add(Me.lblDuration)
         Me.Controls.Add(Me.lblMsg)
         Me.Controls.Add(Me.lblサービス種類タイトル)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 2))
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lbl期間_終了日)
         Me.Controls.Add(Me.lbl期間_開始日)

@@ -550,7 +550,7 @@ Partial Public Class f吹き出し_11_訪問介護
         Me.Controls.Add(Me.lblMsg)
         Me.Controls.Add(Me.lblサービス種類タイトル)
         Me.Controls.Add(Me.lbl事業所加算)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 2))
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lbl実サービス時間数)
         Me.Controls.Add(Me.picタイトル)

@@ -583,7 +583,7 @@ Partial Public Class f吹き出し_23_短期医療
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOK)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 2))
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lblMsg)
         Me.Controls.Add(Me.lbl期間_終了日)

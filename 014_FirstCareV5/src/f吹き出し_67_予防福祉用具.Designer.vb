@@ -223,7 +223,7 @@ Partial Public Class f吹き出し_67_予防福祉用具
         Me.Controls.Add(Me.lblDuration)
         Me.Controls.Add(Me.lblMsg)
         Me.Controls.Add(Me.lblサービス種類タイトル)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 3))
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lbl終了日)
         Me.Controls.Add(Me.lbl開始日)

@@ -465,7 +465,7 @@ Partial Public Class f吹き出し_72_認知症通所介護
         Me.Controls.Add(Me.lblDuration)
         Me.Controls.Add(Me.lblMsg)
         Me.Controls.Add(Me.lblサービス種類タイトル)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 2))
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lbl栄養スクリーニング前回算定年月)
         Me.Controls.Add(Me.picタイトル)

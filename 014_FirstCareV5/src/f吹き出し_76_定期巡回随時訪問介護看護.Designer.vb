@@ -907,7 +907,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.Controls.Add(Me.lblFrom)
         Me.Controls.Add(Me.lblMsg)
         Me.Controls.Add(Me.lblサービス種類タイトル)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 2))
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lbl同一建物減算)
         Me.Controls.Add(Me.lbl同一建物減算日割)

@@ -946,7 +946,7 @@ Partial Public Class f吹き出し_77_看護小規模多機能
         Me.Controls.Add(Me.lblFrom)
         Me.Controls.Add(Me.lblMsg)
         Me.Controls.Add(Me.lblサービス種類タイトル)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 2))
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lbl提供期間)
         Me.Controls.Add(Me.lbl日割り期間)

@@ -55,8 +55,6 @@ Partial Public Class f吹き出し_99_保険外
         Me.grp_その他.SuspendLayout()
         Me.pnl_その他.SuspendLayout()
         CType(Me.base背景, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.num単価, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.num単価本体, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picタイトル, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -294,7 +292,7 @@ Partial Public Class f吹き出し_99_保険外
         Me.Controls.Add(Me.lbl料金単位本体)
         Me.Controls.Add(Me.lbl料金本体)
         Me.Controls.Add(Me.lbl料金計算式)
-        Me.Controls.Add(Me.lbl課金名称)
+        Me.Controls.Add(枠に入れる(Me.lbl課金名称, 2))
         Me.Controls.Add(Me.lbl通所日付別コメント)
         Me.Controls.Add(Me.num単価)
         Me.Controls.Add(Me.num単価本体)
@@ -307,8 +305,6 @@ Partial Public Class f吹き出し_99_保険外
         Me.ShowInTaskbar = False
         Me.Text = "f吹き出し_99_保険外"
         CType(Me.base背景, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.num単価, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.num単価本体, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picタイトル, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grp_その他.ResumeLayout(False)
         Me.pnl_その他.ResumeLayout(False)

@@ -715,7 +715,7 @@ Partial Public Class f吹き出し_A6_通所型サービス_独自
         Me.Controls.Add(Me.lblサービス提供体制強化加算)
         Me.Controls.Add(Me.lblサービス提供体制強化加算のパターン)
         Me.Controls.Add(Me.lblサービス種類タイトル)
-        Me.Controls.Add(Me.lbl事業所名称)
+        Me.Controls.Add(枠に入れる(Me.lbl事業所名称, 2))
         Me.Controls.Add(Me.lbl事業所所在地保険者)
         Me.Controls.Add(Me.lbl単位数)
         Me.Controls.Add(Me.lbl日割り期間)
