@@ -47,17 +47,19 @@ Partial Public Class fV4_日常業務_TOP_受信メール画面
         '
         'btn表示内容_機能説明
         '
-        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 8)
+        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 46)
         Me.btn表示内容_機能説明.Name = "btn表示内容_機能説明"
         Me.btn表示内容_機能説明.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_機能説明.Text = "表示内容_機能説明"
+        Me.btn表示内容_機能説明._My文字列 = "機能説明"
         '
         'btn表示内容_連絡メール
         '
-        Me.btn表示内容_連絡メール.Location = New System.Drawing.Point(166, 8)
+        Me.btn表示内容_連絡メール.Location = New System.Drawing.Point(166, 46)
         Me.btn表示内容_連絡メール.Name = "btn表示内容_連絡メール"
         Me.btn表示内容_連絡メール.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_連絡メール.Text = "表示内容_連絡メール"
+        Me.btn表示内容_連絡メール._My文字列 = "連絡メール"
         '
         'zBase背景_サービス提供
         '
@@ -84,70 +86,72 @@ Partial Public Class fV4_日常業務_TOP_受信メール画面
         '
         'btn色変更
         '
-        Me.btn色変更.Location = New System.Drawing.Point(8, 20)
+        Me.btn色変更.Location = New System.Drawing.Point(8, 80)
         Me.btn色変更.Name = "btn色変更"
         Me.btn色変更.Size = New System.Drawing.Size(150, 28)
         Me.btn色変更.Text = "色変更"
         '
         'btn連絡メール_受信
         '
-        Me.btn連絡メール_受信.Location = New System.Drawing.Point(166, 20)
+        Me.btn連絡メール_受信.Location = New System.Drawing.Point(166, 80)
         Me.btn連絡メール_受信.Name = "btn連絡メール_受信"
         Me.btn連絡メール_受信.Size = New System.Drawing.Size(150, 28)
         Me.btn連絡メール_受信.Text = "連絡メール_受信"
+        Me.btn連絡メール_受信._My文字列 = "受信"
         '
         'btn連絡メール_送信
         '
-        Me.btn連絡メール_送信.Location = New System.Drawing.Point(324, 20)
+        Me.btn連絡メール_送信.Location = New System.Drawing.Point(324, 80)
         Me.btn連絡メール_送信.Name = "btn連絡メール_送信"
         Me.btn連絡メール_送信.Size = New System.Drawing.Size(150, 28)
         Me.btn連絡メール_送信.Text = "連絡メール_送信"
+        Me.btn連絡メール_送信._My文字列 = "送信"
         '
         'chk受信_30日以前のメールを非表示
         '
-        Me.chk受信_30日以前のメールを非表示.Location = New System.Drawing.Point(8, 54)
+        Me.chk受信_30日以前のメールを非表示.Location = New System.Drawing.Point(8, 114)
         Me.chk受信_30日以前のメールを非表示.Name = "chk受信_30日以前のメールを非表示"
         Me.chk受信_30日以前のメールを非表示.Size = New System.Drawing.Size(200, 22)
         Me.chk受信_30日以前のメールを非表示.Text = "受信_30日以前のメールを非表示"
         '
         'lblタイトル
         '
-        Me.lblタイトル.Location = New System.Drawing.Point(216, 54)
+        Me.lblタイトル.Location = New System.Drawing.Point(216, 114)
         Me.lblタイトル.Name = "lblタイトル"
         Me.lblタイトル.Size = New System.Drawing.Size(150, 20)
         Me.lblタイトル.Text = "タイトル"
         '
         'lbl受信ボックス_表示件数
         '
-        Me.lbl受信ボックス_表示件数.Location = New System.Drawing.Point(374, 54)
+        Me.lbl受信ボックス_表示件数.Location = New System.Drawing.Point(374, 114)
         Me.lbl受信ボックス_表示件数.Name = "lbl受信ボックス_表示件数"
         Me.lbl受信ボックス_表示件数.Size = New System.Drawing.Size(150, 20)
         Me.lbl受信ボックス_表示件数.Text = "受信ボックス_表示件数"
         '
         'lbl受信日時
         '
-        Me.lbl受信日時.Location = New System.Drawing.Point(8, 82)
+        Me.lbl受信日時.Location = New System.Drawing.Point(8, 142)
         Me.lbl受信日時.Name = "lbl受信日時"
         Me.lbl受信日時.Size = New System.Drawing.Size(150, 20)
         Me.lbl受信日時.Text = "受信日時"
         '
         'lbl職員グループ名
         '
-        Me.lbl職員グループ名.Location = New System.Drawing.Point(166, 82)
+        Me.lbl職員グループ名.Location = New System.Drawing.Point(166, 142)
         Me.lbl職員グループ名.Name = "lbl職員グループ名"
         Me.lbl職員グループ名.Size = New System.Drawing.Size(150, 20)
         Me.lbl職員グループ名.Text = "職員グループ名"
         '
         'lbl送信者名
         '
-        Me.lbl送信者名.Location = New System.Drawing.Point(324, 82)
+        Me.lbl送信者名.Location = New System.Drawing.Point(324, 142)
         Me.lbl送信者名.Name = "lbl送信者名"
         Me.lbl送信者名.Size = New System.Drawing.Size(150, 20)
         Me.lbl送信者名.Text = "送信者名"
         '
         'lst受信ボックス
         '
-        Me.lst受信ボックス.Location = New System.Drawing.Point(8, 108)
+        Me.lst受信ボックス.Location = New System.Drawing.Point(8, 168)
         Me.lst受信ボックス.Name = "lst受信ボックス"
         Me.lst受信ボックス.Size = New System.Drawing.Size(600, 250)
         '
@@ -157,13 +161,13 @@ Partial Public Class fV4_日常業務_TOP_受信メール画面
         Me.pnl色.Controls.Add(Me.radio赤色)
         Me.pnl色.Controls.Add(Me.radio青色)
         Me.pnl色.Controls.Add(Me.radio黒色)
-        Me.pnl色.Location = New System.Drawing.Point(8, 364)
+        Me.pnl色.Location = New System.Drawing.Point(8, 424)
         Me.pnl色.Name = "pnl色"
         Me.pnl色.Size = New System.Drawing.Size(424, 78)
         '
         'txt内容
         '
-        Me.txt内容.Location = New System.Drawing.Point(8, 448)
+        Me.txt内容.Location = New System.Drawing.Point(8, 508)
         Me.txt内容.Name = "txt内容"
         Me.txt内容.Size = New System.Drawing.Size(600, 120)
         '

@@ -34,7 +34,7 @@ Partial Public Class fV4_日常業務_TOP_機能説明画面
         '
         Me.zBase機能ボタン.Controls.Add(Me.btn表示内容_機能説明)
         Me.zBase機能ボタン.Controls.Add(Me.btn表示内容_連絡メール)
-        Me.zBase機能ボタン.Location = New System.Drawing.Point(8, 8)
+        Me.zBase機能ボタン.Location = New System.Drawing.Point(0, 16)
         Me.zBase機能ボタン.Name = "zBase機能ボタン"
         Me.zBase機能ボタン.Size = New System.Drawing.Size(324, 56)
         '
@@ -51,6 +51,7 @@ Partial Public Class fV4_日常業務_TOP_機能説明画面
         Me.btn表示内容_機能説明.Name = "btn表示内容_機能説明"
         Me.btn表示内容_機能説明.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_機能説明.Text = "表示内容_機能説明"
+        Me.btn表示内容_機能説明._My文字列 = "機能説明"
         '
         'btn表示内容_連絡メール
         '
@@ -58,6 +59,7 @@ Partial Public Class fV4_日常業務_TOP_機能説明画面
         Me.btn表示内容_連絡メール.Name = "btn表示内容_連絡メール"
         Me.btn表示内容_連絡メール.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_連絡メール.Text = "表示内容_連絡メール"
+        Me.btn表示内容_連絡メール._My文字列 = "連絡メール"
         '
         'pic背景_機能説明
         '

@@ -49,17 +49,19 @@ Partial Public Class fV4_日常業務_TOP_送信メール画面
         '
         'btn表示内容_機能説明
         '
-        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 8)
+        Me.btn表示内容_機能説明.Location = New System.Drawing.Point(8, 46)
         Me.btn表示内容_機能説明.Name = "btn表示内容_機能説明"
         Me.btn表示内容_機能説明.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_機能説明.Text = "表示内容_機能説明"
+        Me.btn表示内容_機能説明._My文字列 = "機能説明"
         '
         'btn表示内容_連絡メール
         '
-        Me.btn表示内容_連絡メール.Location = New System.Drawing.Point(166, 8)
+        Me.btn表示内容_連絡メール.Location = New System.Drawing.Point(166, 46)
         Me.btn表示内容_連絡メール.Name = "btn表示内容_連絡メール"
         Me.btn表示内容_連絡メール.Size = New System.Drawing.Size(150, 28)
         Me.btn表示内容_連絡メール.Text = "表示内容_連絡メール"
+        Me.btn表示内容_連絡メール._My文字列 = "連絡メール"
         '
         'zBase背景_サービス提供
         '
@@ -74,7 +76,7 @@ Partial Public Class fV4_日常業務_TOP_送信メール画面
         Me.zBase連絡メール.Controls.Add(Me.btn連絡メール_送信)
         Me.zBase連絡メール.Controls.Add(Me.btn１件削除)
         Me.zBase連絡メール.Controls.Add(Me.chk送信_30日以前のメールを非表示)
-        Me.zBase連絡メール.Controls.Add(Me.cmb職員)
+        Me.zBase連絡メール.Controls.Add(枠に入れる(Me.cmb職員, 1))
         Me.zBase連絡メール.Controls.Add(Me.lblタイトル)
         Me.zBase連絡メール.Controls.Add(Me.lbl送信ボックス_表示件数)
         Me.zBase連絡メール.Controls.Add(Me.lbl送信日時)
@@ -88,69 +90,71 @@ Partial Public Class fV4_日常業務_TOP_送信メール画面
         '
         'btn色変更
         '
-        Me.btn色変更.Location = New System.Drawing.Point(8, 20)
+        Me.btn色変更.Location = New System.Drawing.Point(8, 80)
         Me.btn色変更.Name = "btn色変更"
         Me.btn色変更.Size = New System.Drawing.Size(150, 28)
         Me.btn色変更.Text = "色変更"
         '
         'btn連絡メール_受信
         '
-        Me.btn連絡メール_受信.Location = New System.Drawing.Point(166, 20)
+        Me.btn連絡メール_受信.Location = New System.Drawing.Point(166, 80)
         Me.btn連絡メール_受信.Name = "btn連絡メール_受信"
         Me.btn連絡メール_受信.Size = New System.Drawing.Size(150, 28)
         Me.btn連絡メール_受信.Text = "連絡メール_受信"
+        Me.btn連絡メール_受信._My文字列 = "受信"
         '
         'btn連絡メール_新規作成
         '
-        Me.btn連絡メール_新規作成.Location = New System.Drawing.Point(324, 20)
+        Me.btn連絡メール_新規作成.Location = New System.Drawing.Point(324, 80)
         Me.btn連絡メール_新規作成.Name = "btn連絡メール_新規作成"
         Me.btn連絡メール_新規作成.Size = New System.Drawing.Size(150, 28)
         Me.btn連絡メール_新規作成.Text = "連絡メール_新規作成"
         '
         'btn連絡メール_送信
         '
-        Me.btn連絡メール_送信.Location = New System.Drawing.Point(8, 54)
+        Me.btn連絡メール_送信.Location = New System.Drawing.Point(482, 80)
         Me.btn連絡メール_送信.Name = "btn連絡メール_送信"
         Me.btn連絡メール_送信.Size = New System.Drawing.Size(150, 28)
         Me.btn連絡メール_送信.Text = "連絡メール_送信"
+        Me.btn連絡メール_送信._My文字列 = "送信"
         '
         'btn１件削除
         '
-        Me.btn１件削除.Location = New System.Drawing.Point(166, 54)
+        Me.btn１件削除.Location = New System.Drawing.Point(640, 80)
         Me.btn１件削除.Name = "btn１件削除"
         Me.btn１件削除.Size = New System.Drawing.Size(150, 28)
         Me.btn１件削除.Text = "１件削除"
         '
         'chk送信_30日以前のメールを非表示
         '
-        Me.chk送信_30日以前のメールを非表示.Location = New System.Drawing.Point(324, 54)
+        Me.chk送信_30日以前のメールを非表示.Location = New System.Drawing.Point(798, 84)
         Me.chk送信_30日以前のメールを非表示.Name = "chk送信_30日以前のメールを非表示"
         Me.chk送信_30日以前のメールを非表示.Size = New System.Drawing.Size(200, 22)
         Me.chk送信_30日以前のメールを非表示.Text = "送信_30日以前のメールを非表示"
         '
         'cmb職員
         '
-        Me.cmb職員.Location = New System.Drawing.Point(8, 88)
+        Me.cmb職員.Location = New System.Drawing.Point(8, 114)
         Me.cmb職員.Name = "cmb職員"
         Me.cmb職員.Size = New System.Drawing.Size(200, 22)
         '
         'lblタイトル
         '
-        Me.lblタイトル.Location = New System.Drawing.Point(216, 88)
+        Me.lblタイトル.Location = New System.Drawing.Point(216, 114)
         Me.lblタイトル.Name = "lblタイトル"
         Me.lblタイトル.Size = New System.Drawing.Size(150, 20)
         Me.lblタイトル.Text = "タイトル"
         '
         'lbl送信ボックス_表示件数
         '
-        Me.lbl送信ボックス_表示件数.Location = New System.Drawing.Point(374, 88)
+        Me.lbl送信ボックス_表示件数.Location = New System.Drawing.Point(374, 114)
         Me.lbl送信ボックス_表示件数.Name = "lbl送信ボックス_表示件数"
         Me.lbl送信ボックス_表示件数.Size = New System.Drawing.Size(150, 20)
         Me.lbl送信ボックス_表示件数.Text = "送信ボックス_表示件数"
         '
         'lbl送信日時
         '
-        Me.lbl送信日時.Location = New System.Drawing.Point(8, 116)
+        Me.lbl送信日時.Location = New System.Drawing.Point(532, 114)
         Me.lbl送信日時.Name = "lbl送信日時"
         Me.lbl送信日時.Size = New System.Drawing.Size(150, 20)
         Me.lbl送信日時.Text = "送信日時"
@@ -163,7 +167,7 @@ Partial Public Class fV4_日常業務_TOP_送信メール画面
         '
         'lst送信先
         '
-        Me.lst送信先.Location = New System.Drawing.Point(8, 398)
+        Me.lst送信先.Location = New System.Drawing.Point(616, 142)
         Me.lst送信先.Name = "lst送信先"
         Me.lst送信先.Size = New System.Drawing.Size(250, 150)
         '
@@ -173,13 +177,13 @@ Partial Public Class fV4_日常業務_TOP_送信メール画面
         Me.pnl色.Controls.Add(Me.radio赤色)
         Me.pnl色.Controls.Add(Me.radio青色)
         Me.pnl色.Controls.Add(Me.radio黒色)
-        Me.pnl色.Location = New System.Drawing.Point(8, 554)
+        Me.pnl色.Location = New System.Drawing.Point(8, 398)
         Me.pnl色.Name = "pnl色"
         Me.pnl色.Size = New System.Drawing.Size(424, 78)
         '
         'txt内容
         '
-        Me.txt内容.Location = New System.Drawing.Point(8, 638)
+        Me.txt内容.Location = New System.Drawing.Point(8, 482)
         Me.txt内容.Name = "txt内容"
         Me.txt内容.Size = New System.Drawing.Size(600, 120)
         '
