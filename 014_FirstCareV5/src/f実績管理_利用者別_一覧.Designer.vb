@@ -51,13 +51,15 @@ Partial Class f実績管理_利用者別_一覧
         Me.grpNetFax = New System.Windows.Forms.GroupBox()
         Me.btn提供票FAX送信 = New FirstCareV5.MyButton()
         Me.btnFAX送信履歴 = New FirstCareV5.MyButton()
+        Me.zBase背景 = New System.Windows.Forms.PictureBox() With {.Dock = System.Windows.Forms.DockStyle.Fill}
         Me.SuspendLayout()
+        Me.zBaseサービス種類.Controls.Add(Me.Myサービス種類ボタン1)
         Me.zBaseサービス種類.Location = New System.Drawing.Point(8, 8)
         Me.zBaseサービス種類.Name = "zBaseサービス種類"
-        Me.zBaseサービス種類.Size = New System.Drawing.Size(600, 40)
-        Me.Myサービス種類ボタン1.Location = New System.Drawing.Point(12, 12)
+        Me.zBaseサービス種類.Size = New System.Drawing.Size(231, 59)
+        Me.Myサービス種類ボタン1.Location = New System.Drawing.Point(0, 0)
         Me.Myサービス種類ボタン1.Name = "Myサービス種類ボタン1"
-        Me.Myサービス種類ボタン1.Size = New System.Drawing.Size(590, 32)
+        Me.Myサービス種類ボタン1.Size = New System.Drawing.Size(230, 57)
         Me.btn利用者別一覧.Location = New System.Drawing.Point(620, 8)
         Me.btn利用者別一覧.Name = "btn利用者別一覧"
         Me.btn利用者別一覧.Size = New System.Drawing.Size(110, 26)
@@ -102,86 +104,89 @@ Partial Class f実績管理_利用者別_一覧
         Me.cmb担当者.Name = "cmb担当者"
         Me.cmb担当者.Size = New System.Drawing.Size(180, 20)
         Me.cmb担当者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.lbl見出し_担当者.Location = New System.Drawing.Point(8, 108)
+        Me.lbl見出し_担当者.Location = New System.Drawing.Point(357, 112)
         Me.lbl見出し_担当者.Name = "lbl見出し_担当者"
-        Me.lbl見出し_担当者.Size = New System.Drawing.Size(120, 18)
+        Me.lbl見出し_担当者.Size = New System.Drawing.Size(80, 18)
         Me.lbl見出し_担当者.Text = "担当者"
-        Me.lbl見出し_加算_減算.Location = New System.Drawing.Point(132, 108)
+        Me.lbl見出し_加算_減算.Location = New System.Drawing.Point(527, 112)
         Me.lbl見出し_加算_減算.Name = "lbl見出し_加算_減算"
-        Me.lbl見出し_加算_減算.Size = New System.Drawing.Size(160, 18)
+        Me.lbl見出し_加算_減算.Size = New System.Drawing.Size(60, 18)
         Me.lbl見出し_加算_減算.Text = "加算・減算"
-        Me.lbl見出し_更新日時.Location = New System.Drawing.Point(296, 108)
+        Me.lbl見出し_更新日時.Location = New System.Drawing.Point(437, 112)
         Me.lbl見出し_更新日時.Name = "lbl見出し_更新日時"
-        Me.lbl見出し_更新日時.Size = New System.Drawing.Size(160, 18)
+        Me.lbl見出し_更新日時.Size = New System.Drawing.Size(90, 18)
         Me.lbl見出し_更新日時.Text = "更新日時"
-        Me.My一覧SelectList1.Location = New System.Drawing.Point(8, 130)
+        Me.My一覧SelectList1.Location = New System.Drawing.Point(8, 132)
         Me.My一覧SelectList1.Name = "My一覧SelectList1"
-        Me.My一覧SelectList1.Size = New System.Drawing.Size(1000, 440)
-        Me.lbl合計.Location = New System.Drawing.Point(8, 576)
+        Me.My一覧SelectList1.Size = New System.Drawing.Size(1000, 358)
+        Me.lbl合計.Location = New System.Drawing.Point(8, 496)
         Me.lbl合計.Name = "lbl合計"
         Me.lbl合計.Size = New System.Drawing.Size(60, 18)
         Me.lbl合計.Text = "合計"
-        Me.lblTotal利用単位数.Location = New System.Drawing.Point(72, 576)
+        Me.lblTotal利用単位数.Location = New System.Drawing.Point(72, 496)
         Me.lblTotal利用単位数.Name = "lblTotal利用単位数"
         Me.lblTotal利用単位数.Size = New System.Drawing.Size(150, 18)
-        Me.lblTotal給付単位数.Location = New System.Drawing.Point(226, 576)
+        Me.lblTotal給付単位数.Location = New System.Drawing.Point(226, 496)
         Me.lblTotal給付単位数.Name = "lblTotal給付単位数"
         Me.lblTotal給付単位数.Size = New System.Drawing.Size(150, 18)
-        Me.lblTotal自費単位数.Location = New System.Drawing.Point(380, 576)
+        Me.lblTotal自費単位数.Location = New System.Drawing.Point(380, 496)
         Me.lblTotal自費単位数.Name = "lblTotal自費単位数"
         Me.lblTotal自費単位数.Size = New System.Drawing.Size(150, 18)
-        Me.lblTotal保険負担額.Location = New System.Drawing.Point(534, 576)
+        Me.lblTotal保険負担額.Location = New System.Drawing.Point(534, 496)
         Me.lblTotal保険負担額.Name = "lblTotal保険負担額"
         Me.lblTotal保険負担額.Size = New System.Drawing.Size(150, 18)
-        Me.lblTotal公費負担額.Location = New System.Drawing.Point(688, 576)
+        Me.lblTotal公費負担額.Location = New System.Drawing.Point(688, 496)
         Me.lblTotal公費負担額.Name = "lblTotal公費負担額"
         Me.lblTotal公費負担額.Size = New System.Drawing.Size(150, 18)
-        Me.lblTotal利用者負担額.Location = New System.Drawing.Point(842, 576)
+        Me.lblTotal利用者負担額.Location = New System.Drawing.Point(842, 496)
         Me.lblTotal利用者負担額.Name = "lblTotal利用者負担額"
         Me.lblTotal利用者負担額.Size = New System.Drawing.Size(160, 18)
-        Me.lbl表示件数.Location = New System.Drawing.Point(8, 600)
+        Me.lbl表示件数.Location = New System.Drawing.Point(8, 520)
         Me.lbl表示件数.Name = "lbl表示件数"
         Me.lbl表示件数.Size = New System.Drawing.Size(200, 18)
-        Me.lbl注意コメント.Location = New System.Drawing.Point(212, 600)
+        Me.lbl注意コメント.Location = New System.Drawing.Point(212, 520)
         Me.lbl注意コメント.Name = "lbl注意コメント"
         Me.lbl注意コメント.Size = New System.Drawing.Size(500, 18)
-        Me.btn印刷.Location = New System.Drawing.Point(8, 626)
+        Me.btn印刷.Location = New System.Drawing.Point(8, 546)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(80, 26)
         Me.btn印刷.Text = "印刷"
-        Me.btn利用票確定印刷.Location = New System.Drawing.Point(92, 626)
+        Me.btn利用票確定印刷.Location = New System.Drawing.Point(92, 546)
         Me.btn利用票確定印刷.Name = "btn利用票確定印刷"
         Me.btn利用票確定印刷.Size = New System.Drawing.Size(120, 26)
         Me.btn利用票確定印刷.Text = "利用票確定印刷"
-        Me.btnサービス計画証明書印刷.Location = New System.Drawing.Point(216, 626)
+        Me.btnサービス計画証明書印刷.Location = New System.Drawing.Point(216, 546)
         Me.btnサービス計画証明書印刷.Name = "btnサービス計画証明書印刷"
         Me.btnサービス計画証明書印刷.Size = New System.Drawing.Size(150, 26)
         Me.btnサービス計画証明書印刷.Text = "サービス計画証明書印刷"
-        Me.btn実績集計表印刷.Location = New System.Drawing.Point(370, 626)
+        Me.btn実績集計表印刷.Location = New System.Drawing.Point(370, 546)
         Me.btn実績集計表印刷.Name = "btn実績集計表印刷"
         Me.btn実績集計表印刷.Size = New System.Drawing.Size(120, 26)
         Me.btn実績集計表印刷.Text = "実績集計表印刷"
-        Me.btn特定事業所集中一覧表印刷.Location = New System.Drawing.Point(494, 626)
+        Me.btn特定事業所集中一覧表印刷.Location = New System.Drawing.Point(494, 546)
         Me.btn特定事業所集中一覧表印刷.Name = "btn特定事業所集中一覧表印刷"
         Me.btn特定事業所集中一覧表印刷.Size = New System.Drawing.Size(170, 26)
         Me.btn特定事業所集中一覧表印刷.Text = "特定事業所集中一覧表印刷"
-        Me.btn実績データCSV出力.Location = New System.Drawing.Point(668, 626)
+        Me.btn実績データCSV出力.Location = New System.Drawing.Point(668, 546)
         Me.btn実績データCSV出力.Name = "btn実績データCSV出力"
         Me.btn実績データCSV出力.Size = New System.Drawing.Size(130, 26)
         Me.btn実績データCSV出力.Text = "実績データCSV出力"
-        Me.btn訪問介護実績CSV出力.Location = New System.Drawing.Point(802, 626)
+        Me.btn訪問介護実績CSV出力.Location = New System.Drawing.Point(802, 546)
         Me.btn訪問介護実績CSV出力.Name = "btn訪問介護実績CSV出力"
         Me.btn訪問介護実績CSV出力.Size = New System.Drawing.Size(150, 26)
         Me.btn訪問介護実績CSV出力.Text = "訪問介護実績CSV出力"
-        Me.grpNetFax.Location = New System.Drawing.Point(8, 660)
+        Me.grpNetFax.Location = New System.Drawing.Point(8, 580)
         Me.grpNetFax.Name = "grpNetFax"
         Me.grpNetFax.Size = New System.Drawing.Size(400, 52)
         Me.grpNetFax.Text = "FAX"
-        Me.btn提供票FAX送信.Location = New System.Drawing.Point(16, 680)
+        Me.grpNetFax.Visible = False
+        Me.grpNetFax.Controls.Add(Me.btn提供票FAX送信)
+        Me.grpNetFax.Controls.Add(Me.btnFAX送信履歴)
+        Me.btn提供票FAX送信.Location = New System.Drawing.Point(8, 18)
         Me.btn提供票FAX送信.Name = "btn提供票FAX送信"
         Me.btn提供票FAX送信.Size = New System.Drawing.Size(130, 26)
         Me.btn提供票FAX送信._My文字列 = "提供票（実績報告）FAX送信"
-        Me.btnFAX送信履歴.Location = New System.Drawing.Point(152, 680)
+        Me.btnFAX送信履歴.Location = New System.Drawing.Point(144, 18)
         Me.btnFAX送信履歴.Name = "btnFAX送信履歴"
         Me.btnFAX送信履歴.Size = New System.Drawing.Size(130, 26)
         Me.btnFAX送信履歴._My文字列 = "FAX送信履歴"
@@ -192,7 +197,6 @@ Partial Class f実績管理_利用者別_一覧
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1016, 720)
         Me.Controls.Add(Me.zBaseサービス種類)
-        Me.Controls.Add(Me.Myサービス種類ボタン1)
         Me.Controls.Add(Me.btn利用者別一覧)
         Me.Controls.Add(Me.btn利用者_事業所別一覧)
         Me.Controls.Add(Me.btn事業所_利用者別一覧)
@@ -225,8 +229,7 @@ Partial Class f実績管理_利用者別_一覧
         Me.Controls.Add(Me.btn実績データCSV出力)
         Me.Controls.Add(Me.btn訪問介護実績CSV出力)
         Me.Controls.Add(Me.grpNetFax)
-        Me.Controls.Add(Me.btn提供票FAX送信)
-        Me.Controls.Add(Me.btnFAX送信履歴)
+        Me.Controls.Add(Me.zBase背景)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f実績管理_利用者別_一覧"
         Me.Text = "実績管理 利用者別一覧"
@@ -271,4 +274,5 @@ Partial Class f実績管理_利用者別_一覧
     Friend WithEvents grpNetFax As System.Windows.Forms.GroupBox
     Friend WithEvents btn提供票FAX送信 As FirstCareV5.MyButton
     Friend WithEvents btnFAX送信履歴 As FirstCareV5.MyButton
+    Friend WithEvents zBase背景 As System.Windows.Forms.PictureBox
 End Class

@@ -98,21 +98,21 @@ Partial Class f施設利用管理_問い合わせ
         '
         'My利用者パネル1
         '
-        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 216)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(8, 242)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(300, 40)
         Me.My利用者パネル1.TabIndex = 0
         '
         'lst問合せ
         '
-        Me.lst問合せ.Location = New System.Drawing.Point(8, 262)
+        Me.lst問合せ.Location = New System.Drawing.Point(8, 288)
         Me.lst問合せ.Name = "lst問合せ"
         Me.lst問合せ.Size = New System.Drawing.Size(940, 80)
         Me.lst問合せ.TabIndex = 1
         '
         'chk全表示
         '
-        Me.chk全表示.Location = New System.Drawing.Point(8, 8)
+        Me.chk全表示.Location = New System.Drawing.Point(8, 34)
         Me.chk全表示.Name = "chk全表示"
         Me.chk全表示.Size = New System.Drawing.Size(150, 20)
         Me.chk全表示.TabIndex = 2
@@ -120,14 +120,14 @@ Partial Class f施設利用管理_問い合わせ
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(8, 346)
+        Me.PictureBox5.Location = New System.Drawing.Point(8, 372)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(940, 24)
         Me.PictureBox5.TabIndex = 3
         '
         'lbl受付
         '
-        Me.lbl受付.Location = New System.Drawing.Point(166, 8)
+        Me.lbl受付.Location = New System.Drawing.Point(166, 34)
         Me.lbl受付.Name = "lbl受付"
         Me.lbl受付.Size = New System.Drawing.Size(150, 20)
         Me.lbl受付.TabIndex = 4
@@ -135,7 +135,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyDate2
         '
-        Me.MyDate2.Location = New System.Drawing.Point(324, 8)
+        Me.MyDate2.Location = New System.Drawing.Point(324, 34)
         Me.MyDate2.Name = "MyDate2"
         Me.MyDate2.Size = New System.Drawing.Size(150, 20)
         Me.MyDate2.TabIndex = 5
@@ -143,7 +143,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyTime2
         '
-        Me.MyTime2.Location = New System.Drawing.Point(482, 8)
+        Me.MyTime2.Location = New System.Drawing.Point(482, 34)
         Me.MyTime2.Name = "MyTime2"
         Me.MyTime2.Size = New System.Drawing.Size(150, 20)
         Me.MyTime2.TabIndex = 6
@@ -151,7 +151,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'lbl受付担当
         '
-        Me.lbl受付担当.Location = New System.Drawing.Point(640, 8)
+        Me.lbl受付担当.Location = New System.Drawing.Point(640, 34)
         Me.lbl受付担当.Name = "lbl受付担当"
         Me.lbl受付担当.Size = New System.Drawing.Size(150, 20)
         Me.lbl受付担当.TabIndex = 7
@@ -159,7 +159,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'cmb受付担当
         '
-        Me.cmb受付担当.Location = New System.Drawing.Point(798, 8)
+        Me.cmb受付担当.Location = New System.Drawing.Point(798, 34)
         Me.cmb受付担当.Name = "cmb受付担当"
         Me.cmb受付担当.Size = New System.Drawing.Size(150, 20)
         Me.cmb受付担当.TabIndex = 8
@@ -168,7 +168,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'radio連絡区分_電話
         '
-        Me.radio連絡区分_電話.Location = New System.Drawing.Point(8, 34)
+        Me.radio連絡区分_電話.Location = New System.Drawing.Point(8, 60)
         Me.radio連絡区分_電話.Name = "radio連絡区分_電話"
         Me.radio連絡区分_電話.Size = New System.Drawing.Size(150, 20)
         Me.radio連絡区分_電話.TabIndex = 9
@@ -177,7 +177,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'radio連絡区分_来所
         '
-        Me.radio連絡区分_来所.Location = New System.Drawing.Point(166, 34)
+        Me.radio連絡区分_来所.Location = New System.Drawing.Point(166, 60)
         Me.radio連絡区分_来所.Name = "radio連絡区分_来所"
         Me.radio連絡区分_来所.Size = New System.Drawing.Size(150, 20)
         Me.radio連絡区分_来所.TabIndex = 10
@@ -186,7 +186,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'radio連絡区分_その他
         '
-        Me.radio連絡区分_その他.Location = New System.Drawing.Point(324, 34)
+        Me.radio連絡区分_その他.Location = New System.Drawing.Point(324, 60)
         Me.radio連絡区分_その他.Name = "radio連絡区分_その他"
         Me.radio連絡区分_その他.Size = New System.Drawing.Size(150, 20)
         Me.radio連絡区分_その他.TabIndex = 11
@@ -195,7 +195,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'lbl相談者
         '
-        Me.lbl相談者.Location = New System.Drawing.Point(482, 34)
+        Me.lbl相談者.Location = New System.Drawing.Point(482, 60)
         Me.lbl相談者.Name = "lbl相談者"
         Me.lbl相談者.Size = New System.Drawing.Size(150, 20)
         Me.lbl相談者.TabIndex = 12
@@ -203,7 +203,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt相談者氏名
         '
-        Me.txt相談者氏名.Location = New System.Drawing.Point(640, 34)
+        Me.txt相談者氏名.Location = New System.Drawing.Point(640, 60)
         Me.txt相談者氏名.Name = "txt相談者氏名"
         Me.txt相談者氏名.Size = New System.Drawing.Size(150, 20)
         Me.txt相談者氏名.TabIndex = 13
@@ -212,7 +212,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt相談者フリガナ
         '
-        Me.txt相談者フリガナ.Location = New System.Drawing.Point(798, 34)
+        Me.txt相談者フリガナ.Location = New System.Drawing.Point(798, 60)
         Me.txt相談者フリガナ.Name = "txt相談者フリガナ"
         Me.txt相談者フリガナ.Size = New System.Drawing.Size(150, 20)
         Me.txt相談者フリガナ.TabIndex = 14
@@ -220,7 +220,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(8, 60)
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 86)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 20)
         Me.ComboBox2.TabIndex = 15
@@ -229,7 +229,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt相談者TEL
         '
-        Me.txt相談者TEL.Location = New System.Drawing.Point(166, 60)
+        Me.txt相談者TEL.Location = New System.Drawing.Point(166, 86)
         Me.txt相談者TEL.Name = "txt相談者TEL"
         Me.txt相談者TEL.Size = New System.Drawing.Size(150, 20)
         Me.txt相談者TEL.TabIndex = 16
@@ -237,7 +237,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyTel3
         '
-        Me.MyTel3.Location = New System.Drawing.Point(324, 60)
+        Me.MyTel3.Location = New System.Drawing.Point(324, 86)
         Me.MyTel3.Name = "MyTel3"
         Me.MyTel3.Size = New System.Drawing.Size(150, 20)
         Me.MyTel3.TabIndex = 17
@@ -245,7 +245,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyHistoryCombo2
         '
-        Me.MyHistoryCombo2.Location = New System.Drawing.Point(482, 60)
+        Me.MyHistoryCombo2.Location = New System.Drawing.Point(482, 86)
         Me.MyHistoryCombo2.Name = "MyHistoryCombo2"
         Me.MyHistoryCombo2.Size = New System.Drawing.Size(150, 20)
         Me.MyHistoryCombo2.TabIndex = 18
@@ -254,7 +254,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'zip住所
         '
-        Me.zip住所.Location = New System.Drawing.Point(640, 60)
+        Me.zip住所.Location = New System.Drawing.Point(640, 86)
         Me.zip住所.Name = "zip住所"
         Me.zip住所.Size = New System.Drawing.Size(150, 20)
         Me.zip住所.TabIndex = 19
@@ -262,7 +262,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'hist都道府県
         '
-        Me.hist都道府県.Location = New System.Drawing.Point(798, 60)
+        Me.hist都道府県.Location = New System.Drawing.Point(798, 86)
         Me.hist都道府県.Name = "hist都道府県"
         Me.hist都道府県.Size = New System.Drawing.Size(150, 20)
         Me.hist都道府県.TabIndex = 20
@@ -271,7 +271,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'hist市区町村
         '
-        Me.hist市区町村.Location = New System.Drawing.Point(8, 86)
+        Me.hist市区町村.Location = New System.Drawing.Point(8, 112)
         Me.hist市区町村.Name = "hist市区町村"
         Me.hist市区町村.Size = New System.Drawing.Size(150, 20)
         Me.hist市区町村.TabIndex = 21
@@ -280,7 +280,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt住所１
         '
-        Me.txt住所１.Location = New System.Drawing.Point(166, 86)
+        Me.txt住所１.Location = New System.Drawing.Point(166, 112)
         Me.txt住所１.Name = "txt住所１"
         Me.txt住所１.Size = New System.Drawing.Size(150, 20)
         Me.txt住所１.TabIndex = 22
@@ -289,7 +289,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'lbl本人
         '
-        Me.lbl本人.Location = New System.Drawing.Point(324, 86)
+        Me.lbl本人.Location = New System.Drawing.Point(324, 112)
         Me.lbl本人.Name = "lbl本人"
         Me.lbl本人.Size = New System.Drawing.Size(150, 20)
         Me.lbl本人.TabIndex = 23
@@ -297,7 +297,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt本人氏名
         '
-        Me.txt本人氏名.Location = New System.Drawing.Point(482, 86)
+        Me.txt本人氏名.Location = New System.Drawing.Point(482, 112)
         Me.txt本人氏名.Name = "txt本人氏名"
         Me.txt本人氏名.Size = New System.Drawing.Size(150, 20)
         Me.txt本人氏名.TabIndex = 24
@@ -306,7 +306,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt本人氏名フリガナ
         '
-        Me.txt本人氏名フリガナ.Location = New System.Drawing.Point(640, 86)
+        Me.txt本人氏名フリガナ.Location = New System.Drawing.Point(640, 112)
         Me.txt本人氏名フリガナ.Name = "txt本人氏名フリガナ"
         Me.txt本人氏名フリガナ.Size = New System.Drawing.Size(150, 20)
         Me.txt本人氏名フリガナ.TabIndex = 25
@@ -314,7 +314,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(798, 86)
+        Me.ComboBox1.Location = New System.Drawing.Point(798, 112)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 20)
         Me.ComboBox1.TabIndex = 26
@@ -323,7 +323,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'date生年月日
         '
-        Me.date生年月日.Location = New System.Drawing.Point(8, 112)
+        Me.date生年月日.Location = New System.Drawing.Point(8, 138)
         Me.date生年月日.Name = "date生年月日"
         Me.date生年月日.Size = New System.Drawing.Size(150, 20)
         Me.date生年月日.TabIndex = 27
@@ -331,7 +331,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'cmb要介護度
         '
-        Me.cmb要介護度.Location = New System.Drawing.Point(166, 112)
+        Me.cmb要介護度.Location = New System.Drawing.Point(166, 138)
         Me.cmb要介護度.Name = "cmb要介護度"
         Me.cmb要介護度.Size = New System.Drawing.Size(150, 20)
         Me.cmb要介護度.TabIndex = 28
@@ -340,7 +340,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyTel1
         '
-        Me.MyTel1.Location = New System.Drawing.Point(324, 112)
+        Me.MyTel1.Location = New System.Drawing.Point(324, 138)
         Me.MyTel1.Name = "MyTel1"
         Me.MyTel1.Size = New System.Drawing.Size(150, 20)
         Me.MyTel1.TabIndex = 29
@@ -348,7 +348,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyTel2
         '
-        Me.MyTel2.Location = New System.Drawing.Point(482, 112)
+        Me.MyTel2.Location = New System.Drawing.Point(482, 138)
         Me.MyTel2.Name = "MyTel2"
         Me.MyTel2.Size = New System.Drawing.Size(150, 20)
         Me.MyTel2.TabIndex = 30
@@ -356,7 +356,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'CheckBox4
         '
-        Me.CheckBox4.Location = New System.Drawing.Point(640, 112)
+        Me.CheckBox4.Location = New System.Drawing.Point(640, 138)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(150, 20)
         Me.CheckBox4.TabIndex = 31
@@ -365,7 +365,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyYubin1
         '
-        Me.MyYubin1.Location = New System.Drawing.Point(798, 112)
+        Me.MyYubin1.Location = New System.Drawing.Point(798, 138)
         Me.MyYubin1.Name = "MyYubin1"
         Me.MyYubin1.Size = New System.Drawing.Size(150, 20)
         Me.MyYubin1.TabIndex = 32
@@ -373,7 +373,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyHistoryCombo4
         '
-        Me.MyHistoryCombo4.Location = New System.Drawing.Point(8, 138)
+        Me.MyHistoryCombo4.Location = New System.Drawing.Point(8, 164)
         Me.MyHistoryCombo4.Name = "MyHistoryCombo4"
         Me.MyHistoryCombo4.Size = New System.Drawing.Size(150, 20)
         Me.MyHistoryCombo4.TabIndex = 33
@@ -382,7 +382,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyHistoryCombo1
         '
-        Me.MyHistoryCombo1.Location = New System.Drawing.Point(166, 138)
+        Me.MyHistoryCombo1.Location = New System.Drawing.Point(166, 164)
         Me.MyHistoryCombo1.Name = "MyHistoryCombo1"
         Me.MyHistoryCombo1.Size = New System.Drawing.Size(150, 20)
         Me.MyHistoryCombo1.TabIndex = 34
@@ -391,7 +391,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(324, 138)
+        Me.TextBox1.Location = New System.Drawing.Point(324, 164)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 35
@@ -400,7 +400,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'btn利用者基本情報に登録
         '
-        Me.btn利用者基本情報に登録.Location = New System.Drawing.Point(482, 138)
+        Me.btn利用者基本情報に登録.Location = New System.Drawing.Point(482, 164)
         Me.btn利用者基本情報に登録.Name = "btn利用者基本情報に登録"
         Me.btn利用者基本情報に登録.Size = New System.Drawing.Size(150, 20)
         Me.btn利用者基本情報に登録.TabIndex = 36
@@ -408,7 +408,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'lbl見出し_サービス種類
         '
-        Me.lbl見出し_サービス種類.Location = New System.Drawing.Point(640, 138)
+        Me.lbl見出し_サービス種類.Location = New System.Drawing.Point(640, 164)
         Me.lbl見出し_サービス種類.Name = "lbl見出し_サービス種類"
         Me.lbl見出し_サービス種類.Size = New System.Drawing.Size(150, 20)
         Me.lbl見出し_サービス種類.TabIndex = 37
@@ -416,7 +416,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'lbl問合せ区分
         '
-        Me.lbl問合せ区分.Location = New System.Drawing.Point(798, 138)
+        Me.lbl問合せ区分.Location = New System.Drawing.Point(798, 164)
         Me.lbl問合せ区分.Name = "lbl問合せ区分"
         Me.lbl問合せ区分.Size = New System.Drawing.Size(150, 20)
         Me.lbl問合せ区分.TabIndex = 38
@@ -424,7 +424,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt問合せ区分
         '
-        Me.txt問合せ区分.Location = New System.Drawing.Point(8, 164)
+        Me.txt問合せ区分.Location = New System.Drawing.Point(8, 190)
         Me.txt問合せ区分.Name = "txt問合せ区分"
         Me.txt問合せ区分.Size = New System.Drawing.Size(150, 20)
         Me.txt問合せ区分.TabIndex = 39
@@ -433,7 +433,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'chk要回答
         '
-        Me.chk要回答.Location = New System.Drawing.Point(166, 164)
+        Me.chk要回答.Location = New System.Drawing.Point(166, 190)
         Me.chk要回答.Name = "chk要回答"
         Me.chk要回答.Size = New System.Drawing.Size(150, 20)
         Me.chk要回答.TabIndex = 40
@@ -442,7 +442,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'chk処理済み
         '
-        Me.chk処理済み.Location = New System.Drawing.Point(324, 164)
+        Me.chk処理済み.Location = New System.Drawing.Point(324, 190)
         Me.chk処理済み.Name = "chk処理済み"
         Me.chk処理済み.Size = New System.Drawing.Size(150, 20)
         Me.chk処理済み.TabIndex = 41
@@ -451,7 +451,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'MyDate1
         '
-        Me.MyDate1.Location = New System.Drawing.Point(482, 164)
+        Me.MyDate1.Location = New System.Drawing.Point(482, 190)
         Me.MyDate1.Name = "MyDate1"
         Me.MyDate1.Size = New System.Drawing.Size(150, 20)
         Me.MyDate1.TabIndex = 42
@@ -459,7 +459,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'chk非表示
         '
-        Me.chk非表示.Location = New System.Drawing.Point(640, 164)
+        Me.chk非表示.Location = New System.Drawing.Point(640, 190)
         Me.chk非表示.Name = "chk非表示"
         Me.chk非表示.Size = New System.Drawing.Size(150, 20)
         Me.chk非表示.TabIndex = 43
@@ -468,7 +468,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'btn新規
         '
-        Me.btn新規.Location = New System.Drawing.Point(798, 164)
+        Me.btn新規.Location = New System.Drawing.Point(798, 190)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.Size = New System.Drawing.Size(150, 20)
         Me.btn新規.TabIndex = 44
@@ -477,7 +477,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'btn保存
         '
-        Me.btn保存.Location = New System.Drawing.Point(8, 190)
+        Me.btn保存.Location = New System.Drawing.Point(8, 216)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(150, 20)
         Me.btn保存.TabIndex = 45
@@ -486,7 +486,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'btn削除
         '
-        Me.btn削除.Location = New System.Drawing.Point(166, 190)
+        Me.btn削除.Location = New System.Drawing.Point(166, 216)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.Size = New System.Drawing.Size(150, 20)
         Me.btn削除.TabIndex = 46
@@ -495,7 +495,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'btn印刷
         '
-        Me.btn印刷.Location = New System.Drawing.Point(324, 190)
+        Me.btn印刷.Location = New System.Drawing.Point(324, 216)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(150, 20)
         Me.btn印刷.TabIndex = 47
@@ -507,7 +507,7 @@ Partial Class f施設利用管理_問い合わせ
         Me.Panel1.Controls.Add(Me.lblサービス種類)
         Me.Panel1.Controls.Add(Me.baseサービス種類)
         Me.Panel1.Controls.Add(Me.base居住用_サービス種類)
-        Me.Panel1.Location = New System.Drawing.Point(8, 374)
+        Me.Panel1.Location = New System.Drawing.Point(8, 400)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(940, 150)
         Me.Panel1.TabIndex = 48
@@ -716,7 +716,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt問合せ_内容
         '
-        Me.txt問合せ_内容.Location = New System.Drawing.Point(8, 528)
+        Me.txt問合せ_内容.Location = New System.Drawing.Point(8, 554)
         Me.txt問合せ_内容.Name = "txt問合せ_内容"
         Me.txt問合せ_内容.Size = New System.Drawing.Size(940, 72)
         Me.txt問合せ_内容.TabIndex = 70
