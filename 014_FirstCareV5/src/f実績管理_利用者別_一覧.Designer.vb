@@ -106,15 +106,15 @@ Partial Class f実績管理_利用者別_一覧
         Me.cmb担当者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.lbl見出し_担当者.Location = New System.Drawing.Point(357, 112)
         Me.lbl見出し_担当者.Name = "lbl見出し_担当者"
-        Me.lbl見出し_担当者.Size = New System.Drawing.Size(80, 18)
+        Me.lbl見出し_担当者.Size = New System.Drawing.Size(66, 18)
         Me.lbl見出し_担当者.Text = "担当者"
         Me.lbl見出し_加算_減算.Location = New System.Drawing.Point(527, 112)
         Me.lbl見出し_加算_減算.Name = "lbl見出し_加算_減算"
         Me.lbl見出し_加算_減算.Size = New System.Drawing.Size(60, 18)
         Me.lbl見出し_加算_減算.Text = "加算・減算"
-        Me.lbl見出し_更新日時.Location = New System.Drawing.Point(437, 112)
+        Me.lbl見出し_更新日時.Location = New System.Drawing.Point(426, 112)
         Me.lbl見出し_更新日時.Name = "lbl見出し_更新日時"
-        Me.lbl見出し_更新日時.Size = New System.Drawing.Size(90, 18)
+        Me.lbl見出し_更新日時.AutoSize = True
         Me.lbl見出し_更新日時.Text = "更新日時"
         Me.My一覧SelectList1.Location = New System.Drawing.Point(8, 132)
         Me.My一覧SelectList1.Name = "My一覧SelectList1"
@@ -209,8 +209,8 @@ Partial Class f実績管理_利用者別_一覧
         Me.Controls.Add(Me.cmb担当者)
         Me.Controls.Add(Me.grp絞込み条件)
         Me.Controls.Add(Me.lbl見出し_担当者)
-        Me.Controls.Add(Me.lbl見出し_加算_減算)
         Me.Controls.Add(Me.lbl見出し_更新日時)
+        Me.Controls.Add(Me.lbl見出し_加算_減算)
         Me.Controls.Add(Me.My一覧SelectList1)
         Me.Controls.Add(Me.lbl合計)
         Me.Controls.Add(Me.lblTotal利用単位数)
