@@ -105,10 +105,10 @@ Partial Public Class cデータ_様式第七
         明細_リスト.Add(New c明細 With {.サービスコード = i項目コード, .単位数 = f_単位数(サービス種類, i項目コード)})
     End Sub
 
-    ''' <summary>True for a set add-on value ("", "0", "なし" count as not set).</summary>
+    ''' <summary>True for a set add-on value ("", "0", "1" (加減算設定's 1.なし), "なし" count as not set).</summary>
     Private Shared Function Is算定(ByVal v As String) As Boolean
         Dim s As String = Trim("" & v)
-        Return Not ("" = s OrElse "0" = s OrElse 0 < InStr(s, "なし"))
+        Return Not ("" = s OrElse "0" = s OrElse "1" = s OrElse 0 < InStr(s, "なし"))
     End Function
 
     ''' <summary>
@@ -181,13 +181,16 @@ Partial Public Class cデータ_様式第七
         End If
         If Is算定(i特定事業所加算Ⅳ区分) Then f.s_Add明細(f_コード(i特定事業所加算Ⅳ区分, Code特定事業所加算Ⅳ))
         If Is算定(i入院時連携加算) Then
-            f.s_Add明細(f_コード(i入院時連携加算, If(0 < InStr(i入院時連携加算, "Ⅱ"), Code入院時連携加算Ⅱ, Code入院時連携加算Ⅰ)))
+            f.s_Add明細(f_コード(i入院時連携加算, If(0 < InStr(i入院時連携加算, "Ⅱ") OrElse "3" = Trim(i入院時連携加算), Code入院時連携加算Ⅱ, Code入院時連携加算Ⅰ)))
         End If
         If Is算定(i退院_退所加算) Then
             Dim s As String = f_項目コード(i退院_退所加算)
             If "" = s Then
                 Dim v As String = i退院_退所加算
-                If 0 < InStr(v, "Ⅲ") Then
+                If 2 <= fc.ToInt(v, False) AndAlso fc.ToInt(v, False) <= 6 Then
+                    ' 加減算設定's 2.Ⅰイ … 6.Ⅲ
+                    s = {Code退院退所加算Ⅰ１, Code退院退所加算Ⅰ２, Code退院退所加算Ⅱ１, Code退院退所加算Ⅱ２, Code退院退所加算Ⅲ}(fc.ToInt(v, False) - 2)
+                ElseIf 0 < InStr(v, "Ⅲ") Then
                     s = Code退院退所加算Ⅲ
                 ElseIf 0 < InStr(v, "Ⅱ") Then
                     s = If(0 < InStr(v, "２") OrElse 0 < InStr(v, "2"), Code退院退所加算Ⅱ２, Code退院退所加算Ⅱ１)
@@ -197,7 +200,11 @@ Partial Public Class cデータ_様式第七
             End If
             f.s_Add明細(s)
         End If
-        If Is算定(i緊急時カンファレンス連携加算) Then f.s_Add明細(f_コード(i緊急時カンファレンス連携加算, Code緊急時カンファレンス加算))
+        If Is算定(i緊急時カンファレンス連携加算) Then
+            f.s_Add明細(f_コード(i緊急時カンファレンス連携加算, Code緊急時カンファレンス加算))
+            ' 加減算設定's 2.１回, 3.２回
+            If 3 = fc.ToInt(i緊急時カンファレンス連携加算, False) Then f.明細_リスト.Last().回数 = 2
+        End If
         If Is算定(i看護小規模連携加算) Then f.s_Add明細(f_コード(i看護小規模連携加算, Code看護小規模連携加算))
         f.has小規模多機能連携加算 = Is算定(i小規模多機能連携加算)
         If f.has小規模多機能連携加算 Then f.s_Add明細(f_コード(i小規模多機能連携加算, Code小規模多機能連携加算))

@@ -28,17 +28,19 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
 
     ''' <summary>The month's 居宅介護支援費 (the 43 code 様式第七 takes: 43 and the item code) and the additions.</summary>
     Private ReadOnly m項目 As Tuple(Of String, String, String())() =
-        {Tuple.Create("居宅介護支援費", "居宅介護支援費", 居宅介護支援費_選択肢())}.Concat(m加算項目).ToArray()
+        {Tuple.Create("居宅介護支援費", "居宅介護支援費", 居宅介護支援費_選択肢("43"))}.Concat(m加算項目).ToArray()
+    ''' <summary>A 要支援/事業対象 user's 居宅介護支援費: the 介護予防支援 (46) rows, which the 包括 claim's 様式第七 takes.</summary>
+    Private ReadOnly m予防選択肢 As String() = 居宅介護支援費_選択肢("46")
 
-    ''' <summary>None, then the 43 rows of the 介護保険 master but its 加算/減算 rows (4xxx, the other columns'), as "43code.name".</summary>
-    Private Shared Function 居宅介護支援費_選択肢() As String()
+    ''' <summary>None, then the rows of the service kind in the 介護保険 master but its 加算/減算 rows (4xxx, the other columns'), as "kind code.name".</summary>
+    Private Shared Function 居宅介護支援費_選択肢(ByVal kind As String) As String()
         Dim l As New List(Of String) From {".なし"}
         Dim rows As String() = Nothing
         Dim d = 国保連サービスコード.get介護保険マスタDictionary()
-        If d IsNot Nothing AndAlso d.TryGetValue("43", rows) Then
+        If d IsNot Nothing AndAlso d.TryGetValue(kind, rows) Then
             For Each r As String In rows
                 Dim f As String() = Split(r, ",", 3)
-                If 3 = f.Length AndAlso Not f(0).StartsWith("4") Then l.Add("43" & f(0) & "." & f(2))
+                If 3 = f.Length AndAlso Not f(0).StartsWith("4") Then l.Add(kind & f(0) & "." & f(2))
             Next
         End If
         Return l.ToArray()
@@ -125,20 +127,31 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
                 .Rows.Clear()
                 If 対象年月 = 0 Then Exit Sub
                 Dim rows As New List(Of Object())
+                Dim 予防rows As New List(Of Integer)
                 For Each ado As cAdo In New SelectAll(DB_TBL_NAME, String.Format("[実績_対象年月] = {0}", 対象年月), "[FK_利用者]", fc.AdoObj_Seq)
                     Dim u As cCashRiyosya = mCashManager.Get利用者情報(ado.GetString("FK_利用者"))
                     Dim r As New List(Of Object) From {ado.GetString("更新キー"), If(u Is Nothing, "", u.simei)}
+                    Dim is予防 As Boolean = u IsNot Nothing AndAlso u.GetHokensyoInf(fc.d日付関係.西暦YM_Int2Date月初(対象年月), False, "").IsYoboOrJigyo
+                    If is予防 Then 予防rows.Add(rows.Count)
                     For Each k In m項目
-                        Dim v As String = To選択肢(ado.GetString(k.Item1), k.Item3)
+                        Dim v As String = To選択肢(ado.GetString(k.Item1), If(is予防 AndAlso "居宅介護支援費" = k.Item1, m予防選択肢, k.Item3))
                         ' A stored value with no choice here is kept as it is, so saving the row does not change it.
                         Dim col As DataGridViewComboBoxColumn = DirectCast(.Columns(k.Item1), DataGridViewComboBoxColumn)
-                        If Not col.Items.Contains(v) Then col.Items.Add(v)
+                        If Not (col.Items.Contains(v) OrElse is予防 AndAlso "居宅介護支援費" = k.Item1) Then col.Items.Add(v)
                         r.Add(v)
                     Next
                     rows.Add(r.ToArray())
                 Next
                 For Each r In rows
                     .Rows.Add(r)
+                Next
+                ' A 要支援/事業対象 user's 居宅介護支援費 cell offers the 46 rows (and its stored value).
+                For Each i In 予防rows
+                    Dim c = DirectCast(.Rows(i).Cells("居宅介護支援費"), DataGridViewComboBoxCell)
+                    Dim v = c.Value
+                    c.Items.Clear()
+                    c.Items.AddRange(m予防選択肢)
+                    If Not c.Items.Contains(v) Then c.Items.Add(v)
                 Next
             End With
             クライアントForm.lbl表示件数.Text = "表示件数：" & クライアントForm.DataGridView1.Rows.Count & "件"

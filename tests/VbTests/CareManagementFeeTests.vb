@@ -1,0 +1,92 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' The month's 居宅介護支援費 and 加算 as 実績管理 → 加減算設定 saves them, and the 様式第七 請求計算 makes of them
+''' (cデータ_様式第七.Add with the month record), on a database of its own.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    ''' <summary>Opens 加減算設定 on 令和03年03月 for the users' month records, sets each row's cells (column, choice) as
+    ''' a user picks them, saves, and gives each user's 様式第七 as 請求計算 makes it from the saved record.</summary>
+    Private Shared Function Form7FromAdditionScreen(users As String(), picks As Action(Of DataGridView)) As List(Of cデータ_様式第七)
+        Ver4対応_サービスコード.m国保連マスタ_V4 = New 国保連サービスコード
+        For Each u In users
+            For Each rec As cAdo In New SelectAppend("T_実績管理_月単位情報", fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("PK_実績_メイン", Guid.NewGuid().ToString())
+                rec.SetString("更新キー", Guid.NewGuid().ToString())
+                rec.SetString("FK_利用者", u)
+                rec.SetInt("実績_対象年月", 202103)
+            Next
+        Next
+        mCashManager.ReloadCashData(True)
+        mFirstCare_共通情報.Selected基準年月 = 202103
+        Dim screen As New c実績管理_居宅介護支援_New加算設定と表示()
+        Dim form = DirectCast(Run.クライアントForm, f実績管理_居宅介護支援_New加算設定と表示)
+        Try
+            screen.InvokeData2Screen()
+            picks(form.DataGridView1)
+            screen.Click_保存ボタン(Nothing, Nothing)
+        Finally
+            form.Close()
+            screen.クライアントForm_Nothing()
+            Run.クライアントForm = Nothing
+        End Try
+        Dim data As New List(Of cデータ_請求_国保連)
+        For Each u In users
+            Dim rd As New c請求_利用者情報(en.請求計算方式.国保連請求_方式) With {.FK_利用者 = u, .請求年月_月初 = #3/1/2021#}
+            rd.保険証情報.月末の要介護度 = mCashManager.Get利用者情報(u).GetHokensyoInf(#3/1/2021#, False, "").Yokaigodo
+            rd.保険証情報.月末の居宅サービス計画_事業所番号 = "1310100043"
+            For Each a As cAdo In New SelectAll("T_実績管理_月単位情報", "[FK_利用者] = '" & u & "'", "", fc.AdoObj_Seq)
+                rd.DB月単位情報_実績.LoadData_Ado(a, en.プランまたは実績.実績)
+            Next
+            With rd.DB月単位情報_実績
+                cデータ_様式第七.Add(rd, .居宅介護支援費, .居宅介護支援_初回加算, .H15_43_運営基準減算, .退院_退所加算, .中山間地域_サービス提供加算, .入院時連携加算,
+                                     .緊急時カンファレンス連携加算, .看護小規模連携加算, .小規模多機能連携加算, .居宅介護支援_ターミナルケア加算, "", "", "", "", data)
+            End With
+        Next
+        Return data.SelectMany(Function(d) d.様式第七_リスト).ToList()
+    End Function
+
+    <Fact>
+    Public Sub CareManagementFee_Form7BillsOnlyTheAdditionSetToAriOfTheSaved1Nashi()
+        OnOwnDatabase(
+            Sub()
+                AddUserWithCard("KF000001", "や", "1000000001")
+                Dim forms = Form7FromAdditionScreen({"KF000001"},
+                    Sub(grid)
+                        grid.Rows(0).Cells("居宅介護支援費").Value = "431002.居宅支援Ⅰ"
+                        grid.Rows(0).Cells("入院時連携加算").Value = "3.加算Ⅱ"
+                        grid.Rows(0).Cells("退院_退所加算").Value = "4.Ⅱイ"
+                    End Sub)
+                ' Every other 加算 saved as its 1.なし.
+                Dim f = Assert.Single(forms)
+                Assert.Equal("43", f.サービス種類)
+                Assert.Equal({"1002", "4007", "4010"}, f.明細_リスト.Select(Function(m) m.サービスコード))
+                Assert.Equal(120, f.サービス単位数合計)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CareManagementFee_AYoushienUsersMonthOffersThe46RowsAndMakesThe46Form7()
+        OnOwnDatabase(
+            Sub()
+                AddUserWithCard("KF000002", "さ", "1000000002")
+                For Each rec As cAdo In New SelectUpdate("M_利用者情報_被保険者証", "[FK_利用者] = 'KF000002'", fc.AdoObj_Upd)
+                    rec.SetString("要介護状態区分等", "要支援１")
+                Next
+                Dim forms = Form7FromAdditionScreen({"KF000002"},
+                    Sub(grid)
+                        Dim cell = DirectCast(grid.Rows(0).Cells("居宅介護支援費"), DataGridViewComboBoxCell)
+                        Assert.DoesNotContain("431002.居宅支援Ⅰ", cell.Items.Cast(Of String))
+                        cell.Value = "461001.介護予防支援"
+                    End Sub)
+                Dim f = Assert.Single(forms)
+                Assert.Equal("46", f.サービス種類)
+                Assert.Equal("1001", Assert.Single(f.明細_リスト).サービスコード)
+                Assert.Equal(100, f.サービス単位数合計)
+            End Sub)
+    End Sub
+
+End Class
