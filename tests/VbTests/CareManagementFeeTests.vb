@@ -86,6 +86,10 @@ Partial Public Class DataLayerTests
                 Assert.Equal("46", f.サービス種類)
                 Assert.Equal("1001", Assert.Single(f.明細_リスト).サービスコード)
                 Assert.Equal(100, f.サービス単位数合計)
+                ' 委託手数料 prints it.
+                Dim rpt As New rpt委託手数料(forms.Select(Function(d) New cデータ_委託手数料_印刷用(d, #3/1/2021#)).OrderBy(Function(x) x.包括事業所番号), True)
+                rpt.Run()
+                Assert.NotEmpty(rpt.Document.Pages)
             End Sub)
     End Sub
 
