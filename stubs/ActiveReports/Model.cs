@@ -272,7 +272,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             // A page count reads, while the report runs, the pages laid out so far (the report's code compares it in
             // its page footer); it is drawn as the total once the run knows it (DisplayText).
             if (SummaryType == SummaryType.PageCount) { Value = report.PageNumber; text = Formatted(Value); return; }
-            if (string.IsNullOrEmpty(DataField)) return;
+            if (string.IsNullOrEmpty(DataField) && !CountsRows) return;
             if (SummaryType != SummaryType.None) { Value = Aggregate(); text = Formatted(Value); return; }
             if (!report.Fields.Contains(DataField)) return;
             var v = report.Fields[DataField].Value;
@@ -290,6 +290,8 @@ namespace GrapeCity.ActiveReports.SectionReportModel
             if (!AccAny || d > AccMax) AccMax = d;
             AccAny = true;
         }
+        // A count with no field counts the rows (a running row number).
+        internal bool CountsRows { get { return string.IsNullOrEmpty(DataField) && SummaryType != SummaryType.None && SummaryFunc == SummaryFunc.Count; } }
         internal void ResetSummary() { Acc = 0; AccCount = 0; AccAny = false; AccMin = AccMax = 0; }
         internal object Aggregate()
         {

@@ -169,8 +169,8 @@ namespace GrapeCity.ActiveReports
 
                 foreach (var s in Sections)
                     foreach (var tb in s.Controls.OfType<TextBox>())
-                        if (tb.SummaryType != SummaryType.None && tb.SummaryType != SummaryType.PageCount && !string.IsNullOrEmpty(tb.DataField) && Fields.Contains(tb.DataField))
-                            tb.Accumulate(Fields[tb.DataField].Value);
+                        if (tb.SummaryType != SummaryType.None && tb.SummaryType != SummaryType.PageCount && (tb.CountsRows || !string.IsNullOrEmpty(tb.DataField) && Fields.Contains(tb.DataField)))
+                            tb.Accumulate(tb.CountsRows ? 1 : Fields[tb.DataField].Value);
 
                 if (detail != null) PrintSection(detail);
             }

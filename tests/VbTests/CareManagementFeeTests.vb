@@ -89,7 +89,10 @@ Partial Public Class DataLayerTests
                 ' 委託手数料 prints it.
                 Dim rpt As New rpt委託手数料(forms.Select(Function(d) New cデータ_委託手数料_印刷用(d, #3/1/2021#)).OrderBy(Function(x) x.包括事業所番号), True)
                 rpt.Run()
-                Assert.NotEmpty(rpt.Document.Pages)
+                ' Its row number (a count with no field) counts the rows.
+                Dim texts = DirectCast(GetType(GrapeCity.ActiveReports.Document.Section.Page).GetField("Texts", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(rpt.Document.Pages(0)), List(Of String))
+                Assert.Contains("1", texts)
+                Assert.DoesNotContain("123456", texts)
             End Sub)
     End Sub
 
