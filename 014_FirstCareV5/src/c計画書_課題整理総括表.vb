@@ -5,7 +5,8 @@ Imports FCLib
 ''' class cデータ_計画書_課題整理総括表01_基本, in the pattern of c計画書_計画書1. One sheet belongs to each
 ''' plan sheet 1, so the list shows the user's plan sheets 1 and the data class loads the sheet of
 ''' the chosen plan (or starts one from it); a sheet is made by saving, not by the new button. The
-''' plain form shows the sheet's own fields; its detail lists are kept and saved as loaded.
+''' plain form shows the sheet's own fields and a grid over each of its detail lists (状況事実, 備考, 見通し, 課題),
+''' which edits the list's rows in place (an empty last row takes a new one) and enables 保存; they save with the sheet.
 ''' </summary>
 Public Class c計画書_課題整理総括表
     Inherits Abstract画面_基本_計画書関連
@@ -47,6 +48,11 @@ Public Class c計画書_課題整理総括表
 
     Public Sub New()
         クライアントForm = New f計画書_課題整理総括表
+        For Each g In クライアントForm.pnl項目.Controls.OfType(Of DataGridView)()
+            AddHandler g.CellValueChanged, AddressOf Event_値変更
+            AddHandler g.CurrentCellDirtyStateChanged, AddressOf Event_値変更
+            AddHandler g.CellValueChanged, Sub(o, e) 空行追加(DirectCast(o, DataGridView))
+        Next
 
         AddHandler_Sub()
         Run.クライアントForm = Me.クライアントForm
@@ -58,6 +64,33 @@ Public Class c計画書_課題整理総括表
         ' The list holds plan sheets 1; their 更新キー finds the plan whose sheet is loaded.
         mFindKey = "[更新キー] = '{0}'"
     End Sub
+
+    Public Overrides Sub InvokeData2Screen()
+        ' Each grid is bound to the sheet's own list (through a BindingList over it, so a row added goes into the list).
+        クライアントForm.dgv状況事実.DataSource = New System.ComponentModel.BindingList(Of cデータ_計画書_課題整理総括表02_詳細_状況事実)(mData.状況事実List)
+        クライアントForm.dgv備考.DataSource = New System.ComponentModel.BindingList(Of cデータ_計画書_課題整理総括表02_詳細_状況事実_備考)(mData.備考List)
+        クライアントForm.dgv見通し.DataSource = New System.ComponentModel.BindingList(Of cデータ_計画書_課題整理総括表03_詳細_見通し)(mData.見通しList)
+        クライアントForm.dgv課題.DataSource = New System.ComponentModel.BindingList(Of cデータ_計画書_課題整理総括表04_詳細_課題)(mData.課題List)
+        For Each g In クライアントForm.pnl項目.Controls.OfType(Of DataGridView)()
+            空行追加(g)
+        Next
+        MyBase.InvokeData2Screen()
+    End Sub
+
+    ''' <summary>
+    ''' Each grid ends with an empty row of its list to type a new one into: a new row is added when the last one is filled.
+    ''' </summary>
+    Private Sub 空行追加(g As DataGridView)
+        Dim l = DirectCast(g.DataSource, System.Collections.IList)
+        If l.Count = 0 OrElse Not 空行(g, l(l.Count - 1)) Then l.Add(Activator.CreateInstance(l.GetType.GetGenericArguments(0)))
+    End Sub
+
+    ''' <summary>
+    ''' True when every field the grid shows of the row is empty (no text, not ticked).
+    ''' </summary>
+    Private Shared Function 空行(g As DataGridView, d As Object) As Boolean
+        Return g.Columns.Cast(Of DataGridViewColumn).All(Function(c) {Nothing, "", False}.Contains(d.GetType.GetProperty(c.DataPropertyName).GetValue(d)))
+    End Function
 
     Public Overrides ReadOnly Property Is新規作成の許可あり As Boolean
         Get
@@ -82,6 +115,20 @@ Public Class c計画書_課題整理総括表
     ''' A sheet not stored yet is inserted; the screen's new-record state plays no part.
     ''' </summary>
     Public Overrides Function InvokeSaveData(isNew As Boolean) As Boolean
+        For Each g In クライアントForm.pnl項目.Controls.OfType(Of DataGridView)()
+            g.EndEdit()
+            ' An empty row not stored yet (the one to type into) is not saved.
+            Dim l = DirectCast(g.DataSource, System.Collections.IList)
+            For Each d In l.Cast(Of cデータ_基本).Where(Function(x) x.更新キー = "" AndAlso 空行(g, x)).ToList()
+                l.Remove(d)
+            Next
+        Next
+        ' The rows are numbered by their place (a row added has none), so they reload in the order shown.
+        Dim n = 0
+        For Each d In mData.EnumerateChildren()
+            n += 1
+            DirectCast(d, IGridActionData).表示用ソート番号 = n
+        Next
         If mData.LoadedDataIsEmpty Then
             mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
             mData.姓名 = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key).simei

@@ -2,7 +2,8 @@
 Partial Class f計画書_課題整理総括表
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c計画書_課題整理総括表: the user panel, the plan list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of the sheet.
+    ' Plain form of c計画書_課題整理総括表: the user panel, the plan list, the command buttons, the plan pages' buttons (My居宅_計画書PageButton, as 計画書1 has) and one input per field of the sheet, and a grid
+    ' for each of its detail lists (状況事実, 備考, 見通し, 課題).
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -40,6 +41,10 @@ Partial Class f計画書_課題整理総括表
         Me.lbltxt阻害要因6 = New System.Windows.Forms.Label()
         Me.txt意向 = New System.Windows.Forms.TextBox()
         Me.lbltxt意向 = New System.Windows.Forms.Label()
+        Me.dgv状況事実 = New System.Windows.Forms.DataGridView()
+        Me.dgv備考 = New System.Windows.Forms.DataGridView()
+        Me.dgv見通し = New System.Windows.Forms.DataGridView()
+        Me.dgv課題 = New System.Windows.Forms.DataGridView()
         Me.pnl項目.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -196,6 +201,37 @@ Partial Class f計画書_課題整理総括表
         Me.txt意向.Multiline = True
         Me.txt意向.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         '
+        'dgv状況事実, dgv備考, dgv見通し, dgv課題: each shows one of the sheet's detail lists (c計画書_課題整理総括表 binds it); a column's
+        'Name is the row class's field, its DataPropertyName that field's Bound_ property; 現在 and 可能性 offer the class's choices
+        '
+        For Each g As Object() In {New Object() {Me.dgv状況事実, "dgv状況事実", 10, 160, 975, 280, New String() {"項目,項目,220", "現在,現在,100", "要因1,①,30", "要因2,②,30", "要因3,③,30", "要因4,④,30", "要因5,⑤,30", "要因6,⑥,30", "可能性,改善/維持の可能性,130"}},
+                                   New Object() {Me.dgv備考, "dgv備考", 10, 450, 315, 120, New String() {"備考,備考（状況の事実）,290"}},
+                                   New Object() {Me.dgv見通し, "dgv見通し", 335, 450, 315, 120, New String() {"内容,見通し,290"}},
+                                   New Object() {Me.dgv課題, "dgv課題", 660, 450, 325, 120, New String() {"内容,生活全般の解決すべき課題,230", "優先順位,優先順位,70"}}}
+            Dim dgv = DirectCast(g(0), System.Windows.Forms.DataGridView)
+            dgv.Name = CStr(g(1))
+            dgv.Location = New System.Drawing.Point(CInt(g(2)), CInt(g(3)))
+            dgv.Size = New System.Drawing.Size(CInt(g(4)), CInt(g(5)))
+            dgv.AutoGenerateColumns = False
+            dgv.AllowUserToAddRows = False
+            dgv.AllowUserToDeleteRows = False
+            dgv.RowHeadersVisible = False
+            For Each col In DirectCast(g(6), String())
+                Dim p = col.Split(","c)
+                Dim items = If(p(0) = "現在", cデータ_計画書_課題整理総括表02_詳細_状況事実.GetAll現在Items(), If(p(0) = "可能性", cデータ_計画書_課題整理総括表02_詳細_状況事実.Get可能性Items(), Nothing))
+                Dim c As System.Windows.Forms.DataGridViewColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+                If p(0).StartsWith("要因") Then c = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+                If items IsNot Nothing Then c = New System.Windows.Forms.DataGridViewComboBoxColumn() : DirectCast(c, System.Windows.Forms.DataGridViewComboBoxColumn).Items.AddRange(items)
+                c.Name = p(0)
+                c.DataPropertyName = "Bound_" & p(0)
+                c.HeaderText = p(1)
+                c.Width = CInt(p(2))
+                c.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+                dgv.Columns.Add(c)
+            Next
+            Me.pnl項目.Controls.Add(dgv)
+        Next
+        '
         'My居宅_計画書PageButton1
         '
         Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 132)
@@ -261,4 +297,8 @@ Partial Class f計画書_課題整理総括表
     Friend WithEvents lbltxt阻害要因6 As System.Windows.Forms.Label
     Friend WithEvents txt意向 As System.Windows.Forms.TextBox
     Friend WithEvents lbltxt意向 As System.Windows.Forms.Label
+    Friend WithEvents dgv状況事実 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv備考 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv見通し As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv課題 As System.Windows.Forms.DataGridView
 End Class
