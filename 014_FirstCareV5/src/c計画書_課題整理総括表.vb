@@ -122,12 +122,10 @@ Public Class c計画書_課題整理総括表
             For Each d In l.Cast(Of cデータ_基本).Where(Function(x) x.更新キー = "" AndAlso 空行(g, x)).ToList()
                 l.Remove(d)
             Next
-        Next
-        ' The rows are numbered by their place (a row added has none), so they reload in the order shown.
-        Dim n = 0
-        For Each d In mData.EnumerateChildren()
-            n += 1
-            DirectCast(d, IGridActionData).表示用ソート番号 = n
+            ' The rows are numbered by their place (a row added has none), so they reload in the order shown.
+            For i = 0 To l.Count - 1
+                DirectCast(l(i), IGridActionData).表示用ソート番号 = i + 1
+            Next
         Next
         If mData.LoadedDataIsEmpty Then
             mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key

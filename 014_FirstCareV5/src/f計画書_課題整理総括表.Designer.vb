@@ -204,10 +204,10 @@ Partial Class f計画書_課題整理総括表
         'dgv状況事実, dgv備考, dgv見通し, dgv課題: each shows one of the sheet's detail lists (c計画書_課題整理総括表 binds it); a column's
         'Name is the row class's field, its DataPropertyName that field's Bound_ property; 現在 and 可能性 offer the class's choices
         '
-        For Each g As Object() In {New Object() {Me.dgv状況事実, "dgv状況事実", 10, 160, 975, 280, New String() {"項目,項目,220", "現在,現在,100", "要因1,①,30", "要因2,②,30", "要因3,③,30", "要因4,④,30", "要因5,⑤,30", "要因6,⑥,30", "可能性,改善/維持の可能性,130"}},
-                                   New Object() {Me.dgv備考, "dgv備考", 10, 450, 315, 120, New String() {"備考,備考（状況の事実）,290"}},
-                                   New Object() {Me.dgv見通し, "dgv見通し", 335, 450, 315, 120, New String() {"内容,見通し,290"}},
-                                   New Object() {Me.dgv課題, "dgv課題", 660, 450, 325, 120, New String() {"内容,生活全般の解決すべき課題,230", "優先順位,優先順位,70"}}}
+        For Each g As Object() In {New Object() {Me.dgv状況事実, "dgv状況事実", 10, 160, 620, 280, New String() {"項目,項目,200", "現在,現在,90", "要因1,①,28", "要因2,②,28", "要因3,③,28", "要因4,④,28", "要因5,⑤,28", "要因6,⑥,28", "可能性,改善/維持の可能性,130"}},
+                                   New Object() {Me.dgv備考, "dgv備考", 640, 160, 345, 90, New String() {"備考,備考（状況の事実）,320"}},
+                                   New Object() {Me.dgv見通し, "dgv見通し", 640, 255, 345, 90, New String() {"内容,見通し,320"}},
+                                   New Object() {Me.dgv課題, "dgv課題", 640, 350, 345, 90, New String() {"内容,生活全般の解決すべき課題,250", "優先順位,優先順位,70"}}}
             Dim dgv = DirectCast(g(0), System.Windows.Forms.DataGridView)
             dgv.Name = CStr(g(1))
             dgv.Location = New System.Drawing.Point(CInt(g(2)), CInt(g(3)))

@@ -22,14 +22,14 @@ Public Class rpt計画書_課題整理総括表
         r.AddRange(Get項目行(m計画書1))
         r.AddRange(Get全項目行(m課題整理総括表))
         If m課題整理総括表 Is Nothing Then Return r
-        ' The sheet's rows as it holds them: each finding with its state, causes and outlook, then notes, outlooks and issues.
+        ' The sheet's rows as it holds them: each finding with its state, causes and outlook, then notes, outlooks and issues (empty rows left out).
         r.Add(New String() {Nothing, "■状況の事実"})
         For Each d In m課題整理総括表.状況事実List.Where(Function(x) Not String.IsNullOrEmpty(x.項目))
             r.Add(New String() {d.項目, String.Join("　", {d.現在, d.Bound_要因_表示文字列, d.可能性}.Where(Function(x) Not String.IsNullOrEmpty(x)))})
         Next
-        r.AddRange(m課題整理総括表.備考List.Select(Function(d) New String() {"備考", d.備考}))
-        r.AddRange(m課題整理総括表.見通しList.Select(Function(d) New String() {"見通し", d.内容}))
-        r.AddRange(m課題整理総括表.課題List.Select(Function(d) New String() {"課題" & If(d.Bound_優先順位 = "", "", "（" & d.Bound_優先順位 & "）"), d.内容}))
+        r.AddRange(m課題整理総括表.備考List.Where(Function(d) d.備考 <> "").Select(Function(d) New String() {"備考", d.備考}))
+        r.AddRange(m課題整理総括表.見通しList.Where(Function(d) d.内容 <> "").Select(Function(d) New String() {"見通し", d.内容}))
+        r.AddRange(m課題整理総括表.課題List.Where(Function(d) d.内容 <> "").Select(Function(d) New String() {"課題" & If(d.Bound_優先順位 = "", "", "（" & d.Bound_優先順位 & "）"), d.内容}))
         Return r
     End Function
 
