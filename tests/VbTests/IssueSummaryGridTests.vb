@@ -25,7 +25,7 @@ Partial Public Class DataLayerTests
         Try
             screen.InvokeLoadData($"[更新キー] = '{plan.更新キー}'")
             screen.InvokeData2Screen()
-            Assert.Equal(25, form.dgv状況事実.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            Assert.Equal(25, form.dgv状況事実.Rows.Count) ' the 24 defaults and the row to type into
             With form.dgv状況事実.Rows(24)
                 .Cells("項目").Value = "趣味：園芸"
                 .Cells("現在").Value = "支障あり"
