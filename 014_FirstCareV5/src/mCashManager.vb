@@ -317,15 +317,7 @@ Namespace Global.FCLib
             Loop
             mDicJigyosyo = dic
             mJigyosyoJoho_V2 = list.ToArray()
-            Dim hist As New List(Of cデータ_登録_事業所_履歴管理)
-            adoObj.GetRs_SelectAll(cデータ_登録_事業所_履歴管理.TBL_NAME, "", "[適用開始日] DESC, [レコード更新情報] DESC")
-            Do While Not adoObj.EOF
-                Dim h As New cデータ_登録_事業所_履歴管理
-                h.LoadData_Ado(adoObj)
-                hist.Add(h)
-                adoObj.MoveNext()
-            Loop
-            cデータ_登録_事業所_履歴管理.cacheList = hist
+            cデータ_登録_事業所_履歴管理.cacheList = cデータ_基本.MakeリストOf基本データ(Of cデータ_登録_事業所_履歴管理)(cデータ_登録_事業所_履歴管理.TBL_NAME, "", "適用開始日 desc, レコード更新情報 desc")
         End Sub
 
         Private Sub Load自社情報(ByVal adoObj As cAdo)

@@ -643,7 +643,7 @@ namespace GrapeCity.ActiveReports.SectionReportModel
                 if (sr != null && sr.Report != null) { sr.PaintRows(page, x, y, report, start, end, last); continue; }
                 if (c.Top >= start - 0.0001f && c.Top < end - 0.0001f) c.Paint(page, x, y, report);
             }
-            if (last) { OnAfterPrint(); UndoShifts(); }
+            if (last) Finish();
         }
 
         private readonly Dictionary<ARControl, float> shifts = new Dictionary<ARControl, float>();
