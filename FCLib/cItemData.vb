@@ -139,7 +139,8 @@ Public Class cItemData
             v = ctl.Text
         End If
         If t Is GetType(String) Then
-            item.SetValue(data, If(TypeOf v Is Boolean, If(CBool(v), "1", "0"), Convert.ToString(v)))
+            ' A text box's text comes with CR LF line breaks, as on Windows (under Mono Enter gives a lone LF).
+            item.SetValue(data, If(TypeOf v Is Boolean, If(CBool(v), "1", "0"), Global.FCLib.fc.fc.s文字関係.ToCrLf(Convert.ToString(v))))
         ElseIf t Is GetType(Boolean) Then
             item.SetValue(data, If(TypeOf v Is Boolean, v, Convert.ToString(v) = "1" OrElse LCase(Convert.ToString(v)) = "true"))
         ElseIf t Is GetType(Integer) Then

@@ -79,9 +79,13 @@ Namespace fc
                 New String() {vbCr, "&r_"}, New String() {vbLf, "&l_"}, New String() {"""", "&q_"},
                 New String() {"'", "&Q_"}, New String() {",", "&c_"}}
 
-            ''' <summary>Replaces CR, LF, quotes and commas by their markers (is改行も False keeps CR and LF).</summary>
+            ''' <summary>
+            ''' Replaces CR, LF, quotes and commas by their markers (is改行も False keeps CR and LF). A lone LF (what a
+            ''' multi-line text box under Mono gives for Enter) is taken as CR LF first, as a Windows text box gives it.
+            ''' </summary>
             Public Shared Function EncodeChar(ByVal s As String, Optional ByVal is改行も As Boolean = True) As String
                 If s Is Nothing Then Return ""
+                s = ToCrLf(s)
                 Dim sb As New StringBuilder
                 For Each c As Char In s
                     Dim done As Boolean = False
@@ -93,6 +97,12 @@ Namespace fc
                     If Not done Then sb.Append(c)
                 Next
                 Return sb.ToString()
+            End Function
+
+            ''' <summary>The text with each lone LF made CR LF ("a" LF "b" gives "a" CR LF "b"); CR LF stays as it is.</summary>
+            Friend Shared Function ToCrLf(ByVal s As String) As String
+                If s Is Nothing OrElse s.IndexOf(vbLf, StringComparison.Ordinal) < 0 Then Return s
+                Return System.Text.RegularExpressions.Regex.Replace(s, "(?<!\r)\n", vbCrLf)
             End Function
 
             ''' <summary>Back from EncodeChar; a vertical tab (old data) also becomes CR LF. Unknown markers stay.</summary>
