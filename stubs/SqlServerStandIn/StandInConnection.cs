@@ -1,7 +1,8 @@
 // Stand-in for SQL Server: a connection in SQL Server's connection-string form (Data Source=server\instance;
 // Initial Catalog=db;...) kept in one SQLite file per database. The files live under the folder that the
 // appSetting "SqlServerStandIn.DataDirectory" names (relative to the program's folder), by default
-// <LocalApplicationData>/SqlServerStandIn; then one sub-folder per Data Source, one <db>.sqlite per database.
+// <LocalApplicationData>/SqlServerStandIn; then one sub-folder per Data Source (this machine's names share one, under
+// the machine name), one <db>.sqlite per database.
 using System;
 using System.Configuration;
 using System.Data;
@@ -57,9 +58,13 @@ namespace SqlServerStandIn
                 root = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData, Environment.SpecialFolderOption.Create), "SqlServerStandIn");
             else if (!Path.IsPathRooted(root))
                 root = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, root);
+            // This machine is one server by each of its names ("", ".", localhost, (local), the machine name), alone or
+            // before \instance; its folders take the machine name, as 014 writes it into the ini.
             string name = (dataSource ?? "").Trim();
-            if (name == "" || name == "." || name.Equals("localhost", StringComparison.OrdinalIgnoreCase)) name = "(local)";
-            name = name.Replace(".\\", "(local)\\").Replace("localhost\\", "(local)\\");
+            int cut = name.IndexOf('\\');
+            string host = cut < 0 ? name : name.Substring(0, cut);
+            if (host == "" || host == "." || host.Equals("localhost", StringComparison.OrdinalIgnoreCase) || host.Equals("(local)", StringComparison.OrdinalIgnoreCase))
+                name = Environment.MachineName + name.Substring(host.Length);
             foreach (char c in Path.GetInvalidFileNameChars()) name = name.Replace(c, '_');
             name = name.Replace('\\', '_').Replace('/', '_').Replace(':', '_');
             string dir = Path.Combine(root, name.ToUpperInvariant());
