@@ -104,7 +104,14 @@ Public Class c請求_履歴一覧
             If d <> Date.MinValue Then
                 ' The bounds are dates made here from the combo, not typed text.
                 Dim findStr As String = String.Format("[請求対象年月] >= '{0:yyyy/MM/dd}' And [請求対象年月] < '{1:yyyy/MM/dd}'", d, d.AddMonths(1))
-                mList = cデータ_基本.MakeリストOf基本データ(Of cデータ_請求履歴)(cデータ_請求履歴.TBL_NAME, findStr, "[最終更新日] Desc")
+                ' A row's output time is the time it was written, its レコード作成情報 (its 最終更新日 column stays
+                ' empty; a later メモ edit or 出力済み flag stamps レコード更新情報).
+                For Each ado As cAdo In New SelectAll(cデータ_請求履歴.TBL_NAME, findStr, "[レコード作成情報] Desc", fc.AdoObj_Seq)
+                    Dim h As New cデータ_請求履歴
+                    ado.Load_1レコード(h, Nothing)
+                    h.最終更新日 = ado.GetDate("レコード作成情報")
+                    mList.Add(h)
+                Next
             End If
             With クライアントForm.DataGridView1
                 .Rows.Clear()

@@ -14,7 +14,7 @@ Namespace Global.FcStandardReports
 
         ''' <summary>Same values as FCLib.en.利用者請求書_見出し明細情報区分.</summary>
         Public Enum 利用者請求書_見出し明細情報区分
-            見出し_介護保険サービス = 0
+            見出し_介護保険サービス = 14
             TMS_様式第七_計画費 = 1
             見出し_ヘッダ = 2
             明細_介護サービス = 3
@@ -32,7 +32,7 @@ Namespace Global.FcStandardReports
 
         ''' <summary>Same values as FCLib.en.利用者請求書_行区分.</summary>
         Public Enum 利用者請求書_行区分
-            合計行 = 0
+            合計行 = 2
             明細行 = 1
         End Enum
 

@@ -1,0 +1,53 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' 利用者請求's bill (請求書・領収書印刷) and 請求履歴一覧, on DataLayerTests' database.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    <Fact>
+    Public Sub UserBill_EmptyRowsPrintNoHeading()
+        ' As the print lays one page: the care heading row, then the new empty rows that fill the page.
+        Dim data As New cデータ_請求_利用者請求書()
+        data.行ごとの請求データ_リスト.Add(New cデータ_請求_利用者請求書.c請求_1行分_データ With {
+            .見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.見出し_介護保険サービス})
+        Dim cells As New List(Of c印刷_Cell)
+        GetType(c印刷_利用者請求書).GetMethod("print_請求書または領収書_Detail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(New c印刷_利用者請求書(), New Object() {cells, data, 1700, 0, 0})
+
+        Dim texts = cells.Where(Function(c) Trim(c.Text1 & c.Text2) <> "").Select(Function(c) c.Text1).ToList()
+        Assert.Equal(1, texts.Where(Function(t) t = "サービス内容／種類").Count)
+        Assert.DoesNotContain("【】", texts)
+        Assert.Equal(7, texts.Count)   ' the heading row's seven column titles, nothing on the empty rows
+    End Sub
+
+    <Fact>
+    Public Sub UserBillHistory_ListsEachRowsOutputTimeNewestFirst()
+        ' Two outputs of 2019/07 as 請求計算 records them, the later one written an hour after the first.
+        For Each t In {#7/1/2020 10:00:00 AM#, #7/1/2020 11:00:00 AM#}
+            For Each rec As cAdo In New SelectAppend(cデータ_請求履歴.TBL_NAME, fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetDate("レコード作成情報", t)
+                rec.SetDate("請求対象年月", #7/31/2019#)
+                rec.SetString("内容", "利用者請求書")
+                rec.SetString("メモ", t.ToString("HH"))
+            Next
+        Next
+
+        ' As Run.DispatchPage(請求, 請求_履歴一覧) with 2019/07 chosen on the users' billing sheet.
+        mFirstCare_共通情報.Selected利用者請求_対象年月日 = #7/31/2019#
+        Dim screen As New c請求_履歴一覧()
+        Dim form = DirectCast(Run.クライアントForm, f請求_履歴一覧)
+        Try
+            screen.クライアントForm_Myプログラム開始()
+            Dim rows = form.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("出力日時").Value) & " " & CStr(r.Cells("メモ").Value)).ToList()
+            Assert.Equal({"2020/07/01 11:00 11", "2020/07/01 10:00 10"}, rows)
+        Finally
+            form.Close()
+            screen.クライアントForm_Nothing()
+            Run.クライアントForm = Nothing
+        End Try
+    End Sub
+
+End Class
