@@ -206,9 +206,7 @@ Namespace en
         End Enum
         ' c印刷_Cell.CellCopy places a copy for three directions only (LtoR_plus, HtoD_plus, 同じCell); the many
         ' names the callers use for going right, going down or staying are those three values. The left, up and
-        ' none names (左, 上, なし, 左へ …) stay on the cell, which most of their callers then shift or keep (左: the
-        ' mark beside a name, a list's first column); the user bill's head (c印刷_利用者請求書's header) alone takes
-        ' 左 as the next row at the cell's left and sets no place after it; 同セル_下, 下方向横位置,
+        ' none names (左, 上, なし, 左へ …) stay on the cell, which their callers then shift; 同セル_下, 下方向横位置,
         ' 下_right and Left go down (the next line of a column); in the two files that use them, 右_Right and 左から右
         ' stay (the text laid in a frame) while 左_LEFT and 右から左 go right (the next column); Yoko, used by the
         ' pharmacist's report alone, stays (its text laid in the frame just made).

@@ -316,13 +316,13 @@ L_Exit:
             End With
 
             ' A 180-high label column that spans the three rows below it: name, phone and address.
-            cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+            cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             With cell
                 .height = 180
             End With
 
             cell_Work = cell
-            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
             With cell
                 .Text1 = "事業所名 "
                 .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.Right
@@ -330,9 +330,9 @@ L_Exit:
                 ' Each row is a third of the column: Fix(180 / 3) = 60.
                 .height = Fix(cell_Work.height / 3)
             End With
-            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             cell.Text1 = "電話番号 "
-            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             cell.Text1 = "住所 "
 
             cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
@@ -340,7 +340,7 @@ L_Exit:
                 .width = printWidth - .left
             End With
 
-            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
             With cell
                 事業所All = 事業所名
                 If "" = 事業所All Then
@@ -368,7 +368,7 @@ L_Exit:
                 .NoFrame = True
                 .height = Fix(cell_Work.height / 3)
             End With
-            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             With cell
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
@@ -383,7 +383,7 @@ L_Exit:
 
                 cell.Text1 = " ℡：" & cデータ_請求_利用者請求書.サービス提供_連絡先_電話番号
             End If
-            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+            cell = cell.CellCopy(cell, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             tmpSplit = m印刷処理.MakeSentence(分室名 & 住所1 & 住所2 & 住所3, 32, vbCrLf, False)
             If "" = 事業所名 Then
                 ' Replaces the company address split above whenever the company name is empty.
@@ -402,13 +402,13 @@ L_Exit:
             ' For this facility type the care-plan office row becomes a frameless, empty 110-high
             ' cell.
             If PropRes.IsSisetu_32_33_51 = True Then
-                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
                 With cell
                     .NoFrame = True
                     .height = 110
                 End With
             Else
-                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
                 With cell
                     .height = 110
                     .Text1 = "居宅サービス計画を作成 "
@@ -546,14 +546,14 @@ L_Exit:
 
 
             If PropRes.IsSisetu_32_33_51 = True Then
-                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
                 With cell
                     .NoFrame = True
                     .height = 100
                 End With
 
             Else
-                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.左, 1)
+                cell = cell.CellCopy(cell_Work, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
                 With cell
                     .FontName = "ＭＳ ゴシック"
                     .Fontsize = 10

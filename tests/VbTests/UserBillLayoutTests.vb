@@ -23,6 +23,22 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub UserBill_HeadRowsEachInTheirOwnPlace()
+        Dim data As New cデータ_請求_利用者請求書() With {.氏名 = "山田 太郎", .支援事業者_事業所番号 = "1370000143"}
+        Dim cells As New List(Of c印刷_Cell)
+        GetType(c印刷_利用者請求書).GetMethod("print_請求書または領収書_Header", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(New c印刷_利用者請求書(), New Object() {cells, data, 1700, 0, "請求書"})
+
+        Dim place = Function(text As String) cells.First(Function(c) (c.Text1 & c.Text2).Trim().StartsWith(text))
+        Dim rows = {"利用者氏名", "事業所名", "電話番号", "住所", "居宅サービス計画を作成"}.Select(place).ToList()
+        For i = 1 To rows.Count - 1
+            Assert.True(rows(i).top >= rows(i - 1).top + rows(i - 1).height, rows(i).Text1 & " overlaps " & rows(i - 1).Text1)
+        Next
+        Assert.Equal(place("事業所名").top, place("℡").top - place("事業所名").height)  ' the office's values beside their labels
+        Assert.Equal(rows(4).top, place("1370000143").top)
+    End Sub
+
+    <Fact>
     Public Sub UserBillHistory_ListsEachRowsOutputTimeNewestFirst()
         ' Two outputs of 2019/07 as 請求計算 records them, the later one written an hour after the first.
         For Each t In {#7/1/2020 10:00:00 AM#, #7/1/2020 11:00:00 AM#}
