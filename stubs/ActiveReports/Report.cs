@@ -53,6 +53,8 @@ namespace GrapeCity.ActiveReports
         private bool printedOnPage, breakPending, subMode;
         private readonly List<GroupHeader> openGroups = new List<GroupHeader>();
         private GroupHeader pendingHeader;
+        // The section being printed: a page break it asks for does not repeat it above itself as an open group.
+        private Section placing;
         private readonly Dictionary<Section, float> designSectionHeights = new Dictionary<Section, float>();
         private readonly Dictionary<ARControl, float> designControlHeights = new Dictionary<ARControl, float>();
         private Page subPage;
@@ -213,6 +215,7 @@ namespace GrapeCity.ActiveReports
             if (pendingHeader == null) return;
             var gh = pendingHeader;
             pendingHeader = null;
+            placing = gh;
             if (breakPending) BreakPage();
             if (y + gh.LaidHeight + nextHeight > bodyBottom + 0.0001f && printedOnPage) BreakPage();
             Place(gh);
@@ -233,6 +236,7 @@ namespace GrapeCity.ActiveReports
             if (!s.Visible) return;
             if (pendingHeader != null && s is Detail) { FlushPending(s.LaidHeight); }
             else FlushPending(0f);
+            placing = s;
             if (!subMode)
             {
                 if (breakPending && !(s is GroupFooter && !printedOnPage)) BreakPage();
@@ -393,7 +397,7 @@ namespace GrapeCity.ActiveReports
             // Open groups that repeat on every page print their header again.
             foreach (var gh in openGroups)
                 if (gh.RepeatStyle == RepeatStyle.OnPage || gh.RepeatStyle == RepeatStyle.All || gh.RepeatStyle == RepeatStyle.OnPageIncludeNoDetail)
-                    if (gh != pendingHeader) { Layout(gh); if (gh.Visible) { gh.Paint(CurrentPage, left, y, this); y += gh.LaidHeight; } }
+                    if (gh != pendingHeader && gh != placing) { Layout(gh); if (gh.Visible) { gh.Paint(CurrentPage, left, y, this); y += gh.LaidHeight; } }
             bodyTop = y;
             printedOnPage = false;
         }
