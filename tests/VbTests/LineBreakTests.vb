@@ -3,16 +3,10 @@ Imports FirstCareV5
 
 ''' <summary>
 ''' Text typed on several lines (issue 50): under Mono a multi-line text box gives Enter as a lone LF; the
-''' screen's text reaches the code as CR LF, so the print's wrapping (split at CR LF) keeps the typed lines.
+''' screen's text reaches the code as CR LF, so the print's wrapping (split at CR LF) keeps the typed lines; on
+''' DataLayerTests' database.
 ''' </summary>
-Public Class LineBreakTests
-
-    Shared Sub New()
-        PropRes.SQL_DbName = "TEST_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
-        fc._AdoObj_CloseAll()
-        Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
-        mSchema.UpdateSqlSchema(New Global.System.Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版"), Nothing, Nothing)
-    End Sub
+Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub DiaryEntry_TypedWithLf_PrintsLineByLine()

@@ -3,7 +3,7 @@ Imports FCLib
 Imports FCWebAccess
 
 ''' <summary>013 reaches the database that 014 made under this computer's name (issue 50).</summary>
-Public Class WebAccessMachineNameTests
+Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub Schema_ReadsTheDatabaseMadeUnderTheMachineName_WithTheShippedEmptyServer()
@@ -16,7 +16,7 @@ Public Class WebAccessMachineNameTests
             PropRes.SQL_DbName = "MACHINE_" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
             fc._AdoObj_CloseAll()
             Assert.True(mAdo.MSEE_CreateDataBase(PropRes.SQL_DbName, False))
-            mSchema.UpdateSqlSchema(New Resources.ResourceManager("FirstCareV5.Resources", Reflection.Assembly.Load("FirstCareV7")).GetString("CreateTable_SQL_V6_居宅版"), Nothing, Nothing)
+            mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
 
             ' 013 with the shipped ini (ds empty) names the server (local).
             PropIni.MSEE_ServerName = ""
