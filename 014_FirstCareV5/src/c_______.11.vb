@@ -347,7 +347,7 @@ Partial Public Class c実績管理_一覧
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.印字位置_中央
             .TextAlignV = FCLib.en.印刷セル_テキスト印刷位置.印字位置_下
         End With
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.同位置, 1)
         With printData
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 12
@@ -359,7 +359,7 @@ Partial Public Class c実績管理_一覧
         ' The date-stamp cell is copied from this cell, not from the filter cells whose left
         ' is shifted.
         Dim printData2 As c印刷_Cell = printData
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.同位置, 1)
         With printData
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 10
@@ -398,7 +398,7 @@ Partial Public Class c実績管理_一覧
             End With
         End If
 
-        printData = printData.CellCopy(printData2, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        printData = printData.CellCopy(printData2, pdList, FCLib.en.印刷セル_コピー方向.同位置, 1)
         With printData
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 10
@@ -427,26 +427,26 @@ Partial Public Class c実績管理_一覧
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.印字位置_中央
         End With
         oCellName = printData
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 340
             .Text1 = "保・被保険者番号"
         End With
         oCellHiho = printData
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 165
             .Text1 = "申請区分"
         End With
         oCellSinsei = printData
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 165
             .Text1 = "要介護度"
         End With
         oCellYokaigodo = printData
 
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 50
             .Text1 = "割"
@@ -456,14 +456,14 @@ Partial Public Class c実績管理_一覧
         End With
         oCellFutanWariai = printData
 
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 140
             .Text1 = "状態"
         End With
         oCellJotai = printData
 
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             If (fc.Is居宅支援モード) Then
                 .width = 170
@@ -477,7 +477,7 @@ Partial Public Class c実績管理_一覧
         ' The update column exists only in 居宅 mode; otherwise oCellKosin is left as the caller
         ' passed it.
         If (fc.Is居宅支援モード) Then
-            printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
             With printData
                 .width = 150
                 .Text1 = "更新日時"
@@ -485,20 +485,20 @@ Partial Public Class c実績管理_一覧
             oCellKosin = printData
         End If
 
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 320
             .Text1 = " 予定分 : 実績分 "
         End With
         oCellRiyoTanniSu = printData
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 160
             .Text1 = "国保請求"
         End With
         oCellKyufuTanniSu = printData
 
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             ' No width is set, so the width carried by the copy is kept; the same holds for
             ' 公費負担 and 利用者負担.
@@ -506,19 +506,19 @@ Partial Public Class c実績管理_一覧
         End With
         oCellJihiTanniSu = printData
 
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .width = 200
             .Text1 = "保険負担"
         End With
         oCellHokenFutan = printData
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .Text1 = "公費負担"
         End With
         oCellKohiFutan = printData
 
-        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        printData = printData.CellCopy(printData, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With printData
             .Text1 = "利用者負担"
         End With
