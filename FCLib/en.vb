@@ -805,7 +805,9 @@ Namespace en
             ダークグレイボタン = 28
             チェック = 29
             ラジオボタン = 30
-            [NomalType] = 31
+            ' 宛名ラベル印刷's 居宅/予防/総合事業: toggled like a check button (the dialog filters its list on the
+            ' _MyClick and _MyUnClick a check button raises, and each stays shown selected while its group is on).
+            [NomalType] = チェック
             フォーカス版 = 32
             [lnkbtn] = 33
             半トグルボタン = チェック

@@ -402,20 +402,10 @@ Partial Class d宛名ラベル印刷
 
     Private Sub フィルタ_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles CmbService.SelectedIndexChanged, CmbTantosha.SelectedIndexChanged, txt氏名.TextChanged,
                                                                                cmbフロア.SelectedIndexChanged, cmb備考ユニット名等.SelectedIndexChanged,
-                                                                               MyBtn居宅._MyClick, MyBtn予防._MyClick, MyBtn事業._MyClick
-        ' 居宅/予防/総合事業 are plain buttons, which come out of a press unselected: the press turns the group on and keeps it shown so.
-        If TypeOf sender Is MyButton Then DirectCast(sender, MyButton)._MyIs選択状態 = True
+                                                                               MyBtn居宅._MyClick, MyBtn居宅._MyUnClick, MyBtn予防._MyClick, MyBtn予防._MyUnClick,
+                                                                               MyBtn事業._MyClick, MyBtn事業._MyUnClick
         If isLoad Then Return
         SelectRiyoshaData()
-    End Sub
-
-    ''' <summary> A press on 居宅/予防/総合事業 while its group is on turns it off (the button raises no event then). </summary>
-    Private Sub 区分ボタン_Clicking(ByVal sender As MyButton, ByRef isCancel As Boolean) Handles MyBtn居宅._MyClicking, MyBtn予防._MyClicking, MyBtn事業._MyClicking
-        If Not sender._MyIs選択状態 Then Return
-        sender._MyIs選択状態 = False
-        sender.Refresh()
-        isCancel = True
-        If Not isLoad Then SelectRiyoshaData()
     End Sub
 
     ''' <summary> The item picked on 介護と医療 (its key: kaigo, iryo, or "" for both), which the list follows. </summary>

@@ -2,12 +2,13 @@ Imports FCLib
 Imports FirstCareV5
 
 ''' <summary>
-''' 014's 宛名ラベル印刷: the 居宅/予防/総合事業 buttons filter the list (issue 50), on AddressLabelTests' dialog and data.
+''' 014's 宛名ラベル印刷: the 居宅/予防/総合事業 buttons filter the list (issue 50) and toggle as check buttons, the list
+''' following their _MyClick and _MyUnClick (issue 55), on AddressLabelTests' dialog and data.
 ''' </summary>
 Partial Public Class DataLayerTests
 
     <Fact>
-    Public Sub AddressLabel_予防ButtonFiltersTheListWhileOn()
+    Public Sub AddressLabel_予防ButtonPressedTwiceTurnsItsGroupOnThenOff()
         ' July 2018: AL_U1 with a 訪問介護 (11, 居宅) visit, ALF_U1 with a 予防訪問介護 (61, 予防) visit, both of the own office.
         With fc.AdoObj_Upd
             .GetRs_Update("M_登録情報_自社", "")
@@ -33,6 +34,9 @@ Partial Public Class DataLayerTests
                 dlg.CmbKijunNengetsu.SelectedItem = dlg.CmbKijunNengetsu.Items.Cast(Of Object)().First(Function(i) i.ToString = fc.d日付関係.和暦YM(New Date(2018, 7, 1), False))
                 Assert.Equal(2, ListedUsers(dlg).Length)
 
+                Dim raised As New List(Of String)
+                AddHandler dlg.MyBtn予防._MyClick, Sub() raised.Add("on")
+                AddHandler dlg.MyBtn予防._MyUnClick, Sub() raised.Add("off")
                 Dim args As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
                 Dim onMouseDown = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 onMouseDown.Invoke(dlg.MyBtn予防.PictureBox1, New Object() {args})      ' on
@@ -42,6 +46,7 @@ Partial Public Class DataLayerTests
                 onMouseDown.Invoke(dlg.MyBtn予防.PictureBox1, New Object() {args})      ' off
                 Assert.False(dlg.MyBtn予防._MyIs選択状態)
                 Assert.Equal(2, ListedUsers(dlg).Length)
+                Assert.Equal({"on", "off"}, raised)
             End Sub)
     End Sub
 
