@@ -140,13 +140,20 @@ Namespace fc
             Public Shared Function Get物理メモリサイズ_MB単位() As Long
                 Return CLng(My.Computer.Info.TotalPhysicalMemory \ (1024UL * 1024UL))
             End Function
-            ''' <summary>The kind of a drive ("C:"), as Windows numbers them: 2 removable, 3 fixed, 4 network, 5 CD-ROM.</summary>
+            ''' <summary>The kind of a drive ("C:"), as Windows numbers them: 2 removable, 3 fixed, 4 network, 5 CD-ROM;
+            ''' a drive that does not exist, or of another or unknown kind, is none of these (-1), as Windows answers no drive.</summary>
             Public Shared Function GetDriveType(ByVal drive As String) As en.DriveType
-                Select Case New DriveInfo(drive).DriveType
+                Dim kind As IO.DriveType = IO.DriveType.NoRootDirectory
+                Try
+                    kind = New DriveInfo(drive).DriveType
+                Catch ex As ArgumentException
+                End Try
+                Select Case kind
                     Case IO.DriveType.Removable : Return en.DriveType.Removable_2
                     Case IO.DriveType.Network : Return en.DriveType.Network_4
                     Case IO.DriveType.CDRom : Return en.DriveType.CDROM_5
-                    Case Else : Return en.DriveType.HardDisk_3
+                    Case IO.DriveType.Fixed : Return en.DriveType.HardDisk_3
+                    Case Else : Return CType(-1, en.DriveType)
                 End Select
             End Function
             Public Shared Function Get通常使うプリンター名() As String

@@ -443,7 +443,7 @@ Public Class c印刷_利用者一覧
 
         'ヘッダー中心線より 上… FrameをLightにして、線を短めにする
         pdCell = pdCell.CellCopy(CCell, pdList, _
-                                 en.印刷セル_コピー方向.下方向, 1)
+                                 en.印刷セル_コピー方向.同位置, 1)
         With pdCell
             .left = col0
             .AttrLine = True
@@ -661,7 +661,7 @@ Public Class c印刷_利用者一覧
         CCell = pdCell
 
         pdCell = pdCell.CellCopy(pdCell, pdList, _
-                                 en.印刷セル_コピー方向.下方向, 1)
+                                 en.印刷セル_コピー方向.同位置, 1)
 
         With pdCell
             '＜3行目＞
@@ -685,7 +685,7 @@ Public Class c印刷_利用者一覧
         If isLast = True Then
             'カウント列
             pdCell = pdCell.CellCopy(CCell, pdList, _
-                                     en.印刷セル_コピー方向.右方向, 1)
+                                     en.印刷セル_コピー方向.下, 1)
 
             With pdCell
                 .top = .top + 25
