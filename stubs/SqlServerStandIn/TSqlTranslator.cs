@@ -6,7 +6,8 @@
 // definitions (max), FILESTREAM and ROWGUIDCOL go, datetime columns take the date collation and NewID() defaults
 // and uniqueidentifier columns compare without case; a name with kana that no table or column has finds the one
 // that differs from it only in width (Japanese_CI_AS); an index takes its table's name before its own, and a batch of
-// CREATE/DROP INDEX statements is split by ";"; INSERT ... SELECT with no column list takes the items' aliases as its columns.
+// CREATE/DROP INDEX statements is split by ";"; INSERT ... SELECT with no column list takes the items' aliases as its columns;
+// a bare ORDER BY name that one select item's q.name gives its name to becomes that q.name.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -194,6 +195,7 @@ namespace SqlServerStandIn
             TopToLimit(t);
             PlusToConcat(t, conn);
             if (!ddl) WidthInsensitiveNames(t, conn);
+            OrderByOutputNames(t);
             return string.Concat(t.Select(x => x.Text));
         }
 
@@ -236,6 +238,61 @@ namespace SqlServerStandIn
             foreach (var x in t)
                 if (x.Kind == K.Id && !known.Item2.Contains(x.Name.ToLowerInvariant()) && known.Item3.TryGetValue(Fold(x.Name), out actual))
                     x.Text = "[" + actual + "]";
+        }
+
+        /// <summary>
+        /// ORDER BY name, unqualified, that one item q.name of its select's list names (no alias names it) -> ORDER BY q.name:
+        /// SQL Server takes a bare ORDER BY name as the select list's output column, SQLite only an alias, else the FROM's
+        /// column (ambiguous when two joined tables hold it). Window ORDER BYs and those of a UNION stay as they are.
+        /// </summary>
+        static void OrderByOutputNames(List<T> t)
+        {
+            for (int o = 0; o < t.Count; o++)
+            {
+                if (!t[o].Is("ORDER") || !At(t, Next(t, o), "BY")) continue;
+                int sel = -1, d = 0;
+                for (int i = Prev(t, o); i >= 0; i = Prev(t, i))
+                {
+                    if (t[i].Is(")")) d++;
+                    else if (t[i].Is("(")) { if (d == 0) break; d--; }
+                    else if (d == 0 && t[i].Is(";")) break;
+                    else if (d == 0 && (t[i].Is("UNION") || t[i].Is("EXCEPT") || t[i].Is("INTERSECT"))) { sel = -1; break; }
+                    else if (d == 0 && sel < 0 && t[i].Is("SELECT")) sel = i;
+                }
+                if (sel < 0) continue;
+                // the select list's items, each as its tokens but spaces
+                var items = new List<List<int>> { new List<int>() };
+                d = 0;
+                int k = Next(t, sel);
+                if (At(t, k, "DISTINCT") || At(t, k, "ALL")) k = Next(t, k);
+                for (; k < o && !(d == 0 && t[k].Is("FROM")); k = Next(t, k))
+                {
+                    if (t[k].Is("(")) d++; else if (t[k].Is(")")) d--;
+                    if (d == 0 && t[k].Is(",")) items.Add(new List<int>()); else items[items.Count - 1].Add(k);
+                }
+                d = 0;
+                for (int s = Next(t, Next(t, o)), e = s; e < t.Count; e = Next(t, e))
+                {
+                    if (t[e].Is("(")) d++;
+                    else if (t[e].Is(")")) { if (d == 0) break; d--; }
+                    else if (d == 0 && t[e].Is(";")) break;
+                    else if (d == 0 && t[e].Is(",")) { s = Next(t, e); continue; }
+                    if (e != s || !(t[e].Kind == K.Id || t[e].Kind == K.Word) || At(t, Next(t, e), ".") || At(t, Next(t, e), "(")) continue;
+                    string column = null; int named = 0;
+                    foreach (var it in items)
+                    {
+                        int n = it.Count;
+                        bool plain = n % 2 == 1 && it.Select((x, j) => j % 2 == 0 ? t[x].Kind == K.Id || t[x].Kind == K.Word : t[x].Is(".")).All(b => b);
+                        bool alias = !plain && n >= 2 && (t[it[n - 1]].Kind == K.Id || t[it[n - 1]].Kind == K.Word) && !t[it[n - 1]].Is("END")
+                            && (t[it[n - 2]].Kind != K.Sym || t[it[n - 2]].Is(")"));
+                        string name = plain || alias ? t[it[n - 1]].Name : n >= 2 && t[it[1]].Is("=") ? t[it[0]].Name : null;
+                        if (!string.Equals(name, t[e].Name, StringComparison.OrdinalIgnoreCase)) continue;
+                        named++;
+                        if (plain) column = string.Concat(it.Select(x => t[x].Text));
+                    }
+                    if (named == 1 && column != null) t[e].Text = column;
+                }
+            }
         }
 
         /// <summary>
