@@ -48,6 +48,8 @@ Public Class c計画書_課題整理総括表
 
     Public Sub New()
         クライアントForm = New f計画書_課題整理総括表
+        ' With no plan the screen's start disables every control but these (the plan pages' buttons stay usable), as 計画書1 does.
+        m無視するコントロール = {クライアントForm.My居宅_計画書PageButton1}
         For Each g In クライアントForm.pnl項目.Controls.OfType(Of DataGridView)()
             AddHandler g.CellValueChanged, AddressOf Event_値変更
             AddHandler g.CurrentCellDirtyStateChanged, AddressOf Event_値変更
