@@ -526,11 +526,11 @@ Module Run
                                     Dispatchクライアント(New c登録_旧保険外サービス画面_居住())
                                 Else
                                     Dispatchクライアント(New c登録_旧保険外サービス画面())
-                                    m旧保険外サービスリスト.Renew保険外サービスリスト(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
                                 End If
                             Case 1
                                 Dispatchクライアント(New c登録_旧保険外サービス画面_居住())
                         End Select
+                        m旧保険外サービスリスト.Renew保険外サービスリスト(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
                         ' The 旧保険外 warning is shown after the screen is dispatched and does not
                         ' redirect.
                         tmpPreviousPage = RunNew_タブボタン_タブシート.GetPreviousPage

@@ -159,7 +159,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
     ''' <summary>
     ''' Order matters here. s_initControls sets _p対象年月日, and s_initView needs it to pick the old or
     ''' new extra-service list. The grid column setup needs that list's count. s_initView also
-    ''' creates _p全利用者データ_リスト, which the data build clears.
+    ''' creates both user lists, which the data build clears.
     ''' </summary>
     Public Sub New()  ' クライアントからcのコンストラクタが、本処理が完成するまでは呼ばないこと。
         MyBase.New()
@@ -332,8 +332,9 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
         s_init列ヘッダ()
 
-        ' Must exist before s_create対象年月日_データ runs, because that method calls Clear on it.
+        ' Both must exist before s_create対象年月日_データ runs, because that method calls Clear on them.
         _p全利用者データ_リスト = New List(Of c通所系日付別設定DataSet)
+        _p表示用_利用者データ_リスト = New List(Of c通所系日付別設定DataSet)
 
     End Sub
 
