@@ -1523,7 +1523,7 @@ Public Class c予定管理_一覧
         End With
 
         '１．計画対象年月　
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.同位置, 1)
 
         With pc
             .FontName = "ＭＳ ゴシック"
@@ -1536,7 +1536,7 @@ Public Class c予定管理_一覧
 
         'ヘッダー
         oldCL = pc
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.同位置, 1)
         With pc
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 10
@@ -1577,7 +1577,7 @@ Public Class c予定管理_一覧
 
         ' The date cell is positioned from the month cell kept in oldCL and not from the filter
         ' captions added after it.
-        pc = pc.CellCopy(oldCL, pdList, en.印刷セル_コピー方向.横, 1)
+        pc = pc.CellCopy(oldCL, pdList, en.印刷セル_コピー方向.同位置, 1)
         With pc
             If fc.Is居宅支援モード Then
                 .left -= 90
@@ -1593,7 +1593,7 @@ Public Class c予定管理_一覧
 
         oldCL = pc
         If "" <> Option作成状態 OrElse Option当月分なし表示 Then
-            pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
+            pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.同位置, 1)
             With pc
                 .top -= 15
                 .FontBold = False
@@ -1622,28 +1622,28 @@ Public Class c予定管理_一覧
         End With
         oCellName = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 360
             .Text1 = "保・被保険者番号"
         End With
         oCellHiho = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 180
             .Text1 = "申請区分"
         End With
         oCellSinsei = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 170
             .Text1 = "要介護度"
         End With
         oCellYokaigodo = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 60
             .Text1 = "割"
@@ -1651,14 +1651,14 @@ Public Class c予定管理_一覧
         End With
         oCellFutanWariai = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 90
             .Text1 = "状態"
         End With
         oCellJotai = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             If fc.Is居宅支援モード Then
                 .width = 270
@@ -1670,35 +1670,35 @@ Public Class c予定管理_一覧
         End With
         oCellTanto = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 350
             .Text1 = "週月スケジュール"
         End With
         oCellSchedule = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 350
             .Text1 = "確定・再確定日時"
         End With
         oCellKakutei = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 180
             .Text1 = "予定分"
         End With
         oCellRiyoTanniSu = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .width = 180
             .Text1 = "国保請求"
         End With
         oCellKyufuTanniSu = pc
 
-        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.縦, 1)
+        pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
         With pc
             .Text1 = "超過分"
         End With
@@ -1886,7 +1886,7 @@ Public Class c予定管理_一覧
         If maxPageSu = pageNo Then
             Dim oTop2 As Integer = 0
 
-            pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.横, 1)
+            pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.同位置, 1)
             With pc
                 .top -= 30
                 .TextAlignH = en.印刷セル_テキスト印刷位置.左
