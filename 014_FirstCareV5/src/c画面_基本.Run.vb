@@ -32,10 +32,12 @@ Partial Public MustInherit Class c画面_基本
 
     ''' <summary>
     ''' Asked by the frame before a tab button leaves the screen: the same unsaved-changes question
-    ''' as a change of user or sheet (カテゴリ別共通リスト_Clicking).
+    ''' as a page button asks, leaving for another screen (カテゴリ別共通リスト_Clicking).
     ''' </summary>
     Public Overridable Sub 画面遷移_直前確認(ByRef isCancel As Boolean)
+        Is他の画面へ移ろうとしているとき = True
         カテゴリ別共通リスト_Clicking(isCancel)
+        Is他の画面へ移ろうとしているとき = False
     End Sub
 
     ''' <summary>

@@ -87,7 +87,6 @@ Partial Class f登録_飲食品軽減税率
         Me.dgv食事グループ課金.RowHeadersVisible = False
         Me.dgv食事グループ課金.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv食事グループ課金.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.col課金コード, Me.col課金名称, Me.colグループ1, Me.colグループ2, Me.colグループ3, Me.colグループ4})
-        Me.dgv食事グループ課金.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.Controls.Add(Me.dgv食事グループ課金)
         '
         'col課金コード
@@ -133,6 +132,7 @@ Partial Class f登録_飲食品軽減税率
         Me.colグループ4.Name = "colグループ4"
         Me.colグループ4.Width = 90
         Me.colグループ4.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.dgv食事グループ課金.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'f登録_飲食品軽減税率
         '

@@ -68,7 +68,7 @@ Namespace Global.FCLib
 
         Public Sub Update管理情報_用具貸与情報(ByVal adoObj As cAdo)
             Load用具貸与情報(adoObj)
-            IsCash更新あり_用具貸与 = en.キャッシュ更新状態.更新あり
+            IsCash更新あり_用具貸与 = en.キャッシュ更新状態.上書き
         End Sub
 
         ''' <summary>The equipment of the 登録コード; an empty one when there is none.</summary>
