@@ -47,6 +47,7 @@ Public Class c計画書_サービス担当者会議
 
     Public Sub New()
         クライアントForm = New f計画書_サービス担当者会議
+        m無視するコントロール = {クライアントForm.My居宅_計画書PageButton1}
 
         AddHandler_Sub()
         Run.クライアントForm = Me.クライアントForm

@@ -47,6 +47,7 @@ Public Class c計画書_モニタリング評価
 
     Public Sub New()
         クライアントForm = New f計画書_モニタリング評価
+        m無視するコントロール = {クライアントForm.My居宅_計画書PageButton1}
         AddHandler クライアントForm.dgvサービス評価.CellValueChanged, AddressOf dgv詳細_CellValueChanged
         AddHandler クライアントForm.dgv目標別評価.CellValueChanged, AddressOf dgv詳細_CellValueChanged
 

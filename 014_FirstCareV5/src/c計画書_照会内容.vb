@@ -47,6 +47,7 @@ Public Class c計画書_照会内容
 
     Public Sub New()
         クライアントForm = New f計画書_照会内容
+        m無視するコントロール = {クライアントForm.My居宅_計画書PageButton1}
 
         AddHandler_Sub()
         For Each row In 詳細行Controls()

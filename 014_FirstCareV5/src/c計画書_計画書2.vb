@@ -53,6 +53,7 @@ Public Class c計画書_計画書2
 
     Public Sub New()
         クライアントForm = New f計画書_計画書2
+        m無視するコントロール = {クライアントForm.My居宅_計画書PageButton1}
 
         AddHandler_Sub()
         AddHandler クライアントForm.btn行追加.Click, Sub() m選択行 = 行追加(New cデータ_計画書2_詳細)

@@ -47,6 +47,7 @@ Public Class c計画書_評価表
 
     Public Sub New()
         クライアントForm = New f計画書_評価表
+        m無視するコントロール = {クライアントForm.My居宅_計画書PageButton1}
         AddHandler クライアントForm.dgv評価.CellValueChanged, AddressOf dgv評価_CellValueChanged
 
         AddHandler_Sub()
