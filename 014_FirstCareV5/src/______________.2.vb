@@ -333,6 +333,8 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
         '
         '****************************************************************************************************
         With wRow
+            ' Checked once the focus has settled: Mono raises Enter before the child takes the focus, and a Select in Enter raised it again.
+            .BeginInvoke(New MethodInvoker(Sub()
             If Not .Txt選定理由.Focused AndAlso
                 Not .Txt単位数.Focused AndAlso
                 Not .Txt機種型式.Focused AndAlso
@@ -351,6 +353,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
                 .btn品目選択.Select()
 
             End If
+            End Sub))
 
 
             ' The previous row is deselected only when a different row is entered.
