@@ -14,6 +14,8 @@ Partial Public MustInherit Class c画面_基本
             Case en.XXリスト表示.職員情報リスト : m職員リスト.RenewCashAndSyokuinList(False)
             Case en.XXリスト表示.事業所情報リスト : m事業所リスト.RenewCashAndJigyosyoList(False)
             Case en.XXリスト表示.保険者情報リスト : m保険者リスト.RenewCashAndHokensyaList(False)
+            Case en.XXリスト表示.保険外サービス情報リスト : m保険外サービスリスト.RenewCashAndHokengaiList(False)
+            Case en.XXリスト表示.旧保険外サービス情報リスト : m旧保険外サービスリスト.RenewCashAndHokengaiList(False)
         End Select
         Run.クライアントClass_Invokeカテゴリ別共通リスト_Refresh()
     End Sub

@@ -296,7 +296,7 @@ Partial Public MustInherit Class c画面_基本
         Dim isCancel As Boolean = False
         ' 再表示: nothing was pending; キャンセル: pending changes were let go (a save sets its own outcome).
         mClick保存ボタン_ステータス = If(IsUpdate, en.保存ボタン_ステータス.キャンセル, en.保存ボタン_ステータス.再表示)
-        カテゴリ別共通リスト_Clicking(isCancel)
+        If IsUpdate Then カテゴリ別共通リスト_Clicking(isCancel)
         If isCancel Then
             m新規作成ダイアログ_Closeステータス = en.保存ボタン_ステータス.Click_Cancel
             Exit Sub

@@ -20,14 +20,14 @@ Partial Class f登録_祝祭日画面
         Me.My登録情報_その他情報PageButton1 = New FirstCareV5.My登録情報_その他情報PageButton()
         Me.dgv祝祭日 = New System.Windows.Forms.DataGridView()
         Me.SuspendLayout()
-        Me.btn保存.Location = New System.Drawing.Point(10, 10)
+        Me.btn保存.Location = New System.Drawing.Point(10, 46)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(90, 24)
         Me.btn保存.Tag = "保存"
         Me.btn保存.Text = "保存"
-        Me.My登録情報_その他情報PageButton1.Location = New System.Drawing.Point(106, 10)
+        Me.My登録情報_その他情報PageButton1.Location = New System.Drawing.Point(106, 38)
         Me.My登録情報_その他情報PageButton1.Name = "My登録情報_その他情報PageButton1"
-        Me.My登録情報_その他情報PageButton1.Size = New System.Drawing.Size(600, 24)
+        Me.My登録情報_その他情報PageButton1.Size = New System.Drawing.Size(600, 42)
         Me.dgv祝祭日.Location = New System.Drawing.Point(10, 80)
         Me.dgv祝祭日.Name = "dgv祝祭日"
         Me.dgv祝祭日.Size = New System.Drawing.Size(500, 500)
@@ -37,6 +37,7 @@ Partial Class f登録_祝祭日画面
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.ClientSize = New System.Drawing.Size(980, 400)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.My登録情報_その他情報PageButton1)

@@ -44,14 +44,14 @@ Partial Class f登録_職員グループ
         '
         'My登録情報_その他情報PageButton1
         '
-        Me.My登録情報_その他情報PageButton1.Location = New System.Drawing.Point(10, 10)
-        Me.My登録情報_その他情報PageButton1.Size = New System.Drawing.Size(600, 30)
+        Me.My登録情報_その他情報PageButton1.Location = New System.Drawing.Point(10, 38)
+        Me.My登録情報_その他情報PageButton1.Size = New System.Drawing.Size(600, 42)
         Me.My登録情報_その他情報PageButton1.Name = "My登録情報_その他情報PageButton1"
         Me.Controls.Add(Me.My登録情報_その他情報PageButton1)
         '
         'btn新規
         '
-        Me.btn新規.Location = New System.Drawing.Point(620, 10)
+        Me.btn新規.Location = New System.Drawing.Point(620, 46)
         Me.btn新規.Size = New System.Drawing.Size(120, 23)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.Tag = "新規"
@@ -61,7 +61,7 @@ Partial Class f登録_職員グループ
         '
         'btn保存
         '
-        Me.btn保存.Location = New System.Drawing.Point(750, 10)
+        Me.btn保存.Location = New System.Drawing.Point(750, 46)
         Me.btn保存.Size = New System.Drawing.Size(120, 23)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Tag = "保存"
@@ -71,7 +71,7 @@ Partial Class f登録_職員グループ
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(880, 10)
+        Me.Button3.Location = New System.Drawing.Point(880, 46)
         Me.Button3.Size = New System.Drawing.Size(110, 23)
         Me.Button3.Name = "Button3"
         Me.Button3.Tag = "削除"
@@ -81,15 +81,15 @@ Partial Class f登録_職員グループ
         '
         'Panel1
         '
-        Me.Panel1.Location = New System.Drawing.Point(10, 50)
-        Me.Panel1.Size = New System.Drawing.Size(980, 230)
+        Me.Panel1.Location = New System.Drawing.Point(10, 84)
+        Me.Panel1.Size = New System.Drawing.Size(980, 196)
         Me.Panel1.Name = "Panel1"
         Me.Controls.Add(Me.Panel1)
         '
         'Panel2
         '
         Me.Panel2.Location = New System.Drawing.Point(0, 30)
-        Me.Panel2.Size = New System.Drawing.Size(975, 195)
+        Me.Panel2.Size = New System.Drawing.Size(975, 161)
         Me.Panel2.Name = "Panel2"
         Me.Panel1.Controls.Add(Me.Panel2)
         '
@@ -114,7 +114,7 @@ Partial Class f登録_職員グループ
         'lst職員グループ情報
         '
         Me.lst職員グループ情報.Location = New System.Drawing.Point(0, 0)
-        Me.lst職員グループ情報.Size = New System.Drawing.Size(970, 190)
+        Me.lst職員グループ情報.Size = New System.Drawing.Size(970, 156)
         Me.lst職員グループ情報.Name = "lst職員グループ情報"
         Me.Panel2.Controls.Add(Me.lst職員グループ情報)
         '
@@ -139,14 +139,14 @@ Partial Class f登録_職員グループ
         Me.txt商品名.Tag = "グループ名,varchar,50"
         Me.grp詳細.Controls.Add(Me.txt商品名)
         Me.lbl_2.AutoSize = True
-        Me.lbl_2.Location = New System.Drawing.Point(10, 57)
+        Me.lbl_2.Location = New System.Drawing.Point(440, 26)
         Me.lbl_2.Name = "lbl_2"
         Me.lbl_2.Text = "コメント"
         Me.grp詳細.Controls.Add(Me.lbl_2)
         '
         'txtコメント
         '
-        Me.txtコメント.Location = New System.Drawing.Point(120, 53)
+        Me.txtコメント.Location = New System.Drawing.Point(500, 22)
         Me.txtコメント.Size = New System.Drawing.Size(440, 23)
         Me.txtコメント.Name = "txtコメント"
         Me.txtコメント.Tag = "コメント,varchar,100"

@@ -101,12 +101,12 @@ Namespace Global.FCLib
 #Region "保険外サービス"
         Public Sub Update管理情報_旧課金情報(ByVal adoObj As cAdo)
             Load旧課金情報(adoObj)
-            IsCash更新あり_旧課金情報 = en.キャッシュ更新状態.更新あり
+            IsCash更新あり_旧課金情報 = en.キャッシュ更新状態.選択変更
         End Sub
 
         Public Sub Update管理情報_課金情報(ByVal adoObj As cAdo)
             Load課金情報(adoObj)
-            IsCash更新あり_課金情報 = en.キャッシュ更新状態.更新あり
+            IsCash更新あり_課金情報 = en.キャッシュ更新状態.更新データあり
         End Sub
 
         ''' <summary>The old non-insurance service of the 課金コード; an empty one when there is none.</summary>
