@@ -264,6 +264,8 @@ Public Class Dlgサービス計画_提供サービス計画書_福祉用具品�
 
         ' The selection panel lies over the proposal fields. Showing it hides them.
         Me.pnl選定福祉用具用.Visible = True
+        ' Under Mono an empty lbl自社名称 (no office name) stacks the controls added before it, this panel too, under those added after it: raised once its window exists, it lies on top as on .NET.
+        AddHandler Me.Load, Sub() Me.pnl選定福祉用具用.BringToFront()
 
         '選択用貸与品コンボへの値設定　テキストではなくインデックスで設定
         Dim i As Integer = 0
