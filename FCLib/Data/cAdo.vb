@@ -33,6 +33,7 @@ Partial Public Class cAdo
   Friend mLock管理情報日時 As Date = Nothing
   Private mTable As New DataTable
   Private mPos As Integer = 0
+  Private mRead As Integer = 0
   Private mTableName As String = ""
 
   Public PreviousSqlText As String = ""
@@ -341,7 +342,7 @@ Partial Public Class cAdo
         mTable = ReadTable(rd)
       End Using
     End Using
-    mPos = 0
+    mPos = 0 : mRead = mTable.Rows.Count
     Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(sql, "\bFrom\s+(?:\[?dbo\]?\.)?(?:\[([^\]]+)\]|([^\s,()]+))", Text.RegularExpressions.RegexOptions.IgnoreCase)
     mTableName = If(m.Success, If(m.Groups(1).Success, m.Groups(1).Value, m.Groups(2).Value), "")
   End Sub
@@ -389,9 +390,11 @@ Partial Public Class cAdo
     End Using
   End Function
 
+  ''' <summary>Past the rows the select read and any appended row not yet written: a row Update inserted stays current
+  ''' (readable, settable) but is EOF, so the next save on this recordset appends again.</summary>
   Public ReadOnly Property EOF As Boolean
     Get
-      Return mPos >= mTable.Rows.Count
+      Return mPos >= mTable.Rows.Count OrElse (mPos >= mRead AndAlso mTable.Rows(mPos).RowState <> DataRowState.Added)
     End Get
   End Property
 
@@ -423,7 +426,7 @@ Partial Public Class cAdo
   Private Function Value(ByVal col As String) As Object
     ' Callers name a column bare or bracketed as in SQL ("[更新キー]").
     If col.StartsWith("[") AndAlso col.EndsWith("]") Then col = col.Substring(1, col.Length - 2)
-    If EOF OrElse Not mTable.Columns.Contains(col) Then
+    If mPos >= mTable.Rows.Count OrElse Not mTable.Columns.Contains(col) Then
       Debug.Print("cAdo: no value for [" & col & "] (" & mTableName & ")")
       Return DBNull.Value
     End If
@@ -487,7 +490,7 @@ Partial Public Class cAdo
   End Function
 
   Private Sub SetValue(ByVal col As String, ByVal v As Object)
-    If EOF Then Throw New InvalidOperationException("cAdo: no current row to set [" & col & "] (" & mTableName & ")")
+    If mPos >= mTable.Rows.Count Then Throw New InvalidOperationException("cAdo: no current row to set [" & col & "] (" & mTableName & ")")
     If Not mTable.Columns.Contains(col) Then
       Debug.Print("cAdo: no column [" & col & "] in " & mTableName)
       Exit Sub
