@@ -10,11 +10,7 @@ Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub ChargeScreens_ListAChargeRightAfterItsSave()
-        fc_.Setコマンドライン({"-1"})
-        mログイン.Setログインユーザー(New cデータ_ログイン With {.SyokuinCode = "admin", .IsYuko = True, .Is権限_Admin = True, .Is権限_登録情報 = True})
-        Run.メインフレームForm = OtherInfoFrame
-        GetType(Run).GetField("mPic背景_目隠し用", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, New PictureBox)
-        If Run.利用者リストForm Is Nothing Then Run.利用者リストForm = New f利用者リスト()
+        UseOtherInfoFrame("-1")
         Try
             ' 旧:保険外's notice is closed as a user would.
             Using closer As New Timer With {.Interval = 300, .Enabled = True}

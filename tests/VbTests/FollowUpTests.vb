@@ -6,7 +6,7 @@ Imports FirstCareV5
 ''' </summary>
 Public Class FollowUpTests
 
-    Private Shared Sub Press(ByVal button As MyButton)
+    Friend Shared Sub Press(ByVal button As MyButton)
         Dim args As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         GetType(Control).GetMethod("OnMouseDown", flags).Invoke(button.PictureBox1, New Object() {args})

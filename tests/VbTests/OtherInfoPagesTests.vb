@@ -11,12 +11,17 @@ Partial Public Class DataLayerTests
     ' One frame for all: its tab buttons are made once (RunNew_タブボタン_タブシート) and stay on it.
     Private Shared ReadOnly OtherInfoFrame As New _fプログラム開始 With {.IsMdiContainer = True}
 
-    Private Shared Sub OpenOtherInfo(mode As String, page As en.画面PageNo_登録情報_その他情報)
+    ''' <summary>The built-in admin logged in, in the mode given, on OtherInfoFrame as the screens' frame.</summary>
+    Private Shared Sub UseOtherInfoFrame(mode As String)
         fc_.Setコマンドライン({mode})
         mログイン.Setログインユーザー(New cデータ_ログイン With {.SyokuinCode = "admin", .IsYuko = True, .Is権限_Admin = True, .Is権限_登録情報 = True})
         Run.メインフレームForm = OtherInfoFrame
         GetType(Run).GetField("mPic背景_目隠し用", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, New PictureBox)
         If Run.利用者リストForm Is Nothing Then Run.利用者リストForm = New f利用者リスト()
+    End Sub
+
+    Private Shared Sub OpenOtherInfo(mode As String, page As en.画面PageNo_登録情報_その他情報)
+        UseOtherInfoFrame(mode)
         m職員リスト.RenewSyokuinList(, , , True)
         Run.Is職員リスト座標初期化済み = True
         Run.Is用具貸与リスト座標初期化済み = True
@@ -37,10 +42,7 @@ Partial Public Class DataLayerTests
     ''' <summary>Presses a page button of the screen shown (its PictureBox, as the mouse does) and returns the screen it opened.</summary>
     Private Shared Function PressPage(pick As Func(Of My登録情報_その他情報PageButton, MyButton)) As c画面_基本
         Dim bar = DirectCast(Run.クライアントForm.Controls.Find("My登録情報_その他情報PageButton1", True)(0), My登録情報_その他情報PageButton)
-        Dim args As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(pick(bar).PictureBox1, New Object() {args})
-        GetType(Control).GetMethod("OnMouseUp", flags).Invoke(pick(bar).PictureBox1, New Object() {args})
+        FollowUpTests.Press(pick(bar))
         Return Run.クライアントClass
     End Function
 

@@ -44,10 +44,7 @@ Partial Public Class DataLayerTests
                     AddHandler btn._MyClick, Sub(s, e) dispatched += 1
                     ' The frame's re-entry guard keeps Run.DispatchPage (which needs the main frame) from going on.
                     Run.クライアントClassの多重呼出し禁止 = True
-                    Dim args As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
-                    Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                    GetType(Control).GetMethod("OnMouseDown", flags).Invoke(btn.PictureBox1, New Object() {args})
-                    GetType(Control).GetMethod("OnMouseUp", flags).Invoke(btn.PictureBox1, New Object() {args})
+                    FollowUpTests.Press(btn)
                     Assert.Equal(1, dispatched)
                 Finally
                     Run.クライアントClassの多重呼出し禁止 = False
