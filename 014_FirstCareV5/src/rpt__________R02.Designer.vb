@@ -8,7 +8,7 @@ Partial Public Class rpt訪問看護療養費明細書R02
     End Sub
     Private WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
 
-    ' InitializeComponent of rpt訪問看護療養費明細書R02, written from the field declarations in its designer parts: every declared section and control is created and named and the controls are placed in the detail section; positions, sizes and styles are left at their defaults.
+    ' InitializeComponent of rpt訪問看護療養費明細書R02, written from the field declarations in its designer parts: every declared section and control is created and named and the controls are placed in the detail section, then laid out (the block at its end).
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
@@ -2019,6 +2019,468 @@ Partial Public Class rpt訪問看護療養費明細書R02
             Me.Line33,
             Me.Line34
         })
+        ' Layout: each value under a heading that names it, within one A4 page (inches); what no value needs is hidden.
+        Me.Label4.Location = New PointF(0.000!, 0.000!) : Me.Label4.Size = New SizeF(0.900!, 0.089!) : Me.Label4.Text = "請求対象年月" : Me.Label4.Style = "font-size: 4pt"
+        Me.lbl請求対象年月.Location = New PointF(0.000!, 0.089!) : Me.lbl請求対象年月.Size = New SizeF(0.900!, 0.111!)
+        Me.Label5.Location = New PointF(0.960!, 0.000!) : Me.Label5.Size = New SizeF(0.550!, 0.089!) : Me.Label5.Text = "都道府県番号" : Me.Label5.Style = "font-size: 4pt"
+        Me.txt都道府県番号.Location = New PointF(0.960!, 0.089!) : Me.txt都道府県番号.Size = New SizeF(0.550!, 0.111!)
+        Me.Label12.Location = New PointF(1.570!, 0.000!) : Me.Label12.Size = New SizeF(0.750!, 0.089!) : Me.Label12.Text = "ステーションコード" : Me.Label12.Style = "font-size: 4pt"
+        Me.txtステーションコード.Location = New PointF(1.570!, 0.089!) : Me.txtステーションコード.Size = New SizeF(0.750!, 0.111!)
+        Me.Label17.Location = New PointF(2.380!, 0.000!) : Me.Label17.Size = New SizeF(0.700!, 0.089!) : Me.Label17.Text = "保険種類" : Me.Label17.Style = "font-size: 4pt"
+        Me.txt保険_種類.Location = New PointF(2.380!, 0.089!) : Me.txt保険_種類.Size = New SizeF(0.700!, 0.111!)
+        Me.Label31.Location = New PointF(3.140!, 0.000!) : Me.Label31.Size = New SizeF(0.600!, 0.089!) : Me.Label31.Text = "単独・併用" : Me.Label31.Style = "font-size: 4pt"
+        Me.txt保険_単独併用.Location = New PointF(3.140!, 0.089!) : Me.txt保険_単独併用.Size = New SizeF(0.600!, 0.111!)
+        Me.Label36.Location = New PointF(3.800!, 0.000!) : Me.Label36.Size = New SizeF(0.600!, 0.089!) : Me.Label36.Text = "本人・家族" : Me.Label36.Style = "font-size: 4pt"
+        Me.txt保険_本人家族.Location = New PointF(3.800!, 0.089!) : Me.txt保険_本人家族.Size = New SizeF(0.600!, 0.111!)
+        Me.Label42.Location = New PointF(4.460!, 0.000!) : Me.Label42.Size = New SizeF(0.700!, 0.089!) : Me.Label42.Text = "保険者番号" : Me.Label42.Style = "font-size: 4pt"
+        Me.txt保険者番号.Location = New PointF(4.460!, 0.089!) : Me.txt保険者番号.Size = New SizeF(0.700!, 0.111!)
+        Me.Label43.Location = New PointF(5.220!, 0.000!) : Me.Label43.Size = New SizeF(0.350!, 0.089!) : Me.Label43.Text = "枝番" : Me.Label43.Style = "font-size: 4pt"
+        Me.txt被保険者証_枝番.Location = New PointF(5.220!, 0.089!) : Me.txt被保険者証_枝番.Size = New SizeF(0.350!, 0.111!)
+        Me.Label44.Location = New PointF(0.000!, 0.220!) : Me.Label44.Size = New SizeF(0.850!, 0.089!) : Me.Label44.Text = "公費負担者番号①" : Me.Label44.Style = "font-size: 4pt"
+        Me.txt公費負担者番号_1.Location = New PointF(0.000!, 0.309!) : Me.txt公費負担者番号_1.Size = New SizeF(0.850!, 0.111!)
+        Me.Label45.Location = New PointF(0.910!, 0.220!) : Me.Label45.Size = New SizeF(1.350!, 0.089!) : Me.Label45.Text = "公費負担医療の受給者番号①" : Me.Label45.Style = "font-size: 4pt"
+        Me.txt公費負担医療受給者番号_1.Location = New PointF(0.910!, 0.309!) : Me.txt公費負担医療受給者番号_1.Size = New SizeF(1.350!, 0.111!)
+        Me.Label46.Location = New PointF(2.320!, 0.220!) : Me.Label46.Size = New SizeF(0.850!, 0.089!) : Me.Label46.Text = "公費負担者番号②" : Me.Label46.Style = "font-size: 4pt"
+        Me.txt公費負担者番号_2.Location = New PointF(2.320!, 0.309!) : Me.txt公費負担者番号_2.Size = New SizeF(0.850!, 0.111!)
+        Me.Label48.Location = New PointF(3.230!, 0.220!) : Me.Label48.Size = New SizeF(1.350!, 0.089!) : Me.Label48.Text = "公費負担医療の受給者番号②" : Me.Label48.Style = "font-size: 4pt"
+        Me.txt公費負担医療受給者番号_2.Location = New PointF(3.230!, 0.309!) : Me.txt公費負担医療受給者番号_2.Size = New SizeF(1.350!, 0.111!)
+        Me.Label47.Location = New PointF(4.640!, 0.220!) : Me.Label47.Size = New SizeF(2.300!, 0.089!) : Me.Label47.Text = "被保険者証・被保険者手帳等の記号・番号" : Me.Label47.Style = "font-size: 4pt"
+        Me.txt被保険者証_記号番号.Location = New PointF(4.640!, 0.309!) : Me.txt被保険者証_記号番号.Size = New SizeF(2.300!, 0.222!)
+        Me.Label49.Location = New PointF(0.000!, 0.551!) : Me.Label49.Size = New SizeF(1.864!, 0.089!) : Me.Label49.Text = "給付割合" : Me.Label49.Style = "font-size: 4pt"
+        Me.circle給付_10割.Location = New PointF(0.000!, 0.652!) : Me.circle給付_10割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_10割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_10割.Visible = False : Me.circle給付_10割.Tag = 10
+        Me.Label50.Location = New PointF(0.090!, 0.640!) : Me.Label50.Size = New SizeF(0.203!, 0.111!) : Me.Label50.Text = "10割"
+        Me.circle給付_9割.Location = New PointF(0.293!, 0.652!) : Me.circle給付_9割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_9割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_9割.Visible = False : Me.circle給付_9割.Tag = 9
+        Me.Label51.Location = New PointF(0.383!, 0.640!) : Me.Label51.Size = New SizeF(0.161!, 0.111!) : Me.Label51.Text = "9割"
+        Me.circle給付_8割.Location = New PointF(0.544!, 0.652!) : Me.circle給付_8割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_8割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_8割.Visible = False : Me.circle給付_8割.Tag = 8
+        Me.Label52.Location = New PointF(0.634!, 0.640!) : Me.Label52.Size = New SizeF(0.161!, 0.111!) : Me.Label52.Text = "8割"
+        Me.circle給付_7割.Location = New PointF(0.795!, 0.652!) : Me.circle給付_7割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_7割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_7割.Visible = False : Me.circle給付_7割.Tag = 7
+        Me.Label53.Location = New PointF(0.885!, 0.640!) : Me.Label53.Size = New SizeF(0.161!, 0.111!) : Me.Label53.Text = "7割"
+        Me.circle給付割合_その他.Location = New PointF(1.046!, 0.652!) : Me.circle給付割合_その他.Size = New SizeF(0.080!, 0.080!) : Me.circle給付割合_その他.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付割合_その他.Visible = False
+        Me.Label54.Location = New PointF(1.136!, 0.640!) : Me.Label54.Size = New SizeF(0.258!, 0.111!) : Me.Label54.Text = "その他"
+        Me.txt給付割合_その他.Location = New PointF(1.414!, 0.640!) : Me.txt給付割合_その他.Size = New SizeF(0.450!, 0.111!)
+        Me.Label55.Location = New PointF(1.924!, 0.551!) : Me.Label55.Size = New SizeF(1.400!, 0.089!) : Me.Label55.Text = "氏名" : Me.Label55.Style = "font-size: 4pt"
+        Me.txt氏名.Location = New PointF(1.924!, 0.640!) : Me.txt氏名.Size = New SizeF(1.400!, 0.111!)
+        Me.Label56.Location = New PointF(3.384!, 0.551!) : Me.Label56.Size = New SizeF(0.419!, 0.089!) : Me.Label56.Text = "性別" : Me.Label56.Style = "font-size: 4pt"
+        Me.circle性別_男.Location = New PointF(3.384!, 0.652!) : Me.circle性別_男.Size = New SizeF(0.080!, 0.080!) : Me.circle性別_男.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle性別_男.Visible = False
+        Me.Label57.Location = New PointF(3.474!, 0.640!) : Me.Label57.Size = New SizeF(0.119!, 0.111!) : Me.Label57.Text = "男"
+        Me.circle性別_女.Location = New PointF(3.594!, 0.652!) : Me.circle性別_女.Size = New SizeF(0.080!, 0.080!) : Me.circle性別_女.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle性別_女.Visible = False
+        Me.Label58.Location = New PointF(3.684!, 0.640!) : Me.Label58.Size = New SizeF(0.119!, 0.111!) : Me.Label58.Text = "女"
+        Me.Label59.Location = New PointF(3.863!, 0.551!) : Me.Label59.Size = New SizeF(2.014!, 0.089!) : Me.Label59.Text = "生年月日" : Me.Label59.Style = "font-size: 4pt"
+        Me.circle生年月日_明治.Location = New PointF(3.863!, 0.652!) : Me.circle生年月日_明治.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_明治.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_明治.Visible = False : Me.circle生年月日_明治.Tag = "明治"
+        Me.Label60.Location = New PointF(3.953!, 0.640!) : Me.Label60.Size = New SizeF(0.189!, 0.111!) : Me.Label60.Text = "明治"
+        Me.circle生年月日_大正.Location = New PointF(4.142!, 0.652!) : Me.circle生年月日_大正.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_大正.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_大正.Visible = False : Me.circle生年月日_大正.Tag = "大正"
+        Me.Label61.Location = New PointF(4.232!, 0.640!) : Me.Label61.Size = New SizeF(0.189!, 0.111!) : Me.Label61.Text = "大正"
+        Me.circle生年月日_昭和.Location = New PointF(4.421!, 0.652!) : Me.circle生年月日_昭和.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_昭和.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_昭和.Visible = False : Me.circle生年月日_昭和.Tag = "昭和"
+        Me.Label62.Location = New PointF(4.511!, 0.640!) : Me.Label62.Size = New SizeF(0.189!, 0.111!) : Me.Label62.Text = "昭和"
+        Me.circle生年月日_平成.Location = New PointF(4.700!, 0.652!) : Me.circle生年月日_平成.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_平成.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_平成.Visible = False : Me.circle生年月日_平成.Tag = "平成"
+        Me.Label63.Location = New PointF(4.790!, 0.640!) : Me.Label63.Size = New SizeF(0.189!, 0.111!) : Me.Label63.Text = "平成"
+        Me.circle生年月日_令和.Location = New PointF(4.979!, 0.652!) : Me.circle生年月日_令和.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_令和.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_令和.Visible = False : Me.circle生年月日_令和.Tag = "令和"
+        Me.lbl生年月日_新元.Location = New PointF(5.069!, 0.640!) : Me.lbl生年月日_新元.Size = New SizeF(0.189!, 0.111!) : Me.lbl生年月日_新元.Text = "令和"
+        Me.txt生年月日.Location = New PointF(5.278!, 0.640!) : Me.txt生年月日.Size = New SizeF(0.600!, 0.111!)
+        Me.Label64.Location = New PointF(0.000!, 0.771!) : Me.Label64.Size = New SizeF(1.300!, 0.089!) : Me.Label64.Text = "訪問した場所" : Me.Label64.Style = "font-size: 4pt"
+        Me.txt訪問した住所.Location = New PointF(0.000!, 0.860!) : Me.txt訪問した住所.Size = New SizeF(1.300!, 0.222!)
+        Me.Label65.Location = New PointF(1.360!, 0.771!) : Me.Label65.Size = New SizeF(2.600!, 0.089!) : Me.Label65.Text = "訪問看護ステーションの所在地及び名称" : Me.Label65.Style = "font-size: 4pt"
+        Me.txt訪問看護ステーションの住所及び名称.Location = New PointF(1.360!, 0.860!) : Me.txt訪問看護ステーションの住所及び名称.Size = New SizeF(2.600!, 0.556!)
+        Me.Label66.Location = New PointF(4.020!, 0.771!) : Me.Label66.Size = New SizeF(1.614!, 0.089!) : Me.Label66.Text = "職務上の理由" : Me.Label66.Style = "font-size: 4pt"
+        Me.circle職務上の理由_1.Location = New PointF(4.020!, 0.872!) : Me.circle職務上の理由_1.Size = New SizeF(0.080!, 0.080!) : Me.circle職務上の理由_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle職務上の理由_1.Visible = False : Me.circle職務上の理由_1.Tag = 1
+        Me.Label67.Location = New PointF(4.110!, 0.860!) : Me.Label67.Size = New SizeF(0.342!, 0.111!) : Me.Label67.Text = "1 職務上"
+        Me.circle職務上の理由_2.Location = New PointF(4.452!, 0.872!) : Me.circle職務上の理由_2.Size = New SizeF(0.080!, 0.080!) : Me.circle職務上の理由_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle職務上の理由_2.Visible = False : Me.circle職務上の理由_2.Tag = 2
+        Me.Label68.Location = New PointF(4.542!, 0.860!) : Me.Label68.Size = New SizeF(0.592!, 0.111!) : Me.Label68.Text = "2 下船後3月以内"
+        Me.circle職務上の理由_3.Location = New PointF(5.133!, 0.872!) : Me.circle職務上の理由_3.Size = New SizeF(0.080!, 0.080!) : Me.circle職務上の理由_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle職務上の理由_3.Visible = False : Me.circle職務上の理由_3.Tag = 3
+        Me.Label69.Location = New PointF(5.223!, 0.860!) : Me.Label69.Size = New SizeF(0.411!, 0.111!) : Me.Label69.Text = "3 通勤災害"
+        Me.Label70.Location = New PointF(5.694!, 0.771!) : Me.Label70.Size = New SizeF(0.600!, 0.089!) : Me.Label70.Text = "特記" : Me.Label70.Style = "font-size: 4pt"
+        Me.txt特記.Location = New PointF(5.694!, 0.860!) : Me.txt特記.Size = New SizeF(0.600!, 0.111!)
+        Me.Label71.Location = New PointF(0.000!, 1.436!) : Me.Label71.Size = New SizeF(1.700!, 0.089!) : Me.Label71.Text = "心身の状態" : Me.Label71.Style = "font-size: 4pt"
+        Me.txt心身の状態.Location = New PointF(0.000!, 1.524!) : Me.txt心身の状態.Size = New SizeF(1.700!, 0.556!)
+        Me.Label72.Location = New PointF(1.760!, 1.436!) : Me.Label72.Size = New SizeF(2.000!, 0.089!) : Me.Label72.Text = "主たる傷病名" : Me.Label72.Style = "font-size: 4pt"
+        Me.txt主たる傷病名.Location = New PointF(1.760!, 1.524!) : Me.txt主たる傷病名.Size = New SizeF(2.000!, 0.556!)
+        Me.Label73.Location = New PointF(3.820!, 1.436!) : Me.Label73.Size = New SizeF(1.101!, 0.089!) : Me.Label73.Text = "基準告示第２の１に規定する疾病等の有無" : Me.Label73.Style = "font-size: 4pt"
+        Me.circle疾病の有無_1.Location = New PointF(3.820!, 1.536!) : Me.circle疾病の有無_1.Size = New SizeF(0.080!, 0.080!) : Me.circle疾病の有無_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle疾病の有無_1.Visible = False
+        Me.Label74.Location = New PointF(3.910!, 1.524!) : Me.Label74.Size = New SizeF(0.314!, 0.111!) : Me.Label74.Text = "1 別表7"
+        Me.circle疾病の有無_2.Location = New PointF(4.224!, 1.536!) : Me.circle疾病の有無_2.Size = New SizeF(0.080!, 0.080!) : Me.circle疾病の有無_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle疾病の有無_2.Visible = False
+        Me.Label75.Location = New PointF(4.314!, 1.524!) : Me.Label75.Size = New SizeF(0.314!, 0.111!) : Me.Label75.Text = "2 別表8"
+        Me.circle疾病の有無_3.Location = New PointF(4.628!, 1.536!) : Me.circle疾病の有無_3.Size = New SizeF(0.080!, 0.080!) : Me.circle疾病の有無_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle疾病の有無_3.Visible = False
+        Me.Label76.Location = New PointF(4.718!, 1.524!) : Me.Label76.Size = New SizeF(0.203!, 0.111!) : Me.Label76.Text = "3 無"
+        Me.Label77.Location = New PointF(4.981!, 1.436!) : Me.Label77.Size = New SizeF(1.500!, 0.089!) : Me.Label77.Text = "該当する疾病等" : Me.Label77.Style = "font-size: 4pt"
+        Me.txt該当する疾病等.Location = New PointF(4.981!, 1.524!) : Me.txt該当する疾病等.Size = New SizeF(1.500!, 0.333!)
+        Me.Label78.Location = New PointF(0.000!, 2.100!) : Me.Label78.Size = New SizeF(3.300!, 0.089!) : Me.Label78.Text = "指示期間" : Me.Label78.Style = "font-size: 4pt"
+        Me.txt指示期間.Location = New PointF(0.000!, 2.189!) : Me.txt指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label79.Location = New PointF(3.360!, 2.100!) : Me.Label79.Size = New SizeF(3.300!, 0.089!) : Me.Label79.Text = "特別指示期間" : Me.Label79.Style = "font-size: 4pt"
+        Me.txt特別指示期間.Location = New PointF(3.360!, 2.189!) : Me.txt特別指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label80.Location = New PointF(0.000!, 2.320!) : Me.Label80.Size = New SizeF(3.300!, 0.089!) : Me.Label80.Text = "精神指示期間" : Me.Label80.Style = "font-size: 4pt"
+        Me.txt精神指示期間.Location = New PointF(0.000!, 2.409!) : Me.txt精神指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label81.Location = New PointF(3.360!, 2.320!) : Me.Label81.Size = New SizeF(3.300!, 0.089!) : Me.Label81.Text = "精神特別指示期間" : Me.Label81.Style = "font-size: 4pt"
+        Me.txt精神特別指示期間.Location = New PointF(3.360!, 2.409!) : Me.txt精神特別指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label84.Location = New PointF(0.000!, 2.540!) : Me.Label84.Size = New SizeF(0.950!, 0.089!) : Me.Label84.Text = "訪問開始年月日" : Me.Label84.Style = "font-size: 4pt"
+        Me.txt訪問開始年月日.Location = New PointF(0.000!, 2.629!) : Me.txt訪問開始年月日.Size = New SizeF(0.950!, 0.111!)
+        Me.Label85.Location = New PointF(1.010!, 2.540!) : Me.Label85.Size = New SizeF(0.950!, 0.089!) : Me.Label85.Text = "訪問終了年月日" : Me.Label85.Style = "font-size: 4pt"
+        Me.txt訪問終了年月日.Location = New PointF(1.010!, 2.629!) : Me.txt訪問終了年月日.Size = New SizeF(0.950!, 0.111!)
+        Me.Label86.Location = New PointF(2.020!, 2.540!) : Me.Label86.Size = New SizeF(0.700!, 0.089!) : Me.Label86.Text = "訪問終了時刻" : Me.Label86.Style = "font-size: 4pt"
+        Me.txt訪問終了時刻.Location = New PointF(2.020!, 2.629!) : Me.txt訪問終了時刻.Size = New SizeF(0.700!, 0.111!)
+        Me.Label87.Location = New PointF(2.780!, 2.540!) : Me.Label87.Size = New SizeF(3.039!, 0.089!) : Me.Label87.Text = "訪問終了の状況" : Me.Label87.Style = "font-size: 4pt"
+        Me.circle訪問終了の状況_1.Location = New PointF(2.780!, 2.641!) : Me.circle訪問終了の状況_1.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_1.Visible = False : Me.circle訪問終了の状況_1.Tag = 1
+        Me.Label88.Location = New PointF(2.870!, 2.629!) : Me.Label88.Size = New SizeF(0.272!, 0.111!) : Me.Label88.Text = "1 軽快"
+        Me.circle訪問終了の状況_2.Location = New PointF(3.142!, 2.641!) : Me.circle訪問終了の状況_2.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_2.Visible = False : Me.circle訪問終了の状況_2.Tag = 2
+        Me.Label94.Location = New PointF(3.232!, 2.629!) : Me.Label94.Size = New SizeF(0.272!, 0.111!) : Me.Label94.Text = "2 施設"
+        Me.circle訪問終了の状況_3.Location = New PointF(3.504!, 2.641!) : Me.circle訪問終了の状況_3.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_3.Visible = False : Me.circle訪問終了の状況_3.Tag = 3
+        Me.Label95.Location = New PointF(3.594!, 2.629!) : Me.Label95.Size = New SizeF(0.411!, 0.111!) : Me.Label95.Text = "3 医療機関"
+        Me.circle訪問終了の状況_4.Location = New PointF(4.006!, 2.641!) : Me.circle訪問終了の状況_4.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_4.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_4.Visible = False : Me.circle訪問終了の状況_4.Tag = 4
+        Me.Label99.Location = New PointF(4.096!, 2.629!) : Me.Label99.Size = New SizeF(0.272!, 0.111!) : Me.Label99.Text = "4 死亡"
+        Me.circle訪問終了の状況_5.Location = New PointF(4.368!, 2.641!) : Me.circle訪問終了の状況_5.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_5.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_5.Visible = False : Me.circle訪問終了の状況_5.Tag = 5
+        Me.Label100.Location = New PointF(4.458!, 2.629!) : Me.Label100.Size = New SizeF(0.342!, 0.111!) : Me.Label100.Text = "5 その他"
+        Me.txt訪問終了の状況_その他.Location = New PointF(4.819!, 2.629!) : Me.txt訪問終了の状況_その他.Size = New SizeF(1.000!, 0.111!)
+        Me.Label101.Location = New PointF(0.000!, 2.760!) : Me.Label101.Size = New SizeF(0.950!, 0.089!) : Me.Label101.Text = "死亡の年月日" : Me.Label101.Style = "font-size: 4pt"
+        Me.txt死亡の状況_年月日.Location = New PointF(0.000!, 2.849!) : Me.txt死亡の状況_年月日.Size = New SizeF(0.950!, 0.111!)
+        Me.Label105.Location = New PointF(1.010!, 2.760!) : Me.Label105.Size = New SizeF(0.700!, 0.089!) : Me.Label105.Text = "死亡の時刻" : Me.Label105.Style = "font-size: 4pt"
+        Me.txt死亡の状況_時刻.Location = New PointF(1.010!, 2.849!) : Me.txt死亡の状況_時刻.Size = New SizeF(0.700!, 0.111!)
+        Me.Label106.Location = New PointF(1.770!, 2.760!) : Me.Label106.Size = New SizeF(2.770!, 0.089!) : Me.Label106.Text = "死亡の場所" : Me.Label106.Style = "font-size: 4pt"
+        Me.circle死亡の状況_1.Location = New PointF(1.770!, 2.861!) : Me.circle死亡の状況_1.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_1.Visible = False : Me.circle死亡の状況_1.Tag = 1
+        Me.Label107.Location = New PointF(1.860!, 2.849!) : Me.Label107.Size = New SizeF(0.272!, 0.111!) : Me.Label107.Text = "1 自宅"
+        Me.circle死亡の状況_2.Location = New PointF(2.132!, 2.861!) : Me.circle死亡の状況_2.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_2.Visible = False : Me.circle死亡の状況_2.Tag = 2
+        Me.Label108.Location = New PointF(2.222!, 2.849!) : Me.Label108.Size = New SizeF(0.272!, 0.111!) : Me.Label108.Text = "2 施設"
+        Me.circle死亡の状況_3.Location = New PointF(2.494!, 2.861!) : Me.circle死亡の状況_3.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_3.Visible = False : Me.circle死亡の状況_3.Tag = 3
+        Me.Label116.Location = New PointF(2.584!, 2.849!) : Me.Label116.Size = New SizeF(0.272!, 0.111!) : Me.Label116.Text = "3 病院"
+        Me.circle死亡の状況_4.Location = New PointF(2.857!, 2.861!) : Me.circle死亡の状況_4.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_4.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_4.Visible = False : Me.circle死亡の状況_4.Tag = 4
+        Me.Label119.Location = New PointF(2.947!, 2.849!) : Me.Label119.Size = New SizeF(0.342!, 0.111!) : Me.Label119.Text = "4 診療所"
+        Me.circle死亡の状況_5.Location = New PointF(3.288!, 2.861!) : Me.circle死亡の状況_5.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_5.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_5.Visible = False : Me.circle死亡の状況_5.Tag = 5
+        Me.Label120.Location = New PointF(3.378!, 2.849!) : Me.Label120.Size = New SizeF(0.342!, 0.111!) : Me.Label120.Text = "5 その他"
+        Me.txt死亡の状況_場所_その他.Location = New PointF(3.740!, 2.849!) : Me.txt死亡の状況_場所_その他.Size = New SizeF(0.800!, 0.111!)
+        Me.Label121.Location = New PointF(4.600!, 2.760!) : Me.Label121.Size = New SizeF(0.550!, 0.089!) : Me.Label121.Text = "実日数 保険" : Me.Label121.Style = "font-size: 4pt"
+        Me.txt実日数_保険.Location = New PointF(4.600!, 2.849!) : Me.txt実日数_保険.Size = New SizeF(0.550!, 0.111!)
+        Me.Label20.Location = New PointF(5.210!, 2.760!) : Me.Label20.Size = New SizeF(0.600!, 0.089!) : Me.Label20.Text = "実日数 公費①" : Me.Label20.Style = "font-size: 4pt"
+        Me.txt実日数_公費1.Location = New PointF(5.210!, 2.849!) : Me.txt実日数_公費1.Size = New SizeF(0.600!, 0.111!)
+        Me.Label21.Location = New PointF(5.870!, 2.760!) : Me.Label21.Size = New SizeF(0.600!, 0.089!) : Me.Label21.Text = "実日数 公費②" : Me.Label21.Style = "font-size: 4pt"
+        Me.txt実日数_公費2.Location = New PointF(5.870!, 2.849!) : Me.txt実日数_公費2.Size = New SizeF(0.600!, 0.111!)
+        Me.Label22.Location = New PointF(0.000!, 2.980!) : Me.Label22.Size = New SizeF(2.600!, 0.089!) : Me.Label22.Text = "主治医の属する医療機関の名称" : Me.Label22.Style = "font-size: 4pt"
+        Me.txt主治医の属する医療機関の名称.Location = New PointF(0.000!, 3.069!) : Me.txt主治医の属する医療機関の名称.Size = New SizeF(2.600!, 0.111!)
+        Me.Label115.Location = New PointF(2.660!, 2.980!) : Me.Label115.Size = New SizeF(1.600!, 0.089!) : Me.Label115.Text = "主治医の氏名" : Me.Label115.Style = "font-size: 4pt"
+        Me.txt主治医の氏名.Location = New PointF(2.660!, 3.069!) : Me.txt主治医の氏名.Size = New SizeF(1.600!, 0.111!)
+        Me.Label82.Location = New PointF(4.320!, 2.980!) : Me.Label82.Size = New SizeF(1.200!, 0.089!) : Me.Label82.Text = "主治医への直近報告年月日" : Me.Label82.Style = "font-size: 4pt"
+        Me.txt主治医への直近報告年月日.Location = New PointF(4.320!, 3.069!) : Me.txt主治医への直近報告年月日.Size = New SizeF(1.200!, 0.111!)
+        Me.Label110.Location = New PointF(0.000!, 3.200!) : Me.Label110.Size = New SizeF(0.500!, 0.089!) : Me.Label110.Text = "訪問日" : Me.Label110.Style = "font-size: 4pt"
+        Me.Label111.Location = New PointF(0.550!, 3.200!) : Me.Label111.Size = New SizeF(0.217!, 0.089!) : Me.Label111.Text = "1" : Me.Label111.Style = "font-size: 4pt"
+        Me.Label112.Location = New PointF(0.767!, 3.200!) : Me.Label112.Size = New SizeF(0.217!, 0.089!) : Me.Label112.Text = "2" : Me.Label112.Style = "font-size: 4pt"
+        Me.Label122.Location = New PointF(0.984!, 3.200!) : Me.Label122.Size = New SizeF(0.217!, 0.089!) : Me.Label122.Text = "3" : Me.Label122.Style = "font-size: 4pt"
+        Me.Label123.Location = New PointF(1.201!, 3.200!) : Me.Label123.Size = New SizeF(0.217!, 0.089!) : Me.Label123.Text = "4" : Me.Label123.Style = "font-size: 4pt"
+        Me.Label124.Location = New PointF(1.418!, 3.200!) : Me.Label124.Size = New SizeF(0.217!, 0.089!) : Me.Label124.Text = "5" : Me.Label124.Style = "font-size: 4pt"
+        Me.Label125.Location = New PointF(1.635!, 3.200!) : Me.Label125.Size = New SizeF(0.217!, 0.089!) : Me.Label125.Text = "6" : Me.Label125.Style = "font-size: 4pt"
+        Me.Label126.Location = New PointF(1.852!, 3.200!) : Me.Label126.Size = New SizeF(0.217!, 0.089!) : Me.Label126.Text = "7" : Me.Label126.Style = "font-size: 4pt"
+        Me.Label127.Location = New PointF(2.069!, 3.200!) : Me.Label127.Size = New SizeF(0.217!, 0.089!) : Me.Label127.Text = "8" : Me.Label127.Style = "font-size: 4pt"
+        Me.Label128.Location = New PointF(2.286!, 3.200!) : Me.Label128.Size = New SizeF(0.217!, 0.089!) : Me.Label128.Text = "9" : Me.Label128.Style = "font-size: 4pt"
+        Me.Label129.Location = New PointF(2.503!, 3.200!) : Me.Label129.Size = New SizeF(0.217!, 0.089!) : Me.Label129.Text = "10" : Me.Label129.Style = "font-size: 4pt"
+        Me.Label130.Location = New PointF(2.720!, 3.200!) : Me.Label130.Size = New SizeF(0.217!, 0.089!) : Me.Label130.Text = "11" : Me.Label130.Style = "font-size: 4pt"
+        Me.Label131.Location = New PointF(2.937!, 3.200!) : Me.Label131.Size = New SizeF(0.217!, 0.089!) : Me.Label131.Text = "12" : Me.Label131.Style = "font-size: 4pt"
+        Me.Label132.Location = New PointF(3.154!, 3.200!) : Me.Label132.Size = New SizeF(0.217!, 0.089!) : Me.Label132.Text = "13" : Me.Label132.Style = "font-size: 4pt"
+        Me.Label133.Location = New PointF(3.371!, 3.200!) : Me.Label133.Size = New SizeF(0.217!, 0.089!) : Me.Label133.Text = "14" : Me.Label133.Style = "font-size: 4pt"
+        Me.Label134.Location = New PointF(3.588!, 3.200!) : Me.Label134.Size = New SizeF(0.217!, 0.089!) : Me.Label134.Text = "15" : Me.Label134.Style = "font-size: 4pt"
+        Me.Label135.Location = New PointF(3.805!, 3.200!) : Me.Label135.Size = New SizeF(0.217!, 0.089!) : Me.Label135.Text = "16" : Me.Label135.Style = "font-size: 4pt"
+        Me.Label136.Location = New PointF(4.022!, 3.200!) : Me.Label136.Size = New SizeF(0.217!, 0.089!) : Me.Label136.Text = "17" : Me.Label136.Style = "font-size: 4pt"
+        Me.Label137.Location = New PointF(4.239!, 3.200!) : Me.Label137.Size = New SizeF(0.217!, 0.089!) : Me.Label137.Text = "18" : Me.Label137.Style = "font-size: 4pt"
+        Me.Label138.Location = New PointF(4.456!, 3.200!) : Me.Label138.Size = New SizeF(0.217!, 0.089!) : Me.Label138.Text = "19" : Me.Label138.Style = "font-size: 4pt"
+        Me.Label139.Location = New PointF(4.673!, 3.200!) : Me.Label139.Size = New SizeF(0.217!, 0.089!) : Me.Label139.Text = "20" : Me.Label139.Style = "font-size: 4pt"
+        Me.Label140.Location = New PointF(4.890!, 3.200!) : Me.Label140.Size = New SizeF(0.217!, 0.089!) : Me.Label140.Text = "21" : Me.Label140.Style = "font-size: 4pt"
+        Me.Label141.Location = New PointF(5.107!, 3.200!) : Me.Label141.Size = New SizeF(0.217!, 0.089!) : Me.Label141.Text = "22" : Me.Label141.Style = "font-size: 4pt"
+        Me.Label142.Location = New PointF(5.324!, 3.200!) : Me.Label142.Size = New SizeF(0.217!, 0.089!) : Me.Label142.Text = "23" : Me.Label142.Style = "font-size: 4pt"
+        Me.Label143.Location = New PointF(5.541!, 3.200!) : Me.Label143.Size = New SizeF(0.217!, 0.089!) : Me.Label143.Text = "24" : Me.Label143.Style = "font-size: 4pt"
+        Me.Label144.Location = New PointF(5.758!, 3.200!) : Me.Label144.Size = New SizeF(0.217!, 0.089!) : Me.Label144.Text = "25" : Me.Label144.Style = "font-size: 4pt"
+        Me.Label145.Location = New PointF(5.975!, 3.200!) : Me.Label145.Size = New SizeF(0.217!, 0.089!) : Me.Label145.Text = "26" : Me.Label145.Style = "font-size: 4pt"
+        Me.Label146.Location = New PointF(6.192!, 3.200!) : Me.Label146.Size = New SizeF(0.217!, 0.089!) : Me.Label146.Text = "27" : Me.Label146.Style = "font-size: 4pt"
+        Me.Label147.Location = New PointF(6.409!, 3.200!) : Me.Label147.Size = New SizeF(0.217!, 0.089!) : Me.Label147.Text = "28" : Me.Label147.Style = "font-size: 4pt"
+        Me.Label148.Location = New PointF(6.626!, 3.200!) : Me.Label148.Size = New SizeF(0.217!, 0.089!) : Me.Label148.Text = "29" : Me.Label148.Style = "font-size: 4pt"
+        Me.Label149.Location = New PointF(6.843!, 3.200!) : Me.Label149.Size = New SizeF(0.217!, 0.089!) : Me.Label149.Text = "30" : Me.Label149.Style = "font-size: 4pt"
+        Me.Label150.Location = New PointF(7.060!, 3.200!) : Me.Label150.Size = New SizeF(0.217!, 0.089!) : Me.Label150.Text = "31" : Me.Label150.Style = "font-size: 4pt"
+        Me.Label151.Location = New PointF(0.000!, 3.289!) : Me.Label151.Size = New SizeF(0.500!, 0.111!) : Me.Label151.Text = "実施日" : Me.Label151.Style = "font-size: 4pt"
+        Me.txt訪問日_1.Location = New PointF(0.550!, 3.289!) : Me.txt訪問日_1.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_1.Style = "text-align: center"
+        Me.txt訪問日_2.Location = New PointF(0.767!, 3.289!) : Me.txt訪問日_2.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_2.Style = "text-align: center"
+        Me.txt訪問日_3.Location = New PointF(0.984!, 3.289!) : Me.txt訪問日_3.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_3.Style = "text-align: center"
+        Me.txt訪問日_4.Location = New PointF(1.201!, 3.289!) : Me.txt訪問日_4.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_4.Style = "text-align: center"
+        Me.txt訪問日_5.Location = New PointF(1.418!, 3.289!) : Me.txt訪問日_5.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_5.Style = "text-align: center"
+        Me.txt訪問日_6.Location = New PointF(1.635!, 3.289!) : Me.txt訪問日_6.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_6.Style = "text-align: center"
+        Me.txt訪問日_7.Location = New PointF(1.852!, 3.289!) : Me.txt訪問日_7.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_7.Style = "text-align: center"
+        Me.txt訪問日_8.Location = New PointF(2.069!, 3.289!) : Me.txt訪問日_8.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_8.Style = "text-align: center"
+        Me.txt訪問日_9.Location = New PointF(2.286!, 3.289!) : Me.txt訪問日_9.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_9.Style = "text-align: center"
+        Me.txt訪問日_10.Location = New PointF(2.503!, 3.289!) : Me.txt訪問日_10.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_10.Style = "text-align: center"
+        Me.txt訪問日_11.Location = New PointF(2.720!, 3.289!) : Me.txt訪問日_11.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_11.Style = "text-align: center"
+        Me.txt訪問日_12.Location = New PointF(2.937!, 3.289!) : Me.txt訪問日_12.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_12.Style = "text-align: center"
+        Me.txt訪問日_13.Location = New PointF(3.154!, 3.289!) : Me.txt訪問日_13.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_13.Style = "text-align: center"
+        Me.txt訪問日_14.Location = New PointF(3.371!, 3.289!) : Me.txt訪問日_14.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_14.Style = "text-align: center"
+        Me.txt訪問日_15.Location = New PointF(3.588!, 3.289!) : Me.txt訪問日_15.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_15.Style = "text-align: center"
+        Me.txt訪問日_16.Location = New PointF(3.805!, 3.289!) : Me.txt訪問日_16.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_16.Style = "text-align: center"
+        Me.txt訪問日_17.Location = New PointF(4.022!, 3.289!) : Me.txt訪問日_17.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_17.Style = "text-align: center"
+        Me.txt訪問日_18.Location = New PointF(4.239!, 3.289!) : Me.txt訪問日_18.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_18.Style = "text-align: center"
+        Me.txt訪問日_19.Location = New PointF(4.456!, 3.289!) : Me.txt訪問日_19.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_19.Style = "text-align: center"
+        Me.txt訪問日_20.Location = New PointF(4.673!, 3.289!) : Me.txt訪問日_20.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_20.Style = "text-align: center"
+        Me.txt訪問日_21.Location = New PointF(4.890!, 3.289!) : Me.txt訪問日_21.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_21.Style = "text-align: center"
+        Me.txt訪問日_22.Location = New PointF(5.107!, 3.289!) : Me.txt訪問日_22.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_22.Style = "text-align: center"
+        Me.txt訪問日_23.Location = New PointF(5.324!, 3.289!) : Me.txt訪問日_23.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_23.Style = "text-align: center"
+        Me.txt訪問日_24.Location = New PointF(5.541!, 3.289!) : Me.txt訪問日_24.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_24.Style = "text-align: center"
+        Me.txt訪問日_25.Location = New PointF(5.758!, 3.289!) : Me.txt訪問日_25.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_25.Style = "text-align: center"
+        Me.txt訪問日_26.Location = New PointF(5.975!, 3.289!) : Me.txt訪問日_26.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_26.Style = "text-align: center"
+        Me.txt訪問日_27.Location = New PointF(6.192!, 3.289!) : Me.txt訪問日_27.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_27.Style = "text-align: center"
+        Me.txt訪問日_28.Location = New PointF(6.409!, 3.289!) : Me.txt訪問日_28.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_28.Style = "text-align: center"
+        Me.txt訪問日_29.Location = New PointF(6.626!, 3.289!) : Me.txt訪問日_29.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_29.Style = "text-align: center"
+        Me.txt訪問日_30.Location = New PointF(6.843!, 3.289!) : Me.txt訪問日_30.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_30.Style = "text-align: center"
+        Me.txt訪問日_31.Location = New PointF(7.060!, 3.289!) : Me.txt訪問日_31.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_31.Style = "text-align: center"
+        Me.Label113.Location = New PointF(0.000!, 3.400!) : Me.Label113.Size = New SizeF(0.500!, 0.111!) : Me.Label113.Text = "特別" : Me.Label113.Style = "font-size: 4pt"
+        Me.txt訪問日_特別_1.Location = New PointF(0.550!, 3.400!) : Me.txt訪問日_特別_1.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_1.Style = "text-align: center"
+        Me.txt訪問日_特別_2.Location = New PointF(0.767!, 3.400!) : Me.txt訪問日_特別_2.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_2.Style = "text-align: center"
+        Me.txt訪問日_特別_3.Location = New PointF(0.984!, 3.400!) : Me.txt訪問日_特別_3.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_3.Style = "text-align: center"
+        Me.txt訪問日_特別_4.Location = New PointF(1.201!, 3.400!) : Me.txt訪問日_特別_4.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_4.Style = "text-align: center"
+        Me.txt訪問日_特別_5.Location = New PointF(1.418!, 3.400!) : Me.txt訪問日_特別_5.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_5.Style = "text-align: center"
+        Me.txt訪問日_特別_6.Location = New PointF(1.635!, 3.400!) : Me.txt訪問日_特別_6.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_6.Style = "text-align: center"
+        Me.txt訪問日_特別_7.Location = New PointF(1.852!, 3.400!) : Me.txt訪問日_特別_7.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_7.Style = "text-align: center"
+        Me.txt訪問日_特別_8.Location = New PointF(2.069!, 3.400!) : Me.txt訪問日_特別_8.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_8.Style = "text-align: center"
+        Me.txt訪問日_特別_9.Location = New PointF(2.286!, 3.400!) : Me.txt訪問日_特別_9.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_9.Style = "text-align: center"
+        Me.txt訪問日_特別_10.Location = New PointF(2.503!, 3.400!) : Me.txt訪問日_特別_10.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_10.Style = "text-align: center"
+        Me.txt訪問日_特別_11.Location = New PointF(2.720!, 3.400!) : Me.txt訪問日_特別_11.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_11.Style = "text-align: center"
+        Me.txt訪問日_特別_12.Location = New PointF(2.937!, 3.400!) : Me.txt訪問日_特別_12.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_12.Style = "text-align: center"
+        Me.txt訪問日_特別_13.Location = New PointF(3.154!, 3.400!) : Me.txt訪問日_特別_13.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_13.Style = "text-align: center"
+        Me.txt訪問日_特別_14.Location = New PointF(3.371!, 3.400!) : Me.txt訪問日_特別_14.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_14.Style = "text-align: center"
+        Me.txt訪問日_特別_15.Location = New PointF(3.588!, 3.400!) : Me.txt訪問日_特別_15.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_15.Style = "text-align: center"
+        Me.txt訪問日_特別_16.Location = New PointF(3.805!, 3.400!) : Me.txt訪問日_特別_16.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_16.Style = "text-align: center"
+        Me.txt訪問日_特別_17.Location = New PointF(4.022!, 3.400!) : Me.txt訪問日_特別_17.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_17.Style = "text-align: center"
+        Me.txt訪問日_特別_18.Location = New PointF(4.239!, 3.400!) : Me.txt訪問日_特別_18.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_18.Style = "text-align: center"
+        Me.txt訪問日_特別_19.Location = New PointF(4.456!, 3.400!) : Me.txt訪問日_特別_19.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_19.Style = "text-align: center"
+        Me.txt訪問日_特別_20.Location = New PointF(4.673!, 3.400!) : Me.txt訪問日_特別_20.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_20.Style = "text-align: center"
+        Me.txt訪問日_特別_21.Location = New PointF(4.890!, 3.400!) : Me.txt訪問日_特別_21.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_21.Style = "text-align: center"
+        Me.txt訪問日_特別_22.Location = New PointF(5.107!, 3.400!) : Me.txt訪問日_特別_22.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_22.Style = "text-align: center"
+        Me.txt訪問日_特別_23.Location = New PointF(5.324!, 3.400!) : Me.txt訪問日_特別_23.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_23.Style = "text-align: center"
+        Me.txt訪問日_特別_24.Location = New PointF(5.541!, 3.400!) : Me.txt訪問日_特別_24.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_24.Style = "text-align: center"
+        Me.txt訪問日_特別_25.Location = New PointF(5.758!, 3.400!) : Me.txt訪問日_特別_25.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_25.Style = "text-align: center"
+        Me.txt訪問日_特別_26.Location = New PointF(5.975!, 3.400!) : Me.txt訪問日_特別_26.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_26.Style = "text-align: center"
+        Me.txt訪問日_特別_27.Location = New PointF(6.192!, 3.400!) : Me.txt訪問日_特別_27.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_27.Style = "text-align: center"
+        Me.txt訪問日_特別_28.Location = New PointF(6.409!, 3.400!) : Me.txt訪問日_特別_28.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_28.Style = "text-align: center"
+        Me.txt訪問日_特別_29.Location = New PointF(6.626!, 3.400!) : Me.txt訪問日_特別_29.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_29.Style = "text-align: center"
+        Me.txt訪問日_特別_30.Location = New PointF(6.843!, 3.400!) : Me.txt訪問日_特別_30.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_30.Style = "text-align: center"
+        Me.txt訪問日_特別_31.Location = New PointF(7.060!, 3.400!) : Me.txt訪問日_特別_31.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_特別_31.Style = "text-align: center"
+        Me.Label83.Location = New PointF(0.000!, 3.511!) : Me.Label83.Size = New SizeF(0.500!, 0.111!) : Me.Label83.Text = "長時間" : Me.Label83.Style = "font-size: 4pt"
+        Me.txt訪問日_長時間_1.Location = New PointF(0.550!, 3.511!) : Me.txt訪問日_長時間_1.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_1.Style = "text-align: center"
+        Me.txt訪問日_長時間_2.Location = New PointF(0.767!, 3.511!) : Me.txt訪問日_長時間_2.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_2.Style = "text-align: center"
+        Me.txt訪問日_長時間_3.Location = New PointF(0.984!, 3.511!) : Me.txt訪問日_長時間_3.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_3.Style = "text-align: center"
+        Me.txt訪問日_長時間_4.Location = New PointF(1.201!, 3.511!) : Me.txt訪問日_長時間_4.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_4.Style = "text-align: center"
+        Me.txt訪問日_長時間_5.Location = New PointF(1.418!, 3.511!) : Me.txt訪問日_長時間_5.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_5.Style = "text-align: center"
+        Me.txt訪問日_長時間_6.Location = New PointF(1.635!, 3.511!) : Me.txt訪問日_長時間_6.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_6.Style = "text-align: center"
+        Me.txt訪問日_長時間_7.Location = New PointF(1.852!, 3.511!) : Me.txt訪問日_長時間_7.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_7.Style = "text-align: center"
+        Me.txt訪問日_長時間_8.Location = New PointF(2.069!, 3.511!) : Me.txt訪問日_長時間_8.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_8.Style = "text-align: center"
+        Me.txt訪問日_長時間_9.Location = New PointF(2.286!, 3.511!) : Me.txt訪問日_長時間_9.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_9.Style = "text-align: center"
+        Me.txt訪問日_長時間_10.Location = New PointF(2.503!, 3.511!) : Me.txt訪問日_長時間_10.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_10.Style = "text-align: center"
+        Me.txt訪問日_長時間_11.Location = New PointF(2.720!, 3.511!) : Me.txt訪問日_長時間_11.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_11.Style = "text-align: center"
+        Me.txt訪問日_長時間_12.Location = New PointF(2.937!, 3.511!) : Me.txt訪問日_長時間_12.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_12.Style = "text-align: center"
+        Me.txt訪問日_長時間_13.Location = New PointF(3.154!, 3.511!) : Me.txt訪問日_長時間_13.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_13.Style = "text-align: center"
+        Me.txt訪問日_長時間_14.Location = New PointF(3.371!, 3.511!) : Me.txt訪問日_長時間_14.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_14.Style = "text-align: center"
+        Me.txt訪問日_長時間_15.Location = New PointF(3.588!, 3.511!) : Me.txt訪問日_長時間_15.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_15.Style = "text-align: center"
+        Me.txt訪問日_長時間_16.Location = New PointF(3.805!, 3.511!) : Me.txt訪問日_長時間_16.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_16.Style = "text-align: center"
+        Me.txt訪問日_長時間_17.Location = New PointF(4.022!, 3.511!) : Me.txt訪問日_長時間_17.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_17.Style = "text-align: center"
+        Me.txt訪問日_長時間_18.Location = New PointF(4.239!, 3.511!) : Me.txt訪問日_長時間_18.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_18.Style = "text-align: center"
+        Me.txt訪問日_長時間_19.Location = New PointF(4.456!, 3.511!) : Me.txt訪問日_長時間_19.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_19.Style = "text-align: center"
+        Me.txt訪問日_長時間_20.Location = New PointF(4.673!, 3.511!) : Me.txt訪問日_長時間_20.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_20.Style = "text-align: center"
+        Me.txt訪問日_長時間_21.Location = New PointF(4.890!, 3.511!) : Me.txt訪問日_長時間_21.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_21.Style = "text-align: center"
+        Me.txt訪問日_長時間_22.Location = New PointF(5.107!, 3.511!) : Me.txt訪問日_長時間_22.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_22.Style = "text-align: center"
+        Me.txt訪問日_長時間_23.Location = New PointF(5.324!, 3.511!) : Me.txt訪問日_長時間_23.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_23.Style = "text-align: center"
+        Me.txt訪問日_長時間_24.Location = New PointF(5.541!, 3.511!) : Me.txt訪問日_長時間_24.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_24.Style = "text-align: center"
+        Me.txt訪問日_長時間_25.Location = New PointF(5.758!, 3.511!) : Me.txt訪問日_長時間_25.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_25.Style = "text-align: center"
+        Me.txt訪問日_長時間_26.Location = New PointF(5.975!, 3.511!) : Me.txt訪問日_長時間_26.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_26.Style = "text-align: center"
+        Me.txt訪問日_長時間_27.Location = New PointF(6.192!, 3.511!) : Me.txt訪問日_長時間_27.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_27.Style = "text-align: center"
+        Me.txt訪問日_長時間_28.Location = New PointF(6.409!, 3.511!) : Me.txt訪問日_長時間_28.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_28.Style = "text-align: center"
+        Me.txt訪問日_長時間_29.Location = New PointF(6.626!, 3.511!) : Me.txt訪問日_長時間_29.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_29.Style = "text-align: center"
+        Me.txt訪問日_長時間_30.Location = New PointF(6.843!, 3.511!) : Me.txt訪問日_長時間_30.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_30.Style = "text-align: center"
+        Me.txt訪問日_長時間_31.Location = New PointF(7.060!, 3.511!) : Me.txt訪問日_長時間_31.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_長時間_31.Style = "text-align: center"
+        Me.Label152.Location = New PointF(0.000!, 3.622!) : Me.Label152.Size = New SizeF(0.500!, 0.111!) : Me.Label152.Text = "複数名" : Me.Label152.Style = "font-size: 4pt"
+        Me.txt訪問日_複数名_1.Location = New PointF(0.550!, 3.622!) : Me.txt訪問日_複数名_1.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_1.Style = "text-align: center"
+        Me.txt訪問日_複数名_2.Location = New PointF(0.767!, 3.622!) : Me.txt訪問日_複数名_2.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_2.Style = "text-align: center"
+        Me.txt訪問日_複数名_3.Location = New PointF(0.984!, 3.622!) : Me.txt訪問日_複数名_3.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_3.Style = "text-align: center"
+        Me.txt訪問日_複数名_4.Location = New PointF(1.201!, 3.622!) : Me.txt訪問日_複数名_4.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_4.Style = "text-align: center"
+        Me.txt訪問日_複数名_5.Location = New PointF(1.418!, 3.622!) : Me.txt訪問日_複数名_5.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_5.Style = "text-align: center"
+        Me.txt訪問日_複数名_6.Location = New PointF(1.635!, 3.622!) : Me.txt訪問日_複数名_6.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_6.Style = "text-align: center"
+        Me.txt訪問日_複数名_7.Location = New PointF(1.852!, 3.622!) : Me.txt訪問日_複数名_7.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_7.Style = "text-align: center"
+        Me.txt訪問日_複数名_8.Location = New PointF(2.069!, 3.622!) : Me.txt訪問日_複数名_8.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_8.Style = "text-align: center"
+        Me.txt訪問日_複数名_9.Location = New PointF(2.286!, 3.622!) : Me.txt訪問日_複数名_9.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_9.Style = "text-align: center"
+        Me.txt訪問日_複数名_10.Location = New PointF(2.503!, 3.622!) : Me.txt訪問日_複数名_10.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_10.Style = "text-align: center"
+        Me.txt訪問日_複数名_11.Location = New PointF(2.720!, 3.622!) : Me.txt訪問日_複数名_11.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_11.Style = "text-align: center"
+        Me.txt訪問日_複数名_12.Location = New PointF(2.937!, 3.622!) : Me.txt訪問日_複数名_12.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_12.Style = "text-align: center"
+        Me.txt訪問日_複数名_13.Location = New PointF(3.154!, 3.622!) : Me.txt訪問日_複数名_13.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_13.Style = "text-align: center"
+        Me.txt訪問日_複数名_14.Location = New PointF(3.371!, 3.622!) : Me.txt訪問日_複数名_14.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_14.Style = "text-align: center"
+        Me.txt訪問日_複数名_15.Location = New PointF(3.588!, 3.622!) : Me.txt訪問日_複数名_15.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_15.Style = "text-align: center"
+        Me.txt訪問日_複数名_16.Location = New PointF(3.805!, 3.622!) : Me.txt訪問日_複数名_16.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_16.Style = "text-align: center"
+        Me.txt訪問日_複数名_17.Location = New PointF(4.022!, 3.622!) : Me.txt訪問日_複数名_17.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_17.Style = "text-align: center"
+        Me.txt訪問日_複数名_18.Location = New PointF(4.239!, 3.622!) : Me.txt訪問日_複数名_18.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_18.Style = "text-align: center"
+        Me.txt訪問日_複数名_19.Location = New PointF(4.456!, 3.622!) : Me.txt訪問日_複数名_19.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_19.Style = "text-align: center"
+        Me.txt訪問日_複数名_20.Location = New PointF(4.673!, 3.622!) : Me.txt訪問日_複数名_20.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_20.Style = "text-align: center"
+        Me.txt訪問日_複数名_21.Location = New PointF(4.890!, 3.622!) : Me.txt訪問日_複数名_21.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_21.Style = "text-align: center"
+        Me.txt訪問日_複数名_22.Location = New PointF(5.107!, 3.622!) : Me.txt訪問日_複数名_22.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_22.Style = "text-align: center"
+        Me.txt訪問日_複数名_23.Location = New PointF(5.324!, 3.622!) : Me.txt訪問日_複数名_23.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_23.Style = "text-align: center"
+        Me.txt訪問日_複数名_24.Location = New PointF(5.541!, 3.622!) : Me.txt訪問日_複数名_24.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_24.Style = "text-align: center"
+        Me.txt訪問日_複数名_25.Location = New PointF(5.758!, 3.622!) : Me.txt訪問日_複数名_25.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_25.Style = "text-align: center"
+        Me.txt訪問日_複数名_26.Location = New PointF(5.975!, 3.622!) : Me.txt訪問日_複数名_26.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_26.Style = "text-align: center"
+        Me.txt訪問日_複数名_27.Location = New PointF(6.192!, 3.622!) : Me.txt訪問日_複数名_27.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_27.Style = "text-align: center"
+        Me.txt訪問日_複数名_28.Location = New PointF(6.409!, 3.622!) : Me.txt訪問日_複数名_28.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_28.Style = "text-align: center"
+        Me.txt訪問日_複数名_29.Location = New PointF(6.626!, 3.622!) : Me.txt訪問日_複数名_29.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_29.Style = "text-align: center"
+        Me.txt訪問日_複数名_30.Location = New PointF(6.843!, 3.622!) : Me.txt訪問日_複数名_30.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_30.Style = "text-align: center"
+        Me.txt訪問日_複数名_31.Location = New PointF(7.060!, 3.622!) : Me.txt訪問日_複数名_31.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_複数名_31.Style = "text-align: center"
+        Me.Label96.Location = New PointF(0.000!, 3.733!) : Me.Label96.Size = New SizeF(0.500!, 0.111!) : Me.Label96.Text = "同一建物" : Me.Label96.Style = "font-size: 4pt"
+        Me.txt訪問日_同一建物_1.Location = New PointF(0.550!, 3.733!) : Me.txt訪問日_同一建物_1.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_1.Style = "text-align: center"
+        Me.txt訪問日_同一建物_2.Location = New PointF(0.767!, 3.733!) : Me.txt訪問日_同一建物_2.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_2.Style = "text-align: center"
+        Me.txt訪問日_同一建物_3.Location = New PointF(0.984!, 3.733!) : Me.txt訪問日_同一建物_3.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_3.Style = "text-align: center"
+        Me.txt訪問日_同一建物_4.Location = New PointF(1.201!, 3.733!) : Me.txt訪問日_同一建物_4.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_4.Style = "text-align: center"
+        Me.txt訪問日_同一建物_5.Location = New PointF(1.418!, 3.733!) : Me.txt訪問日_同一建物_5.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_5.Style = "text-align: center"
+        Me.txt訪問日_同一建物_6.Location = New PointF(1.635!, 3.733!) : Me.txt訪問日_同一建物_6.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_6.Style = "text-align: center"
+        Me.txt訪問日_同一建物_7.Location = New PointF(1.852!, 3.733!) : Me.txt訪問日_同一建物_7.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_7.Style = "text-align: center"
+        Me.txt訪問日_同一建物_8.Location = New PointF(2.069!, 3.733!) : Me.txt訪問日_同一建物_8.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_8.Style = "text-align: center"
+        Me.txt訪問日_同一建物_9.Location = New PointF(2.286!, 3.733!) : Me.txt訪問日_同一建物_9.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_9.Style = "text-align: center"
+        Me.txt訪問日_同一建物_10.Location = New PointF(2.503!, 3.733!) : Me.txt訪問日_同一建物_10.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_10.Style = "text-align: center"
+        Me.txt訪問日_同一建物_11.Location = New PointF(2.720!, 3.733!) : Me.txt訪問日_同一建物_11.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_11.Style = "text-align: center"
+        Me.txt訪問日_同一建物_12.Location = New PointF(2.937!, 3.733!) : Me.txt訪問日_同一建物_12.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_12.Style = "text-align: center"
+        Me.txt訪問日_同一建物_13.Location = New PointF(3.154!, 3.733!) : Me.txt訪問日_同一建物_13.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_13.Style = "text-align: center"
+        Me.txt訪問日_同一建物_14.Location = New PointF(3.371!, 3.733!) : Me.txt訪問日_同一建物_14.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_14.Style = "text-align: center"
+        Me.txt訪問日_同一建物_15.Location = New PointF(3.588!, 3.733!) : Me.txt訪問日_同一建物_15.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_15.Style = "text-align: center"
+        Me.txt訪問日_同一建物_16.Location = New PointF(3.805!, 3.733!) : Me.txt訪問日_同一建物_16.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_16.Style = "text-align: center"
+        Me.txt訪問日_同一建物_17.Location = New PointF(4.022!, 3.733!) : Me.txt訪問日_同一建物_17.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_17.Style = "text-align: center"
+        Me.txt訪問日_同一建物_18.Location = New PointF(4.239!, 3.733!) : Me.txt訪問日_同一建物_18.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_18.Style = "text-align: center"
+        Me.txt訪問日_同一建物_19.Location = New PointF(4.456!, 3.733!) : Me.txt訪問日_同一建物_19.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_19.Style = "text-align: center"
+        Me.txt訪問日_同一建物_20.Location = New PointF(4.673!, 3.733!) : Me.txt訪問日_同一建物_20.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_20.Style = "text-align: center"
+        Me.txt訪問日_同一建物_21.Location = New PointF(4.890!, 3.733!) : Me.txt訪問日_同一建物_21.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_21.Style = "text-align: center"
+        Me.txt訪問日_同一建物_22.Location = New PointF(5.107!, 3.733!) : Me.txt訪問日_同一建物_22.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_22.Style = "text-align: center"
+        Me.txt訪問日_同一建物_23.Location = New PointF(5.324!, 3.733!) : Me.txt訪問日_同一建物_23.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_23.Style = "text-align: center"
+        Me.txt訪問日_同一建物_24.Location = New PointF(5.541!, 3.733!) : Me.txt訪問日_同一建物_24.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_24.Style = "text-align: center"
+        Me.txt訪問日_同一建物_25.Location = New PointF(5.758!, 3.733!) : Me.txt訪問日_同一建物_25.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_25.Style = "text-align: center"
+        Me.txt訪問日_同一建物_26.Location = New PointF(5.975!, 3.733!) : Me.txt訪問日_同一建物_26.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_26.Style = "text-align: center"
+        Me.txt訪問日_同一建物_27.Location = New PointF(6.192!, 3.733!) : Me.txt訪問日_同一建物_27.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_27.Style = "text-align: center"
+        Me.txt訪問日_同一建物_28.Location = New PointF(6.409!, 3.733!) : Me.txt訪問日_同一建物_28.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_28.Style = "text-align: center"
+        Me.txt訪問日_同一建物_29.Location = New PointF(6.626!, 3.733!) : Me.txt訪問日_同一建物_29.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_29.Style = "text-align: center"
+        Me.txt訪問日_同一建物_30.Location = New PointF(6.843!, 3.733!) : Me.txt訪問日_同一建物_30.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_30.Style = "text-align: center"
+        Me.txt訪問日_同一建物_31.Location = New PointF(7.060!, 3.733!) : Me.txt訪問日_同一建物_31.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一建物_31.Style = "text-align: center"
+        Me.Label97.Location = New PointF(0.000!, 3.844!) : Me.Label97.Size = New SizeF(0.500!, 0.111!) : Me.Label97.Text = "同一緊急" : Me.Label97.Style = "font-size: 4pt"
+        Me.txt訪問日_同一緊急_1.Location = New PointF(0.550!, 3.844!) : Me.txt訪問日_同一緊急_1.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_1.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_2.Location = New PointF(0.767!, 3.844!) : Me.txt訪問日_同一緊急_2.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_2.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_3.Location = New PointF(0.984!, 3.844!) : Me.txt訪問日_同一緊急_3.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_3.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_4.Location = New PointF(1.201!, 3.844!) : Me.txt訪問日_同一緊急_4.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_4.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_5.Location = New PointF(1.418!, 3.844!) : Me.txt訪問日_同一緊急_5.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_5.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_6.Location = New PointF(1.635!, 3.844!) : Me.txt訪問日_同一緊急_6.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_6.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_7.Location = New PointF(1.852!, 3.844!) : Me.txt訪問日_同一緊急_7.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_7.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_8.Location = New PointF(2.069!, 3.844!) : Me.txt訪問日_同一緊急_8.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_8.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_9.Location = New PointF(2.286!, 3.844!) : Me.txt訪問日_同一緊急_9.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_9.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_10.Location = New PointF(2.503!, 3.844!) : Me.txt訪問日_同一緊急_10.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_10.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_11.Location = New PointF(2.720!, 3.844!) : Me.txt訪問日_同一緊急_11.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_11.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_12.Location = New PointF(2.937!, 3.844!) : Me.txt訪問日_同一緊急_12.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_12.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_13.Location = New PointF(3.154!, 3.844!) : Me.txt訪問日_同一緊急_13.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_13.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_14.Location = New PointF(3.371!, 3.844!) : Me.txt訪問日_同一緊急_14.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_14.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_15.Location = New PointF(3.588!, 3.844!) : Me.txt訪問日_同一緊急_15.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_15.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_16.Location = New PointF(3.805!, 3.844!) : Me.txt訪問日_同一緊急_16.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_16.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_17.Location = New PointF(4.022!, 3.844!) : Me.txt訪問日_同一緊急_17.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_17.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_18.Location = New PointF(4.239!, 3.844!) : Me.txt訪問日_同一緊急_18.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_18.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_19.Location = New PointF(4.456!, 3.844!) : Me.txt訪問日_同一緊急_19.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_19.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_20.Location = New PointF(4.673!, 3.844!) : Me.txt訪問日_同一緊急_20.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_20.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_21.Location = New PointF(4.890!, 3.844!) : Me.txt訪問日_同一緊急_21.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_21.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_22.Location = New PointF(5.107!, 3.844!) : Me.txt訪問日_同一緊急_22.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_22.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_23.Location = New PointF(5.324!, 3.844!) : Me.txt訪問日_同一緊急_23.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_23.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_24.Location = New PointF(5.541!, 3.844!) : Me.txt訪問日_同一緊急_24.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_24.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_25.Location = New PointF(5.758!, 3.844!) : Me.txt訪問日_同一緊急_25.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_25.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_26.Location = New PointF(5.975!, 3.844!) : Me.txt訪問日_同一緊急_26.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_26.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_27.Location = New PointF(6.192!, 3.844!) : Me.txt訪問日_同一緊急_27.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_27.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_28.Location = New PointF(6.409!, 3.844!) : Me.txt訪問日_同一緊急_28.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_28.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_29.Location = New PointF(6.626!, 3.844!) : Me.txt訪問日_同一緊急_29.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_29.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_30.Location = New PointF(6.843!, 3.844!) : Me.txt訪問日_同一緊急_30.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_30.Style = "text-align: center"
+        Me.txt訪問日_同一緊急_31.Location = New PointF(7.060!, 3.844!) : Me.txt訪問日_同一緊急_31.Size = New SizeF(0.217!, 0.111!) : Me.txt訪問日_同一緊急_31.Style = "text-align: center"
+        Me.Label98.Location = New PointF(0.000!, 3.976!) : Me.Label98.Size = New SizeF(2.420!, 0.089!) : Me.Label98.Text = "訪問看護基本療養費(Ⅰ)" : Me.Label98.Style = "font-size: 4pt"
+        Me.txt基本療養費Ⅰ.Location = New PointF(0.000!, 4.064!) : Me.txt基本療養費Ⅰ.Size = New SizeF(2.420!, 0.564!) : Me.txt基本療養費Ⅰ.CanGrow = False : Me.txt基本療養費Ⅰ.ShrinkToFit = True : Me.txt基本療養費Ⅰ.Style = "font-size: 3.5pt"
+        Me.Label153.Location = New PointF(0.000!, 4.649!) : Me.Label153.Size = New SizeF(2.420!, 0.089!) : Me.Label153.Text = "精神科訪問看護基本療養費(Ⅰ)及び(Ⅲ)の加算" : Me.Label153.Style = "font-size: 4pt"
+        Me.txt精神基本療養費Ⅰ及びⅢの加算.Location = New PointF(0.000!, 4.738!) : Me.txt精神基本療養費Ⅰ及びⅢの加算.Size = New SizeF(2.420!, 3.753!) : Me.txt精神基本療養費Ⅰ及びⅢの加算.CanGrow = False : Me.txt精神基本療養費Ⅰ及びⅢの加算.ShrinkToFit = True : Me.txt精神基本療養費Ⅰ及びⅢの加算.Style = "font-size: 3.5pt"
+        Me.Label117.Location = New PointF(2.440!, 3.976!) : Me.Label117.Size = New SizeF(2.420!, 0.089!) : Me.Label117.Text = "訪問看護基本療養費(Ⅱ)" : Me.Label117.Style = "font-size: 4pt"
+        Me.txt基本療養費Ⅱ.Location = New PointF(2.440!, 4.064!) : Me.txt基本療養費Ⅱ.Size = New SizeF(2.420!, 1.264!) : Me.txt基本療養費Ⅱ.CanGrow = False : Me.txt基本療養費Ⅱ.ShrinkToFit = True : Me.txt基本療養費Ⅱ.Style = "font-size: 3.5pt"
+        Me.Label154.Location = New PointF(2.440!, 5.349!) : Me.Label154.Size = New SizeF(2.420!, 0.089!) : Me.Label154.Text = "訪問看護基本療養費(Ⅰ)及び(Ⅱ)の加算" : Me.Label154.Style = "font-size: 4pt"
+        Me.txt基本療養費Ⅰ及びⅡの加算.Location = New PointF(2.440!, 5.438!) : Me.txt基本療養費Ⅰ及びⅡの加算.Size = New SizeF(2.420!, 2.742!) : Me.txt基本療養費Ⅰ及びⅡの加算.CanGrow = False : Me.txt基本療養費Ⅰ及びⅡの加算.ShrinkToFit = True : Me.txt基本療養費Ⅰ及びⅡの加算.Style = "font-size: 3.5pt"
+        Me.Label155.Location = New PointF(2.440!, 8.200!) : Me.Label155.Size = New SizeF(2.420!, 0.089!) : Me.Label155.Text = "訪問看護基本療養費(Ⅲ)" : Me.Label155.Style = "font-size: 4pt"
+        Me.txt基本療養費Ⅲ.Location = New PointF(2.440!, 8.289!) : Me.txt基本療養費Ⅲ.Size = New SizeF(2.420!, 0.176!) : Me.txt基本療養費Ⅲ.CanGrow = False : Me.txt基本療養費Ⅲ.ShrinkToFit = True : Me.txt基本療養費Ⅲ.Style = "font-size: 3.5pt"
+        Me.Label156.Location = New PointF(4.880!, 3.976!) : Me.Label156.Size = New SizeF(2.420!, 0.089!) : Me.Label156.Text = "訪問看護管理療養費" : Me.Label156.Style = "font-size: 4pt"
+        Me.txt管理療養費.Location = New PointF(4.880!, 4.064!) : Me.txt管理療養費.Size = New SizeF(2.420!, 0.798!) : Me.txt管理療養費.CanGrow = False : Me.txt管理療養費.ShrinkToFit = True : Me.txt管理療養費.Style = "font-size: 3.5pt"
+        Me.Label158.Location = New PointF(4.880!, 4.882!) : Me.Label158.Size = New SizeF(2.420!, 0.089!) : Me.Label158.Text = "精神科訪問看護基本療養費(Ⅰ)" : Me.Label158.Style = "font-size: 4pt"
+        Me.txt精神療養費Ⅰ.Location = New PointF(4.880!, 4.971!) : Me.txt精神療養費Ⅰ.Size = New SizeF(2.420!, 0.953!) : Me.txt精神療養費Ⅰ.CanGrow = False : Me.txt精神療養費Ⅰ.ShrinkToFit = True : Me.txt精神療養費Ⅰ.Style = "font-size: 3.5pt"
+        Me.Label159.Location = New PointF(4.880!, 5.944!) : Me.Label159.Size = New SizeF(2.420!, 0.089!) : Me.Label159.Text = "精神科訪問看護基本療養費(Ⅲ)" : Me.Label159.Style = "font-size: 4pt"
+        Me.txt精神療養費Ⅲ.Location = New PointF(4.880!, 6.033!) : Me.txt精神療養費Ⅲ.Size = New SizeF(2.420!, 2.120!) : Me.txt精神療養費Ⅲ.CanGrow = False : Me.txt精神療養費Ⅲ.ShrinkToFit = True : Me.txt精神療養費Ⅲ.Style = "font-size: 3.5pt"
+        Me.Label160.Location = New PointF(4.880!, 8.173!) : Me.Label160.Size = New SizeF(2.420!, 0.089!) : Me.Label160.Text = "精神科訪問看護基本療養費(Ⅳ)" : Me.Label160.Style = "font-size: 4pt"
+        Me.txt精神療養費Ⅳ.Location = New PointF(4.880!, 8.262!) : Me.txt精神療養費Ⅳ.Size = New SizeF(2.420!, 0.176!) : Me.txt精神療養費Ⅳ.CanGrow = False : Me.txt精神療養費Ⅳ.ShrinkToFit = True : Me.txt精神療養費Ⅳ.Style = "font-size: 3.5pt"
+        Me.Label118.Location = New PointF(0.000!, 8.511!) : Me.Label118.Size = New SizeF(2.300!, 0.089!) : Me.Label118.Text = "特記事項" : Me.Label118.Style = "font-size: 4pt"
+        Me.txt特記事項.Location = New PointF(0.000!, 8.600!) : Me.txt特記事項.Size = New SizeF(2.300!, 1.420!) : Me.txt特記事項.CanGrow = False : Me.txt特記事項.Style = "font-size: 4.5pt"
+        Me.Label161.Location = New PointF(2.360!, 8.511!) : Me.Label161.Size = New SizeF(2.300!, 0.089!) : Me.Label161.Text = "訪問看護情報提供療養費1" : Me.Label161.Style = "font-size: 4pt"
+        Me.txt情報提供療養費1.Location = New PointF(2.360!, 8.600!) : Me.txt情報提供療養費1.Size = New SizeF(2.300!, 0.111!) : Me.txt情報提供療養費1.CanGrow = False : Me.txt情報提供療養費1.ShrinkToFit = True : Me.txt情報提供療養費1.Style = "font-size: 4.5pt"
+        Me.Label162.Location = New PointF(4.720!, 8.511!) : Me.Label162.Size = New SizeF(2.500!, 0.089!) : Me.Label162.Text = "情報提供先の市区町村等の名称" : Me.Label162.Style = "font-size: 4pt"
+        Me.txt情報提供先の市区町村等の名称.Location = New PointF(4.720!, 8.600!) : Me.txt情報提供先の市区町村等の名称.Size = New SizeF(2.500!, 0.111!)
+        Me.Label89.Location = New PointF(2.360!, 8.731!) : Me.Label89.Size = New SizeF(2.300!, 0.089!) : Me.Label89.Text = "訪問看護情報提供療養費2" : Me.Label89.Style = "font-size: 4pt"
+        Me.txt情報提供療養費2.Location = New PointF(2.360!, 8.820!) : Me.txt情報提供療養費2.Size = New SizeF(2.300!, 0.111!) : Me.txt情報提供療養費2.CanGrow = False : Me.txt情報提供療養費2.ShrinkToFit = True : Me.txt情報提供療養費2.Style = "font-size: 4.5pt"
+        Me.Label90.Location = New PointF(4.720!, 8.731!) : Me.Label90.Size = New SizeF(2.500!, 0.089!) : Me.Label90.Text = "情報提供先の学校等の名称" : Me.Label90.Style = "font-size: 4pt"
+        Me.txt情報提供先の学校等の名称.Location = New PointF(4.720!, 8.820!) : Me.txt情報提供先の学校等の名称.Size = New SizeF(2.500!, 0.111!)
+        Me.Label91.Location = New PointF(2.360!, 8.951!) : Me.Label91.Size = New SizeF(0.800!, 0.089!) : Me.Label91.Text = "前回算定年月" : Me.Label91.Style = "font-size: 4pt"
+        Me.txt情報提供先_学校等_前回算定年月.Location = New PointF(2.360!, 9.040!) : Me.txt情報提供先_学校等_前回算定年月.Size = New SizeF(0.800!, 0.111!)
+        Me.Label93.Location = New PointF(3.220!, 8.951!) : Me.Label93.Size = New SizeF(1.344!, 0.089!) : Me.Label93.Text = "学校等" : Me.Label93.Style = "font-size: 4pt"
+        Me.circle情報提供_学校等_入園入学.Location = New PointF(3.220!, 9.052!) : Me.circle情報提供_学校等_入園入学.Size = New SizeF(0.080!, 0.080!) : Me.circle情報提供_学校等_入園入学.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle情報提供_学校等_入園入学.Visible = False
+        Me.Label102.Location = New PointF(3.310!, 9.040!) : Me.Label102.Size = New SizeF(0.397!, 0.111!) : Me.Label102.Text = "入園・入学"
+        Me.circle情報提供_学校等_転園転学.Location = New PointF(3.707!, 9.052!) : Me.circle情報提供_学校等_転園転学.Size = New SizeF(0.080!, 0.080!) : Me.circle情報提供_学校等_転園転学.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle情報提供_学校等_転園転学.Visible = False
+        Me.Label103.Location = New PointF(3.797!, 9.040!) : Me.Label103.Size = New SizeF(0.397!, 0.111!) : Me.Label103.Text = "転園・転学"
+        Me.txt情報提供先_学校等_転園転学回数.Location = New PointF(4.214!, 9.040!) : Me.txt情報提供先_学校等_転園転学回数.Size = New SizeF(0.350!, 0.111!)
+        Me.Label104.Location = New PointF(4.624!, 8.951!) : Me.Label104.Size = New SizeF(2.300!, 0.089!) : Me.Label104.Text = "訪問看護ターミナルケア療養費" : Me.Label104.Style = "font-size: 4pt"
+        Me.txtターミナルケア療養費.Location = New PointF(4.624!, 9.040!) : Me.txtターミナルケア療養費.Size = New SizeF(2.300!, 0.111!) : Me.txtターミナルケア療養費.CanGrow = False : Me.txtターミナルケア療養費.ShrinkToFit = True : Me.txtターミナルケア療養費.Style = "font-size: 4.5pt"
+        Me.Label163.Location = New PointF(2.360!, 9.171!) : Me.Label163.Size = New SizeF(2.300!, 0.089!) : Me.Label163.Text = "訪問看護情報提供療養費3" : Me.Label163.Style = "font-size: 4pt"
+        Me.txt情報提供療養費3.Location = New PointF(2.360!, 9.260!) : Me.txt情報提供療養費3.Size = New SizeF(2.300!, 0.111!) : Me.txt情報提供療養費3.CanGrow = False : Me.txt情報提供療養費3.ShrinkToFit = True : Me.txt情報提供療養費3.Style = "font-size: 4.5pt"
+        Me.Label164.Location = New PointF(4.720!, 9.171!) : Me.Label164.Size = New SizeF(2.500!, 0.089!) : Me.Label164.Text = "情報提供先の医療機関等の名称" : Me.Label164.Style = "font-size: 4pt"
+        Me.txt情報提供先の医療機関等の名称.Location = New PointF(4.720!, 9.260!) : Me.txt情報提供先の医療機関等の名称.Size = New SizeF(2.500!, 0.111!)
+        Me.Label165.Location = New PointF(2.360!, 9.391!) : Me.Label165.Size = New SizeF(0.750!, 0.089!) : Me.Label165.Text = "請求 保険" : Me.Label165.Style = "font-size: 4pt"
+        Me.txt合計_請求_保険.Location = New PointF(2.360!, 9.480!) : Me.txt合計_請求_保険.Size = New SizeF(0.750!, 0.111!)
+        Me.Label166.Location = New PointF(3.170!, 9.391!) : Me.Label166.Size = New SizeF(0.750!, 0.089!) : Me.Label166.Text = "請求 公費①" : Me.Label166.Style = "font-size: 4pt"
+        Me.txt合計_請求_公費1.Location = New PointF(3.170!, 9.480!) : Me.txt合計_請求_公費1.Size = New SizeF(0.750!, 0.111!)
+        Me.Label167.Location = New PointF(3.980!, 9.391!) : Me.Label167.Size = New SizeF(0.750!, 0.089!) : Me.Label167.Text = "請求 公費②" : Me.Label167.Style = "font-size: 4pt"
+        Me.txt合計_請求_公費2.Location = New PointF(3.980!, 9.480!) : Me.txt合計_請求_公費2.Size = New SizeF(0.750!, 0.111!)
+        Me.Label168.Location = New PointF(4.790!, 9.391!) : Me.Label168.Size = New SizeF(0.750!, 0.089!) : Me.Label168.Text = "負担金額 保険" : Me.Label168.Style = "font-size: 4pt"
+        Me.txt負担金額_保険.Location = New PointF(4.790!, 9.480!) : Me.txt負担金額_保険.Size = New SizeF(0.750!, 0.222!)
+        Me.Label169.Location = New PointF(5.600!, 9.391!) : Me.Label169.Size = New SizeF(0.750!, 0.089!) : Me.Label169.Text = "負担金額 公費①" : Me.Label169.Style = "font-size: 4pt"
+        Me.txt負担金額_公費1.Location = New PointF(5.600!, 9.480!) : Me.txt負担金額_公費1.Size = New SizeF(0.750!, 0.111!)
+        Me.Label170.Location = New PointF(6.410!, 9.391!) : Me.Label170.Size = New SizeF(0.750!, 0.089!) : Me.Label170.Text = "負担金額 公費②" : Me.Label170.Style = "font-size: 4pt"
+        Me.txt負担金額_公費2.Location = New PointF(6.410!, 9.480!) : Me.txt負担金額_公費2.Size = New SizeF(0.750!, 0.111!)
+        Me.Label114.Location = New PointF(2.360!, 9.722!) : Me.Label114.Size = New SizeF(1.116!, 0.089!) : Me.Label114.Text = "減額" : Me.Label114.Style = "font-size: 4pt"
+        Me.circle負担金額_減額_単位_割.Location = New PointF(2.360!, 9.823!) : Me.circle負担金額_減額_単位_割.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_単位_割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_単位_割.Visible = False
+        Me.Label109.Location = New PointF(2.450!, 9.811!) : Me.Label109.Size = New SizeF(0.119!, 0.111!) : Me.Label109.Text = "割"
+        Me.circle負担金額_減額_単位_円.Location = New PointF(2.569!, 9.823!) : Me.circle負担金額_減額_単位_円.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_単位_円.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_単位_円.Visible = False
+        Me.Label171.Location = New PointF(2.659!, 9.811!) : Me.Label171.Size = New SizeF(0.119!, 0.111!) : Me.Label171.Text = "円"
+        Me.circle負担金額_減額_状態_免除.Location = New PointF(2.779!, 9.823!) : Me.circle負担金額_減額_状態_免除.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_状態_免除.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_状態_免除.Visible = False
+        Me.Label172.Location = New PointF(2.869!, 9.811!) : Me.Label172.Size = New SizeF(0.189!, 0.111!) : Me.Label172.Text = "免除"
+        Me.circle負担金額_減額_状態_支払猶予.Location = New PointF(3.058!, 9.823!) : Me.circle負担金額_減額_状態_支払猶予.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_状態_支払猶予.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_状態_支払猶予.Visible = False
+        Me.Label92.Location = New PointF(3.148!, 9.811!) : Me.Label92.Size = New SizeF(0.328!, 0.111!) : Me.Label92.Text = "支払猶予"
+        Me.Label157.Location = New PointF(3.536!, 9.722!) : Me.Label157.Size = New SizeF(0.500!, 0.089!) : Me.Label157.Text = "減額の値" : Me.Label157.Style = "font-size: 4pt"
+        Me.txt負担金額_減額_値.Location = New PointF(3.536!, 9.811!) : Me.txt負担金額_減額_値.Size = New SizeF(0.500!, 0.111!)
+        Me.Label173.Location = New PointF(4.096!, 9.722!) : Me.Label173.Size = New SizeF(1.500!, 0.089!) : Me.Label173.Text = "備考" : Me.Label173.Style = "font-size: 4pt"
+        Me.txt備考.Location = New PointF(4.096!, 9.811!) : Me.txt備考.Size = New SizeF(1.500!, 0.333!)
+        Me.Line35.Visible = False : Me.Line36.Visible = False : Me.Line37.Visible = False : Me.Line38.Visible = False : Me.Line14.Visible = False : Me.Line16.Visible = False : Me.Line39.Visible = False : Me.Line41.Visible = False
+        Me.Line42.Visible = False : Me.Line43.Visible = False : Me.Line44.Visible = False : Me.Line45.Visible = False : Me.Line46.Visible = False : Me.Line47.Visible = False : Me.Line48.Visible = False : Me.Line53.Visible = False
+        Me.Line54.Visible = False : Me.Line55.Visible = False : Me.Line56.Visible = False : Me.Line52.Visible = False : Me.Line57.Visible = False : Me.Line58.Visible = False : Me.Line61.Visible = False : Me.Line62.Visible = False
+        Me.Line63.Visible = False : Me.Line64.Visible = False : Me.Line72.Visible = False : Me.LineUnder.Visible = False : Me.Line77.Visible = False : Me.Line78.Visible = False : Me.Line79.Visible = False : Me.Line80.Visible = False
+        Me.Line82.Visible = False : Me.Line83.Visible = False : Me.Line84.Visible = False : Me.Line85.Visible = False : Me.Line86.Visible = False : Me.Line87.Visible = False : Me.Line88.Visible = False : Me.Line89.Visible = False
+        Me.Line90.Visible = False : Me.Line91.Visible = False : Me.Line92.Visible = False : Me.Line94.Visible = False : Me.Line95.Visible = False : Me.Line93.Visible = False : Me.Line96.Visible = False : Me.Line97.Visible = False
+        Me.Line98.Visible = False : Me.Line99.Visible = False : Me.Line100.Visible = False : Me.Line101.Visible = False : Me.Line102.Visible = False : Me.Line103.Visible = False : Me.Line104.Visible = False : Me.Line81.Visible = False
+        Me.Line67.Visible = False : Me.Line75.Visible = False : Me.Line106.Visible = False : Me.circle情報提供_市区町村.Visible = False : Me.circle情報提供_学校.Visible = False : Me.circle情報提供_医療機関.Visible = False : Me.Line107.Visible = False : Me.Line26.Visible = False
+        Me.Shape1.Visible = False : Me.Line65.Visible = False : Me.Line108.Visible = False : Me.Line109.Visible = False : Me.Line110.Visible = False : Me.Line111.Visible = False : Me.Line112.Visible = False : Me.Line49.Visible = False
+        Me.Line113.Visible = False : Me.Line115.Visible = False : Me.TextBox1.Visible = False : Me.TextBox2.Visible = False : Me.Line59.Visible = False : Me.Line116.Visible = False : Me.Line50.Visible = False : Me.Line117.Visible = False
+        Me.Line118.Visible = False : Me.Line119.Visible = False : Me.Line120.Visible = False : Me.Line121.Visible = False : Me.Line122.Visible = False : Me.Line123.Visible = False : Me.Line124.Visible = False : Me.Line125.Visible = False
+        Me.Line126.Visible = False : Me.Line127.Visible = False : Me.Line128.Visible = False : Me.Line129.Visible = False : Me.Line130.Visible = False : Me.Line131.Visible = False : Me.Line132.Visible = False : Me.Line133.Visible = False
+        Me.Line134.Visible = False : Me.Line135.Visible = False : Me.Line136.Visible = False : Me.Line137.Visible = False : Me.Line138.Visible = False : Me.Line139.Visible = False : Me.Line140.Visible = False : Me.Line141.Visible = False
+        Me.Line142.Visible = False : Me.Line143.Visible = False : Me.Line144.Visible = False : Me.Line145.Visible = False : Me.Line146.Visible = False : Me.Line147.Visible = False : Me.Line148.Visible = False : Me.Line151.Visible = False
+        Me.Line152.Visible = False : Me.Line68.Visible = False : Me.Line66.Visible = False : Me.Line70.Visible = False : Me.Line10.Visible = False : Me.Line69.Visible = False : Me.TextBox3.Visible = False : Me.TextBox4.Visible = False
+        Me.TextBox5.Visible = False : Me.TextBox6.Visible = False : Me.TextBox7.Visible = False : Me.Line60.Visible = False : Me.Line40.Visible = False : Me.Line153.Visible = False : Me.Line154.Visible = False : Me.Line155.Visible = False
+        Me.Line156.Visible = False : Me.Line157.Visible = False : Me.Line158.Visible = False : Me.Line159.Visible = False : Me.Line160.Visible = False : Me.Line161.Visible = False : Me.Line74.Visible = False : Me.Line76.Visible = False
+        Me.Line150.Visible = False : Me.Line162.Visible = False : Me.Line163.Visible = False : Me.Line164.Visible = False : Me.Line165.Visible = False : Me.Line73.Visible = False : Me.Line166.Visible = False : Me.Line167.Visible = False
+        Me.Line168.Visible = False : Me.Line114.Visible = False : Me.Line169.Visible = False : Me.Line170.Visible = False : Me.Line171.Visible = False : Me.Line71.Visible = False : Me.Line149.Visible = False : Me.Line172.Visible = False
+        Me.Line173.Visible = False : Me.Line174.Visible = False : Me.Line175.Visible = False : Me.Line176.Visible = False : Me.Line177.Visible = False : Me.Line178.Visible = False : Me.Label176.Visible = False : Me.Label177.Visible = False
+        Me.Line179.Visible = False : Me.Line180.Visible = False : Me.Line181.Visible = False : Me.Line182.Visible = False : Me.Line183.Visible = False : Me.Line184.Visible = False : Me.Line185.Visible = False : Me.Line105.Visible = False
+        Me.Line186.Visible = False : Me.Line187.Visible = False : Me.Line188.Visible = False : Me.Line189.Visible = False : Me.Line190.Visible = False : Me.TextBox8.Visible = False : Me.TextBox9.Visible = False : Me.Label1.Visible = False
+        Me.Label2.Visible = False : Me.Label3.Visible = False : Me.Label7.Visible = False : Me.Label8.Visible = False : Me.Label14.Visible = False : Me.Label15.Visible = False : Me.Line3.Visible = False : Me.Line4.Visible = False
+        Me.Label23.Visible = False : Me.Label24.Visible = False : Me.Label25.Visible = False : Me.Label6.Visible = False : Me.Label9.Visible = False : Me.Label10.Visible = False : Me.Label11.Visible = False : Me.Label13.Visible = False
+        Me.Label18.Visible = False : Me.Label19.Visible = False : Me.Label26.Visible = False : Me.Label27.Visible = False : Me.Label28.Visible = False : Me.Label29.Visible = False : Me.Label30.Visible = False : Me.Label32.Visible = False
+        Me.Label33.Visible = False : Me.TextBox19.Visible = False : Me.Label34.Visible = False : Me.Label35.Visible = False : Me.Label37.Visible = False : Me.Label38.Visible = False : Me.Label39.Visible = False : Me.Label40.Visible = False
+        Me.Shape31.Visible = False : Me.Label16.Visible = False : Me.TextBox27.Visible = False : Me.Label41.Visible = False : Me.Line1.Visible = False : Me.Line2.Visible = False : Me.Line5.Visible = False : Me.Line6.Visible = False
+        Me.Line7.Visible = False : Me.Line8.Visible = False : Me.Line9.Visible = False : Me.Line11.Visible = False : Me.Line12.Visible = False : Me.Line13.Visible = False : Me.Line15.Visible = False : Me.Line17.Visible = False
+        Me.Line18.Visible = False : Me.Line19.Visible = False : Me.Line20.Visible = False : Me.Line21.Visible = False : Me.Line22.Visible = False : Me.Line23.Visible = False : Me.Line24.Visible = False : Me.Line25.Visible = False
+        Me.Line28.Visible = False : Me.Line29.Visible = False : Me.Line27.Visible = False : Me.Line30.Visible = False : Me.Line31.Visible = False : Me.Line32.Visible = False : Me.Line33.Visible = False : Me.Line34.Visible = False
+        Me.Detail.Height = 10.16!
+        Me.PrintWidth = 7.3!
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: ＭＳ ゴシック; font-size: 5pt", "Normal"))
         Me.Sections.Add(Me.Detail)
     End Sub
 End Class

@@ -414,7 +414,7 @@ Partial Public Class rpt訪問看護療養費明細書H30
 #End Region
 
 
-    ' InitializeComponent of rpt訪問看護療養費明細書H30, written from the field declarations in its designer parts: every declared section and control is created and named and the controls are placed in the detail section; positions, sizes and styles are left at their defaults.
+    ' InitializeComponent of rpt訪問看護療養費明細書H30, written from the field declarations in its designer parts: every declared section and control is created and named and the controls are placed in the detail section, then laid out (the block at its end).
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
@@ -1390,6 +1390,216 @@ Partial Public Class rpt訪問看護療養費明細書H30
             Me.lbl生年月日_新元,
             Me.circle生年月日_令和
         })
+        ' Layout: each value under a heading that names it, within one A4 page (inches); what no value needs is hidden.
+        Me.Label4.Location = New PointF(0.000!, 0.000!) : Me.Label4.Size = New SizeF(0.900!, 0.089!) : Me.Label4.Text = "請求対象年月" : Me.Label4.Style = "font-size: 4pt"
+        Me.lbl請求対象年月.Location = New PointF(0.000!, 0.089!) : Me.lbl請求対象年月.Size = New SizeF(0.900!, 0.111!)
+        Me.Label5.Location = New PointF(0.960!, 0.000!) : Me.Label5.Size = New SizeF(0.550!, 0.089!) : Me.Label5.Text = "都道府県番号" : Me.Label5.Style = "font-size: 4pt"
+        Me.txt都道府県番号.Location = New PointF(0.960!, 0.089!) : Me.txt都道府県番号.Size = New SizeF(0.550!, 0.111!)
+        Me.Label12.Location = New PointF(1.570!, 0.000!) : Me.Label12.Size = New SizeF(0.750!, 0.089!) : Me.Label12.Text = "ステーションコード" : Me.Label12.Style = "font-size: 4pt"
+        Me.txtステーションコード.Location = New PointF(1.570!, 0.089!) : Me.txtステーションコード.Size = New SizeF(0.750!, 0.111!)
+        Me.Label17.Location = New PointF(2.380!, 0.000!) : Me.Label17.Size = New SizeF(0.700!, 0.089!) : Me.Label17.Text = "保険種類" : Me.Label17.Style = "font-size: 4pt"
+        Me.txt保険_種類.Location = New PointF(2.380!, 0.089!) : Me.txt保険_種類.Size = New SizeF(0.700!, 0.111!)
+        Me.Label31.Location = New PointF(3.140!, 0.000!) : Me.Label31.Size = New SizeF(0.600!, 0.089!) : Me.Label31.Text = "単独・併用" : Me.Label31.Style = "font-size: 4pt"
+        Me.txt保険_単独併用.Location = New PointF(3.140!, 0.089!) : Me.txt保険_単独併用.Size = New SizeF(0.600!, 0.111!)
+        Me.Label36.Location = New PointF(3.800!, 0.000!) : Me.Label36.Size = New SizeF(0.600!, 0.089!) : Me.Label36.Text = "本人・家族" : Me.Label36.Style = "font-size: 4pt"
+        Me.txt保険_本人家族.Location = New PointF(3.800!, 0.089!) : Me.txt保険_本人家族.Size = New SizeF(0.600!, 0.111!)
+        Me.Label42.Location = New PointF(4.460!, 0.000!) : Me.Label42.Size = New SizeF(0.700!, 0.089!) : Me.Label42.Text = "保険者番号" : Me.Label42.Style = "font-size: 4pt"
+        Me.txt保険者番号.Location = New PointF(4.460!, 0.089!) : Me.txt保険者番号.Size = New SizeF(0.700!, 0.111!)
+        Me.Label43.Location = New PointF(0.000!, 0.220!) : Me.Label43.Size = New SizeF(0.850!, 0.089!) : Me.Label43.Text = "公費負担者番号①" : Me.Label43.Style = "font-size: 4pt"
+        Me.txt公費負担者番号_1.Location = New PointF(0.000!, 0.309!) : Me.txt公費負担者番号_1.Size = New SizeF(0.850!, 0.111!)
+        Me.Label44.Location = New PointF(0.910!, 0.220!) : Me.Label44.Size = New SizeF(1.350!, 0.089!) : Me.Label44.Text = "公費負担医療の受給者番号①" : Me.Label44.Style = "font-size: 4pt"
+        Me.txt公費負担医療受給者番号_1.Location = New PointF(0.910!, 0.309!) : Me.txt公費負担医療受給者番号_1.Size = New SizeF(1.350!, 0.111!)
+        Me.Label45.Location = New PointF(2.320!, 0.220!) : Me.Label45.Size = New SizeF(0.850!, 0.089!) : Me.Label45.Text = "公費負担者番号②" : Me.Label45.Style = "font-size: 4pt"
+        Me.txt公費負担者番号_2.Location = New PointF(2.320!, 0.309!) : Me.txt公費負担者番号_2.Size = New SizeF(0.850!, 0.111!)
+        Me.Label46.Location = New PointF(3.230!, 0.220!) : Me.Label46.Size = New SizeF(1.350!, 0.089!) : Me.Label46.Text = "公費負担医療の受給者番号②" : Me.Label46.Style = "font-size: 4pt"
+        Me.txt公費負担医療受給者番号_2.Location = New PointF(3.230!, 0.309!) : Me.txt公費負担医療受給者番号_2.Size = New SizeF(1.350!, 0.111!)
+        Me.Label48.Location = New PointF(4.640!, 0.220!) : Me.Label48.Size = New SizeF(2.300!, 0.089!) : Me.Label48.Text = "被保険者証・被保険者手帳等の記号・番号" : Me.Label48.Style = "font-size: 4pt"
+        Me.txt被保険者証_記号番号.Location = New PointF(4.640!, 0.309!) : Me.txt被保険者証_記号番号.Size = New SizeF(2.300!, 0.222!)
+        Me.Label47.Location = New PointF(0.000!, 0.551!) : Me.Label47.Size = New SizeF(1.864!, 0.089!) : Me.Label47.Text = "給付割合" : Me.Label47.Style = "font-size: 4pt"
+        Me.circle給付_10割.Location = New PointF(0.000!, 0.652!) : Me.circle給付_10割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_10割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_10割.Visible = False : Me.circle給付_10割.Tag = 10
+        Me.Label49.Location = New PointF(0.090!, 0.640!) : Me.Label49.Size = New SizeF(0.203!, 0.111!) : Me.Label49.Text = "10割"
+        Me.circle給付_9割.Location = New PointF(0.293!, 0.652!) : Me.circle給付_9割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_9割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_9割.Visible = False : Me.circle給付_9割.Tag = 9
+        Me.Label50.Location = New PointF(0.383!, 0.640!) : Me.Label50.Size = New SizeF(0.161!, 0.111!) : Me.Label50.Text = "9割"
+        Me.circle給付_8割.Location = New PointF(0.544!, 0.652!) : Me.circle給付_8割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_8割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_8割.Visible = False : Me.circle給付_8割.Tag = 8
+        Me.Label51.Location = New PointF(0.634!, 0.640!) : Me.Label51.Size = New SizeF(0.161!, 0.111!) : Me.Label51.Text = "8割"
+        Me.circle給付_7割.Location = New PointF(0.795!, 0.652!) : Me.circle給付_7割.Size = New SizeF(0.080!, 0.080!) : Me.circle給付_7割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付_7割.Visible = False : Me.circle給付_7割.Tag = 7
+        Me.Label52.Location = New PointF(0.885!, 0.640!) : Me.Label52.Size = New SizeF(0.161!, 0.111!) : Me.Label52.Text = "7割"
+        Me.circle給付割合_その他.Location = New PointF(1.046!, 0.652!) : Me.circle給付割合_その他.Size = New SizeF(0.080!, 0.080!) : Me.circle給付割合_その他.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle給付割合_その他.Visible = False
+        Me.Label53.Location = New PointF(1.136!, 0.640!) : Me.Label53.Size = New SizeF(0.258!, 0.111!) : Me.Label53.Text = "その他"
+        Me.txt給付割合_その他.Location = New PointF(1.414!, 0.640!) : Me.txt給付割合_その他.Size = New SizeF(0.450!, 0.111!)
+        Me.Label54.Location = New PointF(1.924!, 0.551!) : Me.Label54.Size = New SizeF(1.400!, 0.089!) : Me.Label54.Text = "氏名" : Me.Label54.Style = "font-size: 4pt"
+        Me.txt氏名.Location = New PointF(1.924!, 0.640!) : Me.txt氏名.Size = New SizeF(1.400!, 0.111!)
+        Me.Label55.Location = New PointF(3.384!, 0.551!) : Me.Label55.Size = New SizeF(0.419!, 0.089!) : Me.Label55.Text = "性別" : Me.Label55.Style = "font-size: 4pt"
+        Me.circle性別_男.Location = New PointF(3.384!, 0.652!) : Me.circle性別_男.Size = New SizeF(0.080!, 0.080!) : Me.circle性別_男.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle性別_男.Visible = False
+        Me.Label56.Location = New PointF(3.474!, 0.640!) : Me.Label56.Size = New SizeF(0.119!, 0.111!) : Me.Label56.Text = "男"
+        Me.circle性別_女.Location = New PointF(3.594!, 0.652!) : Me.circle性別_女.Size = New SizeF(0.080!, 0.080!) : Me.circle性別_女.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle性別_女.Visible = False
+        Me.Label57.Location = New PointF(3.684!, 0.640!) : Me.Label57.Size = New SizeF(0.119!, 0.111!) : Me.Label57.Text = "女"
+        Me.Label58.Location = New PointF(3.863!, 0.551!) : Me.Label58.Size = New SizeF(2.014!, 0.089!) : Me.Label58.Text = "生年月日" : Me.Label58.Style = "font-size: 4pt"
+        Me.circle生年月日_明治.Location = New PointF(3.863!, 0.652!) : Me.circle生年月日_明治.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_明治.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_明治.Visible = False : Me.circle生年月日_明治.Tag = "明治"
+        Me.Label59.Location = New PointF(3.953!, 0.640!) : Me.Label59.Size = New SizeF(0.189!, 0.111!) : Me.Label59.Text = "明治"
+        Me.circle生年月日_大正.Location = New PointF(4.142!, 0.652!) : Me.circle生年月日_大正.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_大正.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_大正.Visible = False : Me.circle生年月日_大正.Tag = "大正"
+        Me.Label60.Location = New PointF(4.232!, 0.640!) : Me.Label60.Size = New SizeF(0.189!, 0.111!) : Me.Label60.Text = "大正"
+        Me.circle生年月日_昭和.Location = New PointF(4.421!, 0.652!) : Me.circle生年月日_昭和.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_昭和.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_昭和.Visible = False : Me.circle生年月日_昭和.Tag = "昭和"
+        Me.Label61.Location = New PointF(4.511!, 0.640!) : Me.Label61.Size = New SizeF(0.189!, 0.111!) : Me.Label61.Text = "昭和"
+        Me.circle生年月日_平成.Location = New PointF(4.700!, 0.652!) : Me.circle生年月日_平成.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_平成.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_平成.Visible = False : Me.circle生年月日_平成.Tag = "平成"
+        Me.Label62.Location = New PointF(4.790!, 0.640!) : Me.Label62.Size = New SizeF(0.189!, 0.111!) : Me.Label62.Text = "平成"
+        Me.circle生年月日_令和.Location = New PointF(4.979!, 0.652!) : Me.circle生年月日_令和.Size = New SizeF(0.080!, 0.080!) : Me.circle生年月日_令和.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle生年月日_令和.Visible = False : Me.circle生年月日_令和.Tag = "令和"
+        Me.lbl生年月日_新元.Location = New PointF(5.069!, 0.640!) : Me.lbl生年月日_新元.Size = New SizeF(0.189!, 0.111!) : Me.lbl生年月日_新元.Text = "令和"
+        Me.txt生年月日.Location = New PointF(5.278!, 0.640!) : Me.txt生年月日.Size = New SizeF(0.600!, 0.111!)
+        Me.Label63.Location = New PointF(0.000!, 0.771!) : Me.Label63.Size = New SizeF(1.300!, 0.089!) : Me.Label63.Text = "訪問した場所" : Me.Label63.Style = "font-size: 4pt"
+        Me.txt訪問した住所.Location = New PointF(0.000!, 0.860!) : Me.txt訪問した住所.Size = New SizeF(1.300!, 0.222!)
+        Me.Label64.Location = New PointF(1.360!, 0.771!) : Me.Label64.Size = New SizeF(2.600!, 0.089!) : Me.Label64.Text = "訪問看護ステーションの所在地及び名称" : Me.Label64.Style = "font-size: 4pt"
+        Me.txt訪問看護ステーションの住所及び名称.Location = New PointF(1.360!, 0.860!) : Me.txt訪問看護ステーションの住所及び名称.Size = New SizeF(2.600!, 0.556!)
+        Me.Label65.Location = New PointF(4.020!, 0.771!) : Me.Label65.Size = New SizeF(1.614!, 0.089!) : Me.Label65.Text = "職務上の理由" : Me.Label65.Style = "font-size: 4pt"
+        Me.circle職務上の理由_1.Location = New PointF(4.020!, 0.872!) : Me.circle職務上の理由_1.Size = New SizeF(0.080!, 0.080!) : Me.circle職務上の理由_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle職務上の理由_1.Visible = False : Me.circle職務上の理由_1.Tag = 1
+        Me.Label66.Location = New PointF(4.110!, 0.860!) : Me.Label66.Size = New SizeF(0.342!, 0.111!) : Me.Label66.Text = "1 職務上"
+        Me.circle職務上の理由_2.Location = New PointF(4.452!, 0.872!) : Me.circle職務上の理由_2.Size = New SizeF(0.080!, 0.080!) : Me.circle職務上の理由_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle職務上の理由_2.Visible = False : Me.circle職務上の理由_2.Tag = 2
+        Me.Label67.Location = New PointF(4.542!, 0.860!) : Me.Label67.Size = New SizeF(0.592!, 0.111!) : Me.Label67.Text = "2 下船後3月以内"
+        Me.circle職務上の理由_3.Location = New PointF(5.133!, 0.872!) : Me.circle職務上の理由_3.Size = New SizeF(0.080!, 0.080!) : Me.circle職務上の理由_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle職務上の理由_3.Visible = False : Me.circle職務上の理由_3.Tag = 3
+        Me.Label68.Location = New PointF(5.223!, 0.860!) : Me.Label68.Size = New SizeF(0.411!, 0.111!) : Me.Label68.Text = "3 通勤災害"
+        Me.Label69.Location = New PointF(5.694!, 0.771!) : Me.Label69.Size = New SizeF(0.600!, 0.089!) : Me.Label69.Text = "特記" : Me.Label69.Style = "font-size: 4pt"
+        Me.txt特記.Location = New PointF(5.694!, 0.860!) : Me.txt特記.Size = New SizeF(0.600!, 0.111!)
+        Me.Label70.Location = New PointF(0.000!, 1.436!) : Me.Label70.Size = New SizeF(1.700!, 0.089!) : Me.Label70.Text = "心身の状態" : Me.Label70.Style = "font-size: 4pt"
+        Me.txt心身の状態.Location = New PointF(0.000!, 1.524!) : Me.txt心身の状態.Size = New SizeF(1.700!, 0.556!)
+        Me.Label71.Location = New PointF(1.760!, 1.436!) : Me.Label71.Size = New SizeF(2.000!, 0.089!) : Me.Label71.Text = "主たる傷病名" : Me.Label71.Style = "font-size: 4pt"
+        Me.txt主たる傷病名.Location = New PointF(1.760!, 1.524!) : Me.txt主たる傷病名.Size = New SizeF(2.000!, 0.556!)
+        Me.Label72.Location = New PointF(3.820!, 1.436!) : Me.Label72.Size = New SizeF(1.101!, 0.089!) : Me.Label72.Text = "基準告示第２の１に規定する疾病等の有無" : Me.Label72.Style = "font-size: 4pt"
+        Me.circle疾病の有無_1.Location = New PointF(3.820!, 1.536!) : Me.circle疾病の有無_1.Size = New SizeF(0.080!, 0.080!) : Me.circle疾病の有無_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle疾病の有無_1.Visible = False
+        Me.Label73.Location = New PointF(3.910!, 1.524!) : Me.Label73.Size = New SizeF(0.314!, 0.111!) : Me.Label73.Text = "1 別表7"
+        Me.circle疾病の有無_2.Location = New PointF(4.224!, 1.536!) : Me.circle疾病の有無_2.Size = New SizeF(0.080!, 0.080!) : Me.circle疾病の有無_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle疾病の有無_2.Visible = False
+        Me.Label74.Location = New PointF(4.314!, 1.524!) : Me.Label74.Size = New SizeF(0.314!, 0.111!) : Me.Label74.Text = "2 別表8"
+        Me.circle疾病の有無_3.Location = New PointF(4.628!, 1.536!) : Me.circle疾病の有無_3.Size = New SizeF(0.080!, 0.080!) : Me.circle疾病の有無_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle疾病の有無_3.Visible = False
+        Me.Label75.Location = New PointF(4.718!, 1.524!) : Me.Label75.Size = New SizeF(0.203!, 0.111!) : Me.Label75.Text = "3 無"
+        Me.Label76.Location = New PointF(4.981!, 1.436!) : Me.Label76.Size = New SizeF(1.500!, 0.089!) : Me.Label76.Text = "該当する疾病等" : Me.Label76.Style = "font-size: 4pt"
+        Me.txt該当する疾病等.Location = New PointF(4.981!, 1.524!) : Me.txt該当する疾病等.Size = New SizeF(1.500!, 0.333!)
+        Me.Label77.Location = New PointF(0.000!, 2.100!) : Me.Label77.Size = New SizeF(3.300!, 0.089!) : Me.Label77.Text = "指示期間" : Me.Label77.Style = "font-size: 4pt"
+        Me.txt指示期間.Location = New PointF(0.000!, 2.189!) : Me.txt指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label78.Location = New PointF(3.360!, 2.100!) : Me.Label78.Size = New SizeF(3.300!, 0.089!) : Me.Label78.Text = "特別指示期間" : Me.Label78.Style = "font-size: 4pt"
+        Me.txt特別指示期間.Location = New PointF(3.360!, 2.189!) : Me.txt特別指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label79.Location = New PointF(0.000!, 2.320!) : Me.Label79.Size = New SizeF(3.300!, 0.089!) : Me.Label79.Text = "精神指示期間" : Me.Label79.Style = "font-size: 4pt"
+        Me.txt精神指示期間.Location = New PointF(0.000!, 2.409!) : Me.txt精神指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label80.Location = New PointF(3.360!, 2.320!) : Me.Label80.Size = New SizeF(3.300!, 0.089!) : Me.Label80.Text = "精神特別指示期間" : Me.Label80.Style = "font-size: 4pt"
+        Me.txt精神特別指示期間.Location = New PointF(3.360!, 2.409!) : Me.txt精神特別指示期間.Size = New SizeF(3.300!, 0.111!)
+        Me.Label81.Location = New PointF(0.000!, 2.540!) : Me.Label81.Size = New SizeF(0.950!, 0.089!) : Me.Label81.Text = "訪問開始年月日" : Me.Label81.Style = "font-size: 4pt"
+        Me.txt訪問開始年月日.Location = New PointF(0.000!, 2.629!) : Me.txt訪問開始年月日.Size = New SizeF(0.950!, 0.111!)
+        Me.Label83.Location = New PointF(1.010!, 2.540!) : Me.Label83.Size = New SizeF(1.500!, 0.089!) : Me.Label83.Text = "訪問終了年月日・時刻" : Me.Label83.Style = "font-size: 4pt"
+        Me.txt訪問終了年月日時刻.Location = New PointF(1.010!, 2.629!) : Me.txt訪問終了年月日時刻.Size = New SizeF(1.500!, 0.111!)
+        Me.Label84.Location = New PointF(2.570!, 2.540!) : Me.Label84.Size = New SizeF(3.039!, 0.089!) : Me.Label84.Text = "訪問終了の状況" : Me.Label84.Style = "font-size: 4pt"
+        Me.circle訪問終了の状況_1.Location = New PointF(2.570!, 2.641!) : Me.circle訪問終了の状況_1.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_1.Visible = False : Me.circle訪問終了の状況_1.Tag = 1
+        Me.Label85.Location = New PointF(2.660!, 2.629!) : Me.Label85.Size = New SizeF(0.272!, 0.111!) : Me.Label85.Text = "1 軽快"
+        Me.circle訪問終了の状況_2.Location = New PointF(2.932!, 2.641!) : Me.circle訪問終了の状況_2.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_2.Visible = False : Me.circle訪問終了の状況_2.Tag = 2
+        Me.Label86.Location = New PointF(3.022!, 2.629!) : Me.Label86.Size = New SizeF(0.272!, 0.111!) : Me.Label86.Text = "2 施設"
+        Me.circle訪問終了の状況_3.Location = New PointF(3.294!, 2.641!) : Me.circle訪問終了の状況_3.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_3.Visible = False : Me.circle訪問終了の状況_3.Tag = 3
+        Me.Label87.Location = New PointF(3.384!, 2.629!) : Me.Label87.Size = New SizeF(0.411!, 0.111!) : Me.Label87.Text = "3 医療機関"
+        Me.circle訪問終了の状況_4.Location = New PointF(3.796!, 2.641!) : Me.circle訪問終了の状況_4.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_4.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_4.Visible = False : Me.circle訪問終了の状況_4.Tag = 4
+        Me.Label88.Location = New PointF(3.886!, 2.629!) : Me.Label88.Size = New SizeF(0.272!, 0.111!) : Me.Label88.Text = "4 死亡"
+        Me.circle訪問終了の状況_5.Location = New PointF(4.158!, 2.641!) : Me.circle訪問終了の状況_5.Size = New SizeF(0.080!, 0.080!) : Me.circle訪問終了の状況_5.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle訪問終了の状況_5.Visible = False : Me.circle訪問終了の状況_5.Tag = 5
+        Me.Label89.Location = New PointF(4.248!, 2.629!) : Me.Label89.Size = New SizeF(0.342!, 0.111!) : Me.Label89.Text = "5 その他"
+        Me.txt訪問終了の状況_その他.Location = New PointF(4.609!, 2.629!) : Me.txt訪問終了の状況_その他.Size = New SizeF(1.000!, 0.111!)
+        Me.Label90.Location = New PointF(0.000!, 2.760!) : Me.Label90.Size = New SizeF(1.500!, 0.089!) : Me.Label90.Text = "死亡の年月日・時刻" : Me.Label90.Style = "font-size: 4pt"
+        Me.txt死亡の状況_年月日時刻.Location = New PointF(0.000!, 2.849!) : Me.txt死亡の状況_年月日時刻.Size = New SizeF(1.500!, 0.111!)
+        Me.Label91.Location = New PointF(1.560!, 2.760!) : Me.Label91.Size = New SizeF(2.770!, 0.089!) : Me.Label91.Text = "死亡の場所" : Me.Label91.Style = "font-size: 4pt"
+        Me.circle死亡の状況_1.Location = New PointF(1.560!, 2.861!) : Me.circle死亡の状況_1.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_1.Visible = False : Me.circle死亡の状況_1.Tag = 1
+        Me.Label92.Location = New PointF(1.650!, 2.849!) : Me.Label92.Size = New SizeF(0.272!, 0.111!) : Me.Label92.Text = "1 自宅"
+        Me.circle死亡の状況_2.Location = New PointF(1.922!, 2.861!) : Me.circle死亡の状況_2.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_2.Visible = False : Me.circle死亡の状況_2.Tag = 2
+        Me.Label93.Location = New PointF(2.012!, 2.849!) : Me.Label93.Size = New SizeF(0.272!, 0.111!) : Me.Label93.Text = "2 施設"
+        Me.circle死亡の状況_3.Location = New PointF(2.284!, 2.861!) : Me.circle死亡の状況_3.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_3.Visible = False : Me.circle死亡の状況_3.Tag = 3
+        Me.Label94.Location = New PointF(2.374!, 2.849!) : Me.Label94.Size = New SizeF(0.272!, 0.111!) : Me.Label94.Text = "3 病院"
+        Me.circle死亡の状況_4.Location = New PointF(2.647!, 2.861!) : Me.circle死亡の状況_4.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_4.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_4.Visible = False : Me.circle死亡の状況_4.Tag = 4
+        Me.Label95.Location = New PointF(2.737!, 2.849!) : Me.Label95.Size = New SizeF(0.342!, 0.111!) : Me.Label95.Text = "4 診療所"
+        Me.circle死亡の状況_5.Location = New PointF(3.078!, 2.861!) : Me.circle死亡の状況_5.Size = New SizeF(0.080!, 0.080!) : Me.circle死亡の状況_5.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle死亡の状況_5.Visible = False : Me.circle死亡の状況_5.Tag = 5
+        Me.Label96.Location = New PointF(3.168!, 2.849!) : Me.Label96.Size = New SizeF(0.342!, 0.111!) : Me.Label96.Text = "5 その他"
+        Me.txt死亡の状況_場所_その他.Location = New PointF(3.530!, 2.849!) : Me.txt死亡の状況_場所_その他.Size = New SizeF(0.800!, 0.111!)
+        Me.Label97.Location = New PointF(4.390!, 2.760!) : Me.Label97.Size = New SizeF(0.550!, 0.089!) : Me.Label97.Text = "実日数 保険" : Me.Label97.Style = "font-size: 4pt"
+        Me.txt実日数_保険.Location = New PointF(4.390!, 2.849!) : Me.txt実日数_保険.Size = New SizeF(0.550!, 0.111!)
+        Me.Label98.Location = New PointF(5.000!, 2.760!) : Me.Label98.Size = New SizeF(0.600!, 0.089!) : Me.Label98.Text = "実日数 公費①" : Me.Label98.Style = "font-size: 4pt"
+        Me.txt実日数_公費1.Location = New PointF(5.000!, 2.849!) : Me.txt実日数_公費1.Size = New SizeF(0.600!, 0.111!)
+        Me.Label99.Location = New PointF(5.660!, 2.760!) : Me.Label99.Size = New SizeF(0.600!, 0.089!) : Me.Label99.Text = "実日数 公費②" : Me.Label99.Style = "font-size: 4pt"
+        Me.txt実日数_公費2.Location = New PointF(5.660!, 2.849!) : Me.txt実日数_公費2.Size = New SizeF(0.600!, 0.111!)
+        Me.Label100.Location = New PointF(0.000!, 2.980!) : Me.Label100.Size = New SizeF(2.500!, 0.089!) : Me.Label100.Text = "主治医の属する医療機関の名称" : Me.Label100.Style = "font-size: 4pt"
+        Me.txt主治医の属する医療機関の名称.Location = New PointF(0.000!, 3.069!) : Me.txt主治医の属する医療機関の名称.Size = New SizeF(2.500!, 0.111!)
+        Me.Label101.Location = New PointF(2.560!, 2.980!) : Me.Label101.Size = New SizeF(1.600!, 0.089!) : Me.Label101.Text = "主治医の氏名" : Me.Label101.Style = "font-size: 4pt"
+        Me.txt主治医の氏名.Location = New PointF(2.560!, 3.069!) : Me.txt主治医の氏名.Size = New SizeF(1.600!, 0.111!)
+        Me.Label102.Location = New PointF(4.220!, 2.980!) : Me.Label102.Size = New SizeF(1.200!, 0.089!) : Me.Label102.Text = "主治医への直近報告年月日" : Me.Label102.Style = "font-size: 4pt"
+        Me.txt主治医への直近報告年月日.Location = New PointF(4.220!, 3.069!) : Me.txt主治医への直近報告年月日.Size = New SizeF(1.200!, 0.111!)
+        Me.Label103.Location = New PointF(0.000!, 3.200!) : Me.Label103.Size = New SizeF(3.500!, 0.089!) : Me.Label103.Text = "訪問看護基本療養費(Ⅰ)及び(Ⅱ)" : Me.Label103.Style = "font-size: 4pt"
+        Me.txt基本療養費ⅠおよびⅡ.Location = New PointF(0.000!, 3.289!) : Me.txt基本療養費ⅠおよびⅡ.Size = New SizeF(3.500!, 3.131!) : Me.txt基本療養費ⅠおよびⅡ.CanGrow = False : Me.txt基本療養費ⅠおよびⅡ.ShrinkToFit = True : Me.txt基本療養費ⅠおよびⅡ.Style = "font-size: 4pt"
+        Me.Label104.Location = New PointF(0.000!, 6.440!) : Me.Label104.Size = New SizeF(3.500!, 0.089!) : Me.Label104.Text = "訪問看護基本療養費(Ⅲ)" : Me.Label104.Style = "font-size: 4pt"
+        Me.txt基本療養費Ⅲ.Location = New PointF(0.000!, 6.529!) : Me.txt基本療養費Ⅲ.Size = New SizeF(3.500!, 0.198!) : Me.txt基本療養費Ⅲ.CanGrow = False : Me.txt基本療養費Ⅲ.ShrinkToFit = True : Me.txt基本療養費Ⅲ.Style = "font-size: 4pt"
+        Me.Label105.Location = New PointF(0.000!, 6.747!) : Me.Label105.Size = New SizeF(3.500!, 0.089!) : Me.Label105.Text = "訪問看護管理療養費" : Me.Label105.Style = "font-size: 4pt"
+        Me.txt管理療養費.Location = New PointF(0.000!, 6.836!) : Me.txt管理療養費.Size = New SizeF(3.500!, 1.087!) : Me.txt管理療養費.CanGrow = False : Me.txt管理療養費.ShrinkToFit = True : Me.txt管理療養費.Style = "font-size: 4pt"
+        Me.Label106.Location = New PointF(3.600!, 3.200!) : Me.Label106.Size = New SizeF(3.500!, 0.089!) : Me.Label106.Text = "精神科訪問看護基本療養費(Ⅰ)及び(Ⅲ)" : Me.Label106.Style = "font-size: 4pt"
+        Me.txt精神療養費Ⅰ及びⅢ.Location = New PointF(3.600!, 3.289!) : Me.txt精神療養費Ⅰ及びⅢ.Size = New SizeF(3.500!, 4.198!) : Me.txt精神療養費Ⅰ及びⅢ.CanGrow = False : Me.txt精神療養費Ⅰ及びⅢ.ShrinkToFit = True : Me.txt精神療養費Ⅰ及びⅢ.Style = "font-size: 4pt"
+        Me.Label107.Location = New PointF(3.600!, 7.507!) : Me.Label107.Size = New SizeF(3.500!, 0.089!) : Me.Label107.Text = "精神科訪問看護基本療養費(Ⅳ)" : Me.Label107.Style = "font-size: 4pt"
+        Me.txt精神療養費Ⅳ.Location = New PointF(3.600!, 7.596!) : Me.txt精神療養費Ⅳ.Size = New SizeF(3.500!, 0.198!) : Me.txt精神療養費Ⅳ.CanGrow = False : Me.txt精神療養費Ⅳ.ShrinkToFit = True : Me.txt精神療養費Ⅳ.Style = "font-size: 4pt"
+        Me.Label108.Location = New PointF(0.000!, 7.942!) : Me.Label108.Size = New SizeF(2.900!, 0.089!) : Me.Label108.Text = "訪問看護情報提供療養費" : Me.Label108.Style = "font-size: 4pt"
+        Me.txt情報提供療養費.Location = New PointF(0.000!, 8.031!) : Me.txt情報提供療養費.Size = New SizeF(2.900!, 0.111!) : Me.txt情報提供療養費.CanGrow = False : Me.txt情報提供療養費.ShrinkToFit = True : Me.txt情報提供療養費.Style = "font-size: 5pt"
+        Me.Label109.Location = New PointF(2.960!, 7.942!) : Me.Label109.Size = New SizeF(2.900!, 0.089!) : Me.Label109.Text = "訪問看護ターミナルケア療養費" : Me.Label109.Style = "font-size: 4pt"
+        Me.txtターミナルケア療養費.Location = New PointF(2.960!, 8.031!) : Me.txtターミナルケア療養費.Size = New SizeF(2.900!, 0.111!) : Me.txtターミナルケア療養費.CanGrow = False : Me.txtターミナルケア療養費.ShrinkToFit = True : Me.txtターミナルケア療養費.Style = "font-size: 5pt"
+        Me.Label110.Location = New PointF(0.000!, 8.162!) : Me.Label110.Size = New SizeF(1.114!, 0.089!) : Me.Label110.Text = "情報提供先" : Me.Label110.Style = "font-size: 4pt"
+        Me.circle情報提供_市区町村.Location = New PointF(0.000!, 8.263!) : Me.circle情報提供_市区町村.Size = New SizeF(0.080!, 0.080!) : Me.circle情報提供_市区町村.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle情報提供_市区町村.Visible = False : Me.circle情報提供_市区町村.Tag = 1
+        Me.Label111.Location = New PointF(0.090!, 8.251!) : Me.Label111.Size = New SizeF(0.328!, 0.111!) : Me.Label111.Text = "市区町村"
+        Me.circle情報提供_学校.Location = New PointF(0.418!, 8.263!) : Me.circle情報提供_学校.Size = New SizeF(0.080!, 0.080!) : Me.circle情報提供_学校.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle情報提供_学校.Visible = False : Me.circle情報提供_学校.Tag = 1
+        Me.Label112.Location = New PointF(0.508!, 8.251!) : Me.Label112.Size = New SizeF(0.189!, 0.111!) : Me.Label112.Text = "学校"
+        Me.circle情報提供_医療機関.Location = New PointF(0.697!, 8.263!) : Me.circle情報提供_医療機関.Size = New SizeF(0.080!, 0.080!) : Me.circle情報提供_医療機関.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle情報提供_医療機関.Visible = False : Me.circle情報提供_医療機関.Tag = 1
+        Me.Label113.Location = New PointF(0.787!, 8.251!) : Me.Label113.Size = New SizeF(0.328!, 0.111!) : Me.Label113.Text = "医療機関"
+        Me.Label114.Location = New PointF(1.174!, 8.162!) : Me.Label114.Size = New SizeF(1.600!, 0.089!) : Me.Label114.Text = "情報提供先の市区町村等の名称" : Me.Label114.Style = "font-size: 4pt"
+        Me.txt情報提供先の市区町村等の名称.Location = New PointF(1.174!, 8.251!) : Me.txt情報提供先の市区町村等の名称.Size = New SizeF(1.600!, 0.111!)
+        Me.Label116.Location = New PointF(2.834!, 8.162!) : Me.Label116.Size = New SizeF(1.600!, 0.089!) : Me.Label116.Text = "情報提供先の学校の名称" : Me.Label116.Style = "font-size: 4pt"
+        Me.txt情報提供先の学校の名称.Location = New PointF(2.834!, 8.251!) : Me.txt情報提供先の学校の名称.Size = New SizeF(1.600!, 0.111!)
+        Me.Label117.Location = New PointF(4.494!, 8.162!) : Me.Label117.Size = New SizeF(1.600!, 0.089!) : Me.Label117.Text = "情報提供先の医療機関等の名称" : Me.Label117.Style = "font-size: 4pt"
+        Me.txt情報提供先の医療機関等の名称.Location = New PointF(4.494!, 8.251!) : Me.txt情報提供先の医療機関等の名称.Size = New SizeF(1.600!, 0.111!)
+        Me.Label118.Location = New PointF(0.000!, 8.382!) : Me.Label118.Size = New SizeF(2.800!, 0.089!) : Me.Label118.Text = "訪問日" : Me.Label118.Style = "font-size: 4pt"
+        Me.SubReport1.Location = New PointF(0.000!, 8.471!) : Me.SubReport1.Size = New SizeF(2.800!, 0.950!)
+        Me.Label119.Location = New PointF(2.860!, 8.382!) : Me.Label119.Size = New SizeF(2.400!, 0.089!) : Me.Label119.Text = "特記事項" : Me.Label119.Style = "font-size: 4pt"
+        Me.txt特記事項.Location = New PointF(2.860!, 8.471!) : Me.txt特記事項.Size = New SizeF(2.400!, 1.556!) : Me.txt特記事項.CanGrow = False
+        Me.Label120.Location = New PointF(5.320!, 8.382!) : Me.Label120.Size = New SizeF(0.800!, 0.089!) : Me.Label120.Text = "請求 保険" : Me.Label120.Style = "font-size: 4pt"
+        Me.txt合計_請求_保険.Location = New PointF(5.320!, 8.471!) : Me.txt合計_請求_保険.Size = New SizeF(0.800!, 0.111!)
+        Me.Label121.Location = New PointF(6.180!, 8.382!) : Me.Label121.Size = New SizeF(0.800!, 0.089!) : Me.Label121.Text = "負担金額 保険" : Me.Label121.Style = "font-size: 4pt"
+        Me.txt負担金額_保険.Location = New PointF(6.180!, 8.471!) : Me.txt負担金額_保険.Size = New SizeF(0.800!, 0.222!)
+        Me.Label20.Location = New PointF(5.320!, 8.713!) : Me.Label20.Size = New SizeF(0.800!, 0.089!) : Me.Label20.Text = "請求 公費①" : Me.Label20.Style = "font-size: 4pt"
+        Me.txt合計_請求_公費1.Location = New PointF(5.320!, 8.802!) : Me.txt合計_請求_公費1.Size = New SizeF(0.800!, 0.111!)
+        Me.Label21.Location = New PointF(6.180!, 8.713!) : Me.Label21.Size = New SizeF(0.800!, 0.089!) : Me.Label21.Text = "負担金額 公費①" : Me.Label21.Style = "font-size: 4pt"
+        Me.txt負担金額_公費1.Location = New PointF(6.180!, 8.802!) : Me.txt負担金額_公費1.Size = New SizeF(0.800!, 0.111!)
+        Me.Label22.Location = New PointF(5.320!, 8.933!) : Me.Label22.Size = New SizeF(0.800!, 0.089!) : Me.Label22.Text = "請求 公費②" : Me.Label22.Style = "font-size: 4pt"
+        Me.txt合計_請求_公費2.Location = New PointF(5.320!, 9.022!) : Me.txt合計_請求_公費2.Size = New SizeF(0.800!, 0.111!)
+        Me.Label115.Location = New PointF(6.180!, 8.933!) : Me.Label115.Size = New SizeF(0.800!, 0.089!) : Me.Label115.Text = "負担金額 公費②" : Me.Label115.Style = "font-size: 4pt"
+        Me.txt負担金額_公費2.Location = New PointF(6.180!, 9.022!) : Me.txt負担金額_公費2.Size = New SizeF(0.800!, 0.111!)
+        Me.Label1.Location = New PointF(5.320!, 9.153!) : Me.Label1.Size = New SizeF(0.789!, 0.089!) : Me.Label1.Text = "減額" : Me.Label1.Style = "font-size: 4pt"
+        Me.circle負担金額_減額_単位_割.Location = New PointF(5.320!, 9.254!) : Me.circle負担金額_減額_単位_割.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_単位_割.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_単位_割.Visible = False
+        Me.Label2.Location = New PointF(5.410!, 9.242!) : Me.Label2.Size = New SizeF(0.119!, 0.111!) : Me.Label2.Text = "割"
+        Me.circle負担金額_減額_単位_円.Location = New PointF(5.529!, 9.254!) : Me.circle負担金額_減額_単位_円.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_単位_円.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_単位_円.Visible = False
+        Me.Label3.Location = New PointF(5.619!, 9.242!) : Me.Label3.Size = New SizeF(0.119!, 0.111!) : Me.Label3.Text = "円"
+        Me.txt負担金額_減額_値.Location = New PointF(5.759!, 9.242!) : Me.txt負担金額_減額_値.Size = New SizeF(0.350!, 0.111!)
+        Me.Label7.Location = New PointF(5.320!, 9.373!) : Me.Label7.Size = New SizeF(0.697!, 0.089!) : Me.Label7.Text = "減額の状態" : Me.Label7.Style = "font-size: 4pt"
+        Me.circle負担金額_減額_状態_免除.Location = New PointF(5.320!, 9.474!) : Me.circle負担金額_減額_状態_免除.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_状態_免除.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_状態_免除.Visible = False
+        Me.Label8.Location = New PointF(5.410!, 9.462!) : Me.Label8.Size = New SizeF(0.189!, 0.111!) : Me.Label8.Text = "免除"
+        Me.circle負担金額_減額_状態_支払猶予.Location = New PointF(5.599!, 9.474!) : Me.circle負担金額_減額_状態_支払猶予.Size = New SizeF(0.080!, 0.080!) : Me.circle負担金額_減額_状態_支払猶予.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse : Me.circle負担金額_減額_状態_支払猶予.Visible = False
+        Me.Label14.Location = New PointF(5.689!, 9.462!) : Me.Label14.Size = New SizeF(0.328!, 0.111!) : Me.Label14.Text = "支払猶予"
+        Me.Label15.Location = New PointF(5.320!, 9.593!) : Me.Label15.Size = New SizeF(1.600!, 0.089!) : Me.Label15.Text = "備考" : Me.Label15.Style = "font-size: 4pt"
+        Me.txt備考.Location = New PointF(5.320!, 9.682!) : Me.txt備考.Size = New SizeF(1.600!, 0.333!)
+        Me.Line33.Visible = False : Me.Line34.Visible = False : Me.Line35.Visible = False : Me.Line36.Visible = False : Me.Line37.Visible = False : Me.Line38.Visible = False : Me.Line14.Visible = False : Me.Line16.Visible = False
+        Me.Line39.Visible = False : Me.Line40.Visible = False : Me.Line41.Visible = False : Me.Line42.Visible = False : Me.Line43.Visible = False : Me.Line44.Visible = False : Me.Line45.Visible = False : Me.Line46.Visible = False
+        Me.Line47.Visible = False : Me.Line48.Visible = False : Me.Line49.Visible = False : Me.Line50.Visible = False : Me.Line51.Visible = False : Me.Line53.Visible = False : Me.Line54.Visible = False : Me.Line55.Visible = False
+        Me.Line56.Visible = False : Me.Line52.Visible = False : Me.Line57.Visible = False : Me.Line58.Visible = False : Me.Line59.Visible = False : Me.Line60.Visible = False : Me.Line61.Visible = False : Me.Line62.Visible = False
+        Me.Line63.Visible = False : Me.Line64.Visible = False : Me.Line66.Visible = False : Me.Line68.Visible = False : Me.Line69.Visible = False : Me.Line70.Visible = False : Me.Line71.Visible = False : Me.Line72.Visible = False
+        Me.Line73.Visible = False : Me.LineUnder.Visible = False : Me.Line74.Visible = False : Me.Line76.Visible = False : Me.Line77.Visible = False : Me.Line78.Visible = False : Me.Line79.Visible = False : Me.Line80.Visible = False
+        Me.Line82.Visible = False : Me.Line83.Visible = False : Me.Line84.Visible = False : Me.Line85.Visible = False : Me.Line86.Visible = False : Me.Line87.Visible = False : Me.Line88.Visible = False : Me.Line89.Visible = False
+        Me.Line90.Visible = False : Me.Line91.Visible = False : Me.Line92.Visible = False : Me.Line94.Visible = False : Me.Line95.Visible = False : Me.Line93.Visible = False : Me.Line96.Visible = False : Me.Line97.Visible = False
+        Me.Line98.Visible = False : Me.Line99.Visible = False : Me.Line100.Visible = False : Me.Line101.Visible = False : Me.Line102.Visible = False : Me.Line103.Visible = False : Me.Line104.Visible = False : Me.Line81.Visible = False
+        Me.Line67.Visible = False : Me.Line75.Visible = False : Me.Line105.Visible = False : Me.Line106.Visible = False : Me.Line3.Visible = False : Me.Line4.Visible = False : Me.Label23.Visible = False : Me.Label24.Visible = False
+        Me.Label25.Visible = False : Me.Label6.Visible = False : Me.Label9.Visible = False : Me.Label10.Visible = False : Me.Label11.Visible = False : Me.Label13.Visible = False : Me.Label18.Visible = False : Me.Label19.Visible = False
+        Me.Label26.Visible = False : Me.Label27.Visible = False : Me.Label28.Visible = False : Me.Label29.Visible = False : Me.Label30.Visible = False : Me.Label32.Visible = False : Me.Label33.Visible = False : Me.TextBox19.Visible = False
+        Me.Label34.Visible = False : Me.Label35.Visible = False : Me.Label37.Visible = False : Me.Label38.Visible = False : Me.Label39.Visible = False : Me.Label40.Visible = False : Me.Shape31.Visible = False : Me.Label16.Visible = False
+        Me.TextBox27.Visible = False : Me.Label41.Visible = False : Me.Line1.Visible = False : Me.Line2.Visible = False : Me.Line5.Visible = False : Me.Line6.Visible = False : Me.Line7.Visible = False : Me.Line8.Visible = False
+        Me.Line9.Visible = False : Me.Line10.Visible = False : Me.Line11.Visible = False : Me.Line12.Visible = False : Me.Line13.Visible = False : Me.Line15.Visible = False : Me.Line17.Visible = False : Me.Line18.Visible = False
+        Me.Line19.Visible = False : Me.Line20.Visible = False : Me.Line21.Visible = False : Me.Line22.Visible = False : Me.Line23.Visible = False : Me.Line24.Visible = False : Me.Line25.Visible = False : Me.Shape1.Visible = False
+        Me.Line26.Visible = False : Me.Line28.Visible = False : Me.Line29.Visible = False : Me.Line27.Visible = False : Me.Line30.Visible = False : Me.Line31.Visible = False : Me.Line32.Visible = False : Me.Line107.Visible = False
+        Me.Detail.Height = 10.05!
+        Me.PrintWidth = 7.1!
+        Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Portrait
+        Me.PageSettings.PaperKind = System.Drawing.Printing.PaperKind.A4 : Me.PageSettings.PaperWidth = 8.267716! : Me.PageSettings.PaperHeight = 11.69291!
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: ＭＳ ゴシック; font-size: 5pt", "Normal"))
         Me.Sections.Add(Me.Detail)
     End Sub
 
