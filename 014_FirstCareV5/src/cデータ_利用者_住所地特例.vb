@@ -23,6 +23,7 @@ Public Class cデータ_利用者_住所地特例 : Inherits cデータ_基本
   End Sub
   Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
     MyBase.New(itemList, tblName)
+    ModifyList("FK_利用者") ' untagged: the screen sets it (InvokeScreen2Data)
   End Sub
 
 End Class

@@ -108,6 +108,9 @@ Public Class cデータ_利用者情報_認定調査票
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ' Untagged: the screen sets them (Click_新規ボタン, InvokeScreen2Data).
+        ModifyList("FK_利用者")
+        ModifyList("作成番号")
     End Sub
 
     Public Overrides Function GetDataClassType() As Type

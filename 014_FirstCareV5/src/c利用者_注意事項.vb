@@ -183,10 +183,14 @@ Public Class c利用者_注意事項
         myData = New cデータ_利用者_注意事項
 
         For n As Integer = 0 To 表示行数 - 1
-            Dim gyo As My介護支援経過_行 = New My介護支援経過_行(True)
+            Dim gyo As My介護支援経過_行 = New My介護支援経過_行(False)
             行Init(gyo, n)
             gyo.cmb分類.Tag = "分類"
-            gyo.cmb場所.Tag = "場所"
+            gyo.cmb場所.Tag = "区分"
+            ' A 注意事項 record holds 年月日, 分類, 区分 (the second combo), 報告者 and 内容 only.
+            For Each c As Control In New Control() {gyo.時刻, gyo.強調印字オプション, gyo.印刷オプション, gyo.chk写真, gyo.chk情報公開, gyo.MyImage1}
+                c.Visible = False
+            Next
 
         Next
 
@@ -301,7 +305,7 @@ Public Class c利用者_注意事項
         End If
 
         gyoctl2.cmb分類.ComboBox1.Text = fc.s文字関係.DecodeChar(行データ検索後リスト(n).分類, True)
-        gyoctl2.cmb場所.ComboBox1.Text = fc.s文字関係.DecodeChar(行データ検索後リスト(n).場所, True)
+        gyoctl2.cmb場所.ComboBox1.Text = fc.s文字関係.DecodeChar(行データ検索後リスト(n).区分, True)
 
         gyoctl2.chk写真.Checked = (行データ検索後リスト(n).写真あり = "1")
 
@@ -385,7 +389,7 @@ Public Class c利用者_注意事項
             End If
 
             .分類 = GyoCtl2.cmb分類.ComboBox1.Text
-            .場所 = GyoCtl2.cmb場所.ComboBox1.Text
+            .区分 = GyoCtl2.cmb場所.ComboBox1.Text
 
             .写真バイナリデータ = GyoCtl2.MyImage1._Screen2Data
             If GyoCtl2.chk写真.Checked Then
@@ -432,7 +436,7 @@ Public Class c利用者_注意事項
                 Dim se = DirectCast(c, My介護支援経過_行)
                 'MySentakuComboのリスト追加
                 MySentakuCombo.saveToDBヒストリー項目("経過記録_分類", se.cmb分類.ComboBox1.Text)
-                MySentakuCombo.saveToDBヒストリー項目("経過記録_場所", se.cmb場所.ComboBox1.Text)
+                MySentakuCombo.saveToDBヒストリー項目("注意事項_区分", se.cmb場所.ComboBox1.Text)
 
             Next
             '施設_選択コンボをデータベースから取り直し
