@@ -1,7 +1,8 @@
 ''' <summary>
 ''' A combo or list item: the text shown (ToString) and the key behind it (内部キー). The text is the
 ''' first column of 表示テキスト情報; an item with columns is built as (text1, text2, width1, text3,
-''' width2, ..., key): each further text is drawn at the given offset.
+''' width2, ..., key): each further text is drawn at the given offset. An item made without a key (the text
+''' alone, or nothing) has none (Nothing).
 ''' </summary>
 Public Class cComboData
     ''' <summary>One drawn column of an item (a value: callers fill a local one and add it).</summary>
@@ -24,15 +25,12 @@ Public Class cComboData
     Public 表示テキスト情報 As List(Of ComboTextItem)
 
     Public Sub New()
-        Me.New("", "")
+        Me.New("")
     End Sub
     Public Sub New(ByVal text As String, ByVal ParamArray rest() As Object)
         表示テキスト = If(text, "")
         表示テキスト情報 = New List(Of ComboTextItem) From {New ComboTextItem With {.表示テキスト = 表示テキスト, .表示色 = Color.Black}}
-        If rest Is Nothing OrElse rest.Length = 0 Then
-            内部キー = 表示テキスト
-            Exit Sub
-        End If
+        If rest Is Nothing OrElse rest.Length = 0 Then Exit Sub
         キー値 = rest(rest.Length - 1)
         内部キー = If(キー値 Is Nothing, "", キー値.ToString())
         If rest.Length >= 3 Then

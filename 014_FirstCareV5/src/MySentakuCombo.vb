@@ -33,6 +33,18 @@ Public Class MySentakuCombo
         Dim list As List(Of cデータ_記録設定_選択項目) = cデータ_基本.MakeリストOf基本データ(Of cデータ_記録設定_選択項目)("M_記録設定_選択項目",
             " [項目名] = '経過記録_分類' AND EXISTS(SELECT * FROM M_記録設定_経過記録 AS B WHERE B.[選択項目] = [M_記録設定_選択項目].[選択項目] AND B.[項目名] = '経過記録_内容' AND B.[レコード削除情報] IS NULL) ",
             " 登録seq番号 DESC ")
+        Fill(list)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the choices kept under _Myヒストリ項目名 in M_記録設定_選択項目 (those 初期値情報 shows), newest
+    ''' first: the text is the choice, the key its 選択項目 number.
+    ''' </summary>
+    Public Overloads Sub _Myデータ読込み()
+        Fill(cデータ_基本.MakeリストOf基本データ(Of cデータ_記録設定_選択項目)("M_記録設定_選択項目", "", " 登録seq番号 DESC ").FindAll(Function(d) d.項目名 = _Myヒストリ項目名))
+    End Sub
+
+    Private Sub Fill(ByVal list As List(Of cデータ_記録設定_選択項目))
         With ComboBox1
             .BeginUpdate()
             .Items.Clear()

@@ -423,6 +423,8 @@ Public Class c登録_職員グループ画面
     Public Overrides Function bc保存時に二重登録の可否確認() As Boolean
 
         Dim screenData As cデータ_職員グループ = mData
+        ' A group saved under the name it was loaded under finds only its own rows.
+        If screenData.グループ名 = screenData.Oldグループ名 Then Return True
 
         Dim adoObj As FCLib.cAdo = FCLib.fc.AdoObj_Seq
         For Each oAdo As FCLib.cAdo In New FCLib.SelectAll(DB_TBL_NAME _
