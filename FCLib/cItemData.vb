@@ -1,7 +1,8 @@
 ''' <summary>
 ''' One bound item of a data class: the screen control (and its kind), the DB column named in the
 ''' control's Tag as "項目名,タイプ,長さ,値" and the data class's field it maps to. The fourth part is a
-''' radio button's value, or 反 for a check box whose value is stored inverted.
+''' radio button's value (a radio button with none stands for its Text), or 反 for a check box whose value is
+''' stored inverted.
 ''' </summary>
 Public Class cItemData
     Public 画面_コントロール As Control
@@ -83,7 +84,7 @@ Public Class cItemData
         If ctl Is Nothing OrElse item.FI_項目 Is Nothing Then Exit Sub
         Dim v As Object = item.GetValue(data)
         If TypeOf ctl Is RadioButton Then
-            DirectCast(ctl, RadioButton).Checked = (Convert.ToString(v) = item.ラジオボタン値 OrElse (TypeOf v Is Boolean AndAlso item.ラジオボタン値 = "" AndAlso CBool(v)))
+            DirectCast(ctl, RadioButton).Checked = (Convert.ToString(v) = If(item.ラジオボタン値 = "", ctl.Text, item.ラジオボタン値) OrElse (TypeOf v Is Boolean AndAlso item.ラジオボタン値 = "" AndAlso CBool(v)))
         ElseIf TypeOf ctl Is CheckBox Then
             DirectCast(ctl, CheckBox).Checked = (If(TypeOf v Is Boolean, CBool(v), Convert.ToString(v) = "1" OrElse LCase(Convert.ToString(v)) = "true") Xor item.Is値反転)
         ElseIf TypeOf ctl Is DateTimePicker Then
@@ -122,7 +123,7 @@ Public Class cItemData
         Dim v As Object
         If TypeOf ctl Is RadioButton Then
             If Not DirectCast(ctl, RadioButton).Checked Then Exit Sub
-            v = If(t Is GetType(Boolean), CObj(True), item.ラジオボタン値)
+            v = If(t Is GetType(Boolean), CObj(True), If(item.ラジオボタン値 = "", ctl.Text, item.ラジオボタン値))
         ElseIf TypeOf ctl Is CheckBox Then
             v = DirectCast(ctl, CheckBox).Checked Xor item.Is値反転
         ElseIf TypeOf ctl Is DateTimePicker Then

@@ -102,8 +102,8 @@ Public Class cデータ_サービス計画_提供サービス計画書_福祉用
     Public 確認手段 As String
     Public 身体状況ADLの変化_有無 As String
     Public 身体状況ADLの変化_内容 As String
-    Public 意欲意向等の変化_有無 As String
-    Public 意欲意向等の変化_内容 As String
+    Public 意欲_中黒_意向等の変化_有無 As String  ' column 意欲・意向等の変化_有無, as the screen's Tag names it
+    Public 意欲_中黒_意向等の変化_内容 As String
     Public 介護環境1の変化_有無 As String
     Public 介護環境1の変化_内容 As String
     Public 介護環境2の変化_有無 As String
@@ -154,6 +154,18 @@ Public Class cデータ_サービス計画_提供サービス計画書_福祉用
         Set(ByVal value As cデータ_サービス計画_提供サービス計画書_福祉用具_提案福祉用具リスト)
             m提案福祉用具リスト = value
         End Set
+    End Property
+
+    ''' <summary>意欲・意向等の変化 under the name the screen's code and the prints read.</summary>
+    Public ReadOnly Property 意欲意向等の変化_有無() As String
+        Get
+            Return 意欲_中黒_意向等の変化_有無
+        End Get
+    End Property
+    Public ReadOnly Property 意欲意向等の変化_内容() As String
+        Get
+            Return 意欲_中黒_意向等の変化_内容
+        End Get
     End Property
 
     ''' <summary>
