@@ -146,7 +146,9 @@ Public Class cItemData
         ElseIf t Is GetType(Integer) Then
             item.SetValue(data, If(IsNumeric(v), CInt(v), Integer.MinValue))
         ElseIf t Is GetType(DateTime) Then
-            item.SetValue(data, If(IsDate(v), CDate(v), Date.MinValue))
+            ' A time typed alone (a time box's "10:30") stands on the base date of times, not in year 1.
+            Dim d As Date = If(IsDate(v), CDate(v), Date.MinValue)
+            item.SetValue(data, If(TypeOf v Is String AndAlso IsDate(v) AndAlso d.Date = Date.MinValue.Date, mAdo.時刻の基準日 + d.TimeOfDay, d))
         End If
     End Sub
 

@@ -283,6 +283,31 @@ Partial Public MustInherit Class c画面_基本
     Public Overridable Sub Event_値変更(ByVal sender As Object, ByVal e As EventArgs)
         If IsData2Screen処理中 Then Exit Sub
         IsUpdate = True
+        写しへ表示(sender)
+    End Sub
+
+    ''' <summary>
+    ''' A column that several controls show (a field's copies on other panels) takes the value of the one
+    ''' the user changes: it is shown on the copies too, so the save, reading each in turn, keeps it.
+    ''' </summary>
+    Private Sub 写しへ表示(ByVal sender As Object)
+        Dim data As cデータ_基本 = Getデータ_基本()
+        Dim ctl As Control = TryCast(sender, Control)
+        If data Is Nothing OrElse ctl Is Nothing OrElse TypeOf ctl Is RadioButton Then Exit Sub
+        Dim src As cItemData = If(data.ItemList.Find(Function(x) x.FI_項目 IsNot Nothing AndAlso x.画面_コントロール Is ctl),
+                                  data.ItemList.Find(Function(x) x.FI_項目 IsNot Nothing AndAlso x.画面_コントロール IsNot Nothing AndAlso x.画面_コントロール.Contains(ctl)))
+        If src Is Nothing Then Exit Sub
+        Dim copies As List(Of cItemData) = data.ItemList.FindAll(Function(x) x IsNot src AndAlso x.FI_項目 Is src.FI_項目 AndAlso x.画面_コントロール IsNot Nothing AndAlso Not TypeOf x.画面_コントロール Is RadioButton)
+        If copies.Count = 0 Then Exit Sub
+        Dim old As Object = src.GetValue(data)
+        IsData2Screen処理中 = True
+        Try
+            cItemData.ReadVal(src, data)
+            For Each c As cItemData In copies : cItemData.DispVal(c, data) : Next
+        Finally
+            src.SetValue(data, old)
+            IsData2Screen処理中 = False
+        End Try
     End Sub
 #End Region
 

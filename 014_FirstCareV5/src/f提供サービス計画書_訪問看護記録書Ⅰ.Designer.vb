@@ -637,7 +637,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.txt紹介先_その他.Location = New System.Drawing.Point(10, 20)
         Me.txt紹介先_その他.Name = "txt紹介先_その他"
         Me.txt紹介先_その他.Size = New System.Drawing.Size(260, 24)
-        Me.txt紹介先_その他.Tag = "紹介先_その他,bit"
+        Me.txt紹介先_その他.Tag = "紹介先_その他_テキスト,varchar"
         '
         'txt在宅サービス_主介護者
         '

@@ -35,10 +35,12 @@ Partial Class f計画書_計画書1
         Me.Chk初回 = New System.Windows.Forms.CheckBox()
         Me.chk紹介 = New System.Windows.Forms.CheckBox()
         Me.chk継続 = New System.Windows.Forms.CheckBox()
+        Me.Panel区分認定状況 = New System.Windows.Forms.Panel()
         Me.op認定済 = New System.Windows.Forms.RadioButton()
         Me.Op申請中 = New System.Windows.Forms.RadioButton()
         Me.Label氏名 = New System.Windows.Forms.Label()
         Me.txt利用者氏名 = New System.Windows.Forms.TextBox()
+        Me.Panel性別 = New System.Windows.Forms.Panel()
         Me.rb男性 = New System.Windows.Forms.RadioButton()
         Me.rb女性 = New System.Windows.Forms.RadioButton()
         Me.Label生年月日 = New System.Windows.Forms.Label()
@@ -254,25 +256,33 @@ Partial Class f計画書_計画書1
         Me.chk継続.TabIndex = 6
         Me.Panelメイン.Controls.Add(Me.chk継続)
         '
+        'Panel区分認定状況 (a pair of radios of its own: one container checks one radio only)
+        '
+        Me.Panel区分認定状況.Location = New System.Drawing.Point(245, 33)
+        Me.Panel区分認定状況.Size = New System.Drawing.Size(155, 18)
+        Me.Panel区分認定状況.Name = "Panel区分認定状況"
+        Me.Panel区分認定状況.TabIndex = 7
+        Me.Panelメイン.Controls.Add(Me.Panel区分認定状況)
+        '
         'op認定済
         '
         Me.op認定済.Tag = "区分認定状況,varchar,10,認定済"
         Me.op認定済.Text = "認定済"
-        Me.op認定済.Location = New System.Drawing.Point(245, 33)
+        Me.op認定済.Location = New System.Drawing.Point(0, 0)
         Me.op認定済.Size = New System.Drawing.Size(75, 18)
         Me.op認定済.Name = "op認定済"
-        Me.op認定済.TabIndex = 7
-        Me.Panelメイン.Controls.Add(Me.op認定済)
+        Me.op認定済.TabIndex = 0
+        Me.Panel区分認定状況.Controls.Add(Me.op認定済)
         '
         'Op申請中
         '
         Me.Op申請中.Tag = "区分認定状況,varchar,10,申請中"
         Me.Op申請中.Text = "申請中"
-        Me.Op申請中.Location = New System.Drawing.Point(325, 33)
+        Me.Op申請中.Location = New System.Drawing.Point(80, 0)
         Me.Op申請中.Size = New System.Drawing.Size(75, 18)
         Me.Op申請中.Name = "Op申請中"
-        Me.Op申請中.TabIndex = 8
-        Me.Panelメイン.Controls.Add(Me.Op申請中)
+        Me.Op申請中.TabIndex = 1
+        Me.Panel区分認定状況.Controls.Add(Me.Op申請中)
         '
         'Label氏名
         '
@@ -293,25 +303,33 @@ Partial Class f計画書_計画書1
         Me.txt利用者氏名.TabIndex = 10
         Me.Panelメイン.Controls.Add(Me.txt利用者氏名)
         '
+        'Panel性別
+        '
+        Me.Panel性別.Location = New System.Drawing.Point(325, 61)
+        Me.Panel性別.Size = New System.Drawing.Size(155, 18)
+        Me.Panel性別.Name = "Panel性別"
+        Me.Panel性別.TabIndex = 11
+        Me.Panelメイン.Controls.Add(Me.Panel性別)
+        '
         'rb男性
         '
         Me.rb男性.Tag = "利用者_性別,varchar,10,男性"
         Me.rb男性.Text = "男性"
-        Me.rb男性.Location = New System.Drawing.Point(325, 61)
+        Me.rb男性.Location = New System.Drawing.Point(0, 0)
         Me.rb男性.Size = New System.Drawing.Size(75, 18)
         Me.rb男性.Name = "rb男性"
-        Me.rb男性.TabIndex = 11
-        Me.Panelメイン.Controls.Add(Me.rb男性)
+        Me.rb男性.TabIndex = 0
+        Me.Panel性別.Controls.Add(Me.rb男性)
         '
         'rb女性
         '
         Me.rb女性.Tag = "利用者_性別,varchar,10,女性"
         Me.rb女性.Text = "女性"
-        Me.rb女性.Location = New System.Drawing.Point(405, 61)
+        Me.rb女性.Location = New System.Drawing.Point(80, 0)
         Me.rb女性.Size = New System.Drawing.Size(75, 18)
         Me.rb女性.Name = "rb女性"
-        Me.rb女性.TabIndex = 12
-        Me.Panelメイン.Controls.Add(Me.rb女性)
+        Me.rb女性.TabIndex = 1
+        Me.Panel性別.Controls.Add(Me.rb女性)
         '
         'Label生年月日
         '
@@ -742,10 +760,12 @@ Partial Class f計画書_計画書1
     Friend WithEvents Chk初回 As System.Windows.Forms.CheckBox
     Friend WithEvents chk紹介 As System.Windows.Forms.CheckBox
     Friend WithEvents chk継続 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel区分認定状況 As System.Windows.Forms.Panel
     Friend WithEvents op認定済 As System.Windows.Forms.RadioButton
     Friend WithEvents Op申請中 As System.Windows.Forms.RadioButton
     Friend WithEvents Label氏名 As System.Windows.Forms.Label
     Friend WithEvents txt利用者氏名 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel性別 As System.Windows.Forms.Panel
     Friend WithEvents rb男性 As System.Windows.Forms.RadioButton
     Friend WithEvents rb女性 As System.Windows.Forms.RadioButton
     Friend WithEvents Label生年月日 As System.Windows.Forms.Label

@@ -28,9 +28,12 @@ Public Module mAdo
     Return String.Format(" Where {0}[レコード削除情報] Is Null {1}", prefix, sqlAND)
   End Function
 
-  ''' <summary>A date that stands for NULL (Date.MinValue, SQL's 1899/12/30 and 1900/1/1 defaults).</summary>
+  ''' <summary>The date a time of day alone stands on: SQL's 1899/12/30, the base of the week times (within SQL Server's datetime).</summary>
+  Public ReadOnly 時刻の基準日 As Date = New Date(1899, 12, 30)
+
+  ''' <summary>A date that stands for NULL (Date.MinValue, SQL's 1899/12/30 and 1900/1/1 defaults); 00:00 on 時刻の基準日 is the time 00:00.</summary>
   Public Function isNullDate(ByVal d As Date) As Boolean
-    Return fc.d日付関係.isNullDate(d)
+    Return d <> 時刻の基準日 AndAlso fc.d日付関係.isNullDate(d)
   End Function
 
   Public Function isNullDate(ByVal d As String) As Boolean
