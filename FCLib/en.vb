@@ -878,7 +878,8 @@ Namespace en
         Public Enum 公費情報取得タイプ
             法別番号検索 = 0
             制度名検索 = 1
-            [caption] = 2
+            ' One search: the scheme's caption (the 制度 radio's text), as the 公費 screen asks it under either name.
+            [caption] = 制度名検索
             公費情報全て = 3
             利用者指定_モニタリング以外 = 4
             辞書キーから公費情報取得 = 5

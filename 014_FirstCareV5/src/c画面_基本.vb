@@ -329,11 +329,13 @@ Partial Public MustInherit Class c画面_基本
     ''' キャンセル (not saved on request), 処理を中断 (a check refused) or 保存対象なし.
     ''' </summary>
     Public Overridable Sub Click_保存ボタン(ByVal sender As Object, ByVal e As EventArgs)
-        If Getデータ_基本() Is Nothing Then
+        ' A screen that keeps no record of its own (飲食品軽減税率) saves its pending changes in its InvokeSaveData.
+        Dim data As cデータ_基本 = Getデータ_基本()
+        If data Is Nothing AndAlso Not IsUpdate Then
             mClick保存ボタン_ステータス = en.保存ボタン_ステータス.保存対象なし
             Exit Sub
         End If
-        Dim isNew As Boolean = Is新規作成中 OrElse "" = Getデータ_基本().更新キー
+        Dim isNew As Boolean = Is新規作成中 OrElse (data IsNot Nothing AndAlso "" = data.更新キー)
         If sender Is Nothing AndAlso Not mIs保存確認済み Then
             If MsgBox("データが変更されています。保存しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then
                 mClick保存ボタン_ステータス = en.保存ボタン_ステータス.キャンセル
@@ -342,7 +344,7 @@ Partial Public MustInherit Class c画面_基本
         End If
 
         mClick保存ボタン_ステータス = en.保存ボタン_ステータス.処理を中断
-        If Not InvokeScreen2Data() Then Exit Sub
+        If data IsNot Nothing AndAlso Not InvokeScreen2Data() Then Exit Sub
         If Not IsDataOK(isNew) Then Exit Sub
         If Not bc保存時に二重登録の可否確認() Then Exit Sub
 

@@ -23,6 +23,7 @@ Partial Class f登録_飲食品軽減税率
         Me.btn列移動左 = New System.Windows.Forms.Button()
         Me.btn列移動右 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
+        Me.My登録情報_その他情報PageButton1 = New FirstCareV5.My登録情報_その他情報PageButton()
         Me.dgv食事グループ課金 = New System.Windows.Forms.DataGridView()
         Me.col課金コード = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.col課金名称 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -34,7 +35,7 @@ Partial Class f登録_飲食品軽減税率
         '
         'lnk操作手順
         '
-        Me.lnk操作手順.Location = New System.Drawing.Point(10, 10)
+        Me.lnk操作手順.Location = New System.Drawing.Point(10, 88)
         Me.lnk操作手順.Size = New System.Drawing.Size(120, 23)
         Me.lnk操作手順.Name = "lnk操作手順"
         Me.lnk操作手順.Text = "操作手順"
@@ -42,7 +43,7 @@ Partial Class f登録_飲食品軽減税率
         '
         'chk無効も表示
         '
-        Me.chk無効も表示.Location = New System.Drawing.Point(140, 10)
+        Me.chk無効も表示.Location = New System.Drawing.Point(140, 84)
         Me.chk無効も表示.Size = New System.Drawing.Size(120, 23)
         Me.chk無効も表示.Name = "chk無効も表示"
         Me.chk無効も表示.Text = "無効も表示"
@@ -51,7 +52,7 @@ Partial Class f登録_飲食品軽減税率
         '
         'btn列移動左
         '
-        Me.btn列移動左.Location = New System.Drawing.Point(270, 10)
+        Me.btn列移動左.Location = New System.Drawing.Point(270, 84)
         Me.btn列移動左.Size = New System.Drawing.Size(120, 23)
         Me.btn列移動左.Name = "btn列移動左"
         Me.btn列移動左.Text = "← 列移動"
@@ -60,7 +61,7 @@ Partial Class f登録_飲食品軽減税率
         '
         'btn列移動右
         '
-        Me.btn列移動右.Location = New System.Drawing.Point(400, 10)
+        Me.btn列移動右.Location = New System.Drawing.Point(400, 84)
         Me.btn列移動右.Size = New System.Drawing.Size(120, 23)
         Me.btn列移動右.Name = "btn列移動右"
         Me.btn列移動右.Text = "列移動 →"
@@ -69,18 +70,25 @@ Partial Class f登録_飲食品軽減税率
         '
         'btn保存
         '
-        Me.btn保存.Location = New System.Drawing.Point(530, 10)
-        Me.btn保存.Size = New System.Drawing.Size(120, 23)
+        Me.btn保存.Location = New System.Drawing.Point(10, 46)
+        Me.btn保存.Size = New System.Drawing.Size(90, 24)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Tag = "保存"
         Me.btn保存.Text = "保存"
         Me.btn保存.UseVisualStyleBackColor = True
         Me.Controls.Add(Me.btn保存)
         '
+        'My登録情報_その他情報PageButton1
+        '
+        Me.My登録情報_その他情報PageButton1.Location = New System.Drawing.Point(106, 38)
+        Me.My登録情報_その他情報PageButton1.Name = "My登録情報_その他情報PageButton1"
+        Me.My登録情報_その他情報PageButton1.Size = New System.Drawing.Size(600, 42)
+        Me.Controls.Add(Me.My登録情報_その他情報PageButton1)
+        '
         'dgv食事グループ課金
         '
-        Me.dgv食事グループ課金.Location = New System.Drawing.Point(10, 50)
-        Me.dgv食事グループ課金.Size = New System.Drawing.Size(860, 540)
+        Me.dgv食事グループ課金.Location = New System.Drawing.Point(10, 114)
+        Me.dgv食事グループ課金.Size = New System.Drawing.Size(860, 500)
         Me.dgv食事グループ課金.Name = "dgv食事グループ課金"
         Me.dgv食事グループ課金.AllowUserToAddRows = False
         Me.dgv食事グループ課金.AllowUserToDeleteRows = False
@@ -154,6 +162,7 @@ Partial Class f登録_飲食品軽減税率
     Friend WithEvents btn列移動左 As System.Windows.Forms.Button
     Friend WithEvents btn列移動右 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents My登録情報_その他情報PageButton1 As FirstCareV5.My登録情報_その他情報PageButton
     Friend WithEvents dgv食事グループ課金 As System.Windows.Forms.DataGridView
     Friend WithEvents col課金コード As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col課金名称 As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -15,7 +15,7 @@ Partial Public Class cSqlString
 
   ''' <summary>True when the list holds a value other than value (an empty list holds none).</summary>
   Public Function IsFind_UnMatch(ByVal value As String) As Boolean
-    Return mValues.Exists(Function(v) v <> value)
+    Return Array.Exists(mValues, Function(v) v <> value)
   End Function
 
 End Class

@@ -6,7 +6,8 @@ Partial Public Class cSqlString
 
   Private ReadOnly mItems As New List(Of String)
   Private ReadOnly mSeparators As New List(Of String)
-  Private ReadOnly mValues As New List(Of String)
+  ' The values' own array, handed out by List itself: a caller that sorts List in place reorders the values.
+  Private mValues As String() = {}
   Private ReadOnly mExtras As New List(Of String)
 
   Public Sub New()
@@ -19,19 +20,20 @@ Partial Public Class cSqlString
   ''' <summary>With isUnique a value already held is not added again, and False is returned.</summary>
   Public Function Add(ByVal value As String, ByVal isUnique As Boolean, ByVal quote As String, ByVal separator As String, ByVal extra As String) As Boolean
     If value Is Nothing Then value = ""
-    If isUnique AndAlso mValues.Contains(value) Then Return False
+    If isUnique AndAlso IsFind(value) Then Return False
     Dim q As String = value
     If "" <> quote Then q = quote & Replace(value, quote, quote & quote) & quote
     mItems.Add(q)
     mSeparators.Add(separator)
-    mValues.Add(value)
+    ReDim Preserve mValues(mValues.Length)
+    mValues(mValues.Length - 1) = value
     mExtras.Add(extra)
     Return True
   End Function
 
   Public ReadOnly Property List As String()
     Get
-      Return mValues.ToArray()
+      Return mValues
     End Get
   End Property
 
@@ -43,18 +45,18 @@ Partial Public Class cSqlString
 
   Public ReadOnly Property Count As Integer
     Get
-      Return mValues.Count
+      Return mValues.Length
     End Get
   End Property
 
   Public ReadOnly Property IsEmpty As Boolean
     Get
-      Return 0 = mValues.Count
+      Return 0 = mValues.Length
     End Get
   End Property
 
   Public Function FindIndex(ByVal value As String) As Integer
-    Return mValues.IndexOf(value)
+    Return Array.IndexOf(mValues, value)
   End Function
 
   ''' <summary>The item itself when it is in the list, else "".</summary>
@@ -63,7 +65,7 @@ Partial Public Class cSqlString
   End Function
 
   Public Function IsFind(ByVal value As String) As Boolean
-    Return 0 <= mValues.IndexOf(value)
+    Return 0 <= Array.IndexOf(mValues, value)
   End Function
 
   ''' <summary>The items joined by their separators.</summary>
