@@ -220,7 +220,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
     End Sub
 
 
-    ' InitializeComponent of rptサービス計画_提供サービス計画書_福祉用具_基本情報_H26, written from the field declarations in its designer parts: every declared section and control is created and named and the controls are placed in the detail section; positions, sizes and styles are left at their defaults.
+    ' InitializeComponent of rptサービス計画_提供サービス計画書_福祉用具_基本情報_H26, written from the field declarations in its designer parts: every declared section and control is created and named and the controls are placed in the detail section, where m福祉用具_基本情報_配置 lays them out.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
@@ -987,5 +987,6 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
         Me.Sections.Add(Me.PageHeader)
         Me.Sections.Add(Me.Detail)
         Me.Sections.Add(Me.PageFooter)
+        m福祉用具_基本情報_配置.配置(Me, Me.Detail)
     End Sub
 End Class
