@@ -324,6 +324,10 @@ namespace GrapeCity.ActiveReports
                 if (cut <= from + 0.0001f) cut = end;
                 s.PaintSlice(CurrentPage, left, y, this, from, cut, rest);
                 printedOnPage = true;
+                // Nothing starts below the cut and no text runs on (only its controls' bottoms overhang the page's end
+                // by a hair): the section ends on this page, with no page of its own for the overhang.
+                if (!s.Controls.Any(c => c.Visible && c.Top >= cut - 0.0001f) && rest.All(kv => kv.Value.Length == 0 || kv.Key.Top + kv.Key.Height <= cut + 0.0001f))
+                { y += s.LaidHeight - from; break; }
                 BreakPage();
                 from = cut;
             }
@@ -362,7 +366,9 @@ namespace GrapeCity.ActiveReports
             if (subMode) { SubRows[SubRows.Count - 1].OpEnd = page.Ops.Count; SubRows[SubRows.Count - 1].TextEnd = page.Texts.Count; }
             y += s.LaidHeight;
             if (d != null && d.ColumnCount > 1) { column = (column + 1) % d.ColumnCount; columnY = y; }
-            printedOnPage = true;
+            // A section that takes no room (a group header of height 0) leaves the page empty: a detail that asks for
+            // a new page (NewPage.Before) after it starts on this page instead of leaving it blank.
+            if (s.LaidHeight > 0) printedOnPage = true;
         }
         private int column;
         private float columnY;

@@ -5,25 +5,33 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 ''' <summary>
 ''' Issue 59.2, on DataLayerTests' database: the 福祉用具 plan's 基本情報 print (_H30 for edition 2, _H26 for edition 1)
 ''' as the print makes it: every control it shows lies on the A4 page and over no other, and each ADL choice marks ■ the
-''' option the screen saved (its radio's Text) and □ the others.
+''' option the screen saved (its radio's Text) and □ the others; the sheets printed after it leave no blank page.
 ''' </summary>
 Partial Public Class DataLayerTests
 
-    <Fact>
-    Public Sub EquipmentBasicReport_ShowsEachValueInItsOwnPlaceAndMarksTheSavedChoice()
-        For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
-            rec.Append()
-            rec.SetString("PK_利用者", "KYEB01")
-            rec.SetString("姓", "福祉")
-            rec.SetString("名", "花子")
-            rec.SetDate("生年月日", #5/10/1940#)
-            rec.SetBoolean("有効フラグ", True)
-        Next
-        mCashManager.ReloadCashData(True)
+    ''' <summary> A plan of the user KYEB01 (born in 昭和), whom the prints read from the cache. </summary>
+    Private Shared Function EquipmentPlan() As cデータ_サービス計画_提供サービス計画書_福祉用具
+        If mCashManager.Get利用者情報("KYEB01") Is Nothing OrElse mCashManager.Get利用者情報("KYEB01").simei = "" Then
+            For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("PK_利用者", "KYEB01")
+                rec.SetString("姓", "福祉")
+                rec.SetString("名", "花子")
+                rec.SetDate("生年月日", #5/10/1940#)
+                rec.SetBoolean("有効フラグ", True)
+            Next
+            mCashManager.ReloadCashData(True)
+        End If
         mFirstCare_共通情報.Selected利用者Key = "KYEB01"
         Dim plan As New cデータ_サービス計画_提供サービス計画書_福祉用具
         plan.ClearData()
         plan.作成日 = #4/1/2023#
+        Return plan
+    End Function
+
+    <Fact>
+    Public Sub EquipmentBasicReport_ShowsEachValueInItsOwnPlaceAndMarksTheSavedChoice()
+        Dim plan = EquipmentPlan()
         plan.身体状況ADL_寝返り = "一部介助"
         plan.身体状況ADL_座位 = "自分の手で支えればできる"
         plan.身体状況ADL_意思の伝達 = "ときどき伝達できる"
@@ -55,6 +63,27 @@ Partial Public Class DataLayerTests
                 Assert.Equal("昭和", text("Lbl生年月日_和暦年号まる3"))
                 rpt.Run()
                 Assert.Single(rpt.Document.Pages)
+            Next
+        Finally
+            mFirstCare_共通情報.Selected利用者Key = ""
+        End Try
+    End Sub
+
+    ''' <summary> The 利用計画 and モニタリング sheets printed after it: one row of goals and equipment, one page each. </summary>
+    <Fact>
+    Public Sub EquipmentPlanSheets_PrintTheirRowWithNoBlankPage()
+        Dim plan = EquipmentPlan()
+        plan.課題と目標リスト.List.AddRange(Enumerable.Range(1, 4).Select(Function(i) New cデータ_サービス計画_提供サービス計画書_福祉用具_課題と目標))
+        plan.選定福祉用具リスト.List.AddRange(Enumerable.Range(1, 8).Select(Function(i) New cデータ_サービス計画_提供サービス計画書_福祉用具_選定福祉用具))
+        Dim opt As New cデータ_サービス計画_提供サービス計画書_福祉用具_印刷オプション(en.印刷_セキュリティ考慮.なし, True, True, "")
+        Try
+            ' With the print's margins (top, bottom) for each.
+            For Each sheet In {Tuple.Create(Of GrapeCity.ActiveReports.SectionReport, Single, Single)(New rptサービス計画_提供サービス計画書_福祉用具_利用計画_H30(plan, opt), 0.38, 0.35),
+                               Tuple.Create(Of GrapeCity.ActiveReports.SectionReport, Single, Single)(New rptサービス計画_提供サービス計画書_福祉用具_モニタリング_H30(plan, opt), 0.4, 0.4)}
+                sheet.Item1.PageSettings.Margins.Top = sheet.Item2
+                sheet.Item1.PageSettings.Margins.Bottom = sheet.Item3
+                sheet.Item1.Run()
+                Assert.Single(sheet.Item1.Document.Pages)
             Next
         Finally
             mFirstCare_共通情報.Selected利用者Key = ""
