@@ -1,5 +1,3 @@
-Imports GrapeCity.ActiveReports.SectionReportModel
-
 ''' <summary>
 ''' The one page of the 福祉用具 plan's 基本情報 print (rpt…_基本情報_H26 and _H30 name the same controls): every
 ''' value the report's code fills in its own place beside or under its heading, each ADL choice beside its option's
@@ -8,12 +6,12 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 ''' </summary>
 Friend Module m福祉用具_基本情報_配置
 
-    Friend Sub 配置(rpt As GrapeCity.ActiveReports.SectionReport, d As Detail)
+    Friend Sub 配置(rpt As GrapeCity.ActiveReports.SectionReport, d As GrapeCity.ActiveReports.SectionReportModel.Detail)
         rpt.PageSettings.PaperWidth = 8.267716!
         rpt.PageSettings.PaperHeight = 11.69291!
         rpt.PrintWidth = 7.3!
         d.Height = 11.3!
-        For Each c As ARControl In d.Controls
+        For Each c As GrapeCity.ActiveReports.SectionReportModel.ARControl In d.Controls
             c.Visible = False
         Next
 
@@ -99,7 +97,7 @@ Friend Module m福祉用具_基本情報_配置
     End Sub
 
     ''' <summary> One ADL item: its heading, then its four choices in the order of the screen's radios. </summary>
-    Private Sub ADL行(d As Detail, y As Single, 見出し名 As String, 項目 As String, 文字名 As String, 値 As String)
+    Private Sub ADL行(d As GrapeCity.ActiveReports.SectionReportModel.Detail, y As Single, 見出し名 As String, 項目 As String, 文字名 As String, 値 As String)
         置く(d, 見出し名, 0, y, 1.0!, 0.2!, 項目, 見出し:=True)
         Dim names = 文字名.Split(" "c), values = 値.Split("/"c)
         For k = 0 To 3
@@ -108,24 +106,24 @@ Friend Module m福祉用具_基本情報_配置
     End Sub
 
     ''' <summary> A choice label (□/■, tagged with the saved value it stands for) and its option's text beside it. </summary>
-    Private Sub 選択肢(d As Detail, 選択名 As String, 文字名 As String, x As Single, y As Single, 幅 As Single, 値 As String)
+    Private Sub 選択肢(d As GrapeCity.ActiveReports.SectionReportModel.Detail, 選択名 As String, 文字名 As String, x As Single, y As Single, 幅 As Single, 値 As String)
         置く(d, 選択名, x, y, 0.16!, 0.2!, 値:=値)
         置く(d, 文字名, x + 0.16!, y, 幅, 0.2!, 値)
     End Sub
 
-    Private Sub 置く(d As Detail, 名前 As String, x As Single, y As Single, 幅 As Single, 高さ As Single, Optional 文字 As String = Nothing,
+    Private Sub 置く(d As GrapeCity.ActiveReports.SectionReportModel.Detail, 名前 As String, x As Single, y As Single, 幅 As Single, 高さ As Single, Optional 文字 As String = Nothing,
                    Optional 値 As String = Nothing, Optional 見出し As Boolean = False, Optional 書式 As String = "font-size: 8pt")
         Dim c = d.Controls(名前)
         c.Left = x : c.Top = y : c.Width = 幅 : c.Height = 高さ
         c.Visible = True
         If 値 IsNot Nothing Then c.Tag = 値
         If 見出し Then 書式 &= "; background-color: #E8E8E8"
-        If TypeOf c Is TextBox Then
-            DirectCast(c, TextBox).Style = 書式
-            If 文字 IsNot Nothing Then DirectCast(c, TextBox).Text = 文字
+        If TypeOf c Is GrapeCity.ActiveReports.SectionReportModel.TextBox Then
+            DirectCast(c, GrapeCity.ActiveReports.SectionReportModel.TextBox).Style = 書式
+            If 文字 IsNot Nothing Then DirectCast(c, GrapeCity.ActiveReports.SectionReportModel.TextBox).Text = 文字
         Else
-            DirectCast(c, Label).Style = 書式
-            If 文字 IsNot Nothing Then DirectCast(c, Label).Text = 文字
+            DirectCast(c, GrapeCity.ActiveReports.SectionReportModel.Label).Style = 書式
+            If 文字 IsNot Nothing Then DirectCast(c, GrapeCity.ActiveReports.SectionReportModel.Label).Text = 文字
         End If
     End Sub
 

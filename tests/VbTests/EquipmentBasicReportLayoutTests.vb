@@ -1,6 +1,5 @@
 Imports FCLib
 Imports FirstCareV5
-Imports GrapeCity.ActiveReports.SectionReportModel
 
 ''' <summary>
 ''' Issue 59.2, on DataLayerTests' database: the 福祉用具 plan's 基本情報 print (_H30 for edition 2, _H26 for edition 1)
@@ -40,7 +39,7 @@ Partial Public Class DataLayerTests
         Try
             For Each rpt As GrapeCity.ActiveReports.SectionReport In {New rptサービス計画_提供サービス計画書_福祉用具_基本情報_H30(plan, opt),
                                                                       New rptサービス計画_提供サービス計画書_福祉用具_基本情報_H26(plan, opt)}
-                Dim detail = rpt.Sections.OfType(Of Detail)().Single()
+                Dim detail = rpt.Sections.OfType(Of GrapeCity.ActiveReports.SectionReportModel.Detail)().Single()
                 Dim shown = detail.Controls.Where(Function(c) c.Visible).ToList()
                 ' The code fills the controls named Txt…/Lbl…: all are shown but the eras the birth date does not have.
                 Assert.Equal({"Lbl生年月日_和暦年号まる1", "Lbl生年月日_和暦年号まる2", "Txt生年月日"},
@@ -54,7 +53,7 @@ Partial Public Class DataLayerTests
                 ' The print's margins for both: left 0.73, right 0.23, top 0.25, bottom 0.
                 Assert.True(rpt.PrintWidth <= rpt.PageSettings.PaperWidth - 0.96 AndAlso detail.Height <= rpt.PageSettings.PaperHeight - 0.25 AndAlso
                             rpt.PageSettings.PaperHeight > 11.6, "A4 page")
-                Dim text = Function(n As String) DirectCast(detail.Controls(n), Label).Text
+                Dim text = Function(n As String) DirectCast(detail.Controls(n), GrapeCity.ActiveReports.SectionReportModel.Label).Text
                 Assert.Equal({"□", "□", "■", "□"}, {1, 2, 3, 4}.Select(Function(i) text("Lbl寝返り" & i)))
                 Assert.Equal({"□", "■", "□", "□"}, {1, 2, 3, 4}.Select(Function(i) text("Lbl座位" & i)))
                 Assert.Equal({"□", "■", "□", "□"}, {1, 2, 3, 4}.Select(Function(i) text("Lbl意思の伝達" & i)))
