@@ -40,16 +40,10 @@ Partial Public Class DataLayerTests
             For Each rpt As GrapeCity.ActiveReports.SectionReport In {New rptサービス計画_提供サービス計画書_福祉用具_基本情報_H30(plan, opt),
                                                                       New rptサービス計画_提供サービス計画書_福祉用具_基本情報_H26(plan, opt)}
                 Dim detail = rpt.Sections.OfType(Of GrapeCity.ActiveReports.SectionReportModel.Detail)().Single()
-                Dim shown = detail.Controls.Where(Function(c) c.Visible).ToList()
                 ' The code fills the controls named Txt…/Lbl…: all are shown but the eras the birth date does not have.
                 Assert.Equal({"Lbl生年月日_和暦年号まる1", "Lbl生年月日_和暦年号まる2", "Txt生年月日"},
                              detail.Controls.Where(Function(c) Not c.Visible AndAlso c.Name Like "[TtLl][xb][tl]*").Select(Function(c) c.Name).OrderBy(Function(n) n))
-                Dim area = Function(r As RectangleF) r.Width * r.Height
-                For Each c In shown
-                    Assert.True(area(c.Bounds) > 0 AndAlso c.Left >= 0 AndAlso c.Top >= 0 AndAlso
-                                c.Left + c.Width <= rpt.PrintWidth + 0.001 AndAlso c.Top + c.Height <= detail.Height + 0.001, c.Name)
-                    Assert.DoesNotContain(shown, Function(o) o IsNot c AndAlso area(RectangleF.Intersect(c.Bounds, o.Bounds)) > 0.00001)
-                Next
+                AssertOnThePageApart(rpt, New SizeF(rpt.PrintWidth + 0.001!, detail.Height + 0.001!))
                 ' The print's margins for both: left 0.73, right 0.23, top 0.25, bottom 0.
                 Assert.True(rpt.PrintWidth <= rpt.PageSettings.PaperWidth - 0.96 AndAlso detail.Height <= rpt.PageSettings.PaperHeight - 0.25 AndAlso
                             rpt.PageSettings.PaperHeight > 11.6, "A4 page")

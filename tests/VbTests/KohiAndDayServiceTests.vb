@@ -41,9 +41,7 @@ Partial Public Class DataLayerTests
             form.RadioButton3.PerformClick()
             Assert.Equal({True, False, False}, {form.chk訪問看護13.Checked, form.chk訪問リハ14.Checked, form.chk通所リハ16.Checked})
         Finally
-            If screen IsNot Nothing Then Run.クライアントForm.Close() : screen.クライアントForm_Nothing()
-            Run.クライアントForm = Nothing
-            Run.クライアントClass = Nothing
+            If screen IsNot Nothing Then CloseUserSheet(screen)
             mFirstCare_共通情報.Selected利用者Key = ""
         End Try
     End Sub
