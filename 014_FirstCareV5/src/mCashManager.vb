@@ -189,6 +189,7 @@ Namespace Global.FCLib
             If isRefresh Then
                 Load保険者情報(adoObj)
                 Loadサテライト情報(adoObj)
+                Load総合事業単価(Nothing) ' the insurers' 総合事業 unit prices (地域区分 of 総合事業 and 住所地特例 claim lines)
             End If
 
             d = Read管理情報Stamp(adoObj, "総合事業マスタ_更新日")
