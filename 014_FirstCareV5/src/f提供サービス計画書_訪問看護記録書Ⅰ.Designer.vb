@@ -36,6 +36,8 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Date公費_期間_開始 = New FirstCareV5.MyDate()
         Me.Date公費_期間_終了 = New FirstCareV5.MyDate()
         Me.btnパネル切り替え = New FirstCareV5.MyButton()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn保存 = New System.Windows.Forms.Button()
         Me.My医療主たる傷病1 = New FirstCareV5.My医療主たる傷病()
         Me.MyTime初回訪問時刻 = New FirstCareV5.MyTime()
         Me.Ttxt主訴 = New FirstCareV5.TransTextbox()
@@ -369,7 +371,25 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Size = New System.Drawing.Size(900, 40)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(712, 40)
+        '
+        'btn新規 (the 新規 and 保存 of the other visiting-nursing sheets, right of the user panel)
+        '
+        Me.btn新規.Location = New System.Drawing.Point(736, 45)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Size = New System.Drawing.Size(59, 22)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.btn新規.UseVisualStyleBackColor = True
+        '
+        'btn保存
+        '
+        Me.btn保存.Location = New System.Drawing.Point(799, 45)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.btn保存.UseVisualStyleBackColor = True
         '
         'cmb記録書Ⅰリスト
         '
@@ -379,27 +399,27 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'My提供サービス計画書ページ切り替え_訪問看護1
         '
-        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(240, 88)
+        Me.My提供サービス計画書ページ切り替え_訪問看護1.Location = New System.Drawing.Point(12, 112)
         Me.My提供サービス計画書ページ切り替え_訪問看護1.Name = "My提供サービス計画書ページ切り替え_訪問看護1"
-        Me.My提供サービス計画書ページ切り替え_訪問看護1.Size = New System.Drawing.Size(200, 24)
+        Me.My提供サービス計画書ページ切り替え_訪問看護1.Size = New System.Drawing.Size(940, 42)
         '
         'cmb対象年月
         '
-        Me.cmb対象年月.Location = New System.Drawing.Point(448, 88)
+        Me.cmb対象年月.Location = New System.Drawing.Point(240, 88)
         Me.cmb対象年月.Name = "cmb対象年月"
         Me.cmb対象年月.Size = New System.Drawing.Size(220, 24)
         Me.cmb対象年月.Tag = "対象年月,datetime"
         '
         'lbl指示期間_表示用
         '
-        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(676, 88)
+        Me.lbl指示期間_表示用.Location = New System.Drawing.Point(468, 88)
         Me.lbl指示期間_表示用.Name = "lbl指示期間_表示用"
         Me.lbl指示期間_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示期間_表示用.Text = "指示期間 表示用"
         '
         'lbl指示書種類_表示用
         '
-        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(12, 118)
+        Me.lbl指示書種類_表示用.Location = New System.Drawing.Point(636, 88)
         Me.lbl指示書種類_表示用.Name = "lbl指示書種類_表示用"
         Me.lbl指示書種類_表示用.Size = New System.Drawing.Size(160, 20)
         Me.lbl指示書種類_表示用.Text = "指示書種類 表示用"
@@ -465,7 +485,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp介護被保証)
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grp公費)
         Me.pnlフェイスシート_記録書Ⅰ.Controls.Add(Me.grpフェイスシート_備考)
-        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 144)
+        Me.pnlフェイスシート_記録書Ⅰ.Location = New System.Drawing.Point(12, 158)
         Me.pnlフェイスシート_記録書Ⅰ.Name = "pnlフェイスシート_記録書Ⅰ"
         Me.pnlフェイスシート_記録書Ⅰ.Size = New System.Drawing.Size(960, 516)
         Me.pnlフェイスシート_記録書Ⅰ.AutoScroll = True
@@ -490,7 +510,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp2ADL)
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp現在利用しているサービス)
         Me.pnl初回訪問記録_記録書Ⅰ.Controls.Add(Me.grp看護指針)
-        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 144)
+        Me.pnl初回訪問記録_記録書Ⅰ.Location = New System.Drawing.Point(12, 158)
         Me.pnl初回訪問記録_記録書Ⅰ.Name = "pnl初回訪問記録_記録書Ⅰ"
         Me.pnl初回訪問記録_記録書Ⅰ.Size = New System.Drawing.Size(960, 516)
         Me.pnl初回訪問記録_記録書Ⅰ.AutoScroll = True
@@ -2940,6 +2960,8 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.btn新規)
+        Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.cmb記録書Ⅰリスト)
         Me.Controls.Add(Me.My提供サービス計画書ページ切り替え_訪問看護1)
         Me.Controls.Add(Me.cmb対象年月)
@@ -2988,6 +3010,8 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
     End Sub
 
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents cmb記録書Ⅰリスト As System.Windows.Forms.ComboBox
     Friend WithEvents My提供サービス計画書ページ切り替え_訪問看護1 As FirstCareV5.My提供サービス計画書ページ切り替え_訪問看護
     Friend WithEvents cmb対象年月 As System.Windows.Forms.ComboBox

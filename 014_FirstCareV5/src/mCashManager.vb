@@ -297,6 +297,10 @@ Namespace Global.FCLib
             Dim w As New cデータ_登録_初期値情報
             adoObj.GetRs_SelectAll("M_初期値情報", "", "")
             If Not adoObj.EOF Then w.LoadData_Ado(adoObj)
+            ' The vital combos read the 体温 range as a number (cVitalControlsManager) and the 初期値情報 screen takes the
+            ' cache's ranges while its row has none, so a range the row leaves empty (a new database's) is 34.0 to 42.0.
+            If "" = w.バイタル_初期値_体温_適正上限値 Then w.バイタル_初期値_体温_適正上限値 = "42.0"
+            If "" = w.バイタル_初期値_体温_適正下限値 Then w.バイタル_初期値_体温_適正下限値 = "34.0"
             m初期値情報 = w
         End Sub
 
