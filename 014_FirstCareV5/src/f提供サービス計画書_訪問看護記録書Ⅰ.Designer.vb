@@ -529,9 +529,9 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'btnパネル切り替え
         '
-        Me.btnパネル切り替え.Location = New System.Drawing.Point(12, 742)
+        Me.btnパネル切り替え.Location = New System.Drawing.Point(800, 86)
         Me.btnパネル切り替え.Name = "btnパネル切り替え"
-        Me.btnパネル切り替え.Size = New System.Drawing.Size(200, 24)
+        Me.btnパネル切り替え.Size = New System.Drawing.Size(150, 24)
         Me.btnパネル切り替え._My文字列 = "フェイスシートへ"
         '
         'My医療主たる傷病1
