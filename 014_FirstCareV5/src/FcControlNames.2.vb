@@ -11,15 +11,3 @@ Namespace CustomControls
         Inherits Global.FirstCareV5.MyHistoryCombo
     End Class
 End Namespace
-
-Namespace My.FcInputParts
-    Public Class MyButton
-        Inherits Global.FirstCareV5.MyButton
-    End Class
-    Public Class MyDate
-        Inherits Global.FirstCareV5.MyDate
-    End Class
-    Public Class MyHistoryCombo
-        Inherits Global.FirstCareV5.MyHistoryCombo
-    End Class
-End Namespace

@@ -1,15 +1,6 @@
 ' Screens written when the program's input parts sat in other namespaces name them there
-' (CustomControl.MyButton, CustomControls.MyHistoryCombo, My.FcInputParts.MyNumeric,
+' (CustomControl.MyButton, CustomControls.MyHistoryCombo,
 ' libmy3Dパネル.My3Dパネル). These names are the program's own controls (the rest in FcControlNames.2.vb).
-
-Namespace My.FcInputParts
-    Public Class MyNumeric
-        Inherits Global.FirstCareV5.MyNumeric
-    End Class
-    Public Class MyTel
-        Inherits Global.FirstCareV5.MyTel
-    End Class
-End Namespace
 
 Namespace libmy3Dパネル
     Public Class My3Dパネル

@@ -11,7 +11,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
     Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents cmb指示書リスト As System.Windows.Forms.ComboBox
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
-    Friend WithEvents DateS計画変更日 As My.FcInputParts.MyDate
+    Friend WithEvents DateS計画変更日 As FirstCareV5.MyDate
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
@@ -98,9 +98,9 @@ Partial Class f提供サービス計画書_訪問看護指示書
     Friend WithEvents grp13他のステーション名称 As System.Windows.Forms.GroupBox
     Friend WithEvents rdo有り_他のステーション As System.Windows.Forms.RadioButton
     Friend WithEvents rdo無し_他のステーション As System.Windows.Forms.RadioButton
-    Friend WithEvents btn特別指示書 As My.FcInputParts.MyButton
-    Friend WithEvents btn通常指示書 As My.FcInputParts.MyButton
-    Friend WithEvents btn精神指示書 As My.FcInputParts.MyButton
+    Friend WithEvents btn特別指示書 As FirstCareV5.MyButton
+    Friend WithEvents btn通常指示書 As FirstCareV5.MyButton
+    Friend WithEvents btn精神指示書 As FirstCareV5.MyButton
     Friend WithEvents pnl精神訪問看護指示書 As FirstCareV5.MyPanel
     Friend WithEvents grp精神8_留意事項及び指示事項 As System.Windows.Forms.GroupBox
     Friend WithEvents grp精神7_治療の目標 As System.Windows.Forms.GroupBox
@@ -150,7 +150,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents My医療主たる傷病_指示書 As FirstCareV5.My医療主たる傷病
     Friend WithEvents grp施設名 As System.Windows.Forms.GroupBox
-    Friend WithEvents hist精神_施設名 As My.FcInputParts.MyHistoryCombo
+    Friend WithEvents hist精神_施設名 As FirstCareV5.MyHistoryCombo
     Friend WithEvents grp4薬剤情報 As System.Windows.Forms.GroupBox
     Friend WithEvents grp4_4備考 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl4_4備考 As System.Windows.Forms.Label
@@ -182,15 +182,15 @@ Partial Class f提供サービス計画書_訪問看護指示書
     Friend WithEvents lbl区分 As Windows.Forms.Label
     Friend WithEvents ToolTip1 As Windows.Forms.ToolTip
     Friend WithEvents grp14指示医師 As Windows.Forms.GroupBox
-    Friend WithEvents hist市区町村_主治医 As My.FcInputParts.MyHistoryCombo
-    Friend WithEvents hist都道府県_主治医 As My.FcInputParts.MyHistoryCombo
-    Friend WithEvents fax指示医師 As My.FcInputParts.MyTel
+    Friend WithEvents hist市区町村_主治医 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents hist都道府県_主治医 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents fax指示医師 As FirstCareV5.MyTel
     Friend WithEvents Label17 As Windows.Forms.Label
     Friend WithEvents txt指示医師_住所その他 As Windows.Forms.TextBox
     Friend WithEvents Label19 As Windows.Forms.Label
-    Friend WithEvents hist指示医師_病院名 As My.FcInputParts.MyHistoryCombo
-    Friend WithEvents hist指示医師名 As My.FcInputParts.MyHistoryCombo
-    Friend WithEvents tel指示医師 As My.FcInputParts.MyTel
+    Friend WithEvents hist指示医師_病院名 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents hist指示医師名 As FirstCareV5.MyHistoryCombo
+    Friend WithEvents tel指示医師 As FirstCareV5.MyTel
     Friend WithEvents txt指示医師_病院名２ As Windows.Forms.TextBox
     Friend WithEvents Label13 As Windows.Forms.Label
     Friend WithEvents Label14 As Windows.Forms.Label
@@ -205,9 +205,9 @@ Partial Class f提供サービス計画書_訪問看護指示書
     Friend WithEvents RadioButton18 As Windows.Forms.RadioButton
     Friend WithEvents RadioButton33 As Windows.Forms.RadioButton
     Friend WithEvents RadioButton34 As Windows.Forms.RadioButton
-    Friend WithEvents MyNum酸素療法_値 As My.FcInputParts.MyNumeric
-    Friend WithEvents MyNum留置カテーテル_交換頻度 As My.FcInputParts.MyNumeric
-    Friend WithEvents MyNum経管栄養_値 As My.FcInputParts.MyNumeric
+    Friend WithEvents MyNum酸素療法_値 As FirstCareV5.MyNumeric
+    Friend WithEvents MyNum留置カテーテル_交換頻度 As FirstCareV5.MyNumeric
+    Friend WithEvents MyNum経管栄養_値 As FirstCareV5.MyNumeric
     Friend WithEvents zip主治医 As FirstCareV5.cMy郵便番号
     Friend WithEvents My提供サービス計画書ページ切り替え_訪問看護1 As My提供サービス計画書ページ切り替え_訪問看護
     Friend WithEvents grp訪問介護事業所への指示 As Windows.Forms.GroupBox
@@ -216,7 +216,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
     Friend WithEvents rdo有り_介護事業所 As Windows.Forms.RadioButton
     Friend WithEvents rdo無し_介護事業所 As Windows.Forms.RadioButton
     Friend WithEvents Label7 As Windows.Forms.Label
-    Friend WithEvents MyNum酸素療法_値_範囲終了 As My.FcInputParts.MyNumeric
+    Friend WithEvents MyNum酸素療法_値_範囲終了 As FirstCareV5.MyNumeric
     Friend WithEvents Label8 As Windows.Forms.Label
     Friend WithEvents grp精神8_5_薬物療法継続への援助 As Windows.Forms.GroupBox
     Friend WithEvents TTxt精神8_5_薬物療法継続への援助 As TransTextbox
