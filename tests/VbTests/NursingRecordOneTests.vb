@@ -7,28 +7,18 @@ Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub NursingRecordOne_OpensOnANewDatabaseWithItsNewAndSaveButtons()
-        OnOwnDatabase(
-            Sub()
-                FCLib.mCashManager.ReloadCashData(True)
-                FirstCareV5.Run.MinorNo = FCLib.en.タブシート_番号.提供サービス計画書_訪問看護
-                If FirstCareV5.Run.利用者リストForm Is Nothing Then FirstCareV5.Run.利用者リストForm = New FirstCareV5.f利用者リスト()
-                Dim screen As New FirstCareV5.c提供サービス計画書_訪問看護記録書Ⅰ()
-                Dim form = DirectCast(screen.画面_提供_Form, FirstCareV5.f提供サービス計画書_訪問看護記録書Ⅰ)
-                Try
-                    Assert.Equal("42.0", form.cmb体温.Items(0))
-                    Assert.Equal("34.0", form.cmb体温.Items(form.cmb体温.Items.Count - 1))
-                    Dim tags = form.Controls.OfType(Of Button)().Select(Function(b) CStr(b.Tag)).ToList()
-                    Assert.Contains("新規", tags)
-                    Assert.Contains("保存", tags)
-                    Dim bar = form.My提供サービス計画書ページ切り替え_訪問看護1
-                    Assert.True(bar.Width >= bar.Controls(0).Width)
-                    ' The face sheet is reached by the panel switch: it sits in the head, above the panels.
-                    Assert.True(form.btnパネル切り替え.Bottom <= form.pnl初回訪問記録_記録書Ⅰ.Top)
-                Finally
-                    form.Close()
-                    screen.クライアントForm_Nothing()
-                    FirstCareV5.Run.クライアントForm = Nothing
-                End Try
+        OnNursingScreen(Function() New FirstCareV5.c提供サービス計画書_訪問看護記録書Ⅰ(),
+            Sub(f)
+                Dim form = CType(f, FirstCareV5.f提供サービス計画書_訪問看護記録書Ⅰ)
+                Assert.Equal("42.0", form.cmb体温.Items(0))
+                Assert.Equal("34.0", form.cmb体温.Items(form.cmb体温.Items.Count - 1))
+                Dim tags = form.Controls.OfType(Of Button)().Select(Function(b) CStr(b.Tag)).ToList()
+                Assert.Contains("新規", tags)
+                Assert.Contains("保存", tags)
+                Dim bar = form.My提供サービス計画書ページ切り替え_訪問看護1
+                Assert.True(bar.Width >= bar.Controls(0).Width)
+                ' The face sheet is reached by the panel switch: it sits in the head, above the panels.
+                Assert.True(form.btnパネル切り替え.Bottom <= form.pnl初回訪問記録_記録書Ⅰ.Top)
             End Sub)
     End Sub
 
