@@ -8,7 +8,7 @@ Imports FirstCareV5
 Public Class DataFilesTests
 
     ''' <summary>The text of the message box that show opens, read as the box is closed (as a user would close it).</summary>
-    Private Shared Function ShownText(show As Action) As String
+    Friend Shared Function ShownText(show As Action) As String
         Dim text As String = Nothing
         Using closer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler closer.Tick,

@@ -7,22 +7,6 @@ Imports FirstCareV5
 ''' </summary>
 Partial Public Class DataLayerTests
 
-    ''' <summary>Runs act, closing each message box it opens as a user would; gives their texts.</summary>
-    Private Shared Function ClosedBoxes(act As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Using closer As New Timer With {.Interval = 200, .Enabled = True}
-            AddHandler closer.Tick,
-                Sub()
-                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                        texts.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
-                        box.Close()
-                    Next
-                End Sub
-            act()
-        End Using
-        Return texts
-    End Function
-
     <Fact>
     Public Sub StaffGroupScreen_SavesAGroupUnderItsOwnNameAndRefusesAnotherGroupsName()
         Try
@@ -43,10 +27,10 @@ Partial Public Class DataLayerTests
             Assert.Equal("訪問チーム", data.グループ名)
 
             Dim ok As Boolean
-            Assert.Empty(ClosedBoxes(Sub() ok = screen.bc保存時に二重登録の可否確認()))
+            Assert.Null(DataFilesTests.ShownText(Sub() ok = screen.bc保存時に二重登録の可否確認()))
             Assert.True(ok)
             data.グループ名 = "夜勤チーム"
-            Assert.Equal({"グループ名 (夜勤チーム) は、すでに存在します"}, ClosedBoxes(Sub() ok = screen.bc保存時に二重登録の可否確認()))
+            Assert.Equal("グループ名 (夜勤チーム) は、すでに存在します", DataFilesTests.ShownText(Sub() ok = screen.bc保存時に二重登録の可否確認()))
             Assert.False(ok)
         Finally
             CloseOtherInfo()
@@ -83,7 +67,7 @@ Partial Public Class DataLayerTests
                 Next
             End Sub
 
-        Dim boxes = ClosedBoxes(
+        Dim box = DataFilesTests.ShownText(
             Sub()
                 Using dlg As New dlg経過記録_設定()
                     dlg.Show()
@@ -97,7 +81,7 @@ Partial Public Class DataLayerTests
                     dlg.btn保存.PerformClick()
                 End Using
             End Sub)
-        Assert.Empty(boxes)
+        Assert.Null(box)
         Assert.Equal({"", "未設定(登録はできません)", "食事", "入浴"}, shown.Keys)
         Assert.Empty(shown(""))
         Assert.Equal({"来所された"}, shown("未設定(登録はできません)"))
