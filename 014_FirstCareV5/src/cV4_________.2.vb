@@ -584,7 +584,7 @@ Partial Public Class cV4_データ_売掛入金
         m口座振替消込み_売掛入金データリスト = New List(Of cV4_データ_売掛入金)
         Dim str_ヘッダ部 As String
         Dim is_OK As Boolean
-        Dim lines() As String = Split(My.Computer.FileSystem.ReadAllText(fullPath, System.Text.Encoding.Default), vbCrLf)
+        Dim lines() As String = Split(My.Computer.FileSystem.ReadAllText(fullPath, System.Text.Encoding.GetEncoding("shift_jis")), vbCrLf)
         ' Pads the array to at least four elements so the header and the two records read from the
         ' end always have an index to read, even for a short file.
         ReDim Preserve lines(Math.Max(3, UBound(lines)))

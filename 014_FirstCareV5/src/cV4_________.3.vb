@@ -417,7 +417,7 @@ Partial Public Class cV4_データ_売掛入金
 
                 ' The file just written is read back so the check runs on what is actually on
                 ' disk.
-                Dim io出力用Textファイルの内容 = File.ReadAllLines(fullPath, System.Text.Encoding.Default)
+                Dim io出力用Textファイルの内容 = File.ReadAllLines(fullPath, System.Text.Encoding.GetEncoding("shift_jis"))
 
                 Dim ret As cV4_データ_売掛入金.c集金代行業者_エラーチェック情報 = f_Verify自動引落し_振替依頼出力用Textファイル(i集金代行業者, io出力用Textファイルの内容, True)
 

@@ -735,7 +735,7 @@ Public Class c集金代行業者_0基本
         End Get
     End Property
 
-    ''' <summary>The user key ("KY12") the customer number of the last data record read stands for.</summary>
+    ''' <summary>The user key ("KY000012") the customer number of the last data record read stands for.</summary>
     Public Overridable ReadOnly Property _p消込み用Text_FK_利用者を顧客番号から取得 As String
         Get
             If _pIs利用者基本画面_顧客番号枠_表示 Then
@@ -743,7 +743,7 @@ Public Class c集金代行業者_0基本
             End If
             Dim n As Integer = fc.ToInt(Mid(m消込み_顧客番号, 2), False)
             If 0 >= n Then Return ""
-            Return "KY" & n
+            Return "KY" + Format(n, "000000")
         End Get
     End Property
 

@@ -69,7 +69,7 @@ Public Class c集金代行業者_汎用の集金代行会社
         Get
             Dim n As Integer = fc.ToInt(Mid(m消込み_顧客番号, 15, 6), False)
             If 0 >= n Then Return ""
-            Return "KY" & n
+            Return "KY" + Format(n, "000000")
         End Get
     End Property
 
