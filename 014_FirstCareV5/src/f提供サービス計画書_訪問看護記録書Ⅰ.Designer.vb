@@ -236,10 +236,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.txt_家族図 = New System.Windows.Forms.TextBox()
         Me.lbl_xy = New System.Windows.Forms.Label()
         Me.txt_xy = New System.Windows.Forms.TextBox()
-        Me.lbl_寝たきり度 = New System.Windows.Forms.Label()
-        Me.txt_寝たきり度 = New System.Windows.Forms.TextBox()
-        Me.lbl_認知障害の状況 = New System.Windows.Forms.Label()
-        Me.txt_認知障害の状況 = New System.Windows.Forms.TextBox()
         Me.lbl_利用サービス_その他 = New System.Windows.Forms.Label()
         Me.txt_利用サービス_その他 = New System.Windows.Forms.TextBox()
         Me.chk_利用サービス_訪問介護 = New System.Windows.Forms.CheckBox()
@@ -1064,6 +1060,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoJ1_寝たきり度.Name = "rdoJ1_寝たきり度"
         Me.rdoJ1_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoJ1_寝たきり度.Text = "J1"
+        Me.rdoJ1_寝たきり度.Tag = "寝たきり度,varchar,,J1"
         Me.rdoJ1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoJ2_寝たきり度
@@ -1072,6 +1069,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoJ2_寝たきり度.Name = "rdoJ2_寝たきり度"
         Me.rdoJ2_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoJ2_寝たきり度.Text = "J2"
+        Me.rdoJ2_寝たきり度.Tag = "寝たきり度,varchar,,J2"
         Me.rdoJ2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoA1_寝たきり度
@@ -1080,6 +1078,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoA1_寝たきり度.Name = "rdoA1_寝たきり度"
         Me.rdoA1_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoA1_寝たきり度.Text = "A1"
+        Me.rdoA1_寝たきり度.Tag = "寝たきり度,varchar,,A1"
         Me.rdoA1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoA2_寝たきり度
@@ -1088,6 +1087,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoA2_寝たきり度.Name = "rdoA2_寝たきり度"
         Me.rdoA2_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoA2_寝たきり度.Text = "A2"
+        Me.rdoA2_寝たきり度.Tag = "寝たきり度,varchar,,A2"
         Me.rdoA2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoB1_寝たきり度
@@ -1096,6 +1096,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoB1_寝たきり度.Name = "rdoB1_寝たきり度"
         Me.rdoB1_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoB1_寝たきり度.Text = "B1"
+        Me.rdoB1_寝たきり度.Tag = "寝たきり度,varchar,,B1"
         Me.rdoB1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoB2_寝たきり度
@@ -1104,6 +1105,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoB2_寝たきり度.Name = "rdoB2_寝たきり度"
         Me.rdoB2_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoB2_寝たきり度.Text = "B2"
+        Me.rdoB2_寝たきり度.Tag = "寝たきり度,varchar,,B2"
         Me.rdoB2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoC1_寝たきり度
@@ -1112,6 +1114,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoC1_寝たきり度.Name = "rdoC1_寝たきり度"
         Me.rdoC1_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoC1_寝たきり度.Text = "C1"
+        Me.rdoC1_寝たきり度.Tag = "寝たきり度,varchar,,C1"
         Me.rdoC1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoC2_寝たきり度
@@ -1120,6 +1123,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoC2_寝たきり度.Name = "rdoC2_寝たきり度"
         Me.rdoC2_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdoC2_寝たきり度.Text = "C2"
+        Me.rdoC2_寝たきり度.Tag = "寝たきり度,varchar,,C2"
         Me.rdoC2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdo自立_寝たきり度
@@ -1128,6 +1132,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo自立_寝たきり度.Name = "rdo自立_寝たきり度"
         Me.rdo自立_寝たきり度.Size = New System.Drawing.Size(110, 22)
         Me.rdo自立_寝たきり度.Text = "自立"
+        Me.rdo自立_寝たきり度.Tag = "寝たきり度,varchar,,自立"
         Me.rdo自立_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoI_認知症
@@ -1136,6 +1141,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoI_認知症.Name = "rdoI_認知症"
         Me.rdoI_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdoI_認知症.Text = "I"
+        Me.rdoI_認知症.Tag = "認知障害の状況,varchar,,Ⅰ"
         Me.rdoI_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅡa_認知症
@@ -1144,6 +1150,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoⅡa_認知症.Name = "rdoⅡa_認知症"
         Me.rdoⅡa_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdoⅡa_認知症.Text = "Ⅱa"
+        Me.rdoⅡa_認知症.Tag = "認知障害の状況,varchar,,Ⅱa"
         Me.rdoⅡa_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅡb_認知症
@@ -1152,6 +1159,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoⅡb_認知症.Name = "rdoⅡb_認知症"
         Me.rdoⅡb_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdoⅡb_認知症.Text = "Ⅱb"
+        Me.rdoⅡb_認知症.Tag = "認知障害の状況,varchar,,Ⅱb"
         Me.rdoⅡb_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅢa_認知症
@@ -1160,6 +1168,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoⅢa_認知症.Name = "rdoⅢa_認知症"
         Me.rdoⅢa_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdoⅢa_認知症.Text = "Ⅲa"
+        Me.rdoⅢa_認知症.Tag = "認知障害の状況,varchar,,Ⅲa"
         Me.rdoⅢa_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅢb_認知症
@@ -1168,6 +1177,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoⅢb_認知症.Name = "rdoⅢb_認知症"
         Me.rdoⅢb_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdoⅢb_認知症.Text = "Ⅲb"
+        Me.rdoⅢb_認知症.Tag = "認知障害の状況,varchar,,Ⅲb"
         Me.rdoⅢb_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅣ_認知症
@@ -1176,6 +1186,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoⅣ_認知症.Name = "rdoⅣ_認知症"
         Me.rdoⅣ_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdoⅣ_認知症.Text = "Ⅳ"
+        Me.rdoⅣ_認知症.Tag = "認知障害の状況,varchar,,Ⅳ"
         Me.rdoⅣ_認知症.UseVisualStyleBackColor = True
         '
         'rdoM_認知症
@@ -1184,6 +1195,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdoM_認知症.Name = "rdoM_認知症"
         Me.rdoM_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdoM_認知症.Text = "M"
+        Me.rdoM_認知症.Tag = "認知障害の状況,varchar,,M"
         Me.rdoM_認知症.UseVisualStyleBackColor = True
         '
         'rdo自立_認知症
@@ -1192,6 +1204,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo自立_認知症.Name = "rdo自立_認知症"
         Me.rdo自立_認知症.Size = New System.Drawing.Size(110, 22)
         Me.rdo自立_認知症.Text = "自立"
+        Me.rdo自立_認知症.Tag = "認知障害の状況,varchar,,自立"
         Me.rdo自立_認知症.UseVisualStyleBackColor = True
         '
         'DateS計画変更日
@@ -1453,10 +1466,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.gbその他の項目.Controls.Add(Me.txt_家族図)
         Me.gbその他の項目.Controls.Add(Me.lbl_xy)
         Me.gbその他の項目.Controls.Add(Me.txt_xy)
-        Me.gbその他の項目.Controls.Add(Me.lbl_寝たきり度)
-        Me.gbその他の項目.Controls.Add(Me.txt_寝たきり度)
-        Me.gbその他の項目.Controls.Add(Me.lbl_認知障害の状況)
-        Me.gbその他の項目.Controls.Add(Me.txt_認知障害の状況)
         Me.gbその他の項目.Controls.Add(Me.lbl_利用サービス_その他)
         Me.gbその他の項目.Controls.Add(Me.txt_利用サービス_その他)
         Me.gbその他の項目.Controls.Add(Me.chk_利用サービス_訪問介護)
@@ -2193,34 +2202,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.txt_xy.Name = "txt_xy"
         Me.txt_xy.Size = New System.Drawing.Size(260, 24)
         Me.txt_xy.Tag = "xy,varchar"
-        '
-        'lbl_寝たきり度
-        '
-        Me.lbl_寝たきり度.Location = New System.Drawing.Point(446, 680)
-        Me.lbl_寝たきり度.Name = "lbl_寝たきり度"
-        Me.lbl_寝たきり度.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_寝たきり度.Text = "寝たきり度"
-        '
-        'txt_寝たきり度
-        '
-        Me.txt_寝たきり度.Location = New System.Drawing.Point(614, 680)
-        Me.txt_寝たきり度.Name = "txt_寝たきり度"
-        Me.txt_寝たきり度.Size = New System.Drawing.Size(260, 24)
-        Me.txt_寝たきり度.Tag = "寝たきり度,varchar"
-        '
-        'lbl_認知障害の状況
-        '
-        Me.lbl_認知障害の状況.Location = New System.Drawing.Point(10, 710)
-        Me.lbl_認知障害の状況.Name = "lbl_認知障害の状況"
-        Me.lbl_認知障害の状況.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_認知障害の状況.Text = "認知障害の状況"
-        '
-        'txt_認知障害の状況
-        '
-        Me.txt_認知障害の状況.Location = New System.Drawing.Point(178, 710)
-        Me.txt_認知障害の状況.Name = "txt_認知障害の状況"
-        Me.txt_認知障害の状況.Size = New System.Drawing.Size(260, 24)
-        Me.txt_認知障害の状況.Tag = "認知障害の状況,varchar"
         '
         'lbl_利用サービス_その他
         '
@@ -3228,10 +3209,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
     Friend WithEvents txt_家族図 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_xy As System.Windows.Forms.Label
     Friend WithEvents txt_xy As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_寝たきり度 As System.Windows.Forms.Label
-    Friend WithEvents txt_寝たきり度 As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_認知障害の状況 As System.Windows.Forms.Label
-    Friend WithEvents txt_認知障害の状況 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_利用サービス_その他 As System.Windows.Forms.Label
     Friend WithEvents txt_利用サービス_その他 As System.Windows.Forms.TextBox
     Friend WithEvents chk_利用サービス_訪問介護 As System.Windows.Forms.CheckBox
