@@ -38,6 +38,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.btnパネル切り替え = New FirstCareV5.MyButton()
         Me.btn新規 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
+        Me.btn印刷 = New System.Windows.Forms.Button()
         Me.My医療主たる傷病1 = New FirstCareV5.My医療主たる傷病()
         Me.MyTime初回訪問時刻 = New FirstCareV5.MyTime()
         Me.Ttxt主訴 = New FirstCareV5.TransTextbox()
@@ -386,6 +387,15 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.btn保存.Tag = "保存"
         Me.btn保存.Text = "保存"
         Me.btn保存.UseVisualStyleBackColor = True
+        '
+        'btn印刷
+        '
+        Me.btn印刷.Location = New System.Drawing.Point(862, 45)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(59, 22)
+        Me.btn印刷.Tag = "印刷"
+        Me.btn印刷.Text = "印刷"
+        Me.btn印刷.UseVisualStyleBackColor = True
         '
         'cmb記録書Ⅰリスト
         '
@@ -2943,6 +2953,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.btn新規)
         Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.btn印刷)
         Me.Controls.Add(Me.cmb記録書Ⅰリスト)
         Me.Controls.Add(Me.My提供サービス計画書ページ切り替え_訪問看護1)
         Me.Controls.Add(Me.cmb対象年月)
@@ -2993,6 +3004,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
     Friend WithEvents My利用者パネル1 As FirstCareV5.My利用者パネル
     Friend WithEvents btn新規 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents cmb記録書Ⅰリスト As System.Windows.Forms.ComboBox
     Friend WithEvents My提供サービス計画書ページ切り替え_訪問看護1 As FirstCareV5.My提供サービス計画書ページ切り替え_訪問看護
     Friend WithEvents cmb対象年月 As System.Windows.Forms.ComboBox
