@@ -293,7 +293,7 @@ Partial Public MustInherit Class c画面_基本
     Private Sub 写しへ表示(ByVal sender As Object)
         Dim data As cデータ_基本 = Getデータ_基本()
         Dim ctl As Control = TryCast(sender, Control)
-        If data Is Nothing OrElse ctl Is Nothing OrElse TypeOf ctl Is RadioButton Then Exit Sub
+        If data Is Nothing OrElse ctl Is Nothing OrElse Not ctl.Enabled OrElse TypeOf ctl Is RadioButton Then Exit Sub
         Dim src As cItemData = If(data.ItemList.Find(Function(x) x.FI_項目 IsNot Nothing AndAlso x.画面_コントロール Is ctl),
                                   data.ItemList.Find(Function(x) x.FI_項目 IsNot Nothing AndAlso x.画面_コントロール IsNot Nothing AndAlso x.画面_コントロール.Contains(ctl)))
         If src Is Nothing Then Exit Sub
