@@ -281,9 +281,9 @@ Namespace fc
             Public Shared Function 当月の日数(ByVal d As Date) As Integer
                 Return Date.DaysInMonth(d.Year, d.Month)
             End Function
-            ''' <summary>Days in the month yyyymm.</summary>
+            ''' <summary>Days in the month yyyymm (0: the current month, as 月末(Integer) takes it).</summary>
             Public Shared Function 当月の日数(ByVal yyyymm As Integer) As Integer
-                Return Date.DaysInMonth(yyyymm \ 100, yyyymm Mod 100)
+                Return 月末(yyyymm).Day
             End Function
             ''' <summary>yyyymm moved by a number of months: (202412, 1) gives 202501.</summary>
             Public Shared Function 西暦YM_Int翌月または前月(ByVal yyyymm As Integer, Optional ByVal 月数 As Integer = 1) As Integer

@@ -995,7 +995,7 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 
 			If .is単独算定可能スケジュール Then
 
-			ElseIf .療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then
+			ElseIf ._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then
 				'1 - 5 = "A315" - "A319" '
 				'6 -10 = "A325" - "A329" '
 				If fc.ToInt(.延長時間加算) > 0 AndAlso fc.ToInt(.延長時間加算) <= 5 Then
@@ -1015,13 +1015,13 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 
 			' Visit-based add-ons apply only to these basic-fee categories. The
 			' intractable-disease and infant add-ons apply only to 療養費Ⅰ and Ⅱ.
-			If (.療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅰ) OrElse
-				(.療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅱ) OrElse
-				(.療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅰ) OrElse
-				(.療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ) OrElse
-				(.療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅲ) Then
+			If (._療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅰ) OrElse
+				(._療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅱ) OrElse
+				(._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅰ) OrElse
+				(._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ) OrElse
+				(._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅲ) Then
 
-				If (.療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅰ) OrElse (.療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅱ) Then
+				If (._療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅰ) OrElse (._療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅱ) Then
 
 					'5.難病複数名訪問看護加算(※)
 					If .難病複数回訪問加算 Then
@@ -1143,7 +1143,7 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 
 
 			'8.訪問看護管理療養費
-			If .療養費区分 <> c医療_月間DB_データ.en療養費区分.管理療養費 AndAlso
+			If ._療養費区分 <> c医療_月間DB_データ.en療養費区分.管理療養費 AndAlso
 				0 < ._訪問看護管理療養費_回数 AndAlso Me._医療_訪問看護スケジュール._回数 = 1 Then
 				' This runs only on visit 1 and for rows outside the management-fee category. A
 				' count of 1 gives the month-first-day code once a month, and any other positive

@@ -371,6 +371,8 @@ Namespace Global.FCLib
                 cCashRiyosya.LoadData_Hiho(adoObj, idx.ToArray(), mRiyosya)
                 cCashRiyosya.LoadData_Kohi(adoObj, idx.ToArray(), mRiyosya)
                 cCashRiyosya.LoadData_Futan(adoObj, idx.ToArray(), mRiyosya)
+                cCashRiyosya.LoadData_Hiho_Iryo(adoObj, idx.ToArray(), mRiyosya)
+                cCashRiyosya.LoadData_Kohi_Iryo(adoObj, idx.ToArray(), mRiyosya)
             End If
             Load住所地特例(adoObj)
         End Sub

@@ -366,9 +366,9 @@ Partial Public Class cAdo
     Return sql
   End Function
 
-  ''' <summary>The rows of the table that match where (not deleted), in the given order.</summary>
+  ''' <summary>The rows of the table that match where (not deleted), in the given order; with no table name, where is the whole select.</summary>
   Public Sub GetRs_SelectAll(ByVal tableName As String, Optional ByVal where As String = "", Optional ByVal order As String = "")
-    GetRs(SelectText("*", tableName, where, order))
+    GetRs(If("" = tableName, where, SelectText("*", tableName, where, order)))
     mTableName = tableName
   End Sub
 

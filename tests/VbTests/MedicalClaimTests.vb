@@ -1,0 +1,90 @@
+Imports FCLib
+Imports FirstCareV5
+
+''' <summary>
+''' 医療保険請求's claim calculation (calc請求計算, behind the 医療訪問看護 licence) on a database of its own: a user
+''' with a 医療 card, a 実績 month record with no plan beside it, and 実績 visits as the 医療 schedule screen keeps them.
+''' </summary>
+Partial Public Class DataLayerTests
+
+    ''' <summary>A user with a 医療 card (and a 公費 when kohi is given) and three 療養費Ⅰ visits in month with their 実績 month record.</summary>
+    Private Shared Sub AddMedicalUserWithVisits(key As String, kana As String, insurer As String, kind As String, month As Integer, Optional kohi As String = "")
+        AddUserWithCard(key, kana, "1000000001")
+        For Each rec As cAdo In New SelectUpdate("M_利用者_個人", "[PK_利用者] = '" & key & "'", fc.AdoObj_Upd)
+            rec.SetDate("生年月日", #5/1/1940#)
+            rec.SetString("性別", "男")
+        Next
+        Dim first = fc.d日付関係.西暦YM_Int2Date月初(month)
+        mFirstCare_共通情報.Selected利用者Key = key
+        Dim card As New cデータ_利用者_医療保険_被保 With {.PK_被保険者証_医療 = key & "_IRYO", .FK_利用者 = key, .保険種類 = kind, .本人_家族 = "本人",
+            .保険者番号 = insurer, .記号_番号 = "12・345", .有効期間_開始 = first.AddYears(-1), .有効期間_終了 = #12/31/2099#, .給付割合 = 7}
+        Assert.True(card.SaveData(True))
+        If kohi <> "" Then
+            Dim k As New cデータ_利用者_医療保険_公費 With {.PK_資格証明等 = key & "_KOHI", .FK_利用者 = key, .公費負担者番号 = kohi, .公費受給者番号 = "1234567",
+                .制度 = "54", .有効期間_開始 = first.AddYears(-1), .有効期間_終了 = #12/31/2099#, .給付率 = 100}
+            Assert.True(k.SaveData(True))
+        End If
+        mCashManager.ReloadCashData(True)
+
+        Dim main = key & "_" & month & "_1"
+        Dim visits As New List(Of c医療_月間DB_データ)
+        For Each d In {3, 10, 17}
+            Dim v As New c医療_月間DB_データ(key, main) With {.更新キー = Guid.NewGuid().ToString(), .サービス開始日時 = first.AddDays(d - 1).AddHours(10),
+                .サービス終了日時 = first.AddDays(d - 1).AddHours(11), .資格者区分 = "正"}
+            v._療養費区分 = c医療_月間DB_データ.en療養費区分.療養費Ⅰ
+            visits.Add(v)
+        Next
+        c医療_月間DB_データ.WriteDB_介護スケジュールリストから保存(fc.AdoObj_Upd, en.プランまたは実績.実績, main, visits)
+        Dim m As New c医療_請求_月単位情報(key, month) With {.FK_メイン = main, .更新キー = Guid.NewGuid().ToString(), .状態 = "確定",
+            .指示期間_開始 = first, .指示期間_終了 = first.AddMonths(6).AddDays(-1), .主たる傷病名１ = "脳梗塞後遺症"}
+        For Each rec As cAdo In New SelectAppend(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), fc.AdoObj_Upd)
+            rec.Append()
+            m.SaveData_Ado(rec, False)
+        Next
+    End Sub
+
+    ''' <summary>A job for month with every user of the cache that has a 医療 card, as 請求対象として登録 saves it.</summary>
+    Private Shared Function MedicalClaimJob(month As Integer) As cデータ_請求手順定義
+        Dim users As New List(Of cデータ_請求手順_利用者別)
+        For Each u In mCashManager.mRiyosya.Where(Function(r) r IsNot Nothing)
+            users.AddRange(c医療_請求_利用者情報.get対象保険証(u, fc.d日付関係.西暦YM_Int2Date月初(month), u.GetHokensyoInf_Iryo(#12/31/2099#, False, "")))
+        Next
+        For Each u In users
+            u.更新キー = Guid.NewGuid().ToString()
+        Next
+        Dim job As New cデータ_請求手順定義 With {.作成番号 = 1, .対象年月 = month, .一括または特定 = "一括", .請求JOB_利用者List = users.ToArray()}
+        Assert.True(job.SaveData(True))
+        Return job
+    End Function
+
+    <Fact>
+    Public Sub MedicalClaim_MonthWithNoPlanIsCalculatedFromItsVisits()
+        ' The claim loads no plan: the plan half of the calculation runs on a month record of month 0.
+        OnOwnDatabase(
+            Sub()
+                AddMedicalUserWithVisits("KY000001", "あ", "06130012", "社保", 202404)
+                Dim sha As New List(Of cデータ_医療_保険請求), koku As New List(Of cデータ_医療_保険請求), kouki As New List(Of cデータ_医療_保険請求)
+                c画面_請求_医療保険請求.calc請求計算(MedicalClaimJob(202404), sha, koku, kouki, Nothing, False)
+                ' 基本療養費Ⅰ 5,550 x 3, 管理療養費 7,440 + 3,000 x 2; 3割 of it, to 10 yen.
+                Assert.Equal({"KY000001 30090 9030 3"}, sha.Select(Function(c) c.FK_利用者 & " " & c.請求金額_保険 & " " & c.一部負担金 & " " & c.実日数_保険))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MedicalClaim_FeeLineComesFromTheStoredVisits()
+        ' Visits stored with 療養費区分 "1.療養費Ⅰ", as the 医療 schedule screen writes it.
+        OnOwnDatabase(
+            Sub()
+                AddMedicalUserWithVisits("KY000002", "い", "138016", "国保", 202404, "54136015")
+                Dim data As New c医療_請求_利用者情報
+                For Each rec As cAdo In New SelectAll(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), "", "", fc.AdoObj_Seq)
+                    data.DB月単位情報_実績.LoadData_Ado(rec)
+                Next
+                data.InitLoad("KY000002", #4/1/2024#, en.請求_初期DB読込み_オプション.月単位dataと利用者基本DB情報, "", data.DB月単位情報_実績.FK_メイン)
+                Dim claim = data.Make療養費明細書データ_R02(MedicalClaimJob(202404).請求JOB_利用者List(0), #4/1/2024#, en.プランまたは実績.実績)
+                Assert.Equal({5550, 3, 16650, 16650}, {claim.基本療養費Ⅰ_看護師等３日まで_単価, claim.基本療養費Ⅰ_看護師等３日まで_日数, claim.基本療養費Ⅰ_看護師等３日まで_合計, claim.基本療養費Ⅰ_看護師等３日まで_公費金額１})
+                Assert.Equal("○", claim.訪問日_実施日(10))
+            End Sub)
+    End Sub
+
+End Class
