@@ -72,7 +72,7 @@ Module mログイン
     ''' <summary>The logged-in user and the user's rights, as the screens read them from PropRes.</summary>
     Public Sub Setログインユーザー(user As cデータ_ログイン)
         With user
-            PropRes.LoginUser = user
+            PropRes.LoginUser = .SyokuinCode
             PropRes.LoginUserId = .SyokuinCode
             PropRes.LoginUserName = Trim(.Sei & " " & .Mei)
             PropRes.IsUserAdmin = .Is権限_Admin

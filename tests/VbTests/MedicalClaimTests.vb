@@ -7,8 +7,9 @@ Imports FirstCareV5
 ''' </summary>
 Partial Public Class DataLayerTests
 
-    ''' <summary>A user with a 医療 card (and a 公費 when kohi is given) and three 療養費Ⅰ visits in month with their 実績 month record.</summary>
+    ''' <summary>Logged in, a user with a 医療 card (and a 公費 when kohi is given) and three 療養費Ⅰ visits in month with their 実績 month record.</summary>
     Private Shared Sub AddMedicalUserWithVisits(key As String, kana As String, insurer As String, kind As String, month As Integer, Optional kohi As String = "")
+        mログイン.Setログインユーザー(New cデータ_ログイン With {.SyokuinCode = "admin", .IsYuko = True, .Is権限_Admin = True})
         AddUserWithCard(key, kana, "1000000001")
         For Each rec As cAdo In New SelectUpdate("M_利用者_個人", "[PK_利用者] = '" & key & "'", fc.AdoObj_Upd)
             rec.SetDate("生年月日", #5/1/1940#)
