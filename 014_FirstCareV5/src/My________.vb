@@ -20,10 +20,10 @@ Public Class My訪問看護指示期間
     Public m指示書区分 As en訪問看護指示書区分
     Public Enum en訪問看護指示書区分
         通常指示書
-        特別指示書
-        精神指示書
         ' A normal instruction made under medical insurance (the instruction screen's new-record choice).
         通常指示書_医療保険
+        特別指示書
+        精神指示書
     End Enum
 
     Public Sub New()
