@@ -1131,16 +1131,16 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.rdoC2_寝たきり度.Location = New System.Drawing.Point(802, 2)
         Me.rdoC2_寝たきり度.Name = "rdoC2_寝たきり度"
-        Me.rdoC2_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoC2_寝たきり度.Size = New System.Drawing.Size(52, 22)
         Me.rdoC2_寝たきり度.Text = "C2"
         Me.rdoC2_寝たきり度.Tag = "寝たきり度,varchar,,C2"
         Me.rdoC2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdo自立_寝たきり度
         '
-        Me.rdo自立_寝たきり度.Location = New System.Drawing.Point(916, 2)
+        Me.rdo自立_寝たきり度.Location = New System.Drawing.Point(860, 2)
         Me.rdo自立_寝たきり度.Name = "rdo自立_寝たきり度"
-        Me.rdo自立_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdo自立_寝たきり度.Size = New System.Drawing.Size(56, 22)
         Me.rdo自立_寝たきり度.Text = "自立"
         Me.rdo自立_寝たきり度.Tag = "寝たきり度,varchar,,自立"
         Me.rdo自立_寝たきり度.UseVisualStyleBackColor = True
