@@ -523,13 +523,13 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'Date公費_期間_開始
         '
-        Me.Date公費_期間_開始.Location = New System.Drawing.Point(10, 20)
+        Me.Date公費_期間_開始.Location = New System.Drawing.Point(105, 225)
         Me.Date公費_期間_開始.Name = "Date公費_期間_開始"
         Me.Date公費_期間_開始.Size = New System.Drawing.Size(150, 24)
         '
         'Date公費_期間_終了
         '
-        Me.Date公費_期間_終了.Location = New System.Drawing.Point(168, 20)
+        Me.Date公費_期間_終了.Location = New System.Drawing.Point(285, 225)
         Me.Date公費_期間_終了.Name = "Date公費_期間_終了"
         Me.Date公費_期間_終了.Size = New System.Drawing.Size(150, 24)
         '
@@ -602,15 +602,15 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt依頼目的.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt依頼目的.Name = "Ttxt依頼目的"
-        Me.Ttxt依頼目的.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt依頼目的.Size = New System.Drawing.Size(380, 60)
         Me.Ttxt依頼目的.行数 = 5
         Me.Ttxt依頼目的.Tag = "依頼目的,varchar"
         '
         'Ttxt主介護者
         '
-        Me.Ttxt主介護者.Location = New System.Drawing.Point(10, 20)
+        Me.Ttxt主介護者.Location = New System.Drawing.Point(10, 80)
         Me.Ttxt主介護者.Name = "Ttxt主介護者"
-        Me.Ttxt主介護者.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt主介護者.Size = New System.Drawing.Size(380, 60)
         Me.Ttxt主介護者.行数 = 5
         Me.Ttxt主介護者.Tag = "主介護者,varchar"
         '
@@ -618,19 +618,19 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxtフェイスシート_備考.Location = New System.Drawing.Point(10, 20)
         Me.Ttxtフェイスシート_備考.Name = "Ttxtフェイスシート_備考"
-        Me.Ttxtフェイスシート_備考.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtフェイスシート_備考.Size = New System.Drawing.Size(495, 60)
         Me.Ttxtフェイスシート_備考.行数 = 5
         Me.Ttxtフェイスシート_備考.Tag = "フェイスシート_備考,varchar"
         '
         'List公費情報
         '
-        Me.List公費情報.Location = New System.Drawing.Point(326, 20)
+        Me.List公費情報.Location = New System.Drawing.Point(10, 20)
         Me.List公費情報.Name = "List公費情報"
-        Me.List公費情報.Size = New System.Drawing.Size(300, 100)
+        Me.List公費情報.Size = New System.Drawing.Size(495, 100)
         '
         'btn登録_公費情報
         '
-        Me.btn登録_公費情報.Location = New System.Drawing.Point(634, 20)
+        Me.btn登録_公費情報.Location = New System.Drawing.Point(10, 125)
         Me.btn登録_公費情報.Name = "btn登録_公費情報"
         Me.btn登録_公費情報.Size = New System.Drawing.Size(120, 28)
         Me.btn登録_公費情報.Text = "登録 公費情報"
@@ -638,7 +638,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'btn編集_公費情報
         '
-        Me.btn編集_公費情報.Location = New System.Drawing.Point(762, 20)
+        Me.btn編集_公費情報.Location = New System.Drawing.Point(138, 125)
         Me.btn編集_公費情報.Name = "btn編集_公費情報"
         Me.btn編集_公費情報.Size = New System.Drawing.Size(120, 28)
         Me.btn編集_公費情報.Text = "編集 公費情報"
@@ -646,7 +646,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'btn削除_公費情報
         '
-        Me.btn削除_公費情報.Location = New System.Drawing.Point(10, 126)
+        Me.btn削除_公費情報.Location = New System.Drawing.Point(266, 125)
         Me.btn削除_公費情報.Name = "btn削除_公費情報"
         Me.btn削除_公費情報.Size = New System.Drawing.Size(120, 28)
         Me.btn削除_公費情報.Text = "削除 公費情報"
@@ -662,50 +662,50 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.txt紹介先_その他.Location = New System.Drawing.Point(10, 20)
         Me.txt紹介先_その他.Name = "txt紹介先_その他"
-        Me.txt紹介先_その他.Size = New System.Drawing.Size(260, 24)
+        Me.txt紹介先_その他.Size = New System.Drawing.Size(200, 24)
         Me.txt紹介先_その他.Tag = "紹介先_その他_テキスト,varchar"
         '
         'txt在宅サービス_主介護者
         '
-        Me.txt在宅サービス_主介護者.Location = New System.Drawing.Point(578, 20)
+        Me.txt在宅サービス_主介護者.Location = New System.Drawing.Point(168, 20)
         Me.txt在宅サービス_主介護者.Name = "txt在宅サービス_主介護者"
-        Me.txt在宅サービス_主介護者.Size = New System.Drawing.Size(260, 24)
+        Me.txt在宅サービス_主介護者.Size = New System.Drawing.Size(220, 24)
         '
         'txt仕事内容_主介護者
         '
-        Me.txt仕事内容_主介護者.Location = New System.Drawing.Point(10, 86)
+        Me.txt仕事内容_主介護者.Location = New System.Drawing.Point(168, 50)
         Me.txt仕事内容_主介護者.Name = "txt仕事内容_主介護者"
-        Me.txt仕事内容_主介護者.Size = New System.Drawing.Size(260, 24)
+        Me.txt仕事内容_主介護者.Size = New System.Drawing.Size(220, 24)
         '
         'txt公費_法別番号
         '
-        Me.txt公費_法別番号.Location = New System.Drawing.Point(138, 126)
+        Me.txt公費_法別番号.Location = New System.Drawing.Point(105, 160)
         Me.txt公費_法別番号.Name = "txt公費_法別番号"
-        Me.txt公費_法別番号.Size = New System.Drawing.Size(260, 24)
+        Me.txt公費_法別番号.Size = New System.Drawing.Size(120, 24)
         '
         'txt公費_名称
         '
-        Me.txt公費_名称.Location = New System.Drawing.Point(406, 126)
+        Me.txt公費_名称.Location = New System.Drawing.Point(333, 160)
         Me.txt公費_名称.Name = "txt公費_名称"
-        Me.txt公費_名称.Size = New System.Drawing.Size(260, 24)
+        Me.txt公費_名称.Size = New System.Drawing.Size(165, 24)
         '
         'txt公費_給付率
         '
-        Me.txt公費_給付率.Location = New System.Drawing.Point(10, 160)
+        Me.txt公費_給付率.Location = New System.Drawing.Point(450, 195)
         Me.txt公費_給付率.Name = "txt公費_給付率"
-        Me.txt公費_給付率.Size = New System.Drawing.Size(260, 24)
+        Me.txt公費_給付率.Size = New System.Drawing.Size(35, 24)
         '
         'txt公費_公費負担者番号
         '
-        Me.txt公費_公費負担者番号.Location = New System.Drawing.Point(278, 160)
+        Me.txt公費_公費負担者番号.Location = New System.Drawing.Point(105, 195)
         Me.txt公費_公費負担者番号.Name = "txt公費_公費負担者番号"
-        Me.txt公費_公費負担者番号.Size = New System.Drawing.Size(260, 24)
+        Me.txt公費_公費負担者番号.Size = New System.Drawing.Size(85, 24)
         '
         'txt公費_公費受給者番号
         '
-        Me.txt公費_公費受給者番号.Location = New System.Drawing.Point(546, 160)
+        Me.txt公費_公費受給者番号.Location = New System.Drawing.Point(290, 195)
         Me.txt公費_公費受給者番号.Name = "txt公費_公費受給者番号"
-        Me.txt公費_公費受給者番号.Size = New System.Drawing.Size(260, 24)
+        Me.txt公費_公費受給者番号.Size = New System.Drawing.Size(85, 24)
         '
         'Ttxt現病歴等
         '
@@ -725,7 +725,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'chk紹介先_その他
         '
-        Me.chk紹介先_その他.Location = New System.Drawing.Point(278, 20)
+        Me.chk紹介先_その他.Location = New System.Drawing.Point(218, 20)
         Me.chk紹介先_その他.Name = "chk紹介先_その他"
         Me.chk紹介先_その他.Size = New System.Drawing.Size(160, 22)
         Me.chk紹介先_その他.Text = "紹介先 その他"
@@ -886,7 +886,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp依頼目的.Controls.Add(Me.Ttxt依頼目的)
         Me.grp依頼目的.Location = New System.Drawing.Point(10, 4)
         Me.grp依頼目的.Name = "grp依頼目的"
-        Me.grp依頼目的.Size = New System.Drawing.Size(940, 94)
+        Me.grp依頼目的.Size = New System.Drawing.Size(400, 94)
         Me.grp依頼目的.Text = "依頼目的"
         '
         'grp家族図
@@ -894,7 +894,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp家族図.Controls.Add(Me.My家族図_画面用1)
         Me.grp家族図.Location = New System.Drawing.Point(10, 104)
         Me.grp家族図.Name = "grp家族図"
-        Me.grp家族図.Size = New System.Drawing.Size(940, 58)
+        Me.grp家族図.Size = New System.Drawing.Size(400, 58)
         Me.grp家族図.Text = "家族図"
         '
         'grp紹介先
@@ -903,21 +903,21 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp紹介先.Controls.Add(Me.chk紹介先_その他)
         Me.grp紹介先.Location = New System.Drawing.Point(10, 168)
         Me.grp紹介先.Name = "grp紹介先"
-        Me.grp紹介先.Size = New System.Drawing.Size(940, 58)
+        Me.grp紹介先.Size = New System.Drawing.Size(400, 58)
         Me.grp紹介先.Text = "紹介先"
         '
         'grp訪問前状況
         '
         Me.grp訪問前状況.Location = New System.Drawing.Point(10, 232)
         Me.grp訪問前状況.Name = "grp訪問前状況"
-        Me.grp訪問前状況.Size = New System.Drawing.Size(940, 28)
+        Me.grp訪問前状況.Size = New System.Drawing.Size(400, 28)
         Me.grp訪問前状況.Text = "訪問前状況"
         '
         'grp加算
         '
         Me.grp加算.Location = New System.Drawing.Point(10, 266)
         Me.grp加算.Name = "grp加算"
-        Me.grp加算.Size = New System.Drawing.Size(940, 28)
+        Me.grp加算.Size = New System.Drawing.Size(400, 28)
         Me.grp加算.Text = "加算"
         '
         'grp介護の状況
@@ -929,14 +929,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp介護の状況.Controls.Add(Me.pnlRadio_仕事有り)
         Me.grp介護の状況.Location = New System.Drawing.Point(10, 300)
         Me.grp介護の状況.Name = "grp介護の状況"
-        Me.grp介護の状況.Size = New System.Drawing.Size(940, 184)
+        Me.grp介護の状況.Size = New System.Drawing.Size(400, 150)
         Me.grp介護の状況.Text = "介護の状況"
         '
         'grp関連期間
         '
-        Me.grp関連期間.Location = New System.Drawing.Point(10, 490)
+        Me.grp関連期間.Location = New System.Drawing.Point(420, 4)
         Me.grp関連期間.Name = "grp関連期間"
-        Me.grp関連期間.Size = New System.Drawing.Size(940, 28)
+        Me.grp関連期間.Size = New System.Drawing.Size(515, 28)
         Me.grp関連期間.Text = "関連期間"
         '
         'grp医療被保証
@@ -950,9 +950,9 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp医療被保証.Controls.Add(Me.pnlRadio_保険種別)
         Me.grp医療被保証.Controls.Add(Me.pnlRadio_本人家族)
         Me.grp医療被保証.Controls.Add(Me.pnlRadio_年齢区分)
-        Me.grp医療被保証.Location = New System.Drawing.Point(10, 524)
+        Me.grp医療被保証.Location = New System.Drawing.Point(420, 42)
         Me.grp医療被保証.Name = "grp医療被保証"
-        Me.grp医療被保証.Size = New System.Drawing.Size(940, 178)
+        Me.grp医療被保証.Size = New System.Drawing.Size(515, 206)
         Me.grp医療被保証.Text = "医療保険"
         '
         'grp介護被保証
@@ -963,9 +963,9 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp介護被保証.Controls.Add(Me.Cmb要介護度)
         Me.grp介護被保証.Controls.Add(Me.Date介護_有効期間_開始)
         Me.grp介護被保証.Controls.Add(Me.Date介護_有効期間_終了)
-        Me.grp介護被保証.Location = New System.Drawing.Point(10, 708)
+        Me.grp介護被保証.Location = New System.Drawing.Point(420, 258)
         Me.grp介護被保証.Name = "grp介護被保証"
-        Me.grp介護被保証.Size = New System.Drawing.Size(940, 88)
+        Me.grp介護被保証.Size = New System.Drawing.Size(515, 112)
         Me.grp介護被保証.Text = "介護保険"
         '
         'grp公費
@@ -989,80 +989,80 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp公費.Controls.Add(Me.lbl公費_給付率パーセント)
         Me.grp公費.Controls.Add(Me.lbl公費_有効期間)
         Me.grp公費.Controls.Add(Me.lbl公費_から)
-        Me.grp公費.Location = New System.Drawing.Point(10, 802)
+        Me.grp公費.Location = New System.Drawing.Point(420, 380)
         Me.grp公費.Name = "grp公費"
-        Me.grp公費.Size = New System.Drawing.Size(940, 250)
+        Me.grp公費.Size = New System.Drawing.Size(515, 270)
         Me.grp公費.Text = "公費"
         '
         'lbl公費_法別番号
         '
-        Me.lbl公費_法別番号.Location = New System.Drawing.Point(10, 190)
+        Me.lbl公費_法別番号.Location = New System.Drawing.Point(10, 165)
         Me.lbl公費_法別番号.Name = "lbl公費_法別番号"
-        Me.lbl公費_法別番号.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_法別番号.Size = New System.Drawing.Size(95, 20)
         Me.lbl公費_法別番号.Text = "公費 法別番号"
         '
         'lbl公費_公費名称
         '
-        Me.lbl公費_公費名称.Location = New System.Drawing.Point(178, 190)
+        Me.lbl公費_公費名称.Location = New System.Drawing.Point(233, 165)
         Me.lbl公費_公費名称.Name = "lbl公費_公費名称"
-        Me.lbl公費_公費名称.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_公費名称.Size = New System.Drawing.Size(95, 20)
         Me.lbl公費_公費名称.Text = "公費 公費名称"
         '
         'lbl公費_負担者番号
         '
-        Me.lbl公費_負担者番号.Location = New System.Drawing.Point(346, 190)
+        Me.lbl公費_負担者番号.Location = New System.Drawing.Point(10, 200)
         Me.lbl公費_負担者番号.Name = "lbl公費_負担者番号"
-        Me.lbl公費_負担者番号.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_負担者番号.Size = New System.Drawing.Size(95, 20)
         Me.lbl公費_負担者番号.Text = "公費 負担者番号"
         '
         'lbl公費_受給者番号
         '
-        Me.lbl公費_受給者番号.Location = New System.Drawing.Point(514, 190)
+        Me.lbl公費_受給者番号.Location = New System.Drawing.Point(195, 200)
         Me.lbl公費_受給者番号.Name = "lbl公費_受給者番号"
-        Me.lbl公費_受給者番号.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_受給者番号.Size = New System.Drawing.Size(95, 20)
         Me.lbl公費_受給者番号.Text = "公費 受給者番号"
         '
         'lbl公費_給付率
         '
-        Me.lbl公費_給付率.Location = New System.Drawing.Point(682, 190)
+        Me.lbl公費_給付率.Location = New System.Drawing.Point(380, 200)
         Me.lbl公費_給付率.Name = "lbl公費_給付率"
-        Me.lbl公費_給付率.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_給付率.Size = New System.Drawing.Size(70, 20)
         Me.lbl公費_給付率.Text = "公費 給付率"
         '
         'lbl公費_給付率パーセント
         '
-        Me.lbl公費_給付率パーセント.Location = New System.Drawing.Point(10, 216)
+        Me.lbl公費_給付率パーセント.Location = New System.Drawing.Point(487, 200)
         Me.lbl公費_給付率パーセント.Name = "lbl公費_給付率パーセント"
-        Me.lbl公費_給付率パーセント.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_給付率パーセント.Size = New System.Drawing.Size(16, 20)
         Me.lbl公費_給付率パーセント.Text = "％"
         '
         'lbl公費_有効期間
         '
-        Me.lbl公費_有効期間.Location = New System.Drawing.Point(178, 216)
+        Me.lbl公費_有効期間.Location = New System.Drawing.Point(10, 230)
         Me.lbl公費_有効期間.Name = "lbl公費_有効期間"
-        Me.lbl公費_有効期間.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_有効期間.Size = New System.Drawing.Size(95, 20)
         Me.lbl公費_有効期間.Text = "公費 有効期間"
         '
         'lbl公費_から
         '
-        Me.lbl公費_から.Location = New System.Drawing.Point(346, 216)
+        Me.lbl公費_から.Location = New System.Drawing.Point(260, 230)
         Me.lbl公費_から.Name = "lbl公費_から"
-        Me.lbl公費_から.Size = New System.Drawing.Size(160, 20)
+        Me.lbl公費_から.Size = New System.Drawing.Size(20, 20)
         Me.lbl公費_から.Text = "～"
         '
         'grpフェイスシート_備考
         '
         Me.grpフェイスシート_備考.Controls.Add(Me.Ttxtフェイスシート_備考)
-        Me.grpフェイスシート_備考.Location = New System.Drawing.Point(10, 1058)
+        Me.grpフェイスシート_備考.Location = New System.Drawing.Point(420, 660)
         Me.grpフェイスシート_備考.Name = "grpフェイスシート_備考"
-        Me.grpフェイスシート_備考.Size = New System.Drawing.Size(940, 94)
+        Me.grpフェイスシート_備考.Size = New System.Drawing.Size(515, 94)
         Me.grpフェイスシート_備考.Text = "備考"
         '
         'txt給付割合
         '
-        Me.txt給付割合.Location = New System.Drawing.Point(10, 20)
+        Me.txt給付割合.Location = New System.Drawing.Point(258, 50)
         Me.txt給付割合.Name = "txt給付割合"
-        Me.txt給付割合.Size = New System.Drawing.Size(260, 24)
+        Me.txt給付割合.Size = New System.Drawing.Size(240, 24)
         '
         'rdoJ1_寝たきり度
         '
@@ -1234,38 +1234,38 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.txt介護_保険者番号.Location = New System.Drawing.Point(10, 20)
         Me.txt介護_保険者番号.Name = "txt介護_保険者番号"
-        Me.txt介護_保険者番号.Size = New System.Drawing.Size(260, 24)
+        Me.txt介護_保険者番号.Size = New System.Drawing.Size(240, 24)
         Me.txt介護_保険者番号.Tag = "介護_保険者番号,varchar"
         '
         'txt介護_保険者名
         '
-        Me.txt介護_保険者名.Location = New System.Drawing.Point(278, 20)
+        Me.txt介護_保険者名.Location = New System.Drawing.Point(258, 20)
         Me.txt介護_保険者名.Name = "txt介護_保険者名"
-        Me.txt介護_保険者名.Size = New System.Drawing.Size(260, 24)
+        Me.txt介護_保険者名.Size = New System.Drawing.Size(240, 24)
         Me.txt介護_保険者名.Tag = "介護_保険者名,varchar"
         '
         'txt介護_被保険者番号
         '
-        Me.txt介護_被保険者番号.Location = New System.Drawing.Point(546, 20)
+        Me.txt介護_被保険者番号.Location = New System.Drawing.Point(10, 50)
         Me.txt介護_被保険者番号.Name = "txt介護_被保険者番号"
-        Me.txt介護_被保険者番号.Size = New System.Drawing.Size(260, 24)
+        Me.txt介護_被保険者番号.Size = New System.Drawing.Size(240, 24)
         Me.txt介護_被保険者番号.Tag = "介護_被保険者番号,varchar"
         '
         'Cmb要介護度
         '
-        Me.Cmb要介護度.Location = New System.Drawing.Point(10, 50)
+        Me.Cmb要介護度.Location = New System.Drawing.Point(258, 50)
         Me.Cmb要介護度.Name = "Cmb要介護度"
         Me.Cmb要介護度.Size = New System.Drawing.Size(220, 24)
         '
         'Date介護_有効期間_開始
         '
-        Me.Date介護_有効期間_開始.Location = New System.Drawing.Point(238, 50)
+        Me.Date介護_有効期間_開始.Location = New System.Drawing.Point(10, 80)
         Me.Date介護_有効期間_開始.Name = "Date介護_有効期間_開始"
         Me.Date介護_有効期間_開始.Size = New System.Drawing.Size(150, 24)
         '
         'Date介護_有効期間_終了
         '
-        Me.Date介護_有効期間_終了.Location = New System.Drawing.Point(396, 50)
+        Me.Date介護_有効期間_終了.Location = New System.Drawing.Point(168, 80)
         Me.Date介護_有効期間_終了.Name = "Date介護_有効期間_終了"
         Me.Date介護_有効期間_終了.Size = New System.Drawing.Size(150, 24)
         '
@@ -1343,35 +1343,35 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'txt医療_保険者番号
         '
-        Me.txt医療_保険者番号.Location = New System.Drawing.Point(278, 20)
+        Me.txt医療_保険者番号.Location = New System.Drawing.Point(10, 20)
         Me.txt医療_保険者番号.Name = "txt医療_保険者番号"
-        Me.txt医療_保険者番号.Size = New System.Drawing.Size(260, 24)
+        Me.txt医療_保険者番号.Size = New System.Drawing.Size(240, 24)
         Me.txt医療_保険者番号.Tag = "医療_保険者番号,varchar"
         '
         'txt医療_保険者名
         '
-        Me.txt医療_保険者名.Location = New System.Drawing.Point(546, 20)
+        Me.txt医療_保険者名.Location = New System.Drawing.Point(258, 20)
         Me.txt医療_保険者名.Name = "txt医療_保険者名"
-        Me.txt医療_保険者名.Size = New System.Drawing.Size(260, 24)
+        Me.txt医療_保険者名.Size = New System.Drawing.Size(240, 24)
         Me.txt医療_保険者名.Tag = "医療_保険者名,varchar"
         '
         'txt医療_記号_番号
         '
         Me.txt医療_記号_番号.Location = New System.Drawing.Point(10, 50)
         Me.txt医療_記号_番号.Name = "txt医療_記号_番号"
-        Me.txt医療_記号_番号.Size = New System.Drawing.Size(260, 24)
+        Me.txt医療_記号_番号.Size = New System.Drawing.Size(240, 24)
         Me.txt医療_記号_番号.Tag = "医療_記号_番号,varchar"
         '
         'Date医療_有効期間_開始
         '
-        Me.Date医療_有効期間_開始.Location = New System.Drawing.Point(278, 50)
+        Me.Date医療_有効期間_開始.Location = New System.Drawing.Point(10, 80)
         Me.Date医療_有効期間_開始.Name = "Date医療_有効期間_開始"
         Me.Date医療_有効期間_開始.Size = New System.Drawing.Size(150, 24)
         Me.Date医療_有効期間_開始.Tag = "医療_有効期間_開始,datetime"
         '
         'Date医療_有効期間_終了
         '
-        Me.Date医療_有効期間_終了.Location = New System.Drawing.Point(436, 50)
+        Me.Date医療_有効期間_終了.Location = New System.Drawing.Point(168, 80)
         Me.Date医療_有効期間_終了.Name = "Date医療_有効期間_終了"
         Me.Date医療_有効期間_終了.Size = New System.Drawing.Size(150, 24)
         Me.Date医療_有効期間_終了.Tag = "医療_有効期間_終了,datetime"
@@ -2876,16 +2876,16 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         'pnlRadio_在宅サービス_主介護者
         '
         Me.pnlRadio_在宅サービス_主介護者.Controls.Add(Me.rdo在宅サービス_主介護者)
-        Me.pnlRadio_在宅サービス_主介護者.Location = New System.Drawing.Point(10, 116)
+        Me.pnlRadio_在宅サービス_主介護者.Location = New System.Drawing.Point(10, 20)
         Me.pnlRadio_在宅サービス_主介護者.Name = "pnlRadio_在宅サービス_主介護者"
-        Me.pnlRadio_在宅サービス_主介護者.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_在宅サービス_主介護者.Size = New System.Drawing.Size(150, 26)
         '
         'pnlRadio_仕事有り
         '
         Me.pnlRadio_仕事有り.Controls.Add(Me.rdo仕事有り)
-        Me.pnlRadio_仕事有り.Location = New System.Drawing.Point(10, 146)
+        Me.pnlRadio_仕事有り.Location = New System.Drawing.Point(10, 50)
         Me.pnlRadio_仕事有り.Name = "pnlRadio_仕事有り"
-        Me.pnlRadio_仕事有り.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_仕事有り.Size = New System.Drawing.Size(150, 26)
         '
         'pnlRadio_寝たきり度
         '
@@ -2922,26 +2922,26 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_保険種別.Controls.Add(Me.rdo国保)
         Me.pnlRadio_保険種別.Controls.Add(Me.rdo後期)
         Me.pnlRadio_保険種別.Controls.Add(Me.rdo退職者)
-        Me.pnlRadio_保険種別.Location = New System.Drawing.Point(10, 80)
+        Me.pnlRadio_保険種別.Location = New System.Drawing.Point(10, 110)
         Me.pnlRadio_保険種別.Name = "pnlRadio_保険種別"
-        Me.pnlRadio_保険種別.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_保険種別.Size = New System.Drawing.Size(495, 26)
         '
         'pnlRadio_本人家族
         '
         Me.pnlRadio_本人家族.Controls.Add(Me.rdo本人)
         Me.pnlRadio_本人家族.Controls.Add(Me.rdo家族)
-        Me.pnlRadio_本人家族.Location = New System.Drawing.Point(10, 110)
+        Me.pnlRadio_本人家族.Location = New System.Drawing.Point(10, 140)
         Me.pnlRadio_本人家族.Name = "pnlRadio_本人家族"
-        Me.pnlRadio_本人家族.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_本人家族.Size = New System.Drawing.Size(495, 26)
         '
         'pnlRadio_年齢区分
         '
         Me.pnlRadio_年齢区分.Controls.Add(Me.rdo６歳)
         Me.pnlRadio_年齢区分.Controls.Add(Me.rdo高齢一)
         Me.pnlRadio_年齢区分.Controls.Add(Me.rdo高齢７)
-        Me.pnlRadio_年齢区分.Location = New System.Drawing.Point(10, 140)
+        Me.pnlRadio_年齢区分.Location = New System.Drawing.Point(10, 170)
         Me.pnlRadio_年齢区分.Name = "pnlRadio_年齢区分"
-        Me.pnlRadio_年齢区分.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_年齢区分.Size = New System.Drawing.Size(495, 26)
         '
         'f提供サービス計画書_訪問看護記録書Ⅰ
         '
