@@ -169,10 +169,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Date_介護_要介護認定期間_開始 = New FirstCareV5.MyDate()
         Me.lbl_介護_要介護認定期間_終了 = New System.Windows.Forms.Label()
         Me.Date_介護_要介護認定期間_終了 = New FirstCareV5.MyDate()
-        Me.lbl_医療_保険種類 = New System.Windows.Forms.Label()
-        Me.txt_医療_保険種類 = New System.Windows.Forms.TextBox()
-        Me.lbl_医療_本人_家族 = New System.Windows.Forms.Label()
-        Me.txt_医療_本人_家族 = New System.Windows.Forms.TextBox()
         Me.lbl_既往症 = New System.Windows.Forms.Label()
         Me.txt_既往症 = New System.Windows.Forms.TextBox()
         Me.lbl_既往症_テキスト = New System.Windows.Forms.Label()
@@ -331,7 +327,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_認知症 = New System.Windows.Forms.Panel()
         Me.pnlRadio_保険種別 = New System.Windows.Forms.Panel()
         Me.pnlRadio_本人家族 = New System.Windows.Forms.Panel()
-        Me.pnlRadio_年齢区分 = New System.Windows.Forms.Panel()
         Me.pnlフェイスシート_記録書Ⅰ.SuspendLayout()
         Me.pnl初回訪問記録_記録書Ⅰ.SuspendLayout()
         Me.grp初回訪問年月日.SuspendLayout()
@@ -361,7 +356,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_認知症.SuspendLayout()
         Me.pnlRadio_保険種別.SuspendLayout()
         Me.pnlRadio_本人家族.SuspendLayout()
-        Me.pnlRadio_年齢区分.SuspendLayout()
         Me.SuspendLayout()
         '
         'My利用者パネル1
@@ -949,7 +943,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp医療被保証.Controls.Add(Me.Date医療_有効期間_終了)
         Me.grp医療被保証.Controls.Add(Me.pnlRadio_保険種別)
         Me.grp医療被保証.Controls.Add(Me.pnlRadio_本人家族)
-        Me.grp医療被保証.Controls.Add(Me.pnlRadio_年齢区分)
         Me.grp医療被保証.Location = New System.Drawing.Point(420, 42)
         Me.grp医療被保証.Name = "grp医療被保証"
         Me.grp医療被保証.Size = New System.Drawing.Size(515, 206)
@@ -1275,6 +1268,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo社保.Name = "rdo社保"
         Me.rdo社保.Size = New System.Drawing.Size(110, 22)
         Me.rdo社保.Text = "社保"
+        Me.rdo社保.Tag = "医療_保険種類,varchar,,社保"
         Me.rdo社保.UseVisualStyleBackColor = True
         '
         'rdo国保
@@ -1283,6 +1277,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo国保.Name = "rdo国保"
         Me.rdo国保.Size = New System.Drawing.Size(110, 22)
         Me.rdo国保.Text = "国保"
+        Me.rdo国保.Tag = "医療_保険種類,varchar,,国保"
         Me.rdo国保.UseVisualStyleBackColor = True
         '
         'rdo後期
@@ -1291,6 +1286,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo後期.Name = "rdo後期"
         Me.rdo後期.Size = New System.Drawing.Size(110, 22)
         Me.rdo後期.Text = "後期"
+        Me.rdo後期.Tag = "医療_保険種類,varchar,,後期"
         Me.rdo後期.UseVisualStyleBackColor = True
         '
         'rdo退職者
@@ -1299,6 +1295,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo退職者.Name = "rdo退職者"
         Me.rdo退職者.Size = New System.Drawing.Size(110, 22)
         Me.rdo退職者.Text = "退職者"
+        Me.rdo退職者.Tag = "医療_保険種類,varchar,,退職者"
         Me.rdo退職者.UseVisualStyleBackColor = True
         '
         'rdo本人
@@ -1307,6 +1304,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo本人.Name = "rdo本人"
         Me.rdo本人.Size = New System.Drawing.Size(110, 22)
         Me.rdo本人.Text = "本人"
+        Me.rdo本人.Tag = "医療_本人_家族,varchar,,本人"
         Me.rdo本人.UseVisualStyleBackColor = True
         '
         'rdo家族
@@ -1315,30 +1313,34 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo家族.Name = "rdo家族"
         Me.rdo家族.Size = New System.Drawing.Size(110, 22)
         Me.rdo家族.Text = "家族"
+        Me.rdo家族.Tag = "医療_本人_家族,varchar,,家族"
         Me.rdo家族.UseVisualStyleBackColor = True
         '
         'rdo６歳
         '
-        Me.rdo６歳.Location = New System.Drawing.Point(4, 2)
+        Me.rdo６歳.Location = New System.Drawing.Point(4, 32)
         Me.rdo６歳.Name = "rdo６歳"
         Me.rdo６歳.Size = New System.Drawing.Size(110, 22)
         Me.rdo６歳.Text = "６歳"
+        Me.rdo６歳.Tag = "医療_本人_家族,varchar,,６歳"
         Me.rdo６歳.UseVisualStyleBackColor = True
         '
         'rdo高齢一
         '
-        Me.rdo高齢一.Location = New System.Drawing.Point(118, 2)
+        Me.rdo高齢一.Location = New System.Drawing.Point(118, 32)
         Me.rdo高齢一.Name = "rdo高齢一"
         Me.rdo高齢一.Size = New System.Drawing.Size(110, 22)
         Me.rdo高齢一.Text = "高齢一"
+        Me.rdo高齢一.Tag = "医療_本人_家族,varchar,,高齢"
         Me.rdo高齢一.UseVisualStyleBackColor = True
         '
         'rdo高齢７
         '
-        Me.rdo高齢７.Location = New System.Drawing.Point(232, 2)
+        Me.rdo高齢７.Location = New System.Drawing.Point(232, 32)
         Me.rdo高齢７.Name = "rdo高齢７"
         Me.rdo高齢７.Size = New System.Drawing.Size(110, 22)
         Me.rdo高齢７.Text = "高齢７"
+        Me.rdo高齢７.Tag = "医療_本人_家族,varchar,,高齢７"
         Me.rdo高齢７.UseVisualStyleBackColor = True
         '
         'txt医療_保険者番号
@@ -1408,10 +1410,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.gbその他の項目.Controls.Add(Me.Date_介護_要介護認定期間_開始)
         Me.gbその他の項目.Controls.Add(Me.lbl_介護_要介護認定期間_終了)
         Me.gbその他の項目.Controls.Add(Me.Date_介護_要介護認定期間_終了)
-        Me.gbその他の項目.Controls.Add(Me.lbl_医療_保険種類)
-        Me.gbその他の項目.Controls.Add(Me.txt_医療_保険種類)
-        Me.gbその他の項目.Controls.Add(Me.lbl_医療_本人_家族)
-        Me.gbその他の項目.Controls.Add(Me.txt_医療_本人_家族)
         Me.gbその他の項目.Controls.Add(Me.lbl_既往症)
         Me.gbその他の項目.Controls.Add(Me.txt_既往症)
         Me.gbその他の項目.Controls.Add(Me.lbl_既往症_テキスト)
@@ -1736,34 +1734,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Date_介護_要介護認定期間_終了.Name = "Date_介護_要介護認定期間_終了"
         Me.Date_介護_要介護認定期間_終了.Size = New System.Drawing.Size(150, 24)
         Me.Date_介護_要介護認定期間_終了.Tag = "介護_要介護認定期間_終了,datetime"
-        '
-        'lbl_医療_保険種類
-        '
-        Me.lbl_医療_保険種類.Location = New System.Drawing.Point(494, 170)
-        Me.lbl_医療_保険種類.Name = "lbl_医療_保険種類"
-        Me.lbl_医療_保険種類.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_医療_保険種類.Text = "医療_保険種類"
-        '
-        'txt_医療_保険種類
-        '
-        Me.txt_医療_保険種類.Location = New System.Drawing.Point(662, 170)
-        Me.txt_医療_保険種類.Name = "txt_医療_保険種類"
-        Me.txt_医療_保険種類.Size = New System.Drawing.Size(260, 24)
-        Me.txt_医療_保険種類.Tag = "医療_保険種類,varchar"
-        '
-        'lbl_医療_本人_家族
-        '
-        Me.lbl_医療_本人_家族.Location = New System.Drawing.Point(10, 200)
-        Me.lbl_医療_本人_家族.Name = "lbl_医療_本人_家族"
-        Me.lbl_医療_本人_家族.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_医療_本人_家族.Text = "医療_本人_家族"
-        '
-        'txt_医療_本人_家族
-        '
-        Me.txt_医療_本人_家族.Location = New System.Drawing.Point(178, 200)
-        Me.txt_医療_本人_家族.Name = "txt_医療_本人_家族"
-        Me.txt_医療_本人_家族.Size = New System.Drawing.Size(260, 24)
-        Me.txt_医療_本人_家族.Tag = "医療_本人_家族,varchar"
         '
         'lbl_既往症
         '
@@ -2930,18 +2900,12 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.pnlRadio_本人家族.Controls.Add(Me.rdo本人)
         Me.pnlRadio_本人家族.Controls.Add(Me.rdo家族)
+        Me.pnlRadio_本人家族.Controls.Add(Me.rdo６歳)
+        Me.pnlRadio_本人家族.Controls.Add(Me.rdo高齢一)
+        Me.pnlRadio_本人家族.Controls.Add(Me.rdo高齢７)
         Me.pnlRadio_本人家族.Location = New System.Drawing.Point(10, 140)
         Me.pnlRadio_本人家族.Name = "pnlRadio_本人家族"
-        Me.pnlRadio_本人家族.Size = New System.Drawing.Size(495, 26)
-        '
-        'pnlRadio_年齢区分
-        '
-        Me.pnlRadio_年齢区分.Controls.Add(Me.rdo６歳)
-        Me.pnlRadio_年齢区分.Controls.Add(Me.rdo高齢一)
-        Me.pnlRadio_年齢区分.Controls.Add(Me.rdo高齢７)
-        Me.pnlRadio_年齢区分.Location = New System.Drawing.Point(10, 170)
-        Me.pnlRadio_年齢区分.Name = "pnlRadio_年齢区分"
-        Me.pnlRadio_年齢区分.Size = New System.Drawing.Size(495, 26)
+        Me.pnlRadio_本人家族.Size = New System.Drawing.Size(495, 56)
         '
         'f提供サービス計画書_訪問看護記録書Ⅰ
         '
@@ -2967,7 +2931,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnl初回訪問記録_記録書Ⅰ.BringToFront()
         Me.Name = "f提供サービス計画書_訪問看護記録書Ⅰ"
         Me.Text = "訪問看護記録書Ⅰ"
-        Me.pnlRadio_年齢区分.ResumeLayout(False)
         Me.pnlRadio_本人家族.ResumeLayout(False)
         Me.pnlRadio_保険種別.ResumeLayout(False)
         Me.pnlRadio_認知症.ResumeLayout(False)
@@ -3153,10 +3116,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
     Friend WithEvents Date_介護_要介護認定期間_開始 As FirstCareV5.MyDate
     Friend WithEvents lbl_介護_要介護認定期間_終了 As System.Windows.Forms.Label
     Friend WithEvents Date_介護_要介護認定期間_終了 As FirstCareV5.MyDate
-    Friend WithEvents lbl_医療_保険種類 As System.Windows.Forms.Label
-    Friend WithEvents txt_医療_保険種類 As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_医療_本人_家族 As System.Windows.Forms.Label
-    Friend WithEvents txt_医療_本人_家族 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_既往症 As System.Windows.Forms.Label
     Friend WithEvents txt_既往症 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_既往症_テキスト As System.Windows.Forms.Label
@@ -3315,5 +3274,4 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
     Friend WithEvents pnlRadio_認知症 As System.Windows.Forms.Panel
     Friend WithEvents pnlRadio_保険種別 As System.Windows.Forms.Panel
     Friend WithEvents pnlRadio_本人家族 As System.Windows.Forms.Panel
-    Friend WithEvents pnlRadio_年齢区分 As System.Windows.Forms.Panel
 End Class
