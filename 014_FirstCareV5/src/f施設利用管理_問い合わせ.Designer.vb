@@ -408,7 +408,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'lbl見出し_サービス種類
         '
-        Me.lbl見出し_サービス種類.Location = New System.Drawing.Point(640, 164)
+        Me.lbl見出し_サービス種類.Location = New System.Drawing.Point(8, 374)
         Me.lbl見出し_サービス種類.Name = "lbl見出し_サービス種類"
         Me.lbl見出し_サービス種類.Size = New System.Drawing.Size(150, 20)
         Me.lbl見出し_サービス種類.TabIndex = 37
@@ -416,7 +416,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'lbl問合せ区分
         '
-        Me.lbl問合せ区分.Location = New System.Drawing.Point(798, 164)
+        Me.lbl問合せ区分.Location = New System.Drawing.Point(640, 164)
         Me.lbl問合せ区分.Name = "lbl問合せ区分"
         Me.lbl問合せ区分.Size = New System.Drawing.Size(150, 20)
         Me.lbl問合せ区分.TabIndex = 38
@@ -424,7 +424,7 @@ Partial Class f施設利用管理_問い合わせ
         '
         'txt問合せ区分
         '
-        Me.txt問合せ区分.Location = New System.Drawing.Point(8, 190)
+        Me.txt問合せ区分.Location = New System.Drawing.Point(798, 164)
         Me.txt問合せ区分.Name = "txt問合せ区分"
         Me.txt問合せ区分.Size = New System.Drawing.Size(150, 20)
         Me.txt問合せ区分.TabIndex = 39
@@ -732,6 +732,7 @@ Partial Class f施設利用管理_問い合わせ
         Me.Controls.Add(Me.My利用者パネル1)
         Me.Controls.Add(Me.lst問合せ)
         Me.Controls.Add(Me.chk全表示)
+        Me.Controls.Add(Me.lbl見出し_サービス種類)
         Me.Controls.Add(Me.PictureBox5)
         Me.Controls.Add(Me.lbl受付)
         Me.Controls.Add(Me.MyDate2)
@@ -766,7 +767,6 @@ Partial Class f施設利用管理_問い合わせ
         Me.Controls.Add(Me.MyHistoryCombo1)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.btn利用者基本情報に登録)
-        Me.Controls.Add(Me.lbl見出し_サービス種類)
         Me.Controls.Add(Me.lbl問合せ区分)
         Me.Controls.Add(Me.txt問合せ区分)
         Me.Controls.Add(Me.chk要回答)
