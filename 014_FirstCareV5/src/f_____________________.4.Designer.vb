@@ -868,7 +868,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Label22.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label22.Location = New System.Drawing.Point(61, 0)
         Me.Label22.Name = "Label22"
-        Me.Label22.Padding = New System.Windows.Forms.Padding(28, 4, 0, 3)
+        Me.Label22.Padding = New System.Windows.Forms.Padding(28, 4, 0, 2)
         Me.Label22.Size = New System.Drawing.Size(176, 21)
         Me.Label22.TabIndex = 33
         Me.Label22.Text = "　　　　品　　　目　　　　"
@@ -880,7 +880,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Label25.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label25.Location = New System.Drawing.Point(61, 20)
         Me.Label25.Name = "Label25"
-        Me.Label25.Padding = New System.Windows.Forms.Padding(82, 3, 0, 3)
+        Me.Label25.Padding = New System.Windows.Forms.Padding(82, 3, 0, 2)
         Me.Label25.Size = New System.Drawing.Size(265, 20)
         Me.Label25.TabIndex = 35
         Me.Label25.Text = "機種（型式）"
@@ -905,7 +905,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Label24.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label24.Location = New System.Drawing.Point(236, 0)
         Me.Label24.Name = "Label24"
-        Me.Label24.Padding = New System.Windows.Forms.Padding(0, 4, 0, 3)
+        Me.Label24.Padding = New System.Windows.Forms.Padding(0, 4, 0, 2)
         Me.Label24.Size = New System.Drawing.Size(90, 21)
         Me.Label24.TabIndex = 34
         Me.Label24.Text = "単位数"

@@ -19,7 +19,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Label23.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label23.Location = New System.Drawing.Point(325, 0)
         Me.Label23.Name = "Label23"
-        Me.Label23.Padding = New System.Windows.Forms.Padding(181, 13, 181, 13)
+        Me.Label23.Padding = New System.Windows.Forms.Padding(181, 13, 181, 12)
         Me.Label23.Size = New System.Drawing.Size(448, 40)
         Me.Label23.TabIndex = 36
         Me.Label23.Text = "選　定　理　由"
@@ -31,7 +31,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Label21.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label21.Location = New System.Drawing.Point(772, 0)
         Me.Label21.Name = "Label21"
-        Me.Label21.Padding = New System.Windows.Forms.Padding(30, 13, 0, 13)
+        Me.Label21.Padding = New System.Windows.Forms.Padding(30, 13, 0, 12)
         Me.Label21.Size = New System.Drawing.Size(143, 40)
         Me.Label21.TabIndex = 37
         Me.Label21.Text = "利 用 開 始 日"
