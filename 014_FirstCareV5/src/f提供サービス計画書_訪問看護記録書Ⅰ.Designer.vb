@@ -428,49 +428,49 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.cmb脈拍.Location = New System.Drawing.Point(10, 20)
         Me.cmb脈拍.Name = "cmb脈拍"
-        Me.cmb脈拍.Size = New System.Drawing.Size(220, 24)
+        Me.cmb脈拍.Size = New System.Drawing.Size(100, 24)
         '
         'cmb呼吸
         '
-        Me.cmb呼吸.Location = New System.Drawing.Point(238, 20)
+        Me.cmb呼吸.Location = New System.Drawing.Point(118, 20)
         Me.cmb呼吸.Name = "cmb呼吸"
-        Me.cmb呼吸.Size = New System.Drawing.Size(220, 24)
+        Me.cmb呼吸.Size = New System.Drawing.Size(100, 24)
         '
         'cmb血圧_高
         '
-        Me.cmb血圧_高.Location = New System.Drawing.Point(466, 20)
+        Me.cmb血圧_高.Location = New System.Drawing.Point(226, 20)
         Me.cmb血圧_高.Name = "cmb血圧_高"
-        Me.cmb血圧_高.Size = New System.Drawing.Size(220, 24)
+        Me.cmb血圧_高.Size = New System.Drawing.Size(100, 24)
         '
         'cmb血圧_低
         '
-        Me.cmb血圧_低.Location = New System.Drawing.Point(694, 20)
+        Me.cmb血圧_低.Location = New System.Drawing.Point(334, 20)
         Me.cmb血圧_低.Name = "cmb血圧_低"
-        Me.cmb血圧_低.Size = New System.Drawing.Size(220, 24)
+        Me.cmb血圧_低.Size = New System.Drawing.Size(100, 24)
         '
         'cmb体温
         '
         Me.cmb体温.Location = New System.Drawing.Point(10, 50)
         Me.cmb体温.Name = "cmb体温"
-        Me.cmb体温.Size = New System.Drawing.Size(220, 24)
+        Me.cmb体温.Size = New System.Drawing.Size(100, 24)
         '
         'cmb酸素
         '
-        Me.cmb酸素.Location = New System.Drawing.Point(238, 50)
+        Me.cmb酸素.Location = New System.Drawing.Point(118, 50)
         Me.cmb酸素.Name = "cmb酸素"
-        Me.cmb酸素.Size = New System.Drawing.Size(220, 24)
+        Me.cmb酸素.Size = New System.Drawing.Size(100, 24)
         '
         'cmb体重
         '
-        Me.cmb体重.Location = New System.Drawing.Point(466, 50)
+        Me.cmb体重.Location = New System.Drawing.Point(226, 50)
         Me.cmb体重.Name = "cmb体重"
-        Me.cmb体重.Size = New System.Drawing.Size(220, 24)
+        Me.cmb体重.Size = New System.Drawing.Size(100, 24)
         '
         'cmb体重_小数点第一位
         '
-        Me.cmb体重_小数点第一位.Location = New System.Drawing.Point(694, 50)
+        Me.cmb体重_小数点第一位.Location = New System.Drawing.Point(334, 50)
         Me.cmb体重_小数点第一位.Name = "cmb体重_小数点第一位"
-        Me.cmb体重_小数点第一位.Size = New System.Drawing.Size(220, 24)
+        Me.cmb体重_小数点第一位.Size = New System.Drawing.Size(100, 24)
         '
         'pnlフェイスシート_記録書Ⅰ
         '
@@ -536,7 +536,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'My医療主たる傷病1
         '
-        Me.My医療主たる傷病1.Location = New System.Drawing.Point(10, 4)
+        Me.My医療主たる傷病1.Location = New System.Drawing.Point(10, 280)
         Me.My医療主たる傷病1.Name = "My医療主たる傷病1"
         Me.My医療主たる傷病1.Size = New System.Drawing.Size(200, 24)
         '
@@ -550,7 +550,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt主訴.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt主訴.Name = "Ttxt主訴"
-        Me.Ttxt主訴.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt主訴.Size = New System.Drawing.Size(435, 60)
         Me.Ttxt主訴.行数 = 5
         Me.Ttxt主訴.Tag = "主訴,varchar"
         '
@@ -558,14 +558,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxtバイタル_コメント.Location = New System.Drawing.Point(10, 80)
         Me.Ttxtバイタル_コメント.Name = "Ttxtバイタル_コメント"
-        Me.Ttxtバイタル_コメント.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtバイタル_コメント.Size = New System.Drawing.Size(435, 60)
         Me.Ttxtバイタル_コメント.行数 = 5
         '
         'Ttxt内服薬
         '
         Me.Ttxt内服薬.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt内服薬.Name = "Ttxt内服薬"
-        Me.Ttxt内服薬.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt内服薬.Size = New System.Drawing.Size(440, 60)
         Me.Ttxt内服薬.行数 = 5
         Me.Ttxt内服薬.Tag = "内服薬,varchar"
         '
@@ -573,14 +573,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt身体精神社会的状況による特記事項.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt身体精神社会的状況による特記事項.Name = "Ttxt身体精神社会的状況による特記事項"
-        Me.Ttxt身体精神社会的状況による特記事項.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt身体精神社会的状況による特記事項.Size = New System.Drawing.Size(440, 60)
         Me.Ttxt身体精神社会的状況による特記事項.行数 = 5
         '
         'Ttxtフィジカルアセスメント
         '
         Me.Ttxtフィジカルアセスメント.Location = New System.Drawing.Point(10, 20)
         Me.Ttxtフィジカルアセスメント.Name = "Ttxtフィジカルアセスメント"
-        Me.Ttxtフィジカルアセスメント.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxtフィジカルアセスメント.Size = New System.Drawing.Size(440, 60)
         Me.Ttxtフィジカルアセスメント.行数 = 5
         Me.Ttxtフィジカルアセスメント.Tag = "フィジカルアセスメント,varchar"
         '
@@ -588,7 +588,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt看護指針.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt看護指針.Name = "Ttxt看護指針"
-        Me.Ttxt看護指針.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt看護指針.Size = New System.Drawing.Size(440, 60)
         Me.Ttxt看護指針.行数 = 5
         Me.Ttxt看護指針.Tag = "看護指針,varchar"
         '
@@ -705,7 +705,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt現病歴等.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt現病歴等.Name = "Ttxt現病歴等"
-        Me.Ttxt現病歴等.Size = New System.Drawing.Size(560, 60)
+        Me.Ttxt現病歴等.Size = New System.Drawing.Size(435, 60)
         Me.Ttxt現病歴等.行数 = 5
         Me.Ttxt現病歴等.Tag = "現病歴等,varchar"
         '
@@ -745,56 +745,56 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         'grp初回訪問年月日
         '
         Me.grp初回訪問年月日.Controls.Add(Me.MyTime初回訪問時刻)
-        Me.grp初回訪問年月日.Location = New System.Drawing.Point(10, 34)
+        Me.grp初回訪問年月日.Location = New System.Drawing.Point(10, 8)
         Me.grp初回訪問年月日.Name = "grp初回訪問年月日"
-        Me.grp初回訪問年月日.Size = New System.Drawing.Size(940, 58)
+        Me.grp初回訪問年月日.Size = New System.Drawing.Size(455, 58)
         Me.grp初回訪問年月日.Text = "初回訪問年月日"
         '
         'grp訪問者
         '
-        Me.grp訪問者.Location = New System.Drawing.Point(10, 98)
+        Me.grp訪問者.Location = New System.Drawing.Point(10, 76)
         Me.grp訪問者.Name = "grp訪問者"
-        Me.grp訪問者.Size = New System.Drawing.Size(940, 28)
+        Me.grp訪問者.Size = New System.Drawing.Size(200, 58)
         Me.grp訪問者.Text = "訪問者"
         '
         'grp訪問職種
         '
         Me.grp訪問職種.Controls.Add(Me.cmb訪問職種)
-        Me.grp訪問職種.Location = New System.Drawing.Point(10, 132)
+        Me.grp訪問職種.Location = New System.Drawing.Point(220, 76)
         Me.grp訪問職種.Name = "grp訪問職種"
-        Me.grp訪問職種.Size = New System.Drawing.Size(940, 58)
+        Me.grp訪問職種.Size = New System.Drawing.Size(245, 58)
         Me.grp訪問職種.Text = "訪問職種"
         '
         'grp現在の状況_寝たきり度
         '
         Me.grp現在の状況_寝たきり度.Controls.Add(Me.pnlRadio_寝たきり度)
-        Me.grp現在の状況_寝たきり度.Location = New System.Drawing.Point(10, 196)
+        Me.grp現在の状況_寝たきり度.Location = New System.Drawing.Point(10, 144)
         Me.grp現在の状況_寝たきり度.Name = "grp現在の状況_寝たきり度"
-        Me.grp現在の状況_寝たきり度.Size = New System.Drawing.Size(940, 58)
+        Me.grp現在の状況_寝たきり度.Size = New System.Drawing.Size(455, 58)
         Me.grp現在の状況_寝たきり度.Text = "寝たきり度"
         '
         'grp現在の状況_認知障害の状況
         '
         Me.grp現在の状況_認知障害の状況.Controls.Add(Me.pnlRadio_認知症)
-        Me.grp現在の状況_認知障害の状況.Location = New System.Drawing.Point(10, 260)
+        Me.grp現在の状況_認知障害の状況.Location = New System.Drawing.Point(10, 212)
         Me.grp現在の状況_認知障害の状況.Name = "grp現在の状況_認知障害の状況"
-        Me.grp現在の状況_認知障害の状況.Size = New System.Drawing.Size(940, 58)
+        Me.grp現在の状況_認知障害の状況.Size = New System.Drawing.Size(455, 58)
         Me.grp現在の状況_認知障害の状況.Text = "認知症の状況"
         '
         'grp主訴
         '
         Me.grp主訴.Controls.Add(Me.Ttxt主訴)
-        Me.grp主訴.Location = New System.Drawing.Point(10, 324)
+        Me.grp主訴.Location = New System.Drawing.Point(10, 314)
         Me.grp主訴.Name = "grp主訴"
-        Me.grp主訴.Size = New System.Drawing.Size(940, 94)
+        Me.grp主訴.Size = New System.Drawing.Size(455, 85)
         Me.grp主訴.Text = "主訴"
         '
         'grp現病歴等
         '
         Me.grp現病歴等.Controls.Add(Me.Ttxt現病歴等)
-        Me.grp現病歴等.Location = New System.Drawing.Point(10, 424)
+        Me.grp現病歴等.Location = New System.Drawing.Point(10, 409)
         Me.grp現病歴等.Name = "grp現病歴等"
-        Me.grp現病歴等.Size = New System.Drawing.Size(940, 94)
+        Me.grp現病歴等.Size = New System.Drawing.Size(455, 85)
         Me.grp現病歴等.Text = "現病歴等"
         '
         'grpバイタル
@@ -808,71 +808,71 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grpバイタル.Controls.Add(Me.cmb体重)
         Me.grpバイタル.Controls.Add(Me.cmb体重_小数点第一位)
         Me.grpバイタル.Controls.Add(Me.Ttxtバイタル_コメント)
-        Me.grpバイタル.Location = New System.Drawing.Point(10, 524)
+        Me.grpバイタル.Location = New System.Drawing.Point(10, 504)
         Me.grpバイタル.Name = "grpバイタル"
-        Me.grpバイタル.Size = New System.Drawing.Size(940, 154)
+        Me.grpバイタル.Size = New System.Drawing.Size(455, 154)
         Me.grpバイタル.Text = "バイタル"
         '
         'grp居住環境
         '
-        Me.grp居住環境.Location = New System.Drawing.Point(10, 684)
+        Me.grp居住環境.Location = New System.Drawing.Point(10, 668)
         Me.grp居住環境.Name = "grp居住環境"
-        Me.grp居住環境.Size = New System.Drawing.Size(940, 28)
+        Me.grp居住環境.Size = New System.Drawing.Size(455, 28)
         Me.grp居住環境.Text = "居住環境"
         '
         'grp既往症
         '
-        Me.grp既往症.Location = New System.Drawing.Point(10, 718)
+        Me.grp既往症.Location = New System.Drawing.Point(10, 706)
         Me.grp既往症.Name = "grp既往症"
-        Me.grp既往症.Size = New System.Drawing.Size(940, 28)
+        Me.grp既往症.Size = New System.Drawing.Size(455, 28)
         Me.grp既往症.Text = "既往症"
         '
         'grp内服薬
         '
         Me.grp内服薬.Controls.Add(Me.Ttxt内服薬)
-        Me.grp内服薬.Location = New System.Drawing.Point(10, 752)
+        Me.grp内服薬.Location = New System.Drawing.Point(475, 8)
         Me.grp内服薬.Name = "grp内服薬"
-        Me.grp内服薬.Size = New System.Drawing.Size(940, 94)
+        Me.grp内服薬.Size = New System.Drawing.Size(460, 85)
         Me.grp内服薬.Text = "内服薬"
         '
         'grp身体精神社会的状況による特記事項
         '
         Me.grp身体精神社会的状況による特記事項.Controls.Add(Me.Ttxt身体精神社会的状況による特記事項)
-        Me.grp身体精神社会的状況による特記事項.Location = New System.Drawing.Point(10, 852)
+        Me.grp身体精神社会的状況による特記事項.Location = New System.Drawing.Point(475, 103)
         Me.grp身体精神社会的状況による特記事項.Name = "grp身体精神社会的状況による特記事項"
-        Me.grp身体精神社会的状況による特記事項.Size = New System.Drawing.Size(940, 94)
+        Me.grp身体精神社会的状況による特記事項.Size = New System.Drawing.Size(460, 85)
         Me.grp身体精神社会的状況による特記事項.Text = "身体精神社会的状況による特記事項"
         '
         'grpフィジカルアセスメント
         '
         Me.grpフィジカルアセスメント.Controls.Add(Me.Ttxtフィジカルアセスメント)
-        Me.grpフィジカルアセスメント.Location = New System.Drawing.Point(10, 952)
+        Me.grpフィジカルアセスメント.Location = New System.Drawing.Point(475, 198)
         Me.grpフィジカルアセスメント.Name = "grpフィジカルアセスメント"
-        Me.grpフィジカルアセスメント.Size = New System.Drawing.Size(940, 94)
+        Me.grpフィジカルアセスメント.Size = New System.Drawing.Size(460, 133)
         Me.grpフィジカルアセスメント.Text = "フィジカルアセスメント"
         '
         'grp2ADL
         '
-        Me.grp2ADL.Location = New System.Drawing.Point(10, 1052)
+        Me.grp2ADL.Location = New System.Drawing.Point(475, 341)
         Me.grp2ADL.Name = "grp2ADL"
-        Me.grp2ADL.Size = New System.Drawing.Size(940, 28)
+        Me.grp2ADL.Size = New System.Drawing.Size(460, 28)
         Me.grp2ADL.Text = "ADL"
         '
         'grp現在利用しているサービス
         '
         Me.grp現在利用しているサービス.Controls.Add(Me.txt現在利用しているサービス_その他)
         Me.grp現在利用しているサービス.Controls.Add(Me.chk現在利用しているサービス_その他)
-        Me.grp現在利用しているサービス.Location = New System.Drawing.Point(10, 1086)
+        Me.grp現在利用しているサービス.Location = New System.Drawing.Point(475, 379)
         Me.grp現在利用しているサービス.Name = "grp現在利用しているサービス"
-        Me.grp現在利用しているサービス.Size = New System.Drawing.Size(940, 58)
+        Me.grp現在利用しているサービス.Size = New System.Drawing.Size(460, 58)
         Me.grp現在利用しているサービス.Text = "現在利用しているサービス"
         '
         'grp看護指針
         '
         Me.grp看護指針.Controls.Add(Me.Ttxt看護指針)
-        Me.grp看護指針.Location = New System.Drawing.Point(10, 1150)
+        Me.grp看護指針.Location = New System.Drawing.Point(475, 447)
         Me.grp看護指針.Name = "grp看護指針"
-        Me.grp看護指針.Size = New System.Drawing.Size(940, 94)
+        Me.grp看護指針.Size = New System.Drawing.Size(460, 85)
         Me.grp看護指針.Text = "看護指針"
         '
         'grp依頼目的
@@ -1061,79 +1061,79 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.rdoJ1_寝たきり度.Location = New System.Drawing.Point(4, 2)
         Me.rdoJ1_寝たきり度.Name = "rdoJ1_寝たきり度"
-        Me.rdoJ1_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoJ1_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoJ1_寝たきり度.Text = "J1"
         Me.rdoJ1_寝たきり度.Tag = "寝たきり度,varchar,,J1"
         Me.rdoJ1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoJ2_寝たきり度
         '
-        Me.rdoJ2_寝たきり度.Location = New System.Drawing.Point(118, 2)
+        Me.rdoJ2_寝たきり度.Location = New System.Drawing.Point(51, 2)
         Me.rdoJ2_寝たきり度.Name = "rdoJ2_寝たきり度"
-        Me.rdoJ2_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoJ2_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoJ2_寝たきり度.Text = "J2"
         Me.rdoJ2_寝たきり度.Tag = "寝たきり度,varchar,,J2"
         Me.rdoJ2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoA1_寝たきり度
         '
-        Me.rdoA1_寝たきり度.Location = New System.Drawing.Point(232, 2)
+        Me.rdoA1_寝たきり度.Location = New System.Drawing.Point(98, 2)
         Me.rdoA1_寝たきり度.Name = "rdoA1_寝たきり度"
-        Me.rdoA1_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoA1_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoA1_寝たきり度.Text = "A1"
         Me.rdoA1_寝たきり度.Tag = "寝たきり度,varchar,,A1"
         Me.rdoA1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoA2_寝たきり度
         '
-        Me.rdoA2_寝たきり度.Location = New System.Drawing.Point(346, 2)
+        Me.rdoA2_寝たきり度.Location = New System.Drawing.Point(145, 2)
         Me.rdoA2_寝たきり度.Name = "rdoA2_寝たきり度"
-        Me.rdoA2_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoA2_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoA2_寝たきり度.Text = "A2"
         Me.rdoA2_寝たきり度.Tag = "寝たきり度,varchar,,A2"
         Me.rdoA2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoB1_寝たきり度
         '
-        Me.rdoB1_寝たきり度.Location = New System.Drawing.Point(460, 2)
+        Me.rdoB1_寝たきり度.Location = New System.Drawing.Point(192, 2)
         Me.rdoB1_寝たきり度.Name = "rdoB1_寝たきり度"
-        Me.rdoB1_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoB1_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoB1_寝たきり度.Text = "B1"
         Me.rdoB1_寝たきり度.Tag = "寝たきり度,varchar,,B1"
         Me.rdoB1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoB2_寝たきり度
         '
-        Me.rdoB2_寝たきり度.Location = New System.Drawing.Point(574, 2)
+        Me.rdoB2_寝たきり度.Location = New System.Drawing.Point(239, 2)
         Me.rdoB2_寝たきり度.Name = "rdoB2_寝たきり度"
-        Me.rdoB2_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoB2_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoB2_寝たきり度.Text = "B2"
         Me.rdoB2_寝たきり度.Tag = "寝たきり度,varchar,,B2"
         Me.rdoB2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoC1_寝たきり度
         '
-        Me.rdoC1_寝たきり度.Location = New System.Drawing.Point(688, 2)
+        Me.rdoC1_寝たきり度.Location = New System.Drawing.Point(286, 2)
         Me.rdoC1_寝たきり度.Name = "rdoC1_寝たきり度"
-        Me.rdoC1_寝たきり度.Size = New System.Drawing.Size(110, 22)
+        Me.rdoC1_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoC1_寝たきり度.Text = "C1"
         Me.rdoC1_寝たきり度.Tag = "寝たきり度,varchar,,C1"
         Me.rdoC1_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdoC2_寝たきり度
         '
-        Me.rdoC2_寝たきり度.Location = New System.Drawing.Point(802, 2)
+        Me.rdoC2_寝たきり度.Location = New System.Drawing.Point(333, 2)
         Me.rdoC2_寝たきり度.Name = "rdoC2_寝たきり度"
-        Me.rdoC2_寝たきり度.Size = New System.Drawing.Size(52, 22)
+        Me.rdoC2_寝たきり度.Size = New System.Drawing.Size(46, 22)
         Me.rdoC2_寝たきり度.Text = "C2"
         Me.rdoC2_寝たきり度.Tag = "寝たきり度,varchar,,C2"
         Me.rdoC2_寝たきり度.UseVisualStyleBackColor = True
         '
         'rdo自立_寝たきり度
         '
-        Me.rdo自立_寝たきり度.Location = New System.Drawing.Point(860, 2)
+        Me.rdo自立_寝たきり度.Location = New System.Drawing.Point(380, 2)
         Me.rdo自立_寝たきり度.Name = "rdo自立_寝たきり度"
-        Me.rdo自立_寝たきり度.Size = New System.Drawing.Size(56, 22)
+        Me.rdo自立_寝たきり度.Size = New System.Drawing.Size(50, 22)
         Me.rdo自立_寝たきり度.Text = "自立"
         Me.rdo自立_寝たきり度.Tag = "寝たきり度,varchar,,自立"
         Me.rdo自立_寝たきり度.UseVisualStyleBackColor = True
@@ -1142,70 +1142,70 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.rdoI_認知症.Location = New System.Drawing.Point(4, 2)
         Me.rdoI_認知症.Name = "rdoI_認知症"
-        Me.rdoI_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdoI_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdoI_認知症.Text = "I"
         Me.rdoI_認知症.Tag = "認知障害の状況,varchar,,Ⅰ"
         Me.rdoI_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅡa_認知症
         '
-        Me.rdoⅡa_認知症.Location = New System.Drawing.Point(118, 2)
+        Me.rdoⅡa_認知症.Location = New System.Drawing.Point(57, 2)
         Me.rdoⅡa_認知症.Name = "rdoⅡa_認知症"
-        Me.rdoⅡa_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdoⅡa_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdoⅡa_認知症.Text = "Ⅱa"
         Me.rdoⅡa_認知症.Tag = "認知障害の状況,varchar,,Ⅱa"
         Me.rdoⅡa_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅡb_認知症
         '
-        Me.rdoⅡb_認知症.Location = New System.Drawing.Point(232, 2)
+        Me.rdoⅡb_認知症.Location = New System.Drawing.Point(110, 2)
         Me.rdoⅡb_認知症.Name = "rdoⅡb_認知症"
-        Me.rdoⅡb_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdoⅡb_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdoⅡb_認知症.Text = "Ⅱb"
         Me.rdoⅡb_認知症.Tag = "認知障害の状況,varchar,,Ⅱb"
         Me.rdoⅡb_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅢa_認知症
         '
-        Me.rdoⅢa_認知症.Location = New System.Drawing.Point(346, 2)
+        Me.rdoⅢa_認知症.Location = New System.Drawing.Point(163, 2)
         Me.rdoⅢa_認知症.Name = "rdoⅢa_認知症"
-        Me.rdoⅢa_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdoⅢa_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdoⅢa_認知症.Text = "Ⅲa"
         Me.rdoⅢa_認知症.Tag = "認知障害の状況,varchar,,Ⅲa"
         Me.rdoⅢa_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅢb_認知症
         '
-        Me.rdoⅢb_認知症.Location = New System.Drawing.Point(460, 2)
+        Me.rdoⅢb_認知症.Location = New System.Drawing.Point(216, 2)
         Me.rdoⅢb_認知症.Name = "rdoⅢb_認知症"
-        Me.rdoⅢb_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdoⅢb_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdoⅢb_認知症.Text = "Ⅲb"
         Me.rdoⅢb_認知症.Tag = "認知障害の状況,varchar,,Ⅲb"
         Me.rdoⅢb_認知症.UseVisualStyleBackColor = True
         '
         'rdoⅣ_認知症
         '
-        Me.rdoⅣ_認知症.Location = New System.Drawing.Point(574, 2)
+        Me.rdoⅣ_認知症.Location = New System.Drawing.Point(269, 2)
         Me.rdoⅣ_認知症.Name = "rdoⅣ_認知症"
-        Me.rdoⅣ_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdoⅣ_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdoⅣ_認知症.Text = "Ⅳ"
         Me.rdoⅣ_認知症.Tag = "認知障害の状況,varchar,,Ⅳ"
         Me.rdoⅣ_認知症.UseVisualStyleBackColor = True
         '
         'rdoM_認知症
         '
-        Me.rdoM_認知症.Location = New System.Drawing.Point(688, 2)
+        Me.rdoM_認知症.Location = New System.Drawing.Point(322, 2)
         Me.rdoM_認知症.Name = "rdoM_認知症"
-        Me.rdoM_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdoM_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdoM_認知症.Text = "M"
         Me.rdoM_認知症.Tag = "認知障害の状況,varchar,,M"
         Me.rdoM_認知症.UseVisualStyleBackColor = True
         '
         'rdo自立_認知症
         '
-        Me.rdo自立_認知症.Location = New System.Drawing.Point(802, 2)
+        Me.rdo自立_認知症.Location = New System.Drawing.Point(375, 2)
         Me.rdo自立_認知症.Name = "rdo自立_認知症"
-        Me.rdo自立_認知症.Size = New System.Drawing.Size(110, 22)
+        Me.rdo自立_認知症.Size = New System.Drawing.Size(52, 22)
         Me.rdo自立_認知症.Text = "自立"
         Me.rdo自立_認知症.Tag = "認知障害の状況,varchar,,自立"
         Me.rdo自立_認知症.UseVisualStyleBackColor = True
@@ -2870,7 +2870,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_寝たきり度.Controls.Add(Me.rdo自立_寝たきり度)
         Me.pnlRadio_寝たきり度.Location = New System.Drawing.Point(10, 20)
         Me.pnlRadio_寝たきり度.Name = "pnlRadio_寝たきり度"
-        Me.pnlRadio_寝たきり度.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_寝たきり度.Size = New System.Drawing.Size(435, 26)
         '
         'pnlRadio_認知症
         '
@@ -2884,7 +2884,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.pnlRadio_認知症.Controls.Add(Me.rdo自立_認知症)
         Me.pnlRadio_認知症.Location = New System.Drawing.Point(10, 20)
         Me.pnlRadio_認知症.Name = "pnlRadio_認知症"
-        Me.pnlRadio_認知症.Size = New System.Drawing.Size(920, 26)
+        Me.pnlRadio_認知症.Size = New System.Drawing.Size(435, 26)
         '
         'pnlRadio_保険種別
         '
