@@ -151,16 +151,8 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.txt_作成者 = New System.Windows.Forms.TextBox()
         Me.lbl_初回訪問年月日 = New System.Windows.Forms.Label()
         Me.Date_初回訪問年月日 = New FirstCareV5.MyDate()
-        Me.lbl_主介護者_テキスト = New System.Windows.Forms.Label()
-        Me.txt_主介護者_テキスト = New System.Windows.Forms.TextBox()
         Me.lbl_主介護者_健康状態 = New System.Windows.Forms.Label()
         Me.txt_主介護者_健康状態 = New System.Windows.Forms.TextBox()
-        Me.lbl_主介護者_備考 = New System.Windows.Forms.Label()
-        Me.txt_主介護者_備考 = New System.Windows.Forms.TextBox()
-        Me.lbl_主介護者_仕事 = New System.Windows.Forms.Label()
-        Me.txt_主介護者_仕事 = New System.Windows.Forms.TextBox()
-        Me.lbl_主介護者_仕事_テキスト = New System.Windows.Forms.Label()
-        Me.txt_主介護者_仕事_テキスト = New System.Windows.Forms.TextBox()
         Me.lbl_介護_要介護度 = New System.Windows.Forms.Label()
         Me.txt_介護_要介護度 = New System.Windows.Forms.TextBox()
         Me.lbl_介護_支給限度額 = New System.Windows.Forms.Label()
@@ -606,7 +598,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Ttxt主介護者.Name = "Ttxt主介護者"
         Me.Ttxt主介護者.Size = New System.Drawing.Size(380, 60)
         Me.Ttxt主介護者.行数 = 5
-        Me.Ttxt主介護者.Tag = "主介護者,varchar"
+        Me.Ttxt主介護者.Tag = "主介護者_備考,varchar"
         '
         'Ttxtフェイスシート_備考
         '
@@ -664,12 +656,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.txt在宅サービス_主介護者.Location = New System.Drawing.Point(168, 20)
         Me.txt在宅サービス_主介護者.Name = "txt在宅サービス_主介護者"
         Me.txt在宅サービス_主介護者.Size = New System.Drawing.Size(220, 24)
+        Me.txt在宅サービス_主介護者.Tag = "主介護者_テキスト,varchar"
         '
         'txt仕事内容_主介護者
         '
         Me.txt仕事内容_主介護者.Location = New System.Drawing.Point(168, 50)
         Me.txt仕事内容_主介護者.Name = "txt仕事内容_主介護者"
         Me.txt仕事内容_主介護者.Size = New System.Drawing.Size(220, 24)
+        Me.txt仕事内容_主介護者.Tag = "主介護者_仕事_テキスト,varchar"
         '
         'txt公費_法別番号
         '
@@ -732,6 +726,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo在宅サービス_主介護者.Name = "rdo在宅サービス_主介護者"
         Me.rdo在宅サービス_主介護者.Size = New System.Drawing.Size(144, 22)
         Me.rdo在宅サービス_主介護者.Text = "在宅サービス主介護者"
+        Me.rdo在宅サービス_主介護者.Tag = "主介護者,varchar,,在宅サービス"
         Me.rdo在宅サービス_主介護者.UseVisualStyleBackColor = True
         '
         'rdo仕事有り
@@ -740,6 +735,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.rdo仕事有り.Name = "rdo仕事有り"
         Me.rdo仕事有り.Size = New System.Drawing.Size(110, 22)
         Me.rdo仕事有り.Text = "仕事有り"
+        Me.rdo仕事有り.Tag = "主介護者_仕事,varchar,,あり"
         Me.rdo仕事有り.UseVisualStyleBackColor = True
         '
         'grp初回訪問年月日
@@ -1392,16 +1388,8 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.gbその他の項目.Controls.Add(Me.txt_作成者)
         Me.gbその他の項目.Controls.Add(Me.lbl_初回訪問年月日)
         Me.gbその他の項目.Controls.Add(Me.Date_初回訪問年月日)
-        Me.gbその他の項目.Controls.Add(Me.lbl_主介護者_テキスト)
-        Me.gbその他の項目.Controls.Add(Me.txt_主介護者_テキスト)
         Me.gbその他の項目.Controls.Add(Me.lbl_主介護者_健康状態)
         Me.gbその他の項目.Controls.Add(Me.txt_主介護者_健康状態)
-        Me.gbその他の項目.Controls.Add(Me.lbl_主介護者_備考)
-        Me.gbその他の項目.Controls.Add(Me.txt_主介護者_備考)
-        Me.gbその他の項目.Controls.Add(Me.lbl_主介護者_仕事)
-        Me.gbその他の項目.Controls.Add(Me.txt_主介護者_仕事)
-        Me.gbその他の項目.Controls.Add(Me.lbl_主介護者_仕事_テキスト)
-        Me.gbその他の項目.Controls.Add(Me.txt_主介護者_仕事_テキスト)
         Me.gbその他の項目.Controls.Add(Me.lbl_介護_要介護度)
         Me.gbその他の項目.Controls.Add(Me.txt_介護_要介護度)
         Me.gbその他の項目.Controls.Add(Me.lbl_介護_支給限度額)
@@ -1609,20 +1597,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.Date_初回訪問年月日.Size = New System.Drawing.Size(150, 24)
         Me.Date_初回訪問年月日.Tag = "初回訪問年月日,datetime"
         '
-        'lbl_主介護者_テキスト
-        '
-        Me.lbl_主介護者_テキスト.Location = New System.Drawing.Point(336, 50)
-        Me.lbl_主介護者_テキスト.Name = "lbl_主介護者_テキスト"
-        Me.lbl_主介護者_テキスト.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_主介護者_テキスト.Text = "主介護者_テキスト"
-        '
-        'txt_主介護者_テキスト
-        '
-        Me.txt_主介護者_テキスト.Location = New System.Drawing.Point(504, 50)
-        Me.txt_主介護者_テキスト.Name = "txt_主介護者_テキスト"
-        Me.txt_主介護者_テキスト.Size = New System.Drawing.Size(260, 24)
-        Me.txt_主介護者_テキスト.Tag = "主介護者_テキスト,varchar"
-        '
         'lbl_主介護者_健康状態
         '
         Me.lbl_主介護者_健康状態.Location = New System.Drawing.Point(772, 50)
@@ -1636,48 +1610,6 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.txt_主介護者_健康状態.Name = "txt_主介護者_健康状態"
         Me.txt_主介護者_健康状態.Size = New System.Drawing.Size(260, 24)
         Me.txt_主介護者_健康状態.Tag = "主介護者_健康状態,varchar"
-        '
-        'lbl_主介護者_備考
-        '
-        Me.lbl_主介護者_備考.Location = New System.Drawing.Point(278, 80)
-        Me.lbl_主介護者_備考.Name = "lbl_主介護者_備考"
-        Me.lbl_主介護者_備考.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_主介護者_備考.Text = "主介護者_備考"
-        '
-        'txt_主介護者_備考
-        '
-        Me.txt_主介護者_備考.Location = New System.Drawing.Point(446, 80)
-        Me.txt_主介護者_備考.Name = "txt_主介護者_備考"
-        Me.txt_主介護者_備考.Size = New System.Drawing.Size(260, 24)
-        Me.txt_主介護者_備考.Tag = "主介護者_備考,varchar"
-        '
-        'lbl_主介護者_仕事
-        '
-        Me.lbl_主介護者_仕事.Location = New System.Drawing.Point(714, 80)
-        Me.lbl_主介護者_仕事.Name = "lbl_主介護者_仕事"
-        Me.lbl_主介護者_仕事.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_主介護者_仕事.Text = "主介護者_仕事"
-        '
-        'txt_主介護者_仕事
-        '
-        Me.txt_主介護者_仕事.Location = New System.Drawing.Point(10, 110)
-        Me.txt_主介護者_仕事.Name = "txt_主介護者_仕事"
-        Me.txt_主介護者_仕事.Size = New System.Drawing.Size(260, 24)
-        Me.txt_主介護者_仕事.Tag = "主介護者_仕事,varchar"
-        '
-        'lbl_主介護者_仕事_テキスト
-        '
-        Me.lbl_主介護者_仕事_テキスト.Location = New System.Drawing.Point(278, 110)
-        Me.lbl_主介護者_仕事_テキスト.Name = "lbl_主介護者_仕事_テキスト"
-        Me.lbl_主介護者_仕事_テキスト.Size = New System.Drawing.Size(160, 20)
-        Me.lbl_主介護者_仕事_テキスト.Text = "主介護者_仕事_テキスト"
-        '
-        'txt_主介護者_仕事_テキスト
-        '
-        Me.txt_主介護者_仕事_テキスト.Location = New System.Drawing.Point(446, 110)
-        Me.txt_主介護者_仕事_テキスト.Name = "txt_主介護者_仕事_テキスト"
-        Me.txt_主介護者_仕事_テキスト.Size = New System.Drawing.Size(260, 24)
-        Me.txt_主介護者_仕事_テキスト.Tag = "主介護者_仕事_テキスト,varchar"
         '
         'lbl_介護_要介護度
         '
@@ -3098,16 +3030,8 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
     Friend WithEvents txt_作成者 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_初回訪問年月日 As System.Windows.Forms.Label
     Friend WithEvents Date_初回訪問年月日 As FirstCareV5.MyDate
-    Friend WithEvents lbl_主介護者_テキスト As System.Windows.Forms.Label
-    Friend WithEvents txt_主介護者_テキスト As System.Windows.Forms.TextBox
     Friend WithEvents lbl_主介護者_健康状態 As System.Windows.Forms.Label
     Friend WithEvents txt_主介護者_健康状態 As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_主介護者_備考 As System.Windows.Forms.Label
-    Friend WithEvents txt_主介護者_備考 As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_主介護者_仕事 As System.Windows.Forms.Label
-    Friend WithEvents txt_主介護者_仕事 As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_主介護者_仕事_テキスト As System.Windows.Forms.Label
-    Friend WithEvents txt_主介護者_仕事_テキスト As System.Windows.Forms.TextBox
     Friend WithEvents lbl_介護_要介護度 As System.Windows.Forms.Label
     Friend WithEvents txt_介護_要介護度 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_介護_支給限度額 As System.Windows.Forms.Label
