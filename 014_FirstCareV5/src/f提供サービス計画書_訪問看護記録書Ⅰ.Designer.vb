@@ -530,7 +530,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.My医療主たる傷病1.Location = New System.Drawing.Point(10, 280)
         Me.My医療主たる傷病1.Name = "My医療主たる傷病1"
-        Me.My医療主たる傷病1.Size = New System.Drawing.Size(200, 24)
+        Me.My医療主たる傷病1.Size = New System.Drawing.Size(464, 126)
         '
         'MyTime初回訪問時刻
         '
@@ -542,7 +542,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt主訴.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt主訴.Name = "Ttxt主訴"
-        Me.Ttxt主訴.Size = New System.Drawing.Size(435, 60)
+        Me.Ttxt主訴.Size = New System.Drawing.Size(445, 60)
         Me.Ttxt主訴.行数 = 5
         Me.Ttxt主訴.Tag = "主訴,varchar"
         '
@@ -550,14 +550,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxtバイタル_コメント.Location = New System.Drawing.Point(10, 80)
         Me.Ttxtバイタル_コメント.Name = "Ttxtバイタル_コメント"
-        Me.Ttxtバイタル_コメント.Size = New System.Drawing.Size(435, 60)
+        Me.Ttxtバイタル_コメント.Size = New System.Drawing.Size(445, 60)
         Me.Ttxtバイタル_コメント.行数 = 5
         '
         'Ttxt内服薬
         '
         Me.Ttxt内服薬.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt内服薬.Name = "Ttxt内服薬"
-        Me.Ttxt内服薬.Size = New System.Drawing.Size(440, 60)
+        Me.Ttxt内服薬.Size = New System.Drawing.Size(430, 60)
         Me.Ttxt内服薬.行数 = 5
         Me.Ttxt内服薬.Tag = "内服薬,varchar"
         '
@@ -565,14 +565,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt身体精神社会的状況による特記事項.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt身体精神社会的状況による特記事項.Name = "Ttxt身体精神社会的状況による特記事項"
-        Me.Ttxt身体精神社会的状況による特記事項.Size = New System.Drawing.Size(440, 60)
+        Me.Ttxt身体精神社会的状況による特記事項.Size = New System.Drawing.Size(430, 60)
         Me.Ttxt身体精神社会的状況による特記事項.行数 = 5
         '
         'Ttxtフィジカルアセスメント
         '
         Me.Ttxtフィジカルアセスメント.Location = New System.Drawing.Point(10, 20)
         Me.Ttxtフィジカルアセスメント.Name = "Ttxtフィジカルアセスメント"
-        Me.Ttxtフィジカルアセスメント.Size = New System.Drawing.Size(440, 60)
+        Me.Ttxtフィジカルアセスメント.Size = New System.Drawing.Size(430, 60)
         Me.Ttxtフィジカルアセスメント.行数 = 5
         Me.Ttxtフィジカルアセスメント.Tag = "フィジカルアセスメント,varchar"
         '
@@ -580,7 +580,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt看護指針.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt看護指針.Name = "Ttxt看護指針"
-        Me.Ttxt看護指針.Size = New System.Drawing.Size(440, 60)
+        Me.Ttxt看護指針.Size = New System.Drawing.Size(430, 60)
         Me.Ttxt看護指針.行数 = 5
         Me.Ttxt看護指針.Tag = "看護指針,varchar"
         '
@@ -699,7 +699,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         Me.Ttxt現病歴等.Location = New System.Drawing.Point(10, 20)
         Me.Ttxt現病歴等.Name = "Ttxt現病歴等"
-        Me.Ttxt現病歴等.Size = New System.Drawing.Size(435, 60)
+        Me.Ttxt現病歴等.Size = New System.Drawing.Size(445, 60)
         Me.Ttxt現病歴等.行数 = 5
         Me.Ttxt現病歴等.Tag = "現病歴等,varchar"
         '
@@ -743,7 +743,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp初回訪問年月日.Controls.Add(Me.MyTime初回訪問時刻)
         Me.grp初回訪問年月日.Location = New System.Drawing.Point(10, 8)
         Me.grp初回訪問年月日.Name = "grp初回訪問年月日"
-        Me.grp初回訪問年月日.Size = New System.Drawing.Size(455, 58)
+        Me.grp初回訪問年月日.Size = New System.Drawing.Size(465, 58)
         Me.grp初回訪問年月日.Text = "初回訪問年月日"
         '
         'grp訪問者
@@ -758,7 +758,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp訪問職種.Controls.Add(Me.cmb訪問職種)
         Me.grp訪問職種.Location = New System.Drawing.Point(220, 76)
         Me.grp訪問職種.Name = "grp訪問職種"
-        Me.grp訪問職種.Size = New System.Drawing.Size(245, 58)
+        Me.grp訪問職種.Size = New System.Drawing.Size(255, 58)
         Me.grp訪問職種.Text = "訪問職種"
         '
         'grp現在の状況_寝たきり度
@@ -766,7 +766,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp現在の状況_寝たきり度.Controls.Add(Me.pnlRadio_寝たきり度)
         Me.grp現在の状況_寝たきり度.Location = New System.Drawing.Point(10, 144)
         Me.grp現在の状況_寝たきり度.Name = "grp現在の状況_寝たきり度"
-        Me.grp現在の状況_寝たきり度.Size = New System.Drawing.Size(455, 58)
+        Me.grp現在の状況_寝たきり度.Size = New System.Drawing.Size(465, 58)
         Me.grp現在の状況_寝たきり度.Text = "寝たきり度"
         '
         'grp現在の状況_認知障害の状況
@@ -774,23 +774,23 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grp現在の状況_認知障害の状況.Controls.Add(Me.pnlRadio_認知症)
         Me.grp現在の状況_認知障害の状況.Location = New System.Drawing.Point(10, 212)
         Me.grp現在の状況_認知障害の状況.Name = "grp現在の状況_認知障害の状況"
-        Me.grp現在の状況_認知障害の状況.Size = New System.Drawing.Size(455, 58)
+        Me.grp現在の状況_認知障害の状況.Size = New System.Drawing.Size(465, 58)
         Me.grp現在の状況_認知障害の状況.Text = "認知症の状況"
         '
         'grp主訴
         '
         Me.grp主訴.Controls.Add(Me.Ttxt主訴)
-        Me.grp主訴.Location = New System.Drawing.Point(10, 314)
+        Me.grp主訴.Location = New System.Drawing.Point(10, 416)
         Me.grp主訴.Name = "grp主訴"
-        Me.grp主訴.Size = New System.Drawing.Size(455, 85)
+        Me.grp主訴.Size = New System.Drawing.Size(465, 85)
         Me.grp主訴.Text = "主訴"
         '
         'grp現病歴等
         '
         Me.grp現病歴等.Controls.Add(Me.Ttxt現病歴等)
-        Me.grp現病歴等.Location = New System.Drawing.Point(10, 409)
+        Me.grp現病歴等.Location = New System.Drawing.Point(10, 511)
         Me.grp現病歴等.Name = "grp現病歴等"
-        Me.grp現病歴等.Size = New System.Drawing.Size(455, 85)
+        Me.grp現病歴等.Size = New System.Drawing.Size(465, 85)
         Me.grp現病歴等.Text = "現病歴等"
         '
         'grpバイタル
@@ -804,71 +804,71 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.grpバイタル.Controls.Add(Me.cmb体重)
         Me.grpバイタル.Controls.Add(Me.cmb体重_小数点第一位)
         Me.grpバイタル.Controls.Add(Me.Ttxtバイタル_コメント)
-        Me.grpバイタル.Location = New System.Drawing.Point(10, 504)
+        Me.grpバイタル.Location = New System.Drawing.Point(10, 606)
         Me.grpバイタル.Name = "grpバイタル"
-        Me.grpバイタル.Size = New System.Drawing.Size(455, 154)
+        Me.grpバイタル.Size = New System.Drawing.Size(465, 154)
         Me.grpバイタル.Text = "バイタル"
         '
         'grp居住環境
         '
-        Me.grp居住環境.Location = New System.Drawing.Point(10, 668)
+        Me.grp居住環境.Location = New System.Drawing.Point(10, 770)
         Me.grp居住環境.Name = "grp居住環境"
-        Me.grp居住環境.Size = New System.Drawing.Size(455, 28)
+        Me.grp居住環境.Size = New System.Drawing.Size(465, 28)
         Me.grp居住環境.Text = "居住環境"
         '
         'grp既往症
         '
-        Me.grp既往症.Location = New System.Drawing.Point(10, 706)
+        Me.grp既往症.Location = New System.Drawing.Point(10, 808)
         Me.grp既往症.Name = "grp既往症"
-        Me.grp既往症.Size = New System.Drawing.Size(455, 28)
+        Me.grp既往症.Size = New System.Drawing.Size(465, 28)
         Me.grp既往症.Text = "既往症"
         '
         'grp内服薬
         '
         Me.grp内服薬.Controls.Add(Me.Ttxt内服薬)
-        Me.grp内服薬.Location = New System.Drawing.Point(475, 8)
+        Me.grp内服薬.Location = New System.Drawing.Point(485, 8)
         Me.grp内服薬.Name = "grp内服薬"
-        Me.grp内服薬.Size = New System.Drawing.Size(460, 85)
+        Me.grp内服薬.Size = New System.Drawing.Size(450, 85)
         Me.grp内服薬.Text = "内服薬"
         '
         'grp身体精神社会的状況による特記事項
         '
         Me.grp身体精神社会的状況による特記事項.Controls.Add(Me.Ttxt身体精神社会的状況による特記事項)
-        Me.grp身体精神社会的状況による特記事項.Location = New System.Drawing.Point(475, 103)
+        Me.grp身体精神社会的状況による特記事項.Location = New System.Drawing.Point(485, 103)
         Me.grp身体精神社会的状況による特記事項.Name = "grp身体精神社会的状況による特記事項"
-        Me.grp身体精神社会的状況による特記事項.Size = New System.Drawing.Size(460, 85)
+        Me.grp身体精神社会的状況による特記事項.Size = New System.Drawing.Size(450, 85)
         Me.grp身体精神社会的状況による特記事項.Text = "身体精神社会的状況による特記事項"
         '
         'grpフィジカルアセスメント
         '
         Me.grpフィジカルアセスメント.Controls.Add(Me.Ttxtフィジカルアセスメント)
-        Me.grpフィジカルアセスメント.Location = New System.Drawing.Point(475, 198)
+        Me.grpフィジカルアセスメント.Location = New System.Drawing.Point(485, 198)
         Me.grpフィジカルアセスメント.Name = "grpフィジカルアセスメント"
-        Me.grpフィジカルアセスメント.Size = New System.Drawing.Size(460, 133)
+        Me.grpフィジカルアセスメント.Size = New System.Drawing.Size(450, 133)
         Me.grpフィジカルアセスメント.Text = "フィジカルアセスメント"
         '
         'grp2ADL
         '
-        Me.grp2ADL.Location = New System.Drawing.Point(475, 341)
+        Me.grp2ADL.Location = New System.Drawing.Point(485, 341)
         Me.grp2ADL.Name = "grp2ADL"
-        Me.grp2ADL.Size = New System.Drawing.Size(460, 28)
+        Me.grp2ADL.Size = New System.Drawing.Size(450, 28)
         Me.grp2ADL.Text = "ADL"
         '
         'grp現在利用しているサービス
         '
         Me.grp現在利用しているサービス.Controls.Add(Me.txt現在利用しているサービス_その他)
         Me.grp現在利用しているサービス.Controls.Add(Me.chk現在利用しているサービス_その他)
-        Me.grp現在利用しているサービス.Location = New System.Drawing.Point(475, 379)
+        Me.grp現在利用しているサービス.Location = New System.Drawing.Point(485, 379)
         Me.grp現在利用しているサービス.Name = "grp現在利用しているサービス"
-        Me.grp現在利用しているサービス.Size = New System.Drawing.Size(460, 58)
+        Me.grp現在利用しているサービス.Size = New System.Drawing.Size(450, 58)
         Me.grp現在利用しているサービス.Text = "現在利用しているサービス"
         '
         'grp看護指針
         '
         Me.grp看護指針.Controls.Add(Me.Ttxt看護指針)
-        Me.grp看護指針.Location = New System.Drawing.Point(475, 447)
+        Me.grp看護指針.Location = New System.Drawing.Point(485, 447)
         Me.grp看護指針.Name = "grp看護指針"
-        Me.grp看護指針.Size = New System.Drawing.Size(460, 85)
+        Me.grp看護指針.Size = New System.Drawing.Size(450, 85)
         Me.grp看護指針.Text = "看護指針"
         '
         'grp依頼目的

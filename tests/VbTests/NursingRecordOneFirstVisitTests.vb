@@ -10,7 +10,7 @@ Partial Public Class DataLayerTests
             Assert.True(c.Left >= 0 AndAlso c.Top >= 0 AndAlso c.Right <= box.ClientSize.Width AndAlso (TypeOf box Is ScrollableControl AndAlso DirectCast(box, ScrollableControl).AutoScroll OrElse c.Bottom <= box.ClientSize.Height), c.Name & " outside " & box.Name & " at " & c.Bounds.ToString())
             Dim over = box.Controls.Cast(Of Control)().FirstOrDefault(Function(o) o IsNot c AndAlso o.Bounds.IntersectsWith(c.Bounds))
             Assert.True(over Is Nothing, c.Name & " over " & If(over Is Nothing, "", over.Name))
-            If TypeOf c Is GroupBox OrElse TypeOf c Is Panel Then AssertChildrenApart(c)
+            If c.HasChildren Then AssertChildrenApart(c)
         Next
     End Sub
 
