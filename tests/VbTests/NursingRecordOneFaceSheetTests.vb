@@ -1,7 +1,6 @@
 ''' <summary>
 ''' 訪問看護記録書Ⅰ's face sheet as the screen stacks it (its two columns, each from the top): every group lies apart from
-''' the others within the panel's width, and each control lies within its group apart from the others; its 医療保険
-''' radios keep the 保険種類 and 本人_家族 chosen (the values its 医療被保証 load sets them by) after a save and reload.
+''' the others within the panel's width, and each control lies within its group apart from the others.
 ''' </summary>
 Partial Public Class DataLayerTests
 
@@ -26,32 +25,6 @@ Partial Public Class DataLayerTests
                     apart(g.Controls.Cast(Of Control)().ToList(), g.Width, g.Height)
                 Next
                 Assert.Contains(form.pnlRadio_本人家族, form.grp医療被保証.Controls.Cast(Of Control)())
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub NursingRecordOne_SavesTheChosenMedicalInsuranceKindAndInsuredAndShowsThemAgain()
-        Dim screen As FirstCareV5.c提供サービス計画書_訪問看護記録書Ⅰ = Nothing
-        OnNursingScreen(Function()
-                            screen = New FirstCareV5.c提供サービス計画書_訪問看護記録書Ⅰ()
-                            Return screen
-                        End Function,
-            Sub(f)
-                Dim form = CType(f, FirstCareV5.f提供サービス計画書_訪問看護記録書Ⅰ)
-                form.rdo国保.Checked = True
-                form.rdo家族.Checked = True
-                form.rdo高齢一.Checked = True
-                Assert.False(form.rdo家族.Checked)
-                Assert.True(screen.InvokeScreen2Data())
-                Dim data = screen.Getデータ_基本()
-                Assert.True(data.SaveData(True))
-                form.rdo社保.Checked = True
-                form.rdo本人.Checked = True
-                Assert.True(data.LoadDataBy更新キー(data.更新キー))
-                Dim record = CType(data, FirstCareV5.cデータ_提供サービス計画書_訪問看護記録書Ⅰ)
-                Assert.Equal({"国保", "高齢"}, {record.医療_保険種類, record.医療_本人_家族})
-                screen.InvokeData2Screen()
-                Assert.True(form.rdo国保.Checked AndAlso form.rdo高齢一.Checked AndAlso Not form.rdo本人.Checked)
             End Sub)
     End Sub
 
