@@ -68,6 +68,10 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         Me.chk紹介先_その他 = New System.Windows.Forms.CheckBox()
         Me.rdo在宅サービス_主介護者 = New System.Windows.Forms.RadioButton()
         Me.rdo仕事有り = New System.Windows.Forms.RadioButton()
+        Me.rdo家族_主介護者 = New System.Windows.Forms.RadioButton()
+        Me.rdo親戚_主介護者 = New System.Windows.Forms.RadioButton()
+        Me.rdo友人_主介護者 = New System.Windows.Forms.RadioButton()
+        Me.rdo仕事無し = New System.Windows.Forms.RadioButton()
         Me.grp初回訪問年月日 = New System.Windows.Forms.GroupBox()
         Me.grp訪問者 = New System.Windows.Forms.GroupBox()
         Me.grp訪問職種 = New System.Windows.Forms.GroupBox()
@@ -594,7 +598,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'Ttxt主介護者
         '
-        Me.Ttxt主介護者.Location = New System.Drawing.Point(10, 80)
+        Me.Ttxt主介護者.Location = New System.Drawing.Point(10, 106)
         Me.Ttxt主介護者.Name = "Ttxt主介護者"
         Me.Ttxt主介護者.Size = New System.Drawing.Size(380, 60)
         Me.Ttxt主介護者.行数 = 5
@@ -653,14 +657,14 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'txt在宅サービス_主介護者
         '
-        Me.txt在宅サービス_主介護者.Location = New System.Drawing.Point(168, 20)
+        Me.txt在宅サービス_主介護者.Location = New System.Drawing.Point(168, 46)
         Me.txt在宅サービス_主介護者.Name = "txt在宅サービス_主介護者"
         Me.txt在宅サービス_主介護者.Size = New System.Drawing.Size(220, 24)
         Me.txt在宅サービス_主介護者.Tag = "主介護者_テキスト,varchar"
         '
         'txt仕事内容_主介護者
         '
-        Me.txt仕事内容_主介護者.Location = New System.Drawing.Point(168, 50)
+        Me.txt仕事内容_主介護者.Location = New System.Drawing.Point(168, 76)
         Me.txt仕事内容_主介護者.Name = "txt仕事内容_主介護者"
         Me.txt仕事内容_主介護者.Size = New System.Drawing.Size(220, 24)
         Me.txt仕事内容_主介護者.Tag = "主介護者_仕事_テキスト,varchar"
@@ -722,7 +726,7 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'rdo在宅サービス_主介護者
         '
-        Me.rdo在宅サービス_主介護者.Location = New System.Drawing.Point(4, 2)
+        Me.rdo在宅サービス_主介護者.Location = New System.Drawing.Point(4, 28)
         Me.rdo在宅サービス_主介護者.Name = "rdo在宅サービス_主介護者"
         Me.rdo在宅サービス_主介護者.Size = New System.Drawing.Size(144, 22)
         Me.rdo在宅サービス_主介護者.Text = "在宅サービス主介護者"
@@ -731,12 +735,44 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         '
         'rdo仕事有り
         '
-        Me.rdo仕事有り.Location = New System.Drawing.Point(4, 2)
+        Me.rdo仕事有り.Location = New System.Drawing.Point(76, 2)
         Me.rdo仕事有り.Name = "rdo仕事有り"
-        Me.rdo仕事有り.Size = New System.Drawing.Size(110, 22)
+        Me.rdo仕事有り.Size = New System.Drawing.Size(72, 22)
         Me.rdo仕事有り.Text = "仕事有り"
         Me.rdo仕事有り.Tag = "主介護者_仕事,varchar,,あり"
         Me.rdo仕事有り.UseVisualStyleBackColor = True
+        '
+        'rdo家族_主介護者
+        '
+        Me.rdo家族_主介護者.Location = New System.Drawing.Point(4, 2)
+        Me.rdo家族_主介護者.Name = "rdo家族_主介護者"
+        Me.rdo家族_主介護者.Size = New System.Drawing.Size(46, 22)
+        Me.rdo家族_主介護者.Text = "家族"
+        Me.rdo家族_主介護者.Tag = "主介護者,varchar,,家族"
+        '
+        'rdo親戚_主介護者
+        '
+        Me.rdo親戚_主介護者.Location = New System.Drawing.Point(52, 2)
+        Me.rdo親戚_主介護者.Name = "rdo親戚_主介護者"
+        Me.rdo親戚_主介護者.Size = New System.Drawing.Size(46, 22)
+        Me.rdo親戚_主介護者.Text = "親戚"
+        Me.rdo親戚_主介護者.Tag = "主介護者,varchar,,親戚"
+        '
+        'rdo友人_主介護者
+        '
+        Me.rdo友人_主介護者.Location = New System.Drawing.Point(100, 2)
+        Me.rdo友人_主介護者.Name = "rdo友人_主介護者"
+        Me.rdo友人_主介護者.Size = New System.Drawing.Size(46, 22)
+        Me.rdo友人_主介護者.Text = "友人"
+        Me.rdo友人_主介護者.Tag = "主介護者,varchar,,友人"
+        '
+        'rdo仕事無し
+        '
+        Me.rdo仕事無し.Location = New System.Drawing.Point(4, 2)
+        Me.rdo仕事無し.Name = "rdo仕事無し"
+        Me.rdo仕事無し.Size = New System.Drawing.Size(72, 22)
+        Me.rdo仕事無し.Text = "仕事無し"
+        Me.rdo仕事無し.Tag = "主介護者_仕事,varchar,,なし"
         '
         'grp初回訪問年月日
         '
@@ -2778,14 +2814,18 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
         'pnlRadio_在宅サービス_主介護者
         '
         Me.pnlRadio_在宅サービス_主介護者.Controls.Add(Me.rdo在宅サービス_主介護者)
+        Me.pnlRadio_在宅サービス_主介護者.Controls.Add(Me.rdo家族_主介護者)
+        Me.pnlRadio_在宅サービス_主介護者.Controls.Add(Me.rdo親戚_主介護者)
+        Me.pnlRadio_在宅サービス_主介護者.Controls.Add(Me.rdo友人_主介護者)
         Me.pnlRadio_在宅サービス_主介護者.Location = New System.Drawing.Point(10, 20)
         Me.pnlRadio_在宅サービス_主介護者.Name = "pnlRadio_在宅サービス_主介護者"
-        Me.pnlRadio_在宅サービス_主介護者.Size = New System.Drawing.Size(150, 26)
+        Me.pnlRadio_在宅サービス_主介護者.Size = New System.Drawing.Size(150, 52)
         '
         'pnlRadio_仕事有り
         '
         Me.pnlRadio_仕事有り.Controls.Add(Me.rdo仕事有り)
-        Me.pnlRadio_仕事有り.Location = New System.Drawing.Point(10, 50)
+        Me.pnlRadio_仕事有り.Controls.Add(Me.rdo仕事無し)
+        Me.pnlRadio_仕事有り.Location = New System.Drawing.Point(10, 76)
         Me.pnlRadio_仕事有り.Name = "pnlRadio_仕事有り"
         Me.pnlRadio_仕事有り.Size = New System.Drawing.Size(150, 26)
         '
@@ -2947,6 +2987,10 @@ Partial Public Class f提供サービス計画書_訪問看護記録書Ⅰ
     Friend WithEvents chk紹介先_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents rdo在宅サービス_主介護者 As System.Windows.Forms.RadioButton
     Friend WithEvents rdo仕事有り As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo家族_主介護者 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo親戚_主介護者 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo友人_主介護者 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo仕事無し As System.Windows.Forms.RadioButton
     Friend WithEvents grp初回訪問年月日 As System.Windows.Forms.GroupBox
     Friend WithEvents grp訪問者 As System.Windows.Forms.GroupBox
     Friend WithEvents grp訪問職種 As System.Windows.Forms.GroupBox
