@@ -119,6 +119,7 @@ namespace FcCsvExport
                     // Shift_JIS is used for names that cannot be stored in the default zip
                     // encoding, such as Japanese file names.
                     zf.AlternateEncoding = System.Text.Encoding.GetEncoding("shift_jis");
+                    zf.AlternateEncodingUsage = ZipOption.AsNecessary;
                     zf.CompressionLevel = CompressionLevel.BestCompression;
                     if (!string.IsNullOrEmpty(password))
                     {
