@@ -35,7 +35,13 @@ namespace FcCsvImport
 
             var sqlLib = new SqlLib { _Ds = args[1], _Db = args[2] };
 
+            string readError = "連携設定を読めませんでした。(ds：" + args[1] + ", db：" + args[2] + ")";
             DataTable dt連携 = sqlLib.GetDataTable_M_連携(args[3], args[4]);
+            if (dt連携 == null)
+            {
+                Console.WriteLine(readError);
+                return 1;
+            }
             if (dt連携.Rows.Count == 0)
             {
                 Console.WriteLine("連携設定（M_連携）がありません。(連携先ID：" + args[3] + ", 連携ファイルID：" + args[4] + ")");
@@ -44,6 +50,11 @@ namespace FcCsvImport
             bool isバイタル = dt連携.Rows[0]["取込先"].ToString() == 取込先_バイタル;
 
             DataTable dt独自項目 = sqlLib.GetDataTable_M_連携_独自項目(args[3], args[4]);
+            if (dt独自項目 == null)
+            {
+                Console.WriteLine(readError);
+                return 1;
+            }
             if (isバイタル && dt独自項目.Rows.Count == 0)
             {
                 dt独自項目 = sqlLib.GetDataTable_M_連携_独自項目なし_バイタル();

@@ -107,6 +107,7 @@ namespace FcCsvImport
             }
             catch (Exception)
             {
+                dt = null;
             }
             finally
             {
@@ -557,8 +558,8 @@ namespace FcCsvImport
             DataTable dt = this.GetDataTable(sql);
             if (dt != null)
             {
-                // Setting the primary key makes Rows.Find usable; a table that came back from a
-                // failed query has no columns, and Columns[0] would throw.
+                // Setting the primary key makes Rows.Find usable; a failed query returns null
+                // and is passed through without a key.
                 dt.PrimaryKey = new DataColumn[] { dt.Columns[0] };
             }
             return dt;
@@ -616,8 +617,7 @@ namespace FcCsvImport
             DataTable dt = this.GetDataTable(sbSql.ToString(), ref cmd);
             if (dt != null)
             {
-                // When the query failed, the column is absent, and setting a null key column
-                // throws.
+                // When the query failed, null is returned and no key is set.
                 dt.PrimaryKey = new DataColumn[] { dt.Columns["独自項目_ID"] };
             }
             return dt;

@@ -25,5 +25,25 @@ namespace CsTests
             Assert.Equal("S01", m.職員コード);
             Assert.Equal(new Dictionary<string, string> { { "01", "72" }, { "03", "36,5" } }, m.dic独自項目);
         }
+
+        [Fact]
+        public void Main_WhenTheDatabaseCannotBeRead_SaysSoInsteadOfMissingSettings()
+        {
+            string path = Path.GetTempFileName();
+            File.WriteAllText(path, "利用者,記録日,記録時刻,職員コード\r\nU001,2026/03/01,08:00,S01\r\n", Encoding.GetEncoding("shift_jis"));
+            var output = new StringWriter();
+            var console = System.Console.Out;
+            System.Console.SetOut(output);
+            try
+            {
+                // Nothing listens on port 1, so every query fails.
+                Assert.Equal(1, Program.Main(new[] { path, "127.0.0.1,1", "FIRSTCAREV7", "A", "B" }));
+            }
+            finally
+            {
+                System.Console.SetOut(console);
+            }
+            Assert.Contains("連携設定を読めませんでした。", output.ToString());
+        }
     }
 }
