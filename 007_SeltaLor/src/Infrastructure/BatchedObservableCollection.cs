@@ -137,6 +137,8 @@ namespace SeltaLor.Infrastructure
             // single reset notification
             if (notify || (newItems != null && newItems.Any()))
             {
+                OnPropertyChanged(new PropertyChangedEventArgs("Count"));
+                OnPropertyChanged(new PropertyChangedEventArgs("Item[]"));
                 // This goes through the override, so batch listeners also receive the Reset.
                 OnCollectionChanged(new NotifyCollectionChangedEventArgs(NotifyCollectionChangedAction.Reset));
             }
