@@ -214,9 +214,11 @@ namespace SeltaLor.Infrastructure
                 }
             }
 
-            if (deleteParent)
+            if (deleteParent &&
+                !Directory.EnumerateFiles(parentDir).Any() &&
+                !Directory.EnumerateDirectories(parentDir).Any())
             {
-                // Only the top-level call passes true; this throws IOException if files that could
+                // Only the top-level call passes true; the folder is kept if files that could
                 // not be deleted remain.
                 Directory.Delete(parentDir);
             }
