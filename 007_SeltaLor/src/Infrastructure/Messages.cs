@@ -75,24 +75,28 @@ namespace SeltaLor.Infrastructure
         public static class Action
         {
             [MessageFormat("{0}してよろしいですか？")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string Confirm(string target)
             {
                 return GetText(target);
             }
 
             [MessageFormat("再試行しますか？")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string ConfirmRetry()
             {
                 return GetText();
             }
 
             [MessageFormat("{0}が完了しました。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string Completed(string target)
             {
                 return GetText(target);
             }
 
             [MessageFormat("{0}できませんでした。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string CouldNot(string target)
             {
                 return GetText(target);
@@ -105,42 +109,49 @@ namespace SeltaLor.Infrastructure
         public static class Validation
         {
             [MessageFormat("{0}が正しくありません。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string Invalid(string target)
             {
                 return GetText(target);
             }
 
             [MessageFormat("{0}が指定されていません。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string Required(string target)
             {
                 return GetText(target);
             }
 
             [MessageFormat("{0}がありません。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string NotExists(string target)
             {
                 return GetText(target);
             }
 
             [MessageFormat("{0}が1件もありません。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string NotAny(string target)
             {
                 return GetText(target);
             }
 
             [MessageFormat("変更されていません。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string NotModified()
             {
                 return GetText();
             }
 
             [MessageFormat("『{0}』はすでに選択されています。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string AlreadySelected(string target)
             {
                 return GetText(target);
             }
 
             [MessageFormat("{0}できない{1}です。")]
+            [MethodImpl(MethodImplOptions.NoInlining)]
             public static string Cannot(string action, string target)
             {
                 return GetText(action, target);
