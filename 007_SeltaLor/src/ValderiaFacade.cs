@@ -317,7 +317,7 @@ namespace SeltaLor
                 // The authentication server can answer without raising an error yet give neither a
                 // corporate ID nor a login ID; that case is treated like a failure and handed to
                 // BackupAccountNeeded when a handler exists. With no handler, account stays as
-                // returned and may be null at the Login call below.
+                // returned and a null account is treated as a failed login below.
                 if (account == null || (string.IsNullOrEmpty(account.valderiaHoujinId) && string.IsNullOrEmpty(account.valderiaLoginId)))
                 {
                     // NOTE: 認証サーバーから期待する情報が帰ってこなかった時．
@@ -370,7 +370,7 @@ namespace SeltaLor
                 }
             }
 
-            var authorized = Session.Unauthorized.Login(account.valderiaHoujinId, account.valderiaLoginId, account.valderiaHoujinPassword);
+            var authorized = account == null ? null : Session.Unauthorized.Login(account.valderiaHoujinId, account.valderiaLoginId, account.valderiaHoujinPassword);
             if (authorized == null)
             {
                 if (AccountLoginFailed != null)
