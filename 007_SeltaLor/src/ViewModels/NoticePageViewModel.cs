@@ -406,7 +406,7 @@ namespace SeltaLor.ViewModels
                 accessToken: this.Session.User.AccessToken,
                 workPlaceId: this.Session.SelectedOffice.Id)
             {
-                oshirase_no = this.CurrentListItem.oshirase_no,
+                oshirase_no = this.CurrentDetail.oshirase_no,
                 file_name = fileName
             };
             FileDownloadResult result;
@@ -433,7 +433,7 @@ namespace SeltaLor.ViewModels
                 accessToken: this.Session.User.AccessToken,
                 workPlaceId: this.Session.SelectedOffice.Id)
             {
-                oshirase_no = this.CurrentListItem.oshirase_no,
+                oshirase_no = this.CurrentDetail.oshirase_no,
                 file_name = fileName
             };
             FileDownloadResult result;
