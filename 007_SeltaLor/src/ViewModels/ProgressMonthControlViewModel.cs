@@ -246,8 +246,9 @@ namespace SeltaLor.ViewModels
             }
             MessageBoxService.ShowInformation(Action.Completed("取消要求"));
 
-            // Tab index 0 is requested, but the refill runs only while changingTab is set;
-            // otherwise the list is not reloaded after the cancel.
+            // Tab index 0 is requested; the refill runs only while changingTab is set, so it is
+            // set here so that the list is reloaded after the cancel.
+            StartChangingTab();
             RequireRefill(0);
         }
 
