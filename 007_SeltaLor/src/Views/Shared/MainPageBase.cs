@@ -50,7 +50,7 @@ namespace SeltaLor.Views.Shared
 
         /// <summary>
         /// BuildUp fills the [Dependency] properties, so ApplicationInfoService is set before
-        /// PageLoaded uses it. The static session event is handled by every constructed page, so
+        /// PageLoaded uses it. The static session event is handled by every loaded page, so
         /// the handler filters for the current page.
         /// </summary>
         public MainPageBase()
@@ -60,7 +60,12 @@ namespace SeltaLor.Views.Shared
 
             this.Loaded += this.PageLoaded;
 
-            Session.Instance.SelectedOfficeChanged += this.SessionSelectedOfficeChanged;
+            this.Loaded += (s, e) =>
+            {
+                Session.Instance.SelectedOfficeChanged -= this.SessionSelectedOfficeChanged;
+                Session.Instance.SelectedOfficeChanged += this.SessionSelectedOfficeChanged;
+            };
+            this.Unloaded += (s, e) => Session.Instance.SelectedOfficeChanged -= this.SessionSelectedOfficeChanged;
         }
 
         /// <summary>
