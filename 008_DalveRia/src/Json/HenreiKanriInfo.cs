@@ -38,7 +38,7 @@ namespace DalveRia.Json
                 var context = new ValidationContext(this, null, null);
                 var results = new List<ValidationResult>();
 
-                if (Validator.TryValidateObject(this, context, results))
+                if (Validator.TryValidateObject(this, context, results, true))
                     return string.Empty;
 
                 return string.Join(System.Environment.NewLine, results.Select(r => r.ErrorMessage));
