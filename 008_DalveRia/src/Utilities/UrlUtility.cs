@@ -33,7 +33,7 @@ namespace DalveRia.Utilities {
       if (parameters == null || parameters.Count == 0) return path;
       var values = new List<string>();
       foreach (var key in parameters.Keys) {
-        foreach (var value in parameters.GetValues((string)key)) {
+        foreach (var value in parameters.GetValues((string)key) ?? new string[0]) {
           // A repeated key yields one pair per value. UrlEncode turns a space into '+'.
           values.Add($"{HttpUtility.UrlEncode((string)key)}={HttpUtility.UrlEncode((string)value)}");
         }
