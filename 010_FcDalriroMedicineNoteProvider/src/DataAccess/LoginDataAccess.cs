@@ -85,12 +85,14 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
         public bool UpdateLoginData(string email, string password, string clientCode)
         {
             bool result = true;
+            cAdo lockedDb = null;
 
             try
             {
                 cAdo db = fc.AdoObj_Upd;
                 // The row lock replaces the update connection taken on the line above.
                 db = mLock.LockDB(en.LOCK_TYPE.行ロック);
+                lockedDb = db;
                 // No condition is given, so the update touches the row opened without a filter.
                 db.GetRs_Update(TableName, "");
                 db.SetString(Email, email);
@@ -104,13 +106,18 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
                 db.SetString(Password, passTemp);
                 db.SetString(ClinetCode, clientCode);
                 db.Update();
-                // The lock is released only after a successful update.
+                // The lock is released after a successful update; on an earlier failure it is rolled back in the catch block.
+                lockedDb = null;
                 mLock.UnLockDB(db, "", DateTime.MinValue);
             }
             catch (Exception ex)
             {
-                // On an exception the unlock call above is skipped.
+                // On an exception the lock, if it was taken and not yet released, is rolled back here.
                 LogUtils.putException(ex);
+                if (lockedDb != null)
+                {
+                    mLock.CancelLockDB(lockedDb);
+                }
                 result = false;
             }
 
