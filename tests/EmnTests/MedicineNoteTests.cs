@@ -152,6 +152,7 @@ namespace CsTests
                 leaflet[key] = "";
             leaflet["name"] = "アムロジピン錠5mg";
             leaflet["operation"] = "血圧を下げます。";
+            leaflet["headnote"] = "高血圧症の薬\n1日1回";
             Hold("siori-2-620000002.json", new JObject { ["jp"] = leaflet, ["img"] = new JObject { ["image"] = "" } });
 
             var result = await EmnProvider.GetMedicineReport(resident, new DateTime(2026, 6, 1));
@@ -160,7 +161,9 @@ namespace CsTests
             Assert.Equal("（2件）", result.Message);
             Assert.Equal("2026/05/10", EmnProvider.GetLatestDate(resident));
             var reportId = 1000 + int.Parse(userId) * 10 + 3;
-            Assert.Equal("血圧を下げます。", new MedicineSioriDataAccess().GetMedicineSioriData(reportId, 1, 2, "620000002").Operation);
+            var siori = new MedicineSioriDataAccess().GetMedicineSioriData(reportId, 1, 2, "620000002");
+            Assert.Equal("血圧を下げます。", siori.Operation);
+            Assert.Equal("高血圧症の薬\r\n1日1回", siori.Header);
             Assert.Equal("アムロジピン錠5mg", new MedicineDataAccess().GetMedicineDataList(reportId, 1).Single().MedicineName);
         }
 

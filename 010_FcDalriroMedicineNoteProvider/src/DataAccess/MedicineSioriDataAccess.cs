@@ -74,7 +74,7 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
                     data.MedicineType = StringUtils.ConvertInt(fc.AdoObj_Seq.GetString(MedicineType));
                     data.MedicineCode = fc.AdoObj_Seq.GetString(MedicineCode);
                     data.RecordBangou = StringUtils.ConvertInt(fc.AdoObj_Seq.GetString(RecordBangou));
-                    data.Header = fc.AdoObj_Seq.GetString(Header);
+                    data.Header = fc.AdoObj_Seq.GetString(Header).SpecialCharacterDecode();
                     data.ManufacturerName = fc.AdoObj_Seq.GetString(ManufacturerName);
                     // The hex columns are decoded to a hex string first, then turned into bytes
                     // and read back as UTF-8 text.
@@ -163,8 +163,8 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
                 adoUpd.SetInt(MedicineType, data.MedicineType);
                 adoUpd.SetString(MedicineCode, data.MedicineCode);
                 adoUpd.SetInt(RecordBangou, data.RecordBangou);
-                // Header is written encoded here but read back raw by GetMedicineSioriData, unlike
-                // the other text columns.
+                // Header is written encoded here and decoded by GetMedicineSioriData, like the
+                // other text columns.
                 adoUpd.SetString(Header, data.Header.SpecialCharacterEncode());
                 adoUpd.SetString(ManufacturerName, data.ManufacturerName);
                 // Name columns are stored twice: as plain text and as a hex string built from the
