@@ -203,9 +203,11 @@ namespace FcDalriroMedicineNoteProvider
             {
                 // Old logs are looked for only in the folder of the active log file. Any file
                 // there whose name contains ".log" counts toward the limit, including files that
-                // are not from this appender.
+                // are not from this appender. The active log file itself is never counted or deleted.
                 string carePlanFolder = Path.GetDirectoryName(appender.File);
-                string[] files = Directory.GetFiles(carePlanFolder, "*.log*");
+                string[] files = Directory.GetFiles(carePlanFolder, "*.log*")
+                    .Where(f => !string.Equals(Path.GetFullPath(f), Path.GetFullPath(appender.File), StringComparison.OrdinalIgnoreCase))
+                    .ToArray();
                 // The ordinal sort puts the oldest rolled files first only when their names sort
                 // by age, such as date suffixes. The loop then deletes from the front and keeps
                 // the last MaxSizeRollBackups names.
