@@ -37,6 +37,22 @@ namespace FcDalriroMedicineNoteProvider.Logic
             httpClient.DefaultRequestHeaders.Accept.Clear();
         }
 
+        private static T ParseBody<T>(string body, HttpResponseMessage response) where T : class
+        {
+            if ((int)response.StatusCode != 500)
+                return JsonConvert.DeserializeObject<T>(body);
+            try
+            {
+                var parsed = JsonConvert.DeserializeObject<T>(body);
+                if (parsed != null)
+                    return parsed;
+            }
+            catch (JsonException)
+            {
+            }
+            return JsonConvert.DeserializeObject<T>("{}");
+        }
+
         /// <summary>
         /// Getトークンをpostします。
         /// </summary>
@@ -63,13 +79,13 @@ namespace FcDalriroMedicineNoteProvider.Logic
             string result_str = await response.Content.ReadAsStringAsync();
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            // DeserializeObject returns null for an empty body, and the switch below then
-            // dereferences result, so an empty response ends in a NullReferenceException.
-            result = JsonConvert.DeserializeObject<TokenResponse>(result_str);
+            // ParseBody returns null for an empty body unless the status is 500, and the switch
+            // below then dereferences result, so such a response ends in a NullReferenceException.
+            result = ParseBody<TokenResponse>(result_str, response);
 
             // The body is parsed a second time as ApiResponse just to read the error code; if the
-            // body is not JSON this throws before any status check runs.
-            var errorCode = Newtonsoft.Json.JsonConvert.DeserializeObject<ApiResponse>(result_str).ErrorCode;
+            // body is not JSON and the status is not 500 this throws before any status check runs.
+            var errorCode = ParseBody<ApiResponse>(result_str, response).ErrorCode;
 
             // Every status not listed, including 200, falls to default and copies the server's own
             // error_message, so on success ErrorMessage is whatever the body carries, often null.
@@ -142,7 +158,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
             string result_str = await response.Content.ReadAsStringAsync();
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<AddUserResponse>(result_str);
+            result = ParseBody<AddUserResponse>(result_str, response);
 
             switch ((int)response.StatusCode)
             {
@@ -192,7 +208,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
             string result_str = await response.Content.ReadAsStringAsync();
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<DeleteUserResponse>(result_str);
+            result = ParseBody<DeleteUserResponse>(result_str, response);
 
             switch ((int)response.StatusCode)
             {
@@ -238,9 +254,9 @@ namespace FcDalriroMedicineNoteProvider.Logic
             string result_str = await response.Content.ReadAsStringAsync();
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<AddMyDrugStoreResponse>(result_str);
+            result = ParseBody<AddMyDrugStoreResponse>(result_str, response);
 
-            var errorCode = Newtonsoft.Json.JsonConvert.DeserializeObject<ApiResponse>(result_str).ErrorCode;
+            var errorCode = ParseBody<ApiResponse>(result_str, response).ErrorCode;
 
             switch ((int)response.StatusCode)
             {
@@ -296,7 +312,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
             string result_str = await response.Content.ReadAsStringAsync();
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<RemoveMyDrugStoreResponse>(result_str);
+            result = ParseBody<RemoveMyDrugStoreResponse>(result_str, response);
 
             switch ((int)response.StatusCode)
             {
@@ -340,7 +356,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
             string result_str = await response.Content.ReadAsStringAsync();
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<ApplyMedicineReportResponse>(result_str);
+            result = ParseBody<ApplyMedicineReportResponse>(result_str, response);
 
             switch ((int)response.StatusCode)
             {
@@ -386,7 +402,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
             string result_str = await response.Content.ReadAsStringAsync();
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<DeleteMedicineReport>(result_str);
+            result = ParseBody<DeleteMedicineReport>(result_str, response);
 
             switch ((int)response.StatusCode)
             {
@@ -431,11 +447,11 @@ namespace FcDalriroMedicineNoteProvider.Logic
 
             // On the GET calls the body is deserialized before logging, so a parse failure here
             // skips the log entry; the detail and leaflet calls log first.
-            result = JsonConvert.DeserializeObject<MedicineReportStatusResponse>(result_str);
+            result = ParseBody<MedicineReportStatusResponse>(result_str, response);
 
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            var errorCode = Newtonsoft.Json.JsonConvert.DeserializeObject<ApiResponse>(result_str).ErrorCode;
+            var errorCode = ParseBody<ApiResponse>(result_str, response).ErrorCode;
 
             switch ((int)response.StatusCode)
             {
@@ -484,11 +500,11 @@ namespace FcDalriroMedicineNoteProvider.Logic
 
             string result_str = await response.Content.ReadAsStringAsync();
 
-            result = JsonConvert.DeserializeObject<MedicineReportListResponse>(result_str);
+            result = ParseBody<MedicineReportListResponse>(result_str, response);
 
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            var errorCode = Newtonsoft.Json.JsonConvert.DeserializeObject<ApiResponse>(result_str).ErrorCode;
+            var errorCode = ParseBody<ApiResponse>(result_str, response).ErrorCode;
 
             switch ((int)response.StatusCode)
             {
@@ -535,9 +551,9 @@ namespace FcDalriroMedicineNoteProvider.Logic
 
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<MedicineReportDetailResponse>(result_str);
+            result = ParseBody<MedicineReportDetailResponse>(result_str, response);
 
-            var errorCode = Newtonsoft.Json.JsonConvert.DeserializeObject<ApiResponse>(result_str).ErrorCode;
+            var errorCode = ParseBody<ApiResponse>(result_str, response).ErrorCode;
 
             switch ((int)response.StatusCode)
             {
@@ -587,9 +603,9 @@ namespace FcDalriroMedicineNoteProvider.Logic
 
             LogUtils.putRequestResponse(path, request, response, result_str);
 
-            result = JsonConvert.DeserializeObject<MedicineSioriResponse>(result_str);
+            result = ParseBody<MedicineSioriResponse>(result_str, response);
 
-            var errorCode = Newtonsoft.Json.JsonConvert.DeserializeObject<ApiResponse>(result_str).ErrorCode;
+            var errorCode = ParseBody<ApiResponse>(result_str, response).ErrorCode;
             switch ((int)response.StatusCode)
             {
                 case 400:
