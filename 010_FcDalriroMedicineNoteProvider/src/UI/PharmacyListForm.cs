@@ -265,6 +265,7 @@ namespace FcDalriroMedicineNoteProvider.UI
                     {
                         if (CustomDataGridView1.Rows[e.RowIndex].Cells[6].Value != null)
                         {
+                            string applicationId = CustomDataGridView1.Rows[e.RowIndex].Cells[6].Value.ToString();
                             if (CustomDataGridView1.Rows[e.RowIndex].Cells[1].Value != null)
                             {
                                 // Before deleting a pending application, the store link is removed
@@ -272,9 +273,9 @@ namespace FcDalriroMedicineNoteProvider.UI
                                 // that call returned, and its result is not checked.
                                 var stershakeapi = await RemoveDragStore(UserId, CustomDataGridView1.Rows[e.RowIndex].Cells[1].Value.ToString(), false);
                             }
-                            // Cell 6 was checked for null above, so ToString is not called on null
-                            // here.
-                            await DeleteApplication(CustomDataGridView1.Rows[e.RowIndex].Cells[6].Value.ToString());
+                            // The application ID was read from cell 6 before the grid could be
+                            // reloaded.
+                            await DeleteApplication(applicationId);
                         }
                         else
                         {
