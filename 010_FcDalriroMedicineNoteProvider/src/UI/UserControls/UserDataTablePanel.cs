@@ -8,10 +8,12 @@ namespace FcDalriroMedicineNoteProvider.UI.UserControls
     public partial class UserDataTablePanel : UserControl
     {
         Color BaseColor = Color.FromArgb(180, 213, 184);
+        ToolTip ttUserData = new ToolTip();
 
         public UserDataTablePanel()
         {
             InitializeComponent();
+            this.Disposed += (s, e) => this.ttUserData.Dispose();
         }
 
         protected override void InitLayout()
@@ -45,24 +47,24 @@ namespace FcDalriroMedicineNoteProvider.UI.UserControls
             if( 22 < kana.Length )
             {
                 this.userName_kana.Text = kana.Substring(0, 22) + "...";
-                ToolTip ttUserName_kana = new ToolTip();
-                ttUserName_kana.SetToolTip(this.userName_kana, kana);
+                this.ttUserData.SetToolTip(this.userName_kana, kana);
             }
             else
             {
                 this.userName_kana.Text = kana;
+                this.ttUserData.SetToolTip(this.userName_kana, null);
             }
 
             // 漢字
             if (16 < fullName.Length)
             {
                 this.userName.Text = fullName.Substring(0, 16) + "...";
-                ToolTip ttUserName = new ToolTip();
-                ttUserName.SetToolTip(this.userName, fullName);
+                this.ttUserData.SetToolTip(this.userName, fullName);
             }
             else
             {
                 this.userName.Text = fullName;
+                this.ttUserData.SetToolTip(this.userName, null);
             }
 
             // 性別
