@@ -118,6 +118,11 @@ namespace CsTests
             Assert.Equal(RefundStatus.Completed, item.status);
             Assert.Equal("済", item.comment);
             Assert.Equal(0, new FaultPost().GetUnattendedInfo(new FaultUnattendedParameter(token, "J1")).total_kensu);
+
+            // A comment over the 255 characters the rows allow is the row's error (faults and refunds alike).
+            item.comment = new string('あ', 256);
+            Assert.NotEqual("", item.Error);
+            Assert.NotEqual("", new HenreiKanriInfo { comment = item.comment }.Error);
         }
 
         [Fact]

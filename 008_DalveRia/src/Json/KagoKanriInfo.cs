@@ -120,12 +120,12 @@ namespace DalveRia.Json
             {
                 ValidationContext context = new ValidationContext(this, null, null);
                 List<ValidationResult> results = new  List<ValidationResult>();
-                // TryValidateObject without validateAllProperties checks only Required attributes,
-                // so the StringLength on comment is not checked here.
-                bool isValid = Validator.TryValidateObject(this, context, results);
+                // validateAllProperties makes TryValidateObject check every attribute, such as the
+                // StringLength on comment, not only Required.
+                bool isValid = Validator.TryValidateObject(this, context, results, true);
                 if (isValid)
                 {
-                    // Any row without a Required failure returns an empty string, which means no
+                    // A row that passes every check returns an empty string, which means no
                     // row-level error.
                     return String.Empty;
                 }
