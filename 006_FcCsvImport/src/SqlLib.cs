@@ -585,8 +585,7 @@ namespace FcCsvImport
             sbSql.Append(" AND 連携ファイルID = @連携ファイルID");
             cmd.Parameters.Add(GetParm(COLMN_RENKEIFILE_ID, 連携ファイルID ?? ""));
 
-            DataTable dt = this.GetDataTable(sbSql.ToString(), ref cmd);
-            return dt;
+            return this.GetDataTable(sbSql.ToString(), ref cmd);
         }
 
         /// <summary>
