@@ -400,10 +400,10 @@ namespace FcCsvImport
             // Columns from index 4 onward are the file's field definitions; they are keyed "01",
             // "02", … to match the 独自項目 keys. Example: lstHeader[4] maps to "01" and lstHeader[5]
             // to "02". A header with four or fewer entries gives an empty map.
-            for (int i = 4; i < lstHeader.Count; i++)
+            for (int i = Program.FIXED_COLUMNS; i < lstHeader.Count; i++)
             {
                 // ヘッダ部、4つ目から連携ファイルのカラム定義
-                dicHeader.Add((i - 4 + 1).ToString("00"), lstHeader[i]);
+                dicHeader.Add((i - Program.FIXED_COLUMNS + 1).ToString("00"), lstHeader[i]);
             }
 
             // 挿入
