@@ -10,15 +10,13 @@ namespace DalveRia.Utilities
 		public static string GetPropertyName<T>(Expression<Func<T>> expression)
 		{
 			Contract.Requires<ArgumentNullException>(expression != null);
-			string result = ((MemberExpression)expression.Body).Member.Name;
-			return result;
+			return ((MemberExpression)expression.Body).Member.Name;
 		}
 
 		public static string GetPropertyName<TObject, TResult>(Expression<Func<TObject, TResult>> expression)
 		{
 			Contract.Requires<ArgumentNullException>(expression != null);
-			string result = ((MemberExpression)expression.Body).Member.Name;
-			return result;
+			return ((MemberExpression)expression.Body).Member.Name;
 		}
 
 		public static string GetPropertyName<TObject>(Expression<Func<TObject, object>> expression)
@@ -34,8 +32,7 @@ namespace DalveRia.Utilities
 				}
 				body = unaryExpression.Operand;
 			}
-			string result = ((MemberExpression)body).Member.Name;
-			return result;
+			return ((MemberExpression)body).Member.Name;
 		}
 	}
 }

@@ -42,8 +42,7 @@ namespace DalveRia.Utilities
 				}
 
 				var encryptedBytes = inStream.ToArray();
-				var encryptedValue = Convert.ToBase64String(encryptedBytes);
-				return encryptedValue;
+				return Convert.ToBase64String(encryptedBytes);
 			}
 		}
 		#endregion Encrypt
@@ -72,8 +71,7 @@ namespace DalveRia.Utilities
 					cStream.Write(encryptedBytes, 0, encryptedBytes.Length);
 				}
 				var decryptedBytes = stream.ToArray();
-				var decrypted = Encoding.Unicode.GetString(decryptedBytes);
-				return decrypted;
+				return Encoding.Unicode.GetString(decryptedBytes);
 			}
 		}
 		#endregion Decrypt
