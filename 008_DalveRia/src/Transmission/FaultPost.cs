@@ -14,8 +14,7 @@ namespace DalveRia.Transmission
 			Contract.Requires<ArgumentNullException>(parameter != null);
 
 			var response = RequestAsJson<FaultListParameter, FaultListResult>("/apiKago/list/", parameter);
-			var data = response.data;
-			return data;
+			return response.data;
 		}
 
 		public void Update(FaultUpdateParameter parameter)
@@ -30,8 +29,7 @@ namespace DalveRia.Transmission
 			Contract.Requires<ArgumentNullException>(parameter != null);
 
 			var response = RequestAsJson<FaultUnattendedParameter, FaultUnattendedResult>("/apiKago/unsupported/", parameter);
-			var data = response.data;
-			return data;
+			return response.data;
 		}
 
 		#endregion

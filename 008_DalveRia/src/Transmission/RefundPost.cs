@@ -14,8 +14,7 @@ namespace DalveRia.Transmission
 			Contract.Requires<ArgumentNullException>(parameter != null);
 
 			var response = RequestAsJson<RefundListParameter, RefundListResult>("/apiHenrei/list/", parameter);
-			var data = response.data;
-			return data;
+			return response.data;
 		}
 
 		public void Update(RefundUpdateParameter parameter)
@@ -30,8 +29,7 @@ namespace DalveRia.Transmission
 			Contract.Requires<ArgumentNullException>(parameter != null);
 
 			var response = RequestAsJson<RefundUnattendedParameter, RefundUnattendedResult>("/apiHenrei/unsupported/", parameter);
-			var data = response.data;
-			return data;
+			return response.data;
 		}
 
 		#endregion

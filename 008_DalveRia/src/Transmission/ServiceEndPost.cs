@@ -15,8 +15,7 @@ namespace DalveRia.Transmission
 			Contract.Requires<ArgumentNullException>(parameter != null);
 
 			var response = RequestAsJson<ServiceEndListParameter, ServiceEndListResult>("/apiServiceCancel/list/", parameter);
-			var data = response.data;
-			return data;
+			return response.data;
 		}
 
 		public void Refresh(ServiceEndRefreshParameter parameter)
@@ -37,16 +36,14 @@ namespace DalveRia.Transmission
 		{
 			Contract.Requires<ArgumentNullException>(parameter != null);
 
-			var response = RequestFile("/apiServiceCancel/csvDownload/", parameter);
-			return response;
+			return RequestFile("/apiServiceCancel/csvDownload/", parameter);
 		}
 
 		public FileDownloadResult DownloadPdf(ServiceEndDownloadPdfParameter parameter)
 		{
 			Contract.Requires<ArgumentNullException>(parameter != null);
 
-			var response = RequestFile("/apiServiceCancel/pdfDownload/", parameter);
-			return response;
+			return RequestFile("/apiServiceCancel/pdfDownload/", parameter);
 		}
 
 		#endregion
