@@ -481,32 +481,31 @@ namespace FcDocGenerator
                     break;
                 case App.FcType.FCS:
                     // ユーザー一覧の取得
-                    List<string> greenList = new List<string>();
-                    List<string> violetList = new List<string>();
-                    // Both lists are filled with PK_利用者 keys. The branches below treat greenList
-                    // as 入所 and violetList as ショート.
-                    SqlLib.Get入所区分別利用者Keys(false, string.Empty, ref greenList, ref violetList);
+                    List<string> 入所利用者List = new List<string>();
+                    List<string> ショート利用者List = new List<string>();
+                    // Both lists are filled with PK_利用者 keys.
+                    SqlLib.Get入所区分別利用者Keys(false, string.Empty, ref 入所利用者List, ref ショート利用者List);
 
                     // In FCS mode cboNyusyoKbn must already have a selection. Casting a null
                     // SelectedValue to the enum throws.
                     if ((入所区分)cboNyusyoKbn.SelectedValue == 入所区分.入所Orショート)
                     {
-                        List<string> mergeList = greenList.Union(violetList).ToList();
+                        List<string> mergeList = 入所利用者List.Union(ショート利用者List).ToList();
                         dtTemp = ExtractRiyosya(dt, mergeList, true);
                     }
                     else if ((入所区分)cboNyusyoKbn.SelectedValue == 入所区分.入所)
                     {
-                        dtTemp = ExtractRiyosya(dt, greenList, true);
+                        dtTemp = ExtractRiyosya(dt, 入所利用者List, true);
                     }
                     else if ((入所区分)cboNyusyoKbn.SelectedValue == 入所区分.ショート)
                     {
-                        dtTemp = ExtractRiyosya(dt, violetList, true);
+                        dtTemp = ExtractRiyosya(dt, ショート利用者List, true);
                     }
                     else if ((入所区分)cboNyusyoKbn.SelectedValue == 入所区分.未入所)
                     {
                         // 未入所 keeps the recipients found in neither list, which is the complement
                         // of 入所Orショート.
-                        List<string> mergeList = greenList.Union(violetList).ToList();
+                        List<string> mergeList = 入所利用者List.Union(ショート利用者List).ToList();
                         dtTemp = ExtractRiyosya(dt, mergeList, false);
                     }
                     else
