@@ -81,8 +81,7 @@ namespace FcDocGenerator
             }
             if (e.Args.Length < 2) { return; }
             // An empty argument gives a list with one empty entry.
-            string[] get_arg = e.Args[1].Split('$');
-            _listService = new List<string>(get_arg);
+            _listService = new List<string>(e.Args[1].Split('$'));
             _FcType = FcType.FCK;
             for (int i = 2; i < e.Args.Length; i++)
             {

@@ -54,13 +54,12 @@ namespace FcDocGenerator
         {
             // Each part is padded and cut to 50 characters so the given name always starts at the
             // same offset; longer names compare only on their first 50.
-            string a_ret =
+            return
                 //姓
                  //姓　文字調整（濁音を半角化してソートうまくいかないのを調整）
                 FCCompare.f_Adjustソート用_姓名(i姓).PadRight(50).Substring(0, 50) + " " +
                 //名
                 (i名).PadRight(50).Substring(0, 50);
-            return a_ret;
         }
 
         /// <summary>

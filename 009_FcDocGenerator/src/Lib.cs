@@ -79,9 +79,8 @@ namespace FcDocGenerator
         /// </summary>
         public static string Get_WarekiEraYearAs元Or0(DateTime date)
         {
-            string rtnstr = Lib.Get_Wareki(date, "ggy'年'");
             //末尾の "年" 削除
-            return rtnstr.TrimEnd(new char[] { '年' });
+            return Lib.Get_Wareki(date, "ggy'年'").TrimEnd(new char[] { '年' });
         }
 
         public static string Get_Wareki(DateTime date, string format = "ggy'年'M'月'd'日'")

@@ -316,9 +316,7 @@ namespace FcDocGenerator
             // Returns null, not an empty table, when every code is blank.
             if (sbWhere.Length == 0) return null;
 
-            var ret = GetDataTable(sbWhere.ToString(), ref cmd);
-
-            return ret;
+            return GetDataTable(sbWhere.ToString(), ref cmd);
         }
 
         // 自社の事業所区分項目名からサービス事業者の列名を返す。
@@ -351,8 +349,7 @@ namespace FcDocGenerator
                 var dt = GetDataTable(sb.ToString(), ref cmd);
                 // The first matching column is used, so at least one column must match the
                 // pattern.
-                var ret = dt.Rows[0][0].ToString();
-                return ret;
+                return dt.Rows[0][0].ToString();
             }
         }
 
@@ -464,8 +461,7 @@ namespace FcDocGenerator
             var cmd = factory.CreateCommand();
             SetParm_M_登録情報_サービス事業者(ref cmd, key);
 
-            var ret = GetDataTable(sql, ref cmd);
-            return ret;
+            return GetDataTable(sql, ref cmd);
         }
 
         public static string GetSql_M_登録情報_サービス事業者()
