@@ -230,7 +230,7 @@ namespace FcDocGenerator
 
             var factory = GetFactory();
             var cmd = factory.CreateCommand();
-            cmd.Parameters.Add(GetParm("キー", (object)key ?? ""));
+            cmd.Parameters.Add(GetParm("キー", key ?? ""));
 
             var dt = GetDataTable(sb.ToString(), ref cmd);
             var row = dt.AsEnumerable().FirstOrDefault();
