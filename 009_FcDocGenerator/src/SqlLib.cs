@@ -81,7 +81,7 @@ namespace FcDocGenerator
 
         #region DB Access
 
-        #region M_利用者_個人 レコード取得 FCSOW1707040054
+        #region M_利用者_個人 レコード取得
 
         public static DataTable GetDataTable_M_利用者_個人(bool? isDel, string kana, string serviceNm, DataTable dtService)
         {
@@ -207,7 +207,7 @@ namespace FcDocGenerator
             }
         }
 
-        #endregion M_利用者_個人 レコード取得 FCSOW1707040054
+        #endregion M_利用者_個人 レコード取得
 
         /// <summary>
         /// T_バイナリからデータを返す。
