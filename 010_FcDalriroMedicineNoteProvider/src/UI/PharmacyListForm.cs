@@ -271,7 +271,7 @@ namespace FcDalriroMedicineNoteProvider.UI
                                 // Before deleting a pending application, the store link is removed
                                 // silently (isShowMessage false). The deletion then runs whatever
                                 // that call returned, and its result is not checked.
-                                var stershakeapi = await RemoveDragStore(UserId, CustomDataGridView1.Rows[e.RowIndex].Cells[1].Value.ToString(), false);
+                                var unlinkResult = await RemoveDragStore(UserId, CustomDataGridView1.Rows[e.RowIndex].Cells[1].Value.ToString(), false);
                             }
                             // The application ID was read from cell 6 before the grid could be
                             // reloaded.
