@@ -204,8 +204,8 @@ namespace FcDalriroMedicineNoteProvider
                 // Old logs are looked for only in the folder of the active log file. Any file
                 // there whose name contains ".log" counts toward the limit, including files that
                 // are not from this appender. The active log file itself is never counted or deleted.
-                string carePlanFolder = Path.GetDirectoryName(appender.File);
-                string[] files = Directory.GetFiles(carePlanFolder, "*.log*")
+                string logFolder = Path.GetDirectoryName(appender.File);
+                string[] files = Directory.GetFiles(logFolder, "*.log*")
                     .Where(f => !string.Equals(Path.GetFullPath(f), Path.GetFullPath(appender.File), StringComparison.OrdinalIgnoreCase))
                     .ToArray();
                 // The ordinal sort puts the oldest rolled files first only when their names sort
