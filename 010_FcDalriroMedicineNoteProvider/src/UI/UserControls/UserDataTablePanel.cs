@@ -38,10 +38,10 @@ namespace FcDalriroMedicineNoteProvider.UI.UserControls
         {
             RiyosyaDataAccess accRiyosya = new RiyosyaDataAccess();
 
-            var dtHihokensya = accRiyosya.GetRiyosyaData(riyosyaKey);
+            var riyosya = accRiyosya.GetRiyosyaData(riyosyaKey);
 
-            var kana = String.Format("{0} {1}", dtHihokensya.LastNameKana, dtHihokensya.FirstNameKana);
-            var fullName = dtHihokensya.GetFullName();
+            var kana = String.Format("{0} {1}", riyosya.LastNameKana, riyosya.FirstNameKana);
+            var fullName = riyosya.GetFullName();
 
             // カナ氏名
             if( 22 < kana.Length )
@@ -68,10 +68,10 @@ namespace FcDalriroMedicineNoteProvider.UI.UserControls
             }
 
             // 性別
-            this.userGender.Text = dtHihokensya.Gender;
+            this.userGender.Text = riyosya.Gender;
 
             // 生年月日
-            this.userBirthday.Text = fc.d日付関係.和暦YMD(dtHihokensya.Birthday, false);
+            this.userBirthday.Text = fc.d日付関係.和暦YMD(riyosya.Birthday, false);
         }
 
         private void tableLayoutPanel1_CellPaint(object sender, TableLayoutCellPaintEventArgs e)
