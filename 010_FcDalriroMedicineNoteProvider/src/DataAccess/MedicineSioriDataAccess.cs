@@ -178,8 +178,7 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
                 {
                     if (!String.IsNullOrEmpty(data.Image))
                     {
-                        var binary = Convert.FromBase64String(data.Image);
-                        adoUpd.SetBytes(Image, binary);
+                        adoUpd.SetBytes(Image, Convert.FromBase64String(data.Image));
                     }
                 }
                 else

@@ -101,9 +101,7 @@ namespace FcDalriroMedicineNoteProvider.UI
 
 			// Only the preselection above fills the grid; without a change event the list opens
 			// empty.
-			var result = ShowDialogForm();
-
-			return result;
+			return ShowDialogForm();
 		}
 
 		private void InitializeControls()

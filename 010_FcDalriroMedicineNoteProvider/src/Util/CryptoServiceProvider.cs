@@ -26,8 +26,7 @@ namespace FcDalriroMedicineNoteProvider.Util
                 {
                     crypt.Write(rawBytes, 0, rawBytes.Length);
                 }
-                var encrypted = mem.ToArray();
-                return Convert.ToBase64String(encrypted);
+                return Convert.ToBase64String(mem.ToArray());
             }
         }
 
@@ -43,8 +42,7 @@ namespace FcDalriroMedicineNoteProvider.Util
                 {
                     crypt.Write(encryptedBytes, 0, encryptedBytes.Length);
                 }
-                var raw = mem.ToArray();
-                return Encoding.Unicode.GetString(raw);
+                return Encoding.Unicode.GetString(mem.ToArray());
             }
         }
     }
