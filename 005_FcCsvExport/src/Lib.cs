@@ -125,8 +125,8 @@ namespace FcCsvExport
                     {
                         zf.Password = password;
                     }
-                    // The directory itself becomes a folder inside the archive. The zip is written
-                    // next to it as "<inputPath>.zip", which is the path Program later moves.
+                    // The directory's files become the top-level entries of the archive. The zip is
+                    // written next to it as "<inputPath>.zip", which is the path Program later moves.
                     zf.AddDirectory(inputPath);
                     zf.Save(inputPath + ".zip");
                 }
