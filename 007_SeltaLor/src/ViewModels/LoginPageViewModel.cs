@@ -133,8 +133,7 @@ namespace SeltaLor.ViewModels
                 shinsashori_nengetsu = new DateTime(today.Year, today.Month, 1).ToUnseparatedMonthString()
             };
             var transmission = new ProgressPost();
-            var resultsAsync = await transmission.GetOfficeListsAsync(parameter);
-            var results = resultsAsync;
+            var results = await transmission.GetOfficeListsAsync(parameter);
             var result = results.FirstOrDefault();
             // With no results, ProgressTargetMonths keeps its previous value.
             if (result != null)
