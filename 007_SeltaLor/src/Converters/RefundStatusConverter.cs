@@ -12,8 +12,7 @@ namespace SeltaLor.Converters
     {
         protected override string Convert(RefundStatus value, Type targetType, object parameter, CultureInfo culture)
         {
-            RefundStatus status = value;
-            return status.GetCaption();
+            return value.GetCaption();
         }
 
         protected override RefundStatus ConvertBack(string value, Type targetType, object parameter, CultureInfo culture)
