@@ -66,7 +66,7 @@ namespace SeltaLor.Infrastructure
 
             // Invoke runs synchronously on the control's UI thread, so the block is in effect
             // before the constructor returns, even when built on a worker thread.
-            this.control.Dispatcher.Invoke((Action)(() =>
+            this.control.Dispatcher.Invoke(() =>
                             {
                                 // startAction runs before the control is disabled; if it throws,
                                 // the control stays enabled and no instance is returned to
@@ -74,7 +74,7 @@ namespace SeltaLor.Infrastructure
                                 if (startAction != null) startAction();
                                 this.control.IsEnabled = false;
                                 Mouse.OverrideCursor = Cursors.Wait;
-                            }));
+                            });
         }
 
         /// <summary>
