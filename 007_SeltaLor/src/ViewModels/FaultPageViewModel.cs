@@ -94,7 +94,7 @@ namespace SeltaLor.ViewModels {
                         return false;
                     }
                 }
-                if ((int)TargetStatus >= 0) {
+                if (TargetStatus >= 0) {
                     if (item.status != TargetStatus) {
                         return false;
                     }
