@@ -50,9 +50,9 @@ namespace SeltaLor.ViewModels
             var result = post.GetList(param);
 
 
-            var ll = new BatchedObservableCollection<HenreiKanriInfo>();
-            ll.AddRange(result.henrei_kanri_info_list);
-            List = ll;
+            var loadedList = new BatchedObservableCollection<HenreiKanriInfo>();
+            loadedList.AddRange(result.henrei_kanri_info_list);
+            List = loadedList;
 
             // Handlers are attached after List is assigned, so the Clear in the setter cannot drop
             // them; loading items raises no change and marks nothing dirty.
@@ -94,9 +94,9 @@ namespace SeltaLor.ViewModels
 
             // Count and sum come from the filtered view; a null amount contributes nothing, and an
             // empty view gives 0.
-            var vv = view.Cast<HenreiKanriInfo>();
-            Count = vv.Count();
-			SumAmount = vv.Sum(i => i.kingaku) ?? 0;
+            var filteredInfos = view.Cast<HenreiKanriInfo>();
+            Count = filteredInfos.Count();
+			SumAmount = filteredInfos.Sum(i => i.kingaku) ?? 0;
 		}
 
         protected override void Update()
