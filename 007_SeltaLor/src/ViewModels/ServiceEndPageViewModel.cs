@@ -253,15 +253,15 @@ namespace SeltaLor.ViewModels
         {
             var endInfo = (ServiceCancelInfo)parameter;
 
-            var csvDataJson
+            var pdfDataJson
                 = ServiceEndDownloadPdfParameter.CreateFromEndInfo(
                     this.Session.User.AccessToken, this.Session.SelectedOffice.Id, endInfo);
 
             FileDownloadResult downloadResult;
             using (var blocker = new UIBlocker(ApplicationInfoService.MainWindow))
             {
-                var csvGetter = new ServiceEndPost();
-                downloadResult = csvGetter.DownloadPdf(csvDataJson);
+                var pdfGetter = new ServiceEndPost();
+                downloadResult = pdfGetter.DownloadPdf(pdfDataJson);
             }
             FileUtility.SaveOrOpenDownloadFile(
                 downloadResult.ContentStream, downloadResult.FileName, this.Session.WorkDirectory);
