@@ -89,28 +89,28 @@ Partial Public Class cListRecord
                 Throw New ArgumentException("o must be of type 'MyType'")
             End If
             Dim a As pc印刷データクラス = CType(obj, pc印刷データクラス)
-            Dim jizz As String = ""
-            Dim jizz2 As String = ""
+            Dim thisKey As String = ""
+            Dim otherKey As String = ""
             If PropIni.Print請求_五十音ソート Then
                 ' 交換情報識別番号 is appended so that records with the same kana name are still ordered
                 ' by that number.
-                jizz = Me.氏名カナ & Me.交換情報識別番号
-                jizz2 = a.氏名カナ & a.交換情報識別番号
+                thisKey = Me.氏名カナ & Me.交換情報識別番号
+                otherKey = a.氏名カナ & a.交換情報識別番号
             Else
                 ' The parts are joined with no separator, and a field left as Nothing joins as an
                 ' empty string. For example, "12" & "345" and "123" & "45" both give "12345" and
                 ' compare equal.
-                jizz = Me.保険者番号 & Me.被保険者番号 & Me.交換情報識別番号
-                jizz2 = a.保険者番号 & a.被保険者番号 & a.交換情報識別番号
+                thisKey = Me.保険者番号 & Me.被保険者番号 & Me.交換情報識別番号
+                otherKey = a.保険者番号 & a.被保険者番号 & a.交換情報識別番号
             End If
 
             ' The < and > operators on strings follow the Option Compare setting in effect for
             ' this file. c様式7_一覧 instead uses an explicit binary StrComp.
-            If jizz = jizz2 Then
+            If thisKey = otherKey Then
                 Return 0
-            ElseIf jizz < jizz2 Then
+            ElseIf thisKey < otherKey Then
                 Return -1
-            ElseIf jizz > jizz2 Then
+            ElseIf thisKey > otherKey Then
                 Return 1
             End If
         End Function
