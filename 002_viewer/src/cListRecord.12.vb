@@ -396,19 +396,19 @@ Partial Public Class cListRecord
         w_cell.width = 100
         l = w_cell.CellCopy(w_cell, pDataList, en.印刷セル_コピー方向.同位置, 1)
 
-        Dim casay As String
+        Dim daysText As String
         ' The count is right-aligned to two characters, one per half-width cell, so 7 gives " 7".
         ' Only counts of up to two digits fit.
-        casay = Space(2 - Len(CStr(ydSyukei.サービス実日数))) & CStr(ydSyukei.サービス実日数)
+        daysText = Space(2 - Len(CStr(ydSyukei.サービス実日数))) & CStr(ydSyukei.サービス実日数)
         w_cell = w_cell.CellCopy(w_cell, pDataList, en.印刷セル_コピー方向.同位置, 1)
         With w_cell
             .FrameBold = 1
             .width = .width / 2
-            .Text1 = Mid(casay, 1, 1)
+            .Text1 = Mid(daysText, 1, 1)
         End With
         w_cell = w_cell.CellCopy(w_cell, pDataList, en.印刷セル_コピー方向.右, 1)
         With w_cell
-            .Text1 = Mid(casay, 2, 1)
+            .Text1 = Mid(daysText, 2, 1)
         End With
         pDataList.Add(l)
 
