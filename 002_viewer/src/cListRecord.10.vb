@@ -9,7 +9,7 @@ Partial Public Class cListRecord
     ''' m印刷処理.PrintDataListOfList, and adds first pages to the recipient list.
     ''' </summary>
     Public Sub Print様式2_3_4_5_6_7no3_8_9_DoPrint()
-        Dim iurreturn As Integer
+        Dim endOfTop As Integer
         Dim 行数_明細 As Integer
         Dim 行数_特別療養費 As Integer
         Dim 行数_特定入所 As Integer
@@ -435,9 +435,9 @@ Partial Public Class cListRecord
 
             ' Declared per recipient, so page numbering restarts for each recipient.
             Dim ページ通番 As Integer = 0
-            For Each rrrr In listOfRecord利用者毎_複数ページ
-                For Each ssss In rrrr.ListOfRecord
-                    Debug.Print(ssss.ToString)
+            For Each riyosyaRecords In listOfRecord利用者毎_複数ページ
+                For Each pageRecord In riyosyaRecords.ListOfRecord
+                    Debug.Print(pageRecord.ToString)
                 Next
             Next
 
@@ -548,55 +548,55 @@ Partial Public Class cListRecord
                     '一人のデータを印刷するためのデータ作成（複数のデータから１つの印刷データの作成）
                     stcPL = New List(Of c印刷_Cell)
 
-                    print様式2_3_4_5_6_7no3_8_9_基本情報(stcPL, 被保険者情報, iurreturn)   '共通
+                    print様式2_3_4_5_6_7no3_8_9_基本情報(stcPL, 被保険者情報, endOfTop)   '共通
 
                     Select Case 交換情報識別番号
                         Case "7171", "7172", "7173", "7174", "7183", "7194", "7195", "7196"
-                            print様式6_8_9_基本情報_入居年月日(stcPL, 被保険者情報, iurreturn)
+                            print様式6_8_9_基本情報_入居年月日(stcPL, 被保険者情報, endOfTop)
                         Case Else
                     End Select
 
                     Select Case 交換情報識別番号
                         Case "7131", "7132", "71R1"
-                            print様式2_サービス計画_サービス開始年月日(stcPL, 被保険者情報, iurreturn)
+                            print様式2_サービス計画_サービス開始年月日(stcPL, 被保険者情報, endOfTop)
                         Case "7143", "7144", "7155", "7156", "7157", "7158", "7175", "7176", "7177"
                             ' Uses the first 集計 slot of this page.
-                            print様式3_4_支援事業者_入退所情報(stcPL, 被保険者情報, レコード_集計(0), iurreturn)
+                            print様式3_4_支援事業者_入退所情報(stcPL, 被保険者情報, レコード_集計(0), endOfTop)
                         Case Else
                     End Select
 
                     Select Case 交換情報識別番号
                         Case "7157", "7158", "7196"
-                            print様式4_9_基本摘要情報欄(stcPL, レコード_基本摘要, iurreturn)
+                            print様式4_9_基本摘要情報欄(stcPL, レコード_基本摘要, endOfTop)
                     End Select
 
-                    print様式2_3_4_5_6_7no3_8_9_給付費明細欄(stcPL, 役務コード, 被保険者情報, レコード_明細, iurreturn)   '共通
+                    print様式2_3_4_5_6_7no3_8_9_給付費明細欄(stcPL, 役務コード, 被保険者情報, レコード_明細, endOfTop)   '共通
 
                     Select Case 交換情報識別番号
                         Case "7131", "7132", "71R1", "8171"
-                            print様式2_7no3_給付費明細欄_住所地特例対象者(stcPL, 役務コード, 被保険者情報, レコード_住所地特例, iurreturn)
+                            print様式2_7no3_給付費明細欄_住所地特例対象者(stcPL, 役務コード, 被保険者情報, レコード_住所地特例, endOfTop)
                     End Select
 
                     If 交換情報識別番号 = "7194" Or 交換情報識別番号 = "7195" Or 交換情報識別番号 = "7196" Or
                         交換情報識別番号 = "7155" Or 交換情報識別番号 = "7156" Or 交換情報識別番号 = "7157" Or 交換情報識別番号 = "7158" Then
                         If 交換情報識別番号 = "7195" Then
                             ' Form 7195 prints this block as 所定疾患施設療養費 instead of 緊急時施設療養費.
-                            Print様式9_所定疾患施設療養費(stcPL, レコード_緊急時施設療養, iurreturn, ページ通番)
+                            Print様式9_所定疾患施設療養費(stcPL, レコード_緊急時施設療養, endOfTop, ページ通番)
                         Else
-                            Print様式4_緊急時施設療養費(stcPL, レコード_緊急時施設療養, iurreturn, ページ通番)
+                            Print様式4_緊急時施設療養費(stcPL, レコード_緊急時施設療養, endOfTop, ページ通番)
                         End If
                         Print様式4_9_特別療養費(stcPL, 役務コード, 被保険者情報, レコード_特別療養費,
-                                              iurreturn, rec実績管理, ページ通番)
+                                              endOfTop, rec実績管理, ページ通番)
                     End If
 
                     Select Case 交換情報識別番号
                         Case "7131", "7132", "71R1"
-                            Print様式2_請求額集計欄(stcPL, 役務コード, レコード_集計, 被保険者情報, iurreturn)
+                            Print様式2_請求額集計欄(stcPL, 役務コード, レコード_集計, 被保険者情報, endOfTop)
                         Case "8171"
-                            Print様式7の3_請求額集計欄(stcPL, 役務コード, レコード_集計, 被保険者情報, iurreturn)
+                            Print様式7の3_請求額集計欄(stcPL, 役務コード, レコード_集計, 被保険者情報, endOfTop)
                         Case Else
                             Print様式3_4_5_6_8_9_請求額集計欄(stcPL, 役務コード, 被保険者情報, レコード_集計(0),
-                                                          レコード_特定入所, iurreturn)
+                                                          レコード_特定入所, endOfTop)
                     End Select
 
                     Select Case 交換情報識別番号
@@ -606,16 +606,16 @@ Partial Public Class cListRecord
                                       "7183",
                                       "7194", "7195", "7196"
                             Print様式3_4_8_9_特定入所者介護サービス費(stcPL, 役務コード, 被保険者情報, レコード_集計(0),
-                                                                  レコード_特定入所, iurreturn, rec法第６２条, ページ通番)
+                                                                  レコード_特定入所, endOfTop, rec法第６２条, ページ通番)
 
                     End Select
 
                     Select Case 交換情報識別番号
                         Case "7131", "7132", "71R1", "7143", "7144", "7183"
-                            Print様式2_3_8_社会福祉法人軽減額(stcPL, 役務コード, レコード_社福軽減, 被保険者情報, iurreturn)
+                            Print様式2_3_8_社会福祉法人軽減額(stcPL, 役務コード, レコード_社福軽減, 被保険者情報, endOfTop)
                     End Select
 
-                    print様式2_3_4_5_6_7no3_8_9_枚数(stcPL, iurreturn, ページ通番, 最大要介護数)
+                    print様式2_3_4_5_6_7no3_8_9_枚数(stcPL, endOfTop, ページ通番, 最大要介護数)
 
                     m印刷処理.PrintDataListOfList.Add(stcPL)
 
