@@ -515,14 +515,14 @@ Partial Public Class cListRecord
         End With
         ' The bold 80-wide frame spans both 40-wide digit cells. The same-position copy is the
         ' target for the house-call day count.
-        Dim mskw As c印刷_Cell = mainArea.CellCopy(mainArea, pDataList, en.印刷セル_コピー方向.同位置, 1)
-        With mskw
+        Dim boldFrame As c印刷_Cell = mainArea.CellCopy(mainArea, pDataList, en.印刷セル_コピー方向.同位置, 1)
+        With boldFrame
             .FrameBold = 5
             .width = 80
 
         End With
 
-        ousinNissu = mskw.CellCopy(mskw, pDataList, en.印刷セル_コピー方向.同位置, 1)
+        ousinNissu = boldFrame.CellCopy(boldFrame, pDataList, en.印刷セル_コピー方向.同位置, 1)
         mainArea = mainArea.CellCopy(mainArea, pDataList, en.印刷セル_コピー方向.右, 1)
 
         With mainArea
@@ -556,12 +556,12 @@ Partial Public Class cListRecord
             .width = 40
             .FrameBold = 1
         End With
-        mskw = mainArea.CellCopy(mainArea, pDataList, en.印刷セル_コピー方向.同位置, 1)
-        With mskw
+        boldFrame = mainArea.CellCopy(mainArea, pDataList, en.印刷セル_コピー方向.同位置, 1)
+        With boldFrame
             .FrameBold = 5
             .width = 80
         End With
-        tuuinNissu = mskw.CellCopy(mskw, pDataList, en.印刷セル_コピー方向.同位置, 1)
+        tuuinNissu = boldFrame.CellCopy(boldFrame, pDataList, en.印刷セル_コピー方向.同位置, 1)
 
         mainArea = mainArea.CellCopy(mainArea, pDataList, en.印刷セル_コピー方向.右, 1)
         With mainArea
