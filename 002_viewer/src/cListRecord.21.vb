@@ -275,15 +275,15 @@ Partial Public Class cListRecord
             .left = PrintWidth_
         End With
 
-        ' Index 0 is a blank placeholder so that temtte(n) matches 摘用n for n = 1 to 20.
-        Dim temtte(0 To 20) As String
+        ' Index 0 is a blank placeholder so that remarks(n) matches 摘用n for n = 1 to 20.
+        Dim remarks(0 To 20) As String
 
         With kiteki
             Dim dum() As String = {"", .摘用1, .摘用2, .摘用3, .摘用4, .摘用5,
                                       .摘用6, .摘用7, .摘用8, .摘用9, .摘用10,
                                       .摘用11, .摘用12, .摘用13, .摘用14, .摘用15,
                                       .摘用16, .摘用17, .摘用18, .摘用19, .摘用20}
-            temtte = dum
+            remarks = dum
 
 
         End With
@@ -298,21 +298,21 @@ Partial Public Class cListRecord
                 .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
                 .width = 550
                 .height = 20
-                .Text1 = temtte(1)
+                .Text1 = remarks(1)
             End With
             Dim 摘要1列目 As c印刷_Cell = Cell42
             For i = 2 To 10
                 Cell42 = Cell42.CellCopy(Cell42, pDataList, en.印刷セル_コピー方向.下, 1)
-                Cell42.Text1 = temtte(i)
+                Cell42.Text1 = remarks(i)
             Next
 
             Cell42 = 摘要1列目.CellCopy(摘要1列目, pDataList, en.印刷セル_コピー方向.右, 1)
             With Cell42
-                .Text1 = temtte(11)
+                .Text1 = remarks(11)
             End With
             For i = 12 To 20
                 Cell42 = Cell42.CellCopy(Cell42, pDataList, en.印刷セル_コピー方向.下, 1)
-                Cell42.Text1 = temtte(i)
+                Cell42.Text1 = remarks(i)
             Next
         End If
 
