@@ -26,11 +26,11 @@ Public Class c印刷関連
 
     '/////////////////////////////////////////////////////////////////////////////////////////////
     Public Shared Sub draw四角形_塗りつぶし(g As Graphics, x1 As Integer, y1 As Integer, x2 As Integer, y2 As Integer, frameColor As Color, backColor As Color, Optional 線幅 As Integer = 1)
-        Dim brui As Brush = New SolidBrush(backColor)
+        Dim brush As Brush = New SolidBrush(backColor)
         ' Width and height are converted from the difference in tenths of a millimetre, not from
         ' the converted corners.
-        g.FillRectangle(brui, M2I(x1), M2I(y1), M2I(x2 - x1 + 0), M2I(y2 - y1 + 0))
-        brui.Dispose()
+        g.FillRectangle(brush, M2I(x1), M2I(y1), M2I(x2 - x1 + 0), M2I(y2 - y1 + 0))
+        brush.Dispose()
         ' The frame is drawn after the fill so it sits on top, and only when its color differs
         ' from the fill.
         If frameColor.Equals(backColor) = False Then
@@ -57,9 +57,9 @@ Public Class c印刷関連
     End Sub
     '/////////////////////////////////////////////////////////////////////////////////////////////
     Public Shared Sub draw点(g As Graphics, x1 As Integer, y1 As Integer, frameColor As Color)
-        Dim brui As Brush = New SolidBrush(frameColor)
-        g.FillRectangle(brui, M2I(x1), M2I(y1), M2I(1), M2I(1))
-        brui.Dispose()
+        Dim brush As Brush = New SolidBrush(frameColor)
+        g.FillRectangle(brush, M2I(x1), M2I(y1), M2I(1), M2I(1))
+        brush.Dispose()
     End Sub
 
     '/////////////////////////////////////////////////////////////////////////////////////////////
@@ -70,9 +70,9 @@ Public Class c印刷関連
         pen.Dispose()
     End Sub
     Public Shared Sub draw円_塗りつぶし(g As Graphics, 中心点x As Integer, 中心点y As Integer, 半径r As Integer, frameColor As Color)
-        Dim brui As Brush = New SolidBrush(frameColor)
-        g.FillEllipse(brui, M2I(中心点x - 半径r), M2I(中心点y - 半径r), M2I(半径r * 2), M2I(半径r * 2))
-        brui.Dispose()
+        Dim brush As Brush = New SolidBrush(frameColor)
+        g.FillEllipse(brush, M2I(中心点x - 半径r), M2I(中心点y - 半径r), M2I(半径r * 2), M2I(半径r * 2))
+        brush.Dispose()
     End Sub
     Public Shared Sub draw楕円(g As Graphics, 中心点x As Integer, 中心点y As Integer, たて半径r As Integer, よこ半径r As Integer, frameColor As Color, Optional 線幅 As Integer = 1)
         Dim pen = New Pen(frameColor, SetBold(線幅))
@@ -80,9 +80,9 @@ Public Class c印刷関連
         pen.Dispose()
     End Sub
     Public Shared Sub draw楕円_塗りつぶし(g As Graphics, 中心点x As Integer, 中心点y As Integer, たて半径r As Integer, よこ半径r As Integer, frameColor As Color)
-        Dim brui As Brush = New SolidBrush(frameColor)
-        g.FillEllipse(brui, M2I(中心点x - よこ半径r), M2I(中心点y - たて半径r), M2I(よこ半径r * 2), M2I(たて半径r * 2))
-        brui.Dispose()
+        Dim brush As Brush = New SolidBrush(frameColor)
+        g.FillEllipse(brush, M2I(中心点x - よこ半径r), M2I(中心点y - たて半径r), M2I(よこ半径r * 2), M2I(たて半径r * 2))
+        brush.Dispose()
     End Sub
     Public Shared Sub draw多角形(g As Graphics, xy座標リスト() As Point, 線色 As Color, Optional 線幅 As Integer = 1)
         Dim pen = New Pen(線色, SetBold(線幅))
@@ -114,15 +114,15 @@ Public Class c印刷関連
 
     '/////////////////////////////////////////////////////////////////////////////////////////////
     Public Shared Sub draw多角形_塗りつぶし(g As Graphics, xy座標リスト() As Point, 塗りつぶし色 As Color)
-        Dim brui As Brush = New SolidBrush(塗りつぶし色)
+        Dim brush As Brush = New SolidBrush(塗りつぶし色)
         Dim points(xy座標リスト.Length - 1) As Point
         Dim nn As Integer
         For nn = 0 To xy座標リスト.Length - 1
             points(nn).X = M2I(xy座標リスト(nn).X)
             points(nn).Y = M2I(xy座標リスト(nn).Y)
         Next
-        g.FillPolygon(brui, points)
-        brui.Dispose()
+        g.FillPolygon(brush, points)
+        brush.Dispose()
     End Sub
     '/////////////////////////////////////////////////////////////////////////////////////////////
     Public Shared Function drawフォント作成(fontName As String, fontsize As Single, style As FontStyle) As Font
@@ -180,9 +180,9 @@ Public Class c印刷関連
     End Sub
     '/////////////////////////////////////////////////////////////////////////////////////////////
     Public Shared Sub draw文字列(g As Graphics, x As Integer, y As Integer, text As String, textColor As Color, font As Font)
-        Dim brui As Brush = New SolidBrush(textColor)
-        g.DrawString(text, font, brui, CSng(M2I(x)), CSng(M2I(y)))
-        brui.Dispose()
+        Dim brush As Brush = New SolidBrush(textColor)
+        g.DrawString(text, font, brush, CSng(M2I(x)), CSng(M2I(y)))
+        brush.Dispose()
     End Sub
     '/////////////////////////////////////////////////////////////////////////////////////////////
     Public Shared Sub draw文字列_センタリング(g As Graphics, x As Integer, y As Integer, width As Integer, height As Integer, text As String, c As Color, fontObj As Font)
@@ -191,9 +191,9 @@ Public Class c印刷関連
         Dim oneL As SizeF = g.MeasureString("1", fontObj)
         Dim sz As SizeF = g.MeasureString(text & "1", fontObj)
         sz.Width -= oneL.Width
-        Dim brui As Brush = New SolidBrush(c)
-        g.DrawString(text, fontObj, brui, x + ((width - sz.Width) / 2), y + ((height - sz.Height) / 2))
-        brui.Dispose()
+        Dim brush As Brush = New SolidBrush(c)
+        g.DrawString(text, fontObj, brush, x + ((width - sz.Width) / 2), y + ((height - sz.Height) / 2))
+        brush.Dispose()
     End Sub
     '/////////////////////////////////////////////////////////////////////////////////////////////
     '    draw文字列_たて_サイドボタン専用
@@ -215,7 +215,7 @@ Public Class c印刷関連
 
         Dim angle As Single = 0     ' 描画する文字の角度
 
-        Dim brui As Brush = New SolidBrush(c)
+        Dim brush As Brush = New SolidBrush(c)
 
         Dim nn As Integer
         g.TranslateTransform(0, 0)
@@ -234,7 +234,7 @@ Public Class c印刷関連
                     g.RotateTransform(angle)            ' 回転
                     ' Under the 90° rotation the axes swap, so the vertical position yy is passed
                     ' as the x argument.
-                    g.DrawString(Mid(text, nn, 1), fontObj, brui, CSng(yy - 1), -16)
+                    g.DrawString(Mid(text, nn, 1), fontObj, brush, CSng(yy - 1), -16)
                 Case Else                                    ' ０°の文字列
                     ' 回転している場合は回転を戻す
                     If 0 < angle Then
@@ -242,11 +242,11 @@ Public Class c印刷関連
                     End If
                     g.RotateTransform(angle)            ' 回転
                     angle = 0                   ' 回転角度にセット
-                    g.DrawString(Mid(text, nn, 1), fontObj, brui, CSng(xx), CSng(yy))
+                    g.DrawString(Mid(text, nn, 1), fontObj, brush, CSng(xx), CSng(yy))
             End Select
             yy = yy + CInt(oneL)
         Next nn
-        brui.Dispose()
+        brush.Dispose()
         ' Resets to SystemDefault, not to whatever hint the caller had set.
         g.TextRenderingHint = TextRenderingHint.SystemDefault
     End Sub
@@ -272,7 +272,7 @@ Public Class c印刷関連
 
         Dim angle As Single = 0     ' 描画する文字の角度
 
-        Dim brui As Brush = New SolidBrush(c)
+        Dim brush As Brush = New SolidBrush(c)
 
         Dim nn As Integer
         Dim mojiretu1 As String
@@ -299,14 +299,14 @@ Public Class c印刷関連
                 moji1 = M2I(x)
                 moji2 = M2I(y + (nn - 1) * CInt(sz.Height + 1) * 2)
             End If
-            g.DrawString(mojiretu1, fontObj, brui, CSng(moji1), CSng(moji2))
+            g.DrawString(mojiretu1, fontObj, brush, CSng(moji1), CSng(moji2))
             ' Undoes this character's rotation, so each character starts from an unrotated
             ' transform. With angle 0 this does nothing.
             g.RotateTransform(-angle)            ' 回転
             angle = 0                   ' 回転角度にセット
         Next nn
         g.ResetTransform()
-        brui.Dispose()
+        brush.Dispose()
         ' Resets to SystemDefault, not to the caller's previous hint.
         g.TextRenderingHint = TextRenderingHint.SystemDefault
     End Sub
