@@ -151,8 +151,7 @@ Partial Public Class AzuketeBackup
     Friend Async Function BackupAsync(fcExeVersion As Version) As Task(Of String)
         Dim facade = CreateBackupRestoreFacade()
 
-        Dim backupFilePath As String = Await facade.ExecuteAsync(fcExeVersion:=fcExeVersion)
-        Return backupFilePath
+        Return Await facade.ExecuteAsync(fcExeVersion:=fcExeVersion)
     End Function
 
     ''' <summary>

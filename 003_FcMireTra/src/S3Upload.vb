@@ -39,8 +39,7 @@ Public Class S3Upload
             config.ForcePathStyle = My.Settings.S3ForcePathStyle
         End If
 
-        Dim client = New AmazonS3Client(credentials, config)
-        Return client
+        Return New AmazonS3Client(credentials, config)
     End Function
 
     Public Overridable Async Function UploadMultipartAsync(filePath As String, s3folder As String, progress As IProgress(Of S3UploadProgressInfo), cancellationToken As Threading.CancellationToken) As Task
