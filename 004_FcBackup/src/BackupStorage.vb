@@ -23,8 +23,7 @@ Public Class BackupStorage
 
         ' Ignores case, so ".FCBAK" passes. Only the last extension counts, so "a.fcbak.zip"
         ' fails.
-        Dim isValid As Boolean = Path.GetExtension(fileName).Equals(FcBackupFileExtension, StringComparison.OrdinalIgnoreCase)
-        Return isValid
+        Return Path.GetExtension(fileName).Equals(FcBackupFileExtension, StringComparison.OrdinalIgnoreCase)
     End Function
 
     Friend Sub New()
@@ -71,8 +70,7 @@ Public Class BackupStorage
         End If
         ' The name is a seconds-precision timestamp, kind, machine name and .fcbak. Two names made
         ' in the same second on one machine are equal.
-        Dim fileName = String.Format("{0:yyyy年MM月dd日HH時mm分ss秒}.{1}.{2}{3}", DateTime.Now, kind, Environment.MachineName, FcBackupFileExtension)
-        Return fileName
+        Return String.Format("{0:yyyy年MM月dd日HH時mm分ss秒}.{1}.{2}{3}", DateTime.Now, kind, Environment.MachineName, FcBackupFileExtension)
     End Function
 
     ''' <summary>

@@ -351,8 +351,7 @@ Partial Friend Class BinaryTableDao
         cmd.Transaction = tx
         cmd.CommandText = sql.ToString
 
-        Dim reader = Await cmd.ExecuteReaderAsync().ConfigureAwait(False)
-        Return reader
+        Return Await cmd.ExecuteReaderAsync().ConfigureAwait(False)
     End Function
 
 End Class

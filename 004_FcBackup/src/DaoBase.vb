@@ -29,8 +29,7 @@ Friend MustInherit Class DaoBase
         ' property, so the caller owns disposing it, as UpdateTable does.
         Dim connection = Me.ConnectionFactory.Create(databaseName)
         connection.Open()
-        Dim transaction = connection.BeginTransaction()
-        Return transaction
+        Return connection.BeginTransaction()
     End Function
 
     ''' <summary>
