@@ -170,7 +170,7 @@ Partial Public Module MainAction
         Dim fields As New List(Of String)
         Dim current As New System.Text.StringBuilder
         Dim quoted As Boolean = False
-        For Each c As Char In line.TrimEnd(ChrW(13), ChrW(10))
+        For Each c As Char In line.TrimEnd(ControlChars.Cr, ControlChars.Lf)
             If c = """"c Then quoted = Not quoted
             If c = ","c AndAlso Not quoted Then
                 fields.Add(current.ToString())
