@@ -109,7 +109,7 @@ Namespace fc
             Public Shared Function DecodeChar(ByVal s As String, Optional ByVal is改行も As Boolean = True) As String
                 If s Is Nothing Then Return ""
                 Dim r As String = s
-                If is改行も Then r = r.Replace(ChrW(11), vbCrLf)
+                If is改行も Then r = r.Replace(vbVerticalTab, vbCrLf)
                 For Each m In mMarks
                     If is改行も OrElse (m(0) <> vbCr AndAlso m(0) <> vbLf) Then r = r.Replace(m(1), m(0))
                 Next
