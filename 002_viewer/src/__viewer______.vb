@@ -268,7 +268,7 @@ Public Class c請求viewer_メイン画面
             Do Until IsNothing(recordCSV)
                 ' Lines are split on every comma before quotes are stripped, so a quoted field
                 ' holding a comma becomes two fields: "a,b" yields a and b.
-                recordDataArray = CType(recordCSV.Split(","c), String())
+                recordDataArray = recordCSV.Split(","c)
                 For i = 0 To UBound(recordDataArray)
                     If InStr(recordDataArray(i), """") Then
                         recordDataArray(i) = recordDataArray(i).Replace("""", "")
