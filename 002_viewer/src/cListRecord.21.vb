@@ -279,11 +279,10 @@ Partial Public Class cListRecord
         Dim remarks(0 To 20) As String
 
         With kiteki
-            Dim dum() As String = {"", .摘用1, .摘用2, .摘用3, .摘用4, .摘用5,
+            remarks = {"", .摘用1, .摘用2, .摘用3, .摘用4, .摘用5,
                                       .摘用6, .摘用7, .摘用8, .摘用9, .摘用10,
                                       .摘用11, .摘用12, .摘用13, .摘用14, .摘用15,
                                       .摘用16, .摘用17, .摘用18, .摘用19, .摘用20}
-            remarks = dum
 
 
         End With
