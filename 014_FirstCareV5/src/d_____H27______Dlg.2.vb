@@ -31,13 +31,13 @@ Public Class d新規作成_H27機能訓練評価Dlg
         Me.grp計画書.Visible = True
         Me.cmb機能訓練計画書.Visible = True
 
-        Dim blinjishekan As Boolean
+        Dim isデータ取り込み可 As Boolean
 
         Select Case PropIni_.Is通所介護_データ取り込み
             Case ""
-                blinjishekan = True
+                isデータ取り込み可 = True
             Case "1"
-                blinjishekan = True
+                isデータ取り込み可 = True
         End Select
 
         ' Items are copied, so the caller's combo box keeps its own item list.
