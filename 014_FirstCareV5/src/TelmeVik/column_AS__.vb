@@ -1572,12 +1572,12 @@ Public Class cアサインPro実績
         Select Case Run.サービス種類吹き出し_戻り値
             Case FCLib.en.吹き出し_戻り値.OK_してください
                 Dim subcal As String = ""
-                Dim buxsubstr As String = Convert.ToDateTime(iスケジュールデータ_基本.サービス開始_日時).ToString("yyyy/MM/dd H:mm:ss")
-                subcal = String.Format("{0:D2}:{1:D2}", DateJp.CDate(buxsubstr).Hour, DateJp.CDate(buxsubstr).Minute)
+                Dim 日時文字列 As String = Convert.ToDateTime(iスケジュールデータ_基本.サービス開始_日時).ToString("yyyy/MM/dd H:mm:ss")
+                subcal = String.Format("{0:D2}:{1:D2}", DateJp.CDate(日時文字列).Hour, DateJp.CDate(日時文字列).Minute)
 
                 Dim subcalend As String = ""
-                buxsubstr = Convert.ToDateTime(iスケジュールデータ_基本.サービス終了_日時).ToString("yyyy/MM/dd H:mm:ss")
-                subcalend = String.Format("{0:D2}:{1:D2}", DateJp.CDate(buxsubstr).Hour, DateJp.CDate(buxsubstr).Minute)
+                日時文字列 = Convert.ToDateTime(iスケジュールデータ_基本.サービス終了_日時).ToString("yyyy/MM/dd H:mm:ss")
+                subcalend = String.Format("{0:D2}:{1:D2}", DateJp.CDate(日時文字列).Hour, DateJp.CDate(日時文字列).Minute)
                 Dim 訪問実績subcalendA As String = String.Format("{0}-{1}", subcal, subcalend)
                 If 訪問_予定開始終了 = "" AndAlso 訪問_実績開始終了 = "" Then
                 ElseIf 訪問実績subcalendA = 訪問_予定開始終了 Then
