@@ -950,27 +950,27 @@ Public Class c日常業務_デイスケジュール
                 End If
                 For Each 対象年月日 As DateTime In daysOfTargetMonth
                     Dim 対象日付開始時間 As DateTime = DateJp.CDate(fc.d日付関係.西暦YMD(対象年月日) & " 00:00:01")
-                    For Each linsiri As cデータ_利用者_スケジュール情報.cスケジュール情報 In
+                    For Each スケジュール情報 As cデータ_利用者_スケジュール情報.cスケジュール情報 In
                             m利用者_スケジュール情報.Getスケジュール情報リスト(対象日付開始時間, False, True)
                         If fc.Is居住モード OrElse is画面ビューの作成 Then
-                            If linsiri.Is外出 OrElse linsiri.Is外泊 OrElse linsiri.Is面会 OrElse linsiri.Is受診 Then
+                            If スケジュール情報.Is外出 OrElse スケジュール情報.Is外泊 OrElse スケジュール情報.Is面会 OrElse スケジュール情報.Is受診 Then
                                 Dim データ As c月間DB_データ = Nothing
-                                Dim 利用者 As cCashRiyosya = mCashManager.Get利用者情報(linsiri.FK_利用者)
-                                With linsiri
+                                Dim 利用者 As cCashRiyosya = mCashManager.Get利用者情報(スケジュール情報.FK_利用者)
+                                With スケジュール情報
                                     If .Is面会 Then
                                         If .面会_終了日時 <= start OrElse end_ <= .面会_開始日時 Then
                                         Else
                                             データ = New c月間DB_データ
                                             With データ
-                                                .FK_利用者 = linsiri.FK_利用者
+                                                .FK_利用者 = スケジュール情報.FK_利用者
                                                 .氏名_カナ = 利用者.KanaSei & " " & 利用者.KanaMei
                                                 ' The codes 05 to 09 given to these rows are the
                                                 ' range that the 5–9 type checks further down treat
                                                 ' as living and outing entries. Keep them in step.
-                                                .対象_サービス種類 = "06.面会 " & CStr(IIf(linsiri.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(linsiri.Is未記録のため不在のはずが在宅中, "在宅", ""))))
-                                                .対象_サービスコード名称 = "(面会)" & linsiri.面会者
-                                                .サービス開始日時 = linsiri.面会_開始日時
-                                                .サービス終了日時 = linsiri.面会_終了日時
+                                                .対象_サービス種類 = "06.面会 " & CStr(IIf(スケジュール情報.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(スケジュール情報.Is未記録のため不在のはずが在宅中, "在宅", ""))))
+                                                .対象_サービスコード名称 = "(面会)" & スケジュール情報.面会者
+                                                .サービス開始日時 = スケジュール情報.面会_開始日時
+                                                .サービス終了日時 = スケジュール情報.面会_終了日時
                                             End With
                                         End If
                                     End If
@@ -979,12 +979,12 @@ Public Class c日常業務_デイスケジュール
                                         Else
                                             データ = New c月間DB_データ
                                             With データ
-                                                .FK_利用者 = linsiri.FK_利用者
+                                                .FK_利用者 = スケジュール情報.FK_利用者
                                                 .氏名_カナ = 利用者.KanaSei & " " & 利用者.KanaMei
-                                                .対象_サービス種類 = "07.受診 " & CStr(IIf(linsiri.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(linsiri.Is未記録のため不在のはずが在宅中, "在宅", ""))))
-                                                .対象_サービスコード名称 = linsiri.受診先
-                                                .サービス開始日時 = linsiri.受診_開始日時
-                                                .サービス終了日時 = linsiri.受診_終了日時
+                                                .対象_サービス種類 = "07.受診 " & CStr(IIf(スケジュール情報.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(スケジュール情報.Is未記録のため不在のはずが在宅中, "在宅", ""))))
+                                                .対象_サービスコード名称 = スケジュール情報.受診先
+                                                .サービス開始日時 = スケジュール情報.受診_開始日時
+                                                .サービス終了日時 = スケジュール情報.受診_終了日時
                                             End With
                                         End If
                                     End If
@@ -993,12 +993,12 @@ Public Class c日常業務_デイスケジュール
                                         Else
                                             データ = New c月間DB_データ
                                             With データ
-                                                .FK_利用者 = linsiri.FK_利用者
+                                                .FK_利用者 = スケジュール情報.FK_利用者
                                                 .氏名_カナ = 利用者.KanaSei & " " & 利用者.KanaMei
-                                                .対象_サービス種類 = "08.外出 " & CStr(IIf(linsiri.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(linsiri.Is未記録のため不在のはずが在宅中, "在宅", ""))))
-                                                .対象_サービスコード名称 = linsiri.外出先
-                                                .サービス開始日時 = linsiri.外出_開始日時
-                                                .サービス終了日時 = linsiri.外出_終了日時
+                                                .対象_サービス種類 = "08.外出 " & CStr(IIf(スケジュール情報.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(スケジュール情報.Is未記録のため不在のはずが在宅中, "在宅", ""))))
+                                                .対象_サービスコード名称 = スケジュール情報.外出先
+                                                .サービス開始日時 = スケジュール情報.外出_開始日時
+                                                .サービス終了日時 = スケジュール情報.外出_終了日時
                                             End With
                                         End If
                                     End If
@@ -1007,12 +1007,12 @@ Public Class c日常業務_デイスケジュール
                                         Else
                                             データ = New c月間DB_データ
                                             With データ
-                                                .FK_利用者 = linsiri.FK_利用者
+                                                .FK_利用者 = スケジュール情報.FK_利用者
                                                 .氏名_カナ = 利用者.KanaSei & " " & 利用者.KanaMei
-                                                .対象_サービス種類 = "09.外泊 " & CStr(IIf(linsiri.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(linsiri.Is未記録のため不在のはずが在宅中, "在宅", ""))))
-                                                .対象_サービスコード名称 = linsiri.外泊先
-                                                .サービス開始日時 = linsiri.外泊_開始日時
-                                                .サービス終了日時 = linsiri.外泊_終了日時
+                                                .対象_サービス種類 = "09.外泊 " & CStr(IIf(スケジュール情報.Is未記録のため在宅中のはずが不在, "不在", CStr(IIf(スケジュール情報.Is未記録のため不在のはずが在宅中, "在宅", ""))))
+                                                .対象_サービスコード名称 = スケジュール情報.外泊先
+                                                .サービス開始日時 = スケジュール情報.外泊_開始日時
+                                                .サービス終了日時 = スケジュール情報.外泊_終了日時
                                             End With
                                         End If
                                     End If
@@ -1043,14 +1043,14 @@ Public Class c日常業務_デイスケジュール
                         ' A room row is added only for the window's first date, and it covers that
                         ' whole day from 00:00 to 23:59:59.
                         If fc.d日付関係.西暦YMD_Date(start) = 対象年月日 Then
-                            If "" <> linsiri.部屋名称 Then
+                            If "" <> スケジュール情報.部屋名称 Then
                                 Dim 居住scheduleData As New c月間DB_データ
                                 With 居住scheduleData
-                                    .FK_利用者 = linsiri.FK_利用者
+                                    .FK_利用者 = スケジュール情報.FK_利用者
                                     Dim 入居者 As cCashRiyosya = mCashManager.Get利用者情報(.FK_利用者)
                                     居住scheduleData.氏名_カナ = 入居者.KanaSei & " " & 入居者.KanaMei
                                     .対象_サービス種類 = "05.居住 "
-                                    .対象_サービスコード名称 = linsiri.部屋名称
+                                    .対象_サービスコード名称 = スケジュール情報.部屋名称
                                     .サービス開始日時 = DateJp.CDate(fc.d日付関係.西暦YMD(対象年月日))
                                     .サービス終了日時 = DateJp.CDate(fc.d日付関係.西暦YMD(対象年月日) & " 23:59:59")
                                 End With
