@@ -114,10 +114,10 @@ Public Class c登録_保険者_市町村独自加算設定
 
                 ' The list is newest-first, so counting the entries older than mSelDate finds its
                 ' index from the end. Example: months 10, 7, 4 with mSelDate in month 7 gives
-                ' minvisi 1 and index 3-1-1 = 1, which is month 7. If every entry is older, the
+                ' olderCount 1 and index 3-1-1 = 1, which is month 7. If every entry is older, the
                 ' index clamps to 0, the newest.
-                Dim minvisi = mViewList.Where(Function(n) n.適用開始年月 < mSelDate).Count
-                Dim newindex As Integer = Math.Max(mViewList.Count - minvisi - 1, 0)
+                Dim olderCount = mViewList.Where(Function(n) n.適用開始年月 < mSelDate).Count
+                Dim newindex As Integer = Math.Max(mViewList.Count - olderCount - 1, 0)
                 ' Items with an empty key are skipped, so the combo can hold fewer entries than
                 ' mViewList. This check keeps the index inside the combo.
                 If newindex < .Items.Count Then
