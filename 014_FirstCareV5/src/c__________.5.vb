@@ -362,9 +362,9 @@ Public Class c利用者_公費画面
                         If plan実績 = en.プランまたは実績.実績 Then find月間情報 = String.Format("[FK_実績_メイン] = '{0}'", i月間control.PK_XXメイン) ' T_月間スケジュール_SC.FK_実績_メイン に入っているキー
 
                         Dim i月間スケジュール_List = New List(Of c月間DB_データ)
-                        For Each ourjikkousc As cAdo In New SelectAll(c月間DB_データ._TBL名(plan実績), find月間情報, "", fc.AdoObj_Seq)
+                        For Each 月間ado As cAdo In New SelectAll(c月間DB_データ._TBL名(plan実績), find月間情報, "", fc.AdoObj_Seq)
                             Dim i月間スケジュール = New c月間DB_データ
-                            i月間スケジュール.LoadData_Ado(ourjikkousc, plan実績)
+                            i月間スケジュール.LoadData_Ado(月間ado, plan実績)
                             i月間スケジュール_List.Add(i月間スケジュール)
                         Next
                         If i月間control.対象_13_給付単位_日割有無 Then
