@@ -342,7 +342,7 @@ Partial Public Class c印刷_利用者請求書
         Is処理完了 = False
 
         Dim 印刷要素 As New List(Of FcStandardReports.c利用者請求書ReportSource)
-        Dim rsourcer As New FcStandardReports.ReportSourceSerializer
+        Dim reportSerializer As New FcStandardReports.ReportSourceSerializer
         Dim 請求書データ_対象利用者 As New List(Of cデータ_請求_利用者請求書)
 
         '請求利用者をソートする
@@ -381,7 +381,7 @@ Partial Public Class c印刷_利用者請求書
             Dim noPreviewReport As FcStandardReports.c利用者請求書ReportSource = converter.ConvertToReport(請求書データ)
             ' One copy is made per selected title. If no title is selected, this user contributes
             ' no report.
-            Dim reports As FcStandardReports.c利用者請求書ReportSource() = rsourcer.Clone(noPreviewReport, printTitleKindArray.Length)
+            Dim reports As FcStandardReports.c利用者請求書ReportSource() = reportSerializer.Clone(noPreviewReport, printTitleKindArray.Length)
             For i = 0 To printTitleKindArray.Length - 1
                 Dim report As FcStandardReports.c利用者請求書ReportSource = reports(i)
                 report.文書名 = printTitleKindArray(i)
