@@ -583,7 +583,7 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
 
 		Dim IsIf保険表示取得 As Boolean = False
 
-		Dim temoketa As New List(Of cデータ_予約情報)()
+		Dim 初期値なし予約リスト As New List(Of cデータ_予約情報)()
 
 
 		Dim RSV As cデータ_予約情報
@@ -641,7 +641,7 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
 			newItem.Add予約情報(items, RSV)
 
 			If "" = RSV.初期値項目01 Then
-				temoketa.Add(RSV)
+				初期値なし予約リスト.Add(RSV)
 			End If
 
 
