@@ -347,15 +347,15 @@ Partial Module mMaintenance
 
     Public Function Patch_計画書2新形式_利用者FK不正データ補正削除(ByVal parentDlg As Windows.Forms.Form) As Boolean
         '計画書の利用者IDのFKが正常に設定できていない不整合データがあるため、データを特定してリストアップ、通知してテキスト出力したあと、確認のうえ削除する。
-        Dim appada As cAdo = fc.AdoObj_Upd
-        appada.GetRs_Update("T_サービス計画_居宅_計画書2_詳細01_課題", String.Format("NOT EXISTS (SELECT 1 FROM [{0}] WHERE [FK_利用者] = [{1}].[FK_利用者] AND [FK_計画_基準] = [{1}].[FK_計画_基準])", mAdo.TBL_KEIKAKUSYO_1, "T_サービス計画_居宅_計画書2_詳細01_課題"))
+        Dim 課題ado As cAdo = fc.AdoObj_Upd
+        課題ado.GetRs_Update("T_サービス計画_居宅_計画書2_詳細01_課題", String.Format("NOT EXISTS (SELECT 1 FROM [{0}] WHERE [FK_利用者] = [{1}].[FK_利用者] AND [FK_計画_基準] = [{1}].[FK_計画_基準])", mAdo.TBL_KEIKAKUSYO_1, "T_サービス計画_居宅_計画書2_詳細01_課題"))
         ' False means nothing inconsistent was found.
-        If appada.EOF = True Then Return False
+        If 課題ado.EOF = True Then Return False
         Dim dataList As New List(Of Tuple(Of cデータ_計画書2_詳細01_課題, cデータ_計画書_計画書1))
-        Do Until appada.EOF = True
+        Do Until 課題ado.EOF = True
             Dim data計画1 As New cデータ_計画書_計画書1
             Dim ado As cAdo = fc.AdoObj_Seq
-            ado.GetRs_SelectAll(mAdo.TBL_KEIKAKUSYO_1, String.Format("[FK_計画_基準] = {0}", appada.GetInt("FK_計画_基準")), "")
+            ado.GetRs_SelectAll(mAdo.TBL_KEIKAKUSYO_1, String.Format("[FK_計画_基準] = {0}", 課題ado.GetInt("FK_計画_基準")), "")
             If Not ado.EOF Then
                 data計画1.LoadData_Ado(ado)
                 Dim 利用者ID As String = data計画1.FK_利用者
@@ -363,13 +363,13 @@ Partial Module mMaintenance
                 ' These values only change the open recordset so that LoadData_Ado below reads the
                 ' user key and name of the matching 計画書1. The lookup uses FK_計画_基準 alone. When no
                 ' 計画書1 is found, the entry keeps its own values and an empty 計画書1.
-                appada.SetString(Field_モニタリング_FK_利用者, 利用者ID)
-                appada.SetString("姓名", mCashManager.Get利用者情報(利用者ID).simei)
+                課題ado.SetString(Field_モニタリング_FK_利用者, 利用者ID)
+                課題ado.SetString("姓名", mCashManager.Get利用者情報(利用者ID).simei)
             End If
             Dim data課題1 As New cデータ_計画書2_詳細01_課題
-            data課題1.LoadData_Ado(appada)
+            data課題1.LoadData_Ado(課題ado)
             dataList.Add(New Tuple(Of cデータ_計画書2_詳細01_課題, cデータ_計画書_計画書1)(data課題1, data計画1))
-            appada.MoveNext()
+            課題ado.MoveNext()
         Loop
         ' This ordering only affects the listing written to the text file.
         dataList = dataList.OrderBy(Function(item) item.Item2.計画書番号).ThenBy(Function(item) item.Item2.FK_計画_基準).ThenBy(Function(item) item.Item1.課題_詳細番号).ToList
