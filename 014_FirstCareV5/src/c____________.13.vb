@@ -148,8 +148,8 @@ Partial Public Class c画面_請求_医療保険請求
         ' CheckedChanged fires for the radio being unchecked as well, so only the newly checked
         ' one is handled and the switch runs once.
         If TypeOf (sender) Is System.Windows.Forms.RadioButton Then
-            Dim byaji As System.Windows.Forms.RadioButton = TryCast(sender, System.Windows.Forms.RadioButton)
-            If byaji.Checked = False Then
+            Dim radio As System.Windows.Forms.RadioButton = TryCast(sender, System.Windows.Forms.RadioButton)
+            If radio.Checked = False Then
                 Exit Sub
             End If
         End If
