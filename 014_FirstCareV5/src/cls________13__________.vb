@@ -80,49 +80,49 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
                 End If
             Next
         End If
-        Dim ipcage As c介護保険_13訪問看護_定期巡回
+        Dim 定期巡回情報 As c介護保険_13訪問看護_定期巡回
         介護保険情報_13訪問看護_定期巡回 = i介護保険情報
-        ipcage = 介護保険情報_13訪問看護_定期巡回
-        Me.サービス開始_日時 = ipcage.dbサービス開始日時
-        Me.サービス終了_日時 = ipcage.dbサービス終了日時
-        Dim 定期巡回サービス種別 As en.訪問看護_定期巡回用サービス種別 = ipcage._t訪問看護_サービス種別
+        定期巡回情報 = 介護保険情報_13訪問看護_定期巡回
+        Me.サービス開始_日時 = 定期巡回情報.dbサービス開始日時
+        Me.サービス終了_日時 = 定期巡回情報.dbサービス終了日時
+        Dim 定期巡回サービス種別 As en.訪問看護_定期巡回用サービス種別 = 定期巡回情報._t訪問看護_サービス種別
 
         '日割タイプ
 
-        If 0 < ipcage.dbM日割_開始日付 Then
+        If 0 < 定期巡回情報.dbM日割_開始日付 Then
             Is日割タイプ = True
-            日割_サービス開始日付 = ipcage.dbM日割_開始日付
-            日割_サービス終了日付 = ipcage.dbM日割_終了日付
+            日割_サービス開始日付 = 定期巡回情報.dbM日割_開始日付
+            日割_サービス終了日付 = 定期巡回情報.dbM日割_終了日付
             日割_日数 = 0
             ' Both ends count, so days 10 to 20 give 11. When _pIs日割タイプ is false, Is日割タイプ is still
             ' set but the day count stays 0.
-            If ipcage._pIs日割タイプ Then
-                日割_日数 = ipcage.dbM日割_終了日付 - ipcage.dbM日割_開始日付 + 1
+            If 定期巡回情報._pIs日割タイプ Then
+                日割_日数 = 定期巡回情報.dbM日割_終了日付 - 定期巡回情報.dbM日割_開始日付 + 1
             End If
         End If
         '日割_月間リストは、同じインスタンスを共有
-        日割_月間リスト = ipcage._p日割_月間スケジュールList
+        日割_月間リスト = 定期巡回情報._p日割_月間スケジュールList
         算定単位 = en.スケジュール_算定単位.月1回限度
         Dim iv要介護度 As Integer = 0
-        If ipcage._pM要介護度 <> "" Then
+        If 定期巡回情報._pM要介護度 <> "" Then
             ' Takes the last character, narrowed to half-width. For example, "要介護３" gives 3.
-            iv要介護度 = FCLib.fc.ToInt(StrConv(Mid(ipcage._pM要介護度, Len(ipcage._pM要介護度)), vbNarrow))
+            iv要介護度 = FCLib.fc.ToInt(StrConv(Mid(定期巡回情報._pM要介護度, Len(定期巡回情報._pM要介護度)), vbNarrow))
         End If
         Me.ErrMsg = ""
         ' No start time means no care-level error. Only 要介護１ to ５ pass.
-        Dim iErr要介護度 As Boolean = ((Not FCLib.mAdo.isNullDate(ipcage.dbサービス開始日時)) AndAlso (ipcage._pM要介護度 <> "要介護１") _
-                                    And (ipcage._pM要介護度 <> "要介護２") And (ipcage._pM要介護度 <> "要介護３") _
-                                    And (ipcage._pM要介護度 <> "要介護４") And (ipcage._pM要介護度 <> "要介護５"))
+        Dim iErr要介護度 As Boolean = ((Not FCLib.mAdo.isNullDate(定期巡回情報.dbサービス開始日時)) AndAlso (定期巡回情報._pM要介護度 <> "要介護１") _
+                                    And (定期巡回情報._pM要介護度 <> "要介護２") And (定期巡回情報._pM要介護度 <> "要介護３") _
+                                    And (定期巡回情報._pM要介護度 <> "要介護４") And (定期巡回情報._pM要介護度 <> "要介護５"))
         If iErr要介護度 Then
             Me.Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_要介護度)
         End If
         Dim iE事業所未指定 As Boolean
-        iE事業所未指定 = ("" = ipcage._pCash事業所情報.PK_サービス事業者)
+        iE事業所未指定 = ("" = 定期巡回情報._pCash事業所情報.PK_サービス事業者)
         Dim iE開始時間未指定 As Boolean
-        iE開始時間未指定 = (FCLib.mAdo.isNullDate(ipcage.dbサービス開始日時))
+        iE開始時間未指定 = (FCLib.mAdo.isNullDate(定期巡回情報.dbサービス開始日時))
         Dim iE終了時間未指定 As Boolean
         ' An end equal to or before the start counts the same as a missing end.
-        iE終了時間未指定 = (FCLib.mAdo.isNullDate(ipcage.dbサービス終了日時) OrElse Not (ipcage.dbサービス開始日時 < ipcage.dbサービス終了日時))
+        iE終了時間未指定 = (FCLib.mAdo.isNullDate(定期巡回情報.dbサービス終了日時) OrElse Not (定期巡回情報.dbサービス開始日時 < 定期巡回情報.dbサービス終了日時))
         Dim iE小規模多のサービス種別未指定 As Boolean
         ' Any service type outside these six, including an unset one, is an error.
         iE小規模多のサービス種別未指定 = (en.訪問看護_定期巡回用サービス種別.訪問 <> 定期巡回サービス種別 AndAlso
@@ -139,7 +139,7 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
         ' every failure is recorded as an error code and the build continues.
         If isErrAssertなし Then
             If (iErr要介護度) Then
-                Me.ErrMsg = "指定の日付は、要介護度が異なるため「" & c請求_基本.Getサービス種類名称(ipcage._pサービス種類, en.Getサービス種類名称_オプション.番号なし, False) &
+                Me.ErrMsg = "指定の日付は、要介護度が異なるため「" & c請求_基本.Getサービス種類名称(定期巡回情報._pサービス種類, en.Getサービス種類名称_オプション.番号なし, False) &
                     "」をスケジュールできません"
                 Exit Sub
             End If
@@ -192,21 +192,21 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
         Else
             ' A missing code is recorded as an error, but the name and unit lookup still runs with
             ' the empty code.
-            If ("" = ipcage.dbMサービスコード) Then Me.Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービスコード)
-            Me.サービスコード = ipcage.dbMサービスコード
-            Me.サービス名称 = ipcage.dbMサービス名称
+            If ("" = 定期巡回情報.dbMサービスコード) Then Me.Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービスコード)
+            Me.サービスコード = 定期巡回情報.dbMサービスコード
+            Me.サービス名称 = 定期巡回情報.dbMサービス名称
             ' The lookup key is the service type followed directly by the service code, with no
             ' separator.
-            Call Ver4対応_サービスコード.GetKaigoMasterNameAndTanniSu(ipcage.dbサービス開始日時,
-                                                           CStr(ipcage._pサービス種類) & Me.サービスコード,
+            Call Ver4対応_サービスコード.GetKaigoMasterNameAndTanniSu(定期巡回情報.dbサービス開始日時,
+                                                           CStr(定期巡回情報._pサービス種類) & Me.サービスコード,
                                                            sSubject, iTan,
                                                            Date.MinValue, "")
             If ("" = sSubject) Then Me.Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス名称取得不可)
             If (iTan = 0) Then Me.Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス単位数取得不可)
             Me.サービス単位数 = iTan
             ' A nonzero discount is appended as a percentage; for example, 10 adds "10%".
-            If 0.0 <> ipcage._pCash事業所情報.GetKobetuWaribiki(ipcage._pサービス種類) Then
-                Me.摘要 = Me.摘要 & CStr(ipcage._pCash事業所情報.GetKobetuWaribiki(ipcage._pサービス種類)) & "%"
+            If 0.0 <> 定期巡回情報._pCash事業所情報.GetKobetuWaribiki(定期巡回情報._pサービス種類) Then
+                Me.摘要 = Me.摘要 & CStr(定期巡回情報._pCash事業所情報.GetKobetuWaribiki(定期巡回情報._pサービス種類)) & "%"
             End If
         End If
         ' The special-instruction reduction is counted per day instead of once a month.
@@ -216,23 +216,23 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
         '===================================================
         '公費のリストをフィルタ
         Dim i公費のリスト As List(Of c請求_公費情報)
-        i公費のリスト = c請求_基本.Adj公費リスト(ipcage._pサービス種類, i公費リスト)
+        i公費のリスト = c請求_基本.Adj公費リスト(定期巡回情報._pサービス種類, i公費リスト)
         '======================================
         '日割の場合は、リストは、開始と終了の１だけにする。
         Dim date日割_始, date日割_終 As Date
-        If ipcage._pIs日割タイプ Then
-            date日割_始 = fc.d日付関係.西暦YMD_Date日指定(ipcage.dbサービス開始日時, ipcage.dbM日割_開始日付)
-            date日割_終 = fc.d日付関係.西暦YMD_Date日指定(ipcage.dbサービス終了日時, ipcage.dbM日割_終了日付)
+        If 定期巡回情報._pIs日割タイプ Then
+            date日割_始 = fc.d日付関係.西暦YMD_Date日指定(定期巡回情報.dbサービス開始日時, 定期巡回情報.dbM日割_開始日付)
+            date日割_終 = fc.d日付関係.西暦YMD_Date日指定(定期巡回情報.dbサービス終了日時, 定期巡回情報.dbM日割_終了日付)
         End If
         '======================================
-        Call c請求_基本.Add明細行_日付リスト(Me, ipcage.dbサービス開始日時, ipcage.dbサービス終了日時, Integer.MinValue, i公費のリスト, False, , False)
+        Call c請求_基本.Add明細行_日付リスト(Me, 定期巡回情報.dbサービス開始日時, 定期巡回情報.dbサービス終了日時, Integer.MinValue, i公費のリスト, False, , False)
         Dim 利用実績用 As String = ".1.1."
         ' The special-instruction reduction gets its own summary group, apart from regular visits.
         If en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算 = 定期巡回サービス種別 Then
             利用実績用 = ".2.7"
         End If
-        Me.利用提供票用集計キー = ipcage._pCash事業所情報.事業所番号 &
-                利用実績用 & CStr(ipcage._pサービス種類) & "." & Me.サービスコード & "." &
+        Me.利用提供票用集計キー = 定期巡回情報._pCash事業所情報.事業所番号 &
+                利用実績用 & CStr(定期巡回情報._pサービス種類) & "." & Me.サービスコード & "." &
                 fc.d日付関係.時間HM(Me.サービス開始_日時) & "." & fc.d日付関係.時間HM(Me.サービス終了_日時)
         ' A time of "23:59" sorts after any normal HH:MM start, so the reduction row follows the
         ' day's base visits.
@@ -240,7 +240,7 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
         If (en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算 = 定期巡回サービス種別) Then
             等_ソート = "1.23:59." '訪看特別指示減算の場合、２項目目から
         End If
-        Me.画面表示用ソートキー = 等_ソート & fc.d日付関係.時間HM(Me.サービス開始_日時) & "." & fc.d日付関係.時間HM(Me.サービス終了_日時) & "." & CStr(ipcage._intサービス種類) & "." & Mid(ipcage.dbサービス種別, 1, 1) & "." & ipcage.dbFK_サービス事業所
+        Me.画面表示用ソートキー = 等_ソート & fc.d日付関係.時間HM(Me.サービス開始_日時) & "." & fc.d日付関係.時間HM(Me.サービス終了_日時) & "." & CStr(定期巡回情報._intサービス種類) & "." & Mid(定期巡回情報.dbサービス種別, 1, 1) & "." & 定期巡回情報.dbFK_サービス事業所
         ' The special-instruction reduction gets no add-on rows.
         If en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算 = 定期巡回サービス種別 Then
         Else
@@ -249,64 +249,64 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
             sCode = ""
             ' A terminal-care-only line becomes a single dated entry on the death date and gets
             ' none of the other add-ons.
-            If ipcage._pIsターミナルケアのみ算定 Then
-                Me.Isターミナルケア加算のみ算定 = ipcage._pIsターミナルケアのみ算定
-                Me.摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(ipcage._p13看護系_ターミナルケア加算_月単位情報_死亡日)
-                Me.サービス開始_日時 = ipcage._p13看護系_ターミナルケア加算_月単位情報_死亡日
+            If 定期巡回情報._pIsターミナルケアのみ算定 Then
+                Me.Isターミナルケア加算のみ算定 = 定期巡回情報._pIsターミナルケアのみ算定
+                Me.摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(定期巡回情報._p13看護系_ターミナルケア加算_月単位情報_死亡日)
+                Me.サービス開始_日時 = 定期巡回情報._p13看護系_ターミナルケア加算_月単位情報_死亡日
                 Me.サービス終了_日時 = Me.サービス開始_日時
             Else
                 ' Each monthly add-on attaches only when its monthly record names this line's
                 ' office. An empty office id means no add-on.
-                If ("" <> ipcage._p13看護系_ターミナルケア加算_月単位情報_FK_事業所 AndAlso
-                    Me.FK_事業所 = ipcage._p13看護系_ターミナルケア加算_月単位情報_FK_事業所) Then
+                If ("" <> 定期巡回情報._p13看護系_ターミナルケア加算_月単位情報_FK_事業所 AndAlso
+                    Me.FK_事業所 = 定期巡回情報._p13看護系_ターミナルケア加算_月単位情報_FK_事業所) Then
                     sCode = Codeターミナルケア加算
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
                     Call c請求_基本.Add明細行_日付リスト(_オプション行リスト(_オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, , False)
                 End If
-                If FCLib.mAdo.isNullDate(ipcage._p13看護系_ターミナルケア加算_月単位情報_死亡日) = False Then
+                If FCLib.mAdo.isNullDate(定期巡回情報._p13看護系_ターミナルケア加算_月単位情報_死亡日) = False Then
                     ' At this point only the terminal care row can be in the list. So a non-empty
                     ' list means the death date goes onto that row.
                     If 0 < _オプション行リスト.Count Then
-                        _オプション行リスト(_オプション行リスト.Count - 1).摘要 = FCLib.fc.d日付関係.__西暦YYYYMMDD_内部用(ipcage._p13看護系_ターミナルケア加算_月単位情報_死亡日)
+                        _オプション行リスト(_オプション行リスト.Count - 1).摘要 = FCLib.fc.d日付関係.__西暦YYYYMMDD_内部用(定期巡回情報._p13看護系_ターミナルケア加算_月単位情報_死亡日)
                     End If
                 End If
-                If (cVal.Isあり(ipcage.db初回加算)) Then
+                If (cVal.Isあり(定期巡回情報.db初回加算)) Then
                     sCode = Code初回加算
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, en.スケジュール_算定単位.月1回限度))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, en.スケジュール_算定単位.月1回限度))
                     Call c請求_基本.Add明細行_日付リスト(_オプション行リスト(_オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, , False)
                 End If
-                If (cVal.Isあり(ipcage.db介護連携強化加算)) Then
+                If (cVal.Isあり(定期巡回情報.db介護連携強化加算)) Then
                     sCode = Code介護連携強化加算
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
                     Dim o介護連携強化加算行 As c請求_基本 = _オプション行リスト(_オプション行リスト.Count - 1)
                     Call c請求_基本.Add明細行_日付リスト(o介護連携強化加算行, Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, , False)
-                    o介護連携強化加算行.摘要 = fc.d日付関係.日付D(ipcage.db出席日)
+                    o介護連携強化加算行.摘要 = fc.d日付関係.日付D(定期巡回情報.db出席日)
                 End If
-                If cVal.Isあり(ipcage.db看護体制強化加算) Then
+                If cVal.Isあり(定期巡回情報.db看護体制強化加算) Then
                     sCode = Code看護体制強化加算
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
                     Dim o看護体制強化加算行 As c請求_基本 = _オプション行リスト(_オプション行リスト.Count - 1)
                     Call c請求_基本.Add明細行_日付リスト(o看護体制強化加算行, Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, , False)
-                    o看護体制強化加算行.摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(ipcage.db出席日)
+                    o看護体制強化加算行.摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(定期巡回情報.db出席日)
                 End If
-                If ("" <> ipcage._p13看護系_緊急時訪問看護加算_月単位情報_FK_事業所 AndAlso
-                    Me.FK_事業所 = ipcage._p13看護系_緊急時訪問看護加算_月単位情報_FK_事業所) Then
+                If ("" <> 定期巡回情報._p13看護系_緊急時訪問看護加算_月単位情報_FK_事業所 AndAlso
+                    Me.FK_事業所 = 定期巡回情報._p13看護系_緊急時訪問看護加算_月単位情報_FK_事業所) Then
                     sCode = Code緊急時訪問看護加算１
                     ' Facility class 2 selects emergency add-on 2. Every other value selects 1.
-                    If 2 = fc.ToInt(ipcage._pCash事業所情報.f_Get事象優先_事業所体制_施設区分(ipcage._intサービス種類)) Then
+                    If 2 = fc.ToInt(定期巡回情報._pCash事業所情報.f_Get事象優先_事業所体制_施設区分(定期巡回情報._intサービス種類)) Then
                         sCode = Code緊急時訪問看護加算２
                     End If
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
                     Call c請求_基本.Add明細行_日付リスト(_オプション行リスト(_オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, , False)
                 End If
-                If ("" <> ipcage._p13看護系_特別管理加算_月単位情報_FK_事業所 AndAlso
-                    Me.FK_事業所 = ipcage._p13看護系_特別管理加算_月単位情報_FK_事業所) Then
+                If ("" <> 定期巡回情報._p13看護系_特別管理加算_月単位情報_FK_事業所 AndAlso
+                    Me.FK_事業所 = 定期巡回情報._p13看護系_特別管理加算_月単位情報_FK_事業所) Then
                     sCode = Code特別管理加算Ⅰ
                     ' Category 3 selects special management Ⅱ. Every other value selects Ⅰ.
-                    If 3 = fc.ToInt(ipcage._p13看護系_特別管理加算_区分) Then
+                    If 3 = fc.ToInt(定期巡回情報._p13看護系_特別管理加算_区分) Then
                         sCode = Code特別管理加算Ⅱ
                     End If
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
                     Call c請求_基本.Add明細行_日付リスト(_オプション行リスト(_オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, , False)
                 End If
                 Dim 退院時共同指導加算回数 As Integer = 0
@@ -315,22 +315,22 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
                 ' There are two guidance slots, and each counts only when both service type and
                 ' office match. The count is 0 to 2, and two matching dates are joined with a
                 ' comma in slot order.
-                If (Me.intサービス種類 = ipcage._p13看護系_退院時共同指導加算_月単位情報_サービス種類1 _
-                        AndAlso "" <> ipcage._p13看護系_退院時共同指導加算_月単位情報_FK_事業所1 _
-                        AndAlso Me.FK_事業所 = ipcage._p13看護系_退院時共同指導加算_月単位情報_FK_事業所1) Then
+                If (Me.intサービス種類 = 定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_サービス種類1 _
+                        AndAlso "" <> 定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_FK_事業所1 _
+                        AndAlso Me.FK_事業所 = 定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_FK_事業所1) Then
                     退院時共同指導加算 = True
                     退院時共同指導加算回数 += 1
-                    退院時共同指導加算指導日 = FCLib.fc.d日付関係.__西暦MMDD_内部用(ipcage._p13看護系_退院時共同指導加算_月単位情報_指導日1)
+                    退院時共同指導加算指導日 = FCLib.fc.d日付関係.__西暦MMDD_内部用(定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_指導日1)
                 End If
-                If (Me.intサービス種類 = ipcage._p13看護系_退院時共同指導加算_月単位情報_サービス種類2 _
-                        AndAlso "" <> ipcage._p13看護系_退院時共同指導加算_月単位情報_FK_事業所2 _
-                        AndAlso Me.FK_事業所 = ipcage._p13看護系_退院時共同指導加算_月単位情報_FK_事業所2) Then
+                If (Me.intサービス種類 = 定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_サービス種類2 _
+                        AndAlso "" <> 定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_FK_事業所2 _
+                        AndAlso Me.FK_事業所 = 定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_FK_事業所2) Then
                     退院時共同指導加算 = True
                     退院時共同指導加算回数 += 1
                     If 2 <= 退院時共同指導加算回数 Then  'この場合はココに来ていはないが、そのうち２人目入ったら？？？
-                        退院時共同指導加算指導日 = 退院時共同指導加算指導日 & "," & FCLib.fc.d日付関係.__西暦MMDD_内部用(ipcage._p13看護系_退院時共同指導加算_月単位情報_指導日2)
+                        退院時共同指導加算指導日 = 退院時共同指導加算指導日 & "," & FCLib.fc.d日付関係.__西暦MMDD_内部用(定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_指導日2)
                     Else
-                        退院時共同指導加算指導日 = FCLib.fc.d日付関係.__西暦MMDD_内部用(ipcage._p13看護系_退院時共同指導加算_月単位情報_指導日2)
+                        退院時共同指導加算指導日 = FCLib.fc.d日付関係.__西暦MMDD_内部用(定期巡回情報._p13看護系_退院時共同指導加算_月単位情報_指導日2)
                     End If
                 End If
                 If (退院時共同指導加算) Then
@@ -340,25 +340,25 @@ Public Class c月間スケジュール13_訪問看護_定期巡回
                     ' month.
                     If (PropIni.Is訪問看護_退院時共同指導加算2回) Then filter = en.スケジュール_算定単位.月2回限度
                     sCode = Code退院時共同指導加算
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, filter))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, filter))
                     ' The count is stored on the row and also passed to the detail list, so both
                     ' see the same number of sessions.
                     _オプション行リスト(_オプション行リスト.Count - 1).月単位の算定時の回数 = 退院時共同指導加算回数
                     Call c請求_基本.Add明細行_日付リスト(_オプション行リスト(_オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, 退院時共同指導加算回数, False)
                     _オプション行リスト(_オプション行リスト.Count - 1).摘要 = 退院時共同指導加算指導日
                 End If
-                If (cVal.Isあり(ipcage.dbサービス提供体制加算)) Then
+                If (cVal.Isあり(定期巡回情報.dbサービス提供体制加算)) Then
                     sCode = Codeサービス提供体制強化加算２
-                    _オプション行リスト.Add(New c請求_基本(Me, sCode, ipcage._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(ipcage._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
+                    _オプション行リスト.Add(New c請求_基本(Me, sCode, 定期巡回情報._pCash事業所情報.事業所番号 & ソート及Uコード & CStr(定期巡回情報._pサービス種類) & "." & sCode, en.スケジュール_算定単位.一月につき))
                     Call c請求_基本.Add明細行_日付リスト(_オプション行リスト(_オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, i公費のリスト, True, , False)
                 End If
             End If
         End If
-        対象_XX_中山間地域事業所 = ipcage.db中山間事業所加算
-        対象_XX_中山間地域利用者 = ipcage.db中山間利用者加算
+        対象_XX_中山間地域事業所 = 定期巡回情報.db中山間事業所加算
+        対象_XX_中山間地域利用者 = 定期巡回情報.db中山間利用者加算
         ' Only the local reference is cleared. The field still holds the insurance info for the DB
         ' setters.
-        ipcage = Nothing
+        定期巡回情報 = Nothing
     End Sub
 
     Public 介護保険情報_13訪問看護_定期巡回 As c介護保険_13訪問看護_定期巡回
