@@ -648,10 +648,10 @@ Partial Public Class cCashJigyosyo
             Dim isその他 As Boolean = False
             ' The result is True only when the insurance-free type "99" is the sole type with
             ' a 事業所 key, meaning the provider offers nothing covered by insurance.
-            For Each mpare In mDicサービス種類別_事業所情報.GetList_サービス提供分のみ(True, True)
-                Dim mSL As cサービス種類別_事業所情報 = mpare.Value
-                If "" <> mpare.Value.PK_事業所 Then
-                    If "99" = mpare.Key Then
+            For Each pair In mDicサービス種類別_事業所情報.GetList_サービス提供分のみ(True, True)
+                Dim mSL As cサービス種類別_事業所情報 = pair.Value
+                If "" <> pair.Value.PK_事業所 Then
+                    If "99" = pair.Key Then
                         is保険外 = True
                     Else
                         isその他 = True
