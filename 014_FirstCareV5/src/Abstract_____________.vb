@@ -282,20 +282,20 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
     ''' 入力項目をコントロールに表示
     ''' </summary>
     Public Overrides Sub InvokeData2Screen()
-        Dim ixras As Integer = 0
+        Dim itemIndex As Integer = 0
         Dim isFind As Boolean = False
 
         For Each obj As FCLib.cComboData In 画面_認定調査SelectList.Items()
             With obj
                 ' 内部キー holds 作成番号 for survey items, so the saved number is compared as a string.
                 If .内部キー = CStr(mDataKijun.認定調査票No) Then
-                    画面_認定調査SelectList.SelectedIndex = ixras
+                    画面_認定調査SelectList.SelectedIndex = itemIndex
                     isFind = True
                     Exit For
                 End If
 
             End With
-            ixras += 1
+            itemIndex += 1
         Next
 
         ' Setting SelectedIndex, including -1 when no survey matches, runs the survey handlers,
