@@ -391,7 +391,7 @@ Public Class c利用者_TOP画面
         Dim vals() As Integer
         Dim prgs() As My円グラフ
         Dim labels1() As System.Windows.Forms.Label
-        Dim panets() As System.Drawing.Color
+        Dim panelColors() As System.Drawing.Color
         Dim labels2() As System.Windows.Forms.Label
 
         ' Only pNo = 0 matches, so the explanation page fills in nothing here.
@@ -408,9 +408,9 @@ Public Class c利用者_TOP画面
                     'グラフ世帯類型
                     vals = New Integer() {ひとり暮らし人数, 夫婦のみ世帯人数, その他家族と同居人数, 未設定人数}
                     labels1 = New System.Windows.Forms.Label() {.lbl人数ひとり暮らし, .lbl人数夫婦のみ世帯, .lbl人数その他家族と同居など, .lbl人数未設定}
-                    panets = New System.Drawing.Color() {.panel色ひとり暮らし.BackColor, .panel色夫婦のみ世帯.BackColor, .panel色その他家族と同居など.BackColor, .panel色未設定.BackColor}
+                    panelColors = New System.Drawing.Color() {.panel色ひとり暮らし.BackColor, .panel色夫婦のみ世帯.BackColor, .panel色その他家族と同居など.BackColor, .panel色未設定.BackColor}
                     labels2 = New System.Windows.Forms.Label() {.lbl割合ひとり暮らし, .lbl割合夫婦のみ世帯, .lbl割合その他家族と同居など, .lbl割合未設定}
-                    c統計情報.Draw円グラフと統計情報(.My円グラフ_世帯類型, vals, labels1, panets, labels2, "", "")
+                    c統計情報.Draw円グラフと統計情報(.My円グラフ_世帯類型, vals, labels1, panelColors, labels2, "", "")
 
                     'グラフ申請区分
                     vals = New Integer() {新規申請中人数, 変更申請中人数, 更新申請中人数, 認定済み人数, 期限間近認定済み人数, その他人数}
@@ -418,9 +418,9 @@ Public Class c利用者_TOP画面
                     ' reverse of the household chart, so that argument positions 3 and 5 stay
                     ' counts and ratios.
                     labels2 = New System.Windows.Forms.Label() {.lbl人数新規申請中, .lbl人数変更申請中, .lbl人数更新申請中, .lbl人数認定済み, .lbl人数認定済み_期限, .lbl人数その他}
-                    panets = New System.Drawing.Color() {.panel色新規申請中.BackColor, .panel色変更申請中.BackColor, .panel色更新申請中.BackColor, .panel色認定済み.BackColor, .panel色認定済み_期限.BackColor, .panel色その他.BackColor}
+                    panelColors = New System.Drawing.Color() {.panel色新規申請中.BackColor, .panel色変更申請中.BackColor, .panel色更新申請中.BackColor, .panel色認定済み.BackColor, .panel色認定済み_期限.BackColor, .panel色その他.BackColor}
                     labels1 = New System.Windows.Forms.Label() {.lbl割合新規申請中, .lbl割合変更申請中, .lbl割合更新申請中, .lbl割合認定済み, .lbl割合認定済み_期限, .lbl割合その他}
-                    c統計情報.Draw円グラフと統計情報(.My円グラフ_申請区分, vals, labels2, panets, labels1, "", "")
+                    c統計情報.Draw円グラフと統計情報(.My円グラフ_申請区分, vals, labels2, panelColors, labels1, "", "")
 
                     'グラフ要介護度
                     .lbl男性_要支援1.Text = c統計情報.EditNum(要支援1_男性人数, "#,##0", " 名")
@@ -450,7 +450,7 @@ Public Class c利用者_TOP画面
                     p合計要介護度_女性 = 要支援1_女性人数 + 要支援2_女性人数 + 経過介護_女性人数 + 要介護1_女性人数 + 要介護2_女性人数 + _
                                                                         要介護3_女性人数 + 要介護4_女性人数 + 要介護5_女性人数 + 要介護度不明_女性人数 + 事業対象者_女性人数
 
-                    ' The order of vals must match the order of labels2, panets and labels1.
+                    ' The order of vals must match the order of labels2, panelColors and labels1.
                     vals = New Integer() {要支援1_男性人数 + 要支援1_女性人数, 要支援2_男性人数 + 要支援2_女性人数,
                                                         経過介護_男性人数 + 経過介護_女性人数, 要介護1_男性人数 + 要介護1_女性人数, 要介護2_男性人数 + 要介護2_女性人数,
                                                         要介護3_男性人数 + 要介護3_女性人数, 要介護4_男性人数 + 要介護4_女性人数, 要介護5_男性人数 + 要介護5_女性人数,
@@ -458,10 +458,10 @@ Public Class c利用者_TOP画面
                     ' Index 2 is 経過介護, which has no label or colour panel on the form; the Nothing
                     ' entries keep the arrays aligned with vals.
                     labels2 = New System.Windows.Forms.Label() {.lbl男女_要支援1, .lbl男女_要支援2, Nothing, .lbl男女_要介護1, .lbl男女_要介護2, .lbl男女_要介護3, .lbl男女_要介護4, .lbl男女_要介護5, .lbl男女_事業対象者, .lbl男女_不明}
-                    panets = New System.Drawing.Color() {.panel色要支援1.BackColor, .panel色要支援2.BackColor, Nothing, .panel色要介護1.BackColor, .panel色要介護2.BackColor,
+                    panelColors = New System.Drawing.Color() {.panel色要支援1.BackColor, .panel色要支援2.BackColor, Nothing, .panel色要介護1.BackColor, .panel色要介護2.BackColor,
                                                         .panel色要介護3.BackColor, .panel色要介護4.BackColor, .panel色要介護5.BackColor, .panel色事業対象者.BackColor, .panel色不明.BackColor}
                     labels1 = New System.Windows.Forms.Label() {.lbl割合要支援1, .lbl割合要支援2, Nothing, .lbl割合要介護1, .lbl割合要介護2, .lbl割合要介護3, .lbl割合要介護4, .lbl割合要介護5, .lbl割合事業対象者, .lbl割合不明}
-                    c統計情報.Draw円グラフと統計情報(.My円グラフ_要介護度, vals, labels2, panets, labels1, " 名", "")
+                    c統計情報.Draw円グラフと統計情報(.My円グラフ_要介護度, vals, labels2, panelColors, labels1, " 名", "")
 
                     '平均年齢
                     .lbl平均年齢_男性.Text = c統計情報.EditPercent(年齢_男性 / p合計要介護度_男性, 1)
