@@ -1607,35 +1607,35 @@ Public Class c利用管理_居住利用_個人別
             str0 = fc.s文字関係.Mid_半角文字数指定(str0, 28, True)
             Create表示項目(cd, str0, bleft, col2, False, False, 9)
         Else
-            Dim zspan = m居住情報.Find利用者(id.利用者キャッシュデータ.PK_Key, DateJp.CDate(id.居住利用_対象年月日 & " 00:00:01"), False, False)
+            Dim 居住データ = m居住情報.Find利用者(id.利用者キャッシュデータ.PK_Key, DateJp.CDate(id.居住利用_対象年月日 & " 00:00:01"), False, False)
 
             ' Only one state is shown, checked in this order: visit, consultation, outing,
             ' overnight stay.
-            If zspan.Is面会 Then
+            If 居住データ.Is面会 Then
                 col2 = Color.FromArgb(35, 192, 79)
-                str0 = "面会 " & fc.d日付関係.時間HM(zspan.面会_開始日時, False) & "～" & fc.d日付関係.時間HM(zspan.面会_終了日時, False)
-                str0 &= " " & fc.s文字関係.Mid_半角文字数指定(zspan.面会者, 12, True)
-            ElseIf zspan.Is受診 Then
+                str0 = "面会 " & fc.d日付関係.時間HM(居住データ.面会_開始日時, False) & "～" & fc.d日付関係.時間HM(居住データ.面会_終了日時, False)
+                str0 &= " " & fc.s文字関係.Mid_半角文字数指定(居住データ.面会者, 12, True)
+            ElseIf 居住データ.Is受診 Then
                 col2 = Color.FromArgb(136, 136, 255)
-                str0 = "受診 " & fc.d日付関係.時間HM(zspan.受診_開始日時, False) & "～" & fc.d日付関係.時間HM(zspan.受診_終了日時, False)
-                If zspan.受診料_払い済みフラグ Then
+                str0 = "受診 " & fc.d日付関係.時間HM(居住データ.受診_開始日時, False) & "～" & fc.d日付関係.時間HM(居住データ.受診_終了日時, False)
+                If 居住データ.受診料_払い済みフラグ Then
                     str0 &= "✓"
                 Else
                     str0 &= "  "
                 End If
-                str0 &= fc.s文字関係.Mid_半角文字数指定(zspan.受診先, 12, True)
-            ElseIf zspan.Is外出 Then
+                str0 &= fc.s文字関係.Mid_半角文字数指定(居住データ.受診先, 12, True)
+            ElseIf 居住データ.Is外出 Then
                 col2 = Color.FromArgb(0, 128, 0)
-                str0 = "外出 " & fc.d日付関係.時間HM(zspan.外出_開始日時, False) & "～" & fc.d日付関係.時間HM(zspan.外出_終了日時, False)
-            ElseIf zspan.Is外泊 Then
+                str0 = "外出 " & fc.d日付関係.時間HM(居住データ.外出_開始日時, False) & "～" & fc.d日付関係.時間HM(居住データ.外出_終了日時, False)
+            ElseIf 居住データ.Is外泊 Then
                 str0 = "外泊 "
                 col2 = Color.FromArgb(128, 0, 0)
                 ' An overnight stay shows the start time on its first day and the end time on its
                 ' last day, and no time on the days between.
-                If fc.d日付関係.西暦YMD(zspan.外泊_開始日時) = fc.d日付関係.西暦YMD(id.居住利用_対象年月日) Then
-                    str0 &= fc.d日付関係.時間HM(zspan.外泊_開始日時, False) & "～"
-                ElseIf fc.d日付関係.西暦YMD(zspan.外泊_終了日時) = fc.d日付関係.西暦YMD(id.居住利用_対象年月日) Then
-                    str0 &= "     ～" & fc.d日付関係.時間HM(zspan.外泊_終了日時, False)
+                If fc.d日付関係.西暦YMD(居住データ.外泊_開始日時) = fc.d日付関係.西暦YMD(id.居住利用_対象年月日) Then
+                    str0 &= fc.d日付関係.時間HM(居住データ.外泊_開始日時, False) & "～"
+                ElseIf fc.d日付関係.西暦YMD(居住データ.外泊_終了日時) = fc.d日付関係.西暦YMD(id.居住利用_対象年月日) Then
+                    str0 &= "     ～" & fc.d日付関係.時間HM(居住データ.外泊_終了日時, False)
                 End If
             End If
             bleft = 90
@@ -2202,7 +2202,7 @@ Public Class c利用管理_居住利用_個人別
         ' Each day row is 40 units tall.
         RefTop = basePrintCell.top + basePrintCell.height
 
-        Dim zspan = m居住情報.Find利用者(cr.利用者キャッシュデータ.PK_Key, DateJp.CDate(cr.居住利用_対象年月日 & " 00:00:01"), False, False)
+        Dim 居住データ = m居住情報.Find利用者(cr.利用者キャッシュデータ.PK_Key, DateJp.CDate(cr.居住利用_対象年月日 & " 00:00:01"), False, False)
 
         myText = ""
         Dim pre_日割なし As String = ""
@@ -2219,20 +2219,20 @@ Public Class c利用管理_居住利用_個人別
             If fc.Is居住モード Then
                 ' Only one state is printed, checked in this order: outing, overnight stay, visit,
                 ' consultation.
-                If zspan.Is外出 Then
-                    myText = "外出 " & fc.d日付関係.時間HM(zspan.外出_開始日時, False) & "～" & fc.d日付関係.時間HM(zspan.外出_終了日時, False)
-                ElseIf zspan.Is外泊 Then
+                If 居住データ.Is外出 Then
+                    myText = "外出 " & fc.d日付関係.時間HM(居住データ.外出_開始日時, False) & "～" & fc.d日付関係.時間HM(居住データ.外出_終了日時, False)
+                ElseIf 居住データ.Is外泊 Then
                     myText = "外泊 "
-                    If fc.d日付関係.西暦YMD(zspan.外泊_開始日時) = fc.d日付関係.西暦YMD(cr.居住利用_対象年月日) Then
-                        myText &= fc.d日付関係.時間HM(zspan.外泊_開始日時, False) & "～"
-                    ElseIf fc.d日付関係.西暦YMD(zspan.外泊_終了日時) = fc.d日付関係.西暦YMD(cr.居住利用_対象年月日) Then
-                        myText &= "     ～" & fc.d日付関係.時間HM(zspan.外泊_終了日時, False)
+                    If fc.d日付関係.西暦YMD(居住データ.外泊_開始日時) = fc.d日付関係.西暦YMD(cr.居住利用_対象年月日) Then
+                        myText &= fc.d日付関係.時間HM(居住データ.外泊_開始日時, False) & "～"
+                    ElseIf fc.d日付関係.西暦YMD(居住データ.外泊_終了日時) = fc.d日付関係.西暦YMD(cr.居住利用_対象年月日) Then
+                        myText &= "     ～" & fc.d日付関係.時間HM(居住データ.外泊_終了日時, False)
                     End If
-                ElseIf zspan.Is面会 Then
-                    myText = "面会 " & fc.d日付関係.時間HM(zspan.面会_開始日時, False) & "～" & fc.d日付関係.時間HM(zspan.面会_終了日時, False)
-                ElseIf zspan.Is受診 Then
-                    myText = "受診 " & fc.d日付関係.時間HM(zspan.受診_開始日時, False) & "～" & fc.d日付関係.時間HM(zspan.受診_終了日時, False)
-                    If zspan.受診料_払い済みフラグ Then
+                ElseIf 居住データ.Is面会 Then
+                    myText = "面会 " & fc.d日付関係.時間HM(居住データ.面会_開始日時, False) & "～" & fc.d日付関係.時間HM(居住データ.面会_終了日時, False)
+                ElseIf 居住データ.Is受診 Then
+                    myText = "受診 " & fc.d日付関係.時間HM(居住データ.受診_開始日時, False) & "～" & fc.d日付関係.時間HM(居住データ.受診_終了日時, False)
+                    If 居住データ.受診料_払い済みフラグ Then
                         myText &= " ✔"
                     End If
                 End If
