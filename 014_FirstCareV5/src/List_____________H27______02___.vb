@@ -100,18 +100,18 @@ Public Class Listデータ_提供サービス計画_H27機能訓練計画02_詳�
 
             ' Example: 加算区分 "1" with 表示SEQ番号 5 gives 1005; any other 加算区分 with 5 gives 2005;
             ' values above 1000 or 2000 are used as they are.
-            Dim tocyku = 0
+            Dim 対象表示SEQ番号 = 0
             If data.加算区分 = "1" Then
                 If data.表示SEQ番号 <= 1000 Then
-                    tocyku = data.表示SEQ番号 + 1000
+                    対象表示SEQ番号 = data.表示SEQ番号 + 1000
                 Else
-                    tocyku = data.表示SEQ番号
+                    対象表示SEQ番号 = data.表示SEQ番号
                 End If
             Else
                 If data.表示SEQ番号 <= 2000 Then
-                    tocyku = data.表示SEQ番号 + 2000
+                    対象表示SEQ番号 = data.表示SEQ番号 + 2000
                 Else
-                    tocyku = data.表示SEQ番号
+                    対象表示SEQ番号 = data.表示SEQ番号
                 End If
             End If
 
@@ -119,7 +119,7 @@ Public Class Listデータ_提供サービス計画_H27機能訓練計画02_詳�
             If Me.IsCopy Then
 
                 Dim ret = adoObj.GetRs_SelectCount(cデータ_提供サービス計画_H27機能訓練計画02_詳細.TBL_NAME(),
-                                         $"FK_機能訓練計画書_基本 = '{data.FK_機能訓練計画書_基本}' AND 表示SEQ番号 = {tocyku} AND [レコード削除情報] IS NULL", "", False)
+                                         $"FK_機能訓練計画書_基本 = '{data.FK_機能訓練計画書_基本}' AND 表示SEQ番号 = {対象表示SEQ番号} AND [レコード削除情報] IS NULL", "", False)
                 If ret < 1 Then
                     Continue For
                 End If
