@@ -1906,15 +1906,15 @@ Next_row:
     End Sub
 
     Private Function add年号Space(ByVal i年月日Str As String) As String
-        Dim sptrgt As Integer = 2
+        Dim 開始位置 As Integer = 2
         If " " <> Mid(i年月日Str, 1, 1) Then
-            sptrgt = 1
+            開始位置 = 1
         End If
-        If "　　" = Mid(i年月日Str, sptrgt, 2) Then
-            If 1 = sptrgt Then
-                Return "　　" & Mid(i年月日Str, sptrgt + 2)
+        If "　　" = Mid(i年月日Str, 開始位置, 2) Then
+            If 1 = 開始位置 Then
+                Return "　　" & Mid(i年月日Str, 開始位置 + 2)
             Else
-                Return " 　　" & Mid(i年月日Str, sptrgt + 2)
+                Return " 　　" & Mid(i年月日Str, 開始位置 + 2)
             End If
         End If
         Return i年月日Str
