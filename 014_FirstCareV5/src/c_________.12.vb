@@ -1693,32 +1693,32 @@ Public Class c印刷_実績一覧印刷
             ' one. 73, 75 and 77 print none for stay, reduction, initial-addition and end-of-life
             ' kinds. 76 prints none for initial, day-use, and same-building day-rate names. 71
             ' prints none when its kind is undefined.
-            Dim ikiknn As Boolean = True
+            Dim is時間印刷 As Boolean = True
             Select Case iSrv
                 Case 68, 69, 79
-                    ikiknn = False
+                    is時間印刷 = False
                 Case 73, 75, 77
                     If en.小規模多機能サービス種別.宿泊 = eSrv OrElse
                    en.小規模多機能サービス種別.訪問看護特別指示減算 = eSrv OrElse
                    en.小規模多機能サービス種別.医療訪問看護減算日割 = eSrv OrElse
                    en.小規模多機能サービス種別.初期加算 = eSrv OrElse
                    en.小規模多機能サービス種別.看取り = eSrv Then
-                        ikiknn = False
+                        is時間印刷 = False
                     End If
                 Case 76
                     If InStr(ItiranData.サービス名称, "初期") > 0 OrElse InStr(ItiranData.サービス名称, "通所利用") > 0 Then
-                        ikiknn = False
+                        is時間印刷 = False
                     ElseIf InStr(ItiranData.サービス名称, "同一建物") > 0 Then
                         If InStr(ItiranData.サービス名称, "日割") > 0 Then
-                            ikiknn = False
+                            is時間印刷 = False
                         End If
                     End If
                 Case 71
                     If eSrv = en.小規模多機能サービス種別.未定義 Then
-                        ikiknn = False
+                        is時間印刷 = False
                     End If
             End Select
-            If ikiknn Then
+            If is時間印刷 Then
 
                 .Text1 = fc.d日付関係.時間HM(ItiranData.開始時間, False)
                 ' Pick-up and drop-off rows show only the start time.
@@ -3042,7 +3042,7 @@ Public Class c印刷_実績一覧印刷
 
             Dim iSrv As Integer = fc.ToInt(ItiranData.サービス種類, False)
             Dim eSrv As en.小規模多機能サービス種別 = fc.ToInt(ItiranData.S7X_小規模多機能_サービス種別, False)
-            Dim ikiknn As Boolean = True
+            Dim is時間印刷 As Boolean = True
             ' Unlike the single-client layout, 68, 69 and 79 rows and end-of-life rows keep their
             ' times here.
             Select Case iSrv
@@ -3051,24 +3051,24 @@ Public Class c印刷_実績一覧印刷
                    en.小規模多機能サービス種別.訪問看護特別指示減算 = eSrv OrElse
                    en.小規模多機能サービス種別.医療訪問看護減算日割 = eSrv OrElse
                    en.小規模多機能サービス種別.初期加算 = eSrv Then
-                        ikiknn = False
+                        is時間印刷 = False
                     End If
 
                 Case 76
                     If InStr(ItiranData.サービス名称, "初期") > 0 OrElse InStr(ItiranData.サービス名称, "通所利用") > 0 Then
-                        ikiknn = False
+                        is時間印刷 = False
                     ElseIf InStr(ItiranData.サービス名称, "同一建物") > 0 Then
                         If InStr(ItiranData.サービス名称, "日割") > 0 Then
-                            ikiknn = False
+                            is時間印刷 = False
                         End If
                     End If
                 Case 71
                     If eSrv = en.小規模多機能サービス種別.未定義 Then
-                        ikiknn = False
+                        is時間印刷 = False
                     End If
             End Select
 
-            If ikiknn Then
+            If is時間印刷 Then
                 .Text1 = fc.d日付関係.時間HM(ItiranData.開始時間, False)
                 If InStr(ItiranData.サービス名称, "乗降") = 0 Then
                     .Text1 += "～" & fc.d日付関係.時間HM(ItiranData.終了時間, False)
