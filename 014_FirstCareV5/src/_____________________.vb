@@ -59,7 +59,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
 
                 '重複チェック
                 ' 空白文字、改行コードは含まれない状態にこの時点でしておく
-                Dim チェック対象 As String = itm.福祉用具貸与計画書_必要な理由No.Replace(CStr(vbCr), "").Replace(CStr(vbLf), "").Replace(CStr(" "), "").Replace(CStr("　"), "")
+                Dim チェック対象 As String = itm.福祉用具貸与計画書_必要な理由No.Replace(vbCr, "").Replace(vbLf, "").Replace(" ", "").Replace("　", "")
                 ' The inner loop also compares the row with itself, so a count of 1 means no
                 ' duplicate. Both rows of an equal pair are reported, so two equal rows give a
                 ' count of 2.
@@ -67,7 +67,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
                     If itm2._is削除 = True Then
                         Continue For
                     End If
-                    Dim 比較対象 As String = itm2.福祉用具貸与計画書_必要な理由No.Replace(CStr(vbCr), "").Replace(CStr(vbLf), "").Replace(CStr(" "), "").Replace(CStr("　"), "")
+                    Dim 比較対象 As String = itm2.福祉用具貸与計画書_必要な理由No.Replace(vbCr, "").Replace(vbLf, "").Replace(" ", "").Replace("　", "")
                     If チェック対象 = 比較対象 Then
                         chkCount_必要な理由 += 1
                     End If

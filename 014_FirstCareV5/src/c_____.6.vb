@@ -12,29 +12,29 @@ Partial Public Class c請求_基本
 			' 61, 13, A1 and A2 also accept 8001, and only 13, A1 and A2 accept 8002.
 			Dim iサービス種類 As Integer = fc.ToInt(サービス種類, False)
 			If 11 = iサービス種類 OrElse 12 = iサービス種類 OrElse 13 = iサービス種類 OrElse 61 = iサービス種類 OrElse 62 = iサービス種類 OrElse 63 = iサービス種類 OrElse 71 = iサービス種類 OrElse _
-			   CStr("A1") = Mid(サービス種類, 1, 2) OrElse CStr("A2") = Mid(サービス種類, 1, 2) Then
-				If CStr("8000") = サービスコード Then Return True
+			   "A1" = Mid(サービス種類, 1, 2) OrElse "A2" = Mid(サービス種類, 1, 2) Then
+				If "8000" = サービスコード Then Return True
 				If fc.ToInt(サービス種類, False) = 61 AndAlso "8001" = サービスコード Then
 					Return True
 				End If
-				If CStr("A1") = Mid(サービス種類, 1, 2) Then
-					If CStr("8001") = サービスコード OrElse CStr("8002") = サービスコード Then
+				If "A1" = Mid(サービス種類, 1, 2) Then
+					If "8001" = サービスコード OrElse "8002" = サービスコード Then
 						Return True
 					End If
-				ElseIf CStr("A2") = Mid(サービス種類, 1, 2) Then 
-					If CStr("8001") = サービスコード OrElse CStr("8002") = サービスコード Then
+				ElseIf "A2" = Mid(サービス種類, 1, 2) Then 
+					If "8001" = サービスコード OrElse "8002" = サービスコード Then
 						Return True
 					End If
 				End If
 				If 13 = fc.ToInt(サービス種類, False) Then
-					If CStr("8001") = サービスコード OrElse CStr("8002") = サービスコード Then
+					If "8001" = サービスコード OrElse "8002" = サービスコード Then
 						Return True
 					End If
 				End If
 			Else
 				Select Case iサービス種類
 					Case 17, 67
-						If CStr("80") = Mid(サービスコード, 1, 2) Then Return True
+						If "80" = Mid(サービスコード, 1, 2) Then Return True
 					Case 76
 						If CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code特別地域訪問看護加算) = サービスコード OrElse CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code特別地域訪問看護加算日割) = サービスコード Then Return True
 					Case 31, 34
@@ -74,9 +74,9 @@ Partial Public Class c請求_基本
         Get
 
             ' A1 and A2 rows return here and never reach the numeric Select below.
-            If CStr("A1") = Mid(サービス種類, 1, 2) Then
+            If "A1" = Mid(サービス種類, 1, 2) Then
                 Return CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算) = サービスコード OrElse CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算_日割) = サービスコード OrElse CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算_回数) = サービスコード
-            ElseIf CStr("A2") = Mid(サービス種類, 1, 2) Then
+            ElseIf "A2" = Mid(サービス種類, 1, 2) Then
                 Return CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算) = サービスコード OrElse CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算_日割) = サービスコード OrElse
                         CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算_回数) = サービスコード
             End If
@@ -93,7 +93,7 @@ Partial Public Class c請求_基本
 				' Equipment rows are matched by code prefix: 81 for the office addition, 82 for
 				' the user addition, and 80 for the special-area addition.
 				Case 17, 67
-					Return CStr("81") = Mid(サービスコード, 1, 2)
+					Return "81" = Mid(サービスコード, 1, 2)
 				Case 61
 					Return CStr(c月間スケジュール61_予防訪問介護.Code中山間地域事業所加算) = サービスコード OrElse CStr(c月間スケジュール61_予防訪問介護.Code中山間地域事業所加算_日割) = サービスコード
 				Case 62
@@ -139,7 +139,7 @@ Partial Public Class c請求_基本
 						Case 16
 							Return CStr(c月間スケジュール16_通所リハ.Code中山間地域利用者加算) = サービスコード
                         Case 17, 67
-                            Return CStr("82") = Mid(サービスコード, 1, 2)
+                            Return "82" = Mid(サービスコード, 1, 2)
                         Case 61
 							Return CStr(c月間スケジュール61_予防訪問介護.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュール61_予防訪問介護.Code中山間地域利用者加算_日割) = サービスコード
 						Case 62
@@ -194,11 +194,11 @@ Partial Public Class c請求_基本
 			
 			iサービス種類 = Mid(iサービス種類, 1, 2)
 			
-            Return CStr("15") = iサービス種類 OrElse CStr("65") = iサービス種類 OrElse
+            Return "15" = iサービス種類 OrElse "65" = iサービス種類 OrElse
                    請求Utility.isサービス種類_A5A6A7A8(iサービス種類) OrElse
-                   CStr("16") = iサービス種類 OrElse CStr("66") = iサービス種類 OrElse
-                   CStr("72") = iサービス種類 OrElse CStr("74") = iサービス種類 OrElse
-                   CStr("78") = iサービス種類
+                   "16" = iサービス種類 OrElse "66" = iサービス種類 OrElse
+                   "72" = iサービス種類 OrElse "74" = iサービス種類 OrElse
+                   "78" = iサービス種類
 
         End Get
 	End Property
@@ -383,7 +383,7 @@ Partial Public Class c請求_基本
 		Get
 			
 			' Only codes 1111 and 1112 under type 71 count as the night-visit base row.
-			If 71 = fc.ToInt(サービス種類, False) AndAlso (CStr("1111") = サービスコード OrElse CStr("1112") = サービスコード) Then Return True
+			If 71 = fc.ToInt(サービス種類, False) AndAlso ("1111" = サービスコード OrElse "1112" = サービスコード) Then Return True
 			
 			Return False
 			
@@ -422,7 +422,7 @@ Partial Public Class c請求_基本
 				Case 38, 39
 					Return True
 				Case Else
-					If CStr("2A") = Mid(サービス種類, 1, 2) OrElse CStr("2B") = Mid(サービス種類, 1, 2) Then
+					If "2A" = Mid(サービス種類, 1, 2) OrElse "2B" = Mid(サービス種類, 1, 2) Then
 						Return True
 					Else
 						Return False

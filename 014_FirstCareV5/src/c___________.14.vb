@@ -696,7 +696,7 @@ Partial Public Class c印刷_利用提供票_別表
                     .BackColor = System.Drawing.Color.White
 
                     dateTemp = DateSerial(FCLib.fc.d日付関係.西暦Y_Int(PropRes.DlgPrintTaisyoNengetu), FCLib.fc.d日付関係.西暦M_Int(PropRes.DlgPrintTaisyoNengetu), j)
-                    strDate = CStr("") & CStr(FCLib.fc.d日付関係.西暦Y_Int(PropRes.DlgPrintTaisyoNengetu)) & "-" & CStr(FCLib.fc.d日付関係.西暦M_Int(PropRes.DlgPrintTaisyoNengetu)) & "-" & CStr(j)
+                    strDate = "" & CStr(FCLib.fc.d日付関係.西暦Y_Int(PropRes.DlgPrintTaisyoNengetu)) & "-" & CStr(FCLib.fc.d日付関係.西暦M_Int(PropRes.DlgPrintTaisyoNengetu)) & "-" & CStr(j)
 
                     If DateJpModule.IsDate(strDate) Then
 
