@@ -710,8 +710,7 @@ Module PropIni_
 
     Public Property クラウドサービスの利用確認 As String
         Get
-            Dim rtn As String = FCLib.PropIni.GetString("認証ダイアログ", "クラウドサービスの利用確認", "firstCare.ini")
-            Return rtn
+            Return FCLib.PropIni.GetString("認証ダイアログ", "クラウドサービスの利用確認", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("認証ダイアログ", "クラウドサービスの利用確認", value, "firstCare.ini")
@@ -720,8 +719,7 @@ Module PropIni_
 
     Public Property サービス計画_通所介護印刷_選択事業所_サービス番号 As String
         Get
-            Dim rtn As String = FCLib.PropIni.GetString("サービス計画_通所介護_印刷選択", "サービス番号", "firstCare.ini")
-            Return rtn
+            Return FCLib.PropIni.GetString("サービス計画_通所介護_印刷選択", "サービス番号", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("サービス計画_通所介護_印刷選択", "サービス番号", value, "firstCare.ini")
@@ -730,8 +728,7 @@ Module PropIni_
 
     Public Property サービス計画_通所介護印刷_選択事業所_事業所名称 As String
         Get
-            Dim rtn As String = FCLib.PropIni.GetString("サービス計画_通所介護_印刷選択", "事業所名称", "firstCare.ini")
-            Return rtn
+            Return FCLib.PropIni.GetString("サービス計画_通所介護_印刷選択", "事業所名称", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("サービス計画_通所介護_印刷選択", "事業所名称", value, "firstCare.ini")
@@ -740,8 +737,7 @@ Module PropIni_
 
     Public Property 計画書_選択フォーマット As String
         Get
-            Dim rtn As String = FCLib.PropIni.GetString("計画書_フォーマット", "選択フォーマット", "firstCare.ini")
-            Return rtn
+            Return FCLib.PropIni.GetString("計画書_フォーマット", "選択フォーマット", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("計画書_フォーマット", "選択フォーマット", value, "firstCare.ini")
@@ -769,8 +765,7 @@ Module PropIni_
 
     Public Property Is利用者同意欄文章_印刷 As String
         Get
-            Dim rtn As String = FCLib.PropIni.GetString("H27印刷オプション", "同意欄文章印刷", "firstCare.ini")
-            Return rtn
+            Return FCLib.PropIni.GetString("H27印刷オプション", "同意欄文章印刷", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("H27印刷オプション", "同意欄文章印刷", value, "firstCare.ini")
@@ -778,8 +773,7 @@ Module PropIni_
     End Property
     Public Property Is交付欄文章_印刷 As String
         Get
-            Dim rtn As String = FCLib.PropIni.GetString("H27印刷オプション", "交付欄文章印刷", "firstCare.ini")
-            Return rtn
+            Return FCLib.PropIni.GetString("H27印刷オプション", "交付欄文章印刷", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("H27印刷オプション", "交付欄文章印刷", value, "firstCare.ini")
@@ -788,8 +782,7 @@ Module PropIni_
 
     Public Property Is通所介護_データ取り込み As String
         Get
-            Dim rtn As String = FCLib.PropIni.GetString("H27作成オプション", "通所介護データ取り込み", "firstCare.ini")
-            Return rtn
+            Return FCLib.PropIni.GetString("H27作成オプション", "通所介護データ取り込み", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("H27作成オプション", "通所介護データ取り込み", value, "firstCare.ini")
@@ -940,8 +933,7 @@ Module PropIni_
 
     Public Property CSV出力_居住サービス_税表示 As String
         Get
-            Dim disp As String = FCLib.PropIni.GetString("CSVオプション", "居住サービス_税表示", "firstCare.ini")
-            Return disp
+            Return FCLib.PropIni.GetString("CSVオプション", "居住サービス_税表示", "firstCare.ini")
         End Get
         Set(value As String)
             FCLib.PropIni.SetString("CSVオプション", "居住サービス_税表示", value, "firstCare.ini")
