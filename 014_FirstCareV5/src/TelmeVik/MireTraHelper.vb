@@ -57,8 +57,7 @@ Friend Module MireTraHelper
     ''' <returns></returns>
     Public Async Function ServerExecuteAzuketeBackupAsync(mireTraPath As String) As Task(Of Boolean)
         Dim afm As New AzuketeBackup()
-        Dim ret = Await afm.ServerExecuteAsync(mireTraPath, False).ConfigureAwait(False)
-        Return ret
+        Return Await afm.ServerExecuteAsync(mireTraPath, False).ConfigureAwait(False)
     End Function
 
 #End Region
