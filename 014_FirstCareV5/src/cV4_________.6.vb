@@ -125,13 +125,11 @@ Partial Public Class cV4_データ_売掛入金
 
     '■ 自動引落し振替依頼書用Text
     Public Shared Function f_Verify自動引落し_振替依頼出力用Textファイル(i集金代行業者 As c集金代行業者_0基本, i振替データList() As String, isメッセージ表示 As Boolean) As c集金代行業者_エラーチェック情報
-        Dim r As c集金代行業者_エラーチェック情報 = f_verifySub振替用または消込用Textファイル(i集金代行業者, i振替データList, False, isメッセージ表示)
-        Return r
+        Return f_verifySub振替用または消込用Textファイル(i集金代行業者, i振替データList, False, isメッセージ表示)
     End Function
     '■ 自動引落し振替結果消込み用Text
     Public Shared Function f_Verify自動引落し_振替結果消込用Textファイル(i集金代行業者 As c集金代行業者_0基本, i振替データList() As String, isメッセージ表示 As Boolean) As c集金代行業者_エラーチェック情報
-        Dim r As c集金代行業者_エラーチェック情報 = f_verifySub振替用または消込用Textファイル(i集金代行業者, i振替データList, True, isメッセージ表示)
-        Return r
+        Return f_verifySub振替用または消込用Textファイル(i集金代行業者, i振替データList, True, isメッセージ表示)
     End Function
 
 
