@@ -5,8 +5,7 @@ Public Class cアサインPro_記録データダウンロード : Inherits cア�
     ''' </summary>
     Public Async Function Download記録データ() As Task(Of cデータ_アサインPro_レスポンスDL)
         Const API_NAME = "/api/dvdr/v2/evvavik/records"
-        Dim response As cデータ_アサインPro_レスポンスDL = Await GetHttp(Of cデータ_アサインPro_レスポンスDL)(API_NAME)
-        Return response
+        Return Await GetHttp(Of cデータ_アサインPro_レスポンスDL)(API_NAME)
     End Function
 
 End Class
