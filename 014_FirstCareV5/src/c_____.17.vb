@@ -952,8 +952,7 @@ Public Class cデータ_登録_自社情報 : Inherits cデータ_基本
     End Function
 
     Public Function Get施設系_事業所名称(Optional ByVal iSyurui As Integer = 0) As String
-        Dim ret As String = ""
-        Return ret
+        Return ""
     End Function
 
     ''' <summary>
