@@ -581,8 +581,7 @@ Public MustInherit Class c介護保険_00基本
     End Function
 
     Protected Function f_get指定サービス種類と事業所の検索_リスト(ByVal i既存の月間スケジュール_リスト As List(Of c月間DB_データ), ByVal is初期加算や減算データは無視する As Boolean, Optional ByVal i日割_開始日付 As Integer = Integer.MinValue, Optional ByVal i日割_終了日付 As Integer = Integer.MinValue) As List(Of c月間DB_データ)
-        Dim isサービス種類と事業所で絞込み後のリスト = c月間DB_データ.f_do指定サービス種類と事業所による月間スケジュール_リスト作成(i既存の月間スケジュール_リスト, CInt(Me._pサービス種類), Me.dbFK_サービス事業所, is初期加算や減算データは無視する, "", i日割_開始日付, i日割_終了日付)
-        Return isサービス種類と事業所で絞込み後のリスト
+        Return c月間DB_データ.f_do指定サービス種類と事業所による月間スケジュール_リスト作成(i既存の月間スケジュール_リスト, CInt(Me._pサービス種類), Me.dbFK_サービス事業所, is初期加算や減算データは無視する, "", i日割_開始日付, i日割_終了日付)
     End Function
     Protected Function f_get指定サービス種類と事業所の検索_リスト(ByVal i既存の週間スケジュール_リスト As List(Of c週間DB_データ), ByVal is初期加算や減算データは無視する As Boolean) As List(Of c週間DB_データ)
         Dim isサービス種類と事業所で絞込み後のリスト = c週間DB_データ.f_do指定サービス種類と事業所による週間スケジュール_リスト作成(i既存の週間スケジュール_リスト, CInt(Me._pサービス種類), Me.dbFK_サービス事業所, is初期加算や減算データは無視する, "")
