@@ -200,8 +200,7 @@ Public Class cデータ_計画書2_詳細01_課題
         Next
     End Sub
     Public Overrides Function SaveData(isNew As Boolean, Optional defaultTblName As String = "", Optional defaultUniqueKey As String = "") As Boolean
-        Dim answer = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
-        Return answer
+        Return MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
     End Function
 
     ''' <summary>
@@ -410,8 +409,7 @@ Public Class cデータ_計画書2_詳細02_長期目標
         Next
     End Sub
     Public Overrides Function SaveData(isNew As Boolean, Optional defaultTblName As String = "", Optional defaultUniqueKey As String = "") As Boolean
-        Dim answer = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
-        Return answer
+        Return MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
     End Function
 
     ''' <summary>
@@ -586,8 +584,7 @@ Public Class cデータ_計画書2_詳細03_短期目標
         Next
     End Sub
     Public Overrides Function SaveData(isNew As Boolean, Optional defaultTblName As String = "", Optional defaultUniqueKey As String = "") As Boolean
-        Dim answer = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
-        Return answer
+        Return MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
     End Function
 
     Public Overrides Function SaveData_Lock直後(adoObj As cAdo, isNew As Boolean) As Boolean
