@@ -451,8 +451,7 @@ Public Class c提供サービス計画書_訪問看護情報提供書
 
 	Public Overrides ReadOnly Property 画面_提供_Pagebuttons() As My提供サービス計画書ページ切り替え_訪問看護
 		Get
-			Dim page As My提供サービス計画書ページ切り替え_訪問看護 = クライアントForm.My提供サービス計画書ページ切り替え_訪問看護1
-			Return page
+			Return クライアントForm.My提供サービス計画書ページ切り替え_訪問看護1
 		End Get
 	End Property
 	Public Overrides ReadOnly Property 画面_cmb対象年月() As System.Windows.Forms.ComboBox
