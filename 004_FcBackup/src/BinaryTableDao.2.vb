@@ -210,7 +210,7 @@ Partial Friend Class BinaryTableDao
     End Function
 
     ''' <summary>
-    ''' V2.0.0 (2016/03/28) データ保存方法違い対応 #5308
+    ''' V2.0.0 (2016/03/28) データ保存方法違い対応
     ''' </summary>
     ''' <param name="conn1"></param>
     ''' <param name="tx"></param>

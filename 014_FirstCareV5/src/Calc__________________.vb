@@ -171,9 +171,7 @@ Public Class c居宅療養管理指導計画書_薬学的管理計画書
                 ' The start's clear shows the empty record before the month list is made; the month is shown once one is selected.
                 If dateValue Is Nothing Then Exit Sub
 
-                '#2962
                 Dim mDate = DateJp.CDate(Left(dateValue.内部キー, 4) & "/" & Mid(dateValue.内部キー, 5, 2) & "/01 00:00:00") '20210127
-                '#2962
                 .My訪問看護報告書_訪問日1._Myデフォルト年月 = mDate
                 .My訪問看護報告書_訪問日1.Data2Screen(mData.訪問日)
             End With

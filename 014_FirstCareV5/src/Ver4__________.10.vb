@@ -440,11 +440,11 @@ Partial Module Ver4対応_サービスコード
         ' e.g. "認知症通所介護Ⅱ３２・人欠" becomes "認知通所介護Ⅱ３２・人欠".
         If 0 < InStr(iGenzanKubun, "欠") Then
             sService = sService & "・人欠"
-            '#4893 地域密着通所の名称変更
+            '地域密着通所の名称変更
             sService = Replace(sService, "認知症通所", "認知通所")
         ElseIf 0 < InStr(iGenzanKubun, "超") Then
             sService = sService & "・定超"
-            '#4979 地域密着通所の名称変更
+            '地域密着通所の名称変更
             sService = Replace(sService, "認知症通所", "認知通所")
         End If
         ' The time suffix comes after the reduction, e.g. "…６３・人欠・延１".

@@ -529,7 +529,7 @@ Partial Public Class c予定管理_スケジュール画面
     ''' medical insurance or public-expense card at month end.
     ''' </summary>
     Private Sub alert担当ケアマネジャーが未設定()
-        '担当CMが未設定の場合情報入力促進画面を表示 #11412
+        '担当CMが未設定の場合情報入力促進画面を表示
         If String.IsNullOrEmpty(mSelected利用者Key) Then Exit Sub
         If Is居宅支援モード OrElse Run.MajorNo = en.タブボタン_番号.実績管理 Then
             Dim 利用者 = mCashManager.Get利用者情報(mSelected利用者Key)

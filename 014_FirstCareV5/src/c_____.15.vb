@@ -330,7 +330,7 @@ Partial Public Class c請求_基本
         ' the start date to 23:59:59 of the end date. Any other schedule gives one record per
         ' service day.
         If Me.Is期間あり_スケジュール OrElse Me.Is単独算定可能スケジュール Then
-            '20150401 SF#150 「単独算定可能スケジュール」もシート作成対象
+            '20150401 「単独算定可能スケジュール」もシート作成対象
             Dim iMonDB0 = Me.スケジュールから月間DBデータ設定(0)
             With iMonDB0
                 .対象_XX_介護職員処遇改善加算 = Me.対象_XX_介護職員処遇改善加算

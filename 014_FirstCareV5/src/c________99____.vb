@@ -8,12 +8,11 @@ Public Class c吹き出し_月間_99_保険外
 
     Public mData As c吹き出し_データ_共通
 
-    Dim m要介護度リスト(31) As String  ''#2369
+    Dim m要介護度リスト(31) As String
     Private m提供票日付リスト() As Boolean
 
     Private mIsScreen2Dataの処理中 As Boolean = False
 
-    '#2607
     Dim m記録_〆() As cデータ_サービス開始終了記録
     Dim m記録_入浴介助加算() As cデータ_入浴記録
     Dim mIs記録による日付Disable As Boolean
@@ -84,7 +83,6 @@ Public Class c吹き出し_月間_99_保険外
         End If
         '20110722追加↑
 
-        '●#2369
         '要介護度のデータをコピーしておく
         For cnt As Integer = 1 To 31
             ' The care levels are copied by day of month into indices 1 to 31. Index 0 is unused.
@@ -412,7 +410,7 @@ Public Class c吹き出し_月間_99_保険外
                 sd = d日付関係.時間HM(tej.サービス開始_日時)
                 ed = d日付関係.時間HM(tej.サービス終了_日時)
 
-                '●00:00～23:59(=全日)の場合、空にセットする。（#1835）
+                '●00:00～23:59(=全日)の場合、空にセットする。
                 If sd = "00:00" AndAlso ed = "23:59" Then
                     sd = ""
                     ed = ""
@@ -847,7 +845,6 @@ Public Class c吹き出し_月間_99_保険外
         Dim timecntV2 As Integer = 0
         Dim st_day As Integer = 0
         Dim st_time As String = ""
-        '#2413
         Dim st_duplicate As String = ""
         Dim ps_Status As String = "1.なし"
         Dim ps_isDup As String = "1.なし"
@@ -874,7 +871,7 @@ Public Class c吹き出し_月間_99_保険外
             If IsDate(.time開始時間.Text) Then
                 ' Typed times are copied to the schedule only when a time range is selected. A
                 ' time left in the boxes while "no time" is chosen is ignored.
-                If Mid(ps_Status, 1, 1) = "2" Then ''#2316 「あわせる」クリックされる前に月間表示（時間空のとき）
+                If Mid(ps_Status, 1, 1) = "2" Then ''「あわせる」クリックされる前に月間表示（時間空のとき）
                     st = Trim(画面_text開始時間.Text)
                 End If
             End If
@@ -892,7 +889,6 @@ Public Class c吹き出し_月間_99_保険外
 
             ._s有無_時間指定 = ps_Status
             ._s有無_時間重複チェック = ps_isDup
-            '#2413
             .保険外事業所名 = hokengaiJigyosyoName
 
             'ad start time
@@ -1184,7 +1180,6 @@ Public Class c吹き出し_月間_99_保険外
 
     End Sub
 
-    '#1861
     'カスタマイズ内の動きはすべてここはサボる.(通常作りと動きを合わせないといけない場合は別途要対応)
     Public Overrides Sub btnOK_Click_Extra()
 

@@ -31,7 +31,7 @@ Public Class c印刷_実績一覧印刷
     Public Shared Is定期巡回 As Boolean = False
     Public Shared Is地域密着型通所介護 As Boolean = False
 
-    ''' <summary> 利用者氏名順に表示する場合:true #736 </summary>
+    ''' <summary> 利用者氏名順に表示する場合:true </summary>
     Public Shared Isソート名前順 As Boolean = False
 
     Public Shared Is用具貸与_実績報告 As Boolean = False
@@ -328,7 +328,7 @@ Public Class c印刷_実績一覧印刷
                         vstrDat = Split(kval, vbTab)
                         vstrDat = fc.s文字関係.RedimPreserve(vstrDat, 1)
                         If vstrDat(1) <> "" Then
-                            '付帯サービスかチェックする(付帯サービスのみ出力)#896
+                            '付帯サービスかチェックする(付帯サービスのみ出力)
                             Dim sv As cデータ_登録_保険外サービスBase = Nothing
                             If str年月 >= 201910.ToString Then
                                 sv = mCashManager.Get保険外サービス情報_201910(vstrDat(1))
@@ -825,7 +825,7 @@ Public Class c印刷_実績一覧印刷
                 Dim 先頭サービス種類 As Integer = CInt(Val(pdkey.利用者_一覧データ(0).サービス種類))
                 If 先頭サービス種類 = 17 Or 先頭サービス種類 = 67 Then
 
-                    '福祉用具貸与 #707 対応
+                    '福祉用具貸与対応
 
                     Dim 現在行数 As Integer = 0
                     Dim 現在の被保険者番号 As Integer = 0
@@ -838,7 +838,6 @@ Public Class c印刷_実績一覧印刷
                     ' sort keeping one person's rows together. A person whose rows are split apart
                     ' gets two blocks and two subtotals.
                     For addIndex As Integer = 0 To pdkey.利用者_一覧データ.Count - 1
-                        '#748
                         If addIndex = 0 Then
                             福祉品list.Add(pdkey.利用者_一覧データ(addIndex))
                             現在行数 += 1
@@ -960,7 +959,7 @@ Public Class c印刷_実績一覧印刷
                             End If
                         ' These types draw no cells, but they still use up a row slot, which
                         ' leaves a blank line.
-                        Case "21", "24", "32", "37", "33", "35", "51" '#707
+                        Case "21", "24", "32", "37", "33", "35", "51"
                         Case "61", "A1", "A2", "A3", "A4", "62", "63", "64", "65", "A5", "A6", "A7", "A8", "66"
 
                             printDetail_61_66(pdList, DR, printWidth, printService, rindex, cindex)

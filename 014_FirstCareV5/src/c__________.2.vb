@@ -1863,7 +1863,7 @@ Public MustInherit Class c一覧表示_基本クラス
                 ElseIf Me.画面_未定Check.Checked AndAlso
                     "" = id.被保険者証データ.Yokaigodo Then
                     isOk = True
-                    ' #00417追記 要支援１～５　と 無効　未定　使用区分（申請区分Col3）=0
+                    ' 要支援１～５　と 無効　未定　使用区分（申請区分Col3）=0
                 ElseIf Me.画面_未定Check.Checked AndAlso
                         "" <> id.被保険者証データ.HihoNo AndAlso
                         "4" <> Mid(id.被保険者証データ.SinseiKubun, 1, 1) AndAlso
@@ -1896,7 +1896,7 @@ Public MustInherit Class c一覧表示_基本クラス
                     isOk = True
                 End If
                 '何もチェックしないと”被保険者”は表示されない
-                ' #00417追記 要支援１～５　と 無効　未定　使用区分（申請区分Col3）=0
+                ' 要支援１～５　と 無効　未定　使用区分（申請区分Col3）=0
             ElseIf Me.画面_無効Check.Checked = False AndAlso
                         Me.画面_要支援1Check.Checked = False AndAlso
                         Me.画面_要支援2Check.Checked = False AndAlso

@@ -1323,7 +1323,7 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
 	End Sub
 
 	''' <summary>
-	''' issue#18100 居住サービスの期間指定削除
+	''' 居住サービスの期間指定削除
 	''' </summary>
 	''' <param name="adoObj"></param>
 	''' <param name="iFK_利用者"></param>

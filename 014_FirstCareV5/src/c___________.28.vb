@@ -72,7 +72,7 @@ Partial Public Class c維持管理_データクリア
 					Return False
 				End Try
 			Else
-				'旧バックアップ処理 #1223 バックアップ失敗時にダイアログ表示あり
+				'旧バックアップ処理 バックアップ失敗時にダイアログ表示あり
 				Dim backupFacade = New FcBackup.BackupRestoreFacade()
 				If Not backupFacade.ExecuteLegacyBackupForced() Then
 					.lblMsg.Text = ""

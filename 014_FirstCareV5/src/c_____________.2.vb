@@ -816,7 +816,7 @@ Public Class c利用者_医療保険_公費画面
                 For i = 0 To UBound(c医療_請求_公費情報.KohiIryoData)
                     If (mData.制度 = c医療_請求_公費情報.KohiIryoData(i).法別番号) AndAlso _
                     (mData.給付率 = c医療_請求_公費情報.KohiIryoData(i).給付率) Then
-                        If (c医療_請求_公費情報.is公費の名称が同一(mData.制度名称, c医療_請求_公費情報.KohiIryoData(i).名称) OrElse (mData.制度名称 = "14.肝炎治療")) Then '2016/09/30 #3560 肝炎治療対応
+                        If (c医療_請求_公費情報.is公費の名称が同一(mData.制度名称, c医療_請求_公費情報.KohiIryoData(i).名称) OrElse (mData.制度名称 = "14.肝炎治療")) Then '2016/09/30 肝炎治療対応
                             ''法別番号・給付率だけでは「肝炎治療」と「肝炎治療（入院時食事療養費）」の区別ができないため
                             .hist医療公費_その他._Myデータ取得または設定 = "" 'その他公費をクリア
                             .txt法別番号.Text = ""

@@ -909,12 +909,10 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
         ' raises クライアントForm_Value_Changed with its full processing.
         mIsScreen2Dataの処理中 = False
 
-        '#004511-0 start
         If 2 > ToInt(m特別管理体制_デフォルト値, False) Then
             クライアントForm.chk特別管理加算.Checked = False
         End If
 
-        '#004511-0 update('#003744-4 start
         If クライアントForm.chk特別管理加算.Checked AndAlso
             ("" = i介護保険_スケジュールデータ._p13看護系_特別管理加算_月単位情報_FK_事業所 OrElse
             jjV2.PK_サービス事業者 = i介護保険_スケジュールデータ._p13看護系_特別管理加算_月単位情報_FK_事業所) Then
@@ -926,7 +924,6 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                 i介護保険_スケジュールデータ._p13看護系_特別管理加算_区分 = ""
             End If
         End If
-        '#004511-0 end
 
         クライアントForm.chk看護体制強化加算.Checked = False
 
@@ -1016,7 +1013,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                         If ("2" <> Mid(m緊急時訪問看護加算_デフォルト値, 1, 1)) Then
                             If "" <> mData.スケジュールデータ.FK_事業所 Then
                                 'DefaultでチェックがOnのshowの初期表示時に通ってこれは通過される
-                                Call ShowMsg("事業所情報の「緊急時訪問看護加算(" & m緊急時訪問看護加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly) '#002130
+                                Call ShowMsg("事業所情報の「緊急時訪問看護加算(" & m緊急時訪問看護加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly)
 
                             End If
                         End If
@@ -1053,7 +1050,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                         If (1 = ToInt(m特別管理体制_デフォルト値, False)) Then
                             If "" <> mData.スケジュールデータ.FK_事業所 Then
                                 'DefaultでチェックがOnのshowの初期表示時に通ってこれは通過される
-                                Call ShowMsg("事業所情報の「特別管理体制(" & m特別管理体制_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly) '#002130
+                                Call ShowMsg("事業所情報の「特別管理体制(" & m特別管理体制_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly)
                             End If
                             thisF.rdo特別管理加算Ⅰ.Enabled = True
                             thisF.rdo特別管理加算Ⅱ.Enabled = True
@@ -1163,7 +1160,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                     If thisF.chk看護体制強化加算.Checked AndAlso ("2" <> Mid(m看護体制強化加算_デフォルト値, 1, 1)) Then
                         If "" <> mData.スケジュールデータ.FK_事業所 Then
                             'DefaultでチェックがOnのshowの初期表示時に通ってこれは通過される
-                            Call ShowMsg("事業所情報の「" & thisF.chk看護体制強化加算.Text & "(" & m看護体制強化加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly) '#002130
+                            Call ShowMsg("事業所情報の「" & thisF.chk看護体制強化加算.Text & "(" & m看護体制強化加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly)
 
                         End If
                     End If
@@ -1295,7 +1292,6 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                     Continue For
                 End If
 
-                '#0005580
                 無効日付リスト(intD) = クライアントForm.dateカレンダー._My選択日リスト(intD)
             Next
         Else
@@ -1456,9 +1452,9 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                 thisF.date退院時共同指導加算2回目_指導日._My日付 = i介護保険_スケジュールデータ._p13看護系_退院時共同指導加算_月単位情報_指導日2
             End If
 
-            '#004224 一回目か二回目ですでにつけていれば、制約
+            '一回目か二回目ですでにつけていれば、制約
             If thisF.chk退院時共同指導加算_1回目.Checked OrElse thisF.chk退院時共同指導加算_2回目.Checked Then
-                '#005151 初回と退院時共同は同時算定不可
+                '初回と退院時共同は同時算定不可
                 thisF.chk退院時共同指導加算.Checked = If(thisF.chk初回加算.Checked = True, False, True)
 
             End If
@@ -1535,7 +1531,6 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
 
         '介護
 
-        '#05151-0 start
         If データ_週間or月間 = FCLib.en.吹き出し_週間or月間.週間 Then
             thisF.CheckBox2.Enabled = False
         Else
@@ -1683,7 +1678,6 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
             If mData.スケジュールデータ.intサービス種類 <> 月間1行.Intサービス種類 Then Continue For
             If 月間1行.Is医療訪問看護スケジュール Then Continue For
 
-            '#004560-0
             If m選択済み_FK_事業所 <> 月間1行.FK_サービス事業所 Then Continue For
 
             i月間スケジュール = 月間1行

@@ -181,7 +181,7 @@ Imports FCLib
 
                 ' These dates are only computed for prorated types. Otherwise they keep DateTime's
                 ' default value.
-                Dim dt日割_開始日時 As DateTime '課題(#1441 利用料金の日割り対応) -------------------------------------------------
+                Dim dt日割_開始日時 As DateTime '課題(利用料金の日割り対応) -------------------------------------------------
                 Dim dt日割_終了日時 As DateTime
                 If ._pIs日割タイプ Then
                     'サービス提供時間(開始時間2,終了時間2)を日割表示する場合は日付判定が必要
