@@ -242,7 +242,7 @@ Public Class ReturnFormProcessor
                         ElseIf Aryreadstring(4) <> 821 Then
                             MessageBox.Show(filepath & "の固定が821ではありません。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             終了フラグ = 1
-                            Application.Exit()
+                            Exit Sub
                         End If
 
                         hemsu = hemsu + 1
@@ -317,9 +317,8 @@ Public Class ReturnFormProcessor
         nn.DateTimeFormat.Calendar = New JapaneseCalendar
         Wareki = SEIREKI.ToString("yyMM", nn)
 
-        ' StreamWriter with no encoding writes UTF-8 without a byte order mark, while the input
-        ' was read as Shift_JIS.
-        Using sw As New StreamWriter(Fname & "\K" & Wareki & "_99.csv")
+        ' The output is written as Shift_JIS, the same encoding the input was read with.
+        Using sw As New StreamWriter(Fname & "\K" & Wareki & "_99.csv", False, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
 
             For Each フィールド In 出力構造体
