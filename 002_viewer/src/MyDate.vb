@@ -45,6 +45,7 @@ Public Class MyDate
         End Get
         Set(ByVal Value As Boolean)
             mDateBtnDisp = Value
+            Me.PictureBox1.Visible = Value
         End Set
     End Property
 
@@ -76,8 +77,8 @@ Public Class MyDate
 
         ' InitializeComponent() への呼び出しの後で初期化を追加します。
         Me.TextBox1.Text = initialValue
-        ' Button visibility is read from mDateBtnDisp only here. Setting _MyIsボタン表示 later does not
-        ' change PictureBox1.
+        ' Button visibility is read from mDateBtnDisp here. Setting _MyIsボタン表示 later also
+        ' changes PictureBox1.
         Me.PictureBox1.Visible = mDateBtnDisp
     End Sub
 
@@ -89,6 +90,7 @@ Public Class MyDate
     Private Sub showDate(ByVal value As Date)
 
         ' Dates that mAdo.isNullDate accepts show the blank template.
+        ValAfterKeyDown = ""
         If mAdo.isNullDate(value) Then
             TextBox1.Text = initialValue
         Else
@@ -270,8 +272,8 @@ Public Class MyDate
                     If textBoxSelectionStart = 1 Then             '「平成」
                         textBoxSelectionStart = 0
                         TextBox1.SelectionStart = textBoxSelectionStart
-                    ElseIf textBoxSelectionStart = 3 Then       '「平成」
-                        textBoxSelectionStart = 4
+                    ElseIf textBoxSelectionStart = 2 Then       '「平成」
+                        textBoxSelectionStart = 3
                         TextBox1.SelectionStart = textBoxSelectionStart
                     ElseIf textBoxSelectionStart = 6 _
                         Or textBoxSelectionStart = 9 _
