@@ -109,6 +109,7 @@ Public Class c請求viewer_メイン画面
                 クライアントForm_btn様式印刷Click(クライアントForm.btn様式印刷, Nothing)
             End If
         End If
+        dlg.Dispose()
     End Sub
     Private Sub クライアントForm_btnデータ読み込みClick(sender As Object, e As EventArgs)
         Dim ccユニット As New c請求viewer_データ読み込み
@@ -129,6 +130,7 @@ Public Class c請求viewer_メイン画面
     Private Sub クライアントForm_btn様式印刷Click(sender As Object, e As EventArgs)
         Dim btn As Button = CType(sender, Button)
         selected様式リスト = New c様式リスト
+        selectedListViewIndex = -1
 
         btn.ForeColor = Color.Blue
         ' Any button other than btn様式印刷 counts as list printing, including calls made from code
@@ -261,40 +263,43 @@ Public Class c請求viewer_メイン画面
             csvRecordsList = New List(Of String())
             ErrMessagesList = New List(Of String)
             Dim reader As New System.IO.StreamReader(fileName, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            Try
 
-            recordCSV = reader.ReadLine
-            gyoNo = 1
-            ErrMessageMix = ""
-            Do Until IsNothing(recordCSV)
-                ' Lines are split on every comma before quotes are stripped, so a quoted field
-                ' holding a comma becomes two fields: "a,b" yields a and b.
-                recordDataArray = recordCSV.Split(","c)
-                For i = 0 To UBound(recordDataArray)
-                    If InStr(recordDataArray(i), """") Then
-                        recordDataArray(i) = recordDataArray(i).Replace("""", "")
-                    End If
-                Next
-                csvRecordsList.Add(recordDataArray)
                 recordCSV = reader.ReadLine
-                ' gyoNo is 1-based and numbers the line just split, even though the next line has
-                ' already been read.
-                ErrMessage = ErrorCheck(fileName, recordDataArray, preRecordDataArray, gyoNo)
-                gyoNo = gyoNo + 1
-                If "" <> ErrMessage Then
-                    ErrMessagesList.Add(ErrMessage)
+                gyoNo = 1
+                ErrMessageMix = ""
+                Do Until IsNothing(recordCSV)
+                    ' Lines are split on every comma before quotes are stripped, so a quoted field
+                    ' holding a comma becomes two fields: "a,b" yields a and b.
+                    recordDataArray = recordCSV.Split(","c)
+                    For i = 0 To UBound(recordDataArray)
+                        If InStr(recordDataArray(i), """") Then
+                            recordDataArray(i) = recordDataArray(i).Replace("""", "")
+                        End If
+                    Next
+                    csvRecordsList.Add(recordDataArray)
+                    recordCSV = reader.ReadLine
+                    ' gyoNo is 1-based and numbers the line just split, even though the next line has
+                    ' already been read.
+                    ErrMessage = ErrorCheck(fileName, recordDataArray, preRecordDataArray, gyoNo)
+                    gyoNo = gyoNo + 1
+                    If "" <> ErrMessage Then
+                        ErrMessagesList.Add(ErrMessage)
+                    End If
+                    preRecordDataArray = recordDataArray
+                Loop
+                'エラーが見つかった場合は読み込まない。
+                If 0 <> ErrMessagesList.Count Then
+                    For Each errString As String In ErrMessagesList
+                        ErrMessageMix = ErrMessageMix & vbCr & errString & vbCr
+                    Next
+                    MsgBox("エラーが見つかったので、このcsvファイルは読み込みません。" & vbCr & fileName & vbCr & ErrMessageMix)
+                Else
+                    return_csvDataListList.Add(csvRecordsList)
                 End If
-                preRecordDataArray = recordDataArray
-            Loop
-            'エラーが見つかった場合は読み込まない。
-            If 0 <> ErrMessagesList.Count Then
-                For Each errString As String In ErrMessagesList
-                    ErrMessageMix = ErrMessageMix & vbCr & errString & vbCr
-                Next
-                MsgBox("エラーが見つかったので、このcsvファイルは読み込みません。" & vbCr & fileName & vbCr & ErrMessageMix)
-            Else
-                return_csvDataListList.Add(csvRecordsList)
-            End If
-            reader.Close()
+            Finally
+                reader.Close()
+            End Try
         Next
 
         '印刷に不要なcsvファイルは削除する
@@ -474,6 +479,10 @@ Public Class c請求viewer_メイン画面
             Case "1"
                 ErrMessage = CtlRecordCheck(FileName, NowLine, PrevLine, GyoNo)
             Case "2"
+                If (4 > NowLine.Length) Then
+                    ErrMessage = "項目が少なすぎます。" & FileName & GyoNo
+                    Return ErrMessage
+                End If
                 Select Case NowLine(2)
                     Case "7111"    '居宅療養管理指導費明細書(歯科居宅療養管理指導費明細書)
                         ErrMessage = 様式第一Check(FileName, NowLine, PrevLine, GyoNo)
