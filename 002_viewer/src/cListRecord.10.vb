@@ -383,7 +383,7 @@ Partial Public Class cListRecord
                                 listOfRecord利用者毎_複数ページ(loop社福軽減).ListOfRecord(行数_基本摘要 + 行数_明細 + 行数_緊急時施設療養 + 行数_特別療養費 + 行数_集計 + 行数_特定入所 + 0 + 行数_社福軽減実) = レコード
                                 行数_社福軽減実 = 行数_社福軽減実 + 1
                             Case Else
-                                If 行数_社福軽減 + 2 = 行数_社福軽減実 Then
+                                If 行数_社福軽減 + 1 = 行数_社福軽減実 Then
                                     i = i + 1
                                     行数_社福軽減実 = 1
                                 End If
