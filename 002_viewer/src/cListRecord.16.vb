@@ -107,7 +107,7 @@ Partial Public Class cListRecord
                 .top = random
                 .width = 20
                 .Text1 = ""
-                .direction = 1
+                .direction = 0
             End With
             cell1 = cell1.CellCopy(cell1, pDataList, en.印刷セル_コピー方向.下, 1)
             cell1.Text1 = "対"
