@@ -87,8 +87,6 @@ Partial Public Class cListRecord
             .Text1 = "事業分"
         End With
 
-        pDataList.Add(pCol)
-
         Dim y, x As Integer
         Dim pCol2 As c印刷_Cell
 
