@@ -164,6 +164,9 @@ Partial Public Class cListRecord
             row数 = 3  '３行で固定（明細情報は１つずつを基本とする）
             ReDim kRec(row数 - 1)
             Dim idx As Integer = 0
+            For kII = 0 To kRec.Length - 1
+                kRec(kII) = New c印刷用_軽減額データ()
+            Next
             For Each dYd As cRecord In yd
                 If Not dYd Is Nothing Then
                     kRec(idx) = New c印刷用_軽減額データ()
@@ -250,22 +253,22 @@ NEXT_LEND:
         ' rate in yd(2) to yd(4) overrides it, so the last non-zero rate among the first five
         ' records wins. With an empty yd the rate stays 0.
         If yd.Length >= 2 Then
-            If yd(1).軽減率 > 0 Then
+            If yd(1) IsNot Nothing AndAlso yd(1).軽減率 > 0 Then
                 軽減率 = yd(1).軽減率
-            ElseIf 0 < yd(0).軽減率 Then
+            ElseIf yd(0) IsNot Nothing AndAlso 0 < yd(0).軽減率 Then
                 軽減率 = yd(0).軽減率
             End If
             If yd.Length >= 3 Then
-                If yd(2).軽減率 > 0 Then 軽減率 = yd(2).軽減率
+                If yd(2) IsNot Nothing AndAlso yd(2).軽減率 > 0 Then 軽減率 = yd(2).軽減率
                 If yd.Length >= 4 Then
-                    If yd(3).軽減率 > 0 Then 軽減率 = yd(3).軽減率
+                    If yd(3) IsNot Nothing AndAlso yd(3).軽減率 > 0 Then 軽減率 = yd(3).軽減率
                     If yd.Length >= 5 Then
-                        If yd(4).軽減率 > 0 Then 軽減率 = yd(4).軽減率
+                        If yd(4) IsNot Nothing AndAlso yd(4).軽減率 > 0 Then 軽減率 = yd(4).軽減率
                     End If
                 End If
             End If
             '軽減率が 0で複数ある場合は
-        ElseIf 1 = yd.Length Then
+        ElseIf 1 = yd.Length AndAlso yd(0) IsNot Nothing Then
             軽減率 = yd(0).軽減率
         End If
         軽減率表示 = VB.Right(Space(4) & Format(軽減率, "####"), 4)
