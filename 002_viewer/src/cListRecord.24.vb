@@ -5,7 +5,7 @@ Partial Public Class cListRecord
 
         Dim ColumnWidthes As Int16() = New Int16(10) {}
 
-        Dim ListArray() As List(Of cRecord) = New List(Of cRecord)(0) {}
+        Dim ListArray() As List(Of cRecord) = New List(Of cRecord)(-1) {}
 
         Dim ListOfList As New List(Of List(Of cRecord))
         Dim ListOfListIndex As Integer = 0
