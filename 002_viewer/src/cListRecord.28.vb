@@ -47,7 +47,7 @@ Partial Public Class cListRecord
         wnen = Left(CStr(d.提出年月日), 4)
         wwGetu = Mid(CStr(d.提出年月日), 5, 2)
 
-        dtWork = CDate(wnen & "/" & wwGetu & "/01 00:00:00")
+        If "" <> d.提出年月日 Then dtWork = CDate(wnen & "/" & wwGetu & "/01 00:00:00")
 
         Cell1 = Cell1.CellCopy(Cell1, pDataList, en.印刷セル_コピー方向.下, 1)
         ' With no submission date, the era comes from 年月 and the year and month are left blank.
