@@ -710,10 +710,10 @@ Partial Public Class cListRecord
                 .NoFrame = False
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 9
-                ' Indexes 10 and 11 get thousands separators, and 11 also gets the yen prefix.
-                If RowCnt = 10 Then
+                ' The last two indexes get thousands separators, and the last also gets the yen prefix.
+                If RowCnt = UBound(項目) - 1 Then
                     .Text1 = Format(CInt(Val(s)), "#,###,##0")
-                ElseIf RowCnt = 11 Then
+                ElseIf RowCnt = UBound(項目) Then
                     .Text1 = "\ " & Format(CInt(Val(s)), "###,###,###,##0")
                 Else
                     .Text1 = s
