@@ -826,7 +826,7 @@ Partial Public Class cListRecord
                     End With    'Rec
                 Next        'For
             End With    'Child
-            i += 1
+            If UBound(m給付管理一覧) = i Then i += 1
         Next    'Parent
         Call print様式11_一覧表_JOB印刷(m給付管理一覧)
     End Sub
