@@ -767,6 +767,9 @@ Partial Public Class cListRecord
             .width = 60
             .Text1 = "２．"
             .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
+            If "2" = yd.居宅S計画作成区分コード Then
+                .WithCircle = 20
+            End If
         End With
         cell枠_事業所番号 = cellScroll
         cellScroll = cellScroll.CellCopy(cellScroll, pDataList, en.印刷セル_コピー方向.右, 1)
