@@ -520,7 +520,7 @@ Partial Public Class cListRecord
                 rowCnt += 1
             Next
             ' Marks the first of the person's rows, counted back from the next free index.
-            m給付明細_様式6_8_9_一覧List(idx - rowCnt).Is先頭行 = True
+            If rowCnt > 0 Then m給付明細_様式6_8_9_一覧List(idx - rowCnt).Is先頭行 = True
         Next
 
         print様式6_8_9_一覧表_JOB印刷(m給付明細_様式6_8_9_一覧List)
