@@ -2065,7 +2065,7 @@ Public Class cPirntModule_様式第一
         c.width = m共通情報.printWidth - c.left
         ' pCol1 is the number of 84-high rows this 特定入所者介護サービス費等 column draws below its 140-high
         ' 生保 row, so that its grid lines up with the rows of the 公費 table on the left. The first
-        ' pCol2 of those rows are struck through, and the rest show the 残留法人25 amounts.
+        ' pCol2 of those rows are struck through, and the rest show the amounts of the row beside them.
         Dim pCol1 As Integer
         Dim pCol2 As Integer
         pCol1 = 0
@@ -2099,12 +2099,26 @@ Public Class cPirntModule_様式第一
             pCol2 = 11 + 2
         End If
         Dim s As Integer
+        Dim tk件数, tk費用合計, tk公費請求額 As Double
         For s = 1 To pCol1
             ' Each pass adds one 84-high row of three cells. c単位 moves down, so the next pass and
             ' the 合計 row start under it.
             c = c.CellCopy(c単位, pDataList, en.印刷セル_コピー方向.下, 1)
             c単位 = c
             c.height = 84
+            If CInt(Val(yd._サービス提供年月)) <= 200803 AndAlso s = pCol1 - 1 Then
+                tk件数 = yd.Y1_石綿66_特定入所者介護サービス費等件数
+                tk費用合計 = yd.Y1_石綿66_特定入所者介護サービス費等費用合計
+                tk公費請求額 = yd.Y1_石綿66_特定入所者介護サービス費等公費請求額
+            ElseIf CInt(Val(yd._サービス提供年月)) <= 200803 Then
+                tk件数 = yd.Y1_障害58_特定入所者介護サービス費等件数
+                tk費用合計 = yd.Y1_障害58_特定入所者介護サービス費等費用合計
+                tk公費請求額 = yd.Y1_障害58_特定入所者介護サービス費等公費請求額
+            Else
+                tk件数 = yd.Y1_残留法人25_特定入所者介護サービス費等件数
+                tk費用合計 = yd.Y1_残留法人25_特定入所者介護サービス費等費用合計
+                tk公費請求額 = yd.Y1_残留法人25_特定入所者介護サービス費等公費請求額
+            End If
 
             c枠 = c
             If s <= pCol2 Then
@@ -2115,9 +2129,9 @@ Public Class cPirntModule_様式第一
                     .height = -.height
                 End With
             Else
-                ' Rows past pCol2 show the 残留法人25 特定入所者 figures. The rows up to pCol2 are struck
-                ' through.
-                ps = CInt(yd.Y1_残留法人25_特定入所者介護サービス費等件数)
+                ' Rows past pCol2 show the 特定入所者 figures of the row beside them: 66 and 58 up to
+                ' 200803, 25 later. The rows up to pCol2 are struck through.
+                ps = CInt(tk件数)
                 If "0" = ps Then ps = ""
                 c.Text1 = ps
             End If
@@ -2132,7 +2146,7 @@ Public Class cPirntModule_様式第一
                     .height = -.height
                 End With
             Else
-                ps = CInt(yd.Y1_残留法人25_特定入所者介護サービス費等費用合計)
+                ps = CInt(tk費用合計)
                 If "0" = ps Then ps = ""
                 c.Text1 = ps
             End If
@@ -2149,7 +2163,7 @@ Public Class cPirntModule_様式第一
                     .height = -.height
                 End With
             Else
-                ps = CInt(yd.Y1_残留法人25_特定入所者介護サービス費等公費請求額)
+                ps = CInt(tk公費請求額)
                 If "0" = ps Then ps = ""
                 c.Text1 = ps
             End If
