@@ -187,7 +187,7 @@ Public Class FcWebClient
         Dim sendingUrl = New Uri(MainAction.MailSetUrl)
         ' mailAddress がnullなら新規設定、nullでないなら変更
         Dim action As String = If(mailAddress IsNot Nothing, "1", "2")
-        Dim parameter As String = $"&ma={mailAddress}&sm={action}"
+        Dim parameter As String = $"&ma={Uri.EscapeDataString(If(mailAddress, ""))}&sm={action}"
         Dim res As String = Post(jigyoshoNumber, cloudId, sendingUrl, parameter, LogNameSendMailAddress)
 
         LoggerHelper.Instance.WriteInfo(String.Format("メール設定レスポンス：{0}", res))
