@@ -22,10 +22,10 @@ Partial Public Class S3Upload
 
         Dim fileBytes As Long = New FileInfo(filePath).Length
 
-        Dim keyName As String = Path.GetFileName(filePath)
-        ' The office number is added after the bucket name, so the object lands in that
+        Dim keyName As String = jigyoshoNumber & "/" & Path.GetFileName(filePath)
+        ' The office number is put before the file name in the key, so the object lands in that
         ' office's folder, the same prefix DeleteOldDataAsync lists.
-        Dim destination As String = AzuketeBucketName & "/" & jigyoshoNumber
+        Dim destination As String = AzuketeBucketName
 
         Dim s3Client = CreateS3Clienet()
         Dim uploadId As InitiateMultipartUploadResponse
@@ -51,9 +51,9 @@ Partial Public Class S3Upload
             Dim bytePosition As Long = 0
             Dim partNumber As Integer = 1
 
-            ' A zero-byte file never enters the loop, so completion is requested with no
-            ' parts.
-            While bytePosition < totalBytes
+            ' A zero-byte file still passes through the loop once, so completion is requested
+            ' with one empty part.
+            While bytePosition < totalBytes OrElse partNumber = 1
                 Dim uploadPartRequest As New UploadPartRequest
                 With uploadPartRequest
                     .BucketName = destination
