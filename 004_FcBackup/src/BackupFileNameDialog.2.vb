@@ -2,9 +2,8 @@ Partial Friend Class BackupFileNameDialog
 
     Private Async Sub backupDirSelectButton_Click(sender As Object, e As EventArgs) Handles backupDirSelectButton.Click
         Me.backupDirDialog.SelectedPath = Me.backupDirTextBox.Text
-        Me.backupDirDialog.ShowDialog(Me)
-        ' Cancel leaves the prefilled path in SelectedPath, so the checks and save still run on
-        ' it; only an empty path stops here.
+        If Me.backupDirDialog.ShowDialog(Me) <> DialogResult.OK Then Return
+        ' Only a confirmed selection continues; an empty path also stops here.
         If String.IsNullOrEmpty(Me.backupDirDialog.SelectedPath) Then Return
 
         ' 書き込み権限を確認
