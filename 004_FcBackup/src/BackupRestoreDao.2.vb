@@ -108,7 +108,7 @@ Partial Friend Class BackupRestoreDao
                 Dim message = New Text.StringBuilder
                 ' Uses stderr when it has text, otherwise stdout, and appends the command line.
                 message.AppendLine(If(String.IsNullOrWhiteSpace(result.ErrorData), result.OutputData, result.ErrorData).TrimEnd())
-                message.AppendLine(String.Concat("bcp ", cmd))
+                message.AppendLine(String.Concat("bcp ", String.Format("[{0}]..[{1}] out ""{2}"" -c -S{3} -Usa -P****", catalog, tableName, IO.Path.Combine(destFolderPath, tableName & ".bcp"), ConnectionFactory.ServerInstance)))
                 Throw New Exception(message.ToString)
             End If
         Next
@@ -127,7 +127,7 @@ Partial Friend Class BackupRestoreDao
             If result.ExitCode <> 0 Then
                 Dim message = New Text.StringBuilder
                 message.AppendLine(If(String.IsNullOrWhiteSpace(result.ErrorData), result.OutputData, result.ErrorData).TrimEnd())
-                message.AppendLine(String.Concat("bcp ", cmd))
+                message.AppendLine(String.Concat("bcp ", String.Format("[{0}]..[{1}] in ""{2}"" -c -S{3} -Usa -P****", catalog, tableName, IO.Path.Combine(srcFolderPath, tableName & ".bcp"), ConnectionFactory.ServerInstance)))
                 Throw New Exception(message.ToString)
             End If
         Next
@@ -410,6 +410,7 @@ Partial Friend Class BackupRestoreDao
                     System.Threading.Thread.Sleep(1000)
                     isConfigChanged = True
                 Else    'セーフモードでない場合
+                    RecoverToMultiUserIfNeeded(catalog)
                     Throw
                 End If
             Else
