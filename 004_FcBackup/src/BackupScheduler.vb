@@ -46,7 +46,7 @@ Public Class BackupScheduler
 
         If storePassword Then
             InputCredential(networkCredential)
-            If networkCredential Is Nothing Then
+            If String.IsNullOrEmpty(networkCredential.Password) Then
                 Return False
             End If
         End If
