@@ -76,6 +76,7 @@ UPDATE [{0}].[{1}]
 
         If Me.offset = 0 Then
             ' 最初のチャンクはUpdate
+            If Me.cmdFirstChunk.Parameters.Contains("@firstChunk") Then Me.cmdFirstChunk.Parameters.RemoveAt("@firstChunk")
             Me.cmdFirstChunk.Parameters.AddWithValue("@firstChunk", DirectCast(writeBuffer, Object))
             Me.cmdFirstChunk.ExecuteNonQuery()
             ' offset records how much has been written so far. Only a value of zero selects the
@@ -97,6 +98,7 @@ UPDATE [{0}].[{1}]
     Public Overloads Sub Write(buffer As String)
         If Me.offset = 0 Then
             ' 最初のチャンクはUpdate
+            If Me.cmdFirstChunk.Parameters.Contains("@firstChunk") Then Me.cmdFirstChunk.Parameters.RemoveAt("@firstChunk")
             Me.cmdFirstChunk.Parameters.AddWithValue("@firstChunk", DirectCast(buffer, Object))
             Me.cmdFirstChunk.ExecuteNonQuery()
             ' For text, offset counts characters, not bytes.
