@@ -128,15 +128,19 @@ Friend Class LegacyBackup
                                                   If lastUpdateProcessing > e.Processed Then
                                                       Return
                                                   End If
-                                                  lblMsg.Text = backupInfo & String.Format(" [{0}] ({1:0}%)", IO.Path.GetFileNameWithoutExtension(e.Name), e.PercentComplete)
-                                                  lblMsg.Refresh()
+                                                  If lblMsg IsNot Nothing Then
+                                                      lblMsg.Text = backupInfo & String.Format(" [{0}] ({1:0}%)", IO.Path.GetFileNameWithoutExtension(e.Name), e.PercentComplete)
+                                                      lblMsg.Refresh()
+                                                  End If
                                                   fc._DoEvents()
                                                   '1MByte単位でメッセージを更新
                                                   lastUpdateProcessing = e.Processed + 1000000
                                               End Sub)
         events.CompletedFile = New CompletedFileHandler(Sub(sender As Object, e As ScanEventArgs)
-                                                            pbar進行状況.Value += 1
-                                                            pbar進行状況.Refresh()
+                                                            If pbar進行状況 IsNot Nothing Then
+                                                                pbar進行状況.Value += 1
+                                                                pbar進行状況.Refresh()
+                                                            End If
                                                             fc._DoEvents()
                                                             ' Resetting the threshold after each file lets the
                                                             ' next file's first progress event show at once
