@@ -39,13 +39,13 @@ Public Class RestoreForm
             backupFileDialog.Filter = backupFileDialog.Filter.Replace("*.fcbak;", "")
         End If
 
-        ' This overrides the designer's checked default. It runs from OnLoad, so
-        ' ForceBackupInAdvance must be set before the form is shown.
+        ' The box starts checked, as the designer has it; ForceBackupInAdvance also locks it. It
+        ' runs from OnLoad, so ForceBackupInAdvance must be set before the form is shown.
         If ForceBackupInAdvance Then
             backupCheckBox.Checked = True
             backupCheckBox.Enabled = False
         Else
-            backupCheckBox.Checked = False
+            backupCheckBox.Checked = True
             backupCheckBox.Enabled = True
         End If
 
