@@ -9,15 +9,18 @@ Partial Public Class SchedulerSettingForm
     ''' </summary>
     Public Property WeeklyEnabled As Boolean
         Get
-            Return Me.weeklyRadioButton.Visible
+            Return Me.weeklyEnabled_
         End Get
         Set(value As Boolean)
+            Me.weeklyEnabled_ = value
             Me.weeklyRadioButton.Visible = value
             If Not value Then
                 Me.dailyRadioButton.Checked = True
             End If
         End Set
     End Property
+
+    Private weeklyEnabled_ As Boolean = True
 
     Private ReadOnly taskBaseName_ As String
 
@@ -165,10 +168,12 @@ Partial Public Class SchedulerSettingForm
     Private Sub deleteButton_Click(sender As Object, e As EventArgs) Handles deleteButton.Click
         Using sche As New BackupScheduler()
             ' Looked up again, since the task may have gone since the form loaded.
-            If sche.GetTask(Me.taskBaseName_) Is Nothing Then
+            Dim existing As Task = sche.GetTask(Me.taskBaseName_)
+            If existing Is Nothing Then
                 MessageBox.Show("登録されていません。", Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
+            existing.Dispose()
             ' Default is No, so Enter alone does not delete.
             If MessageBox.Show("削除してよろしいですか？", Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then
                 Return
