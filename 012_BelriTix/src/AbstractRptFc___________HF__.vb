@@ -42,7 +42,7 @@ Public Class AbstractRptFc標準フォーマット_縦_HF無し
         Me.PageSettings.Margins.Left = 0.1968504!
         Me.PageSettings.Margins.Right = 0.5905512!
         Me.PageSettings.Margins.Top = 0.1968504!
-        Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Landscape
+        Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Portrait
         Me.PageSettings.PaperHeight = 11.69291!
         Me.PageSettings.PaperKind = PaperKind.A4
         Me.PageSettings.PaperWidth = 8.267716!
