@@ -224,6 +224,7 @@ Public Class c印刷プレビュー変換
                 End If
 
 
+                Try
                 For Each gp In PageIndexesByFileName
 
                     Dim fileName = gp.Key
@@ -268,7 +269,9 @@ Public Class c印刷プレビュー変換
                     Fm印刷インジケータ?.現在値更新(-1)
                 Next
 
-                Fm印刷インジケータ?.Close()
+                Finally
+                    Fm印刷インジケータ?.Close()
+                End Try
 
                 '【ここから】 ''''''''''''''''''''''''''''''''
                 If IsPrintCancel Then
