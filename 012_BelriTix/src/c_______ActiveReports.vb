@@ -161,6 +161,7 @@ Public Class c印刷プレビューActiveReports
         If dForm_AR.Viewer IsNot Nothing Then
             dForm_AR.Viewer.Dispose()
         End If
+        dForm_AR.Dispose()
         If dForm_インジケータ IsNot Nothing Then
             dForm_インジケータ.Dispose()
         End If
