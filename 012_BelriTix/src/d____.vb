@@ -376,7 +376,7 @@ Else
     If (i年月日_開始1 <= i年月日_開始2 AndAlso i年月日_開始2 < i年月日_終了1) Then
         b = True
     ElseIf (i年月日_開始1 >= i年月日_終了2 OrElse i年月日_終了2 > i年月日_終了1) Then
-        If (i年月日_開始2 <= i年月日_開始1 AndAlso i年月日_開始1 <= i年月日_終了2) Then
+        If (i年月日_開始2 <= i年月日_開始1 AndAlso i年月日_開始1 < i年月日_終了2) Then
             b = True
         End If
     Else
@@ -397,6 +397,9 @@ If (iチェックされる日時_開始 > iチェックされる日時_終了) T
     iチェックされる日時_開始 = iチェックされる日時_終了
     iチェックされる日時_終了 = wk
 End If
+' True when the checked period starts or ends inside the range, as the callers place a period
+' (e.g. a visit in the week of its start); FCLib's Is期間の中に完全に含まれる_本当に完全に含まれている
+' needs both ends inside.
 If (i期間_開始 <= iチェックされる日時_開始 AndAlso iチェックされる日時_開始 <= i期間_終了) Then
 ElseIf (i期間_開始 > iチェックされる日時_終了 OrElse iチェックされる日時_終了 > i期間_終了) Then
     Return False
