@@ -299,7 +299,11 @@ Public Class d印刷プレビュー_base
                     ' next save.
                     c印刷_個人設定.印刷_前回PDF格納フォルダ = IO.Path.GetDirectoryName(sfd.FileName)
 
-                    pdfExport.Export(document, sfd.FileName)
+                    Try
+                        pdfExport.Export(document, sfd.FileName)
+                    Catch ex As Exception
+                        MsgBox("PDFファイルの出力に失敗しました" & vbCrLf & vbCrLf & ex.Message)
+                    End Try
 
                 End If
             End Using
@@ -386,8 +390,8 @@ Public Class d印刷プレビュー_base
             If EventId = 101 Then
                 With Me.Viewer.Document
                     .Name = m印刷ドキュメント名
-                    ' 印刷関連_定義 is shared and set by the constructor. If it is Nothing, this line
-                    ' throws and the Catch reports it.
+                    ' 印刷関連_定義 is shared and set by the constructor; when none was given, its
+                    ' getter makes a default definition (one copy).
                     .Printer.PrinterSettings.Copies = c印刷_共通設定.印刷関連_定義.印刷_部数
                     .Print(True, False, False)
                 End With
