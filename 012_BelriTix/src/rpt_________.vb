@@ -76,7 +76,7 @@ Public Class rpt印刷プレビュー変換
         文字列チェック_AR = ""
         Dim wrk As String = 文字列
         Dim CRLF_Replace As String = "[FC_VBCRLF]"
-        文字列チェック_AR = wrk.Replace(vbCr, CRLF_Replace).Replace(vbCr, "").Replace(vbLf, "").Replace(vbTab, "").Replace(CRLF_Replace, vbCrLf)
+        文字列チェック_AR = wrk.Replace(vbCrLf, CRLF_Replace).Replace(vbCr, "").Replace(vbLf, "").Replace(vbTab, "").Replace(CRLF_Replace, vbCrLf)
         If trim Then 文字列チェック_AR = 文字列チェック_AR.Trim
     End Function
 
@@ -321,7 +321,8 @@ Public Class rpt印刷プレビュー変換
         label.Left = M2I(x)
         label.Top = M2I(y)
         Dim defaultFont As New System.Drawing.Font("ＭＳ ゴシック", 9)
-        label.Font = defaultFont
+        label.Font = fontObj
+        label.ForeColor = c
         ' Unlike the horizontal overloads, the size is taken from the width and height arguments
         ' and not measured.
         label.Width = M2I(width)
