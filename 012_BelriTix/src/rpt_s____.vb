@@ -198,7 +198,7 @@ Public Class rpt_sテーブル
         If 列情報.Border.Style = GrapeCity.ActiveReports.BorderLineStyle.None Then
             s.LineStyle = GrapeCity.ActiveReports.SectionReportModel.LineStyle.Transparent
         Else
-            s.LineWeight = mShapeLineWeight
+            If mShapeLineWeight <> 0 Then s.LineWeight = mShapeLineWeight
             ' A style not listed here leaves the Shape's default LineStyle.
             Select Case 列情報.Border.Style
                 Case GrapeCity.ActiveReports.BorderLineStyle.None
