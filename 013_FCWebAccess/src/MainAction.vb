@@ -193,6 +193,8 @@ Partial Public Module MainAction    '20160801
                             "boundary=""" + boundary + """" + vbCrLf))
                     writer.Write(enc.GetBytes( _
                         "Content-Length:" + CStr(contentLen) + vbCrLf))
+                    writer.Write(enc.GetBytes( _
+                        "Connection: close" + vbCrLf))
                     writer.Write(enc.GetBytes(vbCrLf))
                     writer.Write(postDataBytes)
 
@@ -264,8 +266,10 @@ Partial Public Module MainAction    '20160801
             is通信エラー = True
         Catch ex2 As Exception
             logger.WriteTraceLog("予期せぬエラー：", ex2, "", False)
+            is通信エラー = True
         End Try
         fs.Close()
+        If is通信エラー Then mid返却サフィックス = INNERRET_CRASH
 
         ' The success output is "0000" followed by the server's four-digit code.
         ReturnWriteLine(mid返却サフィックス & ret)
