@@ -28,12 +28,13 @@ Public Class SslStreamCreator
             client.Connect(RemoteHost, 443)
         Catch ex As SocketException
             ' A connect failure is passed on unchanged; there is no stream yet to release.
+            client.Close()
             Throw
         End Try
         Dim callback As New RemoteCertificateValidationCallback(AddressOf ConnectionRemoteCertificateValidationCallback)
-        ' The True argument leaves the TcpClient stream open when tls is disposed, so the
-        ' failure path below closes the client itself.
-        Dim tls As New SslStream(client.GetStream(), True, callback)
+        ' The False argument closes the TcpClient stream when tls is disposed; the
+        ' failure path below also closes the client itself.
+        Dim tls As New SslStream(client.GetStream(), False, callback)
         Try
             ' This runs the validation callback. If IsAccept is still False after the event,
             ' authentication throws and the connection is torn down before the exception is
