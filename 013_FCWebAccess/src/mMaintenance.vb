@@ -37,8 +37,6 @@ Public Module mMaintenance
 		End Using
 
 		Dim sOutBuff As String = ""
-		sOutBuff &= "$ Ver 5.0.000 $" & "FcWebAccess Ver" & My.Application.Info.Version.ToString
-
 		sOutBuff &= "$ Ver 5.0.000 $" & "FcWebAccess Ver" & My.Application.Info.Version.ToString & vbCrLf
 
 		Try
