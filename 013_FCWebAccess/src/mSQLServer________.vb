@@ -55,8 +55,10 @@ Module mSQLServerサービス開始確認
 						Thread.Sleep(1000)
 						' A fresh controller is created each time because Status is a cached
 						' snapshot taken when it is first read.
+						sc.Dispose()
 						sc = New ServiceController(serviceName)
 						If sc.Status = ServiceProcess.ServiceControllerStatus.Running Then
+							sc.Dispose()
 							logger.WriteTraceLog("サービス[ " & serviceName & " ]を、" & startSts & "しました", Nothing, "", False)
 							Return True
 						End If
@@ -78,18 +80,20 @@ Module mSQLServerサービス開始確認
 										   , Nothing, "", False)
 					End If
 
-					' Stopped gets Start. Any other non-running state, e.g. Paused, gets Continue.
+					' Stopped gets Start. Paused gets Continue. Pending states are left to finish.
 					If sc.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
 						sc.Start()
 						startSts = "開始"
-					Else
+					ElseIf sc.Status = ServiceProcess.ServiceControllerStatus.Paused Then
 						sc.Continue()
 						startSts = "再開"
 					End If
 
 				Else
+					sc.Dispose()
 					Return True
 				End If
+				sc.Dispose()
 
 			Loop
 
