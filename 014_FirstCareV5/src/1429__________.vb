@@ -170,6 +170,7 @@ Public Class rpt居宅サービス照会内容
             ' capped at 33 and the header stops growing there.
             If i < 0 Then
                 mTxt理由行数 = ページ行数 + 3
+                i = 0
             End If
 
             Dim PageList As List(Of List(Of List(Of c複数行))) = ChangePageList_項目中の改ページ無効(mlist, i, ページ行数)
@@ -181,13 +182,12 @@ Public Class rpt居宅サービス照会内容
                     i_行数 += row(0).行数
                 Next
                 ' The last page must leave room for the signature footer. When its rows exceed 26
-                ' it is paginated again at 26 rows per page and replaced by the first two
-                ' resulting pages. Entries of 20 and 9 lines become a page of 20 and a page of 9.
+                ' it is paginated again at 26 rows per page and replaced by all the resulting
+                ' pages. Entries of 20 and 9 lines become a page of 20 and a page of 9.
                 If i_行数 > 最終ページ行数 Then
                     Dim PageList_最終と最後から2ページ As List(Of List(Of List(Of c複数行))) = ChangePageList_項目中の改ページ無効(PageList(PageList.Count - 1), 最終ページ行数, 最終ページ行数)
                     PageList.RemoveAt(PageList.Count - 1)
-                    PageList.Add(PageList_最終と最後から2ページ(0))
-                    PageList.Add(PageList_最終と最後から2ページ(1))
+                    PageList.AddRange(PageList_最終と最後から2ページ)
                 End If
             Else
                 ' Without a signature area (setting 3 or the plan-1-only flag) the footer takes no
@@ -290,8 +290,8 @@ Public Class rpt居宅サービス照会内容
                         For iy As Integer = 0 To i_row
 
                             ReDim Preserve col.見出し(iy), col.本文(iy)
-                            col.見出し(iy) = l(ix).見出し(iy)
-                            col.本文(iy) = l(ix).本文(iy)
+                            col.見出し(iy) = l(ix).見出し(i_touroku + iy)
+                            col.本文(iy) = l(ix).本文(i_touroku + iy)
                             col.強調表示 = l(ix).強調表示    '枠移動、位置変更は強調表示にも反映(作成時には値がない)
                             col.データ通しNo = l(ix).データ通しNo
                         Next iy
