@@ -11,6 +11,7 @@ Public Class AbstractDlg印刷_サービス計画_居宅サービス計画
         With Me
             AddHandler .chk交付者署名.CheckedChanged, AddressOf Me.chk署名欄_代筆者名_CheckedChanged
             AddHandler .chk利用者同意署名.CheckedChanged, AddressOf Me.chk署名欄_代筆者名_CheckedChanged
+            AddHandler .chkサービス計画書1.CheckedChanged, AddressOf Me.chk署名欄_代筆者名_CheckedChanged
             ' Running on Shown sets the ghost-writer field's enabled state from the values
             ' loaded before display, not only after a later click.
             AddHandler .Shown, AddressOf Me.chk署名欄_代筆者名_CheckedChanged
