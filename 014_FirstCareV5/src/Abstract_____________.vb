@@ -214,10 +214,9 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
                 .Items.Add(New FCLib.cComboData(Format(mdata.作成番号, "0#") & "　" & fc.d日付関係.和暦YMD(mdata.作成年月日), mdata.登録seq番号))
             Next
             If .Items.Count > 0 Then
-                ' Setting SelectedIndex raises SelectedIndexChanged and loads that row. When
-                ' mSelIndex is 0 the result is -1, so nothing is selected or loaded here. Startup
-                ' then selects mSelIndex itself.
-                .SelectedIndex = mSelIndex - 1
+                ' Nothing is selected or loaded here. Startup then selects mSelIndex itself, which
+                ' raises SelectedIndexChanged and loads that row.
+                .SelectedIndex = -1
             Else
                 .SelectedIndex = -1
             End If
