@@ -335,7 +335,7 @@ Public MustInherit Class Abstract画面_基本_H27機能訓練計画書評価関
 
             '先頭選択
             If .Items.Count > 0 Then
-                If mSelIndex <= mViewList.Length - 1 Then
+                If mSelIndex <= .Items.Count - 1 Then
                     .SelectedIndex = mSelIndex
                 Else
                     If mViewList.Length <> 0 Then .SelectedIndex = 0
