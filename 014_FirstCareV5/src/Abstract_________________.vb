@@ -121,7 +121,9 @@ Public MustInherit Class Abstract画面_提供サービス計画書_基本情報
     ''' 訪問看護計画書以外で職業コントロールを非表示にする
     ''' </summary>
     Private Sub Hidegrp職業At訪問看護計画書以外()
-        クライアントForm.grp職業.Visible = False
+        If Run.MinorNo <> en.タブシート_番号.提供サービス計画書_訪問看護 Then
+            クライアントForm.grp職業.Visible = False
+        End If
     End Sub
 
     Protected Overrides Function Createデータ_基本インスタンス() As cデータ_基本
