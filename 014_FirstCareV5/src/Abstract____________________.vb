@@ -289,7 +289,7 @@ Public MustInherit Class Abstract画面_提供サービス計画書_利用者状
       .gb4_7.Height = .tb4_7.Top + .tb4_7.Height + 10
       ' gb4's height depends on gb4_7's final position, so this line must stay after all the gb4_n
       ' lines.
-      .gb4.Height = .gb4_1.Top + .gb4_7.Top + .gb4_7.Height + 5
+      .gb4.Height = .gb4_7.Top + .gb4_7.Height + 5
 
     End With
   End Sub
