@@ -490,7 +490,7 @@ Public MustInherit Class Abstractデータ_提供サービス計画書_基本情
             Dim hd As c印刷_Cell
             Dim ary(2) As String
             If is敬称Insert = True Then
-                hd = c印刷_Cell.f_create枠内印刷_住所など_1行優先後2行可変(pdList, c1, h利用者TEL, 0, 0, 0, .left - 10, 1200 - 180)
+                hd = c印刷_Cell.f_create枠内印刷_住所など_1行優先後2行可変(pdList, c1, ConvertSecretString(FCLib.PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, h利用者TEL, 0), 0, 0, 0, .left - 10, 1200 - 180)
             Else
                 ary = MakeSentence(ConvertSecretString(FCLib.PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, h利用者TEL, 0), 34, vbCrLf, False)
                 ' Long addresses shrink the font. Over 56 bytes the size is 8 with 34 per line.
@@ -596,7 +596,7 @@ Public MustInherit Class Abstractデータ_提供サービス計画書_基本情
                 If サービス区分 = 11 Then
                     w2 = w2 - 430
                 End If
-                r印刷_緊急連絡先_氏名 = c印刷_Cell.f_create枠内印刷_住所など_1行優先後2行可変(pdList, c2, h利用者TEL, 0, 0, 0, .left, w2)
+                r印刷_緊急連絡先_氏名 = c印刷_Cell.f_create枠内印刷_住所など_1行優先後2行可変(pdList, c2, ConvertSecretString(FCLib.PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, h利用者TEL, 0), 0, 0, 0, .left, w2)
                 ReDim ls(2)
             Else
                 .Text1 = ls(1)
