@@ -195,8 +195,9 @@ Partial Public Class c登録_初期値情報画面
     End Sub
 
     Private Sub btn_Click(sender As Object, e As EventArgs, koumoku As String, hyoji As String, strLength As Integer, isHistoryContain As Boolean)
-        Dim form As New dlg初期値情報_選択肢_設定(koumoku, hyoji, "", strLength, isHistoryContain)
-        form.ShowDialog()
+        Using form As New dlg初期値情報_選択肢_設定(koumoku, hyoji, "", strLength, isHistoryContain)
+            form.ShowDialog()
+        End Using
         disp選択方式()
     End Sub
 
@@ -257,8 +258,9 @@ Partial Public Class c登録_初期値情報画面
 
             ' Column 1 is the hidden update key in every grid routed here.
             Dim key As String = CType(sender, DataGridView)(1, e.RowIndex).Value.ToString  '更新キー
-            Dim form As New dlg初期値情報_選択肢_設定(koumoku, hyoji, key, strLength, isHistoryContain)
-            form.ShowDialog()
+            Using form As New dlg初期値情報_選択肢_設定(koumoku, hyoji, key, strLength, isHistoryContain)
+                form.ShowDialog()
+            End Using
             disp選択方式()
         End With
     End Sub
