@@ -643,7 +643,7 @@ ex0:
     End Sub
     Private Sub makeComboログインユーザー名()
         Try
-            ' Any exception is swallowed and may leave the list partly filled or empty.
+            ' Any exception is reported and may leave the list partly filled or empty.
             Dim lstComboData As Windows.Forms.ComboBox.ObjectCollection = cmbユーザ名.Items
             lstComboData.Clear()
 
@@ -667,7 +667,8 @@ ex0:
             Next
 
         Catch ex As Exception
-            '、実験的機能は無視する 2015/02/06
+            '取得できなかった場合は理由を表示する
+            MsgBox("ユーザーの一覧を取得できませんでした。" & vbCr & "詳細：" & ex.Message)
         End Try
 
     End Sub
