@@ -127,9 +127,9 @@ Public Class c入居管理_在所者集計表
                     End If
                 End With
                 Dim csvData As New System.Text.StringBuilder
-                ' Keeps everything up to and including the last dot and appends "csv", so
+                ' Replaces the file name's extension with "csv" (or adds it), so
                 ' "list.txt" becomes "list.csv".
-                Dim fname As String = Mid(file, 1, InStrRev(file, ".")) + "csv"
+                Dim fname As String = System.IO.Path.ChangeExtension(file, "csv")
                 csvData = New System.Text.StringBuilder
                 csvData.Append("有効・無効,氏名,性別,生年月日,年齢,入居日,入居日数,被保険者証開始日,被保険者証終了日,申請区分,要介護度,保険者番号,保険者名,被保険者番号")
                 For Each t As 入居者集計データ In list入居者集計
@@ -220,7 +220,7 @@ Public Class c入居管理_在所者集計表
                     End If
                 End With
                 Dim csvData As New System.Text.StringBuilder
-                Dim fname As String = Mid(file, 1, InStrRev(file, ".")) + "csv"
+                Dim fname As String = System.IO.Path.ChangeExtension(file, "csv")
                 csvData = New System.Text.StringBuilder
                 csvData.Append("有効・無効,氏名,性別,生年月日,入居日,退居日,入居日数,被保険者証開始日,被保険者証終了日,申請区分,要介護度,保険者番号,保険者名,被保険者番号")
                 For Each t As 退所者一覧データ In list退所者一覧
