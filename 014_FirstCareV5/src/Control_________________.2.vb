@@ -245,10 +245,10 @@ Public Class c提供サービス計画_機能訓練計画書
         ' Every row with no training item (FK_訓練内容 = 0) is listed by its 1-based row number.
         For i行 As Integer = 0 To mData.mListデータ_詳細.Count - 1
             If mData.mListデータ_詳細(i行).FK_訓練内容 = 0 Then
-                wPrg岡 &= (i行 + 1)
-                If (i行 < (mData.mListデータ_詳細.Count - 1)) Then
+                If wPrg岡 <> "" Then
                     wPrg岡 &= ","
                 End If
+                wPrg岡 &= (i行 + 1)
             End If
 
         Next
