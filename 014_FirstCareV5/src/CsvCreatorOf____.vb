@@ -149,6 +149,7 @@ Public Class CsvCreatorOf医療請求
         End If
         If 0 < wDataTables様式二.Count Then
             MakeCsv様式第二(myData, wDataTables様式二, cate様式二, seikyuPath, ColumnNames, wFileName)
+            myData.clear_国保()
         End If
         If 0 < wDataTables様式三.Count Then
             MakeCsv様式三(myData, wDataTables様式三, cate様式三, seikyuPath, ColumnNames, wFileName)
@@ -270,6 +271,7 @@ Public Class CsvCreatorOf医療請求
                                                   sub総計.金額.ToString,
                                                   " ",
                                                   " ",
+                                                  " ",
                                                   " "
                                               })
                     valListOfList_様式一.Add(newVals_医療)
@@ -326,11 +328,11 @@ Public Class CsvCreatorOf医療請求
 
                     Select Case j
                         Case 4, 5
-                            newVals_医療_様式二.Add("67" & d.保険者番号)
+                            newVals_医療_様式二.Add("67" & stHBNO)
                         Case 6
-                            newVals_医療_様式二.Add("67" & d.保険者番号)
+                            newVals_医療_様式二.Add("67" & stHBNO)
                         Case Else
-                            newVals_医療_様式二.Add(d.保険者番号)
+                            newVals_医療_様式二.Add(stHBNO)
                     End Select
 
                     newVals_医療_様式二.Add(d.保険者名)
@@ -368,14 +370,7 @@ Public Class CsvCreatorOf医療請求
                     Else
                         houShu2 = i2.ToString
                     End If
-                    Select Case i2
-                        Case 4, 5
-                            newVals_医療_様式二.Add("67" & d.保険者番号)
-                        Case 6
-                            newVals_医療_様式二.Add("67" & d.保険者番号)
-                        Case Else
-                            newVals_医療_様式二.Add(d.保険者番号)
-                    End Select
+                    newVals_医療_様式二.Add(stHBNO)
 
                     newVals_医療_様式二.Add(d.保険者名)
 
@@ -447,11 +442,11 @@ Public Class CsvCreatorOf医療請求
                 For j As Integer = 0 To UBound(cate様式二)
                     Select Case j
                         Case 4, 5
-                            newVals_医療_様式二.Add("67" & wd.保険者番号)
+                            newVals_医療_様式二.Add("67" & seihiHBNO)
                         Case 6
-                            newVals_医療_様式二.Add("67" & wd.保険者番号)
+                            newVals_医療_様式二.Add("67" & seihiHBNO)
                         Case Else
-                            newVals_医療_様式二.Add(wd.保険者番号)
+                            newVals_医療_様式二.Add(seihiHBNO)
                     End Select
 
                     newVals_医療_様式二.Add(wd.保険者名)
@@ -486,14 +481,7 @@ Public Class CsvCreatorOf医療請求
                     Else
                         houShu2 = i2.ToString
                     End If
-                    Select Case i2
-                        Case 4, 5
-                            newVals_医療_様式二.Add("67" & wd.保険者番号)
-                        Case 6
-                            newVals_医療_様式二.Add("67" & wd.保険者番号)
-                        Case Else
-                            newVals_医療_様式二.Add(wd.保険者番号)
-                    End Select
+                    newVals_医療_様式二.Add(seihiHBNO)
 
                     newVals_医療_様式二.Add(wd.保険者名)
 
