@@ -7,6 +7,7 @@ Public Class Dlg期間挿入
         End Get
         Set(value As Boolean)
             rdo和暦略号.Checked = value
+            rdo和暦漢字.Checked = Not value
         End Set
     End Property
     ''' <summary>
@@ -20,7 +21,11 @@ Public Class Dlg期間挿入
         If FCLib.DateJp.TryParse(str(0), d) Then MyDate1._My日付 = d Else Return False
 
         ' Text that starts with a capital letter is taken to be in the short form.
-        If rdo和暦漢字.Visible AndAlso rdo和暦略号.Visible Then rdo和暦略号.Checked = System.Text.RegularExpressions.Regex.IsMatch(str(0), "^[A-Z]")
+        If rdo和暦漢字.Visible AndAlso rdo和暦略号.Visible Then
+            Dim is略 As Boolean = System.Text.RegularExpressions.Regex.IsMatch(str(0), "^[A-Z]")
+            rdo和暦略号.Checked = is略
+            rdo和暦漢字.Checked = Not is略
+        End If
 
         If str.Length = 1 Then
             Return True
