@@ -264,7 +264,7 @@ Public Class Dlg上限価格一覧取込
         'デフォルトは、デスクトップフォルダとなります。
         fld.RootFolder = Environment.SpecialFolder.Desktop
         ' 初期に選択されているフォルダを指定します。
-        fld.SelectedPath = Environment.SpecialFolder.Desktop.ToString
+        fld.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         '「新しいフォルダーを作成する」ボタンを表示または非表示にします。
         'デフォルトでは、「新しいフォルダーを作成する」ボタンは表示されます。
         fld.ShowNewFolderButton = True
