@@ -83,7 +83,7 @@ Public Class Dlg印刷_予防計画書
     ''' </summary>
     Private Sub InitPrintSettei()
         With Me
-            .cmb計画書1作成日.Enabled = True
+            .cmb計画書1作成日.Enabled = False
             .cmb利用者リスト.Enabled = False
             .chkKeikaku1.Enabled = False
             .chkKeikaku2.Enabled = False
