@@ -8,12 +8,14 @@ Public Class dlg日常業務_FAX連絡票_ロゴ設定
     ''' Shows "未設定" only when neither a stored logo nor the fallback logo.bmp exists.
     ''' </summary>
     Public Shared Sub Set設定状況(ByVal label1 As Label)
-        If Get連絡票ロゴ(Nothing) Is Nothing Then
+        Dim img As Image = Get連絡票ロゴ(Nothing)
+        If img Is Nothing Then
             label1.Text = "未設定"
             label1.ForeColor = Color.Red
         Else
             label1.Text = "設定済"
             label1.ForeColor = Color.Blue
+            img.Dispose()
         End If
     End Sub
     Public Sub New()
@@ -22,9 +24,12 @@ Public Class dlg日常業務_FAX連絡票_ロゴ設定
         InitializeComponent()
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
-        If Get連絡票ロゴ(Me.MyImage1) Is Nothing Then
+        Dim img As Image = Get連絡票ロゴ(Me.MyImage1)
+        If img Is Nothing Then
             ' The fallback bitmap also counts, so delete stays enabled when only that file exists.
             btn削除.Enabled = False
+        ElseIf img IsNot Me.MyImage1._MyOrgImage Then
+            img.Dispose()
         End If
 
     End Sub
