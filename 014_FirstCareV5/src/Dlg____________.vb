@@ -60,9 +60,10 @@ Public Class Dlg提供サービス計画書_訪問介護計画書_援助目標
             Dim ctls As List(Of cItemData) = New List(Of cItemData)
             For Each ctl As Control In mComSub.GetChildControlsList(kvp.Key, True)
                 Dim ctlTag As String = FCLib.fc.s文字関係.Null2String(ctl.Tag)
+                Dim countBefore As Integer = ctls.Count
                 AddControl_List(ctl, ctlTag, ctls)
 
-                If Regex.Replace(SelectedPropertyName, "^Bound_", "") = ctls.Last.DB_項目名 Then
+                If SelectedPropertyName IsNot Nothing AndAlso ctls.Count > countBefore AndAlso Regex.Replace(SelectedPropertyName, "^Bound_", "") = ctls.Last.DB_項目名 Then
                     ActiveControl = ctl
                 End If
             Next
