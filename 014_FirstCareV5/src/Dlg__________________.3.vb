@@ -59,12 +59,19 @@ Public Class Dlg提供サービス計画_訪問介護_新規作成
             MsgBox("複写するデータが存在しません。")
             Exit Sub
         End If
+        Select Case PageNo
+            Case 3, 4
+                If Me.cmb計画書.SelectedIndex < 0 AndAlso Not Me.rdo複写.Checked Then
+                    MsgBox("計画書が選択されていません。")
+                    Exit Sub
+                End If
+        End Select
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Select Case PageNo
             Case 3, 4
                 ' Items were added in m計画書List order, so SelectedIndex indexes that array
-                ' directly.
-                Me.p紐付け元_計画書データ = Me.m計画書List(Me.cmb計画書.SelectedIndex)
+                ' directly. A copy needs no plan, so with none chosen the link stays Nothing.
+                If Me.cmb計画書.SelectedIndex >= 0 Then Me.p紐付け元_計画書データ = Me.m計画書List(Me.cmb計画書.SelectedIndex)
         End Select
 
         Me.Close()
