@@ -69,7 +69,7 @@ Public Class Dlg提供サービス計画書_訪問介護計画書_援助内容
                 AddControl_List(ctl, tag, itemList)
                 ' The "Bound_" prefix is stripped before comparing with the DB item name from the
                 ' control's Tag. This makes the requested field the focused control.
-                If Regex.Replace(SelectedPropertyName, "^Bound_", "") = itemList.Last.DB_項目名 Then
+                If SelectedPropertyName IsNot Nothing AndAlso itemList.Count > 0 AndAlso itemList.Last.画面_コントロール Is ctl AndAlso Regex.Replace(SelectedPropertyName, "^Bound_", "") = itemList.Last.DB_項目名 Then
                     Me.ActiveControl = ctl
                 End If
             Next
@@ -608,6 +608,7 @@ SKIP1:
         ' Adds each valid staff member's "Sei Mei" to helper 1's history. Entries that FindString
         ' already matches as a prefix are skipped.
         For Each syokuin In mCashManager.mSyokuinJoho
+            If syokuin Is Nothing Then Continue For
             Dim s As String = syokuin.Sei & " " & syokuin.Mei
             If Me.hist訪問予定ヘルパー1.ComboBox1.FindString(s) <> -1 Then
                 Continue For
