@@ -10,8 +10,8 @@ Public Class dNew業務切替_支援提供住居
         '切り替え用ボタンの位置
         Dim aMyPointY As New Point(326, 81)
         ' These positions override the designer locations: R goes to 支援 and L to 提供.
-        Dim aMyPointR As New Point(274, 175)
-        Dim aMyPointL As New Point(375, 175)
+        Dim aMyPointR As New Point(375, 175)
+        Dim aMyPointL As New Point(274, 175)
 
         '初期状態 : すべてのアイコンは非表示
         pic現在のモード_支援.Visible = False
