@@ -92,7 +92,16 @@ Public Class MultiRowControlsManager(Of T As cデータ_基本)
             ' The controls this pointed to are about to be removed.
             Me.mSelectedRow = Nothing
 
+            Dim removedRows As New List(Of IMultiRowControl)
+            For Each obj As Control In .Controls
+                Dim removedRow = TryCast(obj, IMultiRowControl)
+                If removedRow IsNot Nothing Then removedRows.Add(removedRow)
+            Next
+
             .Controls.Clear()
+            For Each removedRow In removedRows
+                release行(removedRow)
+            Next
             .RowStyles.Clear()
 
             'XMLファイルで1行分のRowStyle情報が設定されていない場合
@@ -336,7 +345,7 @@ Public Class MultiRowControlsManager(Of T As cデータ_基本)
                 If isCancel Then Exit Sub
 
                 'Lockしないと選択行以降のコントロールが一瞬重なって不正な表示になる
-                .ResumeLayout(False)
+                .SuspendLayout()
 
                 '削除行以降の行を1つづつ繰り上げる
                 For i = iRowDeleteIndex To .Controls.Count - 2
@@ -348,6 +357,7 @@ Public Class MultiRowControlsManager(Of T As cデータ_基本)
                 Me.List保存対象データ.Remove(Me.mSelectedRow.GetDataClass)
 
                 .Controls.Remove(Me.mSelectedRow.myControl)
+                release行(Me.mSelectedRow)
 
                 'Unlock
                 .ResumeLayout(True)
@@ -452,6 +462,23 @@ Public Class MultiRowControlsManager(Of T As cデータ_基本)
     End Sub
 
     ''' <summary>
+    ''' TableLayoutPanelから外した行コントロールのハンドラを外して破棄する
+    ''' </summary>
+    Private Sub release行(ByVal row_control As IMultiRowControl)
+
+        RemoveHandler row_control.Click, AddressOf Row_Contorol_Click
+        RemoveHandler row_control.TextChanged, AddressOf Me.raiseTextChanged
+        RemoveHandler row_control.Enter, AddressOf Me.raizeGotFocus
+        RemoveHandler row_control.myControl.Paint, AddressOf EventHandlerPaint
+        For Each control As Control In row_control.myPaintRaiseControls
+            RemoveHandler control.Paint, AddressOf EventHandlerPaint
+        Next
+
+        row_control.myControl.Dispose()
+
+    End Sub
+
+    ''' <summary>
     ''' Whichever control paints, the highlight is drawn only on the selected row.
     ''' </summary>
     Private Sub EventHandlerPaint(sender As Object, e As PaintEventArgs)
@@ -459,10 +486,11 @@ Public Class MultiRowControlsManager(Of T As cデータ_基本)
             Return
         End If
         If Me.mSelectedRow.IsSelected Then
-            Dim Graphics = Me.mSelectedRow.myPaintTargetControl.CreateGraphics()
+            Using Graphics = Me.mSelectedRow.myPaintTargetControl.CreateGraphics()
 
-            Dim rect = New Rectangle(0, 0, Me.mSelectedRow.myPaintTargetControl.Width, Me.mSelectedRow.myPaintTargetControl.Height)
-            FcColeredRectangleCreater.Draw(Graphics, rect)
+                Dim rect = New Rectangle(0, 0, Me.mSelectedRow.myPaintTargetControl.Width, Me.mSelectedRow.myPaintTargetControl.Height)
+                FcColeredRectangleCreater.Draw(Graphics, rect)
+            End Using
         End If
     End Sub
 
