@@ -16,7 +16,7 @@ Public Class Listデータ_提供サービス計画_通所介護計画書H27_03_
         Dim adoSA As New FCLib.SelectAll(cデータ_提供サービス計画書_H27通所介護_サービス提供内容.TBL_NAME, arg検索条件, argソート条件, Nothing)
         For Each sakiado As FCLib.cAdo In adoSA
             Dim data As New cデータ_提供サービス計画書_H27通所介護_サービス提供内容
-            adoobj.Load_1レコード(data, data.GetType.GetFields())
+            sakiado.Load_1レコード(data, data.GetType.GetFields())
             'データをListに加える
             Me.Add(data)
         Next
@@ -107,7 +107,7 @@ Public Class Listデータ_提供サービス計画_通所介護計画書H27_04_
         Dim adoSA As New FCLib.SelectAll(cデータ_提供サービス計画書_H27通所介護_プログラム.TBL_NAME, arg検索条件, argソート条件, Nothing)
         For Each sakiado As FCLib.cAdo In adoSA
             Dim data As New cデータ_提供サービス計画書_H27通所介護_プログラム
-            adoobj.Load_1レコード(data, data.GetType.GetFields())
+            sakiado.Load_1レコード(data, data.GetType.GetFields())
             'データをListに加える
             Me.Add(data)
         Next
@@ -325,6 +325,7 @@ Public Class H27通所介護計画書_評価_MultiRowControlsManager(Of T As c�
             Dim g2 As Graphics = mSelectedRow.myPaintTargetControl.CreateGraphics()
             Dim rect As New Rectangle(0, 0, mSelectedRow.myPaintTargetControl.Width, mSelectedRow.myPaintTargetControl.Height)
             FcColeredRectangleCreater.Draw(g2, rect)
+            g2.Dispose()
         End If
     End Sub
 
