@@ -120,9 +120,9 @@ Public Class KaigoSeriveTypeInfos
             End If
 
             ' The short-term type is added here whenever either edition is licensed, independent
-            ' of the office list and the checks above.
+            ' of the office list, unless the checks above have already added it.
             If fc_.Is複合型サービス版_認証済み OrElse FCLib.fc.Is小規模多機能版_認証済み Then
-                If en.サービス種類.小規模系_短期利用 = pair.Value.サービス種類 Then
+                If en.サービス種類.小規模系_短期利用 = pair.Value.サービス種類 AndAlso Not ret.Contains(pair.Value) Then
                     ret.Add(pair.Value)
                 End If
             End If
