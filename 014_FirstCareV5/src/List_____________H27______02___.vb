@@ -44,7 +44,7 @@ Public Class Listデータ_提供サービス計画_H27機能訓練計画02_詳�
 
 
             ' On copy, an item gets a new PK and update key only if the plan has no live
-            ' record with the same 表示SEQ番号; otherwise it keeps its key.
+            ' record with the same 表示SEQ番号; otherwise it is not saved.
             If Me.IsCopy Then
 
                 Dim ret = adoObj.GetRs_SelectCount(cデータ_提供サービス計画_H27機能訓練計画02_詳細.TBL_NAME(),
@@ -59,6 +59,7 @@ Public Class Listデータ_提供サービス計画_H27機能訓練計画02_詳�
 
                 Else
                     '同じ内容は保存しない
+                    Continue For
 
                 End If
 
