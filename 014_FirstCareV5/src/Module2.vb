@@ -721,21 +721,21 @@ Public Class c提供サービス計画書_H27機能訓練計画書評価
     Public Overrides Sub InvokeData2Screen()
 
         With クライアントForm
-            If IsNothing(.cmb通所介護計画書) Then
+            If Not IsNothing(.cmb通所介護計画書) Then
                 If .cmb通所介護計画書.SelectedItem IsNot Nothing Then
                     Me.IsUpdate = False
                 End If
             End If
 
 
-            If IsNothing(.cmb機能訓練計画書) Then
+            If Not IsNothing(.cmb機能訓練計画書) Then
                 If .cmb機能訓練計画書.SelectedItem IsNot Nothing Then
                     Me.IsUpdate = False
                 End If
             End If
 
 
-            If IsNothing(.cmb機能訓練計画書_評価) Then
+            If Not IsNothing(.cmb機能訓練計画書_評価) Then
                 If .cmb機能訓練計画書_評価.SelectedItem IsNot Nothing Then
                     Me.IsUpdate = False
                 End If
