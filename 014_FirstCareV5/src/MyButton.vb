@@ -73,9 +73,9 @@ Public Class MyButton
                                 Exit Property
                         End If
                         ' A Nothing value is ignored. The rebuild happens whenever there is no
-                        ' font yet, the name or size differs, the value is bold, or the stored
-                        ' style is not Regular.
-                        If mTextFont Is Nothing OrElse mTextFontName <> Value.Name OrElse mTextFontSize <> Value.Size OrElse Value.Bold = True OrElse mTextFontStyle <> FontStyle.Regular Then
+                        ' font yet, the name, size or style differs, the value is bold, or the
+                        ' stored style is not Regular.
+                        If mTextFont Is Nothing OrElse mTextFontName <> Value.Name OrElse mTextFontSize <> Value.Size OrElse Value.Style <> mTextFontStyle OrElse Value.Bold = True OrElse mTextFontStyle <> FontStyle.Regular Then
                                 If Not mTextFont Is Nothing Then
                                         ' The previous Font is disposed here, so a Font obtained
                                         ' earlier from the getter must not be used after a later
@@ -289,7 +289,7 @@ Public Class MyButton
                         ' Setting AutomaticDelay also resets AutoPopDelay, InitialDelay and
                         ' ReshowDelay, so AutoPopDelay has to be set again after it, in this
                         ' order.
-                        Me.ToolTip1.AutomaticDelay = 500000
+                        Me.ToolTip1.AutomaticDelay = 500
                         Me.ToolTip1.AutoPopDelay = 50000000
                 Else
                         Me.ToolTip1.AutomaticDelay = 0
