@@ -52,6 +52,7 @@ Public Class MyCalendar
             NextMonth.Visible = Not Value
             PrevYear.Visible = Not Value
             NextYear.Visible = Not Value
+            makeDayInf()
         End Set
         Get
             Return mIsFixMonth
@@ -824,6 +825,7 @@ Public Class MyCalendar
         mGraphic.draw3Dボタン(g, _
             ActRectl, ActRectt, ActRectw, ActRectt + ActRecth, _
             g3dd)
+        g3dd.文字フォント.Dispose()
         ActRectt = mTopPicDate - 2
         ActRectl = ActRectl + 2
         ActRectw = ActRectw - 2
@@ -837,6 +839,7 @@ Public Class MyCalendar
         ActRectt = ActRectt - ActRecth + 1
         Dim rectl As Integer = mLeftPicDate
         Dim rectt As Integer = ActRectt
+        Dim weekFont As System.Drawing.Font = mGraphic.drawフォント作成("ＭＳ ゴシック", 9.0!, False)
         For i As Integer = 0 To 6
             If (0 = i) Then
                 g3dd.文字色 = Color.Red
@@ -852,7 +855,7 @@ Public Class MyCalendar
             ' Column 0 is Sunday and column 6 is Saturday. This order has to match the colours in
             ' setDayColor and the weekday offset in makeDayInf.
             g3dd.文字列 = Mid("日月火水木金土", i + 1, 1)
-            g3dd.文字フォント = mGraphic.drawフォント作成("ＭＳ ゴシック", 9.0!, False)
+            g3dd.文字フォント = weekFont
             g3dd.文字表示位置 = en.表示位置.中央
             g3dd.文字表示X座標 = 0
             mGraphic.draw3Dボタン(g, _
@@ -861,6 +864,7 @@ Public Class MyCalendar
 
             rectl += mWidthPicDate
         Next
+        weekFont.Dispose()
     End Sub
 
 
@@ -1124,10 +1128,10 @@ Public Class MyCalendar
 
         Dim clickDate As Date = DateSerial(Year(_Myデフォルト年月), clickMonth, fc.ToInt(pBtn._My文字列, False))
 
-        ' In single-select mode the list is rebuilt only when the clicked day was not already
-        ' flagged. Passing it through the setter repaints every day button.
+        ' In single-select mode the list is rebuilt when the clicked day was not already
+        ' flagged or its button is now selected. Passing it through the setter repaints every day button.
         If (_MyIs日付複数選択可 = False) Then
-            If (mDayList(clickDay) = False) Then
+            If (mDayList(clickDay) = False OrElse pBtn._MyIs選択状態) Then
                 For i As Integer = 1 To 31
                     If (clickDay <> i) Then
                         mDayList(i) = False
@@ -1149,6 +1153,8 @@ Public Class MyCalendar
             _Myデフォルト年月 = mCalendar.月初(clickDate)
             _Myデフォルト日付 = mCalendar.日付D_Int(clickDate)
 
+        Else
+            mDefaultDay = mCalendar.日付D_Int(clickDate)
         End If
 
     End Sub
@@ -1162,9 +1168,9 @@ Public Class MyCalendar
             If (g3dList.Count > 0) Then
 
                 Dim g3dd1 As g3D_Data = CType(g3dList.Item(1), g3D_Data)
-                ' The first entry's text holds the cell's day number, and the date is built with
-                ' the shown year and month.
-                Dim d1 As DateTime = DateSerial(Year(_Myデフォルト年月), Month(_Myデフォルト年月), fc.ToInt(g3dd1.文字列, False))
+                ' The first entry's text holds the cell's day number, and the date is built from
+                ' the cell number counted from the display start date.
+                Dim d1 As DateTime = DateAdd(DateInterval.Day, fc.ToInt(Mid(sender.Name, Len(mPicDateName) + 1), False) - 1, _My表示開始年月日)
                 RaiseEvent _MyPainted(sender, GDIGraphics, Status, d1)
                 If (_MyIsExtraデータ表示) Then
                     Dim ix As Integer = DateDiff(DateInterval.Day, _My表示開始年月日, d1)
