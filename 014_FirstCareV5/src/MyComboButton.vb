@@ -361,7 +361,7 @@ Public Class MyComboButton
         If value <> "" Then
             ' AutoPopDelay is set after AutomaticDelay because setting AutomaticDelay also
             ' overwrites the other ToolTip delays.
-            ToolTip1.AutomaticDelay = 500000
+            ToolTip1.AutomaticDelay = 500
             ToolTip1.AutoPopDelay = 50000000
         Else
             ToolTip1.AutomaticDelay = 0
@@ -479,6 +479,7 @@ Public Class MyComboButton
 
         If mコンテキストメニュー IsNot Nothing Then
             RemoveHandler mコンテキストメニュー.Click, AddressOf ポップアップメニュー_Click
+            mコンテキストメニュー.Dispose()
         End If
         mコンテキストメニュー = New ContextMenuStrip(New System.ComponentModel.Container)
 
