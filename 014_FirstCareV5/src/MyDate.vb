@@ -44,6 +44,7 @@ Public Class MyDate
         End Get
         Set(ByVal value As Boolean)
             mDateBtnDisp = value
+            Me.PictureBox1.Visible = value
         End Set
     End Property
 
@@ -78,7 +79,8 @@ Public Class MyDate
             '登録時はnullだったり、初期表示を表す日付だったりする
             If (mAdo.isNullDate(value) AndAlso Trim(Me.initialValue) = Trim(Me.TextBox1.Text)) Then
             Else
-                If (fc.d日付関係.和暦YMD(value, False) <> Me.TextBox1.Text) Then
+                Dim tmpYMD As String = fc.d日付関係.和暦YMD(value, False)
+                If ((Mid(tmpYMD, 1, 2) & " " & Mid(tmpYMD, 3)) <> Me.TextBox1.Text) Then
                     changed = True
                 End If
             End If
@@ -327,9 +329,9 @@ Public Class MyDate
                         cursorPos = 0
                         TextBox1.SelectionStart = cursorPos
 
-                    ElseIf 3 = cursorPos Then
+                    ElseIf 2 = cursorPos Then
                         '年開始位置
-                        cursorPos = 4
+                        cursorPos = 3
                         TextBox1.SelectionStart = cursorPos
                     ElseIf 6 = cursorPos Or 9 = cursorPos Or 12 = cursorPos Then
                         '年月日終了位置
@@ -633,7 +635,7 @@ Public Class MyDate
             isDay = True
         End If
 
-        strEra = Mid(inDateStr, 1, 2)
+        strEra = Mid(inDateStr, 1, 2).Trim("　"c, " "c)
 
         Dim eras = fc.d日付関係.GetJapanaseEras()
         If Not eras.ContainsValue(strEra) Then
