@@ -14,6 +14,7 @@ Public Class MyDate年月指定
         End Get
         Set(ByVal value As Boolean)
             mDateBtnDisp = value
+            PictureBox1.Visible = value
         End Set
     End Property
 
@@ -276,8 +277,8 @@ Public Class MyDate年月指定
                     Case 1
                         pos = 0
                         TextBox1.SelectionStart = pos
-                    Case 3
-                        pos = 4
+                    Case 2
+                        pos = 3
                         TextBox1.SelectionStart = pos
                     Case 6, 9, 12
                         pos -= 1
