@@ -31,6 +31,7 @@ Public Class MyFileAndImage
 
 
     Private mIsコンテクスト非表示 As Boolean = True
+    Private mCntMenu As ContextMenuStrip
 
     Public Property _Isコンテクスト非表示() As Boolean
         Get
@@ -38,6 +39,11 @@ Public Class MyFileAndImage
         End Get
         Set(ByVal value As Boolean)
             mIsコンテクスト非表示 = value
+            If value = False Then
+                Me.ContextMenuStrip = mCntMenu
+            ElseIf Me.ContextMenuStrip Is mCntMenu Then
+                Me.ContextMenuStrip = Nothing
+            End If
         End Set
     End Property
 
@@ -174,8 +180,7 @@ Public Class MyFileAndImage
             Me.Controls.Add(mLinkLbl)
             .Hide()
         End With
-        If mIsコンテクスト非表示 = False Then
-            Dim mCntMenu As New ContextMenuStrip
+            mCntMenu = New ContextMenuStrip
             Dim mCntMenu写真_参照 As New CntMenu写真_参照
             AddHandler mCntMenu写真_参照.Click, AddressOf CntMenu写真_参照_Click
 
@@ -184,8 +189,7 @@ Public Class MyFileAndImage
 
             mCntMenu.Items.Add(mCntMenu写真_参照)
             mCntMenu.Items.Add(mCntMenu写真_削除)
-            Me.ContextMenuStrip = mCntMenu
-        End If
+            If mIsコンテクスト非表示 = False Then Me.ContextMenuStrip = mCntMenu
 
     End Sub
 
@@ -223,9 +227,11 @@ Public Class MyFileAndImage
                     Debug.Print("写真サイズ変換前：" & CStr(ImageToByteArray(img).Length))
                     ' Leaves the current image unchanged when the resized photo is too large.
                     If funCheckSize(funサイズ変換(img)) Then Exit Sub
+                    _FileName = System.IO.Path.GetFileName(.FileName)
                     _MyOrgImage = funサイズ変換(img)
                 Else
                     Data2ScreenNotImage(.FileName)
+                    _MyBynary = System.IO.File.ReadAllBytes(.FileName)
                 End If
             End If
         End With
@@ -282,7 +288,7 @@ Public Class MyFileAndImage
     End Function
 
     Public Sub CntMenu写真_削除_Click(ByVal sender As Object, _
-                                       ByVal e As System.EventArgs) Handles Me.Click
+                                       ByVal e As System.EventArgs)
         _MyOrgImage = Nothing
     End Sub
 
@@ -313,6 +319,7 @@ Public Class MyFileAndImage
 
         Dim white As Brush = New SolidBrush(System.Drawing.Color.White)
         g.FillRectangle(white, 0, 0, w, h)
+        white.Dispose()
 
         If image IsNot Nothing Then
 
@@ -375,16 +382,20 @@ Public Class MyFileAndImage
                                     System.IO.FileMode.Open, _
                                     System.IO.FileAccess.Read)
             Dim fifo As New System.IO.FileInfo(fs.Name)
-            ' Name without folder; its extension later picks image or file mode.
-            _FileName = fifo.Name
 
-            If Is画像ファイル(fs.Name) = True Then
+            If Is画像ファイル(fifo.Name) = True Then
                 Dim img As Image
                 ' An image from FromStream needs its stream kept open while the image is in use.
                 img = Image.FromStream(fs, False, False)
 
-                If funCheckSize(funサイズ変換(img)) Then Exit Sub
+                If funCheckSize(funサイズ変換(img)) Then
+                    fs.Close()
+                    Exit Sub
+                End If
+                ' Name without folder; its extension later picks image or file mode.
+                _FileName = fifo.Name
                 _MyOrgImage = funサイズ変換(img)
+                If _MyOrgImage IsNot img Then fs.Close()
             Else
                 ' This call sets _MyOrgImage, which resets _MyBynary, so the file bytes must be
                 ' read after it.
@@ -399,7 +410,9 @@ Public Class MyFileAndImage
             ' The current image goes to the box held in MyFileAndImage_DroppedBox, which the
             ' source's QueryContinueDrag sets on drop. A drag between two boxes thus exchanges
             ' their images.
-            mBrivariaModule.MyFileAndImage_DroppedBox._MyOrgImage = _MyOrgImage
+            If mBrivariaModule.MyFileAndImage_DroppedBox IsNot Nothing Then
+                mBrivariaModule.MyFileAndImage_DroppedBox._MyOrgImage = _MyOrgImage
+            End If
 
             Dim funimg As Image = CType(e.Data.GetData(DataFormats.Bitmap), Image)
             _MyOrgImage = funimg
@@ -444,8 +457,8 @@ Public Class MyFileAndImage
     End Function
     Private Sub me_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         ' A single left click drags the image when enabled. A double click with a file name writes
-        ' the bytes beside the EXE, opens them with the associated program, waits for it to exit,
-        ' then deletes the file.
+        ' the bytes beside the EXE, opens them with the associated program, and deletes the file
+        ' when that program exits.
         If e.Button = Windows.Forms.MouseButtons.Left And e.Clicks = 1 Then
             If Me.Isドラッグアンドドロップ開始サポート = False Then Exit Sub
             Dim img As Image = _MyOrgImage
@@ -453,6 +466,7 @@ Public Class MyFileAndImage
             If img Is Nothing Then Exit Sub
 
             drgDropEffect = DoDragDrop(img, DragDropEffects.All)
+            mBrivariaModule.MyFileAndImage_DroppedBox = Nothing
 
         ElseIf e.Button = Windows.Forms.MouseButtons.Left And e.Clicks = 2 Then
             If _FileName <> "" Then
@@ -460,9 +474,7 @@ Public Class MyFileAndImage
                 Dim mFSt As New System.IO.FileStream(mPath, System.IO.FileMode.Create, System.IO.FileAccess.Write)
                 mFSt.Write(_MyBynary, 0, _MyBynary.Length)
                 mFSt.Close()
-                Dim p As Process = Process.Start(mPath)
-                p.WaitForExit()
-                System.IO.File.Delete(mPath)
+                添付ファイル起動(mPath)
             End If
         End If
     End Sub
@@ -561,9 +573,13 @@ Public Class MyFileAndImage
         Dim mFSt As New System.IO.FileStream(mPath, System.IO.FileMode.Create, System.IO.FileAccess.Write)
         mFSt.Write(_MyBynary, 0, _MyBynary.Length)
         mFSt.Close()
+        添付ファイル起動(mPath)
+    End Sub
+    Private Sub 添付ファイル起動(ByVal mPath As String)
         Dim p As Process = Process.Start(mPath)
-        p.WaitForExit()
-        System.IO.File.Delete(mPath)
+        If p Is Nothing Then Exit Sub
+        AddHandler p.Exited, Sub(s As Object, ev As EventArgs) System.IO.File.Delete(mPath)
+        p.EnableRaisingEvents = True
     End Sub
     Private Function 添付ファイル展開パス() As String
         ' Uses only the file name, beside the executable; FileMode.Create overwrites a file of
