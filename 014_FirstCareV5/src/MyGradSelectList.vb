@@ -250,6 +250,7 @@ Public Class MyGradSelectList
             Else
                 .Minimum = 0
                 .Value = 0
+                .Maximum = 0
                 .Enabled = False
             End If
         End With
@@ -651,6 +652,7 @@ Public Class MyGradSelectList
             If 削除対象.Count > 0 Then
                 For Each target In 削除対象
                     Me.Panel1.Controls.Remove(target)
+                    target.Dispose()
                 Next
             Else
                 'ボタンを追加する必要がある場合
@@ -666,10 +668,10 @@ Public Class MyGradSelectList
                     setMyButton(m行数, 下限, target)
                     下限 += m行の高さ + m行間
                 Loop
-                ' The rounded-up number of rows in the bar height, partial row included: 150 / 17
-                ' = 8.82 gives 9. This is the page size and the visible-row count in ListIndex. A
-                ' row height of 0 makes the division infinite and CInt throws.
-                m行数 = CInt(Fix(Me.VScrollBar1.Height / m行の高さ + 0.99999))
+                ' The number of whole rows in the bar height, one per row button: 150 / 17
+                ' = 8.82 gives 8. This is the page size and the visible-row count in ListIndex. A
+                ' row height plus gap of 0 makes the division infinite and CInt throws.
+                m行数 = CInt(Fix(Me.VScrollBar1.Height / (m行の高さ + m行間)))
                 If 19 = m行数 Then m行数 = m行数
             End If
         End If
