@@ -154,6 +154,10 @@ Public Class MyLockScreen_売掛入金管理画面用
 
         Catch ex As Exception
             mLock.CancelLockDB(adoObj)
+            ' A read error is only logged; entry stays allowed, as in MyLockScreen.
+            log種類 = "E"
+            logタイトル = "強制画面ロック"
+            logログ = "ロック情報の読み取りに失敗。 - " & ex.Message
         End Try
         '---------------------------
         '　ログに書く。
