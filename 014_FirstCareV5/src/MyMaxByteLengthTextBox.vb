@@ -108,7 +108,15 @@ Public Class MyMaxByteLengthTextBox
         Else
             'Shift-JISとする
             'Unicodeにすると'\'をOSによって全角にしたり半角にしたりするため
-            Me.SelectedText = LeftB(stClip, nRestLength)
+            Dim nCut As Integer = 0
+            Dim nBytes As Integer = 0
+            Do While nCut < stClip.Length
+                Dim nChar As Integer = enc.GetByteCount(stClip.Substring(nCut, 1))
+                If nBytes + nChar > nRestLength Then Exit Do
+                nBytes += nChar
+                nCut += 1
+            Loop
+            Me.SelectedText = LeftB(stClip, nBytes)
         End If
     End Sub
 
