@@ -38,11 +38,10 @@ Public Class MyNameList
             Dim h, l As Integer
             h = Me.Panel1.Height - MySelectYomi1.Height  - My3Dパネル1.Height - My3Dパネル2.Height
             l = Me.MySelectList1._My行の高さ + Me.MySelectList1._My行間
-            ' CInt rounds h / l to the nearest row count, so the list can run up to half a row
-            ' past the space h. Example: h = 264, l = 17 gives 15.53, rounded to 16 rows, so the
-            ' height is 1 + 272 = 273. l must not be 0, because CInt then gets a non-finite value
-            ' and throws.
-            .Height = 1 + CInt(h / l) * l
+            ' h \ l keeps only whole rows, so the list does not run past the space h. Example:
+            ' h = 264, l = 17 gives 15 rows, so the height is 1 + 255 = 256. l must not be 0,
+            ' because the integer division then throws.
+            .Height = 1 + (h \ l) * l
 
         End With
         With Me.My3Dパネル2
