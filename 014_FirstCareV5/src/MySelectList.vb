@@ -51,6 +51,7 @@ Public Class MySelectList
         End Get
         Set(ByVal value As Integer)
             Me.m行の高さ = value
+            Me.MyButton1.Height = value
             repositioning()
         End Set
     End Property
@@ -69,8 +70,8 @@ Public Class MySelectList
             End If
         End Get
         Set(ByVal value As Integer)
-            ' Empty lists, negative values and values beyond Count are ignored.
-            If List.Count = 0 OrElse List.Count < value Then
+            ' Empty lists, negative values and values beyond the bar maximum are ignored.
+            If List.Count = 0 OrElse Me.VScrollBar1.Maximum < value Then
                 Exit Property
             End If
             If value < 0 Then
@@ -144,6 +145,11 @@ Public Class MySelectList
     End Sub
     Public Sub ListDel(ByVal Index As Integer)
         Me.List.RemoveAt(Index)
+        If Index < Me.mListIndex Then
+            Me.mListIndex -= 1
+        ElseIf Index = Me.mListIndex Then
+            Me.mListIndex = -1
+        End If
         refreshScrollBar()
     End Sub
     Private Sub refreshScrollBar()
@@ -158,6 +164,7 @@ Public Class MySelectList
                 ' When every item fits, the bar goes back to the top and is disabled.
                 .Minimum = 0
                 .Value = 0
+                .Maximum = 0
                 .Enabled = False
             End If
 
@@ -466,6 +473,7 @@ Public Class MySelectList
                 If pコントローラー.Length > 0 Then
                     For Each pMyButton As MyButton In pコントローラー
                         Me.Panel1.Controls.Remove(pMyButton)
+                        pMyButton.Dispose()
                     Next
                 Else
                     ' Adds rows while another full one fits. At 250 high with 17-pixel rows and no
