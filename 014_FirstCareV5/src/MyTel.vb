@@ -71,7 +71,7 @@ Public Class MyTel
     Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
         Dim bOK As Boolean = False
 
-        If System.Windows.Forms.Keys.D0 <= e.KeyCode And e.KeyCode <= System.Windows.Forms.Keys.D9 Then
+        If System.Windows.Forms.Keys.D0 <= e.KeyCode And e.KeyCode <= System.Windows.Forms.Keys.D9 And Not e.Shift Then
             bOK = True
         ElseIf System.Windows.Forms.Keys.NumPad0 <= e.KeyCode And e.KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
             bOK = True
