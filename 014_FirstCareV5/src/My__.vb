@@ -87,9 +87,10 @@ Public Class My期間
         ' This is set once the first date parses but before the second is tried, so a failed
         ' second part still changes the format.
         Me.Is略形式 = System.Text.RegularExpressions.Regex.IsMatch(s(0), "^[A-Z]")
-        ' A single date fills only MyDate1; MyDate2 keeps its previous value.
+        ' A single date fills MyDate1 and clears MyDate2.
         If s.Length = 1 Then
             Me.MyDate1._My日付 = date1
+            Me.MyDate2._My日付 = Nothing
             Return True
         Else
             If FCLib.DateJp.TryParse(s(1).TrimStart(), date2) Then
