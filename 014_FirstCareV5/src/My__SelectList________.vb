@@ -130,8 +130,8 @@ Public Class My一覧SelectListコントロール付き
                                 Dim btn As MyImageボタン = DirectCast(mButton_List(iCD_y, iColumn_x), MyImageボタン)
                                 If TypeOf (value) Is String Then
                                     ' Only a non-empty string sets the memo image and tooltip. An
-                                    ' empty string changes no image or tooltip, so the button
-                                    ' keeps whatever it showed before.
+                                    ' empty string clears the image and tooltip, so the recycled
+                                    ' button does not keep what it showed before.
                                     If "" <> TryCast(value, String) Then
                                         '何がしかテキストがあれば、メモ画像を
                                         btn._Myイメージ_クリック = My.Resources.memo_Yellow
@@ -140,6 +140,13 @@ Public Class My一覧SelectListコントロール付き
                                         btn._Myイメージ_通常 = btn._Myイメージ_クリック
                                         btn._Myイメージ_無効 = btn._Myイメージ_クリック
                                         btn._MyToolTip = DirectCast(value, String)
+                                    Else
+                                        btn._Myイメージ_クリック = Nothing
+                                        btn._Myイメージ_フォーカス = Nothing
+                                        btn._Myイメージ_選択 = Nothing
+                                        btn._Myイメージ_通常 = Nothing
+                                        btn._Myイメージ_無効 = Nothing
+                                        btn._MyToolTip = ""
                                     End If
                                 End If
                                 btn.Refresh()
@@ -178,6 +185,13 @@ Public Class My一覧SelectListコントロール付き
 
         ' The array is sized [visible rows, definitions], using the row count at the time of the
         ' call. Controls are recycled per view row, not per record.
+        If Me.mButton_List IsNot Nothing Then
+            For Each oldCtl As System.Windows.Forms.Control In Me.mButton_List
+                If oldCtl IsNot Nothing Then
+                    oldCtl.Dispose()
+                End If
+            Next
+        End If
         ReDim Me.mButton_List(My一覧SelectList1.MyGradSelectList1._My行数 - 1, iコントロールList.Length - 1)
         'リストボタンの作成
         For iRow_x As Integer = 0 To Me.My一覧SelectList1.MyGradSelectList1._My行数 - 1
