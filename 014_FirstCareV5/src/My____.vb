@@ -203,7 +203,7 @@ Public Class My印刷用紙
                     ' bottom.
                     X = myCell.Left + CInt(.Width - SZ.Width) - 10
                     Y = myCell.Top + CInt(.Height - SZ.Height) - 2
-                    FCLib.fc.gグラフィック関係.draw文字列(g, X, Y, s, Color.Green)
+                    FCLib.fc.gグラフィック関係.draw文字列(g, X, Y, s, Color.Green, FONT)
                     FONT.Dispose()
                 End If
             End If
@@ -366,7 +366,7 @@ Public Class My印刷用紙
                 ea.int明細_行相対番号 += 1
             End If
 
-            If 0 < ea.list印刷データ_値.Count Then
+            If 0 < list印刷データ_値.Count Then
                 If 1 = int明細行カウント OrElse Me._印刷_明細行_行数 < int明細行カウント Then
                     'ここでフォームヘッダーを印刷
                     ea.list印刷Cell = New List(Of c印刷_Cell)
