@@ -49,6 +49,7 @@ Public Class My居住サービスComboBox
 
             ' The blank first entry with an empty key means "none" and is the selection after
             ' init.
+            .Items.Clear()
             .Items.Add(New FCLib.cComboData("", ""))
             For Each cデータ_有料サービス_単体 As cデータ_登録_有料サービスBase In mカラム_有料サービス_リスト
                 .Items.Add(New FCLib.cComboData(cデータ_有料サービス_単体.課金名称, cデータ_有料サービス_単体.課金コード))
