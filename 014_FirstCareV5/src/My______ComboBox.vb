@@ -27,13 +27,14 @@ Public Class Myサービス種別ComboBox
             End If
 
             If .Items.Count > 0 Then .SelectedIndex = 0
-            ' The default key depends on the mode. If no item has that key, the selection becomes
-            ' -1 and the index 0 set above is lost.
+            ' The default key depends on the mode. If no item has that key, the first item is
+            ' selected again below.
             If FCLib.fc.Is居住モード Then
                 Me._Selectedbyサービス種別番号 = CStr(5)
             Else
                 Me._Selectedbyサービス種別番号 = CStr(15)
             End If
+            If .SelectedIndex = -1 AndAlso .Items.Count > 0 Then .SelectedIndex = 0
         End With
     End Sub
     Public Property _Selectedbyサービス種別番号() As String
