@@ -216,8 +216,8 @@ Public Class My日付表示パネル
 		If (fc._Isデザインモード()) Then Exit Sub
 
 		' Any date assigned before Load is replaced by today here.
-		_My日付 = fc.d日付関係.当日(False)
 		show日付曜日情報(_My日付情報_表示)
+		_My日付 = fc.d日付関係.当日(False)
 	End Sub
 
 End Class
