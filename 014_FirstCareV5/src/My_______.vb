@@ -803,7 +803,7 @@ Public Class Myビュー_提供票
 
                         fc.gグラフィック関係.draw文字列(g, 50, 2, S1, 色_サービス名称, font_名称)
 
-                        Dim yy_サービス名称_2行目開始TOP As Integer = 10
+                        Dim yy_サービス名称_2行目開始TOP As Integer = 15
                         Dim yy_開始時刻表示_TOP As Integer = 15
                         If .Isオプション行 AndAlso
                            (Not .Is同一建物減算1or2行) AndAlso
@@ -817,12 +817,13 @@ Public Class Myビュー_提供票
                         End If
 
 
-                        fc.gグラフィック関係.draw文字列(g, 50, 15, S2, 色_サービス名称, font_名称)
+                        fc.gグラフィック関係.draw文字列(g, 50, yy_サービス名称_2行目開始TOP, S2, 色_サービス名称, font_名称)
                         fc.gグラフィック関係.draw文字列(g, 116, yy_開始時刻表示_TOP, 提供票用番号印刷, 色_サービス名称, font_名称_18_半_36_10)
 
                         font_名称_18_半_36_10.Dispose()
                         font_名称_24_半_48_6.Dispose()
                         font_名称_20_半_40_8.Dispose()
+                        font_名称_28_半_56_6.Dispose()
 
                     Else
 
@@ -871,6 +872,10 @@ Public Class Myビュー_提供票
                             fc.gグラフィック関係.draw文字列(g, 50, 16, A3, 色_サービス名称, font_名称)
                             fc.gグラフィック関係.draw文字列(g, 116, yy_開始時刻表示_TOP + 1, 提供票用番号印刷, 色_サービス名称, font_名称_18_半_36_10)
                         End If
+                        font_名称_18_半_36_10.Dispose()
+                        font_名称_20_半_40_8.Dispose()
+                        font_名称_24_半_48_6.Dispose()
+                        font_名称_28_半_56_6.Dispose()
                     End If
 
                 End If
@@ -1435,6 +1440,9 @@ Public Class Myビュー_提供票
             Else
                 If "" = data.更新キー Then
                     data = Me.利用提供票_予定と実績マージ済み_リスト(PNO).予定_提供票
+
+                    yytt = data.サービス開始_日時
+                    yytt2 = data.サービス終了_日時
                 Else
                     If day_ボタン日付 = en.提供票_日付ボタン.新規 AndAlso
                        data.日付リスト.サービス日(8, Me.mDay_フォーカスボタン) > 0 Then
