@@ -216,10 +216,10 @@ Partial Public Class My記録系_行_基本
     End Sub
 
     Private Sub EventHandlerPaint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
-        CreateGraphics().Clear(BackColor)
+        e.Graphics.Clear(BackColor)
 
         If Me._Selected Then
-            Dim g As System.Drawing.Graphics = CreateGraphics()
+            Dim g As System.Drawing.Graphics = e.Graphics
             Dim rect As Rectangle = New Rectangle(0, 0, Width, Height)
             Call FcColeredRectangleCreater.Draw(g, rect)
         End If
