@@ -72,10 +72,10 @@ Public Class My日常業務_日誌_行
       , ByVal e As System.Windows.Forms.PaintEventArgs) _
       Handles Me.Paint
 
-        Me.CreateGraphics.Clear(Me.BackColor)
+        e.Graphics.Clear(Me.BackColor)
 
         If _Selected = True Then
-            Dim aGraphics As Graphics = Me.CreateGraphics
+            Dim aGraphics As Graphics = e.Graphics
 
             Dim aRectangle As New Rectangle(0, 0, Me.Width, Me.Height)
             Call FcColeredRectangleCreater.Draw(aGraphics, aRectangle)
@@ -360,7 +360,7 @@ Public Class My日常業務_日誌_行
     ''' <summary>
     ''' Passes the control's own resize on through the SizeChanged event declared in this class.
     ''' </summary>
-    Private Sub My日常業務_日誌_行_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub My日常業務_日誌_行_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 
