@@ -141,6 +141,7 @@ Public Class Myサービス種類ボタン
                 ' For a single row of three buttons, Width = 174 - 2 = 172. With more than one
                 ' row, Width = 58 * 4 = 232.
                 Me.Width = IIf(基準_Y > 0, ボタンの幅 * 表示するボタン数列数, 基準_X - 2)
+                If 0 = 基準_X Then 基準_Y -= mサービス種類ボタンList(0).Height + 2
                 Me.Height = 基準_Y + mサービス種類ボタンList(0).Height + IIf(0 < 基準_Y, -2, 0) + 2
             End If
         End If
