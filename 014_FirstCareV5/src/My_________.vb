@@ -600,7 +600,7 @@ Public Class Myビュー_カレンダー
             DrawData.文字フォント.Dispose()
             '選択状態なら色を表示
             If .Isボタン_状態 = FCLib.en.ボタン_状態.選択状態 Then
-                If height > 1 Then fc.gグラフィック関係.draw四角形(g, left + 1, top + 1, (left + _MyDayWidth - 1) - 1, (top + height - 1) - 1, Color.Blue, 1)
+                If height > 1 Then fc.gグラフィック関係.draw四角形(g, left + 1, top + 1, (left + width - 1) - 1, (top + height - 1) - 1, Color.Blue, 1)
             End If
         End With
 
