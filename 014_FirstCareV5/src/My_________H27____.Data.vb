@@ -122,7 +122,7 @@ Public Class cデータ_提供サービス計画書_H27通所介護_プログラ
     Public サービス内容 As String
 
     Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_計画書系_新規_複写_関連データ有.Createデータインスタンス
-        Return New cデータ_提供サービス計画書_H27通所介護_サービス提供内容
+        Return New cデータ_提供サービス計画書_H27通所介護_プログラム
     End Function
 
     ' 画面データを新規作成時に，関連データに移行
@@ -491,7 +491,7 @@ Public Class cデータ_提供サービス計画書_H27通所介護計画書
                         目標_PK = cデータ_提供サービス計画_H27機能訓練計画03_目標.get_max_PK_機能訓練計画書_目標(adoObj)
                         機能訓練01_計画基準 = Get最大_計画基準番号_改(adoObj, "T_サービス計画_提供_基本情報", "PK_計画基準", True, "")
 
-                        db関連データ_機能訓練計画_基本.FK_通所介護計画書 = Me._コピー元_通所介護計画書番号
+                        db関連データ_機能訓練計画_基本.FK_通所介護計画書 = Me.PK_通所介護計画書
                         db関連データ_機能訓練計画_基本.PK_機能訓練計画書_基本 = 機能訓練01_PK
                         db関連データ_機能訓練計画_基本.計画書番号 = 機能訓練01_計画書番号_通所介護
                         db関連データ_機能訓練計画_基本.FK_計画基準 = 機能訓練01_計画基準
@@ -613,7 +613,7 @@ Public Class cデータ_提供サービス計画書_H27通所介護計画書
         ' Removed rows are processed before the remaining rows are saved.
         isSaveError = mList削除データ_提供内容.DeleteData(adoObj)
         ' isSaveError carries the success result; True lets the overall save succeed.
-        isSaveError = mListデータ_提供内容.SaveData(adoObj)
+        isSaveError = isSaveError And mListデータ_提供内容.SaveData(adoObj)
 
         leb_プログラム = False
         mListデータ_プログラム.PK_通所介護計画書 = PK_通所介護計画書
@@ -623,7 +623,7 @@ Public Class cデータ_提供サービス計画書_H27通所介護計画書
         mListデータ_プログラム.IsCopy = cデータ_提供サービス計画書_H27通所介護計画書._isCopyH27通所介護計画書
         mList削除データ_プログラム.IsCopy = cデータ_提供サービス計画書_H27通所介護計画書._isCopyH27通所介護計画書
         leb_プログラム = mList削除データ_プログラム.DeleteData(adoObj)
-        leb_プログラム = mListデータ_プログラム.SaveData(adoObj)
+        leb_プログラム = leb_プログラム And mListデータ_プログラム.SaveData(adoObj)
 
         ' The functional-training copy is saved through a separate fc.AdoObj_Seq object, not
         ' through the plan's adoObj.
