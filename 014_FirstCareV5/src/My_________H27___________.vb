@@ -171,8 +171,13 @@ Public Class My提供サービス計画_H27機能訓練計画_加算_行
 
     Private Sub _MyClick_フォーカスを行に設定(sender As System.Object, e As System.EventArgs)
         RaiseEvent Click(Me, e)
-        ' Moves focus to the row when the panel or a label is clicked, since these cannot hold
-        ' focus themselves.
+        ' Moves focus to the row when the panel is clicked, since it cannot hold
+        ' focus itself.
+        Me.Focus()
+    End Sub
+
+    Private Sub _MyClick_フォーカスのみ(sender As System.Object, e As System.EventArgs)
+        ' Labels raise Click through _MyClick; this only moves focus to the row.
         Me.Focus()
     End Sub
 
@@ -292,19 +297,21 @@ Public Class My提供サービス計画_H27機能訓練計画_加算_行
         AddHandler txt留意点.TextBox1.GotFocus, AddressOf _MyGotFocus
         AddHandler MyHCmb主な実施者.GotFocus, AddressOf _MyGotFocus
         AddHandler TableLayoutPanel1.Click, AddressOf _MyClick_フォーカスを行に設定
-        AddHandler lblNo.Click, AddressOf _MyClick_フォーカスを行に設定
-        AddHandler lbl単位_強度.Click, AddressOf _MyClick_フォーカスを行に設定
-        AddHandler lbl単位_量.Click, AddressOf _MyClick_フォーカスを行に設定
-        AddHandler lbl単位_セット.Click, AddressOf _MyClick_フォーカスを行に設定
+        AddHandler lblNo.Click, AddressOf _MyClick_フォーカスのみ
+        AddHandler lbl単位_強度.Click, AddressOf _MyClick_フォーカスのみ
+        AddHandler lbl単位_量.Click, AddressOf _MyClick_フォーカスのみ
+        AddHandler lbl単位_セット.Click, AddressOf _MyClick_フォーカスのみ
     End Sub
 
     Private Sub cmbList訓練内容_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbList訓練内容.SelectedValueChanged
         '選択された訓練内容単位の内容に応じて強度,量,セットの単位を設定
-        Dim data訓練内容 As cデータ_登録情報_機能訓練_訓練内容 = c提供サービス計画書_H27機能訓練計画書.dict訓練内容(CType(cmbList訓練内容.SelectedItem, cComboData).内部キー)
-        lbl単位_強度.Text = data訓練内容.単位_強度
-        lbl単位_量.Text = data訓練内容.単位_量
-        lbl単位_セット.Text = data訓練内容.単位_セット
-        data訓練内容 = Nothing
+        If cmbList訓練内容.SelectedItem IsNot Nothing Then
+            Dim data訓練内容 As cデータ_登録情報_機能訓練_訓練内容 = c提供サービス計画書_H27機能訓練計画書.dict訓練内容(CType(cmbList訓練内容.SelectedItem, cComboData).内部キー)
+            lbl単位_強度.Text = data訓練内容.単位_強度
+            lbl単位_量.Text = data訓練内容.単位_量
+            lbl単位_セット.Text = data訓練内容.単位_セット
+            data訓練内容 = Nothing
+        End If
 
         '入力コントロールの有効無効
         changeInputsEnable(If(Me.cmbList訓練内容.SelectedIndex = -1, False, True))
@@ -322,9 +329,15 @@ Public Class My提供サービス計画_H27機能訓練計画_加算_行
             Return
         End If
 
-        ' Each call for an inactive key inserts another "＊無効＊" entry at index 0 and shifts every
-        ' other index by one.
+        ' The first call for an inactive key inserts a "＊無効＊" entry at index 0 and shifts every
+        ' other index by one; later calls select that entry again.
         If c提供サービス計画書_H27機能訓練計画書.dict訓練内容(CInt(value)).有効フラグ = False Then '無効になった
+            For i As Integer = 0 To cmbbox.Items.Count - 1
+                If CType(cmbbox.Items(i), cComboData).内部キー = value Then
+                    cmbbox.SelectedIndex = i
+                    Exit Sub
+                End If
+            Next
             '先頭に追加
             cmbbox.Items.Insert(0, New cComboData("＊無効＊" & data豊富な訓練.訓練内容名, data豊富な訓練.PK_訓練内容))
             cmbbox.SelectedIndex = 0
