@@ -168,7 +168,7 @@ Public Class Myビュー_日常業務デイ
         For Each data As Myビュー_日常業務デイ_Data In ioリスト
             Dim iCount As Integer = 0
             Dim i As Integer = 0
-            Do While (i <= data.スケジュール_リスト.Count - 2)
+            Do While (i <= data.スケジュール_リスト.Count - 1)
 
                 iCount += 1
                 ' Guard against endless reordering: after 1000 passes it asserts and stops,
@@ -1316,7 +1316,7 @@ Public Class Myビュー_日常業務デイ
         iStart = DateJp.CDate(fc.d日付関係.西暦YMD(Me.対象日) & " " & Me.mビュー_開始時間 & ":0:0")
         Dim ihour As Integer = Me.mビュー_開始時間 - 1
         If ihour < 0 Then ihour = 23
-        iEnd = DateJp.CDate(DateSerial(fc.d日付関係.西暦Y_Int(iStart), fc.d日付関係.西暦M_Int(iStart), fc.d日付関係.日付D_Int(iStart) + 1) & " " & ihour & ":59:59")
+        iEnd = DateJp.CDate(DateSerial(fc.d日付関係.西暦Y_Int(iStart), fc.d日付関係.西暦M_Int(iStart), fc.d日付関係.日付D_Int(iStart) + If(Me.mビュー_開始時間 = 0, 0, 1)) & " " & ihour & ":59:59")
 
         If iStart > i指定時刻 OrElse i指定時刻 > iEnd Then
             pic時間軸.Visible = False
