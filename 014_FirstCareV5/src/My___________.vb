@@ -108,8 +108,8 @@ Public Class My総合事業サービス_一覧
         ' order.
         For row As Integer = 0 To dgvサービスコード.Rows.Count - 1
             ' This runs before the cell replacements below, so it still sees the original check
-            ' and combo cells.
-            setBackColorAndValue(row, 0)
+            ' and combo cells. Column 1 is passed so the saved 日割適用 value is kept as loaded.
+            setBackColorAndValue(row, 1)
             '月額報酬の場合は、日割計算適用のチェックオプションを使用可能にする
             If (c請求予定_基本.if総合事業_独自_月額報酬サービス(value(row).算定単位)) Then
                 Dim cellTmp = CType(dgvサービスコード.Item(0, row), DataGridViewCheckBoxCell)
