@@ -83,7 +83,7 @@ Public Class Myビュー_日常業務_排泄一覧
                     .Maximum = Math.Max(.Minimum, value.Count - 1)
                     ' Scrolling is enabled only when there are more residents than one page of
                     ' m表示利用者数 rows.
-                    .Enabled = (.LargeChange < .Maximum)
+                    .Enabled = (.LargeChange <= .Maximum)
                 End With
             End If
             Me.mItems = value
@@ -487,7 +487,7 @@ Public Class Myビュー_日常業務_排泄一覧
         Dim ビュー終了日時 As Date
         Dim 終了時間 As Integer = mビュー_開始時間 - 1
         If 終了時間 < 0 Then 終了時間 = 23
-        ビュー終了日時 = DateJp.CDate(DateSerial(Year(ビュー開始日時), Month(ビュー開始日時), fc.d日付関係.日付D_Int(ビュー開始日時) + 1) & " " & 終了時間 & ":59:59")
+        ビュー終了日時 = DateJp.CDate(DateSerial(Year(ビュー開始日時), Month(ビュー開始日時), fc.d日付関係.日付D_Int(ビュー開始日時) + If(終了時間 < mビュー_開始時間, 1, 0)) & " " & 終了時間 & ":59:59")
         '---時間軸外の場合、非表示にする
         If ビュー開始日時 > i指定時刻 OrElse i指定時刻 > ビュー終了日時 Then
             Me.pic時間軸.Visible = False
@@ -529,6 +529,7 @@ Public Class Myビュー_日常業務_排泄一覧
         ' Keeps the last page full: Value never passes Maximum − LargeChange + 1, e.g. 40
         ' residents give Maximum 39 and a top row of at most 13.
         If ybase + Me.VScrollBar1.LargeChange > Me.VScrollBar1.Maximum + 1 Then ybase = Me.VScrollBar1.Maximum - Me.VScrollBar1.LargeChange + 1
+        If ybase < Me.VScrollBar1.Minimum Then ybase = Me.VScrollBar1.Minimum
         Me.VScrollBar1.Value = ybase
     End Sub
 End Class
