@@ -213,12 +213,12 @@ Public Class Myビュー_日常業務_排泄管理
             left_minus1 = xwork + 1
         Next
         Dim 縦線 As Integer
-        left_minus1 = 0
         For 行 As Integer = 1 To 24
+            left_minus1 = 0
             縦線 = 行 * CInt(m週間ビュー高さ / 24) - 1
             For 列 As Integer = 1 To 7
                 Dim xwork As Integer = left_minus1 + CInt(m週間ビュー幅 / 7) - 1
-                If 行 = 1 Then
+                If 列 = 1 Then
                     xwork = xwork + left
                 End If
                 fc.gグラフィック関係.draw点(g, xwork, 縦線, d3.表面色)
@@ -306,8 +306,9 @@ Public Class Myビュー_日常業務_排泄管理
             End If
             If Me.Items(j).Equals(mSelectedスケジュール) Then
                 heightスケジュールの高さ = Math.Max(1, heightスケジュールの高さ - 1)
+                If Me.Items(j).排尿量 <> "" And Me.Items(j).排便量 <> "" Then 開始X座標 -= CInt(widht / 2)
                 widht -= 1
-                fc.gグラフィック関係.draw四角形(g, 開始X座標, 高さY軸座標, 開始X座標 + widht, 高さY軸座標 + heightスケジュールの高さ, Color.Blue, 1)
+                fc.gグラフィック関係.draw四角形(g, 開始X座標, 高さY軸座標 + top, 開始X座標 + widht, 高さY軸座標 + top + heightスケジュールの高さ, Color.Blue, 1)
             End If
 
         Next
@@ -346,7 +347,7 @@ Public Class Myビュー_日常業務_排泄管理
         If e.X > m週間ビュー幅 + 60 Then Exit Sub
         If e.X < 60 Then Exit Sub
 
-        If e.Y > m週間ビュー高さ Then Exit Sub
+        If e.Y > m週間ビュー高さ + 10 Then Exit Sub
         If e.Y < 10 Then Exit Sub
 
         Dim mDoubleClickArg = New cV4_日常業務_排泄管理_利用者.c排泄_Data()
