@@ -948,6 +948,7 @@ Public Class Myバイタル_折れ線_面グラフ
 
                     Dim x1_xx1 As Integer = x1 + CInt(d列幅_pixel * (((ii数値_X_0初期値 - 0) * 2) + 1))
 
+                    ' The width is in tenths of a pixel (012's SetBold): 30 strokes a 3-pixel line.
                     fc.gグラフィック関係.draw直線(g, x2_xx2, CInt(y2_XX2), x1_xx1, CInt(y1_XX1), c折れ線グラフの色, 30)
                     '直線の両端に四角を描画
                     fc.gグラフィック関係.draw四角形_塗りつぶし(g, x2_xx2 - 4, CInt(y2_XX2) - 4, x2_xx2 + 4, CInt(y2_XX2) + 4, c折れ線グラフの色, c折れ線グラフの色, 1)
@@ -978,6 +979,8 @@ Public Class Myバイタル_折れ線_面グラフ
                 Continue For
             End If
             draw最初の描画 = True
+            point_高い上部を構成する点リスト.Clear()
+            point_低い下部を構成する点リスト.Clear()
             Dim c面グラフの色 As Color = _My血圧_グラフ_面色
             Dim d目盛_最低数値 = _My血圧_目盛_最低数値
             Dim d目盛_最高数値 = _My血圧_目盛_最高数値
