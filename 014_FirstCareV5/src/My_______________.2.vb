@@ -809,7 +809,7 @@ Public Class Myビュー_施設利用管理_空床管理
         ' gives the list index.
         Dim i見出し行 = Fix(e.Y / mDayHeight)
         Dim i部屋リスト行 = VScrollBar1.Value + i見出し行
-        If 0 > i部屋リスト行 OrElse i部屋リスト行 >= 表示用_Items.Count Then
+        If 表示用_Items Is Nothing OrElse 0 > i部屋リスト行 OrElse i部屋リスト行 >= 表示用_Items.Count Then
 
             GoTo hide
         End If
@@ -1076,7 +1076,7 @@ skip:
             RaiseEvent _My予約情報DoubleClick(Me, mSelectedスケジュール)
         Else
 
-            If 0 <= mEvent行Idx AndAlso mEvent行Idx < 表示用_Items.Count Then
+            If 表示用_Items IsNot Nothing AndAlso 0 <= mEvent行Idx AndAlso mEvent行Idx < 表示用_Items.Count Then
                 ' Cells after the last day of a short month are still drawn but raise no event.
                 ' Example: day 31 in a 30-day month.
                 If mEvent日付 <= fc.d日付関係.日付D_Int(fc.d日付関係.月末(対象日)) Then
@@ -1135,7 +1135,7 @@ skip:
             pic見出し1.Refresh()
         End If
 
-        If 0 > i部屋リスト行 OrElse
+        If 表示用_Items Is Nothing OrElse 0 > i部屋リスト行 OrElse
             i部屋リスト行 >= 表示用_Items.Count Then
             ToolTip1.Hide(picスケジュール1)
             Exit Sub
@@ -1241,7 +1241,7 @@ skip:
         Dim i見出し行 = Fix(y / mDayHeight)
         Dim i部屋リスト行 = VScrollBar1.Value + i見出し行
 
-        If i部屋リスト行 < 表示用_Items.Count Then
+        If 表示用_Items IsNot Nothing AndAlso i部屋リスト行 < 表示用_Items.Count Then
             With 表示用_Items(i部屋リスト行)
                 For Each d予約情報 In .予約情報リスト
                     With d予約情報
