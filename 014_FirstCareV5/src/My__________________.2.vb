@@ -152,8 +152,8 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト
 	''' Panel2, and a panel is cloned only from the second row on.
 	''' </summary>
 	Public Function _f_Add一行(ByVal is選択済み As Boolean, ByVal iCode As String, ByVal i名称 As String, ByVal i単位 As String, ByVal i個数 As Integer, ByVal is個数入力_非表示 As Boolean, ByVal i単価 As Integer, ByVal is単価入力_非表示 As Boolean, Optional ByVal is個数_1回固定 As Boolean = False) As c一行データ
+		Me.Panel2.Visible = True
 		If 0 < mItems.Count Then
-			Me.Panel2.Visible = True
 			Dim pLastCtl As Panel = Panel1.Controls(Panel1.Controls.Count - 1)
 			Me.createControls(pLastCtl)
 		End If
@@ -229,7 +229,7 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト
 						End If
 
 					Case 1 ' TextBox1
-						If mItems(iMyIdx).Is個数入力_非表示 Then c.Visible = False
+						c.Visible = Not mItems(iMyIdx).Is個数入力_非表示
 
 						mIsIgnoreEvent = True
 						c.Text = IIf(mAdo.isNullInt(mItems(iMyIdx).個数), "", mItems(iMyIdx).個数)
@@ -339,8 +339,6 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト
 		' The row toggle goes through the same path as clicking the panel, which also refreshes
 		' it.
 		Call Panel2_MouseDown(CType(sender, Control).Parent, Nothing)
-
-		s_raiseEventチェックボックスChecked(sender)
 	End Sub
 	Private Sub s_raiseEventチェックボックスChecked(ByVal wGyoCtl As Control)
 		Dim int選択行Idx As Integer = wGyoCtl.Parent.Tag
