@@ -116,7 +116,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
                 ' any single bed matches.
                 Dim b As Boolean = False
                 If 絞込み_利用中 Then
-                    For Each b談話メモ As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In od.ベッド情報リスト
+                    For Each b談話メモ As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In If(od.ベッド情報リスト, New List(Of Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data)())
                         Select Case b談話メモ.利用者_状態
                             Case en.部屋情報_利用者_状態.男性, en.部屋情報_利用者_状態.女性, _
                             en.部屋情報_利用者_状態.入所日, en.部屋情報_利用者_状態.退所日
@@ -132,7 +132,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
                 ' this one.
                 b = False
                 If 絞込み_未利用 Then
-                    For Each ovベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In od.ベッド情報リスト
+                    For Each ovベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In If(od.ベッド情報リスト, New List(Of Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data)())
                         If en.部屋情報_利用者_状態.未利用 = ovベッド情報.利用者_状態 Then
                             b = True
                             Exit For
@@ -142,7 +142,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
                 End If
                 b = False
                 If 絞込み_本日入所 Then
-                    For Each oベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In od.ベッド情報リスト
+                    For Each oベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In If(od.ベッド情報リスト, New List(Of Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data)())
                         ' Compared as year-month-day strings, so times of day are ignored here,
                         ' unlike the Date equality used when painting.
                         If fc.d日付関係.西暦YMD(oベッド情報.利用開始日) = fc.d日付関係.西暦YMD(対象日) Then
@@ -154,7 +154,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
                 End If
                 b = False
                 If 絞込み_本日退所 Then
-                    For Each oベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In od.ベッド情報リスト
+                    For Each oベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In If(od.ベッド情報リスト, New List(Of Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data)())
                         If fc.d日付関係.西暦YMD(oベッド情報.利用終了日) = fc.d日付関係.西暦YMD(対象日) Then
                             b = True
                             Exit For
@@ -795,7 +795,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
             ' The column is 1-based by ceiling: X from 1 to 170 gives 1, X 171 gives 2, and X 0
             ' gives 0, which shows nothing.
             Dim e列 As Integer = Fix(e.X / m列の幅 + 0.99999)
-            If 0 < e列 AndAlso e列 <= Me.表示用_Items(xB1).ベッド情報リスト.Count Then
+            If 0 < e列 AndAlso Me.表示用_Items(xB1).ベッド情報リスト IsNot Nothing AndAlso e列 <= Me.表示用_Items(xB1).ベッド情報リスト.Count Then
                 s予約者 = "【ベッド：" & Me.表示用_Items(xB1).ベッド情報リスト(e列 - 1).ベッド名称 & "】"
                 Me.ToolTip1.Show(s予約者, Me.picスケジュール1, e.X + 5, e.Y + 10)
             End If
@@ -887,10 +887,10 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
             ' Null beds still take a slot, so X positions stay aligned with bed order.
             For xB2 As Integer = 0 To Me.表示用_Items(xB1).ベッド情報リスト.Count - 1
                 If Nothing IsNot Me.表示用_Items(xB1).ベッド情報リスト(xB2) Then
-                    If xTop <= x AndAlso x <= xTop + xBottom Then
+                    If xTop <= x AndAlso x < xTop + xBottom Then
                         ioList.Add(Me.表示用_Items(xB1).ベッド情報リスト(xB2))
-                        If Nothing IsNot ioList(0).同一日に入所してくる利用者情報 Then
-                            ioList.Add(ioList(0).同一日に入所してくる利用者情報)
+                        If Nothing IsNot Me.表示用_Items(xB1).ベッド情報リスト(xB2).同一日に入所してくる利用者情報 Then
+                            ioList.Add(Me.表示用_Items(xB1).ベッド情報リスト(xB2).同一日に入所してくる利用者情報)
                         End If
                     End If
                 End If
@@ -1246,7 +1246,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
                             End If
                         Next
                         Dim ovベッド情報New As New ベッド情報リスト_Data
-                        Call setベッド情報(iコード, iベッド名称, i対象日, ovベッド情報New, iFK_利用者, i利用開始日, i利用終了日, is予約確定, iベッドの種類, i利用形態)
+                        Call setベッド情報(iコード, iベッド名称, i対象日, ovベッド情報New, iFK_利用者, i利用開始日, i利用終了日, is予約確定, iベッドの種類, i利用形態, i予約のみ利用者名, i予約のみ利用者_性別)
                         '
                         For pc As Integer = 0 To ovフロア情報.ベッド情報リスト.Count - 1
                             ' A new bed goes in before the first bed with a larger name, which
@@ -1289,6 +1289,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
                 Dim oフロア情報 As Myビュー_予約管理_日付別_Data = od
                 ' Only the first bed with the code, across all rooms, is updated; with no match
                 ' nothing changes.
+                If oフロア情報.ベッド情報リスト Is Nothing Then Continue For
                 For Each oベッド情報 As ベッド情報リスト_Data In oフロア情報.ベッド情報リスト
                     Dim obベッド情報 As ベッド情報リスト_Data = oベッド情報
                     If iベッドコード = obベッド情報.コード Then
@@ -1302,6 +1303,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
             '入所状況の判別情報  ☆
             For Each od As Myビュー_予約管理_日付別_Data In ioリスト
                 Dim oフロア情報 As Myビュー_予約管理_日付別_Data = od
+                If oフロア情報.ベッド情報リスト Is Nothing Then Continue For
                 For Each ovベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In oフロア情報.ベッド情報リスト
                     ' Both flags are cleared first, so each run reflects only the current
                     ' reservation list. Beds with no user keep both False.
@@ -1338,6 +1340,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
             End If
             For Each od As Myビュー_予約管理_日付別_Data In ioリスト
                 Dim oフロア情報 As Myビュー_予約管理_日付別_Data = od
+                If oフロア情報.ベッド情報リスト Is Nothing Then Continue For
                 For Each oベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In oフロア情報.ベッド情報リスト
                     With oベッド情報
                         If .コード <> iコード Then
@@ -1371,6 +1374,7 @@ Public Class Myビュー_施設利用管理_対象日の部屋別
             oショート_空きベッド数 = 0
             For Each od As Myビュー_予約管理_日付別_Data In ioリスト
                 Dim oフロア情報 As Myビュー_予約管理_日付別_Data = od
+                If od.ベッド情報リスト Is Nothing Then Continue For
                 For Each ovベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In od.ベッド情報リスト
                     With ovベッド情報
                         ' iビュー表示月の初日からの日数 is 1-based: day 1 reads index 0. Beds already booked on
