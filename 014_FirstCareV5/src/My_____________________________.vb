@@ -72,6 +72,9 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_課�
 
     Public Function InvokeClearData() As Boolean
         Me.mData.ClearData()
+        rb達成.Checked = False
+        rb一部達成.Checked = False
+        rb未達成.Checked = False
         InvokeData2Screen()
     End Function
 
@@ -202,9 +205,9 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_課�
         RaiseEvent Click(Me, e)
     End Sub
     Private Sub EventHandlerPaint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
-        Me.CreateGraphics().Clear(Me.BackColor)
+        e.Graphics.Clear(Me.BackColor)
         If (mSelected) Then
-            Dim g As Graphics = Me.CreateGraphics()
+            Dim g As Graphics = e.Graphics
 
             Dim r As Rectangle = New Rectangle(0, 0, Me.Width, Me.Height)
             FcColeredRectangleCreater.Draw(g, r)
