@@ -53,7 +53,7 @@ Public Class c担当職員管理
                 PrintBody(RefTop, PrintDataList, PrintWidth, m日付別List(I), mSelected担当職員List)
             ElseIf mini = 30 Then
                 PrintBody(RefTop, PrintDataList, PrintWidth, m日付別List(I), mSelected担当職員List)
-                m印刷処理.PrintDataListOfList.Add(PrintDataList)
+                If I < m日付別List.Length - 1 Then m印刷処理.PrintDataListOfList.Add(PrintDataList)
                 mini = 0
             Else
                 PrintBody(RefTop, PrintDataList, PrintWidth, m日付別List(I), mSelected担当職員List)
@@ -901,15 +901,16 @@ Public Class c担当職員管理
                 End If
             Next tix
         Else
-            ' Setting writes into the first slot that is empty or already holds the code. A code
-            ' stored before any empty slot is left as it is. When all four slots hold other
-            ' workers, nothing changes.
-            For tix As Integer = 0 To o一覧利用者データ.担当職員コードList.Length - 1
-                If "---" = o一覧利用者データ.担当職員コードList(tix) OrElse i担当職員コード = o一覧利用者データ.担当職員コードList(tix) Then
-                    o一覧利用者データ.担当職員コードList(tix) = i担当職員コード
-                    Exit For
-                End If
-            Next tix
+            ' Setting writes into the first empty slot unless any slot already holds the code.
+            ' When all four slots hold other workers, nothing changes.
+            If Array.IndexOf(o一覧利用者データ.担当職員コードList, i担当職員コード) < 0 Then
+                For tix As Integer = 0 To o一覧利用者データ.担当職員コードList.Length - 1
+                    If "---" = o一覧利用者データ.担当職員コードList(tix) OrElse i担当職員コード = o一覧利用者データ.担当職員コードList(tix) Then
+                        o一覧利用者データ.担当職員コードList(tix) = i担当職員コード
+                        Exit For
+                    End If
+                Next tix
+            End If
         End If
 
         ' Totals are recomputed on every single change.
@@ -1427,8 +1428,8 @@ Public Class c担当職員管理
             Next b
         Next
         For ii As Integer = 0 To m合計件数List.Length - 1
-            If "---" <> m選択済み_担当職員コードList(ii) Then
-                ' The label is cleared only for "---". For example, 5 visits show "計 5 件".
+            If "---" <> m選択済み_担当職員コードList(ii) AndAlso "" <> m選択済み_担当職員コードList(ii) Then
+                ' The label is cleared for "---" or a blank code. For example, 5 visits show "計 5 件".
                 m合計件数List(ii).Text = "計 " & Format(m担当職員件数List(ii), "##0") & " 件"
             Else
                 m合計件数List(ii).Text = ""
@@ -1528,7 +1529,7 @@ Public Class c担当職員管理
             If Not Rtn Then PropLog.ExceptionLog("日常業務（担当職員管理）:データ保存")
         End Try
         SetForm保存ボタン(False)
-        Return True
+        Return Rtn
     End Function
     Private Function selectedサービス種類ボタン番号() As Integer
         Return クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類
