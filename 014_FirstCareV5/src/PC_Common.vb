@@ -347,7 +347,7 @@ Module mローカルのEXE自動アップデート
 		Try
 			Dim 最新バージョン番号 As String
 			cAdo.GetRs_SelectAll("K_管理情報", "", "")
-			最新バージョン番号 = cAdo.GetString("居宅版_最新バージョン番号")
+			最新バージョン番号 = cAdo.GetString(If(fc.Is施設系, "施設系_最新バージョン番号", "居宅版_最新バージョン番号"))
 			最新のFC圧縮EXE_パス = IO.Path.Combine(fc.aシステム関係.実行時のEXEパス(), PropRes.DOWNLOAD_FC_PROJECT_PREFIX) & String.Format("{0:###}", 最新バージョン番号) & ".ex_"
 			Dim iバージョンが古い As Boolean
 			iバージョンが古い = (fc.aシステム関係.GetIntegerVersionNumber(最新バージョン番号) > fc.aシステム関係.GetIntegerVersionNumber(fc.aシステム関係.バージョン番号_簡易()))
@@ -462,7 +462,7 @@ Module mローカルのEXE自動アップデート
 		fc.fファイル関係.ファイルの変名(最新のFC圧縮EXE_パス, archivePath)
 
 		'展開
-		Dim excuted As String = String.Format("{0}\yz2.exe -d {0}\{1}", fc.aシステム関係.実行時のEXEパス(), "download")
+		Dim excuted As String = String.Format("""{0}\yz2.exe"" -d ""{0}\{1}""", fc.aシステム関係.実行時のEXEパス(), "download")
 		Dim iRet As Boolean = fc.aシステム関係.プログラムの起動(excuted, True, AppWinStyle.Hide)
 		If False = iRet Then
 			MsgBox("プログラムの起動に失敗しました。")
@@ -502,7 +502,7 @@ Module mローカルのEXE自動アップデート
                 strCommadLine = fc.コマンドライン(0)
             End If
             combindArg = combindArg & " " & strCommadLine & " " & "-u" + PropRes.LoginUserId + " " & "-fc4649"
-            Dim combindArg_path As String = fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成("fcUpdater.exe") & " " & combindArg
+            Dim combindArg_path As String = """" & fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成("fcUpdater.exe") & """ " & combindArg
             fc.aシステム関係.プログラムの起動(combindArg_path, False, AppWinStyle.NormalFocus)
             fc.aシステム関係.強制終了()
         End If
