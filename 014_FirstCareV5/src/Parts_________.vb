@@ -204,8 +204,8 @@ Partial Public Class c請求_月単位情報
             For Each cDB月間ス In cDB76訪問_1
                 If Mid(cDB月間ス.対象_サービス種類, 1, 2) <> iサービス種類 Then Continue For
                 If cDB月間ス.Is地域密着型_7X_初期加算行 OrElse cVal.Isあり(cDB月間ス.対象_73_小規模多機能_看取り連携体制加算) Then Continue For
-                ' The flags are set before the mixing test below, so that test reports a monthly
-                ' row only after a daily row has already been seen in this loop.
+                ' The flags are set before the mixing test below, so that test reports a row
+                ' whose kind differs from one already seen in this loop.
                 If 0 < cDB月間ス.対象_XX_日割開始日 Then
                     d訪問_日割 = True
                 Else
@@ -213,7 +213,7 @@ Partial Public Class c請求_月単位情報
                 End If
 
                 If 0 < cDB月間ス.対象_XX_日割開始日 Then
-                    If Not d訪問_日割 Then
+                    If d上下限_保険割 Then
                         msgリスト.Add("『日割』と『月単位』のスケジュールを混在できません。")
                         Return msgリスト
                     End If
@@ -381,7 +381,7 @@ Partial Public Class c請求_月単位情報
                     If iチェックオプション <> enチェックオプション_月単位サービス.定期巡回_訪問介護看護費区分はチェックしない Then
 
                         For Each d条件 As c月間DB_データ In cDB76訪問_1
-                            If Mid(d条件.対象_サービス種類, 1, 2) <> iサービス種類 Then
+                            If Mid(d条件.対象_サービス種類, 1, 2) = iサービス種類 Then
                                 '異なる区分の日割期間に存在していたら OUT
                                 Dim d区分 As Integer = fc.ToInt(d条件.対象_76_訪問介護看護_訪問介護看護費区分, False)
                                 If 0 = d区分 Then Continue For
