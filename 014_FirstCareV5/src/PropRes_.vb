@@ -99,7 +99,7 @@ Module PropRes_
 
         Else
             'アセスメントNOT。
-            If (iMajorNo = en.タブボタン_番号.アセスメント) Then
+            If (iMajorNo = en.タブボタン_番号.アセスメント AndAlso fc.Is施設系 = False) Then
                 oIs画面モードによる画面遷移_不可 = True
                 Return False
             End If
