@@ -1186,7 +1186,6 @@ Module Run
             Dim tmpIsネット接続 As Boolean = False
             Try
                 tmpIsネット接続 = FCLib.fc.nネットワーク関係.IsPing成功("google.co.jp")
-                tmpIsネット接続 = True
             Catch ex As Exception
                 tmpIsネット接続 = False
             End Try
