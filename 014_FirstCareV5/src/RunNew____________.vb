@@ -1548,7 +1548,6 @@ Module RunNew_タブボタン_タブシート
                     Dim ado1 As cAdo
                     For Each ado1 In New SelectSQL("", "GetDate() As DateTime1", "", "", fc.__キャッシュ読込み専用_AdoObj)
                         mTime = ado1.GetDate("DateTime1")
-                        mTime = fc.d日付関係.当日(False)
                     Next
                 End If
             End If
@@ -1635,6 +1634,7 @@ Module RunNew_タブボタン_タブシート
                 Dim dlg管理者 As New dlg管理者モード_ログイン
                 dlg管理者.PasswordTextBox.Focus()
                 dr = dlg管理者.ShowDialog(クライアントForm)
+                dlg管理者.Dispose()
             End If
             If dr = DialogResult.OK Then
                 Dim newDBメンテナンス As New dlgDBメンテナンス
