@@ -525,16 +525,16 @@ Module Runサイドボタン
         For i As Integer = 2 To mサイドボタンリスト.Count - 1
             Dim w As String = mGetSideBarSubList(i).Invoke()
             If "" = w Then
-                ' The 月間実績 definitions are not built in the record-package edition, so its default
-                ' for slot 3 is replaced with 経過記録, which is always built. The replacement stays
-                ' in place for later calls.
+                ' The 月間予定 and 月間実績 definitions are not built in the record-package edition, so
+                ' their defaults are replaced with 経過記録 and 業務日誌, which are always built. The
+                ' replacement stays in place for later calls.
                 If m認証.Is記録パッケージ版 Then
                     mSideBarDefaultTagList = {
                         "",
                         "",
                         "基本情報",
                         "経過記録",
-                        "月間予定：月間形式設定",
+                        "業務日誌",
                         "事業所情報",
                         "なし(右クリックから設定可能)",
                         "なし(右クリックから設定可能)"
