@@ -132,7 +132,7 @@ Public Class c月間スケジュール61_予防訪問介護
                 Me.ErrMsg = "指定の日付は、要介護度が異なるため「" & c請求_基本.Getサービス種類名称(iサービス種類_番号, en.Getサービス種類名称_オプション.番号なし, False) & "」をスケジュールできません"
                 Exit Sub
             ElseIf CBool(bIs介護費区分_Err) Then
-                If CBool(Not bIs要介護度_Err) Then
+                If "" = i訪問介護費区分 Then
                     Me.ErrMsg = "訪問介護費区分を選択してください"
                 Else
                     Me.ErrMsg = "訪問介護費区分と要介護度の関係が不正です"
