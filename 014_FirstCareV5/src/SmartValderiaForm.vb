@@ -101,10 +101,11 @@ Public Class SmartValderiaForm
             End If
             'SDRegister.exeの起動
             Try
-                Dim process As System.Diagnostics.Process = System.Diagnostics.Process.Start(SmartValderiaResourceManager.GetSmartValderiaRegister())
-                ' WaitForExit blocks the UI thread until the registration tool exits, so this form
-                ' does not respond meanwhile.
-                process.WaitForExit()
+                Using process As System.Diagnostics.Process = System.Diagnostics.Process.Start(SmartValderiaResourceManager.GetSmartValderiaRegister())
+                    ' WaitForExit blocks the UI thread until the registration tool exits, so this form
+                    ' does not respond meanwhile.
+                    process.WaitForExit()
+                End Using
             Catch ex As Exception
                 ' Shown for any failure to start the tool, such as the executable being absent.
                 MessageBox.Show("申込みフォームの起動に失敗しました")
