@@ -136,6 +136,8 @@ Public Class c請求_負担額減額
             ' starts later than the stored one's original start.
             If fc.ToInt(tmp.制度) = fc.ToInt(i認定.制度) Then
                 If tmp.m期間判定用_開始日 < i認定.有効期間_開始 Then
+                    i認定.m期間判定用_開始日 = i認定.有効期間_開始
+                    i認定.有効期間_開始 = pw100_対象年月内初日
                     io減額認定リスト(i負担額減額処理中._pInt処理中Index) = i認定
                 End If
                 Exit Sub
