@@ -386,7 +386,7 @@ Module TableLayoutPanelExtensions
     ''' <remarks></remarks>
     <Extension()> _
     Public Sub RemoveRows(tablePanel As TableLayoutPanel)
-        For Each c As Control In tablePanel.Controls
+        For Each c As Control In tablePanel.Controls.Cast(Of Control)().ToArray()
             c.Dispose()
         Next
 
@@ -468,14 +468,14 @@ Module TableLayoutPanelExtensions
 
                 rowSpanFrom = GetRowSpanFrom(tablePanel, columnIndex, rowIndex)
 
-                If rowSpanFrom >= startRowIndex - 1 Then
+                If rowSpanFrom <= startRowIndex - 1 Then
                     tablePanel.SetRowSpan(control, tablePanel.GetRowSpan(control) - (endRowIndex - startRowIndex + 1))
                 Else
                     tablePanel.SetCellPosition(
                         control,
                         New TableLayoutPanelCellPosition(columnIndex, rowIndex - rowCount))
 
-                    If rowSpanFrom >= endRowIndex Then
+                    If rowSpanFrom <= endRowIndex Then
                         tablePanel.SetRowSpan(control, tablePanel.GetRowSpan(control) - (endRowIndex - rowSpanFrom + 1))
                     End If
                 End If
@@ -545,7 +545,7 @@ Module TableLayoutPanelExtensions
     ''' <remarks></remarks>
     <Extension()> _
     Public Sub DisposeChildControls(tablePanel As TableLayoutPanel)
-        For Each c As Control In tablePanel.Controls
+        For Each c As Control In tablePanel.Controls.Cast(Of Control)().ToArray()
             ' Already disposed controls are skipped, so calling this again does not dispose them
             ' twice.
             If c IsNot Nothing AndAlso Not c.IsDisposed Then
