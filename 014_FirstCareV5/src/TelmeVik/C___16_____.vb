@@ -57,6 +57,7 @@ Public Class c吹き出し_月間_16_通所リハ
     Private mIs記録による入浴介助加算Disable As Boolean
     Private m記録_機能訓練加算() As cデータ_機能訓練記録01_基本  'Ver4.1.0 対象機能訓練を追加
     Private mIs記録による機能訓練加算Disable As Boolean
+    Private mIs提供票による日付Disable As Boolean
 
     Sub New(ByRef iスケジュールデータ As c月間スケジュール16_通所リハ _
             , ByRef riyosyaInf As c請求_利用者情報 _
@@ -104,6 +105,7 @@ Public Class c吹き出し_月間_16_通所リハ
         ReDim m提供票日付リスト(31)
         If i提供票_日付リスト IsNot Nothing Then
             Me.クライアントForm.dateカレンダー.Enabled = False
+            mIs提供票による日付Disable = True
             For i = 1 To 31
                 ' The passed list must reach index 31.
                 m提供票日付リスト(i) = i提供票_日付リスト(i)
@@ -517,7 +519,7 @@ Public Class c吹き出し_月間_16_通所リハ
                 End If
             End If
             'リハビリテーション体制加算
-            If "1" = Mid(jjV2.詳細_通所リハ_サービス提供体制強化加算, 1, 1) Then
+            If "1" = Mid(jjV2.f_Get事象優先_事業所体制_通所リハ_リハ提供体制加算(.intサービス種類), 1, 1) Then
                 If クライアントForm.chkリハビリテーション提供体制加算.Checked Then
                     errItems.Add(Edit事業所プロパティMsg("リハビリテーション提供体制加算", "なし"))
                     isOK = False
@@ -1303,8 +1305,9 @@ Public Class c吹き出し_月間_16_通所リハ
             End If
 
             ' bオフ is True when standalone mode is off or the view is weekly, and then the normal
-            ' controls are enabled. In standalone Ⅱ or Ⅲ, the time, provider, calendar and other
-            ' add-on controls are disabled.
+            ' controls are enabled (the calendar only when no provision-ticket date list locked it).
+            ' In standalone Ⅱ or Ⅲ, the time, provider, calendar and other add-on controls are
+            ' disabled.
             .gb提供時間.Enabled = bオフ
             .radioリハマネ_なし.Enabled = bオフ
             .radioリハマネ_加算Ⅰ.Enabled = bオフ
@@ -1314,7 +1317,7 @@ Public Class c吹き出し_月間_16_通所リハ
             .pnlリハマネ加算以外_1.Enabled = bオフ
             .pnlリハマネ加算以外_2.Enabled = bオフ
             .gb提供事業所情報.Enabled = bオフ
-            .dateカレンダー.Enabled = bオフ
+            .dateカレンダー.Enabled = bオフ AndAlso Not mIs提供票による日付Disable
 
             If bオフ = False Then
 
