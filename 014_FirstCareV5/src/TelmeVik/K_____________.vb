@@ -389,7 +389,7 @@ Partial Public Class c画面_国保連or包括
 
         '' SQL文用の条件式に保持してある一時キー情報を組込み
         '' キーにあてはまるデータレコードのリストを作成
-        Me.m請求JOBリスト = cデータ_基本.MakeList(Of cデータ_請求手順定義)(mData.SQL_TblName, String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), orderStr, "")
+        Me.m請求JOBリスト = cデータ_基本.MakeList(Of cデータ_請求手順定義)(mData.SQL_TblName, String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), mOrderStr, "")
 
     End Sub
 
