@@ -168,11 +168,11 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_必�
     Public Event Click(sender As System.Object, e As System.EventArgs)
 
     Private Sub EventHandlerPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Me.CreateGraphics.Clear(Me.BackColor)
+        e.Graphics.Clear(Me.BackColor)
 
         ' The frame is drawn only while the row is selected.
         If mSelected = True Then
-            Call FcColeredRectangleCreater.Draw(Me.CreateGraphics, New Drawing.Rectangle(0, 0, Me.Width, Me.Height))
+            Call FcColeredRectangleCreater.Draw(e.Graphics, New Drawing.Rectangle(0, 0, Me.Width, Me.Height))
         End If
     End Sub
 End Class
