@@ -494,14 +494,14 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_提�
 
     Private Sub EventHandlerPaint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
         Dim g As Graphics
-        g = Me.CreateGraphics()
+        g = e.Graphics
 
         ' コントロールのバックグラウンドをクリア
         g.Clear(Me.BackColor)
 
         ' 再度描画
         If mSelected = True Then
-            FcColeredRectangleCreater.Draw(Me.CreateGraphics, New System.Drawing.Rectangle(0, 0, Me.Width, Me.Height))
+            FcColeredRectangleCreater.Draw(g, New System.Drawing.Rectangle(0, 0, Me.Width, Me.Height))
         End If
 
     End Sub
@@ -547,6 +547,7 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_提�
             is種目コンボ_TextChangedイベントSTOP = False
             isコードコンボ_TextChangedイベントSTOP = False
         End If
+        dlg.Dispose()
     End Sub
 
 
