@@ -23,6 +23,7 @@ Imports FCLib
                 If .EOF Then
                     Dim temp As New c医療_請求_月単位情報(m請求計算情報_医療.DB月単位情報_実績.FK_利用者, m請求計算情報_医療.DB月単位情報_実績.対象年月)
                     temp.Clone(m請求計算情報_医療.DB月単位情報_実績)
+                    temp.FK_メイン = m請求計算情報_医療.DB月単位情報_予定.FK_メイン
                     temp.更新キー = System.Guid.NewGuid.ToString
                     ' This replaces the plan object because the detail step below reads its
                     ' FK_メイン.
@@ -67,8 +68,8 @@ Imports FCLib
 
             Dim objListAdoForDelete As cAdo = Nothing
             ' Existing plan detail rows are matched against the copies by 外部キー_請求明細 plus
-            ' 外部キー_請求明細_毎__日付. Unmatched rows are physically deleted. A match is removed from the
-            ' to-add list, so that row stays as stored and only the remaining copies are appended
+            ' 外部キー_請求明細_毎__日付. Unmatched rows are physically deleted. A matched row is overwritten
+            ' from its copy and removed from the to-add list, so only the remaining copies are appended
             ' below.
             For Each objAdo In New SelectUpdate(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), "[FK_メイン] = '" & m請求計算情報_医療.DB月単位情報_予定.FK_メイン & "'", adoObj)
                 objListAdoForDelete = objAdo
@@ -79,6 +80,8 @@ Imports FCLib
                 If delitem Is Nothing Then
                     objListAdoForDelete.PhysicalDelete()
                 Else
+                    delitem.SaveData_Ado(objAdo)
+                    objAdo.Update()
                     listプランの医療スケジュール_毎.Remove(delitem)
                 End If
             Next
@@ -184,7 +187,6 @@ Imports FCLib
             Dim meg As String = fc.d日付関係.和暦YM(Me.m請求計算情報.請求年月_月初, False) & "分のスケジュール実績情報をクリアします。よろしいですか？"
             Dim is予定削除 = False
             If Me.Is実績 Then
-                Me.IsUpdate = False
             Else
                 実績メインCond = String.Format("[更新キー] = '{0}'", Me.propSelected_Cmb対象年月.内部キー)
                 adoObj.GetRs_SelectAll(DB_TBL_NAME, 実績メインCond, "")
@@ -475,6 +477,7 @@ Imports FCLib
                 End If
 
             End Try
+            If Not isSuccess Then Exit Sub
             ' The combo handler is detached so the index and item changes below fire no selection
             ' events. It is re-attached at the end.
             RemoveHanlder_cmb対象年月()
@@ -496,7 +499,7 @@ Imports FCLib
                     ' moves up by one.
                     If ケアプラン_状態 = "試算" Then
                         m_old = Nothing
-                        If mCmb対象年月リスト.Count - 1 <> .SelectedIndex Then  '最後ではない限り
+                        If mCmb対象年月リスト.Count - 1 <> .SelectedIndex AndAlso 0 < .SelectedIndex Then  '最後ではない限り
                             m_old = mCmb対象年月リスト(.SelectedIndex - 1)
                             If m_old.XX_対象年月 <> ケアプラン_対象年月 Then
                                 m_old = Nothing
