@@ -2309,7 +2309,9 @@ Public Class c利用管理_居住利用_共通_全利用者
                 dlg利用管理詳細設定.コメント = c自費.コメント
 
                 ' Cancel leaves the entry and the button as they were.
-                If f月間自費入力画面.ShowDialog(クライアントForm) = DialogResult.Cancel Then
+                Dim w画面結果 As DialogResult = f月間自費入力画面.ShowDialog(クライアントForm)
+                f月間自費入力画面.Dispose()
+                If w画面結果 = DialogResult.Cancel Then
                     isCancel = True
                     Exit Sub
                 End If
