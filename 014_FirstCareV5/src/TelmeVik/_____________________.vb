@@ -60,7 +60,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
         For i As Integer = 0 To s.Length - 1
             ' Each line wraps after every 21 characters, so a 45-character line adds 2 more lines
             ' (44/21 floors to 2), and a 21-character line adds none.
-            lineCount += CInt(Math.Floor((s(i).Length - 1) / 21))
+            lineCount += CInt(Math.Floor((Math.Max(s(i).Length, 1) - 1) / 21))
         Next
         If lineCount > 2 Then
             Return True
