@@ -10,7 +10,7 @@ Public Class cLZH
 	''' <summary>trueならば解凍失敗</summary>
 	''' <value></value>Boolean
 	''' <returns></returns>
-	''' <remarks>Unlhaに処理結果は返されないので、ファイルの有無で判断する。</remarks>
+	''' <remarks>Unlhaの戻り値とファイルの有無で判断する。</remarks>
 	Public Property IsFailed() As Boolean
 		Get
 			Return _IsFailed
@@ -65,9 +65,8 @@ Public Class cLZH
 		Try
 			'--- 解凍LZHファイル
 			Dim returnCode As Short = Win32API.Unlha(hwnd, szCmdLine & " " & lzhPath & " " & fileName, msg, 1024)
-			' Unlha's return code is not checked; success is judged only by lzhPath existing after
-			' the call.
-			If fc.fファイル関係.Isファイルが存在(Me.lzhPath) = False Then
+			' Success is judged by Unlha's return code and by lzhPath existing after the call.
+			If returnCode <> 0 OrElse fc.fファイル関係.Isファイルが存在(Me.lzhPath) = False Then
 				MsgBox(messageAtFailed & " - " & Me.lzhPath)
 				Me.IsFailed = True
 			End If
