@@ -616,12 +616,12 @@ Public Class cObj利用者請求_利用者一覧
         ''ホイールスキップ方法変更。 reData/PG20/3030 cObj利用者実績一覧.vb
         v = CInt(e.Delta * 1 / 120) * -1 + Me.mScrl.Value
 
-        If v < Me.mScrl.Minimum Then
-            v = Me.mScrl.Minimum
-        End If
         ' Keeps the last page full: the top row is at most Maximum - LargeChange + 1.
         If v + Me.mScrl.LargeChange > Me.mScrl.Maximum + 1 Then
             v = Me.mScrl.Maximum - Me.mScrl.LargeChange + 1
+        End If
+        If v < Me.mScrl.Minimum Then
+            v = Me.mScrl.Minimum
         End If
         Me.mScrl.Value = v
         Return
