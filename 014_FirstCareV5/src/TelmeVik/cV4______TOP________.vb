@@ -395,6 +395,8 @@ Public Class cV4_日常業務_TOP_送信メール画面
             .lst送信先.Refresh()
             .txt内容.Text = ""
             .btn１件削除.Enabled = False
+            .btn色変更.Enabled = False
+            Me.m選択行_送信データ = Nothing
         End With
 
         mCashManager.メール着信_設定()
