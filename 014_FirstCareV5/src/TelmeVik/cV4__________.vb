@@ -293,6 +293,10 @@ Public Class cV4_日常業務_外出外泊 : Inherits c画面_基本
                     End If
                 End If
 
+                .利用者名 = i利用者名
+                If p部屋情報_性別 <> en.部屋情報_性別.不明 Then
+                    .性別 = p部屋情報_性別.ToString()
+                End If
                 ' Adds the reservation into the view's own row list obtained above.
                 itm部屋情報.Add予約情報(i部屋予約src, i予約情報)
             End With
