@@ -214,7 +214,7 @@ Imports FCLib.fc
                 Return True
             Else
                 If iOrgデータ._医療_月間DB_データ IsNot Nothing AndAlso iNewデータ._医療_月間DB_データ IsNot Nothing Then
-                    For Each p As FieldInfo In c医療_週間DB_データ.MyPublicFieldList
+                    For Each p As FieldInfo In c医療_月間DB_データ.MyPublicFieldList
                         With p
                             If "更新キー" = p.Name Then
                                 Continue For
