@@ -105,9 +105,9 @@ Public Class c週間DB_計画書
         ' The key is the user's simei, the plan basis key and the first six characters of 更新キー.
         Me.PK_計画_居宅週間 = riyouId.simei & "_" & Me.FK_計画_基準 & "_" & Mid(Me.更新キー, 1, 6)
 
-        ' Outside the 居宅サービス計画 tab, the type number on this object is overwritten with its
-        ' numbered name, with ":" replaced by ".", before saving.
-        If Run.MajorNo <> en.タブボタン_番号.居宅サービス計画 Then
+        ' Outside the 居宅サービス計画 tab, the type number on this object, except type 99, is
+        ' overwritten with its numbered name, with ":" replaced by ".", before saving.
+        If Run.MajorNo <> en.タブボタン_番号.居宅サービス計画 AndAlso 99 <> fc.ToInt(Me.対象_サービス種類, False) Then
             Me.対象_サービス種類 = Replace(c請求_基本.Getサービス種類名称(fc.ToInt(Me.対象_サービス種類, False), en.Getサービス種類名称_オプション.番号つき, False), ":", ".")
         End If
         Dim fld As System.Reflection.FieldInfo
