@@ -938,7 +938,7 @@ Public Class cデータ_請求_利用者請求書
                             End If
                             ' Tax class must also match, with 軽減税率累計_税区分 preferred over _税区分,
                             ' except for the rent code.
-                            If (.税区分 <> m軽減税率累計_税区分) AndAlso (mKey <> cデータ_登録_有料サービスBase.家賃コード) Then
+                            If (.税区分 <> m軽減税率累計_税区分) AndAlso (kd.課金コード <> cデータ_登録_有料サービスBase.家賃コード) Then
                                 Continue For
                             End If
                         End If
