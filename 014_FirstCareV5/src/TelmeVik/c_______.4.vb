@@ -52,6 +52,7 @@ Public Class cお知らせ_画面
     ''' in the Catch fallback.
     ''' </summary>
     Private Sub openReadCompleted(sender As Object, e As Net.OpenReadCompletedEventArgs)
+        Dim writer As System.IO.StreamWriter = Nothing
         Try
 
             '受信データを取得
@@ -59,6 +60,7 @@ Public Class cお知らせ_画面
             Dim sw As New System.IO.StreamWriter(ms)
             Dim sr As New System.IO.StreamReader(e.Result, System.Text.Encoding.UTF8)
             Dim jsonStr As String = sr.ReadToEnd
+            sr.Close()
 
 
             ' The text is written back into a memory stream because DataContractJsonSerializer
@@ -98,7 +100,6 @@ Public Class cお知らせ_画面
             End If
 
 
-            Dim writer As System.IO.StreamWriter
             ' False means overwrite. The page is regenerated from scratch every time.
             writer = New System.IO.StreamWriter(fc.aシステム関係.実行時のEXEパス & "\osirase.html", False, System.Text.Encoding.UTF8)
             writer.WriteLine("<!DOCTYPE html>")
@@ -130,6 +131,7 @@ Public Class cお知らせ_画面
                 While index <> -1
                     Dim img As String = content.Substring(index)
                     Dim tempLenght As Integer = img.IndexOf(">") + 1
+                    If tempLenght = 0 Then tempLenght = img.Length
                     content = content.Remove(index, tempLenght)
                     index = content.IndexOf("<img")
                 End While
@@ -153,6 +155,8 @@ Public Class cお知らせ_画面
         Catch ex As Exception
             ' Label2 and LinkLabel1 are hidden in the designer and appear only on this path.
             PropLog.WriteTextLog("お知らせ画面表示エラー:" & ex.ToString)
+            ' A writer left open by an error while writing the page is closed here.
+            If writer IsNot Nothing Then writer.Close()
             If IsNothing(クライアントForm) Then
                 クライアントForm = New fお知らせ_画面
             End If
