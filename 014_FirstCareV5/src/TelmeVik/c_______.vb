@@ -59,6 +59,11 @@ Public Class cデータ_祝祭日
 			Next
 		End If
 
+		' With a given year only that year's rows were loaded, so only that year is seeded.
+		If nen <> 0 Then
+			initialYear(nen)
+			Exit Sub
+		End If
 		' Years outside 2013 to 2021 fall to Case Else and add nothing, so the current and next
 		' year calls only matter inside that range.
 		initialYear(fc.d日付関係.西暦Y_Int(fc.d日付関係.当日(False)))
