@@ -412,7 +412,7 @@ Imports FCLib.fc
                 If "Ⅱ" = Mid(a1サービス._s訪問介護費区分, 2, 1) Then
                     .radio訪問介護費区分_2.Checked = True
                 End If
-                If "Ⅲ" = Mid(a1サービス._s訪問介護費区分, 2, 1) Then
+                If "Ⅲ" = Mid(a1サービス._s訪問介護費区分, 2, 1) AndAlso a1サービス._要介護度 <> "要支援１" Then
                     .radio訪問介護費区分_3.Checked = True
                 End If
                 If "Ⅳ" = Mid(a1サービス._s訪問介護費区分, 2, 1) Then
@@ -421,7 +421,7 @@ Imports FCLib.fc
                 If "Ⅴ" = Mid(a1サービス._s訪問介護費区分, 2, 1) Then
                     .radio訪問介護費区分_5.Checked = True
                 End If
-                If "Ⅵ" = Mid(a1サービス._s訪問介護費区分, 2, 1) Then
+                If "Ⅵ" = Mid(a1サービス._s訪問介護費区分, 2, 1) AndAlso a1サービス._要介護度 <> "要支援１" Then
                     .radio訪問介護費区分_6.Checked = True
                 End If
                 ' "(短時間)" needs three characters, so Mid(…, 2, 3) gives "短時間".
@@ -517,6 +517,7 @@ Imports FCLib.fc
                     Me.mIs強制で月単位の算定 = False
                 End If
 
+                CType(mData.スケジュールデータ, c月間スケジュールA1_訪問型サービス).Is回数タイプ = False
                 If .radio訪問介護費区分_1.Checked Then s区分 = "(Ⅰ)"
                 If .radio訪問介護費区分_2.Checked Then s区分 = "(Ⅱ)"
                 If .radio訪問介護費区分_3.Checked Then s区分 = "(Ⅲ)"
