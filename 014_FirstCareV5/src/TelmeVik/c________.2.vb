@@ -409,6 +409,7 @@ Imports FCLib
                             Else
                                 lis印刷用_提供票データ_リスト_work.Add(w通所利用減算行)
                             End If
+                            Exit For
                         End If
                     Next
                 End If
