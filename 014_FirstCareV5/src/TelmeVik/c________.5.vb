@@ -18,6 +18,7 @@ Public Class c請求_減算型計算
          , .index = index _
          }).ToList()
 
+        Dim ins挿入位置 As New List(Of Integer)
         For Each item In i減算行リスト
             Dim data = tm計算機能 _
               .FirstOrDefault(Function(row) row.item.サービス種類 = item.サービス種類 _
@@ -26,7 +27,8 @@ Public Class c請求_減算型計算
               )
             If Not data Is Nothing Then
                 '反転したリストで一致した行の位置へ挿入する（元の並びではその行の後ろ）
-                gr比較機能.Insert(data.index, item)
+                gr比較機能.Insert(data.index + ins挿入位置.Where(Function(j) j < data.index).Count(), item)
+                ins挿入位置.Add(data.index)
             End If
         Next
 
