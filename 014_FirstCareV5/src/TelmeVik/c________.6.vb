@@ -254,7 +254,7 @@ Partial Public Class c登録_事業所画面
             .radio介護予防短期医療_人員区分_3.Top = .radio介護予防短期医療_人員区分_2.Top + 高さ + 間隔
             .radio介護予防短期医療_人員区分_4.Top = .radio介護予防短期医療_人員区分_3.Top + 高さ + 間隔
             .radio介護予防短期医療_人員区分_5.Top = .radio介護予防短期医療_人員区分_4.Top + 高さ + 間隔
-            .radio介護予防短期医療_人員区分_6.Top = .radio介護予防短期医療_人員区分_6.Top + 高さ + 間隔
+            .radio介護予防短期医療_人員区分_6.Top = .radio介護予防短期医療_人員区分_5.Top + 高さ + 間隔
 
             If 施特区分_主 = "" OrElse 施特区分_主 = "1" Then
                 .radio介護予防短期医療_人員区分_1.Visible = True
