@@ -417,6 +417,7 @@ Public Class c吹き出し_月間_31_療養指導
 
         ' Must run after the new qualification type is written to cd, because it reads cd._s資格者区分.
         setGrouBoxコントロール()
+        cd._sサポート薬局 = cVal.FromCheckBox_該当(クライアントForm.chkサポート薬局)
 
         '-----------------------------------
         cd.サービスコード = サービスコード
