@@ -147,7 +147,7 @@ Public MustInherit Class cデータ_アサインPro_基本
         Dim ret As Integer? = adoObj.GetInt(列名)
         Dim strRet = adoObj.GetString(列名)
 
-        If ret = Nothing AndAlso strRet = "" Then
+        If ret.GetValueOrDefault() = 0 AndAlso strRet = "" Then
             Return Nothing
         Else
             Return ret
