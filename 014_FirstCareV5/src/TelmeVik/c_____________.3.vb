@@ -254,6 +254,7 @@ Partial Public Class c予定管理_スケジュール画面
                                         End If
                                     End If
                                 End With
+                                dlg.Dispose()
                             Else
                                 ' Leaving here also skips the preventive conversion at the end of
                                 ' the method, so the entry keeps its service type.
@@ -302,6 +303,7 @@ Partial Public Class c予定管理_スケジュール画面
                                                 End If
                                             End If
                                         End With
+                                        dlg.Dispose()
                                     End If
                                 End If
                             End If
@@ -330,6 +332,7 @@ Partial Public Class c予定管理_スケジュール画面
                                         End If
                                     End If
                                 End With
+                                dlg.Dispose()
                             End If
                         Else
                             Dim is予防サービス As Boolean
