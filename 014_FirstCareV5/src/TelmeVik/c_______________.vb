@@ -166,7 +166,7 @@ Partial Public Class cデータ_予防計画書_支援計画表
         Dim rtn As Boolean = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
 
         ' Child rows and deletions are written only after the plan row itself saved; the result
-        ' returned reflects the plan row alone.
+        ' returned is False if the plan row or any child row save or delete fails.
         If rtn = True Then
             Dim rowData As cデータ_予防支援計画_アセスメント行
             Dim rowData2 As cデータ_予防支援計画_目標行
@@ -174,6 +174,7 @@ Partial Public Class cデータ_予防計画書_支援計画表
             Dim delData As cデータ_基本
             Dim delData2 As cデータ_基本
             Dim delData3 As cデータ_基本
+            Dim delOk As Boolean
 
             If 詳細_アセスメント行データ IsNot Nothing Then
                 ' Each assessment row takes its keys and name from the plan so it stays tied to
@@ -190,9 +191,9 @@ Partial Public Class cデータ_予防計画書_支援計画表
                     ' An empty update key means the row was never stored, so it is inserted;
                     ' otherwise the stored row is updated.
                     If rowData.更新キー <> "" Then
-                        rowData.SaveData(False, "", "")
+                        If Not rowData.SaveData(False, "", "") Then rtn = False
                     Else
-                        rowData.SaveData(True, "", "")
+                        If Not rowData.SaveData(True, "", "") Then rtn = False
                     End If
                 Next rowData
             End If
@@ -207,9 +208,9 @@ Partial Public Class cデータ_予防計画書_支援計画表
                     If isNew Then rowData2.更新キー = ""
 
                     If rowData2.更新キー <> "" Then
-                        rowData2.SaveData(False, "", "")
+                        If Not rowData2.SaveData(False, "", "") Then rtn = False
                     Else
-                        rowData2.SaveData(True, "", "")
+                        If Not rowData2.SaveData(True, "", "") Then rtn = False
                     End If
                 Next rowData2
             End If
@@ -224,9 +225,9 @@ Partial Public Class cデータ_予防計画書_支援計画表
                     If isNew Then rowData3.更新キー = ""
 
                     If rowData3.更新キー <> "" Then
-                        rowData3.SaveData(False, "", "")
+                        If Not rowData3.SaveData(False, "", "") Then rtn = False
                     Else
-                        rowData3.SaveData(True, "", "")
+                        If Not rowData3.SaveData(True, "", "") Then rtn = False
                     End If
                 Next rowData3
             End If
@@ -234,27 +235,36 @@ Partial Public Class cデータ_予防計画書_支援計画表
             ' Rows with an empty update key were never stored, so there is nothing to delete for
             ' them.
             If _削除_アセスメント評価行データ IsNot Nothing Then
+                delOk = True
                 For Each delData In _削除_アセスメント評価行データ
-                    If delData.更新キー <> "" Then delData.DeleteData("", "")
+                    If delData.更新キー <> "" Then
+                        If Not delData.DeleteData("", "") Then delOk = False
+                    End If
                 Next delData
-                ' Cleared after deleting so a later save does not delete the same rows again.
-                _削除_アセスメント評価行データ.Clear()
+                ' Cleared after all deletes succeed so a later save does not delete the same rows again.
+                If delOk Then _削除_アセスメント評価行データ.Clear() Else rtn = False
             End If
 
             If _削除_目標行データ IsNot Nothing Then
+                delOk = True
                 For Each delData2 In _削除_目標行データ
-                    If delData2.更新キー <> "" Then delData2.DeleteData("", "")
+                    If delData2.更新キー <> "" Then
+                        If Not delData2.DeleteData("", "") Then delOk = False
+                    End If
                 Next delData2
-                ' Cleared so a later save does not repeat these deletes.
-                _削除_目標行データ.Clear()
+                ' Cleared after all deletes succeed so a later save does not repeat these deletes.
+                If delOk Then _削除_目標行データ.Clear() Else rtn = False
             End If
 
             If _削除_ポイント行データ IsNot Nothing Then
+                delOk = True
                 For Each delData3 In _削除_ポイント行データ
-                    If delData3.更新キー <> "" Then delData3.DeleteData("", "")
+                    If delData3.更新キー <> "" Then
+                        If Not delData3.DeleteData("", "") Then delOk = False
+                    End If
                 Next delData3
-                ' Cleared so a later save does not repeat these deletes.
-                _削除_ポイント行データ.Clear()
+                ' Cleared after all deletes succeed so a later save does not repeat these deletes.
+                If delOk Then _削除_ポイント行データ.Clear() Else rtn = False
             End If
         End If
 
