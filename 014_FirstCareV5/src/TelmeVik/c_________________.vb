@@ -1118,6 +1118,7 @@ Public Class c吹き出し_月間_A6_通所型サービス独自
             If sender.Equals(クライアントForm.lblサービス提供体制強化加算) Then
                 If cVal.Isなし(.対象_XX_サービス提供体制強化) Then
                     MsgBox(String.Format("{0}が「なし」に設定されているため{1}パターンの設定はできません。", lbl.Text, vbNewLine))
+                    ubt.Dispose()
                     Return
                 End If
             End If
@@ -1129,6 +1130,7 @@ Public Class c吹き出し_月間_A6_通所型サービス独自
                 End If
                 InvokeScreen2Data()
             End If
+            ubt.Dispose()
         End With
 
     End Sub
