@@ -803,7 +803,7 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
         Dim wkp2 As c印刷_Cell = p.CellCopy(p, pdList, en.印刷セル_コピー方向.上, 1)
 
         With wkp2
-            .Text1 = "〒 " + l.yubinNo
+            .Text1 = "〒 " + m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, l.yubinNo, 0)
             .FontName = "ＭＳ ゴシック"
             .Fontsize = If(is3Row, 7, 10)
 
