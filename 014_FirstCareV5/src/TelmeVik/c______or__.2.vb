@@ -273,11 +273,12 @@ Partial Public Class c画面_国保連or包括
                 .Is給付管理なし = False : .Is計画費なし = False : .Is提供費なし = True
             Else
                 .Is予防の給付管理と計画費なし = Not fc.Is小規模多機能版_認証済み
-                .Is給付管理なし = is自社居宅or予防あり = False
+                ' The small-multifunction version does its own benefit management without a 43 or 46 office.
+                .Is給付管理なし = is自社居宅or予防あり = False AndAlso Not fc.Is小規模多機能版_認証済み
                 .Is計画費なし = is自社居宅or予防あり = False : .Is提供費なし = is自社事業所あり = False
-                .Is給付管理なし = mIs請求_給付管理権限あり = False
-                .Is計画費なし = mIs請求_計画費権限あり = False
-                .Is提供費なし = mIs請求_提供費権限あり = False
+                .Is給付管理なし = .Is給付管理なし OrElse mIs請求_給付管理権限あり = False
+                .Is計画費なし = .Is計画費なし OrElse mIs請求_計画費権限あり = False
+                .Is提供費なし = .Is提供費なし OrElse mIs請求_提供費権限あり = False
             End If
 
             .BeginUpdate()
@@ -317,7 +318,7 @@ Partial Public Class c画面_国保連or包括
                     ' Terminal care alone hides the benefit-management and care-plan columns, not
                     ' the service fee.
                     If data._ターミナルケアのみ算定 Then .Is非表示_給付 = True : .Is非表示_計画 = True : ._ターミナルケアのみのため給付管理なし = True
-                    If data._ターミナルケアマネジメント加算のみ算定 Then ._ターミナルケアマネジメント加算のみのため給付管理なし = True : ._他事業所スケジュールのみのため提供費なし = True
+                    If data._ターミナルケアマネジメント加算のみ算定 Then .Is非表示_給付 = True : ._ターミナルケアマネジメント加算のみのため給付管理なし = True
                     If data._他事業所のみのスケジュールのため提供費なし Then .Is非表示_提供 = True : ._他事業所スケジュールのみのため提供費なし = True
 
                     .エラー要因 = data.エラー要因 : .ErrMsg = data.ErrMsg
