@@ -382,7 +382,7 @@ Partial Public Class c画面_国保連or包括
                         ._My無効_文字色 = ._My選択中_文字色
                         ._My無効_表面色 = ._My選択中_表面色
                         ._My無効_左上枠色 = ._My選択中_左上枠色
-                        ._My通常_右下枠色 = ._My選択中_右下枠色
+                        ._My無効_右下枠色 = ._My選択中_右下枠色
                         .Refresh()
                     End With
                     With .btn請求データ保存先の指定と出力
@@ -390,7 +390,7 @@ Partial Public Class c画面_国保連or包括
                         ._My無効_文字色 = Color.FromArgb(200, 200, 200)
                         ._My無効_表面色 = Color.White
                         ._My無効_左上枠色 = ._My通常_左上枠色
-                        ._My通常_右下枠色 = ._My通常_右下枠色
+                        ._My無効_右下枠色 = ._My通常_右下枠色
                         .Refresh()
                     End With
             End Select
@@ -637,7 +637,7 @@ Partial Public Class c画面_国保連or包括
             Else
                 .radio個別.Checked = True
             End If
-            .MySelectYomi1.Enabled = .radio個別.Enabled
+            .MySelectYomi1.Enabled = .radio個別.Checked
 
             ' Combo events are suppressed while the month follows the job, so this does not
             ' re-enter the month click handler.
