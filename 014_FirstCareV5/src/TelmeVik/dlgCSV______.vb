@@ -370,6 +370,7 @@ Public Class dlgCSV_データ一覧
             ' The totals dialog receives the same list instance, not a copy.
             .TMSデータ_CSVリスト = Me.TMSデータ_CSVリスト
             .ShowDialog(Me)
+            .Dispose()
         End With
     End Sub
 
