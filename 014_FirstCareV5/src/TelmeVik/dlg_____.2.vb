@@ -35,12 +35,11 @@ Partial Public Class dlg利用者追加
     Dim s552番_名前 = {"１", "２", "３", "４", "５"}
     If dlg IsNot Nothing Then
       dlg.pbar進行状況.Value = 0
-      ' 3 staffing levels × 3 office states × 5 levels × 7 variants = 315. This is worked out
-      ' before the preventive branch shortens the level list, so it still counts five levels.
+      ' 3 staffing levels × 3 office states × 5 levels = 45 recipients. The preventive branch
+      ' below recounts this with its shorter level list.
       dlg.Total利用者数 = w担当者List.Length *
                             s事業所List.Length *
-                            s552番.Length *
-                            s曜日.Length
+                            s552番.Length
 
       dlg.pbar進行状況.Maximum = dlg.Total利用者数
     End If
@@ -53,6 +52,10 @@ Partial Public Class dlg利用者追加
       サービスコード7x = 74
       サービス種類_要支援 = "要支援"
       s552番 = {"１", "２"}
+      If dlg IsNot Nothing Then
+        dlg.Total利用者数 = w担当者List.Length * s事業所List.Length * s552番.Length
+        dlg.pbar進行状況.Maximum = dlg.Total利用者数
+      End If
       サービス種類 = "予防認知通所介護"
     End If
     Dim 短いｻｰﾋﾞｽ種類 = c請求_基本.Getサービス種類名称(サービスコード7x, en.Getサービス種類名称_オプション.番号つき, False)
@@ -134,6 +137,7 @@ Partial Public Class dlg利用者追加
             End If
           Else
             _Assert(False, "同一利用者が存在 - " & i姓 & " " & str新名前)
+            Continue For
           End If
 
           Dim a請求月single = New c請求_月単位情報(r.PK_利用者, i作成年月)
@@ -367,6 +371,7 @@ Partial Public Class dlg利用者追加
             End If
           Else
             _Assert(False, "同一利用者が存在 - " & i姓 & " " & str新名前)
+            Continue For
           End If
 
           Dim a請求月single = New c請求_月単位情報(r.PK_利用者, i作成年月)
