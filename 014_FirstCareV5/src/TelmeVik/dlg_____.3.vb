@@ -128,6 +128,7 @@ Partial Public Class dlg利用者追加
 
                     Else
                         FCLib.fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & i名_名)
+                        Continue For
                     End If
 
                     'もとになる月末DBを作成＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝
@@ -290,9 +291,9 @@ Partial Public Class dlg利用者追加
                                 .PK_プラン_居宅週間 = .FK_プラン_メイン & "_" & Format(def週間_居宅ID, "0000")
 
                                 .FK_サービス事業所 = i事業所情報List(cForプラン._pInt処理中Index).PK_サービス事業者
-                                .対象_71_夜間訪問_市町村独自加算 = FCLib.fc.ToInt(i事業所情報List(0).詳細_夜間対応型訪問介護_市町村独自加算)
-                                .対象_XX_サービス提供体制強化加算 = i事業所情報List(0).詳細_夜間対応型訪問介護_サービス提供体制強化加算
-                                .対象_XX_介護職員処遇改善加算 = i事業所情報List(0).詳細_夜間対応型訪問介護_介護職員処遇改善加算
+                                .対象_71_夜間訪問_市町村独自加算 = FCLib.fc.ToInt(i事業所情報List(cForプラン._pInt処理中Index).詳細_夜間対応型訪問介護_市町村独自加算)
+                                .対象_XX_サービス提供体制強化加算 = i事業所情報List(cForプラン._pInt処理中Index).詳細_夜間対応型訪問介護_サービス提供体制強化加算
+                                .対象_XX_介護職員処遇改善加算 = i事業所情報List(cForプラン._pInt処理中Index).詳細_夜間対応型訪問介護_介護職員処遇改善加算
                                 .対象_サービス種類 = str対象サービス種類
 
                                 Dim str週単位_サービスコード名称 As String = "夜間訪問介護" & strプラン
