@@ -31,14 +31,6 @@ Partial Public Class dlg利用者追加
         Dim サービス種別略称() As String = {"", "同"}
         Dim 通い時間帯略称() As String = {"", "少"}
 
-        If Not dlg Is Nothing Then
-            dlg.pbar進行状況.Value = 0
-            ' One recipient per combination, using the lists as they stand here: 5 × 2 × 2 × 3 × 2
-            ' = 120.
-            dlg.Total利用者数 = 要介護度List.Length * サービス種別List.Length * 通い時間帯List.Length * 訪問回数List.Length * 訪問時間List.Length
-            dlg.pbar進行状況.Maximum = dlg.Total利用者数
-        End If
-
         Dim サービスコード As Integer = 73
         Dim 要介護要支援 As String = "要介護"
         Dim サービスコード名称 As String = "小規模多機能"
@@ -49,6 +41,14 @@ Partial Public Class dlg利用者追加
             要介護要支援 = "要支援"
             要介護度List = {"１", "２"}
             サービスコード名称 = "予小規模多機能"
+        End If
+
+        If Not dlg Is Nothing Then
+            dlg.pbar進行状況.Value = 0
+            ' One recipient per combination, using the lists as they stand here: 120, or 48
+            ' for preventive plans.
+            dlg.Total利用者数 = 要介護度List.Length * サービス種別List.Length * 通い時間帯List.Length * 訪問回数List.Length * 訪問時間List.Length
+            dlg.pbar進行状況.Maximum = dlg.Total利用者数
         End If
 
         Dim サービス種類名称 As String = c請求_基本.Getサービス種類名称(サービスコード, en.Getサービス種類名称_オプション.番号つき, False)
@@ -137,6 +137,7 @@ Partial Public Class dlg利用者追加
                                 End If
                             Else
                                 _Assert(False, "同一利用者が存在 - " & i姓 & " " & サービスコード名称2)
+                                Continue For
                             End If
 
                             'XXメイン
