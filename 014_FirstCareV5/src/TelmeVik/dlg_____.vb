@@ -71,7 +71,7 @@ Partial Public Class dlg利用者追加
                 Dim sel利用者 As cデータ_利用者_基本 = Nothing
 
                 ' Each option combination must give a distinct given name for this surname. An
-                ' existing match only trips the assertion.
+                ' existing match trips the assertion and the combination is skipped.
                 If find利用者By氏名(i姓, strタイトル曜日) Is Nothing Then
                     sel利用者 = New cデータ_利用者_基本
                     With sel利用者
@@ -116,6 +116,7 @@ Partial Public Class dlg利用者追加
 
                 Else
                     _Assert(False, "同一利用者が存在 - " & i姓 & " " & strタイトル曜日)
+                    Continue For
                 End If
                 Dim sel請求情報 As New c請求_月単位情報(sel利用者.PK_利用者, i作成年月)
                 With sel請求情報
@@ -361,6 +362,7 @@ Partial Public Class dlg利用者追加
 
                     Else
                         _Assert(False, "同一利用者が存在 - " & i姓 & " " & strタイトル曜日)
+                        Continue For
                     End If
                     Dim sel請求情報 As New c請求_月単位情報(sel利用者.PK_利用者, i作成年月)
                     With sel請求情報
