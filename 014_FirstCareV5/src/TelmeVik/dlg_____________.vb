@@ -148,6 +148,7 @@ Public Class dlg訪問介護初回加算_チェック
 
         Catch ex As Exception
             MsgBox("チェック中にエラーが発生しました。- " & ex.Message)
+            Cancel_Button.Text = sCancelBtnText
 
         End Try
 
