@@ -380,6 +380,7 @@ Partial Module mMaintenance
         Next
         adoObj.ExecCmd(sql.ToString(), False, False, False, prms)
         UnLockDB(adoObj, "", DateTime.MinValue)
+        Return True
     End Function
 
 End Module
