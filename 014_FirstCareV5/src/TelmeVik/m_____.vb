@@ -519,7 +519,7 @@ Module m職員リスト
             Do While iBlock >= 1
                 ' Blocks are tried from わ down to あ. A first reading character found in no block,
                 ' such as ん or a non-kana, ends at block 0 and becomes block 11 (その他).
-                If InStr(YOMI_IROHA_BLOCK(iBlock), FCLib.fc.s文字関係.To全角ひらがな(Mid(syokuin.SeiFurigana, 1, 1))) > 0 Then
+                If Mid(syokuin.SeiFurigana, 1, 1) <> "" AndAlso InStr(YOMI_IROHA_BLOCK(iBlock), FCLib.fc.s文字関係.To全角ひらがな(Mid(syokuin.SeiFurigana, 1, 1))) > 0 Then
                     'あ行block->1・か行block->2・・・'
                     Exit Do
                 End If
@@ -622,6 +622,7 @@ Module m職員リスト
             ReDim SyokuinList(-1)
             Dim isAdd As Boolean = True
             For iX As Integer = 0 To al.Count - 1
+                isAdd = True
                 If SyokuinList Is Nothing = False Then
                     For Each syokuin As cデータ_ログイン In SyokuinList
                         If Not syokuin Is Nothing AndAlso "" = syokuin.SyokuinCode Then
@@ -640,7 +641,7 @@ Module m職員リスト
                 End If
             Next
 
-            iNextBlockCount = al.Count
+            iNextBlockCount = SyokuinList.Length
 
             ReDim Preserve SyokuinList(UBound(SyokuinList) + wkSyokuinList.Length)
             al = Nothing
