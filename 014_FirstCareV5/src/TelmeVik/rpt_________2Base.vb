@@ -92,10 +92,15 @@ Public Class rpt居宅サービス計画書2Base
     End Sub
 
     ''' <summary>
-    ''' Keyed by the id of the row whose header must draw the pending line. A later assignment for
-    ''' the same id replaces the earlier one.
+    ''' Keyed by the id of the row whose header must draw the pending line. A later action for
+    ''' the same id is appended to the earlier ones.
     ''' </summary>
     Private ReadOnly detailHeaderActions As New Dictionary(Of String, Action)
+    Private Sub AddDetailHeaderAction(detailId As String, action As Action)
+        Dim existing As Action = Nothing
+        detailHeaderActions.TryGetValue(detailId, existing)
+        detailHeaderActions(detailId) = DirectCast([Delegate].Combine(existing, action), Action)
+    End Sub
     Private Sub DetailHeader_AfterPrint(sender As Object, e As EventArgs)
         Try
             Dim currentGroupId As String = txtGroupItemId.Text
@@ -157,8 +162,8 @@ Public Class rpt居宅サービス計画書2Base
                             BubblingBottomLineLeftRight.Add(bubbleLeft, bubbleRight)
                         End If
                     Else
-                        detailHeaderActions(GetNextDetailId(currentItemId)) =
-                            Sub() fcReport印刷.DrawSectionTopLine(Me, DetailHeader, bubbleLeft, bubbleRight, BottomLineColor, BottomLineStyle, ThickBottomLineWeight)
+                        AddDetailHeaderAction(GetNextDetailId(currentItemId),
+                            Sub() fcReport印刷.DrawSectionTopLine(Me, DetailHeader, bubbleLeft, bubbleRight, BottomLineColor, BottomLineStyle, ThickBottomLineWeight))
                     End If
                 Next
             End If
@@ -184,8 +189,8 @@ Public Class rpt居宅サービス計画書2Base
                 ' instead.
                 BubblingBottomLineLeftRight.Add(0, lineRight)
             Else
-                detailHeaderActions(GetNextDetailId(currentItemId)) =
-                    Sub() fcReport印刷.DrawSectionTopLine(Me, DetailHeader, 0, lineRight, BottomLineColor, BottomLineStyle, lineWeight)
+                AddDetailHeaderAction(GetNextDetailId(currentItemId),
+                    Sub() fcReport印刷.DrawSectionTopLine(Me, DetailHeader, 0, lineRight, BottomLineColor, BottomLineStyle, lineWeight))
             End If
         Catch exc As Exception
             Console.WriteLine(exc.ToString())
