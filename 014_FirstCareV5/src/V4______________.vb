@@ -72,7 +72,7 @@ Public Class cV4_日常業務_食事摂取_利用者
       .MyComboButton4._My非選択状態から始めてクリックされたときのデフォルト値 = cV4_日常業務_食事摂取_一覧設定.食事摂取_デフォルト値_食事_お茶類
       .MyComboButton5._My非選択状態から始めてクリックされたときのデフォルト値 = cV4_日常業務_食事摂取_一覧設定.食事摂取_デフォルト値_おやつ_おやつ
       .MyComboButton6._My非選択状態から始めてクリックされたときのデフォルト値 = cV4_日常業務_食事摂取_一覧設定.食事摂取_デフォルト値_おやつ_飲み物
-      mスケジュール情報 = New cデータ_利用者_スケジュール情報(DateJp.CDate("平成21年4月1日"), #4/30/2023#, "", False)
+      mスケジュール情報 = New cデータ_利用者_スケジュール情報(DateJp.CDate("平成21年4月1日"), fc.d日付関係.月末(fc.d日付関係.当日(False)), "", False)
     End With
 
     ' Hiding the morning snack slides the later buttons one slot left. Each assignment reads its
@@ -1460,7 +1460,7 @@ DataShow:
 
           ElseIf .btn食事_その他水分摂取._MyIs選択状態 Then
             If IsDate(.MyTime2.Text) Then
-              mData.その他水分摂取_時刻 = DateJp.CDate(fc.d日付関係.西暦YMD(mData.対象年月日) & " " & .MyTime2.Text)
+              mData.その他水分摂取_時刻 = DateJp.CDate(fc.d日付関係.西暦YMD(.MyDate1._My日付) & " " & .MyTime2.Text)
             End If
             mData.その他水分摂取_水分 = mData.Get表示文字列から内部キー値(.MyComboButton7, cデータ_食事摂取.ComboData_その他_水分摂取)
             mData.その他水分摂取_内容 = .histその他水分摂取_内容._Myデータ取得または設定
