@@ -247,6 +247,7 @@ Partial Module Ver4対応_サービスコード
         If jj_ユニット体制 Then
             ' This check runs only for unit-type facilities. A value of 2 adds "・未", 1 adds
             ' nothing, and anything else is an error.
+            If "" = iUnit Then iUnit = jjV2_詳細_介護予防短期介護医療院_ユニットケア体制
             If (fc.ToInt(iUnit, False) = 2) Then
                 kasan = kasan & "・未"
             ElseIf (fc.ToInt(iUnit, False) <> 1) Then
