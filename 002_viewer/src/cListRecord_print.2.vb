@@ -1435,9 +1435,9 @@ Partial Public Class cListRecord
             .height = .height - 60
             vntTemp = m印刷処理.MakeSentence(T115.住所, 19, vbCrLf, False)
             ReDim Preserve vntTemp(3)
-            .Text1 = vntTemp(0)
-            .Text2 = vntTemp(1)
-            .Text3 = vntTemp(2)
+            .Text1 = vntTemp(1)
+            .Text2 = vntTemp(2)
+            .Text3 = vntTemp(3)
         End With
         c1 = c1.CellCopy(cd公費, pDataList, en.印刷セル_コピー方向.下, 1)
         With c1
