@@ -79,4 +79,28 @@ Public Class ViewerTests
         Assert.Null(slots(2))
     End Sub
 
+    <Fact>
+    Public Sub Form2_OfficeNameAndAddressPrintFromTheirFirstWrappedLine()
+        NewScreen()
+        m共通情報.FC事業所情報データ._My事業所情報データリスト.Add(New cFC事業所データ.c事業所情報 With {
+            .事業所番号 = "1370100011", .名称 = "ひまわり訪問介護", .住所_郵便番号 = "1000001",
+            .住所 = "東京都千代田区千代田一丁目一番一号ひまわりビル二階東側"})
+        Dim f(57) As String
+        For i = 0 To 57 : f(i) = "" : Next
+        f(0) = "2" : f(1) = "2" : f(2) = "7131" : f(3) = "01" : f(4) = "202103" : f(5) = "1370100011" : f(6) = "131011"
+        f(7) = "0000000001" : f(14) = "19400115" : f(15) = "2" : f(16) = "22" : f(18) = "20200401" : f(19) = "20220331" : f(20) = "1" : f(30) = "90"
+        Dim basic As New cRecord
+        basic.SetRecord(f)
+        Dim cells As New List(Of FirstCareV5.c印刷_Cell)
+        GetType(cListRecord).GetMethod("print様式2_3_4_5_6_7no3_8_9_基本情報", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(New cListRecord(basic), New Object() {cells, basic, 0})
+
+        ' 19 characters a line: the address cell's lines are the address's first and second.
+        Dim address = cells.Single(Function(c) c.Text1 = "東京都千代田区千代田一丁目一番一号ひま" OrElse c.Text2 = "東京都千代田区千代田一丁目一番一号ひま")
+        Assert.Equal("東京都千代田区千代田一丁目一番一号ひま", address.Text1)
+        Assert.Equal("わりビル二階東側", address.Text2)
+        ' The name cell beside it prints the name on its first line.
+        Assert.Contains(cells, Function(c) c.Text1 = "ひまわり訪問介護")
+    End Sub
+
 End Class
