@@ -103,4 +103,22 @@ Public Class ViewerTests
         Assert.Contains(cells, Function(c) c.Text1 = "ひまわり訪問介護")
     End Sub
 
+    <Fact>
+    Public Sub Form7List_UnitsAndAmountPrintWithSeparatorsAndYen()
+        Dim screen = NewScreen()
+        m共通情報.Is一覧印刷 = True
+        Dim total As New cRecord
+        total.SetRecord("2,2,8125,1370100022,1,202504,131011,1090,0000000001,,,19400115,1,12,20240401,20260331,20240401,99,,,,,1076,11727,00000001,".Split(","c))
+        FirstCareV5.m印刷処理.PrintDataListOfList = New List(Of List(Of FirstCareV5.c印刷_Cell))
+        screen.makeListFromAllRecored(New List(Of cRecord) From {total}, True).Single().print様式7_2_一覧表_DoPrint()
+
+        ' The user's row: the cells beside its 被保険者番号 (the footer totals print apart, below).
+        Dim cells = FirstCareV5.m印刷処理.PrintDataListOfList.SelectMany(Function(page) page).ToList()
+        Dim rowTop = cells.Single(Function(c) c.Text1 = "0000000001").top
+        Dim texts = cells.Where(Function(c) c.top = rowTop).Select(Function(c) c.Text1).ToList()
+        Assert.Contains("1,076", texts)
+        Assert.Contains("\ 11,727", texts)
+        m共通情報.Is一覧印刷 = False
+    End Sub
+
 End Class
