@@ -108,6 +108,7 @@ Public Class FcWebClient
                 writer.Write(textEncoding.GetBytes("HOST: " & url.Host & vbCrLf))
                 writer.Write(textEncoding.GetBytes("Content-Type:multipart/form-data; boundary=""" & boundary & """" & vbCrLf))
                 writer.Write(textEncoding.GetBytes("Content-Length:" & allLen & vbCrLf))
+                writer.Write(textEncoding.GetBytes("Connection: close" & vbCrLf))
                 writer.Write(textEncoding.GetBytes(vbCrLf))
                 writer.Write(reqFileBytes)
 
