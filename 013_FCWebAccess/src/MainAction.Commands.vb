@@ -269,6 +269,7 @@ Partial Public Module MainAction
                 writer.Write(enc.GetBytes("HOST: " & url.Host & vbCrLf))
                 writer.Write(enc.GetBytes("Content-Type:application/x-www-form-urlencoded" & vbCrLf))
                 writer.Write(enc.GetBytes("Content-Length:" & body.Length & vbCrLf))
+                writer.Write(enc.GetBytes("Connection: close" & vbCrLf))
                 writer.Write(enc.GetBytes(vbCrLf))
                 writer.Write(body)
                 writer.Flush()
