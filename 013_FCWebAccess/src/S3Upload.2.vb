@@ -51,7 +51,8 @@ Partial Public Class S3Upload
             Dim filePosition As Long = 0
             Dim partNumber As Integer = 1
 
-            Do While filePosition < contentLength
+            ' A zero-byte file still goes up as one empty part, since completion needs a part.
+            Do While filePosition < contentLength OrElse partNumber = 1
 
                 Dim uploadRequest = New UploadPartRequest With {
                     .BucketName = bucketName,
