@@ -99,6 +99,15 @@ Public Class FCWebAccessTests
     End Class
 
     <Fact>
+    Public Sub S3Upload_AnEmptyFile_IsStoredAndAnswersOK()
+        Dim file = Backup(0)
+        Dim s3 As New S3Upload()
+        Dim result = s3.putS3MultPartAsync(file, "C01-4444444444", New Progress(Of S3Upload.S3UploadProgressInfo), CancellationToken.None).Result
+        Assert.Equal("OK", result)
+        Assert.Equal(0, s3.createS3Clienet().GetObjectMetadata(S3Upload.targetBucketName, "C01-4444444444/" & Path.GetFileName(file)).ContentLength)
+    End Sub
+
+    <Fact>
     Public Sub S3Upload_Cancelled_IsNotOK_AndKeepsNothing()
         Dim file = Backup(1000)
         Dim s3 As New S3Upload()

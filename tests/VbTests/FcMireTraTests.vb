@@ -128,6 +128,14 @@ Public Class FcMireTraTests
     End Sub
 
     <Fact>
+    Public Sub S3UploadAsync_PutsTheFileInTheOfficeFolder()
+        Dim office = "77" & (Environment.TickCount And &HFFFF)
+        Dim file = BackupFile("FC_" & Guid.NewGuid().ToString("N") & ".sql")
+        Call New S3Upload().UploadAsync(file, office, New Progress(Of S3UploadProgressInfo)).GetAwaiter().GetResult()
+        Assert.Equal({office & "/" & Path.GetFileName(file)}, Keys(office))
+    End Sub
+
+    <Fact>
     Public Sub DeleteOldBackupFileAsync_KeepsTheThreeNewest()
         Dim folder = "9." & (Environment.TickCount And &HFFFF)
         Dim s3 As New S3Upload
