@@ -51,7 +51,7 @@ Partial Public Class rpt印刷プレビュー変換
         Me.ScriptLanguage = "VB.NET"
         Me.Sections.Add(Me.Detail)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; font-size: 10pt; color" &
-                    ": Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 162", "Normal"))
+                    ": Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 128", "Normal"))
         CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
 
     End Sub
