@@ -1132,7 +1132,7 @@ Public Class rpt居宅サービス照会内容
         Me.Sections.Add(Me.GroupFooter1)
         Me.Sections.Add(Me.PageFooter)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; color: Black; fo" &
-            "nt-family: ""ＭＳ ゴシック""; ddo-char-set: 162; font-size: 10pt", "Normal"))
+            "nt-family: ""ＭＳ ゴシック""; ddo-char-set: 128; font-size: 10pt", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
