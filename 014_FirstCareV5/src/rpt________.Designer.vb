@@ -1278,7 +1278,7 @@ Partial Public Class rptモニタリング評価
         Me.Sections.Add(Me.Detail)
         Me.Sections.Add(Me.PageFooter)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; font-s" &
-            "ize: 10pt; color: Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 162", "Normal"))
+            "ize: 10pt; color: Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 128", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
