@@ -919,7 +919,7 @@ Partial Public Class rptサービス計画作成状況一覧
         Me.Sections.Add(Me.GroupFooter1)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoratio"& _ 
             "n: none; font-weight: normal; font-size: 10pt; color: Black; font-family: ""ＭＳ "& _ 
-            "ゴシック""; ddo-char-set: 162", "Normal"))
+            "ゴシック""; ddo-char-set: 128", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
