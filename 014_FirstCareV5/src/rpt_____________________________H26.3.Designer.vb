@@ -539,7 +539,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
         Me.Sections.Add(Me.Detail)
         Me.Sections.Add(Me.GroupFooter1)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; color: Black; font-family: ""ＭＳ ゴシッ" &
-            "ク""; ddo-char-set: 162; font-size: 9pt", "Normal"))
+            "ク""; ddo-char-set: 128; font-size: 9pt", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
