@@ -501,7 +501,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
         Me.Sections.Add(Me.GroupFooter1)
         Me.Sections.Add(Me.PageFooter1)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; color: Black; fon" &
-            "t-family: ""ＭＳ ゴシック""; ddo-char-set: 162; font-size: 9pt", "Normal"))
+            "t-family: ""ＭＳ ゴシック""; ddo-char-set: 128; font-size: 9pt", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
