@@ -160,7 +160,7 @@ Partial Class rpt_sサービスの満足度
         Me.PrintWidth = 7.047244!
         Me.Sections.Add(Me.Detail)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; font-size: 10pt" &
-                    "; color: Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 162", "Normal"))
+                    "; color: Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 128", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
