@@ -237,7 +237,7 @@ Partial Public Class rpt_s居宅サービス計画書_同意欄_同意のみ
         Me.Sections.Add(Me.Detail)
         Me.Sections.Add(Me.PageFooter)
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; font-size: 10pt; color" &
-                    ": Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 162", "Normal"))
+                    ": Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 128", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
         Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
