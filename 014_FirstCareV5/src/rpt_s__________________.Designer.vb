@@ -238,7 +238,7 @@ Partial Class rpt_s居宅サービス計画書_同意欄_交付のみ
       Me.Sections.Add(Me.Detail)
       Me.Sections.Add(Me.PageFooter)
       Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-style: normal; text-decoration: none; font-weight: normal; font-size: 10pt; " & _
-            "color: Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 162", "Normal"))
+            "color: Black; font-family: ""ＭＳ ゴシック""; ddo-char-set: 128", "Normal"))
       Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
       Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 14pt; font-weight: bold", "Heading2", "Normal"))
       Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
