@@ -269,6 +269,10 @@ Public Class c印刷プレビュー変換
                     Fm印刷インジケータ?.現在値更新(-1)
                 Next
 
+                Catch ex As Exception
+                    ' A file that cannot be written ends the export with a message; the folder is not opened.
+                    MsgBox("PDFファイルの出力に失敗しました" & vbCrLf & vbCrLf & ex.Message)
+                    Exit Sub
                 Finally
                     Fm印刷インジケータ?.Close()
                 End Try
