@@ -155,8 +155,8 @@ Partial Public MustInherit Class Abstract画面_基本_H27通書介護計画書�
             Next
 
             If .Items.Count > 0 Then
-                ' Falls back to the first entry when the saved index is past the end of mViewList.
-                If mSelIndex <= mViewList.Length - 1 Then
+                ' Falls back to the first entry when the saved index is past the end of the list.
+                If mSelIndex <= .Items.Count - 1 Then
                     .SelectedIndex = mSelIndex
                 Else
                     If mViewList.Length <> 0 Then
