@@ -219,7 +219,23 @@ Public Class H27通所介護計画書_評価_MultiRowControlsManager(Of T As c�
         ' been removed.
         mSelectedRow = Nothing
         With myTableLayout
+            ' The removed rows are unhooked and disposed, so reloads leave no handles behind.
+            Dim removedRows As New List(Of IH27MultiRowControl)
+            For Each obj As Control In .Controls
+                Dim removedRow = TryCast(obj, IH27MultiRowControl)
+                If removedRow IsNot Nothing Then removedRows.Add(removedRow)
+            Next
             .Controls.Clear()
+            For Each r In removedRows
+                RemoveHandler r.Click, AddressOf Row_Contorol_Click
+                RemoveHandler r.TextChanged, AddressOf raiseTextChanged
+                RemoveHandler r.Enter, AddressOf raizeGotFocus
+                RemoveHandler r.myControl.Paint, AddressOf EventHandlerPaint
+                For Each c As Control In r.myPaintRaiseControls
+                    RemoveHandler c.Paint, AddressOf EventHandlerPaint
+                Next
+                r.myControl.Dispose()
+            Next
             .RowStyles.Clear()
             ''先頭行のレイアウトを追加しておく
             Dim rs_new As New RowStyle
