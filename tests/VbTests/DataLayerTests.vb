@@ -85,4 +85,22 @@ Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub H27DayCarePlanContentRows_EachRowIsLoadedFromItsOwnRecord()
+        ' Two stored rows of one plan, loaded while the caller's ado stands on another record (the plan's, as the plan's load passes it).
+        For Each no In {1, 2}
+            For Each rec As cAdo In New SelectAppend(FirstCareV5.cデータ_提供サービス計画書_H27通所介護_サービス提供内容.TBL_NAME, fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("PK_通所介護計画書", "H27P1")
+                rec.SetInt("サービス提供内容_No", no)
+                rec.SetString("目的とケアの提供方針_内容", "内容" & no)
+            Next
+        Next
+        AddPlan("H27M", "U27", 202001)
+        fc.AdoObj_Seq.GetRs_SelectAll("T_予定管理_居宅月間", "[PK_プラン_メイン] = 'H27M'", "")
+        Dim rows As New FirstCareV5.Listデータ_提供サービス計画_通所介護計画書H27_03_提供内容
+        Assert.True(rows.LoadData(fc.AdoObj_Seq, "[PK_通所介護計画書] = 'H27P1'", "サービス提供内容_No"))
+        Assert.Equal({"内容1", "内容2"}, rows.Select(Function(r) r.目的とケアの提供方針_内容))
+    End Sub
+
 End Class

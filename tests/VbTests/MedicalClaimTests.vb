@@ -88,4 +88,26 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub MedicalClaimCsv_KokuhoKohiIsNotCountedAgainInTheKoukiForm()
+        ' A month with one 国保 record with a 公費 (法別 54) and one 後期 record without: the 公費 goes to 様式二 only.
+        Dim koku As New cデータ_医療_保険請求 With {.出力対象年月 = 202404, .保険種類 = "国保・公", .本人_家族 = "本人", .保険者番号 = "138016",
+            .実日数_公費１ = 3, .請求金額_公費１ = 16650, .負担金額_公費１ = 0}
+        koku.公費負担者番号(0) = "54136015"
+        Dim kouki As New cデータ_医療_保険請求 With {.出力対象年月 = 202404, .保険種類 = "後期", .本人_家族 = "高齢", .保険者番号 = "39131015",
+            .実日数_保険 = 3, .請求金額_保険 = 16650}
+        Dim cityTables As New c医療_請求_利用者情報 ' builds the designated-city table the insurer sort reads, as the claim run does first
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "medcsv_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            Assert.True(New CsvCreatorOf医療請求()._do医療請求CSVデータ作成(New List(Of cデータ_医療_保険請求) From {koku, kouki}, folder))
+            Dim form2 = IO.File.ReadAllLines(IO.Directory.GetFiles(folder, "*_様式二.csv").Single(), Text.Encoding.Default)
+            Dim form3 = IO.File.ReadAllLines(IO.Directory.GetFiles(folder, "*_様式三.csv").Single(), Text.Encoding.Default)
+            Assert.Single(form2.Where(Function(l) l.Contains("公費負担医療")))
+            Assert.DoesNotContain(form3, Function(l) l.Contains("公費負担医療"))
+        Finally
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class
