@@ -49,6 +49,7 @@ Public Class MyGradSelectList
         End Get
         Set(ByVal value As Integer)
             m行の高さ = value
+            MyButton1.Height = value
             repositioning()
         End Set
     End Property
@@ -215,6 +216,13 @@ Public Class MyGradSelectList
     Public Sub ListDel(ByVal Index As Integer)
         ' List.RemoveAt throws ArgumentOutOfRangeException for an index outside the list.
         List.RemoveAt(Index)
+        ' The selection follows its item: one below the removed item moves up, and the removed
+        ' item itself leaves no selection.
+        If Index < mListIndex Then
+            mListIndex -= 1
+        ElseIf Index = mListIndex Then
+            mListIndex = -1
+        End If
         refreshScrollBar()
     End Sub
     ''' <summary>
