@@ -400,11 +400,11 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_選�
     Public Event Click(ByVal sender As Object, ByVal e As System.EventArgs)
     'クリックイベントの動作（クリック==選択）
     Private Sub EventHandlerPaint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
-        ' Painting uses CreateGraphics, clearing the row and drawing the frame only while
-        ' selected.
-        Me.CreateGraphics().Clear(Me.BackColor)
+        ' Painting uses the paint event's Graphics, clearing the row and drawing the frame only
+        ' while selected.
+        e.Graphics.Clear(Me.BackColor)
         If mSelected Then
-            Dim dg As Graphics = Me.CreateGraphics()
+            Dim dg As Graphics = e.Graphics
             Dim r As New Rectangle(0, 0, Me.Width, Me.Height)
             Call FcColeredRectangleCreater.Draw(dg, r)
         End If
