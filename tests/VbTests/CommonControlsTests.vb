@@ -56,4 +56,26 @@ Public Class CommonControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DateBox_keeps_a_whole_day_typed_before_the_era()
+        Dim shown As String = ""
+        Assert.True(MyDate.parseDate(10, "　　 05年04月15日", shown))
+        Assert.Equal("　　 05年04月15日", shown)
+    End Sub
+
+    <Fact>
+    Public Sub SelectList_keeps_the_selected_item_when_another_is_removed()
+        Using l As New MySelectList()
+            l.Size = New Size(150, 150)
+            l.ListAdd(New FCLib.cComboData("一", "1"))
+            l.ListAdd(New FCLib.cComboData("二", "2"))
+            l.ListAdd(New FCLib.cComboData("三", "3"))
+            l.ListIndex = 2
+            l.ListDel(0)
+            Assert.Equal(1, l.ListIndex)
+            l.ListDel(1)
+            Assert.Equal(-1, l.ListIndex)
+        End Using
+    End Sub
+
 End Class
