@@ -88,7 +88,7 @@ Module m常駐ソフト関連
             If Not ファイルを削除(comapct_ダウンロードダイレクト完全名) Then Return Nothing
         End If
 
-        コマンドライン = [String].Format("{0}\yz2.exe -e {0}\{1}", fc.aシステム関係.実行時のEXEパス, Webダウンロードフォルダ名)
+        コマンドライン = [String].Format("""{0}\yz2.exe"" -e ""{0}\{1}""", fc.aシステム関係.実行時のEXEパス, Webダウンロードフォルダ名)
         ' Waits for yz2.exe to exit, because the archive's existence is checked right after.
         If Not プログラムの起動(コマンドライン, True, AppWinStyle.Hide) Then
             MsgBox("プログラムの起動に失敗しました。")
