@@ -54,7 +54,7 @@ Partial Module RunTOP画面
                 mローカルのEXE自動アップデート.空のDownloadフォルダを作成(downloadPath)
                 If fc.fファイル関係.Isファイルが存在(archivePath) Then fc.fファイル関係.ファイルを削除(archivePath)
                 fc.fファイル関係.ファイルの変名(exPath, archivePath)
-                If fc.aシステム関係.プログラムの起動(String.Format("{0}\yz2.exe -d {1}", fc.aシステム関係.実行時のEXEパス(), downloadPath), True, AppWinStyle.Hide) = False Then
+                If fc.aシステム関係.プログラムの起動(String.Format("""{0}\yz2.exe"" -d ""{1}""", fc.aシステム関係.実行時のEXEパス(), downloadPath), True, AppWinStyle.Hide) = False Then
                     MsgBox("プログラムの起動に失敗しました。")
                     Exit Sub
                 End If
