@@ -163,7 +163,7 @@ Public Class My詳細行_計画書2
         GetMaxBox()
     End Sub
     Public Event SizeChanged(sender As Object, e As EventArgs)
-    Private Sub My詳細行_計画書2_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub My詳細行_計画書2_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 End Class
