@@ -225,7 +225,7 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト_201910
                             fc.gグラフィック関係.draw直線(g, 0, (w行Pnl.Height - 1), (w行Pnl.Width), (w行Pnl.Height - 1), Color.FromArgb(0, 0, 0), 1)
                         End If
                     Case 1
-                        If Me.Items(w行Idx).Is個数入力_非表示 Then wCtl.Visible = False
+                        wCtl.Visible = Not Me.Items(w行Idx).Is個数入力_非表示
 
                         Me.mIsIgnoreEvent = True
                         wCtl.Text = IIf(mAdo.isNullInt(Me.Items(w行Idx).個数), "", Me.Items(w行Idx).個数)
@@ -332,7 +332,6 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト_201910
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         If Me.mIsIgnoreEvent Then Exit Sub
         Panel2_MouseDown(CType(sender, Control).Parent, Nothing)
-        s_raiseEventチェックボックスChecked(CType(sender, Control))
     End Sub
     Private Sub s_raiseEventチェックボックスChecked(wGyoCtl As Control)
         'wCtl　//==>TextBox1
