@@ -91,4 +91,16 @@ Public Class MonthlyScheduleTests
         Assert.NotNull(month)
         Assert.True(mAdo.isNullInt(month.サービス種類別_制限給付値("11")))
     End Sub
+
+    <Fact>
+    Public Sub The_month_check_refuses_a_daily_row_after_a_monthly_row_of_the_same_service()
+        ' 定期巡回 (76): a month-unit row, then a daily row from the 16th, in one month.
+        Dim monthly As New c月間DB_データ With {.対象_サービス種類 = "76", .FK_サービス事業所 = "J1", .対象_XX_日割開始日 = 0, .対象_XX_日割終了日 = 0}
+        Dim daily As New c月間DB_データ With {.対象_サービス種類 = "76", .FK_サービス事業所 = "J1", .対象_XX_日割開始日 = 16, .対象_XX_日割終了日 = 30}
+
+        Dim msgs = New c請求_月単位情報("KY9", 0).f_Check日割期間_月単位サービス("76", New List(Of c月間DB_データ) From {monthly, daily}, Nothing, 0,
+                                                                        c請求_月単位情報.enチェックオプション_月単位サービス.全てをチェック)
+
+        Assert.Equal({"『日割』と『月単位』のスケジュールを混在できません。"}, msgs)
+    End Sub
 End Class

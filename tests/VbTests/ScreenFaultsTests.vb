@@ -60,6 +60,26 @@ Public Class ScreenFaultsTests
     End Sub
 
     <Fact>
+    Public Sub RoomView_InUseFilterPassesOverARoomWithoutBeds()
+        Using view As New Myビュー_施設利用管理_対象日の部屋別
+            view.絞込み_利用中 = True
+            Dim bed As New Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data With {
+                .コード = "B1", .ベッド名称 = "A", .利用者_状態 = en.部屋情報_利用者_状態.男性}
+            Dim withBed As New Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data With {
+                .建物情報 = "1", .フロア情報 = "1", .フロア = "1", .部屋 = "101", .棟コード = "",
+                .ベッド情報リスト = New List(Of Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data) From {bed}}
+            ' A room row whose bed list was never made (no bed for the day).
+            Dim noBeds As New Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data With {
+                .建物情報 = "1", .フロア情報 = "1", .フロア = "1", .部屋 = "102", .棟コード = ""}
+
+            view.Items = New List(Of Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data) From {withBed, noBeds}
+
+            ' The room in use stays listed; the room without beds is filtered out.
+            Assert.Equal(1, view.表示中_ベッド数)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub 経過記録Row_StartsWithTheChosenUser()
         Dim users = mCashManager.mRiyosya, chosen As String = m利用者リスト.mClick利用者_内部キー
         Try
