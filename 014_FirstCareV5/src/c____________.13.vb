@@ -313,7 +313,7 @@ Partial Public Class c画面_請求_医療保険請求
         desc = ""
         order2 = ""
         ordr = ""
-        m請求JOBリスト = cデータ_基本.MakeList(Of cデータ_請求手順定義)(mData.SQL_TblName, String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), orderStr, ordr, Nothing)
+        m請求JOBリスト = cデータ_基本.MakeList(Of cデータ_請求手順定義)(mData.SQL_TblName, String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), mOrderStr, ordr, Nothing)
     End Sub
     Private Sub disp請求JOBリスト(isリスト新規作成 As Boolean, i請求対象年月_YYYYMM As Integer)
         Dim last更新キー As String = ""
