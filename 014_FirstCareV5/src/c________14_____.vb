@@ -6,6 +6,7 @@ Public Class c吹き出し_月間_14_訪問リハ
     Public mData As c吹き出し_データ_共通
 
     Private m提供票日付リスト() As Boolean
+    Private mIs提供票による日付Disable As Boolean
     ''' <summary>
     ''' While True, the change handlers return at once and InvokeScreen2Data is held back. It is set
     ''' in the constructor so that loading saved values into the controls raises no warnings. 初期表示処理
@@ -55,6 +56,7 @@ Public Class c吹き出し_月間_14_訪問リハ
         ReDim m提供票日付リスト(31)
         If i提供票_日付リスト IsNot Nothing Then
             クライアントForm.dateカレンダー.Enabled = False
+            mIs提供票による日付Disable = True
             For day = 1 To 31
                 m提供票日付リスト(day) = i提供票_日付リスト(day)
             Next
@@ -520,9 +522,10 @@ Public Class c吹き出し_月間_14_訪問リハ
 
 
     ''' <summary>
-    ''' In weekly mode both 単独 boxes are cleared and disabled, and everything else is enabled. In
-    ''' monthly mode a checked 単独 box disables the other 単独 box, the 加算 radio buttons, the time
-    ''' panel, the calendar, the facility group and chk関わっていない.
+    ''' In weekly mode both 単独 boxes are cleared and disabled, and everything else is enabled (the
+    ''' calendar only when no provision-ticket date list locked it). In monthly mode a checked 単独
+    ''' box disables the other 単独 box, the 加算 radio buttons, the time panel, the calendar, the
+    ''' facility group and chk関わっていない.
     ''' </summary>
     Private Sub changeControlStatusByリハマネ加算_単独()
 
@@ -559,7 +562,7 @@ Public Class c吹き出し_月間_14_訪問リハ
             .radioリハビリマネジメント加算_Ⅳ.Enabled = enabeld
 
             .gb提供事業所情報.Enabled = enabeld
-            .dateカレンダー.Enabled = enabeld
+            .dateカレンダー.Enabled = enabeld AndAlso Not mIs提供票による日付Disable
             .chk関わっていない.Enabled = enabeld
 
             ' While a 単独 box locks the form, the calendar keeps only the last day of the target
