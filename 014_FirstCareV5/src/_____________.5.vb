@@ -1410,7 +1410,9 @@ Public Class c利用管理_居住利用_個人別
 
             ' After the dialog, the record is updated here and the button's own click is
             ' cancelled, so MyButtonClick does not change it again.
-            If DialogResult.Cancel = dlg.ShowDialog(クライアントForm) Then
+            Dim w画面結果 As DialogResult = dlg.ShowDialog(クライアントForm)
+            dlg.Dispose()
+            If DialogResult.Cancel = w画面結果 Then
                 isCancel = True
                 Return
             Else
