@@ -575,14 +575,14 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
     ''' <summary>
     ''' Estimates printed lines at 21 characters per line. Each line counts 1 plus Floor((Length -
     ''' 1) / 21). A 45-character line gives 1 + 2 = 3, so it shrinks. A 21-character line gives 1.
-    ''' An empty line gives 1 + (-1) = 0, so blank lines add nothing. str must not be Nothing.
+    ''' An empty line counts 1 like a short one. str must not be Nothing.
     ''' </summary>
     Private Function is特記事項_縮小(ByVal str As String) As Boolean
 
         Dim strLines() As String = str.Split(New String() {Environment.NewLine}, StringSplitOptions.None)
         Dim IntLines As Integer = strLines.Length
         For i As Integer = 0 To strLines.Length - 1
-            IntLines += CInt(Math.Floor((strLines(i).Length - 1) / 21))
+            IntLines += CInt(Math.Floor((Math.Max(strLines(i).Length, 1) - 1) / 21))
         Next
         If IntLines > 2 Then
             Return True
