@@ -313,9 +313,8 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
         lineCount = lines.Length
 
         For c As Integer = 0 To lines.Length - 1
-            ' An empty line gives Floor(-1/21) = -1 and adds nothing in total, so an empty note
-            ' counts 0 lines.
-            lineCount = lineCount + CInt(Math.Floor((lines(c).Length - 1) / 21))
+            ' An empty line counts 1 like a short one.
+            lineCount = lineCount + CInt(Math.Floor((Math.Max(lines(c).Length, 1) - 1) / 21))
         Next
 
         If lineCount > 2 Then
