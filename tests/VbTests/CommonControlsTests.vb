@@ -78,4 +78,21 @@ Public Class CommonControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TableLayoutPanel_RemoveRows_disposes_every_control_of_the_panel()
+        ' As the list screens empty their row tables before a reload: every control goes, none is
+        ' skipped (disposing while walking the panel's own collection missed every other one).
+        Dim removeRows = GetType(MyNumeric).Assembly.GetType("FirstCareV5.TableLayoutPanelExtensions").GetMethod("RemoveRows", {GetType(TableLayoutPanel)})
+        Using panel As New TableLayoutPanel With {.ColumnCount = 1, .RowCount = 4}
+            Dim labels As New List(Of Label)
+            For row As Integer = 0 To 3
+                labels.Add(New Label With {.Text = "行" & row})
+                panel.Controls.Add(labels(row), 0, row)
+            Next
+            removeRows.Invoke(Nothing, New Object() {panel})
+            Assert.All(labels, Sub(l) Assert.True(l.IsDisposed))
+            Assert.Equal(0, panel.Controls.Count)
+        End Using
+    End Sub
+
 End Class
