@@ -422,6 +422,7 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_選�
 
             dlg.Close()
         End If
+        dlg.Dispose()
 
     End Sub
     Private Sub Txt単位数_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txt単位数.KeyPress
