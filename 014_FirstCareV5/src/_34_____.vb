@@ -571,6 +571,7 @@ Inherits c吹き出し_画面_共通
                 ' Runs after the new qualification is stored because setGrouBoxコントロール reads it
                 ' from the schedule, not from the combo box.
                 Call Me.setGrouBoxコントロール()
+                ._sサポート薬局 = cVal.FromCheckBox_該当(クライアントForm.chkサポート薬局)
 
                 .サービスコード = asdf
 
