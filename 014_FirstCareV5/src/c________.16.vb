@@ -547,7 +547,7 @@ Public Class c画面_利用者請求
                         ._My無効_文字色 = ._My選択中_文字色
                         ._My無効_表面色 = ._My選択中_表面色
                         ._My無効_左上枠色 = ._My選択中_左上枠色
-                        ._My通常_右下枠色 = ._My選択中_右下枠色
+                        ._My無効_右下枠色 = ._My選択中_右下枠色
                         .Refresh()
                     End With
 
@@ -556,7 +556,7 @@ Public Class c画面_利用者請求
                         ._My無効_文字色 = Color.FromArgb(200, 200, 200)
                         ._My無効_表面色 = Color.White
                         ._My無効_左上枠色 = ._My通常_左上枠色
-                        ._My通常_右下枠色 = ._My通常_右下枠色
+                        ._My無効_右下枠色 = ._My通常_右下枠色
                         .Refresh()
                     End With
             End Select
@@ -1846,7 +1846,7 @@ Public Class c画面_利用者請求
                     ._My無効_文字色 = Color.FromArgb(200, 200, 200)
                     ._My無効_表面色 = Color.White
                     ._My無効_左上枠色 = ._My通常_左上枠色
-                    ._My通常_右下枠色 = ._My通常_右下枠色
+                    ._My無効_右下枠色 = ._My通常_右下枠色
                     .Refresh()
                 End With
 
@@ -2207,7 +2207,7 @@ Public Class c画面_利用者請求
                 ._My無効_文字色 = ._My選択中_文字色
                 ._My無効_表面色 = ._My選択中_表面色
                 ._My無効_左上枠色 = ._My選択中_左上枠色
-                ._My通常_右下枠色 = ._My選択中_右下枠色
+                ._My無効_右下枠色 = ._My選択中_右下枠色
                 .Refresh()
             End With
 
@@ -2216,7 +2216,7 @@ Public Class c画面_利用者請求
                 ._My無効_文字色 = Color.FromArgb(200, 200, 200)
                 ._My無効_表面色 = Color.White
                 ._My無効_左上枠色 = ._My通常_左上枠色
-                ._My通常_右下枠色 = ._My通常_右下枠色
+                ._My無効_右下枠色 = ._My通常_右下枠色
                 .Refresh()
             End With
 
