@@ -457,7 +457,7 @@ Partial Public Class c画面_請求_医療保険請求
             Else
                 .radio個別.Checked = True
             End If
-            .MySelectYomi1.Enabled = .radio個別.Enabled
+            .MySelectYomi1.Enabled = .radio個別.Checked
 
             Dim bIsIgnore As Boolean = mIsIgnoreComboEvent
             mIsIgnoreComboEvent = True
