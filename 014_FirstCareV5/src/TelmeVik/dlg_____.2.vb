@@ -293,11 +293,10 @@ Partial Public Class dlg利用者追加
     Dim s552番_名前 = {"１", "２", "３", "４", "５"}
     If dlg IsNot Nothing Then
       dlg.pbar進行状況.Value = 0
-      ' 6 × 3 × 5 × 7 = 630.
+      ' 6 × 3 × 5 = 90 recipients.
       dlg.Total利用者数 = w担当者List.Length *
                             s事業所List.Length *
-                            s552番.Length *
-                            s曜日.Length
+                            s552番.Length
 
       dlg.pbar進行状況.Maximum = dlg.Total利用者数
     End If
