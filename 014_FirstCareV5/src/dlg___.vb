@@ -179,8 +179,8 @@ Partial Public Class dlg利用者追加
                             必要サービス &= "提" & Mid(iItem(1), 1, 1)
 
                             Dim p As cデータ_利用者_基本 = Nothing
-                            ' When a recipient with this name already exists, only the assertion
-                            ' fires and p stays Nothing. The steps below read p.PK_利用者.
+                            ' When a recipient with this name already exists, the assertion fires
+                            ' and this combination is skipped, because the steps below read p.PK_利用者.
                             If (find利用者By氏名(i姓, 必要サービス) Is Nothing) Then
                                 p = New cデータ_利用者_基本
                                 With p
@@ -219,6 +219,7 @@ Partial Public Class dlg利用者追加
                                 End If
                             Else
                                 _Assert(False, "同一利用者が存在 - " & i姓 & " " & 必要サービス)
+                                Continue For
                             End If
                             Dim a請求_月単位情報 As New c請求_月単位情報(p.PK_利用者, i作成年月)
                             With a請求_月単位情報
