@@ -40,7 +40,7 @@ ByVal i姓 As String, ByVal i姓_カナ As String, ByVal dlg As d請求計算_�
         Dim sサービス種類名称 As String = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.番号つき, False)
 
         ' o利用者 is assigned only when no recipient with this surname and given name exists yet. The
-        ' code below reads o利用者.PK_利用者 either way.
+        ' code below reads o利用者.PK_利用者, so an existing recipient ends this routine.
         o利用者 = Nothing
         Dim i名_秒速_特定利用者専用 As String = "二郎"
         If find利用者By氏名(i姓, i名_秒速_特定利用者専用) Is Nothing Then
@@ -74,6 +74,7 @@ ByVal i姓 As String, ByVal i姓_カナ As String, ByVal dlg As d請求計算_�
             End If
         Else
             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & i名_秒速_特定利用者専用)
+            Exit Sub
         End If
 
         oDB = New c請求_月単位情報(o利用者.PK_利用者, i作成年月)
@@ -297,6 +298,7 @@ ByVal i姓 As String, ByVal i姓_カナ As String, ByVal dlg As d請求計算_�
                         End If
                     Else
                         fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s利用者名_末尾)
+                        Continue For
                     End If
 
                     oDB = New c請求_月単位情報(o利用者.PK_利用者, i作成年月)
