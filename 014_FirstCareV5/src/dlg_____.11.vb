@@ -128,6 +128,7 @@ Partial Public Class dlg利用者追加
 
                     Else
                         fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s利用者区分___)
+                        Continue For
                     End If
 
 
@@ -377,6 +378,7 @@ Partial Public Class dlg利用者追加
 
                         Else
                             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s利用者区分___)
+                            Continue For
                         End If
 
 
