@@ -90,6 +90,7 @@ Partial Public Class dlg利用者追加
                     End If
                 Else
                     fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s姓)
+                    Continue For
                 End If
 
                 Dim c月単位情報 = New c請求_月単位情報(r.PK_利用者, i作成年月)
@@ -242,6 +243,7 @@ Partial Public Class dlg利用者追加
                         End If
                     Else
                         fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & kan)
+                        Continue For
                     End If
 
                     Dim c月単位情報 = New c請求_月単位情報(r.PK_利用者, i作成年月)
