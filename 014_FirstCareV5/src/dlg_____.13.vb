@@ -152,6 +152,7 @@ Partial Public Class dlg利用者追加
                                 End If
                             Else
                                 fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & strサービス名称)
+                                Continue For
                             End If
 
                             Dim b請求月単位 As New c請求_月単位情報(bUP利用者.PK_利用者, i作成年月) '初期設定(pkプランのために必要)
