@@ -125,6 +125,7 @@ Partial Public Class dlg利用者追加
 							End If
 						Else
 							_Assert(False, "同一利用者が存在 - " & i姓 & " " & 利用者名)
+							Continue For
 						End If
 
 						Dim 請求_月単位情報 = New c請求_月単位情報(利用者.PK_利用者, i作成年月)
@@ -360,6 +361,7 @@ Partial Public Class dlg利用者追加
 				End If
 			Else
 				_Assert(False, "同一利用者が存在 - " & i姓 & " " & 利用者名)
+				Continue For
 			End If
 
 			Dim 請求_月単位情報 = New c請求_月単位情報(利用者.PK_利用者, i作成年月)
