@@ -110,6 +110,7 @@ Partial Public Class dlg利用者追加
                     End If
                 Else
                     _Assert(False, "同一利用者が存在 - " & i姓 & " " & 漢字氏名)
+                    Continue For
                 End If
 
                 ' The month record key, recipient_YYYYMM_0, must match FK_XXメイン on the plan rows
@@ -285,6 +286,7 @@ Partial Public Class dlg利用者追加
                 End If
             Else
                 _Assert(False, "同一利用者が存在 - " & i姓 & " " & 漢字氏名)
+                Continue For
             End If
 
             With New c請求_月単位情報(利用者.PK_利用者, i作成年月)
