@@ -130,6 +130,7 @@ Partial Public Class dlg利用者追加
 						End If
 					Else
 						FCLib.fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & サービスコード名称)
+						Continue For
 					End If
 					'------------------------------------------------------------------------
 					' 月間情報　作成
@@ -307,6 +308,7 @@ Partial Public Class dlg利用者追加
 						End If
 					Else
 						FCLib.fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & サービスコード名称)
+						Continue For
 					End If
 					'------------------------------------------------------------------------
 					' 月間情報　作成
@@ -531,6 +533,7 @@ Partial Public Class dlg利用者追加
 								End If
 							Else
 								FCLib.fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & サービスコード名称)
+								Continue For
 							End If
 							'------------------------------------------------------------------------
 							' 月間情報　作成
