@@ -256,6 +256,7 @@ Partial Public Class dlg利用者追加
 
                             Else
                                 fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s名)
+                                Continue For
                             End If
 
 
