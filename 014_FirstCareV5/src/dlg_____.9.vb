@@ -128,6 +128,7 @@ Partial Public Class dlg利用者追加
                             End If
                         Else
                             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & sv具体名_介護)
+                            Continue For
                         End If
 
                         Dim item利用者_月単位 As New c請求_月単位情報(item利用者.PK_利用者, i作成年月)
@@ -346,6 +347,7 @@ Partial Public Class dlg利用者追加
             End If
         Else
             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s一郎_A)
+            Exit Sub
         End If
 
         Dim item利用者_月単位_A As New c請求_月単位情報(ita利用者.PK_利用者, i作成年月)
