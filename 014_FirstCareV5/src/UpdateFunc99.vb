@@ -457,6 +457,7 @@ Partial Module Ver4対応_サービスコード
         End If
 
         '' ユニットケア体制
+        If "" = iUnit Then iUnit = jjV2_詳細_介護予防短期医療_ユニットケア体制
         If jjユニット = True Then
             ' Unit facilities must give a unit value of 1 or 2. A value of 2 appends ・未.
             If fc.ToInt(iUnit, False) = 2 Then
