@@ -419,6 +419,7 @@ Partial Module Ver4対応_サービスコード
         If (False = iIsHigaeri) Then
             ' Unit facilities on normal stays must give 1 or 2, and 2 adds ・未. Day stays skip this
             ' check.
+            If "" = iUnit Then iUnit = jjV2_詳細_短期医療_ユニットケア体制
             If (True = bIsユニット) Then
                 Select Case (FCLib.fc.ToInt(iUnit, False))
                     Case 2
