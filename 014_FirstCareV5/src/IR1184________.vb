@@ -307,6 +307,7 @@ Partial Module Ver4対応_サービスコード
         'ユニットケア体制による分岐
         If Not iIsHigaeri Then
 
+            If "" = iUnit Then iUnit = jjV2_詳細_短期介護医療院_ユニットケア体制
             If aUCode Then
                 ' For unit types only, 2 adds ・未, 1 adds nothing, and any other value is an error.
                 If 2 = fc.ToInt(iUnit, False) Then
