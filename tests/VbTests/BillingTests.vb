@@ -10,4 +10,18 @@ Public Class BillingTests
         Assert.Equal("訪みなし", c請求_基本.Getサービス種類名称("A1", FCLib.en.Getサービス種類名称_オプション.カレンダー表示名称))
     End Sub
 
+    <Fact>
+    Public Sub Each_deduction_row_follows_its_own_group_when_two_are_inserted()
+        ' The 提供票 rows: 訪問介護 of office A, then 通所介護 of office B. The first deduction goes after B, the
+        ' second after A; the second must not land one row off because of the first insert.
+        Dim rowA = 請求行("11", "A", "rowA") : Dim rowB = 請求行("15", "B", "rowB")
+        Dim dedB = 請求行("15", "B", "dedB") : Dim dedA = 請求行("11", "A", "dedA")
+        Dim result = New c請求_減算型計算().insert減算行(New List(Of c請求_基本) From {rowA, rowB}, New List(Of c請求_基本) From {dedB, dedA})
+        Assert.Equal({"rowA", "dedA", "rowB", "dedB"}, result.Select(Function(r) r.サービスコード))
+    End Sub
+
+    Private Shared Function 請求行(type As String, office As String, code As String) As c請求_基本
+        Return New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, FCLib.en.送迎減算.不明, "", type, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue) With {.サービス種類 = type, .FK_事業所 = office, .サービスコード = code}
+    End Function
+
 End Class
