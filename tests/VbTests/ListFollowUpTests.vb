@@ -93,4 +93,28 @@ Partial Public Class DataLayerTests
         Assert.Equal("渡辺 健二", data.作成者)
     End Sub
 
+    <Fact>
+    Public Sub StaffList_KeepsEveryPriorityMemberWhenOneIsListedTwice()
+        ' The priority list of the chosen staff kind holds S001 twice, then S002: both head the staff list.
+        OnOwnDatabase(
+            Sub()
+                AddStaff("S001", "渡辺", "健二", "わたなべ")
+                AddStaff("S002", "佐藤", "美紀", "さとう")
+                mCashManager.ReloadCashData(True)
+                Dim s1 = mCashManager.Get職員情報("S001"), s2 = mCashManager.Get職員情報("S002")
+                Dim oldPriority = m職員リスト.優先SyokuinList, oldKind = m職員リスト.SyokuinListOptionSyurui
+                Dim oldYomi = m職員リスト.SyokuinListOptionYomi, oldYuko = m職員リスト.SyokuinListOptionYuko
+                Try
+                    m職員リスト.優先SyokuinList = {Nothing, New List(Of cデータ_ログイン) From {s1, s1, s2}}
+                    m職員リスト.SyokuinListOptionSyurui = 1 : m職員リスト.SyokuinListOptionYomi = 1 : m職員リスト.SyokuinListOptionYuko = True
+                    m職員リスト.RenewSyokuinList(, , , True)
+                    Assert.Equal({"S001", "S002"}, m職員リスト.SyokuinList.Take(2).Select(Function(s) s.SyokuinCode))
+                Finally
+                    m職員リスト.優先SyokuinList = oldPriority
+                    m職員リスト.SyokuinListOptionSyurui = oldKind : m職員リスト.SyokuinListOptionYomi = oldYomi : m職員リスト.SyokuinListOptionYuko = oldYuko
+                    m職員リスト.RenewSyokuinList(, , , True)
+                End Try
+            End Sub)
+    End Sub
+
 End Class
