@@ -329,25 +329,19 @@ Public Class My提供サービス計画_H27機能訓練計画_加算_行
             Return
         End If
 
-        ' The first call for an inactive key inserts a "＊無効＊" entry at index 0 and shifts every
-        ' other index by one; later calls select that entry again.
+        ' A listed key is selected; the first call for an inactive key inserts a "＊無効＊" entry at
+        ' index 0 and shifts every other index by one, later calls select that entry again.
+        For i As Integer = 0 To cmbbox.Items.Count - 1
+            If CType(cmbbox.Items(i), cComboData).内部キー = value Then
+                cmbbox.SelectedIndex = i
+                Exit Sub
+            End If
+        Next
         If c提供サービス計画書_H27機能訓練計画書.dict訓練内容(CInt(value)).有効フラグ = False Then '無効になった
-            For i As Integer = 0 To cmbbox.Items.Count - 1
-                If CType(cmbbox.Items(i), cComboData).内部キー = value Then
-                    cmbbox.SelectedIndex = i
-                    Exit Sub
-                End If
-            Next
             '先頭に追加
             cmbbox.Items.Insert(0, New cComboData("＊無効＊" & data豊富な訓練.訓練内容名, data豊富な訓練.PK_訓練内容))
             cmbbox.SelectedIndex = 0
         Else
-            For i As Integer = 0 To cmbbox.Items.Count - 1
-                If CType(cmbbox.Items(i), cComboData).内部キー = value Then
-                    cmbbox.SelectedIndex = i
-                    Exit Sub
-                End If
-            Next
             ' A key not among the listed items leaves nothing selected.
             cmbbox.SelectedIndex = -1
 
