@@ -121,8 +121,9 @@ Partial Module Ver4対応_サービスコード
                     strServiceName = "精神基本療養費Ⅱ正看"
                 ElseIf "精神基本療養費Ⅳ" = strServiceName Then
                     strServiceName = "精神基本療養費Ⅳ正看"
+                Else
+                    bGaiSaku = True
                 End If
-                bGaiSaku = True
             End If
         Else
             If 0 < InStr(strServiceName, "Ⅰ") OrElse 0 < InStr(strServiceName, "Ⅱ") Then
@@ -159,15 +160,16 @@ Partial Module Ver4対応_サービスコード
             Else
                 If "基本療養費Ⅲ" = strServiceName Then
                     strServiceName = "基本療養費Ⅲ正看"
+                Else
+                    bGaiSaku = True
                 End If
-                bGaiSaku = True
             End If
 
         End If
         ' Debug.Print is compiled only into DEBUG builds.
         Debug.Print(strServiceName)
-        ' An empty qualification is accepted only for the add-on and other fee types listed here.
-        ' Every basic fee without a qualification ends with this message.
+        ' An empty qualification is accepted only for the defaulted 正看 names and the add-on and
+        ' other fee types listed here. Every other basic fee without a qualification ends with this message.
         If bGaiSaku = True _
             AndAlso InStr(strServiceName, "訪問看護情報提供療養費") = 0 _
             AndAlso InStr(strServiceName, "訪問看護ターミナルケア療養費") = 0 _
@@ -181,15 +183,15 @@ Partial Module Ver4対応_サービスコード
         End If
 
         If bI_III Then
-            ' Four or more visits count as (４日以上). Exactly 30 minutes counts as 30分未満: 30 gives
-            ' "30分未満" and 31 gives "30分以上".
+            ' Four or more visits count as (４日以上). Exactly 30 minutes counts as 30分以上: 29 gives
+            ' "30分未満" and 30 gives "30分以上".
             If 4 <= i回数 Then
                 strServiceName = strServiceName & "(４日以上)"
             Else
                 strServiceName = strServiceName & "(３日まで)"
             End If
             If True = bSeisin Then
-                If i提供時間Minute <= 30 Then
+                If i提供時間Minute < 30 Then
                     strServiceName = strServiceName & "30分未満"
                 Else
                     strServiceName = strServiceName & "30分以上"
@@ -338,7 +340,7 @@ Partial Module Ver4対応_サービスコード
             strServiceCode = "地域療養通所介護"
             If 180 <= 時間分数 AndAlso 時間分数 < 360 Then
                 strServiceCode = strServiceCode & "１"
-            ElseIf 360 <= 時間分数 AndAlso 時間分数 <= 480 Then
+            ElseIf 360 <= 時間分数 AndAlso 時間分数 < 480 Then
                 strServiceCode = strServiceCode & "２"
             Else
                 oMsg = "指定可能な時間数は３時間以上、８時間未満です"
