@@ -30,9 +30,9 @@ Partial Module Ver4対応_サービスコード
         ' 時間数
         Dim iMin As Integer = CInt(Fix((DateDiff(DateInterval.Minute, iStartTime, iEndTime) + 29) / 30)) * 30 ' 時間
 
-        ' Times are validated only for 身体生活 and only when the start is not before the end. 通院乗降
+        ' Times are validated only for 身体生活. 通院乗降
         ' accepts any length.
-        If Mid(iKaigoNaiyo, 1, 1) <> "2" And iStartTime >= iEndTime Then
+        If Mid(iKaigoNaiyo, 1, 1) <> "2" Then
             If FCLib.mAdo.isNullDate(iStartTime) Then
                 oMsg = "開始時間を指定してください"
 
@@ -80,7 +80,7 @@ Partial Module Ver4対応_サービスコード
         Dim gIsサービス提供時間が20分未満OK As Boolean = True
         ' 生活援助 ----------------------------
 
-        Dim gIsサービス提供時間が20分未満OK_日中の身体介護20分未満体制 As Boolean = (2 = FCLib.fc.ToInt(i日中の身体介護20分未満体制, False))
+        Dim gIsサービス提供時間が20分未満OK_日中の身体介護20分未満体制 As Boolean = (2 = FCLib.fc.ToInt(i日中の身体介護20分未満体制, False) OrElse 3 = FCLib.fc.ToInt(i日中の身体介護20分未満体制, False))
 
         If isサービス提供責任者減算 Then
             s減算 = "・" & Get訪問介護_サービス提供責任者減算_文字列(iStartTime)
@@ -243,7 +243,7 @@ Partial Module Ver4対応_サービスコード
 
                 If "身０" = Mid(s区分, 1, 2) Then
                     If "生" = Mid(s区分, 4, 1) AndAlso Not is緊急時訪問介護加算 Then Continue For ' 生活援助 緊急時訪問介護加算がない場合　予約単位数と実績単位数に差がないので、一体型は対象外
-                    If "" = s夜間 AndAlso Not gIsサービス提供時間が20分未満OK Then Continue For
+                    If "" = s夜間 AndAlso Not gIsサービス提供時間が20分未満OK_日中の身体介護20分未満体制 Then Continue For
 
 
                     身体1 = 1
