@@ -42,13 +42,13 @@ Partial Module Ver4対応_サービスコード
 
         Dim meisyo2 As String = ""
 
-        ' 療養通所介護 has no care-level digit, so iYokaigodo is not checked in this branch. 360 through
-        ' exactly 480 minutes gives ２.
+        ' 療養通所介護 has no care-level digit, so iYokaigodo is not checked in this branch. 360 up to
+        ' but not including 480 minutes gives ２.
         If 5 = fc.ToInt(jigyosyoKubun_minute, False) Then
             meisyo1 = "療養通所介護"
             If 180 <= min AndAlso min < 360 Then
                 meisyo1 = meisyo1 & "１"
-            ElseIf 360 <= min AndAlso min <= 480 Then
+            ElseIf 360 <= min AndAlso min < 480 Then
                 meisyo1 = meisyo1 & "２"
             Else
                 oMsg = "指定可能な時間数は３時間以上、８時間未満です"
