@@ -203,7 +203,7 @@ Partial Module Ver4対応_サービスコード
                     If "生活" = Mid(sWork, 4, 2) Then
                         oSeikatuJikan = fc.ToInt(StrConv(Mid(sWork, 6, 1), vbNarrow), False) * 30
                     ElseIf "生" = Mid(sWork, 3, 1) Then
-                        oSeikatuJikan = fc.ToInt(StrConv(Mid(sWork, 2, 1), vbNarrow), False) * 30
+                        oSeikatuJikan = fc.ToInt(StrConv(Mid(sWork, 4, 1), vbNarrow), False) * 30
                     End If
 
                     ' Visit minutes round up to a 30-minute block, e.g. 100 gives 120.
