@@ -562,7 +562,7 @@ Public Class c登録_旧保険外サービス画面
 
     End Sub
     Public Overrides Function InvokeClearData() As Boolean
-        MyBase.InvokeClearData()
+        InvokeClearData = MyBase.InvokeClearData()
         Me.クライアントForm.txt課金コード.Focus()
 
         Notifyカテゴリ別共通リスト_非選択状態()
