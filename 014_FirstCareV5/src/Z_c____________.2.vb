@@ -121,8 +121,9 @@ Public MustInherit Class Z_c提供サービス計画書_画面_基本Class
 
     Public Overrides Function InvokePrintData() As Boolean
         If MyBase.InvokePrintData Then
-            Dim frm As New Dlg印刷_提供サービス計画(mサービス種別)
-            frm.ShowDialog(Run.クライアントForm)
+            Using frm As New Dlg印刷_提供サービス計画(mサービス種別)
+                frm.ShowDialog(Run.クライアントForm)
+            End Using
         End If
     End Function
     Public Overrides Sub InvokeEnabledControls(ByRef itemList As List(Of cItemData), isEnabled As Boolean)
