@@ -464,10 +464,12 @@ Public MustInherit Class Z_c提供サービス計画書_基本
 #Region " InvokeLoadData 見まね処理 "
 
     Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
-        ' The group table is updated only when the base save succeeds. The 職業 history is saved
-        ' either way, and True is always returned.
+        ' The group table and the 職業 history are updated only when the base save succeeds;
+        ' otherwise False is returned.
         If MyBase.InvokeSaveData(isNew) Then
             mData.SaveData_グループTBL更新()
+        Else
+            Return False
         End If
 
         If クライアントForm.grp職業.Visible Then
