@@ -5,7 +5,12 @@ Public Class dスケジュール論理削除To物理削除
 
     Private Sub btnExecute_Click(sender As Object, e As EventArgs) Handles btnExecute.Click
         Me.Cursor = Cursors.WaitCursor
-        Execute()
+        Me.Enabled = False
+        Try
+            Execute()
+        Finally
+            Me.Enabled = True
+        End Try
         Me.Cursor = Cursors.Default
 
         Me.DialogResult = DialogResult.OK
@@ -70,6 +75,7 @@ Public Class dスケジュール論理削除To物理削除
             ' Deletes at most 1000 rows per statement and repeats until a pass removes none, so
             ' each statement stays small; a table with no marked rows costs one pass.
             Do
+                Application.DoEvents()
                 Dim dbCmdString = String.Format(
                     "DELETE TOP(1000) FROM [{0}] WHERE [レコード削除情報] IS NOT NULL",
                     tableName
