@@ -34,7 +34,8 @@ Partial Public Class c予定管理_スケジュール画面
                 If Is実績 Then
                     ' In actual-results mode a button is disabled only when both the care and the
                     ' medical monthly records have an empty state.
-                    If (m請求計算情報.DB月単位情報_実績.XX_状態 = "") AndAlso (m請求計算情報_医療.DB月単位情報_実績.状態 = "") Then
+                    If ((m請求計算情報.DB月単位情報_実績 Is Nothing) OrElse (m請求計算情報.DB月単位情報_実績.XX_状態 = "")) AndAlso _
+                       ((m請求計算情報_医療.DB月単位情報_実績 Is Nothing) OrElse (m請求計算情報_医療.DB月単位情報_実績.状態 = "")) Then
                         ボタンの有効判定 = False
                     End If
                 End If
@@ -325,9 +326,9 @@ Partial Public Class c予定管理_スケジュール画面
                             ' Chooses the service code used to look up the support office names
                             ' below.
                             If fc_.Is複合型サービス版_認証済み Then
-                                居宅サービスTea_名 = "73"
-                            Else
                                 居宅サービスTea_名 = "77"
+                            Else
+                                居宅サービスTea_名 = "73"
                             End If
 
                             ' Distinct looks each office up once. The loop stops at the first
