@@ -31,8 +31,8 @@ Public Class c介護保険_79看護小規模多機能_短期利用
         Dim i介護保険 As c介護保険_73_75_77_共通
         ' CType throws when the source schedule is not this variant's monthly schedule.
         i介護保険 = CType(Me.f_Getサービス種類別介護情報インスタンス_スケジュールデータから(i元となるスケジュール), c介護保険_73_75_77_共通)
-        ' Changes the source's info to the overnight kind before propagation.
-        i介護保険.dbサービス種別 = en.enumToString(en.小規模多機能サービス種別.宿泊, True)
+        ' Changes the source's info to the short-term kind before propagation.
+        i介護保険.dbサービス種別 = en.enumToString(en.小規模多機能サービス種別.短期利用, True)
 
         MyBase.s_do吹き出しClose後に他の月間と週間全スケジュールにも反映(i元となるスケジュール, io週間スケジュール_リスト, io月間スケジュール_リスト, i要介護度List, i月単位情報, i日割List)
 
