@@ -1092,7 +1092,7 @@ Module m利用者リスト
     Public Sub RenewCashAndRiyosyaList( _
             Optional ByVal forceRenewList As Boolean = False _
             )
-        キャッシュ自動更新(forceRenewList)
+        If キャッシュ自動更新(forceRenewList) Then m公費リストキャッシュ = New System.Collections.Concurrent.ConcurrentDictionary(Of Tuple(Of String, Integer), List(Of cデータ_利用者_公費))
         If forceRenewList Then
             RenewRiyosyaList(, , , forceRenewList)
         End If
@@ -1274,8 +1274,9 @@ Module m利用者リスト
             ' Row 1 to 10 is the first sYomiList entry that contains the first kana of the
             ' surname, converted to full-width hiragana. If no row matches, the loop ends at 0 and
             ' the client goes to row 11, the その他 row.
+            Dim sYomi頭 As String = fc.s文字関係.To全角ひらがな(Mid(rd.KanaSei, 1, 1))
             For iYomi = 10 To 1 Step -1
-                If InStr(sYomiList(iYomi), fc.s文字関係.To全角ひらがな(Mid(rd.KanaSei, 1, 1))) > 0 Then Exit For
+                If "" <> sYomi頭 AndAlso InStr(sYomiList(iYomi), sYomi頭) > 0 Then Exit For
             Next
             If iYomi = 0 Then iYomi = 11
 
