@@ -115,7 +115,7 @@ Partial Public Class c印刷_利用者請求書
                                                                 rd.実績_別表リスト,
                                                                 o国保連データ_リスト, Nothing)
             '様式第二の三 利用者
-            b国保連データ_様式第二の二作成した = cデータ_様式第二.Add様式第二_利用者(請求Utility.様式第二_区分.様式二の三, rd,
+            b国保連データ_様式第二の三作成した = cデータ_様式第二.Add様式第二_利用者(請求Utility.様式第二_区分.様式二の三, rd,
                                                                 rd.実績_別表リスト,
                                                                 o国保連データ_リスト, Nothing)
 
@@ -135,10 +135,11 @@ Partial Public Class c印刷_利用者請求書
                 End If
             End If
 
-            ' With neither flag set, the function still continues when there is a positive
+            ' With no flag set, the function still continues when there is a positive
             ' non-insurance charge for the recipient. Otherwise it returns False.
             If Not (b国保連データ_様式第二作成した OrElse
-                    b国保連データ_様式第二の二作成した) Then
+                    b国保連データ_様式第二の二作成した OrElse
+                    b国保連データ_様式第二の三作成した) Then
                 If 0 < i別表保険外利用者負担額総数 Then
                 Else
                     GoTo L_Exit
