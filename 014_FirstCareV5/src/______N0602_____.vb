@@ -775,12 +775,13 @@ Public Class cデータ_ガイドラインN0602_生活機能
             .width = 200
         End With
 
-        ' An empty value prints brackets around 20 spaces. The field itself receives the bracketed
-        ' text.
+        ' An empty value prints brackets around 20 spaces. The bracketed text is held in a local
+        ' variable, and the field keeps its value.
+        Dim w食事場所_その他 As String
         If 食事場所_その他_内容 = "" Then
-            食事場所_その他_内容 = "（" & Space(20) & "）"
+            w食事場所_その他 = "（" & Space(20) & "）"
         Else
-            食事場所_その他_内容 = "（" & 食事場所_その他_内容 & "）"
+            w食事場所_その他 = "（" & 食事場所_その他_内容 & "）"
         End If
 
         ReDim S(5)
@@ -790,7 +791,7 @@ Public Class cデータ_ガイドラインN0602_生活機能
         S(2) = "布団上"
         S(3) = "その他居室内"
         S(4) = "その他"
-        S(5) = 食事場所_その他_内容
+        S(5) = w食事場所_その他
 
         ReDim w幅(5)
         w幅(0) = 100
