@@ -96,8 +96,8 @@ Partial Public Class d宛名ラベル印刷
                              & "GROUP BY FK_利用者, YEAR(サービス終了日時), MONTH(サービス終了日時)) " _
                              & "AS Q予定実績 INNER JOIN " _
                              & "M_利用者_個人 ON Q予定実績.FK_利用者 = M_利用者_個人.PK_利用者 LEFT OUTER JOIN " _
-                             & "M_登録情報_職員 ON M_利用者_個人.担当者コード_利用者 = M_登録情報_職員.職員コード " _
-                             & "WHERE (M_利用者_個人.レコード削除情報 IS NULL) AND (M_登録情報_職員.レコード削除情報 IS NULL) ORDER BY Q予定実績.FK_利用者, Q予定実績.対象_サービス種類, Q予定実績.FK_サービス事業所",
+                             & "M_登録情報_職員 ON M_利用者_個人.担当者コード_利用者 = M_登録情報_職員.職員コード AND (M_登録情報_職員.レコード削除情報 IS NULL) " _
+                             & "WHERE (M_利用者_個人.レコード削除情報 IS NULL) ORDER BY Q予定実績.FK_利用者, Q予定実績.対象_サービス種類, Q予定実績.FK_サービス事業所",
                              KikanTo.ToString("yyyy/MM/dd"), KikanFrom.ToString("yyyy/MM/dd"))
 
         ' {0} is KikanTo and {1} is KikanFrom, so a row qualifies when it starts before the
