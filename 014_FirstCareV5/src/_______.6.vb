@@ -42,8 +42,19 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                 ' Otherwise GetProperty gives Nothing and the next line throws.
                 Dim Pi As System.Reflection.PropertyInfo = c月間DB_データ.GetType.GetProperty(c加減算_項目.スケジュール_プロパティ名)
                 Dim pvalue As String = CType(Pi.GetValue(c月間DB_データ, Nothing), String)
-                ' A value of 2 or more marks the item as applied. In this layout every such record
-                ' counts, with no per-month cap.
+                ' ADL値 items are never counted. Other ADL items count only at a matching level:
+                ' a heading with Ⅰ needs the value 2, and a heading with Ⅱ needs the value 3.
+                If 0 < InStr(c加減算_項目.スケジュール_プロパティ名, "ADL値") Then
+                    Continue For
+                ElseIf 0 < InStr(c加減算_項目.スケジュール_プロパティ名, "ADL") Then
+                    If 0 < InStr(c加減算_項目.見出し名, "Ⅰ") AndAlso 2 = ToInt(pvalue) Then
+                    ElseIf 0 < InStr(c加減算_項目.見出し名, "Ⅱ") AndAlso 3 = ToInt(pvalue) Then
+                    Else
+                        Continue For
+                    End If
+                End If
+                ' Otherwise a value of 2 or more marks the item as applied. In this layout every
+                ' such record counts, with no per-month cap.
                 If 2 <= ToInt(pvalue) Then
                     o加減算別_件数List(項目For._pInt処理中Index) += 1
                     RC += 1
