@@ -195,6 +195,13 @@ Public Class Dlg経過記録_内容
 
     Private Sub List文例_MyListClick(ByVal Index As Integer, ByRef obj As cComboData) Handles List文例._MyListClick
 
+        If Index >= selectedクラスArray.Count Then
+            SelectedObj = Nothing
+            Me.TextBox.Text = ""
+            Me.lbl場所.Text = ""
+            Me.lbl分類.Text = ""
+            Exit Sub
+        End If
         SelectedObj = obj
         selectedクラス = selectedクラスArray(Index)
         ' Index 4 must stay the full-text entry, the last one added per row in zMakeRirekiList;
