@@ -307,6 +307,7 @@ Partial Public Class c登録_事業所画面
             IsUpdate = False
         End With
         Notifyカテゴリ別共通リスト_非選択状態()
+        Return True
     End Function
 
     ''' <summary>
@@ -334,7 +335,7 @@ Partial Public Class c登録_事業所画面
             ' mFindStr is used as a format string with key1 to key4 filling {0} to {3}. If it is
             ' still Nothing, or holds braces that are not valid placeholders, String.Format
             ' throws.
-            .LoadData("", String.Format(mFindStr, key1, key2, key3, key4), "")
+            .LoadData("", String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), "")
         End With
     End Sub
     Private mViewList As cデータ_登録_保険外サービス_201910()
