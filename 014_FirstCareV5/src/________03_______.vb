@@ -2738,6 +2738,7 @@ enumera_next1:
 
             InvokeScreen2Data()
         End If
+        dlg.Dispose()
 
 
     End Sub
@@ -2775,6 +2776,7 @@ enumera_next1:
 
             InvokeScreen2Data()
         End If
+        dlg.Dispose()
         dlg = Nothing
     End Sub
     Private Sub クライアントForm_情報提供_詳細ダイアログ表示_令和2年4月以降()
@@ -2823,6 +2825,7 @@ enumera_next1:
 
             InvokeScreen2Data()
         End If
+        dlg.Dispose()
         dlg = Nothing
     End Sub
     Public Overrides Sub クライアントForm_XX_時間_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -2872,6 +2875,7 @@ enumera_next1:
 
             InvokeScreen2Data()
         End If
+        dlg.Dispose()
     End Sub
 
 #End Region
