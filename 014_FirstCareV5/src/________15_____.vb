@@ -1214,6 +1214,7 @@ Public Class c吹き出し_月間_15_通所介護
                 .radio個別機能訓練加算_なし.Enabled = True
                 .radio個別機能訓練加算_Ⅰ.Enabled = True
                 .radio個別機能訓練加算_Ⅱ.Enabled = True
+                .radio個別機能訓練加算_ⅠとⅡ.Enabled = True
 
                 .chk若年性認知症ケア加算.Enabled = True
 
