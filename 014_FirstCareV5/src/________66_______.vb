@@ -380,9 +380,11 @@ Public Class c月間スケジュール66_予防通所リハ
                     ElseIf 3 = iRet Then
                         If "要支援１" = ._要介護度 Then sOptionコード = Code同一建物減算３１ Else sOptionコード = Code同一建物減算３２
                     End If
-                    _オプション行リスト.Add(New c請求_基本(Me, sOptionコード, .事業所番号 & sKey & .サービス種類 & "." & sOptionコード, en.スケジュール_算定単位.月1回限度))
-                    _オプション行リスト(_オプション行リスト.Count - 1).Add明細行_日付リスト(.サービス開始_日時, .サービス終了_日時, Integer.MinValue, tKohiList, True, 1, False, FCLib.en.送迎加算_タイプ.なし, "", "")
-                    _オプション行リスト(_オプション行リスト.Count - 1).摘要 = .摘要
+                    If 1 <= iRet AndAlso iRet <= 3 Then
+                        _オプション行リスト.Add(New c請求_基本(Me, sOptionコード, .事業所番号 & sKey & .サービス種類 & "." & sOptionコード, en.スケジュール_算定単位.月1回限度))
+                        _オプション行リスト(_オプション行リスト.Count - 1).Add明細行_日付リスト(.サービス開始_日時, .サービス終了_日時, Integer.MinValue, tKohiList, True, 1, False, FCLib.en.送迎加算_タイプ.なし, "", "")
+                        _オプション行リスト(_オプション行リスト.Count - 1).摘要 = .摘要
+                    End If
                 End If
 
                 '20140401 改正対応
