@@ -565,9 +565,11 @@ Public Class c吹き出し_月間_71_夜間訪問介護
 					通報対応加算 = "2.対応可"
 				End If
 
-				' Needs an item to be selected, because DirectCast of a missing item leaves
-				' Nothing to read 内部キー from.
-				W_市町村独自加算 = ToInt(DirectCast(.cmb市町村独自加算.SelectedItem, FCLib.cComboData).内部キー)
+				' Read only when an item is selected, because DirectCast of a missing item leaves
+				' Nothing to read 内部キー from. With no selection the value stays 0.
+				If .cmb市町村独自加算.SelectedItem IsNot Nothing Then
+					W_市町村独自加算 = ToInt(DirectCast(.cmb市町村独自加算.SelectedItem, FCLib.cComboData).内部キー)
+				End If
 
 			End With
 
