@@ -532,7 +532,7 @@ Public Class c月間スケジュール77_複合型サービス
                     _オプション行リスト(_オプション行リスト.Count - 1).摘要 = Me.摘要
                 End If
                 ' Category 3 selects 特別管理加算Ⅱ, and anything else here gives Ⅰ.
-                If 2 <= fc.ToInt(cc._p13看護系_特別管理加算_月単位情報_FK_事業所) AndAlso FK_事業所 = cc._p13看護系_特別管理加算_月単位情報_FK_事業所 Then
+                If 2 <= fc.ToInt(cc._p13看護系_特別管理加算_区分) AndAlso FK_事業所 = cc._p13看護系_特別管理加算_月単位情報_FK_事業所 Then
                     サービス名 = Code特別管理加算Ⅰ
                     If 3 = fc.ToInt(cc._p13看護系_特別管理加算_区分) Then
                         サービス名 = Code特別管理加算Ⅱ
