@@ -208,8 +208,8 @@ Public Class c月間スケジュール99_保険外
             End If
 
             Me.サービス名称 = obj.課金名称
-            ' This is true only when the whole setting converts to 1.
-            Me.Is保険外_一回単位_スケジュール = (1 = fc.ToInt(Me._s有無_時間指定, False))
+            ' This is true only when the first character of the setting is "1".
+            Me.Is保険外_一回単位_スケジュール = ("1" = Mid(Me._s有無_時間指定, 1, 1))
 
             ' A second pass repeats the same rules with the pre-tax amount. The outputs are reset
             ' to 0 first.
