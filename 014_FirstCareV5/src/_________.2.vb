@@ -127,10 +127,14 @@ Public MustInherit Class c吹き出し表示_基本 : Inherits c画面_基本
 
             For i日付 = i開始日付 To i終了日付
               Dim List保険情報 As List(Of cデータ_利用者_医療保険_被保), 保険_No等 As List(Of cデータ_利用者_医療保険_公費)
+              Dim d対象日 As Date = 表示用スケジュール.サービス開始日時
+              If mAdo.isNullDate(d対象日) Then
+                d対象日 = DateSerial(d日付関係.西暦Y_Int(m請求計算情報.請求年月_月初), d日付関係.西暦M_Int(m請求計算情報.請求年月_月初), i日付)
+              End If
 
-              List保険情報 = mCashManager.Get利用者情報(m請求計算情報_医療.FK_利用者).GetHokensyoInf_IryoN(表示用スケジュール.サービス開始日時)  '2018.5.17 利用者別の保険情報. 2017.3.24
+              List保険情報 = mCashManager.Get利用者情報(m請求計算情報_医療.FK_利用者).GetHokensyoInf_IryoN(d対象日)  '2018.5.17 利用者別の保険情報. 2017.3.24
               If (List保険情報 Is Nothing) OrElse (0 = List保険情報.Count) Then
-                保険_No等 = mCashManager.Get利用者情報(m請求計算情報_医療.FK_利用者).Get医療公費_n件分リスト(表示用スケジュール.サービス開始日時, 表示用スケジュール.サービス開始日時)
+                保険_No等 = mCashManager.Get利用者情報(m請求計算情報_医療.FK_利用者).Get医療公費_n件分リスト(d対象日, d対象日)
                 If 0 < 保険_No等.Count Then
                   If "" <> 保険_No等(0).公費負担者番号 Then
                     is医療_訪問看護スケジュール作成可能 = True
@@ -139,6 +143,7 @@ Public MustInherit Class c吹き出し表示_基本 : Inherits c画面_基本
               Else
                 is医療_訪問看護スケジュール作成可能 = True
               End If
+              If is医療_訪問看護スケジュール作成可能 Then Exit For
             Next
           End If
         End If
