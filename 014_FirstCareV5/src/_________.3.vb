@@ -479,9 +479,9 @@ Public Class 医療請求_集計
         ' 退職者 rows are changed in place and only restored after the sort.
         Dim wDatas() As cデータ_医療_保険請求 = myData.ToArray
         For Each myLine In wDatas
-            ' This is true when 保険種類 occurs within "退職者". Mid(...,3) drops the first two
+            ' This is true when 保険種類 equals "退職者". Mid(...,3) drops the first two
             ' characters so those rows sort beside ordinary insurers.
-            If 0 < InStr("退職者", myLine.保険種類) Then
+            If myLine.保険種類 = "退職者" Then
                 myLine.保険者番号 = Mid(myLine.保険者番号, 3)
             End If
         Next
@@ -505,7 +505,7 @@ Public Class 医療請求_集計
         Dim myRet As New List(Of cデータ_医療_保険請求)(wDatas)
 
         For Each mydataline As cデータ_医療_保険請求 In myRet
-            If 0 < InStr("退職者", mydataline.保険種類) Then
+            If mydataline.保険種類 = "退職者" Then
                 ' This puts back the "67" prefix that was removed before sorting. Any
                 ' exception between the strip and this loop would leave the numbers shortened.
                 Dim wStr As String = "67"
