@@ -429,6 +429,7 @@ Public Class c医療_請求_月単位情報
 
         If i月間DBリスト.Count < 1 Then
             Me.mflg特別管理加算 = False
+            Me._Is特別管理加算特例算定済 = False
             Me._Is24時間体制算定済 = False
             Me._Is退院時共同算定済 = False
             Me._Isターミナル算定済 = False
@@ -457,6 +458,7 @@ Public Class c医療_請求_月単位情報
         i最終日 = fc.d日付関係.当月の日数(i月間DBリスト.Item(0).サービス開始日時)
 
         Me.mflg特別管理加算 = False
+        Me._Is特別管理加算特例算定済 = False
         Me._Is24時間体制算定済 = False
         Me._Is退院時共同算定済 = False
         Me._Isターミナル算定済 = False
