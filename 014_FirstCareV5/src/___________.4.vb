@@ -217,16 +217,16 @@ Partial Public Class c印刷_利用提供票_別表
 
         For Each i印刷用_提供票明細情報 In i印刷用_提供票リスト_WORK
 
-            Dim i印刷用_提供票明細情報_予定_明細_サービス種類 As String = CStr(IIf(i印刷用_提供票明細情報.予定_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報.予定_提供票.サービス種類, 1, 2), IIf(i印刷用_提供票明細情報.実績_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報.実績_提供票.サービス種類, 1, 2), "")))
-            Dim i印刷用_提供票明細情報_予定_明細_事業所番号 As String = CStr(IIf(i印刷用_提供票明細情報.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報.予定_提供票.FK_事業所, IIf(i印刷用_提供票明細情報.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報.実績_提供票.FK_事業所, "")))
-            Dim i印刷用_提供票明細情報_予定_明細_Is30日超 As Boolean = CBool(IIf(i印刷用_提供票リスト_WORK IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報.予定_提供票.サービス名称, "30日超"), IIf(i印刷用_提供票明細情報.実績_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報.実績_提供票.サービス名称, "30日超"), False)))
+            Dim i印刷用_提供票明細情報_予定_明細_サービス種類 As String = CStr(If(i印刷用_提供票明細情報.予定_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報.予定_提供票.サービス種類, 1, 2), If(i印刷用_提供票明細情報.実績_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報.実績_提供票.サービス種類, 1, 2), "")))
+            Dim i印刷用_提供票明細情報_予定_明細_事業所番号 As String = CStr(If(i印刷用_提供票明細情報.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報.予定_提供票.FK_事業所, If(i印刷用_提供票明細情報.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報.実績_提供票.FK_事業所, "")))
+            Dim i印刷用_提供票明細情報_予定_明細_Is30日超 As Boolean = CBool(If(i印刷用_提供票明細情報.予定_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報.予定_提供票.サービス名称, "30日超"), If(i印刷用_提供票明細情報.実績_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報.実績_提供票.サービス名称, "30日超"), False)))
             If i印刷用_提供票明細情報_予定_明細_サービス種類 <> 作業サービス種類 OrElse i印刷用_提供票明細情報_予定_明細_事業所番号 <> 作業事業所番号 Then
                 If "" <> 作業サービス種類 Then
                     For Each i印刷用_提供票明細情報確認 In i印刷用_提供票リスト
-                        Dim i印刷用_提供票明細情報確認_種類 As String = CStr(IIf(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.予定_提供票.サービス種類, 1, 2), IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.実績_提供票.サービス種類, 1, 2), "")))
-                        Dim i印刷用_提供票明細情報確認_提供票種類 As String = CStr(IIf(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.サービスコード, IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報.実績_提供票.サービスコード, "")))
-                        Dim i印刷用_提供票明細情報確認_確認_事業所番号 As String = CStr(IIf(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.FK_事業所, IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.実績_提供票.FK_事業所, "")))
-                        Dim i印刷用_提供票明細情報確認_確認_Is30日超 As Boolean = CBool(IIf(i印刷用_提供票明細情報確認 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.予定_提供票.サービス名称, "30日超"), IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.実績_提供票.サービス名称, "30日超"), False)))
+                        Dim i印刷用_提供票明細情報確認_種類 As String = CStr(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.予定_提供票.サービス種類, 1, 2), If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.実績_提供票.サービス種類, 1, 2), "")))
+                        Dim i印刷用_提供票明細情報確認_提供票種類 As String = CStr(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.サービスコード, If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.実績_提供票.サービスコード, "")))
+                        Dim i印刷用_提供票明細情報確認_確認_事業所番号 As String = CStr(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.FK_事業所, If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.実績_提供票.FK_事業所, "")))
+                        Dim i印刷用_提供票明細情報確認_確認_Is30日超 As Boolean = CBool(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.予定_提供票.サービス名称, "30日超"), If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.実績_提供票.サービス名称, "30日超"), False)))
 
                         If c介護職員処遇改善_加算率.f_Is介護職員処遇改善加算(i印刷用_提供票明細情報_予定_明細_サービス種類, i印刷用_提供票明細情報確認_提供票種類) Then
                             If i印刷用_提供票明細情報確認_種類 = 作業サービス種類 AndAlso i印刷用_提供票明細情報確認_確認_事業所番号 = 作業事業所番号 AndAlso
@@ -238,10 +238,10 @@ Partial Public Class c印刷_利用提供票_別表
                     Next i印刷用_提供票明細情報確認
 
                     For Each i印刷用_提供票明細情報確認 In i印刷用_提供票リスト
-                        Dim i印刷用_提供票明細情報確認_種類 As String = CStr(IIf(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.予定_提供票.サービス種類, 1, 2), IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.実績_提供票.サービス種類, 1, 2), "")))
-                        Dim i印刷用_提供票明細情報確認_提供票種類 As String = CStr(IIf(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.サービスコード, IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報.実績_提供票.サービスコード, "")))
-                        Dim i印刷用_提供票明細情報確認_確認_事業所番号 As String = CStr(IIf(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.FK_事業所, IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.実績_提供票.FK_事業所, "")))
-                        Dim i印刷用_提供票明細情報確認_確認_Is30日超 As Boolean = CBool(IIf(i印刷用_提供票明細情報確認 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.予定_提供票.サービス名称, "30日超"), IIf(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.実績_提供票.サービス名称, "30日超"), False)))
+                        Dim i印刷用_提供票明細情報確認_種類 As String = CStr(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.予定_提供票.サービス種類, 1, 2), If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, Mid(i印刷用_提供票明細情報確認.実績_提供票.サービス種類, 1, 2), "")))
+                        Dim i印刷用_提供票明細情報確認_提供票種類 As String = CStr(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.サービスコード, If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.実績_提供票.サービスコード, "")))
+                        Dim i印刷用_提供票明細情報確認_確認_事業所番号 As String = CStr(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.予定_提供票.FK_事業所, If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, i印刷用_提供票明細情報確認.実績_提供票.FK_事業所, "")))
+                        Dim i印刷用_提供票明細情報確認_確認_Is30日超 As Boolean = CBool(If(i印刷用_提供票明細情報確認.予定_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.予定_提供票.サービス名称, "30日超"), If(i印刷用_提供票明細情報確認.実績_提供票 IsNot Nothing, 0 < InStr(i印刷用_提供票明細情報確認.実績_提供票.サービス名称, "30日超"), False)))
                         If c介護職員等特定処遇改善_加算率.f_Is介護職員等特定処遇改善加算(i印刷用_提供票明細情報_予定_明細_サービス種類, i印刷用_提供票明細情報確認_提供票種類) Then
                             If i印刷用_提供票明細情報確認_種類 = 作業サービス種類 AndAlso i印刷用_提供票明細情報確認_確認_事業所番号 = 作業事業所番号 AndAlso
                                 i印刷用_提供票明細情報_予定_明細_Is30日超 = i印刷用_提供票明細情報確認_確認_Is30日超 Then
@@ -320,7 +320,7 @@ Partial Public Class c印刷_利用提供票_別表
             If a印刷用_提供票_予定と実績_マージ後の行 Is Nothing Then Continue For
             ' A row is skipped only when neither its plan nor its actual converted provider number
             ' matches. A match on either side keeps it.
-            If 印刷オプション_事業所_時間順_事業所番号 <> a印刷用_提供票_予定と実績_マージ後の行.予定_提供票.事業所番号_保険外変換 _
+            If (a印刷用_提供票_予定と実績_マージ後の行.予定_提供票 Is Nothing OrElse 印刷オプション_事業所_時間順_事業所番号 <> a印刷用_提供票_予定と実績_マージ後の行.予定_提供票.事業所番号_保険外変換) _
                 AndAlso 印刷オプション_事業所_時間順_事業所番号 <> a印刷用_提供票_予定と実績_マージ後の行.実績_提供票.事業所番号_保険外変換 Then Continue For
 
             Dim a提供票 As c請求_基本
