@@ -285,6 +285,10 @@ Public Class cデータ_食事摂取
 
                 Next
             Next
+        ElseIf 0 < iリスト.Count Then
+            ' With no stored row to update, adoObj is opened on the table here for the appends.
+            adoObj.GetRs_Update(iリスト(0).SQL_TblName, "[更新キー] Is Null")
+        End If
 
             For Each wItem In iリスト
                 If "" = wItem.更新キー Then
@@ -295,7 +299,6 @@ Public Class cデータ_食事摂取
                 End If
             Next
 
-        End If
     End Sub
 
 
