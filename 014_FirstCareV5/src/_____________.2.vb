@@ -578,7 +578,7 @@ Partial Public Class c予定管理_スケジュール画面
 
                             Dim 区分支給限度額 As Integer = Me.m請求計算情報.get請求計算用_区分支給限度額(Me.プランまたは実績_画面から判定)
 
-                            Dim dlg制限給付値の設定 As New dlg制限給付値の設定
+                            Using dlg制限給付値の設定 As New dlg制限給付値の設定
                             With dlg制限給付値の設定
 
                                 ' Ordinary services keep the limit value in the month info keyed
@@ -670,6 +670,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 End If
 
                             End With
+                            End Using
                             Call btn.Refresh()
                             ' Only the first matching unit record is edited.
                             Exit For
