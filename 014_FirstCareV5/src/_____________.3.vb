@@ -81,6 +81,7 @@ Partial Public Class c予定管理_スケジュール画面
                 ' 実績作成されていない場合
                 If mAdo.isNullDate(Me.propSelected_対象年月_年月日) Then
                     ' 最新データ抽出中に該当データなしと異なる場合は終了する
+                    Me.AddHandler_cmb対象年月()
                     Exit Sub
                 End If
                 ' 最新データを持ってきている
