@@ -855,7 +855,7 @@ Partial Public Class c予定管理_スケジュール画面
                         ' Nursing counts as created unless every saved monthly row is
                         ' non-insurance and the medical plan has no 更新キー.
                         If dbN_実績_月間_追加分.Where(Function(o予定_月) Not o予定_月.Is保険外_スケジュール).Count() <= 0 AndAlso
-                                String.IsNullOrEmpty(m請求計算情報_医療.DB月単位情報_予定.更新キー) Then
+                                (m請求計算情報_医療 Is Nothing OrElse String.IsNullOrEmpty(m請求計算情報_医療.DB月単位情報_予定.更新キー)) Then
                             is訪問看護を作成 = False
                         Else
                             is訪問看護を作成 = True
