@@ -461,7 +461,12 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
     ''' </summary>
     Private Sub 課題と目標初期化()
         With クライアントForm.Tbl課題と目標一覧
+            Dim 旧行(.Controls.Count - 1) As Control
+            .Controls.CopyTo(旧行, 0)
             .Controls.Clear()
+            For Each w旧行 As Control In 旧行
+                課題と目標_行破棄(w旧行)
+            Next
             .RowStyles.Clear()
 
             Dim rs As New RowStyle
@@ -472,6 +477,19 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
             ' AutoSize is off because the table height is set by hand from the row heights.
             .AutoSize = False
         End With
+    End Sub
+
+    Private Sub 課題と目標_行破棄(ByVal w行 As Control)
+        Dim w課題と目標_行 As Myサービス計画_提供サービス計画書_福祉用具_課題と目標_行 = TryCast(w行, Myサービス計画_提供サービス計画書_福祉用具_課題と目標_行)
+        If w課題と目標_行 IsNot Nothing Then
+            For Each t As Control In New Control() {w課題と目標_行.Txt課題, w課題と目標_行.Txt目標, w課題と目標_行.Txt詳細}
+                tt.SetToolTip(t, Nothing)
+                Dim m As ContextMenuStrip = t.ContextMenuStrip
+                t.ContextMenuStrip = Nothing
+                If m IsNot Nothing Then m.Dispose()
+            Next
+        End If
+        w行.Dispose()
     End Sub
 
     Private Sub 課題と目標_Load(ByRef 課題と目標リスト As cデータ_サービス計画_提供サービス計画書_福祉用具_課題と目標リスト)
