@@ -134,7 +134,7 @@ Public Class c記録系データ_日常業務_報告連絡
             ' k詳細行数 becomes the upper bound used for every column. It is the longest column's
             ' array length minus one, and never below 3. Example: lengths 2, 3, 2, 6 give 5;
             ' lengths 2, 2, 2, 2 give 3.
-            If k詳細行数 <= 2 Then
+            If k詳細行数 <= 3 Then
                 k詳細行数 = 3
             Else
                 k詳細行数 -= 1
