@@ -64,7 +64,7 @@ Public Class c医療_単独加算_同日算定チェック
                 If is同日に算定不可(edittingData, ie.Where(Function(row) row._医療_月間DB_データ._療養費区分 = c医療_月間DB_データ.en療養費区分.退院支援指導加算)) Then Return True
 
             Case c医療_月間DB_データ.en療養費区分.管理療養費
-                If is同日に算定不可(edittingData, ie.Where(Function(row) row._医療_月間DB_データ.is単独算定可能スケジュール = False), "訪問看護管理療養費") Then Return True
+                If is同日に算定不可(edittingData, ie.Where(Function(row) row._医療_月間DB_データ.is単独算定可能スケジュール = False)) Then Return True
                 ' 訪問看護管理療養費の同じ日に、訪問看護管理療養費が入力されていない！
                 If is同日に算定不可(edittingData, ie.Where(Function(row) row._医療_月間DB_データ._療養費区分 = c医療_月間DB_データ.en療養費区分.管理療養費), "訪問看護管理療養費") Then Return True
 
