@@ -772,6 +772,7 @@ Public Class c提供サービス計画書_訪問看護計画書
                                 Else
                                     ' A date that does not parse has to be chosen in dlg日付Select.
                                     ' Cancel only opens the dialog again.
+                                    headDrop = False
                                     While headDrop = False
                                         Dim p As New dlg日付Select
                                         p.m_Set日付等(targetDate, targetKihon)
@@ -798,6 +799,7 @@ Public Class c提供サービス計画書_訪問看護計画書
                     If IsDate(targetDate) Then
                         Call m_Set問題点解決策_旧バージョン対応(DateJp.CDate(targetDate), targetKihon)
                     Else
+                        headDrop = False
                         While headDrop = False
                             Dim p As New dlg日付Select
                             p.m_Set日付等(targetDate, targetKihon)
@@ -812,9 +814,9 @@ Public Class c提供サービス計画書_訪問看護計画書
 
                     ' The flat fields are emptied so the conversion runs only once. IsUpdate and
                     ' _Is旧バージョン読み込みあり then mark the plan as changed.
+                    PropLog.SqlLogPut(Me.mData.利用者_氏名 & " さんの訪問看護計画書から、年月日(" & Me.mData.年月日 & ")と問題点解決策(" & Me.mData.問題点解決策 & ")を新バージョンに読み替え、削除します", False)
                     Me.mData.年月日 = ""
                     Me.mData.問題点解決策 = ""
-                    PropLog.SqlLogPut(Me.mData.利用者_氏名 & " さんの訪問看護計画書から、年月日(" & Me.mData.年月日 & ")と問題点解決策(" & Me.mData.問題点解決策 & ")を新バージョンに読み替え、削除します", False)
                     MsgBox("旧バージョンの訪問看護計画書から問題点と解決策を読み込みました。" & vbCrLf & _
                             "必要に応じて、修正してください")
 
@@ -1151,9 +1153,9 @@ Public Class c提供サービス計画書_訪問看護計画書
                                         _New問題cnt = _New問題cnt + 1
                                     End If
                                     .p日付 = dlg.MyD日付_問題点解決策._My日付
-                                    .p問題点 = dlg.Ttxt問題点.Text
-                                    .p解決策 = dlg.Ttxt解決策.Text
-                                    .p評価 = dlg.Ttxt評価.Text
+                                    .p問題点 = fc.s文字関係.EncodeChar(dlg.Ttxt問題点.Text, True)
+                                    .p解決策 = fc.s文字関係.EncodeChar(dlg.Ttxt解決策.Text, True)
+                                    .p評価 = fc.s文字関係.EncodeChar(dlg.Ttxt評価.Text, True)
                                     ._IsUpdate = True
                                 End With
                             End If
@@ -1500,9 +1502,9 @@ Public Class c提供サービス計画書_訪問看護計画書
                                         .PK_処置の内容 = _New処置の内容cnt
                                         _New処置の内容cnt = _New処置の内容cnt + 1
                                     End If
-                                    .p処置の内容 = dlg.Ttxt処置の内容.Text
-                                    .p衛生材料等 = dlg.Ttxt衛生材料等.Text
-                                    .p必要量 = dlg.Ttxt必要量.Text
+                                    .p処置の内容 = fc.s文字関係.EncodeChar(dlg.Ttxt処置の内容.Text, True)
+                                    .p衛生材料等 = fc.s文字関係.EncodeChar(dlg.Ttxt衛生材料等.Text, True)
+                                    .p必要量 = fc.s文字関係.EncodeChar(dlg.Ttxt必要量.Text, True)
                                     ._IsUpdate = True
                                 End With
                             End If
