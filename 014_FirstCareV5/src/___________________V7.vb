@@ -464,6 +464,7 @@ Public MustInherit Class Abstractデータ_提供サービス計画書_通所系
 
             PrintDataList = New List(Of m印刷処理.c複数行)
             mList = New List(Of Integer)
+            MyGyoKaisu = 0
 
             ' Headerデータ行の作成
             複数行 = New m印刷処理.c複数行
