@@ -104,7 +104,17 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
         Dim w_Style As RowStyle
         w_TableLayoutPanel = クライアントForm.Tbl提案福祉用具一覧
 
+        Dim w_old(w_TableLayoutPanel.Controls.Count - 1) As Control
+        w_TableLayoutPanel.Controls.CopyTo(w_old, 0)
         w_TableLayoutPanel.Controls.Clear()
+        For Each w_ctrl As Control In w_old
+            Dim w_oldRow As Myサービス計画_提供サービス計画書_福祉用具_提案福祉用具_行 = TryCast(w_ctrl, Myサービス計画_提供サービス計画書_福祉用具_提案福祉用具_行)
+            If w_oldRow IsNot Nothing Then
+                If w_oldRow.txt提案する理由.ContextMenuStrip IsNot Nothing Then w_oldRow.txt提案する理由.ContextMenuStrip.Dispose()
+                If w_oldRow.txt説明方法.ContextMenuStrip IsNot Nothing Then w_oldRow.txt説明方法.ContextMenuStrip.Dispose()
+            End If
+            w_ctrl.Dispose()
+        Next
         ' Only one AutoSize style remains, so the 82 set below has no effect; each row takes the
         ' height of its control.
         w_TableLayoutPanel.RowStyles.Clear()
@@ -442,6 +452,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
             End If
             myForm.Close()
         End If
+        myForm.Dispose()
     End Sub
     Private Function 提案福祉用具_空行に削除フラグを立てる() As Integer
         Dim w件数 As Integer = 0
