@@ -638,6 +638,7 @@ Partial Class rptサービス計画_提供サービス計画書_福祉用具_基
     "r-set: 128"
         Me.TextBox14.Text = "認定期間"
         Me.TextBox14.Top = 0.6437008!
+        Me.TextBox14.Width = 1.079527!
         '
         'Txt認定期間
         '
