@@ -243,7 +243,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
                             ' units gives 12,000 yen, which fails against a cap of 11,000. The
                             ' check runs only when exactly one cap row is found; with zero or
                             ' several rows the check is skipped.
-                            If Long.Parse(itm.単位数) * 10 > Long.Parse(ls(0).貸与価格の上限) Then
+                            If Long.TryParse(itm.単位数, unitVal) AndAlso unitVal * 10 > Long.Parse(ls(0).貸与価格の上限) Then
                                 If cMsgUnitAmount_Select < 5 Then
                                     msgUnitAmount_Select &= "行数：" & itm._現在行 & vbCrLf
                                     msgUnitAmount_Select &= "単位数：" & Format(Val(itm.単位数), "#,###") & vbCrLf
@@ -393,6 +393,13 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
     Private Sub 必要な理由初期化()
 
         With Me.クライアントForm.Tbl福祉用具が必要な理由一覧
+            For i As Integer = .Controls.Count - 1 To 0 Step -1
+                Dim w行 As Myサービス計画_提供サービス計画書_福祉用具_必要な理由_行 = TryCast(.Controls(i), Myサービス計画_提供サービス計画書_福祉用具_必要な理由_行)
+                If w行 IsNot Nothing AndAlso w行.Txt必要な理由.ContextMenuStrip IsNot Nothing Then
+                    w行.Txt必要な理由.ContextMenuStrip.Dispose()
+                End If
+                .Controls(i).Dispose()
+            Next
             .Controls.Clear()
             .RowStyles.Clear()
             Dim s1 As New RowStyle
