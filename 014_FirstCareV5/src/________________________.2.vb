@@ -329,7 +329,7 @@ Partial Public Class c画面_請求_医療保険請求
 
             ' Derives the same insurer key as the aggregation, so the printed number matches the
             ' grouping.
-            If 0 < InStr("退職者", i医療請求データリスト.保険種類) Then
+            If i医療請求データリスト.保険種類 = "退職者" Then
                 w保険者番号 = Mid(i医療請求データリスト.保険者番号, 3, 6)
             Else
                 w保険者番号 = i医療請求データリスト.保険者番号
