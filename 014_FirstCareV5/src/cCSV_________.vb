@@ -94,6 +94,7 @@ Public Class cCSV_利用者請求データ_詳細
 
             ' Returning here means nothing is exported, because both callers act only on True.
             If DialogResult.Cancel = .ShowDialog Then
+                dc.Dispose()
                 Return False
             End If
 
@@ -870,6 +871,8 @@ Public Class cCSV_利用者請求データ_詳細
 
             End If
         Next
+
+        ReDim Preserve lines(行)
 
         FCLib.cCsvFile.WriteAll(lines, fullFilePath, Nothing)
 
