@@ -429,7 +429,8 @@ Public Class cCSV_訪問介護実績データ
         For i As Integer = startColumnIndex To endColumnIndex
             sb.Append(row(i).ToString() & ",")
         Next
-        Return sb.ToString().TrimEnd(",")
+        If sb.Length > 0 Then sb.Length -= 1
+        Return sb.ToString()
     End Function
 
     Private Function get年月範囲(年月 As DateTime, 期間数 As Integer) As Tuple(Of DateTime, DateTime)
@@ -455,9 +456,9 @@ Public Class cCSV_訪問介護実績データ
             End If
 
             ' Example with 締日 20 and March 2021: the previous month ends on Feb 28, and 28 > 20,
-            ' so the start is Feb 21. Adding one month gives Mar 21, and March ends on the 31st,
+            ' so the start is Feb 21. Adding one month to Feb 28 gives March, and March ends on the 31st,
             ' so the end is Mar 20 23:59:59.
-            Dim 対象月締日基準 = 開始日dt.AddMonths(期間数)
+            Dim 対象月締日基準 = 対象年月の前月の末日.AddMonths(期間数)
             Dim 対象終了年月の末日 As New Date(対象月締日基準.Year, 対象月締日基準.Month, DateTime.DaysInMonth(対象月締日基準.Year, 対象月締日基準.Month), 23, 59, 59)
 
             If 対象終了年月の末日.Day > 締日 Then
