@@ -299,6 +299,7 @@ Partial Public Class cCashJigyosyo
         If is初期値を優先する = True AndAlso Is自社_FK_事業所(iサービス種類, PK_サービス事業者) = True Then
             Dim intのレコード As cデータ_登録_初期値情報 = Me.f_get初期値情報()
 
+            If "64" = iサービス種類 Then Return 詳細_介護予防訪問リハ_事業所評価
             If "65" = iサービス種類 Then Return intのレコード.val対象_65_事業所評価
             If "A5" = iサービス種類 Then Return 詳細_通所型サービスA5_事業所評価
             If "A6" = iサービス種類 Then Return 詳細_通所型サービスA6_事業所評価
