@@ -100,9 +100,9 @@ Public Class cCashList
     Public Function IsExist(iKeyのワイルドカード As String) As Boolean
         createDic()
         For Each m In mDicList
-            ' The key is upper-cased before the Like match, while the pattern is used as
-            ' given. The characters ?, #, * and [ in the pattern act as wildcards.
-            If (UCase(m.Key) Like iKeyのワイルドカード) Then
+            ' Both the key and the pattern are upper-cased before the Like match. The
+            ' characters ?, #, * and [ in the pattern act as wildcards.
+            If (UCase(m.Key) Like UCase(iKeyのワイルドカード)) Then
                 Return True
             End If
         Next
@@ -167,7 +167,7 @@ Public Class cCashList
         ' Results follow dictionary enumeration order and are not sorted. No match gives an
         ' empty list, never Nothing.
         For Each m In mDicList
-            If (UCase(m.Key) Like iKeyのワイルドカード) Then
+            If (UCase(m.Key) Like UCase(iKeyのワイルドカード)) Then
                 mNewList.Add(m.Value.mData)
             End If
         Next
