@@ -663,7 +663,7 @@ Public Class cCashRiyosya
     ''' Keeps users that are 有効 (or all users, with isIncludeMuko) whose KanaSei passes
     ''' mComSub.IsKanaYomi for yomi. Index 0 of cr and tsort is not used.
     ''' </summary>
-    Public Sub ExecSelect(ByVal cr() As cCashRiyosya, ByVal sl() As Integer, Optional ByVal yomi As Integer = 1, Optional ByVal sortType As Integer = 0, Optional ByVal isIncludeMuko As Boolean = False)
+    Public Sub ExecSelect(ByVal cr() As cCashRiyosya, ByRef sl() As Integer, Optional ByVal yomi As Integer = 1, Optional ByVal sortType As Integer = 0, Optional ByVal isIncludeMuko As Boolean = False)
 
         Dim p As Integer, tsort() As mCashManager.SORT_DATA
         Dim oen As Boolean, r As Integer
@@ -694,6 +694,13 @@ Public Class cCashRiyosya
             Case 2
                 isDesc = True
         End Select
+
+        Dim sortKeys(r) As String
+        For p = 1 To r
+            sortKeys(p) = tsort(p).sortKey
+        Next
+        Array.Sort(sortKeys, tsort, 1, r)
+        If isDesc Then Array.Reverse(tsort, 1, r)
 
         ReDim sl((UBound(tsort)))
         For p = 1 To UBound(tsort)
@@ -2253,7 +2260,7 @@ Public Class cCashRiyosya
             If isNullDate(syuryo.ToString()) Then syuryo = hokensyoData(i).syuryoBi(False)
 
             If kaisi <> DateJp.CDate(#12/31/2099#) OrElse syuryo <> DateJp.CDate(#12/31/2099#) Then
-                If kaisi <= kaisiBi AndAlso kaisiBi <= syuryo AndAlso syuryo <= syuryoBi AndAlso syuryoBi <= kaisi Then
+                If kaisi <= syuryoBi AndAlso kaisiBi <= syuryo Then
                     Return hokensyoData(i)
                 End If
                 ' Accepts a certificate lying wholly within kaisiBi to syuryoBi.
@@ -3271,8 +3278,8 @@ Public Class cCashRiyosya
         ' returned themselves, not copies.
         If ado.EOF OrElse ado.GetString("医療保険_公費優先度") Is Nothing Then
         ElseIf "" <> ado.GetString("医療保険_公費優先度") Then
-            ReDim Preserve juniList(0)
-            ReDim Preserve kohiList(0)
+            ReDim juniList(0)
+            ReDim kohiList(0)
             yusenList = Split(fc.s文字関係.DecodeChar(ado.GetString("医療保険_公費優先度"), True), ",")
             cnt2 = 0
             For Each item In KohiData_Iryo
@@ -3313,7 +3320,7 @@ Public Class cCashRiyosya
 
         c医療_請求_公費情報.KohiIryoData = c医療_請求_公費情報.KohiIryoDataAfter201501
 
-        If Not kohiList(0) Is Nothing Then
+        If 0 < cnt Then
             ' Array.Sort orders ascending, so the lowest rank comes first; cソート_公費優先順位順 orders the
             ' other way.
             Array.Sort(juniList, kohiList)
