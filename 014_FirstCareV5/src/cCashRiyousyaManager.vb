@@ -142,7 +142,7 @@ Partial Public Class c請求_利用者情報
                 ' the actual side is used.
                 If "" = o比較.サービスコード AndAlso "" = o比較.FK_事業所 Then o比較 = 表示印刷用_提供票リスト(ix).実績_提供票
 
-                Dim mマッチング_結果 As FCLib.en.マッチング_結果 = isMatching(o比較, o実績, FCLib.fc.Is小規模多機能版_認証済み, False)
+                Dim mマッチング_結果 As FCLib.en.マッチング_結果 = isMatching(o比較, o実績, False, FCLib.fc.Is小規模多機能版_認証済み)
 
                 ' The unmatched actual row goes before the first row it precedes, which keeps the
                 ' sheet in order. Later rows shift down by one.
