@@ -52,8 +52,11 @@ Public Class cFTP
             End Using
         Catch ex As System.Net.WebException
             Dim ftpResponse As System.Net.FtpWebResponse = CType(ex.Response, System.Net.FtpWebResponse)
-            Debug.Print("FTP UploadFile error - " & ftpResponse.StatusDescription)
-            MsgBox("ファイルのアップロードでエラーが発生しました。- " & ftpResponse.StatusDescription, MsgBoxStyle.OkOnly)
+            Dim description As String = ex.Message
+            If ftpResponse IsNot Nothing Then description = ftpResponse.StatusDescription
+            Debug.Print("FTP UploadFile error - " & description)
+            MsgBox("ファイルのアップロードでエラーが発生しました。- " & description, MsgBoxStyle.OkOnly)
+            Return False
         End Try
         Return True
     End Function
