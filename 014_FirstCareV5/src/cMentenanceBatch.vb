@@ -109,10 +109,10 @@ Public Class MentenanceBatchアセスメント_精神状態_複数選択化
 
             Select Case 精神状態
                 Case "妄想", "幻覚", "興奮", "せん妄"
-                    adoObj.SetString("精神状態_" & 精神状態, "1")
+                    adoTrg.SetString("精神状態_" & 精神状態, "1")
             End Select
 
-            adoObj.Update()
+            adoTrg.Update()
         Next
     End Sub
 
@@ -307,7 +307,7 @@ Public Class MentenanceBatch賃金計算基礎情報
         sb.AppendLine("Update M_初期値情報 set ")
         sb.AppendLine("賃金計算基礎情報_賃金計算締日を基準 = ")
         sb.AppendLine("(case")
-        sb.AppendLine("when HA_賃金計算締日 IS NOT null or HA_賃金計算締日 <> '' then '1'")
+        sb.AppendLine("when HA_賃金計算締日 IS NOT null and HA_賃金計算締日 <> '' then '1'")
         sb.AppendLine("else ''")
         sb.AppendLine("end),")
         sb.AppendLine("賃金計算基礎情報_土曜日を休日扱い = ")
