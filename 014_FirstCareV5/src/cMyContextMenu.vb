@@ -177,7 +177,7 @@ Public Class ContItem履歴
         If mField_NAME = "経過記録_内容" Then
             mField_NAME = "支援経過内容"
         End If
-        Dim dlg As New Dlg履歴(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString, "")
+        Using dlg As New Dlg履歴(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString, "")
 
 
         '----
@@ -210,6 +210,7 @@ Public Class ContItem履歴
 
             tb.SelectedText = dlg.値
         End If
+        End Using
     End Sub
 
 End Class
@@ -237,7 +238,7 @@ Public Class ContItem文例
         ' 経過記録_内容 uses its own dialog, which also returns a category and a place for the optional
         ' combos. This branch does not restore the selection.
         If mField_NAME <> "経過記録_内容" Then
-            Dim dlg As New Dlg文例(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString)
+            Using dlg As New Dlg文例(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString)
             '----
             dlg.ShowDialog(tb.TopLevelControl)
             If (tb.SelectionStart <> s OrElse tb.SelectionLength <> l) Then
@@ -259,8 +260,9 @@ Public Class ContItem文例
                 End If
                 tb.SelectedText = dlg.値
             End If
+            End Using
         Else
-            Dim dlg As New Dlg経過記録_内容(mTbl_NAME, mField_NAME, tb.MaxLength, "経過記録 内容")
+            Using dlg As New Dlg経過記録_内容(mTbl_NAME, mField_NAME, tb.MaxLength, "経過記録 内容")
             '----
             dlg.ShowDialog(tb.TopLevelControl)
 
@@ -294,7 +296,7 @@ Public Class ContItem文例
                     cmb場所.ComboBox1.Text = dlg.get場所
                 End If
             End If
-
+            End Using
         End If
 
 
@@ -311,11 +313,12 @@ Public Class ContItemヒストリー
     End Sub
     Private Sub ContItemヒストリー_Click(sender As Object, e As EventArgs) Handles Me.Click
         Dim tb = SendTextBox(Me, sender)
-        Dim dlg As New Dlg計画書_ヒストリー挿入(mField_NAME)
+        Using dlg As New Dlg計画書_ヒストリー挿入(mField_NAME)
         '----
         dlg.ShowDialog(tb.TopLevelControl)
         ' The result replaces the selection without character or line checks.
         tb.SelectedText = dlg.値
+        End Using
     End Sub
 End Class
 
@@ -352,10 +355,11 @@ Public Class ContItem日付
     End Sub
     Private Sub ContItem日付_Click(sender As Object, e As EventArgs) Handles Me.Click
         Dim tb = SendTextBox(Me, sender)
-        Dim dlg As New Dlg日付挿入
+        Using dlg As New Dlg日付挿入
         '----
         dlg.ShowDialog(tb.TopLevelControl)
         tb.SelectedText = dlg.日付Str
+        End Using
     End Sub
 End Class
 
@@ -367,10 +371,11 @@ Public Class ContItem事業所
     Private Sub ContItem事業所_Click(sender As Object, e As EventArgs) Handles Me.Click
         Dim tb = SendTextBox(Me, sender)
         ' The text box name is passed so the dialog can tell which field it serves.
-        Dim dlg As New Dlg計画書_事業所挿入(tb.Name)
+        Using dlg As New Dlg計画書_事業所挿入(tb.Name)
         '----
         dlg.ShowDialog(tb.TopLevelControl)
         tb.SelectedText = dlg.値
+        End Using
     End Sub
 End Class
 
