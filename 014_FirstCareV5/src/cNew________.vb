@@ -217,7 +217,7 @@ Public Class cNew印刷_利用者一覧
     ''' staff filter. The print date is reset to today on every call.
     ''' </summary>
     Sub s_一覧印刷()
-        Dim frm = New dNew利用者一覧印刷()
+        Using frm = New dNew利用者一覧印刷()
         With frm
             If dNew利用者一覧印刷._cl一覧_絞り込み条件やソート順 Is Nothing Then
                 dNew利用者一覧印刷._cl一覧_絞り込み条件やソート順 = New dNew利用者一覧印刷.Cls一覧_絞り込み条件やソート順
@@ -237,12 +237,14 @@ Public Class cNew印刷_利用者一覧
             End If
 
         End With
+        End Using
 
         Using New cWaitカーソル(Run.クライアントForm, True)
             '------------------------------------
             ' ①データを準備する
             '------------------------------------
 
+            m利用者スケジュール情報 = Nothing
             sInit利用者スケジュール情報()
             list利用者一覧データ = Cls利用者一覧データ.f_Make利用者データ_リスト(dNew利用者一覧印刷._cl一覧_絞り込み条件やソート順, m利用者スケジュール情報)
 
@@ -409,7 +411,8 @@ Public Class cNew印刷_利用者一覧
 
     Private Sub sInit利用者スケジュール情報()
         If m利用者スケジュール情報 IsNot Nothing Then Return
-        m利用者スケジュール情報 = New cデータ_利用者_スケジュール情報(New System.DateTime(2018, 4, 1), New System.DateTime(2023, 4, 30), "", False)
+        Dim d初日 As Date = dNew利用者一覧印刷._cl一覧_絞り込み条件やソート順.date対象年月_初日
+        m利用者スケジュール情報 = New cデータ_利用者_スケジュール情報(d初日, FCLib.fc.d日付関係.月末(d初日), "", False)
     End Sub
 
     Private m利用者スケジュール情報 As cデータ_利用者_スケジュール情報
