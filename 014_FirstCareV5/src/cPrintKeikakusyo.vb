@@ -1102,14 +1102,16 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
         ' and the array keep the same length and order.
         For i = 1 To 居住地域あり.Length - 1
             oneCell = oneCell.CellCopy(oneCell, strList, 印刷セル_コピー方向.下, 1)
-            ' Index 7 is the blank spacer row, so neither flag is read for it and no box is
-            ' assigned to that row here.
+            ' Index 7 is the blank spacer row, so neither flag is read for it and the box text
+            ' copied from the row above is cleared.
             If i <> 7 Then
                 If 居住地域あり(i) Then
                     oneCell.Text1 = "■"
                 Else
                     oneCell.Text1 = "□"
                 End If
+            Else
+                oneCell.Text1 = ""
             End If
         Next
         '----------
@@ -1139,6 +1141,8 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
                 Else
                     oneCell.Text1 = "□"
                 End If
+            Else
+                oneCell.Text1 = ""
             End If
         Next
 
