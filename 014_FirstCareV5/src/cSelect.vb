@@ -191,7 +191,7 @@ Public Class cデータ_ログイン
     Public ReadOnly Property aDebug As String
         Get
             Dim msg As String = ""
-            msg = SyokuinCode & " " & Sei & " " & Mei & " Pass:" & Password & " IsAdmin=" & Is権限_Admin & " Isケアマネ=" & Is権限_居宅介護支援 & " Isサービス提供=" & Is権限_サービス提供 & " Is高齢者専用住宅=" & Is権限_居住
+            msg = SyokuinCode & " " & Sei & " " & Mei & " IsAdmin=" & Is権限_Admin & " Isケアマネ=" & Is権限_居宅介護支援 & " Isサービス提供=" & Is権限_サービス提供 & " Is高齢者専用住宅=" & Is権限_居住
             Return msg
         End Get
     End Property
