@@ -415,7 +415,7 @@ Public Class cV4_吹き出し_New予約_部屋
             ' Only confirmed bookings ask before deleting. Unconfirmed ones are deleted at once.
             If Me.mData.予約確定フラグ = True Then
 
-                If MsgBox(aMsg, MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.No Then
+                If MsgBox(aMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.No Then
                     Return
 
                 End If
