@@ -269,6 +269,7 @@ Public Class cV4_日常業務_TOP_受信メール画面
             ' The data list is replaced and the control cleared in the same pass, keeping
             ' indices aligned.
             m送信データ_リスト = New List(Of 送信_Data)
+            m選択行_送信データ = Nothing
             ' Stays Nothing when unchecked, so isNullDate skips the date condition.
             Dim d推移表示開始日 As Date = Nothing
             If クライアントForm.chk受信_30日以前のメールを非表示.Checked Then
