@@ -160,10 +160,14 @@ Partial Public Class cV4_データ_売掛入金
             ElseIf "2" = Mid(wrkコード, 1, 1) Then
                 r = f_Verify自動引落し振替用Textファイル_2_Data部(i集金代行業者, iPコード + 1, wrkコード, isメッセージ表示)
             ElseIf "8" = Mid(wrkコード, 1, 1) Then
-                ' Every line other than one header, one trailer and one end is counted as a data
-                ' record. Example: a header, 3 data lines, a trailer and an end make 6 lines, so 6
-                ' - 3 = 3.
-                Dim iデータ_レコード数 As Integer = i振替データList.Length - 3
+                ' Every line whose first character is 2 is counted as a data record. Example: a
+                ' header, 3 data lines, a trailer, an end and a Chr(26) line make 3.
+                Dim iデータ_レコード数 As Integer = 0
+                For Each wrk行 As String In i振替データList
+                    If "2" = Mid(wrk行, 1, 1) Then
+                        iデータ_レコード数 += 1
+                    End If
+                Next
                 r = f_Verify自動引落し振替用Textファイル_8_Trailer部(i集金代行業者, iPコード + 1, wrkコード, iデータ_レコード数, isメッセージ表示)
             ElseIf "9" = Mid(wrkコード, 1, 1) Then
                 r = f_Verify自動引落し振替用Textファイル_9_End部(iPコード + 1, wrkコード, isメッセージ表示)
