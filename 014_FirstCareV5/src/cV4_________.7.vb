@@ -62,6 +62,8 @@ Partial Public Class cV4_データ_売掛入金
         If iチェック内容 = c集金代行業者_0基本.en項目チェック.数字の0のみOK Then
             If i文字数 = Len(value) Then
                 If s文字関係.RepeatString(Len(value), "0") = value Then Return True Else Return False
+            Else
+                Return False
             End If
         End If
         If iチェック内容 = c集金代行業者_0基本.en項目チェック.ゆうちょ銀行コード_9900 Then
