@@ -285,7 +285,10 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
             With sd
                 ' Meal slot names contain "食" and snack names contain "おやつ"; no slot name here
                 ' contains both.
-                If 0 < InStr(Me.m検索条件_食事またはおやつ, "食") Then
+                If .表示用_利用者_入居者不在 OrElse .日常業務_食事摂取_Is食止め OrElse _
+                    .日常業務_食事摂取_Is食事箋または連絡票の退所による食止め Then
+                    '無処理
+                ElseIf 0 < InStr(Me.m検索条件_食事またはおやつ, "食") Then
                     .日常業務_食事摂取_主食 = 食事摂取_デフォルト値_食事_主食
                     .日常業務_食事摂取_副食 = 食事摂取_デフォルト値_食事_副食
                     .日常業務_食事摂取_汁物 = 食事摂取_デフォルト値_食事_汁物
@@ -306,12 +309,15 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
                     Continue For
                 End If
 
-                ' Records with an empty key are new and unsaved and are never matched here. A row
-                ' without a saved record therefore gets a new record appended.
+                ' A record already added for the row's resident, date and slot is matched as well,
+                ' even before it has a key. A row without any record gets a new record appended.
                 Dim isArisoo As Boolean = False
+                Dim kiroku As cデータ_食事摂取 = cデータ_食事摂取.Find利用者(Me.m全利用者分_食事摂取データリスト, _
+                    sd.食事管理情報_登録状況一覧用_データ.FK_利用者, sd.日常業務_食事摂取_対象年月日, Me.m検索条件_食事またはおやつ)
                 For Each sd_kiroku As cデータ_食事摂取 In Me.m全利用者分_食事摂取データリスト
                     With sd_kiroku
-                        If "" = .更新キー Then
+                        If sd_kiroku Is kiroku Then
+                        ElseIf "" = .更新キー Then
                             Continue For
                         ElseIf .更新キー <> sd.日常業務_食事摂取_更新キー Then
                             Continue For
@@ -505,9 +511,13 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
         ' All six fields are copied whatever the slot, because the row holds only the current
         ' slot's values.
         Dim ari As Boolean = False
+        Dim kiroku As cデータ_食事摂取 = cデータ_食事摂取.Find利用者(Me.m全利用者分_食事摂取データリスト, _
+            Me.表示データリスト(データ絶対位置_Index).食事管理情報_登録状況一覧用_データ.FK_利用者, _
+            Me.表示データリスト(データ絶対位置_Index).日常業務_食事摂取_対象年月日, Me.m検索条件_食事またはおやつ)
         For Each sd As cデータ_食事摂取 In Me.m全利用者分_食事摂取データリスト
             With sd
-                If "" = .更新キー Then
+                If sd Is kiroku Then
+                ElseIf "" = .更新キー Then
                     Continue For
                 ElseIf .更新キー <> Me.表示データリスト(データ絶対位置_Index).日常業務_食事摂取_更新キー Then
                     Continue For
@@ -530,7 +540,7 @@ Public Class cV4_日常業務_食事摂取_一覧設定 : Inherits c一覧表示
             End With
         Next
 
-        ' No saved record matched, so a new one with an empty key is appended. It is inserted on
+        ' No record matched, so a new one with an empty key is appended. It is inserted on
         ' save.
         If ari = False Then
             If 0 < InStr(Me.m検索条件_食事またはおやつ, "おやつ") Then
