@@ -233,12 +233,14 @@ Partial Public Class c請求_基本
                     ' The subsidy claims equal the master's fixed copay prorated to the first-only
                     ' and second-only units.
                     Dim i公費請求利用者負担額 As Double
+                    If Not iサービス種類に該当するサービスコードリスト Is Nothing AndAlso 0 < iサービス種類に該当するサービスコードリスト.Count Then
                     i公費請求利用者負担額 = iサービス種類に該当するサービスコードリスト(0).利用者負担額 * (CDbl(別表.公費計算用_データ.第一公費のみの対象単位数) / CDbl(iサービス種類に該当するサービスコードリスト(0).単位数))
                     別表.公費計算用_データ.第一公費請求額 = System.Math.Truncate(i公費請求利用者負担額)
 
                     i公費請求利用者負担額 = iサービス種類に該当するサービスコードリスト(0).利用者負担額 * (CDbl(別表.公費計算用_データ.第二公費のみの対象単位数) / CDbl(iサービス種類に該当するサービスコードリスト(0).単位数))
 
                     別表.公費計算用_データ.第二公費請求額 = System.Math.Truncate(i公費請求利用者負担額)
+                    End If
                 End If
             End If
 
