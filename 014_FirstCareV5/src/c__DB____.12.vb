@@ -22,7 +22,7 @@ Partial Public Class c週間DB_データ
     Public サービス終了日時 As DateTime
     Public 対象_曜日 As String
     Public Property _対象年月 As Integer
-    Public Function ToString() As String
+    Public Overrides Function ToString() As String
         Return aDebugデータ内容 & " 更新キー:" & 更新キー
     End Function
 
