@@ -375,7 +375,7 @@ Partial Public Class c週間DB_データ
             Else
                 Me.対象_6X_選択的サービス複数実施加算 = "1.なし"
             End If
-            If 2 <> w_事業所情報.f_Get事象優先_事業所体制_介護予防通所系_運動器機能向上体制(Mid(Me.対象_サービス種類, 1, 2), 0, False).ToInt Then
+            If 2 <> w_事業所情報.f_Get事象優先_事業所体制_介護予防通所系_運動器機能向上体制(Mid(Me.対象_サービス種類, 1, 2), W_対象年月, False).ToInt Then
                 If 4 <> Me.対象_6X_選択的サービス複数実施加算.ToInt Then
                     Me.対象_6X_選択的サービス複数実施加算 = "1.なし"
                 End If
