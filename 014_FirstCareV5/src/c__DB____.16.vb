@@ -136,9 +136,9 @@ Partial Public Class c週間DB_データ
     End Function
 
     Private Function getYYYYMM() As String
-        ' FK_プラン_メイン needs at least 15 characters: the plan month is read from characters 10 to
-        ' 15, and Substring throws on a shorter key.
-        Dim pre_fk_plan = FK_プラン_メイン.Substring(9, 6)
+        ' The plan month is read from characters 10 to 15 of FK_プラン_メイン; a key shorter than
+        ' 15 characters yields an empty string.
+        Dim pre_fk_plan = Mid(FK_プラン_メイン, 10, 6)
         If Len(pre_fk_plan) = 6 Then
             Return pre_fk_plan
         Else
