@@ -62,7 +62,7 @@ Partial Public Class c請求_月単位情報
         For Each w週間DBデータ As c週間DB_データ In io週間DBスケジュール_リスト
             If 13 <> w週間DBデータ.Intサービス種類 And 63 <> w週間DBデータ.Intサービス種類 Then Continue For
             If 2 <> fc.ToInt(w週間DBデータ.対象_13_資格者区分, False) Then Continue For
-            Dim 曜日Index = InStr(曜日, Mid(w週間DBデータ.対象_曜日, 1, 1))
+            Dim 曜日Index = If(Mid(w週間DBデータ.対象_曜日, 1, 1) = "", 0, InStr(曜日, Mid(w週間DBデータ.対象_曜日, 1, 1)))
             If 曜日List(曜日Index) Is Nothing Then
                 曜日List(曜日Index) = New List(Of c週間DB_データ)
                 曜日List(曜日Index).Add(w週間DBデータ)
@@ -185,19 +185,16 @@ Partial Public Class c請求_月単位情報
         '退院時共同指導（13_63）
         b存在 = False
         ' This only sets the flag, and an unmatched slot is cleared later in s_再Set退院時共同指導加算. A
-        ' match needs a type 13 row without medical data, at least one slot naming type 13, and
-        ' the row's office equal to at least one slot's FK. The type and the office may therefore
-        ' come from different slots.
+        ' match needs a type 13 row without medical data and one slot that both names type 13 and
+        ' has the row's office as its FK.
         If ("" <> 対象_XX_退院時共同指導加算_FK_事業所_1回目) OrElse ("" <> 対象_XX_退院時共同指導加算_FK_事業所_2回目) Then
             For Each w月間 In wor月間DBリスト
                 With w月間
                     If 13 <> fc.ToInt(w月間.対象_サービス種類, False) Then Continue For
                     If Nothing IsNot w月間._医療_月間DB_データ Then Continue For
 
-                    If (13 <> 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso
-                        (13 <> 対象_XX_退院時共同指導加算_サービス種類_2回目) Then Continue For
-                    If (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_1回目) AndAlso
-                        (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_2回目) Then Continue For
+                    If Not ((13 = 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_1回目)) AndAlso
+                        Not ((13 = 対象_XX_退院時共同指導加算_サービス種類_2回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_2回目)) Then Continue For
                 End With
 
                 b存在 = True
