@@ -76,7 +76,7 @@ Public Class 国保連請求CSVCreator
         For Each job利用者 In jobList
             cV4_データ_様式_共通.Add利用者氏名_被保険者番号_対応表(job利用者.保険者番号, job利用者.被保険者番号, job利用者.氏名)
         Next
-        請求計算エラーメッセージ_リスト = New List(Of String)
+        If 請求計算エラーメッセージ_リスト Is Nothing Then 請求計算エラーメッセージ_リスト = New List(Of String)
         mプラン実績 = FCLib.en.プランまたは実績.プラン
 
         P基準日 = FCLib.fc.d日付関係.西暦YM_Int2Date月初(job.対象年月)
