@@ -457,7 +457,7 @@ Public Class c登録_TOP画面
 	'----------------------------------------------
 	Private Sub クライアントForm_btn保険外サービスCSV出力Click(sender As Object, e As EventArgs)
 		'１．画面からオプションを指定
-		Dim hokengaiOpt As New dlg保険外サービスCSV出力オプション
+		Using hokengaiOpt As New dlg保険外サービスCSV出力オプション
 		If hokengaiOpt.ShowDialog(クライアントForm) = DialogResult.Cancel Then Exit Sub
 
 		'----旧保険外サービス----
@@ -695,6 +695,7 @@ Public Class c登録_TOP画面
 		If successes.Count <> 0 Then
 			PropMsg.Show("3950", MsgBoxStyle.OkOnly, String.Join(Environment.NewLine, successes.ToArray))
 		End If
+		End Using
 
 
 	End Sub
@@ -707,6 +708,7 @@ Public Class c登録_TOP画面
 		Dim displayer As 一括登録ツール.保険外サービス選択 = New 一括登録ツール.保険外サービス選択(PropRes.LoginUserId, date_yyyyMMdd)
 		CType(displayer, Form).StartPosition = FormStartPosition.CenterParent
 		CType(displayer, Form).ShowDialog()
+		CType(displayer, Form).Dispose()
 
 		'キャッシュの更新
 		If Run.Is一括保険外複写一括登録済() Then
@@ -799,7 +801,7 @@ Public Class c登録_TOP画面
 					ReDim Preserve row(i)
 
 					'CSV書き込み
-					cCsvFile.WriteAll(row, basename, Nothing)
+					If Not cCsvFile.WriteAll(row, basename, Nothing) Then Exit Sub
 				End With
 
 				PropMsg.Show("3950", MsgBoxStyle.OkOnly, "職員情報")
@@ -870,7 +872,7 @@ Public Class c登録_TOP画面
 					ReDim Preserve row(i)
 
 					'CSV書き込み
-					cCsvFile.WriteAll(row, basename, Nothing)
+					If Not cCsvFile.WriteAll(row, basename, Nothing) Then Exit Sub
 				End With
 
 				PropMsg.Show("3950", MsgBoxStyle.OkOnly, "保険者情報")
@@ -963,7 +965,7 @@ Public Class c登録_TOP画面
 					ReDim Preserve row(i)
 
 					'CSV書き込み
-					cCsvFile.WriteAll(row, basename, Nothing)
+					If Not cCsvFile.WriteAll(row, basename, Nothing) Then Exit Sub
 				End With
 
 				PropMsg.Show("3950", MsgBoxStyle.OkOnly, "事業所情報")
