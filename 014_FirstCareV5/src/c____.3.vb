@@ -488,8 +488,9 @@ Public Class cレポート一覧
 
     Private Sub Click_設定(ByVal sender As Object, ByVal e As EventArgs)
 
-        Dim dlg As New dレポート_出力_設定画面
-        dlg.ShowDialog()
+        Using dlg As New dレポート_出力_設定画面
+            dlg.ShowDialog()
+        End Using
 
     End Sub
 
@@ -1542,8 +1543,10 @@ Public Class cレポート一覧
         End If
 
         dlg.ShowDialog(クライアントForm)
+        Dim dlgResult As DialogResult = dlg.DialogResult
+        dlg.Dispose()
 
-        If dlg.DialogResult = Windows.Forms.DialogResult.OK Then
+        If dlgResult = Windows.Forms.DialogResult.OK Then
             m選択行_更新キー = mdata.更新キー
 
             ' A record with no deadline date forgets the selected row. The reload that follows
@@ -1674,7 +1677,9 @@ Public Class cレポート一覧
                 r.Location = New Point(s1x, rowBounds.Location.Y)
                 r.Size = New Size(cols_W, rowBounds.Size.Height)
                 Dim sz As System.Drawing.Size
-                graphics.FillRectangle(New SolidBrush(Color.FromArgb(251, 236, 212)), r)
+                Using bgBrush As New SolidBrush(Color.FromArgb(251, 236, 212))
+                    graphics.FillRectangle(bgBrush, r)
+                End Using
                 sz = System.Windows.Forms.TextRenderer.MeasureText(mValue, Me.DataGridView.DefaultCellStyle.Font)
                 ' Centres the text vertically. Example: a row height of 30 with text height 12
                 ' places the text at Y + 9.
@@ -1686,7 +1691,9 @@ Public Class cレポート一覧
                 ' line.
                 r.Location = New Point(s1x, rowBounds.Location.Y - 1)
                 r.Size = New Size(cols_W, rowBounds.Size.Height)
-                graphics.DrawRectangle(New Pen(Me.DataGridView.GridColor, 1), r)
+                Using gridPen As New Pen(Me.DataGridView.GridColor, 1)
+                    graphics.DrawRectangle(gridPen, r)
+                End Using
             End If
         End Sub
 
