@@ -17,6 +17,9 @@ Partial Public Class cケア記録
     Private m検索_職種 As String
     Private mページ内相対位置 As Integer
     Private m選択行_更新キー As String
+    ' One bold font for the search highlights. A RichTextBox keeps the font it is given and
+    ' draws with it later, so this font is reused and never disposed.
+    Private m強調Font As Font
 
     Private mPrinter As c印刷_日常業務_ケア記録
     Private List印刷用Impケア記録 As New List(Of Iデータ_ケア記録)
@@ -560,10 +563,13 @@ Partial Public Class cケア記録
             Dim _regerx As New Text.RegularExpressions.Regex(serchText)
             Dim matches As Text.RegularExpressions.MatchCollection = _regerx.Matches(CheckTxt)
             RichTxtBox.HideSelection = True
+            If m強調Font Is Nothing OrElse m強調Font.Name <> RichTxtBox.Font.Name OrElse m強調Font.Size <> RichTxtBox.Font.Size Then
+                m強調Font = New Font(RichTxtBox.Font.FontFamily, RichTxtBox.Font.Size, FontStyle.Bold)
+            End If
             For Each matchTxt As Text.RegularExpressions.Match In matches
                 RichTxtBox.Select(matchTxt.Index, matchTxt.Length)
                 RichTxtBox.SelectionBackColor = foreColor
-                RichTxtBox.SelectionFont = New Font(RichTxtBox.Font.FontFamily, RichTxtBox.Font.Size, FontStyle.Bold)
+                RichTxtBox.SelectionFont = m強調Font
             Next
             ' Clears the selection so that the highlights stay visible and the caret returns to
             ' the start.
@@ -612,6 +618,7 @@ Partial Public Class cケア記録
             m選択行_更新キー = mdata.更新キー
             クライアントForm_Myプログラム開始()
         End If
+        dlg.Dispose()
     End Sub
     Private Sub クライアントForm_btn経過記録_Click(sender As Object, e As System.EventArgs)
         Dim dat As New cデータ_ケア記録用_経過記録
