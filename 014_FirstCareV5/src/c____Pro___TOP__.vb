@@ -77,8 +77,9 @@ Public Class cアサインPro連携_TOP画面 : Inherits c画面_基本
             MsgBox("アサインProデータ連携の権限がありません。")
             Exit Sub
         Else
-            Dim d利用者情報_各種登録情報のアップロード = New d利用者情報_各種登録情報のアップロード()
-            d利用者情報_各種登録情報のアップロード.ShowDialog()
+            Using d利用者情報_各種登録情報のアップロード = New d利用者情報_各種登録情報のアップロード()
+                d利用者情報_各種登録情報のアップロード.ShowDialog()
+            End Using
         End If
 
     End Sub
