@@ -464,9 +464,9 @@ Public Class c利用者_TOP画面
                     c統計情報.Draw円グラフと統計情報(.My円グラフ_要介護度, vals, labels2, panelColors, labels1, " 名", "")
 
                     '平均年齢
-                    .lbl平均年齢_男性.Text = c統計情報.EditPercent(年齢_男性 / p合計要介護度_男性, 1)
-                    .lbl平均年齢_女性.Text = c統計情報.EditPercent(年齢_女性 / p合計要介護度_女性, 1)
-                    .lbl平均年齢_合計.Text = c統計情報.EditPercent((年齢_男性 + 年齢_女性) / (p合計要介護度_女性 + p合計要介護度_男性), 1)
+                    .lbl平均年齢_男性.Text = If(p合計要介護度_男性 = 0, "", c統計情報.EditPercent(年齢_男性 / p合計要介護度_男性, 1))
+                    .lbl平均年齢_女性.Text = If(p合計要介護度_女性 = 0, "", c統計情報.EditPercent(年齢_女性 / p合計要介護度_女性, 1))
+                    .lbl平均年齢_合計.Text = If(p合計要介護度_女性 + p合計要介護度_男性 = 0, "", c統計情報.EditPercent((年齢_男性 + 年齢_女性) / (p合計要介護度_女性 + p合計要介護度_男性), 1))
                 End With
         End Select
     End Sub
