@@ -323,6 +323,7 @@ Partial Public Class c請求_基本
         ' There is one tracker per entry of i公費リスト, indexed in step with lm.
         Dim i対策済み法別番号_負担額減少List As New List(Of _SS(Of Integer))
         i公費リスト.ForEach(Sub(c公費) i対策済み法別番号_負担額減少List.Add(New _SS(Of Integer)))
+        Dim i負担額設定済みキーList As New List(Of String)
 
         '再計算
         For Each i請求_基本 In i個別サービス対象_別表リスト
@@ -398,6 +399,10 @@ Partial Public Class c請求_基本
                         End If
                     ElseIf Not String.IsNullOrEmpty(i法別番号) AndAlso i請求_基本.Is自社事業所 AndAlso i公費リスト(lm).利用者負担額_サービス毎(Left(i請求_基本.サービス種類, 2)) > 0 Then
                         i請求_基本.公費請求額(lm) = 負担額の別表用額
+                        If Not i負担額設定済みキーList.Contains(lm.ToString() & ":" & Left(i請求_基本.サービス種類, 2)) Then
+                            i負担額設定済みキーList.Add(lm.ToString() & ":" & Left(i請求_基本.サービス種類, 2))
+                            i対策済み法別番号_負担額減少List(lm)(Left(i請求_基本.サービス種類, 2)) = i公費リスト(lm).利用者負担額_サービス毎(Left(i請求_基本.サービス種類, 2))
+                        End If
                         If i対策済み法別番号_負担額減少List(lm)(Left(i請求_基本.サービス種類, 2)) > 0 Then
                             i請求_基本.公費本人負担額(lm) = 0
                             Dim i適用額 = Math.Min(i請求_基本.公費請求額(lm), i対策済み法別番号_負担額減少List(lm)(Left(i請求_基本.サービス種類, 2)))
