@@ -229,7 +229,7 @@ Partial Public Class c請求_基本
         If newInstance.居宅療養_サポート薬局_サービス日List Is Nothing Then ReDim newInstance.居宅療養_サポート薬局_サービス日List(31)
         ' The original also gets a 32-slot array if it had none.
         If orgInstance.居宅療養_サポート薬局_サービス日List Is Nothing Then ReDim orgInstance.居宅療養_サポート薬局_サービス日List(31)
-        Array.Copy(orgInstance.居宅療養_サポート薬局_サービス日List, newInstance.居宅療養_サポート薬局_サービス日List, orgInstance.居宅療養_サポート薬局_サービス日List.Length - 1)
+        Array.Copy(orgInstance.居宅療養_サポート薬局_サービス日List, newInstance.居宅療養_サポート薬局_サービス日List, orgInstance.居宅療養_サポート薬局_サービス日List.Length)
         Return newInstance
 
     End Function
@@ -273,7 +273,7 @@ Partial Public Class c請求_基本
 
         If newInstance.居宅療養_サポート薬局_サービス日List Is Nothing Then ReDim newInstance.居宅療養_サポート薬局_サービス日List(31)
         If orgInstance.居宅療養_サポート薬局_サービス日List Is Nothing Then ReDim orgInstance.居宅療養_サポート薬局_サービス日List(31)
-        Array.Copy(orgInstance.居宅療養_サポート薬局_サービス日List, newInstance.居宅療養_サポート薬局_サービス日List, orgInstance.居宅療養_サポート薬局_サービス日List.Length - 1)
+        Array.Copy(orgInstance.居宅療養_サポート薬局_サービス日List, newInstance.居宅療養_サポート薬局_サービス日List, orgInstance.居宅療養_サポート薬局_サービス日List.Length)
         Return newInstance
 
     End Function
