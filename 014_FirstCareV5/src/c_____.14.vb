@@ -248,8 +248,8 @@ Partial Public Class c請求_基本
         ' function returns empty names for them.
         If 32 = syurui Then Get合計サービス種類名称 = "認知症共同生活合計"
         If 33 = syurui Then Get合計サービス種類名称 = "特定施設合計"
-        If 35 = syurui Then Get合計サービス種類名称 = "短期入所生活介護合計"
-        If 37 = syurui Then Get合計サービス種類名称 = "短期入所生活介護合計"
+        If 35 = syurui Then Get合計サービス種類名称 = "介護予防特定施設入居者生活介護合計"
+        If 37 = syurui Then Get合計サービス種類名称 = "介護予防認知症対応型共同生活介護合計"
         If 51 = syurui Then Get合計サービス種類名称 = "介護老人福祉施設合計"
 
         If 61 = syurui Then Get合計サービス種類名称 = "介護予防訪問介護合計"
