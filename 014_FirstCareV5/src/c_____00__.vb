@@ -398,7 +398,7 @@ Public MustInherit Class c介護保険_00基本
             Me.dbサービス種類 = en.enumToString(CType(.Intサービス種類, en.サービス種類), True)
             Me.dbFK_利用者 = iFK_利用者
             Me.dbFK_サービス事業所 = .FK_サービス事業所
-            Me._pM要介護度 = i要介護リスト(fc.d日付関係.日付D_Int(Me.dbサービス開始日時))
+            Me._pM要介護度 = i要介護リスト(fc.d日付関係.日付D_Int(.サービス開始日時))
 
 
             Me._pIs週間スケジュール = True
@@ -438,7 +438,7 @@ Public MustInherit Class c介護保険_00基本
             Me.dbサービス提供体制加算 = Me._pCash事業所情報.f_Get事象優先_事業所体制_サービス提供体制加算(iサービス種類, i対象年月)
             Me.db処遇改善加算 = Me._pCash事業所情報.f_Get事象優先_事業所体制_介護職員処遇改善加算_スケジュール画面用(iサービス種類, i月単位情報.XX_対象年月)
             Me.db特定処遇改善加算 = Me._pCash事業所情報.f_Get事象優先_事業所体制_介護職員等特定処遇改善加算(iサービス種類, i月単位情報.XX_対象年月)
-            Me.db中山間事業所加算 = Me.f_get中山間事業所加算あり(iサービス種類と事業所で絞込み後のリスト)
+            Me.db中山間事業所加算 = Me._pCash事業所情報.f_Get事象優先_事業所体制_中山間小規模事業所加算(iサービス種類, i対象年月)
             Me.db中山間利用者加算 = cVal.To_1非該当_or_2該当(Me._pCash事業所情報.f_Get中山間利用者加算(Me.dbFK_利用者))
             Me.db市町村独自加算 = Me._pCash事業所情報.f_Get事象優先_事業所体制_地域密着_市町村独自加算(iサービス種類, i対象年月)
         End If
