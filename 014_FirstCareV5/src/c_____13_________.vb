@@ -385,6 +385,7 @@ Partial Public Class c介護保険_13訪問看護_定期巡回
         End If
 
         MyBase.s_do吹き出しClose後に他の月間と週間全スケジュールにも反映(i元となるスケジュール, io週間スケジュール_リスト, io月間スケジュール_リスト, i要介護度List, i月単位情報, i日割List)
+        If w13訪問看護_定期巡回 Is Nothing Then Exit Sub
 
         w対象の月間スケジュールList = c月間DB_データ.f_do指定サービス種類と事業所による月間スケジュール_リスト作成(io月間スケジュール_リスト, Me._intサービス種類, Me.dbFK_サービス事業所, False, "", Integer.MinValue, Integer.MinValue)
 
