@@ -311,11 +311,13 @@ Public Class c実績管理_ADL値一覧
             End If
 
             With baseCell
+                .Text1 = 表示用名称(column, True)
                 If .Text1.Length > 9 Then
                     .Fontsize = 6
+                Else
+                    .Fontsize = 8
                 End If
                 .NoFrame = False
-                .Text1 = 表示用名称(column, True)
                 .width = m項目List_項目幅(column)
                 .TextAlignH = en.印刷セル_テキスト印刷位置.中央
 
