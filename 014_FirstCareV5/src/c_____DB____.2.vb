@@ -580,8 +580,8 @@ Public Class c単位数管理DB_データ
 
     ''' <summary>
     ''' Clears the stored priorities and writes one comma-separated entry per record that has a
-    ''' priority. The fields are provider, type, service code, start month and insurer; regular
-    ''' types leave the last three empty.
+    ''' priority. The fields are provider, type, an empty limit, service code, start month and
+    ''' insurer; regular types leave the last four empty.
     ''' </summary>
     Public Shared Sub Set月単位情報に自費優先順位情報(ByRef i単位数管理_リスト As List(Of c単位数管理DB_データ), ByRef o月単位情報 As c請求_月単位情報)
         With o月単位情報
@@ -591,7 +591,7 @@ Public Class c単位数管理DB_データ
                     If .自費_優先順位 > 0 Then
                         Dim moji As String = ""
                         If is総合事業_独自定額サービス(Mid(.サービス種類コード, 1, 2)) OrElse is総合事業_独自定率サービス(Mid(.サービス種類コード, 1, 2)) Then
-                            moji = .FK_サービス提供事業所番号 & "," & Mid(.サービス種類コード, 1, 2) & "," & .サービスコード & "," & .適用開始年月.ToString & "," & .証記載保険者番号
+                            moji = .FK_サービス提供事業所番号 & "," & Mid(.サービス種類コード, 1, 2) & ",," & .サービスコード & "," & .適用開始年月.ToString & "," & .証記載保険者番号
                         Else
                             moji = .FK_サービス提供事業所番号 & "," & Mid(.サービス種類コード, 1, 2) & ",,,"
                         End If
@@ -921,6 +921,7 @@ Public Class c単位数管理DB_データ
 
                 .単位数_特地加算や療養指導など = 0
                 .単位数_限度対象外_超過分 = 0
+                .単位数_30日超ショートステイ = 0
 
                 .訪通_その他課金_金額 = 0
 
@@ -1071,7 +1072,9 @@ Public Class c単位数管理DB_データ
 
                         ' Assigned, not added, so with several over-30-day rows the last row's
                         ' value stays.
-                        .単位数_30日超ショートステイ = Math.Max(0, t超過サービス数_ショートステイ)
+                        If s.Is30日超スケジュール Then
+                            .単位数_30日超ショートステイ = Math.Max(0, t超過サービス数_ショートステイ)
+                        End If
 
                         .単位数_限度対象外_超過分 += IIf(実績制限内, tTokutikasan_中山間地域_介護職員処遇改善等, Math.Max(0, tTokutikasan_中山間地域_介護職員処遇改善等))
 
