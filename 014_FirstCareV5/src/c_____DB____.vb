@@ -252,8 +252,8 @@ Public Class c医療_月間DB_データ
         ' here by hand.
         Me.Is新規スケジュール = iOrgデータ.Is新規スケジュール
         Me.Is既存スケジュール = iOrgデータ.Is既存スケジュール
-        ' The copy starts with an empty update log instead of carrying over the source's.
-        Me.ログ更新情報 = ""
+        ' The copy carries over the source's update log.
+        Me.ログ更新情報 = iOrgデータ.ログ更新情報
     End Sub
 
 #End Region
@@ -390,7 +390,7 @@ Public Class c医療_月間DB_データ
     End Function
 
     Public Function DataFieldsEqual(other As c医療_月間DB_データ) As Boolean
-        Return cデータ_基本.DataFieldsEqual(Me, other, mPublicFieldList)
+        Return cデータ_基本.DataFieldsEqual(Me, other, MyPublicFieldList)
     End Function
 
     Public Function Getフィールド更新情報(ByVal iOrgデータ As c医療_月間DB_データ) As List(Of String)
