@@ -220,11 +220,9 @@ Public Class c日常業務_FAX連絡票
         ctl.Date作成日._My日付 = 行データ検索後リスト(n).年月日
         Dim RadioButton1 As RadioButton
         ' The destination type is matched to a radio button by its caption. When no caption
-        ' matches, the buttons keep their previous state.
+        ' matches, all the buttons are unchecked.
         For Each RadioButton1 In New RadioButton() {ctl.rb宛先_事業所, ctl.rb宛先_利用者, ctl.rb宛先_その他}
-            If RadioButton1.Text = CType(行データ検索後リスト(n), c記録系_基本).宛先_種類 Then
-                RadioButton1.Checked = True
-            End If
+            RadioButton1.Checked = (RadioButton1.Text = CType(行データ検索後リスト(n), c記録系_基本).宛先_種類)
         Next
         ctl.txt表題.Text = 行データ検索後リスト(n).表題
         ctl.txt内容._MyText = 行データ検索後リスト(n).内容
