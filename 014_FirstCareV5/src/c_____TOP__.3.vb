@@ -75,10 +75,16 @@ Partial Public Class c維持管理_TOP画面
 		Application.UseWaitCursor = True
 		クライアントForm.Enabled = False
 		Dim localpath As String = IO.Path.Combine(IO.Path.GetTempPath(), "setup.exe")
-		IO.File.Delete(localpath)
-		Await DownloadFilestreamSetupAsync(localpath).ConfigureAwait(True)
-		クライアントForm.Enabled = True
-		Application.UseWaitCursor = False
+		Try
+			IO.File.Delete(localpath)
+			Await DownloadFilestreamSetupAsync(localpath).ConfigureAwait(True)
+		Catch ex As Exception
+			MsgBox(String.Format("ダウンロードに失敗しました（{0}）", ex.Message))
+			Exit Sub
+		Finally
+			クライアントForm.Enabled = True
+			Application.UseWaitCursor = False
+		End Try
 		If Not IO.File.Exists(localpath) Then Exit Sub
 
 		'起動
