@@ -771,6 +771,7 @@ Public Class c実績管理_TOP画面
         一部チェック利用者数 = 0
         チェックなし利用者数 = 0
         チェック状況データなし利用者数 = 実績データなし利用者数
+        未報告件数 = 0 : 一部報告件数 = 0 : 報告完了件数 = 0
 
         ' Map of service-type code to whether that type is shown; every entry starts as True
         ' before Get新認証番号 fills it.
@@ -800,6 +801,7 @@ Public Class c実績管理_TOP画面
             Dim w利用者ID As String = ""
 
             Dim w保険者 As cCashHokensyo = Nothing
+            Dim w前利用者保険者 As cCashHokensyo = Nothing
             Do Until .EOF
                 Dim w利用者情報 As cCashRiyosya
                 w利用者情報 = mCashManager.Get利用者情報(.GetString("FK_利用者"))
@@ -874,13 +876,13 @@ Public Class c実績管理_TOP画面
 
                         If (fc.Isサービス提供モード) Then
                             Dim w実績事業所コード As Integer = 43
-                            If (w保険者.IsYobo) Then
+                            If (w前利用者保険者.IsYobo) Then
                                 w実績事業所コード = 46
                             End If
 
                             Dim w提供_法人名 As String = ""
                             Dim w提供_事業所名 As String = ""
-                            Call mCashManager.Get_サービス事業所情報_JigyosyoNo(w実績事業所コード, w保険者.SiteiJigyosyoNo43_Jno, w提供_法人名, w提供_事業所名)
+                            Call mCashManager.Get_サービス事業所情報_JigyosyoNo(w実績事業所コード, w前利用者保険者.SiteiJigyosyoNo43_Jno, w提供_法人名, w提供_事業所名)
 
                             ' An office entry is keyed by corporation name, and an empty name adds
                             ' nothing. The office loses 全チェックあり if any of its users is not fully
@@ -907,6 +909,7 @@ Public Class c実績管理_TOP画面
 
                     w利用者ID = .GetString("FK_利用者")
                     w利用者 = w利用者情報.simei
+                    w前利用者保険者 = w保険者
 
                     ' Only rows with units in 訪通_当月単位数 or 自費分振分け単位数 affect the user's flags and
                     ' the per-office totals. A user whose rows all have zero units keeps w実績チェック
@@ -992,13 +995,13 @@ Public Class c実績管理_TOP画面
                     未報告件数 = 0 : 一部報告件数 = 0 : 報告完了件数 = 0
 
                     Dim w実績事業所コード As Integer = 43
-                    If (w保険者.IsYobo) Then
+                    If (w前利用者保険者.IsYobo) Then
                         w実績事業所コード = 46
                     End If
 
                     Dim w提供_法人名 As String = ""
                     Dim w提供_事業所名 As String = ""
-                    Call mCashManager.Get_サービス事業所情報_JigyosyoNo(w実績事業所コード, w保険者.SiteiJigyosyoNo43_Jno, w提供_法人名, w提供_事業所名)
+                    Call mCashManager.Get_サービス事業所情報_JigyosyoNo(w実績事業所コード, w前利用者保険者.SiteiJigyosyoNo43_Jno, w提供_法人名, w提供_事業所名)
 
                     If (w提供_法人名 <> "") Then
                         Dim mJigyosyo_Data As c統計情報.cJigyosyo_Data = c統計情報.cJigyosyo_Data.CreateJigyosyoData(w提供_法人名, Me.m事業所集計リスト)
