@@ -341,9 +341,8 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
       MsgBox("データベース関連のエラーです。MakeList() - " & ex.Message & vbCr & vbCr & ex.StackTrace)
       If fc._IsDebug() Then Stop
     End Try
-    ' On failure the result is one element holding Nothing. List2Combo stops at the first Nothing
-    ' element, so the control ends up empty.
-    ReDim resultList(0) : Return resultList
+    ' On failure the result is an empty array, so the control ends up empty.
+    ReDim resultList(-1) : Return resultList
   End Function
 
   Public Shared Function List2View(Of T)(dataList() As T, ListView As ListView) As Boolean
@@ -424,14 +423,12 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
             End If
           Next tagIndex
         End If
-        ' Rows whose text is empty are not added. Combo2Data indexes comboList by SelectedIndex,
-        ' so the two lists line up only when no row was skipped here.
-        If oneLine.Length > 0 Then
-          Dim comboData As cComboData = New cComboData(oneLine.ToString, i.更新キー)
-          .Add(comboData)
-          ' If several rows share the key, the last one stays selected.
-          If i.更新キー = selecting更新キー Then Combo.SelectedIndex = .Count - 1
-        End If
+        ' Rows whose text is empty are added too. Combo2Data indexes comboList by SelectedIndex,
+        ' so the two lists line up.
+        Dim comboData As cComboData = New cComboData(oneLine.ToString, i.更新キー)
+        .Add(comboData)
+        ' If several rows share the key, the last one stays selected.
+        If i.更新キー = selecting更新キー Then Combo.SelectedIndex = .Count - 1
       Next data
     End With
   End Function
@@ -464,11 +461,9 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
             End If
           Next tagIndex
         End If
-        If oneLine.Length > 0 Then
-          Dim comboData As cComboData = New cComboData(oneLine.ToString, i.更新キー)
-          .Add(comboData)
-          If i.更新キー = selecting更新キー Then ListBox1.SelectedIndex = .Count - 1
-        End If
+        Dim comboData As cComboData = New cComboData(oneLine.ToString, i.更新キー)
+        .Add(comboData)
+        If i.更新キー = selecting更新キー Then ListBox1.SelectedIndex = .Count - 1
       Next data
     End With
   End Function
@@ -722,7 +717,7 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
       End Try
     End With
 
-    Return True
+    Return RetStatus
   End Function
 
   Public Overridable Function SaveData_Lock直後(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
