@@ -434,14 +434,14 @@ Public Class c利用者_一覧
                                 ' When the payment method contains その他, the free-text detail is
                                 ' appended after a space.
                                 If 0 < InStr(sVal, "その他") Then sVal = sVal & " " & s支払い方法_その他
-                                sqlVal.Add(Chr(34) & sVal & Chr(34), "", ",")
+                                sqlVal.Add(Chr(34) & sVal.Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34), "", ",")
                             ElseIf "備考" = 項目名 Then
                                 '備考は改行あり
-                                sqlVal.Add(Chr(34) & FCLib.fc.s文字関係.DecodeChar(.GetString(項目名), True) & Chr(34), "", ",")
+                                sqlVal.Add(Chr(34) & FCLib.fc.s文字関係.DecodeChar(.GetString(項目名), True).Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34), "", ",")
                             ElseIf "利用者負担割合" = 項目名 Then
                                 sqlVal.Add(Chr(34) & getSiteikyufuSeigen_Futanritu(RiyosyaData, hd, 医療被保険者証, FCLib.fc.d日付関係.当日(False)) & Chr(34), "", ",")
                             Else
-                                sqlVal.Add(Chr(34) & (.GetString(項目名)) & Chr(34), "", ",")
+                                sqlVal.Add(Chr(34) & (.GetString(項目名)).Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34), "", ",")
                             End If
                         Next
 
@@ -733,7 +733,7 @@ Public Class c利用者_一覧
                 Dis利用者名 = FCLib.fc.s文字関係.Mid_半角文字数指定("    " & id.Dis利用者名, 17, True)
             End If
         Else
-            Create表示項目(cd, "" & " " & id.Dis利用者名, xOffset, sColor, False, False, 9)
+            Dis利用者名 = id.Dis利用者名
         End If
         Create表示項目(cd, "" & " " & Dis利用者名, xOffset, sColor, False, False, 9)
 
@@ -1000,6 +1000,7 @@ Public Class c利用者_一覧
 
             Cursor.Current = Cursors.Default
         End If
+        dlg宛名ラベル印刷.Dispose()
 
     End Sub
 End Class
