@@ -344,6 +344,7 @@ Public Class c予定管理_TOP画面
         For Each pic As PictureBox In mケアマネ行_コントロールリスト
             RemoveHandler pic.Paint, AddressOf クライアントForm_ケアマネ行_Paint
             クライアントForm.zBase棒グラフ.Controls.Remove(pic)
+            pic.Dispose()
         Next
         mケアマネ行_コントロールリスト.Clear()
 
@@ -589,8 +590,6 @@ Public Class c予定管理_TOP画面
         Dim 暫定要介護者 As Double
 
         With クライアントForm
-            係数_暫定要支援 = (Fix((Val(.lbl係数_全要支援.Text) * Val(.lbl係数_暫定_要介護.Text)) / 100)) / 100
-            係数_暫定事業 = (Fix((Val(.lbl係数_全要支援.Text) * Val(.lbl係数_暫定_要介護.Text)) / 100)) / 100
 
             ' 表示用
             .lbl係数_全要支援.Text = c統計情報.EditNum(PropIni_.係数_全要支援, "#0", "") & "%"
@@ -604,6 +603,8 @@ Public Class c予定管理_TOP画面
             ' 50% give Fix(80*50/100) = 40, shown as "40%".
             .lbl係数_暫定_要支援.Text = Fix(Val(.lbl係数_全要支援.Text) * Val(.lbl係数_暫定_要介護.Text) / 100) & "%"
             .lbl係数_暫定_事業.Text = Fix(Val(.lbl係数_全要支援.Text) * Val(.lbl係数_暫定_要介護.Text) / 100) & "%"
+            係数_暫定要支援 = (Fix((Val(.lbl係数_全要支援.Text) * Val(.lbl係数_暫定_要介護.Text)) / 100)) / 100
+            係数_暫定事業 = (Fix((Val(.lbl係数_全要支援.Text) * Val(.lbl係数_暫定_要介護.Text)) / 100)) / 100
 
             '全利用者数 実行対象
             Dim 全利用者数_換算 As Double
