@@ -25,6 +25,7 @@ Partial Public Class c実績管理_一覧
                     ' m一覧_補助情報リスト shows zero rather than figures from the previous refresh.
                     For Each id In 表示データリスト
                         id.表示用_利用単位数 = 0
+                        id.表示用_計画単位数 = 0
                         id.表示用_給付単位数 = 0
                         id.表示用_自費単位数 = 0
                         id.表示用_保険負担額 = 0
@@ -100,6 +101,7 @@ Partial Public Class c実績管理_一覧
 
         ' 行Index is set only after filtering, so it equals the row's position. The row editors
         ' read 表示データリスト(行Index - 1) to grey out repeats.
+        Dim t集計済み利用者 As New HashSet(Of Object)
         For Ix As Integer = 0 To 表示データリスト.Count - 1
             Dim id As c一覧表示_データクラス = 表示データリスト(Ix)
             id.行Index = Ix
@@ -120,11 +122,13 @@ Partial Public Class c実績管理_一覧
                         id.表示用_公費負担額 = t一覧_補助情報.公費分負担額
                         id.表示用_利用者負担額 = t一覧_補助情報.利用者負担額
 
-                        ' This is called once for each row that has a matching client key, so
-                        ' several rows for the same client each pass the same entry. It receives
+                        ' This is called once per client key, so later rows for the same client
+                        ' add nothing. It receives
                         ' the dictionary entry, not the row values set above, so the service-type
                         ' 99 zeroing does not reach it.
-                        addTotal(t一覧_補助情報)
+                        If t集計済み利用者.Add(id.内部キー_FK_利用者) Then
+                            addTotal(t一覧_補助情報)
+                        End If
                     End If
                 End If
             End If
