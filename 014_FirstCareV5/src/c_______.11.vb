@@ -209,7 +209,7 @@ Partial Public Class c実績管理_一覧
         If (m認証.Is医療訪問看護 AndAlso 1 = m集計タイプ_介護と医療) Then
         Else
             sWhere = String.Format("[対象年月] = '{0}'", fc.d日付関係.西暦YM_Int(Me.Option基準年月))
-            adoT.GetRs_SelectAll(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.プラン), sWhere, "")
+            adoT.GetRs_SelectAll(c医療_請求_月単位情報._TBL名(FCLib.en.プランまたは実績.実績), sWhere, "")
             Do While (Not adoT.EOF)
                 Dim sFK_利用者 As String = adoT.GetString("FK_利用者")
                 Dim 補助データ As c一覧_補助情報 = Nothing
