@@ -317,13 +317,12 @@ Public Class c請求_公費情報
         Dim eDate As Integer '公費の終了日
         Dim YearMonth As Integer
         ' Rows 0 to 2 are the 公費1 to 3 slots, and days 1 to 31 are used as column indexes
-        ' directly. A fourth record covering the service type would index past the first
-        ' dimension.
+        ' directly. Records after the third are not counted.
         Dim KOHI(2, 31) As Boolean '公費の日付毎にいずれかの公費を使用するか
 
         i対象_サービス種類 = Mid(i対象_サービス種類, 1, 2) '明細行には「予防」等が付加
 
-        For ix = 0 To (i公費リスト.Count - 1)
+        For ix = 0 To Math.Min(i公費リスト.Count - 1, 2)
 
             M = i公費リスト(ix)
             If M.公費対象_サービス種類リスト(i対象_サービス種類) Then
@@ -437,7 +436,7 @@ Public Class c請求_公費情報
         Dim s開始年月日 As Integer
         Dim e終了年月日 As Integer
 
-        For ix = 0 To (i公費リスト.Count - 1)
+        For ix = 0 To Math.Min(i公費リスト.Count - 1, 2)
             M = i公費リスト(ix)
 
             '公費の 開始 終了を取得する
