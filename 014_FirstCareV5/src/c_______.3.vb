@@ -518,7 +518,7 @@ Public Class c予定管理_一覧
                 Dim sqlｗhere_sub As String
                 ' Type "78" takes its preventive and comprehensive-support counterparts from the
                 ' mappings for "15", not from its own code.
-                If Optionサービス種類 <> "78" Then
+                If kvp.Key <> "78" Then
                     sqlｗhere_sub = String.Format("(SubString([サービス種類コード], 1, 2) = '{0}' And [FK_サービス提供事業所番号] = '{1}') Or (SubString([サービス種類コード], 1, 2) = '{2}' And [FK_サービス提供事業所番号] = '{3}')", _
                                                   kvp.Key, kvp.Value.PK_事業所, _
                                                   c請求_基本.Get居宅To予防_サービス種類(kvp.Key), mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(c請求_基本.Get居宅To予防_サービス種類(kvp.Key)))
@@ -996,6 +996,7 @@ Public Class c予定管理_一覧
             dlg.提供_FK_支援事業所 = Option支援事業者
         End If
         dlg.ShowDialog(クライアントForm)
+        dlg.Dispose()
         ' Resetting to Nothing forces the next row setup to rebuild the summaries, since the copy
         ' may have created plans for this month. This runs whatever the dialog returned.
         mOld_Option基準年月 = Nothing
