@@ -201,7 +201,7 @@ Partial Public Class c提供票印刷送信
                 Dim pageIndexes = p.Value
                 Dim firstPageKey As c印刷_利用提供票_別表.GroupKey = pageIndexesByGroupKey.First(Function(prop) prop.Key.提供事業所番号 = 事業所番号).Key
                 Dim fileName As String = $"提供票_{c印刷_利用提供票_別表.一括印刷_対象年月_YMD:yyyyMM}_{firstPageKey.提供事業所名}_{事業所番号}_送信票.pdf"
-                pageIndexesByFileName.Add(fileName, pageIndexes)
+                pageIndexesByFileName.Add(EscapeInvalidFileNameChars(fileName), pageIndexes)
             Next
         End If
         Return result
@@ -318,7 +318,7 @@ Partial Public Class c提供票印刷送信
                 Dim 請求利用者 As c請求_利用者情報 = dic支援単位(支援事業所番号)(0)
                 Dim pName = Get事業所名(請求利用者)
                 Dim fileName = $"実績報告_{請求利用者.請求年月_月初:yyyyMM}_{pName}_{支援事業所番号}_送信票.pdf"
-                pageIndexesByFileName.Add(fileName, pageIndexes)
+                pageIndexesByFileName.Add(EscapeInvalidFileNameChars(fileName), pageIndexes)
             Next
         End If
         Return result
