@@ -558,6 +558,8 @@ Partial Public Class c実績管理_一覧
                                 実績報告印刷.Exec提供票_実績報告印刷(dlg印刷中, dlg印刷中.lblMsg, dlg印刷中.pbar進行状況, 実績報告リスト)
                             Catch ex As Exception
                                 MsgBox("一覧表示画面での「実績報告印刷中」にエラー発生 - " & ex.Message)
+                                dlg印刷中.Close()
+                                Return
                             Finally
                                 c請求_基本._p実績一覧画面からの実績報告印刷中 = False
                             End Try
