@@ -588,7 +588,7 @@ EXIT_PROC:
             Next
         End With
 
-        If "" = CurrentItem.内部キー Then
+        If "" = CurrentItem.内部キー OrElse Not combo.Items.Contains(CurrentItem) Then
             combo.SelectedIndex = 0
         Else
             combo.SelectedItem = CurrentItem
