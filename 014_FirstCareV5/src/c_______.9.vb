@@ -295,8 +295,8 @@ Partial Public Class c実績管理_一覧
 
                         '事業所
                         Dim mJigyosyoNO43 As Integer
-                        ' The office lookup code is 13 when IsYobo, otherwise 63.
-                        mJigyosyoNO43 = IIf(cItem.被保険者証データ.IsYobo, 13, 63)
+                        ' The office lookup code is 63 when IsYobo, otherwise 13.
+                        mJigyosyoNO43 = IIf(cItem.被保険者証データ.IsYobo, 63, 13)
 
 
                         Dim 事業所番号 As String = ""
