@@ -10,6 +10,7 @@ Public MustInherit Class c医療_単価と日数
 
         Public 単価 As Integer = 0
         Public 日数 As Integer = 0
+        Private 特別地域加算額 As Integer = 0
 
         Public Overrides Function ToString() As String
             ' MyBase.ToString gives the type name, so the output reads like "<type> 単価:555 日数:3
@@ -18,23 +19,27 @@ Public MustInherit Class c医療_単価と日数
         End Function
 
         ''' <summary>
-        ''' Price times days, e.g. 555 × 3 = 1665.
+        ''' Price times days plus, for each day priced otherwise than the first (the special-area
+        ''' add-on raises a day's price by half), that day's difference, e.g. 555 × 3 = 1665.
         ''' </summary>
         Public ReadOnly Property 合計 As Integer
             Get
-                Return 単価 * 日数
+                Return 単価 * 日数 + 特別地域加算額
             End Get
         End Property
 
         Public Sub calculate基本単位(wスケジュール As c医療_月間DB_データ, wKingaku As Integer, ByRef flg実施日 As Boolean)
-            ' Zero means not yet priced. The first counted day fixes the unit price, and later
-            ' days only add to the day count.
-            If 単価 = 0 Then
-                単価 = wKingaku
-            End If
+            ' Zero means not yet priced. The first counted day fixes the unit price (with the
+            ' special-area add-on when that day has it); a later day priced otherwise adds its
+            ' difference to 合計.
+            Dim w日額 As Integer = wKingaku
             If wスケジュール._特別地域訪問看護加算 Then
-                単価 = wKingaku * 150 / 100
+                w日額 = CInt(wKingaku * 150 / 100)
             End If
+            If 単価 = 0 Then
+                単価 = w日額
+            End If
+            特別地域加算額 += w日額 - 単価
             日数 += 1
             ' Only ever set to True, never reset, so the caller must clear it before each day.
             flg実施日 = True
