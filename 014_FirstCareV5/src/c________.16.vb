@@ -2232,7 +2232,7 @@ Public Class c画面_利用者請求
             Dim dlg0 As New dlg訪問介護初回加算_チェック()
             dlg0.ShowDialog(クライアントForm)
         Catch ex As Exception
-
+            MsgBox("初回加算の算定利用者チェックでエラーが発生しました。 - " & ex.Message)
         End Try
         Run.メインフレームForm.Enabled = True
     End Sub
@@ -2467,12 +2467,13 @@ Public Class c画面_利用者請求
                 Exit Sub
             End If
 
-            Dim dlg As New dlg売掛入金管理への反映()
-            With dlg
-                .利用者_売掛入金データ_更新リスト = Me.m当月請求分_更新リスト
-                .利用者_売掛入金データ_追加リスト = Me.m当月請求分_追加リスト
-                If .ShowDialog() <> DialogResult.OK Then Exit Sub
-            End With
+            Using dlg As New dlg売掛入金管理への反映()
+                With dlg
+                    .利用者_売掛入金データ_更新リスト = Me.m当月請求分_更新リスト
+                    .利用者_売掛入金データ_追加リスト = Me.m当月請求分_追加リスト
+                    If .ShowDialog() <> DialogResult.OK Then Exit Sub
+                End With
+            End Using
 
             '反映対象外の利用者は元データに戻す
             Dim lst対象年月分 As List(Of cV4_データ_売掛入金) = cV4_データ_売掛入金.Get対象年月分指定_リスト(list當月分_全, i請求対象年月)
@@ -2550,12 +2551,15 @@ Public Class c画面_利用者請求
 
                 list當月分_全 = cV4_データ_売掛入金.Sort(list當月分_全)
                 ' The whole list, all months included, is saved with recalculation. A failed save
-                ' shows a message only in debug builds, and the summary below still runs.
+                ' shows a message and ends here without the summary.
                 If Not (cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(list當月分_全, "")) Then
                     If fc._IsDebug Then
                         MsgBox("売掛入金管理へ反映: 保存でエラー？")
                         Debugger.Break()
+                    Else
+                        MsgBox("売掛入金管理への保存でエラーが発生しました。")
                     End If
+                    Exit Sub
                 End If
 
                 is更新あり = True
