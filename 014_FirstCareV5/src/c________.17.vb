@@ -135,7 +135,7 @@ Partial Public Class cV4_データ_売掛入金
                         Exit For
                     End If
                 Next
-                If wある = False Then Exit For
+                If wある = False Then Continue For
                 wあった対象年月データ.Add(w)
             Next
 
