@@ -132,6 +132,10 @@ Public Class c印刷_データ_カレンダ
                         Exit For
                     End If
                 Next i
+                If 17 <= i Then
+                    '枠がない場合
+                    Exit Sub
+                End If
             End If
         Else
             For i = 1 To 16
