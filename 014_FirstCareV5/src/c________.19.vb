@@ -525,7 +525,7 @@ Public Class c請求_保険証情報
             With io
                 .Is月途中_予防_予防 = False
                 .Is月途中_予防_居宅 = False
-                .Is月途中_予防_居宅 = False
+                .Is月途中_居宅_予防 = False
                 .Is月途中_居宅_居宅 = False
                 .Is月途中_事業_予防 = False
                 .Is月途中_事業_居宅 = False
