@@ -1505,7 +1505,7 @@ Public Class c利用者_被保画面
         Next
         If bIsFind = False Then
             Dim ho As cデータ_保険者 = mCashManager.Get保険者情報(iHokensyaNo)
-            combo.Items.Add(New cComboData(iHokensyaNo & " " & Mid(ho.保険者番号, 1, 10), iHokensyaNo))
+            combo.Items.Add(New cComboData(iHokensyaNo & " " & Mid(ho.保険者名, 1, 10), iHokensyaNo))
         End If
     End Sub
 
@@ -2723,7 +2723,7 @@ update利用者テーブル更新は不要:
                     flgIsTasya = True
                 End If
                 If hit小規模系 = False AndAlso flgIsTasya_微小 = False Then
-                    mCashManager.Get_サービス事業所情報_JigyosyoNo(s種類, v支援事業者, sJigyosyoNo, sPK_事業所, False, "", "", True)
+                    mCashManager.Get_サービス事業所情報_JigyosyoNo(43, v支援事業者, sJigyosyoNo, sPK_事業所, False, "", "", True)
                     If sJigyosyoNo <> "" Then
                         flgIsTasya_微小 = True
                     End If
