@@ -439,6 +439,7 @@ Partial Public Class c請求_利用者情報
                         End If
                         ' Once is計画なし要支援 is set it stays set, and later offices skip this lookup.
                         If Not is自社介護 AndAlso Not is計画なし要支援 Then
+                            防担tmp_自社系_サービス種類 = 43
                             If 0 < InStr(Me.保険証情報.要介護リスト(i), "要支援") Then
                                 防担tmp_自社系_サービス種類 = 46
                             End If
