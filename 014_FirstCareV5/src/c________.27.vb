@@ -1082,9 +1082,9 @@ Partial Public Class c請求_利用者情報
                 If i月単位Obj.対象_77_給付単位_日割有無 Then
                     Me.保険証情報.Get日割_範囲日付(d開始日時, Key日, True, 日割開始日, 日割終了日, s事業所キー, サービス種類, col月間スケジュールリスト)
                     If FCLib.mAdo.isNullInt(iスケジュールObj.対象_XX_日割開始日) Then
-                        If FCLib.mAdo.isNullInt(i月単位Obj.対象_73_給付単位_日割日数) = False AndAlso i月単位Obj.対象_73_給付単位_日割日数 < 日割終了日 - 日割開始日 + 1 Then
+                        If FCLib.mAdo.isNullInt(i月単位Obj.対象_77_給付単位_日割日数) = False AndAlso i月単位Obj.対象_77_給付単位_日割日数 < 日割終了日 - 日割開始日 + 1 Then
                             iスケジュールObj.対象_XX_日割開始日 = 日割開始日
-                            iスケジュールObj.対象_XX_日割終了日 = 日割開始日 + i月単位Obj.対象_73_給付単位_日割日数 - 1
+                            iスケジュールObj.対象_XX_日割終了日 = 日割開始日 + i月単位Obj.対象_77_給付単位_日割日数 - 1
                         Else
                             iスケジュールObj.対象_XX_日割開始日 = 日割開始日
                             iスケジュールObj.対象_XX_日割終了日 = 日割終了日
