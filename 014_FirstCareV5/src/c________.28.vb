@@ -274,10 +274,9 @@ Partial Public Class c請求_利用者情報
                             End If
                         End If
                     Else
-                        ' Outside the debug path this branch does not test v.Is中山間地域_利用者加算. Every
-                        ' row that passed the filter above gets the user-surcharge code, except
-                        ' initial-add rows and 看取り連携体制加算 rows.
-                        If v.Is地域密着型_7X_初期加算行 OrElse v.Is小規模多機能_73_看取り連携体制加算 Then
+                        ' Outside the debug path only rows marked v.Is中山間地域_利用者加算 get the
+                        ' user-surcharge code, except initial-add rows and 看取り連携体制加算 rows.
+                        If v.Is地域密着型_7X_初期加算行 OrElse v.Is小規模多機能_73_看取り連携体制加算 OrElse v.Is中山間地域_利用者加算 = False Then
                         Else
                             ' 単位数 −− 中山間地域利用者
                             If v.Is日割タイプ Then
