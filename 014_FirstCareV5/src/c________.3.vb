@@ -753,6 +753,8 @@ Public Class c利用者_負担画面 : Inherits c画面_基本
                 クライアントForm_Click制度(.RadioButton3, Nothing)
             ElseIf .RadioButton4.Checked Then
                 クライアントForm_Click制度(.RadioButton4, Nothing)
+            ElseIf .RadioButton9.Checked Then
+                クライアントForm_Click制度(.RadioButton9, Nothing)
             End If
 
             mIsInvokeData2Screen = False
