@@ -80,6 +80,7 @@ Partial Public Class c請求_月単位情報
             If Not (Value Is Nothing) AndAlso (Value.Length <> 2) Then
                 FCLib.fc._Assert(False, "_p日割り_情報：Set エラー")
             Else
+                If Value Is Nothing Then Value = New c日割り_情報(1) {}
 
                 ' The checks below run in this order for every field. Reordering the days blocks
                 ' changes which value a "_2" field ends up with.
@@ -380,7 +381,7 @@ Partial Public Class c請求_月単位情報
             '日割が含まれない場合   月単位ではなく、日割期間とは一致しない
             '　　新規で入れるときには、日割が無いときにも値が入ってくるが.....
             '**************************************************************************
-            If 0 = i日割_開始日付 Then
+            If 0 = FCLib.mAdo.Null2Int(i日割_開始日付) Then
                 対象_77_医療訪問看護減算 = Value
                 対象_77_医療訪問看護減算_日割1 = ""
                 対象_77_医療訪問看護減算_日割2 = ""
