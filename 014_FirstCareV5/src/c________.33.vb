@@ -749,7 +749,7 @@ Partial Public Class c請求_月単位情報
 							' Each reduction row looks for a duplicate, scanning from the end
 							' of the list back to the row itself. A duplicate is a later row
 							' with the same type, provider, same-building pro-rated flag and
-							' start day. At most one such row is marked per reduction row, and
+							' start day. Every such row not yet marked is marked, and
 							' the provider is not limited to the edited one.
 							If (itm_76.Intサービス種類 = .intサービス種類) AndAlso itm_76.Is地域密着型_7X_減算独立行 Then
 								'☆一応後ろからチェックする==================================================
@@ -760,10 +760,10 @@ Partial Public Class c請求_月単位情報
 										If (itm_76.FK_サービス事業所 = 原本.FK_サービス事業所) _
 											AndAlso (原本.Is地域密着型_7X_減算独立行) _
 											AndAlso (原本.Is地域密着型_7X_同一建物減算日割行 = itm_76.Is地域密着型_7X_同一建物減算日割行) _
-											AndAlso (fc.d日付関係.日付D_Int(itm_76.サービス開始日時) = fc.d日付関係.日付D_Int(原本.サービス開始日時)) Then
+											AndAlso (fc.d日付関係.日付D_Int(itm_76.サービス開始日時) = fc.d日付関係.日付D_Int(原本.サービス開始日時)) _
+											AndAlso (Not ar削除するItems.Contains(原本)) Then
 											
 											ar削除するItems.Add(原本)
-											Exit For
 										End If
 									End If
 								Next
