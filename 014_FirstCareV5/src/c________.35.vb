@@ -30,6 +30,7 @@ Partial Public Class c請求_月単位情報
                 OrElse (71 = cod) _
                 OrElse (73 = cod) _
                 OrElse (75 = cod) _
+                OrElse (76 = cod) _
                 OrElse (77 = cod)) Then
             Exit Sub
         End If
@@ -621,12 +622,12 @@ Partial Public Class c請求_月単位情報
         i付 = 0
         For Each i専用 In inList
             With i専用
-                i付 += 1
-
                 If (.XX_対象年月 = Me.XX_対象年月) Then
                     wall(i付) = Me
                     i付 += 1
                 End If
+                wall(i付) = i専用
+                i付 += 1
             End With
         Next
         Add試算データInList = wall
