@@ -532,7 +532,7 @@ Partial Public Class c登録_事業所画面
 
                 If b_体制加算設定警告 Then
 
-                    Dim dlg体制は加算設定 As New dlg居宅介護支援_体制加算設定
+                    Using dlg体制は加算設定 As New dlg居宅介護支援_体制加算設定
 
                     With dlg体制は加算設定
                         .lbl特定事業所加算.Text = "特定事業所加算： " & IIf(s_特定事業所加算 <> mData.詳細_ｻｰﾋﾞｽ計画_特定事業所加算, String.Format("「{0}」 → 「{1}」", s_特定事業所加算, mData.詳細_ｻｰﾋﾞｽ計画_特定事業所加算), "(変更なし)")
@@ -583,6 +583,7 @@ Partial Public Class c登録_事業所画面
 
 
                     End With
+                    End Using
 
                 End If
 
