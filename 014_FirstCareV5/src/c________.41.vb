@@ -72,11 +72,11 @@ Partial Public Class c登録_事業所画面
                             .Left = X + 67
                             .Top = Y
                         Else
-                            ' Only the sixth other icon causes a wrap. The first five sit at 385,
-                            ' 452, 519, 586 and 653 at Y + 22. The sixth and all later ones go on
-                            ' one row at Y + 44, starting again from 385.
+                            ' A new row starts after every five other icons. The first five sit at
+                            ' 385, 452, 519, 586 and 653 at Y + 22. Each later group of five goes
+                            ' on the next row, 22 px lower, starting again from 385.
                             vcnt = vcnt + 1
-                            If 6 = vcnt Then
+                            If vcnt > 1 AndAlso 1 = vcnt Mod 5 Then
                                 Left = X
                                 Y = Y + 22
                             End If
