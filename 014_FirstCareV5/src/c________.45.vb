@@ -460,7 +460,7 @@ Public Class cデータ_居住利用
     Public ReadOnly Property _Is日割り単価_本体_未設定 As Boolean
         Get
             load有料サービス情報()
-            Return Me.mIs日割り単価_未設定
+            Return Me.mIs日割り単価_本体_未設定
         End Get
     End Property
 
