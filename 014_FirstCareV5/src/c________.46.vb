@@ -221,8 +221,8 @@ Public Class cデータ_予約情報
 
     Sub New(itemList As List(Of cItemData), tblName As String)
         MyBase.New(itemList, tblName)
-        ' Creates both slot lists empty, and before any load. f_Load初期値項目リスト then fills these same
-        ' lists instead of rebuilding them.
+        ' Creates both slot lists empty, and before any load. f_Load初期値項目リスト then rebuilds these
+        ' lists empty before filling them.
         If itemList IsNot Nothing Then
             Me.s_init初期値項目リスト()
             Me.s_init初期値項目リスト(False)
@@ -365,6 +365,8 @@ Public Class cデータ_予約情報
 
     Public Function f_Load初期値項目リスト() As Boolean
 
+        初期値項目リスト = Nothing
+        初期値項目リスト_201910 = Nothing
         Me.s_init初期値項目リスト()
         Me.s_init初期値項目リスト(False)
 
