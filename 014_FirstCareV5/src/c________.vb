@@ -66,10 +66,10 @@ Public Class c共通_各サービス
         Public Shared Function Get小規模多機能_略称(ByVal iサービス名称 As String) As String
             Dim strサービス略称 As String = Replace(iサービス名称, "小規模多機能型居宅介護", "小規模多機能")
             strサービス略称 = Replace(strサービス略称, "小規模多機能居宅介護", "小規模多機能")
+            strサービス略称 = Replace(strサービス略称, "予防小多機能型居宅介護", "予防小多機能")
             strサービス略称 = Replace(strサービス略称, "小多機能型居宅介護", "小規模多機能")
             strサービス略称 = Replace(strサービス略称, "小多機能居宅介護", "小規模多機能")
 
-            strサービス略称 = Replace(strサービス略称, "予防小多機能型居宅介護", "予防小多機能")
             strサービス略称 = Replace(strサービス略称, "予小多機能型居宅", "予防小多機能")
             ' Only names longer than 10 characters are shortened further. For example,
             ' "小規模多機能型居宅介護" (11 characters) becomes "小規模多機能" (6) at the first step and is not
