@@ -568,8 +568,10 @@ Public Class c医療_週間DB_データ
         Case Else
           '複数一致した場合
           Dim hs As c医療_週間DB_データ = hw.Where(Function(d) cbs.Contains(d) = False).FirstOrDefault
-          cbs.Add(hs)
-          cb追加するもの.Remove(hs)
+          If hs IsNot Nothing Then
+            cbs.Add(hs)
+            cb追加するもの.Remove(hs)
+          End If
       End Select
     Next
 
@@ -595,7 +597,7 @@ Public Class c医療_週間DB_データ
 
       For Each ado更新 As cAdo In New SelectUpdate(_TBL名, w.Text("更新キー", False, False), adoObj)
         Dim b時間一致_曜日 As New c医療_週間DB_データ
-        b時間一致_曜日.LoadData_Ado(adoObj)
+        b時間一致_曜日.LoadData_Ado(ado更新)
 
         For Each i週間 In cbs
           If (Isスケジュール_一致(i週間, b時間一致_曜日)) Then
@@ -617,7 +619,7 @@ Public Class c医療_週間DB_データ
       Dim adoObj取消し As cAdo = Nothing
       For Each adoObj取消し In New SelectUpdate(_TBL名, w.Text("更新キー", False, False), adoObj)
         Dim b時間一致_曜日 As New c医療_週間DB_データ
-        b時間一致_曜日.LoadData_Ado(adoObj)
+        b時間一致_曜日.LoadData_Ado(adoObj取消し)
 
         For Each i週間 In ha削除するもの
           If (Isスケジュール_一致(i週間, b時間一致_曜日)) Then
