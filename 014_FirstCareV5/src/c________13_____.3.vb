@@ -631,9 +631,9 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 				End If
 			End If
 
-			' The death date goes to whichever option row was added last. That is the
-			' terminal-care row only when it was added just above.
-			If Not mAdo.isNullDate(Me._s死亡日) Then
+			' The death date goes to the terminal-care row, which is the option row added
+			' just above when terminal care is not billed alone.
+			If Not mAdo.isNullDate(Me._s死亡日) AndAlso Not Me.Isターミナルケア加算のみ算定 Then
 				'ターミナルケア加算の処理にサービス名称を作っているため
 				If Me._オプション行リスト.Count > 0 Then
 					Me._オプション行リスト(Me._オプション行リスト.Count - 1).摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(Me._s死亡日)
@@ -898,10 +898,8 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 				End If
 			End If
 
-			' DateDiff by hour counts hour boundaries crossed, not elapsed hours. Example: 09:00
-			' to 21:59 is nearly 13 hours yet gives 12 and passes, while 09:59 to 22:00 gives 13
-			' and is refused.
-			If 12 < DateDiff(DateInterval.Hour, Me.サービス開始_日時, Me.サービス終了_日時) Then
+			' The elapsed time between start and end is compared with 12 hours.
+			If 12 < (Me.サービス終了_日時 - Me.サービス開始_日時).TotalHours Then
 				ErrMsg = "サービス時間が12時間を超えています"
 				Exit Sub
 			End If
@@ -1500,6 +1498,7 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 
 		Dim iカウント As Integer = 0
 		Dim dt週 As Date = Nothing 'デフォルトとして、開始日時とすればいいだろう
+		Dim s前回算定日 As String = ""
 		For Each wk医療月間DBデータ In i医療スケジュール_リスト
 			If wk医療月間DBデータ._療養費区分 <> c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then
 			Else
@@ -1525,12 +1524,15 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 				End If
 
 				If wk医療月間DBデータ._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then
-					iカウント += 1
+					If s前回算定日 <> fc.d日付関係.西暦YMD(wk医療月間DBデータ.サービス開始日時) Then
+						s前回算定日 = fc.d日付関係.西暦YMD(wk医療月間DBデータ.サービス開始日時)
+						iカウント += 1
+					End If
 				End If
-				' Counts every 精神療養費Ⅱ row of the week, including those from the previous month's
+				' Counts the 精神療養費Ⅱ days of the week, adding the rows from the previous month's
 				' part of that week, and collects each row from the fourth on. Example: two rows
-				' in the previous month's part plus two rows here gives 4, so the second row here
-				' is collected.
+				' in the previous month's part plus two days here gives 4, so the rows on the
+				' second day here are collected.
 				If 3 < iカウント Then
 					l.Add(wk医療月間DBデータ)
 				End If
