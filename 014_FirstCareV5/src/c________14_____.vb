@@ -575,10 +575,11 @@ Public Class c吹き出し_月間_14_訪問リハ
                 画面_dateカレンダー._My選択日リスト = カレンダ_日付List
                 ' The times are cleared under the flag so the time override does not call
                 ' InvokeScreen2Data for each of the two fields.
+                Dim wf As Boolean = mIsScreen2Dataの処理中
                 mIsScreen2Dataの処理中 = True
                 .time開始時間.Text = ""
                 .time終了時間.Text = ""
-                mIsScreen2Dataの処理中 = False
+                mIsScreen2Dataの処理中 = wf
             End If
 
         End With
