@@ -234,7 +234,7 @@ Public Class c月間スケジュール2A_短期介護院
 
         '取得したサービスコードで、サービス名称を取得し直す
         Ver4対応_サービスコード.GetKaigoMasterNameAndTanniSu(サービス開始_日時, サービス種類 & サービスコード, sServiceName, i単位数)
-        If "" = sServiceName Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス名称取得不可)
+        If "" = sServiceName Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス名称取得不可) Else Me.サービス名称 = Convertサービス名称(sServiceName)
         If 0 = i単位数 Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス単位数取得不可)
         Me.サービス単位数 = i単位数
 
