@@ -255,7 +255,7 @@ Public Class c月間スケジュール38_GH短期
         End If
 
         If Not b短期 Then
-            If "1" <> Mid(Me._s医療連携体制加算, 1, 1) Then
+            If "1" <> Mid(Me._s医療連携体制加算, 1, 1) AndAlso Not isエラーあり_短期_医療連携 Then
                 If "2" = Mid(Me._s医療連携体制加算, 1, 1) Then
                     sオプションコード_摘要Pfix = Code医療連携体制加算Ⅰ
                 ElseIf "3" = Mid(Me._s医療連携体制加算, 1, 1) Then
