@@ -535,6 +535,7 @@ Public Class c吹き出し_月間_66_予防通所リハ
         ' that changes controls while the flag is True will not trigger a recalculation.
         If mIsScreen2Dataの処理中 Then Return True
         mIsScreen2Dataの処理中 = True
+        s_set選択的サービス関連()
         MyBase.InvokeScreen2Data()
         Dim 開始時間 As String = "", 終了時間 As String = ""
         Dim isUseTanniKanren As Boolean = False
