@@ -158,6 +158,7 @@ Public Class c月間スケジュール68_小規模多機能_短期利用
 
             Dim i基本サービス単位数 As Integer = 0
             c介護保険_マスター情報取得.s_Get介護保険情報_コードと名称(_s介護保険情報_小規模多機能_短期利用)
+            sエラーMsg = _s介護保険情報_小規模多機能_短期利用._pエラーメッセージ
 
             If (isErrAssertなし And (sエラーMsg <> "")) Then
                 ErrMsg = sエラーMsg
