@@ -1001,7 +1001,9 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
 
             ._s指定済み_緊急時訪問加算_FK_事業所 = is自社空を緊急時に指定
             ._s指定済み_特別管理加算_FK_事業所 = is自社空を特別管理に指定
-            ._s指定済み_特別管理加算_区分 = is自社空を上記以外に指定
+            If "" = is自社空を特別管理に指定 OrElse is自社空を特別管理に指定 = 自社事業者空 Then
+                ._s指定済み_特別管理加算_区分 = is自社空を上記以外に指定
+            End If
             If ("" <> .FK_事業所) Then
                 If Me.クライアントForm.chk退院時共同指導加算_1回目.Checked Then
                     ' The empty Then branch leaves a slot alone when another office or service
@@ -2479,7 +2481,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 Me.画面_中山間地域利用者.Checked = 2 = fc.ToInt(db週間.対象_XX_中山間地域利用者加算)
 
                 ' A stored value n selects index n − 1.
-                .cmb市町村独自加算.SelectedIndex = db週間.対象_7X_小規模多機能_市町村独自加算 - 1
+                .cmb市町村独自加算.SelectedIndex = Math.Max(0, db週間.対象_7X_小規模多機能_市町村独自加算 - 1)
 
                 cVal.ToRadioButton_なし_Ⅰ_Ⅱ(Me.画面_同一建物居住減算_なし, Me.画面_同一建物居住減算_20人以上, Me.画面_同一建物居住減算_50人以上, db週間.対象_XX_同一建物居住減算)
 
@@ -2500,7 +2502,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 Me.画面_中山間地域事業所.Checked = 2 = fc.ToInt(db定期.対象_XX_中山間地域事業所加算)
                 Me.画面_中山間地域利用者.Checked = 2 = fc.ToInt(db定期.対象_XX_中山間地域利用者加算)
 
-                .cmb市町村独自加算.SelectedIndex = db定期.対象_7X_小規模多機能_市町村独自加算 - 1
+                .cmb市町村独自加算.SelectedIndex = Math.Max(0, db定期.対象_7X_小規模多機能_市町村独自加算 - 1)
 
                 cVal.ToRadioButton_なし_Ⅰ_Ⅱ(Me.画面_同一建物居住減算_なし, Me.画面_同一建物居住減算_20人以上, Me.画面_同一建物居住減算_50人以上, db定期.対象_XX_同一建物居住減算)
 
@@ -2937,6 +2939,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 Me._EnableControlEvent()
             End If
         End With
+        dlg.Dispose()
 
 
     End Sub
@@ -3301,6 +3304,10 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
             End If
             ' A tail segment with no rows is dropped by zeroing it.
             If 0 = item_count(3) Then
+                If 0 = item_count(1) Then
+                    d_begin_list(2) = 0
+                    d_end_list(2) = 0
+                End If
                 d_begin_list(3) = 0
                 d_end_list(3) = 0
             End If
