@@ -303,9 +303,9 @@ Public Class cデータ_アサインPro_写真データ_写真記録
             If fc写真ファイルはDBに入っている Then
                 ado.SetBytes("データ", Convert.FromBase64String(If(obj.BASE_64, "")))
             Else
-                ' A null BASE_64 gets no empty-string fallback in this branch and reaches
-                ' FromBase64String, which throws. Malformed Base64 throws in both branches.
-                ado.SetString("データ", ConvertByte2String(Convert.FromBase64String(obj.BASE_64)))  'Convert.FromBase64String() は Base64String文字列 から バイトコードへの変換する命令だ.
+                ' A null BASE_64 is read as an empty string here too, as in the other
+                ' branch. Malformed Base64 throws in both branches.
+                ado.SetString("データ", ConvertByte2String(Convert.FromBase64String(If(obj.BASE_64, ""))))  'Convert.FromBase64String() は Base64String文字列 から バイトコードへの変換する命令だ.
             End If
 
             ado.SetString("更新ユーザー情報", obj.UPD_USER)
