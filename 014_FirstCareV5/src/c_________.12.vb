@@ -487,10 +487,10 @@ Public Class c印刷_実績一覧印刷
                                     For Each fld As Reflection.FieldInfo In d.GetType.GetFields()
                                         fld.SetValue(df, fld.GetValue(d))
                                     Next
-                                    ' Only the start moves to the new day. The end is built from
-                                    ' d's start date, not from iDay.
+                                    ' The start moves to the new day, and the end is the close
+                                    ' of that same day.
                                     df.開始時間 = fc.d日付関係.西暦YMD_Date日指定(.サービス開始日時, iDay)
-                                    df.終了時間 = DateJp.CDate(fc.d日付関係.西暦YMD(d.開始時間) & " 23:59:59")
+                                    df.終了時間 = DateJp.CDate(fc.d日付関係.西暦YMD(df.開始時間) & " 23:59:59")
                                     m一覧_76_データ_リスト.Add(df)
 
                                 Next
@@ -2188,7 +2188,7 @@ Public Class c印刷_実績一覧印刷
             End If
         End With
 
-        If detailHeight = 1 Then
+        If stIdx = 1 Then
             top = cell.top
             prevHeight = cell.height
 
@@ -3189,6 +3189,8 @@ Public Class c印刷_実績一覧印刷
                             .Text1 = "宿泊"
                         ElseIf fc.ToInt(ItiranData.S7X_小規模多機能_サービス種別, False) = 6 Then
                             .Text1 = "訪問看護"
+                        ElseIf fc.ToInt(ItiranData.S7X_小規模多機能_サービス種別, False) = 7 Then
+                            .Text1 = "看取り"
                         End If
                         .width = x3_3special
                     End With
@@ -3221,10 +3223,10 @@ Public Class c印刷_実績一覧印刷
                         .Fontsize = 7
                         .Text1 = ItiranData.担当者名(1)
 
-                        If ItiranData.担当者名(2) <> "" Then
+                        If ItiranData.担当者名(2) <> " " Then
                             .Text1 += "," & ItiranData.担当者名(2)
                         End If
-                        If ItiranData.担当者名(3) <> "" Then
+                        If ItiranData.担当者名(3) <> " " Then
                             .Text1 += "," & ItiranData.担当者名(3)
                         End If
                         .width = c3
