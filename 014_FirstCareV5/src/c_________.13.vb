@@ -75,9 +75,9 @@ Public Class c印刷_実績集計印刷
         ' The page list is replaced at the start of every run, so a cancelled or empty run never
         ' prints pages from an earlier run.
         m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
-        ' Starts with one empty slot. The first ReDim Preserve to index 0 keeps that length and
-        ' fills the slot, so the array holds exactly cnt rows afterwards.
-        Dim Dt集計 As i集計データ() = New i集計データ(0) {}
+        ' Starts empty. Each ReDim Preserve grows it by one and fills the new slot, so the array
+        ' holds exactly cnt rows afterwards.
+        Dim Dt集計 As i集計データ() = New i集計データ() {}
         Dim cnt As Integer = 0
         Dim Is印刷対象 As Boolean()
         Dim サービス種類名 As String()
@@ -507,7 +507,9 @@ Public Class c印刷_実績集計印刷
                     ElseIf InStr(chd保険者.Yokaigodo, "事業対象者") > 0 Then
                         If drw集計.Dic事業_一覧人数.TryGetValue(lDR.FK_利用者, cr一覧) = False Then
                             drw集計.Dic事業_一覧人数.Add(lDR.FK_利用者, cr一覧)
-                            drw集計.Dic要支援_一覧人数.Add(lDR.FK_利用者, cr一覧)
+                            If Not drw集計.Dic要支援_一覧人数.ContainsKey(lDR.FK_利用者) Then
+                                drw集計.Dic要支援_一覧人数.Add(lDR.FK_利用者, cr一覧)
+                            End If
                         End If
                     Else
                         If drw集計.Dic要介護_一覧人数.TryGetValue(lDR.FK_利用者, cr一覧) = False Then
@@ -2068,6 +2070,7 @@ Public Class c印刷_実績集計印刷
             newLineCell = newLineCell_小セル.CellCopy(pageDataList, FCLib.en.印刷セル_コピー方向.下へ)
             With newLineCell
                 .NoFrame = True
+                .Text1 = ""
                 .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左詰め
                 If fc.ToInt(iサービス種類, False) = 78 Then
                     If rh自社.詳細_78_地域密着型通所介護_施設区分_優先_療養型通所介護 = True Then
@@ -2759,13 +2762,18 @@ Public Class c印刷_実績集計印刷
     ''' <summary>
     ''' The fraction of an hour becomes whole minutes, with Visual Basic's rounding on the Integer
     ''' conversion. 2.5 prints as "2時間30分" and 1.75 as "1時間45分". A fraction of 0.9917 or more rounds
-    ''' to 60, which prints as "60分" and is not carried into the hours.
+    ''' to 60, which is carried into the hours as one whole hour.
     ''' </summary>
     Private Function Change時間数to時分表示(ByVal mTime As Double) As String
         Dim Decimal部分 As Double = mTime - Fix(mTime)
         Dim intMinute As Integer = 60 * Decimal部分
+        Dim d時間 As Double = Fix(mTime)
+        If Math.Abs(intMinute) = 60 Then
+            d時間 += Math.Sign(intMinute)
+            intMinute = 0
+        End If
         ' "0#" pads minutes to two digits, so 5 minutes prints as "05分".
-        Return Fix(mTime) & "時間" & Format(intMinute, "0#") & "分"
+        Return d時間 & "時間" & Format(intMinute, "0#") & "分"
 
 
     End Function
