@@ -228,8 +228,8 @@ Partial Public Class c印刷_利用者請求書
                ' Breakdown index (2) is the 生活援助 user share, (3) the subsidy payment plus the
                ' subsidy personal share, and (1) their difference. A share of 3000 with a
                ' subsidy payment of 1000 and a personal share of 200 gives (3) = 1200 and (1) =
-               ' 1800. 医療費控除額_訪問介護_生活援助のみ also ends at 1800. Finding this total row marks the
-               ' user as having public subsidy even when every subsidy amount is zero.
+               ' 1800. 医療費控除額_訪問介護_生活援助のみ also ends at 1800. This total row marks the
+               ' user as having public subsidy only when a subsidy amount is positive.
                If trLine.Is合計行 Then
                   wk請求書データ.医療費控除額_訪問介護_生活援助のみ = trLine.利用者負担額_保険対象分
                   wk請求書データ.医療費控除額_内訳印刷用_サービス種類別医療費控除額(2) = wk請求書データ.医療費控除額_訪問介護_生活援助のみ
@@ -237,7 +237,7 @@ Partial Public Class c印刷_利用者請求書
                   wk請求書データ.医療費控除額_内訳印刷用_サービス種類別医療費控除額(1) = wk請求書データ.医療費控除額_内訳印刷用_サービス種類別医療費控除額(2) - wk請求書データ.医療費控除額_内訳印刷用_サービス種類別医療費控除額(3)
                   wk請求書データ.医療費控除額_訪問介護_生活援助のみ -= (trLine.公費請求額(0) + trLine.公費請求額(1) + trLine.公費請求額(2))
                   wk請求書データ.医療費控除額_訪問介護_生活援助のみ -= (trLine.公費本人負担額(0) + trLine.公費本人負担額(1) + trLine.公費本人負担額(2))
-                  is公費負担あり = True
+                  is公費負担あり = 0 < (trLine.公費請求額(0) + trLine.公費請求額(1) + trLine.公費請求額(2)) OrElse 0 < (trLine.公費本人負担額(0) + trLine.公費本人負担額(1) + trLine.公費本人負担額(2))
                   Exit For
                End If
             Next
@@ -939,11 +939,12 @@ Partial Public Class c印刷_利用者請求書
                                     公費単位数 = 公費単位数 + (合計行.公費含む区分支給限度基準内単位数(公費区分) + 合計行.公費含む区分支給限度対象外_単位数(公費区分))
                                  Next
                                  単位数 = 単位数 - 公費単位数
-                                 本人負担額 = 本人負担額 + CInt(Fix(単位数 * 合計行.単位数単価 / 100))
+                                 Dim 行本人負担額 As Integer = CInt(Fix(単位数 * 合計行.単位数単価 / 100))
+                                 本人負担額 = 本人負担額 + 行本人負担額
                                  公費本人負担額 = 公費本人負担額 + (合計行.公費本人負担額(0) + 合計行.公費本人負担額(1) + 合計行.公費本人負担額(2))
                                  給付率 = 合計行.保険給付率
                                  If 100 = 減額情報.率 AndAlso 請求明細リスト.ToArray().Count(Function(x As c請求_基本) x.Is合計行 AndAlso Mid(x.サービス種類, 1, 2) = 対象サービス種類) >= 2 Then
-                                    複数行減額 = 複数行減額 + (本人負担額 - CInt(Fix(本人負担額 * 給付率 / 100)))
+                                    複数行減額 = 複数行減額 + (行本人負担額 - CInt(Fix(行本人負担額 * 給付率 / 100)))
                                  End If
                               End If
                            Next
