@@ -509,7 +509,7 @@ Public Class c登録_自社情報画面
     End Function
 
     Public Overrides Function InvokeClearData() As Boolean
-        MyBase.InvokeClearData()
+        InvokeClearData = MyBase.InvokeClearData()
 
         Notifyカテゴリ別共通リスト_非選択状態()
     End Function
