@@ -638,7 +638,7 @@ Partial Public Class cデータ_予防計画書_支援計画表
 
         ' Shorter sections are padded with Nothing pages up to Q3, so indexing by NowPrintCount
         ' stays in range. Those pages are skipped at the IsNot Nothing check.
-        If Q3 > 1 Then
+        If Q3 > 0 Then
             For tmpCnt = 0 To ScrArraAsesu.Length - 1
                 Dim ResetListArray() As List(Of List(Of m印刷処理.c複数行)) = ScrArraAsesu(tmpCnt).ToArray()
                 ReDim Preserve ResetListArray(Q3 - 1)
