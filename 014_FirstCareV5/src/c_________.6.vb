@@ -280,6 +280,7 @@ Public Class c日常業務_報告連絡
         End With
         データ年月検索(False)
         行データ検索後リスト.Sort()
+        行Data2Screen()
         Dim ud As Color
     End Sub
     Public Overrides Sub データ年月検索(Optional 利用者Click時 As Boolean = False)
