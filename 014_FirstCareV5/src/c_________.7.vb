@@ -168,15 +168,20 @@ Public Class cデータ_日常業務_日誌_基本
         If ret Then
             '----- 削除行の保存 -----
             If Me._削除行データ IsNot Nothing Then
+                Dim failedDeletes As New List(Of cデータ_基本)
                 For Each item As cデータ_基本 In Me.削除行データ
                     ' Rows with an empty 更新キー were never stored, so there is nothing to delete for
                     ' them.
                     If item.更新キー <> "" Then
-                        item.DeleteData()
+                        If Not item.DeleteData() Then
+                            failedDeletes.Add(item)
+                            ret = False
+                        End If
                     End If
                 Next
-                ' The list is cleared so a later save does not repeat the deletes.
+                ' Deleted rows are removed from the list so a later save does not repeat those deletes.
                 Me._削除行データ.Clear()
+                Me._削除行データ.AddRange(failedDeletes)
             End If
             ' Each row takes the header keys. In template mode only ひな型番号 is copied. Otherwise 姓名,
             ' 職員コード and 登録Seq番号 are copied.
@@ -194,9 +199,9 @@ Public Class cデータ_日常業務_日誌_基本
                     sItem.更新キー = ""
                 End If
                 If sItem.更新キー <> "" Then
-                    sItem.SaveData(False)
+                    If Not sItem.SaveData(False) Then ret = False
                 Else
-                    sItem.SaveData(True)
+                    If Not sItem.SaveData(True) Then ret = False
                 End If
             Next
         End If
