@@ -674,7 +674,9 @@ Partial Public Class c日常業務_業務日誌
 
     Private Sub btnひな型作成Click(sender As Object, e As EventArgs)
         mIs職員参照モード = False
-        m日誌参照時Selected職員Key = mFirstCare_共通情報.Selected職員Key
+        If mBrivariaModule.m日誌作成モード = en日誌作成モード.参照モード Then
+            m日誌参照時Selected職員Key = mFirstCare_共通情報.Selected職員Key
+        End If
         mBrivariaModule.m日誌作成モード = en日誌作成モード.ひな型作成モード
         mBrivariaModule.mIs日誌_ひな型作成モード = True
 
