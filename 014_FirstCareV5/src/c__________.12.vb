@@ -373,6 +373,7 @@ EndOfHantei:
                     ' number nor public expense, and only in the monthly view.
                     If t公費無し AndAlso データ_週間or月間 = FCLib.en.吹き出し_週間or月間.月間 Then
                       画面_lblMsg.Text = d & "日は、医療の被保険者証または公費が存在しません"
+                      If s IsNot Nothing Then s.ErrMsg = 画面_lblMsg.Text
                       Exit For
                     End If
                   End If
@@ -391,6 +392,7 @@ EndOfHantei:
 
                   Else
                     画面_lblMsg.Text = d & "日は、被保険者証が存在しません(期間：" & FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(Me.請求_利用者情報().保険証情報.認定有効期間_開始, "") & " ～ " & FCLib.fc.d日付関係.__和暦YMD_MyDate内部用(Me.請求_利用者情報().保険証情報.認定有効期間_終了, "") & ")"
+                    If s IsNot Nothing Then s.ErrMsg = 画面_lblMsg.Text
                     Exit For
                   End If
 
