@@ -434,6 +434,7 @@ Partial Public MustInherit Class c吹き出し_画面_共通
         ' The date list is written back after the dialog closes, whichever way it was closed.
         frm.ShowDialog(Me.Getフォーム_クライアント)
         スケジュール_請求_基本._s療養食_日付リスト = frm.療養食加算日付リスト
+        frm.Dispose()
         show短期系_療養食加算_合計数()
     End Sub
     Private Sub show短期系_療養食加算_合計数()
