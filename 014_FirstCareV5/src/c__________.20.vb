@@ -1336,6 +1336,7 @@ Public Class cデータ_登録_事業所
         m更新チェック用_事業所番号 = ""
         m更新チェック用_名称 = ""
         If MyBase.LoadData_Ado(adoObj) Then
+            ret = True
             ' The snapshot is taken only after the base load has filled the fields, so the
             ' later change check compares against what is stored in the database.
             m更新チェック用_事業所番号 = Me.事業所番号
