@@ -1659,23 +1659,23 @@ Partial Public Class c登録_初期値情報画面
                     cb.ForeColor = Color.Gray
 
                     make付帯サービスコンボ(cb)
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
                 Next
                 For Each cb As ComboBox In mCmbサービス種類_予防List
                     If cb Is Nothing Then Continue For
                     cb.ForeColor = Color.Gray
                     make付帯サービスコンボ(cb)
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
                 Next
                 ' Category combos get the category change handler only after their items are set
-                ' in this pass.
+                ' in the first pass.
                 For Each cb As ComboBox In mCmb分類_居宅List
                     If cb Is Nothing Then Continue For
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
                 Next
                 For Each cb As ComboBox In mCmb分類_予防List
                     If cb Is Nothing Then Continue For
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
                 Next
 
             Next
@@ -1725,22 +1725,22 @@ Partial Public Class c登録_初期値情報画面
                 For Each cb As ComboBox In mCmbサービス種類_居宅List_201910
                     If cb Is Nothing Then Continue For
                     make付帯サービスコンボ(cb)
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
                 Next
                 For Each cb As ComboBox In mCmbサービス種類_予防List_201910
                     If cb Is Nothing Then Continue For
                     make付帯サービスコンボ(cb)
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmbサービスClick
                 Next
                 ' The _201910 category combos share the category handler with the non-suffixed
                 ' set.
                 For Each cb As ComboBox In mCmb分類_居宅List_201910
                     If cb Is Nothing Then Continue For
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
                 Next
                 For Each cb As ComboBox In mCmb分類_予防List_201910
                     If cb Is Nothing Then Continue For
-                    AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
+                    If lngCnt = 0 Then AddHandler cb.SelectedIndexChanged, AddressOf クライアントForm_cmb分類Click
                 Next
             Next
         Next
