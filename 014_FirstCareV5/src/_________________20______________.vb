@@ -270,14 +270,14 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_選�
     Private Shared mIs文字削除中 As Boolean
     Private mKeyDownイベント発生時の範囲選択の文字列 As String
     Private Sub Event_TextBox_値変更(sender As System.Object, e As System.EventArgs)
-        ' The comma check reads Txt単位数 whatever the sender is. While the units show commas, line
-        ' limiting is skipped for all three text boxes.
-        If Me.Txt単位数.Text.IndexOf(",") <> -1 Then Exit Sub
+        ' The comma check applies only to Txt単位数. While the units show commas, line limiting is
+        ' skipped for that box.
+        If sender Is Me.Txt単位数 AndAlso Me.Txt単位数.Text.IndexOf(",") <> -1 Then Exit Sub
 
         c画面_基本.f_TextChanged_テキストボックス_行数制限(sender, e, mIs文字削除中, mKeyDownイベント発生時の範囲選択の文字列, 0)
     End Sub
     Private Sub Event_TextBox_文字入力(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
-        If Me.Txt単位数.Text.IndexOf(",") <> -1 Then Exit Sub
+        If sender Is Me.Txt単位数 AndAlso Me.Txt単位数.Text.IndexOf(",") <> -1 Then Exit Sub
 
         mKeyDownイベント発生時の範囲選択の文字列 = c画面_基本.f_KeyDown_テキストボックス_最大行数(sender, e, 0)
     End Sub
