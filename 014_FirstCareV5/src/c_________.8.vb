@@ -617,9 +617,11 @@ Partial Public Class c日常業務_業務日誌
 
     Private Sub btn日誌入力Click(sender As Object, e As EventArgs, Optional New時 As Boolean = False)
         mIs職員参照モード = False
-        ' Remembers the viewed staff member; input and template modes then work on the logged-in
-        ' user's own code.
-        m日誌参照時Selected職員Key = mFirstCare_共通情報.Selected職員Key
+        ' Remembers the viewed staff member when leaving browse mode; input and template modes
+        ' then work on the logged-in user's own code.
+        If mBrivariaModule.m日誌作成モード = en日誌作成モード.参照モード Then
+            m日誌参照時Selected職員Key = mFirstCare_共通情報.Selected職員Key
+        End If
         mBrivariaModule.mIs日誌_ひな型作成モード = False
         mBrivariaModule.m日誌作成モード = en日誌作成モード.入力モード
 
