@@ -223,6 +223,7 @@ Public Class c月間スケジュール73_小規模多機能
             Dim i加算_減算_3_単位数 As Integer = 0
 
             Call c介護保険_マスター情報取得.s_Get介護保険情報_コードと名称(_s介護保険情報_73小規模多機能)
+            ss加算_減算_単位数_Err = ._pエラーメッセージ
 
             If isErrAssertなし And ss加算_減算_単位数_Err <> "" Then
                 ErrMsg = ss加算_減算_単位数_Err
