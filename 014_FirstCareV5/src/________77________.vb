@@ -239,6 +239,7 @@ Public Class c月間スケジュール77_複合型サービス
 
         ' Fills dbMサービスコード and dbMサービス名称 on the insurance info, which are read just below.
         Call c介護保険_マスター情報取得.s_Get介護保険情報_コードと名称(Me._s介護保険情報_77複合型サービス)
+        エラー情報 = cc._pエラーメッセージ
         If isErrAssertなし And "" <> エラー情報 Then
             ErrMsg = エラー情報
         Else
