@@ -67,6 +67,7 @@ Public Class cデータ_ガイドライン07_全体のまとめ_Main
                     Me.特記事項 = Me.特記事項 & dt.全体のまとめ_特記事項
                 Next
             End If
+            Return True
         End If
     End Function
     ''' <summary>
