@@ -413,13 +413,16 @@ Public Class c単位数管理DB_データ
     End Sub
 
     ''' <summary>
-    ''' Keys are compared without their random suffix, then all cached fields except the key. The
-    ''' field list must already be filled by a load, clone, update check or save.
+    ''' Keys are compared without their random suffix, then all cached fields except the key.
     ''' </summary>
     Public Function DataFieldsEqual(ByVal other As c単位数管理DB_データ) As Boolean
 
         If Not Object.Equals(Me.PK_単位数管理_TrimGuid, other.PK_単位数管理_TrimGuid) Then
             Return False
+        End If
+
+        If UBound(mPublicFieldList) < 0 Then
+            mPublicFieldList = mClassPool.GetClassPool(Me.GetType)
         End If
 
         Return cデータ_基本.DataFieldsEqual(Me, other, mPublicFieldList.Where(
