@@ -757,6 +757,8 @@ Imports FCLib.fc
             ' The remaining fields go through the shared comparison.
             If Not Object.Equals(Me.PK_XX居宅月間_TrimGuid, other.PK_XX居宅月間_TrimGuid) Then Return False
             If Not Object.Equals(Me.FK_XXメイン, other.FK_XXメイン) Then Return False
+            If (UBound(mPublicFieldList) < 0) Then _
+                mPublicFieldList = mClassPool.GetClassPool(Me.GetType())
             Return cデータ_基本.DataFieldsEqual(Me, other, mPublicFieldList)
         End Function
     End Class
