@@ -18,4 +18,15 @@ Public Class ScheduleTests
         Assert.Equal("", m.get複数回訪問加算コード(1, 0))
         Assert.Equal("", m.get複数回訪問加算コード(2, 4))
     End Sub
+
+    <Fact>
+    Public Sub A_month_with_one_special_area_day_bills_only_that_day_at_the_raised_price()
+        ' 基本療養費Ⅱ (A311) of 5,550 on three days, the special-area add-on (×1.5) on the second only.
+        Dim fees As New c医療_単価と日数.基本Ⅱ_精神Ⅲ_同一日に３人以上
+        Dim done As Boolean
+        fees.calculate("A311", New c医療_月間DB_データ, 5550, done)
+        fees.calculate("A311", New c医療_月間DB_データ With {._特別地域訪問看護加算 = True}, 5550, done)
+        fees.calculate("A311", New c医療_月間DB_データ, 5550, done)
+        Assert.Equal(5550 + 8325 + 5550, fees.基本療養費Ⅱ_看護師等３日まで_３人以上.合計)
+    End Sub
 End Class
