@@ -299,7 +299,7 @@ Partial Public Class c請求_利用者情報
                             End If
                         End If
                     Else
-                        If v.Is地域密着型_7X_初期加算行 Then
+                        If v.Is地域密着型_7X_初期加算行 OrElse v.Is中山間地域_利用者加算 = False Then
                         Else
                             ' 単位数 −− 中山間地域利用者
                             If v.Is日割タイプ Then
