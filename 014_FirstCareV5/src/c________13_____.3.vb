@@ -1508,14 +1508,16 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 					dt週 = fc.d日付関係.西暦YMD_Date(fc.d日付関係.週初日(wk医療月間DBデータ.サービス開始日時))
 					iカウント = 0
 
-					' When the week began in the previous month, that month's 精神療養費Ⅱ rows in its
+					' When the week began in the previous month, that month's 精神療養費Ⅱ days in its
 					' final week are counted first, so the weekly limit spans the month boundary.
 					If fc.d日付関係.西暦YM_Int(dt週) <> fc.d日付関係.西暦YM_Int(wk医療月間DBデータ.サービス開始日時) Then
 						'前月の最後の週のデータ（少なくない可能性はある）チェック
 						'前月の月終わりの週からカウント
 						Dim l前月分 As List(Of c医療_月間DB_データ) = wk医療月間DBデータ.f_Get医療_前月最終週データ(wk医療月間DBデータ, i予定or実績)
+						Dim l前月算定日 As New List(Of String)
 						For Each kvp In l前月分
-							If kvp._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then
+							If kvp._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ AndAlso Not l前月算定日.Contains(fc.d日付関係.西暦YMD(kvp.サービス開始日時)) Then
+								l前月算定日.Add(fc.d日付関係.西暦YMD(kvp.サービス開始日時))
 								iカウント += 1
 							End If
 						Next
@@ -1529,8 +1531,8 @@ ByVal i摘要_連携加算_出席日 As DateTime, _
 						iカウント += 1
 					End If
 				End If
-				' Counts the 精神療養費Ⅱ days of the week, adding the rows from the previous month's
-				' part of that week, and collects each row from the fourth on. Example: two rows
+				' Counts the 精神療養費Ⅱ days of the week, adding the days from the previous month's
+				' part of that week, and collects each row from the fourth day on. Example: two days
 				' in the previous month's part plus two days here gives 4, so the rows on the
 				' second day here are collected.
 				If 3 < iカウント Then
