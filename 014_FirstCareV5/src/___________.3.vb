@@ -464,6 +464,7 @@ Public Class c医療_請求_月単位情報
         Me._Isターミナル算定済 = False
 
         Dim 精神訪問数 As Integer = 0
+        Dim d精神訪問日 As DateTime = Nothing
         For Each d In i月間DBリスト
             With d
                 Select Case d._療養費区分
@@ -484,28 +485,33 @@ L_処理しないパターン:
                         bool処理対象 = False
                 End Select
 
-                ' Psychiatric fee II counts at most three visits per week. The count restarts when
-                ' a new week start is reached. If that week began in the previous month, it is
-                ' seeded from that month's last-week psychiatric II visits. Example: two such
-                ' visits there leave only one countable visit in this month's part of the week.
+                ' Psychiatric fee II counts at most three visit days per week. The count restarts
+                ' when a new week start is reached. If that week began in the previous month, it is
+                ' seeded from that month's last-week psychiatric II visit days. Example: two such
+                ' days there leave only one countable day in this month's part of the week.
                 If d._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then
                     If DateTime.MinValue = i週末 OrElse i週末 <> fc.d日付関係.週初日(d.サービス開始日時) Then
                         i週末 = fc.d日付関係.週初日(d.サービス開始日時)
                         精神訪問数 = 0
                         If fc.d日付関係.西暦YM_Int(i週末) <> fc.d日付関係.西暦YM_Int(d.サービス開始日時) Then
                             i前月最終週データ = d.f_Get医療_前月最終週データ(d, i予定または実績)
+                            Dim l前月訪問日 As New List(Of Date)
                             For Each ot In i前月最終週データ
-                                If c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ = ot._療養費区分 Then
+                                If c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ = ot._療養費区分 AndAlso Not l前月訪問日.Contains(ot.サービス開始日時.Date) Then
+                                    l前月訪問日.Add(ot.サービス開始日時.Date)
                                     精神訪問数 += 1
                                 End If
                             Next
                         End If
                     End If
 
-                    If 3 > 精神訪問数 Then
-                        精神訪問数 += 1
-                    Else
-                        bool処理対象 = False
+                    If d精神訪問日 <> d.サービス開始日時.Date Then
+                        d精神訪問日 = d.サービス開始日時.Date
+                        If 3 > 精神訪問数 Then
+                            精神訪問数 += 1
+                        Else
+                            bool処理対象 = False
+                        End If
                     End If
 
                 End If
