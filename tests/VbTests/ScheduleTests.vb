@@ -29,4 +29,17 @@ Public Class ScheduleTests
         fees.calculate("A311", New c医療_月間DB_データ, 5550, done)
         Assert.Equal(5550 + 8325 + 5550, fees.基本療養費Ⅱ_看護師等３日まで_３人以上.合計)
     End Sub
+
+    <Fact>
+    Public Sub Psychiatric_fee_II_limit_counts_visit_days_not_rows()
+        ' Two visits on the 9th, one on the 10th and one on the 11th: three days, within the limit of three a week.
+        Dim rows As New List(Of c医療_月間DB_データ)
+        For Each t In {#3/9/2021 10:00:00 AM#, #3/9/2021 2:00:00 PM#, #3/10/2021 10:00:00 AM#, #3/11/2021 10:00:00 AM#}
+            Dim v As New c医療_月間DB_データ With {.サービス開始日時 = t, .サービス終了日時 = t.AddHours(1)}
+            v._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ
+            rows.Add(v)
+        Next
+        Assert.False(c月間スケジュール13_訪問看護.calculate精神基本療養費Ⅱ回数(rows, FCLib.en.プランまたは実績.実績))
+        Assert.Equal(4, rows.Count)
+    End Sub
 End Class
