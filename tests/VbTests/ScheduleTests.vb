@@ -42,4 +42,21 @@ Public Class ScheduleTests
         Assert.False(c月間スケジュール13_訪問看護.calculate精神基本療養費Ⅱ回数(rows, FCLib.en.プランまたは実績.実績))
         Assert.Equal(4, rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub Calendar_print_in_time_order_drops_an_entry_when_all_sixteen_slots_of_the_day_are_taken()
+        Dim grid(31, 16) As c印刷_データ_カレンダ
+        For d = 0 To 31
+            For s = 0 To 16
+                grid(d, s) = New c印刷_データ_カレンダ
+            Next
+        Next
+        For s = 1 To 16
+            grid(9, s).serviceSyurui = "11"
+            grid(9, s).FromDate = #3/9/2021 8:00:00 AM#
+        Next
+        Dim cell As New c印刷_データ_カレンダ
+        cell.AddData(grid, #3/9/2021 10:00:00 AM#, #3/9/2021 11:00:00 AM#, "11", "111111", "身体介護", iIs時系列考慮:=True)
+        Assert.Equal(#3/9/2021 8:00:00 AM#, grid(9, 16).FromDate)
+    End Sub
 End Class
