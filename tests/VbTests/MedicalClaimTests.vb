@@ -110,4 +110,29 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MedicalKohi_TheUsersOwnOrderLeavesOutAKohiItDoesNotName()
+        AddUserWithCard("KO000001", "ｺｳﾋ", "1000000091")
+        ' Two 公費 of the month outside the default table; the user's order (優先度設定) names only 98.
+        For Each k In {("97", #5/1/2021#), ("98", #4/1/2021#)}
+            For Each rec As cAdo In New SelectAppend("M_利用者情報_公費_医療", fc.AdoObj_Upd)
+                rec.Append()
+                rec.SetString("PK_資格証明等", "KO000001_" & k.Item1)
+                rec.SetString("FK_利用者", "KO000001")
+                rec.SetString("制度", k.Item1)
+                rec.SetString("公費負担者番号", k.Item1 & "136014")
+                rec.SetDate("有効期間_開始", k.Item2)
+                rec.SetDate("有効期間_終了", #12/31/2099#)
+            Next
+        Next
+        For Each rec As cAdo In New SelectUpdate("M_利用者_個人", "[PK_利用者] = 'KO000001'", fc.AdoObj_Upd)
+            rec.SetString("医療保険_公費優先度", fc.s文字関係.EncodeChar(",98", True))
+        Next
+        mCashManager.ReloadCashData(True)
+
+        Dim list = mCashManager.Get利用者情報("KO000001").GetKohiInf_IryoN(#6/1/2021#)
+
+        Assert.Equal({"98"}, list.Select(Function(k) k.制度).ToArray())
+    End Sub
+
 End Class
