@@ -429,9 +429,9 @@ Partial Public Class c介護保険_68小規模多機能_短期利用
 
         Dim w1X3X_訪問介護_短期利用 As c介護保険_73_75_77_共通
         w1X3X_訪問介護_短期利用 = CType(Me.f_Getサービス種類別介護情報インスタンス_スケジュールデータから(i元となるスケジュール), c介護保険_73_75_77_共通)
-        ' Sets 宿泊 on the source schedule's instance, not on Me, before the base spreads it to
+        ' Sets 短期利用 on the source schedule's instance, not on Me, before the base spreads it to
         ' the other schedules.
-        w1X3X_訪問介護_短期利用.dbサービス種別 = en.enumToString(en.小規模多機能サービス種別.宿泊, True)
+        w1X3X_訪問介護_短期利用.dbサービス種別 = en.enumToString(en.小規模多機能サービス種別.短期利用, True)
         MyBase.s_do吹き出しClose後に他の月間と週間全スケジュールにも反映(i元となるスケジュール, io週間スケジュール_リスト, io月間スケジュール_リスト, i要介護度List, i月単位情報, i日割List)
 
     End Sub
