@@ -720,6 +720,7 @@ Public Class c登録_用具貸与
 
             dlg.Close()
         End If
+        dlg.Dispose()
 
     End Function
 
