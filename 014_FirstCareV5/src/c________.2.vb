@@ -2116,9 +2116,10 @@ update利用者テーブル更新は不要:
 
     Private Sub クライアントForm_btn印刷Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsUpdate Then InvokeScreen2Data()
-        Dim dlg認定結果 As New dlg印刷_被保険者証
+        Using dlg認定結果 As New dlg印刷_被保険者証
 
-        If dlg認定結果.ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then Return
+            If dlg認定結果.ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then Return
+        End Using
 
         mData.Print被保険者証()
 
