@@ -59,4 +59,19 @@ Public Class ScheduleTests
         cell.AddData(grid, #3/9/2021 10:00:00 AM#, #3/9/2021 11:00:00 AM#, "11", "111111", "身体介護", iIs時系列考慮:=True)
         Assert.Equal(#3/9/2021 8:00:00 AM#, grid(9, 16).FromDate)
     End Sub
+
+    <Fact>
+    Public Sub Medical_nursing_code_for_a_30_minute_psychiatric_visit_and_a_basic_III_without_qualification()
+        Ver4対応_サービスコード.m国保連マスタ_V4 = New 国保連サービスコード
+        Dim name As String = "", code As String = "", msg As String = ""
+
+        ' Exactly 30 minutes is 30分以上.
+        Ver4対応_サービスコード.Get_03_ServiceCode_医療(#6/7/2021#, "精神Ⅰ", "看護師", 1, "", "", name, code, msg, 30)
+        Assert.Equal("A612", code)
+
+        ' 基本Ⅲ with no qualification is billed as 正看, not refused.
+        Ver4対応_サービスコード.Get_03_ServiceCode_医療(#6/7/2021#, "基本Ⅲ", "", 1, "", "", name, code, msg, 60)
+        Assert.Equal("", msg)
+        Assert.Equal("A261", code)
+    End Sub
 End Class
