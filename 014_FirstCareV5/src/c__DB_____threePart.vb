@@ -284,10 +284,8 @@ Partial Public Class c請求_月単位情報
                     If 63 <> fc.ToInt(w月間.対象_サービス種類, False) Then Continue For
                     If Nothing IsNot w月間._医療_月間DB_データ Then Continue For
 
-                    If (63 <> 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso
-                        (63 <> 対象_XX_退院時共同指導加算_サービス種類_2回目) Then Continue For
-                    If (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_1回目) AndAlso
-                        (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_2回目) Then Continue For
+                    If Not ((63 = 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_1回目)) AndAlso
+                        Not ((63 = 対象_XX_退院時共同指導加算_サービス種類_2回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_2回目)) Then Continue For
                 End With
 
                 b存在 = True
@@ -359,10 +357,8 @@ Partial Public Class c請求_月単位情報
                 With w月間
                     If 76 <> fc.ToInt(w月間.対象_サービス種類, False) Then Continue For
 
-                    If (76 <> 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso
-                        (76 <> 対象_XX_退院時共同指導加算_サービス種類_2回目) Then Continue For
-                    If (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_1回目) AndAlso
-                        (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_2回目) Then Continue For
+                    If Not ((76 = 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_1回目)) AndAlso
+                        Not ((76 = 対象_XX_退院時共同指導加算_サービス種類_2回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_2回目)) Then Continue For
                 End With
 
                 b存在 = True
@@ -432,10 +428,8 @@ Partial Public Class c請求_月単位情報
                 With w月間
                     If 77 <> fc.ToInt(w月間.対象_サービス種類, False) Then Continue For
 
-                    If (77 <> 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso
-                        (77 <> 対象_XX_退院時共同指導加算_サービス種類_2回目) Then Continue For
-                    If (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_1回目) AndAlso
-                        (.FK_サービス事業所 <> 対象_XX_退院時共同指導加算_FK_事業所_2回目) Then Continue For
+                    If Not ((77 = 対象_XX_退院時共同指導加算_サービス種類_1回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_1回目)) AndAlso
+                        Not ((77 = 対象_XX_退院時共同指導加算_サービス種類_2回目) AndAlso (.FK_サービス事業所 = 対象_XX_退院時共同指導加算_FK_事業所_2回目)) Then Continue For
                 End With
 
                 b存在 = True
