@@ -2089,7 +2089,7 @@ Public Class c実績管理_ADL値一覧
                     ' Data lines shift down one slot when a header line takes index 0.
                     csv(i + CInt(IIf(isFieldName, 1, 0))) = lines(i)
                 Next
-                cCsvFile.WriteAll(csv, fileName, Nothing)
+                If Not cCsvFile.WriteAll(csv, fileName, Nothing) Then Exit Sub
             End With
             MsgBox(String.Format("{0}のCSV出力が完了しました。", mタイトル))
         Catch ex As Exception
