@@ -716,7 +716,7 @@ Public Class cCSV_実績データ
                 cnt += 1
                 datas(cnt) = GetCSVBody(利用者データ)
             Next
-            cCsvFile.WriteAll(datas, fullFilePath, Nothing)
+            If Not cCsvFile.WriteAll(datas, fullFilePath, Nothing) Then Exit Sub
 
             MsgBox("実績CSVデータのCSV出力が完了しました。")
             Me.実績CSVデータ_リスト = Nothing
