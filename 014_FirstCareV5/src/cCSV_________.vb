@@ -778,7 +778,7 @@ Public Class cCSV_利用者請求データ_詳細
             lines(Rows.Count + 1) = """03"""
 
             ' The whole file is written in one call, after every line has been built.
-            FCLib.cCsvFile.WriteAll(lines, fullFilePath, Nothing)
+            If Not FCLib.cCsvFile.WriteAll(lines, fullFilePath, Nothing) Then Exit Sub
 
             '完了を表示
             If Not FCLib.fc.IsUnitTesting Then
@@ -874,7 +874,7 @@ Public Class cCSV_利用者請求データ_詳細
 
         ReDim Preserve lines(行)
 
-        FCLib.cCsvFile.WriteAll(lines, fullFilePath, Nothing)
+        If Not FCLib.cCsvFile.WriteAll(lines, fullFilePath, Nothing) Then Exit Sub
 
         '完了を表示
         If Not fc.IsUnitTesting Then
