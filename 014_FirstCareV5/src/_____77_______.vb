@@ -388,6 +388,7 @@ Public Class c介護保険_77複合型サービス
                 If TypeOf (i元となるスケジュール) Is c月間スケジュール77_複合型サービス Then
                     i介護保険 = CType(i元となるスケジュール, c月間スケジュール77_複合型サービス)._s介護保険情報_77複合型サービス
                 End If
+                If i介護保険 Is Nothing Then Return
 
 
                 '月間スケジュール_開始
