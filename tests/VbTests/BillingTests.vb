@@ -20,6 +20,12 @@ Public Class BillingTests
         Assert.Equal({"rowA", "dedA", "rowB", "dedB"}, result.Select(Function(r) r.サービスコード))
     End Sub
 
+    <Fact>
+    Public Sub Preventive_facility_and_group_living_totals_carry_their_own_heading()
+        Assert.Equal("介護予防特定施設入居者生活介護合計", c請求_基本.Get合計サービス種類名称("35", ""))
+        Assert.Equal("介護予防認知症対応型共同生活介護合計", c請求_基本.Get合計サービス種類名称("37", ""))
+    End Sub
+
     Private Shared Function 請求行(type As String, office As String, code As String) As c請求_基本
         Return New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, FCLib.en.送迎減算.不明, "", type, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue) With {.サービス種類 = type, .FK_事業所 = office, .サービスコード = code}
     End Function
