@@ -26,6 +26,14 @@ Public Class BillingTests
         Assert.Equal("介護予防認知症対応型共同生活介護合計", c請求_基本.Get合計サービス種類名称("37", ""))
     End Sub
 
+    <Fact>
+    Public Sub A_clone_keeps_the_pharmacy_visit_on_the_31st()
+        Dim row = 請求行("34", "A", "row")
+        ReDim row.居宅療養_サポート薬局_サービス日List(31)
+        row.居宅療養_サポート薬局_サービス日List(31) = 1
+        Assert.Equal(1, c請求_基本.Clone数値項目以外(row).居宅療養_サポート薬局_サービス日List(31))
+    End Sub
+
     Private Shared Function 請求行(type As String, office As String, code As String) As c請求_基本
         Return New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, FCLib.en.送迎減算.不明, "", type, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue) With {.サービス種類 = type, .FK_事業所 = office, .サービスコード = code}
     End Function
