@@ -601,6 +601,9 @@ Public Class cデータ_バイタル
                     End If
                 Next
             Next
+        ElseIf 0 < iリスト.Count Then
+            adoObj.GetRs_Update(iリスト(0).SQL_TblName, "[更新キー] Is Null")
+        End If
 
             For Each move As cデータ_バイタル In iリスト
                 If "" = move.更新キー Then
@@ -619,7 +622,6 @@ Public Class cデータ_バイタル
                     End With
                 End If
             Next
-        End If
 
     End Sub
 
