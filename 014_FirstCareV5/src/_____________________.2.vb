@@ -481,7 +481,17 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
         Dim w_Style As RowStyle
         w_TableLayoutPanel = クライアントForm.Tbl選定福祉用具一覧
 
+        Dim w_old(w_TableLayoutPanel.Controls.Count - 1) As Control
+        w_TableLayoutPanel.Controls.CopyTo(w_old, 0)
         w_TableLayoutPanel.Controls.Clear()
+        For Each w_ctrl As Control In w_old
+            Dim w_oldRow As Myサービス計画_提供サービス計画書_福祉用具_選定福祉用具_行 = TryCast(w_ctrl, Myサービス計画_提供サービス計画書_福祉用具_選定福祉用具_行)
+            If w_oldRow IsNot Nothing Then
+                If w_oldRow.Txt選定理由.ContextMenuStrip IsNot Nothing Then w_oldRow.Txt選定理由.ContextMenuStrip.Dispose()
+                If w_oldRow.Txt再検討の理由等.ContextMenuStrip IsNot Nothing Then w_oldRow.Txt再検討の理由等.ContextMenuStrip.Dispose()
+            End If
+            w_ctrl.Dispose()
+        Next
         w_TableLayoutPanel.RowStyles.Clear()
         w_Style = New RowStyle
         w_Style.Height = 30
