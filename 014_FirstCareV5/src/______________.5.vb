@@ -93,7 +93,9 @@ Partial Public Class c予定管理_スケジュール画面
         }
         If Me.Is実績 Then dlg._予定または実績 = en.プランまたは実績.実績
 
-        If dlg.ShowDialog(クライアントForm) = DialogResult.Cancel Then
+        Dim w結果 As DialogResult = dlg.ShowDialog(クライアントForm)
+        dlg.Dispose()
+        If w結果 = DialogResult.Cancel Then
             Exit Sub
         End If
 
