@@ -146,7 +146,7 @@ Public Class rpt連絡報告一覧
                     ' Each entry gets at least 3 printed lines. Otherwise it gets the longest
                     ' column's array length minus one, because index 0 is never printed. Example:
                     ' a longest length of 5 gives 行数 4, arrays of 5 elements and 4 printed lines.
-                    If 行数 <= 2 Then
+                    If 行数 <= 3 Then
                         行数 = 3
                     Else
                         行数 = 行数 - 1
