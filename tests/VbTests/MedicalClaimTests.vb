@@ -135,4 +135,14 @@ Partial Public Class DataLayerTests
         Assert.Equal({"98"}, list.Select(Function(k) k.制度).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub MedicalClaimSort_RowWithoutInsuranceTypeKeepsItsInsurerNumber()
+        ' Only a 退職者 row has its "67" taken off for the sort and put back; a row with no 保険種類 is left as it is.
+        Dim cityTables As New c医療_請求_利用者情報 ' builds the designated-city table the insurer sort reads
+        Dim noType As New cデータ_医療_保険請求 With {.出力対象年月 = 202404, .保険種類 = "", .本人_家族 = "本人", .保険者番号 = "06130012"}
+        Dim retiree As New cデータ_医療_保険請求 With {.出力対象年月 = 202404, .保険種類 = "退職者", .本人_家族 = "本人", .保険者番号 = "67138016"}
+        医療請求_集計.保険者番号でソート(New List(Of cデータ_医療_保険請求) From {noType, retiree})
+        Assert.Equal({"06130012", "67138016"}, {noType.保険者番号, retiree.保険者番号})
+    End Sub
+
 End Class
