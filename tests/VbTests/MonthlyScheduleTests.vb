@@ -103,4 +103,11 @@ Public Class MonthlyScheduleTests
 
         Assert.Equal({"『日割』と『月単位』のスケジュールを混在できません。"}, msgs)
     End Sub
+
+    <Fact>
+    Public Sub A_small_multifunction_stay_is_stored_under_the_number_the_schedule_reads_as_a_stay()
+        ' The balloon stores the chosen kind as its number (enumToString); a 宿泊 row is then read by its "3".
+        Dim stay As New c月間DB_データ With {.対象_サービス種類 = "73", .対象_7X_小規模多機能_サービス種別 = en.enumToString(en.小規模多機能サービス種別.宿泊, True)}
+        Assert.True(stay.Is小規模多機能_宿泊スケジュール)
+    End Sub
 End Class
