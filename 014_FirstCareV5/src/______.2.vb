@@ -1047,9 +1047,9 @@ Module m利用者リスト
         Dim ie更新状態 As FCLib.en.キャッシュ更新状態 = mCashManager.IsCash更新あり_利用者情報
         mCashManager.IsCash更新あり_利用者情報 = FCLib.en.キャッシュ更新状態._キャッシュ更新なし
         If ie更新状態 = FCLib.en.キャッシュ更新状態.利用者情報を更新 Then
+            m公費リストキャッシュ = New System.Collections.Concurrent.ConcurrentDictionary(Of Tuple(Of String, Integer), List(Of cデータ_利用者_公費))
             If Not skipUpdate Then
                 Dim iリストCount As Integer = RiyosyaList.Length
-                m公費リストキャッシュ = New System.Collections.Concurrent.ConcurrentDictionary(Of Tuple(Of String, Integer), List(Of cデータ_利用者_公費))
                 make利用者リスト()
                 ' A different length forces a full rebuild. Otherwise the keys are compared in
                 ' display order with the list items, and the list is only rebuilt if one differs.
@@ -1080,8 +1080,8 @@ Module m利用者リスト
             End If
             btan = True
         ElseIf ie更新状態 = FCLib.en.キャッシュ更新状態.公費再計算後の利用者情報を更新 Then
+            m公費リストキャッシュ = New System.Collections.Concurrent.ConcurrentDictionary(Of Tuple(Of String, Integer), List(Of cデータ_利用者_公費))
             If Not skipUpdate Then
-                m公費リストキャッシュ = New System.Collections.Concurrent.ConcurrentDictionary(Of Tuple(Of String, Integer), List(Of cデータ_利用者_公費))
                 RenewRiyosyaList(, , , True)
             End If
             btan = True
@@ -1092,7 +1092,7 @@ Module m利用者リスト
     Public Sub RenewCashAndRiyosyaList( _
             Optional ByVal forceRenewList As Boolean = False _
             )
-        If キャッシュ自動更新(forceRenewList) Then m公費リストキャッシュ = New System.Collections.Concurrent.ConcurrentDictionary(Of Tuple(Of String, Integer), List(Of cデータ_利用者_公費))
+        キャッシュ自動更新(forceRenewList)
         If forceRenewList Then
             RenewRiyosyaList(, , , forceRenewList)
         End If

@@ -792,13 +792,13 @@ Public Class cCSV_実績データ
                 ElseIf en.小規模多機能サービス種別.複合型サービス_訪問看護 = .小規模多機能_サービス種別 Then
                     serviceName = "訪問看護"
                 End If
-                Body = $"{d日付関係.西暦YMD(.サービス開始日時)},{strKaisi},{d日付関係.西暦YMD(.サービス終了日時)},{strSyuryo},{serviceName},{saabisu},{.要介護度},{.保険者番号},{.被保険者番号},{CsvField(.氏名)},{CsvField(.フリガナ)},{d日付関係.和暦YMD(.生年月日, False)},{.年齢},{.性別},{CsvField(.郵便番号)},{CsvField(.住所)},{CsvField(.TEL)},{.事業所番号},{CsvField(.名称)},{CsvField(.対象_17_貸与品の種類)},{CsvField(.対象_17_商品名)},{.対象_17_貸与品の価格},{.対象_17_運搬費},{CsvField(.対象_17_商品コード)}"
+                Body = $"{d日付関係.西暦YMD(.サービス開始日時)},{strKaisi},{d日付関係.西暦YMD(.サービス終了日時)},{strSyuryo},{serviceName},{saabisu},{.要介護度},{.保険者番号},{.被保険者番号},{CsvWriter.Quote(.氏名)},{CsvWriter.Quote(.フリガナ)},{d日付関係.和暦YMD(.生年月日, False)},{.年齢},{.性別},{CsvWriter.Quote(.郵便番号)},{CsvWriter.Quote(.住所)},{CsvWriter.Quote(.TEL)},{.事業所番号},{CsvWriter.Quote(.名称)},{CsvWriter.Quote(.対象_17_貸与品の種類)},{CsvWriter.Quote(.対象_17_商品名)},{.対象_17_貸与品の価格},{.対象_17_運搬費},{CsvWriter.Quote(.対象_17_商品コード)}"
             Else
-                Body = $"{d日付関係.西暦YMD(.サービス開始日時)},{strKaisi},{d日付関係.西暦YMD(.サービス終了日時)},{strSyuryo},{saabisu},{.要介護度},{.保険者番号},{.被保険者番号},{CsvField(.氏名)},{CsvField(.フリガナ)},{d日付関係.和暦YMD(.生年月日, False)},{.年齢},{.性別},{CsvField(.郵便番号)},{CsvField(.住所)},{CsvField(.TEL)},{.事業所番号},{CsvField(.名称)},{CsvField(.対象_17_貸与品の種類)},{CsvField(.対象_17_商品名)},{.対象_17_貸与品の価格},{.対象_17_運搬費},{CsvField(.対象_17_商品コード)}"
+                Body = $"{d日付関係.西暦YMD(.サービス開始日時)},{strKaisi},{d日付関係.西暦YMD(.サービス終了日時)},{strSyuryo},{saabisu},{.要介護度},{.保険者番号},{.被保険者番号},{CsvWriter.Quote(.氏名)},{CsvWriter.Quote(.フリガナ)},{d日付関係.和暦YMD(.生年月日, False)},{.年齢},{.性別},{CsvWriter.Quote(.郵便番号)},{CsvWriter.Quote(.住所)},{CsvWriter.Quote(.TEL)},{.事業所番号},{CsvWriter.Quote(.名称)},{CsvWriter.Quote(.対象_17_貸与品の種類)},{CsvWriter.Quote(.対象_17_商品名)},{.対象_17_貸与品の価格},{.対象_17_運搬費},{CsvWriter.Quote(.対象_17_商品コード)}"
             End If
 
 
-            Body &= $",{CsvField(.保険外サービス_名称)},{.保険外サービス_回数},{.保険外サービス_金額}"
+            Body &= $",{CsvWriter.Quote(.保険外サービス_名称)},{.保険外サービス_回数},{.保険外サービス_金額}"
 
             Body &= medi
 
@@ -806,12 +806,6 @@ Public Class cCSV_実績データ
 
         Return Body
 
-    End Function
-
-    Private Shared Function CsvField(value As String) As String
-        If value Is Nothing Then Return ""
-        If value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return value
-        Return """" & value.Replace("""", """""") & """"
     End Function
 
 
