@@ -37,7 +37,7 @@ Partial Public Class c登録_初期値情報画面
     '''起動時にファイルから呼ばれる。
     ''' </summary>
     Public Overrides Function InvokeClearData() As Boolean
-        MyBase.InvokeClearData()
+        InvokeClearData = MyBase.InvokeClearData()
         Notifyカテゴリ別共通リスト_非選択状態()
 
     End Function
@@ -56,7 +56,7 @@ Partial Public Class c登録_初期値情報画面
         If key4 <> "" Then mKey4 = key4
         If orderStr <> "" Then mOrderStr = orderStr
         Dim w初期値情報 As cデータ_登録_初期値情報
-        mData.LoadData("", String.Format(mFindStr, key1, key2, key3, key4), "")
+        mData.LoadData("", String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), "")
         With mData
             w初期値情報 = mCashManager.m初期値情報
             ' All ten vital ranges are taken from the cache together, only when the blood-pressure
