@@ -411,8 +411,12 @@ Partial Public Class c登録_初期値情報画面
             ElseIf TypeOf objCtl Is System.Windows.Forms.RadioButton Then
                 If TryCast(objCtl, System.Windows.Forms.RadioButton).Checked AndAlso Not parr(i)(ii) Then
                     bl表示 = True
-                    ' A refused radio choice falls back to the "なし" option.
-                    f.radio個別機能訓練加算_なし.Checked = True
+                    ' A refused radio choice falls back to the "なし" option of its own row (15 or 78).
+                    If arrサービス種類(i) = "78" Then
+                        f.radio78個別機能訓練加算_なし.Checked = True
+                    Else
+                        f.radio個別機能訓練加算_なし.Checked = True
+                    End If
                 Else
                     Exit Sub
                 End If
