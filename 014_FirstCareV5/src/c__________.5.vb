@@ -1450,7 +1450,7 @@ Public Class c利用者_公費画面
             クライアントForm.lblサービス毎の支払い額を設定中.Visible = True
             クライアントForm.lblサービス毎の支払い額を設定中.Top = 11
             クライアントForm.CheckBox1.Checked = False
-            If Not クライアントForm.cmb支払い額.Text = String.Empty AndAlso Integer.Parse(クライアントForm.cmb支払い額.Text) > 0 Then
+            If Not クライアントForm.cmb支払い額.Text = String.Empty AndAlso fc.ToInt(クライアントForm.cmb支払い額.Text) > 0 Then
                 MsgBox("サービス種類毎の支払い額が設定されたので、<公費情報>タブの支払い額で設定した金額はクリアされます。")
             End If
             クライアントForm.cmb支払い額.Text = "0"
