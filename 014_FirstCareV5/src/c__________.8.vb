@@ -1416,9 +1416,9 @@ Public Class cデータ_主治医意見書
             pc副 = pc副.CellCopy(pc副, PData, 右へ)
             With pc副
                 .Text1 = temS
-                ' 寝たきり度 is compared case-insensitively, so "j1" ticks J1. ToLower is called on the
-                ' field itself, so it must not be Nothing when printing.
-                If Me.寝たきり度.ToLower = .Text1.ToLower Then
+                ' 寝たきり度 is compared case-insensitively, so "j1" ticks J1. A Nothing field is
+                ' treated as empty, so no box is ticked.
+                If ("" & Me.寝たきり度).ToLower = .Text1.ToLower Then
                     .Text1 = "■" & .Text1
                 Else
                     .Text1 = "□" & .Text1
@@ -1448,9 +1448,9 @@ Public Class cデータ_主治医意見書
             pc副 = pc副.CellCopy(pc副, PData, 右へ)
             With pc副
                 .Text1 = temS
-                ' 認知症自立度 is compared case-insensitively in the same way, and it must also be
-                ' non-Nothing because ToLower is called on it.
-                If Me.認知症自立度.ToLower = .Text1.ToLower Then
+                ' 認知症自立度 is compared case-insensitively in the same way, and a Nothing value
+                ' is likewise treated as empty.
+                If ("" & Me.認知症自立度).ToLower = .Text1.ToLower Then
                     .Text1 = "■" & .Text1
                 Else
                     .Text1 = "□" & .Text1
