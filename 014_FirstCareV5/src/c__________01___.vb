@@ -340,7 +340,7 @@ Public Class cデータ_機能訓練記録01_基本
             ' The first two characters of the flag are removed wherever they occur, so "01あり"
             ' becomes "あり". A one-character flag is shown unchanged.
             If Me.機能訓練加算を算定.Length > 1 Then Is加算 = Me.機能訓練加算を算定.Substring(0, 2)
-            ret &= Me.機能訓練加算を算定.Replace(Is加算, "")
+            ret &= If(Is加算 = "", Me.機能訓練加算を算定, Me.機能訓練加算を算定.Replace(Is加算, ""))
             ret &= Environment.NewLine
             For Each dat記録詳細 In Me._p詳細02データ_リスト
                 ret &= dat記録詳細.GetString詳細
@@ -372,7 +372,7 @@ Public Class cデータ_機能訓練記録01_基本
             ret &= "個別機能訓練加算の算定："
             Dim Is加算 As String = ""
             If Me.機能訓練加算を算定.Length > 1 Then Is加算 = Me.機能訓練加算を算定.Substring(0, 2)
-            ret &= Me.機能訓練加算を算定.Replace(Is加算, "")
+            ret &= If(Is加算 = "", Me.機能訓練加算を算定, Me.機能訓練加算を算定.Replace(Is加算, ""))
             ret &= Environment.NewLine
             For Each dat記録詳細 In Me._p詳細02データ_リスト
                 ' Each detail text is wrapped at 29 for the printed report; otherwise this builds
