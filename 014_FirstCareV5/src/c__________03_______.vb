@@ -1855,8 +1855,54 @@ Public Class cデータ_ガイドライン03_サービス利用
             End If
         End With
 
+        pCell = pCell.CellCopy(pCell, pdList, en.印刷セル_コピー方向.下, 1)
         With pCell
-            .top = .top + 90
+            .Text1 = "健康教育"
+            If 健康教育 Then
+                .Text1 = "■" + .Text1
+            Else
+                .Text1 = "□" + .Text1
+            End If
+        End With
+
+        pCell = New c印刷_Cell
+        pdList.Add(pCell)
+        With pCell
+            .FontName = "ＭＳ ゴシック"
+            .Fontsize = 9
+            .FontBold = False
+            .Text1 = "訪問指導"
+            If 訪問指導 Then
+                .Text1 = "■" + .Text1
+            Else
+                .Text1 = "□" + .Text1
+            End If
+            .TextAlignH = en.印刷セル_テキスト印刷位置.左
+            .NoFrame = True
+            .left = xLine + 300
+            .top = yLine2 - 10 + 45
+            .height = 45
+            .width = 400
+        End With
+
+        pCell = pCell.CellCopy(pCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With pCell
+            .Text1 = "健康相談"
+            If 健康相談 Then
+                .Text1 = "■" + .Text1
+            Else
+                .Text1 = "□" + .Text1
+            End If
+        End With
+
+        pCell = pCell.CellCopy(pCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With pCell
+            .Text1 = "機能訓練"
+            If 機能訓練 Then
+                .Text1 = "■" + .Text1
+            Else
+                .Text1 = "□" + .Text1
+            End If
         End With
 
     End Sub
