@@ -254,7 +254,7 @@ Public Class cデータ_ガイドライン08_１日の予定
 
         For i = 2 To 48
             pd = pd.CellCopy(pd, pdList, en.印刷セル_コピー方向.下へ, 1)
-            pd.Text1 = Left(syuuArea(i), 13)
+            pd.Text1 = Left(syuuArea(i), 6)
         Next
 
         pd = New c印刷_Cell
@@ -274,7 +274,7 @@ Public Class cデータ_ガイドライン08_１日の予定
 
         For i = 2 To 48
             pd = pd.CellCopy(pd, pdList, en.印刷セル_コピー方向.下へ, 1)
-            pd.Text1 = Left(kunrenArea(i), 13)
+            pd.Text1 = Left(kunrenArea(i), 6)
         Next
 
         pd = New c印刷_Cell
