@@ -646,12 +646,12 @@ Public Class c計画書_居宅_計画書3
             Dim s As String() = Split(mData.主な日常生活上の活動, vbCr)
             ' The stored activity text is rotated: its first 40 parts fill rows 8 to 47 and its
             ' last 8 parts fill rows 0 to 7. At two rows per hour, the text starts at row 8, which
-            ' is hour 4. The text must split on vbCr into at least 48 parts, or s(i) throws.
+            ' is hour 4. Parts missing after the split on vbCr are taken as empty.
             For i As Integer = 0 To 48 - 1
                 If i < 40 Then
-                    m請求計算情報.DB週間計画書_活動状況リスト(8 + i) = s(i)
+                    m請求計算情報.DB週間計画書_活動状況リスト(8 + i) = If(i < s.Length, s(i), "")
                 Else
-                    m請求計算情報.DB週間計画書_活動状況リスト(i - 40) = s(i)
+                    m請求計算情報.DB週間計画書_活動状況リスト(i - 40) = If(i < s.Length, s(i), "")
                 End If
             Next
             ' The top hour is kept across BeginUpdate so the hour shown before the reload stays in
@@ -1192,11 +1192,11 @@ Public Class c計画書_居宅_計画書3
                     If Me.m小規模多機能サービス種別 <> en.小規模多機能サービス種別.未定義 Then
                         .対象_7X_小規模多機能_サービス種別 = c共通_各サービス.小規模多機能.Get小規模多機能サービス名(Me.m小規模多機能サービス種別)
                         .対象_サービス種類 = c共通_各サービス.小規模多機能.予定管理色サービス種類Toサービス種類(FCLib.fc.ToInt(.対象_サービス種類)).ToString
-                        Me.m小規模多機能サービス種別 = FCLib.en.小規模多機能サービス種別.未定義
                         If FCLib.en.小規模多機能サービス種別.宿泊 = Me.m小規模多機能サービス種別 Then
                             clickObj.サービス開始日時 = DateJp.CDate("2099-01-01 0:00")
                             clickObj.サービス終了日時 = DateJp.CDate("2099-01-01 23:59:59")
                         End If
+                        Me.m小規模多機能サービス種別 = FCLib.en.小規模多機能サービス種別.未定義
                     End If
                 End If
                 ' A type 11 entry's care category follows its boarding flag.
