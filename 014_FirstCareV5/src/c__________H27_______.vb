@@ -93,7 +93,7 @@ Public Class c提供サービス計画書_H27機能訓練計画書
         Dim ado As cAdo = fc.AdoObj_Seq
         For Each dr As cAdo In New SelectAll(cデータ_登録情報_機能訓練_訓練内容.TBL_NAME, , "カテゴリ1,カテゴリ2,訓練内容名")
             Dim rec As New cデータ_登録情報_機能訓練_訓練内容
-            ado.Load_1レコード(rec, rec.GetType.GetFields)
+            dr.Load_1レコード(rec, rec.GetType.GetFields)
             dict訓練内容.Add(rec.PK_訓練内容, rec)
         Next
     End Sub
@@ -294,7 +294,7 @@ Public Class c提供サービス計画書_H27機能訓練計画書
     ''' <remarks></remarks>
     Public Overrides Sub InvokeMakeList_H27機能訓練計画書(Optional ByVal findStr As String = "", Optional ByVal key1 As String = "", Optional ByVal key2 As String = "", Optional ByVal key3 As String = "", Optional ByVal key4 As String = "", Optional ByVal orderStr As String = "")
 
-        Dim 通所計画書key As String = CType(クライアントForm.cmb通所介護計画書.SelectedItem, cComboData).内部キー
+        Dim 通所計画書key As String = If(クライアントForm.cmb通所介護計画書.SelectedItem Is Nothing, "", CType(クライアントForm.cmb通所介護計画書.SelectedItem, cComboData).内部キー)
 
         ''該当通所計画書の機能訓練計画書を計画２回目から計画１回目の順で降順にする
         mViewList_H27機能訓練計画書 = MakeListOfNew_H27機能訓練計画書(DB_TBL_NAME_TRAINING, String.Format("[FK_利用者] = '{0}' AND [H27フォーマット] = '{1}'", mFirstCare_共通情報.Selected利用者Key, "1"), "CAST(SUBSTRING([FK_通所介護計画書], 1, CHARINDEX('_', [FK_通所介護計画書]) - 1) AS int) desc, [計画書番号] desc, [PK_機能訓練計画書_基本] desc")
