@@ -287,7 +287,7 @@ Public Class cデータ_ガイドラインN0604_社会生活力
          .Fontsize = 8
          .NoFrame = False
          .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.中央
-         .Text1 = "<その他排泄の状況（6-⑤5-8,5-9関係）>"
+         .Text1 = "<社会活動の状況（6-⑤5-8,5-9関係）>"
          .height = 50
       End With
 
