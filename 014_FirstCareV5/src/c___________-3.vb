@@ -440,7 +440,7 @@ Partial Public Class c登録_初期値情報画面
             ' The previous host is either tab 8 (TabControl7) or tab 7 (TabControl13).
             If 8 = m通所日付別タブ_Index Then
 
-                クライアントForm.TabControl8.Controls.Remove(m通所日付別タブ_ページ)
+                クライアントForm.TabControl7.Controls.Remove(m通所日付別タブ_ページ)
 
             Else
 
@@ -569,10 +569,11 @@ Partial Public Class c登録_初期値情報画面
     ''' The logo status label is refreshed only when the dialog returns OK.
     ''' </summary>
     Private Sub クライアントForm_btnロゴ設定Click(sender As Object, e As EventArgs)
-        Dim dlg = New dlg日常業務_FAX連絡票_ロゴ設定
-        If dlg.ShowDialog() = DialogResult.OK Then
-            dlg日常業務_FAX連絡票_ロゴ設定.Set設定状況(クライアントForm.Label282)
-        End If
+        Using dlg = New dlg日常業務_FAX連絡票_ロゴ設定
+            If dlg.ShowDialog() = DialogResult.OK Then
+                dlg日常業務_FAX連絡票_ロゴ設定.Set設定状況(クライアントForm.Label282)
+            End If
+        End Using
     End Sub
 
     ''' <summary>
