@@ -310,6 +310,8 @@ Partial Public Class c印刷_利用提供票_別表
                     .Text = "[ " & cash利用者.simei & " ] さんを計算中です... (" & i & "/" & allCnt & ")"
                     .Refresh()
                 End With
+            End If
+            If pBar IsNot Nothing Then
                 With pBar
                     .Value = i
                     .Refresh()
