@@ -604,6 +604,7 @@ Partial Public Class c印刷_利用提供票_別表
                                 .Text2 = FCLib.fc.s文字関係.Mid_半角文字数指定(str備考, 22, True)
                                 If 12 < Len(str名称) Then
                                     .Text1 = Mid$(str名称, 1, 11)
+                                    .Text3 = .Text2
                                     .Text2 = Mid(str名称, 12)
                                 Else
                                     .Text1 = str名称
@@ -625,6 +626,9 @@ Partial Public Class c印刷_利用提供票_別表
                             If 0 < mdlSikutyouson Then .FontName = "ＭＳ ゴシック" : .Fontsize = 8 : .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.右よせ : .Text1 = "　　　　" : .Text2 = String.Format("({0}分)　　　　", mdlSikutyouson)
                         End If
                     End With
+                Else
+                    Dim c空行ビュー = a.CellCopy(pageDataList, FCLib.en.印刷セル_コピー方向.同じ位置)
+                    c空行ビュー.NoFrame = True
                 End If
             End With
             ''''''''''''''''''''''
