@@ -25,13 +25,13 @@ Partial Public Class c印刷_利用提供票_別表
                             ' characters sorts first, e.g. "171001" becomes "100117".
                             iキー1 = iキー1 & "_" & Mid(iデータ(False).サービスコード, 3) & Mid(iデータ(False).サービスコード, 1, 2)
                             iキー1 = iキー1 & "_" & iデータ(False).福祉用具用_商品コード
-                            iキー1 = iキー1 & "_" & iデータ(False).福祉用具用_単価
+                            iキー1 = iキー1 & "_" & CStr(iデータ(False).福祉用具用_単価).PadLeft(20, "0"c)
                             Dim iキー2 As String = ""
                             iキー2 = iキー2 & FCLib.fc.d日付関係.西暦YMD(data(False).サービス開始_日時)
                             iキー2 = iキー2 & "_" & FCLib.fc.d日付関係.西暦YMD(data(False).サービス終了_日時)
                             iキー2 = iキー2 & "_" & Mid(data(False).サービスコード, 3) & Mid(data(False).サービスコード, 1, 2)
                             iキー2 = iキー2 & "_" & data(False).福祉用具用_商品コード
-                            iキー2 = iキー2 & "_" & data(False).福祉用具用_単価
+                            iキー2 = iキー2 & "_" & CStr(data(False).福祉用具用_単価).PadLeft(20, "0"c)
 
                             ' The new row goes before the first row whose key is not smaller, and
                             ' is appended if there is none. If that row is a special-area row and
