@@ -61,9 +61,9 @@ Public Class c印刷_利用者月間予定表
                 ' Lookups for services starting before 201910 use the older table, and later ones
                 ' use the _201910 table; the same split is used for the label in printDetail.
                 If fc.d日付関係.西暦YM_Int(.サービス開始日時) < 201910 Then
-                    data_base = mCashManager.Get保険外サービス情報(.対象_サービスコード)
+                    data_base = mCashManager.Get保険外サービス情報(.対象_99_保険外コード)
                 Else
-                    data_base = mCashManager.Get保険外サービス情報_201910(.対象_サービスコード)
+                    data_base = mCashManager.Get保険外サービス情報_201910(.対象_99_保険外コード)
                 End If
 
                 ' Non-insurance rows are also dropped when their lookup's axf flag is set.
