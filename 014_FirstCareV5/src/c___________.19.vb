@@ -236,10 +236,12 @@ Partial Public Class c印刷_提供票_実績報告
                         .Text = "[ " & i利用者.simei & " ] さんを計算中です... (" & prgsBarPos & "/" & nPrgsBarCountMax & ")"
                         .Refresh()
                     End With
-                    With pBar
-                        .Value = prgsBarPos
-                        .Refresh()
-                    End With
+                    If pBar IsNot Nothing Then
+                        With pBar
+                            .Value = prgsBarPos
+                            .Refresh()
+                        End With
+                    End If
                 End If
 
                 請求利用者情報 = dic_請求_月単位情報_From_請求_利用者情報(月情報)
