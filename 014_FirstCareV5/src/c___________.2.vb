@@ -124,7 +124,7 @@ Public Class c予防計画書_支援計画表
             .My予防支援計画_ポイントパネル1.行ClearData()
 
         End With
-        MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
     End Function
 
 #Region "印刷処理"
