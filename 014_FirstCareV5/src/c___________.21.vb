@@ -15,7 +15,7 @@ Public Class c請求_同一建物減算計算
                                         ByVal i提供票リスト As List(Of c請求_基本),
                                         ByVal i請求対象年月_月初 As Date) As List(Of c請求_基本)
         Dim w寄って計算する行 = iスケジュール_リスト.Where(Function(row) Me.is同一建物減算対象サービス(row.サービス種類)) _
-                                                     .GroupBy(Function(row) New With {row.事業所番号, row.サービス種類, row.FK_サテライト}) _
+                                                     .GroupBy(Function(row) New With {Key row.事業所番号, Key row.サービス種類, Key row.FK_サテライト}) _
                                                      .ToList
         Dim mewInsert行 As New List(Of c請求_基本)
         'スケジュールは事業所ごと、サービスごと、0,2,3
