@@ -470,13 +470,14 @@ Public Class c登録_職員グループ画面
     End Function
 
     Private Function dbUpdateProc(ByVal adoObj As FCLib.cAdo) As Boolean
+        Dim 残りコード_リスト As New List(Of String)(mData.職員コード_リスト)
         ' Rows are found by the name they were loaded under, so a rename still reaches every
         ' stored row of the group.
         For Each oAdo As FCLib.cAdo In New FCLib.SelectUpdate(DB_TBL_NAME, String.Format("[グループ名] = '{0}'", Replace(mData.Oldグループ名, "'", "''")), adoObj)
             Dim data As New cデータ_連絡メール_グループ
             data.LoadData_Ado(oAdo)
             Dim uFlg As Boolean = False
-            For Each userCode In mData.職員コード_リスト
+            For Each userCode In 残りコード_リスト
                 If data.職員コード = userCode Then
                     uFlg = True
                     Exit For
@@ -497,7 +498,7 @@ Public Class c登録_職員グループ画面
 
             End If
             'すでに存在するものは削除
-            mData.職員コード_リスト.Remove(data.職員コード)
+            残りコード_リスト.Remove(data.職員コード)
         Next
 
         'あたらしいデータ
@@ -506,7 +507,7 @@ Public Class c登録_職員グループ画面
         ' Codes already matched to a row were removed above, so only new members remain here. Each
         ' gets its own GUID 更新キー. For example, members {A,B} edited to {B,C} gives: A deleted, B
         ' updated, C inserted.
-        For Each userCode In mData.職員コード_リスト
+        For Each userCode In 残りコード_リスト
 
             mData.職員コード = userCode
             Dim user As cデータ_ログイン = mCashManager.Get職員情報(userCode)
@@ -526,7 +527,7 @@ Public Class c登録_職員グループ画面
         If rtn Then
             ' All rows stored under the loaded group name are deleted. The screen is then reloaded
             ' from the database.
-            FCLib.fc.AdoObj_Upd.LockありのDB更新(AddressOf dbDeleteProc)
+            rtn = FCLib.fc.AdoObj_Upd.LockありのDB更新(AddressOf dbDeleteProc)
             クライアントForm_Myプログラム開始()
         End If
         Return rtn
@@ -768,7 +769,7 @@ Public Class c登録_職員グループ画面
 
             'グループ名
             Oldグループ名 = ""
-            職員コード_リスト.Clear()
+            職員コード_リスト = New List(Of String)
         End Sub
 
         Public Overloads Overrides Function LoadData_Ado(ByVal adoObj As FCLib.cAdo) As Boolean
