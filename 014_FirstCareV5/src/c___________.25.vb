@@ -180,8 +180,8 @@ Public Class cデータ_登録_用具貸与
             Return adoObj.GetRs_SelectCount(tableName, String.Format("[商品コード] = '{0}'  ", If(itemCode, "").Replace("'", "''")), "", False)
         Catch ex As Exception
             Debug.Print(ex.Message)
-            ' Any query error is reported as zero matches.
-            Return 0
+            ' Any query error is passed on to the caller.
+            Throw
         Finally
             ' The lock is released in Finally whether the count succeeded or failed.
             FCLib.mLock.UnLockDB(adoObj, "", DateTime.MinValue)
