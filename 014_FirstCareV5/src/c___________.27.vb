@@ -682,8 +682,8 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
 			With rsv
 
 				riy = mCashManager.Get利用者情報(.FK_利用者)
-				._pIs開始日は入所日 = i対象年月_YYYYMM_Int = d日付関係.西暦YM_Int(.開始日)
-				._pIs終了日は退所日 = i対象年月_YYYYMM_Int = d日付関係.西暦YM_Int(.終了日)
+				._pIs開始日は入所日 = False
+				._pIs終了日は退所日 = False
 
 				._pIs開始日は転室日 = (i対象年月_YYYYMM_Int = d日付関係.西暦YM_Int(.開始日)) AndAlso Not ._pIs開始日は入所日
 				._pIs終了日は転室日 = (i対象年月_YYYYMM_Int = d日付関係.西暦YM_Int(.終了日)) AndAlso Not ._pIs終了日は退所日
