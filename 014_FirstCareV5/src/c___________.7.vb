@@ -138,7 +138,7 @@ Public MustInherit Class c日常業務吹き出し_共通
             End If
 
             ' A record without an update key has not been saved yet, so delete is disabled.
-            If "" = d.更新キー Then
+            If "" = d.更新キー AndAlso Not 画面_削除_ボタン Is Nothing Then
                 画面_削除_ボタン.Enabled = False
             End If
         End If
@@ -203,6 +203,7 @@ Public MustInherit Class c日常業務吹き出し_共通
 
         ' If the delete fails, the dialog stays open and the return value is left unchanged.
         If CType(Me.Getデータ_基本(), cデータ_日常業務_報告と連絡).DeleteData("", "") = False Then Exit Sub
+        btn削除_Click_Extra()
         Run.利用者一覧リスト付き_ダイアログ_戻り値 = en.吹き出し_戻り値.吹き出し_削除
         btnCancel_Click(sender, e)
     End Sub
