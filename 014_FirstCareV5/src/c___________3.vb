@@ -908,7 +908,7 @@ Partial Public Class cデータ_計画書_計画書3
             With wCell
                 .FontColor = BCcolor
                 Select Case i1
-                    Case 2, 4, 14, 18
+                    Case 2, 4, 8, 14, 18
                         .FontColor = Color.Black
                 End Select
 
@@ -1126,7 +1126,6 @@ Partial Public Class cデータ_計画書_計画書3
         ' Lines are padded so indexes up to 47 exist even when the stored text is shorter.
         txt辞書 = fc.s文字関係.RedimPreserve(txt辞書, 48)
         wCell = wCell.CellCopy(c主な活動, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        pdList.Add(wCell)
         ' The 48 lines are printed two per hour row, giving 24 rows of 57 that match the grid.
         For i As Integer = 0 To 46 Step 2
             With wCell
