@@ -65,7 +65,7 @@ Partial Public Class c画面_請求_医療保険請求
                 Dim count As Integer = 0
                 ' This query runs before the trim further down, so it reads the array at full-list
                 ' length, where slots past idx利用者 are still unfilled.
-                For Each oneRiyosya In (From row In mData.請求JOB_利用者List Where row.Is未設定__GAFトレースID())
+                For Each oneRiyosya In (From row In mData.請求JOB_利用者List Where row IsNot Nothing AndAlso row.Is未設定__GAFトレースID())
                     allBad_10GAF_Userids.Add(oneRiyosya.FK_利用者, True, "'", ",", "")
                 Next
                 If allBad_10GAF_Userids IsNot Nothing AndAlso allBad_10GAF_Userids.Count > 0 Then
@@ -292,8 +292,9 @@ Partial Public Class c画面_請求_医療保険請求
                 Exit For
             End If
         Next
-        ' After an early exit, idx is the last filled index, so the unused tail is dropped.
-        ReDim Preserve ary(idx)
+        ' After an early exit, idx is the last filled index; after a full run it is 100, one past
+        ' the last filled index. Either way the unused tail is dropped.
+        ReDim Preserve ary(Math.Min(idx, 99))
         Return ary
     End Function
 #End Region
