@@ -45,6 +45,7 @@ Partial Public Class c画面_請求_医療保険請求
             m医療保険請求データリスト_国保 = New List(Of cデータ_医療_保険請求)
             m医療保険請求データリスト_後期 = New List(Of cデータ_医療_保険請求)
             do医療請求CSVデータ読込み(m医療保険請求データリスト_社保, m医療保険請求データリスト_国保, m医療保険請求データリスト_後期)
+            If 0 = m医療保険請求データリスト_社保.Count AndAlso 0 = m医療保険請求データリスト_国保.Count AndAlso 0 = m医療保険請求データリスト_後期.Count Then Return
 
             ' The shared folder name points to a new timestamped backup folder only for the write
             ' on the next steps. It is reset to 請求temp_医療 afterwards, and the next restore opens
@@ -98,6 +99,9 @@ Partial Public Class c画面_請求_医療保険請求
         Catch ex As Exception
             '問題発生
             MsgBox("医療 請求データCSV読込処理でエラー発生 - " & ex.Message)
+            i医療保険請求データリスト_社保.Clear()
+            i医療保険請求データリスト_国保.Clear()
+            i医療保険請求データリスト_後期.Clear()
         End Try
     End Sub
     Private Shared Sub _do医療請求CSVデータ読込み(ByVal i医療保険請求データリスト_社保 As List(Of cデータ_医療_保険請求), ByVal i医療保険請求データリスト_国保 As List(Of cデータ_医療_保険請求), ByVal i医療保険請求データリスト_後期 As List(Of cデータ_医療_保険請求))
@@ -108,44 +112,44 @@ Partial Public Class c画面_請求_医療保険請求
 
         Dim default_csv_folder As String = fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成(m医療_請求Tempフォルダ名)
 
-        Dim fbd As New System.Windows.Forms.FolderBrowserDialog()
-        fbd.Description = "フォルダーを選択してください"
-        fbd.ShowNewFolderButton = False
-        If fc.fファイル関係.Isフォルダが存在(default_csv_folder) Then fbd.SelectedPath = default_csv_folder
+        Using fbd As New System.Windows.Forms.FolderBrowserDialog()
+            fbd.Description = "フォルダーを選択してください"
+            fbd.ShowNewFolderButton = False
+            If fc.fファイル関係.Isフォルダが存在(default_csv_folder) Then fbd.SelectedPath = default_csv_folder
 
-        If DialogResult.OK = fbd.ShowDialog() Then
-            If Not fc.fファイル関係.Isフォルダが存在(fbd.SelectedPath) Then
-                MsgBox("フォルダが存在しません。 - " & fbd.SelectedPath)
-                Return
-            End If
+            If DialogResult.OK = fbd.ShowDialog() Then
+                If Not fc.fファイル関係.Isフォルダが存在(fbd.SelectedPath) Then
+                    MsgBox("フォルダが存在しません。 - " & fbd.SelectedPath)
+                    Return
+                End If
 
-            Dim dirs As String() = fc.fファイル関係.フォルダ名の全取得(fbd.SelectedPath, "*.*")
-            For Each dir As String In dirs
-                Dim sub_dir As String = fbd.SelectedPath
-                ' An empty entry means the CSVs are taken from the chosen folder itself.
-                If "" <> dir Then sub_dir = dir
-                Dim csvs As String() = fc.fファイル関係.ファイル名の全取得(sub_dir, "*.csv")
-                For Each csv As String In csvs
-                    If "" = csv Then Continue For
+                Dim dirs As String() = fc.fファイル関係.フォルダ名の全取得(fbd.SelectedPath, "*.*")
+                For Each dir As String In dirs
+                    Dim sub_dir As String = fbd.SelectedPath
+                    ' An empty entry means the CSVs are taken from the chosen folder itself.
+                    If "" <> dir Then sub_dir = dir
+                    Dim csvs As String() = fc.fファイル関係.ファイル名の全取得(sub_dir, "*.csv")
+                    For Each csv As String In csvs
+                        If "" = csv Then Continue For
 
-                    Dim readList As List(Of cデータ_医療_保険請求) = readCSV(csv)
-                    For Each kyufu As cデータ_医療_保険請求 In readList
-                        If cデータ_医療_保険請求.en請求区分.社保.ToString = kyufu.保険種類 Then
-                            i医療保険請求データリスト_社保.Add(kyufu)
-                        ElseIf cデータ_医療_保険請求.en請求区分.国保.ToString = kyufu.保険種類 Then
-                            i医療保険請求データリスト_国保.Add(kyufu)
-                        ElseIf cデータ_医療_保険請求.en請求区分.後期.ToString = kyufu.保険種類 Then
-                            i医療保険請求データリスト_後期.Add(kyufu)
-                        Else
-                            i医療保険請求データリスト_社保.Add(kyufu)
-                        End If
+                        Dim readList As List(Of cデータ_医療_保険請求) = readCSV(csv)
+                        For Each kyufu As cデータ_医療_保険請求 In readList
+                            If cデータ_医療_保険請求.en請求区分.社保.ToString = kyufu.保険種類 Then
+                                i医療保険請求データリスト_社保.Add(kyufu)
+                            ElseIf cデータ_医療_保険請求.en請求区分.国保.ToString = kyufu.保険種類 Then
+                                i医療保険請求データリスト_国保.Add(kyufu)
+                            ElseIf cデータ_医療_保険請求.en請求区分.後期.ToString = kyufu.保険種類 Then
+                                i医療保険請求データリスト_後期.Add(kyufu)
+                            Else
+                                i医療保険請求データリスト_社保.Add(kyufu)
+                            End If
+                        Next
                     Next
                 Next
-            Next
 
-            MsgBox("請求CSVから、復元しました - 社保：" & i医療保険請求データリスト_社保.Count & "件 国保：" & i医療保険請求データリスト_国保.Count & "件 後期：" & i医療保険請求データリスト_後期.Count & "件")
-            If fbd IsNot Nothing Then fbd.Dispose()
-        End If
+                MsgBox("請求CSVから、復元しました - 社保：" & i医療保険請求データリスト_社保.Count & "件 国保：" & i医療保険請求データリスト_国保.Count & "件 後期：" & i医療保険請求データリスト_後期.Count & "件")
+            End If
+        End Using
     End Sub
     Private Shared Function readCSV(ByVal csvFullPath As String) As List(Of cデータ_医療_保険請求)
         Dim ret As New List(Of cデータ_医療_保険請求)
@@ -164,7 +168,7 @@ Partial Public Class c画面_請求_医療保険請求
             Dim line As String = all(i)
             ' A quoted field may hold a line break, so physical lines are joined until the quote
             ' opens and closes. A While is needed because one record can span more than two lines.
-            While is行が継続中(all(i)) 'whileが正解...ifだと、二行続きまで。　レコードは「,」を含むので、ifだと区切りのパースに失敗する。
+            While is行が継続中(line) AndAlso i < all.Length - 1 'whileが正解...ifだと、二行続きまで。　レコードは「,」を含むので、ifだと区切りのパースに失敗する。
                 i += 1
                 line &= vbCrLf & all(i)
             End While
@@ -299,7 +303,7 @@ Partial Public Class c画面_請求_医療保険請求
                 For k As Integer = i + 1 To Len(line)
                     If cQ = Mid(line, k, 1) Then
                         ret = False
-                        i = k + 1
+                        i = k
                         Exit For
                     End If
                 Next
