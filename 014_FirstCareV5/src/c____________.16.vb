@@ -224,7 +224,7 @@ Partial Public Class c画面_請求_医療保険請求
                 pdList = New List(Of c印刷_Cell)
                 Call Print様式第一_P2_Header(cfi, pdList)
                 Dim 合計データ As 医療請求様式データ = 医療請求様式データ.get合計_医保(本人, 高７, 家族, 六歳, 予備データ)
-                Call Print様式第一_P2_Detail(jb1, pdList, 予備公費, 公費A, 公費B, 合計データ, c)
+                Call Print様式第一_P2_Detail(cfi, pdList, 予備公費, 公費A, 公費B, 合計データ, c)
                 Call Print様式第一_P2_Footer(cfi, pdList)
                 pdListOfList.Add(pdList)
                 pageカウント += 1
