@@ -619,7 +619,7 @@ Partial Public Class c画面_請求_医療保険請求
             'その他
             c = c.CellCopy(pdList, en.印刷セル_コピー方向.右へ)
             With c
-                .Tag = "公費と公費の併用_2_3行目_その他_控除額" & cnt
+                .Tag = "公費と公費の併用_2_3行目_その他_控除額" & i
                 .width = 300
                 If PropIni.PrintOption医療保険請求_様式四_Is公費の負担金額を記載 And ls_sort.Count > i Then
                     If ls_sort(i).公費自己負担額 = 0 Then
@@ -835,7 +835,7 @@ Partial Public Class c画面_請求_医療保険請求
             'その他
             c = c.CellCopy(pdList, en.印刷セル_コピー方向.右へ)
             With c
-                .Tag = "公費単独_その他_控除額i"
+                .Tag = "公費単独_その他_控除額" & i
                 .width = 300
                 If PropIni.PrintOption医療保険請求_様式四_Is公費の負担金額を記載 And 医保公費単独.Count > i Then
                     If 公費_単独(医保公費単独(i)).公費自己負担額 = 0 Then
