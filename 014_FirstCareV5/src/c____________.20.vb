@@ -150,7 +150,7 @@ Partial Public Class c画面_請求_医療保険請求
 			' LenB counts a double-byte character as 2, so the limit is doubled to compare
 			' bytes. Long addresses go through MakeSentence, which splits them into two lines
 			' (items 1 and 2). Short ones print on one line.
-			If LenB(iData.訪問看護ステーションの住所地) > 一行あたりの文字数_ステーション住所 * 2 Then
+			If LenB(ステーションadd) > 一行あたりの文字数_ステーション住所 * 2 Then
 				ADDRESS配列(0) = MakeSentence(ステーションadd, 一行あたりの文字数_ステーション住所, vbCrLf, False)(1)
 				ADDRESS配列(1) = MakeSentence(ステーションadd, 一行あたりの文字数_ステーション住所, vbCrLf, False)(2)
 			Else
