@@ -838,7 +838,7 @@ Partial Public Class c画面_請求_医療保険請求
             With CellM
                 .FontName = "ＭＳ ゴシック"
                 .Text1 = "　" & mskYJ(i)
-                .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.下
+                .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
                 .width = 790
                 .height = 72 \ Rentakusi
                 .BackColor = Color.White
