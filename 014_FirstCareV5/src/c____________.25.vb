@@ -198,6 +198,14 @@ Public Class c印刷_利用者請求_一覧表
                 ' fresh page while pageNo keeps counting across groups.
                 m印刷処理.PrintDataListOfList.Add(pdList)
                 pageNo += 1
+            ElseIf Is支払方法_対応 AndAlso idx = i請求計算結果_利用者リスト.Count - 1 AndAlso m印刷処理.PrintDataListOfList.Count > 0 Then
+                ' The last group printed no row, so the grand total goes on the last stored page.
+                pdList = m印刷処理.PrintDataListOfList(m印刷処理.PrintDataListOfList.Count - 1)
+                If i対象年月_Int >= 201910 Then
+                    print_利用者請求一覧表_Footer_201910(pdList, x_, y_, "総合計", tTotal1, tTotal2, tTotal3, tTotal5, tTotal)
+                Else
+                    print_利用者請求一覧表_Footer(pdList, x_, y_, "総合計", tTotal1, tTotal2, tTotal3, tTotal)
+                End If
             End If
 
             ' Without grouping, the first pass already took every user, so the loop stops after
