@@ -251,8 +251,13 @@ Public Class c施設利用管理_問合せ画面
                 If .lst問合せ.ListIndex >= 0 Then
                     data = New cデータ_施設利用管理_問合せ
                     Call cデータ_基本.CopyTo(mData, data)
-                    mViewList(.lst問合せ.ListIndex) = data
-                    .lst問合せ.List(.lst問合せ.ListIndex) = editLine(mViewList(.lst問合せ.ListIndex))
+                    For i As Integer = 0 To mViewList.Length - 1
+                        If mViewList(i).更新キー = data.更新キー Then
+                            mViewList(i) = data
+                            Exit For
+                        End If
+                    Next
+                    .lst問合せ.List(.lst問合せ.ListIndex) = editLine(data)
                 End If
             End If
             .lst問合せ.Refresh()
