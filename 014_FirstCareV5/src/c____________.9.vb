@@ -509,6 +509,7 @@ Public Class c予定表_事業所と自己行動
         ' CheckedChanged fires for both the button losing the check and the one gaining it. Only
         ' the newly checked one is acted on.
         If rdo.Checked = False Then Exit Sub '2重に呼ばれる
+        If Not rdo.Visible Then Exit Sub
         With クライアントForm
             Call クライアントForm_btn色変更Click(.btn色変更, EventArgs.Empty)
         End With
@@ -867,7 +868,7 @@ Public Class c予定表_事業所と自己行動
             If 1 <= i Then
                 Rem --開始 (色関係) （テキストは更新するけど、表示用は差異確認の結果変更する。)
 
-                Dim wColor As Drawing.Color = Drawing.Color.Black
+                Dim wColor As Drawing.Color = .txt内容入力行.ForeColor
 
                 '開始 (公開関係)
                 If .radio公開する.Checked Then
