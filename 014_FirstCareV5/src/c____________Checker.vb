@@ -275,15 +275,6 @@ Public Class c医療_月単位情報_入力値Checker
                                                 cDefine.FULL_SPACE & "{0}(１行目)を確認してください。", sit指示期間, sit特別指示期間))
 
         End If
-        If Not FCLib.mAdo.isNullDate(i指示日_開始) AndAlso
-            Not FCLib.fc.d日付関係.Isお互いの期間が重なっている(i指示日_開始, i指示日_終了 _
-                                                      , FCLib.fc.d日付関係.西暦YM_Int2Date月初(i対象年月) _
-                                                      , FCLib.fc.d日付関係.西暦YM_Int2Date月末(i対象年月), True) Then
-            errFlg_指示日_Sec1 = True
-            errMsg.Add(String.Format("{0}・{1}に当月(" & FCLib.fc.d日付関係.和暦YM(FCLib.fc.d日付関係.西暦YM_Int2Date月初(i対象年月), False) & ")が含まれていません。" & vbCrLf & _
-                                                cDefine.FULL_SPACE & "{0}(１行目)を確認してください。", sit指示期間, sit特別指示期間))
-
-        End If
         '②
         If Not FCLib.mAdo.isNullDate(i指示日_開始２) AndAlso
             Not FCLib.fc.d日付関係.Isお互いの期間が重なっている(i指示日_開始２, i指示日_終了２ _
@@ -293,7 +284,7 @@ Public Class c医療_月単位情報_入力値Checker
             ' After an earlier row has added the full "not in this month" message, later failures
             ' add only a short indented follow-up line. This keeps the headline from repeating.
             If errFlg_指示日_Sec1 Then
-                errMsg.Add(String.Format(cDefine.FULL_SPACE & "{0}を確認してください。", sit特別指示期間))
+                errMsg.Add(String.Format(cDefine.FULL_SPACE & "{0}(２行目)を確認してください。", sit指示期間))
             Else
                 errMsg.Add(String.Format("{0}・{1}に当月(" & FCLib.fc.d日付関係.和暦YM(FCLib.fc.d日付関係.西暦YM_Int2Date月初(i対象年月), False) & ")が含まれていません。" & vbCrLf & _
                                                     cDefine.FULL_SPACE & "{0}(２行目)を確認してください。", sit指示期間, sit特別指示期間))
