@@ -243,9 +243,9 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
         Dim n回数合計 As Integer = 0
         Dim arr_Count() As Integer
         Dim sm As String = IIf(Run.PageNo = enPageNo.再集計処理, "対象日件数", "対象月件数")
-        ' ReDim takes an upper bound, so 12 items give 13 slots and fewer than 9 items still give
-        ' 10. Every column label then has a slot to read.
-        ReDim arr_Count(Math.Max(9, f_get加減算_項目List(f_get選択中_サービス種類).Length))
+        ' ReDim takes an upper bound, so the array covers every item and reaches past
+        ' mカラム開始Index + 8. Every column label then has a slot to read.
+        ReDim arr_Count(Math.Max(9 + mカラム開始Index, If(f_get加減算_項目List(f_get選択中_サービス種類), New c加減算_項目() {}).Length))
 
 
         Dim int選択中_サービス種類 As Integer = f_get選択中_サービス種類()
