@@ -157,7 +157,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                             Exit For
                         End If
                     Else
-                        If 1 = fc.ToInt(item.月間スケジュール.対象_13_資格者区分, False) Then
+                        If 1 = fc.ToInt(If(is訪問介護看護3X, item.月間スケジュール.対象_76_訪問介護看護_資格者区分, item.月間スケジュール.対象_13_資格者区分), False) Then
                             '強制を取られた行
                             is准看強制させる人がいる = True
                             Exit For
@@ -386,7 +386,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                     Dim w月間 As c月間DB_データ = 表示データリスト(Index).月間スケジュール
                     Dim pro As PropertyInfo = w月間.GetType().GetProperty(加減算.スケジュール_プロパティ名)
                     Dim 表示文字列 As String = pro.GetValue(w月間, Nothing)
-                    クライアントForm.My一覧SelectList_加減算設定_MyComboButton1._SelectComboButton(relative_Index, for加減算._pInt処理中Index, 表示文字列, tool_tip, False)
+                    クライアントForm.My一覧SelectList_加減算設定_MyComboButton1._SelectComboButton(relative_Index, for加減算._pInt処理中Index - Me.mカラム開始Index, 表示文字列, tool_tip, False)
                 End If
 
             Next
@@ -460,19 +460,20 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                     ' for a row that cannot be set.
                     If f_is加算設定_可能(row, 加減算項目(for一括._pInt処理中Index + mカラム開始Index), 一括設定または解除の確認メッセージ, 一括設定する値) Then
                         Me.表示文字列To登録文字列変換(mon月間.サービス種類, 加減算項目(for一括._pInt処理中Index + mカラム開始Index).見出し名, 一括設定する値)
+                        Dim 行の設定値 As String = 一括設定する値
                         If 0 < InStr(加減算項目(for一括._pInt処理中Index + mカラム開始Index).見出し名, "短期集中") AndAlso 0 = InStr(加減算項目(for一括._pInt処理中Index + mカラム開始Index).見出し名, "認知症") Then
                             ' Within a bulk set, the forced three-month rule selects the last
                             ' choice in the list. The flag is cleared for each row so that it
                             ' never carries over to the next row.
                             If Me.mIs短期集中リハ加算_三ヶ月以内を強制で選択する Then
                                 '一括設定の場合、最新のものになる
-                                一括設定する値 = 加減算項目(for一括._pInt処理中Index + mカラム開始Index).選択値List(加減算項目(for一括._pInt処理中Index + mカラム開始Index).選択値List.Length - 1)
+                                行の設定値 = 加減算項目(for一括._pInt処理中Index + mカラム開始Index).選択値List(加減算項目(for一括._pInt処理中Index + mカラム開始Index).選択値List.Length - 1)
                             End If
                             mIs短期集中リハ加算_三ヶ月以内を強制で選択する = False
                         End If
                         Dim pro As PropertyInfo = mon月間.GetType().GetProperty(加減算項目(for一括._pInt処理中Index + mカラム開始Index).スケジュール_プロパティ名)
                         Dim 変更するまえ As String = mon月間.対象_サービスコード名称
-                        pro.SetValue(mon月間, 一括設定する値, Nothing)
+                        pro.SetValue(mon月間, 行の設定値, Nothing)
                         mon月間.Setサービスコード再計算_3X()
                         If 変更するまえ <> mon月間.対象_サービスコード名称 Then
                             Me.s_resetヘルパー情報(mon月間)
@@ -544,7 +545,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
             If f_更新実行_BlockUI的な1Lockありが成功した択L Then
 
                 ' The change flags are cleared only when both steps succeed, so a failed save
-                ' keeps the rows pending. True is returned on every path.
+                ' keeps the rows pending. The outcome of both steps is returned.
                 For Each item一覧 As c一覧表示_データクラス In Me.m全利用者_一覧リスト
                     item一覧.Is更新あり = False
                     item一覧.Is月単位情報_更新あり = False
@@ -553,7 +554,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                 Me.IsUpdate = False
             End If
         End If
-        Return True
+        Return f_更新実行_BlockUI的な1Lockありが成功した択L
     End Function
 
 End Class
