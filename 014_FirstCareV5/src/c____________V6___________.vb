@@ -295,9 +295,6 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                 ReDim Preserve 列タイトルArray(2)
                 .Text1 = 列タイトルArray(1)
                 .Text2 = 列タイトルArray(2)
-                If 加減算_項目Array.Length > 9 Then
-                    .Fontsize = 6
-                End If
                 If 列ループAy = 0 Then
                     死亡日プラス = 0
                     If 0 = Run.PageNo AndAlso Is死亡日_退院日あり(f_get選択中_サービス種類()) Then
@@ -312,7 +309,9 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                     LeftStart加減算 = .left
                 End If
 
-                If Run.PageNo = 0 Then
+                If 加減算_項目Array.Length > 9 Then
+                    .Fontsize = 6
+                ElseIf Run.PageNo = 0 Then
                     .Fontsize = 7                '中見出し用フォント設定
                 Else
                     .Fontsize = 8                '中見出し用フォント設定
