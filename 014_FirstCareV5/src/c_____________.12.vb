@@ -160,6 +160,7 @@ Partial Public Class c予定管理_スケジュール画面
         ' The message shows which PC last saved and when, then the handler leaves.
         If Is他のユーザにすでに更新されているかのチェック(strUpPC, date更新日) = True Then
             PropMsg.Show("1811", MsgBoxStyle.OkOnly, String.Format("更新したPC[ {0} ], 更新時間：{1}", strUpPC, d日付関係.和暦YMDHM(date更新日)))
+            isCancel = True
             Exit Sub
         End If
 
@@ -305,6 +306,7 @@ Partial Public Class c予定管理_スケジュール画面
                             Committed = True
                         Catch ex As Exception
                             PropLog.ErrCatchMsg = "DBエラー発生 - " & ex.Message & vbCr & vbCr & ex.StackTrace
+                            isCancel = True
                         Finally
                             If Committed Then
                                 ' LOCKを開放
@@ -316,7 +318,7 @@ Partial Public Class c予定管理_スケジュール画面
                             End If
                         End Try
 
-                        ' The handler leaves here without setting isCancel.
+                        ' After the deletes succeed, the handler leaves here without setting isCancel.
                         Exit Sub
                     End If
 
@@ -617,6 +619,8 @@ Partial Public Class c予定管理_スケジュール画面
                         ' 状態を正常な状態に戻す
                         March.XX_状態 = "暫定"
 
+                    ElseIf mプラン状態の遷移 = en.プラン状態の遷移.試算から更新あり Then
+                        March.XX_状態 = "試算"
                     End If
                 End If
             End If
@@ -706,7 +710,7 @@ Partial Public Class c予定管理_スケジュール画面
                                            " - " & d日付関係.西暦YMD(mCmb対象年月リスト(idx年月_Ttl_i).XX_対象年月_Date) & " <> " & d日付関係.西暦YMD(mCmb対象年月リスト(idx年月_Ttl_i + 1).XX_対象年月_Date))
 
                                 ' 不必要な行を削除する
-                                mCmb対象年月リスト.RemoveAt(idx年月_Ttl_i + 0)     '   削除する
+                                mCmb対象年月リスト.RemoveAt(idx年月_Ttl_i + 1)     '   削除する
                                 .cmb対象年月.Items.RemoveAt(idx年月_Ttl_i + 1)         '   削除する
                                 .cmb対象年月.SelectedIndex = idx年月_Ttl_i
                             End If
