@@ -95,20 +95,21 @@ Partial Public Class c予定管理_スケジュール画面
             ' A null stored count is treated as 0.
             If mAdo.isNullInt(data.総合事業_独自定率定額_管理外超過回数) Then 超過回数 = 0
 
-            ' CInt rounds the quotient. For example, 1000 units at 300 per use give 3.33, which
+            ' The quotient is truncated. For example, 1000 units at 300 per use give 3.33, which
             ' becomes 3. The dialog's upper bound adds the current excess count.
-            Dim max回数 As Integer = CInt(data.単位数_特地加算や療養指導など / S事業.単位数)
-            Dim dlg As New dlg区分支給限度額管理対象外_請求回数設定
-            dlg.超過回数 = 超過回数
-            dlg.最大回数 = max回数 + 超過回数
+            Dim max回数 As Integer = CInt(Fix(data.単位数_特地加算や療養指導など / S事業.単位数))
+            Using dlg As New dlg区分支給限度額管理対象外_請求回数設定
+                dlg.超過回数 = 超過回数
+                dlg.最大回数 = max回数 + 超過回数
 
-            If dlg.ShowDialog(Run.メインフレームForm) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
-            ' Integer.MinValue from the dialog means no value was entered, and it is stored as 0.
-            If dlg.超過回数 <> Integer.MinValue Then
-                data.総合事業_独自定率定額_管理外超過回数 = dlg.超過回数
-            Else
-                data.総合事業_独自定率定額_管理外超過回数 = 0
-            End If
+                If dlg.ShowDialog(Run.メインフレームForm) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+                ' Integer.MinValue from the dialog means no value was entered, and it is stored as 0.
+                If dlg.超過回数 <> Integer.MinValue Then
+                    data.総合事業_独自定率定額_管理外超過回数 = dlg.超過回数
+                Else
+                    data.総合事業_独自定率定額_管理外超過回数 = 0
+                End If
+            End Using
 
             ' The excess units are the count times the per-use units. For example, 2 uses at 300
             ' units give 600. The same value goes into both display fields.
