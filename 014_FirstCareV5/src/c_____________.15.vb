@@ -132,10 +132,10 @@ Partial Public Class c予定管理_スケジュール画面
                     wIsトグル保険外 = True
                 End If
             Next
-            ' Reset to the clicked key so the fallback below can recognise the clicked row in the
-            ' actual list.
+            ' When no row has matched yet, reset to the clicked key so the fallback below can
+            ' recognise the clicked row in the actual list.
             If wIsトグル保険外 = False Then
-                wDeleteKey = clickObj.更新キー
+                If 0 = wList.Count Then wDeleteKey = clickObj.更新キー
 
                 For Each wDB月間データ As c月間DB_データ In Me.m請求計算情報.DB月間実績_リスト
                     Dim wSet_保険外事業所名 As String = ""
