@@ -94,15 +94,16 @@ Partial Public Class c予定管理_スケジュール画面
                 If i事業所 <> iDB月間データ.FK_サービス事業所 Then Continue For
 
                 ' Ties in start time keep the row found first, because it is replaced only on a
-                ' strictly earlier start. Rows that are not earlier are marked as they are met,
-                ' and the earliest one is marked after the loop.
+                ' strictly earlier start. The other rows are set to "なし" as they are met, and
+                ' only the earliest one is marked after the loop.
                 If (iFirstRecord Is Nothing) Then
                     iFirstRecord = iDB月間データ
                 Else
                     If iFirstRecord.サービス開始日時 > iDB月間データ.サービス開始日時 Then
+                        iFirstRecord.対象_11_初回加算 = "1.なし"
                         iFirstRecord = iDB月間データ
                     Else
-                        iDB月間データ.対象_11_初回加算 = "2.あり"
+                        iDB月間データ.対象_11_初回加算 = "1.なし"
                     End If
                 End If
             Next
@@ -545,10 +546,10 @@ Partial Public Class c予定管理_スケジュール画面
                     Dim i開始 = DateJp.CDate(fc.d日付関係.西暦YMD(.サービス開始日時))
                     Dim i終了 = DateJp.CDate(fc.d日付関係.西暦YMD(.サービス終了日時))
 
-                    ' With the first/last-day option on, a row sharing the same first day or the
-                    ' same last day is kept, so a stay can begin on the day another one ends.
-                    If i吹き出し_短期系_期間最終初日オプション AndAlso i開始 = i開始日時 Then Continue For
-                    If i吹き出し_短期系_期間最終初日オプション AndAlso i終了 = i終了日時 Then Continue For
+                    ' With the first/last-day option on, a row ending on the new first day or
+                    ' starting on the new last day is kept, so a stay can begin on the day another one ends.
+                    If i吹き出し_短期系_期間最終初日オプション AndAlso i終了 = i開始日時 Then Continue For
+                    If i吹き出し_短期系_期間最終初日オプション AndAlso i開始 = i終了日時 Then Continue For
 
                     ' A row is removed only when its start date or its end date falls inside the
                     ' new period, both ends included. Example: new period 10–15, row 14–20 starts
