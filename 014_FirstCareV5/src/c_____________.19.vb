@@ -373,7 +373,7 @@ Partial Public Class c予定管理_スケジュール画面
                         ' Ⅴ or Ⅵ, or whose characters 2 to 4 are "短時間", counts per visit.
                         Dim f回数型 As Boolean = False
 
-                        If "A5" = Mid(総合週間.対象_サービス種類, 1, 2) OrElse "A5" = Mid(総合週間.対象_サービス種類, 1, 2) Then
+                        If "A5" = Mid(総合週間.対象_サービス種類, 1, 2) OrElse "A6" = Mid(総合週間.対象_サービス種類, 1, 2) Then
                             f回数型 = 総合週間.Is通所型サービス_回数()
                         ElseIf "A1" = Mid(総合週間.対象_サービス種類, 1, 2) Then
                             If Mid(総合週間.対象_A1_訪問型サービス_介護費区分, 2, 1) = "Ⅳ" OrElse
