@@ -89,7 +89,7 @@ Partial Public Class c予定管理_スケジュール画面
                             mInView = Not (.Width = クライアントForm.My週間ビュー1._MyTimeWidth)
 
                             mWidth = クライアントForm.My週間ビュー1._MyTimeWidth
-                            mHeight = クライアントForm.My月間_スケジュールビュー1._MyTimeHeight
+                            mHeight = クライアントForm.My週間ビュー1._MyTimeHeight
 
                             mHeight = mHeight * Me.GetDefaultHeight_サービス種類(i種類コード)
 
@@ -133,7 +133,8 @@ Partial Public Class c予定管理_スケジュール画面
                                 w_医療訪問看護_Top = mViewTop + クライアントForm.My月間_短期系_福祉用具ビュー1.Top
                                 w_医療訪問看護_Bottom = w_医療訪問看護_Top + クライアントForm.My月間_短期系_福祉用具ビュー1.Height
 
-                                If w_医療訪問看護_Left <= .Location.X + mDragSyuruiStartXY.X AndAlso _
+                                If mIsDrag中の医療訪問看護_スケジュール AndAlso _
+                                 w_医療訪問看護_Left <= .Location.X + mDragSyuruiStartXY.X AndAlso _
                                  .Location.X + mDragSyuruiStartXY.X <= w_医療訪問看護_Right AndAlso _
                                  w_医療訪問看護_Top <= .Location.Y + mDragSyuruiStartXY.Y AndAlso _
                                  .Location.Y + mDragSyuruiStartXY.Y <= w_医療訪問看護_Bottom Then
