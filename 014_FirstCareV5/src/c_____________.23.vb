@@ -136,7 +136,7 @@ Partial Public Class c予定管理_スケジュール画面
                 If "73" = syurui _
                  OrElse "75" = syurui Then
                     If fc.Is小規模多機能版_認証済み = False Then
-                        Dim フォーム2 = New dlg地域密着型サービス種類選択
+                        Using フォーム2 = New dlg地域密着型サービス種類選択
                         With フォーム2
                             .radio72_認知症対応型通所介護.Checked = True
 
@@ -175,6 +175,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 End If
                             End If
                         End With
+                        End Using
 
                         ' Skips the 61, 65, 13/63 and 15 checks and goes straight to the 77
                         ' override and the editor.
@@ -186,7 +187,7 @@ Partial Public Class c予定管理_スケジュール画面
                     ' type unchanged.
                     If is予防_事業_選択ダイアログ表示ButtonClicked("61", 要介護度) = False Then
                     Else
-                        Dim flg = New dlgサービス種類選択(False)
+                        Using flg = New dlgサービス種類選択(False)
                         With flg
                             ' 要支援 and 事業対象者 get the same layout: 予防 hidden and all four 総合事業
                             ' radios shown.
@@ -250,6 +251,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 つり吹き出し_スケジュールデータ.対象_サービス種類 = c請求_基本.Getサービス種類名称("A4", en.Getサービス種類名称_オプション.番号つき, False)
                             End If
                         End With
+                        End Using
 
                         GoTo L_Dbl
                     End If
@@ -257,7 +259,7 @@ Partial Public Class c予定管理_スケジュール画面
                 ElseIf "65" = syurui Then
                     If is予防_事業_選択ダイアログ表示ButtonClicked("65", 要介護度) = False Then
                     Else
-                        Dim flg = New dlgサービス種類選択(True)
+                        Using flg = New dlgサービス種類選択(True)
                         With flg
                             If 0 < InStr(要介護度, "要支援") Then
                                 .radio予防.Enabled = False
@@ -313,6 +315,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 つり吹き出し_スケジュールデータ.対象_サービス種類 = c請求_基本.Getサービス種類名称("A8", en.Getサービス種類名称_オプション.番号つき, False)
                             End If
                         End With
+                        End Using
 
                         GoTo L_Dbl
                     End If
@@ -359,7 +362,7 @@ Partial Public Class c予定管理_スケジュール画面
                             End If
                         End If
 
-                        Dim flg = New dlgサービス種類選択(True)
+                        Using flg = New dlgサービス種類選択(True)
                         With flg
                             Dim is居宅を有効にするflg As Boolean = False
                             '15.居宅。switchは、居宅に限定する
@@ -437,6 +440,7 @@ Partial Public Class c予定管理_スケジュール画面
                             End If
 
                         End With
+                        End Using
                     End If
                 End If
 ' Every weekly path that does not exit meets here. It always ends in Exit Sub, so the weekly view
@@ -495,7 +499,7 @@ L_Dbl:
         ' Without the 小規模多機能 edition, 73 and 75 always ask which community-based service applies.
         If "73" = syurui OrElse "75" = syurui Then
             If fc.Is小規模多機能版_認証済み = False Then
-                Dim フォーム2 = New dlg地域密着型サービス種類選択
+                Using フォーム2 = New dlg地域密着型サービス種類選択
                 With フォーム2
                     .radio72_認知症対応型通所介護.Checked = True
 
@@ -524,6 +528,7 @@ L_Dbl:
                         End If
                     End If
                 End With
+                End Using
 
                 GoTo L_Tuikabaro2
             End If
@@ -543,7 +548,7 @@ L_Dbl:
             ' "61" is passed for both 11 and 61. When this returns False the editor opens with the
             ' type unchanged.
             If is予防_事業_選択ダイアログ表示DraggedInView("61", 要介護度, wasDragInView, s) Then
-                Dim フォーム2 = New dlgサービス種類選択(False)
+                Using フォーム2 = New dlgサービス種類選択(False)
                 With フォーム2
                     ' Outside drops build the choices from both change-day levels and the
                     ' month-end level. Inside drops use only the dropped day's level.
@@ -650,6 +655,7 @@ L_事業対象者:
                         End If
                     End If
                 End With
+                End Using
 
                 GoTo L_Tuikabaro2
             End If
@@ -703,7 +709,7 @@ L_事業対象者:
             If Is提供モード AndAlso 総合事業みなし_連携先_FK_事業所 = "" AndAlso 独自_連携先_FK_事業所 = "" AndAlso 定率_連携先_FK_事業所 = "" AndAlso 定額_連携先_FK_事業所 = "" Then is総合事業_全てのサービス種類は利用しない = True
 
             If is予防_事業_選択ダイアログ表示DraggedInView("65", 要介護度, wasDragInView, s) Then
-                Dim フォーム2 = New dlgサービス種類選択(True)
+                Using フォーム2 = New dlgサービス種類選択(True)
                 With フォーム2
                     If Not wasDragInView Then
                         If 0 < InStr(cur_要介護度_1, "要介護") OrElse 0 < InStr(cur_要介護度_2, "要介護") Then
@@ -848,13 +854,14 @@ L_Zentuku_おわり2:
                         End If
                     End If
                 End With
+                End Using
 
                 GoTo L_Tuikabaro2
             Else
                 ' The 小規模多機能 edition shows no dialog here, so the type is unchanged.
                 If fc.Is小規模多機能版_認証済み Then
                 Else
-                    Dim flg = New dlgサービス種類選択(True)
+                    Using flg = New dlgサービス種類選択(True)
                     With flg
                         If Not wasDragInView Then
                             ' 居宅 and 地域密着 are set up only when some level contains 要介護.
@@ -1114,10 +1121,11 @@ L_LOOP要介護取り消し:
                             End If
                         End If
                     End With
+                    End Using
                 End If
             End If
         ElseIf "38" = syurui OrElse "39" = syurui Then
-            Dim flg = New dlg短期利用サービス種類選択
+            Using flg = New dlg短期利用サービス種類選択
             With flg
                 .radio38_GH.Checked = True
                 ' Unless 月途中_居宅_予防 holds, 39 disables 27, 28 and 79. 38 and 68 stay available.
@@ -1150,8 +1158,9 @@ L_LOOP要介護取り消し:
                     End If
                 End If
             End With
+            End Using
         ElseIf "23" = syurui OrElse "26" = syurui Then
-            Dim flg = New dlg短期医療サービス種類選択_医療施設と介護医療院
+            Using flg = New dlg短期医療サービス種類選択_医療施設と介護医療院
             With flg
                 If .ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then
                     Run.サービス種類吹き出し_戻り値 = FCLib.en.吹き出し_戻り値.キャンセル
@@ -1179,6 +1188,7 @@ L_LOOP要介護取り消し:
                     End If
                 End If
             End With
+            End Using
         ElseIf "13" = syurui OrElse "63" = syurui Then
             Dim r_visit_kango_ = f_select訪問看護サービスBy選択ダイアログ(つり吹き出し_スケジュールデータ)
             If r_visit_kango_ = c表示用スケジュール_共通.en吹き出し_訪問看護_サービス別.キャンセル Then
