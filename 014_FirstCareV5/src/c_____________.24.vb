@@ -366,10 +366,10 @@ Partial Public Class c予定管理_スケジュール画面
         If Me.mView表示形式 = FCLib.en.View表示形式.提供票 Then
             Dim del週間List = New List(Of c週間DB_データ)
             Dim cur週間List = New List(Of c週間DB_データ)
-            ' Weekly candidates are standalone reduction rows of any service type; only the rows
-            ' checked against must be type 76.
+            ' Weekly candidates are standalone reduction rows of type 76; the rows checked against
+            ' must also be type 76.
             For Each cur週間sch In m請求計算情報.DB週間プラン_リスト
-                If cur週間sch.Is地域密着型_7X_減算独立行 Then
+                If 76 = cur週間sch.Intサービス種類 AndAlso cur週間sch.Is地域密着型_7X_減算独立行 Then
                     cur週間List.Add(cur週間sch)
                 End If
             Next
@@ -554,7 +554,7 @@ Partial Public Class c予定管理_スケジュール画面
                             For Each target月間 In list対象月間データ
                                 Dim resultお得な非課税_List = From d
                                     In 定率定額超過自動解除List
-                                    Where d.サービスコード = target_sckey _
+                                    Where d.サービスコード = target単位数管理.サービスコード _
                                         And 適用開始年月_is_less_equal(target月間.サービス_給付額開始日時, d.適用開始年月)
 
                                 ' A warning is due when exactly one management row matches and
@@ -713,6 +713,7 @@ Partial Public Class c予定管理_スケジュール画面
         If dlg._IsReflesh Then
             クライアントForm_Myプログラム開始()
         End If
+        dlg.Dispose()
         dlg = Nothing
     End Sub
 
