@@ -52,6 +52,7 @@ Partial Public Class c予定管理_スケジュール画面
                     If .Intサービス種類 = 99 Then
                         Dim sd1 = get保険外サービス(.対象_サービスコード, YM)
                         Dim sv1 = .対象_99_時間指定区分
+                        hani1 = ""
                         ' hani1 is the schedule line appended after each warning: the date for
                         ' monthly data, the weekday for weekly data.
                         If sv1 = "1.なし" Then
@@ -82,6 +83,7 @@ Partial Public Class c予定管理_スケジュール画面
                     If .Intサービス種類 = 99 Then
                         Dim sd1 = get保険外サービス(.対象_サービスコード, YM)
                         Dim sv1 = .対象_99_時間指定区分
+                        hani1 = ""
                         If sv1 = "1.なし" Then
                             hani1 = "スケジュール内容：" & .対象_曜日 & " 時間指定なし" & vbCrLf
                         ElseIf sv1 = "2.あり" Then
@@ -106,6 +108,7 @@ Partial Public Class c予定管理_スケジュール画面
                     If .Intサービス種類 = 99 Then
                         Dim sd1 = get保険外サービス(.対象_サービスコード, YM)
                         Dim sv1 = .対象_99_時間指定区分
+                        hani1 = ""
                         If sv1 = "1.なし" Then
                             hani1 = "スケジュール内容：" & .サービス開始日時.ToString("yyyy/MM/dd") & " 時間指定なし" & vbCrLf
                         ElseIf sv1 = "2.あり" Then
