@@ -449,7 +449,7 @@ Public Class c日常業務_デイスケジュール
                 .FK_利用者 = クライアントForm.Myビュー_日常業務デイ1.Clickスケジュール.FK_利用者
                 Dim 報告内容 As String = ""
                 With s
-                    If 8 = fc.ToInt(.対象_サービス種類, False) OrElse 9 = fc.ToInt(.対象_サービス種類, False) Then
+                    If 6 = fc.ToInt(.対象_サービス種類, False) OrElse 7 = fc.ToInt(.対象_サービス種類, False) OrElse 8 = fc.ToInt(.対象_サービス種類, False) OrElse 9 = fc.ToInt(.対象_サービス種類, False) Then
                         If 6 = fc.ToInt(.対象_サービス種類, False) Then
                             '面会
                             報告内容 &= "【面会】" & fc.d日付関係.時間HM(.サービス開始日時, False) & " ～ " & fc.d日付関係.時間HM(.サービス終了日時, False) & " " & .対象_サービスコード名称
@@ -670,8 +670,8 @@ Public Class c日常業務_デイスケジュール
 
             ' Living schedule info is loaded per month. It is rebuilt only when the target date
             ' moves into another month.
-            If m利用者_スケジュール情報 Is Nothing OrElse m利用者_スケジュール情報.対象年月_開始日 <> fc.d日付関係.月初(Me.クライアントForm.My対象年月日1._My日付) Then
-                m利用者_スケジュール情報 = New cデータ_利用者_スケジュール情報(fc.d日付関係.西暦YM_Int(Me.クライアントForm.My対象年月日1._My日付), True)
+            If m利用者_スケジュール情報 Is Nothing OrElse m利用者_スケジュール情報.対象年月_開始日 <> fc.d日付関係.月初(i対象年月日) Then
+                m利用者_スケジュール情報 = New cデータ_利用者_スケジュール情報(fc.d日付関係.西暦YM_Int(i対象年月日), True)
             End If
             Dim start As DateTime = Nothing
             Dim end_ As DateTime = Nothing
