@@ -577,10 +577,10 @@ Public Class c利用者_医療保険_被保画面
             ' fields, so callers must always supply the key.
             .LoadData("", String.Format(Me.mFindStr, key1, key2, key3, key4), "")
             If mAdo.isNullDate(.有効期間_開始) Then
-                .有効期間_開始 = .有効期間_開始
+                .有効期間_開始 = .資格取得年月日
             End If
             If mAdo.isNullDate(.有効期間_終了) Then
-                .有効期間_終了 = .有効期間_終了
+                .有効期間_終了 = .有効期限
             End If
         End With
     End Sub
