@@ -240,7 +240,7 @@ Public Class cデータ_請求手順_利用者別
                 If li.エラー要因 = en.請求_利用者JOB_定義.エラー_実績データ_なし Then
                     If MinorNo = en.タブシート_番号.請求_利用者請求 Then
                         If fc.Is高齢者住宅版_認証済み OrElse fc.Is小規模多機能版_認証済み Then
-                            If cデータ_居住利用.CashList_居住利用一覧用リスト IsNot Nothing AndAlso cデータ_居住利用.CashList_居住利用一覧用リスト.IsExist(.FK_利用者 & "_" & d日付関係.西暦YMD(i対象年月) & "*") Then
+                            If cデータ_居住利用.CashList_居住利用一覧用リスト IsNot Nothing AndAlso cデータ_居住利用.CashList_居住利用一覧用リスト.IsExist(.FK_利用者 & "_" & Mid(d日付関係.西暦YMD(i対象年月), 1, Len(d日付関係.西暦YMD(i対象年月)) - 2) & "*") Then
                                 .エラー要因 = en.請求_利用者JOB_定義.エラー_なし
                             End If
                         End If
