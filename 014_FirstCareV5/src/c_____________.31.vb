@@ -78,6 +78,7 @@ Partial Public Class c印刷_利用者請求書
             ' columns right by 100.
             If show保険外セル Then
                 col幅_保険外 = 100
+                col幅_日付 = Fix((printWidth - iLeft - col幅_保険外) / 31)
                 cell上 = basecell.CellCopy(pdList, en.印刷セル_コピー方向.右)
                 With cell上
                     .NoFrame = False
