@@ -437,7 +437,8 @@ Public Class c登録_旧保険外サービス画面_居住
                     Me.InvokeMakeList(, , , , , )
                 End If
             Catch ex As Exception
-                ' Any failure during the swap leaves the list as it was, with no message.
+                ' Any failure during the swap is shown to the user; the list is not rebuilt.
+                MsgBox("表示順の入れ替えに失敗しました。" + vbCr + ex.Message)
                 Return
             End Try
 
@@ -704,10 +705,10 @@ Public Class c登録_旧保険外サービス画面_居住
             .txtデフォルト金額.Enabled = If(.chk初期値あり.Checked AndAlso .radio料金_指定.Checked, 1, 0)
 
             .chk日単位の翌月以降への一括複写対象とする.Enabled = .radio課金単位_日単位.Checked
-            .MyNumeric1.Enabled = .radio課金単位_月単位.Checked
-            .MyNumeric2.Enabled = .radio課金単位_月単位.Checked
-            .MyNumeric3.Enabled = .radio課金単位_月単位.Checked
-            .MyNumeric4.Enabled = .radio課金単位_月単位.Checked
+            .MyNumeric1.Enabled = .radio課金単位_月単位.Checked AndAlso .radio料金_固定.Checked
+            .MyNumeric2.Enabled = .radio課金単位_月単位.Checked AndAlso .radio料金_固定.Checked
+            .MyNumeric3.Enabled = .radio課金単位_月単位.Checked AndAlso .radio料金_固定.Checked
+            .MyNumeric4.Enabled = .radio課金単位_月単位.Checked AndAlso .radio料金_固定.Checked
 
             ' The service type can still be changed on an existing entry only while it is empty.
             .ComboBox1.Enabled = If((Me.mData.対象_サービス種類 <> "" AndAlso isEnabled = False), 0, 1)
