@@ -1071,7 +1071,9 @@ label_Skip:
         End If
 
         ' A new provider needs its checkboxes re-enabled from the new data.
-        Me.mIsリフレッシュ_chkサービス種類 = True
+        If PK_Jigyosyo <> Me.mOld_FK_Jigyosyo Then
+            Me.mIsリフレッシュ_chkサービス種類 = True
+        End If
 
         mFirstCare_共通情報.Selected事業所Key = PK_Jigyosyo
 
