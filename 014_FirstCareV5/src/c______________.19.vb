@@ -8,6 +8,7 @@ Public Class c印刷ダイアログ_用具貸与情報
 
     Public Sub New()
         mIs初期化中 = True
+        mSave利用者Key = mFirstCare_共通情報.Selected利用者Key
         クライアントForm = New Dlg印刷_用具貸与情報()
         With クライアントForm
         End With
