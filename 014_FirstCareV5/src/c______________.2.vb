@@ -106,7 +106,7 @@ Public MustInherit Class c吹き出し_画面_計画書_共通
         Dim rg As New Region(gp)
         fm.Region = rg
         gp.Dispose()
-        rg.Dispose()
+        AddHandler fm.Disposed, Sub(s As Object, ev As EventArgs) rg.Dispose()
     End Sub
 
     ''' <summary>
