@@ -83,12 +83,14 @@ Public Class cデータ_日常業務_報告と連絡
 
         ' Any table name passed in is replaced, so saves always go to this table.
         defaultTblName = "T_日常業務_報告連絡"
+        If isNew Then
         With FCLib.fc.AdoObj_Seq
-            ' Seq番号 is recomputed on every save, including updates, as the highest number on that
+            ' Seq番号 is computed for new entries only, as the highest number on that
             ' date plus one. For example, if that date's entries reach 3, this one gets 4.
             .GetRs($"Select Max([Seq番号]) As Cnt From [{defaultTblName}] {FCLib.mAdo.AdoMakeSqlWhere("", False)} [年月日] ='{fc.d日付関係.西暦YMD(年月日)}'")
             Seq番号 = FCLib.mAdo.Null2Int(.GetInt("Cnt")) + 1
         End With
+        End If
         Return MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
     End Function
 
