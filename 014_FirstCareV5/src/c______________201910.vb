@@ -242,7 +242,7 @@ Public Class cデータ_登録_有料サービス_201910
     Public ReadOnly Property _p日割り単価のための月別本体単価(i対象年月日 As Date) As Integer
         Get
             ' Same lookup as _金額_本体_日数調整後, but this returns the unit price without multiplying it
-            ' by days. The fallback here is 金額, not 金額_本体.
+            ' by days. The fallback here is 金額_本体.
             If Me._p課金単位 = cデータ_登録_有料サービスBase.en課金単位.月単位 AndAlso Me.Is日割り単価_本体_未設定 = False Then
                 Dim wMonthNissu As Integer = fc.d日付関係.日付D_Int(fc.d日付関係.月末(i対象年月日))
                 Dim w日割り単価 As Integer
@@ -263,7 +263,7 @@ Public Class cデータ_登録_有料サービス_201910
                     Return w日割り単価
                 End If
             End If
-            Return Me.金額
+            Return Me.金額_本体
         End Get
     End Property
     Public Function Is日割り単価_本体_未設定() As Boolean
