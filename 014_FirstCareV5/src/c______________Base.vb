@@ -154,7 +154,7 @@ Public MustInherit Class cデータ_登録_保険外サービスBase
     If 2 <= fc.ToInt(Mid(Me.介護保険サービス種類との関連, 1, 1), False) Then
       Me.料金計算単位 = "1.１回毎"
     End If
-    Return Nothing
+    Return wRtn
   End Function
 
   Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean
