@@ -219,7 +219,7 @@ Partial Public Class c画面_請求_医療保険請求
                     Dim subTotal = 医療請求様式データ.get小計(data)
                     If Not subTotal.件数 = 0 Then
                         ' The subtotal row puts "小計" in the 法別番号 column and leaves 負担金額 blank.
-                        listItem.AddRange({" ", " ", "医療保険", strKouhiName(0)(col), " ", "小計", " ", " ", subTotal.件数.ToString, subTotal.日数.ToString, subTotal.金額.ToString, " ", " ", " "})
+                        listItem.AddRange({" ", " ", "医療保険", strKouhiName(0)(col), " ", "小計", " ", " ", subTotal.件数.ToString, subTotal.日数.ToString, subTotal.金額.ToString, " ", " ", " ", " "})
                         fileData.Add(listItem)
                     End If
                 End If
@@ -253,10 +253,9 @@ Partial Public Class c画面_請求_医療保険請求
             For Each item As cデータ_医療_保険請求 In sum_AI               '明細行単位で処理する。
                 With item
                     '医保区分
-                    If 0 < InStr("退職者", item.保険種類) Then
-                        ' InStr searches for 保険種類 inside "退職者", so this branch applies only
-                        ' when 保険種類 is "退職者" itself. A "退職者・公" row keeps its full number. The
-                        ' stripped number becomes the grouping key.
+                    If 0 < InStr(item.保険種類, "退職者") Then
+                        ' This branch applies when 保険種類 contains "退職者", so a "退職者・公" row
+                        ' is stripped as well. The stripped number becomes the grouping key.
                         workStr = Mid(item.保険者番号, 3)   '国保連では退職の時先頭2文字を付加しているから外す
                     Else
                         workStr = item.保険者番号
@@ -367,9 +366,9 @@ Partial Public Class c画面_請求_医療保険請求
                     End If
 
                     '国保-------------------------------------------------
-                    If 0 < InStr("国保", item.保険種類) Then
-                        ' Reached only when 保険種類 is a substring of "国保", so "国保・公" rows add
-                        ' only to the 公費 slots. 本人 and 家族 share one bucket, and any other
+                    If 0 < InStr(item.保険種類, "国保") Then
+                        ' Reached when 保険種類 contains "国保", so "国保・公" rows add to the
+                        ' 公費 slots and to these buckets. 本人 and 家族 share one bucket, and any other
                         ' 本人_家族 value is ignored.
                         Select Case item.本人_家族
                             Case "高齢"
@@ -384,7 +383,7 @@ Partial Public Class c画面_請求_医療保険請求
                         '************************************************************************************************
                         '退職
                         '************************************************************************************************
-                    ElseIf 0 < InStr("退職者", item.保険種類) Then
+                    ElseIf 0 < InStr(item.保険種類, "退職者") Then
                         ' Unlike 国保, 本人 and 家族 are kept in separate buckets here.
                         Select Case item.本人_家族
                             Case "本人"
@@ -470,6 +469,7 @@ Partial Public Class c画面_請求_医療保険請求
                             End If
                             listItem = New List(Of String)
                         Next
+                        work.clear_国保()
                     Else
                         ' Skipped on the last row, since nothing follows it to compare
                         ' against.
@@ -714,6 +714,7 @@ Partial Public Class c画面_請求_医療保険請求
 
             ' An empty category leaves pageName empty, so no file is written for it.
             If "" = pageName Then
+                fileData.Clear()
                 Continue For
             End If
 
