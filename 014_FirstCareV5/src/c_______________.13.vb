@@ -168,7 +168,7 @@ Public Class cデータ_登録_事業所_履歴管理
         ' Single quotes are doubled, and a Nothing number becomes "". Rows are sorted newest
         ' first, with ties broken by レコード更新情報.
         Return cデータ_基本.MakeリストOf基本データ(Of cデータ_登録_事業所_履歴管理)(TBL_NAME,
-                                                String.Format("FK_サービス事業者 = '{0}' And Substring(サービス種類, 1, 2) = {1}",
+                                                String.Format("FK_サービス事業者 = '{0}' And Substring(サービス種類, 1, 2) = '{1}'",
                                                                 If(i事業所番号, "").Replace("'", "''"),
                                                                 "15"),
                                                 "適用開始日 desc, レコード更新情報 desc", "")
