@@ -493,6 +493,9 @@ Public Class c登録_保険外サービス画面_居住
                     mクリック直前のリスト行頭Index = クライアントForm.lst有料サービス.MyGradSelectList1._My行頭Index
                     Me.InvokeMakeList()
 
+                Else
+                    ' The locked update swallows a database error and returns False.
+                    MsgBox("表示順の入れ替えに失敗しました。")
                 End If
             Catch ex As Exception
                 ' On an exception the list is not rebuilt.
