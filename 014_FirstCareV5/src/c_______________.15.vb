@@ -45,6 +45,7 @@ Partial Public Class cデータ_登録情報_総合事業単価
 
     Public Overrides Function LoadData_Ado(adoObj As cAdo) As Boolean
         If MyBase.LoadData_Ado(adoObj) = False Then Return False
+        Return True
     End Function
 
 
