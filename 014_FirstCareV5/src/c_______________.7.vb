@@ -116,6 +116,7 @@ Public Class c吹き出し_データ_共通
                     i月間スケジュール_リスト.対象_14_訪問介護連携加算,
                     i月間スケジュール_リスト.対象_14_リハビリマネジメント加算,
                     i月間スケジュール_リスト.対象_14_社会参加支援加算,
+                    i月間スケジュール_リスト.対象_14_訪問介護連携加算,
                     i月間スケジュール_リスト.対象_16_社会参加支援加算}
 
                 '日付
@@ -185,6 +186,7 @@ Public Class c吹き出し_データ_共通
                     i月間スケジュール_リスト.対象_14_訪問介護連携加算,
                     i月間スケジュール_リスト.対象_14_リハビリマネジメント加算,
                     i月間スケジュール_リスト.対象_14_社会参加支援加算,
+                    i月間スケジュール_リスト.対象_14_訪問介護連携加算,
                     i月間スケジュール_リスト.対象_16_社会参加支援加算}
 
                 '日付
@@ -226,8 +228,7 @@ Public Class c吹き出し_データ_共通
         Next
     End Sub
     ''' <summary>
-    ''' Weekly-schedule counterpart of the monthly preset; its arrays carry an extra 64 entry, so
-    ''' their positions differ from the monthly ones.
+    ''' Weekly-schedule counterpart of the monthly preset.
     ''' </summary>
     Public Sub s_Set月単位加算のデフォルト値_週間スケジュールリストから(ByVal iFK_事業所 As String, ByVal i加算_定義名 As en加算_定義名, ByVal i加算_Control As Control, Optional ByVal i加算_MyDate As MyDate = Nothing, Optional ByVal i加算_Control_RadioButton_Ⅰ As RadioButton = Nothing, Optional ByVal i加算_control_RadioButton_Ⅱ As RadioButton = Nothing, Optional ByVal iA2パターン As Integer = System.Int32.MinValue)
 
