@@ -412,6 +412,7 @@ Public Class c実績管理_自社提供_推移グラフ
                AddHandler .chk療養管理.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
                AddHandler .chk夜間訪問.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
                AddHandler .chk認知通所.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
+               AddHandler .chk定期巡回随時訪問介護看護.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
                AddHandler .chk地域通所.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
            End With
        End Sub
@@ -427,6 +428,7 @@ Public Class c実績管理_自社提供_推移グラフ
                RemoveHandler .chk療養管理.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
                RemoveHandler .chk夜間訪問.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
                RemoveHandler .chk認知通所.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
+               RemoveHandler .chk定期巡回随時訪問介護看護.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
                RemoveHandler .chk地域通所.CheckedChanged, AddressOf クライアントForm_chkサービス種類Click
 
            End With
