@@ -335,7 +335,7 @@ Public Class cデータ_利用者_スケジュール情報
         End If
         ' An unconfirmed reservation on the checked day returns Nothing without the day-by-day
         ' scan.
-        If CS.Is未契約 Then Return Nothing
+        If CS.Is未契約 AndAlso "" <> CS.部屋名称 Then Return Nothing
 
         If "" = CS.部屋名称 Then
             If is月内の全ての日をチェックする Then Return Me.find全ての日付で入居チェックする(iFK_利用者, i対象年月)
