@@ -155,6 +155,7 @@ Public Class c登録_総合事業サービスコード画面
 
                Dim frmInstance As New d事業サービスコードマスタ取込(openFileDialog1.FileName)
                Dim result = frmInstance.ShowDialog()
+               frmInstance.Dispose()
                ' Any result other than Cancel counts as imported data, so the insurer list and
                ' this whole screen are reloaded.
                If result <> System.Windows.Forms.DialogResult.Cancel Then
@@ -164,6 +165,7 @@ Public Class c登録_総合事業サービスコード画面
                End If
 
            End If
+           openFileDialog1.Dispose()
 
        End Sub
 
@@ -171,6 +173,7 @@ Public Class c登録_総合事業サービスコード画面
 
            Dim frmInstance As New d事業サービスコードマスタ取込()
            Dim result = frmInstance.ShowDialog()
+           frmInstance.Dispose()
            If result <> System.Windows.Forms.DialogResult.Cancel Then
                'データが読込まれている
                Call Run.保険者リストForm.Refresh()
@@ -195,8 +198,9 @@ Public Class c登録_総合事業サービスコード画面
 
        Public Overrides Function InvokeClearData() As Boolean
 
-           Call MyBase.InvokeClearData()
+           Dim ret As Boolean = MyBase.InvokeClearData()
            Call Me.Notifyカテゴリ別共通リスト_非選択状態()
+           Return ret
 
        End Function
 
