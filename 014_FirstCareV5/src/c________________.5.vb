@@ -357,9 +357,8 @@ Public Class cデータ_提供サービス計画書_基本
         ' Care category 13 cascades through instruction keys, 11 deletes by plan key alone, and 15
         ' walks its three day-care tables. Any other category only loses the status records above.
         If 13 = サービス区分 Then
-            ' The return value is ignored, so DeleteData_Ado still returns True when this cascade
-            ' fails.
-            f_Delete関連帳票_看護(adoObj)
+            ' DeleteData_Ado returns False when this cascade fails.
+            If f_Delete関連帳票_看護(adoObj) = False Then Return False
 
             '削除した看護の計画書に対して作成された帳票（看護計画書、看護記録、その他）の削除を行う
 
