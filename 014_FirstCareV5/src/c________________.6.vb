@@ -101,6 +101,7 @@ Public Class c居宅療養管理指導計画書_指導記録簿
             .gb4.Top = .gb3.Top + .gb3.Height + 10
             .gb5.Top = .gb4.Top + .gb4.Height + 10
             .gb5.Height = .tb5.Top + .tb5.Height + 10
+            .gb6.Top = .gb5.Top + .gb5.Height + 10
             .gb6.Height = .tb6.Top + .tb6.Height + 10
             .gb7.Top = .gb6.Top + .gb6.Height + 10
             .gb7.Height = .tb7.Top + .tb7.Height + 10
