@@ -162,7 +162,7 @@ Partial Public Class c請求_基本
                         End Select
 
                         If Not FCLib.mAdo.isNullInt(i残り最大_回数) Then
-                            intAdd回数 = Math.Min(iAdd回数, i残り最大_回数)
+                            intAdd回数 = Math.Min(intAdd回数, i残り最大_回数)
                         End If
                         ' With a zero count, only the units are added. Single-day schedules
                         ' stop here, and period schedules skip this day's subsidy rows.
@@ -279,7 +279,7 @@ Partial Public Class c請求_基本
                     End If
                 Next
             Next
-            calc明細行_回数およびサービス単位数金額まで(i明細行, i公費リスト)
+            calc明細行_回数およびサービス単位数金額まで(i明細行, i公費リスト, FCLib.mAdo.isNullInt(i残り最大_回数))
         End With
     End Sub
 
