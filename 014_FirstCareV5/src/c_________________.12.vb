@@ -701,24 +701,24 @@ Public Class c月間スケジュールA6_通所型サービス独自
         End If
 
         If "2" = Left(i有無_運動器機能向上, 1) Then
-            チェックコードList.Add(cpcl.運動器機能向上加算List(Math.Max(iパターン_運動器機能向上 - 1, 0)))
+            チェックコードList.Add(cpcl.運動器機能向上加算List(Math.Max(iパターン_運動器機能向上, 1) - 1))
         End If
 
         If "2" = Left(i有無_栄養改善, 1) Then
-            チェックコードList.Add(cpcl.栄養改善加算List(Math.Max(iパターン_栄養改善 - 1, 0)))
+            チェックコードList.Add(cpcl.栄養改善加算List(Math.Max(iパターン_栄養改善, 1) - 1))
         End If
 
         If "2" = Left(i有無_口腔機能向上, 1) Then
-            チェックコードList.Add(cpcl.口腔機能向上加算List(Math.Max(iパターン_口腔機能向上 - 1, 0)))
+            チェックコードList.Add(cpcl.口腔機能向上加算List(Math.Max(iパターン_口腔機能向上, 1) - 1))
         End If
 
         If "2" = Left(i有無_事業所評価, 1) Then
-            チェックコードList.Add(cpcl.事業所評価加算List(Math.Max(iパターン_事業所評価 - 1, 0)))
+            チェックコードList.Add(cpcl.事業所評価加算List(Math.Max(iパターン_事業所評価, 1) - 1))
         End If
 
         '入力文字4-5_若年性認知症利用者受入加算
         If iIs若年性認知症受入加算 = True Then
-            チェックコードList.Add(cpcl.若年性認知症利用者受入加算List(Math.Max(iパターン_若年性認知症受入加算 - 1, 0)))
+            チェックコードList.Add(cpcl.若年性認知症利用者受入加算List(Math.Max(iパターン_若年性認知症受入加算, 1) - 1))
         End If
 
         '－－－サービス提供体制強化加算－－－BEGIN
@@ -750,7 +750,7 @@ Public Class c月間スケジュールA6_通所型サービス独自
         '－－－サービス提供体制強化加算－－－END
 
         If "2" = Left(i生活機能向上グループ活動加算, 1) Then
-            チェックコードList.Add(cpcl.生活機能向上グループ活動加算List(Math.Max(iパターン_生活機能向上グループ活動加算 - 1, 0)))
+            チェックコードList.Add(cpcl.生活機能向上グループ活動加算List(Math.Max(iパターン_生活機能向上グループ活動加算, 1) - 1))
         End If
 
         '－－－選択的サービス複数実施加算－－－BEGIN
@@ -772,7 +772,7 @@ Public Class c月間スケジュールA6_通所型サービス独自
 
         Dim pattern_同一建物減算_Index As Integer
         If is同一建物減算 Then
-            pattern_同一建物減算_Index = Math.Max(iパターン_同一建物減算 - 1, 0)
+            pattern_同一建物減算_Index = Math.Max(iパターン_同一建物減算, 1) - 1
             If 1 = i区分 Then
                 チェックコードList.Add(cpcl.同一建物減算１List(pattern_同一建物減算_Index))
             Else
@@ -780,13 +780,12 @@ Public Class c月間スケジュールA6_通所型サービス独自
             End If
         End If
 
-        ' 連携 and 栄養スクリーニング are only checked from 201810 on. Here the ２ list depends on 運動器 alone,
-        ' while the constructor also accepts 選択的 2, 3 or 5, so the two can name different codes
-        ' for the same inputs.
+        ' 連携 and 栄養スクリーニング are only checked from 201810 on. Here the ２ list is chosen by 運動器
+        ' starting with "2", or 選択的 2, 3 or 5, as the constructor does for a single row.
         If fc.d日付関係.西暦YM_Int(i基準年月) >= 201810 Then
             If iパターン_生活機能向上加算 <> Integer.MinValue Then
                 If "2" = Left(i生活機能向上連携加算, 1) Then
-                    If "2" = Left(i有無_運動器機能向上, 1) Then
+                    If "2" = Left(i有無_運動器機能向上, 1) OrElse 2 = fc.ToInt(i選択的サービス) OrElse 3 = fc.ToInt(i選択的サービス) OrElse 5 = fc.ToInt(i選択的サービス) Then
                         チェックコードList.Add(cpcl.生活機能向上連携加算２List(Math.Max(iパターン_生活機能向上加算 - 1, 0)))
                     Else
                         チェックコードList.Add(cpcl.生活機能向上連携加算１List(Math.Max(iパターン_生活機能向上加算 - 1, 0)))
