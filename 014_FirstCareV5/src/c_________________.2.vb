@@ -186,10 +186,11 @@ Public Class cデータ_予防計画書_サービス評価表
             PrintDataList.Add(StrList)
 
             StrList = New m印刷処理.c複数行
-            If d.達成 = "一部達成" Then
-                d.達成 = "一部　達成　"
+            Dim 達成表示 As String = d.達成
+            If 達成表示 = "一部達成" Then
+                達成表示 = "一部　達成　"
             End If
-            StrList.本文 = m印刷処理.MakeSentence(d.達成, 3, vbNewLine, False)
+            StrList.本文 = m印刷処理.MakeSentence(達成表示, 3, vbNewLine, False)
             Lengths(3) = StrList.本文.Length
             PrintDataList.Add(StrList)
 
@@ -588,7 +589,7 @@ Public Class cデータ_予防計画書_サービス評価表
             hd.Text1 = strArray(i)
         Next
         strArray = StrList(6).本文
-        If strArray.Length <= 1 Then ReDim Preserve strArray(6)
+        If strArray.Length <= 1 Then ReDim Preserve strArray(5)
         hd = hd.CellCopy(hd2, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With hd
             .width = w7
