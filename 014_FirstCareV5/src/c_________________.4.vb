@@ -171,15 +171,15 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
 
     End Sub
     Private Sub クライアントForm_SelectedTab(ByVal sender As Object, ByVal e As EventArgs)
-        ' On tab index 1 the change handler is attached, on other tabs it is detached; only the
-        ' first TextBox found is affected.
+        ' On tab index 1 the change handler is attached, on other tabs it is detached; every
+        ' TextBox in the grid is affected, and each gets the handler at most once.
         Select Case クライアントForm.TabControl1.SelectedIndex
             Case 1
                 For Each c As Control In クライアントForm.tlpContent.Controls
                     Dim t = TryCast(c, TextBox)
                     If t IsNot Nothing Then
+                        RemoveHandler t.TextChanged, AddressOf Event_値変更
                         AddHandler t.TextChanged, AddressOf Event_値変更
-                        Exit For
                     End If
                 Next
             Case Else
@@ -187,7 +187,6 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
                     Dim t = TryCast(c, TextBox)
                     If t IsNot Nothing Then
                         RemoveHandler t.TextChanged, AddressOf Event_値変更
-                        Exit For
                     End If
                 Next
         End Select
@@ -681,6 +680,8 @@ Partial Public Class c提供サービス計画書_訪問介護指示書
                 MsgBox("作成日が未入力です。")
                 Return False
             End If
+        Else
+            Return False
         End If
 
         Return True 'OK！
