@@ -177,6 +177,7 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
     ''' </summary>
     Private Sub SetTabControl_Event(ByRef iTlpContent As TableLayoutPanel, ByVal iIsAdd As Boolean)
         If iIsAdd Then
+            SetTabControl_Event(iTlpContent, False)
 
             For Each iContent As Control In iTlpContent.Controls
                 Dim combo As ComboBox = TryCast(iContent, ComboBox)
@@ -633,6 +634,8 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
                 MsgBox("作成日が未入力です。")
                 Return False
             End If
+        Else
+            Return False
         End If
         Return True
     End Function
@@ -758,7 +761,9 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
 
             If Not ctrl Is Nothing Then
                 If isSelected Then
-                    e.Graphics.FillRectangle(New SolidBrush(SelectedCellBackColor), e.CellBounds)
+                    Using selectedBrush As New SolidBrush(SelectedCellBackColor)
+                        e.Graphics.FillRectangle(selectedBrush, e.CellBounds)
+                    End Using
                     ctrl.BackColor = SelectedCellBackColor
                 Else
                     ctrl.BackColor = tlp.BackColor
@@ -978,7 +983,9 @@ Partial Public Class c提供サービス計画書_訪問介護評価書
 
             If Not ctrl Is Nothing Then
                 If isSelected Then
-                    e.Graphics.FillRectangle(New SolidBrush(SelectedCellBackColor), e.CellBounds)
+                    Using selectedBrush As New SolidBrush(SelectedCellBackColor)
+                        e.Graphics.FillRectangle(selectedBrush, e.CellBounds)
+                    End Using
                     ctrl.BackColor = SelectedCellBackColor
                 Else
                     ctrl.BackColor = tlp.BackColor
