@@ -430,7 +430,7 @@ Public Class c提供サービス計画書_基本情報_通所介護計画書
         If is機能訓練計画書が存在し記録も存在する() Then
 
             ' No cancels the delete; Yes falls through to the normal delete.
-            Dim ret As MsgBoxResult = MsgBox("機能訓練記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+            Dim ret As MsgBoxResult = MsgBox("機能訓練記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical)
 
             If ret = MsgBoxResult.No Then Return
 
