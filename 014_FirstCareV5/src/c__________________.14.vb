@@ -340,11 +340,14 @@ Public Class c介護職員等特定処遇改善_加算率
   ''' <summary>
   ''' Folds 共生型 rows into their total. If the total already has excess, only the insurance units go
   ''' to the excess; otherwise within-limit units are added per bucket. When no total matches,
-  ''' item合計 is Nothing and the member access throws.
+  ''' the row is skipped.
   ''' </summary>
   Private Shared Sub calc共生型サービス減算(ByVal io当加算がマージされる明細行別表リスト As List(Of c請求_基本), ByRef w合計単位数_集計リスト As List(Of cサービス種類_FK_事業所_合計単位数_集計))
     For Each r As c請求_基本 In io当加算がマージされる明細行別表リスト.Where(Function(row) row.Is共生型行)
       Dim item合計 = cサービス種類_FK_事業所_合計単位数_集計.Find(w合計単位数_集計リスト, r.サービス種類, r.FK_事業所, r.FK_サテライト, r.Is30日超スケジュール)
+      If item合計 Is Nothing Then
+        Continue For
+      End If
 
       For tmp區分 As en.保険分と公費分 = 0 To 8
         If item合計.区分支給限度基準を超える単位数 > 0 Then
