@@ -249,6 +249,7 @@ Public Class c吹き出し_画面_計画書_クライアント
                     .Label1.Text = "サービス事業所名"
                 Else
                     .grp保険外サービス.Visible = False
+                    .hist保険外サービス_名称._Myデータ取得または設定 = dJigyosyo.対象_サービス事業所名
                 End If
             Else
                 '保険外サービスです。
@@ -286,11 +287,11 @@ Public Class c吹き出し_画面_計画書_クライアント
                 End If
             Next
             クライアントForm.hist保険外サービス_名称._Myデータリスト作成(WList)
-            ' With the composite version, an empty name gets the 77 office name for any type.
+            ' With the composite version, an empty name of type 77 gets the 77 office name.
             ' Otherwise only 73 and 75 get the 73 office name. Nothing is filled when no own
             ' office is listed.
             If Is小規模多機能版_認証済み Then
-                If fc_.Is複合型サービス版_認証済み Then
+                If fc_.Is複合型サービス版_認証済み AndAlso syurui = "77" Then
                     If クライアントForm.hist保険外サービス_名称._Myデータ取得または設定 = "" Then
                         If "" <> mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(77) Then
                             Dim sjV2 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.get_認証適用後のサービス種類別自社FK_事業所List(77))
