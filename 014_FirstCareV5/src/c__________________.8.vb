@@ -110,9 +110,14 @@ Public Class c印刷_居宅療養管理指導計画書_薬剤師
                     基本データリスト.Add(temp基本データ)
                 Next
                 For Each a基本データ As cデータ_居宅療養管理指導計画書_基本 In 基本データリスト
-                    ' Every patient gets the same PrintTargetData, and the filter is built from
+                    ' Only the current record's patient gets PrintTargetData, and the filter is built from
                     ' that patient's own PK_計画基準, not from mKeyOf関連データ.
-                    doPrint居宅療養管理指導計画書_薬剤師(arg印刷データ, PrintTargetData, a基本データ, String.Format("[PK_計画基準] = '{0}'", a基本データ.PK_計画基準))
+                    Dim a個別FindStr As String = String.Format("[PK_計画基準] = '{0}'", a基本データ.PK_計画基準)
+                    If a個別FindStr = FindStr Then
+                        doPrint居宅療養管理指導計画書_薬剤師(arg印刷データ, PrintTargetData, a基本データ, a個別FindStr)
+                    Else
+                        doPrint居宅療養管理指導計画書_薬剤師(arg印刷データ, a基本データ, a基本データ, a個別FindStr)
+                    End If
                 Next
 
             Else
