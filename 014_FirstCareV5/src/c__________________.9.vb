@@ -668,6 +668,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Me.mIsトグル_ボタン_Clickイベント無視 = True
                     Me.m利用者負担額トグル_ボタン.Visible = False
                     Me.m利用者負担額トグル_ボタン.SelectedIndex = -1
+                    Me.m利用者負担額トグル_ボタン_提供票ビュー用.SelectedIndex = -1
 
                     If sender.Equals(Me.m利用者負担額トグル_ボタン) Then
                         With Me.m利用者負担額トグル_ボタン_提供票ビュー用
