@@ -794,7 +794,10 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
 
         Dim dlg As New dlg居住サービスCSV出力オプション
         dlg.dlg基準年月 = m基準年月
-        If dlg.ShowDialog(クライアントForm) = DialogResult.Cancel Then Exit Sub
+        If dlg.ShowDialog(クライアントForm) = DialogResult.Cancel Then
+            dlg.Dispose()
+            Exit Sub
+        End If
 
         Dim title As String = ""
         ' If neither option is checked, title stays empty and createFileName returns an empty
@@ -804,6 +807,7 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
         ElseIf True = dlg.rdo本体.Checked Then
             title = "税抜"
         End If
+        dlg.Dispose()
         Try
             With クライアントForm.sfdCSV出力用
                 '以下パスの設定（引数にフォームパスを指定できる）
@@ -849,9 +853,9 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
                 PropMsg.Show("1003", MsgBoxStyle.OkOnly, "")
                 Exit Sub
             End If
-            ' Holds at most 1001 lines, header included. The ReDim below trims it to the lines
+            ' Holds one line per row plus the header. The ReDim below trims it to the lines
             ' written.
-            Dim strArray(1000) As String
+            Dim strArray(dt.Rows.Count) As String
             Dim point As Integer = -1
 
 
