@@ -934,7 +934,7 @@ Partial Public Class cデータ_療養管理_支援向け診療情報提供書
         pc = pc.CellCopy(pc, pdList, en.印刷セル_コピー方向.RIGHT, 1)
         With pc
             .Text1 = "Ｍ"
-            If 日常生活自立度 = "M" Then
+            If 日常生活自立度 = "Ｍ" OrElse 日常生活自立度 = "M" Then
                 .WithCircle = 20
             End If
         End With
