@@ -707,9 +707,9 @@ Public Class c一覧表示_サービス計画_提供サービス計画
                     id.Dis提供サービス計画_訪問看護指示書_終了Date = rd.K_訪問看護指示書_最新期間_終了日
                     id.Dis提供サービス計画_訪問看護情報提供書Date = rd.K_訪問看護情報提供書_最新作成日
                 Case 15 '通所介護、H27版対応
-                    ' The sort date uses the old-format date whenever it is set, regardless of
-                    ' which format is later. The displayed plan follows the later of the two.
-                    If Not rd.K_通所介護計画書_最新作成日 = DateTime.MinValue Then
+                    ' The sort date uses the later of the old-format and H27 dates, matching
+                    ' the displayed plan.
+                    If DateTime.Compare(rd.K_通所介護計画書_最新作成日, rd.K_H27通所介護計画書_最新作成日) > 0 Then
                         id.Dis提供サービス計画Date = rd.K_通所介護計画書_最新作成日
                     Else
                         id.Dis提供サービス計画Date = rd.K_H27通所介護計画書_最新作成日
