@@ -180,7 +180,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 				'件数
 				If 0 < InStr(クライアントcol.Name, "水分") Then
 				Else
-					クライアントcol.FooterText = ""
+					クライアントcol.FooterText = String.Format("{0:D} 件", icnt付帯的自費合計(listCol._pInt処理中Index))
 				End If
 			ElseIf 0 < InStr(クライアントcol.Name, "入浴記録") Then
 				'件数
@@ -269,13 +269,13 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         '描画するセルの各パーツを取得する
         PaintParts_共通 = e.PaintParts
 
-        'セル列情報を取得する
-        col列Header = CType(sender, DataGridView).Columns(e.ColumnIndex)
-
         '列或いは行番号がマイナスの為、関連なくなるとき処理中止
         If (e.ColumnIndex < 0 OrElse e.RowIndex < 0) Then
             Exit Sub
         End If
+
+        'セル列情報を取得する
+        col列Header = CType(sender, DataGridView).Columns(e.ColumnIndex)
 
         'セルの情報を取得する
         セル = CType(sender, DataGridView).Rows(e.RowIndex).Cells(e.ColumnIndex)
