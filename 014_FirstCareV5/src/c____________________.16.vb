@@ -11,6 +11,9 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
         Dim 行Idx As Integer = e.RowIndex
         Dim 列IDX As Integer = e.ColumnIndex
+        If 行Idx < 0 OrElse 列IDX < 0 Then
+            Exit Sub
+        End If
         Dim Name As String = クライアントForm.view日付別利用者一覧.Columns(列IDX).Name
         ' Cells hidden because of absence get no hover highlight.
         If is欠席による非表示セル(行Idx, 列IDX) Then
@@ -43,6 +46,9 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
         Dim 行Idx As Integer = e.RowIndex
         Dim 列IDX As Integer = e.ColumnIndex
+        If 行Idx < 0 OrElse 列IDX < 0 Then
+            Exit Sub
+        End If
         Dim Name As String = クライアントForm.view日付別利用者一覧.Columns(列IDX).Name
 
         ' Clearing the name before invalidating makes the left cell repaint without the highlight.
