@@ -479,7 +479,9 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 Dim r = New cFor(Of cデータ_バイタル)(list, cFor(Of cデータ_バイタル).en処理順.最後から)
                 For Each s As cデータ_バイタル In r
                     If "" <> s.体温 Then
-                        Return String.Format("{0:#0.0}", s.体温)
+                        ' A number is shown with one decimal; other text is shown as entered.
+                        If IsNumeric(s.体温) Then Return String.Format("{0:#0.0}", CDbl(s.体温))
+                        Return s.体温
                     End If
                 Next
 
