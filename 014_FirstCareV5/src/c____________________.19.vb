@@ -277,12 +277,12 @@ Public Class c実績管理_介護予防ケアマネジメント費設定
                 Dim wy = mCashManager.Get利用者情報(.GetString("FK_利用者"))
                 ' Insurer info is taken as of the first day of the month, while 請求対象年月 below uses
                 ' the last day.
-                Dim w保険者情報 = wy.GetHokensyoInf(fc.d日付関係.西暦YM_Int2Date月初(Selected基準年月), False, "")
+                Dim w保険者情報 = If(wy Is Nothing, Nothing, wy.GetHokensyoInf(fc.d日付関係.西暦YM_Int2Date月初(Selected基準年月), False, ""))
                 Dim is予防ケア適用 As Boolean
                 '予防ケア適用判断 20180226
                 Dim 状態 As String = .GetString("実績_状態")
                 Dim 単位数 As Integer = .GetInt("単位数管理_合計_利用単位数")
-                is予防ケア適用 = w保険者情報.IsYobo AndAlso c請求_利用者情報.countServiceInTanisuKanri(list単位数管理.Where(Function(td) td.FK_利用者 = wy.PK_Key).ToList)
+                is予防ケア適用 = wy IsNot Nothing AndAlso w保険者情報.IsYobo AndAlso c請求_利用者情報.countServiceInTanisuKanri(list単位数管理.Where(Function(td) td.FK_利用者 = wy.PK_Key).ToList)
                 If wy IsNot Nothing Then
                     ' This branch is deliberately empty. It is tested first, so IsTajigyosyo
                     ' clients are never listed, even if IsJigyo or is予防ケア適用 would also be true.
