@@ -172,7 +172,7 @@ Public Class cデータ_登録情報_総合事業サービスコード
     Public Overrides Function LoadData_Ado(adoObj As cAdo) As Boolean
         If MyBase.LoadData_Ado(adoObj) = False Then Return False
 
-
+        Return True
     End Function
 
 
