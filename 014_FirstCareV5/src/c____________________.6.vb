@@ -339,7 +339,6 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
         End With
         w_Cell = w_Cell.CellCopy(w_Cell_First, pdList, en.印刷セル_コピー方向.下へ, 1)
 
-        pdList.Add(w_Cell)
         With w_Cell
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
@@ -369,7 +368,6 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
             .height = 0
         End With
         w_Cell = w_Cell.CellCopy(w_Cell_First, pdList, en.印刷セル_コピー方向.下へ, 1)
-        pdList.Add(w_Cell)
         With w_Cell
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
@@ -408,7 +406,6 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
             .height = 0
         End With
         w_Cell = w_Cell.CellCopy(w_Cell_First, pdList, en.印刷セル_コピー方向.下へ, 1)
-        pdList.Add(w_Cell)
         With w_Cell
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
