@@ -445,13 +445,13 @@ Public Class cデータ_提供サービス計画書_通所介護計画書
         JorudanList.Add(Me._援助内容データ.留意事項3)
         JorudanLists.Add(JorudanList)
 
-        ' MaxRows is set to 0 only before this loop. So each support row is padded to the largest
-        ' line count of itself and any earlier row: texts of 12, 4 and 6 lines give three rows of
-        ' 12.
+        ' MaxRows is set to 0 for each support row. So each row is padded to its own largest
+        ' line count: texts of 12, 4 and 6 lines give rows of 12, 9 and 9.
         For Each JorudanList In JorudanLists
 
             oneRecordPrintCell = New List(Of m印刷処理.c複数行)()
             StrList = New List(Of Integer)()
+            MaxRows = 0
 
             OneRecordPrintCellElement = New m印刷処理.c複数行()
             ' Line lengths of 5, 8 and 14 match the 220, 320 and 540 columns.
