@@ -317,7 +317,7 @@ Public Class ContItem履歴_福祉用具 : Inherits ToolStripMenuItem
         Dim tb As TextBox = SendTextBox(Me, sender)
         Dim 最大行数 As Integer = Text行数.Get最大行数(tb)
 
-        Dim Dlg As New Dlg履歴(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString, "")
+        Using Dlg As New Dlg履歴(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString, "")
         Dlg.ShowDialog(tb.TopLevelControl)
 
         If Dlg.Flg上書 = True Then
@@ -353,6 +353,7 @@ Public Class ContItem履歴_福祉用具 : Inherits ToolStripMenuItem
             End If
             tb.SelectedText = Dlg.値
         End If
+        End Using
     End Sub
 End Class
 
@@ -375,7 +376,7 @@ Public Class ContItem文例_福祉用具 : Inherits ToolStripMenuItem
         Dim tb As TextBox = SendTextBox(Me, sender)
         Dim 最大行数 As Integer = Text行数.Get最大行数(tb)
 
-        Dim Dlg As New Dlg文例(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString)
+        Using Dlg As New Dlg文例(mTbl_NAME, mField_NAME, tb.MaxLength, DisplayString)
         Dlg.ShowDialog(tb.TopLevelControl)
 
         If Dlg.Flg上書 = True Then
@@ -412,6 +413,7 @@ Public Class ContItem文例_福祉用具 : Inherits ToolStripMenuItem
             End If
             tb.SelectedText = Dlg.値
         End If
+        End Using
     End Sub
 End Class
 
