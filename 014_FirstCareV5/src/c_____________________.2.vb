@@ -179,6 +179,7 @@ Public Class cデータ_提供サービス計画書_訪問看護報告書
 
         訪問日1 = Replace(訪問日1, "レ", "✔")
         訪問日2 = Replace(訪問日2, "レ", "✔")
+        Return True
     End Function
 #Region "一度ロックして登録したかった（レアケース）"
     Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, isNew As Boolean) As Boolean
