@@ -533,7 +533,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
             ' A trailing empty line is dropped so it does not take up a printed row. This only
             ' applies when the last element is exactly "".
             If "" = wInfo.本文(wInfo.本文.Length - 1) Then
-                ReDim Preserve wInfo.本文(wInfo.本文.Length - 1)
+                ReDim Preserve wInfo.本文(wInfo.本文.Length - 2)
             End If
 
             w1row.Add(wInfo)
