@@ -32,7 +32,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         ' A first entry whose first body line is "dummy" sets this flag for the whole call. The
         ' first column of every row then prints a blank, and rows take the double height set
         ' below.
-        If StrList(0).本文(1) = "dummy" Then preRowEmpty = True
+        If StrList.Count > 0 AndAlso StrList(0).本文.Length > 1 AndAlso StrList(0).本文(1) = "dummy" Then preRowEmpty = True
         ' Each group of five entries is one printed row. With fewer than five entries nothing is
         ' printed, and entries left over after the last full group of five are not printed.
         For i = 0 To StrList.Count - 5 Step 5
