@@ -129,9 +129,9 @@ Public Class cデータ_提供サービス計画書_訪問介護指示書
                 End If
 
                 If 手順.更新キー <> "" Then
-                    手順.SaveData(False, "", "")
+                    If 手順.SaveData(False, "", "") = False Then ret = False
                 Else
-                    手順.SaveData(True, "", "")
+                    If 手順.SaveData(True, "", "") = False Then ret = False
                 End If
 
             Next
