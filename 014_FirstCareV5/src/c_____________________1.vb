@@ -232,6 +232,7 @@ Public Class cデータ_提供サービス計画書_利用者状況記録1
         '改行する
         PageCount = 0
         IntPage数 = 0
+        Int1ページ目書き込み行 = 0
         ' The first chunk gets only the rows left on the current page, and each further chunk gets
         ' a full later-page count. Every section below repeats this call pattern.
         Page数Set = ChangePageList(MakeSentenceList, Int書き込み可能行数(IntPage数), Int2ページ目以降行数, True)
