@@ -2465,6 +2465,8 @@ SkipWork:
         Next
         If f_ChangePage_複数行対応でない項目(LineCounter, Int1ページ目書き込み行, printDataList, ThisBlockPdList, RefTop, Page数) = True Then
             RefTop = 200
+            ' The new page starts empty. The loop below adds the body lines itself.
+            Int1ページ目書き込み行 = 0
         Else
             ' With no page break, the count is put back to its earlier value. The loop below
             ' adds the body lines itself, so keeping the reservation would count them twice.
@@ -2496,8 +2498,8 @@ SkipWork:
                 For Each ichiran_Gyo As List(Of m印刷処理.c複数行) In ichiran_Block
                     _Col += 1
                     If IsCountgyo Then
-                        ' Here the full 本文.Length, including the unused slot 0, is added to
-                        ' the page count.
+                        ' 本文.Length is the body lines plus one: the heading line drawn above
+                        ' them (the chunking reserves the same one line per page).
                         .Int1ページ目書き込み行 += ichiran_Gyo(0).本文.Length
                     End If
                     Call .s_ExecPrint記録書Ⅰ_タイプ縦(Page, printDataList, RefTop, ichiran_Gyo, _Col, printWidth, iLeft, iWidth)
