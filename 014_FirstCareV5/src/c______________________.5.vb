@@ -296,8 +296,9 @@ Public Class c予定管理_提供モード_利用者_事業者別_一覧
             With .Items
                 ' The current selection is kept before clearing and is reselected by key after the
                 ' rebuild.
+                Dim oldKey As String = ""
                 If Not Me.画面_支援事業者combo.SelectedItem Is Nothing Then
-                    iSelectedComboData = Me.画面_支援事業者combo.SelectedItem
+                    oldKey = DirectCast(Me.画面_支援事業者combo.SelectedItem, cComboData).内部キー
                 End If
                 .Clear()
                 ' The first entry has an empty key and means all support offices.
@@ -316,7 +317,7 @@ Public Class c予定管理_提供モード_利用者_事業者別_一覧
                     oCombo = New cComboData(mei, keisosyoKey)
                     .Add(oCombo)
 
-                    If (oCombo.内部キー = iSelectedComboData.内部キー) Then
+                    If (oCombo.内部キー = oldKey) Then
                         iSelectedComboData = oCombo
                     End If
                 Next
