@@ -274,7 +274,7 @@ Public Class cデータ_サービス計画_提供サービス計画書_福祉用
         Dim i As Integer = s.IndexOf(".")
         If i > -1 Then
             If value = "" Then
-                m変数 = ""
+                m変数 = s.Substring(0, i)
             Else
                 m変数 = s.Substring(0, i) + "." + value
             End If
