@@ -190,7 +190,7 @@ Partial Public Class c画面_請求_医療保険請求
 
 						基本療養費である = False
 						For Each 基本療養費コード As String In 基本療養費コードリスト
-							If 基本療養費コード = 検索中の医療レセコン.サービスコード Then
+							If 基本療養費コード = 重複チェック対象の医療レセコン.サービスコード Then
 								基本療養費である = True
 								Exit For
 							End If
