@@ -69,6 +69,7 @@ Partial Public Class c画面_国保連or包括
             ' files gathered in this dialog.
             d給付管理票の結合1.三月以前分_でんそう君用_計画費や明細書_リスト = New List(Of String)
             d給付管理票の結合1.三月以前_給付管理データ_ファイル名_リスト = New List(Of String)
+            fc給付管理票の結合.Dispose()
             Exit Sub
         End If
 
@@ -96,6 +97,7 @@ Partial Public Class c画面_国保連or包括
         ElseIf fc給付管理票の結合.radioTMS.Checked Then
             Me.クライアントForm.radioTMSへ引き継ぎ.Checked = True
         End If
+        fc給付管理票の結合.Dispose()
         ' A null sender skips this, so the handler can also be called without a button.
         If Not Me.mIs包括支援_データ出力 = True AndAlso sender IsNot Nothing Then CType(sender, Button).Enabled = False
 
