@@ -297,8 +297,8 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         Dim cellLf As c印刷_Cell
         Dim ありなしheight As Integer
         Dim i As Integer
-        ' The counter rises by one for each heading item, all added before anything is drawn.
-        Int1ページ目書き込み行 += i見出し情報.Length
+        ' The counter rises by two for each heading item (heading row and answer row), all added before anything is drawn.
+        Int1ページ目書き込み行 += i見出し情報.Length * 2
 
         Dim cell見出し As c印刷_Cell
         ありなしheight = 35
