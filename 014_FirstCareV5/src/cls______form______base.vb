@@ -353,8 +353,8 @@ Partial Public MustInherit Class c吹き出し_画面_共通
         iサービス種類 = Mid(iサービス種類, 1, 2)
         '↓公費の期間が月間以下なのか月途中なのかを判定中
 
-        If i請求_利用者情報 IsNot Nothing AndAlso i請求_利用者情報.公費リスト IsNot Nothing AndAlso
-                        0 = i請求_利用者情報.公費リスト.Count Then
+        If i請求_利用者情報 IsNot Nothing AndAlso (i請求_利用者情報.公費リスト Is Nothing OrElse
+                        0 = i請求_利用者情報.公費リスト.Count) Then
             Return True
         End If
 
@@ -399,8 +399,8 @@ Partial Public MustInherit Class c吹き出し_画面_共通
                             "66" = iサービス種類 OrElse
                             ("73" = iサービス種類 AndAlso 4 <> fc.ToInt(iサービス種別)) OrElse
                             ("75" = iサービス種類 AndAlso 4 <> fc.ToInt(iサービス種別)) OrElse
-                            ("76" = iサービス種類 AndAlso 4 <> fc.ToInt(iサービス種別) AndAlso 5 <> fc.ToInt(iサービス種別)) OrElse
-                            ("76" = iサービス種類 AndAlso 6 <> fc.ToInt(iサービス種別) AndAlso 7 <> fc.ToInt(iサービス種別)) OrElse
+                            (("76" = iサービス種類 AndAlso 4 <> fc.ToInt(iサービス種別) AndAlso 5 <> fc.ToInt(iサービス種別)) AndAlso
+                            ("76" = iサービス種類 AndAlso 6 <> fc.ToInt(iサービス種別) AndAlso 7 <> fc.ToInt(iサービス種別))) OrElse
                             ("77" = iサービス種類 AndAlso 4 <> fc.ToInt(iサービス種別) AndAlso 5 <> fc.ToInt(iサービス種別) AndAlso 9 <> fc.ToInt(iサービス種別)) OrElse
                             ("71" = iサービス種類 AndAlso (0 = fc.ToInt(iサービス種別) OrElse 2 = fc.ToInt(iサービス種別))) OrElse
                             (iサービス種類 = "A1" And iIs月単位) OrElse
