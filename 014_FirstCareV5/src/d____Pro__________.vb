@@ -146,7 +146,7 @@ Partial Public Class dアサインPro予定情報アップロード
     Private Sub MyDataGridView1_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles MyDataGridView1.CellFormatting
 
         ' Row 0 has no row above, and only the name column is merged.
-        If e.RowIndex = 0 Or e.ColumnIndex <> 0 Then Exit Sub '一行目 OR 利用者名以外なら何もしない
+        If e.RowIndex < 1 Or e.ColumnIndex <> 0 Then Exit Sub '一行目 OR 利用者名以外なら何もしない
 
         If Me.IsTheSameCellValue(e.ColumnIndex, e.RowIndex) Then
             e.Value = ""  ''セル内の文字を表示しない
