@@ -690,7 +690,8 @@ Public MustInherit Class Abstract画面_基本_H27機能訓練計画書評価関
                                                       画面_DataSelectList_H27機能訓練計画書.Items.Count, _
                                                       dateDlg_評価日_初期値)
 
-            If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' OK with no plan chosen (the key is left empty) goes the way of a cancel.
+            If dlg.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso dlg.PK機能訓練計画書 <> "" Then
                 NewDate = dlg.評価日
                 wPK機能訓練計画書 = dlg.PK機能訓練計画書
                 w機能訓練計画書SelectedText = dlg.cmb機能訓練計画書.Text

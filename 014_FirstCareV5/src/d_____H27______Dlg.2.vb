@@ -9,8 +9,10 @@ Public Class d新規作成_H27機能訓練評価Dlg
         ' assigned below.
         DialogResult = Windows.Forms.DialogResult.OK
         評価日 = Date作成日._My日付
-        ' Items must be FCLib.cComboData and one must be selected; the stored key is its 内部キー.
-        PK機能訓練計画書 = CType(cmb機能訓練計画書.SelectedItem, FCLib.cComboData).内部キー
+        ' Items must be FCLib.cComboData; when one is selected, the stored key is its 内部キー.
+        If cmb機能訓練計画書.SelectedItem IsNot Nothing Then
+            PK機能訓練計画書 = CType(cmb機能訓練計画書.SelectedItem, FCLib.cComboData).内部キー
+        End If
         機能訓練計画書selectedIndex = cmb機能訓練計画書.SelectedIndex
 
         Me.Close()
