@@ -16,6 +16,7 @@ Public Class dレポート期間設定
                 btns(i).Text = String.Format("{0}日間", periods(i))
             Else
                 btns(i).Text = "未使用"
+                btns(i).Enabled = False
             End If
         Next
 
