@@ -26,6 +26,11 @@ Public Class d島村_新規作成_基本Dlg
 
         ' Items in cmb計画作成日 were added in mK1List order, so SelectedIndex picks the matching plan.
         If mK1List IsNot Nothing Then
+            ' With no plan to choose (none made yet, or all filtered out on page 7) OK is refused.
+            If cmb計画作成日.SelectedIndex < 0 Then
+                MsgBox("対応する計画書(1)を選択してください。")
+                Exit Sub
+            End If
             新規_計画書1データ = mK1List(cmb計画作成日.SelectedIndex)
         End If
 
