@@ -141,7 +141,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
 
         msg &= vbCr
         msg &= vbCr & "よろしいですか？"
-        If MsgBoxResult.No = MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical) Then
+        If MsgBoxResult.No = MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) Then
             Return
         End If
 
@@ -194,7 +194,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
 
             If c.Is高齢者住宅版_入居の利用者 Then
                 '表示する
-                If 部屋予約情報.f_Find部屋情報(c.PK_Key) Is Nothing Then
+                If 部屋予約情報 Is Nothing OrElse 部屋予約情報.f_Find部屋情報(c.PK_Key) Is Nothing Then
                     Continue For
                 End If
             Else
