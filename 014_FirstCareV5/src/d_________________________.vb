@@ -16,7 +16,7 @@ Public Class d被保険者証給付制限_入力順不正データ_次回表示�
         Me.Text = IO.Path.GetFileNameWithoutExtension(fileName)
         ' The designer text must keep its {0} placeholder.
         lblMessageFile.Text = String.Format(lblMessageFile.Text, fileName)
-        btn表示する.Focus()
+        Me.ActiveControl = btn表示する
     End Sub
 
     Private Sub Button_Click(sender As Object, e As EventArgs) Handles btn表示する.Click, btn表示しない.Click
