@@ -141,7 +141,7 @@ Partial Public Class dlgDBメンテナンス
                     Dim sql条件 = ""
                     ' The value is upper-cased before the prefix test, so operators typed in lower
                     ' case are recognised.
-                    For Each 条件 As String In {"IS NULL", "IS NOT NULL", "=", "<>", "!=", "<", ">", "<=", ">=", "=<", "=>", "BETWEEN ", "LIKE ", "In "}
+                    For Each 条件 As String In {"IS NULL", "IS NOT NULL", "=", "<>", "!=", "<", ">", "<=", ">=", "=<", "=>", "BETWEEN ", "LIKE ", "IN "}
                         If 条件 = UCase(Mid(項目名, 1, Len(条件))) Then
                             sql条件 = 条件
                             Exit For
@@ -152,7 +152,7 @@ Partial Public Class dlgDBメンテナンス
                     If sql条件 = "" Then
                         sql条件 = " = "
                         ' A value already starting with a quote is not quoted again.
-                        If Not "'" = Mid(項目名, 1, Len("'")) Then 項目名 = "'" & 項目名 & "'"
+                        If Not "'" = Mid(項目名, 1, Len("'")) Then 項目名 = "'" & Replace(項目名, "'", "''") & "'"
                     Else
                         sql条件 = ""
                     End If
@@ -195,7 +195,7 @@ Partial Public Class dlgDBメンテナンス
         ElseIf sql文_タイプ = enSQL文_タイプ.SelectCount文 Then
             ' Without a condition every row is counted; otherwise only rows where the first
             ' conditioned column is not null.
-            sql文 = "Select Count(" & IIf("" = sql項目名, "*", sql項目名) & ") As [Count値] " & stTbl & " " & sqlウエア
+            sql文 = "Select Count(" & IIf("" = sql項目名, "*", "[" & sql項目名 & "]") & ") As [Count値] " & stTbl & " " & sqlウエア
         ElseIf sql文_タイプ = enSQL文_タイプ.SelectMax文 Then
             sql文 = "Select Max([" & sql項目名 & "]) As [Max値] " & stTbl & " " & sqlウエア
         ElseIf sql文_タイプ = enSQL文_タイプ.SelectMin文 Then
@@ -512,8 +512,9 @@ Partial Public Class dlgDBメンテナンス
         '2017/09
         If view結果表示.Visible Then
             If 1 <= view結果表示.Rows.Count Then
-                ' The row index is used directly as a column index of the result grid.
-                view結果表示.FirstDisplayedScrollingColumnIndex = e.RowIndex
+                ' The result grid column is found by the name shown in the row.
+                Dim 列名 As String = "" & view検索条件.Rows(e.RowIndex).Cells(0).Value
+                If view結果表示.Columns.Contains(列名) Then view結果表示.FirstDisplayedScrollingColumnIndex = view結果表示.Columns(列名).Index
             End If
         End If
     End Sub
