@@ -148,11 +148,12 @@ Partial Public Class dlgDBメンテナンス
         Dim newVal As String = e.FormattedValue
         ' A DBNull cell compares as the text "NULL", so typing NULL into an empty cell issues no
         ' update. Empty or "NULL" input is written as SQL NULL below.
-        Dim orgVal As String = IIf(IsDBNull(view結果表示.Rows(e.RowIndex).Cells(e.ColumnIndex).Value), "NULL", view結果表示.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)
+        Dim orgVal As String = IIf(IsDBNull(view結果表示.Rows(e.RowIndex).Cells(e.ColumnIndex).Value), "NULL", Convert.ToString(view結果表示.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue))
 
         If Not mIsDB更新不可 AndAlso newVal <> orgVal Then
             '一括更新処理
             If 0 >= cmbテーブル名.SelectedIndex Then Exit Sub
+            If Not view結果表示.Columns.Contains("更新キー") Then Exit Sub
             ' Values are quoted with single quotes doubled. The row is found by its 更新キー, which is
             ' why that column is made read-only after each display.
             Dim updateSql As String = "Update [{0}] Set [{1}] = {2} Where [更新キー] = '{3}'"
@@ -363,6 +364,7 @@ Partial Public Class dlgDBメンテナンス
     ''' bound list is a DataView.
     ''' </summary>
     Private Sub s_remove最終行()
+        If view結果表示.DataSource Is Nothing Then Exit Sub
         ' CurrencyManager を取得  
         Dim bs As CurrencyManager = CType(view結果表示.BindingContext(view結果表示.DataSource, view結果表示.DataMember), CurrencyManager)
         ' DataView を取得  
@@ -427,6 +429,8 @@ Partial Public Class dlgDBメンテナンス
                     ' DBNull and empty strings are both written as NULL.
                     If "" = row.Cells(ii).Value.ToString Then
                         vl = vl & "NULL"
+                    ElseIf TypeOf row.Cells(ii).Value Is Byte() Then
+                        vl = vl & "0x" & BitConverter.ToString(DirectCast(row.Cells(ii).Value, Byte())).Replace("-", "")
                     Else
                         vl = vl & "'" & Replace(row.Cells(ii).Value.ToString, "'", "''") & "'"
                     End If
