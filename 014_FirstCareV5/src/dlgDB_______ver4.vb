@@ -391,7 +391,7 @@ Partial Public Class dlgDBメンテナンス
         Dim limitCount As Integer = Val(txtLimitレコード数.Text)
         'btn検索　内で、set値されている。
         If TotalCount > limitCount Then
-            If view検索条件.Rows.Count = limitCount Then
+            If view結果表示.Rows.Count = limitCount Then
                 MsgBox(String.Format("一部のレコードのみ表示します。({0:N0}件中、{1:N0}件)", TotalCount, limitCount))
             End If
         End If
