@@ -79,7 +79,9 @@ Public Class dlgTMS利用者検索
         ' The whole Response list is wrapped in one object, so the grid is bound to a one-element
         ' list.
         Dim hOut As New OutRange_Custom With {.Response = hBase.Response}
-        dgv.DataSource = New List(Of OutRange_Custom) From {hOut}
+        dgv.DataSource = If(hBase.Response IsNot Nothing AndAlso 0 < hBase.Response.Count,
+                            New List(Of OutRange_Custom) From {hOut},
+                            New List(Of OutRange_Custom))
 
         With dgv
 
@@ -94,15 +96,15 @@ Public Class dlgTMS利用者検索
             ' and fc_csu_no properties, in that order.
             .Columns.Item(0).Width = 200
             .Columns.Item(0).HeaderText = "住所"
-            .Columns.Item(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns.Item(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
             .Columns.Item(1).Width = 150
             .Columns.Item(1).HeaderText = "tms_csu_id"
-            .Columns.Item(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns.Item(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             .Columns.Item(2).Width = 150
             .Columns.Item(2).HeaderText = "fc_csu_no"
-            .Columns.Item(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns.Item(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         End With
 
