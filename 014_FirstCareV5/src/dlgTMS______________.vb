@@ -404,8 +404,8 @@ Public Class dlgTMS_アップロード利用者一覧選択
                 Exit Do
 
             End If
+            If 99 <= i Then Exit Do
             i += 1
-            If 99 < i Then Exit Do
         Loop
 
         ReDim Preserve wTemp_ComboList(i)
