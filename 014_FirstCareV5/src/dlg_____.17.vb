@@ -1371,6 +1371,7 @@ Partial Public Class dlg利用者追加
         ' A new dialog is needed because the earlier one was closed in the Finally block.
         f = New d請求計算_進行状況
         f.Show(Me)
+        Try
 
         '作成した週間予定から月間予定を展開
         create週間から月間へ展開(ado, i作成年月, f)
@@ -1404,9 +1405,11 @@ Partial Public Class dlg利用者追加
         create実績月単位情報を予定から作成(ado, i翌月, f)
 
         do請求計算(ado, i翌月, f)
+        Finally
 
         f.Close()
 
+        End Try
         ' Runs a second time so the next-month data is also processed. It is not reached when
         ' either prompt is answered No, but the first call has already run by then.
         Call s_doデータ登録後の処理(ado)
