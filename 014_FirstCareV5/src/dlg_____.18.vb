@@ -86,6 +86,7 @@ Partial Public Class dlg利用者追加
             End If
             mLock.UnLockDB(adoObj, "", Nothing)
         Catch ex As Exception
+            Call MsgBox("create実績スケジュールを予定から作成()：エラー発生！ " & ex.Message)
             mLock.CancelLockDB(adoObj)
         End Try
 
@@ -169,6 +170,7 @@ Partial Public Class dlg利用者追加
             End If
             mLock.UnLockDB(adoObj, "", Nothing)
         Catch ex As Exception
+            Call MsgBox("create実績月単位情報を予定から作成()：エラー発生！ " & ex.Message)
             mLock.CancelLockDB(adoObj)
         End Try
 
