@@ -100,6 +100,8 @@ Partial Public Class dlg利用者追加
         ' reports success.
         If ado.LockありのDB更新(AddressOf f_Add利用者) Then
             s_doデータ登録後の処理(ado)
+        Else
+            Exit Sub
         End If
 
         ' The list is reselected and refreshed only after a new recipient key has been set.
