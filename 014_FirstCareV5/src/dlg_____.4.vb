@@ -318,7 +318,12 @@ Partial Public Class dlg利用者追加
 								With data
 									.自己_PK_事業所_43 = mデータ_事業者.PK_サービス事業者
 									.自己_事業所番号_43 = mデータ_事業者.事業所番号
+									.自己_PK_事業所_46 = mデータ_事業者.PK_サービス事業者
+									.自己_事業所番号_46 = mデータ_事業者.事業所番号
+									.自己_PK_事業所_99 = mデータ_事業者.PK_サービス事業者
+									.自己_事業所番号_99 = mデータ_事業者.事業所番号
 								End With
+								rec.Append()
 								rec.Save_1レコード(data, data.GetType.GetFields())
 							Next
 						End If
