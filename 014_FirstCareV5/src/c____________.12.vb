@@ -583,6 +583,8 @@ Partial Public Class c画面_請求_医療保険請求
 
             mData.DeleteAllJob()
 
+            mIsIgnoreComboEvent = True
+            mIs起動_初回 = True
             クライアントForm_Myプログラム開始()
 
         End With
