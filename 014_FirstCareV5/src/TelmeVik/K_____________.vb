@@ -89,6 +89,8 @@ Partial Public Class c画面_国保連or包括
 
             ' Deletes every registered job and reloads the screen from the start.
             Me.mData.DeleteAllJob()
+            mIsIgnoreComboEvent = True
+            mIs起動_初回 = True
             クライアントForm_Myプログラム開始()
 
         End With
