@@ -356,7 +356,7 @@ Partial Public Class c画面_国保連or包括
         Loop Until i > 99
 
         ' Trims to the entries filled; at most 100 months are built.
-        ReDim Preserve list(i)
+        ReDim Preserve list(Math.Min(i, 99))
 
         Return list
 
