@@ -1180,7 +1180,7 @@ Public Class c画面_利用者請求
             If min年月1 > iYYMM Then Exit For
         Next
         ' After Exit For, i is the index of the last filled entry, so the array keeps i + 1 items.
-        ReDim Preserve iList(i)
+        ReDim Preserve iList(Math.Min(i, 99))
 
 
         Return iList
