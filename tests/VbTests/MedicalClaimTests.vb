@@ -145,4 +145,20 @@ Partial Public Class DataLayerTests
         Assert.Equal({"06130012", "67138016"}, {noType.保険者番号, retiree.保険者番号})
     End Sub
 
+    <Fact>
+    Public Sub MedicalMonthCheck_InstructionPeriodOutsideTheMonthIsReportedOnce()
+        ' 指示期間 row 1 in January, the month checked is February: one error, its message once.
+        Dim check = Function(row2 As Date) New c医療_月単位情報_入力値Checker().check月単位情報("安定", "脳梗塞後遺症",
+            #1/1/2024#, #1/31/2024#, row2, If(row2 = Nothing, Nothing, #1/31/2024#), Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+            Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+            "病院", "医師", #4/1/2023#, False, "", "", 202402, False, "", Nothing)
+        Dim msg = check(Nothing)
+        Assert.StartsWith("1件のエラーが見つかりました。", msg)
+        Assert.Equal(1, msg.Split({"が含まれていません。"}, StringSplitOptions.None).Length - 1)
+        ' Row 2 missing the month too: its follow-up line names 指示期間's row 2.
+        msg = check(#1/15/2024#)
+        Assert.StartsWith("2件のエラーが見つかりました。", msg)
+        Assert.Contains(cDefine.FULL_SPACE & "指示期間(２行目)を確認してください。", msg)
+    End Sub
+
 End Class
