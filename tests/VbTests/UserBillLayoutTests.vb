@@ -66,4 +66,24 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub UserBillList_GrandTotalPrintsWhenTheLastPaymentGroupHasNoBill()
+        ' Grouped by payment method: 振込 has a bill, 口座振替 (the last group) has none.
+        Dim users As New List(Of c請求_利用者情報) From {
+            New c請求_利用者情報 With {.FK_利用者 = "U1", .利用者請求書_お支払い方法 = "振込", .請求年月_月初 = #4/1/2024#},
+            New c請求_利用者情報 With {.FK_利用者 = "U2", .利用者請求書_お支払い方法 = "口座振替", .請求年月_月初 = #4/1/2024#}}
+        Dim bills As New List(Of cデータ_請求_利用者請求書) From {New cデータ_請求_利用者請求書 With {.FK_利用者 = "U1", .氏名 = "山田 太郎"}}
+        Dim was = c印刷_利用者請求_一覧表.Is支払方法_対応
+        c印刷_利用者請求_一覧表.Is支払方法_対応 = True
+        Try
+            Call New c印刷_利用者請求_一覧表().Exec利用者請求一覧表_印刷(202404, bills, users)
+        Finally
+            c印刷_利用者請求_一覧表.Is支払方法_対応 = was
+        End Try
+
+        Dim texts = m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) Trim(c.Text1)).ToList()
+        Assert.Contains(texts, Function(s) s.EndsWith("小計"))
+        Assert.Contains("総合計", texts)
+    End Sub
+
 End Class
