@@ -629,7 +629,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
                         End If
                     Else
                         Dim is回数 As Boolean = False
-                        If "A5" = Mid(.対象_サービス種類, 1, 2) OrElse "A5" = Mid(.対象_サービス種類, 1, 2) Then
+                        If "A5" = Mid(.対象_サービス種類, 1, 2) OrElse "A6" = Mid(.対象_サービス種類, 1, 2) Then
                             is回数 = .Is通所型サービス_回数()
                         ElseIf "A1" = Mid(.対象_サービス種類, 1, 2) Then
                             If Mid(.対象_A1_訪問型サービス_介護費区分, 2, 1) = "Ⅳ" _
