@@ -86,4 +86,28 @@ Partial Public Class DataLayerTests
         Assert.Contains("総合計", texts)
     End Sub
 
+    <Fact>
+    Public Sub UserBill_CalendarWithNonInsuranceRowStaysInsideThePrintWidth()
+        ' A 31-day month, printing the calendar with its non-insurance row and that row's 100-wide label column.
+        Dim keepCalendar = PropIni.PrintOption利用者請求書_ご利用日カレンダーを印刷する
+        Dim keep = PropIni.PrintOption利用者請求書_保険外のご利用日を印刷する
+        Dim keepMonth = cデータ_請求_利用者請求書.請求対象年月
+        mCashManager.ReloadCashData(True)
+        Try
+            PropIni.PrintOption利用者請求書_ご利用日カレンダーを印刷する = True
+            PropIni.PrintOption利用者請求書_保険外のご利用日を印刷する = True
+            cデータ_請求_利用者請求書.請求対象年月 = #1/31/2020#
+            Dim cells As New List(Of c印刷_Cell)
+            GetType(c印刷_利用者請求書).GetMethod("m_printサービス提供日カレンダー", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(New c印刷_利用者請求書(), New Object() {cells, New cデータ_請求_利用者請求書(), 100, New c印刷_Cell, 1700})
+
+            Dim day31 = cells.First(Function(c) c.Text1 = "31")
+            Assert.True(day31.left + day31.width <= 1700, "day 31 ends at " & (day31.left + day31.width))
+        Finally
+            PropIni.PrintOption利用者請求書_ご利用日カレンダーを印刷する = keepCalendar
+            PropIni.PrintOption利用者請求書_保険外のご利用日を印刷する = keep
+            cデータ_請求_利用者請求書.請求対象年月 = keepMonth
+        End Try
+    End Sub
+
 End Class
