@@ -846,7 +846,9 @@ Public Class c実績管理_自社支援_推移グラフ
            If PK_Jigyosyo = "" Then
            Else
                ' A newly picked office refreshes which checkboxes are enabled.
-               mIsリフレッシュ_chkサービス種類 = True
+               If PK_Jigyosyo <> mOld_FK_Jigyosyo Then
+                   mIsリフレッシュ_chkサービス種類 = True
+               End If
                mFirstCare_共通情報.Selected事業所Key = PK_Jigyosyo
 
                クライアントForm_Myプログラム開始()
