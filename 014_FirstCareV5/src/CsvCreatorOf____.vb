@@ -308,11 +308,10 @@ Public Class CsvCreatorOf医療請求
 
 
         For Each wd As cデータ_医療_保険請求 In d対象データ_様式二
-            ' InStr looks for 保険種類 inside "退職者", so of the types routed here only exactly "退職者"
-            ' matches. For that type the key drops the first two characters of the insurer number.
+            ' For "退職者" and "退職者・公" the key drops the first two characters of the insurer number.
             ' It then merges with a 国保 number of the same remainder, but only if the two sit next
             ' to each other after the sort.
-            If (0 < InStr("退職者", wd.保険種類)) Then
+            If (0 < InStr(wd.保険種類, "退職者")) Then
                 seihiHBNO = Mid(wd.保険者番号, 3)
             Else
                 seihiHBNO = wd.保険者番号
@@ -410,9 +409,9 @@ Public Class CsvCreatorOf医療請求
                 End If
             End If
 
-            ' As with 退職者 above, of the types routed here only exactly "国保" matches. "国保・公" and
-            ' "退職者・公" records add to the 公費 totals only, and an unlisted 本人_家族 value adds nothing.
-            If (0 < InStr("国保", wd.保険種類)) Then
+            ' "国保・公" and "退職者・公" records add to these totals as well as to the 公費 ones; an
+            ' unlisted 本人_家族 value adds nothing.
+            If (0 < InStr(wd.保険種類, "国保")) Then
                 Select Case wd.本人_家族
                     Case "高齢"
                         myData.国保_高齢一般.add(wd.実日数_保険, wd.請求金額_保険, wd.様式記載用_負担額)
@@ -423,7 +422,7 @@ Public Class CsvCreatorOf医療請求
                     Case "６歳"
                         myData.国保_６歳.add(wd.実日数_保険, wd.請求金額_保険, wd.様式記載用_負担額)
                 End Select
-            ElseIf (0 < InStr("退職者", wd.保険種類)) Then
+            ElseIf (0 < InStr(wd.保険種類, "退職者")) Then
                 Select Case wd.本人_家族
                     Case "本人"
                         myData.退職者_本人.add(wd.実日数_保険, wd.請求金額_保険, wd.様式記載用_負担額)
@@ -778,9 +777,9 @@ Public Class CsvCreatorOf医療請求
                 Dim wFileName = d日付関係.和暦YM(d日付関係.西暦YM_Int2Date月初(wNengetu), False) + "分_医療保険請求データ_様式四(" + keyName + ")_明細.csv"
                 Dim csvFullPath As String = seikyuPath & "\" & wFileName
                 writeCSV(csvFullPath, colList, valListOfList_医療)
-                valListOfList_医療.Clear()
                 keyName = ""
             End If
+            valListOfList_医療.Clear()
         Next
     End Sub
 
