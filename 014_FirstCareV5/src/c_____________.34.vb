@@ -435,6 +435,9 @@ Public Class c登録_旧保険外サービス画面_居住
                     ' List2MySelectList then reselects the row by the last clicked code.
                     Me.mクリック直前のリスト行頭Index = Me.クライアントForm.lst有料サービス.MyGradSelectList1._My行頭Index
                     Me.InvokeMakeList(, , , , , )
+                Else
+                    ' The locked update swallows a database error and returns False.
+                    MsgBox("表示順の入れ替えに失敗しました。")
                 End If
             Catch ex As Exception
                 ' Any failure during the swap is shown to the user; the list is not rebuilt.
