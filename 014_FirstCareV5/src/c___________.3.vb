@@ -132,7 +132,7 @@ Public Class cデータ_提供サービス計画書_基本情報_訪問看護
     Public Overrides Function DeleteData_Ado(adoObj As FCLib.cAdo) As Boolean
         If Not MyBase.DeleteData_Ado(adoObj) Then Return False
 
-        f_Delete関連帳票_看護(adoObj)
+        If Not f_Delete関連帳票_看護(adoObj) Then Return False
         mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者, False)
         Return True
 
