@@ -399,7 +399,7 @@ Public Class c提供サービス計画_機能訓練計画書
             For Each w基本Row In New SelectAll(cデータ_機能訓練記録01_基本._TBL名, String.Format("[FK_利用者] = '{0}' And [FK_機能訓練計画書_基本] = '{1}'", mData.FK_利用者, mData.mListデータ_詳細(i行Index).FK_機能訓練計画書_基本), "", fc.AdoObj_Seq)
                 Dim w基本Key As Integer = w基本Row.GetInt("PK_機能訓練記録_基本")
                 For Each rowAdo In New SelectAll(cデータ_機能訓練記録02_詳細._TBL名, String.Format("[FK_利用者] = '{0}' And [FK_機能訓練記録_基本] = '{1}' And [FK_機能訓練計画書_詳細] = '{2}'", mData.FK_利用者, w基本Key, mData.mListデータ_詳細(i行Index).PK_機能訓練計画書_詳細), "", w基本Row)
-                    If MsgBox("削除しようとしている行に対する記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.No Then
+                    If MsgBox("削除しようとしている行に対する記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.No Then
                         ' Setting isCancel stops the row deletion.
                         isCancel = True
                         Return
