@@ -111,6 +111,25 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub MedicalClaimCsv_KokuhoKohiRecordCountsItsInsurancePartInForm2()
+        ' One 国保 record with a 公費 (法別 54): its insurance part is an 一般被保険者 row of 様式二, beside its 公費 row.
+        Dim koku As New cデータ_医療_保険請求 With {.出力対象年月 = 202404, .保険種類 = "国保・公", .本人_家族 = "本人", .保険者番号 = "138016",
+            .実日数_保険 = 3, .請求金額_保険 = 16650, .実日数_公費１ = 3, .請求金額_公費１ = 16650}
+        koku.公費負担者番号(0) = "54136015"
+        Dim cityTables As New c医療_請求_利用者情報 ' builds the designated-city table the insurer sort reads, as the claim run does first
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "medcsv_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            Assert.True(New CsvCreatorOf医療請求()._do医療請求CSVデータ作成(New List(Of cデータ_医療_保険請求) From {koku}, folder))
+            Dim form2 = IO.File.ReadAllLines(IO.Directory.GetFiles(folder, "*_様式二.csv").Single(), Text.Encoding.Default)
+            Dim row = form2.Single(Function(l) l.Split(","c)(3) = "一般被保険者").Split(","c)
+            Assert.Equal({"1", "3", "16650"}, row.Skip(8).Take(3).ToArray())
+        Finally
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MedicalKohi_TheUsersOwnOrderLeavesOutAKohiItDoesNotName()
         AddUserWithCard("KO000001", "ｺｳﾋ", "1000000091")
         ' Two 公費 of the month outside the default table; the user's order (優先度設定) names only 98.
