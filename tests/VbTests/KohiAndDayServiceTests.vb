@@ -137,4 +137,13 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MonthlyChargeBasePriceForProration_FallsBackToTheBasePrice()
+        ' A fixed monthly charge (33000 with tax, 30000 without) whose day rate without tax is set only for 31-day months:
+        ' a 28-day month has none, so the base price per month is 金額_本体.
+        Dim charge As New cデータ_登録_有料サービス_201910 With {.課金単位 = "1.月単位", .料金計算単位 = "1.固定", .金額 = 33000, .金額_本体 = 30000,
+            .月単位_月末が31日のときの金額_本体 = 1000}
+        Assert.Equal(30000, charge._p日割り単価のための月別本体単価(#2/1/2023#))
+    End Sub
+
 End Class
