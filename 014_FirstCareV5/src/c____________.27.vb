@@ -359,10 +359,10 @@ Public Class c介護職員処遇改善_加算率
 		Dim lr As c請求_基本
 		Dim lr集計行 As cサービス種類_FK_事業所_合計単位数_集計
 		Dim ix As en.保険分と公費分
-		' Every symbiotic row needs a matching totals group, since the result of Find is used
-		' without a check.
+		' A symbiotic row with no matching totals group is skipped.
 		For Each lr In io当加算がマージされる明細行別表リスト.Where(Function(row) row.Is共生型行)
 			lr集計行 = cサービス種類_FK_事業所_合計単位数_集計.Find(w合計単位数_集計リスト, lr.サービス種類, lr.FK_事業所, lr.FK_サテライト, lr.Is30日超スケジュール)
+			If lr集計行 Is Nothing Then Continue For
 			For ix = en.保険分と公費分.保険給付分 To en.保険分と公費分.地方公費_法28_2
 				' Once a group has excess, a symbiotic row's insurance-slot units go to the
 				' excess. Otherwise every slot is added to the within-limit total.
