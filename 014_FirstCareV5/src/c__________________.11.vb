@@ -824,6 +824,7 @@ section_end:
 
         ' Cancelling the options dialog writes nothing.
         If DialogResult.Cancel = dlg.ShowDialog(クライアントForm) Then
+            dlg.Dispose()
             Exit Sub
         End If
 
@@ -836,6 +837,7 @@ section_end:
             Case dlg.rdo本体.Checked
                 w税区分名称_税込税抜 = "税抜"
         End Select
+        dlg.Dispose()
 
         Try
 
