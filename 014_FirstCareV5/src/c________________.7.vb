@@ -1226,9 +1226,9 @@ Public Class cデータ_療養管理_在宅医療計画書
         DataCl = DataCl.CellCopy(DataCl, pdList, en.印刷セル_コピー方向.右, 1)
         With DataCl
             .Text1 = "Ｍ"
-            ' The label is full-width "Ｍ", but the match is against half-width "M" after ToUpper.
-            ' So "m" and "M" match, while a stored full-width "Ｍ" does not.
-            If 日常生活自立度.ToUpper = "M" Then
+            ' The label is full-width "Ｍ", as the screen stores it; a half-width "m" or "M" also
+            ' matches.
+            If 日常生活自立度 = "Ｍ" OrElse 日常生活自立度.ToUpper = "M" Then
                 .WithCircle = 20
             End If
 
