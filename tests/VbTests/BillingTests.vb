@@ -34,6 +34,19 @@ Public Class BillingTests
         Assert.Equal(1, c請求_基本.Clone数値項目以外(row).居宅療養_サポート薬局_サービス日List(31))
     End Sub
 
+    <Fact>
+    Public Sub Medical_base_visits_lose_only_the_days_of_an_earlier_base_record()
+        ' 医療 visits (type 13): an earlier B999 line, not a base 療養費, insured on the 10th; then the base A341
+        ' insured on the 3rd, 10th and 17th. Only an earlier base line takes days away, so A341 keeps all three.
+        Dim other = 請求行("13", "A", "B999") : other.日付リスト.サービス日(8, 10) = 1
+        Dim base = 請求行("13", "A", "A341")
+        For Each d In {3, 10, 17}
+            base.日付リスト.サービス日(8, d) = 1
+        Next
+        c画面_請求_医療保険請求.Calc_医療_本体の保険分回数(New List(Of c請求_基本) From {other, base})
+        Assert.Equal(3, base.公費含む回数(0))
+    End Sub
+
     Private Shared Function 請求行(type As String, office As String, code As String) As c請求_基本
         Return New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, FCLib.en.送迎減算.不明, "", type, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue) With {.サービス種類 = type, .FK_事業所 = office, .サービスコード = code}
     End Function
