@@ -34,6 +34,14 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EquipmentPlan_ClearingTheHeightsDecimalsKeepsItsWholeNumber()
+        ' The screen's two boxes: 160 and 5 shown; the user empties the second one.
+        Dim plan As New cデータ_サービス計画_提供サービス計画書_福祉用具 With {.身体状況ADL_身長 = "160.5"}
+        plan.身体状況ADL_身長_小数 = ""
+        Assert.Equal("160", plan.身体状況ADL_身長)
+    End Sub
+
     ''' <summary>A new plan for the user, filled and saved through the screen; then the row as the print loads it, and
     ''' the screen cleared and the plan chosen from its list again.</summary>
     Private Shared Sub EquipmentPlanSavedAndReopened(user As String, fill As Action(Of fサービス計画_提供サービス計画書_福祉用具),
