@@ -843,7 +843,7 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
             msg &= vbCr & "翌月の通所介護スケジュールは新たに作成してください。"
         End If
         msg &= vbCr & vbCr & "よろしいですか？"
-        If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.No Then
+        If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then
             Exit Sub
         End If
 
