@@ -269,7 +269,7 @@ Partial Public Class dlg利用者追加
                                         Dim j終了日時 As Integer = 1
 
                                         '利用日数
-                                        If "ⅱ" = colServiceName2 Then
+                                        If "ⅱ" = serviceName2(forServiceName2._pInt処理中Index) Then
                                             ' Each variant gets its own single day so stays never
                                             ' overlap. ⅰ uses days 1–11 and ⅱ uses days 15–25.
                                             ' Example: ⅱ with 夜勤Ⅲ gives 1+14+8 = day 23.
