@@ -79,7 +79,7 @@ Partial Public Class dlg利用者追加
                     '作成済みの名前は使わない
                     Dim m利用者 As cデータ_利用者_基本 = Nothing
                     ' A recipient name that already exists under this surname is not created
-                    ' again; the Else branch asserts instead.
+                    ' again; the Else branch asserts and skips this mix instead.
                     If find利用者By氏名(i姓, s利用者区分___) Is Nothing Then
                         m利用者 = New cデータ_利用者_基本
                         With m利用者
