@@ -169,7 +169,7 @@ Partial Public Class dlg利用者追加
 
         If dlg IsNot Nothing Then
             dlg.pbar進行状況.Value = 0
-            dlg.Total利用者数 = syu数.Length * pref数.Length * rome数.Length * weekNo数.Length
+            dlg.Total利用者数 = (syu数.Length - 1) * pref数.Length * rome数.Length + pref数.Length
             dlg.pbar進行状況.Maximum = dlg.Total利用者数
         End If
 
