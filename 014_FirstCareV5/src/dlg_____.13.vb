@@ -216,6 +216,7 @@ Partial Public Class dlg利用者追加
                                     ' For example "定期巡回随時Ⅰ２３・日割". For Ⅱ the empty time variant
                                     ' drops out, giving "定期巡回随時Ⅱ３・日割".
                                     .対象_サービスコード名称 = "定期巡回随時" & 回数 & 時間 & 人数
+                                    If "" <> 資格 Then .対象_サービスコード名称 &= "・" & 資格
                                     .対象_サービスコード名称 &= "・日割"
 
                                     .対象_サービスコード =
