@@ -297,8 +297,8 @@ Partial Public Class dlg利用者追加
 
 		If dlg IsNot Nothing Then
 			dlg.pbar進行状況.Value = 0
-			' Maximum = 7 × 2 × 2 = 28.
-			dlg.Total利用者数 = Ary_医師.Length * Ary_ローマ数字.Length * 2
+			' Maximum = 7, one per recipient created for each profession.
+			dlg.Total利用者数 = Ary_医師.Length
 			dlg.pbar進行状況.Maximum = dlg.Total利用者数
 		End If
 
