@@ -151,6 +151,36 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub PlanPageDialog_OkForAUserWithNoPlanIsRefusedAndTheDialogStaysOpen()
+        For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("PK_利用者", "KYFR0002")
+            rec.SetString("姓", "計画")
+            rec.SetString("名", "二")
+            rec.SetBoolean("有効フラグ", True)
+        Next
+        mCashManager.ReloadCashData(True)
+        ' 担当者会議 (page 4) lists the user's 計画書(1) to attach the new sheet to; this user has none yet.
+        Run.MajorNo = en.タブボタン_番号.居宅サービス計画
+        Run.MinorNo = en.タブシート_番号.居宅サービス計画書_居宅計画書
+        Run.PageNo = 4
+        mFirstCare_共通情報.Selected利用者Key = "KYFR0002"
+        Dim dlg As New d島村_新規作成_基本Dlg(0)
+        Try
+            dlg.Show()
+            Assert.Equal(0, dlg.cmb計画作成日.Items.Count)
+            ClickClosingMessages(dlg.OK_Button)
+            Assert.NotEqual(DialogResult.OK, dlg.DialogResult)
+            Assert.Null(dlg.新規_計画書1データ)
+            Assert.True(dlg.Visible)
+        Finally
+            dlg.Close()
+            Run.PageNo = 0
+            mFirstCare_共通情報.Selected利用者Key = ""
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OfficeRecord_DetailFieldsWithAMiddleDotAreSavedAndReadBack()
         Dim saved As New cデータ_登録_事業所
         saved.ClearData()
