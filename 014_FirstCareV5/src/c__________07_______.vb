@@ -78,33 +78,38 @@ Public Class cデータ_ガイドライン07_全体のまとめ_Main
     Public Sub SaveSequences(ByVal NewDataList As List(Of cデータ_ガイドライン07_全体のまとめ_Seq), Optional ByVal IsNot複写 As Boolean = True)
         Dim ad As cAdo
         ' The read-write lock is held across the deletes and inserts, and is released only after
-        ' the last row is written.
+        ' the last row is written; a failed write rolls them all back.
         ad = mLock.LockDB(en.LOCK_TYPE.READWRITE)
-        Dim sql As String
-        If IsNot複写 Then
-            Dim dt As cデータ_ガイドライン07_全体のまとめ_Seq
-            For Each dt In Me.Seqデータリスト
-                sql = String.Format("Delete From [{0}] Where [更新キー] = '{1}'",
-                                    "Z_アセスメント_ガイドラインv4_全体のまとめ",
-                                    Replace(dt.更新キー, "'", "''"))
-                ad.ExecCmd(sql, False)
+        Try
+            Dim sql As String
+            If IsNot複写 Then
+                Dim dt As cデータ_ガイドライン07_全体のまとめ_Seq
+                For Each dt In Me.Seqデータリスト
+                    sql = String.Format("Delete From [{0}] Where [更新キー] = '{1}'",
+                                        "Z_アセスメント_ガイドラインv4_全体のまとめ",
+                                        Replace(dt.更新キー, "'", "''"))
+                    ad.ExecCmd(sql, False)
+                Next
+            End If
+            Dim dt1 As cデータ_ガイドライン07_全体のまとめ_Seq
+            For Each dt1 In NewDataList
+                ' The filter selects rows whose 更新キー is null, and each item is added with Append
+                ' instead of editing a selected row. Each loop pass reopens the recordset and adds one
+                ' row.
+                ad.GetRs_Update("Z_アセスメント_ガイドラインv4_全体のまとめ", String.Format("[{0}] Is Null", "更新キー"))
+                ad.Append()
+                ad.SetString("FK_利用者", dt1.FK_利用者)
+                ad.SetString("氏名", dt1.氏名)
+                ad.SetInt("登録seq番号", dt1.登録seq番号)
+                ad.SetInt("全体のまとめ_Seq", dt1.全体のまとめ_Seq)
+                ad.SetString("全体のまとめ_特記事項", dt1.全体のまとめ_特記事項)
+                ad.Update()
             Next
-        End If
-        Dim dt1 As cデータ_ガイドライン07_全体のまとめ_Seq
-        For Each dt1 In NewDataList
-            ' The filter selects rows whose 更新キー is null, and each item is added with Append
-            ' instead of editing a selected row. Each loop pass reopens the recordset and adds one
-            ' row.
-            ad.GetRs_Update("Z_アセスメント_ガイドラインv4_全体のまとめ", String.Format("[{0}] Is Null", "更新キー"))
-            ad.Append()
-            ad.SetString("FK_利用者", dt1.FK_利用者)
-            ad.SetString("氏名", dt1.氏名)
-            ad.SetInt("登録seq番号", dt1.登録seq番号)
-            ad.SetInt("全体のまとめ_Seq", dt1.全体のまとめ_Seq)
-            ad.SetString("全体のまとめ_特記事項", dt1.全体のまとめ_特記事項)
-            ad.Update()
-        Next
-        mLock.UnLockDB(ad, "", Date.MinValue)
+            mLock.UnLockDB(ad, "", Date.MinValue)
+        Catch
+            mLock.CancelLockDB(ad)
+            Throw
+        End Try
     End Sub
 
     Public Overrides Sub Printガイドライン(ByRef pdList As List(Of c印刷_Cell), ByVal printWidth As Short, ByVal grayColor As System.Drawing.Color, ByVal arg基準データ As cデータ_ガイドライン00_基準, ByVal argデータ_認定調査 As cデータ_利用者情報_認定調査票)
@@ -586,9 +591,9 @@ Public Class cデータ_ガイドライン07_全体のまとめ_Main
         arr = New String(0) {}
         arr = MakeSentence(Me.現段階, 61, vbCrLf, False)
 
-        ' Pads to index 11 so that arr(1) to arr(11) always exist. 現段階 lines after the 11th are
-        ' not printed.
-        ReDim Preserve arr(11)
+        ' Pads to index 10 so that arr(1) to arr(10) always exist, the ten 40-high rows of the
+        ' 400-high frame. 現段階 lines after the 10th are not printed.
+        ReDim Preserve arr(10)
         p = p.CellCopy(p, pdList, 0, 1)
         With p
             .Fontsize = 8
@@ -601,7 +606,7 @@ Public Class cデータ_ガイドライン07_全体のまとめ_Main
             .left = left + 20
         End With
         Dim r As Integer
-        For r = 2 To 11
+        For r = 2 To 10
             p = p.CellCopy(p, pdList, 2, 1)
             p.Text1 = arr(r)
 
