@@ -768,6 +768,7 @@ Partial Public Class c印刷_利用提供票_別表
                                     .Text2 = fc.s文字関係.Mid_半角文字数指定(name, 24, True)
                                     If Len(サービス名称) > 12 Then
                                         .Text1 = Mid(サービス名称, 1, 12)
+                                        .Text3 = .Text2
                                         .Text2 = Mid(サービス名称, 13)
                                     End If
                                 End If
