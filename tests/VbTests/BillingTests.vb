@@ -47,6 +47,17 @@ Public Class BillingTests
         Assert.Equal(3, base.公費含む回数(0))
     End Sub
 
+    <Fact>
+    Public Sub Same_building_reduction_is_one_row_for_several_visits_of_one_office()
+        ' Two 訪問介護 visits of one office in band 2 (同一建物 20人以上) make one reduction row, not one a visit.
+        Dim visits = New List(Of c請求_基本) From {請求行("11", "A", "111111"), 請求行("11", "A", "111111")}
+        For Each v In visits
+            v.対象_XX_同一建物居住減算_20人以上or50人以上 = "2"
+        Next
+        Dim result = New c請求_同一建物減算計算().New_Remake同一建物減算行_国保連用(visits, visits.ToList, #4/1/2021#)
+        Assert.Single(result.Where(Function(r) r.Is同一建物減算1or2行))
+    End Sub
+
     Private Shared Function 請求行(type As String, office As String, code As String) As c請求_基本
         Return New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, FCLib.en.送迎減算.不明, "", type, "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue) With {.サービス種類 = type, .FK_事業所 = office, .サービスコード = code}
     End Function
