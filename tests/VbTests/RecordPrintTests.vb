@@ -32,4 +32,12 @@ Public Class RecordPrintTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TrainingRecord_WithoutAdditionFlagShowsItsText()
+        ' A 機能訓練記録 made for a day with no schedule has an empty 機能訓練加算を算定 (f_Make…'s own default).
+        Dim record As New cデータ_機能訓練記録01_基本 With {.機能訓練加算を算定 = ""}
+        Assert.StartsWith("個別機能訓練加算の算定：", record.GetString内容)
+        Assert.StartsWith("個別機能訓練加算の算定：", DirectCast(record, Iデータ_レポート).GetString内容)
+    End Sub
+
 End Class
