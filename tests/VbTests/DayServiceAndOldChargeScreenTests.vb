@@ -9,21 +9,44 @@ Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub DayServiceByDate_OpensWithTwoUsersOfTheDay()
-        ' The own 通所介護 office, and two users with a day-service visit of it today.
+        OnDayServiceByDate("DS_J1", {({"DS_U1", "山田", "一郎", "ﾔﾏﾀﾞ"}), ({"DS_U2", "鈴木", "二郎", "ｽｽﾞｷ"})},
+            Sub(screen) Assert.Equal({"DS_U1", "DS_U2"}, screen._p表示用_利用者データ_リスト.Select(Function(d) d.利用者キャッシュ.PK_Key).OrderBy(Function(k) k)))
+    End Sub
+
+    <Fact>
+    Public Sub DayServiceByDate_TakesTheMouseOverAHeaderCell()
+        OnDayServiceByDate("DH_J1", {({"DH_U1", "田中", "三郎", "ﾀﾅｶ"})},
+            Sub(screen)
+                Dim grid As DataGridView = DirectCast(Run.クライアントForm, f日常業務_サービス提供_通所日付別設定).view日付別利用者一覧
+                Assert.Equal(1, grid.Rows.Count)
+                ' The mouse moves in and out of a column's header (row -1) and of the row's header (column -1): the grid's
+                ' CellMouseEnter and CellMouseLeave, as Windows raises them, reach the screen's handlers.
+                For Each cell As DataGridViewCellEventArgs In {New DataGridViewCellEventArgs(0, -1), New DataGridViewCellEventArgs(-1, 0)}
+                    For Each handler As String In {"クライアントForm_DataGridView1_CellMouseEnter", "クライアントForm_DataGridView1_CellMouseLeave"}
+                        screen.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, {grid, cell})
+                    Next
+                Next
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The own 通所介護 office, and users (key, 姓, 名, kana) with a day-service visit of it today; then the 通所日付別
+    ''' screen as Run.DispatchPage(日常業務, 日常業務_提供_通所介護日付別設定) makes it (its constructor reads the day), for check.
+    ''' </summary>
+    Private Sub OnDayServiceByDate(office As String, users As String()(), check As Action(Of c日常業務_サービス提供_通所系日付別設定))
         With fc.AdoObj_Upd
             .GetRs_Update("M_登録情報_自社", "")
             If .EOF Then .Append()
-            .SetString("自己_PK_事業所_15", "DS_J1")
+            .SetString("自己_PK_事業所_15", office)
             .Update()
         End With
-        AddLabelUser("DS_U1", "山田", "一郎", "ﾔﾏﾀﾞ", "", "")
-        AddLabelUser("DS_U2", "鈴木", "二郎", "ｽｽﾞｷ", "", "")
-        For Each user As String In {"DS_U1", "DS_U2"}
+        For Each user As String() In users
+            AddLabelUser(user(0), user(1), user(2), user(3), "", "")
             For Each rec As cAdo In New SelectAppend("T_予定管理_居宅月間", fc.AdoObj_Upd)
                 rec.Append()
-                rec.SetString("PK_プラン_メイン", user & "_P")
-                rec.SetString("FK_利用者", user)
-                rec.SetString("FK_サービス事業所", "DS_J1")
+                rec.SetString("PK_プラン_メイン", user(0) & "_P")
+                rec.SetString("FK_利用者", user(0))
+                rec.SetString("FK_サービス事業所", office)
                 rec.SetString("対象_サービス種類", "15")
                 rec.SetDate("サービス開始日時", fc.d日付関係.当日(False).AddHours(10))
                 rec.SetDate("サービス終了日時", fc.d日付関係.当日(False).AddHours(16))
@@ -31,61 +54,12 @@ Partial Public Class DataLayerTests
         Next
         mCashManager.ReloadCashData(True)
 
-        ' As Run.DispatchPage(日常業務, 日常業務_提供_通所介護日付別設定) makes the screen: its constructor reads the day.
         Run.MajorNo = en.タブボタン_番号.日常業務
         Run.MinorNo = en.タブシート_番号.日常業務_提供_通所介護日付別設定
         Dim screen As c日常業務_サービス提供_通所系日付別設定 = Nothing
         Try
             screen = New c日常業務_サービス提供_通所系日付別設定()
-            Assert.Equal({"DS_U1", "DS_U2"}, screen._p表示用_利用者データ_リスト.Select(Function(d) d.利用者キャッシュ.PK_Key).OrderBy(Function(k) k))
-        Finally
-            If screen IsNot Nothing Then Run.クライアントForm.Close() : screen.クライアントForm_Nothing()
-            Run.クライアントForm = Nothing
-            Run.クライアントClass = Nothing
-            With fc.AdoObj_Upd
-                .GetRs_Update("M_登録情報_自社", "")
-                .SetString("自己_PK_事業所_15", "")
-                .Update()
-            End With
-            mCashManager.ReloadCashData(True)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub DayServiceByDate_TakesTheMouseOverAHeaderCell()
-        ' The own 通所介護 office, and a user with a day-service visit of it today.
-        With fc.AdoObj_Upd
-            .GetRs_Update("M_登録情報_自社", "")
-            If .EOF Then .Append()
-            .SetString("自己_PK_事業所_15", "DH_J1")
-            .Update()
-        End With
-        AddLabelUser("DH_U1", "田中", "三郎", "ﾀﾅｶ", "", "")
-        For Each rec As cAdo In New SelectAppend("T_予定管理_居宅月間", fc.AdoObj_Upd)
-            rec.Append()
-            rec.SetString("PK_プラン_メイン", "DH_U1_P")
-            rec.SetString("FK_利用者", "DH_U1")
-            rec.SetString("FK_サービス事業所", "DH_J1")
-            rec.SetString("対象_サービス種類", "15")
-            rec.SetDate("サービス開始日時", fc.d日付関係.当日(False).AddHours(10))
-            rec.SetDate("サービス終了日時", fc.d日付関係.当日(False).AddHours(16))
-        Next
-        mCashManager.ReloadCashData(True)
-
-        Run.MajorNo = en.タブボタン_番号.日常業務
-        Run.MinorNo = en.タブシート_番号.日常業務_提供_通所介護日付別設定
-        Dim screen As c日常業務_サービス提供_通所系日付別設定 = Nothing
-        Try
-            screen = New c日常業務_サービス提供_通所系日付別設定()
-            Dim grid As DataGridView = DirectCast(Run.クライアントForm, f日常業務_サービス提供_通所日付別設定).view日付別利用者一覧
-            Assert.Equal(1, grid.Rows.Count)
-            ' The mouse moves in and out of a column's header (row -1) and of the row's header (column -1): the grid's
-            ' CellMouseEnter and CellMouseLeave, as Windows raises them, reach the screen's handlers.
-            For Each cell As DataGridViewCellEventArgs In {New DataGridViewCellEventArgs(0, -1), New DataGridViewCellEventArgs(-1, 0)}
-                For Each handler As String In {"クライアントForm_DataGridView1_CellMouseEnter", "クライアントForm_DataGridView1_CellMouseLeave"}
-                    screen.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, {grid, cell})
-                Next
-            Next
+            check(screen)
         Finally
             If screen IsNot Nothing Then Run.クライアントForm.Close() : screen.クライアントForm_Nothing()
             Run.クライアントForm = Nothing
