@@ -81,9 +81,10 @@ Public Class dlg本日の〆処理
                     ' Each user is recalculated on their own for the month of 対象年月日, actual
                     ' records only. i + 1 is the user's position shown in the progress window.
                     c請求_ReCalculator.s_Calc請求計算(New String() {m実績データ更新後_請求計算利用者_リスト(i)}, fc.d日付関係.月初(対象年月日), i + 1, fm, c請求_ReCalculator.月展開モード_予定または両方.実績のみ, Nothing, Nothing)
-                    ' The progress window sets this shared flag. Answering No to the prompt
+                    ' The progress window sets its own flag. Answering No to the prompt
                     ' carries on with the next user.
-                    If d請求計算_進行状況.Is強制終了 Then
+                    If fm.Is強制終了 Then
+                        fm.Is強制終了 = False
                         If MsgBox("キャンセルしますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation) = MsgBoxResult.Yes Then
                             MsgBox("キャンセルしました。", MsgBoxStyle.Exclamation)
                             Exit For
@@ -98,6 +99,8 @@ Public Class dlg本日の〆処理
                 ' The records are already updated here. A failure only affects billing, and the
                 ' dialog still closes with OK.
                 MsgBox("請求計算でエラーが発生しました。" & " - " & ex.Message, MsgBoxStyle.Critical)
+            Finally
+                fm.Dispose()
             End Try
         End If
 
@@ -641,7 +644,7 @@ AFTER_SET_BUF:
     Private Sub My一覧SelectList1_MyCheckBoxClick(ByVal Index As Integer, ByRef obj As c一覧ComboData) Handles My一覧SelectList1._MyCheckBoxClick
         ' Only a real row index triggers validation of that row.
         If 0 <= Index Then
-            If ValidateListItem(Index) = False Then Return
+            Call ValidateListItem(Index)
         End If
 
         m選択対象件数 = 0
@@ -753,6 +756,7 @@ AFTER_SET_BUF:
         Next
         If items.Count > 0 Then
             Dim fm As New dlg機能訓練_記録無し実績有りチェック
+            Try
             ' The warning is informational. The OK flow continues after it closes.
             fm.ShowDialog(Me)
 
@@ -772,7 +776,11 @@ AFTER_SET_BUF:
                 fc.aシステム関係.プログラムの起動("notepad.exe """ & ff & """", , AppWinStyle.NormalFocus)
             End If
 
-            fm.Dispose()
+            Catch ex As Exception
+                MsgBox("ファイルの出力に失敗しました。" & " - " & ex.Message, MsgBoxStyle.Exclamation)
+            Finally
+                fm.Dispose()
+            End Try
 
         End If
 
