@@ -221,11 +221,14 @@ Public Class dlg保険者県別設定
                     '既存リスト
                     For Each obj As c一覧ComboData In tList
                         If .GetString("保険者番号") = obj.表示テキスト情報(1).表示テキスト Then
-                            ' Existing rows are changed only when their furigana is empty. A row
-                            ' that already has furigana keeps its 有効フラグ as it is.
+                            ' Existing rows get their furigana filled only when it is empty. A
+                            ' ticked row that is not valid gets its 有効フラグ set.
                             If "" = .GetString("保険者名_フリガナ") Then
                                 '差分更新
                                 .SetString("保険者名_フリガナ", obj.表示テキスト情報(3).表示テキスト)
+                                .SetBoolean("有効フラグ", True)
+                                .Update()
+                            ElseIf Not .GetBoolean("有効フラグ") Then
                                 .SetBoolean("有効フラグ", True)
                                 .Update()
                             End If
@@ -261,6 +264,7 @@ Public Class dlg保険者県別設定
 
             End With
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             ' Any exception leaves bRet False, so the lock is cancelled instead of released and
             ' the function returns False.
