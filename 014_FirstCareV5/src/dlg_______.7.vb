@@ -16,6 +16,8 @@ Public Class dlg経過記録_設定
 
     Dim MSG_入力呼びかけ As String
 
+    Dim saveSucceeded As Boolean = False
+
     Dim selectedUpdateKey As String
     Dim FkSentaku As String
 
@@ -437,6 +439,10 @@ Public Class dlg経過記録_設定
 
         SaveData()
 
+        If Not saveSucceeded Then
+            Exit Sub
+        End If
+
         Me.Close()
 
     End Sub
@@ -459,6 +465,9 @@ Public Class dlg経過記録_設定
                 Exit Sub
             End If
             SaveData()
+            If Not saveSucceeded Then
+                Exit Sub
+            End If
             Me.Close()
         ElseIf ans = MsgBoxResult.No Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -517,6 +526,7 @@ Public Class dlg経過記録_設定
 
         Dim myLock As Boolean = False
         Dim ado As cAdo = Nothing
+        saveSucceeded = False
 
         Try
             ado = mLock.LockDB()
@@ -555,6 +565,7 @@ Public Class dlg経過記録_設定
             ' Set only after every delete and save has run. Any exception leads to CancelLockDB
             ' instead of UnLockDB.
             myLock = True
+            saveSucceeded = True
 
         Catch ex As Exception
             MsgBox("更新に失敗しました - " + ex.Message)
