@@ -439,7 +439,7 @@ Partial Public Class dlg療養費明細書情報
             '特記事項６ 期間の上に1行
             mInt特記事項確定行数 += 1
             If .特記事項４_特地 Then
-                mInt特記事項確定行数 += count行数_特記事項_XX(.特記事項４_特地 & "(片道" & .特別地域訪問看護加算_時間 & "分)", 12)
+                mInt特記事項確定行数 += count行数_特記事項_XX(.特記事項４_特地_利用者の住所及び片道時間 & "(片道" & .特別地域訪問看護加算_時間 & "分)", 12)
             End If
             '期間データより、特記８作成
             mInt特記事項確定行数 += 1
@@ -480,7 +480,7 @@ Partial Public Class dlg療養費明細書情報
     Protected Function count行数_特記４(arg月単位情報 As c医療_請求_月単位情報, argInt一行の文字数 As Integer) As Integer
         ' The "(4)特地 " prefix and the one-way time are part of the measured text, so they affect
         ' where it wraps.
-        Dim sentences() As String = FirstCareV5.m印刷処理.MakeSentence("(4)特地 " & arg月単位情報.特記事項４_特地 & "(片道" & arg月単位情報.特別地域訪問看護加算_時間 & "分)", argInt一行の文字数)
+        Dim sentences() As String = FirstCareV5.m印刷処理.MakeSentence("(4)特地 " & arg月単位情報.特記事項４_特地_利用者の住所及び片道時間 & "(片道" & arg月単位情報.特別地域訪問看護加算_時間 & "分)", argInt一行の文字数)
         Dim result行数 As Integer = UBound(sentences)
         Return result行数
     End Function
