@@ -45,6 +45,7 @@ Partial Public Class dlg療養費明細書情報
         If dlg.ShowDialog = DialogResult.OK Then
             Me.list公費負担額調整 = dlg.list
         End If
+        dlg.Dispose()
         ' Runs after OK and Cancel alike.
         changeVisible_lbl公費負担額編集_設定状況()
     End Sub
