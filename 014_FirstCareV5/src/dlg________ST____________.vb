@@ -23,6 +23,7 @@ Public Class dlgサテライト_本部ST併用スケジュール登録警告
     If q.Count >= 1 Then
       MessageBox.Show("本体サービスに単位数が発生していない" & vbCrLf & "「訪問看護特別指示減算」が登録されています。" & vbCrLf & "登録内容をご確認ください。")
     End If
+    Return q.Count >= 1
 
   End Function
   Public Function is医療訪問看護減算_本体サービス無しが存在() As Boolean
@@ -30,6 +31,7 @@ Public Class dlgサテライト_本部ST併用スケジュール登録警告
     If q.Count >= 1 Then
       MessageBox.Show("本体サービスに単位数が発生していない" & vbCrLf & "「医療訪問看護減算」が登録されています。" & vbCrLf & "登録内容をご確認ください。")
     End If
+    Return q.Count >= 1
   End Function
 
   Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
