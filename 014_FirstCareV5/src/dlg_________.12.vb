@@ -7,6 +7,7 @@ Public Class dlg職員情報_登録更新
     Private mCLOUD_ID As String     '　クラウドID
     Private mUPDATE_USER As String  '　更新者名
     Private mLOG_INFO As String     '　更新ログ情報（この情報を元に画面を更新するか判定します）
+    Private mCancelRequested As Boolean
 
     ' The older import flow: dlg住所録_Shown (the .13 part) runs the import now, so this one is not wired to Load
     ' (both would start bw). mSVR_NOW is the stamp it writes.
@@ -46,6 +47,8 @@ Public Class dlg職員情報_登録更新
             Exit Do
         Loop
 
+        If mCancelRequested Then Exit Sub
+
         'APIの結果ステータスコードが0以外の場合
         If r.status_code <> "0" Then
             Terminate("【ステータスコード：" + r.status_code + "】" + r.status_message, True)
@@ -67,7 +70,10 @@ Public Class dlg職員情報_登録更新
             Return
         End Try
 
+        mLock.UnLockDB(LockObj, "", DateTime.MinValue)
+
         '[M_登録情報_職員] データ更新用の非同期処理スレッド起動
+        prg.Maximum = r.staff_list.Count
         bw.RunWorkerAsync(r)
     End Sub
 
@@ -76,9 +82,10 @@ Public Class dlg職員情報_登録更新
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        If bw.WorkerReportsProgress Then
+        If bw.IsBusy Then
             bw.CancelAsync()
         Else
+            mCancelRequested = True
             Terminate("キャンセルされました。", False)
         End If
     End Sub
@@ -456,6 +463,7 @@ Public Class dlg職員情報_登録更新
 
         Dim sqlstr As New StringBuilder
         sqlstr.Append(" BEGIN")
+        sqlstr.Append("     UPDATE [M_登録情報_職員] SET [レコード削除情報] = NULL WHERE [職員コード] = " + MakeParmValue(staffId) + " AND [レコード削除情報] = '" & mSVR_NOW & "';")
 
         '[M_登録情報_職員] スタッフコード存在チェック
         sqlstr.Append("     MERGE INTO")
