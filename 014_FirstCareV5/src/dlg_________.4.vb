@@ -239,7 +239,7 @@ Public Class dlg提供サービス計画_訪問看護_新規作成
                 End If
             Case Else
                 If m指示書List IsNot Nothing Then
-                    If 0 < m指示書List.Length Then
+                    If 0 < m指示書List.Length AndAlso cmb作成日1.SelectedItem IsNot Nothing Then
                         ' The match is by key and not by index, since some sheets are skipped when
                         ' the list is filled.
                         Dim tmpSelectedSirasyouKey As Integer = fc.ToInt(CType(cmb作成日1.SelectedItem, cComboData).内部キー, False)
