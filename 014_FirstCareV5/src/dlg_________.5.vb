@@ -173,7 +173,7 @@ Public Class dlg加算別パターン設定
         ' Pattern numbers 1 to 5 map to list indexes 0 to 4, e.g. pattern 3 reads m対象コードリスト(2).
         ' With no button checked the number stays 0 and is clamped to index 0.
         Dim i As Integer = Math.Max(iパターン番号 - 1, 0)
-        If Me.Get加算コード(m対象コードリスト(i)) = True Then
+        If m対象コードリスト IsNot Nothing AndAlso Me.Get加算コード(m対象コードリスト(i)) = True Then
             Me.OK_ボタン.Enabled = True
         Else
             Me.OK_ボタン.Enabled = False
