@@ -126,7 +126,9 @@ Public Class dlg医療_公費負担額調整
         dlg.DataGridView1.AutoGenerateColumns = False
         dlg.DataGridView1.DataSource = dlg.list
         dlg.ShowInTaskbar = True
-        dlg.ShowDialog()
+        If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
 
         Dim adoObj As cAdo = AdoObj_Seq
         adoObj = LockDB(en.LOCK_TYPE.NORMAL)
