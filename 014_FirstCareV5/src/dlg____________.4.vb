@@ -50,10 +50,11 @@ Public Class dlg一括設定_リハビリ起算日
                 Dim 上限 As Date = リハビリ起算日_三ヶ月の月内上限
                 Dim 下限 As Date = リハビリ起算日_三ヶ月の月内下限
 
-                ' For service 64 only the upper limit is compared: the day before three months
-                ' after the start must not fall before it. The lower limit is not checked here.
+                ' For service 64 the start must not be after the lower limit, and the day before
+                ' three months after the start must not fall before the upper limit.
                 If 64 = サービス種類 Then
-                    isKagoku_NG = fc.d日付関係.三ヶ月後の前日(リハビリ起算日) < リハビリ起算日_三ヶ月の月内上限
+                    isKagoku_NG = (mAdo.isNullDate(リハビリ起算日_三ヶ月の月内下限) = False AndAlso リハビリ起算日 > リハビリ起算日_三ヶ月の月内下限) _
+                        OrElse (mAdo.isNullDate(リハビリ起算日_三ヶ月の月内上限) = False AndAlso fc.d日付関係.三ヶ月後の前日(リハビリ起算日) < リハビリ起算日_三ヶ月の月内上限)
                 Else
 
                     If isKagoku_NG = False Then
