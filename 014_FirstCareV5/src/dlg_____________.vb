@@ -20,6 +20,10 @@ Public Class dlg被保険者証_記載期間_設定
                 MsgBox("開始日付が、終了日付よりも未来になっています")
                 Return
             End If
+            If FCLib.fc.d日付関係.日付D_Int(date有効期間_終了._My日付) <> FCLib.fc.d日付関係.日付D_Int(FCLib.fc.d日付関係.月末(date有効期間_終了._My日付)) Then
+                MsgBox("終了日付には「月末」を指定してください")
+                Return
+            End If
         Else
             ' Reached when the start is empty or invalid, or the end is empty or invalid.
             If FCLib.mAdo.isNullDate(date有効期間_開始._My日付) OrElse _
