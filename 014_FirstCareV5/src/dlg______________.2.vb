@@ -41,7 +41,10 @@ Public Class dlg療養費明細書_疾病コード選択
 
         If Not create心身の状態_該当する疾病等コード(add) Then
             MStr = "疾病等コードが選択されていません。"
-            MsgBox(String.Format("{0}{1}{2}", MStr, vbCrLf, "よろしいですか？"))
+            If MsgBox(String.Format("{0}{1}{2}", MStr, vbCrLf, "よろしいですか？"), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+                Exit Sub
+            End If
         End If
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -85,9 +88,9 @@ Public Class dlg療養費明細書_疾病コード選択
         create心身の状態_該当する疾病等コード = False
         If Not isUpdate Then str = 疾病コード内容
 
-        ' Codes already in 疾病コード内容 are skipped even in replace mode, because ss is built from the
-        ' old content.
-        Dim ss() As String = Split(疾病コード内容, ",")
+        ' Codes already in the starting content are skipped; in replace mode that content is empty, because
+        ' ss is built from str.
+        Dim ss() As String = Split(str, ",")
         Dim lst As ListBox
         Dim Added As Boolean
         Dim v As Object
