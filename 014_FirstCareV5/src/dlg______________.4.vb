@@ -100,7 +100,7 @@ LblEXIT:
         mIs〆記録あり = c日常業務_サービス提供_通所系日付別設定.f_Is〆記録あり(mFirstCare_共通情報.Selected利用者Key, 対象年月日)
         If is新規 = False Then
             If mIs〆記録あり Then
-                MsgBox(String.Format("{0}の「〆」記録が存在するので「削除」または" & vbCr & "「個別機能訓練加算」の変更はできません。", fc.d日付関係.和暦YMD(Me.date記録日時._My日付, False)), MsgBoxStyle.Exclamation)
+                MsgBox(String.Format("{0}の「〆」記録が存在するので「削除」または" & vbCr & "「個別機能訓練加算」の変更はできません。", fc.d日付関係.和暦YMD(対象年月日, False)), MsgBoxStyle.Exclamation)
             End If
         End If
 
@@ -314,9 +314,15 @@ LblEXIT:
 
         'すべてのコントロールの設定変更はここから
         Dim c1 As cデータ_機能訓練記録01_基本 = 編集用_機能訓練記録データ
-        ' Date and time start at today. updateProc rebuilds 記録日時 from these two controls on save.
-        Me.date記録日時._My日付 = fc.d日付関係.当日(False)
-        Me.time記録日時.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(False), False)
+        ' Date and time start at today for a new record and at the stored 記録日時 for a saved one.
+        ' updateProc rebuilds 記録日時 from these two controls on save.
+        If is新規 Then
+            Me.date記録日時._My日付 = fc.d日付関係.当日(False)
+            Me.time記録日時.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(False), False)
+        Else
+            Me.date記録日時._My日付 = 編集用_機能訓練記録データ.記録日時
+            Me.time記録日時.Text = fc.d日付関係.時間HM(編集用_機能訓練記録データ.記録日時, False)
+        End If
         m変更直前_記録日時 = Me.date記録日時._My日付
 
         Dim val個別機能訓練記録 As Integer = fc.ToInt(c1.機能訓練加算を算定, False)
@@ -709,7 +715,7 @@ LblEXIT:
     Private Sub evBtn削除Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If MsgBox("全記録が削除されます。続行しますか？", MsgBoxStyle.Information Or MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         If fc.AdoObj_Upd.LockありのDB更新(AddressOf dbDeleteProc) Then
-            編集用_機能訓練記録データ = cデータ_機能訓練記録01_基本.f_Create空の機能訓練記録データ基本と詳細(対象年月日, Me.機能訓練計画書データ, Me.実績スケジュール)
+            機能訓練記録データ = cデータ_機能訓練記録01_基本.f_Create空の機能訓練記録データ基本と詳細(対象年月日, Me.機能訓練計画書データ, Me.実績スケジュール)
         End If
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
