@@ -631,6 +631,7 @@ Public Class dlg支援モード_制限給付値の設定
         ' A blank priority column lasts for one redraw only. Any later change makes OK write
         ' priorities again.
         mIs優先度クリア直後 = False
+        show単位数情報()
     End Sub
 
     Private Sub ev優先度クリアボタンClick(ByVal sender As Object, ByVal e As System.EventArgs)
