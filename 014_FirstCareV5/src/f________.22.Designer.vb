@@ -878,7 +878,7 @@ Partial Class f登録_事業所画面
         Me.radio介護予防短期介護医療院_特定診療_3.Size = New System.Drawing.Size(155, 16)
         Me.radio介護予防短期介護医療院_特定診療_3.TabIndex = 2
         Me.radio介護予防短期介護医療院_特定診療_3.TabStop = True
-        Me.radio介護予防短期介護医療院_特定診療_3.Tag = "詳細_介護予防短期介護医療院_特定診療費項目,varchar,10,3.集団コミュニケーション療法"
+        Me.radio介護予防短期介護医療院_特定診療_3.Tag = "詳細_介護予防短期介護医療院_特定診療費項目,varchar,50,3.集団コミュニケーション療法"
         Me.radio介護予防短期介護医療院_特定診療_3.Text = "3.集団コミュニケーション療法"
         Me.radio介護予防短期介護医療院_特定診療_3.UseVisualStyleBackColor = True
         '
