@@ -435,7 +435,7 @@ Partial Class f登録_事業所画面
         Me.radio短期介護医療院_特定診療_3.Size = New System.Drawing.Size(155, 16)
         Me.radio短期介護医療院_特定診療_3.TabIndex = 2
         Me.radio短期介護医療院_特定診療_3.TabStop = True
-        Me.radio短期介護医療院_特定診療_3.Tag = "詳細_短期介護医療院_特定診療,varchar,10,3.集団コミュニケーション療法"
+        Me.radio短期介護医療院_特定診療_3.Tag = "詳細_短期介護医療院_特定診療,varchar,50,3.集団コミュニケーション療法"
         Me.radio短期介護医療院_特定診療_3.Text = "3.集団コミュニケーション療法"
         Me.radio短期介護医療院_特定診療_3.UseVisualStyleBackColor = True
         '
@@ -607,7 +607,7 @@ Partial Class f登録_事業所画面
         Me.radio短期介護医療院_夜間勤務条件_基準型.TabIndex = 0
         Me.radio短期介護医療院_夜間勤務条件_基準型.TabStop = True
         Me.radio短期介護医療院_夜間勤務条件_基準型.Tag = "詳細_短期介護医療院_夜間勤務条件,varchar,25,1.基準型"
-        Me.radio短期介護医療院_夜間勤務条件_基準型.Text = "0.基準型"
+        Me.radio短期介護医療院_夜間勤務条件_基準型.Text = "1.基準型"
         Me.radio短期介護医療院_夜間勤務条件_基準型.UseVisualStyleBackColor = True
         '
         'Label582
