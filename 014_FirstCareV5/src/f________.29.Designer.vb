@@ -783,7 +783,7 @@ Partial Public Class f登録_事業所画面
         Me.radio短期医療_療養環境_3.TabIndex = 2
         Me.radio短期医療_療養環境_3.TabStop = True
         Me.radio短期医療_療養環境_3.Tag = "詳細_短期医療_療養環境,varchar,50,3.減算型Ⅱ"
-        Me.radio短期医療_療養環境_3.Text = "3.減算型Ⅲ"
+        Me.radio短期医療_療養環境_3.Text = "3.減算型Ⅱ"
         Me.radio短期医療_療養環境_3.UseVisualStyleBackColor = True
         '
         'radio短期医療_療養環境_2
