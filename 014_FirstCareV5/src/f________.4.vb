@@ -50,7 +50,9 @@ Partial Public Class c登録_事業所画面
                         .radio介護予防短期医療_減算_3看護.Checked OrElse _
                         .radio介護予防短期医療_減算_4介護.Checked OrElse _
                         .radio介護予防短期医療_減算_a正看.Checked Then
+                        .radio介護予防短期医療_減算_1なし.Checked = True
                     ElseIf .radio介護予防短期医療_減算_c届無.Checked Then
+                        .radio介護予防短期医療_減算_1なし.Checked = True
                     End If
                 End If
             ElseIf "3" = w施設区分 Then
@@ -64,7 +66,9 @@ Partial Public Class c登録_事業所画面
                         .radio介護予防短期医療_減算_3看護.Checked OrElse _
                         .radio介護予防短期医療_減算_4介護.Checked OrElse _
                         .radio介護予防短期医療_減算_a正看.Checked Then
+                        .radio介護予防短期医療_減算_1なし.Checked = True
                     ElseIf .radio介護予防短期医療_減算_c届無.Checked Then
+                        .radio介護予防短期医療_減算_1なし.Checked = True
                     End If
                 End If
             ElseIf "2" = w施設区分 OrElse "7" = w施設区分 Then
