@@ -169,7 +169,7 @@ Partial Class f登録_事業所画面
         Me.radio介護予防短期医療_療養環境_3.TabIndex = 3
         Me.radio介護予防短期医療_療養環境_3.TabStop = True
         Me.radio介護予防短期医療_療養環境_3.Tag = "詳細_介護予防短期医療_療養環境,varchar,50,3.減算型Ⅱ"
-        Me.radio介護予防短期医療_療養環境_3.Text = "3.減算型Ⅲ"
+        Me.radio介護予防短期医療_療養環境_3.Text = "3.減算型Ⅱ"
         Me.radio介護予防短期医療_療養環境_3.UseVisualStyleBackColor = True
         '
         'radio介護予防短期医療_療養環境_2
