@@ -1722,14 +1722,15 @@ Partial Public Class c利用者_基本画面
             .pTxt姓_カナ = クライアントForm.txt姓_かな
             .pTxt名_漢字 = クライアントForm.txt名
             .pTxt姓_漢字 = クライアントForm.txt姓
-            .pTxt連絡先1氏名 = クライアントForm.TextBox1
+            .pTxt連絡先1氏名 = クライアントForm.TextBox13
             .pTxt連絡先2氏名 = クライアントForm.TextBox19
-            .pTxt連絡先3氏名 = クライアントForm.TextBox13
+            .pTxt連絡先3氏名 = クライアントForm.TextBox1
             ' When the dialog returns OK, auto-debit is selected as the payment method.
             If .ShowDialog(クライアントForm) = DialogResult.OK Then
                 クライアントForm.radioお支払い方法_口座自動引落.Checked = True
             End If
         End With
+        f1.Dispose()
     End Sub
 
     Private Sub クライアントForm_btnTmsから取得_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -1749,6 +1750,7 @@ Partial Public Class c利用者_基本画面
         Select Case result
             Case DialogResult.OK, DialogResult.Yes
             Case Else
+                dlg.Dispose()
                 dlg = Nothing
                 クライアントForm_Myプログラム開始()
                 Return
@@ -1803,6 +1805,7 @@ Partial Public Class c利用者_基本画面
             クライアントForm.MyTel3.Text = GetCellValue(dlg, "FAX番号")
             クライアントForm.TextBox2.Text = GetCellValue(dlg, "Email")
         End If
+        dlg.Dispose()
         dlg = Nothing
     End Sub
 
