@@ -246,8 +246,8 @@ to_月間集計表示:
     End Sub
 
     ''' <summary>
-    ''' An empty argument keeps the value stored by an earlier call. The filter is still formatted
-    ''' with the keys exactly as passed in.
+    ''' An empty argument keeps the value stored by an earlier call. The filter is formatted
+    ''' with the stored keys.
     ''' </summary>
     Public Overloads Sub InvokeLoadData(Optional ByVal findStr As String = "", Optional key1 As String = "", Optional key2 As String = "", Optional key3 As String = "", Optional key4 As String = "", Optional orderStr As String = "")
 
@@ -271,7 +271,7 @@ to_月間集計表示:
             mOrderStr = orderStr
         End If
 
-        mData.LoadData("", String.Format(mFindStr, key1, key2, key3, key4), "")
+        mData.LoadData("", String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), "")
     End Sub
 
     Public Overrides Function InvokePrintData() As Boolean
