@@ -222,7 +222,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         Dim 次回の予定_サービス開始日時To As String
         Dim 次回の予定_サービス開始日時From As String
 
-        次回の予定_サービス開始日時To = fc.d日付関係.西暦YM_Int2Date月初(201910).AddDays(-1).ToString()
+        次回の予定_サービス開始日時To = fc.d日付関係.月末_最終時間(fc.d日付関係.西暦YM_Int2Date月初(201909)).ToString()
         次回の予定_サービス開始日時From = fc.d日付関係.西暦YM_Int2Date月初(201910).ToString("yyyy-MM-dd")
 
         Dim sql As New System.Text.StringBuilder
