@@ -65,12 +65,13 @@ Partial Public Class c予定管理_スケジュール画面
                         end日 = start日
                     End If
                     For i As Integer = start日 To end日
-                        Dim 公費医療保険満了Nリスト As List(Of cデータ_利用者_医療保険_被保) = mCashManager.Get利用者情報(Me.m請求計算情報_医療.FK_利用者).GetHokensyoInf_IryoN(clickObj.サービス開始日時)
+                        Dim 対象日 As Date = FCLib.fc.d日付関係.西暦YMD_Date日指定(m請求計算情報.請求年月_月初, i)
+                        Dim 公費医療保険満了Nリスト As List(Of cデータ_利用者_医療保険_被保) = mCashManager.Get利用者情報(Me.m請求計算情報_医療.FK_利用者).GetHokensyoInf_IryoN(対象日)
                         ' With no health-insurance card, a public-expense entry still counts when
                         ' its first item has a non-empty payer number. An empty list leaves the
                         ' flag as it is.
                         If 公費医療保険満了Nリスト Is Nothing OrElse 0 = 公費医療保険満了Nリスト.Count Then
-                            Dim 公費医療保険リスト As List(Of cデータ_利用者_医療保険_公費) = mCashManager.Get利用者情報(Me.m請求計算情報_医療.FK_利用者).Get医療公費_n件分リスト(clickObj.サービス開始日時, clickObj.サービス開始日時)
+                            Dim 公費医療保険リスト As List(Of cデータ_利用者_医療保険_公費) = mCashManager.Get利用者情報(Me.m請求計算情報_医療.FK_利用者).Get医療公費_n件分リスト(対象日, 対象日)
                             If 0 < 公費医療保険リスト.Count AndAlso "" <> 公費医療保険リスト(0).公費負担者番号 Then
                                 Is医療保険_定入所系 = True
                             End If
@@ -658,7 +659,7 @@ LS2:
                         "" <> .FK_サービス事業所 Then
                         '一度設定されたらそのまま、未設定ならば、利用者情報から見て中山間事業所=2なのかで判断する
                         If .FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(Mid(.対象_サービス種類, 1, 2)) Then
-                            If "A1" <> Mid(.対象_サービス種類, 1, 2) OrElse "A2" <> Mid(.対象_サービス種類, 1, 2) Then
+                            If "A1" <> Mid(.対象_サービス種類, 1, 2) AndAlso "A2" <> Mid(.対象_サービス種類, 1, 2) Then
                                 cur事業所中山間Key_加算算定時点の事業所 = mCashManager.GetJissekiJisyo_Inf_中山間事業所(intサービス種類, False, m請求計算情報.請求年月_月初)
                             End If
                             is中山間事業所 = (2 = FCLib.fc.ToInt(cur事業所中山間Key_加算算定時点の事業所, False))
@@ -726,7 +727,7 @@ LS2:
                         "" <> .FK_サービス事業所 Then
                         '一度設定されたらそのまま、未設定ならば、利用者情報から見て処遇改善加算=3なのか(移行後)で判断する
                         If .FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(Mid(.対象_サービス種類, 1, 2)) Then
-                            If "A5" <> Mid(.対象_サービス種類, 1, 2) OrElse "A6" <> Mid(.対象_サービス種類, 1, 2) Then
+                            If "A5" <> Mid(.対象_サービス種類, 1, 2) AndAlso "A6" <> Mid(.対象_サービス種類, 1, 2) Then
                                 str減算指定 = mCashManager.GetJissekiJisyo_Inf_サービス提供体制強化(intサービス種類, False, m請求計算情報.請求年月_月初)
                             End If
                             If 0 = FCLib.fc.ToInt(str減算指定, False) Then
@@ -1773,7 +1774,7 @@ LS2:
                             , cur事業所特定Key_加算算定時点の事業所, str減算指定 _
                             , is中山間利用者, val若年性認知症受入, .val通所_送迎減算, .対象_XX_介護職員処遇改善加算 _
                             , .対象_78_生活相談員配置等加算, .対象_XX_生活機能向上連携加算, .対象_XX_栄養スクリーニング加算, .対象_78_ADL維持等加算 _
-                            , .対象_通所_ADL値, .対象_通所_ADL値測定日, .対象_78_共生型, cVal.Is該当(.対象_XX_同一建物居住減算), "[FK_利用者]" _
+                            , .対象_通所_ADL値, .対象_通所_ADL値測定日, .対象_78_共生型, cVal.Is該当(.対象_XX_同一建物居住減算), .FK_利用者 _
                             , .対象_XX_介護職員等特定処遇改善加算, Nothing)
                         Dim form吹き出し78 As New c吹き出し_月間_78_地域密着型通所介護(Form予定スケジュール78, Me.m請求計算情報, Me.make提供票_日付リスト(w日付リスト), lstT_中山間地域利用者, lstT_スケジュール事業所, (refDBdata Is Nothing))
                         Run.Showサービス種類吹き出し(form吹き出し78)
