@@ -245,8 +245,8 @@ Module mBrivariaModule
     End Function
 
     Public Sub SaveHistory(ByVal KoumokuMei As String, ByVal Str値 As String)
-        Dim vSeq As Integer = Get最大_計画基準番号("M_履歴", "登録Seq番号", "") + 1
         Dim Ado As cAdo = mLock.LockDB(en.LOCK_TYPE.SEQ)
+        Dim vSeq As Integer = Get最大_計画基準番号("M_履歴", "登録Seq番号", "") + 1
         ' The filter only opens an updatable recordset to append to. Its rows are never read.
         Ado.GetRs_Update("M_履歴", String.Format("[{0}] Is Null", "更新キー"))
         Ado.Append()
@@ -470,7 +470,7 @@ Module mBrivariaModule
             vDate = DateSerial(Year(vDate), Month(vDate) - 1, 1)
             If DateJp.CDate("平成17年4月1日") > vDate Then Exit For
         Next
-        ReDim Preserve vC(0 To i)
+        ReDim Preserve vC(0 To Math.Min(i, 99))
         Return vC
     End Function
 
@@ -829,7 +829,7 @@ Module mBrivariaModule
                 vSetDateField = "居住_経過記録_最新作成日"
                 vSetNoField = "居住_経過記録_回数"
             ElseIf fc.Is居宅支援モード Then
-                vSearchConditions = "[サービス名称] = '43' Or [サービス名称] = ''"
+                vSearchConditions = "([サービス名称] = '43' Or [サービス名称] = '')"
                 vSetDateField = "サービス計画書_支援経過_最終更新日"
                 vSetNoField = "サービス計画書_支援経過_回数"
             Else
@@ -900,8 +900,8 @@ Module mBrivariaModule
     Private Function getサービス名称byエディション(ByVal argサービス種類 As String) As String
         ' Only "43" or "提供" is ever returned. 43 maps to "43", and every other value maps to "提供".
         Select Case argサービス種類
-            Case 43 : Return "43"
-            Case 5 : Return "提供"
+            Case "43" : Return "43"
+            Case "5" : Return "提供"
             Case ""
                 If fc.Is居宅支援モード Then
                     Return "43"
