@@ -27,6 +27,7 @@ Module mFTPによる自動バージョンアップ
             ' The checkbox is saved even when the notice is cancelled; after OK, a checked box
             ' still stops the check.
             PropIni.IsFTPによる自動バージョンアップを行わない = dFTP自動バージョンアップのご案内.CheckBox1.Checked
+            dFTP自動バージョンアップのご案内.Dispose()
             ' 保存するチェックをいれると、ログイン時の自動バージョンアップが回避されます。
 
             If blnOKClick = False Then
@@ -46,6 +47,7 @@ Module mFTPによる自動バージョンアップ
             ' The update history is refreshed only when the upgrade dialog returns OK.
             PropDB.FC_更新履歴内容()
         End If
+        dFTP自動バージョンアップ実行.Dispose()
 
     End Sub
 
