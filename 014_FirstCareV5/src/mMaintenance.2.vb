@@ -651,21 +651,22 @@ Partial Module mMaintenance
         Dim gousuu_sum As Integer = 0
         Dim gousuu As Integer = 0
         Dim dtモニタリング_更新日 As DataTable = makeDataTableモニタリング_最新作成日_作成件数_削除件数(adoObj, lblMsg, pbar)
+        gousuu_sum = adoObj.GetRs_SelectCount("M_利用者_個人", "", "", False)
         Dim FilterString As String
         Dim rResult As DataRow()
 
 
-        For Each adoUserMaster As FCLib.cAdo In New FCLib.SelectAll("M_利用者_個人", "", "", Nothing)
+        For Each adoUserMaster As FCLib.cAdo In New FCLib.SelectUpdate("M_利用者_個人", "", adoObj)
 
             gousuu += 1
             SetProgressBarProp(lblMsg, pbar, gousuu, gousuu_sum, "「居宅サービス計画・モニタリング」の最新作成日を再設定中")
 
-            Debug.Print(String.Format(Msg & "　修正前：{0} :{1}", adoObj.GetString(Field_利用者_PK_利用者), adoObj.GetDate(Field_利用者_モニタリング最終更新日)))
+            Debug.Print(String.Format(Msg & "　修正前：{0} :{1}", adoUserMaster.GetString(Field_利用者_PK_利用者), adoUserMaster.GetDate(Field_利用者_モニタリング最終更新日)))
 
             '該当するユーザが取得できたものに対して処理を行なう
             FilterString = String.Format("{0} = '{1}'", _
                                          Field_モニタリング_FK_利用者, _
-                                         adoObj.GetString(Field_利用者_PK_利用者))
+                                         adoUserMaster.GetString(Field_利用者_PK_利用者))
 
             rResult = dtモニタリング_更新日.Select(FilterString)
 
@@ -673,27 +674,27 @@ Partial Module mMaintenance
             ' live monitoring exists.
             If rResult.Length() = 1 Then
                 '最新の作成日を取得し、ユーザマスタに設定されている最新作成日と違うなら修正
-                If adoObj.GetDate(Field_利用者_モニタリング最終更新日) <> FCLib.DateJp.CDate(rResult(0)(Field_モニタリング_作成年月日)) Then
-                    adoObj.SetDate(Field_利用者_モニタリング最終更新日, FCLib.DateJp.CDate(rResult(0)(Field_モニタリング_作成年月日)))
-                    adoObj.Update()
+                If adoUserMaster.GetDate(Field_利用者_モニタリング最終更新日) <> FCLib.DateJp.CDate(rResult(0)(Field_モニタリング_作成年月日)) Then
+                    adoUserMaster.SetDate(Field_利用者_モニタリング最終更新日, FCLib.DateJp.CDate(rResult(0)(Field_モニタリング_作成年月日)))
+                    adoUserMaster.Update()
 
-                    Debug.Print(String.Format(Msg & "　修正後：{0} :{1}", adoObj.GetString(Field_利用者_PK_利用者), adoObj.GetDate(Field_利用者_モニタリング最終更新日)))
+                    Debug.Print(String.Format(Msg & "　修正後：{0} :{1}", adoUserMaster.GetString(Field_利用者_PK_利用者), adoUserMaster.GetDate(Field_利用者_モニタリング最終更新日)))
                 Else
-                    Debug.Print(String.Format(Msg & "　最新作成日は一致なので更新しない：{0} ", adoObj.GetString(Field_利用者_PK_利用者)))
+                    Debug.Print(String.Format(Msg & "　最新作成日は一致なので更新しない：{0} ", adoUserMaster.GetString(Field_利用者_PK_利用者)))
                 End If
             Else
                 '作成されているモニタリングが存在しないユーザ
                 '最新日付を５年生との日付で覚えている状態ならクリアする
 
-                If Not FCLib.mAdo.isNullDate(adoObj.GetDate(Field_利用者_モニタリング最終更新日)) Then
+                If Not FCLib.mAdo.isNullDate(adoUserMaster.GetDate(Field_利用者_モニタリング最終更新日)) Then
                     ' Users with no live monitoring have the stored date cleared. Users whose date
                     ' is already null are left alone.
-                    adoObj.SetDate(Field_利用者_モニタリング最終更新日, DateTime.MinValue)
-                    adoObj.Update()
+                    adoUserMaster.SetDate(Field_利用者_モニタリング最終更新日, DateTime.MinValue)
+                    adoUserMaster.Update()
 
-                    Debug.Print(String.Format(Msg & "　NULLに修正後：{0} :{1}", adoObj.GetString(Field_利用者_PK_利用者), adoObj.GetDate(Field_利用者_モニタリング最終更新日)))
+                    Debug.Print(String.Format(Msg & "　NULLに修正後：{0} :{1}", adoUserMaster.GetString(Field_利用者_PK_利用者), adoUserMaster.GetDate(Field_利用者_モニタリング最終更新日)))
                 Else
-                    Debug.Print(String.Format(Msg & "　最新作成日がNULLなので更新しない：{0} ", adoObj.GetString(Field_利用者_PK_利用者)))
+                    Debug.Print(String.Format(Msg & "　最新作成日がNULLなので更新しない：{0} ", adoUserMaster.GetString(Field_利用者_PK_利用者)))
                 End If
             End If
         Next
