@@ -31,7 +31,8 @@ Partial Module mMaintenance
                                             mCashManager.mJisyaJoho.自己_PK_事業所_A7,
                                             mCashManager.mJisyaJoho.自己_PK_事業所_A8}
                                     Select 事業所FK Distinct
-                                    Where Not String.IsNullOrEmpty(事業所FK)).ToArray, ",")
+                                    Where Not String.IsNullOrEmpty(事業所FK)
+                                    Select "'" & 事業所FK & "'").ToArray, ",")
 
         ' With no non-empty office key (duplicates dropped), the IN list would be empty, so the
         ' check stops.
@@ -48,7 +49,7 @@ Partial Module mMaintenance
                                  Replace(c請求_基本.Getサービス種類名称("A6", en.Getサービス種類名称_オプション.番号つき, False), ":", "."),
                                  Replace(c請求_基本.Getサービス種類名称("A7", en.Getサービス種類名称_オプション.番号つき, False), ":", "."),
                                  Replace(c請求_基本.Getサービス種類名称("A8", en.Getサービス種類名称_オプション.番号つき, False), ":", ".")}
-                                 Select サービス種類).ToArray, ",")
+                                 Select "'" & サービス種類 & "'").ToArray, ",")
 
         Dim sql As New StringBuilder
 
@@ -220,7 +221,7 @@ Partial Module mMaintenance
             ' Each OR block picks a 70% reduction or a reimbursement entry that sits strictly
             ' inside the period of a later-slot 80% reduction and starts after it. Only periods
             ' ending on or after 2018-04-01 are included.
-            sql.Append(" Where (給付制限_内容2終了日付 >= '20180401'")
+            sql.Append(" Where ((給付制限_内容2終了日付 >= '20180401'")
             sql.Append("   And 給付制限_内容1開始日付 > 給付制限_内容2開始日付")
             sql.Append("   And ((給付制限_区分1 like '%減額%' And 給付制限_給付率1 = 70) Or (給付制限_区分1 like '%償還払い%'))")
             sql.Append("   And (給付制限_区分2 like '%減額%' And 給付制限_給付率2 = 80)")
@@ -249,7 +250,7 @@ Partial Module mMaintenance
             sql.Append("   And 給付制限_内容2終了日付 > 給付制限_内容3開始日付")
             sql.Append("   And 給付制限_内容2終了日付 < 給付制限_内容3終了日付")
             sql.Append("   And 給付制限_給付内容2 Is NULL")
-            sql.Append("   And 給付制限_給付内容3 Is NULL)")
+            sql.Append("   And 給付制限_給付内容3 Is NULL))")
 
             sql.Append("   And レコード削除情報 Is NULL")
             sql.Append(" Order by FK_利用者, 認定の有効期間_開始 DESC")
@@ -449,8 +450,10 @@ Partial Module mMaintenance
     ''' <param name="lblMsg"></param>
     ''' <param name="pbar"></param>
     Public Sub Patch_平成31年度4月報酬改定_請求再計算(Optional lblMsg As Windows.Forms.Label = Nothing, Optional pbar As Windows.Forms.ProgressBar = Nothing)
-        lblMsg.Text = "スケジュールの確認を行っています..."
-        lblMsg.Refresh()
+        If lblMsg IsNot Nothing Then
+            lblMsg.Text = "スケジュールの確認を行っています..."
+            lblMsg.Refresh()
+        End If
         fc._DoEvents()
 
         ' The reduction text found here is what the LIKE filter below searches for in the code
