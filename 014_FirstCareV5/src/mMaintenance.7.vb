@@ -214,11 +214,11 @@ Partial Module mMaintenance
 
         Try
 
-            Patch_R01年10月新保険外切替_居住サービス(adoObj, cデータ_登録_有料サービスBase.enサービス種類による絞込み.無指定と介護保険サービス種類)
-            Patch_R01年10月新保険外切替_居住サービス(adoObj, cデータ_登録_有料サービスBase.enサービス種類による絞込み.高齢者住宅のみ)
+            If Not Patch_R01年10月新保険外切替_居住サービス(adoObj, cデータ_登録_有料サービスBase.enサービス種類による絞込み.無指定と介護保険サービス種類) Then Return False
+            If Not Patch_R01年10月新保険外切替_居住サービス(adoObj, cデータ_登録_有料サービスBase.enサービス種類による絞込み.高齢者住宅のみ) Then Return False
 
             '最後に保険外サービス()を計算して終わり。
-            Patch_R01年10月新保険外切替_保険外単独サービス(adoObj, lblMsg, pbar)
+            If Not Patch_R01年10月新保険外切替_保険外単独サービス(adoObj, lblMsg, pbar) Then Return False
             commit = True
         Catch ex As Exception
             Return False
@@ -594,6 +594,7 @@ Partial Module mMaintenance
             Next
 
         Catch ex As Exception
+            PropLog.ExceptionLog("mMaintenanceの更新処理：" & ex.ToString)
             Return False
         End Try
 
