@@ -221,6 +221,7 @@ Partial Module mMaintenance
         If mflgフラグ = False Then
             Dim d As New d令和元年度10月改正注意喚起_福祉用具
             d.ShowDialog()
+            d.Dispose()
             d = Nothing
         End If
 
@@ -380,6 +381,7 @@ Partial Module mMaintenance
                 End If
 
             End If
+            f.Dispose()
         End If
     End Sub
 
