@@ -14,8 +14,11 @@ Partial Module mMaintenance
     Public Function Patch_標準アセスメント_業務モード制御(adoObj As FCLib.cAdo, lblMsg As Label, pbar As ProgressBar) As Boolean
 
         adoObj.ExecCmd("UPDATE [M_初期値情報] SET [標準アセスメント_表示モード制御] = '1' WHERE [標準アセスメント_表示モード制御] is NULL")
-        ' Keeps the cached setting in step with the row just updated.
-        mCashManager.m初期値情報.標準アセスメント_表示モード制御 = True
+        ' Keeps the cached setting in step with the stored row.
+        adoObj.GetRs("SELECT [標準アセスメント_表示モード制御] FROM [M_初期値情報]")
+        If Not adoObj.EOF Then
+            mCashManager.m初期値情報.標準アセスメント_表示モード制御 = (adoObj.GetString("標準アセスメント_表示モード制御") = "1")
+        End If
 
         Dim SameUpdateFile As New FCLib.cSqlString
 
