@@ -426,11 +426,11 @@ Module m保険者リスト
         '保険者情報
         If (mCashManager.IsCash更新あり_保険者情報 = FCLib.en.キャッシュ更新状態.更新あり) Then
             If isNoUpdate = False Then
+                ' The length is taken before the rebuild and compared with the rebuilt list.
+                ' A different length means a full renew.
+                Dim Index As Integer = If(HokensyaList Is Nothing, -1, HokensyaList.Length)
                 make保険者リスト()    '一覧再作成
                 RefreshHokensyaList()
-                ' The length is taken after the first rebuild and compared with a second rebuild.
-                ' A different length means a full renew.
-                Dim Index As Integer = HokensyaList.Length
                 make保険者リスト()    '一覧再作成
                 If (Index <> HokensyaList.Length) Then  'リストの内容が変わっていた
                     RenewHokensyaList(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, True)
