@@ -107,7 +107,7 @@ Module mガイドライン_印刷
             .width = 60
         End With
         Dim tmp = pCell
-        Dim topL As Integer = pCell.top + (hgt + 10)
+        Dim topL As Integer = hgt + 10
         Dim wid As Integer = 40
         ' A 9-item table, or rows under 90 high, get a narrower label at a fixed offset. Otherwise
         ' the offset follows the row height.
