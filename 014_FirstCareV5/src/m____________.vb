@@ -44,7 +44,7 @@ Module m利用者リスト_島村担当分
                     Case en.タブシート_番号.居宅サービス計画書_居宅計画書
                         Select Case PageNo
                             Case 4, 5, 6, 7 '会議,照会内容,モニタリング,評価表
-                                FCLib.fc.gグラフィック関係.draw文字列(g, 120, 4, "登録数 最新作成日", i表面色, "ＭＳ ゴシック", 9, True)
+                                FCLib.fc.gグラフィック関係.draw文字列(g, 130, 4, "No 最新作成日", i表面色, "ＭＳ ゴシック", 9, True)
                             Case Else
                                 FCLib.fc.gグラフィック関係.draw文字列(g, 130, 4, "No 最新作成日", i表面色, "ＭＳ ゴシック", 9, True)
                         End Select
@@ -687,21 +687,24 @@ Module m利用者リスト_島村担当分
                         End Select
 
                     Case en.タブシート_番号.提供サービス計画書_通所介護
-                        ' The pages here are 10 to 13. This differs from the drawing code, which
-                        ' treats page 11 by comparing the old plan with the H27 training plan. A
+                        ' The pages here are 10 to 13. Like the drawing code, page 11 takes the
+                        ' later of the old plan and the H27 training plan. A
                         ' change to one page map needs the same change in the other.
                         Select Case PageNo
                             Case 10
                                 daySaisin = RiyosyaList.K_H27通所介護計画書_最新作成日
+                                If RiyosyaList.K_通所介護計画書_最新作成日 > daySaisin Then daySaisin = RiyosyaList.K_通所介護計画書_最新作成日
                             Case 12
                                 daySaisin = RiyosyaList.K_H27通所介護計画書_最新評価日
 
                             Case 11
                                 daySaisin = RiyosyaList.K_H27機能訓練計画書_最新作成日
+                                If RiyosyaList.K_通所介護計画書_最新作成日 > daySaisin Then daySaisin = RiyosyaList.K_通所介護計画書_最新作成日
                             Case 13
                                 daySaisin = RiyosyaList.K_H27機能訓練計画書_最新評価日
                             Case Else
                                 daySaisin = RiyosyaList.K_通所介護計画書_最新作成日
+                                If RiyosyaList.K_H27通所介護計画書_最新作成日 >= daySaisin Then daySaisin = RiyosyaList.K_H27通所介護計画書_最新作成日
                         End Select
 
                 End Select
