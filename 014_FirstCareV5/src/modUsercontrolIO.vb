@@ -131,7 +131,7 @@ Public Class cVitalControlsManager
                   Keys.D8,
                   Keys.D9
 
-                Exit Sub
+                If Not e.Shift Then Exit Sub
 
             Case Keys.OemPeriod,
                  Keys.Decimal
