@@ -565,7 +565,7 @@ Public Module m印刷処理
                     ' the first record in list 0 onto the record that will open the next page.
                     If iLastColCell < iレコードList.Count Then
                         For LCol As Integer = 0 To i列数 - 1
-                            i複数列項目リスト(0)(iLastColCell + LCol).見出し(1) = i複数列項目リスト(0)(LCol).見出し(1)
+                            iレコードList(iLastColCell + LCol).見出し(1) = i複数列項目リスト(0)(LCol).見出し(1)
                         Next
                     End If
                 Else
@@ -594,12 +594,13 @@ Public Module m印刷処理
                         iNewベース.Add(nCell(col))
                     Next
 
-                    For ix1 = r(0).Count - 1 To ixRecord Step -1
-                        Dim bb As Integer = r(0)(ix1).本文.Length - 1
+                    Dim curPage As List(Of c複数行) = r(r.Count - 1)
+                    For ix1 = curPage.Count - 1 To curPage.Count - i列数 Step -1
+                        Dim bb As Integer = curPage(ix1).本文.Length - 1
                         If bb > nDammy行数 Then
-                            ReDim Preserve r(0)(ix1).本文(bb - nDammy行数) '1を抜いている分１つ戻してる
-                            ReDim Preserve r(0)(ix1).見出し(bb - nDammy行数) '1を抜いている分１つ戻してる
-                            Dim aa As Integer = r(0)(ix1).行数
+                            ReDim Preserve curPage(ix1).本文(bb - nDammy行数) '1を抜いている分１つ戻してる
+                            ReDim Preserve curPage(ix1).見出し(bb - nDammy行数) '1を抜いている分１つ戻してる
+                            Dim aa As Integer = curPage(ix1).行数
                         End If
                     Next
                     '改ページ発生のため、初期化
@@ -1324,14 +1325,14 @@ Jump強制的に２行印刷:
                             Is幅以内 = sizeAdjust.Width <= ClientWidth
                         End If
                     Next
-                    ' Both returns below hand back the font as soon as a size fits, before the
-                    ' drawing loop at the end. The lines are drawn here only when no size from
-                    ' iFsize down to jFsize fits, and then the smallest font is used.
-                    If Is幅以内 = True Then Return fontAdjust
+                    ' Both exits below leave the loop as soon as a size fits, and the lines are
+                    ' then drawn at that size by the loop at the end. When no size from iFsize
+                    ' down to jFsize fits, the smallest font is used.
+                    If Is幅以内 = True Then Exit For
                 Else
                     sizeAdjust = fc.gグラフィック関係_印刷専用.calc文字列_高さと幅(e.Graphics, tgt文字列, fontAdjust)
                     If sizeAdjust.Width <= ClientWidth Then
-                        Return fontAdjust
+                        Exit For
                     End If
                 End If
             Next
