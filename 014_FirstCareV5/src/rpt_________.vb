@@ -138,7 +138,7 @@ Partial Public Class rpt週間サービス計画表
                 t.Font = Fnt
                 t.Left = txt日常生活.Left
                 t.Top = l0400.Top + iTop時間 * CSng(i行数)
-                t.Height = iTop時間 * CSng(i行数)
+                t.Height = iTop時間 * 2
 
 
                 t.Width = txt日常生活.Width
