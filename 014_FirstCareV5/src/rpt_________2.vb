@@ -16,6 +16,8 @@ Public Class rpt居宅サービス計画書2
     Private m計画書1 As cデータ_計画書_計画書1
     Private mIs署名捺印欄計画書1のみ As Boolean = False
     Private PageFooter_beforePrint_count As Integer = 0
+    Private m同意欄Height As Single
+    Private m同意欄CanGrow As Boolean
     Dim mVerticalLineLocations As New Generic.Dictionary(Of Single, Single)
 
     Protected Overrides ReadOnly Property GridRight As Single
@@ -43,6 +45,8 @@ Public Class rpt居宅サービス計画書2
 
         m計画書1 = c計画書1
         mIs署名捺印欄計画書1のみ = Is署名捺印欄計画書1のみ
+        m同意欄Height = sr_同意欄.Height
+        m同意欄CanGrow = sr_同意欄.CanGrow
 
         ' With no plan, only the layout exists: no header data and no data source.
         If c計画書1 Is Nothing Then
@@ -174,9 +178,11 @@ Public Class rpt居宅サービス計画書2
     '長期目標
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         Dim 目標 As List(Of cデータ_計画書2_詳細02_長期目標) = GetFieldValue(Of List(Of cデータ_計画書2_詳細02_長期目標))(Me, "長期目標List")
-        ' When the row has no goal list, no new subreport is assigned.
+        ' When the row has no goal list, the subreport is cleared.
         If 目標 IsNot Nothing Then
             Me.sub長期目標.Report = New rpt居宅サービス計画書2_Sub1長期目標(m計画書1, 目標)
+        Else
+            Me.sub長期目標.Report = Nothing
         End If
     End Sub
 #End Region
@@ -194,6 +200,8 @@ Public Class rpt居宅サービス計画書2
         ' Txt最大ページ holds the total page count, so only the last footer gets the consent box and
         ' delivery boxes. The counter rises once per footer printed.
         If Me.PageFooter_beforePrint_count = CInt(Me.Txt最大ページ.Text) Then
+            Me.sr_同意欄.Height = m同意欄Height
+            Me.sr_同意欄.CanGrow = m同意欄CanGrow
             If mIs署名捺印欄計画書1のみ = False Then
                 Select Case FCLib.PropIni.計画書_居宅_署名欄
                     Case 0
