@@ -16,11 +16,16 @@ Public Class rpt居宅サービス計画書2_Old
     Private 高さ_1行 As Single = 0.157
     Private 行数_1ページ As Integer = 30
     Private PageFooter_beforePrint_count As Integer = 0
+    Private mSr同意欄高さ As Single = 0
+    Private mSr同意欄CanGrow As Boolean = False
 
     Public Sub New(Optional c計画書1 As cデータ_計画書_計画書1 = Nothing, Optional Is事業所控 As Boolean = False, Optional Is署名捺印欄計画書1のみ As Boolean = False)
 
         ' この呼び出しは、Visual Basic Activex デザイナで必要です。
         InitializeComponent()
+
+        mSr同意欄高さ = sr_同意欄.Height
+        mSr同意欄CanGrow = sr_同意欄.CanGrow
 
         mIs署名捺印欄計画書1のみ = Is署名捺印欄計画書1のみ
 
@@ -379,11 +384,11 @@ dsgf:
                 コントロールリスト.Add(罫線生成(thisSectionReportLeft, thisSectionReportTop + gyoの高さ - 高さ_1行 * 2, txt長期目標H.Width, 高さ_1行 * 2))
 
             ElseIf Item(1).本文.Length > 2 AndAlso Item(1).本文(Item(1).本文.Length - 1) IsNot Nothing AndAlso Item(1).本文(Item(1).本文.Length - 1).Contains(vbCr) Then
-                Dim 長期目標_1(Item(1).本文.Length - 3) As String
+                Dim 長期目標_1(Item(1).本文.Length - 2) As String
                 Dim 長期目標_2(1) As String
 
                 System.Array.Copy(Item(1).本文, 長期目標_1, 長期目標_1.Length)
-                System.Array.Copy(Item(1).本文, 長期目標_1.Length, 長期目標_2, 0, 2)
+                System.Array.Copy(Item(1).本文, 長期目標_1.Length - 1, 長期目標_2, 0, 2)
 
                 コントロールリスト.Add(テキスト生成(長期目標_1, thisSectionReportLeft, thisSectionReportTop, txt長期目標H.Width, gyoの高さ - 高さ_1行))
                 コントロールリスト.Add(テキスト生成(長期目標_2, thisSectionReportLeft, thisSectionReportTop + gyoの高さ - 高さ_1行, txt長期目標H.Width, 高さ_1行))
@@ -415,11 +420,11 @@ dsgf:
 
             ElseIf Item(1).本文.Length > 2 AndAlso Item(2).本文(Item(2).本文.Length - 1) IsNot Nothing AndAlso Item(2).本文(Item(2).本文.Length - 1).Contains(vbCr) Then
 
-                Dim 短期目標_1(Item(2).本文.Length - 3) As String
+                Dim 短期目標_1(Item(2).本文.Length - 2) As String
                 Dim 短期目標_2(1) As String
 
                 System.Array.Copy(Item(2).本文, 短期目標_1, 短期目標_1.Length)
-                System.Array.Copy(Item(2).本文, 短期目標_1.Length, 短期目標_2, 0, 2)
+                System.Array.Copy(Item(2).本文, 短期目標_1.Length - 1, 短期目標_2, 0, 2)
 
                 コントロールリスト.Add(テキスト生成(短期目標_1, thisSectionReportLeft, thisSectionReportTop, txt短期目標H.Width, gyoの高さ - 高さ_1行))
                 コントロールリスト.Add(テキスト生成(短期目標_2, thisSectionReportLeft, thisSectionReportTop + gyoの高さ - 高さ_1行, txt短期目標H.Width, 高さ_1行))
@@ -529,6 +534,8 @@ dsgf:
         Dim t署名捺印ページを表示 As Boolean = False
         ' Txt最大ページ holds the total page count, so this is true only on the last footer printed.
         If PageFooter_beforePrint_count = CInt(Txt最大ページ.Text) Then
+            sr_同意欄.Height = mSr同意欄高さ
+            sr_同意欄.CanGrow = mSr同意欄CanGrow
             If Not mIs署名捺印欄計画書1のみ Then
                 ' 0 shows the consent subreport and the issue date and signature fields, 1 only
                 ' the fields, 2 only the subreport, and 3 neither.
