@@ -151,6 +151,7 @@ Public Class rpt訪問看護療養費明細書_訪問日
         End With
 
         Detail.Controls.Add(txtIcon)
+        If txtIcon.Text = "▲" Then txtIcon.SendToBack()
 
     End Sub
     ''' <summary>
@@ -194,6 +195,7 @@ Public Class rpt訪問看護療養費明細書_訪問日
 
 
             Detail.Controls.Add(txtIcon)
+            If txtIcon.Text = "▲" Then txtIcon.SendToBack()
         Next
 
     End Sub
@@ -213,6 +215,7 @@ Public Class rpt訪問看護療養費明細書_訪問日
 
 
             Detail.Controls.Add(txtIcon)
+            If txtIcon.Text = "▲" Then txtIcon.SendToBack()
 
         Next
 
