@@ -461,6 +461,9 @@ Public Class rpt_sケア記録表
             My内容._LoadData(mデータ.Rows(mDetail_FormatCount).Item("内容_img").ToString)
             picV内容.Image = My内容._MyOrgImage
             picV内容.Height = 2.4409453
+        Else
+            picV内容.Image = Nothing
+            picV内容.Height = 0.07874016!
         End If
 
         If mデータ.Columns.Contains("PageBreak") Then
