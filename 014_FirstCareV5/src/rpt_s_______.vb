@@ -12,6 +12,7 @@ Partial Public Class rpt_sレポート一覧表
     ''' handler needs the row it is handling.
     ''' </summary>
     Protected mDetail_FormatCount As Integer = 0 'デテール行を数える
+    Private mPicV掲載Height As Single
 
     Public ReadOnly Property データ As DataTable
         Get
@@ -26,11 +27,13 @@ Partial Public Class rpt_sレポート一覧表
         MyBase.New()
 
         InitializeComponent()
+        mPicV掲載Height = PicV掲載.Height
     End Sub
 
     Public Sub New(データ As DataTable, 記録日時タイトル As String)
         MyBase.New()
         InitializeComponent()
+        mPicV掲載Height = PicV掲載.Height
         Me.mデータ = データ
         ' The report binds the same table, so rows added later with _AddRowデータ are printed too.
         Me.DataSource = mデータ
@@ -74,7 +77,11 @@ Partial Public Class rpt_sレポート一覧表
                     Shape掲載.Height = txtV記録日時.Height + 0.012!
                 Else
                     '次の行は強調表示ではない
+                    Shape記録日時.Height = txtV記録日時.Height
+                    Shape分類.Height = txtV記録日時.Height
+                    Shape3.Height = txtV記録日時.Height
                     Shape4.Height = txtV記録日時.Height
+                    Shape掲載.Height = txtV記録日時.Height
                 End If
             Else
                 '形状の高さの調整
@@ -128,6 +135,7 @@ Partial Public Class rpt_sレポート一覧表
             If .Item("掲載").ToString <> "" Then
                 ' A non-empty 掲載 must convert to Integer or CInt throws.
                 PicV掲載.Image = cレポート一覧.Get掲載イメージ(CInt(.Item("掲載")), False)
+                PicV掲載.Height = mPicV掲載Height
                 PicV掲載.Visible = True
             Else
                 ' Collapsing the hidden picture keeps it from holding the row open.
@@ -142,6 +150,9 @@ Partial Public Class rpt_sレポート一覧表
                 MyI._LoadData(.Item("内容_img").ToString)
                 picV内容.Image = MyI._MyOrgImage
                 picV内容.Height = 2.440945!
+            Else
+                picV内容.Image = Nothing
+                picV内容.Height = 0.07874016!
             End If
 
             '改ページの処理
