@@ -32,6 +32,8 @@ Partial Public Class dlg職員情報_登録更新
 
         Dim res = Await GetStaffInfoResponse()
 
+        If mCancelRequested Then Exit Sub
+
         Dim ress = TryCast(res, FcTmgProvider.RenkeiModels.GetStaffInfo_Response)
 
         If ress Is Nothing Then
