@@ -70,4 +70,20 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub NursingStatementDialog_CountsTheSpecialAreaAddressInTheNotesLines()
+        ' From 令和02年04月 the notes take 10 lines of their own and hold 34: here 20 lines of free text and the 特地 note.
+        Dim notes As New c医療_請求_月単位情報("", 202004) With {.特記事項４_特地 = True, .特別地域訪問看護加算_時間 = "30",
+            .特記事項 = String.Join(vbCrLf, Enumerable.Repeat("あ", 20))}
+        Dim check = GetType(dlg療養費明細書情報).GetMethod("check療養費明細書_特記事項行数オーバー_R02", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using dlg As New dlg療養費明細書情報
+            ' A short address takes one line of 12 characters: 31 lines.
+            notes.特記事項４_特地_利用者の住所及び片道時間 = "東京都千代田区"
+            Assert.False(CBool(check.Invoke(dlg, {notes})))
+            ' A 100-character address takes nine: 39 lines, past the 34.
+            notes.特記事項４_特地_利用者の住所及び片道時間 = StrDup(100, "あ")
+            Assert.True(CBool(check.Invoke(dlg, {notes})))
+        End Using
+    End Sub
+
 End Class
