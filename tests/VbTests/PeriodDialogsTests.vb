@@ -1,7 +1,8 @@
 Imports FirstCareV5
 
 ''' <summary>
-''' Date dialogs' own range checks: the 被保険者証 記載期間 takes only a month-end as its end.
+''' Two date dialogs' own range checks: the 被保険者証 記載期間 takes only a month-end as its end, and a 訪問リハ (64)
+''' start date must fall within the range the rehab start dialog shows (not after the first day the add-on is set).
 ''' </summary>
 Partial Public Class DataLayerTests
 
@@ -17,6 +18,24 @@ Partial Public Class DataLayerTests
             dlg.OK_Button.PerformClick()
             Assert.Equal(DialogResult.OK, dlg.DialogResult)
             Assert.Equal(#3/31/2022#, dlg.終了日)
+        Finally
+            dlg.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RehabStartDialog_RefusesAVisitRehabStartAfterTheFirstAddOnDay()
+        Dim dlg As New dlg一括設定_リハビリ起算日 With {.サービス種類 = 64, .リハビリ起算日_名称 = "起算日", .リハビリ起算日 = #4/15/2021#,
+            .リハビリ起算日_三ヶ月の月内下限 = #4/10/2021#, .リハビリ起算日_三ヶ月の月内上限 = #4/20/2021#}
+        Try
+            dlg.Show()
+            ClickClosingMessages(dlg.OK_Button)
+            Assert.NotEqual(DialogResult.OK, dlg.DialogResult)
+            Assert.True(dlg.Visible)
+            dlg.MyDate1._My日付 = #4/1/2021#
+            dlg.OK_Button.PerformClick()
+            Assert.Equal(DialogResult.OK, dlg.DialogResult)
+            Assert.Equal(#4/1/2021#, dlg.リハビリ起算日)
         Finally
             dlg.Close()
         End Try
