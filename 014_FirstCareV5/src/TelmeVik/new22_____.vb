@@ -676,13 +676,14 @@ Public Class cNew吹き出し_月間_22_短期老健
             .chk認知症ケア加算.Checked = IIf(ToInt(m認知症ケア_デフォルト値, False) <> 2, False, .chk認知症ケア加算.Checked)
             .chk療養体制維持特別加算Ⅰ.Checked = "2" = Mid(m体制維持Ⅰ_デフォルト値, 1, 1)
             .chk療養体制維持特別加算Ⅱ.Checked = "2" = Mid(m体制維持Ⅱ_デフォルト値, 1, 1)
-            ' Only codes 2 and 3 move the selection; any other facility value leaves the current
-            ' choice unchanged.
+            ' A facility value other than 2 or 3 selects なし.
             Select Case ToInt(m在宅復帰在宅療養支援機能加算_デフォルト値, False)
                 Case 2
                     .rb在宅復帰在宅療養支援機能加算_Ⅰ.Checked = True
                 Case 3
                     .rb在宅復帰在宅療養支援機能加算_Ⅱ.Checked = True
+                Case Else
+                    .rb在宅復帰在宅療養支援機能加算_なし.Checked = True
             End Select
         End With
 
