@@ -164,7 +164,7 @@ Partial Public MustInherit Class Abstract画面_基本_計画書関連
             Next
 
             If .Items.Count > 0 Then
-                If mSelIndex <= Me.mViewList.Length - 1 Then
+                If mSelIndex <= .Items.Count - 1 Then
                     .SelectedIndex = mSelIndex
                 Else
                     ' Length converts to Boolean, so any nonzero count is True.
