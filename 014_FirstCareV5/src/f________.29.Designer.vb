@@ -1093,7 +1093,7 @@ Partial Public Class f登録_事業所画面
         Me.radio短期医療_夜間勤務条件_基準型.TabIndex = 0
         Me.radio短期医療_夜間勤務条件_基準型.TabStop = True
         Me.radio短期医療_夜間勤務条件_基準型.Tag = "詳細_短期医療_夜間勤務条件,varchar,25,1.基準型"
-        Me.radio短期医療_夜間勤務条件_基準型.Text = "0.基準型"
+        Me.radio短期医療_夜間勤務条件_基準型.Text = "1.基準型"
         Me.radio短期医療_夜間勤務条件_基準型.UseVisualStyleBackColor = True
         '
         'Label23
