@@ -180,4 +180,26 @@ Partial Public Class DataLayerTests
         Assert.Contains(cDefine.FULL_SPACE & "指示期間(２行目)を確認してください。", msg)
     End Sub
 
+    <Fact>
+    Public Sub StatementDiseaseCodes_ReplaceKeepsAChosenCodeTheStatementHeld()
+        ' The statement holds 01; 01 and 02 are chosen in 別表7 and 上書き is answered Yes.
+        Using dlg As New dlg療養費明細書_疾病コード選択 With {.疾病コード内容 = "01"}
+            dlg.Show()
+            dlg.lst別表7.SetSelected(0, True)
+            dlg.lst別表7.SetSelected(1, True)
+            Using answer As New Timer With {.Interval = 300, .Enabled = True}
+                AddHandler answer.Tick,
+                    Sub()
+                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                            box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "").StartsWith("Yes") OrElse b.Text.StartsWith("はい")).PerformClick()
+                        Next
+                    End Sub
+                dlg.OK_Update_Button.PerformClick()
+            End Using
+            Assert.Equal(DialogResult.OK, dlg.DialogResult)
+            Assert.Equal("01,02", dlg.疾病コード内容)
+            Assert.True(dlg.Is別表7)
+        End Using
+    End Sub
+
 End Class
