@@ -36,4 +36,22 @@ Partial Public Class DataLayerTests
         Assert.True(count > 60, count.ToString())
         Assert.Empty(failed)
     End Sub
+
+    <Fact>
+    Public Sub StayBalloons_AnOfficeWithoutTheHomeReturnAddOnSelectsNone()
+        ' 22 短期老健 and 25 予防短期老健 with Ⅰ chosen, then an office whose 在宅復帰・在宅療養支援機能加算 is 1.なし.
+        Dim office As New FirstCareV5.cCashJigyosyo With {.詳細_短期老健_在宅復帰_中黒_在宅療養支援機能加算 = "1.なし",
+                                                           .詳細_介護予防短期老健_在宅復帰_中黒_在宅療養支援機能加算 = "1.なし"}
+        For Each t In {GetType(FirstCareV5.cNew吹き出し_月間_22_短期老健), GetType(FirstCareV5.cNew吹き出し_月間_25_予防短期老健)}
+            Dim balloon = Runtime.Serialization.FormatterServices.GetUninitializedObject(t)
+            Dim p = t.GetProperty("クライアントForm")
+            Using form = CType(Activator.CreateInstance(p.PropertyType), Windows.Forms.Form)
+                p.SetValue(balloon, form)
+                Dim radio = Function(name As String) CType(form.Controls.Find(name, True)(0), Windows.Forms.RadioButton)
+                radio("rb在宅復帰在宅療養支援機能加算_Ⅰ").Checked = True
+                t.GetMethod("クライアントForm_事業所選択後のデフォルト値を設定").Invoke(balloon, {office})
+                Assert.True(radio("rb在宅復帰在宅療養支援機能加算_なし").Checked, t.Name)
+            End Using
+        Next
+    End Sub
 End Class
