@@ -432,6 +432,13 @@ Partial Public Class c登録_事業所画面
                     .radio短期医療_減算_4介護.Enabled = False
                     .radio短期医療_減算_a正看.Enabled = False
                     .radio短期医療_減算_c届無.Enabled = False
+                    If .radio短期医療_減算_2医師.Checked = True OrElse _
+                        .radio短期医療_減算_3看護.Checked = True OrElse _
+                        .radio短期医療_減算_4介護.Checked = True OrElse _
+                        .radio短期医療_減算_a正看.Checked = True OrElse _
+                        .radio短期医療_減算_c届無.Checked = True Then
+                        .radio短期医療_減算_1なし.Checked = True
+                    End If
                 End If
             ElseIf 施特区分_主 = "2" OrElse 施特区分_主 = "7" Then
                 ' No reduction applies to types 2 and 7. 1なし is checked first, then every other
