@@ -181,6 +181,7 @@ Partial Module mMaintenance
                 End If
             Next
         Catch ex As Exception
+            PropLog.ExceptionLog("mMaintenanceの更新処理：" & ex.ToString)
             Return False
         End Try
 
