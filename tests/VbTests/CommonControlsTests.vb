@@ -95,4 +95,13 @@ Public Class CommonControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MonthCombo_lists_すべて_and_the_months_without_an_empty_entry()
+        Using cb As New Windows.Forms.ComboBox()
+            mBrivariaModule.Make対象年月Combo(cb)
+            Assert.Equal("すべて", DirectCast(cb.SelectedItem, FCLib.cComboData).内部キー)
+            Assert.DoesNotContain(Nothing, cb.Items.Cast(Of Object)())
+        End Using
+    End Sub
+
 End Class
