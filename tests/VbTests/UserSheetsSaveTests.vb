@@ -95,4 +95,31 @@ Partial Public Class DataLayerTests
         Assert.Equal({"重要", "転倒注意"}, {saved.詳細行リスト.Single().区分, saved.詳細行リスト.Single().内容})
     End Sub
 
+    <Fact>
+    Public Sub SupportProgressCount_InHomeSupportMode_CountsOnlyTheUsersRows()
+        Dim mode = fc.Is居宅支援モード
+        Try
+            fc.Is居宅支援モード = True
+            For Each u In {"KYSK01", "KYSK02"}
+                For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("PK_利用者", u)
+                Next
+                For Each rec As cAdo In New SelectAppend(mAdo.TBL_KAIGOSHIENKEIKA, fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("FK_利用者", u)
+                    rec.SetDate("年月日", #6/1/2021#)
+                    rec.SetString("サービス名称", If(u = "KYSK01", "43", ""))
+                Next
+            Next
+            Dim ado As cAdo = fc.AdoObj_Upd
+            ado.GetRs_Update(mAdo.TBL_KAIGOSHIENKEIKA, "[FK_利用者] = 'KYSK01'")
+            mBrivariaModule.経過記録作成日_Update(ado, "KYSK01")
+            fc.AdoObj_Seq.GetRs_SelectAll("M_利用者_個人", "[PK_利用者] = 'KYSK01'", "")
+            Assert.Equal(1, fc.AdoObj_Seq.GetInt("サービス計画書_支援経過_回数"))
+        Finally
+            fc.Is居宅支援モード = mode
+        End Try
+    End Sub
+
 End Class
