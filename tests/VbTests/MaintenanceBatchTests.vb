@@ -35,4 +35,23 @@ Partial Public Class DataLayerTests
         Assert.Equal("", Read利用サービス78("MB1"))
     End Sub
 
+    <Fact>
+    Public Sub MonitoringDatePatch_SetsTheUsersNewestMonitoringDate()
+        OnOwnDatabase(
+            Sub()
+                For Each rec As cAdo In New SelectAppend("M_利用者_個人", fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("PK_利用者", "MD1")
+                Next
+                For Each rec As cAdo In New SelectAppend("T_サービス計画_居宅_モニタリング評価_01基本", fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("FK_利用者", "MD1")
+                    rec.SetDate("作成年月日", #5/1/2020#)
+                Next
+                GetType(FirstCareV5.mMaintenance).GetMethod("Patch_居宅サービス計画_モニタリング_リストに表示する更新日修正", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Nothing, Nothing})
+                fc.AdoObj_Seq.GetRs_SelectAll("M_利用者_個人", "[PK_利用者] = 'MD1'", "")
+                Assert.Equal(#5/1/2020#, fc.AdoObj_Seq.GetDate("サービス計画書_モニタリング_最終更新日"))
+            End Sub)
+    End Sub
+
 End Class
