@@ -54,4 +54,16 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AbsenceDayCheck_QueriesByTheDayServiceTypeNames()
+        ' No actuals: the check finds nothing and shows nothing.
+        Dim saved = mCashManager.mJisyaJoho
+        Try
+            mCashManager.mJisyaJoho = New FirstCareV5.cデータ_登録_自社情報 With {.自己_PK_事業所_15 = "J15", .自己_PK_事業所_78 = "J78", .自己_PK_事業所_65 = "J65"}
+            FirstCareV5.mMaintenance.executePatch_欠席キャンセル記録が存在する実績スケジュールを抽出(Nothing)
+        Finally
+            mCashManager.mJisyaJoho = saved
+        End Try
+    End Sub
+
 End Class
