@@ -285,6 +285,7 @@ Module m常駐ソフト関連
                     i = WaitForSingleObject(lngHnd, 500)
                     _DoEvents()
                 Loop Until i <> WAIT_TIMEOUT
+                CloseHandle(lngHnd)
             Else
                 Shell(プログラム名_フルパス, 起動後のウィンドウスタイル, False)
             End If
@@ -297,6 +298,7 @@ Module m常駐ソフト関連
     End Function
     Private Declare Function OpenProcess Lib "kernel32" (ByVal dwDesiredAccess As Integer, ByVal bInheritHandle As Integer, ByVal dwProcessId As Integer) As Integer
     Private Declare Function WaitForSingleObject Lib "kernel32" (ByVal hHandle As Integer, ByVal dwMilliseconds As Integer) As Integer
+    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As Integer) As Integer
 
 #End Region
 
@@ -467,6 +469,7 @@ Module m常駐ソフト関連
 
         '結果を受け取る
         Dim result As String = p.StandardOutput.ReadToEnd()
+        p.Dispose()
 
         ' Turns "\r\r\n" sequences into "\n". Plain CRLF is left as it is.
         result = result.Replace(vbCr & vbCrLf, vbLf)
@@ -566,15 +569,17 @@ Module m常駐ソフト関連
             startupDirs.Add(System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu), "Programs\StartUp"))
 
             '各ユーザープロファイルのユーザースタートアップディレクトリのパスを取得
-            Dim regHKLM As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\ProfileList")
+            Using regHKLM As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\ProfileList")
 
             ' ProfileList includes entries with no profile path. Those and missing folders are
             ' skipped. Any other failure ends the whole routine through the outer Catch, which
             ' only logs.
             For Each stSubKeyName As String In regHKLM.GetSubKeyNames
 
-                Dim reg As Microsoft.Win32.RegistryKey = regHKLM.OpenSubKey(stSubKeyName)
-                Dim profileDir As String = DirectCast(reg.GetValue("ProfileImagePath"), String)
+                Dim profileDir As String
+                Using reg As Microsoft.Win32.RegistryKey = regHKLM.OpenSubKey(stSubKeyName)
+                    profileDir = DirectCast(reg.GetValue("ProfileImagePath"), String)
+                End Using
 
                 If String.IsNullOrEmpty(profileDir) Then
                     Continue For
@@ -585,6 +590,7 @@ Module m常駐ソフト関連
                 startupDirs.Add(startupDir)
 
             Next
+            End Using
 
             'スタートアップディレクトリにあるショートカットファイルのパスを取得する
             For Each startupDir As String In startupDirs
