@@ -43,4 +43,23 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub MedicineTable_SplitsARecordWhenTheTableStartsOnTheNextPage()
+        ' As the 指示書's medicine table: 5 lines left push the table to the next page of 10 (6 below its header), where a
+        ' 4-line record fits and the 5-line one after it keeps 2 lines and carries 3 over.
+        Dim rec As Func(Of Integer, FirstCareV5.m印刷処理.c複数行) =
+            Function(n)
+                Dim c As New FirstCareV5.m印刷処理.c複数行
+                ReDim c.見出し(n) : ReDim c.本文(n)
+                For i As Integer = 1 To n : c.見出し(i) = "見" & i : c.本文(i) = "本" & i : Next
+                Return c
+            End Function
+        Dim table As New List(Of FirstCareV5.m印刷処理.c複数行) From {rec(4), rec(5)}
+        Dim pages = FirstCareV5.m印刷処理.f_Make看護計画書_薬剤などXXリスト_改ページ対応(
+            New List(Of List(Of FirstCareV5.m印刷処理.c複数行)) From {table}, 1, 5, 10, 1)
+        Assert.Null(pages(0))
+        Assert.Equal(2, pages(1)(1).行数)
+        Assert.Equal({"本3", "本4", "本5"}, pages(2)(0).本文.Skip(1))
+    End Sub
+
 End Class
