@@ -52,4 +52,20 @@ Partial Public Class DataLayerTests
         Assert.Equal(1, saved.計画書番号)
     End Sub
 
+    <Fact>
+    Public Sub DayServicePlanList_SortsByTheDateItShows()
+        ' Page 10 of 通所介護 shows the older plan when it is later than the H27 plan, so the side list sorts by that date.
+        Dim rd As New FirstCareV5.cCashRiyosya With {.K_通所介護計画書_最新作成日 = #4/1/2021#, .K_H27通所介護計画書_最新作成日 = #4/1/2020#}
+        Dim minor = FirstCareV5.Run.MinorNo, page = FirstCareV5.Run.PageNo
+        Try
+            FirstCareV5.Run.MinorNo = FCLib.en.タブシート_番号.提供サービス計画書_通所介護
+            FirstCareV5.Run.PageNo = 10
+            Assert.Equal(Format(DateDiff(DateInterval.Day, #1/1/1900#, #4/1/2021#), "0000000000"),
+                         FirstCareV5.m利用者リスト_島村担当分.brivariaMakeKeyList(FCLib.en.タブボタン_番号.居宅サービス計画, rd))
+        Finally
+            FirstCareV5.Run.MinorNo = minor
+            FirstCareV5.Run.PageNo = page
+        End Try
+    End Sub
+
 End Class
