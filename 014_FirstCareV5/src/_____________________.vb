@@ -345,7 +345,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
                 Exit Sub
             Case Keys.D0, Keys.D1, Keys.D2, Keys.D3, Keys.D4,
                  Keys.D5, Keys.D6, Keys.D7, Keys.D8, Keys.D9
-                Exit Sub
+                If Not e.Shift Then Exit Sub
             Case Keys.Decimal, Keys.OemPeriod
                 With Me.クライアントForm
                     If sender.Equals(.cmb体重) Then
