@@ -390,6 +390,9 @@ Public Class rpt_sケア記録表
                         Shape3.Height = txtV記録日時.Height + 0.012
                         Shape4.Height = txtV記録日時.Height + 0.012
                     Else
+                        Shape1.Height = txtV記録日時.Height
+                        Shape2.Height = txtV記録日時.Height
+                        Shape3.Height = txtV記録日時.Height
                         Shape4.Height = txtV記録日時.Height
                     End If
                 End With
