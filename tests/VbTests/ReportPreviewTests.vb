@@ -116,4 +116,92 @@ Partial Public Class DataLayerTests
         Assert.True(texts.IndexOf("入浴介助40") < texts.IndexOf("特記"))
     End Sub
 
+    <Fact>
+    Public Sub WeeklyPlanPreview_EachDailyActivityBoxIsOneHourHigh()
+        ' 48 half-hour entries from 4:00 make 24 boxes of two entries: each reaches the next one's top.
+        Dim week As New cデータ_計画書_計画書3 With {.主な日常生活上の活動 = String.Join(vbCr, Enumerable.Range(0, 48).Select(Function(i) "活動" & i))}
+        Dim kept = cデータ_計画書_計画書3.計画書_週間リスト
+        If kept Is Nothing Then cデータ_計画書_計画書3.計画書_週間リスト = New List(Of c週間DB_計画書)
+        Try
+            Dim rpt As New rpt週間サービス計画表(New cデータ_計画書_計画書1, week)
+            Dim boxes = rpt.Sections.OfType(Of SectionReportModel.Detail)().Single().Controls.OfType(Of SectionReportModel.TextBox)().
+                Where(Function(t) t.Text.StartsWith("活動")).OrderBy(Function(t) t.Top).ToList()
+            Assert.Equal(24, boxes.Count)
+            For i = 0 To boxes.Count - 2
+                Assert.Equal(boxes(i + 1).Top - boxes(i).Top, boxes(i).Height, 3)
+            Next
+        Finally
+            cデータ_計画書_計画書3.計画書_週間リスト = kept
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CareRecordPrint_RowWithoutImagePrintsNoImage()
+        ' A record with a photo, then one without: the second adds no photo to the print.
+        Dim photo As Byte()
+        Using bmp As New Bitmap(40, 30)
+            Using g = Graphics.FromImage(bmp)
+                g.Clear(Color.Red)
+            End Using
+            Using ms As New IO.MemoryStream
+                bmp.Save(ms, Imaging.ImageFormat.Png)
+                photo = ms.ToArray()
+            End Using
+        End Using
+        Dim dbName As String = PropRes.SQL_DbName
+        Try
+            ' A database of its own, its photos stored as bytes.
+            NewDatabase()
+            mSchema.UpdateSqlSchema(Schema, Nothing, Nothing)
+            mAdo.SetFilestreamMigrationFlag()
+            cデータ_バイナリ管理._SharedSaveバイナリ(fc.AdoObj_Upd, "CARERECORDPHOTO", photo)
+            Assert.Equal(RedDots(CareRecordPrint({"CARERECORDPHOTO"})), RedDots(CareRecordPrint({"CARERECORDPHOTO", ""})))
+        Finally
+            PropRes.SQL_DbName = dbName
+            fc._AdoObj_CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OldPlan2Print_RowCutWhereItsGoalPeriodStartsKeepsItsLastGoalLine()
+        ' A 31-line need row: the first page takes 30 lines, which end where the long-term goal's period starts.
+        Dim row As New cデータ_計画書2_詳細 With {.課題 = "歩行が不安定",
+            .長期目標 = String.Join(vbCrLf, Enumerable.Range(1, 29).Select(Function(i) "目標" & i)), .長期目標_期間 = "R5.4～R6.3",
+            .サービス内容 = String.Join(vbCrLf, Enumerable.Range(1, 31).Select(Function(i) "内容" & i))}
+        Dim plan As New cデータ_計画書_計画書1 With {.計画書2_詳細行データ = {row}}
+        Dim rpt As New rpt居宅サービス計画書2_Old(plan)
+        rpt.Run()
+        Assert.Contains(DrawnTexts(rpt), Function(t) t.Contains("目標29"))
+    End Sub
+
+    Private Shared Function CareRecordPrint(images As String()) As SectionReport
+        Dim dt As New DataTable
+        For Each c In {"記録日時", "分類", "内容", "報告者", "内容_img", "強調表示", "PageBreak"}
+            dt.Columns.Add(c)
+        Next
+        Dim rpt As New rpt_sケア記録表(dt, "記録日時")
+        For Each img In images
+            rpt._AddRowデータ({"2023/04/03 9:30", "食事", "朝食を全量摂取", "admin", img, "FALSE", "FALSE"})
+        Next
+        rpt.Run()
+        Return rpt
+    End Function
+
+    ''' <summary> Pure red dots on a run's pages at 100 dpi. </summary>
+    Private Shared Function RedDots(rpt As SectionReport) As Integer
+        Dim toBitmap = GetType(Document.Section.Page).GetMethod("ToBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim n As Integer = 0
+        For Each p As Document.Section.Page In rpt.Document.Pages
+            Using bmp = DirectCast(toBitmap.Invoke(p, New Object() {100.0F}), Bitmap)
+                For y = 0 To bmp.Height - 1
+                    For x = 0 To bmp.Width - 1
+                        Dim c = bmp.GetPixel(x, y)
+                        If c.R > 200 AndAlso c.G < 60 AndAlso c.B < 60 Then n += 1
+                    Next
+                Next
+            End Using
+        Next
+        Return n
+    End Function
+
 End Class
