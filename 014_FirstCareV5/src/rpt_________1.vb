@@ -16,6 +16,8 @@ Partial Public Class rpt居宅サービス計画書1
     Private mサブレポートリスト As New List(Of GrapeCity.ActiveReports.SectionReport)
 
     Private PageFooter_beforePrint_count As Integer = 0
+    Private m同意欄Height As Single
+    Private m同意欄CanGrow As Boolean
 
 
 #End Region
@@ -303,6 +305,8 @@ Partial Public Class rpt居宅サービス計画書1
             Case 3 'なし
 
         End Select
+        m同意欄Height = sr_同意欄.Height
+        m同意欄CanGrow = sr_同意欄.CanGrow
     End Sub
 
     Private Sub 同意欄_表示_調整()
@@ -391,6 +395,8 @@ Partial Public Class rpt居宅サービス計画書1
     Private Sub PageFooter1_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.BeforePrint
         PageFooter_beforePrint_count += 1
         If PageFooter_beforePrint_count = CInt(Me.Txt最大ページ.Text) Then
+            Me.sr_同意欄.Height = m同意欄Height
+            Me.sr_同意欄.CanGrow = m同意欄CanGrow
             Select Case FCLib.PropIni.計画書_居宅_署名欄
 
                 Case 0, 1, 2
