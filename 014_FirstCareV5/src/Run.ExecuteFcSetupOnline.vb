@@ -1,4 +1,4 @@
-' Written from its caller (c維持管理_TOP画面's migrate button downloads the Filestream migration setup, then hands it here) and the older copy of that button in c_____TOP__.3.vb, which told the user and started the setup itself.
+' Written from its caller (c維持管理_TOP画面's migrate button downloads the Filestream migration setup, then hands it here) and the older copy of that button in c維持管理_TOP画面.2.vb, which told the user and started the setup itself.
 Partial Module Run
 
     ''' <summary>

@@ -1,4 +1,4 @@
-' Written from its one caller, c通所系日付別設定DataSet.find対象サービスの本日のおたよりデータ (c________.13.vb).
+' Written from its one caller, c通所系日付別設定DataSet.find対象サービスの本日のおたよりデータ (c日常業務_サービス提供_通所系日付別設定.6.vb).
 
 ''' <summary>
 ''' The conditions find対象サービスの本日のおたよりデータ puts on the おたより帳 records: the service (an empty

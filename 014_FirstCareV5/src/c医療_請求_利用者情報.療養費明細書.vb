@@ -1,5 +1,5 @@
 Option Strict Off
-' Written from its callers (c____________.14.vb, c___________.12.vb), the statement data class
+' Written from its callers (c画面_請求_医療保険請求.7.vb, c医療_請求_利用者情報.6.vb), the statement data class
 ' cデータ_医療_保険請求, the printers that read it (cデータ_医療_様式四_出力用, rpt訪問看護療養費明細書H26/H30),
 ' the month's schedule classes (c医療_月間DB_データ, c医療_請求_月単位情報, c月間スケジュール13_訪問看護) and the
 ' copy helpers beside it (set計算金額Toデータ_医療_保険請求_プロパティ / _R02).

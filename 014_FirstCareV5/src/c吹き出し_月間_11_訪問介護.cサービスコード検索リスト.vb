@@ -1,5 +1,5 @@
 ' The service-code search list of the 訪問介護 balloon, which Ver4対応_サービスコード also fills while the
-' balloon screen itself (________11_____.vb) is still left out.
+' balloon screen itself (c吹き出し_月間_11_訪問介護.vb) is still left out.
 Partial Public Class c吹き出し_月間_11_訪問介護
     Public Class cサービスコード検索リスト
         Implements IComparer(Of cサービスコード検索リスト)

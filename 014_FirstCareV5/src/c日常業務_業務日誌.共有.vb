@@ -1,5 +1,5 @@
 ' The journal screen's shared list of the selected staff member's logs, which the date pickers' calendar
-' (MyDateForCalendar) also reads to mark the days that have a log; the screen itself is c_________.8.vb.
+' (MyDateForCalendar) also reads to mark the days that have a log; the screen itself is c日常業務_業務日誌.vb.
 Partial Public Class c日常業務_業務日誌
 
     ''' <summary>

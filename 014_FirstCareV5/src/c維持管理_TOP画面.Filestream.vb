@@ -1,4 +1,4 @@
-' The download of the database (Filestream) migration setup that c維持管理_TOP画面's migrate button runs, kept from c_____TOP__.3.vb when that file (an older copy of the screen: its constructor, Init and InitConnect name a form with buttons this form no longer has) was left out of the build.
+' The download of the database (Filestream) migration setup that c維持管理_TOP画面's migrate button runs, kept from c維持管理_TOP画面.2.vb when that file (an older copy of the screen: its constructor, Init and InitConnect name a form with buttons this form no longer has) was left out of the build.
 Imports System.Net.Http
 
 Partial Public Class c維持管理_TOP画面

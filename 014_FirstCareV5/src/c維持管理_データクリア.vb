@@ -1,4 +1,4 @@
-' The controller part of c維持管理_データクリア (the trial-data clearing the maintenance TOP screen opens) around its form f維持管理_データクリア, written from the other part (c___________.28.vb: データクリア, BackUpDataAsync) and its caller c維持管理_TOP画面: the password is checked as the login checks it (mログイン.Checkログイン), and the tables are cleared as the switch to the free edition clears them (FcBackup's BackupClient.TruncateTablesWithProgressDialog), keeping the licence fields of K_管理情報.
+' The controller part of c維持管理_データクリア (the trial-data clearing the maintenance TOP screen opens) around its form f維持管理_データクリア, written from the other part (c維持管理_データクリア.2.vb: データクリア, BackUpDataAsync) and its caller c維持管理_TOP画面: the password is checked as the login checks it (mログイン.Checkログイン), and the tables are cleared as the switch to the free edition clears them (FcBackup's BackupClient.TruncateTablesWithProgressDialog), keeping the licence fields of K_管理情報.
 
 Partial Public Class c維持管理_データクリア
 

@@ -1,4 +1,4 @@
-' The plainest form of fNew吹き出し_22_短期老健: the controls new22_____.vb reaches, written from its uses there.
+' The plainest form of fNew吹き出し_22_短期老健: the controls cNew吹き出し_月間_22_短期老健.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class fNew吹き出し_22_短期老健
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_12_訪問入浴: the controls c________12_____.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_12_訪問入浴: the controls c吹き出し_月間_12_訪問入浴.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_12_訪問入浴
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_16_通所リハ: the controls C___16_____.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_16_通所リハ: the controls c吹き出し_月間_16_通所リハ.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_16_通所リハ
     Inherits System.Windows.Forms.Form

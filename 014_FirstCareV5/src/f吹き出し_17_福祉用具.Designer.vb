@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_17_福祉用具: the controls ________17_____.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_17_福祉用具: the controls c吹き出し_月間_17_福祉用具.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_17_福祉用具
     Inherits System.Windows.Forms.Form

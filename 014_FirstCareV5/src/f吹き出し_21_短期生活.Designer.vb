@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_21_短期生活: the controls c________21_____.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_21_短期生活: the controls c吹き出し_月間_21_短期生活.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_21_短期生活
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_24_予防短期生活: the controls ________24_______.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_24_予防短期生活: the controls c吹き出し_月間_24_予防短期生活.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_24_予防短期生活
     Inherits System.Windows.Forms.Form

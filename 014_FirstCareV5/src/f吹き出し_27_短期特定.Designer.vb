@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_27_短期特定: the controls c________27_______.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_27_短期特定: the controls c吹き出し_月間_27_特定施設短期.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_27_短期特定
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_39_予防GH短期: the controls c________39___GH__.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_39_予防GH短期: the controls c吹き出し_月間_39_予防GH短期.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_39_予防GH短期
     Inherits System.Windows.Forms.Form

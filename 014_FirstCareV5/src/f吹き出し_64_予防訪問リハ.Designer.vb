@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_64_予防訪問リハ: the controls c________64_______.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_64_予防訪問リハ: the controls c吹き出し_月間_64_予防訪問リハ.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_64_予防訪問リハ
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_66_予防通所リハ: the controls c________66_______.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_66_予防通所リハ: the controls c吹き出し_月間_66_予防通所リハ.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_66_予防通所リハ
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_71_夜間訪問介護: the controls ________71_______..vb reaches, written from its uses there.
+' The plainest form of f吹き出し_71_夜間訪問介護: the controls c吹き出し_月間_71_夜間訪問介護.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_71_夜間訪問介護
     Inherits System.Windows.Forms.Form

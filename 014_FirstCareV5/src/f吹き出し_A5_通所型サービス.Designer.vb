@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_A5_通所型サービス: the controls c________A5________.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_A5_通所型サービス: the controls c吹き出し_月間_A5_通所型サービス.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_A5_通所型サービス
     Inherits System.Windows.Forms.Form

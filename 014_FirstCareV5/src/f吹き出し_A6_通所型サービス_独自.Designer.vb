@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_A6_通所型サービス_独自: the controls c_________________.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_A6_通所型サービス_独自: the controls c吹き出し_月間_A6_通所型サービス独自.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_A6_通所型サービス_独自
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_New部屋予約: the controls cV4______New_____.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_New部屋予約: the controls cV4_吹き出し_New予約_部屋.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_New部屋予約
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_日常業務: the controls c_______________.8.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_日常業務: the controls c日常業務吹き出し_報告と連絡.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_日常業務
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_計画書_共通: the controls c__________________.3.vb reaches, written from its uses there,
+' The plainest form of f吹き出し_計画書_共通: the controls c吹き出し_画面_計画書_クライアント.vb reaches, written from its uses there,
 ' laid out as its code places them: the title bar drawn in picタイトル, the weekday buttons InitControls_週間 adds at
 ' 8,30, the groups whose Visible the code switches holding their controls (hist保険外サービス_名称 in
 ' grp保険外サービス, the times in zBase提供時間), 小規模多機能 over 訪問介護's place.

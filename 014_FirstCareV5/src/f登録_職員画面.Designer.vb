@@ -1,4 +1,4 @@
-' The creating part of f登録_職員画面, whose first-commit parts (f_______.2/.4.Designer.vb, F_______.3.Designer.vb) only declare fields: its plainest form. Every declared control is made here; the controls c登録_職員画面 binds (the M_登録情報_職員 fields of cデータ_登録_職員, by Tag) are declared and placed here too. The declared controls with no known place are laid out in a plain grid on the tab pages after the first two.
+' The creating part of f登録_職員画面, whose first-commit parts (f登録_職員画面.2/.3/.4.Designer.vb) only declare fields: its plainest form. Every declared control is made here; the controls c登録_職員画面 binds (the M_登録情報_職員 fields of cデータ_登録_職員, by Tag) are declared and placed here too. The declared controls with no known place are laid out in a plain grid on the tab pages after the first two.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f登録_職員画面
 

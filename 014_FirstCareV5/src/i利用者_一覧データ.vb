@@ -1,4 +1,4 @@
-' One row of the monthly service-record list, written from c印刷_実績一覧印刷 (c_________.12.vb): the fields Exec実績一覧印刷 fills and PrintItiran / printDetail_* read, and the order DataList.Sort() takes from the shared mソート種類 and Isソート名前順.
+' One row of the monthly service-record list, written from c印刷_実績一覧印刷 (c印刷_実績一覧印刷.vb): the fields Exec実績一覧印刷 fills and PrintItiran / printDetail_* read, and the order DataList.Sort() takes from the shared mソート種類 and Isソート名前順.
 Public Class i利用者_一覧データ
     Implements IComparable(Of i利用者_一覧データ)
 

@@ -1,4 +1,4 @@
-' One group row of the service-record totals, written from c印刷_実績集計印刷 (c_________.13.vb): the counters, hours, ratios and per-user dictionaries Exec実績集計印刷 fills and the print_実績集計表_* sheets read; Array.Sort orders the rows.
+' One group row of the service-record totals, written from c印刷_実績集計印刷 (c印刷_実績集計印刷.vb): the counters, hours, ratios and per-user dictionaries Exec実績集計印刷 fills and the print_実績集計表_* sheets read; Array.Sort orders the rows.
 Public Class i集計データ
     Implements IComparable(Of i集計データ)
 

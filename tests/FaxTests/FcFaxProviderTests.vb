@@ -19,7 +19,7 @@ Public Class FcFaxProviderTests
         settings("FcFaxProvider_faximoAPIFS_faximoAPIService") = Server.BaseUrl & "soapapi-sv/SoapServFS_1220.php"
     End Sub
 
-    ' As 014 builds it (c__FAX.vb SendByWorker): one PDF, one destination.
+    ' As 014 builds it (c同報FAX.vb SendByWorker): one PDF, one destination.
     Private Shared Function Parameter(faxNumber As String) As FaxSendParameter
         Dim pdf = Path.GetTempFileName()
         File.WriteAllText(pdf, "%PDF-1.4" & vbLf & "%%EOF")
