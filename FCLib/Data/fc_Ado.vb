@@ -4,7 +4,7 @@ Namespace fc
 
     Private mAdoObj_Seq As cAdo
     Private mAdoObj_Upd As cAdo
-    Private mAdoObj_Cash As cAdo
+    Private mAdoObj_Cache As cAdo
 
     Public ReadOnly Property AdoObj_Seq As cAdo
       Get
@@ -23,8 +23,8 @@ Namespace fc
     ''' <summary>Reads for the caches, apart from the screens' reads.</summary>
     Public ReadOnly Property __キャッシュ読込み専用_AdoObj As cAdo
       Get
-        If mAdoObj_Cash Is Nothing Then mAdoObj_Cash = New cAdo(True)
-        Return mAdoObj_Cash
+        If mAdoObj_Cache Is Nothing Then mAdoObj_Cache = New cAdo(True)
+        Return mAdoObj_Cache
       End Get
     End Property
 
@@ -34,9 +34,9 @@ Namespace fc
       mAdoObj_Upd = Nothing
       If isUpdOnly Then Exit Sub
       If mAdoObj_Seq IsNot Nothing Then mAdoObj_Seq.Close()
-      If mAdoObj_Cash IsNot Nothing Then mAdoObj_Cash.Close()
+      If mAdoObj_Cache IsNot Nothing Then mAdoObj_Cache.Close()
       mAdoObj_Seq = Nothing
-      mAdoObj_Cash = Nothing
+      mAdoObj_Cache = Nothing
     End Sub
 
     Public Sub _AdoObj_CloseAll()
