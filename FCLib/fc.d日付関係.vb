@@ -78,8 +78,7 @@ Namespace fc
             ''' <summary>Each era's first day and its name (明治 to the present era), oldest first.</summary>
             Public Shared Function GetJapanaseEras() As SortedDictionary(Of Date, String)
                 Dim dic As New SortedDictionary(Of Date, String)
-                Dim cal As Calendar = JCal
-                For Each era As Integer In cal.Eras
+                For Each era As Integer In JCal.Eras
                     Dim first As Date = EraFirstDay(era)
                     If first <> Date.MinValue Then dic(first) = JP.DateTimeFormat.GetEraName(era)
                 Next

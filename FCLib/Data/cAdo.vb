@@ -551,8 +551,7 @@ Partial Public Class cAdo
 
   ''' <summary>Marks the current row deleted; Update writes it.</summary>
   Public Sub Delete()
-    Dim now As Date = GetObjDate(False)
-    SetDate("レコード削除情報", now)
+    SetDate("レコード削除情報", GetObjDate(False))
   End Sub
 
   ''' <summary>Deletes the current row from the database at once.</summary>
