@@ -60,7 +60,7 @@ Public Module PropLog
     Public Sub PutLog(ByVal kind As String, ByVal title As String, ByVal text As String, Optional ByVal source As String = "")
         Append("FirstCareLog", "[" & kind & "] " & title & vbTab & text & If(source = "", "", vbTab & source))
     End Sub
-    ''' <summary>SQL Server start-up notes; isAlso画面 also writes them to the main log.</summary>
+    ''' <summary>SQL Server start-up notes; isAlsoMain also writes them to the main log.</summary>
     Public Sub SqlLogPut(ByVal text As String, Optional ByVal isAlsoMain As Boolean = False)
         Append("SqlLog", text)
         If isAlsoMain Then WriteTextLog(text)
