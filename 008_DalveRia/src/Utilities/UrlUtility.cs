@@ -35,7 +35,7 @@ namespace DalveRia.Utilities {
       foreach (var key in parameters.Keys) {
         foreach (var value in parameters.GetValues((string)key) ?? new string[0]) {
           // A repeated key yields one pair per value. UrlEncode turns a space into '+'.
-          values.Add($"{HttpUtility.UrlEncode((string)key)}={HttpUtility.UrlEncode((string)value)}");
+          values.Add($"{HttpUtility.UrlEncode((string)key)}={HttpUtility.UrlEncode(value)}");
         }
       }
       // path must not already hold a query string, since another '?' is appended.
