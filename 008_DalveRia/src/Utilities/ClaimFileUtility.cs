@@ -78,8 +78,7 @@ namespace DalveRia.Utilities
 					var firstLine = reader.ReadFields();
 					if (firstLine.Length > 7)
 					{
-						var officeNumber = firstLine[7];
-						return officeNumber;
+						return firstLine[7];
 					}
 				}
 			}
