@@ -153,7 +153,7 @@ namespace FcDalriroMedicineNoteProvider
             // unregistered user from a registered user who has no member ID.
             if (userData != null && !string.IsNullOrEmpty(userData.MemberId))
             {
-                return userData.MemberId.ToString();
+                return userData.MemberId;
             }
             return ret;
         }
@@ -167,7 +167,7 @@ namespace FcDalriroMedicineNoteProvider
             UserData userData = userDataAccess.GetUserDataAll(fkRiyosya);
             if (userData != null && !string.IsNullOrEmpty(userData.MemberId))
             {
-                return userData.MemberId.ToString();
+                return userData.MemberId;
             }
             return ret;
         }
