@@ -500,8 +500,7 @@ namespace FcCsvImport
         private DataTable mDt_T_記録_共通 = new DataTable();
         public bool IsExists_Dt(string pk, DataTable dt)
         {
-            object[] obj = new object[] { pk };
-            return IsExists_Dt(obj, dt);
+            return IsExists_Dt(new object[] { pk }, dt);
         }
         /// <summary>
         /// データテーブルに存在するかを調査
@@ -667,8 +666,7 @@ namespace FcCsvImport
         /// <returns></returns>
         public DataRow GetRow(string pk, DataTable dt)
         {
-            object[] obj = new object[] { pk };
-            return GetRow(obj, dt);
+            return GetRow(new object[] { pk }, dt);
         }
 
         /// <summary>
