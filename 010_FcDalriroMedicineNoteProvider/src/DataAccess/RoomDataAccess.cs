@@ -11,8 +11,8 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
     /// </summary>
     class RoomDataAccess
     {
-        private static readonly string TableName1 = "T_施設利用管理_部屋予約";
-        private static readonly string TableName2 = "M_登録情報_部屋";
+        private static readonly string ReservationTableName = "T_施設利用管理_部屋予約";
+        private static readonly string RoomTableName = "M_登録情報_部屋";
         private static readonly string PrimaryKey = "更新キー";
         private static readonly string FkRiyosya = "FK_利用者";
         private static readonly string FkKey = "FK_部屋コード";
@@ -36,7 +36,7 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
             {
                 // Only confirmed bookings (flag '1') whose start and end dates include today are
                 // matched, with dates compared as yyyy-MM-dd text.
-                fc.AdoObj_Seq.GetRs_SelectAll(TableName1, 
+                fc.AdoObj_Seq.GetRs_SelectAll(ReservationTableName, 
                     $"[{FkRiyosya}] = '{fkRisyosya?.Replace("'", "''")}' AND " +
                     $"[{StartDate}] <= '{fc.d日付関係.当日().ToString("yyyy-MM-dd")}' AND '{fc.d日付関係.当日().ToString("yyyy-MM-dd")}' <= [{EndDate}] AND " +
                     $"[{Flag}] = '1'");
@@ -54,7 +54,7 @@ namespace FcDalriroMedicineNoteProvider.DataAccess
                 // the room table.
                 if (!string.IsNullOrEmpty(fkKey))
                 {
-                    fc.AdoObj_Seq.GetRs_SelectAll(TableName2, $"[{Code}] = '{fkKey.Replace("'", "''")}'");
+                    fc.AdoObj_Seq.GetRs_SelectAll(RoomTableName, $"[{Code}] = '{fkKey.Replace("'", "''")}'");
                     if (!fc.AdoObj_Seq.EOF)
                     {
                         data.PrimaryKey = fc.AdoObj_Seq.GetString(PrimaryKey);
