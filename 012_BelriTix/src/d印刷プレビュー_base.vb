@@ -140,16 +140,16 @@ Public Class d印刷プレビュー_base
 
     Private Sub Viewer設定()
         If c印刷_個人設定.印刷_プレビュー_連続ページ Then
-            Me.Viewer.ReportViewer.ViewType = CType(2, GrapeCity.Viewer.Common.Model.ViewType)
+            Me.Viewer.ReportViewer.ViewType = GrapeCity.Viewer.Common.Model.ViewType.Continuous
         Else
             ' Rows or columns of 0 fall back to the view type that FormClosing saves as
             ' continuous.
             If c印刷_個人設定.印刷_プレビュー_複数_行 > 0 AndAlso c印刷_個人設定.印刷_プレビュー_複数_列 > 0 Then
-                Me.Viewer.ReportViewer.ViewType = CType(1, GrapeCity.Viewer.Common.Model.ViewType)
+                Me.Viewer.ReportViewer.ViewType = GrapeCity.Viewer.Common.Model.ViewType.MultiPage
                 Me.Viewer.ReportViewer.MultiplePageRows = c印刷_個人設定.印刷_プレビュー_複数_行
                 Me.Viewer.ReportViewer.MultiplePageCols = c印刷_個人設定.印刷_プレビュー_複数_列
             Else
-                Me.Viewer.ReportViewer.ViewType = CType(2, GrapeCity.Viewer.Common.Model.ViewType)
+                Me.Viewer.ReportViewer.ViewType = GrapeCity.Viewer.Common.Model.ViewType.Continuous
             End If
         End If
 
@@ -239,14 +239,14 @@ Public Class d印刷プレビュー_base
         c印刷_個人設定.印刷_プレビュー倍率 = Me.Viewer.ReportViewer.Zoom
         ' A view that is neither multi-page nor continuous is stored as 1 row by 1 column. On the
         ' next open, Viewer設定 restores it as a 1-by-1 multi-page view.
-        If Me.Viewer.ReportViewer.ViewType = CType(1, GrapeCity.Viewer.Common.Model.ViewType) Then
+        If Me.Viewer.ReportViewer.ViewType = GrapeCity.Viewer.Common.Model.ViewType.MultiPage Then
             c印刷_個人設定.印刷_プレビュー_複数_列 = Me.Viewer.ReportViewer.MultiplePageCols
             c印刷_個人設定.印刷_プレビュー_複数_行 = Me.Viewer.ReportViewer.MultiplePageRows
         Else
             c印刷_個人設定.印刷_プレビュー_複数_列 = 1
             c印刷_個人設定.印刷_プレビュー_複数_行 = 1
         End If
-        If Me.Viewer.ReportViewer.ViewType = CType(2, GrapeCity.Viewer.Common.Model.ViewType) Then
+        If Me.Viewer.ReportViewer.ViewType = GrapeCity.Viewer.Common.Model.ViewType.Continuous Then
             c印刷_個人設定.印刷_プレビュー_連続ページ = True
         Else
             c印刷_個人設定.印刷_プレビュー_連続ページ = False
