@@ -130,7 +130,7 @@ Public Class c印刷プレビューActiveReports
             cnt += 1
         Next
 
-        Dim 印刷電話 = New Font("MS UI Gothic", 10)
+        Dim ページ番号フォント = New Font("MS UI Gothic", 10)
         ' Runs after all insertions so the total counts inserted pages: 10 pages plus 2 inserted
         ' are stamped 1 / 12 to 12 / 12.
         For i = 0 To _sashikomiRpt1.Document.Pages.Count - 1
@@ -146,7 +146,7 @@ Public Class c印刷プレビューActiveReports
                 .ForeColor = System.Drawing.Color.White
                 .BackColor = System.Drawing.Color.White
                 .DrawRect(pageRect)
-                .Font = 印刷電話
+                .Font = ページ番号フォント
                 .ForeColor = System.Drawing.Color.Black
                 .TextAlignment = Document.Section.TextAlignment.Center
                 .VerticalTextAlignment = Document.Section.VerticalTextAlignment.Middle

@@ -48,7 +48,7 @@ Public Class rpt印刷プレビュー変換
     End Sub
 
 
-    Private Sub c印刷プレビュー変換2_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+    Private Sub rpt印刷プレビュー変換_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         'Pageオブジェクト数に不足する場合はオブジェクトの生成を行う
         While Me.Document.Pages.Count < Me.帳票リスト.最大ページ
             Dim wPage As New GrapeCity.ActiveReports.Document.Section.Page
