@@ -322,8 +322,7 @@ Public Class SQLServerAccess
     Private Shared Function GetBinaryDataAsFcString(reader As SqlClient.SqlDataReader) As String
         Dim dataIndex = reader.GetOrdinal("データ")
         If reader.IsDBNull(dataIndex) Then Return ""
-        Dim bytes = reader.GetSqlBytes(dataIndex).Value
-        Return mAdo.ConvertBytesToString(bytes)
+        Return mAdo.ConvertBytesToString(reader.GetSqlBytes(dataIndex).Value)
     End Function
 
     Public Function GetAndMakeFiles_history(ByVal luDate As String, Optional ByRef 更新キーリスト As List(Of String) = Nothing) As Boolean
@@ -1626,8 +1625,7 @@ Public Class SQLServerAccess
 
         If 0 < inp.Count Then
             Dim sqlCmd As SqlClient.SqlCommand = Cn.CreateCommand
-            Dim sql_k As String = String.Format("UPDATE {0} SET [利用者_基本_更新日] = '{1}'", TBL_KANRI, fc.d日付関係.西暦YMDHMS(Now.AddSeconds(-1)))
-            sqlCmd.CommandText = sql_k
+            sqlCmd.CommandText = String.Format("UPDATE {0} SET [利用者_基本_更新日] = '{1}'", TBL_KANRI, fc.d日付関係.西暦YMDHMS(Now.AddSeconds(-1)))
 
             logger.WriteTraceLog(vbCrLf & sqlCmd.CommandText, Nothing, TBL_KANRI, True)
 

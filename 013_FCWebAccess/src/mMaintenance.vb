@@ -103,8 +103,7 @@ Public Module mMaintenance
 
 			' Single quotes are doubled so a table name like O'Brien stays inside the SQL literal.
 			Dim sWhere As String = String.Format(" Where obj.name = '{0}'", Replace(テーブル名, "'", "''"))
-			Dim sSql As String = 定義取得用のSQL & sWhere
-			adoObj.GetRs(sSql)
+			adoObj.GetRs(定義取得用のSQL & sWhere)
 			Do While adoObj.EOF = False
 
 				Dim レコード定義 As New レコード定義
