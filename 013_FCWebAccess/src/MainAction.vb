@@ -36,8 +36,8 @@ Partial Public Module MainAction    '20160801
         Dim cmdArgs() As String = mCmdArgs
         Dim ret As String = "0000" 'サーバーからの戻り=「処理に成功した場合の戻り 4バイト or エラーコード 4バイト」
         Dim mid返却サフィックス As String = "0000"
-        Dim clitimeout値 As Boolean = False
-        Dim clientSock As String = ""
+        Dim is進捗表示 As Boolean = False
+        Dim jigyoshoNum As String = ""
         Dim cloudid As String = ""
         Dim backupfile As String = ""
 
@@ -49,9 +49,9 @@ Partial Public Module MainAction    '20160801
 
             Using dbLocal As New SQLServerAccess(True, False)
                 If 2 < cmdArgs.Length Then
-                    If "1" = cmdArgs(2) Then clitimeout値 = True
+                    If "1" = cmdArgs(2) Then is進捗表示 = True
                 End If
-                clientSock = dbLocal.GetJigyoshoNum
+                jigyoshoNum = dbLocal.GetJigyoshoNum
                 cloudid = dbLocal.GetCloudId
             End Using
         End If
@@ -70,7 +70,7 @@ Partial Public Module MainAction    '20160801
         cts = New System.Threading.CancellationTokenSource()
         ' This string names the storage path, for example cloud id "C01" and office number "1234"
         ' give "C01-1234".
-        Dim strAppendPath = cloudid & "-" & clientSock
+        Dim strAppendPath = cloudid & "-" & jigyoshoNum
 
         Dim s3 As New S3Upload()
 
@@ -132,7 +132,7 @@ Partial Public Module MainAction    '20160801
         Dim postData As String = ""
         postData += "--" + boundary + vbCrLf
         postData += "Content-Disposition: form-data; name=""jn""" + vbCrLf + vbCrLf
-        postData += clientSock + vbCrLf
+        postData += jigyoshoNum + vbCrLf
         postData += "--" + boundary + vbCrLf
         postData += "Content-Disposition: form-data; name=""ci""" + vbCrLf + vbCrLf
         postData += cloudid + vbCrLf
@@ -166,9 +166,9 @@ Partial Public Module MainAction    '20160801
         FormProgressStatus = New cバックアップアップロード状況
         FormProgressStatus.Getフォーム_クライアント.TopMost = False
         FormProgressStatus.Show()
-        If clitimeout値 = True Then
+        If is進捗表示 = True Then
             FormProgressStatus.pbarMaximum = cバックアップアップロード状況.BytesToKilobytes(fs.Length)
-            FormProgressStatus.Visible = clitimeout値
+            FormProgressStatus.Visible = is進捗表示
             FormProgressStatus.Show()
         End If
 
@@ -207,7 +207,7 @@ Partial Public Module MainAction    '20160801
                     Do
                         readBytesLen = fs.Read(readBytes, 0, readBytes.Length)
                         cnt += readBytesLen
-                        If clitimeout値 = True Then
+                        If is進捗表示 = True Then
 
                             ' A True result ends the post with TM. Leaving the Using disposes tls.
                             Dim td As Boolean = FormProgressStatus.pbar進行状況_View(cバックアップアップロード状況.BytesToKilobytes(cnt))

@@ -85,10 +85,10 @@ Partial Public Class S3Upload
             ' Completion needs the ETag of every part, in part-number order, as collected in
             ' uploadResponses.
             completeRequest.AddPartETags(uploadResponses)
-            Dim COMPLETrsp As CompleteMultipartUploadResponse = Await s3Client.CompleteMultipartUploadAsync(completeRequest, cancelToken).ConfigureAwait(False)
+            Dim completeResponse As CompleteMultipartUploadResponse = Await s3Client.CompleteMultipartUploadAsync(completeRequest, cancelToken).ConfigureAwait(False)
 
-            progress.Report(New S3Upload.S3UploadProgressInfo(0, COMPLETrsp.HttpStatusCode.ToString()))
-            Return COMPLETrsp.HttpStatusCode.ToString()
+            progress.Report(New S3Upload.S3UploadProgressInfo(0, completeResponse.HttpStatusCode.ToString()))
+            Return completeResponse.HttpStatusCode.ToString()
 
         Catch ex As Exception
 

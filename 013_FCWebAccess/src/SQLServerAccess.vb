@@ -963,7 +963,7 @@ Public Class SQLServerAccess
 
     ' ver 4.1.1 追加:常駐ソフトV2.1用に新規作成
     Public Function GetIsUpdateBySQLServer(ByVal lastUpdateDate As Date) As Boolean
-        Dim strSQLServerGet As SqlClient.SqlDataReader
+        Dim reader As SqlClient.SqlDataReader
         Dim db接続文字列 As String
 
 
@@ -974,17 +974,17 @@ Public Class SQLServerAccess
         Dim cmd As SqlClient.SqlCommand = Cn.CreateCommand
         cmd.CommandText = "SELECT * FROM " & TBL_KANRI
 
-        strSQLServerGet = cmd.ExecuteReader
+        reader = cmd.ExecuteReader
         cmd.Dispose()
 
-        If strSQLServerGet.Read = False Then
+        If reader.Read = False Then
             GetIsUpdateBySQLServer = False
         Else
-            If IsDBNull(strSQLServerGet("常駐ソフト_最新プログラムアップロード日付")) Then
+            If IsDBNull(reader("常駐ソフト_最新プログラムアップロード日付")) Then
                 GetIsUpdateBySQLServer = False
             Else
 
-                Dim 常駐ソフト_最新プログラムアップロード日付 As String = strSQLServerGet("常駐ソフト_最新プログラムアップロード日付").ToString
+                Dim 常駐ソフト_最新プログラムアップロード日付 As String = reader("常駐ソフト_最新プログラムアップロード日付").ToString
 
                 If "" = 常駐ソフト_最新プログラムアップロード日付 Then
                     GetIsUpdateBySQLServer = False
@@ -999,7 +999,7 @@ Public Class SQLServerAccess
             End If
         End If
 
-        strSQLServerGet.Close()
+        reader.Close()
 
     End Function
 
@@ -1193,7 +1193,7 @@ Public Class SQLServerAccess
     ' ver 4.1.1 追加 WEB用にバージョン番号の比較をする必要あり
 
     Public Function GetIsUpdateBySQLServer_Ver(ByVal lastUpdateVar As String, ByRef nextUpdateVar As String) As Boolean
-        Dim strSQLServerGet As SqlClient.SqlDataReader
+        Dim reader As SqlClient.SqlDataReader
 
         Dim isAllRightAll As Boolean
         Dim jouken As String
@@ -1205,17 +1205,17 @@ Public Class SQLServerAccess
         Dim cmd As SqlClient.SqlCommand = Cn.CreateCommand
         cmd.CommandText = "SELECT * FROM " & TBL_KANRI
 
-        strSQLServerGet = cmd.ExecuteReader
+        reader = cmd.ExecuteReader
         cmd.Dispose()
 
-        If strSQLServerGet.Read = False Then
+        If reader.Read = False Then
             GetIsUpdateBySQLServer_Ver = False
         Else
-            If IsDBNull(strSQLServerGet("常駐ソフト_最新バージョン番号")) Then
+            If IsDBNull(reader("常駐ソフト_最新バージョン番号")) Then
                 GetIsUpdateBySQLServer_Ver = False
             Else
 
-                Dim 常駐ソフト_最新バージョン番号 As String = strSQLServerGet("常駐ソフト_最新バージョン番号").ToString
+                Dim 常駐ソフト_最新バージョン番号 As String = reader("常駐ソフト_最新バージョン番号").ToString
 
                 If "" = 常駐ソフト_最新バージョン番号 Then
                     GetIsUpdateBySQLServer_Ver = False
@@ -1246,7 +1246,7 @@ Public Class SQLServerAccess
             End If
         End If
 
-        strSQLServerGet.Close()
+        reader.Close()
 
     End Function
 

@@ -112,25 +112,25 @@ Public Module mMaintenance
 
 					.レコード名 = adoObj.GetString("レコード名")
 
-					Dim s1 As String = adoObj.GetString("型").ToLower
+					Dim 型名 As String = adoObj.GetString("型").ToLower
 
-					If s1 = "varchar" Then
+					If 型名 = "varchar" Then
 
 						.型 = DB型.varchar
-						Dim i1 As Integer = adoObj.GetInt("桁数")
+						Dim 長さ As Integer = adoObj.GetInt("桁数")
 						' A length of -1 means varchar(max), so 50 becomes "50" and -1 becomes
 						' "max".
-						If i1 = -1 Then .桁数 = "max" Else .桁数 = i1.ToString
+						If 長さ = -1 Then .桁数 = "max" Else .桁数 = 長さ.ToString
 
-					ElseIf s1 = "int" Then
+					ElseIf 型名 = "int" Then
 
 						.型 = DB型.int
 
-					ElseIf s1 = "datetime" Then
+					ElseIf 型名 = "datetime" Then
 
 						.型 = DB型.datetime
 
-					ElseIf s1 = "uniqueidentifier" Then
+					ElseIf 型名 = "uniqueidentifier" Then
 
 						.型 = DB型.uniqueidentifier
 
@@ -158,30 +158,30 @@ Public Module mMaintenance
 			sOut &= String.Format("CREATE TABLE [dbo].[{0}] (", テーブル名) & vbCrLf
 
 			With Me
-				For レコード定義 As Integer = 0 To .レコード.Count - 1
+				For i As Integer = 0 To .レコード.Count - 1
 
-					Dim ここ As レコード定義 = .レコード(レコード定義)
+					Dim 列 As レコード定義 = .レコード(i)
 
-					Select Case ここ.型
+					Select Case 列.型
 						Case DB型.varchar
-							sOut &= String.Format("    [{0}] [varchar] ({1}) COLLATE Japanese_CI_AS", ここ.レコード名, ここ.桁数)
+							sOut &= String.Format("    [{0}] [varchar] ({1}) COLLATE Japanese_CI_AS", 列.レコード名, 列.桁数)
 						Case DB型.int
-							sOut &= String.Format("    [{0}] [int]", ここ.レコード名)
+							sOut &= String.Format("    [{0}] [int]", 列.レコード名)
 						Case DB型.datetime
-							sOut &= String.Format("    [{0}] [datetime]", ここ.レコード名)
+							sOut &= String.Format("    [{0}] [datetime]", 列.レコード名)
 						Case DB型.uniqueidentifier
 							' uniqueidentifier columns are scripted with a NEWID() default.
-							sOut &= String.Format("    [{0}] [uniqueidentifier] Default(NewID())", ここ.レコード名)
+							sOut &= String.Format("    [{0}] [uniqueidentifier] Default(NewID())", 列.レコード名)
 					End Select
 
-					If ここ.NotNull制約 Then sOut &= " NOT NULL" Else sOut &= " NULL"
+					If 列.NotNull制約 Then sOut &= " NOT NULL" Else sOut &= " NULL"
 
 					Dim sPkey As String
-					If ここ.PK Then sPkey = ""
+					If 列.PK Then sPkey = ""
 
 					' Only the last column has no trailing comma. With three columns, the first
 					' two end in " ,".
-					If レコード定義 = .レコード.Count - 1 Then
+					If i = .レコード.Count - 1 Then
 						sOut &= vbCrLf
 					Else
 						sOut &= " ," & vbCrLf
