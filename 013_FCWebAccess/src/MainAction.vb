@@ -210,8 +210,7 @@ Partial Public Module MainAction    '20160801
                         If is進捗表示 = True Then
 
                             ' A True result ends the post with TM. Leaving the Using disposes tls.
-                            Dim td As Boolean = FormProgressStatus.pbar進行状況_View(cバックアップアップロード状況.BytesToKilobytes(cnt))
-                            If td = True Then
+                            If FormProgressStatus.pbar進行状況_View(cバックアップアップロード状況.BytesToKilobytes(cnt)) = True Then
                                 FormProgressStatus.Close()
                                 fs.Close()
                                 mid返却サフィックス = INNERRET_TERMINATE
