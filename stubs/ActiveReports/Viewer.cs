@@ -10,7 +10,7 @@ using GrapeCity.ActiveReports.Document.Section;
 
 namespace GrapeCity.Viewer.Common.Model
 {
-    public enum ViewType { SinglePage, Multipage, Continuous }
+    public enum ViewType { SinglePage, MultiPage, Continuous }
 }
 namespace GrapeCity.Viewer.Common
 {
@@ -113,7 +113,7 @@ namespace GrapeCity.ActiveReports.Viewer.Win
                     var p = rc.Split('x');
                     ReportViewer.MultiplePageRows = int.Parse(p[0]);
                     ReportViewer.MultiplePageCols = int.Parse(p[1]);
-                    ReportViewer.ViewType = ViewType.Multipage;
+                    ReportViewer.ViewType = ViewType.MultiPage;
                 };
                 multi.DropDownItems.Add(it);
             }
@@ -257,7 +257,7 @@ namespace GrapeCity.ActiveReports.Viewer.Win
                         }
                         break;
                     }
-                case ViewType.Multipage:
+                case ViewType.MultiPage:
                     {
                         int rows = ReportViewer.MultiplePageRows, cols = ReportViewer.MultiplePageCols;
                         int avail = Math.Max(100, panel.ClientSize.Width - gap * (cols + 1));
