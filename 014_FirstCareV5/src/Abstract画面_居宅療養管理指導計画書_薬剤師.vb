@@ -52,7 +52,7 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
         ' Single quotes in the user key are doubled so the key stays inside the quoted SQL
         ' literal. Records come newest 対象年月 first.
         mViewList = cデータ_基本.MakeList(Of cデータ_居宅療養管理指導計画書_基本)("T_サービス計画_療養管理_薬剤師_計画書_基本情報", _
-                                           String.Format("[FK_利用者] = '{0}'", Replace(CStr(mFirstCare_共通情報.Selected利用者Key), "'", "''")), _
+                                           String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")), _
                                            "[対象年月] desc", "", Nothing)
 
         Make年月毎作成状況(mViewList, 画面_My_DataSelectList)
@@ -75,7 +75,7 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
     Public Overrides Sub クライアントForm_DataListSelected(sender As Object, e As EventArgs)
         ' Only the first {0} is filled here. The trailing '{0}' stays in mFindKey to be filled
         ' with 対象年月 later.
-        mFindKey = String.Format("[FK_利用者] = '{0}' And", Replace(CStr(mFirstCare_共通情報.Selected利用者Key), "'", "''")) + _
+        mFindKey = String.Format("[FK_利用者] = '{0}' And", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")) + _
                     "[対象年月] = '{0}'"
 
         MyBase.クライアントForm_DataListSelected(sender, e)

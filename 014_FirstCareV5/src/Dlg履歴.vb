@@ -45,14 +45,14 @@ Public Class Dlg履歴
             sql.AppendLine(") Sub")
             ' Quotes in the key are doubled for the SQL literal; 追加SQL検索条件 is appended verbatim,
             ' so it must be empty or a complete fragment that can follow the key test.
-            sql.AppendFormat("{0} [FK_利用者] = '{1}' {2}", mAdo.AdoMakeSqlWhere("", False), Replace(CStr(mFirstCare_共通情報.Selected利用者Key), "'", "''"), 追加SQL検索条件)
+            sql.AppendFormat("{0} [FK_利用者] = '{1}' {2}", mAdo.AdoMakeSqlWhere("", False), Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), 追加SQL検索条件)
             sql.AppendLine("ORDER BY [レコード作成情報] DESC")
             tmpAdo.GetRs(sql.ToString())
         Else
 
             Select Case Tbl_NAME
                 Case "T_日常業務_業務日誌_基本", "T_日常業務_業務日誌_詳細"
-                    Dim OP = String.Format("= '{0}'", Replace(CStr(mFirstCare_共通情報.Selected職員Key), "'", "''"))
+                    Dim OP = String.Format("= '{0}'", Replace(mFirstCare_共通情報.Selected職員Key, "'", "''"))
                     ' In template mode only rows with no staff code are listed.
                     If mBrivariaModule.mIs日誌_ひな型作成モード = True Then
                         OP = "Is Null"
@@ -70,10 +70,10 @@ Public Class Dlg履歴
                 Case mAdo.TBL_ASESUMENTO
                     'DBにはシークエンス,ページ,行番号以外の情報をもたない
                     tmpAdo.GetRs(String.Format("Select * From [{0}] {1} {2} = '{3}' {4} Order by [レコード作成情報] desc", _
-                        Tbl_NAME, mAdo.AdoMakeSqlWhere("", False), "[FK_利用者]", Replace(CStr(mFirstCare_共通情報.Selected利用者Key), "'", "''"), mCashManager.m初期値情報(True)))    '解決されない゛address.row not previously set の例外回避
+                        Tbl_NAME, mAdo.AdoMakeSqlWhere("", False), "[FK_利用者]", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), mCashManager.m初期値情報(True)))    '解決されない゛address.row not previously set の例外回避
 
                 Case Else
-                    tmpAdo.GetRs(String.Format("Select * From [{0}] {1} {2} = '{3}' {4} Order by [レコード作成情報] desc", Tbl_NAME, mAdo.AdoMakeSqlWhere("", False), "[FK_利用者]", Replace(CStr(mFirstCare_共通情報.Selected利用者Key), "'", "''"), 追加SQL検索条件))
+                    tmpAdo.GetRs(String.Format("Select * From [{0}] {1} {2} = '{3}' {4} Order by [レコード作成情報] desc", Tbl_NAME, mAdo.AdoMakeSqlWhere("", False), "[FK_利用者]", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), 追加SQL検索条件))
 
                     Select Case Tbl_NAME
                         Case mAdo.TBL_KAIGOSHIENKEIKA, "T_利用者情報_注意事項", "T_日常業務_報告連絡"

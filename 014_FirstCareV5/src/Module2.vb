@@ -905,38 +905,38 @@ Public Class c提供サービス計画書_H27機能訓練計画書評価
 
 
             If .rdo加算1長期達成.Checked = True Then
-                mData.評価データ.加算1_長期_目標達成度 = CType(.rdo加算1長期達成.Text, String)
+                mData.評価データ.加算1_長期_目標達成度 = .rdo加算1長期達成.Text
             ElseIf .rdo加算1長期一部.Checked = True Then
-                mData.評価データ.加算1_長期_目標達成度 = CType(.rdo加算1長期一部.Text, String)
+                mData.評価データ.加算1_長期_目標達成度 = .rdo加算1長期一部.Text
             ElseIf .rdo加算1長期未達成.Checked = True Then
-                mData.評価データ.加算1_長期_目標達成度 = CType(.rdo加算1長期未達成.Text, String)
+                mData.評価データ.加算1_長期_目標達成度 = .rdo加算1長期未達成.Text
             Else : mData.評価データ.加算1_長期_目標達成度 = ""
             End If
 
             If .rdo加算1短期達成.Checked = True Then
-                mData.評価データ.加算1_短期_目標達成度 = CType(.rdo加算1短期達成.Text, String)
+                mData.評価データ.加算1_短期_目標達成度 = .rdo加算1短期達成.Text
             ElseIf .rdo加算1短期一部.Checked = True Then
-                mData.評価データ.加算1_短期_目標達成度 = CType(.rdo加算1短期一部.Text, String)
+                mData.評価データ.加算1_短期_目標達成度 = .rdo加算1短期一部.Text
             ElseIf .rdo加算1短期未達成.Checked = True Then
-                mData.評価データ.加算1_短期_目標達成度 = CType(.rdo加算1短期未達成.Text, String)
+                mData.評価データ.加算1_短期_目標達成度 = .rdo加算1短期未達成.Text
             Else : mData.評価データ.加算1_短期_目標達成度 = ""
             End If
 
             If .rdo加算2長期達成.Checked = True Then
-                mData.評価データ.加算2_長期_目標達成度 = CType(.rdo加算2長期達成.Text, String)
+                mData.評価データ.加算2_長期_目標達成度 = .rdo加算2長期達成.Text
             ElseIf .rdo加算2長期一部.Checked = True Then
-                mData.評価データ.加算2_長期_目標達成度 = CType(.rdo加算2長期一部.Text, String)
+                mData.評価データ.加算2_長期_目標達成度 = .rdo加算2長期一部.Text
             ElseIf .rdo加算2長期未達成.Checked = True Then
-                mData.評価データ.加算2_長期_目標達成度 = CType(.rdo加算2長期未達成.Text, String)
+                mData.評価データ.加算2_長期_目標達成度 = .rdo加算2長期未達成.Text
             Else : mData.評価データ.加算2_長期_目標達成度 = ""
             End If
 
             If .rdo加算2短期達成.Checked = True Then
-                mData.評価データ.加算2_短期_目標達成度 = CType(.rdo加算2短期達成.Text, String)
+                mData.評価データ.加算2_短期_目標達成度 = .rdo加算2短期達成.Text
             ElseIf .rdo加算2短期一部.Checked = True Then
-                mData.評価データ.加算2_短期_目標達成度 = CType(.rdo加算2短期一部.Text, String)
+                mData.評価データ.加算2_短期_目標達成度 = .rdo加算2短期一部.Text
             ElseIf .rdo加算2短期未達成.Checked = True Then
-                mData.評価データ.加算2_短期_目標達成度 = CType(.rdo加算2短期未達成.Text, String)
+                mData.評価データ.加算2_短期_目標達成度 = .rdo加算2短期未達成.Text
             Else : mData.評価データ.加算2_短期_目標達成度 = ""
             End If
 

@@ -24,7 +24,7 @@ Partial Public Class My印刷_Cell
     Public Shadows Function ToString() As String
         ' Shadows, not Overrides, so a call through a Control or Object reference still uses the
         ' base ToString. Example: "c1 Tag<> 【枠あり_細線】abc (10,20)-(110,40) (w100,h20) デフォルトis9ポ".
-        Return "" + Me.Name + " Tag<" + CStr(Me.Tag) + ">" + "【" + CStr(Me.__印刷Cell_タイプ.ToString) + "】" + Me._文字列1 + " (" + CStr(Me.Left) + "," + CStr(Me.Top) + ")-(" + CStr(Me.Left + Me.Width) + "," + CStr(Me.Top + Me.Height) + ") (w" + CStr(Me.Width) + ",h" + CStr(Me.Height) + ") " + CStr(IIf(Me._Is印刷しない = True, "●非印字●", Me._フォントサイズ.ToString + "ポ"))
+        Return "" + Me.Name + " Tag<" + CStr(Me.Tag) + ">" + "【" + Me.__印刷Cell_タイプ.ToString + "】" + Me._文字列1 + " (" + CStr(Me.Left) + "," + CStr(Me.Top) + ")-(" + CStr(Me.Left + Me.Width) + "," + CStr(Me.Top + Me.Height) + ") (w" + CStr(Me.Width) + ",h" + CStr(Me.Height) + ") " + CStr(IIf(Me._Is印刷しない = True, "●非印字●", Me._フォントサイズ.ToString + "ポ"))
     End Function
 
     Public Property __印刷Cell_タイプ() As enum印刷Cell_タイプ

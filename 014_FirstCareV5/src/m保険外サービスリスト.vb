@@ -706,7 +706,7 @@ Module m保険外サービスリスト
         ' and B gets " 1件".
         For cnt As Integer = UBound(hit_count, 1) To 0 Step -1
             If vbTab = Mid(hit_count(cnt).課金コード, 1, 1) Then
-                hit_count(cnt).課金コード = CStr(hit_count(cnt).課金コード & " " & h & "件")
+                hit_count(cnt).課金コード = hit_count(cnt).課金コード & " " & h & "件"
                 h = 0
             Else
                 h += 1

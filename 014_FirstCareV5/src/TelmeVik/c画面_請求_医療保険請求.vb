@@ -882,7 +882,7 @@ Partial Public Class c画面_請求_医療保険請求
             ' The "other" reason is padded with full-width spaces and cut to exactly 13
             ' characters, so the closing parenthesis stays in place. Example: a 2-character reason
             ' gets 11 spaces appended, and a 20-character reason loses its last 7.
-            .Text1 = "５その他（" & Mid(CStr(iData.訪問終了の状況_その他) & RepeatString(13, "　"), 1, 13) & "）"
+            .Text1 = "５その他（" & Mid(iData.訪問終了の状況_その他 & RepeatString(13, "　"), 1, 13) & "）"
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .TextAlignV = en.印刷セル_テキスト印刷位置.縦中央
             .width = 420
@@ -1061,7 +1061,7 @@ Partial Public Class c画面_請求_医療保険請求
             Else
                 ' The free-text place is padded or cut to 6 characters, the same way as the
                 ' visit-end "other" text.
-                .Text1 = "５その他(" & Mid(CStr(iData.死亡の状況_場所_その他) & RepeatString(6, "　"), 1, 6) & ")"
+                .Text1 = "５その他(" & Mid(iData.死亡の状況_場所_その他 & RepeatString(6, "　"), 1, 6) & ")"
             End If
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .TextAlignV = en.印刷セル_テキスト印刷位置.縦中央
