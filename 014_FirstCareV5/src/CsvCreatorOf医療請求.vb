@@ -121,7 +121,7 @@ Public Class CsvCreatorOf医療請求
                 ' R02 cut-off assume every record shares it. A value of 0 leaves the name empty,
                 ' giving files like "_様式一.csv".
                 If wNengetu = 0 Then
-                    wNengetu = CInt(.出力対象年月)
+                    wNengetu = .出力対象年月
                 End If
 
                 Select Case .保険種類

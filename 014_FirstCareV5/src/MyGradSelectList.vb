@@ -501,8 +501,8 @@ Public Class MyGradSelectList
         End With
         With Me.MyButton1
             .Tag = CStr(m行数)
-            .Height = CInt(m行の高さ)
-            .Width = Panel1.Width - VScrollBar1.Width - CInt(0)
+            .Height = m行の高さ
+            .Width = Panel1.Width - VScrollBar1.Width - 0
             'プロパティでは全ての色を設定すること。
             ._My通常_文字色 = _My通常_文字色
             ._My通常_表面色 = _My通常_表面明色
@@ -601,7 +601,7 @@ Public Class MyGradSelectList
         If 0 <= mListIndex AndAlso mListIndex < List.Count Then
             Dim item As FCLib.cComboData = List(mListIndex)
             mIsDisable_Between_Clicking_And_Click = True
-            RaiseEvent _MyListClicking(CType(sender, MyButton), isCancel, item)
+            RaiseEvent _MyListClicking(sender, isCancel, item)
         Else
             mIsDisable_Between_Clicking_And_Click = True
             RaiseEvent _MyListClicking(sender, isCancel, Nothing)
@@ -782,7 +782,7 @@ Public Class MyGradSelectList
             ._My無効_左上枠色 = baseButton._My無効_左上枠色
             ._My無効_表面色 = baseButton._My無効_表面色
             ._My無効_文字色 = baseButton._My無効_文字色
-            .Top = CInt(pTop)
+            .Top = pTop
             .Width = baseButton.Width
             .Height = baseButton.Height
             .Left = baseButton.Left
@@ -839,7 +839,7 @@ Public Class MyGradSelectList
             If _My行表示_無変化 Or Status = en.ボタン_表示状態.通常 Then
 
                 fc.gグラフィック関係.draw四角形_グラデーション(g,
-                                                     CInt(0), CInt(0),
+                                                     0, 0,
                                                      sender.Width, sender.Height,
                                                      _My通常_表面暗色, _My通常_表面明色)
 
@@ -866,7 +866,7 @@ Public Class MyGradSelectList
                     g3d.暗影色 = sender._My無効_右下枠色
                 End If
                 fc.gグラフィック関係.draw3D矩形(g,
-                                               CInt(0), CInt(0),
+                                               0, 0,
                                                sender.Width, sender.Height,
                                                g3d)
 

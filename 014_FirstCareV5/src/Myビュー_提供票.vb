@@ -1750,7 +1750,7 @@ Public Class Myビュー_提供票
         k = 0
         ' Only days of the current month are drawn; days past month end get no background and no
         ' hit rectangle.
-        For i = 1 To CInt(fc.d日付関係.日付D_Int(fc.d日付関係.月末(Me._My当月)))
+        For i = 1 To fc.d日付関係.日付D_Int(fc.d日付関係.月末(Me._My当月))
 
             日付 = fc.d日付関係.曜日_String(DateSerial(fc.d日付関係.西暦Y_Int(_My当月), fc.d日付関係.西暦M_Int(_My当月), i))
             backBrush = Nothing
@@ -1922,7 +1922,7 @@ Public Class Myビュー_提供票
                         Dim backBrushTwoMonth As Color = Color.FromArgb(236, 238, 240)
                         Dim penDaySeparateTwoMonth As Color = Color.FromArgb(226, 230, 233)
 
-                        If i > CInt(fc.d日付関係.日付D_Int(fc.d日付関係.月末(Me._My当月))) Then
+                        If i > fc.d日付関係.日付D_Int(fc.d日付関係.月末(Me._My当月)) Then
                         Else
                             If ("日" = Mid(S曜日, 1, 1) Or "土" = Mid(S曜日, 1, 1)) Then
                                 backBrush月間 = backBrushTwoMonth '土色'

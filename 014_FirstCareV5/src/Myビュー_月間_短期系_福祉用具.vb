@@ -201,7 +201,7 @@ Public Class Myビュー_月間_短期系_福祉用具
 			Else
 				' Rows above _MyTop行 are not drawn, but top is still stored so the geometry
 				' follows the scroll. Index 1 with _MyTop行 3 and lineHeight 17 stores -17.
-				sd.top = CInt(top + (oIndex - _MyTop行 + 1) * lineHeight)
+				sd.top = top + (oIndex - _MyTop行 + 1) * lineHeight
 
 			End If
 		Next
@@ -224,7 +224,7 @@ Public Class Myビュー_月間_短期系_福祉用具
 			If oIndex >= _MyTop行 Then
 
 			Else
-				sd.top = CInt(top + (oIndex - _MyTop行 + 1) * lineHeight)
+				sd.top = top + (oIndex - _MyTop行 + 1) * lineHeight
 
 			End If
 			' Short-stay bars always draw on the base row at top 0. When a bar is drawn, the draw

@@ -896,7 +896,7 @@ Module RunNew_タブボタン_タブシート
         ioMinorNo = i起動minor
         '------------------------------------------------------------------------------------------------
 
-        Dim タブボタン_Left画面描画用 As Integer = CInt(mタブボタン_進む.Left + mタブボタン_進む.Width)
+        Dim タブボタン_Left画面描画用 As Integer = mタブボタン_進む.Left + mタブボタン_進む.Width
         Dim tabボタンIndex As Integer = 0
 
         For I番号 As Integer = 0 To mタブボタン_利用者情報から維持管理まで.Count - 1
@@ -940,7 +940,7 @@ Module RunNew_タブボタン_タブシート
                 ' Only visible buttons advance the x position, so hidden ones leave no gap.
                 .Is表示 = Isタブボタン_ログインユーザー_表示権限(.MajorNo)
                 If .Is表示 = True Then
-                    タブボタン_Left画面描画用 += CInt(.タブボタン.Width)
+                    タブボタン_Left画面描画用 += .タブボタン.Width
                 End If
                 .タブボタン.Visible = .Is表示
                 .Is有効 = Isタブボタン_ログインユーザー_有効権限(.MajorNo)

@@ -202,7 +202,7 @@ Module mガイドライン_印刷
             End With
 
             '枠線を引いている部分です。白い枠（２）
-            For k = 1 To CInt(a項目(Int).要素数 - 1)
+            For k = 1 To a項目(Int).要素数 - 1
                 If k = 1 Then
                     pWk = pWk.CellCopy(pdList, 印刷セル_コピー方向.下)
                 Else

@@ -3233,7 +3233,7 @@ Public Class c利用管理_居住利用_共通_全利用者
             Else
                 .Text1 = "利用者名"
             End If
-            .width = CType(wid居住者名, Integer)
+            .width = wid居住者名
             .height = 50
         End With
         ' RefTop is set to the bottom of the header row, and body rows start there.
@@ -3282,7 +3282,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
                 End If
             End If
-            .width = CType(wid居室情報, Integer)
+            .width = wid居室情報
         End With
 
         For Each 課金サービス項目 As cデータ_登録_有料サービスBase In aカラムList
@@ -3299,7 +3299,7 @@ Public Class c利用管理_居住利用_共通_全利用者
             pd1 = pd1.CellCopy(pdList, en.印刷セル_コピー方向.右)
             With pd1
                 .Text1 = 課金サービス項目.課金名称
-                .width = CType(wid課金, Integer)
+                .width = wid課金
             End With
 
         Next
@@ -3341,7 +3341,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
             .left = 0
             .top = RefTop
-            .width = CType(wid居住者名, Integer)
+            .width = wid居住者名
             .height = 40
 
             ' Even rows are shaded light grey.
@@ -3409,7 +3409,7 @@ Public Class c利用管理_居住利用_共通_全利用者
             End If
 
 
-            .width = CType(wid居室情報, Integer)
+            .width = wid居室情報
         End With
 
 
@@ -3451,7 +3451,7 @@ Public Class c利用管理_居住利用_共通_全利用者
                 .Fontsize = 9
                 .TextAlignH = en.印刷セル_テキスト印刷位置.中央揃え
 
-                .width = CType(wid課金, Integer)
+                .width = wid課金
             End With
         Next
 
@@ -3463,7 +3463,7 @@ Public Class c利用管理_居住利用_共通_全利用者
             If 0 <> cデータ_居住利用.Calc合計金額(cr.居住利用_有料サービス_リスト) Then
                 .Text1 = "\" & Format(cデータ_居住利用.Calc合計金額(cr.居住利用_有料サービス_リスト), "##,##0")
             End If
-            .width = CType(wid月単位計, Integer)
+            .width = wid月単位計
 
         End With
         '合計
@@ -3473,7 +3473,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
             .Text1 = "\" & Format(cr.居住利用_行全体の合計金額, "##,##0")
 
-            .width = CType(wid当月請求合計, Integer)
+            .width = wid当月請求合計
 
         End With
 
@@ -3501,7 +3501,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
             .left = 0
             .top = RefTop
-            .width = CType(wid居住者名 + wid居室情報, Integer)
+            .width = wid居住者名 + wid居室情報
             .height = 80
 
 
@@ -3551,7 +3551,7 @@ Public Class c利用管理_居住利用_共通_全利用者
                     .Text1 = "計" & fc.s文字関係.To文字列_半角文字数桁固定(CStr(wK_件数), 3, False) & " 件"
                 End If
                 .TextAlignH = en.印刷セル_テキスト印刷位置.中央揃え
-                .width = CType(wid課金, Integer)
+                .width = wid課金
                 .height = 40
             End With
 
@@ -3582,7 +3582,7 @@ Public Class c利用管理_居住利用_共通_全利用者
         pd12 = pd12.CellCopy(pdList, en.印刷セル_コピー方向.右)
         With pd12
             .Text1 = "計" & fc.s文字関係.To文字列_半角文字数桁固定(CStr(利用者計), 3, False) & " 件"
-            .width = CType(wid月単位計, Integer)
+            .width = wid月単位計
         End With
 
         pd13 = pd12.CellCopy(pdList, en.印刷セル_コピー方向.下)
@@ -3599,7 +3599,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 
             .Text1 = "\" & Format(on件数, "##,##0")
             .height = 80
-            .width = CType(wid当月請求合計, Integer)
+            .width = wid当月請求合計
 
         End With
 
