@@ -523,7 +523,7 @@ Public Class c吹き出し_月間_72_認知症通所介護
             w_加算_時間延長 = "1.なし"
             新しい体制BS = "1.なし"
             サービスコード = ""
-            With DirectCast(Me.クライアントForm, f吹き出し_72_認知症通所介護)
+            With Me.クライアントForm
                 ' OK is disabled before validation, and nothing in this method re-enables it.
                 .btnOK.Enabled = False
                 If .chk日常生活上の世話.Checked Then

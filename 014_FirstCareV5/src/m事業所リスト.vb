@@ -188,7 +188,7 @@ Module m事業所リスト
 
         Dim obj As cCashJigyosyo
 
-        With DirectCast(cd, FCLib.cComboData)
+        With cd
 
 
             ' Header rows get their own gradient and no tooltip. The row label is drawn bold at x

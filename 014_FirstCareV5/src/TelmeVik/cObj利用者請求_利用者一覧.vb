@@ -346,13 +346,13 @@ Public Class cObj利用者請求_利用者一覧
             ' Selected rows take the selection colour, which overrides the other-office and error
             ' colours below. Text turns red only when ErrMsg already holds the application-type
             ' message.
-            If i < Me.Items.Count AndAlso CType(Me.Items(Me.mScrl.Value + i), ObjListData).Is選択行 Then
+            If i < Me.Items.Count AndAlso Me.Items(Me.mScrl.Value + i).Is選択行 Then
                 bColor1 = Me.m選択色
                 bColor2 = bColor1
 
                 Dim ld As ObjListData
 
-                ld = CType(Me.Items(Me.mScrl.Value + i), ObjListData)
+                ld = Me.Items(Me.mScrl.Value + i)
                 If ld.ErrMsg = cObj利用者請求_利用者一覧.Message_被保険者証_申請区分 Then
                     color文字 = Color.FromArgb(&HC0, &H0, &H0)
                 ElseIf ld.Is予防 Then
@@ -363,7 +363,7 @@ Public Class cObj利用者請求_利用者一覧
                 If i < Me.Items.Count Then
                     Dim d As ObjListData
 
-                    d = CType(Me.Items(Me.mScrl.Value + i), ObjListData)
+                    d = Me.Items(Me.mScrl.Value + i)
                     If d.Is他事業所 Then
                         bColor1 = PropIni.Get他事業所_背景色()
                         bColor2 = bColor1
