@@ -1016,7 +1016,7 @@ Module RunNew_タブボタン_タブシート
                                 ._Myボタンタイプ = FCLib.en.ButtonType.押しボタン
                                 ._Myボタン現在状態 = FCLib.en.ボタン_表示状態.選択
                             Else
-                                ._Myボタンタイプ = CType(0, FCLib.en.ButtonType)
+                                ._Myボタンタイプ = FCLib.en.ButtonType.ボタン
                                 ._Myボタン現在状態 = FCLib.en.ボタン_表示状態.通常
                             End If
                             '----------------------------
