@@ -726,23 +726,20 @@ Public Class cデータ_提供サービス計画書_H27通所介護計画書
     Private Function GetPK通所介護計画書(ByVal adoObj As FCLib.cAdo, ByVal pFK_利用者 As String) As String
 
         Dim strUniqueNumber As String
-        Dim resultString As String
         strUniqueNumber = SetUniqueNumberForPK通所介護計画書()
 
         Dim 次の計画書番号 As Integer = Get計画書番号(adoObj, pFK_利用者, True)
 
         ' The key reads as next number, timestamp, client key with every "KY" removed. Next number
         ' 3 and client key KY00012 give "3_<timestamp>_00012".
-        resultString = 次の計画書番号.ToString & "_" & strUniqueNumber & "_" & pFK_利用者.Replace("KY", "")
-        Return resultString
+        Return 次の計画書番号.ToString & "_" & strUniqueNumber & "_" & pFK_利用者.Replace("KY", "")
     End Function
 
     Private Function SetUniqueNumberForPK通所介護計画書() As String
         Dim dNow As Date = Date.Now
         ' Milliseconds are appended without padding, so 7 ms adds one digit and 123 ms adds three,
         ' and the key length varies.
-        Dim UniqueNumber As String = dNow.ToString("yyyyMMddHHmmss") & dNow.Millisecond
-        Return UniqueNumber
+        Return dNow.ToString("yyyyMMddHHmmss") & dNow.Millisecond
     End Function
 
     ''' <summary>最大計画書番号を返す</summary>

@@ -490,9 +490,7 @@ Public Class MyFileAndImage
     Public Function _Screen2Data() As Byte()
         If Is画像ファイル(_FileName) Then
             If _MyOrgImage Is Nothing Then Return Nothing
-            Dim mResult As Byte()
-            mResult = ImageToByteArray(_MyOrgImage)
-            Return mResult
+            Return ImageToByteArray(_MyOrgImage)
         Else
             Dim mResult As Byte() = Nothing
 

@@ -393,8 +393,7 @@ Module mBrivariaModule
     Public Function Get更新期限カラー(ByVal ColorName As String) As Color
         ' The colour is read from color.ini under the key 更新期限_ plus the given name, so every name
         ' used in this module needs an entry there.
-        Dim vRtn As Color = PropIni.ToRGB(PropIni.GetString("更新期限色設定(BRIVARIA)", "更新期限_" & ColorName, "color.ini"), 255)
-        Return vRtn
+        Return PropIni.ToRGB(PropIni.GetString("更新期限色設定(BRIVARIA)", "更新期限_" & ColorName, "color.ini"), 255)
     End Function
 
     Public Sub RichTextSetColor(ByVal RichTxtBox As RichTextBox, ByVal serchText As String)

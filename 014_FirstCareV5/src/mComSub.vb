@@ -141,23 +141,20 @@ Friend Module mComSub
         Dim s As String
         ' Codes skip 2, so an array index is not the code. Read the number before the dot.
         s = "1.非該当/3.医療機関入院/4.死亡/5.その他/6.介護老人福祉施設入所/7.介護老人保健施設入所/8.介護療養型医療施設入院/9.介護医療院入所"
-        Dim ss As String() = Split(s, "/")
-        Return ss
+        Return Split(s, "/")
     End Function
     Function Get_退所後の状況() As String()
         Dim s As String
         s = "1.居宅/3.医療機関入院/4.死亡/5.その他/6.介護老人福祉施設入所/7.介護老人保健施設入所/8.介護療養型医療施設入院/9.介護医療院入所"
 
-        Dim ss As String() = Split(s, "/")
-        Return ss
+        Return Split(s, "/")
     End Function
     Function Get_入所前の状況() As String()
         Dim s As String
         ' Here the array index plus one equals the code.
         s = "1.居宅/2.医療機関入院/3.介護老人福祉施設/4.介護老人保健施設/5.介護療養型医療施設/6.認知症対応型共同生活介護/7.特定施設入居者生活介護/8.その他/9.介護医療院"
 
-        Dim ss As String() = Split(s, "/")
-        Return ss
+        Return Split(s, "/")
     End Function
 
     Function Get訪問看護_訪問職種(iIs精神 As Boolean) As String()

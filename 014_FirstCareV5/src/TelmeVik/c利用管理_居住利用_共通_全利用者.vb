@@ -2602,8 +2602,7 @@ Public Class c利用管理_居住利用_共通_全利用者
     Private Function edit金額(ByVal kingaku As Integer) As String
         ' The amount is left-padded with spaces and cut to 8 characters. For example, 12345
         ' becomes "  \12,345".
-        Dim ZZZ As String = Right("        \" & Format(kingaku, "##,##0"), 8)
-        Return ZZZ
+        Return Right("        \" & Format(kingaku, "##,##0"), 8)
     End Function
 
 

@@ -403,9 +403,7 @@ Partial Public Class c画面_国保連or包括
     ''' This deletes every saved job, not only those for the selected month.
     ''' </summary>
     Private Function cleanup請求データ() As Boolean
-        Dim iRc As Boolean
-        iRc = mData.DeleteAllJob()
-        Return iRc
+        Return mData.DeleteAllJob()
     End Function
     Private Function is提供サービスあり() As Boolean
         Return 0 < mCashManager.mJisyaJoho.GetList_サービス提供分のみ自社事業所_保険外サービスを含まない().Count
