@@ -217,9 +217,9 @@ Public Class cデータ_提供_経過記録
                                           )
         Dim Keikakusyo_LeftMargin As Integer = 10
         Dim Top_Offset As Integer = 30
-        Dim aaaCell As c印刷_Cell
+        Dim frameCell As c印刷_Cell
         Dim dataCell As c印刷_Cell
-        Dim xtgCell As c印刷_Cell
+        Dim labelCell As c印刷_Cell
         Dim bikoStr(0) As String
         Dim pos As Integer
         Dim reihoGrayColor As Long = RGB(212, 212, 212)
@@ -277,7 +277,7 @@ Public Class cデータ_提供_経過記録
             Top_Offset = .top
         End With
 
-        xtgCell = dataCell
+        labelCell = dataCell
         利用者氏名 = ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, mCashManager.Get利用者情報(FK_利用者).simei, 0)
         dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
@@ -318,7 +318,7 @@ Public Class cデータ_提供_経過記録
             .left += 330
         End With
 
-        dataCell = dataCell.CellCopy(xtgCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        dataCell = dataCell.CellCopy(labelCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
             .AttrLine = True
             .FrameBold = 4
@@ -342,7 +342,7 @@ Public Class cデータ_提供_経過記録
 
         End With
 
-        xtgCell = dataCell
+        labelCell = dataCell
         dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
             .Fontsize = 11
@@ -352,7 +352,7 @@ Public Class cデータ_提供_経過記録
             .width = 0
         End With
 
-        dataCell = dataCell.CellCopy(xtgCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        dataCell = dataCell.CellCopy(labelCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
             .AttrLine = True
             .FrameBold = 4
@@ -376,8 +376,8 @@ Public Class cデータ_提供_経過記録
         End With
         ' Each column header gets a 1400-high empty frame below it, reaching 1656 (256 + 1400),
         ' above the footer at 1750.
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 1400
         End With
 
@@ -387,8 +387,8 @@ Public Class cデータ_提供_経過記録
             .width = Yoko内容width
         End With
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 1400
         End With
         dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
@@ -397,8 +397,8 @@ Public Class cデータ_提供_経過記録
             .width = Yoko年月日width
         End With
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 1400
         End With
         dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
@@ -409,8 +409,8 @@ Public Class cデータ_提供_経過記録
         ' RefTop is taken here, before the last column's frame is added, giving 256 (206 + 50).
         RefTop = dataCell.top + dataCell.height
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 1400
         End With
 
@@ -429,7 +429,7 @@ Public Class cデータ_提供_経過記録
                                         printWidth As Integer
                                         )
         Dim checkBkup As m印刷処理.c複数行
-        Dim aaaCell As c印刷_Cell
+        Dim lineCell As c印刷_Cell
         Dim dataCell As c印刷_Cell
 
         Dim i As Integer
@@ -469,8 +469,8 @@ Public Class cデータ_提供_経過記録
 
         ' Text goes into separate frameless cells laid over the frame, one per line, starting at
         ' index 1.
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
-        With aaaCell
+        lineCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        With lineCell
             .NoFrame = True
             .height = 40
             .Text1 = checkBkup.見出し(1)
@@ -480,8 +480,8 @@ Public Class cデータ_提供_経過記録
         End With
 
         For i = 2 To checkBkup.行数
-            aaaCell = aaaCell.CellCopy(aaaCell, pdList, en.印刷セル_コピー方向.下, 1)
-            With aaaCell
+            lineCell = lineCell.CellCopy(lineCell, pdList, en.印刷セル_コピー方向.下, 1)
+            With lineCell
                 .Text1 = checkBkup.見出し(i)
                 If checkBkup.強調表示 Then
                     .FontBold = True
@@ -502,8 +502,8 @@ Public Class cデータ_提供_経過記録
         End With
 
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
-        With aaaCell
+        lineCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        With lineCell
             .NoFrame = True
             .height = 40
             .Text1 = checkBkup.本文(1)
@@ -513,8 +513,8 @@ Public Class cデータ_提供_経過記録
         End With
 
         For i = 2 To checkBkup.行数
-            aaaCell = aaaCell.CellCopy(aaaCell, pdList, en.印刷セル_コピー方向.下, 1)
-            With aaaCell
+            lineCell = lineCell.CellCopy(lineCell, pdList, en.印刷セル_コピー方向.下, 1)
+            With lineCell
                 .Text1 = checkBkup.本文(i)
                 If checkBkup.強調表示 Then
                     .FontBold = True
@@ -695,9 +695,9 @@ Public Class cデータ_提供_経過記録
                                           )
         Dim Keikakusyo_LeftMargin As Integer = 10
         Dim Top_Offset As Integer = 100
-        Dim aaaCell As c印刷_Cell
+        Dim frameCell As c印刷_Cell
         Dim dataCell As c印刷_Cell
-        Dim xtgCell As c印刷_Cell
+        Dim labelCell As c印刷_Cell
         Dim bikoStr(0) As String
         Dim pos As Integer
         Dim reihoGrayColor As Long = RGB(212, 212, 212)
@@ -754,7 +754,7 @@ Public Class cデータ_提供_経過記録
             Top_Offset = .top
         End With
 
-        xtgCell = dataCell
+        labelCell = dataCell
         Dim 利用者氏名 As String = ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, mCashManager.Get利用者情報(FK_利用者).simei, 0)
         dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
@@ -793,7 +793,7 @@ Public Class cデータ_提供_経過記録
             .left += 330
         End With
 
-        dataCell = dataCell.CellCopy(xtgCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        dataCell = dataCell.CellCopy(labelCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
             .AttrLine = True
             .FrameBold = 4
@@ -817,7 +817,7 @@ Public Class cデータ_提供_経過記録
             .top = Top_Offset
         End With
 
-        xtgCell = dataCell
+        labelCell = dataCell
         dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
             .Fontsize = 11
@@ -827,7 +827,7 @@ Public Class cデータ_提供_経過記録
             .width = 0
         End With
 
-        dataCell = dataCell.CellCopy(xtgCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        dataCell = dataCell.CellCopy(labelCell, pdList, en.印刷セル_コピー方向.なし, 1)
         With dataCell
             .AttrLine = True
             .FrameBold = 4
@@ -854,8 +854,8 @@ Public Class cデータ_提供_経過記録
         End With
 
         ' Column frames run 2400 down to 2700, above the footer at 2750.
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 2400
         End With
 
@@ -865,8 +865,8 @@ Public Class cデータ_提供_経過記録
             .width = Tate時刻width
         End With
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 2400
         End With
 
@@ -876,8 +876,8 @@ Public Class cデータ_提供_経過記録
             .width = Tate分類width
         End With
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 2400
         End With
 
@@ -888,8 +888,8 @@ Public Class cデータ_提供_経過記録
         End With
         RefTop = dataCell.top + dataCell.height
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
-        With aaaCell
+        frameCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.下, 1)
+        With frameCell
             .height = 2400
         End With
 
@@ -929,7 +929,7 @@ Public Class cデータ_提供_経過記録
         Dim place_R As m印刷処理.c複数行 = StrList(1)
         Dim category_R As m印刷処理.c複数行 = StrList(2)
         Dim content_R As m印刷処理.c複数行 = StrList(3)
-        Dim aaaCell As c印刷_Cell
+        Dim lineCell As c印刷_Cell
         Dim dataCell As c印刷_Cell
         Dim Currline As Integer
 
@@ -960,8 +960,8 @@ Public Class cデータ_提供_経過記録
         ' of it and take the same height.
         RefTop = dataCell.top + dataCell.height
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
-        With aaaCell
+        lineCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        With lineCell
             .NoFrame = True
             .height = 40
             .Text1 = date_R.本文(1)
@@ -971,8 +971,8 @@ Public Class cデータ_提供_経過記録
         End With
 
         For Currline = 2 To date_R.行数
-            aaaCell = aaaCell.CellCopy(aaaCell, pdList, en.印刷セル_コピー方向.下, 1)
-            With aaaCell
+            lineCell = lineCell.CellCopy(lineCell, pdList, en.印刷セル_コピー方向.下, 1)
+            With lineCell
                 .Text1 = date_R.本文(Currline)
                 If date_R.強調表示 Then
                     .FontBold = True
@@ -991,8 +991,8 @@ Public Class cデータ_提供_経過記録
             End If
         End With
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
-        With aaaCell
+        lineCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        With lineCell
             .NoFrame = True
             .height = 40
             .Text1 = place_R.本文(1)
@@ -1002,8 +1002,8 @@ Public Class cデータ_提供_経過記録
         End With
 
         For Currline = 2 To place_R.行数
-            aaaCell = aaaCell.CellCopy(aaaCell, pdList, en.印刷セル_コピー方向.下, 1)
-            With aaaCell
+            lineCell = lineCell.CellCopy(lineCell, pdList, en.印刷セル_コピー方向.下, 1)
+            With lineCell
                 .Text1 = place_R.本文(Currline)
                 If place_R.強調表示 Then
                     .FontBold = True
@@ -1021,8 +1021,8 @@ Public Class cデータ_提供_経過記録
             End If
         End With
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
-        With aaaCell
+        lineCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        With lineCell
             .NoFrame = True
             .height = 40
             .Text1 = category_R.本文(1)
@@ -1032,8 +1032,8 @@ Public Class cデータ_提供_経過記録
         End With
 
         For Currline = 2 To category_R.行数
-            aaaCell = aaaCell.CellCopy(aaaCell, pdList, en.印刷セル_コピー方向.下, 1)
-            With aaaCell
+            lineCell = lineCell.CellCopy(lineCell, pdList, en.印刷セル_コピー方向.下, 1)
+            With lineCell
                 .Text1 = category_R.本文(Currline)
                 If category_R.強調表示 Then
                     .FontBold = True
@@ -1051,8 +1051,8 @@ Public Class cデータ_提供_経過記録
             End If
         End With
 
-        aaaCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
-        With aaaCell
+        lineCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.なし, 1)
+        With lineCell
             .NoFrame = True
             .height = 40
             .Text1 = content_R.本文(1)
@@ -1062,8 +1062,8 @@ Public Class cデータ_提供_経過記録
         End With
 
         For Currline = 2 To content_R.行数
-            aaaCell = aaaCell.CellCopy(aaaCell, pdList, en.印刷セル_コピー方向.下, 1)
-            With aaaCell
+            lineCell = lineCell.CellCopy(lineCell, pdList, en.印刷セル_コピー方向.下, 1)
+            With lineCell
                 .Text1 = content_R.本文(Currline)
                 If content_R.強調表示 Then
                     .FontBold = True
