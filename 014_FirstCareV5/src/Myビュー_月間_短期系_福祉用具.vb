@@ -431,7 +431,7 @@ Public Class Myビュー_月間_短期系_福祉用具
 
 		Dim wsd3 As g3D_Data
 		Dim type As String
-		Dim codeXXX As String
+		Dim 色サービス種類 As String
 		Dim widthSub As Integer 'ボタンの幅
 		Dim leftSub As Integer '紐付け
 
@@ -451,17 +451,17 @@ Public Class Myビュー_月間_短期系_福祉用具
 			.width = widthSub
 			.height = lineHeight
 
-			codeXXX = type   '対象サービス種類
+			色サービス種類 = type   '対象サービス種類
 			If Is小規模多機能版_認証済み = True Then
 				If type = "73" OrElse type = "75" Then '定期巡回もB02型と同じ色で表示
 					' Format pads to two digits so the result matches service type keys such as
 					' "73".
-					codeXXX = Format(c共通_各サービス.小規模多機能.小規模多機能サービス種別To予定管理色サービス種類(.小規模多機能_サービス種別), "00")
+					色サービス種類 = Format(c共通_各サービス.小規模多機能.小規模多機能サービス種別To予定管理色サービス種類(.小規模多機能_サービス種別), "00")
 
 				End If
 			End If
 			If (fc_.Is複合型サービス版_認証済み = True) AndAlso (type = "77") Then '複合型色サービス種類
-				codeXXX = Format(c共通_各サービス.小規模多機能.小規模多機能サービス種別To予定管理色サービス種類(.小規模多機能_サービス種別), "00")
+				色サービス種類 = Format(c共通_各サービス.小規模多機能.小規模多機能サービス種別To予定管理色サービス種類(.小規模多機能_サービス種別), "00")
 			End If
 
 			wsd3 = New g3D_Data()
@@ -471,17 +471,17 @@ Public Class Myビュー_月間_短期系_福祉用具
 				透明度 = en.定義_透明度.こうこうだど薄
 			End If
 
-			wsd3.表面色 = PropIni_.SS_FaceColor(codeXXX, 透明度, False)
+			wsd3.表面色 = PropIni_.SS_FaceColor(色サービス種類, 透明度, False)
 
-			' Only the face colour changes here, and the shadows still come from codeXXX. The
+			' Only the face colour changes here, and the shadows still come from 色サービス種類. The
 			' other-company colours below replace all three, so they take precedence over this.
 			If Lib医療訪問看護.is医療_単独算定可能スケジュールコード(sd.サービスコード) Then
 				wsd3.表面色 = mAdo_Welnolio.医療訪問看護_ボタン表面色
 
 			End If
 
-			wsd3.明影色 = PropIni_.SS_BrightShadowColor(codeXXX, 透明度, False)
-			wsd3.暗影色 = PropIni_.SS_DarkShadowColor(codeXXX, 透明度, False)
+			wsd3.明影色 = PropIni_.SS_BrightShadowColor(色サービス種類, 透明度, False)
+			wsd3.暗影色 = PropIni_.SS_DarkShadowColor(色サービス種類, 透明度, False)
 			If sd.Is他社スケジュール Then
 				'他社スケジュールの色
 				wsd3.表面色 = FCLib.PropIni.Get他社スケジュール_表面色

@@ -874,13 +874,13 @@ Module m用具貸与リスト
                     ' directly, not 用具貸与ListOptionCodeJun.
                     If iDEF(iYomiLineNo) = False Then
                         Dim itm1 As New cデータ_登録_用具貸与
-                        Dim tmp1 As Integer = 1
+                        Dim 開始行 As Integer = 1
                         If 1 = 用具貸与ListOptionYomi Then
-                            tmp1 = 1
+                            開始行 = 1
                         Else
-                            tmp1 = iYomiLineNo
+                            開始行 = iYomiLineNo
                         End If
-                        For j = tmp1 To iYomiLineNo
+                        For j = 開始行 To iYomiLineNo
                             If iDEF(j) = False Then
                                 iDEF(j) = True
                                 iC += 1

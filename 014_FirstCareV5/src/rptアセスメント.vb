@@ -349,8 +349,8 @@ Partial Public Class rptアセスメント
         Me.Txtフッタ右.Left = Me.PrintWidth - Me.Txtフッタ右.Width
 
         ' 分類毎の項目数取得
-        For Each foo As Object In System.Enum.GetValues(GetType(en.標準アセスメント項目))
-            Select Case CInt(foo)
+        For Each 分類 As Object In System.Enum.GetValues(GetType(en.標準アセスメント項目))
+            Select Case CInt(分類)
                 Case en.標準アセスメント項目.基本情報
                     m項目数.Add(System.Enum.GetValues(GetType(基本情報項目)).Length)
                 Case en.標準アセスメント項目.健康状態

@@ -722,7 +722,7 @@ iIs中山間地域事業所 As Boolean, iIs中山間地域利用者 As Boolean, 
                     ' take the 日割 codes and the proration dates.
                     If "2" = Mid(対象_XX_同一建物居住減算_20人以上or50人以上, 1, 1) _
                            OrElse "3" = Mid(対象_XX_同一建物居住減算_20人以上or50人以上, 1, 1) Then
-                        Dim c888 As c請求_基本
+                        Dim 減算行 As c請求_基本
                         If Me.Is日割タイプ Then
                             If "2" = Mid(対象_XX_同一建物居住減算_20人以上or50人以上, 1, 1) Then
                                 オプションサービスコード = Code同一建物減算１日割
@@ -736,13 +736,13 @@ iIs中山間地域事業所 As Boolean, iIs中山間地域利用者 As Boolean, 
                                 オプションサービスコード = Code同一建物減算２
                             End If
                         End If
-                        c888 = New c請求_基本(Me, オプションサービスコード, Me.事業所番号 & sort_key & Me.サービス種類 & "." & オプションサービスコード, en.スケジュール_算定単位.一月につき)
-                        Me._オプション行リスト.Add(c888)
+                        減算行 = New c請求_基本(Me, オプションサービスコード, Me.事業所番号 & sort_key & Me.サービス種類 & "." & オプションサービスコード, en.スケジュール_算定単位.一月につき)
+                        Me._オプション行リスト.Add(減算行)
                         If Me.Is日割タイプ Then
-                            c888.Is日割タイプ = Me.Is日割タイプ
-                            c請求_基本.Add明細行_日付リスト(c888, dt日割開始, dt日割終了, Integer.MinValue, s公費リスト, False) '20151021
+                            減算行.Is日割タイプ = Me.Is日割タイプ
+                            c請求_基本.Add明細行_日付リスト(減算行, dt日割開始, dt日割終了, Integer.MinValue, s公費リスト, False) '20151021
                         Else
-                            c請求_基本.Add明細行_日付リスト(c888, Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, s公費リスト, True) '20151021
+                            c請求_基本.Add明細行_日付リスト(減算行, Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, s公費リスト, True) '20151021
                         End If
                         Me._オプション行リスト(_オプション行リスト.Count - 1).摘要 = ""  'ウェヒッヒヒヒヒヒ　20120304
                         Me._オプション行リスト(_オプション行リスト.Count - 1).摘要 = Me.摘要 'ウェヒッヒヒヒヒヒ　20120304

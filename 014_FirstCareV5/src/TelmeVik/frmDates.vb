@@ -327,8 +327,8 @@ Public NotInheritable Class MyDateForCalendar
                 If (位置 <= 7) AndAlso (8 <= number) Then Exit Sub '一番上の行と一番下の行については表示しない。
                 ' Positions above 28 showing 14 or less are next-month days, and they get no mark.
                 If (28 < 位置) AndAlso (number <= 14) Then Exit Sub
-                Dim fTmpTry As Date = fc.d日付関係.月初(MyCalendar1._Myデフォルト年月)
-                Dim d判定対象 As Date = DateSerial(Year(fTmpTry), Month(fTmpTry), number)
+                Dim 月初日 As Date = fc.d日付関係.月初(MyCalendar1._Myデフォルト年月)
+                Dim d判定対象 As Date = DateSerial(Year(月初日), Month(月初日), number)
 
                 Select Case Run.MinorNo
                     Case en.タブシート_番号.日常業務_報告や連絡管理, _
