@@ -715,9 +715,7 @@ Partial Public Class c印刷_利用者請求書
                     .Text1 = " " & 請求書用_名称
                     .Text1 = Trim(.Text1)
                 Else
-                    Dim tmp1 As String = FCLib.fc.s文字関係.Mid_半角文字数指定(請求書用_名称, 40, False)
-
-                    .Text1 = " " & (tmp1)
+                    .Text1 = " " & FCLib.fc.s文字関係.Mid_半角文字数指定(請求書用_名称, 40, False)
                     .Text1 = Trim(.Text1)
                 End If
             End With
