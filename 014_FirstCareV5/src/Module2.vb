@@ -614,7 +614,6 @@ Public Class c提供サービス計画書_H27機能訓練計画書評価
 
         With クライアントForm
 
-            '0003584 20150508
             .SMyDate再評価日._My日付 = mData.評価データ.評価日
             .cmb評価者.Text = mData.評価データ.評価者
             .tb加算1長期目標.Text = mData.目標データ.加算1_長期_目標
