@@ -336,7 +336,7 @@ Public Class MyButton
                 Dim myDisLight As Boolean
                 Dim myFontColor As Color
 
-                myButtonStatus = 0
+                myButtonStatus = ボタン_表示状態.通常
                 ' Unset colours are filled in on the first paint and written back to the fields,
                 ' so the getters return Color.Empty until then. Focus and disabled colours copy
                 ' the normal ones at that moment; changing a normal colour later does not carry
