@@ -290,8 +290,7 @@ Partial Module mMaintenance
             ' Reuses an existing file with identical text and skips the write. Otherwise it tries
             ' _1, _2 and so on, for example 給付制限入力エラーデータ_1.txt.
             While File.Exists(fn)
-                Dim tmp As String = File.ReadAllText(fn)
-                If tmp = sb.ToString Then
+                If File.ReadAllText(fn) = sb.ToString Then
                     新規登録 = False
                     Exit While
                 Else
@@ -422,8 +421,7 @@ Partial Module mMaintenance
             Dim 新規登録 As Boolean = True
             Dim cnt As Integer
             While File.Exists(fn)
-                Dim tmp As String = File.ReadAllText(fn)
-                If tmp = sb.ToString Then
+                If File.ReadAllText(fn) = sb.ToString Then
                     新規登録 = False
                     Exit While
                 Else

@@ -193,8 +193,7 @@ Module m用具貸与リスト
             If "" = jigyosyo.事業所番号 Then
                 Continue For
             End If
-            Dim tmp As New cComboData(jigyosyo.GetKobetuMeisyo(17), jigyosyo.PK_サービス事業者)
-            combo.Items.Add(tmp)
+            combo.Items.Add(New cComboData(jigyosyo.GetKobetuMeisyo(17), jigyosyo.PK_サービス事業者))
         Next
         If rcd IsNot Nothing Then
             For Each cd As cComboData In combo.Items
