@@ -558,12 +558,12 @@ Module m保険者リスト
 
                 objx = New FCLib.cComboData(" ", zz.更新キー)
                 objx.表示テキスト情報 = New List(Of FCLib.cComboData.ComboTextItem)
-                Dim aaa As FCLib.cComboData.ComboTextItem
-                aaa = New FCLib.cComboData.ComboTextItem
-                aaa.表示位置 = 2
-                aaa.表示色 = col文字色
-                aaa.表示テキスト = String.Format("{0} {1}", "", Mid(str保険者名, 1, 8))
-                objx.表示テキスト情報.Add(aaa)
+                Dim textItem As FCLib.cComboData.ComboTextItem
+                textItem = New FCLib.cComboData.ComboTextItem
+                textItem.表示位置 = 2
+                textItem.表示色 = col文字色
+                textItem.表示テキスト = String.Format("{0} {1}", "", Mid(str保険者名, 1, 8))
+                objx.表示テキスト情報.Add(textItem)
 
 
                 ' Rows past the current count are appended instead of updated.
