@@ -109,8 +109,8 @@ Public Class dNew利用者一覧印刷
             If TypeOf cmb対象年月.SelectedItem Is cComboData Then
                 .date対象年月_初日 = CDate(CType(cmb対象年月.SelectedItem, cComboData).内部キー)
             End If
-            .担当者コード = If(TypeOf cmb担当者.SelectedItem Is cComboData, CStr(CType(cmb担当者.SelectedItem, cComboData).内部キー), "")
-            .要介護度 = If(TypeOf cmb要介護度.SelectedItem Is cComboData, CStr(CType(cmb要介護度.SelectedItem, cComboData).内部キー), "")
+            .担当者コード = If(TypeOf cmb担当者.SelectedItem Is cComboData, CType(cmb担当者.SelectedItem, cComboData).内部キー, "")
+            .要介護度 = If(TypeOf cmb要介護度.SelectedItem Is cComboData, CType(cmb要介護度.SelectedItem, cComboData).内部キー, "")
             .int認定証_第n段階 = Math.Max(0, cmb認定証段階.SelectedIndex)
             .strフロア情報 = String.Join(vbTab, txtフロア.Text.Split(New Char() {","c, "、"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) s.Trim))
             .is無効も含む = chk無効も含む.Checked

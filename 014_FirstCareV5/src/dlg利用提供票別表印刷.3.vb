@@ -428,7 +428,7 @@ Partial Public Class dlg利用提供票別表印刷
 
         With FCLib.fc.AdoObj_Upd
             .GetRs_Update("M_初期値情報",
-                          $"[更新キー] =  '{CStr(mCashManager.m初期値情報.更新キー).Replace("'", "''")}'")
+                          $"[更新キー] =  '{mCashManager.m初期値情報.更新キー.Replace("'", "''")}'")
             .SetString("利用票提供票_枠外作成年月日_タイトル", txt枠外作成日タイトル.Text)
             .Update()
         End With

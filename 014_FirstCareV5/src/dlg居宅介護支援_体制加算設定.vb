@@ -21,7 +21,7 @@ Public Class dlg居宅介護支援_体制加算設定
         End If
 
         ' OK is enabled only while the selected item has a non-empty 内部キー.
-        Me.OK_Button.Enabled = Not CBool(obj.内部キー = "")
+        Me.OK_Button.Enabled = Not (obj.内部キー = "")
     End Sub
 
 

@@ -173,11 +173,11 @@ LblEXIT:
         Dim sytyou_基本と詳細Kai定前 As List(Of cデータ_機能訓練記録01_基本) = Nothing
         ' The stored header and details are reloaded before writing, so that records that did not
         ' change are not rewritten.
-        If CStr(w01_基本のtemp.更新キー) <> "" Then
+        If w01_基本のtemp.更新キー <> "" Then
             sytyou_基本と詳細Kai定前 = cデータ_機能訓練記録01_基本.f_Make利用者_機能訓練記録_基本と詳細リスト(w01_基本のtemp.FK_利用者, 対象年月日)
         End If
 
-        If CStr(w01_基本のtemp.更新キー) <> "" Then
+        If w01_基本のtemp.更新キー <> "" Then
             If w01_基本のtemp.PK_機能訓練記録_基本 <= 0 Then
                 Throw New ArgumentException("DB Update : 機能訓練記録(基本) PKキーが未設定")
             End If
@@ -215,7 +215,7 @@ LblEXIT:
                 Throw New ArgumentException("DB Update : 機能訓練記録(詳細) FK_訓練内容が未設定")
             End If
 
-            If CStr(detailData.更新キー) <> "" Then
+            If detailData.更新キー <> "" Then
                 If detailData.PK_機能訓練記録_詳細 <= 0 Then
                     Throw New ArgumentException("DB Update : 機能訓練記録(詳細) PKキーが未設定")
                 End If
@@ -728,7 +728,7 @@ LblEXIT:
             Dim meiseki02_temp As cデータ_機能訓練記録02_詳細 = meiseki02_     '参照しやすくするため
             ' Only stored details, those with a positive PK and a 更新キー, are collected; unsaved
             ' ones have nothing to delete.
-            If (0 < meiseki02_temp.PK_機能訓練記録_詳細) AndAlso (CStr(meiseki02_temp.更新キー) <> "") Then
+            If (0 < meiseki02_temp.PK_機能訓練記録_詳細) AndAlso (meiseki02_temp.更新キー <> "") Then
                 tempBuf.Add(meiseki02_temp.更新キー, "'", ",", "")
             End If
         Next
@@ -741,7 +741,7 @@ LblEXIT:
         End If
 
         ' Details are deleted before their header.
-        If CInt(編集用_機能訓練記録データ.PK_機能訓練記録_基本) > 0 AndAlso CStr(編集用_機能訓練記録データ.更新キー) <> "" Then
+        If 編集用_機能訓練記録データ.PK_機能訓練記録_基本 > 0 AndAlso 編集用_機能訓練記録データ.更新キー <> "" Then
             For Each adoObj_base As cAdo In New SelectUpdate(cデータ_機能訓練記録01_基本._TBL名, String.Format("[更新キー] = '{0}'", Replace(編集用_機能訓練記録データ.更新キー, "'", "''")), adoObj)
                 adoObj_base.Delete()      '1レコード削除。                    
                 adoObj_base.Update()

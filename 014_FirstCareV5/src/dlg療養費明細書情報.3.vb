@@ -309,7 +309,7 @@ Partial Public Class dlg療養費明細書情報
                     ' A missing date counts as the current month. Otherwise the date's year-month
                     ' must equal d対象年月; e.g. d対象年月 202004 with a date of 2020/03/31 gives 202003
                     ' and triggers the warning.
-                    Dim mGAF判定日is当月 As Boolean = CBool(Me.d月単位Data.特記事項１０_GAF判定日 = Nothing OrElse fc.d日付関係.西暦YM_Int(Me.d月単位Data.特記事項１０_GAF判定日) = Me.d対象年月)
+                    Dim mGAF判定日is当月 As Boolean = (Me.d月単位Data.特記事項１０_GAF判定日 = Nothing OrElse fc.d日付関係.西暦YM_Int(Me.d月単位Data.特記事項１０_GAF判定日) = Me.d対象年月)
                     If mGAF判定日is当月 = False Then
                         If MsgBox(String.Format("特記事項「10 GAF」の判定日が当月（{0}）ではありません。", fc.d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(Me.d対象年月))) & vbCrLf &
                               "このまま続行しますか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then

@@ -362,7 +362,7 @@ Partial Class d宛名ラベル印刷
         End If
 
         If CmbTantosha.SelectedIndex > 0 AndAlso TypeOf CmbTantosha.SelectedItem Is cComboData Then
-            conds.Add(String.Format("[担当者コード] = '{0}'", CStr(CType(CmbTantosha.SelectedItem, cComboData).内部キー).Replace("'", "''")))
+            conds.Add(String.Format("[担当者コード] = '{0}'", CType(CmbTantosha.SelectedItem, cComboData).内部キー.Replace("'", "''")))
         End If
 
         Dim name As String = txt氏名.Text.Trim.Replace("'", "''").Replace("[", "").Replace("]", "").Replace("%", "").Replace("*", "")
@@ -413,7 +413,7 @@ Partial Class d宛名ラベル印刷
 
     ''' <summary> 介護と医療 / 介護のみ / 医療のみ: the list follows the picked item as the button takes it. </summary>
     Private Sub MyCmbBtn介護医療__My項目選択_Clicking(ByVal sender As MyComboButton, ByVal cd As cComboData, ByVal i行idx As Integer, ByRef isCancel As Boolean) Handles MyCmbBtn介護医療._My項目選択_Clicking
-        m介護医療 = If(cd Is Nothing, "", CStr(cd.内部キー))
+        m介護医療 = If(cd Is Nothing, "", cd.内部キー)
         If isLoad Then Return
         SelectRiyoshaData()
     End Sub

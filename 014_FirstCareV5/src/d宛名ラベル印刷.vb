@@ -298,7 +298,7 @@ Partial Public Class d宛名ラベル印刷
                 End If
             Else
                 '既存の利用者データに書き込む
-                dr = CType(dcRiyosha(cAdo.GetString("FK_利用者")), DataRow)
+                dr = dcRiyosha(cAdo.GetString("FK_利用者"))
 
                 If cAdo.GetInt("医療").Equals(0) Then
                     If fc.Isサービス提供モード Then
