@@ -504,8 +504,7 @@ Partial Public Class dlgDBメンテナンス
     Private Function fDB_errConString(ByVal conStr As String) As String
         ' The text must match the connection strings exactly, including lower-case "password=" and
         ' the trailing semicolon, or the password is shown unmasked.
-        Dim sConStr As String = Replace(conStr, "password=" & xConst.DB_PASSWORD & ";", "<pass>")
-        Return sConStr
+        Return Replace(conStr, "password=" & xConst.DB_PASSWORD & ";", "<pass>")
     End Function
 
     Private Sub view検索条件_RowHeaderClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles view検索条件.RowHeaderMouseDoubleClick

@@ -473,22 +473,19 @@ Partial Public Class dlg療養費明細書情報
     ''' </summary>
     Protected Function count行数_特記事項_XX(arg内容 As String, argInt一行の文字数 As Integer) As Integer
         Dim sentences() As String = FirstCareV5.m印刷処理.MakeSentence(arg内容, argInt一行の文字数)
-        Dim result行数 As Integer = UBound(sentences)
-        Return result行数
+        Return UBound(sentences)
     End Function
 
     Protected Function count行数_特記４(arg月単位情報 As c医療_請求_月単位情報, argInt一行の文字数 As Integer) As Integer
         ' The "(4)特地 " prefix and the one-way time are part of the measured text, so they affect
         ' where it wraps.
         Dim sentences() As String = FirstCareV5.m印刷処理.MakeSentence("(4)特地 " & arg月単位情報.特記事項４_特地_利用者の住所及び片道時間 & "(片道" & arg月単位情報.特別地域訪問看護加算_時間 & "分)", argInt一行の文字数)
-        Dim result行数 As Integer = UBound(sentences)
-        Return result行数
+        Return UBound(sentences)
     End Function
     Protected Function count行数_特記事項(arg月単位情報 As c医療_請求_月単位情報, argInt一行の文字数 As Integer) As Integer
         ' 特記事項 is stored encoded, so it is decoded before measuring.
         Dim sentences() As String = FirstCareV5.m印刷処理.MakeSentence(fc.s文字関係.DecodeChar(arg月単位情報.特記事項), argInt一行の文字数)
-        Dim result行数 As Integer = UBound(sentences)
-        Return result行数
+        Return UBound(sentences)
     End Function
     '**********************
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -279,8 +279,7 @@ Public Class dlg締めの一括削除
 
         ' Repeating the 〆 condition keeps any other record type from being deleted, even if its
         ' key were in the list.
-        Dim where As String = "[更新キー] IN (" & updateKey & ") AND [記録区分] = " & SHIME_CODE
-        Return where
+        Return "[更新キー] IN (" & updateKey & ") AND [記録区分] = " & SHIME_CODE
     End Function
 
     Private Function MakeParmValue(ByVal beforeValue As String) As String

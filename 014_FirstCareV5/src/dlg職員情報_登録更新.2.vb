@@ -74,8 +74,7 @@ Partial Public Class dlg職員情報_登録更新
     Private Async Function GetStaffInfoResponse() As Task(Of FcTmgProvider.RenkeiModels.GetStaffInfo_Response)
 
         Dim cli = New FcTmgProvider.RenkeiStaff
-        Dim response = Await cli.GetStaffInfo(mCLOUD_CODE, mCLOUD_ID)
-        Return response
+        Return Await cli.GetStaffInfo(mCLOUD_CODE, mCLOUD_ID)
 
     End Function
 
