@@ -60,7 +60,7 @@ Partial Public Class Dlg印刷_日常業務_報告連絡管理
         '
         Me.combo作成者._Isリスト先頭に空行あり = true
         Me.combo作成者._Selected職員Key = ""
-        Me.combo作成者._指定サービス種類 = 0
+        Me.combo作成者._指定サービス種類 = FirstCareV5.MyCombo職員情報_検索._指定サービス種類列挙体.未設定
         Me.combo作成者._空行のキャプション = ""
         Me.combo作成者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.combo作成者.FormattingEnabled = true

@@ -120,7 +120,7 @@ Partial Class dFTP自動バージョンアップ実行
         Me.My3Dパネル1._Myツールチップ = ""
         Me.My3Dパネル1._My文字列 = ""
         Me.My3Dパネル1._My文字列フォント = Nothing
-        Me.My3Dパネル1._My文字表示位置 = CType(0, FCLib.en.文字列表示位置)
+        Me.My3Dパネル1._My文字表示位置 = FCLib.en.文字列表示位置.中央
         Me.My3Dパネル1._My通常_右下枠色 = System.Drawing.Color.FromArgb(CType(CType(160, Byte), Integer), CType(CType(160, Byte), Integer), CType(CType(160, Byte), Integer))
         Me.My3Dパネル1._My通常_左上枠色 = System.Drawing.Color.White
         Me.My3Dパネル1._My通常_文字色 = System.Drawing.Color.Black

@@ -528,7 +528,7 @@ Partial Class dlg個別_通所系設定
         '
         Me.MyCombo職員情報1._Isリスト先頭に空行あり = True
         Me.MyCombo職員情報1._Selected職員Key = ""
-        Me.MyCombo職員情報1._指定サービス種類 = 0
+        Me.MyCombo職員情報1._指定サービス種類 = FirstCareV5.MyCombo職員情報_検索._指定サービス種類列挙体.未設定
         Me.MyCombo職員情報1._空行のキャプション = ""
         Me.MyCombo職員情報1.BackColor = System.Drawing.Color.White
         Me.MyCombo職員情報1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList

@@ -640,7 +640,7 @@ Partial Class f実績管理_事業者_利用者別_一覧
         Me.btn提供票FAX送信._Myキャプション_無効色 = System.Drawing.Color.Gray
         Me.btn提供票FAX送信._Myキャプション_通常色 = System.Drawing.Color.Black
         Me.btn提供票FAX送信._Myキャプション_選択色 = System.Drawing.Color.Black
-        Me.btn提供票FAX送信._Myボタンタイプ = CType(0, FCLib.en.ButtonType)
+        Me.btn提供票FAX送信._Myボタンタイプ = FCLib.en.ButtonType.ボタン
         Me.btn提供票FAX送信._Myボタン現在状態 = FCLib.en.ボタン_表示状態.通常
         Me.btn提供票FAX送信._My文字列 = "提供票（実績報告）FAX送信"
         Me.btn提供票FAX送信.Location = New System.Drawing.Point(181, 18)
@@ -668,7 +668,7 @@ Partial Class f実績管理_事業者_利用者別_一覧
         Me.btnFAX送信履歴._Myキャプション_無効色 = System.Drawing.Color.Gray
         Me.btnFAX送信履歴._Myキャプション_通常色 = System.Drawing.Color.Black
         Me.btnFAX送信履歴._Myキャプション_選択色 = System.Drawing.Color.Black
-        Me.btnFAX送信履歴._Myボタンタイプ = CType(0, FCLib.en.ButtonType)
+        Me.btnFAX送信履歴._Myボタンタイプ = FCLib.en.ButtonType.ボタン
         Me.btnFAX送信履歴._Myボタン現在状態 = FCLib.en.ボタン_表示状態.通常
         Me.btnFAX送信履歴._My文字列 = "FAX送信履歴"
         Me.btnFAX送信履歴.Location = New System.Drawing.Point(11, 18)
