@@ -432,9 +432,9 @@ Public Class dlg支援モード_制限給付値の設定
         Me.m単位数管理DB_リスト = _請求計算_利用者情報.DB単位数管理プラン_リスト
         Me.m月単位情報 = _請求計算_利用者情報.DB月単位情報_プラン
         Me.zBase見出し.BackColor = Run.Get背景色と枠色(en.タブボタン_番号.予定管理)
-        ' Plan data is the default. A value of 0 switches the unit rows, the month info and the
+        ' Plan data is the default. 実績 switches the unit rows, the month info and the
         ' header colour to actual data.
-        If Me._予定または実績 = 0 Then
+        If Me._予定または実績 = FCLib.en.プランまたは実績.実績 Then
             Me.m単位数管理DB_リスト = _請求計算_利用者情報.DB単位数管理実績_リスト
             Me.m月単位情報 = _請求計算_利用者情報.DB月単位情報_実績
             Me.zBase見出し.BackColor = Run.Get背景色と枠色(en.タブボタン_番号.実績管理)
