@@ -56,7 +56,7 @@ Public Class Dlg文例
             ' Without a mapping, a row with a blank テーブル名 is shown for every table. A row naming
             ' another table is skipped.
             If tableColumn Is Nothing AndAlso s <> "" Then
-                If s <> mTBLName Then GoTo XXX
+                If s <> mTBLName Then GoTo NextRow
             End If
             Dim obj As New cComboData(" ", i)
             i = 1
@@ -91,7 +91,7 @@ Public Class Dlg文例
             obj.表示テキスト情報.Add(表示テキスト情報)
             List文例.ListAdd(obj)
 
-XXX: cur.MoveNext()
+NextRow: cur.MoveNext()
         Loop
         List文例.EndUpadte()
         ' After every rebuild, insert, overwrite, update and delete all need a fresh pick from the
