@@ -63,19 +63,19 @@ Public Class Dlg新規作成_サービス計画_福祉用具
                     Exit Sub
                 End If
 
-                Dim w999999 As String = ""
+                Dim w複写元YM As String = ""
                 If mDataCount > 0 Then
                     If str複写元YM <> "" Then
-                        w999999 = str複写元YM
+                        w複写元YM = str複写元YM
                     Else
                         ' With no source month given, the source counts as 201909, so the warning
                         ' below appears.
-                        w999999 = "201909"
+                        w複写元YM = "201909"
                     End If
                 End If
 
                 If Me.cmb福祉用具基準年月.SelectedValue.ToString >= "201910" _
-                        And w999999 <= "201909" Then
+                        And w複写元YM <= "201909" Then
 
                     Dim wMsg As String = ""
                     wMsg = wMsg & "基準年月「令和元年9月以前」から「令和元年10月以降」への複写について" & vbCrLf

@@ -173,8 +173,8 @@ Class dlg介護予防ケアマネジメント費_前月からの一括複写
 
         Dim sb = New Text.StringBuilder
 
-        Dim kq = $"{targetList.Count}名分、{fc.d日付関係.和暦YM(fc.d日付関係.月初(対象年月), False)}"
-        sb.AppendFormat("{0}の実績を前月データから複写します。", kq)
+        Dim 対象人数と年月 = $"{targetList.Count}名分、{fc.d日付関係.和暦YM(fc.d日付関係.月初(対象年月), False)}"
+        sb.AppendFormat("{0}の実績を前月データから複写します。", 対象人数と年月)
         sb.AppendLine()
         sb.AppendLine()
 
@@ -190,7 +190,7 @@ Class dlg介護予防ケアマネジメント費_前月からの一括複写
 
         saveDB()
 
-        MsgBox($"{kq}の実績を一括複写しました。")
+        MsgBox($"{対象人数と年月}の実績を一括複写しました。")
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()

@@ -211,12 +211,12 @@ Partial Public Class dlg利用提供票別表印刷
 
                     For Each item In v
 
-                        Dim jjj As New ComboJigyosyo
-                        jjj.FK_Jigyosyo = j.PK_サービス事業者
-                        jjj.事業所番号Array = New String() {j.事業所番号}
-                        jjj.表示名称 = j.GetKobetuMeisyo(item.Key)
-                        jjj.サービスコード = item.Key
-                        list_ComboJigyosyo.Add(jjj)
+                        Dim combo事業所 As New ComboJigyosyo
+                        combo事業所.FK_Jigyosyo = j.PK_サービス事業者
+                        combo事業所.事業所番号Array = New String() {j.事業所番号}
+                        combo事業所.表示名称 = j.GetKobetuMeisyo(item.Key)
+                        combo事業所.サービスコード = item.Key
+                        list_ComboJigyosyo.Add(combo事業所)
 
                         ' When a "15" group contains records whose original type is not "15" and
                         ' there is no "78" group, an extra "78" entry is added for the same

@@ -416,29 +416,29 @@ Partial Public Class dlg利用者追加
 			' cached settings are used as the base and written back through an update with an
 			' empty filter.
 			Dim b1 As Boolean = 0 = adoObj.GetRs_SelectCount("M_初期値情報", "", "", False) 'レコードが無ければ True
-			Dim addado954 As cデータ_登録_初期値情報 = mCashManager.m初期値情報
+			Dim w初期値情報 As cデータ_登録_初期値情報 = mCashManager.m初期値情報
 			If b1 Then
-				addado954 = New cデータ_登録_初期値情報
-				addado954.更新キー = System.Guid.NewGuid.ToString
+				w初期値情報 = New cデータ_登録_初期値情報
+				w初期値情報.更新キー = System.Guid.NewGuid.ToString
 			Else
 				'何もしない
 			End If
 			' The format is category, tab, code, CR for each entry. For example: "日用品費" tab
 			' "773301" CR "居住費" tab "770101" CR.
-			addado954.地域_73_課金情報 = w地域73_1_分類 & vbTab & w地域73_1_課金コード
-			addado954.地域_73_課金情報 = addado954.地域_73_課金情報 & vbCr & w地域73_2_分類 & vbTab & w地域73_2_課金コード & vbCr
-			addado954.地域_73_課金情報_通い = w通い1_分類 & vbTab & w通い1_課金コード
-			addado954.地域_73_課金情報_通い = addado954.地域_73_課金情報_通い & vbCr & w通い2_分類 & vbTab & w通い2_課金コード & vbCr
-			addado954.地域_73_課金情報_訪問 = w訪問1_分類 & vbTab & w訪問1_課金コード & vbCr
-			addado954.地域_77_課金情報_看護 = w看護1_分類 & vbTab & w看護1_課金コード & vbCr
+			w初期値情報.地域_73_課金情報 = w地域73_1_分類 & vbTab & w地域73_1_課金コード
+			w初期値情報.地域_73_課金情報 = w初期値情報.地域_73_課金情報 & vbCr & w地域73_2_分類 & vbTab & w地域73_2_課金コード & vbCr
+			w初期値情報.地域_73_課金情報_通い = w通い1_分類 & vbTab & w通い1_課金コード
+			w初期値情報.地域_73_課金情報_通い = w初期値情報.地域_73_課金情報_通い & vbCr & w通い2_分類 & vbTab & w通い2_課金コード & vbCr
+			w初期値情報.地域_73_課金情報_訪問 = w訪問1_分類 & vbTab & w訪問1_課金コード & vbCr
+			w初期値情報.地域_77_課金情報_看護 = w看護1_分類 & vbTab & w看護1_課金コード & vbCr
 			If b1 Then
 				For Each ado In New SelectAppend("M_初期値情報", adoObj)
 					ado.Append()
-					ado.Save_1レコード(addado954, Nothing)
+					ado.Save_1レコード(w初期値情報, Nothing)
 				Next
 			Else
 				For Each ado In New SelectUpdate("M_初期値情報", "", adoObj)
-					addado954.SaveData_Ado(ado, False)
+					w初期値情報.SaveData_Ado(ado, False)
 				Next
 			End If
 		End With
