@@ -119,19 +119,19 @@ Public Class c月間スケジュール61_予防訪問介護
         ' order of the checks decides which message wins. Otherwise every failure is recorded as
         ' an error code and the row is still built.
         If isErrAssertなし Then
-            If CBool(bIs事業所_Err) Then
+            If bIs事業所_Err Then
                 Me.ErrMsg = "事業所を指定してください"
                 Exit Sub
-            ElseIf CBool(bIsサービス開始_Err) Then
+            ElseIf bIsサービス開始_Err Then
                 Me.ErrMsg = "開始時間を指定してください"
                 Exit Sub
-            ElseIf CBool(bIsサービス終了_Err) Then
+            ElseIf bIsサービス終了_Err Then
                 Me.ErrMsg = "終了時間を指定してください"
                 Exit Sub
-            ElseIf CBool(bIs要介護度_Err) Then
+            ElseIf bIs要介護度_Err Then
                 Me.ErrMsg = "指定の日付は、要介護度が異なるため「" & c請求_基本.Getサービス種類名称(iサービス種類_番号, en.Getサービス種類名称_オプション.番号なし, False) & "」をスケジュールできません"
                 Exit Sub
-            ElseIf CBool(bIs介護費区分_Err) Then
+            ElseIf bIs介護費区分_Err Then
                 If "" = i訪問介護費区分 Then
                     Me.ErrMsg = "訪問介護費区分を選択してください"
                 Else
@@ -140,16 +140,16 @@ Public Class c月間スケジュール61_予防訪問介護
                 Exit Sub
             End If
         Else
-            If CBool(bIs事業所_Err) Then
+            If bIs事業所_Err Then
                 Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_事業所未指定)
             End If
-            If CBool(bIsサービス開始_Err) Then
+            If bIsサービス開始_Err Then
                 Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス開始_日時)
             End If
-            If CBool(bIsサービス終了_Err) Then
+            If bIsサービス終了_Err Then
                 Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス終了_日時)
             End If
-            If CBool(bIs介護費区分_Err) Then
+            If bIs介護費区分_Err Then
                 Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_予防訪問_訪問介護費区分と要介護度の関連)
             End If
         End If

@@ -67,24 +67,24 @@ Public Class c月間スケジュール62_予防訪問入浴
         ' With isErrAssertなし, the first failed check sets ErrMsg and stops construction. Otherwise
         ' every failure is recorded as an error code and the row is still built.
         If isErrAssertなし Then
-            If CBool(bIs事業所_Err) Then
+            If bIs事業所_Err Then
                 Me.ErrMsg = "事業所を指定してください"
                 Exit Sub
-            ElseIf CBool(bIsサービス開始_Err) Then
+            ElseIf bIsサービス開始_Err Then
                 Me.ErrMsg = "開始時間を指定してください"
                 Exit Sub
-            ElseIf CBool(bIsサービス終了_Err) Then
+            ElseIf bIsサービス終了_Err Then
                 Me.ErrMsg = "終了時間を指定してください"
                 Exit Sub
             End If
         Else
-            If CBool(bIs事業所_Err) Then
+            If bIs事業所_Err Then
                 Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_事業所未指定)
             End If
-            If CBool(bIsサービス開始_Err) Then
+            If bIsサービス開始_Err Then
                 Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス開始_日時)
             End If
-            If CBool(bIsサービス終了_Err) Then
+            If bIsサービス終了_Err Then
                 Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス終了_日時)
             End If
         End If

@@ -105,7 +105,7 @@ Public Class c月間スケジュール71_夜間訪問介護
 
         ' Proration normally needs fee category "2". Service category "0" overrides this and takes
         ' the flag as given.
-        Is日割タイプ = (i有無_給付単位_日割り = True AndAlso Mid(CStr(i訪問介護費区分), 1, 1) = "2")
+        Is日割タイプ = (i有無_給付単位_日割り = True AndAlso Mid(i訪問介護費区分, 1, 1) = "2")
         If Mid(Me._sサービス区分, 1, 1) = "0" Then Is日割タイプ = i有無_給付単位_日割り
 
         If Me.Is日割タイプ = True Then
@@ -125,7 +125,7 @@ Public Class c月間スケジュール71_夜間訪問介護
         Dim isErrサービス開始 As Boolean = FCLib.mAdo.isNullDate(iサービス開始_日時)
         Dim isErrサービス終了 As Boolean = (FCLib.mAdo.isNullDate(iサービス終了_日時)) OrElse (iサービス開始_日時 >= iサービス終了_日時)
 
-        Dim isErrMsg_訪問介護費区分 As Boolean = Not (Mid(CStr(i訪問介護費区分), 1, 1) = "1" OrElse Mid(CStr(i訪問介護費区分), 1, 1) = "2")
+        Dim isErrMsg_訪問介護費区分 As Boolean = Not (Mid(i訪問介護費区分, 1, 1) = "1" OrElse Mid(i訪問介護費区分, 1, 1) = "2")
 
         If (isErrAssertなし) Then
             If isErr事業所 Then
@@ -136,10 +136,10 @@ Public Class c月間スケジュール71_夜間訪問介護
                 Exit Sub
             Else
                 ' Service category "0" skips the service and time checks.
-                If Mid(CStr(iサービス区分), 1, 1) = "0" Then
+                If Mid(iサービス区分, 1, 1) = "0" Then
                 Else
                     ' Fee category "2" is exempt from needing service category 1 to 3.
-                    If Mid(CStr(i訪問介護費区分), 1, 1) <> "2" AndAlso Mid(CStr(iサービス区分), 1, 1) <> "1" AndAlso Mid(CStr(iサービス区分), 1, 1) <> "2" AndAlso Mid(CStr(iサービス区分), 1, 1) <> "3" Then
+                    If Mid(i訪問介護費区分, 1, 1) <> "2" AndAlso Mid(iサービス区分, 1, 1) <> "1" AndAlso Mid(iサービス区分, 1, 1) <> "2" AndAlso Mid(iサービス区分, 1, 1) <> "3" Then
                         Me.ErrMsg = "サービスを選択してください"
                         Exit Sub
                     End If
@@ -187,11 +187,11 @@ Public Class c月間スケジュール71_夜間訪問介護
         End If
 
         ' Fee category "2" keeps the 月1回限度 unit set earlier in this constructor.
-        If Mid(CStr(Me._s訪問介護費区分), 1, 1) = "2" Then
+        If Mid(Me._s訪問介護費区分, 1, 1) = "2" Then
         Else
-            If Mid(CStr(Me._sサービス区分), 1, 1) = "0" Then
+            If Mid(Me._sサービス区分, 1, 1) = "0" Then
                 算定単位 = FCLib.en.スケジュール_算定単位.一月につき
-            ElseIf (Mid(CStr(Me._sサービス区分), 1, 1) = "1") OrElse (Mid(CStr(Me._sサービス区分), 1, 1) = "2") OrElse Mid(CStr(Me._sサービス区分), 1, 1) = "3" Then
+            ElseIf (Mid(Me._sサービス区分, 1, 1) = "1") OrElse (Mid(Me._sサービス区分, 1, 1) = "2") OrElse Mid(Me._sサービス区分, 1, 1) = "3" Then
                 算定単位 = FCLib.en.スケジュール_算定単位.一回につき
             End If
         End If
@@ -222,7 +222,7 @@ Public Class c月間スケジュール71_夜間訪問介護
         Call Add明細行_日付リスト(Me, iサービス開始_日時_日割, iサービス終了_日時_日割, Integer.MinValue, i公費リストタイプ71)
 
         Dim isUseNewCode As String = ".1.1."
-        If Mid(CStr(Me._sサービス区分), 1, 1) = "0" Then isUseNewCode = ".2.8"
+        If Mid(Me._sサービス区分, 1, 1) = "0" Then isUseNewCode = ".2.8"
 
         利用提供票用集計キー = Me.事業所番号 & isUseNewCode & Me.サービス種類 & "." & Me.サービスコード & "." &
             FCLib.fc.d日付関係.時間HM(Me.サービス開始_日時) & "." &
@@ -232,7 +232,7 @@ Public Class c月間スケジュール71_夜間訪問介護
         ' this value ("1." or "2.23:59."), so moving this assignment changes those keys. Under
         ' ordinal comparison, category "0" rows sort after the timed rows.
         isUseNewCode = "1."
-        If Mid(CStr(Me._sサービス区分), 1, 1) = "0" Then isUseNewCode = "2.23:59."
+        If Mid(Me._sサービス区分, 1, 1) = "0" Then isUseNewCode = "2.23:59."
 
 
         画面表示用ソートキー = isUseNewCode &
@@ -249,7 +249,7 @@ Public Class c月間スケジュール71_夜間訪問介護
 
         ' The 24-hour call add-on applies only to fee category "1" with the flag starting with
         ' "2".
-        If Mid(CStr(Me._s訪問介護費区分), 1, 1) = "1" AndAlso Mid(CStr(Me._s有無_２４時間通報対応加算), 1, 1) = "2" Then
+        If Mid(Me._s訪問介護費区分, 1, 1) = "1" AndAlso Mid(Me._s有無_２４時間通報対応加算, 1, 1) = "2" Then
             i_kasan_code = Code２４時間通報対応加算
             Me._オプション行リスト.Add(New c請求_基本(Me, i_kasan_code, Me.事業所番号 & isUseNewCode & Me.サービス種類 & "." & i_kasan_code, False, FCLib.en.スケジュール_算定単位.一月につき, (""), Nothing, Nothing, True))
             ' Count - 1 always refers to the row added just above it.
@@ -285,11 +285,11 @@ Public Class c月間スケジュール71_夜間訪問介護
 
         ' Levels "4"/"5" use the イ codes and levels "2"/"3" use the ロ codes. Both are skipped for
         ' service category "0".
-        If Mid(CStr(Me.対象_XX_サービス提供体制強化), 1, 1) = "4" OrElse Mid(CStr(Me.対象_XX_サービス提供体制強化), 1, 1) = "5" Then
-            If Mid(CStr(Me._sサービス区分), 1, 1) = "0" Then
+        If Mid(Me.対象_XX_サービス提供体制強化, 1, 1) = "4" OrElse Mid(Me.対象_XX_サービス提供体制強化, 1, 1) = "5" Then
+            If Mid(Me._sサービス区分, 1, 1) = "0" Then
             Else
                 ' Fee category "2" bills this add-on per month. Category "1" bills it per visit.
-                If Mid(CStr(Me._s訪問介護費区分), 1, 1) = "2" Then
+                If Mid(Me._s訪問介護費区分, 1, 1) = "2" Then
                     i_kasan_code = Codeサービス提供体制加算Ⅱイ
                     Me._オプション行リスト.Add(New c請求_基本(Me, i_kasan_code, Me.事業所番号 & isUseNewCode & Me.サービス種類 & "." & i_kasan_code, False, FCLib.en.スケジュール_算定単位.一月につき, (""), Nothing, Nothing, True))
                 Else
@@ -301,10 +301,10 @@ Public Class c月間スケジュール71_夜間訪問介護
             End If
         End If
 
-        If Mid(CStr(Me.対象_XX_サービス提供体制強化), 1, 1) = "2" OrElse Mid(CStr(Me.対象_XX_サービス提供体制強化), 1, 1) = "3" Then
-            If Mid(CStr(Me._sサービス区分), 1, 1) = "0" Then
+        If Mid(Me.対象_XX_サービス提供体制強化, 1, 1) = "2" OrElse Mid(Me.対象_XX_サービス提供体制強化, 1, 1) = "3" Then
+            If Mid(Me._sサービス区分, 1, 1) = "0" Then
             Else
-                If Mid(CStr(Me._s訪問介護費区分), 1, 1) = "2" Then
+                If Mid(Me._s訪問介護費区分, 1, 1) = "2" Then
                     i_kasan_code = Codeサービス提供体制加算Ⅱロ
                     Me._オプション行リスト.Add(New c請求_基本(Me, i_kasan_code, Me.事業所番号 & isUseNewCode & Me.サービス種類 & "." & i_kasan_code, False, FCLib.en.スケジュール_算定単位.一月につき, (""), Nothing, Nothing, True))
                 Else
