@@ -326,7 +326,7 @@ Partial Public Class c画面_請求_医療保険請求
 
                 ' Rows in the 試算 state are excluded. Quotes in the user key are doubled.
                 Dim whereAndOrder = String.Format("[FK_利用者] = '{0}' And [対象年月] = '{1}' And [状態] {2}",
-                                               Replace(CStr(処理対象請求手順_利用者別.FK_利用者), "'", "''"),
+                                               Replace(処理対象請求手順_利用者別.FK_利用者, "'", "''"),
                                                job.対象年月,
                                                "<> '試算'")
 

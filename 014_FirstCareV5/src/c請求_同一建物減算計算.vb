@@ -322,8 +322,8 @@ Public Class c請求_同一建物減算計算
                                                     ' satellite, and must not be a special-area,
                                                     ' mountain-area or care-worker improvement row.
                                                     Dim w総単位数の設定された行合計1 = w別表リスト.FirstOrDefault(Function(rowk) Not rowk.Is特地加算行や中山間地域行 AndAlso
-                                                                                                                      Not CBool(rowk.Is介護職員処遇改善加算行) AndAlso
-                                                                                                                      Not CBool(rowk.Is介護職員等特定処遇改善加算行) AndAlso
+                                                                                                                      Not rowk.Is介護職員処遇改善加算行 AndAlso
+                                                                                                                      Not rowk.Is介護職員等特定処遇改善加算行 AndAlso
                                                                                                                       rowk.Is合計行 AndAlso
                                                                                                                       rowk.サービス種類 = row明細行.サービス種類 AndAlso
                                                                                                                       rowk.FK_事業所 = row明細行.FK_事業所 AndAlso

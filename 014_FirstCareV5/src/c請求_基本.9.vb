@@ -36,14 +36,14 @@ Partial Public Class c請求_基本
 					Case 17, 67
 						If "80" = Mid(サービスコード, 1, 2) Then Return True
 					Case 76
-						If CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code特別地域訪問看護加算) = サービスコード OrElse CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code特別地域訪問看護加算日割) = サービスコード Then Return True
+						If c月間スケジュール76_定期巡回随時訪問介護看護.Code特別地域訪問看護加算 = サービスコード OrElse c月間スケジュール76_定期巡回随時訪問介護看護.Code特別地域訪問看護加算日割 = サービスコード Then Return True
 					Case 31, 34
-						If CStr(c月間スケジュール31_療養指導.Code特別地域加算) = サービスコード Then Return True
+						If c月間スケジュール31_療養指導.Code特別地域加算 = サービスコード Then Return True
 					Case 14
-						If CStr(c月間スケジュール14_訪問リハ.Code特別地域加算) = サービスコード Then Return True
+						If c月間スケジュール14_訪問リハ.Code特別地域加算 = サービスコード Then Return True
 					' Type 64 is checked against the type 14 code.
 					Case 64
-						If CStr(c月間スケジュール14_訪問リハ.Code特別地域加算) = サービスコード Then Return True
+						If c月間スケジュール14_訪問リハ.Code特別地域加算 = サービスコード Then Return True
 				End Select
 			End If
 			
@@ -75,36 +75,36 @@ Partial Public Class c請求_基本
 
             ' A1 and A2 rows return here and never reach the numeric Select below.
             If "A1" = Mid(サービス種類, 1, 2) Then
-                Return CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算) = サービスコード OrElse CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算_日割) = サービスコード OrElse CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算_回数) = サービスコード
+                Return c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算 = サービスコード OrElse c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算_日割 = サービスコード OrElse c月間スケジュールA1_訪問型サービス.Code中山間地域事業所加算_回数 = サービスコード
             ElseIf "A2" = Mid(サービス種類, 1, 2) Then
-                Return CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算) = サービスコード OrElse CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算_日割) = サービスコード OrElse
-                        CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算_回数) = サービスコード
+                Return c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算 = サービスコード OrElse c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算_日割 = サービスコード OrElse
+                        c月間スケジュールA2_訪問型サービス独自.Code中山間地域事業所加算_回数 = サービスコード
             End If
 
 			Select Case fc.ToInt(サービス種類, False)
 				Case 11
-					Return CStr(c月間スケジュール11_訪問介護.Code中山間地域事業所加算) = サービスコード
+					Return c月間スケジュール11_訪問介護.Code中山間地域事業所加算 = サービスコード
 				Case 12
-					Return CStr(c月間スケジュール12_訪問入浴.Code中山間地域事業所加算) = サービスコード
+					Return c月間スケジュール12_訪問入浴.Code中山間地域事業所加算 = サービスコード
 				Case 13
-					Return CStr(c月間スケジュール13_訪問看護.Code中山間地域事業所加算１) = サービスコード OrElse CStr(c月間スケジュール13_訪問看護.Code中山間地域事業所加算２) = サービスコード OrElse CStr(c月間スケジュール13_訪問看護.Code中山間地域事業所加算２日割) = サービスコード
+					Return c月間スケジュール13_訪問看護.Code中山間地域事業所加算１ = サービスコード OrElse c月間スケジュール13_訪問看護.Code中山間地域事業所加算２ = サービスコード OrElse c月間スケジュール13_訪問看護.Code中山間地域事業所加算２日割 = サービスコード
 				Case 14, 64
-					Return CStr(c月間スケジュール14_訪問リハ.Code中山間地域小規模事業所加算) = サービスコード
+					Return c月間スケジュール14_訪問リハ.Code中山間地域小規模事業所加算 = サービスコード
 				' Equipment rows are matched by code prefix: 81 for the office addition, 82 for
 				' the user addition, and 80 for the special-area addition.
 				Case 17, 67
 					Return "81" = Mid(サービスコード, 1, 2)
 				Case 61
-					Return CStr(c月間スケジュール61_予防訪問介護.Code中山間地域事業所加算) = サービスコード OrElse CStr(c月間スケジュール61_予防訪問介護.Code中山間地域事業所加算_日割) = サービスコード
+					Return c月間スケジュール61_予防訪問介護.Code中山間地域事業所加算 = サービスコード OrElse c月間スケジュール61_予防訪問介護.Code中山間地域事業所加算_日割 = サービスコード
 				Case 62
-					Return CStr(c月間スケジュール12_訪問入浴.Code中山間地域事業所加算) = サービスコード
+					Return c月間スケジュール12_訪問入浴.Code中山間地域事業所加算 = サービスコード
 				' Types 62 and 63 reuse the 12 and 13 codes. Type 63 accepts only addition 1.
 				Case 63
-					Return CStr(c月間スケジュール13_訪問看護.Code中山間地域事業所加算１) = サービスコード
+					Return c月間スケジュール13_訪問看護.Code中山間地域事業所加算１ = サービスコード
 				Case 76
-					Return CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間事業所加算) = サービスコード OrElse CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間事業所加算日割) = サービスコード
+					Return c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間事業所加算 = サービスコード OrElse c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間事業所加算日割 = サービスコード
 				Case 31, 34
-					Return CStr(c月間スケジュール31_療養指導.Code中山間地域事業所加算) = サービスコード
+					Return c月間スケジュール31_療養指導.Code中山間地域事業所加算 = サービスコード
 				Case Else
 					Return False
 			End Select
@@ -115,54 +115,54 @@ Partial Public Class c請求_基本
         Get
             Select Case Mid(サービス種類, 1, 2)
                 Case "A1"
-                    Return CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域利用者加算_日割) = サービスコード OrElse CStr(c月間スケジュールA1_訪問型サービス.Code中山間地域利用者加算_回数) = サービスコード
+                    Return c月間スケジュールA1_訪問型サービス.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュールA1_訪問型サービス.Code中山間地域利用者加算_日割 = サービスコード OrElse c月間スケジュールA1_訪問型サービス.Code中山間地域利用者加算_回数 = サービスコード
                 Case "A2"
-                    Return CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域利用者加算_日割) = サービスコード OrElse CStr(c月間スケジュールA2_訪問型サービス独自.Code中山間地域利用者加算_回数) = サービスコード
+                    Return c月間スケジュールA2_訪問型サービス独自.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュールA2_訪問型サービス独自.Code中山間地域利用者加算_日割 = サービスコード OrElse c月間スケジュールA2_訪問型サービス独自.Code中山間地域利用者加算_回数 = サービスコード
                 Case "A5"
-                    Return CStr(c月間スケジュールA5_通所型サービス.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュールA5_通所型サービス.Code中山間地域利用者加算_日割) = サービスコード OrElse
-						 CStr(c月間スケジュールA5_通所型サービス.Code中山間地域利用者加算_回数) = サービスコード
+                    Return c月間スケジュールA5_通所型サービス.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュールA5_通所型サービス.Code中山間地域利用者加算_日割 = サービスコード OrElse
+						 c月間スケジュールA5_通所型サービス.Code中山間地域利用者加算_回数 = サービスコード
                 Case "A6"
-                    Return CStr(c月間スケジュールA6_通所型サービス独自.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュールA6_通所型サービス独自.Code中山間地域利用者加算_日割) = サービスコード OrElse
-						 CStr(c月間スケジュールA6_通所型サービス独自.Code中山間地域利用者加算_回数) = サービスコード
+                    Return c月間スケジュールA6_通所型サービス独自.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュールA6_通所型サービス独自.Code中山間地域利用者加算_日割 = サービスコード OrElse
+						 c月間スケジュールA6_通所型サービス独自.Code中山間地域利用者加算_回数 = サービスコード
 				Case Else
                     Select Case fc.ToInt(サービス種類, False)
                         Case 11
-							Return CStr(c月間スケジュール11_訪問介護.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール11_訪問介護.Code中山間地域利用者加算 = サービスコード
 						Case 12
-							Return CStr(c月間スケジュール12_訪問入浴.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール12_訪問入浴.Code中山間地域利用者加算 = サービスコード
 						Case 13
-							Return CStr(c月間スケジュール13_訪問看護.Code中山間地域利用者加算１) = サービスコード OrElse CStr(c月間スケジュール13_訪問看護.Code中山間地域利用者加算２) = サービスコード OrElse CStr(c月間スケジュール13_訪問看護.Code中山間地域利用者加算２日割) = サービスコード
+							Return c月間スケジュール13_訪問看護.Code中山間地域利用者加算１ = サービスコード OrElse c月間スケジュール13_訪問看護.Code中山間地域利用者加算２ = サービスコード OrElse c月間スケジュール13_訪問看護.Code中山間地域利用者加算２日割 = サービスコード
 						Case 14
-							Return CStr(c月間スケジュール14_訪問リハ.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール14_訪問リハ.Code中山間地域利用者加算 = サービスコード
 						Case 15
-							Return CStr(c月間スケジュール15_通所介護.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール15_通所介護.Code中山間地域利用者加算 = サービスコード
 						Case 16
-							Return CStr(c月間スケジュール16_通所リハ.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール16_通所リハ.Code中山間地域利用者加算 = サービスコード
                         Case 17, 67
                             Return "82" = Mid(サービスコード, 1, 2)
                         Case 61
-							Return CStr(c月間スケジュール61_予防訪問介護.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュール61_予防訪問介護.Code中山間地域利用者加算_日割) = サービスコード
+							Return c月間スケジュール61_予防訪問介護.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュール61_予防訪問介護.Code中山間地域利用者加算_日割 = サービスコード
 						Case 62
-							Return CStr(c月間スケジュール12_訪問入浴.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール12_訪問入浴.Code中山間地域利用者加算 = サービスコード
 						Case 63
-							Return CStr(c月間スケジュール13_訪問看護.Code中山間地域利用者加算１) = サービスコード
+							Return c月間スケジュール13_訪問看護.Code中山間地域利用者加算１ = サービスコード
 						Case 64
-							Return CStr(c月間スケジュール14_訪問リハ.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール14_訪問リハ.Code中山間地域利用者加算 = サービスコード
 						Case 65
-							Return CStr(c月間スケジュール65_予防通所介護.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュール65_予防通所介護.Code中山間地域利用者加算_日割) = サービスコード
+							Return c月間スケジュール65_予防通所介護.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュール65_予防通所介護.Code中山間地域利用者加算_日割 = サービスコード
 						Case 66
-							Return CStr(c月間スケジュール66_予防通所リハ.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュール66_予防通所リハ.Code中山間地域利用者加算_日割) = サービスコード
+							Return c月間スケジュール66_予防通所リハ.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュール66_予防通所リハ.Code中山間地域利用者加算_日割 = サービスコード
 						' Types 73 and 75 share the type 73 codes.
 						Case 73, 75
-							Return CStr(c月間スケジュール73_小規模多機能.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュール73_小規模多機能.Code中山間地域利用者加算日割) = サービスコード
+							Return c月間スケジュール73_小規模多機能.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュール73_小規模多機能.Code中山間地域利用者加算日割 = サービスコード
 						Case 76
-							Return CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間地域利用者加算日割) = サービスコード
+							Return c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュール76_定期巡回随時訪問介護看護.Code中山間地域利用者加算日割 = サービスコード
 						Case 77
-							Return CStr(c月間スケジュール77_複合型サービス.Code中山間地域利用者加算) = サービスコード OrElse CStr(c月間スケジュール77_複合型サービス.Code中山間地域利用者加算日割) = サービスコード
+							Return c月間スケジュール77_複合型サービス.Code中山間地域利用者加算 = サービスコード OrElse c月間スケジュール77_複合型サービス.Code中山間地域利用者加算日割 = サービスコード
 						Case 78
-							Return CStr(c月間スケジュール78_地域密着型通所介護.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール78_地域密着型通所介護.Code中山間地域利用者加算 = サービスコード
 						Case 31, 34
-							Return CStr(c月間スケジュール31_療養指導.Code中山間地域利用者加算) = サービスコード
+							Return c月間スケジュール31_療養指導.Code中山間地域利用者加算 = サービスコード
 						Case Else
 							Return False
 					End Select
