@@ -39,7 +39,7 @@ Partial Public Class c実績管理_一覧
             ByRef oCellFutanWariai As c印刷_Cell)
 
         ' Grey with each channel 0xD4 (212). It shades cells whose value needs attention.
-        Dim backColor12 As Color = Drawing.Color.FromArgb(CInt(&HD4), CInt(&HD4), CInt(&HD4))
+        Dim backColor12 As Color = Drawing.Color.FromArgb(&HD4, &HD4, &HD4)
         Dim frontcell As c印刷_Cell = Nothing
         Dim cell As c印刷_Cell
 
@@ -664,7 +664,7 @@ Partial Public Class c実績管理_一覧
     ''' </summary>
     Private Sub print事業者_利用者別一覧Detail(ByVal pdList As List(Of c印刷_Cell), ByVal printWidth As Integer, ByVal personData As c一覧表示_データクラス, ByRef oTop As Integer, ByVal is事業所名を省略可能 As Boolean, ByVal isBackColor As Boolean, ByRef oCellJigyosyo As c印刷_Cell, ByRef oCellHiho As c印刷_Cell, ByRef oCellName As c印刷_Cell, ByRef oCellYokaigodo As c印刷_Cell, ByRef oCellJotai As c印刷_Cell, ByRef oCellTanto As c印刷_Cell, ByRef oCellJissi As c印刷_Cell, ByRef oCellSyurui As c印刷_Cell, ByRef oCellRiyoTanniSu As c印刷_Cell, ByRef oCellKyufuTanniSu As c印刷_Cell, ByRef oCellSeigienTanniSu As c印刷_Cell, ByRef oCellJihiTanniSu As c印刷_Cell, ByRef oCellJihiYusen As c印刷_Cell, ByRef oCellFutanWariai As c印刷_Cell)
 
-        Dim backColor12 As Color = Drawing.Color.FromArgb(CInt(&HD4), CInt(&HD4), CInt(&HD4))
+        Dim backColor12 As Color = Drawing.Color.FromArgb(&HD4, &HD4, &HD4)
         Dim oCell As c印刷_Cell = Nothing
         Dim cell As c印刷_Cell
 

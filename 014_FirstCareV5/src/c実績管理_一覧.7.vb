@@ -28,7 +28,7 @@ Partial Public Class c実績管理_一覧
                                 , ByRef oCellFutanWariai As c印刷_Cell)
 
         ' One shared grey marks every flagged cell in the row.
-        Dim bakColor As Color = Color.FromArgb(CInt(212), CInt(212), CInt(212))
+        Dim bakColor As Color = Color.FromArgb(212, 212, 212)
 
         Dim cellWK As c印刷_Cell = Nothing
 
@@ -94,7 +94,7 @@ Partial Public Class c実績管理_一覧
                 Else
                     cellWK.Text1 = "" & cellWK.Text1
                 End If
-                If CBool(personData.表示用_請求対象外) = True Then
+                If personData.表示用_請求対象外 = True Then
                     cellWK.Text1 &= " 外"
                     cellWK.BackColor = bakColor
                 End If
@@ -109,7 +109,7 @@ Partial Public Class c実績管理_一覧
                 Else
                     cellWK.Text1 = "" & cellWK.Text1
                 End If
-                If CBool(personData.表示用_請求対象外) = True Then
+                If personData.表示用_請求対象外 = True Then
                     cellWK.Text1 &= " 外"
                     cellWK.BackColor = bakColor
                 End If

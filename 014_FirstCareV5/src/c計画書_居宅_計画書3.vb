@@ -859,7 +859,7 @@ Public Class c計画書_居宅_計画書3
                 isSizeChanged = (btnドラッグ中サービス種類.Width <> クライアントForm.My週間ビュー1._MyTimeWidth)
                 ' One day column is _MyTimeWidth wide (78 px) and one half-hour row is 17 px.
                 ' These match the sizes set in dispView週間_計画書表示.
-                byouSu = CInt(クライアントForm.My週間ビュー1._MyTimeWidth)
+                byouSu = クライアントForm.My週間ビュー1._MyTimeWidth
                 height = 17
                 If FCLib.fc.Is小規模多機能版_認証済み AndAlso Me.m小規模多機能サービス種別 <> en.小規模多機能サービス種別.未定義 Then
                     ' In the small-multifunction edition the focus number is a colour key, so it
