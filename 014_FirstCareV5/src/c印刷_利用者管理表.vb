@@ -367,7 +367,7 @@ Public Class c印刷_利用者管理表
         aCell = aCell.CellCopy(aCell, pdList, 印刷セル_コピー方向.横方向へコピー, 1)
         With aCell
             ' The address column takes the rest of the page: width is 2690 minus its left edge.
-            .width = PrintPageWidth - CType(.left, Integer)
+            .width = PrintPageWidth - .left
             .Text1 = "住　　所"
         End With
         ''--------------------------------------------
@@ -497,7 +497,7 @@ Public Class c印刷_利用者管理表
             With aCell
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 9
-                .width = PrintPageWidth - CType(.left, Integer)
+                .width = PrintPageWidth - .left
                 If idx2 <= riyosyaList.Count - 1 Then
                     Dim simeiTem As String = riyosyaList(idx2).JusyoSiku & riyosyaList(idx2).JusyoSonota1 & riyosyaList(idx2).JusyoSonota2
 
@@ -591,7 +591,7 @@ Public Class c印刷_利用者管理表
             .height = 10
             .top = endOfTop + 5
             .left = startX
-            .width = PrintPageWidth - CType(.left, Integer)
+            .width = PrintPageWidth - .left
         End With
 
         '印刷日付
@@ -627,7 +627,7 @@ Public Class c印刷_利用者管理表
         With aCell
             .NoFrame = True
             .left = startX
-            .width = PrintPageWidth - CType(.left, Integer)
+            .width = PrintPageWidth - .left
             .top = movYposi + 40
             .TextAlignH = 印刷セル_テキスト印刷位置.中央寄せ
             .TextAlignV = 印刷セル_テキスト印刷位置.下寄せ

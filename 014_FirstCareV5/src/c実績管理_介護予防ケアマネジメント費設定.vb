@@ -236,7 +236,7 @@ Public Class c実績管理_介護予防ケアマネジメント費設定
     Private Sub MakeCombo基準年月()
         ' #4/1/2018# minus one month gives 1 March 2018, which is passed as the earliest
         ' selectable month.
-        Dim d基準年月指定可能データ = CType(#4/1/2018#.AddMonths(-1), Date)
+        Dim d基準年月指定可能データ = #4/1/2018#.AddMonths(-1)
         With Me.クライアントForm
             c統計情報.MakeCombo基準年月(.cmb基準年月, Selected基準年月, d基準年月指定可能データ)
         End With

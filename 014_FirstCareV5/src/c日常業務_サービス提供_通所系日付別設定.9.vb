@@ -265,14 +265,14 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             End Using
         Else
             If (0 < InStr(pats(0), "訓練計画なし")) Then
-                drawFontColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+                drawFontColor = System.Drawing.Color.FromArgb(192, 0, 0)
                 If (isSelected) Then
                     drawFontColor = Color.Pink
                 End If
             ElseIf (0 < InStr(pats(0), "実績なし")) Then
                 drawFontColor = Color.Green
                 If (isSelected) Then
-                    drawFontColor = Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(232, Byte), Integer))
+                    drawFontColor = Color.FromArgb(232, 255, 232)
                 End If
 
             End If

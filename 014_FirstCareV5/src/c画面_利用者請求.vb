@@ -1611,7 +1611,7 @@ Public Class c画面_利用者請求
         s_set請求計算ボタン_無効()
 
         With changedData
-            Dim iTtl As cデータ_請求手順_利用者別 = cデータ_請求手順_利用者別.Select利用者(Me.m全体_利用者リスト, .FK_利用者, CType(.Is選択行, Boolean))
+            Dim iTtl As cデータ_請求手順_利用者別 = cデータ_請求手順_利用者別.Select利用者(Me.m全体_利用者リスト, .FK_利用者, .Is選択行)
             Call disp選択済み_件数()
         End With
     End Sub
