@@ -324,8 +324,7 @@ Public Class c単位数管理DB_データ
             Dim ret1 As String = Mid(Guid.NewGuid.ToString(), 1, 6)
             Dim ret2 As String = fc.s文字関係.Mid_半角文字数指定(fc.s文字関係.EncodeChar(i氏名, True), 20, False)
 
-            Dim ret As String = FK_メイン & "_" & ret2 & "_" & ret1
-            Return ret
+            Return FK_メイン & "_" & ret2 & "_" & ret1
         End Get
     End Property
 

@@ -134,8 +134,7 @@ Partial Public Class c印刷_利用提供票_別表
             m候補事業所名ハッシュ.Add(m事業所名)
         Next
 
-        Dim m宛先事業所名 = c印刷_利用提供票_別表.Get宛先提供事業所名(m候補事業所名ハッシュ, i請求基本リスト.First.FK_事業所_保険外変換)
-        Return m宛先事業所名
+        Return c印刷_利用提供票_別表.Get宛先提供事業所名(m候補事業所名ハッシュ, i請求基本リスト.First.FK_事業所_保険外変換)
     End Function
 
     Public Shared Function Get宛先提供事業所名(i請求基本 As c請求_基本, Optional ByRef out事業所PK As String = Nothing, Optional ByRef outサービス種類 As String = Nothing) As String

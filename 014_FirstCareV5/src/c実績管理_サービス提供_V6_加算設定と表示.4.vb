@@ -361,8 +361,7 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
     Private Function Get印刷用加算名称(Str加算名称 As String) As String()
         Dim WwPrintAdress As Integer = 5
         WwPrintAdress = 20
-        Dim s As String() = m印刷処理.MakeSentence(Str加算名称, WwPrintAdress, vbCrLf, False)
-        Return s
+        Return m印刷処理.MakeSentence(Str加算名称, WwPrintAdress, vbCrLf, False)
     End Function
     '------------------------------------------------------------------------
     Private Sub s_printBody利用者別(ByVal 通しNo As Integer, ByRef RefTop As Integer, ByVal PrintDataList As List(Of c印刷_Cell), PrintWidth As Integer, ByVal i利用者データ As c一覧表示_データクラス)

@@ -40,8 +40,7 @@ Partial Public Class c月間DB_データ : Implements IComparable, I介護スケ
                 OrElse Me.Intサービス種類 = 75 _
                 OrElse Me.Intサービス種類 = 76 _
                 OrElse Me.Intサービス種類 = 77 Then
-                Dim value As String = Replace(対象_個別項目15, "総合：", "")
-                Return value
+                Return Replace(対象_個別項目15, "総合：", "")
             End If
             Return ""
         End Get
@@ -54,8 +53,7 @@ Partial Public Class c月間DB_データ : Implements IComparable, I介護スケ
     Public Property 対象_77_複合型サービス_訪問看護体制強化加算 As String
         Get
             If Me.Intサービス種類 = 77 Then
-                Dim value As String = Replace(対象_個別項目17, "強化：", "")
-                Return value
+                Return Replace(対象_個別項目17, "強化：", "")
             End If
             Return ""
         End Get
@@ -69,8 +67,7 @@ Partial Public Class c月間DB_データ : Implements IComparable, I介護スケ
     Public Property 対象_77_複合型サービス_訪問看護体制減算 As String
         Get
             If Me.Intサービス種類 = 77 Then
-                Dim value As String = Replace(対象_個別項目18, "看減：", "")
-                Return value
+                Return Replace(対象_個別項目18, "看減：", "")
             End If
             Return ""
         End Get
@@ -84,8 +81,7 @@ Partial Public Class c月間DB_データ : Implements IComparable, I介護スケ
     Public Property 対象_77_複合型サービス_訪問看護特別指示減算 As String
         Get
             If Me.Intサービス種類 = 77 Then
-                Dim value As String = Replace(対象_個別項目09, "指減：", "")
-                Return value
+                Return Replace(対象_個別項目09, "指減：", "")
             End If
             Return ""
         End Get
@@ -99,8 +95,7 @@ Partial Public Class c月間DB_データ : Implements IComparable, I介護スケ
     Public Property 対象_77_複合型サービス_訪問体制強化加算 As String
         Get
             If Me.Intサービス種類 = 77 Then
-                Dim value As String = Replace(対象_個別項目21, "訪体：", "")
-                Return value
+                Return Replace(対象_個別項目21, "訪体：", "")
             End If
             Return ""
         End Get
@@ -114,8 +109,7 @@ Partial Public Class c月間DB_データ : Implements IComparable, I介護スケ
     Public Property 対象_77_複合型サービス_サテライト体制未整備減算 As String
         Get
             If Me.Intサービス種類 = 77 Then
-                Dim value As String = Replace(対象_個別項目23, "サテ：", "")
-                Return value
+                Return Replace(対象_個別項目23, "サテ：", "")
             End If
             Return ""
         End Get
@@ -326,14 +320,12 @@ Partial Public Class c月間DB_データ : Implements IComparable, I介護スケ
     End Property
 
     Public Shared Function f_Get定期巡回随時訪問介護看護_施設区分(ByVal iサービス名称 As String) As String
-        Dim Rev As String = IIf(0 < InStr(iサービス名称, "Ⅱ"), "2.連携型", CStr(IIf(0 < InStr(iサービス名称, "Ⅰ"), "1.一体型", "")))
-        Return Rev
+        Return IIf(0 < InStr(iサービス名称, "Ⅱ"), "2.連携型", CStr(IIf(0 < InStr(iサービス名称, "Ⅰ"), "1.一体型", "")))
     End Function
 
     Public Shared Function f_Is定期巡回随時訪問介護看護_訪問看護サービスを行う(ByVal iサービス名称 As String) As Boolean
         '「看護サービス」を行う 判定
-        Dim Rev As Boolean = 0 < InStr(iサービス名称, "Ⅰ２")
-        Return Rev
+        Return 0 < InStr(iサービス名称, "Ⅰ２")
     End Function
 
 #End Region

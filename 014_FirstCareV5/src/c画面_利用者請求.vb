@@ -563,9 +563,7 @@ Public Class c画面_利用者請求
         End With
     End Sub
     Private Function cleanup請求データ() As Boolean
-        Dim bRes As Boolean
-        bRes = mData.DeleteAllJob()
-        Return bRes
+        Return mData.DeleteAllJob()
     End Function
     Private Sub defaultコントロール表示()
         With クライアントForm

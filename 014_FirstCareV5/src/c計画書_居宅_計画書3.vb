@@ -735,8 +735,7 @@ Public Class c計画書_居宅_計画書3
     End Function
 
     Public Overrides Function InvokeDeleteData() As Boolean
-        Dim iret As Boolean = MyBase.InvokeDeleteData()
-        Return iret
+        Return MyBase.InvokeDeleteData()
     End Function
 
     Private Sub Printer_Loaded印刷ダイアログ_居宅(sender As Object, e As EventArgs)
