@@ -494,7 +494,7 @@ Inherits c吹き出し_画面_共通
                 Dim s医療機関または薬局の薬剤師 As String = "1.非該当"
                 Dim s対象_XX_同一建物居住減算_20人以上or50人以上 As String = String.Empty
                 Dim sサポート薬局 As String = "1.非該当"
-                Dim asdf As String = ""
+                Dim sサービスコード As String = ""
 
                 With クライアントForm
 
@@ -573,7 +573,7 @@ Inherits c吹き出し_画面_共通
                 Call Me.setGrouBoxコントロール()
                 ._sサポート薬局 = cVal.FromCheckBox_該当(クライアントForm.chkサポート薬局)
 
-                .サービスコード = asdf
+                .サービスコード = sサービスコード
 
                 msg = ""
 

@@ -355,67 +355,67 @@ Public Class c日常業務_FAX連絡票
         For Each d As cデータ_日常業務_FAX連絡票_検索印刷用 In ZenkenD
             ' One flag per criterion: 0 区分, 1 text, 2 宛先, 3 送信先, 4 date range, 5 author. A sheet
             ' is listed only when all six are True, and an empty criterion sets its flag True.
-            Dim Samille(5) As Boolean
-            For Each Smll As Boolean In Samille
-                Smll = False
+            Dim is条件一致(5) As Boolean
+            For Each is一致 As Boolean In is条件一致
+                is一致 = False
             Next
             With クライアントForm
                 If クライアントForm.cmb検索_区分.Text <> "" Then
-                    If .cmb検索_区分.Text = d.区分 Then Samille(0) = True
+                    If .cmb検索_区分.Text = d.区分 Then is条件一致(0) = True
                 Else
-                    Samille(0) = True
+                    is条件一致(0) = True
                 End If
 
                 ' Text matches by substring with InStr. If neither 表題 nor 本文 is checked, the text
                 ' filter is ignored.
                 If .rb検索_表題.Checked Then
                     If .cmb検索_文字列._Myデータ取得または設定 <> "" Then
-                        If InStr(d.表題, .cmb検索_文字列._Myデータ取得または設定) > 0 Then Samille(1) = True
+                        If InStr(d.表題, .cmb検索_文字列._Myデータ取得または設定) > 0 Then is条件一致(1) = True
                     Else
-                        Samille(1) = True
+                        is条件一致(1) = True
                     End If
                 ElseIf .rb検索_本文.Checked Then
                     If .cmb検索_文字列._Myデータ取得または設定 <> "" Then
-                        If InStr(d.内容, .cmb検索_文字列._Myデータ取得または設定) > 0 Then Samille(1) = True
+                        If InStr(d.内容, .cmb検索_文字列._Myデータ取得または設定) > 0 Then is条件一致(1) = True
                     Else
-                        Samille(1) = True
+                        is条件一致(1) = True
                     End If
                 Else
-                    Samille(1) = True
+                    is条件一致(1) = True
                 End If
                 If .cmb検索_宛先.Text <> "" Then
-                    If .cmb検索_宛先.Text = d.宛先_種類 Then Samille(2) = True
+                    If .cmb検索_宛先.Text = d.宛先_種類 Then is条件一致(2) = True
                 Else
-                    Samille(2) = True
+                    is条件一致(2) = True
                 End If
 
                 If .cmb検索_送信先._Myデータ取得または設定 <> "" Then
-                    If InStr(d.送信先, .cmb検索_送信先._Myデータ取得または設定) > 0 Then Samille(3) = True
+                    If InStr(d.送信先, .cmb検索_送信先._Myデータ取得または設定) > 0 Then is条件一致(3) = True
                 Else
-                    Samille(3) = True
+                    is条件一致(3) = True
                 End If
 
                 ' Both bounds are inclusive. A missing bound leaves that side open, and with no
                 ' dates every sheet passes.
                 If Not FCLib.mAdo.isNullDate(.Date検索_開始日._My日付) And Not FCLib.mAdo.isNullDate(.Date検索_終了日._My日付) Then
-                    If .Date検索_開始日._My日付 <= d.年月日 And .Date検索_終了日._My日付 >= d.年月日 Then Samille(4) = True
+                    If .Date検索_開始日._My日付 <= d.年月日 And .Date検索_終了日._My日付 >= d.年月日 Then is条件一致(4) = True
                 ElseIf FCLib.mAdo.isNullDate(.Date検索_開始日._My日付) And Not FCLib.mAdo.isNullDate(.Date検索_終了日._My日付) Then
-                    If .Date検索_終了日._My日付 >= d.年月日 Then Samille(4) = True
+                    If .Date検索_終了日._My日付 >= d.年月日 Then is条件一致(4) = True
                 ElseIf Not FCLib.mAdo.isNullDate(.Date検索_開始日._My日付) And FCLib.mAdo.isNullDate(.Date検索_終了日._My日付) Then
-                    If .Date検索_開始日._My日付 <= d.年月日 Then Samille(4) = True
+                    If .Date検索_開始日._My日付 <= d.年月日 Then is条件一致(4) = True
                 Else
-                    Samille(4) = True
+                    is条件一致(4) = True
                 End If
                 If .cmb検索_作成者.SelectedItem IsNot Nothing Then
                     If CType(.cmb検索_作成者.SelectedItem, cComboData).内部キー = "なし" _
-                            Or CType(.cmb検索_作成者.SelectedItem, cComboData).内部キー = d.作成者 Then Samille(5) = True
+                            Or CType(.cmb検索_作成者.SelectedItem, cComboData).内部キー = d.作成者 Then is条件一致(5) = True
                 Else
-                    Samille(5) = True
+                    is条件一致(5) = True
                 End If
 
                 Dim Add可 As Boolean = True
-                For Each Huyo As Boolean In Samille
-                    If Huyo = False Then Add可 = False
+                For Each is一致 As Boolean In is条件一致
+                    If is一致 = False Then Add可 = False
                 Next
                 If Add可 Then clm.Add(d)
             End With

@@ -249,8 +249,8 @@ Partial Public Class c登録_事業所画面
     Private Sub show非表示_サービス種類()
 
         With クライアントForm
-            Me.mサービス種類プロパティ_画面リスト.GetList_ALL(True).ForEach(Sub(ByVal UndicVal As KeyValuePair(Of String, GroupBox))
-                                                                       UndicVal.Value.Visible = False
+            Me.mサービス種類プロパティ_画面リスト.GetList_ALL(True).ForEach(Sub(ByVal kv As KeyValuePair(Of String, GroupBox))
+                                                                       kv.Value.Visible = False
                                                                    End Sub)
 
             .panel地域区分ほか.BringToFront()

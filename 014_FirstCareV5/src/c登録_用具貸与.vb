@@ -643,17 +643,17 @@ Public Class c登録_用具貸与
         End With
     End Sub
     Private Function replace上限一覧年月テキスト(val As String) As String
-        Dim una As String
+        Dim s和暦年月 As String
         If val.Trim = "" Then
             replace上限一覧年月テキスト = ""
         Else
             Select Case val
                 Case "201809"
-                    una = fc.d日付関係.和暦YM(DateJp.CDate(val.Substring(0, 4) & "/" & val.Substring(4, 2) & "/01"), False)
-                    replace上限一覧年月テキスト = una & "以前"
+                    s和暦年月 = fc.d日付関係.和暦YM(DateJp.CDate(val.Substring(0, 4) & "/" & val.Substring(4, 2) & "/01"), False)
+                    replace上限一覧年月テキスト = s和暦年月 & "以前"
                 Case Else
-                    una = fc.d日付関係.和暦YM(DateJp.CDate(val.Substring(0, 4) & "/" & val.Substring(4, 2) & "/01"), False)
-                    replace上限一覧年月テキスト = una
+                    s和暦年月 = fc.d日付関係.和暦YM(DateJp.CDate(val.Substring(0, 4) & "/" & val.Substring(4, 2) & "/01"), False)
+                    replace上限一覧年月テキスト = s和暦年月
             End Select
         End If
     End Function
