@@ -544,21 +544,21 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
 
         ' This uses the row's own service type, not the selected one, so types 64 and 66 also
         ' get the date cell.
-        Dim Sv_Subbus As Integer = fc.ToInt(i利用者データ.月間スケジュール.対象_サービス種類, False)
+        Dim 行のサービス種類 As Integer = fc.ToInt(i利用者データ.月間スケジュール.対象_サービス種類, False)
 
         If 0 = Run.PageNo Then
             '退院日・認定日
-            Select Case Sv_Subbus
+            Select Case 行のサービス種類
                 Case 14, 16, 64, 66
 
                     keep_cf = keep_cf.CellCopy(keep_cf, PrintDataList, FCLib.en.印刷セル_コピー方向.右へコピー, 1)
                     With keep_cf
-                        If 14 = Sv_Subbus OrElse 64 = Sv_Subbus Then
+                        If 14 = 行のサービス種類 OrElse 64 = 行のサービス種類 Then
                             ' A null discharge date leaves the cell blank.
                             If Not mAdo.isNullDate(i利用者データ.月単位情報.対象_14_退院日) Then
                                 .Text1 = d日付関係.和暦簡略Dot表示YMD(i利用者データ.月単位情報.対象_14_退院日)
                             End If
-                        ElseIf 16 = Sv_Subbus Then
+                        ElseIf 16 = 行のサービス種類 Then
                             If Not mAdo.isNullDate(i利用者データ.月単位情報.対象_16_退院日) Then
                                 .Text1 = d日付関係.和暦簡略Dot表示YMD(i利用者データ.月単位情報.対象_16_退院日)
                             End If

@@ -2225,7 +2225,7 @@ Public Class c画面_利用者請求
     ''' <summary>
     ''' The main frame is re-enabled after the dialog, whether it closed normally or threw.
     ''' </summary>
-    Private Sub クライアントForm_btn初回加算の算定利用者をチェックClick(ByVal sener As Object, ByVal e As EventArgs)
+    Private Sub クライアントForm_btn初回加算の算定利用者をチェックClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim dlg0 As New dlg訪問介護初回加算_チェック()
             dlg0.ShowDialog(クライアントForm)
@@ -2234,7 +2234,7 @@ Public Class c画面_利用者請求
         End Try
         Run.メインフレームForm.Enabled = True
     End Sub
-    Private Sub クライアントForm_btn医療費控除再計算Click(ByVal sener As Object, ByVal e As EventArgs)
+    Private Sub クライアントForm_btn医療費控除再計算Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim dlg As New dlg医療費控除額_チェック()
             dlg.ShowDialog(クライアントForm)

@@ -138,13 +138,13 @@ Partial Public Class c請求_利用者情報
                                 ' Before writing, the output is scanned for an add-on line with
                                 ' the same group key. If the same group appears again after
                                 ' another group, it gets no second line.
-                                For Each ounsetu As c請求_基本 In o請求_スケ_リスト
+                                For Each o請求_スケ As c請求_基本 In o請求_スケ_リスト
 
-                                    If c介護職員処遇改善_加算率.f_Is介護職員処遇改善加算(ounsetu.サービス種類, ounsetu.サービスコード) Then
-                                        If Mid(o介護職員処遇改善_親スケ.サービス種類, 1, 2) = Mid(ounsetu.サービス種類, 1, 2) AndAlso
-                                           o介護職員処遇改善_親スケ.Is30日超スケジュール = ounsetu.Is30日超スケジュール AndAlso
-                                           o介護職員処遇改善_親スケ.FK_事業所 = ounsetu.FK_事業所 AndAlso
-                                           o介護職員処遇改善_親スケ.FK_サテライト = ounsetu.FK_サテライト Then
+                                    If c介護職員処遇改善_加算率.f_Is介護職員処遇改善加算(o請求_スケ.サービス種類, o請求_スケ.サービスコード) Then
+                                        If Mid(o介護職員処遇改善_親スケ.サービス種類, 1, 2) = Mid(o請求_スケ.サービス種類, 1, 2) AndAlso
+                                           o介護職員処遇改善_親スケ.Is30日超スケジュール = o請求_スケ.Is30日超スケジュール AndAlso
+                                           o介護職員処遇改善_親スケ.FK_事業所 = o請求_スケ.FK_事業所 AndAlso
+                                           o介護職員処遇改善_親スケ.FK_サテライト = o請求_スケ.FK_サテライト Then
                                             B既に介護職員処遇改善_加算_スケジュール追加済み = True
                                             Exit For
                                         End If
@@ -173,13 +173,13 @@ Partial Public Class c請求_利用者情報
 
 
                                 Dim B既に介護職員等特定処遇改善_加算_スケジュール追加済み = False
-                                For Each ounsetu As c請求_基本 In o請求_スケ_リスト
+                                For Each o請求_スケ As c請求_基本 In o請求_スケ_リスト
 
-                                    If c介護職員等特定処遇改善_加算率.f_Is介護職員等特定処遇改善加算(ounsetu.サービス種類, ounsetu.サービスコード) Then
-                                        If Mid(o介護職員等特定処遇改善_親スケ.サービス種類, 1, 2) = Mid(ounsetu.サービス種類, 1, 2) AndAlso
-                                           o介護職員等特定処遇改善_親スケ.Is30日超スケジュール = ounsetu.Is30日超スケジュール AndAlso
-                                           o介護職員等特定処遇改善_親スケ.FK_事業所 = ounsetu.FK_事業所 AndAlso
-                                           o介護職員等特定処遇改善_親スケ.FK_サテライト = ounsetu.FK_サテライト Then
+                                    If c介護職員等特定処遇改善_加算率.f_Is介護職員等特定処遇改善加算(o請求_スケ.サービス種類, o請求_スケ.サービスコード) Then
+                                        If Mid(o介護職員等特定処遇改善_親スケ.サービス種類, 1, 2) = Mid(o請求_スケ.サービス種類, 1, 2) AndAlso
+                                           o介護職員等特定処遇改善_親スケ.Is30日超スケジュール = o請求_スケ.Is30日超スケジュール AndAlso
+                                           o介護職員等特定処遇改善_親スケ.FK_事業所 = o請求_スケ.FK_事業所 AndAlso
+                                           o介護職員等特定処遇改善_親スケ.FK_サテライト = o請求_スケ.FK_サテライト Then
                                             B既に介護職員等特定処遇改善_加算_スケジュール追加済み = True
                                             Exit For
                                         End If
@@ -321,12 +321,12 @@ Partial Public Class c請求_利用者情報
         If o介護職員処遇改善_親スケ IsNot Nothing Then
             Dim B既に介護職員処遇改善_加算_スケジュール追加済み = False
 
-            For Each ounsetu As c請求_基本 In o請求_スケ_リスト
-                If c介護職員処遇改善_加算率.f_Is介護職員処遇改善加算(ounsetu.サービス種類, ounsetu.サービスコード) Then
-                    If Mid(o介護職員処遇改善_親スケ.サービス種類, 1, 2) = Mid(ounsetu.サービス種類, 1, 2) AndAlso
-                       o介護職員処遇改善_親スケ.Is30日超スケジュール = ounsetu.Is30日超スケジュール AndAlso
-                       o介護職員処遇改善_親スケ.FK_事業所 = ounsetu.FK_事業所 AndAlso
-                       o介護職員処遇改善_親スケ.FK_サテライト = ounsetu.FK_サテライト Then
+            For Each o請求_スケ As c請求_基本 In o請求_スケ_リスト
+                If c介護職員処遇改善_加算率.f_Is介護職員処遇改善加算(o請求_スケ.サービス種類, o請求_スケ.サービスコード) Then
+                    If Mid(o介護職員処遇改善_親スケ.サービス種類, 1, 2) = Mid(o請求_スケ.サービス種類, 1, 2) AndAlso
+                       o介護職員処遇改善_親スケ.Is30日超スケジュール = o請求_スケ.Is30日超スケジュール AndAlso
+                       o介護職員処遇改善_親スケ.FK_事業所 = o請求_スケ.FK_事業所 AndAlso
+                       o介護職員処遇改善_親スケ.FK_サテライト = o請求_スケ.FK_サテライト Then
                         B既に介護職員処遇改善_加算_スケジュール追加済み = True
                         Exit For
                     End If
@@ -341,12 +341,12 @@ Partial Public Class c請求_利用者情報
 
         If o介護職員等特定処遇改善_親スケ IsNot Nothing Then
             Dim B既に介護職員等特定処遇改善_加算_スケジュール追加済み = False
-            For Each ounsetu As c請求_基本 In o請求_スケ_リスト
-                If c介護職員等特定処遇改善_加算率.f_Is介護職員等特定処遇改善加算(ounsetu.サービス種類, ounsetu.サービスコード) Then
-                    If Mid(o介護職員等特定処遇改善_親スケ.サービス種類, 1, 2) = Mid(ounsetu.サービス種類, 1, 2) AndAlso
-                       o介護職員等特定処遇改善_親スケ.Is30日超スケジュール = ounsetu.Is30日超スケジュール AndAlso
-                       o介護職員等特定処遇改善_親スケ.FK_事業所 = ounsetu.FK_事業所 AndAlso
-                       o介護職員等特定処遇改善_親スケ.FK_サテライト = ounsetu.FK_サテライト Then
+            For Each o請求_スケ As c請求_基本 In o請求_スケ_リスト
+                If c介護職員等特定処遇改善_加算率.f_Is介護職員等特定処遇改善加算(o請求_スケ.サービス種類, o請求_スケ.サービスコード) Then
+                    If Mid(o介護職員等特定処遇改善_親スケ.サービス種類, 1, 2) = Mid(o請求_スケ.サービス種類, 1, 2) AndAlso
+                       o介護職員等特定処遇改善_親スケ.Is30日超スケジュール = o請求_スケ.Is30日超スケジュール AndAlso
+                       o介護職員等特定処遇改善_親スケ.FK_事業所 = o請求_スケ.FK_事業所 AndAlso
+                       o介護職員等特定処遇改善_親スケ.FK_サテライト = o請求_スケ.FK_サテライト Then
                         B既に介護職員等特定処遇改善_加算_スケジュール追加済み = True
                         Exit For
                     End If
