@@ -430,7 +430,7 @@ Partial Public Class c登録_初期値情報画面
             If "" <> 保険外.課金コード Then
                 For Each com As cComboData In bunruiCombo.Items
                     If com.内部キー = 保険外.分類 Then
-                        bunruiCombo.SelectedItem = DirectCast(com, cComboData)
+                        bunruiCombo.SelectedItem = com
                         Exit For
                     End If
                 Next
@@ -444,7 +444,7 @@ Partial Public Class c登録_初期値情報画面
 
                 For Each com As cComboData In meisyoCombo.Items
                     If com.内部キー = 保険外.課金コード Then
-                        meisyoCombo.SelectedItem = DirectCast(com, cComboData)
+                        meisyoCombo.SelectedItem = com
                         Exit For
                     End If
                 Next
