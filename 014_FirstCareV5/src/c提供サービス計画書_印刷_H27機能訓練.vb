@@ -555,30 +555,24 @@ Public Class c提供サービス計画書_印刷_H27機能訓練
     ''' Issues one query per call. The integer key is formatted inside quotes.
     ''' </summary>
     Private Function Get_機能訓練計画_提供内容(ByVal PK_訓練内容 As Integer) As String
-        Dim r As String = ""
         Dim ad_seq As FCLib.cAdo = FCLib.fc.AdoObj_Seq
         Dim sql As String
         sql = "SELECT [訓練内容名] AS CONTENT FROM M_登録情報_機能訓練_訓練内容 WHERE " & String.Format("PK_訓練内容 = '{0}'", PK_訓練内容)
         ad_seq.GetRs(sql)
-        r = ad_seq.GetString("CONTENT")
-        Return r
+        Return ad_seq.GetString("CONTENT")
     End Function
     Private Function Get_機能訓練計画_カテゴリ1(ByVal PK_訓練内容 As Integer) As String
-        Dim r As String = ""
         Dim ad_seq As FCLib.cAdo = FCLib.fc.AdoObj_Seq
         Dim sql As String
         sql = "SELECT [カテゴリ1] AS CAT1 FROM M_登録情報_機能訓練_訓練内容 WHERE " & String.Format("PK_訓練内容 = '{0}'", PK_訓練内容)
         ad_seq.GetRs(sql)
-        r = ad_seq.GetString("CAT1")
-        Return r
+        Return ad_seq.GetString("CAT1")
     End Function
     Private Function Get_機能訓練計画_カテゴリ2(ByVal PK_訓練内容 As Integer) As String
-        Dim r As String = ""
         Dim ad_seq As FCLib.cAdo = FCLib.fc.AdoObj_Seq
         Dim sql As String
         sql = "SELECT [カテゴリ2] AS CAT2 FROM M_登録情報_機能訓練_訓練内容 WHERE " & String.Format("PK_訓練内容 = '{0}'", PK_訓練内容)
         ad_seq.GetRs(sql)
-        r = ad_seq.GetString("CAT2")
-        Return r
+        Return ad_seq.GetString("CAT2")
     End Function
 End Class

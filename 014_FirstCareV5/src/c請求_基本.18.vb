@@ -248,10 +248,8 @@ Partial Public Class c請求_基本
     End Function
 
     Public Shared Function Get退所後の状況() As String()
-        Dim i(0) As String
         ' The leading slash makes element 0 an empty string, so the listed items start at index 1.
-        i = Split("/1.非該当/3.医療機関入院/4.死亡/5.その他/6.介護老人福祉施設入所/7.介護老人保健施設入所/8.介護療養型医療施設入院", "/")
-        Return i
+        Return Split("/1.非該当/3.医療機関入院/4.死亡/5.その他/6.介護老人福祉施設入所/7.介護老人保健施設入所/8.介護療養型医療施設入院", "/")
     End Function
 
     ''' <summary>

@@ -45,13 +45,11 @@ Partial Public Class c週間DB_データ
             ' digits, giving 16,777,216 possible suffixes. Each read of this property returns a
             ' different key, so read it once and keep the result.
             sRand = Mid(System.Guid.NewGuid().ToString(), 1, 6)
-            Dim sKey As String
             Dim s氏名 As String = FCLib.fc.s文字関係.Mid_半角文字数指定(FCLib.fc.s文字関係.EncodeChar(i氏名, True), 20, False)
             ' Key layout is the main key, "_", the name after EncodeChar and Mid_半角文字数指定 with 20,
             ' "_", then the suffix. With main key "U01_P5" the result has the form
             ' "U01_P5_<name>_3f9a1c".
-            sKey = FK_プラン_メイン & "_" & s氏名 & "_" & sRand
-            Return sKey
+            Return FK_プラン_メイン & "_" & s氏名 & "_" & sRand
         End Get
     End Property
 
