@@ -36,7 +36,7 @@ Public Class c印刷_経過記録_居宅介護支援
         data.FK_利用者 = TargetFK_利用者
         data.作成年月日 = mDlg印刷_経過記録.date枠外作成年月日._My日付
         data.計画作成者 = mDlg印刷_経過記録.combo作成者.Text
-        data.予防タイトル = CType(mDlg印刷_経過記録, Dlg印刷_経過記録_居宅介護支援).check題名に介護予防をつける.Checked
+        data.予防タイトル = mDlg印刷_経過記録.check題名に介護予防をつける.Checked
         data.詳細行リスト = 対象データ印刷用インスタンス
         If Its印刷方向 = en.印刷_方向.横 Then
             data.PrintKeikakusyoYoko(1, arg印刷データ)

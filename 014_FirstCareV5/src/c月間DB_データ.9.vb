@@ -45,7 +45,7 @@ Partial Public Class c月間DB_データ
         Next
 
         'サービスごとの項目
-        If CType(type, FCLib.en.プランまたは実績) = FCLib.en.プランまたは実績.プラン Then
+        If type = FCLib.en.プランまたは実績.プラン Then
             adoObj.SetString("PK_プラン_居宅月間", PK_XX居宅月間)
             adoObj.SetString("FK_プラン_メイン", FK_XXメイン)
         Else

@@ -690,7 +690,7 @@ Partial Public Class c画面_請求_医療保険請求
             With instCell
                 .FontName = "ＭＳ ゴシック"
                 .Text1 = i
-                If Not blnOK And CInt(i) = iData.給付割合 Then
+                If Not blnOK And i = iData.給付割合 Then
                     .WithCircle = CircleSize
                     blnOK = True
                 End If

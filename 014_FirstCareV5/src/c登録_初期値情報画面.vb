@@ -504,7 +504,6 @@ Partial Public Class c登録_初期値情報画面
             Dim str As String = ""
 
             If sender.Equals(.rdo医療_様式四_記号_右) Then
-                sender = DirectCast(sender, Object)
                 Dim rdo As System.Windows.Forms.RadioButton = sender
                 If rdo.Equals(.rdo医療_様式四_記号_右) Then
                     str = "日付の右余白に記載できる記号は２つまでとなります（１つ目は日付を囲みます）" + vbCrLf +

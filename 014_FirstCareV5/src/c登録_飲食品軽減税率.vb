@@ -204,7 +204,7 @@ Public Class c登録_飲食品軽減税率
                 row.Tag = m課金Item
 
                 row.Cells(.col課金コード.Index).Value = 課金コード
-                row.Cells(.col課金名称.Index).Value = CStr(m課金Item.課金名称)
+                row.Cells(.col課金名称.Index).Value = m課金Item.課金名称
 
                 ' This billing code's links are filtered once, so the per-column lookup below only
                 ' searches them.
