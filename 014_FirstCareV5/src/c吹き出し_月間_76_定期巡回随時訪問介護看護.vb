@@ -2920,9 +2920,9 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
 
             ' The group box and the dialog grow with the number of buttons.
             .GroupBox1.Height = rdoList(日割期間コレクション.Count - 1).Top + rdoList(日割期間コレクション.Count - 1).Height + (.RadioButton1.Top - 10)
-            Dim xxxxtxt As Integer
-            xxxxtxt = 24
-            .Height = .GroupBox1.Height + .GroupBox1.Top * 3 + .TableLayoutPanel1.Height + xxxxtxt
+            Dim 下余白 As Integer
+            下余白 = 24
+            .Height = .GroupBox1.Height + .GroupBox1.Top * 3 + .TableLayoutPanel1.Height + 下余白
 
             .GroupBox1.Text = "日割期間を選択してください..."
 

@@ -564,9 +564,9 @@ Public Class c担当職員管理
             ' Service type 0 means all types. AllBool is cleared once a single type filters the
             ' list.
             Dim AllBool As Boolean = 0 = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類
-            For Each bub As cデータ_ログイン In mCashManager.mSyokuinJoho
-                If bub Is Nothing Then Continue For
-                If bub.IsYuko = False Then Continue For
+            For Each o職員 As cデータ_ログイン In mCashManager.mSyokuinJoho
+                If o職員 Is Nothing Then Continue For
+                If o職員.IsYuko = False Then Continue For
 
 
                 Dim is対象サービスのみ対象者 As Boolean = True
@@ -580,7 +580,7 @@ Public Class c担当職員管理
                     End If
                     ' Type 99 does not filter by assigned service.
                     If syubetu <> 99 Then
-                        is対象サービスのみ対象者 = (bub.GetTantoService(syubetu) <> "")
+                        is対象サービスのみ対象者 = (o職員.GetTantoService(syubetu) <> "")
                         AllBool = False
                     End If
                 End If
@@ -591,22 +591,22 @@ Public Class c担当職員管理
                     If AllBool Then
                         ' Under all types, a worker qualifies if assigned any listed type, or 77
                         ' or 73 in those editions.
-                        is対象介護保険サービスマッチング = syurui.Any(Function(d) String.IsNullOrEmpty(bub.GetTantoService(d)) = False)
+                        is対象介護保険サービスマッチング = syurui.Any(Function(d) String.IsNullOrEmpty(o職員.GetTantoService(d)) = False)
                         If fc_.Is複合型サービス版_認証済み OrElse FCLib.fc.Is小規模多機能版_認証済み Then
                             If fc_.Is複合型サービス版_認証済み Then
-                                If bub.GetTantoService(77) <> "" Then
+                                If o職員.GetTantoService(77) <> "" Then
                                     is対象介護保険サービスマッチング = True
                                 End If
                             Else
-                                If bub.GetTantoService(73) <> "" Then
+                                If o職員.GetTantoService(73) <> "" Then
                                     is対象介護保険サービスマッチング = True
                                 End If
                             End If
                         End If
                     End If
-                    If is対象介護保険サービスマッチング = True Then BUL.Add(bub)
+                    If is対象介護保険サービスマッチング = True Then BUL.Add(o職員)
                 End If
-            Next bub
+            Next o職員
             ' Sorted by the kana reading of surname and given name.
             BUL = (From d In BUL Order By d.SeiFurigana + " " + d.MeiFurigana).ToList()
 

@@ -306,16 +306,16 @@ Public Class c日常業務_FAX連絡票
                 End If
             Next
             'デフォルトのユーザーを選択
-            Dim Huyo As Integer = 0
-            ' Huyo tracks the item index. If the login user is not among the active staff, nothing
+            Dim 作成者Index As Integer = 0
+            ' 作成者Index tracks the item index. If the login user is not among the active staff, nothing
             ' is selected and the author filter is skipped.
             For Each ComboData As cComboData In CType(.cmb検索_作成者.Items, System.Windows.Forms.ComboBox.ObjectCollection)
                 If ComboData.内部キー = FCLib.PropRes.LoginUserId Then
-                    .cmb検索_作成者.SelectedIndex = Huyo
+                    .cmb検索_作成者.SelectedIndex = 作成者Index
                     bln登録者選択 = True
                     Exit For
                 End If
-                Huyo = Huyo + 1
+                作成者Index = 作成者Index + 1
             Next
             If bln登録者選択 = False Then
                 .cmb検索_作成者.SelectedIndex = -1
@@ -422,7 +422,7 @@ Public Class c日常業務_FAX連絡票
         Next
         ' Rows are stacked by a running offset, each starting where the previous one ended. A 100
         ' px first row puts the second row at Top 100.
-        Dim Huyono As Integer = 0
+        Dim 次の行Top As Integer = 0
         ' Controls.Clear only detaches the old result rows, so each one is disposed first. ToArray
         ' takes a copy because disposing a control removes it from the collection being walked.
         For Each HuyoC As Control In クライアントForm.Panel検索行.Controls.Cast(Of Control)().ToArray()
@@ -433,7 +433,7 @@ Public Class c日常業務_FAX連絡票
         For Each D As cデータ_日常業務_FAX連絡票_検索印刷用 In clm
             Dim DellGyo As New My日常業務_FAX連絡票_検索結果行
             With クライアントForm
-                DellGyo.Top = Huyono
+                DellGyo.Top = 次の行Top
                 DellGyo.lbl年月日.Text = FCLib.fc.d日付関係.和暦YMD(D.年月日, False)
                 DellGyo.lbl作成者.Text = mCashManager.Get職員情報(D.作成者).氏名
                 DellGyo.lbl区分.Text = D.区分
@@ -464,7 +464,7 @@ Public Class c日常業務_FAX連絡票
                     Call RichTextSetColor(DellGyo.Trtb.RichTextBox1, .cmb検索_文字列._Myデータ取得または設定)
                 End If
                 .Panel検索行.Controls.Add(DellGyo)
-                Huyono = DellGyo.Top + DellGyo.Height
+                次の行Top = DellGyo.Top + DellGyo.Height
                 ' History is saved once per listed row, so nothing is stored when the search finds
                 ' no sheets.
                 .cmb検索_文字列._Myデータ保存(.cmb検索_文字列.ComboBox1.Text)
