@@ -309,7 +309,7 @@ Public Class c日常業務_FAX連絡票
             Dim 作成者Index As Integer = 0
             ' 作成者Index tracks the item index. If the login user is not among the active staff, nothing
             ' is selected and the author filter is skipped.
-            For Each ComboData As cComboData In CType(.cmb検索_作成者.Items, System.Windows.Forms.ComboBox.ObjectCollection)
+            For Each ComboData As cComboData In .cmb検索_作成者.Items
                 If ComboData.内部キー = FCLib.PropRes.LoginUserId Then
                     .cmb検索_作成者.SelectedIndex = 作成者Index
                     bln登録者選択 = True
