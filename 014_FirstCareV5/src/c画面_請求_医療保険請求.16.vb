@@ -824,23 +824,23 @@ Partial Public Class c画面_請求_医療保険請求
         If (0 = iData.情報提供療養費_金額 + iData.情報提供療養費_公費金額１ + iData.情報提供療養費_公費金額２) Then _
             mskYJ = {}
 
-        Const Rentakusi As Integer = 3  '概要の行数
+        Const 概要行数 As Integer = 3  '概要の行数
         Dim XX_top As Integer
         Dim XX_left As Integer
 
         Dim OpenBounder As Integer
         Const bangou_width As Single = 150
 
-        ' Lines are read from index 1, and at most Rentakusi (3) are printed, each 72 \ 3 = 24
+        ' Lines are read from index 1, and at most 概要行数 (3) are printed, each 72 \ 3 = 24
         ' high. Any further lines are dropped without a warning, unlike the special notes.
         For i = 1 To UBound(mskYJ) Step 1
-            If i > Rentakusi Then Exit For
+            If i > 概要行数 Then Exit For
             With CellM
                 .FontName = "ＭＳ ゴシック"
                 .Text1 = "　" & mskYJ(i)
                 .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
                 .width = 790
-                .height = 72 \ Rentakusi
+                .height = 72 \ 概要行数
                 .BackColor = Color.White
                 .NoFrame = True
             End With
