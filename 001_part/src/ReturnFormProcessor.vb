@@ -348,7 +348,7 @@ Public Class ReturnFormProcessor
         Dim i As String
         Dim n As Integer
         Dim cnt As Integer
-        Dim AAAAA As String
+        Dim pathList As String
         n = 0
 
         If Not Directory.Exists(検索フォルダパス) Then
@@ -381,11 +381,11 @@ Public Class ReturnFormProcessor
         End If
 
         If n > 1 Then
-            AAAAA = ""
+            pathList = ""
             For Each folder In aryholder
-                AAAAA = AAAAA & vbNewLine & folder
+                pathList = pathList & vbNewLine & folder
             Next
-            MessageBox.Show("給付管理ファイルが複数フォルダに見つかりました" & vbNewLine & AAAAA, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("給付管理ファイルが複数フォルダに見つかりました" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         End If
@@ -408,19 +408,19 @@ Public Class ReturnFormProcessor
 
 
         ElseIf (UBound(aryfile) = 1 And チェック判定 = 1) Then
-            AAAAA = ""
+            pathList = ""
             For Each i In aryfile
-                AAAAA = AAAAA & vbNewLine & i
+                pathList = pathList & vbNewLine & i
             Next
-            MessageBox.Show("給付管理ファイルが、" & aryholder(0) & "内に2つ以上存在します。" & vbNewLine & AAAAA, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("給付管理ファイルが、" & aryholder(0) & "内に2つ以上存在します。" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         ElseIf UBound(aryfile) > 1 Then
-            AAAAA = ""
+            pathList = ""
             For Each i In aryfile
-                AAAAA = AAAAA & vbNewLine & i
+                pathList = pathList & vbNewLine & i
             Next
-            MessageBox.Show("給付管理ファイルが3つ以上存在します。" & vbNewLine & AAAAA, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("給付管理ファイルが3つ以上存在します。" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         Else
@@ -437,7 +437,7 @@ Public Class ReturnFormProcessor
     Public Sub GetFile()
 
         Dim i As Integer
-        Dim AAA As String
+        Dim pathList As String
         Try
             i = 0
             For Each foundFile In Directory.GetFiles(aryholder(0), "K*")
@@ -477,19 +477,19 @@ Public Class ReturnFormProcessor
 
 
         ElseIf (UBound(aryfile) = 1 And チェック判定 = 1) Then
-            AAA = ""
+            pathList = ""
             For Each fileName As String In aryfile
-                AAA = AAA & vbNewLine & fileName
+                pathList = pathList & vbNewLine & fileName
             Next
-            MessageBox.Show("給付管理ファイルが、フロッピー内に2つ以上存在します。" & vbNewLine & AAA, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("給付管理ファイルが、フロッピー内に2つ以上存在します。" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         ElseIf UBound(aryfile) > 1 Then
-            AAA = ""
+            pathList = ""
             For Each fileName As String In aryfile
-                AAA = AAA & vbNewLine & fileName
+                pathList = pathList & vbNewLine & fileName
             Next
-            MessageBox.Show("給付管理ファイルが3つ以上存在します。" & vbNewLine & AAA, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("給付管理ファイルが3つ以上存在します。" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         Else
@@ -505,7 +505,7 @@ Public Class ReturnFormProcessor
     ''' </summary>
     Public Sub ドキュメント内検索()
         Dim cnt As Integer
-        Dim BBB As String
+        Dim pathList As String
         Dim DocumentPath As String
         DocumentPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
 
@@ -544,21 +544,21 @@ Public Class ReturnFormProcessor
         End If
 
         If cnt > 1 Then
-            BBB = ""
+            pathList = ""
             For Each i In でんそう君フォルダ
-                BBB = BBB & vbNewLine & i
+                pathList = pathList & vbNewLine & i
             Next
-            MessageBox.Show("給付管理ファイルがドキュメント内の複数フォルダに見つかりました" & vbNewLine & BBB, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("給付管理ファイルがドキュメント内の複数フォルダに見つかりました" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         End If
 
         If UBound(でんそう君ファイル) > 0 Then
-            BBB = ""
+            pathList = ""
             For Each i In でんそう君ファイル
-                BBB = BBB & vbNewLine & i
+                pathList = pathList & vbNewLine & i
             Next
-            MessageBox.Show("ドキュメント内に給付管理ファイルが2つ以上存在します。" & vbNewLine & BBB, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("ドキュメント内に給付管理ファイルが2つ以上存在します。" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         Else
@@ -573,7 +573,7 @@ Public Class ReturnFormProcessor
     ''' </summary>
     Public Sub Get給付管理Tempファイル()
         Dim i As Integer = 0
-        Dim AAR As String
+        Dim pathList As String
         For Each foundFile In Directory.GetFiles(Fname, "K*")
 
             ReDim Preserve aryfile(i)
@@ -588,12 +588,12 @@ Public Class ReturnFormProcessor
             Exit Sub
         End If
         If UBound(aryfile) > 0 Then
-            AAR = ""
+            pathList = ""
             For Each fileName As String In aryfile
-                AAR = AAR & vbNewLine & fileName
+                pathList = pathList & vbNewLine & fileName
             Next
 
-            MessageBox.Show("給付管理ファイルが、給付管理Temp内に2つ以上存在します。" & vbNewLine & AAR, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("給付管理ファイルが、給付管理Temp内に2つ以上存在します。" & vbNewLine & pathList, "通知", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             終了フラグ = 1
             Exit Sub
         Else
