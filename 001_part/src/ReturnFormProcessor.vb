@@ -60,15 +60,15 @@ Public Class ReturnFormProcessor
         Dim B As String
         Dim k As Integer
         Dim Aryreadstring() As String
-        Dim Hensu2 As Integer
+        Dim monthFound As Integer
         Dim j2 As Integer
 
         ' Reads a .csv with the first file's base name from Fname, not the file aryfile(0) itself.
         filepath = Fname & "\" & Path.GetFileNameWithoutExtension(aryfile(0)) & ".csv"
 
         i = iplus(0)
-        Dim hemsu As Integer
-        Dim hemsu2 As Integer
+        Dim loopCount As Integer
+        Dim fieldIndex As Integer
         Dim jigyoumoji As String = ""
         Dim kazu As Integer = 0
         Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(filepath, System.Text.Encoding.GetEncoding("Shift_JIS"))
@@ -81,32 +81,32 @@ Public Class ReturnFormProcessor
             MyReader.HasFieldsEnclosedInQuotes = False
 
             j = 0 '全件数
-            hemsu = 0 'ループ数
-            Hensu2 = 0 '別まとめ変数１
+            loopCount = 0 'ループ数
+            monthFound = 0 '別まとめ変数１
             jigyoumoji = ""
             Aryreadstring = Nothing
             'データを読み込む
             Do Until MyReader.EndOfData
                 Aryreadstring = MyReader.ReadFields()
-                If hemsu = 0 Then
+                If loopCount = 0 Then
                     jigyoumoji = Aryreadstring(7)
                     ' Row 0 is the header. Its type and count come from fields 0 and 1, and fields
                     ' from 4 on are appended, each after a comma.
-                    ReDim Preserve 出力構造体(hemsu)
-                    出力構造体(hemsu).明細レコード = Aryreadstring(0)
+                    ReDim Preserve 出力構造体(loopCount)
+                    出力構造体(loopCount).明細レコード = Aryreadstring(0)
                     出力構造体(0).レコード件数 = Aryreadstring(1)
                     For k = 4 To UBound(Aryreadstring)
                         ' CommandLineArgs(0) must exist. With "2", header field 9 becomes 4 when
                         ' チェック判定 = 0 and 1 when it is 1, and any other チェック判定 drops the field.
                         ' Without "2", every field from 4 on is copied.
                         If k = 9 And チェック判定 = 0 And My.Application.CommandLineArgs(0) = "2" Then
-                            出力構造体(hemsu).文字列 &= "," & 4
+                            出力構造体(loopCount).文字列 &= "," & 4
                         ElseIf k = 9 And チェック判定 = 1 And My.Application.CommandLineArgs(0) = "2" Then
-                            出力構造体(hemsu).文字列 &= "," & 1
+                            出力構造体(loopCount).文字列 &= "," & 1
                         ElseIf k <> 9 And My.Application.CommandLineArgs(0) = "2" Then
-                            出力構造体(hemsu).文字列 &= "," & Aryreadstring(k)
+                            出力構造体(loopCount).文字列 &= "," & Aryreadstring(k)
                         ElseIf My.Application.CommandLineArgs(0) <> "2" Then
-                            出力構造体(hemsu).文字列 &= "," & Aryreadstring(k)
+                            出力構造体(loopCount).文字列 &= "," & Aryreadstring(k)
                         End If
                     Next
 
@@ -121,30 +121,30 @@ Public Class ReturnFormProcessor
                 ' iplus counts the rows after the first, so i is the index of this file's last
                 ' row. That row is skipped, leaving only the second file's last row in the output.
                 ' E.g. 12 rows give i = 11, keeping rows 0 to 10.
-                If hemsu <> i Then
+                If loopCount <> i Then
                     s_convertFCフォーマット(Aryreadstring)
                     ReDim Preserve 出力構造体(j)
                     ' Row 0 was filled above, so here it only passes through s_convertFCフォーマット and
                     ' moves j to 1.
-                    If hemsu <> 0 Then
+                    If loopCount <> 0 Then
                         With 出力構造体(j)
                             .明細レコード = Aryreadstring(0)
                             ' Counts are renumbered from 1 across both files, so the second file's
                             ' rows continue the first file's sequence.
                             .レコード件数 = j + 1
-                            For hemsu2 = 2 To UBound(Aryreadstring)
-                                If hemsu2 = 3 Then
-                                    Hensu2 = 0
+                            For fieldIndex = 2 To UBound(Aryreadstring)
+                                If fieldIndex = 3 Then
+                                    monthFound = 0
                                     For Each tsuki As String In 何月分
                                         ' In a record quoted by s_convertFCフォーマット the first
                                         ' character is the added quote, so this takes the six
                                         ' characters after it. E.g. "201204" gives 201204.
                                         If tsuki = Mid(Aryreadstring(3).ToString, 2, 6) Then
-                                            Hensu2 = 1
+                                            monthFound = 1
                                         End If
                                     Next
 
-                                    If Hensu2 = 0 Then
+                                    If monthFound = 0 Then
                                         ' kazu starts at 0, so the first month found overwrites
                                         ' the empty entry set at the top of the method.
                                         ReDim Preserve 何月分(kazu)
@@ -152,10 +152,10 @@ Public Class ReturnFormProcessor
                                         kazu = kazu + 1
                                     End If
                                 End If
-                                If hemsu2 = 2 Then
-                                    .文字列 = Aryreadstring(hemsu2)
+                                If fieldIndex = 2 Then
+                                    .文字列 = Aryreadstring(fieldIndex)
                                 Else
-                                    .文字列 &= "," & Aryreadstring(hemsu2)
+                                    .文字列 &= "," & Aryreadstring(fieldIndex)
 
                                 End If
                             Next
@@ -163,9 +163,9 @@ Public Class ReturnFormProcessor
                         End With
                     End If
                     j = j + 1
-                    hemsu = hemsu + 1
+                    loopCount = loopCount + 1
                 Else
-                    hemsu = hemsu + 1
+                    loopCount = loopCount + 1
                 End If
             Loop
 
@@ -190,13 +190,13 @@ Public Class ReturnFormProcessor
 
                 ' Starting at 1 means the second file's first row only passes the office-number
                 ' and 821 checks and is never copied.
-                hemsu = 1 'ループ数
+                loopCount = 1 'ループ数
                 'データを読み込む
                 Do Until MyReader2.EndOfData
                     Aryreadstring = MyReader2.ReadFields()
                     s_convertFCフォーマット(Aryreadstring)
 
-                    If hemsu <> 1 Then
+                    If loopCount <> 1 Then
                         ReDim Preserve 出力構造体(j)
                         With 出力構造体(j)
                             .明細レコード = Aryreadstring(0)
@@ -204,13 +204,13 @@ Public Class ReturnFormProcessor
                             For j2 = 2 To UBound(Aryreadstring)
                                 ' Rows with an empty field 7 add no month but are still copied.
                                 If j2 = 3 And Aryreadstring(7) <> "" Then
-                                    Hensu2 = 0
+                                    monthFound = 0
                                     For Each tsuki As String In 何月分
                                         If tsuki = Mid(Aryreadstring(3).ToString, 2, 6) Then
-                                            Hensu2 = 1
+                                            monthFound = 1
                                         End If
                                     Next
-                                    If Hensu2 = 0 Then
+                                    If monthFound = 0 Then
                                         ReDim Preserve 何月分(kazu)
                                         何月分(kazu) = Mid(Aryreadstring(3).ToString, 2, 6)
                                         kazu = kazu + 1
@@ -224,7 +224,7 @@ Public Class ReturnFormProcessor
                             Next
                         End With
                         j = j + 1
-                        hemsu = hemsu + 1
+                        loopCount = loopCount + 1
                     Else
                         ' Field 7 of each file's first row is the office number, and the two files
                         ' must match.
@@ -245,7 +245,7 @@ Public Class ReturnFormProcessor
                             Exit Sub
                         End If
 
-                        hemsu = hemsu + 1
+                        loopCount = loopCount + 1
                     End If
 
                 Loop
