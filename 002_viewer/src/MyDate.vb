@@ -600,7 +600,7 @@ Public Class MyDate
                         If edate IsNot Nothing Then
                             ' The era's last year is counted in its own era numbering, read
                             ' through the Japanese calendar culture.
-                            Dim NengoLastYear As Integer = CInt(Integer.Parse(edate.Value.ToString("yy", xData.d日付関係_DATA.JapanseCalendarCultureInfo)))
+                            Dim NengoLastYear As Integer = Integer.Parse(edate.Value.ToString("yy", xData.d日付関係_DATA.JapanseCalendarCultureInfo))
                             If key3Int > NengoLastYear Then
                                 ' When an era is chosen and the year already passes that era's
                                 ' last year, the whole date becomes the era's last day. For
@@ -612,7 +612,7 @@ Public Class MyDate
                         End If
                     ElseIf isMonthKey Then
                         If edate IsNot Nothing Then
-                            Dim NengoLastYear As Integer = CInt(Integer.Parse(edate.Value.ToString("yy", xData.d日付関係_DATA.JapanseCalendarCultureInfo)))
+                            Dim NengoLastYear As Integer = Integer.Parse(edate.Value.ToString("yy", xData.d日付関係_DATA.JapanseCalendarCultureInfo))
                             If key3Int > NengoLastYear Then
                                 Return False
                             End If

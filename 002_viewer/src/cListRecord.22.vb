@@ -332,7 +332,7 @@ Partial Public Class cListRecord
 
             '単位数 -------------------------------
             If Not yd特別療養費Data Is Nothing AndAlso "" <> yd特別療養費Data.特別療養費_識別番号 Then
-                Call s_print一桁づつの数値(pDataList, CInt(yd特別療養費Data.単位数), 4, w_Cell単位数)
+                Call s_print一桁づつの数値(pDataList, yd特別療養費Data.単位数, 4, w_Cell単位数)
             End If
             If Not ii.Equals(w_YD特別療養費の数 - 1) Then
                 w_Cell単位数 = w_Cell単位数.CellCopy(w_Cell単位数, pDataList, en.印刷セル_コピー方向.下, 1)
@@ -342,7 +342,7 @@ Partial Public Class cListRecord
             If Not yd特別療養費Data Is Nothing AndAlso "" <> yd特別療養費Data.特別療養費_識別番号 Then
                 ' A zero or negative count is left blank.
                 If 0 < yd特別療養費Data.日数_回数 Then
-                    Call s_print一桁づつの数値(pDataList, CInt(yd特別療養費Data.日数_回数), 2, w_Cell回数セル)
+                    Call s_print一桁づつの数値(pDataList, yd特別療養費Data.日数_回数, 2, w_Cell回数セル)
                 End If
             End If
             If Not ii.Equals(w_YD特別療養費の数 - 1) Then
@@ -353,9 +353,9 @@ Partial Public Class cListRecord
             If Not yd特別療養費Data Is Nothing AndAlso "" <> yd特別療養費Data.特別療養費_識別番号 Then
                 Select Case 交換情報識別番号
                     Case "7157", "7158", "7195", "7196"
-                        Call s_print一桁づつの数値(pDataList, CInt(yd特別療養費Data.サービス単位数), 6, w_Cell保険単位数セル)
+                        Call s_print一桁づつの数値(pDataList, yd特別療養費Data.サービス単位数, 6, w_Cell保険単位数セル)
                     Case Else
-                        Call s_print一桁づつの数値(pDataList, CInt(yd特別療養費Data.サービス単位数), 5, w_Cell保険単位数セル)
+                        Call s_print一桁づつの数値(pDataList, yd特別療養費Data.サービス単位数, 5, w_Cell保険単位数セル)
                 End Select
             End If
 
@@ -376,9 +376,9 @@ Partial Public Class cListRecord
                 If 0 < yd特別療養費Data.公費1対象サービス単位数 Then
                     Select Case 交換情報識別番号
                         Case "7157", "7158", "7195", "7196"
-                            Call s_print一桁づつの数値(pDataList, CInt(yd特別療養費Data.公費1対象サービス単位数), 6, w_Cell公費負担単位数)
+                            Call s_print一桁づつの数値(pDataList, yd特別療養費Data.公費1対象サービス単位数, 6, w_Cell公費負担単位数)
                         Case Else
-                            Call s_print一桁づつの数値(pDataList, CInt(yd特別療養費Data.公費1対象サービス単位数), 5, w_Cell公費負担単位数)
+                            Call s_print一桁づつの数値(pDataList, yd特別療養費Data.公費1対象サービス単位数, 5, w_Cell公費負担単位数)
                     End Select
                 End If
             End If

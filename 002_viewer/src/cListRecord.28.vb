@@ -44,8 +44,8 @@ Partial Public Class cListRecord
 
         ' 提出年月日 is read by position: the year from characters 1 to 4 and the month from 5 to 6. It
         ' must start with the year and month in that form for CDate to accept the built string.
-        wnen = Left(CStr(d.提出年月日), 4)
-        wwGetu = Mid(CStr(d.提出年月日), 5, 2)
+        wnen = Left(d.提出年月日, 4)
+        wwGetu = Mid(d.提出年月日, 5, 2)
 
         If "" <> d.提出年月日 Then dtWork = CDate(wnen & "/" & wwGetu & "/01 00:00:00")
 

@@ -286,7 +286,7 @@ Partial Public Class cListRecord
         '　　　　　　'							番　　号	　　　　　　　　　　　　　度
 
         pK = p
-        Dim WorkTop As Integer = CInt(p.top + 20)
+        Dim WorkTop As Integer = p.top + 20
         For Each Title In titles
             TopLine = WorkTop
             ' The first title (W2 = 0) starts from pK, the page-number cell, with left forced to
@@ -326,7 +326,7 @@ Partial Public Class cListRecord
         Next
 
         ' Detail rows start directly under the underline.
-        IntRefTop = CInt(p.top + p.height)
+        IntRefTop = p.top + p.height
     End Sub
 
     Private Sub print様式7の3_一覧表_Detail(pdList As List(Of c印刷_Cell),
@@ -371,7 +371,7 @@ Partial Public Class cListRecord
             i += 1
         Next
         ' The next row starts at this bottom, so rows are 40 high with no gap.
-        IntRefTop = CInt(p.top + p.height)
+        IntRefTop = p.top + p.height
     End Sub
     '#############################################################################################################################################
     '#############################################################################################################################################
@@ -500,7 +500,7 @@ Partial Public Class cListRecord
 
         'ヘッダーの開始点
         pK = P
-        Dim WorkTop As Integer = CInt(P.top + 20)
+        Dim WorkTop As Integer = P.top + 20
         ' These are two header blocks matching the two row blocks in Detail. The second starts at
         ' L + 50 + 100 = 1420, so its 保険者 label sits at 1470, against 110 for the first.
         For MUnit = 1 To 2  '単位数と保険請求額

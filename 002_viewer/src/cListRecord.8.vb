@@ -338,7 +338,7 @@ Partial Public Class cListRecord
             '
             wCell = wCell.CellCopy(wCell, pdList, en.印刷セル_コピー方向.右, 1)
             With wCell
-                .left = CInt(810 + 20)
+                .left = 810 + 20
                 .width = 0
                 .TextAlignH = en.印刷セル_テキスト印刷位置.右寄せ
                 .Text1 = Format(iKyufuMeisaiItiran(lineCnt).費用合計, "#,###,##0")
@@ -533,7 +533,7 @@ Partial Public Class cListRecord
                 .FontBold = True
                 ' From here on, the x positions repeat the detail row's so the totals line up
                 ' under their columns. There is no share cell here.
-                .left = CInt(810 + 20)
+                .left = 810 + 20
                 .width = 0
                 .TextAlignH = en.印刷セル_テキスト印刷位置.右寄せ
                 .Text1 = Format(iKyufuMeisaiItiran.費用合計, "#,###,##0")
