@@ -410,8 +410,7 @@ Public Class c請求viewer_メイン画面
 
         ' Within a run, groups sort by year-month. For 8222 groups the latest 対象年月 among their
         ' records is used instead. OrderBy is stable, so ties keep list order.
-        Dim learecord = WorkedReturnListOfListRecord.OrderBy(Function(y) 並び順Dictionary(y)).ThenBy(Function(y) If(y.交換情報識別番号 = "8222", (y._MyListOfRecord.Max(Function(r) r._対象年月)), y.年月))
-        Return learecord.ToList
+        Return WorkedReturnListOfListRecord.OrderBy(Function(y) 並び順Dictionary(y)).ThenBy(Function(y) If(y.交換情報識別番号 = "8222", (y._MyListOfRecord.Max(Function(r) r._対象年月)), y.年月)).ToList
     End Function
     Private Sub make様式リスト()
         List様式リストコントロール = New List(Of c様式リスト)
