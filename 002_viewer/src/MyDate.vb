@@ -144,7 +144,7 @@ Public Class MyDate
         Dim newStr2 As String = ""
 
         '数字入力（0～9）
-        If (keyCode >= 96 And keyCode <= 105) Then                  'NumPad（0～9）
+        If (keyCode >= Keys.NumPad0 And keyCode <= Keys.NumPad9) Then                  'NumPad（0～9）
             ' NumPad codes 96–105 are moved onto D0–D9 (48–57). For example, NumPad0 96 becomes
             ' 48.
             keyCode = keyCode - 48  '＊＊＊NumPadのキーコードがテンキー数字と異なる為
@@ -287,7 +287,7 @@ Public Class MyDate
 
 
             Case Else                           '数字
-                If (keyCode >= 48 And keyCode <= 57) Then
+                If (keyCode >= Keys.D0 And keyCode <= Keys.D9) Then
                     If textBoxSelectionStart <= 1 Then
                         'SelectionStart：0～1 、「元」
                         '選択されているものを取り消してSelectionStart：0とする（元）
@@ -354,7 +354,7 @@ Public Class MyDate
                         PosAfterKeyDown = 6
                     ElseIf textBoxSelectionStart <= 6 Then
                         'SelectionStart：5～6  =「5:月」「6:00」
-                        If keyCode <= 49 Then           'Key:0~1
+                        If keyCode <= Keys.D1 Then           'Key:0~1
                             TextBox1.SelectionStart = 6
                             TextBox1.SelectionLength = 2
                             ValAfterKeyDown = replaceSelectedValue("　　   年" & "0123456789".Substring(keyCode - 48, 1) & " 月  日")
@@ -382,7 +382,7 @@ Public Class MyDate
                         PosAfterKeyDown = 9
                     ElseIf textBoxSelectionStart <= 9 Then
                         'SelectionStart：8～9  =「8 :月 」「9:0」
-                        If keyCode <= 51 Then           'Key:0~3
+                        If keyCode <= Keys.D3 Then           'Key:0~3
                             TextBox1.SelectionStart = 9
                             TextBox1.SelectionLength = 2
                             ValAfterKeyDown = replaceSelectedValue("　　   年  月" & "0123456789".Substring(keyCode - 48, 1) & " 日")
