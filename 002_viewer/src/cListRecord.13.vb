@@ -357,9 +357,9 @@ Partial Public Class cListRecord
             c令和年.Text1 = "令和"
         End If
 
-        Dim aaa As c印刷_Cell
-        aaa = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.右, 1)
-        With aaa
+        Dim boldFrame As c印刷_Cell
+        boldFrame = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.右, 1)
+        With boldFrame
             .FrameBold = 5
             .TextAlignH = 印刷セル_テキスト印刷位置.センター
             .FontName = "ＭＳ ゴシック"
@@ -384,19 +384,19 @@ Partial Public Class cListRecord
         Next
         ' The bold overlays alternate 120, 60, 120, 60, 120, 60. That totals 540, which is the
         ' nine 60-wide boxes, framing year, 年, month, 月, day and 日 as groups.
-        pDataList.Add(aaa)
-        aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-        aaa.width = aaa.width / 2
-        aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-        aaa.width = aaa.width * 2
-        aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-        aaa.width = aaa.width / 2
-        aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-        aaa.width = aaa.width * 2
-        aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-        aaa.width = aaa.width / 2
+        pDataList.Add(boldFrame)
+        boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+        boldFrame.width = boldFrame.width / 2
+        boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+        boldFrame.width = boldFrame.width * 2
+        boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+        boldFrame.width = boldFrame.width / 2
+        boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+        boldFrame.width = boldFrame.width * 2
+        boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+        boldFrame.width = boldFrame.width / 2
         ' The stop-date label starts to the right of the last start-date overlay.
-        c開始 = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
+        c開始 = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
 
         With c開始
             .FrameBold = 5
@@ -430,8 +430,8 @@ Partial Public Class cListRecord
         End With
         w開始 = c開始
 
-        aaa = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.右, 1)
-        With aaa
+        boldFrame = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.右, 1)
+        With boldFrame
             .FrameBold = 5
             .TextAlignH = 印刷セル_テキスト印刷位置.センター
             .FontName = "ＭＳ ゴシック"
@@ -458,7 +458,7 @@ Partial Public Class cListRecord
             With c開始
                 ' Moves back to the first stop-date digit box so the bold groups of 120, 60, 120,
                 ' 60 and 120 line up with it. The last group runs to the page edge.
-                .left = aaa.left
+                .left = boldFrame.left
                 .FrameBold = 5
                 .width = 120
             End With
@@ -495,18 +495,18 @@ Partial Public Class cListRecord
         Else
             ' Uses the same 120/60 grouping as the start date, except that the last group extends
             ' to the page edge.
-            pDataList.Add(aaa)
+            pDataList.Add(boldFrame)
 
-            aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-            aaa.width = aaa.width / 2
-            aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-            aaa.width = aaa.width * 2
-            aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-            aaa.width = aaa.width / 2
-            aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-            aaa.width = aaa.width * 2
-            aaa = c開始.CellCopy(aaa, pDataList, 印刷セル_コピー方向.右, 1)
-            aaa.width = printWidth - aaa.left
+            boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+            boldFrame.width = boldFrame.width / 2
+            boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+            boldFrame.width = boldFrame.width * 2
+            boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+            boldFrame.width = boldFrame.width / 2
+            boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+            boldFrame.width = boldFrame.width * 2
+            boldFrame = c開始.CellCopy(boldFrame, pDataList, 印刷セル_コピー方向.右, 1)
+            boldFrame.width = printWidth - boldFrame.left
 
             ' The stop-reason row sits below the start-date label and reuses its 228 width and 70
             ' height.
@@ -517,8 +517,8 @@ Partial Public Class cListRecord
                 .Text2 = "理由"
 
             End With
-            aaa = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.右, 1)
-            With aaa
+            boldFrame = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.右, 1)
+            With boldFrame
                 .FrameBold = 5
                 .TextAlignH = 印刷セル_テキスト印刷位置.センター
                 .FontName = "ＭＳ ゴシック"
@@ -527,7 +527,7 @@ Partial Public Class cListRecord
             End With
             ' Set from the full 70-high row. The reason options take two half-height lines inside
             ' it, so nothing drawn later extends below this bottom.
-            endOfTop = aaa.top + aaa.height
+            endOfTop = boldFrame.top + boldFrame.height
 
             ''１非該当
             c開始 = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.右, 1)
