@@ -77,7 +77,7 @@ UPDATE [{0}].[{1}]
         If Me.offset = 0 Then
             ' 最初のチャンクはUpdate
             If Me.cmdFirstChunk.Parameters.Contains("@firstChunk") Then Me.cmdFirstChunk.Parameters.RemoveAt("@firstChunk")
-            Me.cmdFirstChunk.Parameters.AddWithValue("@firstChunk", DirectCast(writeBuffer, Object))
+            Me.cmdFirstChunk.Parameters.AddWithValue("@firstChunk", writeBuffer)
             Me.cmdFirstChunk.ExecuteNonQuery()
             ' offset records how much has been written so far. Only a value of zero selects the
             ' replacing UPDATE.
@@ -99,7 +99,7 @@ UPDATE [{0}].[{1}]
         If Me.offset = 0 Then
             ' 最初のチャンクはUpdate
             If Me.cmdFirstChunk.Parameters.Contains("@firstChunk") Then Me.cmdFirstChunk.Parameters.RemoveAt("@firstChunk")
-            Me.cmdFirstChunk.Parameters.AddWithValue("@firstChunk", DirectCast(buffer, Object))
+            Me.cmdFirstChunk.Parameters.AddWithValue("@firstChunk", buffer)
             Me.cmdFirstChunk.ExecuteNonQuery()
             ' For text, offset counts characters, not bytes.
             Me.offset = buffer.Length
