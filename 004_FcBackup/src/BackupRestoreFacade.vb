@@ -52,8 +52,7 @@ Partial Public Class BackupRestoreFacade
                                                   ' The last argument is the inverse of
                                                   ' excludeOldBinary, so old binaries are included
                                                   ' unless exclusion is requested.
-                                                  Dim backupResult = (New LegacyBackup).DoExtBackup(backupFullPath, Nothing, Nothing, AddressOf progressDialog.CancellationPending, Not excludeOldBinary)
-                                                  result = backupResult
+                                                  result = (New LegacyBackup).DoExtBackup(backupFullPath, Nothing, Nothing, AddressOf progressDialog.CancellationPending, Not excludeOldBinary)
                                               End Sub, progressDialog.CancellationToken)
                                       End Function
             progressDialog.ShowDialog()
@@ -80,9 +79,7 @@ Partial Public Class BackupRestoreFacade
     Public Overridable Function ExecuteLegacyBackupSilent(backupFullPath As String) As Boolean
 
         ' Runs on the calling thread with no dialog, and cancellation is never requested.
-        Dim result = (New LegacyBackup).DoExtBackup(backupFullPath, Nothing, Nothing, Function() False)
-
-        Return result
+        Return (New LegacyBackup).DoExtBackup(backupFullPath, Nothing, Nothing, Function() False)
     End Function
 
     Public Overridable Function ExecuteLegacyBackupForced() As Boolean
