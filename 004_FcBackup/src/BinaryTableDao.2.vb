@@ -248,8 +248,7 @@ Partial Friend Class BinaryTableDao
 
             ' The merged row has no single source row, so its record dates come from this
             ' machine's local clock, in the pattern yyyy-MM-dd HH:mm:ss.
-            Dim connServer As DateTime = DateTime.Now
-            Dim RecordDate As String = connServer.ToString("yyyy-MM-dd HH:mm:ss")
+            Dim RecordDate As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
             ' For a machine named "pc01" this gives "PC01\Public User".
             Dim UpdateUser As String = String.Format("{0}\Public User", My.Computer.Name.ToUpper())
 
