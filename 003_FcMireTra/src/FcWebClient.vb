@@ -31,15 +31,13 @@ Public Class FcWebClient
         Dim postBytes() As Byte
 
         Dim ver As String
-        Dim rcv As String
 
         '送信するファイル名
         '（ファイル名らしい雰囲気であればよい）
         ver = String.Format("Ver{0}_{1}_{2:000}_{3}【{4}】", fcVersion.Major, fcVersion.Minor, fcVersion.Build, jigyoshoNumber, editionName)
         ' Example: version 7.1.5, number 123 and edition X on 3 March at 14:05 give
         ' "03月03日14時05分.Ver7_1_005_123【X】.FS_". Build is padded to three digits.
-        rcv = String.Format("{0:MM月dd日HH時mm分}.{1}.FS_", Date.Now, ver)
-        fileName = rcv
+        fileName = String.Format("{0:MM月dd日HH時mm分}.{1}.FS_", Date.Now, ver)
 
         Dim url As New Uri(MainAction.BackupUploadUrl)
 
