@@ -139,8 +139,8 @@ Partial Public Class S3Upload
             S3Objects.Where(Function(x) (x.Key.EndsWith(".sql")))
 
         ' Only keys ending in ".sql" count; with three or fewer nothing is deleted.
-        If targetObjects.Count() <= 3 Then
-            progress.Report(New S3UploadProgressInfo() With {.Message = String.Format("サーバー上のバックアップファイル数は制限内です。（{0} 個 / {1} 個）", targetObjects.Count(), 3)})
+        If targetObjects.Count() <= MaxBackupCount Then
+            progress.Report(New S3UploadProgressInfo() With {.Message = String.Format("サーバー上のバックアップファイル数は制限内です。（{0} 個 / {1} 個）", targetObjects.Count(), MaxBackupCount)})
             Exit Function
         End If
 
