@@ -400,9 +400,9 @@ Partial Friend Class BackupRestoreDao
             RecoverToMultiUserIfNeeded(catalog)
         Catch ex As Data.SqlClient.SqlException
             ' Error 5052 is only written to the console and not rethrown.
-            If ex.Number = 5052 Then    '読み込み専用エラー
+            If ex.Number = SqlExceptionNumber.AlterDatabaseIsNotPermittedWhileRestoring Then    '読み込み専用エラー
                 System.Console.WriteLine(ex.ToString)
-            ElseIf ex.Number = 5149 Then    '排他エラー
+            ElseIf ex.Number = SqlExceptionNumber.CannotExpandFile Then    '排他エラー
                 ' In safe mode, error 5149 waits one second and then restores again with safe mode
                 ' passed as False.
                 If safeMode Then    'セーフモードの場合

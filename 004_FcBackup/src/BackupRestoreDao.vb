@@ -193,10 +193,10 @@ Friend Class BackupRestoreDao : Inherits DaoBase
         Catch ex As SqlException
             ' Only error 3153 is written to the console and swallowed. Any other SqlException,
             ' 4319 included, reaches the caller.
-            If ex.Number = 3153 Then
+            If ex.Number = SqlExceptionNumber.DatabaseIsRestored Then
                 ' Ignoring error "M1583: N'xxx' データベースが復元中であるため、データベース スナップショットは作成できません。データベースの復元が終了してから、スナップショットを作成してください。"
                 Console.WriteLine(ex.ToString())
-            ElseIf ex.Number = 4319 Then
+            ElseIf ex.Number = SqlExceptionNumber.PreviousRestoreInterrupted Then
                 ' "M1807: FILESTREAM はすべてのデータベース ファイルと同じデバイス上にある必要があります。特に、データベースのインスタンスを 1 つのディスク警告上で同時に復元することはできません。"
                 Throw
             Else
@@ -217,7 +217,7 @@ Friend Class BackupRestoreDao : Inherits DaoBase
             ExecuteNonQuery(ConnectionFactory.MasterDatabaseName, sb.ToString())
         Catch ex As SqlException
             ' This branch does nothing. Every SqlException, 5052 included, is rethrown below.
-            If ex.Number = 5052 Then
+            If ex.Number = SqlExceptionNumber.AlterDatabaseIsNotPermittedWhileRestoring Then
                 ' "M5063: データベース状態を READ_ONLY にすることはできないため、データベース '{0}' のユーザー アクセスへの単一アクセスは変更されていません。"
             End If
             Throw
