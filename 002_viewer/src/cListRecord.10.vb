@@ -526,14 +526,14 @@ Partial Public Class cListRecord
                     Select Case insurencekind
                         Case 1
                             If Not 被保険者情報.公費1_受給者番号 = "" And Not 被保険者情報.公費1_負担者番号 = "" Then
-                                被保険者情報.公費識別フラグ = 1
+                                被保険者情報.公費識別フラグ = en公費識別フラグ.公費_1
                             Else
-                                被保険者情報.公費識別フラグ = 0
+                                被保険者情報.公費識別フラグ = en公費識別フラグ.公費なし
                             End If
                         Case 2
-                            被保険者情報.公費識別フラグ = 2
+                            被保険者情報.公費識別フラグ = en公費識別フラグ.公費_2
                         Case 3
-                            被保険者情報.公費識別フラグ = 3
+                            被保険者情報.公費識別フラグ = en公費識別フラグ.公費_3
                     End Select
 
                     If listOfインデックス > 1 Then
