@@ -2,7 +2,7 @@
 Partial Class f包括的自立支援プログラム_在宅の検討
     Inherits System.Windows.Forms.Form
 
-    ' Plain form of c包括的自立支援プログラム_在宅の検討: the user panel, the assessment list, the command buttons and one input per field of the record, captioned as its print (cPrintKeikakusyo) heads and words the field's choices.
+    ' Plain form of c包括的自立支援プログラム_在宅の検討: the user panel, the assessment list, the command buttons and one input per field of the record, captioned as its print (cデータ_包括的自立支援プログラム_在宅の検討.vb) heads and words the field's choices.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try

@@ -1,4 +1,4 @@
-' The plainest form of f吹き出し_72_認知症通所介護: the controls ClsSyokkiSonota.vb reaches, written from its uses there.
+' The plainest form of f吹き出し_72_認知症通所介護: the controls c吹き出し_月間_72_認知症通所介護.vb reaches, written from its uses there.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class f吹き出し_72_認知症通所介護
     Inherits System.Windows.Forms.Form
