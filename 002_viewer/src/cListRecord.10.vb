@@ -48,28 +48,28 @@ Partial Public Class cListRecord
 
         ' Row counts per section for each form type. Counts not set here stay 0, which means the
         ' form has no such section.
-        If 交換情報識別番号 = "7131" OrElse 交換情報識別番号 = "7132" OrElse 交換情報識別番号 = "71R1" Then
+        If 交換情報識別番号 = num識別番号.様式二 OrElse 交換情報識別番号 = num識別番号.様式二の二 OrElse 交換情報識別番号 = num識別番号.様式二の三 Then
             行数_明細 = 10
             行数_住所地特例 = 3
             行数_集計 = 4
             行数_特定入所 = 0
             行数_社福軽減 = 3
 
-        ElseIf 交換情報識別番号 = "7143" OrElse 交換情報識別番号 = "7144" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式三 OrElse 交換情報識別番号 = num識別番号.様式三の二 Then
             行数_明細 = 10
             行数_集計 = 1
             行数_社福軽減 = 1
             行数_特定入所 = 4
 
-        ElseIf 交換情報識別番号 = "7155" OrElse 交換情報識別番号 = "7156" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式四 OrElse 交換情報識別番号 = num識別番号.様式四の二 Then
             行数_明細 = 4
             行数_緊急時施設療養 = 1
             行数_集計 = 1
             行数_特定入所 = 2
             行数_特別療養費 = 2
 
-        ElseIf 交換情報識別番号 = "7157" OrElse
-                交換情報識別番号 = "7158" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式四の三 OrElse
+                交換情報識別番号 = num識別番号.様式四の四 Then
             行数_基本摘要 = 1
 
             行数_明細 = 4
@@ -78,43 +78,43 @@ Partial Public Class cListRecord
             行数_特定入所 = 2
             行数_特別療養費 = 2
 
-        ElseIf 交換情報識別番号 = "7171" OrElse 交換情報識別番号 = "7172" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式六 OrElse 交換情報識別番号 = num識別番号.様式六の二 Then
             行数_明細 = 11
             行数_集計 = 1
             行数_社福軽減 = 0
             行数_特定入所 = 1
 
-        ElseIf 交換情報識別番号 = "7173" OrElse 交換情報識別番号 = "7174" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式六の三 OrElse 交換情報識別番号 = num識別番号.様式六の四 Then
             行数_明細 = 11
             行数_集計 = 1
             行数_社福軽減 = 0
             行数_特定入所 = 1
 
-        ElseIf 交換情報識別番号 = "7175" OrElse 交換情報識別番号 = "7176" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式六の五 OrElse 交換情報識別番号 = num識別番号.様式六の六 Then
             行数_明細 = 10
             行数_集計 = 1
             行数_社福軽減 = 0
             行数_特定入所 = 1
 
-        ElseIf 交換情報識別番号 = "7177" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式六の七 Then
             行数_明細 = 10
             行数_集計 = 1
 
-        ElseIf 交換情報識別番号 = "8171" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式七の三 Then
             行数_明細 = 10
             行数_住所地特例 = 3
             行数_集計 = 1
             行数_特定入所 = 0
             行数_社福軽減 = 0
 
-        ElseIf 交換情報識別番号 = "7183" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式八 Then
             行数_明細 = 10
             行数_集計 = 1
             行数_社福軽減 = 2
             行数_特定入所 = 4
 
-        ElseIf 交換情報識別番号 = "7194" OrElse
-            交換情報識別番号 = "7195" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式九 OrElse
+            交換情報識別番号 = num識別番号.様式九_平成24年以降 Then
             行数_明細 = 4
             行数_集計 = 1
             行数_緊急時施設療養 = 1
@@ -122,7 +122,7 @@ Partial Public Class cListRecord
             行数_特定入所 = 2
             行数_特別療養費 = 2
 
-        ElseIf 交換情報識別番号 = "7196" Then
+        ElseIf 交換情報識別番号 = num識別番号.様式九の二 Then
             行数_基本摘要 = 2
 
             行数_明細 = 4
@@ -184,7 +184,7 @@ Partial Public Class cListRecord
                     ' Only the 7131/7132/71R1 forms let 社福軽減 records add pages. For other forms
                     ' these records are not counted and are placed on the first page.
                     Case "12"
-                        If 交換情報識別番号 = "7131" OrElse 交換情報識別番号 = "7132" OrElse 交換情報識別番号 = "71R1" Then
+                        If 交換情報識別番号 = num識別番号.様式二 OrElse 交換情報識別番号 = num識別番号.様式二の二 OrElse 交換情報識別番号 = num識別番号.様式二の三 Then
                             行数_社福軽減実 = 行数_社福軽減実 + 1
                         End If
                     Case constレコード種別コード_明細_住所地特例
@@ -204,7 +204,7 @@ Partial Public Class cListRecord
             合計行数_特別療養費 = 行数_特別療養費実 / 行数_特別療養費
             合計行数_住所地特例 = 行数_住所地特例実 / 行数_住所地特例
 
-            If 交換情報識別番号 = "7131" OrElse 交換情報識別番号 = "7132" OrElse 交換情報識別番号 = "71R1" Then
+            If 交換情報識別番号 = num識別番号.様式二 OrElse 交換情報識別番号 = num識別番号.様式二の二 OrElse 交換情報識別番号 = num識別番号.様式二の三 Then
                 合計行数_社福軽減 = 行数_社福軽減実 / 行数_社福軽減
             End If
 
@@ -577,9 +577,9 @@ Partial Public Class cListRecord
                             print様式2_7no3_給付費明細欄_住所地特例対象者(stcPL, 役務コード, 被保険者情報, レコード_住所地特例, endOfTop)
                     End Select
 
-                    If 交換情報識別番号 = "7194" Or 交換情報識別番号 = "7195" Or 交換情報識別番号 = "7196" Or
-                        交換情報識別番号 = "7155" Or 交換情報識別番号 = "7156" Or 交換情報識別番号 = "7157" Or 交換情報識別番号 = "7158" Then
-                        If 交換情報識別番号 = "7195" Then
+                    If 交換情報識別番号 = num識別番号.様式九 Or 交換情報識別番号 = num識別番号.様式九_平成24年以降 Or 交換情報識別番号 = num識別番号.様式九の二 Or
+                        交換情報識別番号 = num識別番号.様式四 Or 交換情報識別番号 = num識別番号.様式四の二 Or 交換情報識別番号 = num識別番号.様式四の三 Or 交換情報識別番号 = num識別番号.様式四の四 Then
+                        If 交換情報識別番号 = num識別番号.様式九_平成24年以降 Then
                             ' Form 7195 prints this block as 所定疾患施設療養費 instead of 緊急時施設療養費.
                             Print様式9_所定疾患施設療養費(stcPL, レコード_緊急時施設療養, endOfTop, ページ通番)
                         Else

@@ -55,9 +55,9 @@ Partial Public Class cListRecord
         ' ch and z mark the plan-maker codes that the two normal options for this identifier do
         ' not show. k then adds a third option after them and narrows the earlier text cells to
         ' make room.
-        If (yd._交換情報識別番号 = "7144" Or yd._交換情報識別番号 = "7156" Or yd._交換情報識別番号 = "7158" Or yd._交換情報識別番号 = "7176") And yd.居宅S計画作成区分コード = "1" Then
+        If (yd._交換情報識別番号 = num識別番号.様式三の二 Or yd._交換情報識別番号 = num識別番号.様式四の二 Or yd._交換情報識別番号 = num識別番号.様式四の四 Or yd._交換情報識別番号 = num識別番号.様式六の六) And yd.居宅S計画作成区分コード = "1" Then
             ch = True
-        ElseIf (yd._交換情報識別番号 = "7143" Or yd._交換情報識別番号 = "7155" Or yd._交換情報識別番号 = "7157" Or yd._交換情報識別番号 = "7175" Or yd._交換情報識別番号 = "7177") And yd.居宅S計画作成区分コード = "3" Then
+        ElseIf (yd._交換情報識別番号 = num識別番号.様式三 Or yd._交換情報識別番号 = num識別番号.様式四 Or yd._交換情報識別番号 = num識別番号.様式四の三 Or yd._交換情報識別番号 = num識別番号.様式六の五 Or yd._交換情報識別番号 = num識別番号.様式六の七) And yd.居宅S計画作成区分コード = "3" Then
             z = True
         End If
         If ch Or z Then k = True
@@ -258,7 +258,7 @@ Partial Public Class cListRecord
             .Text1 = "入所年月日"
             ' This label switch reads the class field 交換情報識別番号, not the yd._交換情報識別番号 used for the
             ' plan-maker options.
-            If 交換情報識別番号 = "7175" OrElse 交換情報識別番号 = "7176" OrElse 交換情報識別番号 = "7177" Then _
+            If 交換情報識別番号 = num識別番号.様式六の五 OrElse 交換情報識別番号 = num識別番号.様式六の六 OrElse 交換情報識別番号 = num識別番号.様式六の七 Then _
                 .Text1 = "入居年月日"
         End With
         '実データ
@@ -326,7 +326,7 @@ Partial Public Class cListRecord
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 8
             .Text1 = "退所年月日"
-            If 交換情報識別番号 = "7175" OrElse 交換情報識別番号 = "7176" OrElse 交換情報識別番号 = "7177" Then _
+            If 交換情報識別番号 = num識別番号.様式六の五 OrElse 交換情報識別番号 = num識別番号.様式六の六 OrElse 交換情報識別番号 = num識別番号.様式六の七 Then _
                 .Text1 = "退居年月日"
         End With
         '実データ
@@ -388,7 +388,7 @@ Partial Public Class cListRecord
             ' print width.
             .width = m共通情報.printWidth - .left - 100
             .Text1 = "短期入所　実日数"
-            If 交換情報識別番号 = "7175" OrElse 交換情報識別番号 = "7176" OrElse 交換情報識別番号 = "7177" Then _
+            If 交換情報識別番号 = num識別番号.様式六の五 OrElse 交換情報識別番号 = num識別番号.様式六の六 OrElse 交換情報識別番号 = num識別番号.様式六の七 Then _
                 .Text1 = "短期利用　実日数"
         End With
 

@@ -305,7 +305,7 @@ Partial Public Class cListRecord
         With c開始
             ' This reads the class field 交換情報識別番号, not the record's code. Only 71R1 writes the era
             ' as text here.
-            If 交換情報識別番号 = "71R1" Then
+            If 交換情報識別番号 = num識別番号.様式二の三 Then
                 If Not isNullDate(K_年月日) Then
                     .Text1 = W年
                 Else
@@ -319,7 +319,7 @@ Partial Public Class cListRecord
 
         ' Other forms show a two-line era choice, 1.平成 above and 2.令和 below, and circle the
         ' matching one. No other era can be circled.
-        If 交換情報識別番号 <> "71R1" Then
+        If 交換情報識別番号 <> num識別番号.様式二の三 Then
             Dim c中務 As c印刷_Cell
             c中務 = c開始.CellCopy(c開始, pDataList, 印刷セル_コピー方向.同位置, 1)
 

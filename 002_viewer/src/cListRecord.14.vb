@@ -16,7 +16,7 @@ Partial Public Class cListRecord
         Dim jiritsu As Boolean = False
         ' Codes 7194, 7195 and 7196 add a 主傷病 row and switch the status options to the jiritsu
         ' widths and heights.
-        If yd._交換情報識別番号 = "7194" Or yd._交換情報識別番号 = "7195" Or yd._交換情報識別番号 = "7196" Then jiritsu = True
+        If yd._交換情報識別番号 = num識別番号.様式九 Or yd._交換情報識別番号 = num識別番号.様式九_平成24年以降 Or yd._交換情報識別番号 = num識別番号.様式九の二 Then jiritsu = True
 
         lineItemMaxCount = 10
 
@@ -337,7 +337,7 @@ Partial Public Class cListRecord
         Dim tbase2 As New c印刷_Cell
         Dim tc2() As String
 
-        If yd._交換情報識別番号 = "7194" Or yd._交換情報識別番号 = "7195" Or yd._交換情報識別番号 = "7196" Then
+        If yd._交換情報識別番号 = num識別番号.様式九 Or yd._交換情報識別番号 = num識別番号.様式九_平成24年以降 Or yd._交換情報識別番号 = num識別番号.様式九の二 Then
             ybase = ybase.CellCopy(yh1, pDataList, en.印刷セル_コピー方向.下, 1)
             With ybase
                 .height = 60
@@ -377,7 +377,7 @@ Partial Public Class cListRecord
             .Text1 = .Text1 & "前の状況"
 
 
-            If yd._交換情報識別番号 = "7194" Or yd._交換情報識別番号 = "7195" Or yd._交換情報識別番号 = "7196" Then
+            If yd._交換情報識別番号 = num識別番号.様式九 Or yd._交換情報識別番号 = num識別番号.様式九_平成24年以降 Or yd._交換情報識別番号 = num識別番号.様式九の二 Then
                 .width = gd
             Else
                 .width = leftIN1

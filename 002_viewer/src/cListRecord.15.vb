@@ -72,7 +72,7 @@ Partial Public Class cListRecord
 
         Dim str As String = ""
 
-        If 交換情報識別番号 = "71R1" OrElse 交換情報識別番号 = "8171" Then
+        If 交換情報識別番号 = num識別番号.様式二の三 OrElse 交換情報識別番号 = num識別番号.様式七の三 Then
             str = "事業費明細欄"
         Else
             str = "給付費明細欄"
@@ -125,9 +125,9 @@ Partial Public Class cListRecord
 
         ' These forms use six-digit service-unit and public-unit columns, the others five; for
         ' example 6 * 34 = 204 wide against 170.
-        If 交換情報識別番号 = "7131" OrElse 交換情報識別番号 = "7132" OrElse 交換情報識別番号 = "71R1" OrElse 交換情報識別番号 = "8171" OrElse 交換情報識別番号 = "7171" OrElse 交換情報識別番号 = "7172" OrElse _
-                        交換情報識別番号 = "7173" OrElse 交換情報識別番号 = "7174" OrElse 交換情報識別番号 = "7183" OrElse 交換情報識別番号 = "7194" OrElse 交換情報識別番号 = "7195" OrElse _
-                        交換情報識別番号 = "7157" OrElse 交換情報識別番号 = "7158" OrElse 交換情報識別番号 = "7196" Then
+        If 交換情報識別番号 = num識別番号.様式二 OrElse 交換情報識別番号 = num識別番号.様式二の二 OrElse 交換情報識別番号 = num識別番号.様式二の三 OrElse 交換情報識別番号 = num識別番号.様式七の三 OrElse 交換情報識別番号 = num識別番号.様式六 OrElse 交換情報識別番号 = num識別番号.様式六の二 OrElse _
+                        交換情報識別番号 = num識別番号.様式六の三 OrElse 交換情報識別番号 = num識別番号.様式六の四 OrElse 交換情報識別番号 = num識別番号.様式八 OrElse 交換情報識別番号 = num識別番号.様式九 OrElse 交換情報識別番号 = num識別番号.様式九_平成24年以降 OrElse _
+                        交換情報識別番号 = num識別番号.様式四の三 OrElse 交換情報識別番号 = num識別番号.様式四の四 OrElse 交換情報識別番号 = num識別番号.様式九の二 Then
 
             SERVICE_TANI_KETA = 6
             KOHI_TAISHO_KETA = 6

@@ -70,7 +70,7 @@ Partial Public Class cListRecord
             Data = ""
             ' Both titles are exactly six characters, which the six Chars() calls below rely on. A
             ' shorter title would throw.
-            If 交換情報識別番号 = "71R1" OrElse 交換情報識別番号 = "8171" Then
+            If 交換情報識別番号 = num識別番号.様式二の三 OrElse 交換情報識別番号 = num識別番号.様式七の三 Then
                 Data = "事業費明細欄"
             Else
                 Data = "給付費明細欄"

@@ -134,7 +134,7 @@ Partial Public Class cListRecord
 		
 		' The same identifier test also picks the rate label further down. Keep both in step when
 		' adding identifiers.
-		If 交換情報識別番号 = "71R1" Then
+		If 交換情報識別番号 = num識別番号.様式二の三 Then
 			cellList.Text1 = "⑩事業費請求額"
 		Else
 			cellList.Text1 = "⑩保険請求額"
@@ -567,7 +567,7 @@ Partial Public Class cListRecord
 		With cellList
 			' Narrowed by three cells to leave room for the three rate digits boxed by cellBox名称.
 			.width = .width - (width * 3)
-			If 交換情報識別番号 = "71R1" Then
+			If 交換情報識別番号 = num識別番号.様式二の三 Then
 				.Text1 = "事業"
 			Else
 				.Text1 = "保険"

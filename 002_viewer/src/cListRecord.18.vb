@@ -496,18 +496,18 @@ Partial Public Class cListRecord
     ''' compares equal to "" in VB, so it returns False.
     ''' </summary>
     Private Function Is様式8または9(ByVal ydKihon As cRecord) As Boolean
-        Return ydKihon._交換情報識別番号 = "7183" Or ydKihon._交換情報識別番号 = "7194" Or ydKihon._交換情報識別番号 = "7195" Or ydKihon._交換情報識別番号 = "7196"
+        Return ydKihon._交換情報識別番号 = num識別番号.様式八 Or ydKihon._交換情報識別番号 = num識別番号.様式九 Or ydKihon._交換情報識別番号 = num識別番号.様式九_平成24年以降 Or ydKihon._交換情報識別番号 = num識別番号.様式九の二
     End Function
     Private Function Is様式3(ByVal ydKihon As cRecord) As Boolean
-        Return ydKihon._交換情報識別番号 = "7143" Or ydKihon._交換情報識別番号 = "7144"
+        Return ydKihon._交換情報識別番号 = num識別番号.様式三 Or ydKihon._交換情報識別番号 = num識別番号.様式三の二
     End Function
     Private Function Is様式4(ByVal ydKihon As cRecord) As Boolean
-        Return ydKihon._交換情報識別番号 = "7155" Or ydKihon._交換情報識別番号 = "7156" Or ydKihon._交換情報識別番号 = "7157" Or ydKihon._交換情報識別番号 = "7158"
+        Return ydKihon._交換情報識別番号 = num識別番号.様式四 Or ydKihon._交換情報識別番号 = num識別番号.様式四の二 Or ydKihon._交換情報識別番号 = num識別番号.様式四の三 Or ydKihon._交換情報識別番号 = num識別番号.様式四の四
     End Function
     Private Function Is様式6の1と2(ByVal ydKihon As cRecord) As Boolean
-        Return ydKihon._交換情報識別番号 = "7171" Or ydKihon._交換情報識別番号 = "7172"
+        Return ydKihon._交換情報識別番号 = num識別番号.様式六 Or ydKihon._交換情報識別番号 = num識別番号.様式六の二
     End Function
     Private Function Is様式6の3と4と5と6と7(ByVal ydKihon As cRecord) As Boolean
-        Return ydKihon._交換情報識別番号 = "7173" Or ydKihon._交換情報識別番号 = "7174" Or ydKihon._交換情報識別番号 = "7175" Or ydKihon._交換情報識別番号 = "7176" Or ydKihon._交換情報識別番号 = "7177"
+        Return ydKihon._交換情報識別番号 = num識別番号.様式六の三 Or ydKihon._交換情報識別番号 = num識別番号.様式六の四 Or ydKihon._交換情報識別番号 = num識別番号.様式六の五 Or ydKihon._交換情報識別番号 = num識別番号.様式六の六 Or ydKihon._交換情報識別番号 = num識別番号.様式六の七
     End Function
 End Class

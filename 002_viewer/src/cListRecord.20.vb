@@ -42,7 +42,7 @@ Partial Public Class cListRecord
 
         ' 7131, 7132 and 71R1 list their rows record by record. Every other kind has one row per
         ' service type in serviceList.
-        If ydKihon._交換情報識別番号 <> "7131" AndAlso ydKihon._交換情報識別番号 <> "7132" AndAlso ydKihon._交換情報識別番号 <> "71R1" Then
+        If ydKihon._交換情報識別番号 <> num識別番号.様式二 AndAlso ydKihon._交換情報識別番号 <> num識別番号.様式二の二 AndAlso ydKihon._交換情報識別番号 <> num識別番号.様式二の三 Then
             ReDim serviceList(0, 0)
 
             '明細0の作成  (それ以降の明細はコピーで作る)
@@ -341,7 +341,7 @@ NEXT_LEND:
         End With
 
 
-        If ydKihon._交換情報識別番号 = "7131" Then
+        If ydKihon._交換情報識別番号 = num識別番号.様式二 Then
             fixLen = 40
         Else
             fixLen = 40

@@ -53,9 +53,9 @@ Partial Public Class cListRecord
 
         '-----------------------------------------------------------------------様式番号
         With baseCell
-            If 交換情報識別番号 = "8124" Then
+            If 交換情報識別番号 = num識別番号.様式七 Then
                 .Text1 = "様式第七 (付則第二条関係)"
-            ElseIf 交換情報識別番号 = "8125" Then
+            ElseIf 交換情報識別番号 = num識別番号.様式七の二 Then
                 .Text1 = "様式第七の二 (付則第二条関係)"
             End If
             .FontName = "ＭＳ ゴシック"
@@ -83,9 +83,9 @@ Partial Public Class cListRecord
                 .Text1 = "指定居宅介護支援提供証明書"
                 .Fontsize = 12
             Else
-                If 交換情報識別番号 = "8124" Then
+                If 交換情報識別番号 = num識別番号.様式七 Then
                     .Text1 = "居宅介護支援介護給付費明細書"
-                ElseIf 交換情報識別番号 = "8125" Then
+                ElseIf 交換情報識別番号 = num識別番号.様式七の二 Then
                     .Text1 = "介護予防支援介護給付費明細書"
                 End If
                 .Fontsize = 11
@@ -258,9 +258,9 @@ Partial Public Class cListRecord
             .top = .top + 20
             .width = 180
             .height = 290
-            If 交換情報識別番号 = "8124" Then
+            If 交換情報識別番号 = num識別番号.様式七 Then
                 .Text1 = "居宅介護　"
-            ElseIf 交換情報識別番号 = "8125" Then
+            ElseIf 交換情報識別番号 = num識別番号.様式七の二 Then
                 .Text1 = "介護予防　"
             End If
             .Text2 = " "
@@ -804,9 +804,9 @@ Partial Public Class cListRecord
             ' Same row as the birthdate era cells. H5 = H4 = 120, so both rows end at the same
             ' line.
             baseCell = baseCell.CellCopy(WorkHead, pDataList, en.印刷セル_コピー方向.右, 1)
-            If 交換情報識別番号 = "8124" Then
+            If 交換情報識別番号 = num識別番号.様式七 Then
                 baseCell.Text1 = "要介護"
-            ElseIf 交換情報識別番号 = "8125" Then
+            ElseIf 交換情報識別番号 = num識別番号.様式七の二 Then
                 baseCell.Text1 = "要支援"
             End If
 
@@ -825,7 +825,7 @@ Partial Public Class cListRecord
             End With
 
             WorkHead = baseCell
-            If 交換情報識別番号 = "8124" Then
+            If 交換情報識別番号 = num識別番号.様式七 Then
                 baseCell = baseCell.CellCopy(baseCell, pDataList, en.印刷セル_コピー方向.同位置, 1)
                 With baseCell
                     .FontName = "ＭＳ ゴシック" : .Fontsize = 6

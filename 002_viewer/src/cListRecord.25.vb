@@ -801,9 +801,9 @@ Partial Public Class cListRecord
 
                 ' The care-level wording and choices follow yd(0) for every row, so all
                 ' records on one sheet are treated as the same form kind.
-                If yd(0)._交換情報識別番号 = "8122" Then
+                If yd(0)._交換情報識別番号 = num識別番号.様式七_旧 Then
                     .Text1 = "要介護"
-                ElseIf yd(0)._交換情報識別番号 = "8123" Then
+                ElseIf yd(0)._交換情報識別番号 = num識別番号.様式七の二_旧 Then
                     .Text1 = "要支援"
                 End If
                 .Text2 = "状態区分"
@@ -818,7 +818,7 @@ Partial Public Class cListRecord
                 .width = 420
             End With
 
-            If yd(0)._交換情報識別番号 = "8122" Then
+            If yd(0)._交換情報識別番号 = num識別番号.様式七_旧 Then
 
                 cA = cA.CellCopy(cA, pDataList, 印刷セル_コピー方向.同位置, 1)
 
@@ -908,7 +908,7 @@ Partial Public Class cListRecord
                         .WithCircle = 15
                     End If
                 End With
-            ElseIf yd(0)._交換情報識別番号 = "8123" Then
+            ElseIf yd(0)._交換情報識別番号 = num識別番号.様式七の二_旧 Then
                 cA = cA.CellCopy(cA, pDataList, 印刷セル_コピー方向.同位置, 1)
 
                 With cA

@@ -269,7 +269,7 @@ Partial Public Class cListRecord
 
             Case "7183", "7194", "7195", "7196"
                 ReDim sLabel(5)
-                If ydKihon._交換情報識別番号 = "7194" Or ydKihon._交換情報識別番号 = "7195" Or ydKihon._交換情報識別番号 = "7196" Then
+                If ydKihon._交換情報識別番号 = num識別番号.様式九 Or ydKihon._交換情報識別番号 = num識別番号.様式九_平成24年以降 Or ydKihon._交換情報識別番号 = num識別番号.様式九の二 Then
                     sLabel(1) = "①点数・単位数合計"
                     sLabel(2) = "②点数・単位数単価"
                 Else
@@ -417,7 +417,7 @@ Partial Public Class cListRecord
 
         ' Each digit box is one iColumn wide, and each value column is six boxes wide. For 7183
         ' that is 6 × 70 = 420; otherwise 6 × 55 = 330.
-        If ydKihon._交換情報識別番号 = "7183" Then
+        If ydKihon._交換情報識別番号 = num識別番号.様式八 Then
             iColumn = 70
         Else
             iColumn = 55
@@ -430,7 +430,7 @@ Partial Public Class cListRecord
             .Fontsize = 9
             .TextAlignH = en.印刷セル_テキスト印刷位置.センター
             .height = iTopHeightR
-            If ydKihon._交換情報識別番号 = "7183" Then
+            If ydKihon._交換情報識別番号 = num識別番号.様式八 Then
                 .width = 400
             Else
                 .width = 400
@@ -737,7 +737,7 @@ Partial Public Class cListRecord
 
                         ' For 7155〜7158, the first three rows (plan and limit units) have no
                         ' special-cost figures and get line cells in both extra columns.
-                        If (ydKihon._交換情報識別番号 = "7155" Or ydKihon._交換情報識別番号 = "7156" Or ydKihon._交換情報識別番号 = "7157" Or ydKihon._交換情報識別番号 = "7158") _
+                        If (ydKihon._交換情報識別番号 = num識別番号.様式四 Or ydKihon._交換情報識別番号 = num識別番号.様式四の二 Or ydKihon._交換情報識別番号 = num識別番号.様式四の三 Or ydKihon._交換情報識別番号 = num識別番号.様式四の四) _
                         And k <= 3 Then
 
                             pTmpCell = pTmpCell.CellCopy(targetCell, pDataList, en.印刷セル_コピー方向.右, 1)

@@ -163,7 +163,7 @@ Partial Public Class cListRecord
         With VBcell
             .Text1 = "様式番号 ０７"
             ' Exchange id 8125 prints the title as "の２".
-            If 交換情報識別番号 = "8125" Then
+            If 交換情報識別番号 = num識別番号.様式七の二 Then
                 .Text1 = .Text1 & "の２"
             End If
             .FontName = "ＭＳ ゴシック"

@@ -56,7 +56,7 @@ Partial Public Class cListRecord
         交換情報識別番号 = rd._交換情報識別番号
         ' Form 8222 is keyed by 対象年月 and every other form by サービス提供年月. ComparClass compares
         ' against the same field per form, so the two must change together.
-        If 交換情報識別番号 = "8222" Then
+        If 交換情報識別番号 = num識別番号.様式十一 Then
             年月 = rd._対象年月
         Else
             年月 = rd._サービス提供年月
@@ -65,7 +65,7 @@ Partial Public Class cListRecord
         ' In list printing under 包括請求, these forms collect all facilities under one marker value.
         ' The matching ComparClass branches then ignore 事業所番号, so a record from any facility joins
         ' the group.
-        If m共通情報.Is一覧印刷 And PropRes.Is包括請求 And (交換情報識別番号 = "8222" Or 交換情報識別番号 = "8124" Or 交換情報識別番号 = "8125" Or 交換情報識別番号 = "8171" Or 交換情報識別番号 = "8122" Or 交換情報識別番号 = "8123") Then
+        If m共通情報.Is一覧印刷 And PropRes.Is包括請求 And (交換情報識別番号 = num識別番号.様式十一 Or 交換情報識別番号 = num識別番号.様式七 Or 交換情報識別番号 = num識別番号.様式七の二 Or 交換情報識別番号 = num識別番号.様式七の三 Or 交換情報識別番号 = num識別番号.様式七_旧 Or 交換情報識別番号 = num識別番号.様式七の二_旧) Then
             事業所番号 = "全包括分"
         Else
             事業所番号 = rd._事業所番号
@@ -130,7 +130,7 @@ Partial Public Class cListRecord
                 Select Case ld.交換情報識別番号
                     Case "7131", "7132"
                         If m共通情報.Is一覧印刷 Then
-                            If rd._交換情報識別番号 = "7131" OrElse rd._交換情報識別番号 = "7132" Then
+                            If rd._交換情報識別番号 = num識別番号.様式二 OrElse rd._交換情報識別番号 = num識別番号.様式二の二 Then
                                 ' With both form-two flags off, 7131 and 7132 from every facility
                                 ' share one group per month. 事業所分割 alone keeps facilities apart
                                 ' but merges the two ids. 一覧分割 alone keeps the ids apart but
@@ -359,7 +359,7 @@ Partial Public Class cListRecord
         ' This overwrites the field 年月 with the largest numeric 対象年月. For example, values 5 and 12
         ' give "12". Is印刷実行 and Make利用者リスト read the field afterwards, so their results depend on
         ' whether this ran first.
-        If dr.交換情報識別番号 = "8222" Then
+        If dr.交換情報識別番号 = num識別番号.様式十一 Then
             Dim d年月 As Double = 0
             For Each item As cRecord In Me._MyListOfRecord
                 If d年月 < Val(item._対象年月) Then
@@ -371,7 +371,7 @@ Partial Public Class cListRecord
         dr.年月 = 年月
         ' 件数 counts insured persons, not raw records.
         dr.件数 = _MyList利用者毎.Count
-        If (PropRes.Is包括請求 = False OrElse PropRes.Is地域包括支援版から起動) And (m共通情報.Is一覧印刷 = False And 交換情報識別番号 = "8222") Then
+        If (PropRes.Is包括請求 = False OrElse PropRes.Is地域包括支援版から起動) And (m共通情報.Is一覧印刷 = False And 交換情報識別番号 = num識別番号.様式十一) Then
             Dim iSoukatu票 As New c様式リスト
             iSoukatu票.交換情報識別番号 = 交換情報識別番号
             iSoukatu票.事業所番号 = 事業所番号

@@ -237,12 +237,12 @@ Partial Public Class cListRecord
         ' wY is lowered here, after the form-number cell has already been placed. For these IDs
         ' every later cell moves up 70 while the form number stays put; for example the title row
         ' top goes from 120 to 50.
-        If yd._交換情報識別番号 = "7155" OrElse _
-         yd._交換情報識別番号 = "7194" OrElse _
-         yd._交換情報識別番号 = "7195" OrElse _
-         yd._交換情報識別番号 = "7196" OrElse _
-         yd._交換情報識別番号 = "7157" OrElse _
-         yd._交換情報識別番号 = "7158" Then
+        If yd._交換情報識別番号 = num識別番号.様式四 OrElse _
+         yd._交換情報識別番号 = num識別番号.様式九 OrElse _
+         yd._交換情報識別番号 = num識別番号.様式九_平成24年以降 OrElse _
+         yd._交換情報識別番号 = num識別番号.様式九の二 OrElse _
+         yd._交換情報識別番号 = num識別番号.様式四の三 OrElse _
+         yd._交換情報識別番号 = num識別番号.様式四の四 Then
             wY -= 70
         End If
         c1 = New c印刷_Cell
@@ -266,7 +266,7 @@ Partial Public Class cListRecord
 
             .FontName = "ＭＳ ゴシック"
             ' 7131 has the longest subtitle and is printed in 7 pt.
-            If yd._交換情報識別番号 = "7131" Then
+            If yd._交換情報識別番号 = num識別番号.様式二 Then
                 .Fontsize = 7
             Else
                 .Fontsize = 8
@@ -286,8 +286,8 @@ Partial Public Class cListRecord
 
         ' Only the 7131 and 7132 subtitles need extra lines. Each downward CellCopy adds the next
         ' line directly below the previous one.
-        If yd._交換情報識別番号 = "7131" _
-         Or yd._交換情報識別番号 = "7132" Then
+        If yd._交換情報識別番号 = num識別番号.様式二 _
+         Or yd._交換情報識別番号 = num識別番号.様式二の二 Then
             c1 = c1.CellCopy(c1, pDataList, en.印刷セル_コピー方向.下, 1)
             Select Case yd._交換情報識別番号
                 Case "7131"
@@ -801,7 +801,7 @@ Partial Public Class cListRecord
             .Fontsize = 8
             ' For 7183 the status field is narrowed to the birth-date width (450), which leaves
             ' room for the 旧措置入所者特例 cells added to its right.
-            If yd._交換情報識別番号 = "7183" Then
+            If yd._交換情報識別番号 = num識別番号.様式八 Then
                 .width = w生年月日幅
             Else
                 .width = 700
@@ -843,7 +843,7 @@ Partial Public Class cListRecord
                     .left = .left + 160
                     .width = 80
                     ' 7172 and 7176 offer only 要支援２. The other preventive forms list 要支援１・要支援２.
-                    If yd._交換情報識別番号 = "7172" OrElse yd._交換情報識別番号 = "7176" Then
+                    If yd._交換情報識別番号 = num識別番号.様式六の二 OrElse yd._交換情報識別番号 = num識別番号.様式六の六 Then
                         .Text1 = "要支援２"
                         If "13" = yd.被保_要介護状態区分コード Then .WithCircle = 20
                     Else
@@ -851,7 +851,7 @@ Partial Public Class cListRecord
                         If "12" = yd.被保_要介護状態区分コード Then .WithCircle = 20
                     End If
                 End With
-                If yd._交換情報識別番号 <> "7172" AndAlso yd._交換情報識別番号 <> "7176" Then
+                If yd._交換情報識別番号 <> num識別番号.様式六の二 AndAlso yd._交換情報識別番号 <> num識別番号.様式六の六 Then
                     c1 = c1.CellCopy(c1, pDataList, en.印刷セル_コピー方向.右, 1)
                     With c1
                         .TextAlignH = en.印刷セル_テキスト印刷位置.センター
@@ -1131,7 +1131,7 @@ Partial Public Class cListRecord
 
         ' 7183 only: 旧措置入所者特例 gets a 150-wide label and a 100-wide field. The field holds two
         ' half-height rows, "1. 無" and "2. 有", circled for codes "1" and "2".
-        If yd._交換情報識別番号 = "7183" Then
+        If yd._交換情報識別番号 = num識別番号.様式八 Then
             c状態区分 = c状態区分.CellCopy(c状態区分, pDataList, en.印刷セル_コピー方向.右, 1)
             With c状態区分
                 .Fontsize = 7

@@ -58,7 +58,7 @@ Public Class cListRiyosyaRecords
     Public Shared Function ComparClass(ByVal ld As cListRiyosyaRecords, ByVal rd As cRecord) As Boolean
         ' Only for 8222 does the month form part of the identity; otherwise records of different
         ' months group together.
-        If ld.交換情報識別番号 = "8222" Then
+        If ld.交換情報識別番号 = num識別番号.様式十一 Then
             If (ld.保険者番号 = rd._証記載保険者番号) And (ld.被保険者番号 = rd._被保険者番号) And (ld.年月 = rd._対象年月) Then
                 Return True
             Else

@@ -382,7 +382,7 @@ Public Class c請求viewer_メイン画面
                     ' In list printing, 7111 and 7113 groups are never kept. Since nothing is
                     ' added, each later record with these codes starts a new group that is dropped
                     ' again.
-                    If ((iIs一覧印刷) And ((newListRecord.交換情報識別番号 = "7111") OrElse (newListRecord.交換情報識別番号 = "7113"))) Then
+                    If ((iIs一覧印刷) And ((newListRecord.交換情報識別番号 = num識別番号.様式一) OrElse (newListRecord.交換情報識別番号 = num識別番号.様式一の二))) Then
                         'Do nothing.
                     Else
                         WorkedReturnListOfListRecord.Add(newListRecord)
@@ -410,7 +410,7 @@ Public Class c請求viewer_メイン画面
 
         ' Within a run, groups sort by year-month. For 8222 groups the latest 対象年月 among their
         ' records is used instead. OrderBy is stable, so ties keep list order.
-        Return WorkedReturnListOfListRecord.OrderBy(Function(y) 並び順Dictionary(y)).ThenBy(Function(y) If(y.交換情報識別番号 = "8222", (y._MyListOfRecord.Max(Function(r) r._対象年月)), y.年月)).ToList
+        Return WorkedReturnListOfListRecord.OrderBy(Function(y) 並び順Dictionary(y)).ThenBy(Function(y) If(y.交換情報識別番号 = num識別番号.様式十一, (y._MyListOfRecord.Max(Function(r) r._対象年月)), y.年月)).ToList
     End Function
     Private Sub make様式リスト()
         List様式リストコントロール = New List(Of c様式リスト)
