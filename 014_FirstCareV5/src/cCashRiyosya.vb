@@ -3292,7 +3292,7 @@ Public Class cCashRiyosya
                         If item.制度 = "12" Then
                             item._優先順位 = 99
                         Else
-                            item._優先順位 = CInt(c医療_請求_公費情報.f_Getデフォルト公費の優先順位(item.制度))
+                            item._優先順位 = c医療_請求_公費情報.f_Getデフォルト公費の優先順位(item.制度)
                         End If
                         juniList(cnt2) = item._優先順位
                         kohiList(cnt2) = item

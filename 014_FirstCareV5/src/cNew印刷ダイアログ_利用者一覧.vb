@@ -60,7 +60,7 @@ Public Class cNew印刷ダイアログ_利用者一覧
         AddHandler クライアントForm.OK_Button.Click, AddressOf クライアントForm_プレビューボタンClick
     End Sub
     Private Sub クライアントForm_プレビューボタンClick(sender As Object, e As EventArgs)
-        Dim frm As dNew利用者一覧印刷 = CType(クライアントForm, dNew利用者一覧印刷)
+        Dim frm As dNew利用者一覧印刷 = クライアントForm
         With frm
             ' If none of the three radio buttons is checked, the previous sort order stays.
             If .RadioButton1.Checked Then

@@ -694,7 +694,7 @@ Public Class cV4_日常業務_食事摂取_利用者
         For Each obj As cComboData In .cmb基準年月.Items
           ' Combo keys use "/" separators.
           If obj.内部キー = Replace(fc.d日付関係.西暦YMD(m検索条件_対象年月1日), "-", "/") Then
-            .cmb基準年月.SelectedItem = CType(obj, cComboData)
+            .cmb基準年月.SelectedItem = obj
             Exit For
           End If
         Next

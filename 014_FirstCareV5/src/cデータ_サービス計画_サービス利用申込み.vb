@@ -253,7 +253,7 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
         ' stay inside the SQL string literal of the filter.
         If isNew Then
             登録seq番号 = Get最大_計画基準番号_改(adoObj, "T_サービス計画_居宅_サービス利用申込み", "登録seq番号", False,
-            String.Format("[FK_利用者] = '{0}'", CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''")))
+            String.Format("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key.Replace("'", "''")))
 
         End If
 

@@ -126,7 +126,7 @@ Public Class cデータ_利用者情報_認定調査票
         Const rowHeight As Integer = 60
         Const pageTop As Integer = 250
         Const rowsPerPage As Integer = 40
-        Dim width As Integer = CInt(m印刷処理.PrintableSize.Width)
+        Dim width As Integer = m印刷処理.PrintableSize.Width
 
         '項目と回答の一覧(複数選択の項目は選択肢番号をつなげる)
         Dim rows As New List(Of String())

@@ -602,7 +602,7 @@ Public MustInherit Class cデータ_基本 : Implements IDataClass
             wkValStr = adoObj.GetDecodeString(sqlFieldName)
             .FI_項目.SetValue(Me, wkValStr)
           ElseIf .FI_項目.FieldType.Equals(GetType(Boolean)) Then
-            .FI_項目.SetValue(Me, CBool(adoObj.GetBoolean(sqlFieldName)))
+            .FI_項目.SetValue(Me, adoObj.GetBoolean(sqlFieldName))
           ElseIf .FI_項目.FieldType.Equals(GetType(Integer)) Then
             .FI_項目.SetValue(Me, adoObj.GetInt(sqlFieldName))
           ElseIf .FI_項目.FieldType.Equals(GetType(DateTime)) Then

@@ -43,7 +43,7 @@ Public Class cデータ_提供サービス計画書_基本情報_訪問看護
         Dim SQL As New FCLib.cSqlString
         Dim WHERE As String
         Try
-            WHERE = String.Format("[FK_利用者] = '{0}' and [FK_計画基準] = {1}", Replace(CStr(Me.FK_利用者), "'", "''"), Me.PK_計画基準)
+            WHERE = String.Format("[FK_利用者] = '{0}' and [FK_計画基準] = {1}", Replace(Me.FK_利用者, "'", "''"), Me.PK_計画基準)
 
             For Each adoRec As FCLib.cAdo In New FCLib.SelectUpdate("T_サービス計画_提供_訪問看護指示書", WHERE, adoObj)
                 SQL.Add(adoRec.GetString("PK_指示書基準"), "'", ",", "")
@@ -60,7 +60,7 @@ Public Class cデータ_提供サービス計画書_基本情報_訪問看護
                 Next
 
                 'for loop
-                WHERE = SQL.Text("FK_指示書基準", False, False) & String.Format("and [FK_利用者] = '{0}'", Replace(CStr(Me.FK_利用者), "'", "''"))
+                WHERE = SQL.Text("FK_指示書基準", False, False) & String.Format("and [FK_利用者] = '{0}'", Replace(Me.FK_利用者, "'", "''"))
                 SQL = New FCLib.cSqlString
                 For Each adoRec As FCLib.cAdo In New FCLib.SelectUpdate("T_サービス計画_提供_訪問看護計画書", WHERE, adoObj)
                     Debug.Print(adoRec.PreviousSqlText)

@@ -177,7 +177,7 @@ Partial Public Class cデータ_簡易アセスメント
     ''' then come from rptアセスメント.
     ''' </summary>
     Public Sub PrintKeikakusyo(ByRef argPrintDataListOfList As List(Of List(Of c印刷_Cell)), ByVal Isフェースシートのみ As Boolean)
-        Dim printWidth As Integer = CInt(m印刷処理.PrintableSize.Width)
+        Dim printWidth As Integer = m印刷処理.PrintableSize.Width
         Dim pdList As List(Of c印刷_Cell)
 
         pdList = New List(Of c印刷_Cell)

@@ -217,7 +217,7 @@ Public Class cデータ_計画書_課題整理総括表02_詳細_状況事実
             ' quotes are doubled for the SQL literal, and FK_計画_基準 is an Integer, so it goes in
             ' unquoted.
             Dim びにゃぁる As String = String.Format("[FK_利用者] = '{0}' AND [FK_計画_基準] = {1}",
-                                                    CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''"), Me.FK_計画_基準)
+                                                    mFirstCare_共通情報.Selected利用者Key.Replace("'", "''"), Me.FK_計画_基準)
             状況事実_詳細番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, SQL_TblName, "状況事実_詳細番号", True, びにゃぁる)
         End If
 

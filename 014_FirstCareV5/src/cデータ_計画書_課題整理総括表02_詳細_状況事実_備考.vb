@@ -51,7 +51,7 @@ Public Class cデータ_計画書_課題整理総括表02_詳細_状況事実_�
         ' any value already set. Single quotes in the client key are doubled for the SQL literal.
         If isNew Then
             Dim びにゃぁる As String = String.Format("[FK_利用者] = '{0}' AND [FK_計画_基準] = {1}",
-                                                    CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''"), Me.FK_計画_基準)
+                                                    mFirstCare_共通情報.Selected利用者Key.Replace("'", "''"), Me.FK_計画_基準)
             備考_詳細番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, SQL_TblName, "備考_詳細番号", True, びにゃぁる)
         End If
 

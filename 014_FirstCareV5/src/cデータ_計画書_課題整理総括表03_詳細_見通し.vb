@@ -51,7 +51,7 @@ Public Class cデータ_計画書_課題整理総括表03_詳細_見通し
         ' state, not from FK_利用者, and this plan. Quotes in the key are doubled.
         If isNew Then
             Dim びにゃぁる As String = String.Format("[FK_利用者] = '{0}' AND [FK_計画_基準] = {1}",
-                                                    CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''"), Me.FK_計画_基準)
+                                                    mFirstCare_共通情報.Selected利用者Key.Replace("'", "''"), Me.FK_計画_基準)
             見通し_詳細番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, SQL_TblName, "見通し_詳細番号", True, びにゃぁる)
         End If
 

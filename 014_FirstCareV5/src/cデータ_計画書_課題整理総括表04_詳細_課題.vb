@@ -77,7 +77,7 @@ Public Class cデータ_計画書_課題整理総括表04_詳細_課題
         ' A new row always gets a fresh number, even when 課題_詳細番号 is already set.
         If isNew Then
             Dim びにゃぁる As String = String.Format("[FK_利用者] = '{0}' AND [FK_計画_基準] = {1}",
-                                                    CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''"), Me.FK_計画_基準)
+                                                    mFirstCare_共通情報.Selected利用者Key.Replace("'", "''"), Me.FK_計画_基準)
             課題_詳細番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, SQL_TblName, "課題_詳細番号", True, びにゃぁる)
         End If
 

@@ -220,7 +220,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         If id.利用者キャッシュデータ.K_サービス計画書_最新作成番号 <> 0 And (Not mAdo.isNullDate(id.利用者キャッシュデータ.K_サービス計画書_最新作成日)) Then
             ' "0#" pads to two digits, so 3 prints as "03".
             No計画 = Format(id.利用者キャッシュデータ.K_サービス計画書_最新作成番号, "0#")
-            Date計画 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(CDate(id.利用者キャッシュデータ.K_サービス計画書_最新作成日))
+            Date計画 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_サービス計画書_最新作成日)
         End If
         Call Create表示項目(cd, No計画 & ":" & Date計画, _
                             Me.クライアントForm.居宅サービス計画.Left + 3, _
@@ -229,7 +229,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         No会議 = "  " : Date会議 = Space(12)
         If id.利用者キャッシュデータ.K_会議要点_回数 <> 0 And (Not mAdo.isNullDate(id.利用者キャッシュデータ.K_会議要点_最新作成日)) Then
             No会議 = Format(id.利用者キャッシュデータ.K_会議要点_回数, "0#")
-            Date会議 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(CDate(id.利用者キャッシュデータ.K_会議要点_最新作成日))
+            Date会議 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_会議要点_最新作成日)
         End If
         Call Create表示項目(cd, No会議 & ":" & Date会議, _
                             Me.クライアントForm.担当者会議.Left, _
@@ -240,7 +240,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         If id.利用者キャッシュデータ.K_予防S計画書_最新作成番号 <> 0 And Not mAdo.isNullDate(id.利用者キャッシュデータ.K_予防S計画書_最新作成日) Then
 
             No予防 = Format(id.利用者キャッシュデータ.K_予防S計画書_最新作成番号, "0#")
-            Date予防 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(CDate(id.利用者キャッシュデータ.K_予防S計画書_最新作成日))
+            Date予防 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_予防S計画書_最新作成日)
 
         End If
         Call Create表示項目(cd, No予防 & ":" & Date予防, _
@@ -251,7 +251,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         If id.利用者キャッシュデータ.K_モニタリングOr評価表_回数 <> 0 And Not mAdo.isNullDate(id.利用者キャッシュデータ.K_モニタリングOr評価表_最新作成日) Then
 
             No評価 = Format(id.利用者キャッシュデータ.K_モニタリングOr評価表_回数, "0#")
-            Date評価 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(CDate(id.利用者キャッシュデータ.K_モニタリングOr評価表_最新作成日))
+            Date評価 = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_モニタリングOr評価表_最新作成日)
         End If
         Call Create表示項目(cd, No評価 & ":" & Date評価, _
                             Me.クライアントForm.ﾓﾆﾀﾘﾝｸﾞOr評価表.Left, _
@@ -264,7 +264,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
             ' The progress record count is padded to three digits, so 7 prints as "007". This
             ' matches its three-space placeholder.
             No経過 = Format(id.利用者キャッシュデータ.K_経過記録_回数, "0##")
-            DateSien = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(CDate(id.利用者キャッシュデータ.K_経過記録_最新作成日))
+            DateSien = FCLib.fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_経過記録_最新作成日)
         End If
         Call Create表示項目(cd, No経過 & ":" & DateSien, _
                             Me.クライアントForm.経過記録.Left, _
@@ -348,7 +348,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
 
         ' Single quotes in the client key are doubled before they go into the filter string. Plans
         ' are sorted by number descending, so the newest comes first.
-        Dim data計画書1() As cデータ_計画書_計画書1 = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, String.Format("[FK_利用者] = '{0}'", CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''")), "[計画書番号] desc")
+        Dim data計画書1() As cデータ_計画書_計画書1 = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, String.Format("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key.Replace("'", "''")), "[計画書番号] desc")
         Dim printer As New c印刷_サービス計画_居宅サービス計画_1_2_3(クライアントForm, mFirstCare_共通情報.Selected利用者Key, data計画書1, 0, en.印刷_方向.ヨコ, If(data計画書1.Length > 0, data計画書1(0), Nothing), If(data計画書1.Length > 0, data計画書1(0).FK_計画_基準, 0))
         ' The handler is attached before DoPrint, so it runs when the preset dialog loads.
         AddHandler printer.Loaded印刷ダイアログ, AddressOf EventHandlerPrinterLoaded印刷ダイアログ_支援 'チェックを入れる処理
@@ -408,7 +408,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
     Private Sub クライアントForm_予防計画書印刷_Click(sender As Object, e As System.EventArgs)
 
         Dim 計画書 As Integer = 0
-        Dim data予防計画1() As cデータ_予防計画書_基本情報1 = cデータ_基本.MakeList(Of cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", String.Format("[FK_利用者] = '{0}'", CStr(mFirstCare_共通情報.Selected利用者Key).Replace("'", "''")), "[計画書番号] desc")
+        Dim data予防計画1() As cデータ_予防計画書_基本情報1 = cデータ_基本.MakeList(Of cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", String.Format("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key.Replace("'", "''")), "[計画書番号] desc")
         Dim printer As New c印刷_サービス計画_予防サービス計画(クライアントForm, mFirstCare_共通情報.Selected利用者Key, data予防計画1, 計画書, If(data予防計画1.Length > 計画書, data予防計画1(計画書), Nothing), If(data予防計画1.Length > 計画書, data予防計画1(計画書).PK_計画_基準, 0))
         ' The handler is attached before DoPrint, so these presets apply when the dialog loads.
         AddHandler printer.Loaded印刷ダイアログ, AddressOf EventHandlerPrinterLoaded印刷ダイアログ_予防 'チェックを入れる処理

@@ -48,7 +48,7 @@ Partial Public Class c予定管理_スケジュール画面
         ' and the monthly plan are checked, so one code can be reported once from each.
         If Is実績 Then
             For Each sd As c月間DB_データ In chkDataList.DB月間実績_リスト
-                With DirectCast(sd, c月間DB_データ)
+                With sd
                     If .Intサービス種類 = 99 Then
                         Dim sd1 = get保険外サービス(.対象_サービスコード, YM)
                         Dim sv1 = .対象_99_時間指定区分
@@ -79,7 +79,7 @@ Partial Public Class c予定管理_スケジュール画面
             Next
         Else
             For Each sd As c週間DB_データ In chkDataList.DB週間プラン_リスト
-                With DirectCast(sd, c週間DB_データ)
+                With sd
                     If .Intサービス種類 = 99 Then
                         Dim sd1 = get保険外サービス(.対象_サービスコード, YM)
                         Dim sv1 = .対象_99_時間指定区分
@@ -104,7 +104,7 @@ Partial Public Class c予定管理_スケジュール画面
                 End With
             Next
             For Each sd As c月間DB_データ In chkDataList.DB月間プラン_リスト
-                With DirectCast(sd, c月間DB_データ)
+                With sd
                     If .Intサービス種類 = 99 Then
                         Dim sd1 = get保険外サービス(.対象_サービスコード, YM)
                         Dim sv1 = .対象_99_時間指定区分

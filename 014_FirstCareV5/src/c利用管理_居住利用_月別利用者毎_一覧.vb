@@ -355,7 +355,7 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
             ' Check実績 runs once per user, and its result is copied to every entry of that user.
             Dim IsCheckAlready As Boolean = Check実績(list.PK_KEY)
             For Each kibetuList As cデータ_月別利用者毎一覧.個別データ In list.個別リスト
-                Dim kibetuData As cデータ_居住利用 = CType(kibetuList.Data, cデータ_居住利用)
+                Dim kibetuData As cデータ_居住利用 = kibetuList.Data
                 kibetuList.Is実績あり = IsCheckAlready
                 If kibetuList.Is実績あり Then
                     isOdd = True

@@ -382,7 +382,7 @@ Public Class c利用者_注意事項
             Else
                 .強調印字オプション = 0
             End If
-            If CType(GyoCtl2, My介護支援経過_行).印刷オプション.Checked Then
+            If GyoCtl2.印刷オプション.Checked Then
                 .印刷オプション = 1
             Else
                 .印刷オプション = 0

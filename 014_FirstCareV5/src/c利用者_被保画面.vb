@@ -856,7 +856,7 @@ Public Class c利用者_被保画面
             ' binding alone cannot tell them apart. The index is chosen from the saved text. Empty
             ' text or text containing 給付制限 selects the restriction item; anything else selects
             ' 本人負担3割.
-            If CInt(mData.給付制限_給付率1) = 70 Then
+            If mData.給付制限_給付率1 = 70 Then
                 If String.IsNullOrEmpty(mData.給付制限_給付内容1) OrElse
                 InStr(mData.給付制限_給付内容1, "給付制限") > 0 Then
                     .cmb給付制限給付率1.SelectedIndex = CInt(en給付制限_内容.給付制限7割)
@@ -864,7 +864,7 @@ Public Class c利用者_被保画面
                     .cmb給付制限給付率1.SelectedIndex = CInt(en給付制限_内容.本人負担3割)
                 End If
             End If
-            If CInt(mData.給付制限_給付率2) = 70 Then
+            If mData.給付制限_給付率2 = 70 Then
                 If String.IsNullOrEmpty(mData.給付制限_給付内容2) OrElse
                 InStr(mData.給付制限_給付内容2, "給付制限") > 0 Then
                     .cmb給付制限給付率2.SelectedIndex = CInt(en給付制限_内容.給付制限7割)
@@ -872,7 +872,7 @@ Public Class c利用者_被保画面
                     .cmb給付制限給付率2.SelectedIndex = CInt(en給付制限_内容.本人負担3割)
                 End If
             End If
-            If CInt(mData.給付制限_給付率3) = 70 Then
+            If mData.給付制限_給付率3 = 70 Then
                 If String.IsNullOrEmpty(mData.給付制限_給付内容3) OrElse
                 InStr(mData.給付制限_給付内容3, "給付制限") > 0 Then
                     .cmb給付制限給付率3.SelectedIndex = CInt(en給付制限_内容.給付制限7割)
@@ -981,8 +981,8 @@ Public Class c利用者_被保画面
             ' later slot is never filled while an earlier one is empty.
             For ii As Integer = 0 To m居宅支援事業者List.Length - 1
                 If ii < m居宅.Count Then
-                    For jj As Integer = 0 To CType(m居宅支援事業者List(ii), ComboBox).Items.Count - 1
-                        If CType(CType(m居宅支援事業者List(ii), ComboBox).Items.Item(jj), cComboData).内部キー = m居宅(ii).内部キー Then
+                    For jj As Integer = 0 To m居宅支援事業者List(ii).Items.Count - 1
+                        If CType(m居宅支援事業者List(ii).Items.Item(jj), cComboData).内部キー = m居宅(ii).内部キー Then
                             CType(m居宅支援事業者List(ii), ComboBox).SelectedIndex = jj
                             Exit For
                         End If
@@ -1126,43 +1126,43 @@ Public Class c利用者_被保画面
                 kyufutaishou2 = m新規作成ダイアログ_ひな形データ.給付制限_給付内容2
                 kyufutaishou3 = m新規作成ダイアログ_ひな形データ.給付制限_給付内容3
 
-                If CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率1) = 70 Then
+                If m新規作成ダイアログ_ひな形データ.給付制限_給付率1 = 70 Then
                     If InStr(kyufutaishou1, "本人負担") > 0 Then
                         .cmb給付制限給付率1.SelectedIndex = CInt(en給付制限_内容.本人負担3割)
                     Else
                         .cmb給付制限給付率1.SelectedIndex = CInt(en給付制限_内容.給付制限7割)
                     End If
-                ElseIf CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率1) = 80 Then
+                ElseIf m新規作成ダイアログ_ひな形データ.給付制限_給付率1 = 80 Then
                     .cmb給付制限給付率1.SelectedIndex = CInt(en給付制限_内容.本人負担2割)
-                ElseIf CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率1) = 60 Then
+                ElseIf m新規作成ダイアログ_ひな形データ.給付制限_給付率1 = 60 Then
                     .cmb給付制限給付率1.SelectedIndex = CInt(en給付制限_内容.給付制限6割)
                 Else
                     .cmb給付制限給付率1.SelectedIndex = CInt(en給付制限_内容.未選択)
                 End If
 
-                If CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率2) = 70 Then
+                If m新規作成ダイアログ_ひな形データ.給付制限_給付率2 = 70 Then
                     If InStr(kyufutaishou2, "本人負担") > 0 Then
                         .cmb給付制限給付率2.SelectedIndex = CInt(en給付制限_内容.本人負担3割)
                     Else
                         .cmb給付制限給付率2.SelectedIndex = CInt(en給付制限_内容.給付制限7割)
                     End If
-                ElseIf CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率2) = 80 Then
+                ElseIf m新規作成ダイアログ_ひな形データ.給付制限_給付率2 = 80 Then
                     .cmb給付制限給付率2.SelectedIndex = CInt(en給付制限_内容.本人負担2割)
-                ElseIf CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率2) = 60 Then
+                ElseIf m新規作成ダイアログ_ひな形データ.給付制限_給付率2 = 60 Then
                     .cmb給付制限給付率2.SelectedIndex = CInt(en給付制限_内容.給付制限6割)
                 Else
                     .cmb給付制限給付率2.SelectedIndex = CInt(en給付制限_内容.未選択)
                 End If
 
-                If CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率3) = 70 Then
+                If m新規作成ダイアログ_ひな形データ.給付制限_給付率3 = 70 Then
                     If InStr(kyufutaishou3, "本人負担") > 0 Then
                         .cmb給付制限給付率3.SelectedIndex = CInt(en給付制限_内容.本人負担3割)
                     Else
                         .cmb給付制限給付率3.SelectedIndex = CInt(en給付制限_内容.給付制限7割)
                     End If
-                ElseIf CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率3) = 80 Then
+                ElseIf m新規作成ダイアログ_ひな形データ.給付制限_給付率3 = 80 Then
                     .cmb給付制限給付率3.SelectedIndex = CInt(en給付制限_内容.本人負担2割)
-                ElseIf CInt(m新規作成ダイアログ_ひな形データ.給付制限_給付率3) = 60 Then
+                ElseIf m新規作成ダイアログ_ひな形データ.給付制限_給付率3 = 60 Then
                     .cmb給付制限給付率3.SelectedIndex = CInt(en給付制限_内容.給付制限6割)
                 Else
                     .cmb給付制限給付率3.SelectedIndex = CInt(en給付制限_内容.未選択)

@@ -375,7 +375,7 @@ Public Class c利用者_負担画面 : Inherits c画面_基本
             .txt備考.Visible = False
 
             ' This scheme allows only the first service type, forced on and locked.
-            If CBool(sender.Equals(.RadioButton1)) Then
+            If sender.Equals(.RadioButton1) Then
                 .lbl給付方法.Text = "利用者負担割合"
                 .lbl単位.Text = "%"
                 For Each chk In ctlFuriate
@@ -394,7 +394,7 @@ Public Class c利用者_負担画面 : Inherits c画面_基本
                 End If
                 .chk公費本人負担額も軽減.Visible = False
 
-            ElseIf CBool(sender.Equals(.RadioButton2)) Then
+            ElseIf sender.Equals(.RadioButton2) Then
                 .lbl給付方法.Text = "軽減率"
                 .lbl単位.Text = "%"
 
@@ -426,7 +426,7 @@ Public Class c利用者_負担画面 : Inherits c画面_基本
                     End If
                 Next
 
-            ElseIf CBool(sender.Equals(.RadioButton3)) Then
+            ElseIf sender.Equals(.RadioButton3) Then
                 .lbl給付方法.Text = "保険給付率"
                 .lbl単位.Text = "%"
                 .RadioButton7.Visible = True
@@ -434,7 +434,7 @@ Public Class c利用者_負担画面 : Inherits c画面_基本
                 .chk公費本人負担額も軽減.Visible = True
 
 
-            ElseIf CBool(sender.Equals(.RadioButton9)) Then
+            ElseIf sender.Equals(.RadioButton9) Then
 
                 .lbl給付方法.Text = "利用者負担割合"
                 .lbl単位.Text = "%"
@@ -443,7 +443,7 @@ Public Class c利用者_負担画面 : Inherits c画面_基本
                 .RadioButton7.Checked = False
                 .GroupBox7.Visible = False
 
-            ElseIf CBool(sender.Equals(.RadioButton4)) Then
+            ElseIf sender.Equals(.RadioButton4) Then
 
                 .RadioButton7.Visible = False
                 .RadioButton7.Checked = False
