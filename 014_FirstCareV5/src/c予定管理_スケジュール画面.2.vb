@@ -112,9 +112,9 @@ Partial Public Class c予定管理_スケジュール画面
                     Dim 色_光陰 As System.Drawing.Color
                     Dim 色_影 As System.Drawing.Color
 
-                    色_普通枠色 = PropIni_.SS_FaceColor(サービス種類, CType(255, FCLib.en.定義_透明度), False)
-                    色_影 = PropIni_.SS_DarkShadowColor(サービス種類, CType(255, FCLib.en.定義_透明度), False)
-                    色_光陰 = PropIni_.SS_BrightShadowColor(サービス種類, CType(255, FCLib.en.定義_透明度), False)
+                    色_普通枠色 = PropIni_.SS_FaceColor(サービス種類, FCLib.en.定義_透明度.不透明, False)
+                    色_影 = PropIni_.SS_DarkShadowColor(サービス種類, FCLib.en.定義_透明度.不透明, False)
+                    色_光陰 = PropIni_.SS_BrightShadowColor(サービス種類, FCLib.en.定義_透明度.不透明, False)
                     Dim is月初実績_許可状態 As Boolean
 
                     ' Calendar view disables every button regardless of client or licence, and
