@@ -284,8 +284,7 @@ Partial Public Class cV4_データ_売掛入金
     End Property
     Public ReadOnly Property _p当月利用分_保険内と保険外合算分 As Int32
         Get
-            Dim ret As Int32 = mAdo.Null2Int(当月請求金額_保険内) + mAdo.Null2Int(当月請求金額_保険外)
-            Return ret
+            Return mAdo.Null2Int(当月請求金額_保険内) + mAdo.Null2Int(当月請求金額_保険外)
         End Get
     End Property
     ''' <summary>
@@ -295,8 +294,7 @@ Partial Public Class cV4_データ_売掛入金
     ''' </summary>
     Private ReadOnly Property _p当月請求金額_共通部分 As Int32 '//現金集金は翌月二段書き
         Get
-            Dim ret As Int32 = _p当月利用分_保険内と保険外合算分 + mAdo.Null2Int(当月調整金額1)
-            Return ret
+            Return _p当月利用分_保険内と保険外合算分 + mAdo.Null2Int(当月調整金額1)
         End Get
     End Property
     ''' <summary>
@@ -343,8 +341,7 @@ Partial Public Class cV4_データ_売掛入金
     Public ReadOnly Property _p自動引落し_当月請求金額 As Int32
         Get
             If _p支払い方法 <> en支払い方法.口座自動引落 Then Return 0
-            Dim ret As Int32 = mAdo.Null2Int(自動引落し_前月繰越し分) + _p当月請求金額_共通部分
-            Return ret
+            Return mAdo.Null2Int(自動引落し_前月繰越し分) + _p当月請求金額_共通部分
         End Get
     End Property
     ''' <summary>
@@ -364,8 +361,7 @@ Partial Public Class cV4_データ_売掛入金
     Public ReadOnly Property _p自動引落し_当月時点_未収分累計 As Int32
         Get
             If _p支払い方法 <> en支払い方法.口座自動引落 Then Return 0
-            Dim ret As Int32 = 当月時点_未収分累計
-            Return ret
+            Return 当月時点_未収分累計
         End Get
     End Property
     Public Property _p自動引落し_振替結果 As c集金代行業者_0基本.en振替結果
@@ -412,8 +408,7 @@ Partial Public Class cV4_データ_売掛入金
     Public ReadOnly Property _p口座振込み_当月請求金額 As Int32
         Get
             If _p支払い方法 <> en支払い方法.指定口座振込 Then Return 0
-            Dim ret As Int32 = mAdo.Null2Int(口座振込み_前月繰越し分) + _p当月請求金額_共通部分
-            Return ret
+            Return mAdo.Null2Int(口座振込み_前月繰越し分) + _p当月請求金額_共通部分
         End Get
     End Property
     ''' <summary>
@@ -438,15 +433,13 @@ Partial Public Class cV4_データ_売掛入金
     Public ReadOnly Property _p口座振込み_当月時点_未収分累計 As Int32
         Get
             If _p支払い方法 <> en支払い方法.指定口座振込 Then Return 0
-            Dim ret As Int32 = 合計_当月のみ未回収分
-            Return ret
+            Return 合計_当月のみ未回収分
         End Get
     End Property
     Public ReadOnly Property _p現金集金_当月請求金額 As Int32
         Get
             If _p支払い方法 <> en支払い方法.現金集金 Then Return 0
-            Dim ret As Int32 = mAdo.Null2Int(現金集金_前月繰越し分) + _p当月請求金額_共通部分
-            Return ret
+            Return mAdo.Null2Int(現金集金_前月繰越し分) + _p当月請求金額_共通部分
         End Get
     End Property
     Public ReadOnly Property _p現金集金_次月繰越し分 As Int32
@@ -467,15 +460,13 @@ Partial Public Class cV4_データ_売掛入金
     Public ReadOnly Property _p現金集金_当月時点_未収分累計 As Int32
         Get
             If _p支払い方法 <> en支払い方法.現金集金 Then Return 0
-            Dim ret As Int32 = 当月時点_未収分累計
-            Return ret
+            Return 当月時点_未収分累計
         End Get
     End Property
     Public ReadOnly Property _pその他_当月請求金額 As Int32
         Get
             If _p支払い方法 <> en支払い方法.その他 Then Return 0
-            Dim ret As Int32 = mAdo.Null2Int(その他_前月繰越し分) + _p当月請求金額_共通部分
-            Return ret
+            Return mAdo.Null2Int(その他_前月繰越し分) + _p当月請求金額_共通部分
         End Get
     End Property
     Public ReadOnly Property _pその他_次月繰越し分 As Int32
@@ -495,8 +486,7 @@ Partial Public Class cV4_データ_売掛入金
     Public ReadOnly Property _pその他_当月時点_未収分累計 As Int32
         Get
             If _p支払い方法 <> en支払い方法.その他 Then Return 0
-            Dim ret As Int32 = 当月時点_未収分累計
-            Return ret
+            Return 当月時点_未収分累計
         End Get
     End Property
     ''' <summary>

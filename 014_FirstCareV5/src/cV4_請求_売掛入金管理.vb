@@ -750,8 +750,7 @@ Public Class cV4_請求_売掛入金管理
     ''' </summary>
     Private Function editKingaku(value As Int32, len As Int32) As String
         value = FCLib.mAdo.Null2Int(value)
-        Dim sRet As String = Right(FCLib.fc.s文字関係.RepeatString(len, " ") & "\" & Format(value, "##,##0"), len)
-        Return sRet
+        Return Right(FCLib.fc.s文字関係.RepeatString(len, " ") & "\" & Format(value, "##,##0"), len)
     End Function
     Private Sub クライアントForm_MyRequestボタン情報初期化(ByVal cmbButton As MyComboButton, データ絶対位置_Index As Int32, ByVal カラムIndex As Integer)
         Dim o As cV4_データ_売掛入金 = 表示データリスト(データ絶対位置_Index).売掛入金管理_データ

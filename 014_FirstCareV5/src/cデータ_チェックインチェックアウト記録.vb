@@ -300,8 +300,7 @@ Public Class cデータ_チェックインチェックアウト記録
             End If
 
             ' The thumbnail is fixed at 106 by 76 for the report list's attachment column.
-            Dim retImage = myImage.createThumbnail(myImage._MyOrgImage, 106, 76, True)
-            Return retImage
+            Return myImage.createThumbnail(myImage._MyOrgImage, 106, 76, True)
         End Get
     End Property
     ''' <summary>

@@ -60,8 +60,7 @@ Public Class cデータ_モニタリング評価
     End Function
 
     Public Overrides Function GetDataClassType() As System.Type
-        Dim t As Type = Me.GetType
-        Return t
+        Return Me.GetType
     End Function
 
     Public Property 新規_データ_計画書_計画書1 As cデータ_計画書_計画書1

@@ -309,8 +309,7 @@ Public Class cデータ_機能訓練記録01_基本
             ' sort by day only.
             Dim ymd = fc.d日付関係.西暦YMD_SQL形式111_Slash(対象年月日)
             ymd &= " 00:00"
-            Dim dt = DateJp.CDate(ymd)
-            Return dt
+            Return DateJp.CDate(ymd)
         End Get
     End Property
     Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者, Iデータ_レポート.GetString記録者

@@ -61,8 +61,7 @@ Public Class cデータ_登録_保険者
 
     Public Overrides Function LoadData_Ado(ByVal adoObj As FCLib.cAdo) As Boolean
 
-        Dim b As Boolean = MyBase.LoadData_Ado(adoObj)
-        Return b
+        Return MyBase.LoadData_Ado(adoObj)
     End Function
 
     Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean

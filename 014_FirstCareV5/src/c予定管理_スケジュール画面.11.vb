@@ -115,8 +115,7 @@ Partial Public Class c予定管理_スケジュール画面
             If mSelect Is Nothing Then Return True
             ' A row counts as no target month when its key is empty or its display text contains
             ' "なし".
-            Dim b As Boolean = mSelect.内部キー = "" OrElse InStr(mSelect.表示テキスト情報(0).表示テキスト, "なし") > 0
-            Return b
+            Return mSelect.内部キー = "" OrElse InStr(mSelect.表示テキスト情報(0).表示テキスト, "なし") > 0
         End Get
     End Property
 

@@ -27,8 +27,7 @@ Partial Public Class c予定管理_スケジュール画面
         End If
         ' Only the first 8 characters of the converted text are kept, and "1日" is appended, so the
         ' result is always day 1 of the selected month.
-        Dim d1 = FCLib.DateJp.CDate(Mid(FCLib.DateJp.元To01(str), 1, 8) & "1日")
-        Return d1
+        Return FCLib.DateJp.CDate(Mid(FCLib.DateJp.元To01(str), 1, 8) & "1日")
     End Function
     Private Function get保険外サービス(ByVal cd As String, ByVal YM As Integer) As cデータ_登録_保険外サービスBase
         ' YM is a yyyymm integer, so 201909 uses the older lookup and 201910 or later uses the

@@ -1818,8 +1818,7 @@ Partial Public Class c利用者_基本画面
         If dlg.dgv.CurrentRow Is Nothing Then Return String.Empty
         Dim row As DataGridViewRow = dlg.dgv.CurrentRow
         If row.Cells(colNm) Is Nothing Then Return String.Empty
-        Dim s As String = row.Cells(colNm).Value.ToString
-        Return s
+        Return row.Cells(colNm).Value.ToString
     End Function
 
     ''' <summary>
