@@ -2151,10 +2151,10 @@ Public Class cデータ_ガイドライン01_フェースシート
         With work_Cell
             .width = 750
         End With
-        Dim kokonoishigai As c印刷_Cell
-        ' kokonoishigai marks the 認知症 row next to the 750-wide rating area. The 判定者 column is
+        Dim 基準セル As c印刷_Cell
+        ' 基準セル marks the 認知症 row next to the 750-wide rating area. The 判定者 column is
         ' built from it.
-        kokonoishigai = work_Cell.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.Y軸方向)
+        基準セル = work_Cell.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.Y軸方向)
         '寝たきり
 
         '寝たきり自立
@@ -2250,7 +2250,7 @@ Public Class cデータ_ガイドライン01_フェースシート
         Next
 
 
-        tmp_Cell = kokonoishigai.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.X軸方向)
+        tmp_Cell = 基準セル.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.X軸方向)
         '----------------------------------
         ' 後表示
         With tmp_Cell
@@ -2274,9 +2274,9 @@ Public Class cデータ_ガイドライン01_フェースシート
             If i_3_1 = 1 Then
                 'tmp_Cell新規作成
                 tmp_Cell = tmp_Cell.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.X軸方向)
-                ' kokonoishigai is re-pointed to the first-row name cell. The 判定日 column is then
+                ' 基準セル is re-pointed to the first-row name cell. The 判定日 column is then
                 ' copied to its right.
-                kokonoishigai = tmp_Cell
+                基準セル = tmp_Cell
             Else
                 '書き込むセルを生成　※3行目
                 tmp_Cell = tmp_Cell.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.Y軸方向)
@@ -2338,7 +2338,7 @@ Public Class cデータ_ガイドライン01_フェースシート
         ''機関名の終わり
 
         '判定日
-        tmp_Cell = kokonoishigai.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.X軸方向)
+        tmp_Cell = 基準セル.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.X軸方向)
         With tmp_Cell
             .width = 50
             .height = 200
@@ -2404,8 +2404,8 @@ Public Class cデータ_ガイドライン01_フェースシート
         End With
         'tmp_Cell新規作成
         '枠
-        kokonoishigai = tmp_Cell.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.左上)
-        With kokonoishigai
+        基準セル = tmp_Cell.CellCopy(pdList, fcLib.en.印刷セル_コピー方向.左上)
+        With 基準セル
             .AttrLine = True
             .FrameBold = 1
             ' Underline from the date text's left at 1180, 590 wide, ending at 1770.

@@ -157,9 +157,9 @@ Public Class cデータ_ガイドライン02_家族状況
         Dim tate_splited_aranged As String() = New String(0) {}
 
         'タイトル
-        Dim hsjd As New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        Dim 印刷セル As New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 13
             .FontBold = True
@@ -174,9 +174,9 @@ Public Class cデータ_ガイドライン02_家族状況
 
         ' The white "2" sits over the right part of the black block at left 0 to 150 to form the
         ' page mark.
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .Text1 = "2"
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 13
@@ -190,9 +190,9 @@ Public Class cデータ_ガイドライン02_家族状況
             .width = 150
         End With
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 13
             .FontBold = True
@@ -205,9 +205,9 @@ Public Class cデータ_ガイドライン02_家族状況
             .height = 0
         End With
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
             .FontBold = True
@@ -220,9 +220,9 @@ Public Class cデータ_ガイドライン02_家族状況
         End With
 
         Dim tate_top As Integer
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 9
             .FontBold = True
@@ -239,14 +239,14 @@ Public Class cデータ_ガイドライン02_家族状況
 
         ' Every band spans 1800: here 750 + 1050, for members 500 + 250 + 130 + 140 + 260 + 520,
         ' and for informal support 260 + 630 + 630 + 280. Keep the sum when changing a width.
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "家族の介護状況・問題点"
-        hsjd.width = 1050
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "家族の介護状況・問題点"
+        印刷セル.width = 1050
 
         Dim yoko_top As Integer
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .NoFrame = False
             .left = 0
             .top = tate_top + 60
@@ -257,8 +257,8 @@ Public Class cデータ_ガイドライン02_家族状況
 
         PrintCell家族図(pdList, 家族図, yoko_top, 10, 8, 36)
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.width = 1050
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.width = 1050
 
         '家族構成
         Dim kazokuArray As String() = New String(0) {}
@@ -270,8 +270,8 @@ Public Class cデータ_ガイドライン02_家族状況
 
         ' Top and left are overwritten below, so the copy direction does not decide where this
         ' first text row lands: left 770, top yoko_top + 20 = 200.
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.上, 1)
-        With hsjd
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.上, 1)
+        With 印刷セル
             .Fontsize = 8
             .FontName = "ＭＳ ゴシック"
             .FontBold = False
@@ -286,14 +286,14 @@ Public Class cデータ_ガイドライン02_家族状況
         End With
 
         For ii As Integer = 2 To 19
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.Text1 = kazokuArray(ii)
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.Text1 = kazokuArray(ii)
 
         Next
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .AttrLineDot = True
             .FrameBold = 1
             .height = 0
@@ -307,16 +307,16 @@ Public Class cデータ_ガイドライン02_家族状況
         End With
 
         For i As Integer = 0 To 18
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             ' Rule lines step by 40 to match the 40-high text rows, giving tops 240, 280 … 960 for
             ' i = 0 to 18, inside the 800-high box that ends at 980.
-            hsjd.top = 240 + 40 * i
+            印刷セル.top = 240 + 40 * i
         Next
 
         Dim tate_top2 As Integer
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 9
             .FontBold = True
@@ -332,29 +332,29 @@ Public Class cデータ_ガイドライン02_家族状況
             .BackColor = grayColor
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "続柄"
-        hsjd.width = 250
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "続柄"
+        印刷セル.width = 250
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "同別居"
-        hsjd.width = 130
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "同別居"
+        印刷セル.width = 130
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "職の有無"
-        hsjd.width = 140
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "職の有無"
+        印刷セル.width = 140
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "健康状態等"
-        hsjd.width = 260
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "健康状態等"
+        印刷セル.width = 260
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "特記事項"
-        hsjd.width = 520
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "特記事項"
+        印刷セル.width = 520
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 7
             .FontBold = False
@@ -369,9 +369,9 @@ Public Class cデータ_ガイドライン02_家族状況
             .top = tate_top2 - 50
         End With
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.Center
             .NoFrame = False
             .left = 0
@@ -382,14 +382,14 @@ Public Class cデータ_ガイドライン02_家族状況
             .width = 500
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 9
             .FontBold = False
@@ -411,37 +411,37 @@ Public Class cデータ_ガイドライン02_家族状況
 
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
         If 介護者_1 = "介護者" Then
-            hsjd.Text1 = "※" & 氏名_1
+            印刷セル.Text1 = "※" & 氏名_1
         Else
-            hsjd.Text1 = "　" & 氏名_1
+            印刷セル.Text1 = "　" & 氏名_1
         End If
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
         If 介護者_2 = "介護者" Then
-            hsjd.Text1 = "※" & 氏名_2
+            印刷セル.Text1 = "※" & 氏名_2
         Else
-            hsjd.Text1 = "　" & 氏名_2
+            印刷セル.Text1 = "　" & 氏名_2
         End If
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
         If 介護者_3 = "介護者" Then
-            hsjd.Text1 = "※" & 氏名_3
+            印刷セル.Text1 = "※" & 氏名_3
         Else
-            hsjd.Text1 = "　" & 氏名_3
+            印刷セル.Text1 = "　" & 氏名_3
         End If
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
         If 介護者_4 = "介護者" Then
-            hsjd.Text1 = "※" & 氏名_4
+            印刷セル.Text1 = "※" & 氏名_4
         Else
-            hsjd.Text1 = "　" & 氏名_4
+            印刷セル.Text1 = "　" & 氏名_4
         End If
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 8
             .FontBold = False
@@ -455,14 +455,14 @@ Public Class cデータ_ガイドライン02_家族状況
             .height = 60
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(性別_1, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(性別_2, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(性別_3, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(性別_4, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(性別_1, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(性別_2, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(性別_3, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(性別_4, 1)
 
         '縦に書けばよいみたい
         Dim tate_aranged As String() = New String() {続柄_0, 続柄_1, 続柄_2, 続柄_3, 続柄_4}
@@ -470,9 +470,9 @@ Public Class cデータ_ガイドライン02_家族状況
             tate_splited_aranged = m印刷処理.MakeSentence(tate_aranged(i), 6, vbCrLf, False)
             ReDim Preserve tate_splited_aranged(2)
             If i = 0 Then
-                hsjd = New c印刷_Cell
-                pdList.Add(hsjd)
-                With hsjd
+                印刷セル = New c印刷_Cell
+                pdList.Add(印刷セル)
+                With 印刷セル
                     .FontName = "ＭＳ ゴシック"
                     .Fontsize = 8
                     .FontBold = False
@@ -485,17 +485,17 @@ Public Class cデータ_ガイドライン02_家族状況
                 End With
 
             Else
-                hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+                印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             End If
 
-            hsjd.Text1 = tate_splited_aranged(1)
-            hsjd.Text2 = tate_splited_aranged(2)
+            印刷セル.Text1 = tate_splited_aranged(1)
+            印刷セル.Text2 = tate_splited_aranged(2)
 
         Next
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 8
             .FontBold = False
@@ -509,18 +509,18 @@ Public Class cデータ_ガイドライン02_家族状況
             .height = 60
             .width = 130
         End With
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(同別居_1, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(同別居_2, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(同別居_3, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(同別居_4, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(同別居_1, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(同別居_2, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(同別居_3, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(同別居_4, 1)
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 8
             .FontBold = False
@@ -533,18 +533,18 @@ Public Class cデータ_ガイドライン02_家族状況
             .width = 140
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(職の有無_1, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(職の有無_2, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(職の有無_3, 1)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(職の有無_4, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(職の有無_1, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(職の有無_2, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(職の有無_3, 1)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(職の有無_4, 1)
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 8
             .FontBold = False
@@ -559,18 +559,18 @@ Public Class cデータ_ガイドライン02_家族状況
             .width = 260
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(健康状態等_1, 8)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(健康状態等_2, 8)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(健康状態等_3, 8)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(健康状態等_4, 8)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(健康状態等_1, 8)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(健康状態等_2, 8)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(健康状態等_3, 8)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(健康状態等_4, 8)
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 8
             .FontBold = False
@@ -583,20 +583,20 @@ Public Class cデータ_ガイドライン02_家族状況
             .width = 520
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(特記事項_1, 15)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(特記事項_2, 15)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(特記事項_3, 15)
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-        hsjd.Text1 = Left(特記事項_4, 15)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(特記事項_1, 15)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(特記事項_2, 15)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(特記事項_3, 15)
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+        印刷セル.Text1 = Left(特記事項_4, 15)
 
         'インフォーマル
         Dim yoko_top2 As Integer
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
             .FontBold = True
@@ -612,15 +612,15 @@ Public Class cデータ_ガイドライン02_家族状況
             .width = 600
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Fontsize = 8
-        hsjd.FontBold = False
-        hsjd.width = 650
-        hsjd.Text1 = "(親戚・近隣・友人・同僚・ボランティア・地域の団体等)"
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Fontsize = 8
+        印刷セル.FontBold = False
+        印刷セル.width = 650
+        印刷セル.Text1 = "(親戚・近隣・友人・同僚・ボランティア・地域の団体等)"
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 9
             .FontBold = True
@@ -634,21 +634,21 @@ Public Class cデータ_ガイドライン02_家族状況
             .BackColor = grayColor
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "活用している支援内容"
-        hsjd.width = 630
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "活用している支援内容"
+        印刷セル.width = 630
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "受けたい支援／必要と思われる支援"
-        hsjd.width = 630
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "受けたい支援／必要と思われる支援"
+        印刷セル.width = 630
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.Text1 = "特記事項"
-        hsjd.width = 280
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.Text1 = "特記事項"
+        印刷セル.width = 280
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .NoFrame = False
             .left = 0
             .top = yoko_top2 + 60
@@ -657,12 +657,12 @@ Public Class cデータ_ガイドライン02_家族状況
             .width = 260
         End With
 
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.width = 630
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.width = 630
-        hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
-        hsjd.width = 280
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.width = 630
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.width = 630
+        印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
+        印刷セル.width = 280
 
         '支援提供
         Dim tate_secondaryPart As String() = New String(0) {}
@@ -672,8 +672,8 @@ Public Class cデータ_ガイドライン02_家族状況
         ' keeps 15 slots, so at most 14 lines print and longer text is cut off.
         ReDim Preserve tate_secondaryPart(14)
 
-        hsjd = New c印刷_Cell
-        With hsjd
+        印刷セル = New c印刷_Cell
+        With 印刷セル
             .Fontsize = 8
             .FontName = "ＭＳ ゴシック"
             .FontBold = False
@@ -689,8 +689,8 @@ Public Class cデータ_ガイドライン02_家族状況
 
         For i = 1 To 14
 
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.Text1 = tate_secondaryPart(i)
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.Text1 = tate_secondaryPart(i)
 
         Next
 
@@ -699,8 +699,8 @@ Public Class cデータ_ガイドライン02_家族状況
         tate_katsuyouPart = m印刷処理.MakeSentence(活用, 20, vbCrLf, False)
         ReDim Preserve tate_katsuyouPart(14)
 
-        hsjd = New c印刷_Cell
-        With hsjd
+        印刷セル = New c印刷_Cell
+        With 印刷セル
             .Fontsize = 8
             .FontName = "ＭＳ ゴシック"
             .FontBold = False
@@ -716,8 +716,8 @@ Public Class cデータ_ガイドライン02_家族状況
 
         For i = 1 To 14
 
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.Text1 = tate_katsuyouPart(i)
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.Text1 = tate_katsuyouPart(i)
 
         Next
 
@@ -726,8 +726,8 @@ Public Class cデータ_ガイドライン02_家族状況
         tate_uketaiPart = m印刷処理.MakeSentence(受けたい, 20, vbCrLf, False)
         ReDim Preserve tate_uketaiPart(14)
 
-        hsjd = New c印刷_Cell
-        With hsjd
+        印刷セル = New c印刷_Cell
+        With 印刷セル
             .Fontsize = 8
             .FontName = "ＭＳ ゴシック"
             .FontBold = False
@@ -743,8 +743,8 @@ Public Class cデータ_ガイドライン02_家族状況
 
         For i = 1 To 14
 
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.Text1 = tate_uketaiPart(i)
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.Text1 = tate_uketaiPart(i)
 
         Next
 
@@ -753,8 +753,8 @@ Public Class cデータ_ガイドライン02_家族状況
         tate_tokkiPart = m印刷処理.MakeSentence(インフォーマル特記, 7, vbCrLf, False)
         ReDim Preserve tate_tokkiPart(14)
 
-        hsjd = New c印刷_Cell
-        With hsjd
+        印刷セル = New c印刷_Cell
+        With 印刷セル
             .Fontsize = 8
             .FontName = "ＭＳ ゴシック"
             .FontBold = False
@@ -768,13 +768,13 @@ Public Class cデータ_ガイドライン02_家族状況
         End With
 
         For i = 1 To 14
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.Text1 = tate_tokkiPart(i)
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.Text1 = tate_tokkiPart(i)
         Next
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .AttrLineDot = True
             .FrameBold = 1
             .height = 0
@@ -784,15 +784,15 @@ Public Class cデータ_ガイドライン02_家族状況
             .top = yoko_top2 + 120
         End With
         For i As Integer = 0 To 12
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
             ' Tops run from yoko_top2 + 120 to yoko_top2 + 600 for i = 0 to 12, inside the frames
             ' that end at yoko_top2 + 640.
-            hsjd.top = yoko_top2 + 120 + 40 * i
+            印刷セル.top = yoko_top2 + 120 + 40 * i
         Next
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .AttrLineDot = True
             .FrameBold = 1
             .height = 0
@@ -802,13 +802,13 @@ Public Class cデータ_ガイドライン02_家族状況
             .top = yoko_top2 + 120
         End With
         For i As Integer = 0 To 12
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.top = yoko_top2 + 120 + 40 * i
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.top = yoko_top2 + 120 + 40 * i
         Next
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .AttrLineDot = True
             .FrameBold = 1
             .height = 0
@@ -818,13 +818,13 @@ Public Class cデータ_ガイドライン02_家族状況
             .top = yoko_top2 + 120
         End With
         For i As Integer = 0 To 12
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.top = yoko_top2 + 120 + 40 * i
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.top = yoko_top2 + 120 + 40 * i
         Next
 
-        hsjd = New c印刷_Cell
-        pdList.Add(hsjd)
-        With hsjd
+        印刷セル = New c印刷_Cell
+        pdList.Add(印刷セル)
+        With 印刷セル
             .AttrLineDot = True
             .FrameBold = 1
             .height = 0
@@ -834,8 +834,8 @@ Public Class cデータ_ガイドライン02_家族状況
             .top = yoko_top2 + 120
         End With
         For i As Integer = 0 To 12
-            hsjd = hsjd.CellCopy(hsjd, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            hsjd.top = yoko_top2 + 120 + 40 * i
+            印刷セル = 印刷セル.CellCopy(印刷セル, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
+            印刷セル.top = yoko_top2 + 120 + 40 * i
         Next
 
     End Sub

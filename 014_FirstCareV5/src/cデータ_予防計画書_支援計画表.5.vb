@@ -16,7 +16,7 @@ Partial Public Class cデータ_予防計画書_支援計画表
         Dim strText() As String
         Dim prevRectTop As Integer
         Dim mCell As c印刷_Cell
-        Dim ewo As c印刷_Cell
+        Dim 印字セル As c印刷_Cell
         Dim FontHeight As Integer
 
         prevRectTop = RefTop 'スタート位置保持
@@ -64,8 +64,8 @@ Partial Public Class cデータ_予防計画書_支援計画表
                 mCell.width = iWidth(j)
             End If
             'ナンバーを印字
-            ewo = mCell.CellCopy(mCell, pdList, FCLib.en.印刷セル_コピー方向.下複数, 1)
-            With ewo
+            印字セル = mCell.CellCopy(mCell, pdList, FCLib.en.印刷セル_コピー方向.下複数, 1)
+            With 印字セル
                 .FontBold = False
                 .NoFrame = True
                 .Text1 = strText(1)
@@ -76,8 +76,8 @@ Partial Public Class cデータ_予防計画書_支援計画表
                 .height = FontHeight
             End With
             For i = 2 To strText.Length - 1
-                ewo = ewo.CellCopy(ewo, pdList, FCLib.en.印刷セル_コピー方向.下単一, 1)
-                ewo.Text1 = strText(i)
+                印字セル = 印字セル.CellCopy(印字セル, pdList, FCLib.en.印刷セル_コピー方向.下単一, 1)
+                印字セル.Text1 = strText(i)
             Next
 
         Next

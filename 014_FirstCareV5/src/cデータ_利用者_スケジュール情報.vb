@@ -170,60 +170,60 @@ Public Class cデータ_利用者_スケジュール情報
 
         '外出外泊の期間
         Dim 外出外泊リスト As New List(Of cデータ_外出外泊)
-        Dim ookDeO As cデータ_外出外泊 = cデータ_外出外泊.Find利用者(Me.外出外泊_リスト, iFK_利用者, i対象年月日_時分, 外出外泊リスト)
+        Dim o外出外泊 As cデータ_外出外泊 = cデータ_外出外泊.Find利用者(Me.外出外泊_リスト, iFK_利用者, i対象年月日_時分, 外出外泊リスト)
 
-        If ookDeO IsNot Nothing Then
+        If o外出外泊 IsNot Nothing Then
 
-            For Each ookDeO In 外出外泊リスト
+            For Each o外出外泊 In 外出外泊リスト
 
                 ' Check order: visit, then clinic, then same-day outing, else overnight stay. A
                 ' same-day visit or clinic trip is never counted as an outing. When several
                 ' records match, the later ones overwrite the earlier ones.
                 If (False) Then
 
-                ElseIf ookDeO.Is面会 Then
+                ElseIf o外出外泊.Is面会 Then
                     oスケジュール情報.Is面会 = True
-                    oスケジュール情報.面会_開始日時 = ookDeO.開始日時
-                    oスケジュール情報.面会_終了日時 = ookDeO.終了日時
-                    oスケジュール情報.面会者 = ookDeO.外出外泊先
+                    oスケジュール情報.面会_開始日時 = o外出外泊.開始日時
+                    oスケジュール情報.面会_終了日時 = o外出外泊.終了日時
+                    oスケジュール情報.面会者 = o外出外泊.外出外泊先
 
-                ElseIf ookDeO.Is受診 Then
+                ElseIf o外出外泊.Is受診 Then
                     oスケジュール情報.Is受診 = True
-                    oスケジュール情報.受診_開始日時 = ookDeO.開始日時
-                    oスケジュール情報.受診_終了日時 = ookDeO.終了日時
-                    oスケジュール情報.受診先 = ookDeO.外出外泊先
-                    oスケジュール情報.受診料 = ookDeO.受診料
-                    oスケジュール情報.受診料_払い済みフラグ = ookDeO.受診料_払い済みフラグ
+                    oスケジュール情報.受診_開始日時 = o外出外泊.開始日時
+                    oスケジュール情報.受診_終了日時 = o外出外泊.終了日時
+                    oスケジュール情報.受診先 = o外出外泊.外出外泊先
+                    oスケジュール情報.受診料 = o外出外泊.受診料
+                    oスケジュール情報.受診料_払い済みフラグ = o外出外泊.受診料_払い済みフラグ
 
-                ElseIf (fc.d日付関係.西暦YMD(ookDeO.開始日時) = fc.d日付関係.西暦YMD(ookDeO.終了日時)) Then
+                ElseIf (fc.d日付関係.西暦YMD(o外出外泊.開始日時) = fc.d日付関係.西暦YMD(o外出外泊.終了日時)) Then
                     '当日帰宅
                     oスケジュール情報.Is外出 = True
-                    oスケジュール情報.外出_開始日時 = ookDeO.開始日時
-                    oスケジュール情報.外出_終了日時 = ookDeO.終了日時
-                    oスケジュール情報.外出先 = ookDeO.外出外泊先
+                    oスケジュール情報.外出_開始日時 = o外出外泊.開始日時
+                    oスケジュール情報.外出_終了日時 = o外出外泊.終了日時
+                    oスケジュール情報.外出先 = o外出外泊.外出外泊先
 
                 Else
                     ' On the first or last day of an overnight stay, the resident counts as home.
                     ' This branch can reset Is外泊 to False after an earlier record set it True.
                     If (is外泊の初日と最終日は外泊としない) Then
-                        If (fc.d日付関係.西暦YMD(i対象年月日_時分) = fc.d日付関係.西暦YMD(ookDeO.開始日時)) OrElse (fc.d日付関係.西暦YMD(i対象年月日_時分) = fc.d日付関係.西暦YMD(ookDeO.終了日時)) Then
+                        If (fc.d日付関係.西暦YMD(i対象年月日_時分) = fc.d日付関係.西暦YMD(o外出外泊.開始日時)) OrElse (fc.d日付関係.西暦YMD(i対象年月日_時分) = fc.d日付関係.西暦YMD(o外出外泊.終了日時)) Then
                             oスケジュール情報.Is外泊 = False
                         Else
                             oスケジュール情報.Is外泊 = True
-                            oスケジュール情報.外泊_開始日時 = ookDeO.開始日時
-                            oスケジュール情報.外泊_終了日時 = ookDeO.終了日時
-                            oスケジュール情報.外泊先 = ookDeO.外出外泊先
+                            oスケジュール情報.外泊_開始日時 = o外出外泊.開始日時
+                            oスケジュール情報.外泊_終了日時 = o外出外泊.終了日時
+                            oスケジュール情報.外泊先 = o外出外泊.外出外泊先
                         End If
                     Else
                         oスケジュール情報.Is外泊 = True
-                        oスケジュール情報.外泊_開始日時 = ookDeO.開始日時
-                        oスケジュール情報.外泊_終了日時 = ookDeO.終了日時
-                        oスケジュール情報.外泊先 = ookDeO.外出外泊先
+                        oスケジュール情報.外泊_開始日時 = o外出外泊.開始日時
+                        oスケジュール情報.外泊_終了日時 = o外出外泊.終了日時
+                        oスケジュール情報.外泊先 = o外出外泊.外出外泊先
                     End If
                 End If
             Next
 
-            ' After the loop, ookDeO holds the last record iterated, so the two flags below
+            ' After the loop, o外出外泊 holds the last record iterated, so the two flags below
             ' reflect only that record.
             oスケジュール情報.Is未記録のため不在のはずが在宅中 = False
             oスケジュール情報.Is未記録のため在宅中のはずが不在 = False
@@ -231,13 +231,13 @@ Public Class cデータ_利用者_スケジュール情報
             ' The outing has started but neither its start nor its end is confirmed, so the
             ' resident is still shown as home. The same flag is set if it is still in progress but
             ' already confirmed as ended.
-            If ookDeO.開始日時 < fc.d日付関係.当日 Then
-                If Not ookDeO.開始_確認済み AndAlso Not ookDeO.終了_確認済み Then
+            If o外出外泊.開始日時 < fc.d日付関係.当日 Then
+                If Not o外出外泊.開始_確認済み AndAlso Not o外出外泊.終了_確認済み Then
                     oスケジュール情報.Is未記録のため不在のはずが在宅中 = True
                 End If
 
-                If fc.d日付関係.当日 < ookDeO.終了日時 Then
-                    If ookDeO.終了_確認済み Then
+                If fc.d日付関係.当日 < o外出外泊.終了日時 Then
+                    If o外出外泊.終了_確認済み Then
                         oスケジュール情報.Is未記録のため不在のはずが在宅中 = True
                     End If
                 End If
@@ -246,8 +246,8 @@ Public Class cデータ_利用者_スケジュール情報
 
             ' The end has passed without confirmation, so the resident is shown as absent when
             ' they should be home. This replaces the earlier flag.
-            If ookDeO.終了日時 < fc.d日付関係.当日 Then
-                If Not ookDeO.終了_確認済み Then
+            If o外出外泊.終了日時 < fc.d日付関係.当日 Then
+                If Not o外出外泊.終了_確認済み Then
                     oスケジュール情報.Is未記録のため不在のはずが在宅中 = False
                     oスケジュール情報.Is未記録のため在宅中のはずが不在 = True
                 End If

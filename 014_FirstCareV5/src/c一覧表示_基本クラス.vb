@@ -2114,100 +2114,100 @@ Public MustInherit Class c一覧表示_基本クラス
                     ' combo uses.
                     .Chk有効 = Not ("" = js.有効フラグ)
                 ElseIf TypeOf data Is c付帯サービス設定と表示.c一覧_日常業務_日付別 Then
-                    Dim kvt As c付帯サービス設定と表示.c一覧_日常業務_日付別 = TryCast(data, c付帯サービス設定と表示.c一覧_日常業務_日付別)
-                    .内部キー_更新キー = kvt.更新キー
-                    .内部キー_FK_利用者 = kvt.FK_利用者
-                    .利用者キャッシュデータ = kvt.cr
-                    .よみ = kvt.cr.KanaSei & " " & kvt.cr.KanaMei
+                    Dim o一覧行 As c付帯サービス設定と表示.c一覧_日常業務_日付別 = TryCast(data, c付帯サービス設定と表示.c一覧_日常業務_日付別)
+                    .内部キー_更新キー = o一覧行.更新キー
+                    .内部キー_FK_利用者 = o一覧行.FK_利用者
+                    .利用者キャッシュデータ = o一覧行.cr
+                    .よみ = o一覧行.cr.KanaSei & " " & o一覧行.cr.KanaMei
 
-                    .Dis利用者名 = kvt.cr.simei
+                    .Dis利用者名 = o一覧行.cr.simei
 
-                    .表示用_サービス日 = kvt.サービス日
+                    .表示用_サービス日 = o一覧行.サービス日
 
                     'カウント数を表示する場合 追記する
-                    If kvt.Is福祉用具 Then
+                    If o一覧行.Is福祉用具 Then
                         ' 福祉用具 rows show a day range. For example, start day 3 and end day 28 give
                         ' "03日 ～ 28日".
-                        .表示用_サービス開始_終了時間 = Format(FCLib.fc.d日付関係.日付D_Int(kvt.開始時間), "00") & "日 ～ " & Format(FCLib.fc.d日付関係.日付D_Int(kvt.終了時間), "00") & "日"
+                        .表示用_サービス開始_終了時間 = Format(FCLib.fc.d日付関係.日付D_Int(o一覧行.開始時間), "00") & "日 ～ " & Format(FCLib.fc.d日付関係.日付D_Int(o一覧行.終了時間), "00") & "日"
                     Else
-                        .表示用_サービス開始_終了時間 = FCLib.fc.d日付関係.時間HM(kvt.開始時間, False)
+                        .表示用_サービス開始_終了時間 = FCLib.fc.d日付関係.時間HM(o一覧行.開始時間, False)
                         ' The end time is added only when it is set and differs from the start
                         ' time.
-                        If mAdo.isNullDate(kvt.終了時間) = False AndAlso
-                            kvt.終了時間 <> kvt.開始時間 Then
-                            .表示用_サービス開始_終了時間 &= "-" & FCLib.fc.d日付関係.時間HM(kvt.終了時間, False)
+                        If mAdo.isNullDate(o一覧行.終了時間) = False AndAlso
+                            o一覧行.終了時間 <> o一覧行.開始時間 Then
+                            .表示用_サービス開始_終了時間 &= "-" & FCLib.fc.d日付関係.時間HM(o一覧行.終了時間, False)
                         End If
                     End If
-                    .表示用_サービス名称 = kvt.サービス名称
-                    .表示用_サービス種類数 = kvt.サービス種類数
+                    .表示用_サービス名称 = o一覧行.サービス名称
+                    .表示用_サービス種類数 = o一覧行.サービス種類数
 
                 ElseIf TypeOf data Is c付帯サービス設定と表示.c一覧_日常業務_月別表示_日付毎用 Then
 
 
-                    Dim kvt As c付帯サービス設定と表示.c一覧_日常業務_月別表示_日付毎用 = TryCast(data, c付帯サービス設定と表示.c一覧_日常業務_月別表示_日付毎用)
+                    Dim o一覧行 As c付帯サービス設定と表示.c一覧_日常業務_月別表示_日付毎用 = TryCast(data, c付帯サービス設定と表示.c一覧_日常業務_月別表示_日付毎用)
 
-                    .表示用_サービス日 = kvt.サービス年月日
-                    .表示用_利用者件数 = kvt.利用者リスト.Count
-                    kvt.Calc日付単位の合計(.表示用_付帯サービス_行ごとの合計件数,
+                    .表示用_サービス日 = o一覧行.サービス年月日
+                    .表示用_利用者件数 = o一覧行.利用者リスト.Count
+                    o一覧行.Calc日付単位の合計(.表示用_付帯サービス_行ごとの合計件数,
                               .表示用_付帯サービス_行ごとの合計金額)
 
                     ' New String(n - 1) {} creates n elements, so an empty list gives a
                     ' zero-length array.
-                    .付帯_サービス_保険外コード = New String(kvt.付帯サービスリスト.Count - 1) {}
-                    .付帯_サービス_保険外件数 = New Integer(kvt.付帯サービスリスト.Count - 1) {}
-                    For ix As Int32 = 0 To kvt.付帯サービスリスト.Count - 1
-                        .付帯_サービス_保険外コード(ix) = kvt.付帯サービスリスト(ix)
-                        .付帯_サービス_保険外件数(ix) = kvt.付帯サービス件数(ix)
+                    .付帯_サービス_保険外コード = New String(o一覧行.付帯サービスリスト.Count - 1) {}
+                    .付帯_サービス_保険外件数 = New Integer(o一覧行.付帯サービスリスト.Count - 1) {}
+                    For ix As Int32 = 0 To o一覧行.付帯サービスリスト.Count - 1
+                        .付帯_サービス_保険外コード(ix) = o一覧行.付帯サービスリスト(ix)
+                        .付帯_サービス_保険外件数(ix) = o一覧行.付帯サービス件数(ix)
                     Next
                     ' Rows per date have no user. A placeholder user keeps them on the user path
                     ' in データセット_現在情報更新 and Reload画面上のリスト.
                     .利用者キャッシュデータ = mCashManager.EmptyCashRiyosya
 
                 ElseIf TypeOf data Is c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用 Then
-                    Dim kvt As c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用 = TryCast(data, c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用)
-                    .内部キー_更新キー = kvt.更新キー
-                    .内部キー_FK_利用者 = kvt.FK_利用者
-                    .利用者キャッシュデータ = kvt.cr
+                    Dim o一覧行 As c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用 = TryCast(data, c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用)
+                    .内部キー_更新キー = o一覧行.更新キー
+                    .内部キー_FK_利用者 = o一覧行.FK_利用者
+                    .利用者キャッシュデータ = o一覧行.cr
 
-                    .表示用_サービス日 = kvt.サービス年月_1日
-                    If kvt.cr.Sei = "川田" Then
-                        kvt = kvt
+                    .表示用_サービス日 = o一覧行.サービス年月_1日
+                    If o一覧行.cr.Sei = "川田" Then
+                        o一覧行 = o一覧行
                     End If
-                    .表示用_付帯サービス限定_被保険者番号 = kvt.被保番号
-                    .表示用_利用回数 = kvt.利用回数
+                    .表示用_付帯サービス限定_被保険者番号 = o一覧行.被保番号
+                    .表示用_利用回数 = o一覧行.利用回数
 
-                    kvt.Calc利用者単位の合計(.表示用_付帯サービス_行ごとの合計件数,
+                    o一覧行.Calc利用者単位の合計(.表示用_付帯サービス_行ごとの合計件数,
                               .表示用_付帯サービス_行ごとの合計金額)
 
-                    .付帯_サービス_保険外コード = New String(kvt.付帯サービスリスト.Count - 1) {}
-                    .付帯_サービス_保険外件数 = New Integer(kvt.付帯サービスリスト.Count - 1) {}
-                    For ix As Int32 = 0 To kvt.付帯サービスリスト.Count - 1
-                        .付帯_サービス_保険外コード(ix) = kvt.付帯サービスリスト(ix)
-                        .付帯_サービス_保険外件数(ix) = kvt.付帯サービス件数(ix)
+                    .付帯_サービス_保険外コード = New String(o一覧行.付帯サービスリスト.Count - 1) {}
+                    .付帯_サービス_保険外件数 = New Integer(o一覧行.付帯サービスリスト.Count - 1) {}
+                    For ix As Int32 = 0 To o一覧行.付帯サービスリスト.Count - 1
+                        .付帯_サービス_保険外コード(ix) = o一覧行.付帯サービスリスト(ix)
+                        .付帯_サービス_保険外件数(ix) = o一覧行.付帯サービス件数(ix)
                     Next
 
                 ElseIf TypeOf data Is c担当職員管理.c一覧_日常業務_担当者管理 Then
-                    Dim kvt As c担当職員管理.c一覧_日常業務_担当者管理 = TryCast(data, c担当職員管理.c一覧_日常業務_担当者管理)
-                    .内部キー_更新キー = kvt.更新キー
-                    .内部キー_FK_利用者 = kvt.FK_利用者
-                    .利用者キャッシュデータ = kvt.cr
-                    .よみ = kvt.cr.KanaSei & " " & kvt.cr.KanaMei
+                    Dim o一覧行 As c担当職員管理.c一覧_日常業務_担当者管理 = TryCast(data, c担当職員管理.c一覧_日常業務_担当者管理)
+                    .内部キー_更新キー = o一覧行.更新キー
+                    .内部キー_FK_利用者 = o一覧行.FK_利用者
+                    .利用者キャッシュデータ = o一覧行.cr
+                    .よみ = o一覧行.cr.KanaSei & " " & o一覧行.cr.KanaMei
 
-                    .Dis利用者名 = kvt.cr.simei
+                    .Dis利用者名 = o一覧行.cr.simei
 
-                    .表示用_サービス日 = kvt.サービス日
+                    .表示用_サービス日 = o一覧行.サービス日
 
                     'カウント数を表示する場合 追記する
-                    If kvt.Is福祉用具 Then
-                        .表示用_サービス開始_終了時間 = Format(FCLib.fc.d日付関係.日付D_Int(kvt.開始時間), "00") & "日 ～ " & Format(FCLib.fc.d日付関係.日付D_Int(kvt.終了時間), "00") & "日"
+                    If o一覧行.Is福祉用具 Then
+                        .表示用_サービス開始_終了時間 = Format(FCLib.fc.d日付関係.日付D_Int(o一覧行.開始時間), "00") & "日 ～ " & Format(FCLib.fc.d日付関係.日付D_Int(o一覧行.終了時間), "00") & "日"
                     Else
-                        .表示用_サービス開始_終了時間 = FCLib.fc.d日付関係.時間HM(kvt.開始時間, False)
-                        If mAdo.isNullDate(kvt.終了時間) = False AndAlso
-                            kvt.終了時間 <> kvt.開始時間 Then
-                            .表示用_サービス開始_終了時間 &= "-" & FCLib.fc.d日付関係.時間HM(kvt.終了時間, False)
+                        .表示用_サービス開始_終了時間 = FCLib.fc.d日付関係.時間HM(o一覧行.開始時間, False)
+                        If mAdo.isNullDate(o一覧行.終了時間) = False AndAlso
+                            o一覧行.終了時間 <> o一覧行.開始時間 Then
+                            .表示用_サービス開始_終了時間 &= "-" & FCLib.fc.d日付関係.時間HM(o一覧行.終了時間, False)
                         End If
                     End If
-                    .表示用_サービス名称 = kvt.サービス名称
+                    .表示用_サービス名称 = o一覧行.サービス名称
 
                 End If
 

@@ -518,14 +518,14 @@ Partial Public Class c予定管理_スケジュール画面
             ' C. Each match removes one item, so duplicate rows pair up one to one.
             .GetRs_Update("T_予定管理_居宅月間", "[FK_プラン_メイン] = '" & Replace(xPlan_Pk, "'", "''") & "'")
             Do Until .EOF = True
-                Dim boh As New c月間DB_データ
-                boh.LoadData_Ado(adoObj, en.プランまたは実績.プラン)
+                Dim 保存済み行 As New c月間DB_データ
+                保存済み行.LoadData_Ado(adoObj, en.プランまたは実績.プラン)
 
-                Dim boj = DB月間予定管理プラン.FirstOrDefault(Function(x) x.更新キー = boh.更新キー)
-                If boj Is Nothing Then
-                    cデータ_基本.DeleteRowsPhysically(adoObj, "T_予定管理_居宅月間", String.Format("[FK_プラン_メイン] Like '{0}' AND [更新キー] = '{1}'", Replace(boh.FK_XXメイン, "'", "''"), Replace(boh.a更新キー, "'", "''")))
+                Dim 一致行 = DB月間予定管理プラン.FirstOrDefault(Function(x) x.更新キー = 保存済み行.更新キー)
+                If 一致行 Is Nothing Then
+                    cデータ_基本.DeleteRowsPhysically(adoObj, "T_予定管理_居宅月間", String.Format("[FK_プラン_メイン] Like '{0}' AND [更新キー] = '{1}'", Replace(保存済み行.FK_XXメイン, "'", "''"), Replace(保存済み行.a更新キー, "'", "''")))
                 Else
-                    DB月間予定管理プラン.Remove(boj)
+                    DB月間予定管理プラン.Remove(一致行)
                 End If
                 .MoveNext()
             Loop
@@ -608,14 +608,14 @@ Partial Public Class c予定管理_スケジュール画面
             ' loop commits them.
             .GetRs_Update("T_予定管理_単位数管理", "[FK_メイン] = '" & Replace(xPlan_Pk, "'", "''") & "'")
             Do Until .EOF = True
-                Dim boh As New c単位数管理DB_データ
-                boh.LoadData_Ado(adoObj, m請求計算情報.DB月単位情報_プラン, False)
+                Dim 保存済み行 As New c単位数管理DB_データ
+                保存済み行.LoadData_Ado(adoObj, m請求計算情報.DB月単位情報_プラン, False)
 
-                Dim boj = DB単位数真理_List_prev.FirstOrDefault(Function(x) x.isEqualスケジュール(boh))
-                If boj Is Nothing Then
+                Dim 一致行 = DB単位数真理_List_prev.FirstOrDefault(Function(x) x.isEqualスケジュール(保存済み行))
+                If 一致行 Is Nothing Then
                     .PhysicalDelete()
                 Else
-                    DB単位数真理_List_prev.Remove(boj)
+                    DB単位数真理_List_prev.Remove(一致行)
                 End If
                 .MoveNext()
             Loop

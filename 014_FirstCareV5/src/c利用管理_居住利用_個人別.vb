@@ -575,26 +575,26 @@ Public Class c利用管理_居住利用_個人別
                 ' Takes this resident's actual monthly records from the first day to the last
                 ' moment of the month. Quotes in the key are doubled.
                 For Each Rs As cAdo In New SelectAll("T_実績管理_居宅_月間", String.Format("[FK_利用者] = '{0}' And [サービス開始日時] Between '{1}' And '{2}'", Replace(riyosyaBase.PK_Key, "'", "''"), fc.d日付関係.西暦YMD(keikaSBcalcTargetDate), 月末), "", fc.AdoObj_Seq)
-                    Dim bxi As New c月間DB_データ
-                    bxi.LoadData_Ado(Rs, en.プランまたは実績.実績)
+                    Dim o実績データ As New c月間DB_データ
+                    o実績データ.LoadData_Ado(Rs, en.プランまたは実績.実績)
                     ' Only records from this company's own office for that service type are kept.
-                    If bxi.FK_サービス事業所 <> 認証適用後のサービス種類別自社FK_事業所List(bxi.対象_サービス種類) Then   '同一事業者内か，これに該当すると取り込んであとで自動請求算定する
+                    If o実績データ.FK_サービス事業所 <> 認証適用後のサービス種類別自社FK_事業所List(o実績データ.対象_サービス種類) Then   '同一事業者内か，これに該当すると取り込んであとで自動請求算定する
                         Continue For
                     End If
-                    Dim svDay As Integer = fc.d日付関係.日付D_Int(bxi.サービス開始日時)
-                    If bxi.Is保険外_スケジュール Then
+                    Dim svDay As Integer = fc.d日付関係.日付D_Int(o実績データ.サービス開始日時)
+                    If o実績データ.Is保険外_スケジュール Then
                         '保険外はOK
                     Else
                         If fc_.Is複合型サービス版_認証済み Then
                             ' Insurance-excluded records always pass. Otherwise the composite
                             ' edition keeps types 77 and 79, and the small multifunction edition
                             ' keeps 73, 75, 68 and 69.
-                            If 77 <> bxi.Intサービス種類 AndAlso 79 <> bxi.Intサービス種類 Then
+                            If 77 <> o実績データ.Intサービス種類 AndAlso 79 <> o実績データ.Intサービス種類 Then
                                 Continue For
                             End If
                         Else
                             If Is小規模多機能版_認証済み Then
-                                If 73 <> bxi.Intサービス種類 AndAlso 75 <> bxi.Intサービス種類 AndAlso 68 <> bxi.Intサービス種類 AndAlso 69 <> bxi.Intサービス種類 Then
+                                If 73 <> o実績データ.Intサービス種類 AndAlso 75 <> o実績データ.Intサービス種類 AndAlso 68 <> o実績データ.Intサービス種類 AndAlso 69 <> o実績データ.Intサービス種類 Then
                                     Continue For
                                 End If
                             End If
@@ -602,28 +602,28 @@ Public Class c利用管理_居住利用_個人別
                     End If
                     ' Initial-addition rows, stand-alone reduction rows and separately calculated
                     ' schedules are not shown.
-                    If bxi.Is地域密着型_7X_初期加算行 Then
+                    If o実績データ.Is地域密着型_7X_初期加算行 Then
                         Continue For
                     End If
-                    If bxi.Is地域密着型_7X_減算独立行 Then
+                    If o実績データ.Is地域密着型_7X_減算独立行 Then
                         Continue For
                     End If
 
-                    If bxi.Is単独算定可能スケジュール Then
+                    If o実績データ.Is単独算定可能スケジュール Then
                         '単独算定はわけてある
                         Continue For
                     End If
 
                     ' Welfare equipment is collected here and marked later across its whole date
                     ' range.
-                    If bxi.Is福祉用具 Then
-                        non_service_Rs.Add(bxi)
+                    If o実績データ.Is福祉用具 Then
+                        non_service_Rs.Add(o実績データ)
                     Else
 
                         '請求金額の再計算
-                        Dim fBase As c請求_月単位情報 = list請求_月単位情報.FirstOrDefault(Function(d) d.PK_XXメイン = bxi.FK_XXメイン)
+                        Dim fBase As c請求_月単位情報 = list請求_月単位情報.FirstOrDefault(Function(d) d.PK_XXメイン = o実績データ.FK_XXメイン)
                         If fBase IsNot Nothing Then
-                            bxi.Setサービスコード再計算(fBase, mCashManager.Get利用者情報(bxi.FK_利用者))
+                            o実績データ.Setサービスコード再計算(fBase, mCashManager.Get利用者情報(o実績データ.FK_利用者))
                         End If
                         ' In this branch every day of the month got a row, in day order, so
                         ' day-of-month minus one is the row index; this holds only until the
@@ -635,7 +635,7 @@ Public Class c利用管理_居住利用_個人別
                             ' Example: "" becomes "通い"; later "通い" becomes "通い・宿泊".
                             Dim sm1 As String = ""
                             If "" = allDusRs.居住利用_居室情報 OrElse 0 = InStr(allDusRs.居住利用_居室情報, "通い") Then
-                                If 1 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) Then
+                                If 1 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) Then
                                     sm1 = "・通い"
                                 End If
                             End If
@@ -647,31 +647,31 @@ Public Class c利用管理_居住利用_個人別
                                 h = "訪介"
                             End If
                             If "" = allDusRs.居住利用_居室情報 OrElse 0 = InStr(allDusRs.居住利用_居室情報, h) Then
-                                If 2 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) Then
+                                If 2 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) Then
                                     sm2 = "・" & h
                                 End If
                             End If
 
                             Dim sm4 As String = ""
                             If "" = allDusRs.居住利用_居室情報 OrElse 0 = InStr(allDusRs.居住利用_居室情報, "訪看") Then
-                                If 6 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) Then
+                                If 6 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) Then
                                     sm4 = "・訪看"
                                 End If
                             End If
 
                             Dim sm3 As String = ""
                             If "" = allDusRs.居住利用_居室情報 OrElse 0 = InStr(allDusRs.居住利用_居室情報, "宿泊") Then
-                                If 3 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) Then
+                                If 3 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) Then
                                     sm4 = "・宿泊"
                                 End If
                             End If
                             If "" = allDusRs.居住利用_居室情報 OrElse 0 = InStr(allDusRs.居住利用_居室情報, "短期") Then
-                                If 8 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) Then
+                                If 8 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) Then
                                     sm4 = "・短期"
                                 End If
                             End If
                             Dim hf As String = ""
-                            If bxi.Is保険外_スケジュール Then
+                            If o実績データ.Is保険外_スケジュール Then
                                 If "" = allDusRs.居住利用_居室情報 OrElse 0 = InStr(allDusRs.居住利用_居室情報, "保険外") Then
                                     hf = "・保険外"
                                 End If
@@ -681,18 +681,18 @@ Public Class c利用管理_居住利用_個人別
                             ' matches the kind: 11 with 2, 13 with 6, 15 with 1, 21 with 3, 22
                             ' with 8.
                             If ii = 0 OrElse
-                                11 = ii AndAlso 2 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) OrElse
-                                        13 = ii AndAlso 6 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) OrElse
-                                        15 = ii AndAlso 1 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) OrElse
-                                        21 = ii AndAlso 3 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) OrElse
-                                        22 = ii AndAlso 8 = fc.ToInt(bxi.対象_7X_小規模多機能_サービス種別, False) Then
+                                11 = ii AndAlso 2 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) OrElse
+                                        13 = ii AndAlso 6 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) OrElse
+                                        15 = ii AndAlso 1 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) OrElse
+                                        21 = ii AndAlso 3 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) OrElse
+                                        22 = ii AndAlso 8 = fc.ToInt(o実績データ.対象_7X_小規模多機能_サービス種別, False) Then
                                 allDusRs.表示用_利用回数 += 1
                             End If
 
                             If Is小規模多機能版_認証済み Then
                             ElseIf Isサービス提供モード Then
-                                If 0 = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 OrElse c請求_基本.Get予防To居宅_サービス種類(bxi.対象_サービス種類) = Format(クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類, "00") OrElse
-                                    c請求_基本.Get総合支援To居宅_サービス種類(bxi.対象_サービス種類) = Format(クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類, "00") Then
+                                If 0 = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 OrElse c請求_基本.Get予防To居宅_サービス種類(o実績データ.対象_サービス種類) = Format(クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類, "00") OrElse
+                                    c請求_基本.Get総合支援To居宅_サービス種類(o実績データ.対象_サービス種類) = Format(クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類, "00") Then
                                     allDusRs.表示用_利用回数 += 1
                                 End If
                             ElseIf Is居住モード Then
@@ -706,21 +706,21 @@ Public Class c利用管理_居住利用_個人別
                         Else
                             ' Service code names build up per service type, each followed by a
                             ' comma.
-                            allDusRs.居住利用_提供したサービス種類List(bxi.対象_サービス種類) &= bxi.サービスコード名称 & ","
-                            If bxi.Is保険外_スケジュール Then
-                                If bxi.Is通所系スケジュール Then
+                            allDusRs.居住利用_提供したサービス種類List(o実績データ.対象_サービス種類) &= o実績データ.サービスコード名称 & ","
+                            If o実績データ.Is保険外_スケジュール Then
+                                If o実績データ.Is通所系スケジュール Then
                                     Dim bxp As cデータ_登録_保険外サービスBase = Nothing
                                     ' The insurance-excluded master is picked by the record's own
                                     ' month. Its stand-alone service type follows the name, so a
                                     ' single entry reads like "name,15".
-                                    If fc.d日付関係.西暦YM_Int(bxi.サービス開始日時) < 201910 Then
-                                        bxp = mCashManager.Get保険外サービス情報(bxi.対象_99_保険外コード)
+                                    If fc.d日付関係.西暦YM_Int(o実績データ.サービス開始日時) < 201910 Then
+                                        bxp = mCashManager.Get保険外サービス情報(o実績データ.対象_99_保険外コード)
                                     Else
-                                        bxp = mCashManager.Get保険外サービス情報_201910(bxi.対象_99_保険外コード)
+                                        bxp = mCashManager.Get保険外サービス情報_201910(o実績データ.対象_99_保険外コード)
                                     End If
 
                                     If "" <> bxp.課金コード Then
-                                        allDusRs.居住利用_提供したサービス種類List(bxi.対象_サービス種類) &= bxp.保険外単独専用_サービス種類
+                                        allDusRs.居住利用_提供したサービス種類List(o実績データ.対象_サービス種類) &= bxp.保険外単独専用_サービス種類
                                     End If
                                 End If
                             End If
@@ -735,7 +735,7 @@ Public Class c利用管理_居住利用_個人別
                             ' Otherwise it shows the short type names joined by "・" in square
                             ' brackets.
                             If list数 <= 1 Then
-                                allDusRs.居住利用_居室情報 = bxi.サービスコード名称
+                                allDusRs.居住利用_居室情報 = o実績データ.サービスコード名称
                             Else
                                 allDusRs.居住利用_居室情報 = ""
                                 For Each cols As KeyValuePair(Of String, String) In allDusRs.居住利用_提供したサービス種類List.GetList_ALL(True)
@@ -808,10 +808,10 @@ Public Class c利用管理_居住利用_個人別
                 If 0 = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 OrElse 17 = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 Then
                     Dim tmpDay As Integer
 
-                    For Each bxi As c月間DB_データ In non_service_Rs
+                    For Each o実績データ As c月間DB_データ In non_service_Rs
                         '日付
-                        Dim s1d As Integer = fc.d日付関係.日付D_Int(bxi.サービス開始日時)
-                        Dim e1d As Integer = fc.d日付関係.日付D_Int(bxi.サービス終了日時)
+                        Dim s1d As Integer = fc.d日付関係.日付D_Int(o実績データ.サービス開始日時)
+                        Dim e1d As Integer = fc.d日付関係.日付D_Int(o実績データ.サービス終了日時)
 
                         For tmpDay = s1d To e1d
 
@@ -833,13 +833,13 @@ Public Class c利用管理_居住利用_個人別
                 ' becomes "(医療訪問看護)".
                 If 0 = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 OrElse 13 = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 Then
                     For Each Rs As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(keikaSBcalcTargetDate, Nothing) & String.Format(" And [FK_利用者] = '{0}'", Replace(riyosyaBase.PK_Key, "'", "''")), "", fc.AdoObj_Seq)
-                        Dim bxi As New c医療_月間DB_データ
-                        bxi.LoadData_Ado(Rs)
-                        If bxi.is単独算定可能スケジュール Then
+                        Dim o実績データ As New c医療_月間DB_データ
+                        o実績データ.LoadData_Ado(Rs)
+                        If o実績データ.is単独算定可能スケジュール Then
                             Continue For
                         End If
                         '日付
-                        Dim d As Integer = fc.d日付関係.日付D_Int(bxi.サービス開始日時)
+                        Dim d As Integer = fc.d日付関係.日付D_Int(o実績データ.サービス開始日時)
                         Dim allDusRs As c一覧表示_データクラス = m全利用者_居住利用リスト(d - 1)
                         If "" <> allDusRs.居住利用_居室情報 AndAlso 0 < InStr(allDusRs.居住利用_居室情報, "医療") Then
                         Else
