@@ -101,7 +101,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
 
     Private Sub Btn最新の予定からの複写_Click(sender As Object, e As EventArgs)
         Dim s As String = mData.選定福祉用具リスト.getスケジュール最新YM(mFirstCare_共通情報.Selected利用者Key)
-        Dim cari As String = get基準年月()
+        Dim s基準年月 As String = get基準年月()
         If s = "" Then
             MsgBox("スケジュールが登録されていません")
             Exit Sub
@@ -109,7 +109,7 @@ Partial Public Class cサービス計画_提供サービス計画書_福祉用�
 
         ' yyyyMM strings are fixed width, so string comparison orders them by month. This warns
         ' when a schedule from 201909 or earlier is copied into a plan dated 201910 or later.
-        If s <= "201909" And cari >= "201910" Then
+        If s <= "201909" And s基準年月 >= "201910" Then
             If MsgBoxResult.No = MsgBox("10月以降の選定福祉用具に9月以前のスケジュールを複写しようとしています。" & vbCrLf & _
                                    "複写後、福祉用具貸与品情報の価格と異なる場合、「単位数」の項目が黄色になります。" & vbCrLf & _
                                    "「単位数」を見直すか、先に10月以降の予定スケジュールを作成してから複写してください。" & vbCrLf & _

@@ -142,10 +142,10 @@ Public Class cデータ_ケア記録用_経過記録
 
 	''' <summary>ケア記録登録・編集ダイアログを生成するメソッド</summary>
 	Public Function CreateDlgケア記録(ByVal IsNew As Boolean, ByVal 設定画面ID As String) As Form Implements Iデータ_レポート.CreateDlgケア記録, Iデータ_ケア記録.CreateDlgケア記録
-		Dim VBT As New dケア記録_経過記録(設定画面ID)
-		VBT.Is新規 = IsNew
-		VBT.mdata = Me
-		Return VBT
+		Dim dlg経過記録 As New dケア記録_経過記録(設定画面ID)
+		dlg経過記録.Is新規 = IsNew
+		dlg経過記録.mdata = Me
+		Return dlg経過記録
 	End Function
 
 	Public ReadOnly Property GetString職種(arg検索中の職種 As String) As String Implements Iデータ_ケア記録.GetString職種

@@ -104,7 +104,7 @@ Public Class cデータ_介護支援経過
     Public Sub PrintKeikakusyoYoko(ByVal printType As Integer, ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)))
         Dim SeparaterList As New List(Of List(Of c複数行))
 
-        Dim abc As New c複数行
+        Dim o記録行 As New c複数行
 
         '' 必要な行数を列数と行数を求める
         For Each t As c記録系_基本 In 詳細行リスト
@@ -115,23 +115,23 @@ Public Class cデータ_介護支援経過
             If isNullDate(t.時刻) = False Then
                 Jikoku = fc.d日付関係.時間HM(t.時刻, False)
             End If
-            abc = New c複数行
-            abc.見出し = m印刷処理.MakeSentence(fc.d日付関係.和暦YMD(t.年月日, False) & vbCrLf & Jikoku & vbCrLf & t.分類 & vbCrLf & t.場所, 11, vbCrLf, False)
-            abc.本文 = m印刷処理.MakeSentence(t.内容, 26, vbCrLf, False)
+            o記録行 = New c複数行
+            o記録行.見出し = m印刷処理.MakeSentence(fc.d日付関係.和暦YMD(t.年月日, False) & vbCrLf & Jikoku & vbCrLf & t.分類 & vbCrLf & t.場所, 11, vbCrLf, False)
+            o記録行.本文 = m印刷処理.MakeSentence(t.内容, 26, vbCrLf, False)
 
             '強調表示
             If t.強調印字オプション = "1" Then
-                abc.強調表示 = True
+                o記録行.強調表示 = True
             Else
-                abc.強調表示 = False
+                o記録行.強調表示 = False
             End If
 
 
             ' 個々のセル行数が多いため行数を合わせる
-            ReDim Preserve abc.見出し(abc.行数)
-            ReDim Preserve abc.本文(abc.行数)
+            ReDim Preserve o記録行.見出し(o記録行.行数)
+            ReDim Preserve o記録行.本文(o記録行.行数)
 
-            cLine.Add(abc)
+            cLine.Add(o記録行)
             SeparaterList.Add(cLine)
         Next
 
@@ -559,7 +559,7 @@ Public Class cデータ_介護支援経過
     Public Sub PrintKeikakusyoTate(ByVal printType As Integer, ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)))
         Dim SeparaterList As New List(Of List(Of c複数行))
 
-        Dim abc As New c複数行
+        Dim o記録行 As New c複数行
 
         '' 必要なセル列数を求める
 
@@ -576,53 +576,53 @@ Public Class cデータ_介護支援経過
             If isNullDate(t.時刻) = False Then
                 Jikoku = fc.d日付関係.時間HM(t.時刻, False)
             End If
-            abc = New c複数行
+            o記録行 = New c複数行
 
             '年月日・時刻
-            abc.本文 = m印刷処理.MakeSentence(fc.d日付関係.和暦YMD(t.年月日, False) & vbCrLf & vbCrLf & Jikoku, 15, vbCrLf, False)
-            GyoSuList(0) = abc.本文.Length
+            o記録行.本文 = m印刷処理.MakeSentence(fc.d日付関係.和暦YMD(t.年月日, False) & vbCrLf & vbCrLf & Jikoku, 15, vbCrLf, False)
+            GyoSuList(0) = o記録行.本文.Length
             If t.強調印字オプション = "1" Then
-                abc.強調表示 = True
+                o記録行.強調表示 = True
             Else
-                abc.強調表示 = False
+                o記録行.強調表示 = False
             End If
 
-            cLine.Add(abc)
+            cLine.Add(o記録行)
 
             '場所
-            abc = New c複数行
-            abc.本文 = m印刷処理.MakeSentence(t.場所, 4, vbCrLf, False)
-            GyoSuList(1) = abc.本文.Length
+            o記録行 = New c複数行
+            o記録行.本文 = m印刷処理.MakeSentence(t.場所, 4, vbCrLf, False)
+            GyoSuList(1) = o記録行.本文.Length
             If t.強調印字オプション = "1" Then
-                abc.強調表示 = True
+                o記録行.強調表示 = True
             Else
-                abc.強調表示 = False
+                o記録行.強調表示 = False
             End If
-            cLine.Add(abc)
+            cLine.Add(o記録行)
 
             '分類
-            abc = New c複数行
-            abc.本文 = m印刷処理.MakeSentence(t.分類, 11, vbCrLf, False)
-            GyoSuList(2) = abc.本文.Length
+            o記録行 = New c複数行
+            o記録行.本文 = m印刷処理.MakeSentence(t.分類, 11, vbCrLf, False)
+            GyoSuList(2) = o記録行.本文.Length
             If t.強調印字オプション = "1" Then
-                abc.強調表示 = True
+                o記録行.強調表示 = True
             Else
-                abc.強調表示 = False
+                o記録行.強調表示 = False
             End If
 
-            cLine.Add(abc)
+            cLine.Add(o記録行)
 
             '内容
-            abc = New c複数行
-            abc.本文 = m印刷処理.MakeSentence(t.内容, 26, vbCrLf, False)
-            GyoSuList(3) = abc.本文.Length
+            o記録行 = New c複数行
+            o記録行.本文 = m印刷処理.MakeSentence(t.内容, 26, vbCrLf, False)
+            GyoSuList(3) = o記録行.本文.Length
             If t.強調印字オプション = "1" Then
-                abc.強調表示 = True
+                o記録行.強調表示 = True
             Else
-                abc.強調表示 = False
+                o記録行.強調表示 = False
             End If
 
-            cLine.Add(abc)
+            cLine.Add(o記録行)
 
             '行数を最大数に合わせる
             '' 見出し、本文とも同じ行数の可能性が高い
@@ -632,16 +632,16 @@ Public Class cデータ_介護支援経過
                 End If
             Next
 
-            For Each abc In cLine
+            For Each o記録行 In cLine
                 ' The body prints indices 1 to 行数, so 行数 is one less than the longest array
                 ' length. Index 0 is never printed. Example: longest length 5 gives 行数 4, a row
                 ' height of 160, and all four arrays resized to upper bound 4.
-                abc.行数 = maxCell - 1
+                o記録行.行数 = maxCell - 1
             Next
 
-            For Each abc In cLine
-                ReDim Preserve abc.見出し(maxCell - 1)
-                ReDim Preserve abc.本文(maxCell - 1)
+            For Each o記録行 In cLine
+                ReDim Preserve o記録行.見出し(maxCell - 1)
+                ReDim Preserve o記録行.本文(maxCell - 1)
 
             Next
 

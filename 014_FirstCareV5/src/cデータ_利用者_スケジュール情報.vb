@@ -143,13 +143,13 @@ Public Class cデータ_利用者_スケジュール情報
                 ' 15:00 on the end day still matches.
                 If i対象年月日_時分 > FCLib.DateJp.CDate(fc.d日付関係.西暦YMD(.終了日) & " 23:59:59") Then Continue For
 
-                Dim DRoomKi As cデータ_NewType_登録_部屋情報 = mCashManager.Get部屋情報(.FK_部屋コード)
-                oスケジュール情報.フロア情報 = c登録_NewType_部屋情報画面.Get建物名称(Mid(.FK_部屋コード, 3, 1)) & " " & DRoomKi.フロア情報
+                Dim o部屋情報 As cデータ_NewType_登録_部屋情報 = mCashManager.Get部屋情報(.FK_部屋コード)
+                oスケジュール情報.フロア情報 = c登録_NewType_部屋情報画面.Get建物名称(Mid(.FK_部屋コード, 3, 1)) & " " & o部屋情報.フロア情報
                 oスケジュール情報.ベッドの種類 = .ベッドの種類
-                oスケジュール情報.表示用通番 = DRoomKi.表示用通番
-                oスケジュール情報.家賃 = FCLib.mAdo.Null2Int(DRoomKi.家賃)
-                oスケジュール情報.部屋名称 = DRoomKi.部屋名称
-                oスケジュール情報.ヘッド名称 = DRoomKi(DRoomKi.コード)
+                oスケジュール情報.表示用通番 = o部屋情報.表示用通番
+                oスケジュール情報.家賃 = FCLib.mAdo.Null2Int(o部屋情報.家賃)
+                oスケジュール情報.部屋名称 = o部屋情報.部屋名称
+                oスケジュール情報.ヘッド名称 = o部屋情報(o部屋情報.コード)
 
                 Dim 予約確定 As Boolean = .予約確定フラグ
 

@@ -518,15 +518,15 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         Dim PageGyoList As New List(Of List(Of List(Of m印刷処理.c複数行)))
         ' When no rows are left on the current page, the first page list is passed over without
         ' printing it and without a page break.
-        Dim ijk As Boolean = If(0 >= Int書き込み可能行数(Page数), True, False)
+        Dim is先頭リスト読み飛ばし As Boolean = If(0 >= Int書き込み可能行数(Page数), True, False)
 
         PageGyoList = m印刷処理.ChangePageList_訪問看護計画書専用(iGyoList, Int書き込み可能行数(Page数), Int2ページ目以降行数, isEnd)
         Dim iPageCnt As Integer = 0
         For Each xPageGyoList In PageGyoList
             iPageCnt += 1
 
-            If True = ijk Then
-                ijk = False
+            If True = is先頭リスト読み飛ばし Then
+                is先頭リスト読み飛ばし = False
             Else
 
                 If iPageCnt <> 1 Then

@@ -144,23 +144,23 @@ Partial Public Class c予定管理_スケジュール画面
         With クライアントForm
             ' In actual mode, bulk delete is allowed only when the care or the medical actual
             ' record has a state; in plan mode it is always allowed.
-            Dim can12 As Boolean = False
+            Dim can一括削除 As Boolean = False
 
             Dim w情報 As c請求_利用者情報
             Dim w請求計算情報_医療 As c医療_請求_利用者情報
             If Me.Is実績 Then
                 If m請求計算情報 IsNot Nothing Then
                     w情報 = Me.m請求計算情報
-                    If "" <> w情報.DB月単位情報_実績.XX_状態 Then can12 = True
+                    If "" <> w情報.DB月単位情報_実績.XX_状態 Then can一括削除 = True
                 End If
                 If Me.m請求計算情報_医療 IsNot Nothing Then
                     w請求計算情報_医療 = Me.m請求計算情報_医療
-                    If "" <> w請求計算情報_医療.DB月単位情報_実績.状態 Then can12 = True
+                    If "" <> w請求計算情報_医療.DB月単位情報_実績.状態 Then can一括削除 = True
                 End If
             Else
-                can12 = True
+                can一括削除 = True
             End If
-            .btnプランの一括削除.Enabled = can12
+            .btnプランの一括削除.Enabled = can一括削除
 
             ' Only the first call after a copy from the previous month marks the screen as
             ' changed.

@@ -947,9 +947,9 @@ Public Class c付帯サービス設定と表示
                     MsgBox("「付帯サービス" & i + 1 & "」を選択してください")
                     Exit For
                 End If
-                Dim iel As String = "設定"
-                If クライアントForm.radio一括解除.Checked Then iel = "解除"
-                If MsgBox("「" & CType(mCmb介護保険サービス名称List(i).SelectedItem, cComboData).表示テキスト情報(0).表示テキスト & "」の一括" & iel & "を行いますか？",
+                Dim 操作名 As String = "設定"
+                If クライアントForm.radio一括解除.Checked Then 操作名 = "解除"
+                If MsgBox("「" & CType(mCmb介護保険サービス名称List(i).SelectedItem, cComboData).表示テキスト情報(0).表示テキスト & "」の一括" & 操作名 & "を行いますか？",
              MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Exit For
                 End If

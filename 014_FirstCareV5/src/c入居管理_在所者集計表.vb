@@ -280,34 +280,34 @@ Public Class c入居管理_在所者集計表
                 If Me.Is仮登録利用者を集計に含む = False AndAlso t.予約確定フラグ = False Then
                     Continue For
                 End If
-                Dim kas As cCashRiyosya = mCashManager.Get利用者情報(t.FK_利用者)
+                Dim o利用者情報 As cCashRiyosya = mCashManager.Get利用者情報(t.FK_利用者)
                 ' Certificate details are those in effect on the reference date.
-                Dim kacHokensyoInf As cCashHokensyo = kas.GetHokensyoInf(Me.基準日, False, "")
+                Dim kacHokensyoInf As cCashHokensyo = o利用者情報.GetHokensyoInf(Me.基準日, False, "")
                 Dim v As New 入居者集計データ()
 
                 wList.Add(v)
 
                 With v
                     .連番 = wList.Count
-                    .FK_利用者 = kas.PK_Key
+                    .FK_利用者 = o利用者情報.PK_Key
                     ' An empty PK_Key marks a reservation with no registered user; it prints as
                     ' 未登録.
-                    If kas.PK_Key <> "" Then
-                        .有効無効印刷 = IIf(kas.IsYuko = True, "", "無効")
+                    If o利用者情報.PK_Key <> "" Then
+                        .有効無効印刷 = IIf(o利用者情報.IsYuko = True, "", "無効")
                     Else
                         .有効無効印刷 = "未登録"
                     End If
-                    .氏名カナ = kas.simeiKana
+                    .氏名カナ = o利用者情報.simeiKana
                     ' With no linked user, name and sex come from the reservation itself.
                     If t.FK_利用者 <> "" Then
-                        .氏名 = kas.simei
-                        .性別 = kas.seibetu
+                        .氏名 = o利用者情報.simei
+                        .性別 = o利用者情報.seibetu
                     Else
                         .氏名 = t.利用者名
                         .性別 = t.性別
                     End If
 
-                    .is自立_チェック用 = kas.Is自立
+                    .is自立_チェック用 = o利用者情報.Is自立
 
 
 
@@ -315,7 +315,7 @@ Public Class c入居管理_在所者集計表
                     .入居日 = t.開始日
                     .入居日印刷 = FCLib.fc.d日付関係.和暦YMD(.入居日, False)
                     .退居日 = t.終了日
-                    .生年月日 = kas.birth
+                    .生年月日 = o利用者情報.birth
                     .年齢 = FCLib.fc.d日付関係.年齢(.生年月日, 基準日)
                     .保険者番号 = kacHokensyoInf.HokensyaNo
                     .被保険者番号 = kacHokensyoInf.HihoNo
@@ -357,7 +357,7 @@ Public Class c入居管理_在所者集計表
                 If Me.Is仮登録利用者を集計に含む = False AndAlso t.予約確定フラグ = False Then
                     Continue For
                 End If
-                Dim kas As cCashRiyosya = mCashManager.Get利用者情報(t.FK_利用者)
+                Dim o利用者情報 As cCashRiyosya = mCashManager.Get利用者情報(t.FK_利用者)
                 Dim k As New 退所者一覧データ()
 
                 wList.Add(k)
@@ -365,30 +365,30 @@ Public Class c入居管理_在所者集計表
                 With k
                     .連番 = wList.Count
 
-                    .FK_利用者 = kas.PK_Key
-                    If kas.PK_Key <> "" Then
-                        .有効無効印刷 = IIf(kas.IsYuko = True, "", "無効")
+                    .FK_利用者 = o利用者情報.PK_Key
+                    If o利用者情報.PK_Key <> "" Then
+                        .有効無効印刷 = IIf(o利用者情報.IsYuko = True, "", "無効")
                     Else
                         .有効無効印刷 = "未登録"
                     End If
-                    .氏名カナ = kas.simeiKana
+                    .氏名カナ = o利用者情報.simeiKana
                     If t.FK_利用者 <> "" Then
-                        .氏名 = kas.simei
-                        .性別 = kas.seibetu
+                        .氏名 = o利用者情報.simei
+                        .性別 = o利用者情報.seibetu
                     Else
                         .氏名 = t.利用者名
                         .性別 = t.性別
                     End If
-                    .is自立_チェック用 = kas.Is自立
+                    .is自立_チェック用 = o利用者情報.Is自立
                     .入居日 = t.開始日
                     .入居日印刷 = FCLib.fc.d日付関係.和暦YMD(.入居日, False)
                     .退居日 = t.終了日
                     .退居日印刷 = FCLib.fc.d日付関係.和暦YMD(.退居日, False)
 
-                    .生年月日 = kas.birth
+                    .生年月日 = o利用者情報.birth
 
                     .予約確定フラグ = t.予約確定フラグ
-                    Dim kacHokensyoInf As cCashHokensyo = kas.GetHokensyoInf(.退居日, False, "")
+                    Dim kacHokensyoInf As cCashHokensyo = o利用者情報.GetHokensyoInf(.退居日, False, "")
                     .退居時_保険者番号 = kacHokensyoInf.HokensyaNo
                     .退居時_被保険者番号 = kacHokensyoInf.HihoNo
                     .退居時_申請区分 = kacHokensyoInf.SinseiKubun

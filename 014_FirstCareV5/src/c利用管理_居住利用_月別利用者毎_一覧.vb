@@ -561,9 +561,9 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
             .MyGridSum.Width = mWidthSum
             'Det行数が11行を超えていたら
             If (.MyGridDet.Rows.Count > 11) Then
-                Dim hang As DataRow
-                hang = dt.NewRow
-                dt.Rows.Add(hang)
+                Dim 新規行 As DataRow
+                新規行 = dt.NewRow
+                dt.Rows.Add(新規行)
                 .MyGridSum.Width -= ScrollLength
                 .MyGridDet.Height += 53
                 .MyGridDet.Height -= ScrollLength

@@ -1417,11 +1417,11 @@ Public Class c利用者_被保画面
                         pキーINJigyosyoNo = "AF"
                     End If
 
-                    Dim tGayko As String = ""
-                    If o.詳細_介護予防居宅介護支援_委託先 Then tGayko = "【委託】"
+                    Dim s委託表示 As String = ""
+                    If o.詳細_介護予防居宅介護支援_委託先 Then s委託表示 = "【委託】"
                     ' Agency items use the office number as internal key. The label uses the name
                     ' for 43, otherwise 46, otherwise AF.
-                    .Items.Add(New cComboData(o.事業所番号 & " " & tGayko &
+                    .Items.Add(New cComboData(o.事業所番号 & " " & s委託表示 &
                                                       o.GetKobetuMeisyo(pキーINJigyosyoNo),
                                               o.事業所番号))
 
