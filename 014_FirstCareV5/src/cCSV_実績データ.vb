@@ -859,8 +859,7 @@ Public Class cCSV_実績データ
 
             If m認証.Is医療訪問看護 Then
                 ' The value "3" must match the check for medical home nursing in Exec.
-                Dim wC = New cComboData("医療訪問看護", "3")
-                .cmbサービス種類選択.Items.Add(wC)
+                .cmbサービス種類選択.Items.Add(New cComboData("医療訪問看護", "3"))
             End If
 
             .cmbサービス種類選択.SelectedIndex = 0

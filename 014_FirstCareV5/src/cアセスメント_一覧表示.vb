@@ -299,8 +299,7 @@ Public Class cアセスメント_一覧表示
                 ai.value.表示用_作成番号 = ai.index + 1
             Next
 
-            Dim ayy = a作成番号.OrderByDescending(Function(i) i.表示用_作成番号)
-            Dim a作成番号_ソート済 As cデータ_簡易アセスメント() = ayy.ToArray
+            Dim a作成番号_ソート済 As cデータ_簡易アセスメント() = a作成番号.OrderByDescending(Function(i) i.表示用_作成番号).ToArray
             アセスメント_印刷(New c印刷_アセスメント_簡易アセスメント(クライアントForm, mFirstCare_共通情報.Selected利用者Key, a作成番号_ソート済, 0, Nothing, 0, Nothing))
         Else
             アセスメント_印刷(New c印刷_アセスメント_簡易アセスメント(クライアントForm, mFirstCare_共通情報.Selected利用者Key, cデータ_基本.MakeList(Of cデータ_簡易アセスメント)(FCLib.mAdo.TBL_ASESUMENTO, $"[FK_利用者] = '{Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")}'", "[作成番号] desc", "", Nothing), 0, Nothing, 0, Nothing))

@@ -671,8 +671,7 @@ Public Class cケア記録_画面制御_検索条件
                 If System.IO.File.Exists(_pFileNameXml) = True Then
                     Dim readClass As cケア記録_データ_検索条件.職員一覧
                     Dim objXmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(cケア記録_データ_検索条件.職員一覧))
-                    Dim retc As Object = objXmlSerializer.Deserialize(objStreamReader)
-                    readClass = CType(retc, cケア記録_データ_検索条件.職員一覧)
+                    readClass = CType(objXmlSerializer.Deserialize(objStreamReader), cケア記録_データ_検索条件.職員一覧)
                     objStreamReader.Close()
                     Return readClass
                 Else

@@ -479,8 +479,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具_選定
 
             ' The picked rental item is loaded into mData, and the dialog then closes through the
             ' OK path.
-            Dim daiyo As cデータ_登録_用具貸与 = mCashManager.Get用具貸与情報(PK_Key)
-            .LoadData_cデータ_登録_用具貸与(daiyo)
+            .LoadData_cデータ_登録_用具貸与(mCashManager.Get用具貸与情報(PK_Key))
 
         End With
 

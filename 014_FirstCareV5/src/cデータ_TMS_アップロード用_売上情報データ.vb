@@ -1406,8 +1406,7 @@ L_START:
             If 6 = Len(w1行分データ.医療_保険者番号) Then
                 w請求先 = cTMS_売上情報データ.en医療保険_請求先.国保
             Else
-                Dim wk1 As String = Mid(w1行分データ.医療_保険者番号, 1, 2)
-                Select Case wk1
+                Select Case Mid(w1行分データ.医療_保険者番号, 1, 2)
                     Case "67",
                         "39"
                         w請求先 = cTMS_売上情報データ.en医療保険_請求先.国保

@@ -246,8 +246,7 @@ Public Class cデータ_ケア記録用_経過記録
 
 	Public ReadOnly Property GetDateソート用日付() As Date Implements Iデータ_ケア記録.GetDateソート用日付, Iデータ_レポート.GetDateソート用日付
 		Get
-			Dim c As String = fc.d日付関係.西暦YMD_SQL形式111_Slash(年月日) & " " & fc.d日付関係.時間HM(時刻, False)
-			Return DateJp.CDate(c)
+			Return DateJp.CDate(fc.d日付関係.西暦YMD_SQL形式111_Slash(年月日) & " " & fc.d日付関係.時間HM(時刻, False))
 		End Get
 	End Property
 	Public ReadOnly Property GetImage掲載() As Image Implements Iデータ_レポート.GetImage掲載

@@ -25,8 +25,7 @@ Public Class cデータ_バイナリ管理
         Else
             ' Regular storage holds the bytes as a string. This conversion must mirror
             ' ConvertBytesToString in the save routine.
-            Dim tmp As String = ado.GetString("データ")
-            Return mAdo.ConvertStringToBytes(tmp)
+            Return mAdo.ConvertStringToBytes(ado.GetString("データ"))
         End If
     End Function
     Public Shared Sub _SharedSaveバイナリ(ado As FCLib.cAdo, ByVal iKey As String, ByVal iValue As Byte(), Optional ByVal fileName As String = Nothing)

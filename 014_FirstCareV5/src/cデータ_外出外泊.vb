@@ -498,8 +498,7 @@ Public Class cデータ_外出外泊
             ' In VB, "" = Nothing is True, so this also looks up an unset name. The result is
             ' written into the saved 利用者名 field.
             If "" = 利用者名 Then
-                Dim temp As cCashRiyosya = mCashManager.Get利用者情報(FK_利用者)
-                利用者名 = temp.simei
+                利用者名 = mCashManager.Get利用者情報(FK_利用者).simei
             End If
             Return 利用者名
         End Get
@@ -511,22 +510,19 @@ Public Class cデータ_外出外泊
             ' The kana is cached after the first lookup. Sex and age below are looked up on every
             ' call.
             If "" = m本人_フリガナ Then
-                Dim temp As cCashRiyosya = mCashManager.Get利用者情報(FK_利用者)
-                m本人_フリガナ = temp.simeiKana
+                m本人_フリガナ = mCashManager.Get利用者情報(FK_利用者).simeiKana
             End If
             Return m本人_フリガナ
         End Get
     End Property
     Public ReadOnly Property 本人_性別() As String
         Get
-            Dim temp As cCashRiyosya = mCashManager.Get利用者情報(FK_利用者)
-            Return temp.seibetu
+            Return mCashManager.Get利用者情報(FK_利用者).seibetu
         End Get
     End Property
     Public ReadOnly Property 本人_年齢() As Integer
         Get
-            Dim temp As cCashRiyosya = mCashManager.Get利用者情報(FK_利用者)
-            Return fc.d日付関係.年齢(temp.birth)
+            Return fc.d日付関係.年齢(mCashManager.Get利用者情報(FK_利用者).birth)
         End Get
     End Property
 #End Region

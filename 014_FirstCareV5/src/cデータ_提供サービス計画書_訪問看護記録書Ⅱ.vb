@@ -1396,8 +1396,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
     ''' does not add those rows to the counter.
     ''' </summary>
     Private Sub s_do改ページ_2行の見出し項目では1行では泣き別れさせないため(i印刷行数 As Integer, ByRef ioPage数 As Integer, ByRef ioRefTop As Integer, ByRef ioPrintDataList As List(Of c印刷_Cell), ThisBlockPdList As List(Of List(Of c印刷_Cell)))
-        Dim mmm As Integer = Int書き込み可能行数(ioPage数)
-        If mmm < i印刷行数 Then
+        If Int書き込み可能行数(ioPage数) < i印刷行数 Then
             ioRefTop = 200
             Int1ページ目書き込み行 = 0
             ioPage数 += 1

@@ -624,8 +624,7 @@ Public Class cレポート_画面制御_検索設定
                 Next
             Else
                 Dim i3 As Integer
-                Dim u As Integer = fm.lstサービス種類.Items.Count - 1
-                For i3 = 0 To u
+                For i3 = 0 To fm.lstサービス種類.Items.Count - 1
                     If .サービス種類番号 = CType(fm.lstサービス種類.Items(i3), cComboData).内部キー Then
                         fm.lstサービス種類.SetSelected(i3, True)
                         blnサービス種類_All = False

@@ -225,8 +225,7 @@ Partial Public Class c予定管理_スケジュール画面
             ' Keep both arrays in the same order.
             Dim a提供票リスト() As List(Of c請求_基本) = {.予定_提供票リスト, .実績_提供票リスト}
             Dim a別表リスト() As List(Of c請求_基本) = {l請求予定, l提供票}
-            Dim cnt As Integer = 0
-            For i As Integer = cnt To a提供票リスト.Length - 1
+            For i As Integer = 0 To a提供票リスト.Length - 1
                 For Each l提供票_本体 As c請求_基本 In a提供票リスト(i)
                     ' Only regional and care-worker improvement add-on rows get their units here,
                     ' and never 福祉用具 rows.

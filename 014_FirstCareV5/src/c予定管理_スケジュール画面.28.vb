@@ -691,8 +691,7 @@ L_事業対象者:
             ' With both offices linked, the facility class of the 15 office on the target date
             ' decides. A class of 3 or 5 fixes code 78.
             If Is提供モード AndAlso 通常_連携先_FK_事業所 <> "" AndAlso 地域密着_連携先_FK_事業所 <> "" AndAlso Is_Term_78(propSelected_対象年月_年月日) Then
-                Dim s2 = mCashManager.Get_サービス事業所情報_PK_Key(通常_連携先_FK_事業所)
-                Dim 地域密着区分_連携先 = s2.詳細_通所介護_施設区分(propSelected_対象年月_年月日, False)
+                Dim 地域密着区分_連携先 = mCashManager.Get_サービス事業所情報_PK_Key(通常_連携先_FK_事業所).詳細_通所介護_施設区分(propSelected_対象年月_年月日, False)
 
                 If 3 = fc.ToInt(地域密着区分_連携先, False) OrElse 5 = fc.ToInt(地域密着区分_連携先, False) Then
                     通常_連携先固定 = True
@@ -1064,8 +1063,7 @@ L_LOOP要介護取り消し:
                                 If is地域密着_を優先で固定する Then
 
                                 Else
-                                    Dim y = propSelected_対象年月_年月日
-                                    If Is_Term_78(y) Then '現在の対象年月
+                                    If Is_Term_78(propSelected_対象年月_年月日) Then '現在の対象年月
                                         .radio地域密着.Enabled = True
                                         .radio地域密着.Visible = True
                                     Else
