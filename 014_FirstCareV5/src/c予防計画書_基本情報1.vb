@@ -409,7 +409,7 @@ Public Class c予防計画書_基本情報1
 
     Private Sub CreateInfo()
         cr = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
-        ' The same date is compared at 415. An insurance end date equal to it leaves 有効TO as
+        ' The same date is compared in クライアントForm_現在情報複写Click. An insurance end date equal to it leaves 有効TO as
         ' it was.
         ch = cr.GetHokensyoInf(#12/31/2099#)
         mCashManager.Get_サービス事業所情報_PK_Key(ch.JigyosyoNo43_Jno_1 + "_0", jjV2)
