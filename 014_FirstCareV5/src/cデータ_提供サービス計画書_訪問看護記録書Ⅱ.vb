@@ -820,115 +820,115 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         ' block's height.
         s_Print実施した看護の内容(kd, printWidth, printDataList, tmpTop, wkLeft, RefTop, 印刷種別)
         Dim ThisBlockPdList As New List(Of List(Of c印刷_Cell))
-        Dim ThisBloclCookieList As New List(Of List(Of c複数行))
-        Dim ioCookieGyoList As New List(Of c複数行)
-        Dim ioCool1 As New c複数行
+        Dim ThisBlockGyoList As New List(Of List(Of c複数行))
+        Dim wGyoList As New List(Of c複数行)
+        Dim wGyo As New c複数行
 
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("バイタルメモ", 6, vbCrLf, False)
             .本文 = 行指定MakeSentence(fc.s文字関係.DecodeChar(Me._MyVital.コメント, True), defaultGyoheightShou, 1)
             ' Both arrays are resized to upper bound .行数. Cell heights come from array length, so
             ' this keeps the heading and body cells equally tall.
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
         Dim ioPageNo As Integer = 0
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("看護・リハビリテーションの内容", 15, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.観察事項_褥瘡, defaultGyoheightShou, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
 
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("食事・水分", 5, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.観察事項_食事水分, defaultGyoheightShou, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
 
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("排泄", 4, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.観察事項_排泄, defaultGyoheightShou, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("皮膚の状態", 5, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.観察事項_皮膚の状態, defaultGyoheightShou, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
-
-
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
 
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+
+
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("精神状態", 4, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.観察事項_精神状態, defaultGyoheightShou, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("睡眠・休養", 5, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.観察事項_睡眠休養, defaultGyoheightShou, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, iyoseLeft, printWidth - iyoseLeft)
 
         Dim tmpPageTop As Integer = RefTop
         Dim GyoKazu As Integer = 5
@@ -1095,22 +1095,22 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         ' Right edge of the body chart image: 10 + 500 = 510.
         Dim KyouduLeft As Integer = pdRec.left + pdRec.width  '.左手+幅
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("処置内容", 2, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.記録事項_人体図部分_処置内容, 36, 15)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
         ' Heading 100 wide at KyouduLeft, body ending exactly at printWidth. IsCountgyo False
         ' means these rows are not counted again, since they were reserved at 942, and the text is
         ' never split across pages.
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 100, printWidth - KyouduLeft - 100, KyouduLeft, False)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 100, printWidth - KyouduLeft - 100, KyouduLeft, False)
 
         '2行の見出し項目では1行では泣き別れさせないため
         GyoKazu = 3
@@ -1173,21 +1173,21 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         RefTop = tmpCell.top + tmpCell.height
 
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("その他", 4, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.記録事項_緩和ケア, 49, 1)
 
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
 
         GyoKazu = 1
         Dim tmpGyoTop As Integer = RefTop
@@ -1213,114 +1213,114 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
             .BackColor = mPrintBackColor_Gray
         End With
         RefTop = pdRec.top + pdRec.height
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("食事状況", 4, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.記録事項_問題点_食事状況, 49, 1)
 
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("睡眠状況", 4, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.記録事項_問題点_睡眠状況, 49, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("服薬状況", 4, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.記録事項_問題点_服薬状況, 49, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("その他", 4, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.記録事項_問題点_その他, 49, 1)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
 
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("介護者の状況及び指導内容", 12, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.記録事項_介護者の状況, 55, 1)
             ' The heading is cut to a single row. Type 2 prints it full width above the body
             ' rather than beside it, so its height need not match the body.
             ReDim Preserve .見出し(1)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
-        s_Print記録書Ⅱ_複数行タイプ2(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, printWidth)
+        s_Print記録書Ⅱ_複数行タイプ2(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, printWidth)
 
         GyoKazu = 2
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("主治医・他機関への連絡", 6, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.主治医への連絡, 49, GyoKazu)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
 
         ' Starts a new page if fewer than GyoKazu rows remain, so a two-row item is not split
         ' across pages. Unlike f_ChangePage_複数行対応でない項目, it adds no start cell to the new list.
         s_do改ページ_2行の見出し項目では1行では泣き別れさせないため(GyoKazu, ioPageNo, RefTop, printDataList, ThisBlockPdList)
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
 
         GyoKazu = 2
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("ケアマネジャーへの連絡", 6, vbCrLf, False)
             .本文 = 行指定MakeSentence(ケアマネへの連絡, 49, GyoKazu)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
         Me.s_do改ページ_2行の見出し項目では1行では泣き別れさせないため(GyoKazu, ioPageNo, RefTop, printDataList, ThisBlockPdList)
 
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
 
 
         GyoKazu = 1
@@ -1366,19 +1366,19 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         RefTop = pdRec.top + pdRec.height
         GyoKazu = 2
 
-        ThisBloclCookieList = New List(Of List(Of c複数行))
-        ioCookieGyoList = New List(Of c複数行)
-        ioCool1 = New c複数行
-        With ioCool1
+        ThisBlockGyoList = New List(Of List(Of c複数行))
+        wGyoList = New List(Of c複数行)
+        wGyo = New c複数行
+        With wGyo
             .見出し = MakeSentence("次回準備するもの", 6, vbCrLf, False)
             .本文 = 行指定MakeSentence(Me.次回用意するもの, 49, 2)
             ReDim Preserve .見出し(.行数)
             ReDim Preserve .本文(.行数)
-            ioCookieGyoList.Add(ioCool1)
+            wGyoList.Add(wGyo)
         End With
-        ThisBloclCookieList.Add(ioCookieGyoList)
+        ThisBlockGyoList.Add(wGyoList)
         Me.s_do改ページ_2行の見出し項目では1行では泣き別れさせないため(GyoKazu, ioPageNo, RefTop, printDataList, ThisBlockPdList)
-        s_Print記録書Ⅱ_複数行タイプ1(ThisBloclCookieList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
+        s_Print記録書Ⅱ_複数行タイプ1(ThisBlockGyoList, printWidth, printDataList, ThisBlockPdList, RefTop, ioPageNo, 200, printWidth - 200)
         'プリントみだし-----
         Dim iCount As Integer = 1
         ' Pages finished during this record were handed to PrintDataListOfList as references, so
@@ -1546,14 +1546,14 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         ' and the counter is untouched. Blocks with 0 rows print nothing.
         Dim Left As Integer = iLeft
         Dim PageACount As Integer
-        Dim printCookieList As New List(Of List(Of List(Of c複数行)))
+        Dim printPageList As New List(Of List(Of List(Of c複数行)))
         If IsCountgyo Then
-            printCookieList = m印刷処理.ChangePageList_訪問看護計画書専用(iGyoList, Me.Int書き込み可能行数(Page数), Int2ページ目以降行数, True)
+            printPageList = m印刷処理.ChangePageList_訪問看護計画書専用(iGyoList, Me.Int書き込み可能行数(Page数), Int2ページ目以降行数, True)
         Else
-            printCookieList.Add(iGyoList)
+            printPageList.Add(iGyoList)
         End If
         PageACount = 0
-        For Each CadrocookList As List(Of List(Of c複数行)) In printCookieList
+        For Each pageGyoList As List(Of List(Of c複数行)) In printPageList
             PageACount += 1
             If 1 <> PageACount Then
                 RefTop = 200
@@ -1565,7 +1565,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
                 printDataList = New List(Of c印刷_Cell)
             End If
             Dim l_BlockKaisu As Integer = 0
-            For Each kmList As List(Of c複数行) In CadrocookList
+            For Each kmList As List(Of c複数行) In pageGyoList
                 l_BlockKaisu = l_BlockKaisu + 1
                 If IsCountgyo Then
                     Me.Int1ページ目書き込み行 = Me.Int1ページ目書き込み行 + kmList(0).行数
@@ -1614,15 +1614,15 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         End If
         Dim Left As Integer = iLeft
         Dim PageCount As Integer
-        Dim printCookieList As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim printPageList As New List(Of List(Of List(Of m印刷処理.c複数行)))
         If IsCountGyo Then
-            printCookieList = m印刷処理.ChangePageList_Vertical_訪問看護計画書専用(iGyoList, Me.Int書き込み可能行数(Page数), Int2ページ目以降行数, True)
+            printPageList = m印刷処理.ChangePageList_Vertical_訪問看護計画書専用(iGyoList, Me.Int書き込み可能行数(Page数), Int2ページ目以降行数, True)
         Else
-            printCookieList.Add(iGyoList)
+            printPageList.Add(iGyoList)
         End If
 
         PageCount = 0
-        For Each CadrocookList As List(Of List(Of m印刷処理.c複数行)) In printCookieList
+        For Each pageGyoList As List(Of List(Of m印刷処理.c複数行)) In printPageList
             PageCount += 1
             If 1 <> PageCount Then
                 RefTop = 200
@@ -1634,7 +1634,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
                 printDataList = New List(Of c印刷_Cell)
             End If
             Dim l_BlockKaisu As Integer = 0
-            For Each kmList As List(Of m印刷処理.c複数行) In CadrocookList
+            For Each kmList As List(Of m印刷処理.c複数行) In pageGyoList
                 l_BlockKaisu += 1
                 Dim l_IsVaridList As Boolean = False
                 If Not (kmList(0).見出し Is Nothing) Then
