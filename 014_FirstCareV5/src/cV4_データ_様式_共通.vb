@@ -1,4 +1,4 @@
-' Written from the 伝送データ checks (c伝送データ_02/10/様式第一/様式第七/様式第十一) and the claim builders (国保連請求CSVCreator, c_______.8) that fill its table before checking.
+' Written from the 伝送データ checks (c伝送データ_02/10/様式第一/様式第七/様式第十一) and the claim builders (国保連請求CSVCreator, c実績管理_一覧.2) that fill its table before checking.
 Option Strict Off
 Option Explicit On
 

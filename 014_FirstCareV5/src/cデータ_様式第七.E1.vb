@@ -1,4 +1,4 @@
-' Written from the callers of cデータ_様式第七 (Calc請求計算, 国保連請求CSVCreator and c_______.8: Add; the TMS invoice step and cデータ_委託手数料_印刷用: the fields) and c伝送データ_様式第七_サービス計画費, whose 項番 fields give the columns; units come from the 介護保険 master (国保連サービスコード).
+' Written from the callers of cデータ_様式第七 (Calc請求計算, 国保連請求CSVCreator and c実績管理_一覧.2: Add; the TMS invoice step and cデータ_委託手数料_印刷用: the fields) and c伝送データ_様式第七_サービス計画費, whose 項番 fields give the columns; units come from the 介護保険 master (国保連サービスコード).
 Option Strict Off
 Option Explicit On
 

@@ -1,4 +1,4 @@
-' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c_______.8: Add様式第二_利用者; the user-invoice calculation: 集計行 / 社会福祉法人行) and the record classes c伝送データ_02_明細情報 / c伝送データ_10_集計情報 / c伝送データ_12_社会福祉法人, whose 項番 fields give the columns.
+' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c実績管理_一覧.2: Add様式第二_利用者; the user-invoice calculation: 集計行 / 社会福祉法人行) and the record classes c伝送データ_02_明細情報 / c伝送データ_10_集計情報 / c伝送データ_12_社会福祉法人, whose 項番 fields give the columns.
 Option Strict Off
 Option Explicit On
 

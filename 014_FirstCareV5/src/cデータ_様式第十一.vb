@@ -1,4 +1,4 @@
-' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c_______.8: Add) and c伝送データ_様式第十一_給付管理票, whose 項番 fields give the columns.
+' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c実績管理_一覧.2: Add) and c伝送データ_様式第十一_給付管理票, whose 項番 fields give the columns.
 Option Strict Off
 Option Explicit On
 

@@ -1,4 +1,4 @@
-' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c画面_国保連or包括.Output請求ファイル, cデータ_様式第一.MakeCSV_様式第一データ, c_______.8) and the 伝送データ record classes whose 項番 fields give the CSV columns.
+' Written from its callers (Calc請求計算, 国保連請求CSVCreator, c画面_国保連or包括.Output請求ファイル, cデータ_様式第一.MakeCSV_様式第一データ, c実績管理_一覧.2) and the 伝送データ record classes whose 項番 fields give the CSV columns.
 Option Strict Off
 Option Explicit On
 
