@@ -516,11 +516,11 @@ Partial Public Class cデータ_サービス計画_基本調査票
 
         '** 緊急用テキスト枠書き2行の左
         Const 一文字幅 = 29
-        Dim RWk As String
+        Dim 住所文 As String
         ' Only the part after "〒" goes through the mask, so the mark prints even when the address
         ' is hidden.
-        RWk = "〒" & m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, Me.緊急連絡先_郵便番号 & " " & Me.緊急連絡先_都道府県 & Me.緊急連絡先_市区町村 & Me.緊急住所, 0)
-        複数行 = m印刷処理.MakeSentence(RWk, 一文字幅 - 8, vbCrLf, False)
+        住所文 = "〒" & m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, Me.緊急連絡先_郵便番号 & " " & Me.緊急連絡先_都道府県 & Me.緊急連絡先_市区町村 & Me.緊急住所, 0)
+        複数行 = m印刷処理.MakeSentence(住所文, 一文字幅 - 8, vbCrLf, False)
         ' Lines are read from index 1. Resizing to 2 makes sure indices 1 and 2 exist when the
         ' text wraps to fewer lines, and cuts off any third line and beyond.
         ReDim Preserve 複数行(2)
@@ -530,7 +530,7 @@ Partial Public Class cデータ_サービス計画_基本調査票
         With TCell
             ' The length includes the "〒" and the space. Over 22 characters the text drops to 7pt
             ' and moves down 5 so two lines fit in the 50-high cell.
-            If Len(RWk) > 22 Then
+            If Len(住所文) > 22 Then
                 .Fontsize = 7
                 .top = .top + 5
             Else
@@ -546,8 +546,8 @@ Partial Public Class cデータ_サービス計画_基本調査票
         End With
 
         ' ここから住所を書く
-        RWk = "〒" & Me.利用者_郵便番号 & " " & Me.利用者住所_都道府県 & Me.利用者住所_市区町村 & Me.利用者_住所
-        複数行 = m印刷処理.MakeSentence("住所：" & m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, RWk, 0), 28, vbCrLf, False)
+        住所文 = "〒" & Me.利用者_郵便番号 & " " & Me.利用者住所_都道府県 & Me.利用者住所_市区町村 & Me.利用者_住所
+        複数行 = m印刷処理.MakeSentence("住所：" & m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, 住所文, 0), 28, vbCrLf, False)
         ReDim Preserve 複数行(2)
         ' 右列を書く
         CurrentPrintData = CurrentPrintData.CellCopy(CurrentPrintData, P印刷データList, en.印刷セル_コピー方向.左, 1)
@@ -628,8 +628,8 @@ Partial Public Class cデータ_サービス計画_基本調査票
             .width = 1230
         End With
         '主治医住所 テキスト枠 左列
-        RWk = "〒" & m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, Me.主治医_郵便番号 & " " & Me.主治医_都道府県 & Me.主治医_市区町村 & Me.主治医住所, 0)
-        複数行 = m印刷処理.MakeSentence("住所:" & RWk, 25, vbCrLf, False)
+        住所文 = "〒" & m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, Me.主治医_郵便番号 & " " & Me.主治医_都道府県 & Me.主治医_市区町村 & Me.主治医住所, 0)
+        複数行 = m印刷処理.MakeSentence("住所:" & 住所文, 25, vbCrLf, False)
         ReDim Preserve 複数行(2)
         'ここから住所の文字列を書く
         CurrentPrintData = New c印刷_Cell

@@ -1509,13 +1509,13 @@ Public Class cデータ_モニタリング評価
         Dim ZHeight As Integer
         Dim ZLine As Integer
         Dim HDai As String
-        Dim HZoku As String
+        Dim s今後の対応 As String
 
         ' データ通しNo was given from 1 in the order of 詳細_目標別評価行データ when the print blocks were built,
         ' so subtracting 1 gives that row's index. The array must not be reordered or replaced
         ' between building the blocks and printing them.
         HDai = Me.詳細_目標別評価行データ(StrList(0).データ通しNo - 1).達成状況
-        HZoku = Me.詳細_目標別評価行データ(StrList(0).データ通しNo - 1).今後の対応
+        s今後の対応 = Me.詳細_目標別評価行データ(StrList(0).データ通しNo - 1).今後の対応
 
         AllGyoKaisu += 1
 
@@ -1707,28 +1707,28 @@ Public Class cデータ_モニタリング評価
                         .Fontsize = 7
                     End With
                     ' Val turns an empty or non-numeric 今後の対応 into 0, which circles nothing.
-                    If Val(HZoku) = 1 Then drawCircle(dataCell, pdList)
+                    If Val(s今後の対応) = 1 Then drawCircle(dataCell, pdList)
 
                     dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
                     With dataCell
                         .Text1 = " 2.プラン変更"
                         .width = 175
                     End With
-                    If Val(HZoku) = 2 Then drawCircle(dataCell, pdList)
+                    If Val(s今後の対応) = 2 Then drawCircle(dataCell, pdList)
 
                     dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
                     With dataCell
                         .Text1 = " 3.プラン終結"
                         .width = 175
                     End With
-                    If Val(HZoku) = 3 Then drawCircle(dataCell, pdList)
+                    If Val(s今後の対応) = 3 Then drawCircle(dataCell, pdList)
 
                     dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
                     With dataCell
                         .Text1 = " 4.その他"
                         .width = 120
                     End With
-                    If Val(HZoku) = 4 Then drawCircle(dataCell, pdList)
+                    If Val(s今後の対応) = 4 Then drawCircle(dataCell, pdList)
 
                     GyoKaisu += 1
 
@@ -1764,21 +1764,21 @@ Public Class cデータ_モニタリング評価
                 .width = 175
                 .Fontsize = 7
             End With
-            If Val(HZoku) = 1 Then drawCircle(dataCell, pdList)
+            If Val(s今後の対応) = 1 Then drawCircle(dataCell, pdList)
 
             dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
             With dataCell
                 .Text1 = " 2.プラン変更"
                 .width = 175
             End With
-            If Val(HZoku) = 2 Then drawCircle(dataCell, pdList)
+            If Val(s今後の対応) = 2 Then drawCircle(dataCell, pdList)
 
             dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
             With dataCell
                 .Text1 = " 3.プラン終結"
                 .width = 175
             End With
-            If Val(HZoku) = 3 Then drawCircle(dataCell, pdList)
+            If Val(s今後の対応) = 3 Then drawCircle(dataCell, pdList)
 
             dataCell = dataCell.CellCopy(dataCell, pdList, en.印刷セル_コピー方向.右, 1)
             With dataCell
@@ -1786,7 +1786,7 @@ Public Class cデータ_モニタリング評価
                 .width = 120
             End With
 
-            If Val(HZoku) = 4 Then drawCircle(dataCell, pdList)
+            If Val(s今後の対応) = 4 Then drawCircle(dataCell, pdList)
             GyoKaisu += 1
         End If
 

@@ -760,19 +760,19 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
         Dim Honbun_Gyou_Offset As Integer = 35
         Dim DefaultOfset As Integer = 0
         Dim TopPoint As Integer
-        Dim Shimi() As String
+        Dim 見出し配列() As String
         Dim FirstCell As c印刷_Cell
         Dim Cel As c印刷_Cell
 
         TopPoint = RefTop
-        Shimi = StrList(0).見出し
-        ' An array with fewer than two elements is grown so Shimi(1) exists. The frame then gets
+        見出し配列 = StrList(0).見出し
+        ' An array with fewer than two elements is grown so 見出し配列(1) exists. The frame then gets
         ' one text row of height 45 (1 × 35 + 10).
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
 
         ' When the first heading line contains a carriage return, the row pitch drops from 35 to
         ' 10.
-        If InStr(Shimi(1), vbCr) > 0 Then
+        If InStr(見出し配列(1), vbCr) > 0 Then
             Honbun_Gyou_Offset = 10
         End If
 
@@ -789,7 +789,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .left = 0
             ' The height is the number of text rows times the pitch, plus 10. An upper bound of 3
             ' gives 3 × 35 + 10 = 115.
-            .height = (Shimi.Length - 1) * Honbun_Gyou_Offset + 10
+            .height = (見出し配列.Length - 1) * Honbun_Gyou_Offset + 10
             If Is訪問看護_利用者状況記録() Then
                 .width = 630
             Else
@@ -811,21 +811,21 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .Fontsize = 9
             .FontBold = False
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
             .top = .top + 10
             .left = .left + 1
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
 
         Next
 
-        Shimi = StrList(0).本文
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(0).本文
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
         FirstCell = FirstCell.CellCopy(FirstCell, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With FirstCell
             .NoFrame = False
@@ -840,7 +840,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
 
             .top = .top + 5
@@ -848,9 +848,9 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
         Next
     End Sub
 
@@ -899,15 +899,15 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
         Dim Honbun_Gyou_Offset As Integer = 35
         Dim DefaultOfset As Integer = 0
         Dim TopPoint As Integer
-        Dim Shimi() As String
+        Dim 見出し配列() As String
         Dim FirstCell As c印刷_Cell
         Dim Cel As c印刷_Cell
 
         TopPoint = RefTop
-        Shimi = StrList(0).見出し
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(0).見出し
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
 
-        If InStr(Shimi(1), vbCr) > 0 Then
+        If InStr(見出し配列(1), vbCr) > 0 Then
             Honbun_Gyou_Offset = 10
         End If
 
@@ -923,7 +923,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
             .top = RefTop
             .left = 0
-            .height = (Shimi.Length - 1) * Honbun_Gyou_Offset + 10
+            .height = (見出し配列.Length - 1) * Honbun_Gyou_Offset + 10
             .width = 項目_幅
         End With
 
@@ -936,7 +936,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .BackColor = Color.White
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.中央
 
@@ -945,14 +945,14 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
 
         Next
 
-        Shimi = StrList(0).本文
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(0).本文
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
         FirstCell = FirstCell.CellCopy(FirstCell, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With FirstCell
             .NoFrame = False
@@ -966,7 +966,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
 
             .top = .top + 5
@@ -974,14 +974,14 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
         Next
 
         ''''''''''''
-        Shimi = StrList(1).見出し
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(1).見出し
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
 
 
         FirstCell = FirstCell.CellCopy(FirstCell, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
@@ -996,7 +996,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.中央
 
             .top = .top + 5
@@ -1004,13 +1004,13 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
         Next
         '_-----------
-        Shimi = StrList(1).本文
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(1).本文
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
 
 
         FirstCell = FirstCell.CellCopy(FirstCell, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
@@ -1025,7 +1025,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.中央
 
             .top = .top + 5
@@ -1033,9 +1033,9 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
         Next
     End Sub
 
@@ -1080,15 +1080,15 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
         Dim Honbun_Gyou_Offset As Integer = 35
         Dim DefaultOfset As Integer = 0
         Dim TopPoint As Integer
-        Dim Shimi() As String
+        Dim 見出し配列() As String
         Dim FirstCell As c印刷_Cell
         Dim Cel As c印刷_Cell
 
         TopPoint = RefTop
-        Shimi = StrList(0).見出し
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(0).見出し
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
 
-        If InStr(Shimi(1), vbCr) > 0 Then
+        If InStr(見出し配列(1), vbCr) > 0 Then
             Honbun_Gyou_Offset = 10
         End If
 
@@ -1105,7 +1105,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .left = 0
             ' The height follows the same rule as PrintKeikakusyoBody1: heading rows times the
             ' pitch, plus 10.
-            .height = (Shimi.Length - 1) * Honbun_Gyou_Offset + 10
+            .height = (見出し配列.Length - 1) * Honbun_Gyou_Offset + 10
             .width = サブヘッダー_Page1_幅
             .BackColor = mBrivariaModule.mPrintBackColor_Gray
 
@@ -1120,7 +1120,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
 
             .top = .top + 10
@@ -1128,14 +1128,14 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
 
         Next
 
-        Shimi = StrList(0).本文
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(0).本文
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
         FirstCell = FirstCell.CellCopy(FirstCell, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
         With FirstCell
             .NoFrame = False
@@ -1149,7 +1149,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
 
             .top = .top + 5
@@ -1157,14 +1157,14 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
         Next
 
         ''''''''''''
-        Shimi = StrList(1).見出し
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(1).見出し
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
 
 
         FirstCell = FirstCell.CellCopy(FirstCell, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
@@ -1180,7 +1180,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
 
             .top = .top + 5
@@ -1188,13 +1188,13 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
         Next
         '_-----------
-        Shimi = StrList(1).本文
-        If Shimi.Length <= 1 Then ReDim Preserve Shimi(1)
+        見出し配列 = StrList(1).本文
+        If 見出し配列.Length <= 1 Then ReDim Preserve 見出し配列(1)
 
 
         FirstCell = FirstCell.CellCopy(FirstCell, pdList, FCLib.en.印刷セル_コピー方向.右, 1)
@@ -1210,7 +1210,7 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .FontBold = False
 
             .NoFrame = True
-            .Text1 = Shimi(1)
+            .Text1 = 見出し配列(1)
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左
 
             .top = .top + 5
@@ -1218,9 +1218,9 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
             .height = Honbun_Gyou_Offset
         End With
 
-        For y = 2 To Shimi.Length - 1
+        For y = 2 To 見出し配列.Length - 1
             Cel = Cel.CellCopy(Cel, pdList, FCLib.en.印刷セル_コピー方向.下, 1)
-            Cel.Text1 = Shimi(y)
+            Cel.Text1 = 見出し配列(y)
         Next
     End Sub
 

@@ -494,20 +494,20 @@ Partial Public Class c予定管理_スケジュール画面
         ' 　DELETE されるのは，月間スケジュール情報としては登録されていないもの
         Dim DB月間予定管理プラン As New List(Of c月間DB_データ)
 
-        Dim oBOG As c月間DB_データ
+        Dim o複製 As c月間DB_データ
         For Each o月間プラン As c月間DB_データ In DBYotei
-            oBOG = New c月間DB_データ
+            o複製 = New c月間DB_データ
 
             ' 実績からの移動？？？
-            oBOG.Clone(o月間プラン)
+            o複製.Clone(o月間プラン)
 
             ' Plan rows are re-keyed to the plan main key. Helper assignments and 課金情報 are not
             ' carried over from 実績.
-            oBOG.FK_XXメイン = xPlan_Pk
-            oBOG.Clearヘルパーアサイン情報()
-            oBOG.課金情報_リスト = ""
+            o複製.FK_XXメイン = xPlan_Pk
+            o複製.Clearヘルパーアサイン情報()
+            o複製.課金情報_リスト = ""
 
-            DB月間予定管理プラン.Add(oBOG)
+            DB月間予定管理プラン.Add(o複製)
         Next
         ' 同じ実績IDを使う
         With adoObj
