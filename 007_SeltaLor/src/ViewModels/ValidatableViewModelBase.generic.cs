@@ -40,11 +40,12 @@ namespace SeltaLor.ViewModels
             // The model property must hold a bool, or the unboxing cast throws
             // InvalidCastException.
             var oldValue = (bool)modelPropertyInfo.GetValue(this.model);
-            // Only the local copy is updated here, and PropertyChanged is raised before the model
-            // is written below. A handler that reads Model still sees the old value.
-            if (this.SetAndRaisePropertyChanged(ref oldValue, newValue, propertyName))
+            // The model is written before PropertyChanged is raised, so a handler that reads Model
+            // sees the new value.
+            if (!Equals(oldValue, newValue))
             {
                 modelPropertyInfo.SetValue(this.model, newValue);
+                this.RaisePropertyChanged(propertyName);
                 return true;
             }
 
@@ -63,9 +64,10 @@ namespace SeltaLor.ViewModels
             var modelPropertyInfo = GetPropertyInfo<TModel>(propertyName);
             // Same pattern as the bool overload. The model property must hold an int.
             var oldValue = (int)modelPropertyInfo.GetValue(this.model);
-            if (this.SetAndRaisePropertyChanged(ref oldValue, newValue, propertyName))
+            if (!Equals(oldValue, newValue))
             {
                 modelPropertyInfo.SetValue(this.model, newValue);
+                this.RaisePropertyChanged(propertyName);
                 return true;
             }
 
@@ -85,9 +87,10 @@ namespace SeltaLor.ViewModels
             // A null model value casts to string without error, so null-to-value changes are
             // detected.
             var oldValue = (string)modelPropertyInfo.GetValue(this.model);
-            if (this.SetAndRaisePropertyChanged(ref oldValue, newValue, propertyName))
+            if (!Equals(oldValue, newValue))
             {
                 modelPropertyInfo.SetValue(this.model, newValue);
+                this.RaisePropertyChanged(propertyName);
                 return true;
             }
 
@@ -109,9 +112,10 @@ namespace SeltaLor.ViewModels
             // value type a null throws on unboxing. Overload resolution picks the bool, int and
             // string overloads ahead of this one.
             var oldValue = (TValue)modelPropertyInfo.GetValue(this.model);
-            if (this.SetAndRaisePropertyChanged(ref oldValue, newValue, propertyName))
+            if (!Equals(oldValue, newValue))
             {
                 modelPropertyInfo.SetValue(this.model, newValue);
+                this.RaisePropertyChanged(propertyName);
                 return true;
             }
 
