@@ -70,6 +70,7 @@ Public MustInherit Class Abstractデータ_計画書系_新規_複写_関連デ�
         Dim rtn As Boolean = MyBase.SaveData_Ado(adoObj, isNew)
 
         OutPutDebugPrint("新規", rtn, Me.GetType.FullName, Me.SQL_TblName, Me.SQL_Find)
+        If rtn = False Then Return False
 
         If isNew Then
             For Each g As cデータ_基本 In List新規作成時関連データ

@@ -142,4 +142,65 @@ Partial Public Class DataLayerTests
         Assert.Equal({2, 1}, listed.Select(Function(m) m.回数))
     End Sub
 
+    <Fact>
+    Public Sub Plan_ANewSheetWhoseOwnRowIsRefusedAddsNoRelatedRows()
+        ' A new sheet with a related row: when its own save is refused, the related row is not written either.
+        Dim sheet As New SheetWithARelatedRow
+        Dim ado As cAdo = fc.AdoObj_Upd
+        Assert.True(sheet.SaveData_Lock直後(ado, True))
+        ado.GetRs_Update(sheet.SQL_TblName, "[更新キー] Is Null")
+        Assert.False(sheet.SaveData_Ado(ado, True))
+
+        Dim related As Integer = 0
+        For Each rec As cAdo In New SelectAll(RelatedRowOfASheet.Table, "[FK_利用者] = 'RR1'", "", Nothing)
+            related += 1
+        Next
+        Assert.Equal(0, related)
+    End Sub
+
+    Private Class SheetWithARelatedRow
+        Inherits Abstractデータ_計画書系_新規_複写_関連データ有
+        Public FK_利用者 As String = "RR1"
+        Public Sub New()
+            MyBase.New(Nothing, "T_サービス計画_提供_機能訓練計画書01_基本")
+        End Sub
+        Public Overrides Function GetDataClassType() As Type
+            Return Me.GetType
+        End Function
+        Public Overrides Sub Create関連データリストインスタンス(argList As List(Of cデータ_基本))
+            argList.Add(New RelatedRowOfASheet)
+        End Sub
+        Public Overrides Function Load関連データリストAt複写時(argList As List(Of cデータ_基本), adoObj As cAdo) As Boolean
+            Return True
+        End Function
+        Public Overrides Function Load関連データリストAt削除時(argList As List(Of cデータ_基本), adoObj As cAdo) As Boolean
+            Return True
+        End Function
+        Public Overrides Function 新規作成時の処理AtSaveDataLocked(adoObj As cAdo) As Boolean
+            Return True
+        End Function
+        Public Overrides Function SaveData_Extra(adoObj As cAdo, ByRef isUpdate As Boolean) As Boolean
+            Return False
+        End Function
+    End Class
+
+    Private Class RelatedRowOfASheet
+        Inherits cデータ_基本
+        Implements Iデータ_計画書系_新規_複写_関連データ有
+        Public Const Table As String = "T_サービス計画_提供_機能訓練計画書04_評価"
+        Public FK_利用者 As String
+        Public Sub New()
+            MyBase.New(Nothing, Table)
+        End Sub
+        Public Overrides Function GetDataClassType() As Type
+            Return Me.GetType
+        End Function
+        Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_計画書系_新規_複写_関連データ有.Createデータインスタンス
+            Return New RelatedRowOfASheet
+        End Function
+        Public Sub SetParamaterTo関連データAt新規作成時(ParentData As cデータ_基本) Implements Iデータ_計画書系_新規_複写_関連データ有.SetParamaterTo関連データAt新規作成時
+            FK_利用者 = DirectCast(ParentData, SheetWithARelatedRow).FK_利用者
+        End Sub
+    End Class
+
 End Class
