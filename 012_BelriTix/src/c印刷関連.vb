@@ -227,11 +227,13 @@ Public Class c印刷関連
             ' チェックする文字列を取得
             Select Case Mid(text, nn, 1)
                 Case "ー", "(", "（", ")", "）"     ' 90°回転が必要な文字列
-                    angle = 90          ' 90°回転
                     ' RotateTransform multiplies onto the current transform, so the rotation stays
                     ' in effect until the next upright character reverses it. angle records that
-                    ' state.
-                    g.RotateTransform(angle)            ' 回転
+                    ' state, and a character after another rotated one is not turned again.
+                    If angle = 0 Then
+                        angle = 90          ' 90°回転
+                        g.RotateTransform(angle)            ' 回転
+                    End If
                     ' Under the 90° rotation the axes swap, so the vertical position yy is passed
                     ' as the x argument.
                     g.DrawString(Mid(text, nn, 1), fontObj, brush, CSng(yy - 1), -16)

@@ -140,4 +140,13 @@ Public Class ReportsTests
         rpt.Run()
         Assert.Equal(rpt.Document.Pages(0).Height - rpt.PageSettings.Margins.Bottom - 0.25F, footer.CurrentLocation.Y, 3)
     End Sub
+
+    <Fact>
+    Public Sub VerticalText_ALongDashThenABracketTurnsBackUprightForTheNextCharacter()
+        ' A side button's caption drawn downwards: "ー" and "（" lie on their side, "あ" stands up again.
+        Using page As New Bitmap(60, 200), g As Graphics = Graphics.FromImage(page), f As New Font("ＭＳ ゴシック", 9)
+            c印刷関連.draw文字列_たて_サイドボタン専用(g, 0, 0, 60, 200, "ー（あ", Color.Black, f)
+            Assert.True(g.Transform.IsIdentity)
+        End Using
+    End Sub
 End Class
