@@ -1350,6 +1350,7 @@ Public Class SQLServerAccess
             Dim wk As String = ""
             Dim 更新キー As String = ""
             sqlCmd.CommandText = ""
+            sqlCmd.Parameters.Clear()
 
             Try
                 With TableSchema
