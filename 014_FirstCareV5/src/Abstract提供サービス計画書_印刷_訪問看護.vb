@@ -267,6 +267,7 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
             Dim l指示書List As New List(Of cデータ_提供サービス計画書_訪問看護指示書)
             If TypeOf (Me.PrintTargetData) Is cデータ_提供サービス計画書_訪問看護指示書 Then
                 l指示書List.Add(CType(Me.PrintTargetData, cデータ_提供サービス計画書_訪問看護指示書))
+                m指示書キーList = New List(Of Integer) From {l指示書List(0).PK_指示書基準}
             Else
                 m指示書キーList = New List(Of Integer)
 
@@ -282,14 +283,12 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
                 doPrint指示書(v, arg印刷データ)
             Next
         Else
-            If m基本情報画面からの一括印刷 OrElse m一覧からの印刷 Then
-                m指示書キーList = New List(Of Integer)
-                For Each v In cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問看護指示書)("T_サービス計画_提供_訪問看護指示書",
-                                                                     $"[FK_計画基準]={mKeyOf関連データ}",
-                                                                     "[指示書番号] asc", "", Nothing)
-                    m指示書キーList.Add(v.PK_指示書基準)
-                Next
-            End If
+            m指示書キーList = New List(Of Integer)
+            For Each v In cデータ_基本.MakeList(Of cデータ_提供サービス計画書_訪問看護指示書)("T_サービス計画_提供_訪問看護指示書",
+                                                                 $"[FK_計画基準]={mKeyOf関連データ}",
+                                                                 "[指示書番号] asc", "", Nothing)
+                m指示書キーList.Add(v.PK_指示書基準)
+            Next
         End If
 
 

@@ -62,4 +62,49 @@ Partial Public Class DataLayerTests
         Assert.Equal({"本3", "本4", "本5"}, pages(2)(0).本文.Skip(1))
     End Sub
 
+    ''' <summary>The 指示書 screen's print, its dialog ticking the 指示書 and also the 計画書.</summary>
+    Private Class InstructionAndPlanPrint
+        Inherits FirstCareV5.c提供サービス計画書_印刷_訪問看護_指示書以降_指示書
+        Public Sub New(target As FirstCareV5.cデータ_提供サービス計画書_訪問看護指示書)
+            MyBase.New(Nothing, target.FK_利用者, {}, 0, target, target.指示書番号, "訪問看護指示書", {target})
+        End Sub
+        Public Sub Print(pages As List(Of List(Of FirstCareV5.c印刷_Cell)))
+            Is印刷対象_訪問看護指示書 = True
+            Is印刷対象_訪問看護計画書 = True
+            doPrint各計画書毎の印刷(pages)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub NursingInstructionPrint_WithThePlanTickedPrintsThePlanOfThatInstruction()
+        OnOwnDatabase(
+            Sub()
+                For Each rec As FCLib.cAdo In New FCLib.SelectAppend("T_サービス計画_提供_訪問看護指示書", FCLib.fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("FK_利用者", "KYNP0001")
+                    rec.SetInt("FK_計画基準", 9)
+                    rec.SetInt("PK_指示書基準", 1)
+                    rec.SetInt("指示書番号", 1)
+                Next
+                For Each rec As FCLib.cAdo In New FCLib.SelectAppend("T_サービス計画_提供_訪問看護計画書", FCLib.fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("FK_利用者", "KYNP0001")
+                    rec.SetInt("FK_指示書基準", 1)
+                    rec.SetInt("計画書番号Renew", 1)
+                Next
+                Dim instruction = FirstCareV5.cデータ_基本.MakeList(Of FirstCareV5.cデータ_提供サービス計画書_訪問看護指示書)(
+                    "T_サービス計画_提供_訪問看護指示書", "[PK_指示書基準] = 1", "", "", Nothing).Single()
+                ' As the print's preview holds them: the 計画書's pages go to m印刷処理's list.
+                Dim pages As New List(Of List(Of FirstCareV5.c印刷_Cell))
+                FirstCareV5.m印刷処理.PrintDataListOfList = pages
+                Try
+                    Call New InstructionAndPlanPrint(instruction).Print(pages)
+                    ' The 指示書's page, then the 計画書's.
+                    Assert.Equal(2, pages.Count)
+                Finally
+                    FirstCareV5.m印刷処理.PrintDataListOfList = Nothing
+                End Try
+            End Sub)
+    End Sub
+
 End Class
