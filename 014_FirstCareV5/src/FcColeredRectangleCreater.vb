@@ -8,8 +8,5 @@ Public Class FcColeredRectangleCreater
         Dim myPen = New Pen(Color.FromArgb(61, 123, 173), 2)
         g.DrawRectangle(myPen, rect)
         myPen.Dispose()
-        ' This also disposes g, so the caller must not draw with that Graphics after this
-        ' call.
-        g.Dispose()
     End Sub
 End Class

@@ -104,4 +104,17 @@ Public Class CommonControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SelectedRowFrame_leaves_the_paint_Graphics_usable_for_the_rest_of_the_paint()
+        ' As a selected row's Paint handler: the frame on the event's Graphics, then more drawing on it.
+        Using page As New Bitmap(40, 20), g As Graphics = Graphics.FromImage(page)
+            g.Clear(Color.White)
+            FcColeredRectangleCreater.Draw(g, New Rectangle(0, 0, 40, 20))
+            g.FillRectangle(Brushes.Black, 10, 5, 10, 5)
+            g.Flush()
+            Assert.Equal(Color.FromArgb(61, 123, 173).ToArgb(), page.GetPixel(0, 10).ToArgb())
+            Assert.Equal(Color.Black.ToArgb(), page.GetPixel(15, 7).ToArgb())
+        End Using
+    End Sub
+
 End Class
