@@ -108,7 +108,7 @@ Public Class c印刷_機能訓練計画書
         With pCell枠外上部1行目_4分割目
             .NoFrame = True
             .FontSet(10, "ＭＳ ゴシック", False, False)
-            .Text1 = "No. " & Math.Max(1, Me.m通所介護計画書_基本情報.計画書番号)
+            .Text1 = "No. " & Math.Max(1, If(Me.m通所介護計画書_基本情報 Is Nothing, 0, Me.m通所介護計画書_基本情報.計画書番号))
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.ec印刷セル_テキスト印刷位置_左詰め
         End With
 

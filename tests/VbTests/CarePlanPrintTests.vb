@@ -83,4 +83,19 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TrainingPlanPrint_WithoutBasicPlanInfoNumbersItOne()
+        ' A 機能訓練計画書 handed no basic plan info: its number falls back to 1 and the care level is left blank.
+        OnOwnDatabase(
+            Sub()
+                AddUserWithCard("KYTP0001", "き", "1000000021")
+                mCashManager.ReloadCashData(True)
+                c提供サービス計画_機能訓練計画書.s_CreateDictionary訓練内容マスター()
+                Dim plan As New cデータ_提供サービス計画_機能訓練計画01_基本 With {.FK_利用者 = "KYTP0001"}
+                Dim pages As New List(Of List(Of c印刷_Cell))
+                Call New c印刷_機能訓練計画書(Nothing, plan, Date.MinValue).doPrint機能訓練計画書(pages, 2350, 1950)
+                Assert.Contains(pages.SelectMany(Function(p) p), Function(c) c.Text1 = "No. 1")
+            End Sub)
+    End Sub
+
 End Class
