@@ -658,7 +658,7 @@ Partial Public Class cCashJigyosyo
             Dim r初期 As cデータ_登録_初期値情報 = f_get初期値情報()
 
             If "65" = iサービス種類 Then
-                Return r初期.val対象_65_栄養改善加算
+                Return r初期.val対象_65_運動器機能向上
             ElseIf "66" = iサービス種類 Then
                 Return r初期.val対象_66_運動器機能向上
             ElseIf "A5" = iサービス種類 Then

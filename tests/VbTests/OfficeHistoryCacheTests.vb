@@ -3,7 +3,8 @@ Imports FirstCareV5
 
 ''' <summary>
 ''' The office cache's 通所介護 施設区分 (what the 通所介護 balloon checks), after 事業所情報 saves an office with its
-''' fiscal-year 施設区分 and a history row (適用開始日別), on DataLayerTests' database.
+''' fiscal-year 施設区分 and a history row (適用開始日別), and the own 予防通所介護 office's 運動器機能向上 default, on
+''' DataLayerTests' database.
 ''' </summary>
 Partial Public Class DataLayerTests
 
@@ -24,6 +25,32 @@ Partial Public Class DataLayerTests
         Assert.Equal("7.大規模型事業所（Ⅱ）", office.f_Get事象優先_事業所体制_施設区分("15", 201810, #10/15/2018#))
         ' 事業所情報 shows the office's history rows again (its list asks for サービス種類 = 15 as a number).
         Assert.Equal("7.大規模型事業所（Ⅱ）", Assert.Single(cデータ_登録_事業所_履歴管理.makeList通所介護_施設区分_履歴情報(saved.PK_サービス事業者)).施設区分)
+    End Sub
+
+    <Fact>
+    Public Sub OwnPreventiveDayOffice_ExerciseLookupGivesTheExerciseDefault()
+        ' The own 予防通所介護 (65) office, with the registered defaults 運動器機能向上 on and 栄養改善 off.
+        With fc.AdoObj_Upd
+            .GetRs_Update("M_登録情報_自社", "")
+            If .EOF Then .Append()
+            .SetString("自己_PK_事業所_65", "OX_J65")
+            .Update()
+        End With
+        mCashManager.ReloadCashData(True)
+        Dim defaults As cデータ_登録_初期値情報 = mCashManager.m初期値情報
+        mCashManager.m初期値情報 = New cデータ_登録_初期値情報 With {.通所_65_運動器機能向上 = True, .通所_65_栄養改善 = False}
+        Try
+            Dim office As New cCashJigyosyo With {.PK_サービス事業者 = "OX_J65"}
+            Assert.Equal("2.該当", office.f_Get事象優先_事業所体制_介護予防通所系_運動器機能向上体制(65))
+        Finally
+            mCashManager.m初期値情報 = defaults
+            With fc.AdoObj_Upd
+                .GetRs_Update("M_登録情報_自社", "")
+                .SetString("自己_PK_事業所_65", "")
+                .Update()
+            End With
+            mCashManager.ReloadCashData(True)
+        End Try
     End Sub
 
 End Class
