@@ -430,7 +430,7 @@ Partial Public Class c月間DB_データ
 
     Public ReadOnly Property 対象_13_二人訪問_複２ As String
         Get
-            Return CStr(IIf(0 < InStr(対象_サービスコード名称, "・複２"), "2.該当", "1.非該当"))
+            Return CStr(IIf(0 < InStr(対象_サービスコード名称, "・複１２") OrElse 0 < InStr(対象_サービスコード名称, "・複２２"), "2.該当", "1.非該当"))
         End Get
     End Property
 

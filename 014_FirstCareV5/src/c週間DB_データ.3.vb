@@ -337,8 +337,9 @@ Partial Public Class c週間DB_データ
     End Property
     Public ReadOnly Property 対象_13_二人訪問_複２ As String
         Get
-            ' This matches both 複２１ and 複２２, that is type Ⅱ of either length.
-            Return IIf(InStr(対象_サービスコード名称, "・複２") > 0, "2.該当", "1.非該当")
+            ' A second digit of ２ marks 30 minutes or more, so this matches 複１２ and 複２２, type
+            ' Ⅰ or Ⅱ.
+            Return IIf(InStr(対象_サービスコード名称, "・複１２") > 0 OrElse InStr(対象_サービスコード名称, "・複２２") > 0, "2.該当", "1.非該当")
         End Get
     End Property
 

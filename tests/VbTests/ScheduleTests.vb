@@ -74,4 +74,13 @@ Public Class ScheduleTests
         Assert.Equal("", msg)
         Assert.Equal("A261", code)
     End Sub
+
+    <Fact>
+    Public Sub Two_staff_nursing_visit_of_30_minutes_or_more_is_told_by_the_second_digit()
+        ' 複１ marks 30分未満 (複１１, 複２１); 複２ marks 30分以上 (複１２, 複２２), in the month and the week rows alike.
+        For Each row In {New With {.Name = "訪看Ⅰ３・複２１", .Over = "1.非該当"}, New With {.Name = "訪看Ⅰ３・複１２", .Over = "2.該当"}}
+            Assert.Equal(row.Over, New c月間DB_データ With {.対象_サービスコード名称 = row.Name}.対象_13_二人訪問_複２)
+            Assert.Equal(row.Over, New c週間DB_データ With {.対象_サービスコード名称 = row.Name}.対象_13_二人訪問_複２)
+        Next
+    End Sub
 End Class
