@@ -538,13 +538,14 @@ Partial Public Class c請求_月単位情報
         ' 30.
         temp_日割_終了日付 = fc.d日付関係.日付D_Int(fc.d日付関係.月末(Me.XX_対象年月))
         If 76 = iサービス種類 Then
-            ' For type 76 with a mid-month change, the range starts on the change day. With a
-            ' change on day 15 of a 31-day month, days 15 to 31 are scanned.
+            ' For type 76 with a mid-month change from 予防 to 居宅, the range starts on the change
+            ' day. With a change on day 15 of a 31-day month, days 15 to 31 are scanned. From 居宅
+            ' to 予防 it ends the day before, so days 1 to 14 are scanned.
             If i被保険者証情報.Is月途中_予防_居宅 Then
                 '利用開始／終了が対象月内の場合: i被保険者証情報.年月_開始日/年月_終了日は名称が逆にした方がわかりやすい
                 'リストに追加する一行目開始が "被保険者証_月途中_制度が変わる 日付"(11月1日から移行)
                 temp_日割_開始日付 = i被保険者証情報.月途中_変更日
-            ElseIf i被保険者証情報.Is月途中_予防_居宅 Then
+            ElseIf i被保険者証情報.Is月途中_居宅_予防 Then
                 temp_日割_終了日付 = i被保険者証情報.月途中_変更日 - 1
             Else
             End If

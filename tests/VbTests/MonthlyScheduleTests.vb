@@ -110,4 +110,17 @@ Public Class MonthlyScheduleTests
         Dim stay As New c月間DB_データ With {.対象_サービス種類 = "73", .対象_7X_小規模多機能_サービス種別 = en.enumToString(en.小規模多機能サービス種別.宿泊, True)}
         Assert.True(stay.Is小規模多機能_宿泊スケジュール)
     End Sub
+
+    <Fact>
+    Public Sub A_care_to_support_change_mid_month_ends_the_76_day_scan_the_day_before_the_change()
+        ' 定期巡回 (76) with pro-rata periods 3-5 and 20-25; the certificate turns from 要介護 to 要支援 on the 15th.
+        Dim month As New c請求_月単位情報("KY9", 0) With {.XX_対象年月 = 202304}
+        c請求_月単位情報.c日割フィールド対応情報.f_append日割期間(month, 76, 3, 5)
+        c請求_月単位情報.c日割フィールド対応情報.f_append日割期間(month, 76, 20, 25)
+        Dim cert As New c請求_保険証情報 With {.Is月途中_居宅_予防 = True, .月途中_変更日 = 15}
+
+        Dim periods = month.f_Make日割期間(76, cert, 0, 0)
+
+        Assert.Equal({"3-5"}, periods.Select(Function(p) p.開始日付 & "-" & p.終了日付))
+    End Sub
 End Class
