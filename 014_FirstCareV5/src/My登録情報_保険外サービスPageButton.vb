@@ -73,8 +73,6 @@ Public Class My登録情報_保険外サービスPageButton
         btn居住モード._MyClicking,
         btn提供モード._MyClicking
 
-        RaiseEvent _MyButtonsClicking(sender, isCancel)
-
         ' The flag is True only during the client check, so the check can tell that it is running
         ' for a page change.
         Run.クライアントClass.Is他の画面へ移ろうとしているとき = True

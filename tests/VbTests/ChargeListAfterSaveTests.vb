@@ -38,6 +38,25 @@ Partial Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub ChargePageButtons_AskTheirListenersOncePerPress()
+        UseOtherInfoFrame("-1")
+        Try
+            ' The 居住 page's notice is closed as a user would.
+            Using closer As New Timer With {.Interval = 300, .Enabled = True}
+                AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+                Run.DispatchPage(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_保険外サービス, 0, True)
+                Dim bar = DirectCast(Run.クライアントForm.Controls.Find("My登録情報_保険外サービスPageButton1", True)(0), My登録情報_保険外サービスPageButton)
+                Dim asked As Integer
+                AddHandler bar._MyButtonsClicking, Sub(sender As MyButton, ByRef isCancel As Boolean) asked += 1
+                FollowUpTests.Press(bar.btn居住モード)
+                Assert.Equal(1, asked)
+            End Using
+        Finally
+            CloseOtherInfo()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StaffGroupScreen_PutsItsButtonsBelowTheSheetTabs()
         Try
             OpenOtherInfo("-1", en.画面PageNo_登録情報_その他情報.職員グループ)
