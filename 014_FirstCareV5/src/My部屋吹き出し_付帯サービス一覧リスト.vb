@@ -364,7 +364,7 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト
 		CheckBox1.Focus()
 	End Sub
 
-	Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
+	Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 		Dim 押されたキー As Integer = e.KeyCode
 
 		Dim txt As TextBox = CType(sender, TextBox)
@@ -407,7 +407,7 @@ LabelElse:
 			e.SuppressKeyPress = True
 		End If
 	End Sub
-	Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+	Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		If mIsIgnoreEvent Then Return
 
 		Dim txt As TextBox = CType(sender, TextBox)

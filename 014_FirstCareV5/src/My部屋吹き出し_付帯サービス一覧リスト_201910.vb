@@ -356,7 +356,7 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト_201910
         Public int選択行Idx As Integer
     End Class
 
-    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
+    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs)
         Dim iKey As Integer = e.KeyCode
         Dim w売上数量TextBox As TextBox = sender
 
@@ -392,7 +392,7 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト_201910
 
 
     End Sub
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs)
         If Me.mIsIgnoreEvent Then Exit Sub 'イベント処理無視
 
         Dim wTxb As TextBox = sender

@@ -54,4 +54,27 @@ Partial Public Class DataLayerTests
             End Using
         Next
     End Sub
+
+    <Fact>
+    Public Sub RoomChargeLists_RaiseRowChangedOncePerQuantityEdit()
+        Dim load = GetType(Windows.Forms.UserControl).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using list As New FirstCareV5.My部屋吹き出し_付帯サービス一覧リスト_201910
+            load.Invoke(list, {EventArgs.Empty})
+            list.Items = New List(Of FirstCareV5.My部屋吹き出し_付帯サービス一覧リスト_201910.c一行データ) From {New FirstCareV5.My部屋吹き出し_付帯サービス一覧リスト_201910.c一行データ With {.Code = "H101"}}
+            Dim changed As Integer
+            AddHandler list._ev行Changed, Sub() changed += 1
+            list.TextBox1.Text = "2"
+            Assert.Equal(1, changed)
+            Assert.Equal(2, list.Items(0).個数)
+        End Using
+        Using list As New FirstCareV5.My部屋吹き出し_付帯サービス一覧リスト
+            load.Invoke(list, {EventArgs.Empty})
+            list.Items = New List(Of FirstCareV5.My部屋吹き出し_付帯サービス一覧リスト.c一行データ) From {New FirstCareV5.My部屋吹き出し_付帯サービス一覧リスト.c一行データ With {.Code = "H101"}}
+            Dim changed As Integer
+            AddHandler list._ev行Changed, Sub() changed += 1
+            list.TextBox1.Text = "2"
+            Assert.Equal(1, changed)
+            Assert.Equal(2, list.Items(0).個数)
+        End Using
+    End Sub
 End Class
