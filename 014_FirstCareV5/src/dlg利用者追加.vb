@@ -18,7 +18,7 @@ Partial Public Class dlg利用者追加
         For i = 1 To i事業所数 - 1
             Dim kido1 As String = $"14{i.ToString("00")}000000_0"
             Dim o As cデータ_登録_事業所 = Nothing
-            For Each ado In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_任意のキー("", kido1), adoObj)
+            For Each ado In New SelectUpdate("M_登録情報_サービス事業者", SQL_検索_任意のキー("PK_サービス事業者", kido1), adoObj)
                 o = New cデータ_登録_事業所 : o.LoadData_Ado(ado) : Exit For
             Next
             If o Is Nothing Then
