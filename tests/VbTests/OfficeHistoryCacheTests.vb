@@ -53,4 +53,16 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub UserTestDataDialog_MakesAsManyOfficesAsAsked()
+        Dim dialog = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(dlg利用者追加))
+        Dim make = GetType(dlg利用者追加).GetMethod("s_createサービス事業所_Forサービスコード生成用", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim ado As cAdo = mLock.LockDB()
+        Try
+            Dim offices = CType(make.Invoke(dialog, {ado, 2}), cデータ_登録_事業所())
+            Assert.Equal({"1401000000_0", "1402000000_0"}, offices.Select(Function(o) o?.PK_サービス事業者).ToArray())
+        Finally
+            mLock.CancelLockDB(ado)
+        End Try
+    End Sub
 End Class
