@@ -3,8 +3,8 @@ Imports FirstCareV5
 
 ''' <summary>
 ''' The office cache's 通所介護 施設区分 (what the 通所介護 balloon checks), after 事業所情報 saves an office with its
-''' fiscal-year 施設区分 and a history row (適用開始日別), and the own 予防通所介護 office's 運動器機能向上 default, on
-''' DataLayerTests' database.
+''' fiscal-year 施設区分 and a history row (適用開始日別), the own 予防通所介護 office's 運動器機能向上 default, and the
+''' offices the test-data dialog makes, on DataLayerTests' database.
 ''' </summary>
 Partial Public Class DataLayerTests
 
