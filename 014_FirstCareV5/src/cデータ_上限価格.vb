@@ -486,7 +486,7 @@ Public Class cデータ_上限価格 : Inherits cデータ_基本
                 sb.Append(")")
                 sb.Append(",")
 
-                If queue_count = 1000 Then
+                If queue_count = 1000 AndAlso 上限価格情報 IsNot list追加する履歴(list追加する履歴.Count - 1) Then
                     sb.Append(SPLITTER)
                     sb.Append("INSERT INTO [")
                     sb.Append(TBL_福祉用具_厚労省)

@@ -103,4 +103,15 @@ Public Class DataLayerTests
         Assert.Equal({"内容1", "内容2"}, rows.Select(Function(r) r.目的とケアの提供方針_内容))
     End Sub
 
+    <Fact>
+    Public Sub PriceCapHistory_SavesExactlyAThousandNewRecords()
+        Dim rows As New List(Of FirstCareV5.cデータ_上限価格)
+        For i = 1 To 1000
+            rows.Add(New FirstCareV5.cデータ_上限価格 With {.商品コード = "P" & i, .価格適用開始年月 = "202404", .価格適用終了年月 = "999999",
+                .全国平均貸与価格 = "1000", .貸与価格の上限 = "1200"})
+        Next
+        FirstCareV5.cデータ_上限価格.履歴の新規作成(rows, fc.AdoObj_Upd)
+        Assert.Equal(1000, fc.AdoObj_Seq.GetRs_SelectCount(FirstCareV5.cデータ_上限価格.TBL_福祉用具_厚労省, "[価格適用開始年月] = '202404'"))
+    End Sub
+
 End Class
