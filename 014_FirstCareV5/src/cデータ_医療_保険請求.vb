@@ -1626,7 +1626,7 @@ Public Class cデータ_医療_保険請求
 		特記事項７_同一日_算定日List = New List(Of String)
 		特記事項８_同一緊急_加算算定日List = New List(Of String)
 
-		pArr限度金額_公費繰越 = New Integer() {0, 0, 0}
+		pArr限度金額_公費繰越 = New Integer() {Integer.MinValue, Integer.MinValue, Integer.MinValue}
 
 	End Sub
 

@@ -202,4 +202,12 @@ Partial Public Class DataLayerTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MedicalUserBill_KohiCopayUpToItsLimitWithNoEarlierStatement()
+        ' One 公費 at 100% beside 7割 insurance, limit 5,000 and no earlier statement of the month: the user pays the 3割, 3,000.
+        Dim claim As New cデータ_医療_保険請求 With {.請求金額 = 10000, .請求金額_公費１ = 10000, .給付割合 = 7, .単独併用 = "2",
+            .給付率_公費１ = 100, .Is保険優先_公費１ = True, .支払い額_公費１ = 5000}
+        Assert.Equal(3000, claim._利用者請求書用_利用者負担額)
+    End Sub
+
 End Class
