@@ -1809,7 +1809,7 @@ Public Class cデータ_医療_保険請求
 									pArr限度金額_公費繰越(0),
 									給付率_公費１,
 									_Is公費１_保険優先)
-							wTotalSiharaiKagaku = Math.Min(支払い額_公費２, w公費負担額)
+							wTotalSiharaiKagaku = Math.Min(支払い額_公費１, w公費負担額)
 
 							_利用者請求書用_公費本人負担額_計算後 += wTotalSiharaiKagaku
 							利用者負担額 += wTotalSiharaiKagaku

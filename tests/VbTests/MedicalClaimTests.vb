@@ -210,4 +210,13 @@ Partial Public Class DataLayerTests
         Assert.Equal(3000, claim._利用者請求書用_利用者負担額)
     End Sub
 
+    <Fact>
+    Public Sub MedicalUserBill_TwoKohiOfOnePeriodCapTheFirstsCopayByItsOwnLimit()
+        ' Both 公費 cover the whole month; the first pays 100% with a limit of 5,000, the second has no limit: the user pays the 3割, 3,000.
+        Dim claim As New cデータ_医療_保険請求 With {.請求金額 = 10000, .請求金額_公費１ = 10000, .請求金額_公費２ = 10000, .請求金額_重複時期有の公費 = 10000,
+            .給付割合 = 7, .単独併用 = "3", .給付率_公費１ = 100, .給付率_公費２ = 100, .Is保険優先_公費１ = True, .Is保険優先_公費２ = True,
+            .支払い額_公費１ = 5000, .支払い額_公費２ = 0}
+        Assert.Equal(3000, claim._利用者請求書用_利用者負担額)
+    End Sub
+
 End Class
