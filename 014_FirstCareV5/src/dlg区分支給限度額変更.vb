@@ -59,7 +59,7 @@ Public Class dlg区分支給限度額変更
         Else
             選択された要介護度 = CInt(txt区分支給限度額.Text)
             要介護度限定非該当者 = 請求Utility.Get支給限度額(対象年月YYYYMM, "")
-            要支援1 = 請求Utility.Get支給限度額(対象年月YYYYMM, "")
+            要支援1 = 請求Utility.Get支給限度額(対象年月YYYYMM, 請求Utility.要介護度.要支援１)
             要介護度 = 請求Utility.Get支給限度額(対象年月YYYYMM, 現在の要介護度)
 
             If 現在の要介護度 = "事業対象者" Then

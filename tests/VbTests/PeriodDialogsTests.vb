@@ -1,8 +1,9 @@
 Imports FirstCareV5
 
 ''' <summary>
-''' Two date dialogs' own range checks: the 被保険者証 記載期間 takes only a month-end as its end, and a 訪問リハ (64)
-''' start date must fall within the range the rehab start dialog shows (not after the first day the add-on is set).
+''' Dialogs' own range checks: the 被保険者証 記載期間 takes only a month-end as its end, a 訪問リハ (64)
+''' start date must fall within the range the rehab start dialog shows (not after the first day the add-on is set),
+''' and the 区分支給限度額 dialog takes a 事業対象者's limit up to 要支援１'s.
 ''' </summary>
 Partial Public Class DataLayerTests
 
@@ -39,6 +40,16 @@ Partial Public Class DataLayerTests
         Finally
             dlg.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub CareLimitDialog_TakesTheYoushien1AmountForAProgramEligibleUser()
+        Using dlg As New dlg区分支給限度額変更(#4/1/2024#) With {.現在の要介護度 = "事業対象者"}
+            dlg.Show()
+            dlg.txt区分支給限度額.Text = "5032"
+            Assert.True(dlg.OK_Button.Enabled)
+            Assert.Equal("", dlg.lblvalidate.Text)
+        End Using
     End Sub
 
 End Class
