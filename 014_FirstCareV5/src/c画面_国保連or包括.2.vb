@@ -340,7 +340,7 @@ Partial Public Class c画面_国保連or包括
 
                 Dim IsDelExistKyufuData As Boolean = False
                 Dim IsDelExistKyufuDataDisp As Boolean = False
-                Dim i_Max As Integer = 0
+                Dim i_Max As Integer = 1
                 Dim CsvCounter As New 請求CsvCounter()
                 Dim sJ As String = ""
                 Dim sKjMark As String = "0"
@@ -509,14 +509,14 @@ Partial Public Class c画面_国保連or包括
 
                             Dim NewName_Path As String = sFolder & objFmt.ファイル名
                             If FCLib.fc.ToInt(Mid(objFmt.ファイル名, InStrRev(objFmt.ファイル名, ".") - 2), False) <> i_Kjj Then
+                                NewName_Path = _
+                                    sFolder & locS & CStr(FCLib.fc.d日付関係.西暦YM_Int(objFmt.対象年月_開始)) & _
+                                    Format(i_Kjj, "00") & ".csv"
                                 If sFolder & objFmt.ファイル名 = NewName_Path Then
                                 Else
                                     If FCLib.fc.fファイル関係.Isファイルが存在(NewName_Path) Then
                                         FCLib.fc.fファイル関係.ファイルを削除(NewName_Path)
                                     End If
-                                    NewName_Path = _
-                                        sFolder & locS & CStr(FCLib.fc.d日付関係.西暦YM_Int(objFmt.対象年月_開始)) & _
-                                        Format(i_Kjj, "00") & ".csv"
                                     If Not FCLib.fc.fファイル関係.ファイルの変名(sFolder & objFmt.ファイル名, NewName_Path) Then
                                         IsErr = True
                                         Exit For
