@@ -63,7 +63,7 @@ Public Class c吹き出し_月間_68_小規模多機能_短期利用
                 For i1 = i1 To 31
                     '/* 期間外の場合最終日を入れる
                     '/* 期間外の【判定】「最終日」か又は「翌日が期間外である時」の【捜査】「この日」を取得する
-                    If 31 = i1 OrElse False = i提供票_日付リスト(i1 + 1) Then
+                    If 31 = i1 OrElse False = i提供票_日付リスト(i1) OrElse False = i提供票_日付リスト(i1 + 1) Then
                         m提供票日付リスト(i1) = i提供票_日付リスト(i1)
                         Exit For
                     End If

@@ -79,7 +79,7 @@ Public Sub New(ByVal i介護保険_スケジュール情報 As FirstCareV5.c介�
             For day_i = day_i To 31
                 ' OrElse checks day 31 first, so index day_i + 1 never reaches 32, which is past
                 ' the end of the array.
-                If 31 = day_i OrElse (i提供票_日付リスト(day_i + 1) = False) Then
+                If 31 = day_i OrElse (i提供票_日付リスト(day_i) = False) OrElse (i提供票_日付リスト(day_i + 1) = False) Then
                     m提供票日付リスト(day_i) = i提供票_日付リスト(day_i)
                     Exit For
                 End If

@@ -101,8 +101,8 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 Next
                 For i = i + 1 To 31
                     ' Testing 31 first keeps i + 1 from going past day 31. The run ends at the
-                    ' first day whose next day is not selected.
-                    If 31 = i OrElse Not i提供票_日付リスト(i + 1) Then
+                    ' first day that is not selected or whose next day is not selected.
+                    If 31 = i OrElse Not i提供票_日付リスト(i) OrElse Not i提供票_日付リスト(i + 1) Then
                         Me.m提供票日付リスト(i) = i提供票_日付リスト(i)
                         Exit For
                     End If

@@ -109,7 +109,7 @@ Public Class c吹き出し_月間_77_看護小規模多機能
                 Do While i <= 31
                     ' OrElse short-circuits at day 31, so index 32 is never read. The input list
                     ' must still hold indexes 1 to 31.
-                    If 31 = i OrElse Not (i提供票_日付リスト(i + 1)) Then
+                    If 31 = i OrElse Not (i提供票_日付リスト(i)) OrElse Not (i提供票_日付リスト(i + 1)) Then
                         Me.m提供票日付リスト(i) = i提供票_日付リスト(i)
                         Exit Do
                     End If

@@ -44,7 +44,7 @@ Public Class c吹き出し_月間_79_看護小規模多機能_短期利用
         If mIs提供票形式設定画面の見出し行クリックによる吹き出し表示 Then
             Me.クライアントForm.dateカレンダー.Enabled = False
             ' For 初期加算 only two flags are copied: the first marked day, and the first later day
-            ' that is day 31 or is followed by an unmarked day. Example: if days 3 to 7 are
+            ' that is unmarked, is day 31 or is followed by an unmarked day. Example: if days 3 to 7 are
             ' marked, only 3 and 7 are set.
             If i介護保険_スケジュール情報._t小規模多機能系_サービス種別() = FCLib.en.小規模多機能サービス種別.初期加算 Then
                 Dim i日 As Integer = 1
@@ -57,7 +57,7 @@ Public Class c吹き出し_月間_79_看護小規模多機能_短期利用
                 ' If no day is marked, the first loop leaves i日 at 32 and this loop does not run.
                 For i日 = i日 + 1 To 31
                     ' OrElse stops the check at day 31, so index 32 is never read.
-                    If i日 = 31 OrElse (Not i提供票_日付リスト(i日 + 1)) Then
+                    If i日 = 31 OrElse (Not i提供票_日付リスト(i日)) OrElse (Not i提供票_日付リスト(i日 + 1)) Then
                         m提供票日付リスト(i日) = i提供票_日付リスト(i日)
                         Exit For
                     End If

@@ -77,4 +77,28 @@ Partial Public Class DataLayerTests
             Assert.Equal(2, list.Items(0).個数)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub InitialAllowanceBalloons_FromTheSheetHeaderKeepTheFirstRunOnly()
+        ' 初期加算 of 68, 69, 73, 77 and 79 opened from the provision-sheet header with days 5, 7 and 8 marked:
+        ' the first run is day 5 alone, so day 8 (the end of the later run) is not kept.
+        Dim days(31) As Boolean
+        days(5) = True : days(7) = True : days(8) = True
+        Dim failed As New List(Of String)
+        For Each pair In {({GetType(FirstCareV5.c吹き出し_月間_68_小規模多機能_短期利用), GetType(FirstCareV5.c介護保険_68小規模多機能_短期利用)}),
+                          ({GetType(FirstCareV5.c吹き出し_月間_69_予防小規模多機能_短期利用), GetType(FirstCareV5.c介護保険_69予防小規模多機能_短期利用)}),
+                          ({GetType(FirstCareV5.c吹き出し_月間_73_小規模多機能), GetType(FirstCareV5.c介護保険_73小規模多機能)}),
+                          ({GetType(FirstCareV5.c吹き出し_月間_77_看護小規模多機能), GetType(FirstCareV5.c介護保険_77複合型サービス)}),
+                          ({GetType(FirstCareV5.c吹き出し_月間_79_看護小規模多機能_短期利用), GetType(FirstCareV5.c介護保険_79看護小規模多機能_短期利用)})}
+            Dim care = CType(Activator.CreateInstance(pair(1)), FirstCareV5.c介護保険_73_75_77_共通)
+            care.dbサービス種類 = pair(1).Name.Substring(6, 2)
+            care.dbサービス種別 = FCLib.en.enumToString(FCLib.en.小規模多機能サービス種別.初期加算, True)
+            Dim balloon = Activator.CreateInstance(pair(0), {care, New FirstCareV5.c請求_利用者情報(FCLib.en.請求計算方式.利用提供票別表_方式), days})
+            Dim kept = CType(pair(0).GetField("m提供票日付リスト", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(balloon), Boolean())
+            FirstCareV5.Run.クライアントForm.Dispose()
+            FirstCareV5.Run.クライアントForm = FirstCareV5.Run.SaveクライアントForm
+            If Not {5}.SequenceEqual(Enumerable.Range(1, 31).Where(Function(d) kept(d))) Then failed.Add(pair(0).Name)
+        Next
+        Assert.Empty(failed)
+    End Sub
 End Class

@@ -61,7 +61,7 @@ i請求_利用者情報.公費リスト, i介護保険_スケジュール情報)
 				' 3 is kept. If no day is selected, myIndex ends at 32 and this loop does not run.
 				' The index = 31 test comes first so that index + 1 is never read past day 31.
 				For index = myIndex + 1 To 31
-					If (index = 31) OrElse (i提供票_日付リスト(index + 1) = False) Then
+					If (index = 31) OrElse (i提供票_日付リスト(index) = False) OrElse (i提供票_日付リスト(index + 1) = False) Then
 						m提供票日付リスト(index) = i提供票_日付リスト(index)
 						Exit For
 					End If
