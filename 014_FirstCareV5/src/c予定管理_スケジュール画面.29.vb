@@ -215,13 +215,13 @@ Partial Public Class c予定管理_スケジュール画面
         Dim dblCurPlanList = m請求計算情報._p予定または実績_月間DBデータ_リスト
         Dim デリートされる減算行リスト As List(Of c月間DB_データ)
 
-        ' Candidates are all type 13 rows of kind 訪問, and each candidate is also one of the rows
-        ' it is checked against.
+        ' Candidates are the type 13 rows of kind 訪問看護特別指示減算; they are checked against the
+        ' type 13 rows of kind 訪問.
         Dim tgリスト As New List(Of c月間DB_データ)
         For Each scDatas In dblCurPlanList
             With scDatas
                 If .Intサービス種類 = 13 _
-                    AndAlso fc.ToInt(.対象_13_サービス種別, False) = en.訪問看護_定期巡回用サービス種別.訪問 Then
+                    AndAlso fc.ToInt(.対象_13_サービス種別, False) = en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算 Then
                     tgリスト.Add(scDatas)
                 End If
             End With

@@ -123,4 +123,22 @@ Public Class MonthlyScheduleTests
 
         Assert.Equal({"3-5"}, periods.Select(Function(p) p.開始日付 & "-" & p.終了日付))
     End Sub
+
+    <Fact>
+    Public Sub A_special_instruction_reduction_without_a_visit_of_its_office_is_deleted()
+        ' 訪問看護 (13) for 定期巡回: a visit and a 特別指示減算 row at office J1, and a lone 特別指示減算 row at J2.
+        Dim screen As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(c予定管理_スケジュール画面))
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        Dim calc As New c請求_利用者情報(en.請求計算方式.利用提供票別表_方式)
+        Dim row = Function(office As String, kind As en.訪問看護_定期巡回用サービス種別) New c月間DB_データ With {.対象_サービス種類 = "13", .FK_サービス事業所 = office, .対象_13_サービス種別 = en.enumToString(kind, True)}
+        Dim visit = row("J1", en.訪問看護_定期巡回用サービス種別.訪問)
+        Dim kept = row("J1", en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算)
+        Dim lone = row("J2", en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算)
+        calc._p予定または実績_月間DBデータ_リスト.AddRange({visit, kept, lone})
+        GetType(c予定管理_スケジュール画面).GetProperty("m請求計算情報", flags).SetValue(screen, calc, Nothing)
+
+        GetType(c予定管理_スケジュール画面).GetMethod("s_delete訪問看護の定期巡回_特別指示減算行", flags).Invoke(screen, Nothing)
+
+        Assert.Equal({visit, kept}, calc._p予定または実績_月間DBデータ_リスト)
+    End Sub
 End Class
