@@ -399,8 +399,9 @@ Partial Friend Class BackupRestoreDao
             '復旧処理
             RecoverToMultiUserIfNeeded(catalog)
         Catch ex As Data.SqlClient.SqlException
-            ' Error 5052 is only written to the console and not rethrown.
-            If ex.Number = SqlExceptionNumber.AlterDatabaseIsNotPermittedWhileRestoring Then    '読み込み専用エラー
+            ' Error 5052 (the SINGLE_USER change refused) is only written to the console and not
+            ' rethrown while the RESTORE after it in the batch did not fail too (error 3013).
+            If ex.Number = SqlExceptionNumber.AlterDatabaseIsNotPermittedWhileRestoring AndAlso Not ex.Errors.Cast(Of Data.SqlClient.SqlError).Any(Function(e) e.Number = SqlExceptionNumber.RestoreTerminatedAbnormally) Then    '読み込み専用エラー
                 System.Console.WriteLine(ex.ToString)
             ElseIf ex.Number = SqlExceptionNumber.CannotExpandFile Then    '排他エラー
                 ' In safe mode, error 5149 waits one second and then restores again with safe mode

@@ -6,4 +6,5 @@ Friend Enum SqlExceptionNumber As Integer
     AlterDatabaseIsNotPermittedWhileRestoring = 5052
     PreviousRestoreInterrupted = 4319
     CannotExpandFile = 5149
+    RestoreTerminatedAbnormally = 3013
 End Enum
