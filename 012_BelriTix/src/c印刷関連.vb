@@ -228,8 +228,9 @@ Public Class c印刷関連
             Select Case Mid(text, nn, 1)
                 Case "ー", "(", "（", ")", "）"     ' 90°回転が必要な文字列
                     ' RotateTransform multiplies onto the current transform, so the rotation stays
-                    ' in effect until the next upright character reverses it. angle records that
-                    ' state, and a character after another rotated one is not turned again.
+                    ' in effect until the next upright character, or the end of the text, reverses
+                    ' it. angle records that state, and a character after another rotated one is
+                    ' not turned again.
                     If angle = 0 Then
                         angle = 90          ' 90°回転
                         g.RotateTransform(angle)            ' 回転
@@ -248,6 +249,7 @@ Public Class c印刷関連
             End Select
             yy = yy + CInt(oneL)
         Next nn
+        g.RotateTransform(-angle)            ' 回転している場合は回転を戻す
         brush.Dispose()
         ' Resets to SystemDefault, not to whatever hint the caller had set.
         g.TextRenderingHint = TextRenderingHint.SystemDefault

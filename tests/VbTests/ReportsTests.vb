@@ -149,4 +149,13 @@ Public Class ReportsTests
             Assert.True(g.Transform.IsIdentity)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub VerticalText_EndingInALongDashLeavesTheCallersDrawingUpright()
+        ' "あー": the last character lies on its side; what the caller draws next must not.
+        Using page As New Bitmap(60, 200), g As Graphics = Graphics.FromImage(page), f As New Font("ＭＳ ゴシック", 9)
+            c印刷関連.draw文字列_たて_サイドボタン専用(g, 0, 0, 60, 200, "あー", Color.Black, f)
+            Assert.True(g.Transform.IsIdentity)
+        End Using
+    End Sub
 End Class
