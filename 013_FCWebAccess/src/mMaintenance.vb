@@ -134,6 +134,16 @@ Public Module mMaintenance
 
 						.型 = DB型.uniqueidentifier
 
+					ElseIf 型名 = "bit" Then
+
+						.型 = DB型.bit
+
+					ElseIf 型名 = "varbinary" Then
+
+						.型 = DB型.varbinary
+						Dim 長さ As Integer = adoObj.GetInt("桁数")
+						If 長さ = -1 Then .桁数 = "max" Else .桁数 = 長さ.ToString
+
 					End If
 
 					.NotNull制約 = adoObj.GetInt("NotNull") = 1
@@ -172,6 +182,10 @@ Public Module mMaintenance
 						Case DB型.uniqueidentifier
 							' uniqueidentifier columns are scripted with a NEWID() default.
 							sOut &= String.Format("    [{0}] [uniqueidentifier] Default(NewID())", 列.レコード名)
+						Case DB型.bit
+							sOut &= String.Format("    [{0}] [bit]", 列.レコード名)
+						Case DB型.varbinary
+							sOut &= String.Format("    [{0}] [varbinary] ({1})", 列.レコード名, 列.桁数)
 					End Select
 
 					If 列.NotNull制約 Then sOut &= " NOT NULL" Else sOut &= " NULL"
@@ -213,6 +227,8 @@ Public Module mMaintenance
 			int = 1
 			datetime = 2
 			uniqueidentifier = 3
+			bit = 4
+			varbinary = 5
 		End Enum
 
 

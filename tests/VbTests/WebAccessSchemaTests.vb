@@ -21,4 +21,10 @@ Partial Public Class DataLayerTests
         Assert.Contains("CREATE TABLE [dbo].[T_経過記録]", IO.File.ReadAllText(file, Text.Encoding.GetEncoding("Shift_JIS")))
     End Sub
 
+    <Fact>
+    Public Sub WebAccessSchema_WritesABinaryColumnAsVarbinary()
+        ' K_アップロード_FS.データ情報 is varbinary(max), not a varchar with no length.
+        Assert.Contains("    [データ情報] [varbinary] (max) NULL" & vbCrLf & ")", mMaintenance.DB定義出力())
+    End Sub
+
 End Class
