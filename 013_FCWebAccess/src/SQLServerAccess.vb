@@ -1474,7 +1474,7 @@ Public Class SQLServerAccess
                     cnt = DBGetInt(sqlCmd.ExecuteScalar)
 
                     ' 2015.05.16 既に項目名(選択項目)が存在すれば登録Seq番号(項目名)から＋１
-                    select_ = $"SELECT MAX([登録Seq番号]) AS [MaxKey] FROM {TBL_SELECTION} WHERE [項目名] = '{項目名}'"
+                    select_ = $"SELECT ISNULL(MAX([登録Seq番号]), 0) AS [MaxKey] FROM {TBL_SELECTION} WHERE [項目名] = '{項目名}'"
                     sqlCmd.CommandText = select_
                     登録Seq番号 = DBGetInt(sqlCmd.ExecuteScalar) + 1
                     data(.Columns.IndexOf("登録Seq番号")) = """" & 登録Seq番号.ToString & """"
