@@ -115,6 +115,7 @@ Public MustInherit Class Abstractデータ_計画書系_新規_複写_関連デ�
         Dim rtn As Boolean = MyBase.DeleteData_Ado(adoObj)
 
         OutPutDebugPrint("新規", rtn, Me.GetType.FullName, Me.SQL_TblName, Me.SQL_Find)
+        If rtn = False Then Return False
 
         Dim list関連データ = New List(Of cデータ_基本)
 

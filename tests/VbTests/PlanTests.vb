@@ -158,6 +158,24 @@ Partial Public Class DataLayerTests
         Assert.Equal(0, related)
     End Sub
 
+    <Fact>
+    Public Sub Plan_ASheetWhoseOwnRowIsNotFoundKeepsItsRelatedRows()
+        ' Deleting a sheet whose own row is no longer there: the base delete refuses it, and its related row stays.
+        For Each rec As cAdo In New SelectAppend(RelatedRowOfASheet.Table, fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("更新キー", Guid.NewGuid().ToString())
+            rec.SetString("FK_利用者", "RD1")
+        Next
+        Dim sheet As New SheetWithARelatedRow With {.FK_利用者 = "RD1"}
+        Dim ado As cAdo = fc.AdoObj_Upd
+        ado.GetRs_Update(sheet.SQL_TblName, "[更新キー] Is Null")
+        Dim deleted As Boolean = True
+        DataFilesTests.ShownText(Sub() deleted = sheet.DeleteData_Ado(ado))
+
+        Assert.False(deleted)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount(RelatedRowOfASheet.Table, "[FK_利用者] = 'RD1'"))
+    End Sub
+
     Private Class SheetWithARelatedRow
         Inherits Abstractデータ_計画書系_新規_複写_関連データ有
         Public FK_利用者 As String = "RR1"
@@ -174,7 +192,7 @@ Partial Public Class DataLayerTests
             Return True
         End Function
         Public Overrides Function Load関連データリストAt削除時(argList As List(Of cデータ_基本), adoObj As cAdo) As Boolean
-            Return True
+            Return Add関連データToリスト(Of RelatedRowOfASheet)(argList, RelatedRowOfASheet.Table, "[FK_利用者] = '" & FK_利用者 & "'", "", adoObj)
         End Function
         Public Overrides Function 新規作成時の処理AtSaveDataLocked(adoObj As cAdo) As Boolean
             Return True
