@@ -385,16 +385,14 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                                     s設定値 = CStr(info.GetValue(i一覧行データ.月間スケジュール, Nothing))
                                     If s設定値 IsNot Nothing AndAlso 1 < fc.ToInt(s設定値, False) Then
                                         Dim msg As String = String.Format("「{0}」と「{1}」が同時に指定されています。", "同一建物減算", "送迎減算") & vbCrLf & "どちらか一方を指定してください。"
-                                        ' Only the oMsg path sets ret to False. In box mode
-                                        ' the conflict is shown but ret is left as it was, so
-                                        ' the value still passes. The loop keeps going after a
-                                        ' hit, so each conflicting item can raise the message.
+                                        ' Either way the value is refused. The loop keeps going
+                                        ' after a hit, so each conflicting item can raise the message.
                                         If oMsg IsNot Nothing Then
                                             oMsg = s日付 & "に対しては" & String.Format("「{0}」と「{1}」を同時に設定できません。", "同一建物減算", "送迎減算")
-                                            ret = False
                                         Else
                                             MsgBox(msg, MsgBoxStyle.OkOnly)
                                         End If
+                                        ret = False
                                     End If
                                 End If
                             End If

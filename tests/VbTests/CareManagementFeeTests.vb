@@ -96,4 +96,30 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ServiceAdditionScreen_RefusesAPickUpReductionBesideAStoredSameBuildingReduction()
+        ' 実績管理 → 加減算設定 (サービス提供), 通所介護: a day whose 同一建物減算 is stored as 2.減算, and the user picks
+        ' 2.迎えのみ under 送迎減算 (the button asks with no message holder, so the reason shows in a box).
+        Dim screen As New c実績管理_サービス提供_V6_加算設定と表示()
+        Dim form = DirectCast(Run.クライアントForm, f実績管理_サービス提供_V6_加減算設定)
+        Try
+            form.Show()
+            form.Myサービス種類ボタン1._選択済み_サービス種類 = 15
+            Dim day As New c月間DB_データ With {.対象_サービス種類 = "15", .サービス開始日時 = #3/1/2021 9:00:00 AM#}
+            day.対象_XX_同一建物居住減算 = "2"
+            Dim row As New c一覧表示_データクラス With {.月間スケジュール = day, .利用者キャッシュデータ = New cCashRiyosya, .被保険者証データ = New cCashHokensyo}
+            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Dim items = DirectCast(screen.GetType().GetMethod("f_get加減算_項目List", flags).Invoke(screen, {15}), Array).Cast(Of Object)()
+            Dim pickUp = items.First(Function(i) CStr(i.GetType().GetField("見出し名").GetValue(i)) = "送迎減算")
+            Dim allowed As Boolean = True
+            Dim shown = DataFilesTests.ShownText(Sub() allowed = CBool(screen.GetType().GetMethod("f_is加算設定_可能", flags).Invoke(screen, {row, pickUp, Nothing, "2"})))
+            Assert.StartsWith("「同一建物減算」と「送迎減算」が同時に指定されています。", shown)
+            Assert.False(allowed)
+        Finally
+            form.Close()
+            screen.クライアントForm_Nothing()
+            Run.クライアントForm = Nothing
+        End Try
+    End Sub
+
 End Class
