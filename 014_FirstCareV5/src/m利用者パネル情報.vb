@@ -285,7 +285,7 @@ Module m利用者パネル情報
             With i他支援アイコン
                 ' The other-support icon is shown only for a client of another office who has a
                 ' surname reading.
-                .Visible = (is自社の利用者 = False AndAlso cr.KanaSei <> "")
+                .Visible = (is自社の利用者 = False AndAlso cr IsNot Nothing AndAlso cr.KanaSei <> "")
             End With
         End If
 
@@ -396,7 +396,7 @@ Module m利用者パネル情報
         '保険証情報は、最低限必要な情報しかセットされていない
         'したがって、使える情報としては限りがある
         '薬情Ｈ27.9.10対応
-        Dim SrvHife As FirstCareV5.cCashHokensyo = cr.GetHokensyoInf(Nothing, False, "")
+        Dim SrvHife As FirstCareV5.cCashHokensyo = If(cr Is Nothing, Nothing, cr.GetHokensyoInf(Nothing, False, ""))
 
         ' Unlike the full-panel setter, this card is requested with Nothing as the date and False
         ' as the flag, not with a target month end.
@@ -537,7 +537,7 @@ Module m利用者パネル情報
         ' Both icons sit at Top 71. The subsidy icon is at Left 641 and the reduction icon at Left
         ' 679, side by side.
         top = 70
-        If i公費アイコン IsNot Nothing Then
+        If i公費アイコン IsNot Nothing AndAlso cr IsNot Nothing Then
             ' Indexed by MajorNo, so only tabs 0 to 4 have an icon.
             Dim icoKbn(4) As Bitmap
             Dim 対象月 As String
@@ -576,7 +576,7 @@ Module m利用者パネル情報
 
         End If
 
-        If i減額アイコン IsNot Nothing Then
+        If i減額アイコン IsNot Nothing AndAlso cr IsNot Nothing Then
             Dim icoFut(4) As Bitmap
             Dim 対象月 As String
 

@@ -97,4 +97,14 @@ Public Class ScreenFaultsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub UserPanel_ClearsItsLabelsWhenNoUserIsGiven()
+        ' A panel asked with no user chosen: its labels blank out, as the setter's own checks and comment allow.
+        Dim labels = Enumerable.Range(0, 9).Select(Function(i) New Label With {.Text = "前の利用者"}).ToArray()
+        Dim icons = Enumerable.Range(0, 4).Select(Function(i) New PictureBox).ToArray()
+        m利用者パネル情報.Set利用者パネル情報_プラン関係(Nothing, labels(0), labels(1), labels(2), labels(3), labels(4), labels(5), labels(6), labels(7),
+                                                   icons(0), icons(1), icons(2), labels(8), icons(3), False)
+        Assert.Equal({"", "", "", "", "", "", "認定有効期間：", "申請区分：", ""}, labels.Select(Function(l) l.Text))
+    End Sub
+
 End Class
