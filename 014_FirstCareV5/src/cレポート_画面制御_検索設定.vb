@@ -94,14 +94,16 @@ Public Class cレポート_画面制御_検索設定
                 .lstサービス種類.Visible = False
                 .chkサービス種類ALL.Visible = False
 
-                .lbl分類.Top = .lbl検索_サービス.Top
-                .pnl分類.Top = .chkサービス種類ALL.Top
+                If .pnl分類.Top <> .chkサービス種類ALL.Top Then ' クリアで再度呼ばれても、広げるのは最初の一回だけ
+                    .lbl分類.Top = .lbl検索_サービス.Top
+                    .pnl分類.Top = .chkサービス種類ALL.Top
 
-                With .grp経過記録
-                    .Height = .Height + fm.lst経過記録_場所.Height
-                End With
-                .lst経過記録_分類.Height = .lst経過記録_分類.Height * 2
-                .lst経過記録_場所.Height = .lst経過記録_場所.Height * 2
+                    With .grp経過記録
+                        .Height = .Height + fm.lst経過記録_場所.Height
+                    End With
+                    .lst経過記録_分類.Height = .lst経過記録_分類.Height * 2
+                    .lst経過記録_場所.Height = .lst経過記録_場所.Height * 2
+                End If
 
                 .pnl分類_サブ.Visible = False
 

@@ -40,4 +40,23 @@ Public Class RecordPrintTests
         Assert.StartsWith("個別機能訓練加算の算定：", DirectCast(record, Iデータ_レポート).GetString内容)
     End Sub
 
+    <Fact>
+    Public Sub ReportSearch_KeepsItsListHeightsOverClears()
+        ' 居宅支援 mode: each クリア on the report list sets the search dialog's defaults again.
+        Dim mode As Boolean = fc.Is居宅支援モード
+        If mCashManager.m初期値情報 Is Nothing Then mCashManager.m初期値情報 = New cデータ_登録_初期値情報
+        Try
+            fc.Is居宅支援モード = True
+            Using form As New fレポート_検索条件指定
+                Dim search As New cレポート_画面制御_検索設定(form, Nothing)
+                Dim heights = {form.grp経過記録.Height, form.lst経過記録_分類.Height, form.lst経過記録_場所.Height}
+                search.ClearForm()
+                search.ClearForm()
+                Assert.Equal(heights, {form.grp経過記録.Height, form.lst経過記録_分類.Height, form.lst経過記録_場所.Height})
+            End Using
+        Finally
+            fc.Is居宅支援モード = mode
+        End Try
+    End Sub
+
 End Class
