@@ -101,6 +101,8 @@ Public Class c提供サービス計画書_印刷_訪問介護指示書
 
             Dim i手順 As cデータ_訪問介護指示書_手順 = mデータ_指示書.訪問介護指示書_手順List.FirstOrDefault(Function(d) d.FK_計画基準 = mデータ_サービス区分.FK_計画基準 AndAlso
                                                                                              d.サービス区分_関連付番号 = mデータ_サービス区分.サービス区分_関連付番号)
+            ' A category the sheet holds no procedure for (one added to the plan later, or not yet paged to) prints blank, as the screen shows it.
+            If i手順 Is Nothing Then i手順 = New cデータ_訪問介護指示書_手順
             Dim PrintData指示書 As cデータ_訪問介護指示書_印刷 = Get訪問介護指示書_印刷データ(i手順)
 
             '③ページタイトル印刷データ生成

@@ -98,4 +98,27 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub HomeCareInstructionPrint_AllCategoriesPrintsACategoryWithoutAProcedure()
+        ' A plan of two categories; the sheet holds the first one's procedure only. The print ticks まとめて印刷.
+        OnOwnDatabase(
+            Sub()
+                AddUserWithCard("KYHI0001", "ほ", "1000000041")
+                mCashManager.ReloadCashData(True)
+                Dim plan As New cデータ_提供サービス計画書_訪問介護計画書 With {.FK_利用者 = "KYHI0001", .FK_計画基準 = 7,
+                    .訪問介護計画書_サービス区分List = {1, 2}.Select(Function(n) New cデータ_訪問介護計画書_援助内容01_サービス区分 With {.FK_計画基準 = 7, .サービス区分_関連付番号 = n}).ToList()}
+                Dim sheet As New cデータ_提供サービス計画書_訪問介護指示書 With {.FK_利用者 = "KYHI0001", .FK_計画基準 = 7, .作成日 = New Date(2023, 4, 1)}
+                cデータ_訪問介護指示書_手順.CreateAsChild(sheet, plan.訪問介護計画書_サービス区分List(0)).手順 = "手順1"
+                Dim print As New c提供サービス計画書_印刷_訪問介護指示書(Nothing, "KYHI0001", {}, 0, sheet, 7, plan, plan.訪問介護計画書_サービス区分List(0))
+                Dim t = GetType(c提供サービス計画書_印刷_訪問介護指示書), flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                t.GetField("mデータ_指示書", flags).SetValue(print, sheet)
+                Dim dialog = DirectCast(t.GetField("Dlg印刷_訪問介護", flags).GetValue(print), Form)
+                DirectCast(dialog.Controls.Find("chkまとめて印刷", True)(0), CheckBox).Checked = True
+                Using closer As New Timer With {.Interval = 300, .Enabled = True}
+                    AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+                    print.DoPrint()
+                End Using
+            End Sub)
+    End Sub
+
 End Class
