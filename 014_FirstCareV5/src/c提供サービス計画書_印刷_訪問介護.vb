@@ -122,25 +122,25 @@ Public Class c提供サービス計画書_印刷_訪問介護
         Dim s利用者同意欄出力 As String = If(Dlg印刷_訪問介護.chk利用者同意欄.Checked, "1", "0")
         If mCashManager.m初期値情報.訪問介護計画書_利用者同意欄出力 <> s利用者同意欄出力 Then
             mCashManager.m初期値情報.訪問介護計画書_利用者同意欄出力 = s利用者同意欄出力
-            Save同意欄_交付欄_文章To初期値情報("", s利用者同意欄出力)
+            Save同意欄_交付欄_文章To初期値情報("訪問介護計画書_利用者同意欄出力", s利用者同意欄出力)
         End If
 
         Dim s同意欄印出力 As String = If(Dlg印刷_訪問介護.chk同意欄_印出力.Checked, "1", "0")
         If mCashManager.m初期値情報.訪問介護計画書_同意欄印出力 <> s同意欄印出力 Then
             mCashManager.m初期値情報.訪問介護計画書_同意欄印出力 = s同意欄印出力
-            Save同意欄_交付欄_文章To初期値情報("", s同意欄印出力)
+            Save同意欄_交付欄_文章To初期値情報("訪問介護計画書_同意欄印出力", s同意欄印出力)
         End If
 
         Dim s交付欄出力 As String = If(Dlg印刷_訪問介護.chk交付欄.Checked, "1", "0")
         If mCashManager.m初期値情報.訪問介護計画書_交付欄出力 <> s交付欄出力 Then
             mCashManager.m初期値情報.訪問介護計画書_交付欄出力 = s交付欄出力
-            Save同意欄_交付欄_文章To初期値情報("", s交付欄出力)
+            Save同意欄_交付欄_文章To初期値情報("訪問介護計画書_交付欄出力", s交付欄出力)
         End If
 
         Dim s交付欄印出力 As String = If(Dlg印刷_訪問介護.chk交付欄_印出力.Checked, "1", "0")
         If mCashManager.m初期値情報.訪問介護計画書_交付欄印出力 <> s交付欄印出力 Then
             mCashManager.m初期値情報.訪問介護計画書_交付欄印出力 = s交付欄印出力
-            Save同意欄_交付欄_文章To初期値情報("", s交付欄印出力)
+            Save同意欄_交付欄_文章To初期値情報("訪問介護計画書_交付欄印出力", s交付欄印出力)
         End If
 
         Dim s印刷時サービス番号 As String
@@ -154,17 +154,17 @@ Public Class c提供サービス計画書_印刷_訪問介護
         End If
         If mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 <> s印刷時サービス番号 Then
             mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 = s印刷時サービス番号
-            Save同意欄_交付欄_文章To初期値情報("", s印刷時サービス番号)
+            Save同意欄_交付欄_文章To初期値情報("訪問介護計画書_印刷時サービス番号", s印刷時サービス番号)
         End If
         If mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 <> s印刷時事業所名称 Then
             mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 = s印刷時事業所名称
-            Save同意欄_交付欄_文章To初期値情報("", s印刷時事業所名称)
+            Save同意欄_交付欄_文章To初期値情報("訪問介護計画書_印刷時事業所名称", s印刷時事業所名称)
         End If
 
         Dim s事業所印出力 As String = If(Dlg印刷_訪問介護.chk事業所_印出力.Checked, "1", "0")
         If mCashManager.m初期値情報.訪問介護計画書_事業所印出力 <> s事業所印出力 Then
             mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = s事業所印出力
-            Save同意欄_交付欄_文章To初期値情報("", s事業所印出力)
+            Save同意欄_交付欄_文章To初期値情報("訪問介護計画書_事業所印出力", s事業所印出力)
         End If
 
         If mCashManager.m初期値情報.訪問介護計画書_サービス提供案内欄文章 <> Dlg印刷_訪問介護.txtサービス提供案内欄文章.Text Then

@@ -44,18 +44,18 @@ Public Class c提供サービス計画書_印刷_訪問介護評価書
         End If
         If Not mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 = サービス番号 Then
             mCashManager.m初期値情報.訪問介護計画書_印刷時サービス番号 = サービス番号
-            Save印刷ダイアログ情報To初期値情報(String.Empty, サービス番号)
+            Save印刷ダイアログ情報To初期値情報("訪問介護計画書_印刷時サービス番号", サービス番号)
         End If
 
         If Not mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 = 事業名称 Then
             mCashManager.m初期値情報.訪問介護計画書_印刷時事業所名称 = 事業名称
-            Save印刷ダイアログ情報To初期値情報(String.Empty, 事業名称)
+            Save印刷ダイアログ情報To初期値情報("訪問介護計画書_印刷時事業所名称", 事業名称)
         End If
 
         is事業印刷 = If(Me.Dlg印刷_訪問介護.chk印出力.Checked, "1", "0")
         If Not mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = is事業印刷 Then
             mCashManager.m初期値情報.訪問介護計画書_事業所印出力 = is事業印刷
-            Save印刷ダイアログ情報To初期値情報(String.Empty, is事業印刷)
+            Save印刷ダイアログ情報To初期値情報("訪問介護計画書_事業所印出力", is事業印刷)
         End If
 
         If Not mCashManager.m初期値情報.訪問介護評価書_評価説明欄文章 = Me.Dlg印刷_訪問介護.txt評価説明欄文章.Text Then

@@ -121,4 +121,24 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub HomeCareEvaluationPrint_KeepsTheSealChoiceForTheNextPrint()
+        ' The stored default prints the office seal; the user unticks 印出力 and prints.
+        OnOwnDatabase(
+            Sub()
+                For Each rec As cAdo In New SelectAppend("M_初期値情報", fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("訪問介護計画書_事業所印出力", "1")
+                Next
+                mCashManager.ReloadCashData(True)
+                Dim print As New c提供サービス計画書_印刷_訪問介護評価書(Nothing, "KYHE0001", {}, 0, Nothing, 0, Nothing)
+                Dim t = GetType(c提供サービス計画書_印刷_訪問介護評価書), flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Dim dialog = DirectCast(t.GetField("Dlg印刷_訪問介護", flags).GetValue(print), Form)
+                DirectCast(dialog.Controls.Find("chk印出力", True)(0), CheckBox).Checked = False
+                t.GetMethod("InvokeDlg印刷Screen2Field", flags).Invoke(print, Nothing)
+                fc.AdoObj_Seq.GetRs_SelectAll("M_初期値情報", "", "")
+                Assert.Equal("0", fc.AdoObj_Seq.GetString("訪問介護計画書_事業所印出力"))
+            End Sub)
+    End Sub
+
 End Class
