@@ -420,8 +420,9 @@ Public Class MyImage
             ' Only the first dropped file is used.
             srcarray = CType(e.Data.GetData(DataFormats.FileDrop), String())
 
-            Dim stream As New FileStream(srcarray(0), FileMode.Open, FileAccess.Read)
-            If IsJpegファイル(stream.Name) Then
+            ' Read into memory, so that the file is closed at once and the image keeps its own stream.
+            Dim stream As New MemoryStream(File.ReadAllBytes(srcarray(0)))
+            If IsJpegファイル(srcarray(0)) Then
                 Dim newImage As Image = System.Drawing.Image.FromStream(stream, False, False)
 
                 If funCheckSize(funサイズ変換(newImage)) Then Exit Sub

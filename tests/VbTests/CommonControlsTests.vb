@@ -117,4 +117,29 @@ Public Class CommonControlsTests
         End Using
     End Sub
 
+    Private Shared Sub DropOn(box As MyImage, data As DataObject)
+        Dim picture = box.Controls.Find("PictureBox1", True)(0)
+        GetType(MyImage).GetMethod("PictureBox1_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(box, {picture, New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)})
+    End Sub
+
+    <Fact>
+    Public Sub MyImage_takes_a_dropped_photo_and_leaves_its_file_closed()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".jpg")
+        Using photo As New Bitmap(8, 8)
+            photo.Save(path, Imaging.ImageFormat.Jpeg)
+        End Using
+        Try
+            Using box As New MyImage()
+                DropOn(box, New DataObject(DataFormats.FileDrop, New String() {path}))
+                Assert.Equal(8, box._MyOrgImage.Width)
+                ' Nothing holds the file: it opens for writing, shared with no one.
+                Using New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                End Using
+            End Using
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
 End Class
