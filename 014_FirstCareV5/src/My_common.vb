@@ -432,8 +432,8 @@ Public Class MyImage
         ElseIf e.Data.GetDataPresent(DataFormats.Bitmap) Then
             ' The source box's QueryContinueDrag sets MyImage_DroppedBox at drop time, before this
             ' handler runs. This box's current photo goes back to that source, so the two boxes
-            ' swap photos.
-            MyImage_DroppedBox._MyOrgImage = Me._MyOrgImage
+            ' swap photos. A bitmap from outside has no source box and only replaces this photo.
+            If MyImage_DroppedBox IsNot Nothing Then MyImage_DroppedBox._MyOrgImage = Me._MyOrgImage
             Dim newImage As Image
             ' Bitmaps dragged between boxes are taken as they are, with no resize and no 500 KB
             ' check.
@@ -467,6 +467,8 @@ Public Class MyImage
                 If _MyOrgImage Is Nothing Then
                 Else
                     Dim rtn As DragDropEffects = PictureBox1.DoDragDrop(_MyOrgImage, DragDropEffects.All)
+                    ' The drop is over: no later drop may take this box for its source.
+                    MyImage_DroppedBox = Nothing
                 End If
             End If
             '写真拡大処理

@@ -142,4 +142,14 @@ Public Class CommonControlsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MyImage_takes_a_bitmap_dropped_from_outside()
+        ' No box of this program started the drag: no source box is recorded.
+        GetType(MyImage).Assembly.GetType("FirstCareV5.mBrivariaModule").GetField("MyImage_DroppedBox").SetValue(Nothing, Nothing)
+        Using box As New MyImage(), photo As New Bitmap(6, 4)
+            DropOn(box, New DataObject(DataFormats.Bitmap, photo))
+            Assert.Same(photo, box._MyOrgImage)
+        End Using
+    End Sub
+
 End Class
