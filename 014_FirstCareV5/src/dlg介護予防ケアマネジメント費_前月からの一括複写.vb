@@ -204,42 +204,48 @@ Class dlg介護予防ケアマネジメント費_前月からの一括複写
 
     Private Sub saveDB()
         Dim ado = mLock.LockDB()
+        Try
 
-        '既存データがある場合ログ取ってから削除
-        Dim targetList = List介護予防ケアマネジメント_一括複写.Where(Function(vd) vd.selected)
-        Dim targetIDs = Join(targetList.Select(Function(d) $"'{Replace(d.介護予防ケアマネジメント費_一覧データ.FK_実績_メイン, "'", "''")}'").ToArray, ",")
-        ado.GetRs_Update(c介護予防ケアマネジメント費_DBデータ.TBL, $"[FK_実績_メイン] IN ({targetIDs})")
+            '既存データがある場合ログ取ってから削除
+            Dim targetList = List介護予防ケアマネジメント_一括複写.Where(Function(vd) vd.selected)
+            Dim targetIDs = Join(targetList.Select(Function(d) $"'{Replace(d.介護予防ケアマネジメント費_一覧データ.FK_実績_メイン, "'", "''")}'").ToArray, ",")
+            ado.GetRs_Update(c介護予防ケアマネジメント費_DBデータ.TBL, $"[FK_実績_メイン] IN ({targetIDs})")
 
-        Do Until ado.EOF
-            'データがある場合は削除する。
-            cデータ_基本.s_Putログ更新情報_ログ情報に直接書込み(ado, "")
-            ado.Delete()
-            ado.Update()
-            ado.MoveNext()
-        Loop
-
-        For Each d In targetList
-            For Each pmd In d.list前月設定コード
-                ado.GetRs_Update(c介護予防ケアマネジメント費_DBデータ.TBL, "")
-                ado.Append()
-
+            Do Until ado.EOF
+                'データがある場合は削除する。
                 cデータ_基本.s_Putログ更新情報_ログ情報に直接書込み(ado, "")
-
-                ado.SetString("FK_利用者", d.介護予防ケアマネジメント費_一覧データ.利用者キャッシュデータ.PK_Key)
-                ado.SetString("FK_実績_メイン", d.介護予防ケアマネジメント費_一覧データ.FK_実績_メイン)
-                ado.SetString("保険者番号", d.介護予防ケアマネジメント費_一覧データ.保険者番号)
-
-                ado.SetString("サービスコード", pmd.サービスコード)
-
-                Dim code_detail As cデータ_登録情報_総合事業サービスコード = Ver4対応_サービスコード.get総合事業サービス_独自サービスコード(d.介護予防ケアマネジメント費_一覧データ.保険者番号, fc.d日付関係.西暦YM_Int2Date月末(対象年月), "AF", pmd.サービスコード)
-                If code_detail IsNot Nothing Then pmd.サービスコード適用開始年月 = fc.ToInt(code_detail.適用開始年月, False)
-                ado.SetInt("サービスコード適用開始年月", pmd.サービスコード適用開始年月)
-
+                ado.Delete()
                 ado.Update()
-            Next
-        Next
+                ado.MoveNext()
+            Loop
 
-        mLock.UnLockDB(ado, "", Date.MinValue)
+            For Each d In targetList
+                For Each pmd In d.list前月設定コード
+                    ado.GetRs_Update(c介護予防ケアマネジメント費_DBデータ.TBL, "")
+                    ado.Append()
+
+                    cデータ_基本.s_Putログ更新情報_ログ情報に直接書込み(ado, "")
+
+                    ado.SetString("FK_利用者", d.介護予防ケアマネジメント費_一覧データ.利用者キャッシュデータ.PK_Key)
+                    ado.SetString("FK_実績_メイン", d.介護予防ケアマネジメント費_一覧データ.FK_実績_メイン)
+                    ado.SetString("保険者番号", d.介護予防ケアマネジメント費_一覧データ.保険者番号)
+
+                    ado.SetString("サービスコード", pmd.サービスコード)
+
+                    Dim code_detail As cデータ_登録情報_総合事業サービスコード = Ver4対応_サービスコード.get総合事業サービス_独自サービスコード(d.介護予防ケアマネジメント費_一覧データ.保険者番号, fc.d日付関係.西暦YM_Int2Date月末(対象年月), "AF", pmd.サービスコード)
+                    If code_detail IsNot Nothing Then pmd.サービスコード適用開始年月 = fc.ToInt(code_detail.適用開始年月, False)
+                    ado.SetInt("サービスコード適用開始年月", pmd.サービスコード適用開始年月)
+
+                    ado.Update()
+                Next
+            Next
+
+            mLock.UnLockDB(ado, "", Date.MinValue)
+        Catch
+            ' A failed delete or append leaves nothing half done and the lock free.
+            mLock.CancelLockDB(ado)
+            Throw
+        End Try
     End Sub
 
     Private Sub btn全員のチェック_Click(sender As Object, e As EventArgs)

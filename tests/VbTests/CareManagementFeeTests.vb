@@ -50,6 +50,27 @@ Partial Public Class DataLayerTests
     End Function
 
     <Fact>
+    Public Sub PreventionFeeCopyFromLastMonth_AFailedSaveLeavesTheDatabaseUnlocked()
+        ' 前月からの一括複写 with one user chosen, whose save meets a database error (the table it writes is gone).
+        OnOwnDatabase(
+            Sub()
+                AddUserWithCard("KYPC0001", "よ", "1000000051")
+                mCashManager.ReloadCashData(True)
+                Dim row As New c介護予防ケアマネジメント費_一覧データ With {.利用者キャッシュデータ = mCashManager.Get利用者情報("KYPC0001"), .FK_実績_メイン = "M1", .保険者番号 = "131011"}
+                Dim t = GetType(c介護予防ケアマネジメント費_一覧データ).Assembly.GetType("FirstCareV5.dlg介護予防ケアマネジメント費_前月からの一括複写")
+                Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Using dialog = DirectCast(Activator.CreateInstance(t, New ComponentModel.BindingList(Of c介護予防ケアマネジメント費_一覧データ) From {row}, 202104), Form)
+                    Dim rows = DirectCast(t.GetField("List介護予防ケアマネジメント_一括複写", flags).GetValue(dialog), ComponentModel.BindingList(Of c介護予防ケアマネジメント費_一括複写データ))
+                    rows(0).selected = True
+                    fc.AdoObj_Upd.ExecCmd("DROP TABLE [T_実績管理_介護予防ケアマネジメント費]")
+                    Assert.ThrowsAny(Of Exception)(Sub() t.GetMethod("saveDB", flags).Invoke(dialog, Nothing))
+                    Assert.False(cAdo.Isロック中)
+                    Assert.False(fc.AdoObj_Upd.IsInTransaction)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CareManagementFee_Form7BillsOnlyTheAdditionSetToAriOfTheSaved1Nashi()
         OnOwnDatabase(
             Sub()
