@@ -1852,6 +1852,9 @@ Public Class cアサインPro実績
 
             Catch ex As Exception
                 PropLog.Debugログ出力("月間実績データの保存処理でエラー：" & ex.Message)
+                ' Nothing of a failed save is kept, and the caller reports the error, not a success.
+                mLock.CancelLockDB(adoObj)
+                Throw
             Finally
                 mLock.UnLockDB(adoObj, "", DateTime.MinValue)
             End Try
