@@ -1,13 +1,13 @@
 Partial Friend Class BackupFileNameDialog
 
-    Private Async Sub backupDirSelectButton_Click(sender As Object, e As EventArgs) Handles backupDirSelectButton.Click
+    Private Sub backupDirSelectButton_Click(sender As Object, e As EventArgs) Handles backupDirSelectButton.Click
         Me.backupDirDialog.SelectedPath = Me.backupDirTextBox.Text
         If Me.backupDirDialog.ShowDialog(Me) <> DialogResult.OK Then Return
         ' Only a confirmed selection continues; an empty path also stops here.
         If String.IsNullOrEmpty(Me.backupDirDialog.SelectedPath) Then Return
 
         ' 書き込み権限を確認
-        Dim isWritable = Await Me.BackupRestoreDao.ServerFileExistsAsync(Me.backupDirDialog.SelectedPath)
+        Dim isWritable = New FileService().DirectoryExistsAndHasAuthority(Me.backupDirDialog.SelectedPath)
         If Not isWritable Then
             MessageBox.Show(
               "フォルダにアクセス権限が不足しています。",

@@ -5,7 +5,15 @@ Public Class FileService
     End Function
 
     Public Overridable Function DirectoryExistsAndHasAuthority(path As String) As Boolean
-        Return IO.Directory.Exists(path)
+        If Not IO.Directory.Exists(path) Then Return False
+        ' The authority is learnt by making a file there, which is removed as it is closed.
+        Try
+            Using IO.File.Create(IO.Path.Combine(path, IO.Path.GetRandomFileName()), 1, IO.FileOptions.DeleteOnClose)
+            End Using
+            Return True
+        Catch ex As Exception When TypeOf ex Is UnauthorizedAccessException OrElse TypeOf ex Is IO.IOException
+            Return False
+        End Try
     End Function
 
     Public Overridable Sub CreateDirectory(path As String)

@@ -14,6 +14,22 @@ Public Class BackupTests
     End Sub
 
     ''' <summary>
+    ''' The backup folder the user picks (and the one GetLocalBackupDirectory keeps) must be writable, not only
+    ''' present: /proc exists but the process cannot make a file in it; a temp folder is left as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub BackupFolder_AnExistingFolderThatCannotBeWrittenHasNoAuthority()
+        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Try
+            Assert.False(New FileService().DirectoryExistsAndHasAuthority("/proc"))
+            Assert.True(New FileService().DirectoryExistsAndHasAuthority(dir))
+            Assert.Empty(Directory.GetFileSystemEntries(dir))
+        Finally
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The Free edition refuses a product backup (no install date, no "Z" in the auth number), after the
     ''' .fcbak has been decrypted and unzipped and before the database is touched.
     ''' </summary>
