@@ -483,7 +483,10 @@ Partial Public Class c画面_国保連or包括
                             If .radio国保連伝送ソフトへ引継ぎ_インターネット請求.Checked Then
                                 sMedia = "7"
                             End If
-                            c伝送データ_フォーマット.Save_File(True, sFolder & objFmt.ファイル名, sMedia, objFmt)
+                            If Not c伝送データ_フォーマット.Save_File(True, sFolder & objFmt.ファイル名, sMedia, objFmt) Then
+                                IsErr = True
+                                Exit For
+                            End If
                             Dim i_Kjj As Integer = i_Max
 
                             ' Benefit-management files get serial 99 when an older merged file was
