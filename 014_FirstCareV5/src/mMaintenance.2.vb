@@ -606,18 +606,15 @@ Partial Module mMaintenance
                 For Each work_row In work.Rows
                     rec_num = FCLib.fc.ToInt(work_row("最大値").ToString, False)
 
-                    ' Only rows numbered at the item's minimum or minimum+1 are picked, oldest
-                    ' update first. When more than two match, the first two keep their numbers and
-                    ' the rest are numbered on from the maximum. With seqs 1,1,2 and a maximum of
-                    ' 10, the third row becomes 11. With two or fewer matches, nothing is skipped
-                    ' and every match is renumbered.
-                    .GetRs_Update("M_履歴", String.Format(" [項目名] = '{0}' AND ([登録seq番号] ={1} OR [登録seq番号] ={1} + 1) Order By レコード更新情報", Replace(work_row("項目名"), "'", "''"), work_row("最小値")))
+                    ' Only rows numbered at the duplicated seq are picked, oldest update first. The
+                    ' first keeps its number and the rest are numbered on from the maximum. With
+                    ' seqs 1,3,3,3 and a maximum of 10, the two newer 3s become 11 and 12.
+                    .GetRs_Update("M_履歴", String.Format(" [項目名] = '{0}' AND [登録seq番号] ={1} Order By レコード更新情報", Replace(work_row("項目名"), "'", "''"), rec("登録Seq番号")))
                     max = .RecordCount
                     num = 0
 
 
-                    If .RecordCount > 2 Then
-                        .MoveNext()
+                    If .RecordCount > 1 Then
                         .MoveNext()
 
                     End If

@@ -66,4 +66,28 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub HistorySeqPatch_RenumbersTheDuplicatedSeqOnly()
+        OnOwnDatabase(
+            Sub()
+                Dim t As Date = #4/1/2020 9:00:00 AM#
+                For Each row As Object() In {New Object() {"A", 1}, New Object() {"B", 2}, New Object() {"C", 3}, New Object() {"D", 3}, New Object() {"E", 4}}
+                    For Each rec As cAdo In New SelectAppend("M_履歴", fc.AdoObj_Upd)
+                        rec.Append()
+                        rec.SetString("項目名", "HS")
+                        rec.SetString("値", row(0))
+                        rec.SetInt("登録seq番号", row(1))
+                        rec.SetDate("レコード更新情報", t)
+                    Next
+                    t = t.AddMinutes(1)
+                Next
+                FirstCareV5.mMaintenance.Patch_M_履歴_Seq番号修正()
+                Dim seqs As New List(Of String)
+                For Each rec As cAdo In New SelectAll("M_履歴", "[項目名] = 'HS'", "[登録seq番号]", Nothing)
+                    seqs.Add(rec.GetString("値") & rec.GetInt("登録seq番号"))
+                Next
+                Assert.Equal({"A1", "B2", "C3", "E4", "D5"}, seqs)
+            End Sub)
+    End Sub
+
 End Class
