@@ -284,6 +284,8 @@ Public Class c提供サービス計画書_H27通所介護計画書評価
     ''' <summary> 画面クリア </summary>
     ''' <remarks>DB読込み前クリアしないとデータ残る</remarks>
     Public Overrides Function InvokeClearData() As Boolean
+        ' A cleared plan has no rows, so no row stays selected.
+        c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 = 0
         With クライアントForm
             .tb長期目標.Text = ""
             .tb短期目標.Text = ""

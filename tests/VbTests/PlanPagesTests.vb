@@ -68,4 +68,35 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DayServicePlanEvaluation_NewPlanLeavesNoRowOfTheOldPlanSelected()
+        Run.MajorNo = en.タブボタン_番号.居宅サービス計画
+        Run.MinorNo = en.タブシート_番号.提供サービス計画書_通所介護
+        If Run.利用者リストForm Is Nothing Then Run.利用者リストForm = New f利用者リスト()
+        Dim screen As New c提供サービス計画書_H27通所介護計画書評価()
+        Run.クライアントClass = screen
+        Dim form = DirectCast(Run.クライアントForm, f提供サービス計画書_H27通所介護計画書評価)
+        Try
+            ' A plan of two rows is shown and its second row clicked.
+            Dim plan = DirectCast(screen.PropData, cデータ_提供サービス計画書_H27通所介護計画書)
+            For Each aim In {"入浴", "体操"}
+                plan.mListデータ_提供内容.Add(New cデータ_提供サービス計画書_H27通所介護_サービス提供内容 With {.目的とケアの提供方針_内容 = aim, .評価_実施 = "実施"})
+            Next
+            screen.InvokeData2Screen()
+            GetType(c提供サービス計画書_H27通所介護計画書評価).GetMethod("Row_Clicked_評価List", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, {plan.mListデータ_提供内容(1), 2})
+            Assert.True(form.rdo実施.Checked)
+
+            ' 新規 clears the plan: the cleared plan shows no row's rating.
+            screen.InvokeClearData()
+            Assert.False(form.rdo実施.Enabled)
+            Assert.False(form.rdo実施.Checked)
+        Finally
+            c提供サービス計画書_H27通所介護計画書評価.提供内容評価行_選択番号 = 0
+            form.Close()
+            screen.クライアントForm_Nothing()
+            Run.クライアントForm = Nothing
+            Run.クライアントClass = Nothing
+        End Try
+    End Sub
+
 End Class
