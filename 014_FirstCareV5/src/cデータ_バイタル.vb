@@ -555,7 +555,7 @@ Public Class cデータ_バイタル
 
                     .記録日時 = DateJp.CDate(fc.d日付関係.西暦YMDHM(.記録日時))
 
-                    .訪問看護記録書Ⅱキー = .FK_利用者 & "_" & (adoObj.GetRs_SelectCount(iTBLName, "", "", True) + 1)
+                    .訪問看護記録書Ⅱキー = .FK_利用者 & "_" & .更新キー
                     .体重 = Format(Val(.体重), "000.0")
 
                     adoObj.GetRs_Update(iTBLName, "[更新キー] Is Null")

@@ -62,6 +62,21 @@ Partial Public Class DataLayerTests
         Assert.Equal({"本3", "本4", "本5"}, pages(2)(0).本文.Skip(1))
     End Sub
 
+    <Fact>
+    Public Sub NursingRecordTwoVitals_NewRecordAfterARowWasRemovedGetsAKeyOfItsOwn()
+        ' Two records Ⅱ of a user save their vitals, a vitals row is removed from the table (as a CSV re-import or the
+        ' maintenance screen does), and a third record Ⅱ saves its vitals: its key must not be the second one's.
+        Dim save = Function(pulse As String) As String
+                       Dim d As New FirstCareV5.cデータ_バイタル With {.FK_利用者 = "VK_U1", .脈拍 = pulse, .記録日時 = #4/1/2024 10:00:00 AM#}
+                       FirstCareV5.cデータ_バイタル.Saveデータ_SpeciFyTBL(FCLib.fc.AdoObj_Upd, New List(Of FirstCareV5.cデータ_バイタル) From {d}, "T_日常業務_バイタル")
+                       Return d.訪問看護記録書Ⅱキー
+                   End Function
+        Dim first As String = save("70")
+        Dim second As String = save("72")
+        FCLib.fc.AdoObj_Upd.ExecCmd("Delete From [T_日常業務_バイタル] Where [訪問看護記録書Ⅱキー] = '" & first & "'")
+        Assert.NotEqual(second, save("80"))
+    End Sub
+
     ''' <summary>The 指示書 screen's print, its dialog ticking the 指示書 and also the 計画書.</summary>
     Private Class InstructionAndPlanPrint
         Inherits FirstCareV5.c提供サービス計画書_印刷_訪問看護_指示書以降_指示書
