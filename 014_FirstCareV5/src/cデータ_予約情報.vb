@@ -437,9 +437,12 @@ Public Class cデータ_予約情報
         Next
         '送迎区分があれば、新加算へ移行
         If ("" <> 送迎区分) Then
-            ' The value written is the enum's number plus one, a dot and its name. en送迎区分 reads 2,
+            ' The legacy field holds the kind's name (なし, 片道, 往復, ...); a text that names no kind keeps the slot
+            ' list's kind. The value written is the enum's number plus one, a dot and its name. en送迎区分 reads 2,
             ' 3 and 4 as 片道, 往復 and その他.
-            Me.f_Set追加または変更(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.送迎加算.ToString, CInt(en送迎区分) + 1 & "." & en送迎区分.ToString)
+            Dim kind As en.送迎加算_タイプ
+            If Not [Enum].TryParse(送迎区分, kind) Then kind = en送迎区分
+            Me.f_Set追加または変更(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.送迎加算.ToString, CInt(kind) + 1 & "." & kind.ToString)
         End If
 
         Return True

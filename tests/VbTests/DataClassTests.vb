@@ -24,4 +24,12 @@ Partial Public Class DataLayerTests
         Assert.Equal(11, read.Calc消費税額(105))
     End Sub
 
+    <Fact>
+    Public Sub Reservation_LoadedWithTheLegacyTransportKindTakesItIntoItsTransportEntry()
+        ' A reservation stored before the slot list: its transport kind is only in the legacy field 送迎区分.
+        Dim r As New FirstCareV5.cデータ_予約情報 With {.送迎区分 = "往復"}
+        r.f_Load初期値項目リスト()
+        Assert.Equal("4.往復", r.f_GetString初期値項目(FirstCareV5.cデータ_予約情報.enum項目ID.加算, FirstCareV5.c利用者_プロパティ.enum加減算名称.送迎加算.ToString))
+    End Sub
+
 End Class
