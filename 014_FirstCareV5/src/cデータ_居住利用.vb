@@ -27,7 +27,7 @@ Public Class cデータ_居住利用
 
             str = str & data.m最新_氏名 & "(" & data.FK_利用者 & ")"
             str = str & " " & fc.d日付関係.西暦YMD(data._対象年月日)
-            str = str & " " & data._最新_課金名称 & "<" & data.課金コード & ">"
+            str = str & " " & If(fc.d日付関係.西暦YM_Int(data._対象年月日) < 201910, data._最新_課金名称, data._最新_課金名称_201910) & "<" & data.課金コード & ">"
             ' This line uses 単価 × 個数, not _金額, so pro-rating is not shown here.
             str = str & "  個数：" & data.個数 & " 単価：" & data.単価 & " = \" & Format(mAdo.Null2Int(data.個数) * mAdo.Null2Int(data.単価), "#,##0")
 

@@ -32,4 +32,12 @@ Partial Public Class DataLayerTests
         Assert.Equal("4.往復", r.f_GetString初期値項目(FirstCareV5.cデータ_予約情報.enum項目ID.加算, FirstCareV5.c利用者_プロパティ.enum加減算名称.送迎加算.ToString))
     End Sub
 
+    <Fact>
+    Public Sub StayChargeListLine_ShowsTheChargeNameOfAMonthFrom201910On()
+        Dim d As New FirstCareV5.cデータ_居住利用 With {.FK_利用者 = "KR_U1", .対象年月 = 202001, .日付 = 15, .個数 = 1}
+        d.Set有料サービス情報(New FirstCareV5.cデータ_登録_有料サービス_201910 With {.課金コード = "KR01", .課金名称 = "朝食"})
+        Dim line As New FirstCareV5.cデータ_居住利用.c一覧表示用データ With {.mData = d}
+        Assert.Contains(" 朝食<KR01>", line.ToString())
+    End Sub
+
 End Class
