@@ -213,7 +213,7 @@ Public Class cキャプチャ
         DeleteDC(bmphdc)
         ReleaseDC(baseControlhdc, hdc)
 
-        bmpBase.Save("e:\キャプチャー.png")
+        bmpBase.Save(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "キャプチャー.png"))
         bmpBase.Dispose()
         MsgBox("キャプチャが終了しました")
     End Sub
