@@ -482,7 +482,7 @@ Public Class cデータ_バイタル
             ioリスト.Clear()
         End If
 
-        For Each msAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("", iKey, False) _
+        For Each msAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("訪問看護記録書Ⅱキー", iKey, False) _
             , "", Nothing _
           )
             msDataRow = New cデータ_バイタル
@@ -495,7 +495,7 @@ Public Class cデータ_バイタル
         Dim msAdo As cAdo
         Dim msDataRow As cデータ_バイタル
 
-        For Each msAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("", iKey, False) _
+        For Each msAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("訪問看護記録書Ⅱキー", iKey, False) _
             , "", Nothing _
           )
             msDataRow = New cデータ_バイタル
@@ -518,7 +518,7 @@ Public Class cデータ_バイタル
             ioリスト.Clear()
         End If
 
-        For Each msAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("", i設定画面ID, False) _
+        For Each msAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("設定画面ID", i設定画面ID, False) _
             & " And " & mV4_Ado.SQL_検索_任意のキー("記録日時", fc.d日付関係.西暦YMDHM(i記録日時), False) _
             , "[FK_利用者]", Nothing _
           )

@@ -77,6 +77,14 @@ Partial Public Class DataLayerTests
         Assert.NotEqual(second, save("80"))
     End Sub
 
+    <Fact>
+    Public Sub NursingRecordTwoVitals_ReadBackByTheRecordsKeyForItsPrint()
+        ' The record Ⅱ print reads its vitals (_MyVital) by the key the record keeps in FK_バイタル.
+        Dim d As New FirstCareV5.cデータ_バイタル With {.FK_利用者 = "VK_U2", .脈拍 = "66", .記録日時 = #4/2/2024 10:00:00 AM#}
+        FirstCareV5.cデータ_バイタル.Saveデータ_SpeciFyTBL(FCLib.fc.AdoObj_Upd, New List(Of FirstCareV5.cデータ_バイタル) From {d}, "T_日常業務_バイタル")
+        Assert.Equal("66", FirstCareV5.cデータ_バイタル.f_Load1Data(d.訪問看護記録書Ⅱキー).脈拍)
+    End Sub
+
     ''' <summary>The 指示書 screen's print, its dialog ticking the 指示書 and also the 計画書.</summary>
     Private Class InstructionAndPlanPrint
         Inherits FirstCareV5.c提供サービス計画書_印刷_訪問看護_指示書以降_指示書
