@@ -29,7 +29,8 @@ Partial Public Class DataLayerTests
         ' A reservation stored before the slot list: its transport kind is only in the legacy field 送迎区分.
         Dim r As New FirstCareV5.cデータ_予約情報 With {.送迎区分 = "往復"}
         r.f_Load初期値項目リスト()
-        Assert.Equal("4.往復", r.f_GetString初期値項目(FirstCareV5.cデータ_予約情報.enum項目ID.加算, FirstCareV5.c利用者_プロパティ.enum加減算名称.送迎加算.ToString))
+        Assert.Equal("3.往復", r.f_GetString初期値項目(FirstCareV5.cデータ_予約情報.enum項目ID.加算, FirstCareV5.c利用者_プロパティ.enum加減算名称.送迎加算.ToString))
+        Assert.Equal(FCLib.en.送迎加算_タイプ.往復, r.en送迎区分)
     End Sub
 
     <Fact>
