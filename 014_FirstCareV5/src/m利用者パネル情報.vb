@@ -422,9 +422,9 @@ Module m利用者パネル情報
 
         If i要介護度アイコン IsNot Nothing Then
 
-            ' Rows are indexed by MajorNo (0 to 3) and columns by care level (0 to 9). Row 1 holds
-            ' Nothing in every column, so tab 1 shows no level icon.
-            Dim sIcon(3, 9) As Bitmap
+            ' Rows are indexed by MajorNo (0 to 4) and columns by care level (0 to 9). Rows 1 and 4
+            ' hold Nothing in every column, so tabs 1 and 4 show no level icon.
+            Dim sIcon(4, 9) As Bitmap
 
             sIcon(0, 0) = My.Resources.アイコン_1_利用者情報_未定
             sIcon(0, 1) = My.Resources.アイコン_1_利用者情報_要支援1

@@ -107,4 +107,20 @@ Public Class ScreenFaultsTests
         Assert.Equal({"", "", "", "", "", "", "認定有効期間：", "申請区分：", ""}, labels.Select(Function(l) l.Text))
     End Sub
 
+    <Fact>
+    Public Sub UserPanel_ShowsAUserOnTheUsageTab()
+        ' A user with no card shown while 利用管理 (tab 4) is the current tab: the level icon has no picture there.
+        Dim major = Run.MajorNo
+        Dim icon As New PictureBox
+        Try
+            Run.MajorNo = en.タブボタン_番号.利用管理
+            m利用者パネル情報.Set利用者パネル情報_プラン関係(New cCashRiyosya With {.PK_Key = "KY000001"}, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+                                                       icon, Nothing, Nothing, Nothing, Nothing, True)
+        Finally
+            Run.MajorNo = major
+        End Try
+        Assert.Null(icon.Image)
+        Assert.True(icon.Visible)
+    End Sub
+
 End Class
