@@ -108,9 +108,10 @@ Public MustInherit Class c一覧表示_基本クラス
         End If
         If Me.Is初回のみ実行 = False Then
             Me.Is初回のみ実行 = True
+            ' Controls must be filled and wired before the first reload, which rebuilds every row. A
+            ' second start keeps them, so no handler is attached twice.
+            Me.InitContorols()
         End If
-        ' Controls must be filled and wired before the first reload, which rebuilds every row.
-        Me.InitContorols()
         ' The month combo, just made, shows the oldest month where it has no item for 画面_基準年月 (a
         ' month past the list's end, such as today's): the data read at construction are then for a month
         ' not shown, so they are read for the shown month as a month change does.

@@ -123,4 +123,45 @@ Public Class ScreenFaultsTests
         Assert.True(icon.Visible)
     End Sub
 
+    ''' <summary>A list screen with only a 国保連 box, counting its reloads.</summary>
+    Private Class KokuhorenList
+        Inherits c一覧表示_基本クラス
+        Public ReadOnly Box As New CheckBox
+        Public Reloads As Integer
+        Public Overrides ReadOnly Property 画面_SelectList As My一覧SelectList
+            Get
+                Return Nothing
+            End Get
+        End Property
+        Public Overrides ReadOnly Property 画面_lbl表示件数 As Label
+            Get
+                Return Nothing
+            End Get
+        End Property
+        Public Overrides ReadOnly Property 画面_国保連Check As CheckBox
+            Get
+                Return Box
+            End Get
+        End Property
+        Public Overrides Sub Reload画面上のリスト(Optional isRenew As Boolean = False)
+            Reloads += 1
+        End Sub
+        Public Overrides Function Getフォーム_クライアント() As Form
+            Return Nothing
+        End Function
+        Public Overrides Sub クライアントForm_Nothing()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ListScreen_ReloadsOnceAClickAfterASecondStart()
+        ' As 予定管理 一覧 does after its bulk copy: the screen is started again, then a box is clicked.
+        Dim list As New KokuhorenList
+        list.クライアントForm_Myプログラム開始()
+        list.クライアントForm_Myプログラム開始()
+        list.Reloads = 0
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list.Box, {EventArgs.Empty})
+        Assert.Equal(1, list.Reloads)
+    End Sub
+
 End Class
