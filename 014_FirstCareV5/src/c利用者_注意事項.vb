@@ -447,11 +447,11 @@ Public Class c利用者_注意事項
 
     Private Sub makeComboItems()
         Dim mc As New MySentakuCombo
-        mc._Myデータ読込み("", True, True)
+        mc._Myデータ読込み("経過記録_分類", True, True)
         m分類Items = mc.ComboBox1.Items.Cast(Of FCLib.cComboData).ToArray
 
         Dim mc2 As New MySentakuCombo
-        mc2._Myデータ読込み("", True, True)
+        mc2._Myデータ読込み("注意事項_区分", True, True)
         m場所Items = mc2.ComboBox1.Items.Cast(Of FCLib.cComboData).ToArray
 
     End Sub

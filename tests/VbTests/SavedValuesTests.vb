@@ -81,4 +81,23 @@ Partial Public Class DataLayerTests
         Assert.False(m利用者リスト.キャッシュ自動更新(True))
     End Sub
 
+    ''' <summary>The 分類 and 場所 lists a progress-record screen offers its rows, read as the screen reads them.</summary>
+    Private Shared Function ProgressRecordChoices(screenType As Type) As String()()
+        Dim screen As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(screenType)
+        Const Any As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        screenType.GetMethod("makeComboItems", Any).Invoke(screen, Nothing)
+        Return {"m分類Items", "m場所Items"}.Select(Function(f) DirectCast(screenType.GetField(f, Any).GetValue(screen), cComboData()).Select(Function(c) c.内部キー).ToArray()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ServiceProgressRecord_OffersEachComboItsOwnHistory()
+        ' What 提供 経過記録's save keeps of a row's 分類 and 場所.
+        MySentakuCombo.saveToDBヒストリー項目("経過記録_分類", "通所の様子")
+        MySentakuCombo.saveToDBヒストリー項目("経過記録_場所", "デイルーム")
+        Dim lists = ProgressRecordChoices(GetType(c提供_経過記録))
+        Assert.Contains("通所の様子", lists(0))
+        Assert.DoesNotContain("デイルーム", lists(0))
+        Assert.Contains("デイルーム", lists(1))
+    End Sub
+
 End Class
