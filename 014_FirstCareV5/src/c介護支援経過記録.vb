@@ -449,11 +449,11 @@ Partial Public Class c介護支援経過記録
 
     Private Sub makeComboItems()
         With New MySentakuCombo
-            ._Myデータ読込み("", True, True)
+            ._Myデータ読込み("経過記録_分類", True, True)
             m分類Items = .ComboBox1.Items.Cast(Of cComboData)().ToArray
         End With
         With New MySentakuCombo
-            ._Myデータ読込み("", True, True)
+            ._Myデータ読込み("経過記録_場所", True, True)
             m場所Items = .ComboBox1.Items.Cast(Of cComboData)().ToArray
         End With
 

@@ -100,4 +100,15 @@ Partial Public Class DataLayerTests
         Assert.Contains("デイルーム", lists(1))
     End Sub
 
+    <Fact>
+    Public Sub CareSupportProgressRecord_OffersEachComboItsOwnHistory()
+        ' What 居宅 支援経過記録's save keeps of a row's 分類 and 場所.
+        MySentakuCombo.saveToDBヒストリー項目("経過記録_分類", "モニタリング")
+        MySentakuCombo.saveToDBヒストリー項目("経過記録_場所", "利用者宅")
+        Dim lists = ProgressRecordChoices(GetType(c介護支援経過記録))
+        Assert.Contains("モニタリング", lists(0))
+        Assert.DoesNotContain("利用者宅", lists(0))
+        Assert.Contains("利用者宅", lists(1))
+    End Sub
+
 End Class
