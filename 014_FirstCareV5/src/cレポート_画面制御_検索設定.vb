@@ -547,6 +547,9 @@ Public Class cレポート_画面制御_検索設定
             Dim i1, i2 As Integer
 
 
+            ' Selections left from before (such as one made and then cancelled) are cleared first,
+            ' so only the saved ones are restored.
+            fm.lst経過記録_分類.ClearSelected()
             If .経過記録分類 <> "" Then
                 For i1 = 0 To fm.lst経過記録_分類.Items.Count - 1
 
@@ -576,6 +579,7 @@ Public Class cレポート_画面制御_検索設定
             fm.chk経過記録分類ALL.Checked = blnKeika_分類_All
 
 
+            fm.lst経過記録_場所.ClearSelected()
             If .経過記録場所リスト Is Nothing = False Then
 
                 For i2 = 0 To fm.lst経過記録_場所.Items.Count - 1
@@ -614,6 +618,7 @@ Public Class cレポート_画面制御_検索設定
 
             'サービス種類==================================================================
             Dim blnサービス種類_All As Boolean = True
+            fm.lstサービス種類.ClearSelected()
             If .サービス種類リスト Is Nothing = False Then
                 For i1 = 0 To fm.lstサービス種類.Items.Count - 1
                     For Each op As サービス種類条件 In .サービス種類リスト

@@ -59,4 +59,25 @@ Public Class RecordPrintTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ReportSearch_CancelPutsBackOnlyTheSavedCategory()
+        ' A saved search on the 分類 食事; the user adds 入浴 in the dialog, then cancels it.
+        Dim mode As Boolean = fc.Is居宅支援モード
+        If mCashManager.m初期値情報 Is Nothing Then mCashManager.m初期値情報 = New cデータ_登録_初期値情報
+        MySentakuCombo.saveToDBヒストリー項目("経過記録_分類", "食事")
+        MySentakuCombo.saveToDBヒストリー項目("経過記録_分類", "入浴")
+        Try
+            fc.Is居宅支援モード = True
+            Using form As New fレポート_検索条件指定
+                Dim saved As New cレポート_データ_検索条件.検索条件 With {.経過記録分類リスト = {New cレポート_データ_検索条件.経過記録条件 With {.名称 = "食事"}}}
+                Dim search As New cレポート_画面制御_検索設定(form, saved)
+                form.lst経過記録_分類.SelectedItem = form.lst経過記録_分類.Items.Cast(Of cComboData)().First(Function(c) c.内部キー = "入浴")
+                search.Click_btnキャンセル()
+                Assert.Equal({"食事"}, form.lst経過記録_分類.SelectedItems.Cast(Of cComboData)().Select(Function(c) c.内部キー))
+            End Using
+        Finally
+            fc.Is居宅支援モード = mode
+        End Try
+    End Sub
+
 End Class
