@@ -206,7 +206,7 @@ Partial Module Ver4対応_サービスコード
         Dim service_code_list() As String = 国保連サービスコード.get医療訪問看護サービスコードリスト(iDate)
 
         ' Each entry holds the name after its last comma and the code in its first 4 characters.
-        ' If nothing matches, oCode, oMeisyo and oMsg all stay "", so callers must test oCode.
+        ' If nothing matches, oCode and oMeisyo stay "" and oMsg tells that no code was found.
         For i As Integer = 0 To service_code_list.Length - 1
             Dim strCode As String = service_code_list(i)
             If Mid(strCode, InStrRev(strCode, ",") + 1) = strServiceName Then
@@ -216,7 +216,7 @@ Partial Module Ver4対応_サービスコード
                 Exit Sub
             End If
         Next
-        oMeisyo = oMeisyo
+        oMsg = "サービスコード取得不可"
     End Sub
 
     Public Sub s_Get_78_プロパティ(iサービス種類 As Integer, _

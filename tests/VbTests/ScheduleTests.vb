@@ -76,6 +76,17 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
+    Public Sub Medical_nursing_name_with_no_code_in_the_table_returns_a_message()
+        Ver4対応_サービスコード.m国保連マスタ_V4 = New 国保連サービスコード
+        Dim name As String = "", code As String = "", msg As String = ""
+
+        ' 基本療養費Ⅲ has no 准看 code.
+        Ver4対応_サービスコード.Get_03_ServiceCode_医療(#6/7/2021#, "基本Ⅲ", "准看護師", 1, "", "", name, code, msg, 60)
+        Assert.Equal("", code)
+        Assert.Equal("サービスコード取得不可", msg)
+    End Sub
+
+    <Fact>
     Public Sub Two_staff_nursing_visit_of_30_minutes_or_more_is_told_by_the_second_digit()
         ' 複１ marks 30分未満 (複１１, 複２１); 複２ marks 30分以上 (複１２, 複２２), in the month and the week rows alike.
         For Each row In {New With {.Name = "訪看Ⅰ３・複２１", .Over = "1.非該当"}, New With {.Name = "訪看Ⅰ３・複１２", .Over = "2.該当"}}
