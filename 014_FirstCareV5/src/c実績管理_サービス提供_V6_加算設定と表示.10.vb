@@ -423,7 +423,8 @@ Partial Public Class c実績管理_サービス提供_V6_加算設定と表示
                 cデータ機能訓練記録List = cデータ_機能訓練記録01_基本.f_Make利用者_機能訓練記録_基本と詳細リスト(iFK_利用者, i対象年月日, i対象年月日.AddMonths(1).AddDays(-1))
 
                 For Each i機能訓練記録01 In cデータ機能訓練記録List
-                    If fc.d日付関係.西暦YM_Int(i機能訓練記録01.対象年月日) = fc.d日付関係.西暦YM_Int(i対象年月日) Then
+                    If fc.d日付関係.西暦YM_Int(i機能訓練記録01.対象年月日) = fc.d日付関係.西暦YM_Int(i対象年月日) _
+                        AndAlso iFK_利用者List.IsFind(fc.d日付関係.西暦YMD(i機能訓練記録01.対象年月日)) Then
                         cデータ機能訓練記録List_Filtered.Add(i機能訓練記録01)
                     End If
                 Next

@@ -143,4 +143,39 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ServiceAdditionScreen_MonthOfTrainingRecordsKeepsOnlyTheDaysWithAServiceClose()
+        ' 加減算設定 (サービス提供) on a month: the user's 機能訓練記録 of 3/2 and 3/5, and a 〆 of the service on 3/2 only.
+        OnOwnDatabase(
+            Sub()
+                For Each d In {#3/2/2021#, #3/5/2021#}
+                    For Each rec As cAdo In New SelectAppend("T_日常業務_機能訓練記録01_基本", fc.AdoObj_Upd)
+                        rec.Append()
+                        rec.SetInt("PK_機能訓練記録_基本", d.Day)
+                        rec.SetString("FK_利用者", "KT000001")
+                        rec.SetString("サービス種類", "15")
+                        rec.SetDate("対象年月日", d)
+                    Next
+                Next
+                For Each rec As cAdo In New SelectAppend("T_日常業務_サービス開始終了記録", fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("FK_利用者", "KT000001")
+                    rec.SetString("サービス種類", "15")
+                    rec.SetString("記録区分", en.enumToString(en.サービス開始終了記録.〆, True))
+                    rec.SetDate("対象年月日", #3/2/2021#)
+                Next
+                Dim screen As New c実績管理_サービス提供_V6_加算設定と表示()
+                Try
+                    Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                    Dim month = [Enum].Parse(screen.GetType().GetNestedType("en記録読込みオプション", Reflection.BindingFlags.NonPublic), "年月_1ヶ月")
+                    Dim records = DirectCast(screen.GetType().GetMethod("f_make訓練記録リストByサービス〆記録の日付に限定", flags).Invoke(screen, {month, "KT000001", #3/1/2021#}), List(Of cデータ_機能訓練記録01_基本))
+                    Assert.Equal({#3/2/2021#}, records.Select(Function(r) r.対象年月日))
+                Finally
+                    Run.クライアントForm.Close()
+                    screen.クライアントForm_Nothing()
+                    Run.クライアントForm = Nothing
+                End Try
+            End Sub)
+    End Sub
+
 End Class
