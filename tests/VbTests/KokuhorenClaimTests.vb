@@ -98,4 +98,43 @@ Partial Public Class DataLayerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Kokuhoren_OwnRateCommunityRowsOfDifferingRatesTakeThePublicFundingInTheirTotal()
+        ' 総合事業 独自定率 (A3) of one office and insurer: code 1111 at 90% and 1112 at 80%, 1000 units each, with
+        ' public funding 10 at 95% over the row's own insurance rate. The 別表's type total is summed from one subtotal a rate.
+        Dim saved = cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ
+        OnOwnDatabase(
+            Sub()
+                Try
+                    cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ = New List(Of cデータ_登録情報_総合事業サービスコード) From {
+                        New cデータ_登録情報_総合事業サービスコード With {.サービス項目コード = "1111", .適用開始年月 = "202104", .給付率 = 90},
+                        New cデータ_登録情報_総合事業サービスコード With {.サービス項目コード = "1112", .適用開始年月 = "202104", .給付率 = 80}}
+                    Dim rows As New List(Of c請求_基本)
+                    For Each code In {"1111", "1112"}
+                        Dim r As New c請求_基本("", "", "", "", "", "", "", "", "", "", "", "", 0.0, "", False, False, False, "", False, "", False, en.送迎減算.不明, "", "11", "", Date.MinValue, "", Date.MinValue, Nothing, Integer.MinValue) With {
+                            .サービス種類 = "A3", .サービスコード = code, .事業所番号 = "1310100011", .FK_事業所 = "1310100011_0",
+                            ._対象_総合事業_保険者番号 = "131011", ._対象_総合事業_適用開始年月 = #4/1/2021#, .単位数単価 = 1000}
+                        For Each slot In {0, 1} ' slot 1: the units public funding 1 covers
+                            r.公費含む回数(slot) = 1
+                            r.公費含むサービス単位数_金額(slot) = 1000
+                            r.公費含む区分支給限度基準内単位数(slot) = 1000
+                        Next
+                        rows.Add(r)
+                    Next
+                    Dim limits As New _SS(Of Integer)(False)
+                    limits("A3") = Integer.MinValue
+                    Dim kohi As New List(Of c請求_公費情報) From {New c請求_公費情報 With {.制度 = "10", .公費の給付率 = 95, .Is保険給付率摘要 = True}}
+                    Dim result As New List(Of c請求_基本)
+                    c請求_基本.Make別表(en.請求計算方式.国保連請求_方式, en.別表_集計タイプ.合計行_事業所サービス種類別, rows, result, False, 90, 5000,
+                                       kohi, limits, New List(Of c単位数管理DB_データ), True, 0, New List(Of c請求_基本))
+                    Dim total = result.Last()
+                    Assert.True(total.Is合計行)
+                    ' Public funding 1 bills the rest up to 95% of each subtotal's 10000: 5% at 90 and 15% at 80.
+                    Assert.Equal(2000, total.公費請求額(0))
+                Finally
+                    cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ = saved
+                End Try
+            End Sub)
+    End Sub
+
 End Class
