@@ -447,6 +447,7 @@ Public Class cケア記録_画面制御_検索条件
             Dim index経過分類 As Integer = 0
             Dim index経過場所 As Integer = 0
             If fm.chk経過記録分類ALL.Checked = False Then
+                .経過記録分類 = ""
                 For i As Integer = 0 To fm.lst経過記録_分類.Items.Count - 1
                     If fm.lst経過記録_分類.GetSelected(i) Then
                         'チェックされている

@@ -80,4 +80,28 @@ Public Class RecordPrintTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CareRecordSearch_SeveralCategoriesReplaceTheOneSavedBefore()
+        ' The user's saved search held the one 分類 食事; the user now searches on 入浴 and 排泄.
+        Dim mode As Boolean = fc.Is居宅支援モード, login As String = PropRes.LoginUserId, file As String = Nothing
+        If mCashManager.m初期値情報 Is Nothing Then mCashManager.m初期値情報 = New cデータ_登録_初期値情報
+        For Each name As String In {"食事", "入浴", "排泄"}
+            MySentakuCombo.saveToDBヒストリー項目("経過記録_分類", name)
+        Next
+        Try
+            fc.Is居宅支援モード = True
+            PropRes.LoginUserId = "admin"
+            Dim first As New cケア記録_画面制御_検索条件(False, New cケア記録_データ_検索条件.検索条件 With {.経過記録分類 = "食事"}, True)
+            file = CStr(GetType(cケア記録_画面制御_検索条件).GetField("_pFileNameXml", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(first))
+            Dim several = {"入浴", "排泄"}.Select(Function(n) New cケア記録_データ_検索条件.経過記録条件 With {.名称 = n}).ToArray()
+            Dim second As New cケア記録_画面制御_検索条件(False, New cケア記録_データ_検索条件.検索条件 With {.経過記録分類リスト = several}, True)
+            Dim restored As New cケア記録_画面制御_検索条件(False, Nothing, False)
+            Assert.Equal({"入浴", "排泄"}.OrderBy(Function(n) n), restored.get検索条件セット.経過記録分類リスト.Select(Function(c) c.名称).OrderBy(Function(n) n))
+        Finally
+            If file IsNot Nothing Then IO.File.Delete(file)
+            fc.Is居宅支援モード = mode
+            PropRes.LoginUserId = login
+        End Try
+    End Sub
+
 End Class
