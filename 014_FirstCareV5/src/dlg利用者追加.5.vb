@@ -564,11 +564,15 @@ Partial Public Class dlg利用者追加
         Next
 
         ' With no office row the method returns here. The personal and certificate records are
-        ' already written, but the charges, the initial settings and the registration counter are
-        ' left unchanged.
+        ' already written, so the registration counter is stored too; the charges and the initial
+        ' settings are left unchanged.
         If "" = my利用者_事業所情報.PK_サービス事業者 Then
 
             MsgBox("自社の事業所情報なし")
+            For Each ado As FCLib.cAdo In New FCLib.SelectUpdate("K_管理情報", "", adoObj)
+                ado.SetInt("登録番号", i)
+                ado.Update()
+            Next
             Return True
         End If
 

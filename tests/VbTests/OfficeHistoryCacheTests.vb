@@ -4,7 +4,7 @@ Imports FirstCareV5
 ''' <summary>
 ''' The office cache's 通所介護 施設区分 (what the 通所介護 balloon checks), after 事業所情報 saves an office with its
 ''' fiscal-year 施設区分 and a history row (適用開始日別), the own 予防通所介護 office's 運動器機能向上 default, and the
-''' offices the test-data dialog makes, on DataLayerTests' database.
+''' offices and users the test-data dialog makes, on DataLayerTests' database.
 ''' </summary>
 Partial Public Class DataLayerTests
 
@@ -64,5 +64,25 @@ Partial Public Class DataLayerTests
         Finally
             mLock.CancelLockDB(ado)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserTestDataDialog_WithNoOfficeRowTheNextUserGetsTheNextKey()
+        ' The chosen office has no row in M_登録情報_サービス事業者, so each registration stops after the user rows.
+        With fc.AdoObj_Upd
+            .GetRs_Update("K_管理情報", "")
+            If .EOF Then .Append() : .Update()
+        End With
+        Dim dialog As New dlg利用者追加
+        dialog.ComboBox5.Items.Add(New cComboData("事業所なし", "NO_OFFICE"))
+        dialog.ComboBox5.SelectedIndex = 0
+        Dim add = GetType(dlg利用者追加).GetMethod("f_Add利用者", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim key = GetType(dlg利用者追加).GetField("mFK_利用者_新規追加後", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim keys As New List(Of String)
+        For Each n In {1, 2}
+            DataFilesTests.ShownText(Sub() fc.AdoObj_Upd.LockありのDB更新(Function(ado) CBool(add.Invoke(dialog, {ado}))))
+            keys.Add(CStr(key.GetValue(dialog)))
+        Next
+        Assert.NotEqual(keys(0), keys(1))
     End Sub
 End Class
