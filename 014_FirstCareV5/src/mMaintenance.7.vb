@@ -298,7 +298,7 @@ Partial Module mMaintenance
 
                         If fc.ToInt(mst.課金単位, False) = 1 Then
                             If mst.Is日割り単価_本体_未設定() = False Then
-                                Dim 日割り本体単価 As Integer = mst(d日付関係.西暦YM_Int2Date月初(sd対象年月))
+                                Dim 日割り本体単価 As Integer = mst._p日割り単価のための月別本体単価(d日付関係.西暦YM_Int2Date月初(sd対象年月))
                                 Dim 日割り単価 As Integer = mst(d日付関係.西暦YM_Int2Date月初(sd対象年月))
                                 ador.SetInt("日割り本体単価", 日割り本体単価)
                                 ador.SetInt("日割り単価", 日割り単価)
