@@ -18,7 +18,8 @@ Module mSQLServerサービス開始確認
 
 	''' <summary>
 	''' The first pass starts or resumes the service. Each later pass polls five times, one second
-	''' apart. The loop exits only when the service is Running or an exception occurs.
+	''' apart. The loop exits when the service is Running, has stopped again after its start, or an
+	''' exception occurs.
 	''' </summary>
 	Private Function isInService(ByVal serviceName As String, ByVal is開始メッセージ抑止 As Boolean) As Boolean
 		Dim sMsg As String = _
@@ -66,6 +67,11 @@ Module mSQLServerサービス開始確認
 					' The troubleshooting text is logged only for this one instance name.
 					If serviceName = "MSSQL$FIRSTCAREV6" Then
 						logger.WriteTraceLog(sMsg, Nothing, "", False)
+					End If
+					' A service that has stopped again after its start is not started once more.
+					If startSts = "開始" AndAlso sc.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
+						sc.Dispose()
+						Return False
 					End If
 
 				End If
