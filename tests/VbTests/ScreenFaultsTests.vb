@@ -164,4 +164,46 @@ Public Class ScreenFaultsTests
         Assert.Equal(1, list.Reloads)
     End Sub
 
+    ''' <summary>Holds what an async Sub posts back, to be run on the test's thread as the screen's loop runs it.</summary>
+    Private Class PostedWork
+        Inherits Threading.SynchronizationContext
+        Public ReadOnly Posted As New Collections.Concurrent.BlockingCollection(Of Action)
+        Public Done As Boolean
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            Posted.Add(Sub() d(state))
+        End Sub
+        Public Overrides Sub OperationCompleted()
+            Done = True
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub AssignProDownload_ShowsItsMessageWhenTheServerCannotBeReached()
+        ' The button's address names a host no server answers (the screen is not built: its form needs a Windows size).
+        Dim screen = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(cアサインPro実績))
+        Dim click = GetType(cアサインPro実績).GetMethod("btnダウンロード_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim work As New PostedWork, kept = Threading.SynchronizationContext.Current, failure As Exception = Nothing
+        Dim text As String = DataFilesTests.ShownText(
+            Sub()
+                Threading.SynchronizationContext.SetSynchronizationContext(work)
+                Try
+                    click.Invoke(screen, {Nothing, EventArgs.Empty})
+                    Dim posted As Action = Nothing
+                    Do Until work.Done AndAlso work.Posted.Count = 0
+                        If work.Posted.TryTake(posted, 100) Then
+                            Try
+                                posted()
+                            Catch ex As Exception
+                                failure = ex
+                            End Try
+                        End If
+                    Loop
+                Finally
+                    Threading.SynchronizationContext.SetSynchronizationContext(kept)
+                End Try
+            End Sub)
+        Assert.Null(failure)
+        Assert.Equal("ダウンロードファイルが見つからない為ダウンロードできません。管理者に問い合わせて下さい。", text)
+    End Sub
+
 End Class

@@ -1066,9 +1066,16 @@ Public Class cアサインPro実績
         httpcli = New HttpClient
         Dim g_ResponseText As String
 
-        Dim byteArray = Await httpcli.GetByteArrayAsync(url)
+        Try
+            Dim byteArray = Await httpcli.GetByteArrayAsync(url)
 
-        g_ResponseText = Text.Encoding.UTF8.GetString(byteArray)
+            g_ResponseText = Text.Encoding.UTF8.GetString(byteArray)
+        Catch ex As HttpRequestException
+            ' An unreachable server or an error status gives no download address: the message below.
+            g_ResponseText = Nothing
+        Catch ex As Threading.Tasks.TaskCanceledException
+            g_ResponseText = Nothing
+        End Try
 
         Dim downloadUri As Uri = Nothing
         If g_ResponseText Is Nothing OrElse Not Uri.TryCreate(Trim(g_ResponseText), UriKind.Absolute, downloadUri) _
