@@ -987,6 +987,8 @@ Partial Public Class dスケジュールの一括月展開_居宅版専用
             Else
                 Dim i前月末の被保険者証 As cCashHokensyo = Nothing
                 Msg = iUser.f_set区分変更情報(fc.d日付関係.西暦YM_Int(fc.d日付関係.翌日または前日(fc.d日付関係.月初(i対象年月YYYYMM_Int), -1)), i前月末の被保険者証, False)
+                ' The previous month's check leaves its own per-day levels in iUser: the target month's are set again.
+                iUser.f_set区分変更情報(i対象年月YYYYMM_Int, i対象月の月末の被保険者証, True)
                 iUser.Is要支援と要介護 = Not (Msg = "")
                 If Not "" = Msg AndAlso iUser.Is月展開_不可 Then
                     Msg = "【前月】" & Msg

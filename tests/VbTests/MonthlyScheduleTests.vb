@@ -141,4 +141,33 @@ Public Class MonthlyScheduleTests
 
         Assert.Equal({visit, kept}, calc._p予定または実績_月間DBデータ_リスト)
     End Sub
+
+    ''' <summary>A user whose care level is 要介護１ up to 2023/5/14 and 要介護３ from the 15th, on another office's card.</summary>
+    Private Class UserChangingLevelInMay
+        Inherits cCashRiyosya
+        Public Overrides Function GetHokensyoInf(Optional siteiBi As Date = Nothing, Optional isDay As Boolean = False, Optional 対象外_データ_更新キー As String = "") As cCashHokensyo
+            Return New cCashHokensyo With {.HihoNo = "1000000001", .IsTajigyosyo = True, .Yokaigodo = If(siteiBi < #5/15/2023#, "要介護１", "要介護３")}
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub Bulk_month_expansion_keeps_the_target_months_level_change_day_of_a_user_with_no_error()
+        mCashManager.ReloadCashData(True)
+        Dim users = mCashManager.mRiyosya
+        Try
+            mCashManager.mRiyosya = {Nothing, New UserChangingLevelInMay With {.PK_Key = "KY000001", .simei = "山田 太郎", .IsYuko = True}}
+            Dim dialog = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(dスケジュールの一括月展開_居宅版専用))
+            Dim list As New Dictionary(Of String, dスケジュールの一括月展開_居宅版専用.c月展開用_利用者)
+            GetType(dスケジュールの一括月展開_居宅版専用).GetMethod("s_create利用者リスト", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog, {False, 202305, list})
+
+            ' May's days split at the 15th (the 小規模多機能 day rates read these), not April's, which has no change.
+            Dim user = list("KY000001")
+            Assert.Equal("", user.コメント)
+            Assert.Equal(15, user.同一要介護内の区分変更日)
+            Assert.Equal(31, user.当月_月末日付)
+        Finally
+            mCashManager.mRiyosya = users
+        End Try
+    End Sub
+
 End Class
