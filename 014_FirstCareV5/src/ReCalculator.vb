@@ -187,7 +187,7 @@ Public Class c請求_ReCalculator
 
 
                 .請求年月_月初 = i対象年月_1日
-                .InitLoad(iFK_利用者, .請求年月_月初, 0, True)
+                .InitLoad(iFK_利用者, .請求年月_月初, en.請求_初期DB読込み_オプション.すべて, True)
                 .Make公費情報(.請求年月_月末, Nothing)
                 .Make負担額減額(.請求年月_月末, Nothing)
 

@@ -3,7 +3,8 @@ Imports FirstCareV5
 
 ''' <summary>
 ''' The 国保連 claim's calculation (国保連請求CSVCreator.calc請求計算, what 請求計算 runs for each registered job) on
-''' DataLayerTests' database: the users registered for the month are billed from their month's actuals.
+''' DataLayerTests' database: the users registered for the month are billed from their month's actuals. Also the
+''' 請求再計算 (c請求_ReCalculator.s_Calc請求計算) on a month's actuals.
 ''' </summary>
 Partial Public Class DataLayerTests
 
@@ -134,6 +135,24 @@ Partial Public Class DataLayerTests
                 Finally
                     cデータ_登録情報_総合事業サービスコード.事業サービスコードListキャッシュ = saved
                 End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Recalculation_DropsTheUnitRowOfAnActualMonthWithNoVisitsLeft()
+        ' A month's actual record and its 単位数管理 row, its visits all deleted: the 〆's recalculation (実績のみ) removes the row.
+        OnOwnDatabase(
+            Sub()
+                AddUserWithCard("RC000001", "あ", "0000000001")
+                mCashManager.ReloadCashData(True)
+                AddActuals("RC000001", #3/1/2021#)
+                For Each rec As cAdo In New SelectUpdate("T_実績管理_居宅_月間", "[FK_利用者] = 'RC000001'", fc.AdoObj_Upd)
+                    rec.Delete()
+                    rec.Update()
+                Next
+                c請求_ReCalculator.s_Calc請求計算({"RC000001"}, #3/1/2021#, 1, Nothing, c請求_ReCalculator.月展開モード_予定または両方.実績のみ)
+                fc.AdoObj_Seq.GetRs("Select Count(*) As N From [T_実績管理_単位数管理] Where [レコード削除情報] Is Null And [FK_利用者] = 'RC000001'")
+                Assert.Equal(0, fc.AdoObj_Seq.GetInt("N"))
             End Sub)
     End Sub
 
