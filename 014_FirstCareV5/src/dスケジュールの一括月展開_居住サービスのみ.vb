@@ -1289,7 +1289,7 @@ e_End:
 
 
                                             .日割り単価 = objPrev(fc.d日付関係.西暦YM_Int2Date日指定(i対象年月YYYYMM_Int, i日付))
-                                            .日割り本体単価 = objPrev201910(fc.d日付関係.西暦YM_Int2Date日指定(i対象年月YYYYMM_Int, i日付))
+                                            .日割り本体単価 = objPrev201910._p日割り単価のための月別本体単価(fc.d日付関係.西暦YM_Int2Date日指定(i対象年月YYYYMM_Int, i日付))
                                         Else
                                             .日付 = i日付
                                         End If

@@ -146,4 +146,36 @@ Partial Public Class DataLayerTests
         Assert.Equal(30000, charge._p日割り単価のための月別本体単価(#2/1/2023#))
     End Sub
 
+    <Fact>
+    Public Sub ResidentServiceExpansion_WritesTheDayRateWithoutTaxAsTheBodyDayRate()
+        ' A confirmed stay with the fixed monthly charge MP01, whose 30-day month rate is 1100 with tax and 1000 without:
+        ' April 2020's expansion writes 1000 as 日割り本体単価 and 1100 as 日割り単価.
+        OnOwnDatabase(
+            Sub()
+                For Each rec As cAdo In New SelectAppend(cデータ_登録_有料サービス_201910._TBL名, fc.AdoObj_Upd)
+                    rec.Append()
+                    rec.SetString("課金コード", "MP01")
+                    rec.SetString("有効フラグ", "1")
+                    rec.SetString("課金単位", "1.月単位")
+                    rec.SetString("料金計算単位", "1.固定")
+                    rec.SetInt("金額", 33000)
+                    rec.SetInt("金額_本体", 30000)
+                    rec.SetInt("月単位_月末が30日のときの金額", 1100)
+                    rec.SetInt("月単位_月末が30日のときの金額_本体", 1000)
+                Next
+                cデータ_登録_有料サービス_201910.CreateCash(True)
+                AddUserWithCard("RS000001", "あ", "0000000001")
+                mCashManager.ReloadCashData(True)
+                Dim stay As New cデータ_予約情報 With {.FK_部屋コード = "R1", .FK_利用者 = "RS000001", .開始日 = #4/1/2020#, .終了日 = #4/30/2020#, .予約確定フラグ = True}
+                stay.f_Set追加または変更_201910(cデータ_予約情報.enum項目ID.居住, "MP01", "1", "33000", "", "30000")
+                For Each rec As cAdo In New SelectAppend("T_入居管理_入居期間管理_部屋予約情報", fc.AdoObj_Upd)
+                    rec.Append()
+                    stay.SaveData_Ado(rec, True)
+                Next
+                dスケジュールの一括月展開_居住サービスのみ.f_Save居住サービス(fc.AdoObj_Upd, "RS000001", 202004)
+                fc.AdoObj_Seq.GetRs_SelectAll(cデータ_居住利用._TBL名, "[課金コード] = 'MP01'", "")
+                Assert.Equal({1000, 1100}, {fc.AdoObj_Seq.GetInt("日割り本体単価"), fc.AdoObj_Seq.GetInt("日割り単価")})
+            End Sub)
+    End Sub
+
 End Class
