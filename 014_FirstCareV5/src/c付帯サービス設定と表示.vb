@@ -1271,7 +1271,7 @@ Public Class c付帯サービス設定と表示
                         End If
                         d利用者日付別.サービス名称 = s名称
                         If UBound(m利用者日付別_全利用者List) <= iDims + 1 Then
-                            iDims = 0
+                            ReDim Preserve m利用者日付別_全利用者List(UBound(m利用者日付別_全利用者List) + 5000)
                         End If
                         iDims += 1
                         m利用者日付別_全利用者List(iDims) = d利用者日付別
