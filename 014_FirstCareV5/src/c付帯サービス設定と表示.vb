@@ -1761,7 +1761,7 @@ Public Class c付帯サービス設定と表示
             End If
         End Try
         SetForm保存ボタン(False)
-        Return True
+        Return bOK
     End Function
     Public Shared Sub Save利用者別ヒストリ(ByVal iPrefix As String, ByVal iFK_利用者 As String, ByVal iコンボList() As String)
         If "" = iFK_利用者 Then
