@@ -1675,10 +1675,10 @@ Public Class c付帯サービス設定と表示
         ElseIf 3 = mPageNo Then
             Dim i件数 As Integer
             Dim i金額 As Integer
-            For i As Integer = 0 To Me.m月別表示_利用者毎_全利用者分List.Length - 1
+            For i As Integer = 0 To Me.m月別表示_利用者毎_表示用List.Length - 1
                 i金額 = 0
                 i件数 = 0
-                Me.m月別表示_利用者毎_全利用者分List(i).Calc利用者単位の合計(i件数, i金額)
+                Me.m月別表示_利用者毎_表示用List(i).Calc利用者単位の合計(i件数, i金額)
                 i総合計金額 += i金額
                 i件数合計 += i件数
             Next

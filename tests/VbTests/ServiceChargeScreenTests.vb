@@ -44,4 +44,23 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ServiceChargeScreen_MonthByUserTotalsOnlyTheUsersShownUnderTheHomeCareFilter()
+        ' 月別表示 利用者毎 with a home-care user and a prevention user, each with one charge, filtered to 居宅.
+        Dim screen = OpenServiceChargeScreen(3)
+        Try
+            Dim rows = {"K1", "K2"}.Select(Function(k) New c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用 With {
+                .更新キー = k, .サービス年月_1日 = New Date(2023, 4, 1),
+                .付帯サービスリスト = New List(Of String) From {"X01"}, .付帯サービス件数 = New List(Of Integer) From {1}}).ToArray()
+            GetType(c付帯サービス設定と表示).GetField("m月別表示_利用者毎_全利用者分List", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(screen, rows)
+            screen.一覧データリスト = New List(Of c一覧表示_データクラス) From {
+                New c一覧表示_データクラス With {.内部キー_更新キー = "K1"}, New c一覧表示_データクラス With {.内部キー_更新キー = "K2", .Chk予防 = True}}
+            screen.Option居宅予防 = c一覧表示_基本クラス.Type一覧絞込み_居宅予防絞込み.居宅のみ
+            screen.Renew表示用リストBy条件一致()
+            Assert.Equal("対象月件数 1 件", DirectCast(Run.クライアントForm, f付帯サービス設定と表示).lbl画面別_対象XX件数.Text)
+        Finally
+            CloseServiceChargeScreen(screen)
+        End Try
+    End Sub
+
 End Class
