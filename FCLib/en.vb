@@ -912,7 +912,8 @@ Namespace en
             基本情報 = 21
             pl_月 = 22
             請求_基本_特定加算無し = 21
-            請求_予定実績_両方 = 24
+            ' The visit-actual registration (cアサインPro実績, its only caller) reads the month's plans and actuals: すべて.
+            請求_予定実績_両方 = すべて
             None = 25
         End Enum
         Public Enum 利用票または提供票

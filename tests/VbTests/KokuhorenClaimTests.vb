@@ -156,4 +156,19 @@ Partial Public Class DataLayerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub VisitActualRegistration_LoadsTheMonthsActuals()
+        ' The visit-actual registration loads with 請求_予定実績_両方 and takes the month's actual key from it.
+        OnOwnDatabase(
+            Sub()
+                AddUserWithCard("AP000001", "あ", "0000000001")
+                mCashManager.ReloadCashData(True)
+                AddActuals("AP000001", #3/1/2021#)
+                Dim user As New c請求_利用者情報()
+                user.InitLoad("AP000001", #3/5/2021#, en.請求_初期DB読込み_オプション.請求_予定実績_両方, True)
+                Assert.Equal("AP000001_202103_0", user.DB月単位情報_実績.PK_XXメイン)
+                Assert.Equal(2, user.DB月間実績_リスト.Count)
+            End Sub)
+    End Sub
+
 End Class
