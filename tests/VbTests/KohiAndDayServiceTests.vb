@@ -146,24 +146,28 @@ Partial Public Class DataLayerTests
         Assert.Equal(30000, charge._p日割り単価のための月別本体単価(#2/1/2023#))
     End Sub
 
+    ''' <summary>The fixed monthly charge MP01 of the new master: its 30-day month rate is 1100 with tax and 1000 without.</summary>
+    Private Shared Sub AddMonthlyChargeMP01()
+        For Each rec As cAdo In New SelectAppend(cデータ_登録_有料サービス_201910._TBL名, fc.AdoObj_Upd)
+            rec.Append()
+            rec.SetString("課金コード", "MP01")
+            rec.SetString("有効フラグ", "1")
+            rec.SetString("課金単位", "1.月単位")
+            rec.SetString("料金計算単位", "1.固定")
+            rec.SetInt("金額", 33000)
+            rec.SetInt("金額_本体", 30000)
+            rec.SetInt("月単位_月末が30日のときの金額", 1100)
+            rec.SetInt("月単位_月末が30日のときの金額_本体", 1000)
+        Next
+        cデータ_登録_有料サービス_201910.CreateCash(True)
+    End Sub
+
     <Fact>
     Public Sub ResidentServiceExpansion_WritesTheDayRateWithoutTaxAsTheBodyDayRate()
-        ' A confirmed stay with the fixed monthly charge MP01, whose 30-day month rate is 1100 with tax and 1000 without:
-        ' April 2020's expansion writes 1000 as 日割り本体単価 and 1100 as 日割り単価.
+        ' A confirmed stay with the fixed monthly charge MP01: April 2020's expansion writes 1000 as 日割り本体単価 and 1100 as 日割り単価.
         OnOwnDatabase(
             Sub()
-                For Each rec As cAdo In New SelectAppend(cデータ_登録_有料サービス_201910._TBL名, fc.AdoObj_Upd)
-                    rec.Append()
-                    rec.SetString("課金コード", "MP01")
-                    rec.SetString("有効フラグ", "1")
-                    rec.SetString("課金単位", "1.月単位")
-                    rec.SetString("料金計算単位", "1.固定")
-                    rec.SetInt("金額", 33000)
-                    rec.SetInt("金額_本体", 30000)
-                    rec.SetInt("月単位_月末が30日のときの金額", 1100)
-                    rec.SetInt("月単位_月末が30日のときの金額_本体", 1000)
-                Next
-                cデータ_登録_有料サービス_201910.CreateCash(True)
+                AddMonthlyChargeMP01()
                 AddUserWithCard("RS000001", "あ", "0000000001")
                 mCashManager.ReloadCashData(True)
                 Dim stay As New cデータ_予約情報 With {.FK_部屋コード = "R1", .FK_利用者 = "RS000001", .開始日 = #4/1/2020#, .終了日 = #4/30/2020#, .予約確定フラグ = True}

@@ -56,21 +56,11 @@ Partial Public Class DataLayerTests
 
     <Fact>
     Public Sub NewChargeMasterPatch_WritesTheDayRateWithoutTaxAsTheBodyDayRate()
-        ' A fixed monthly charge of the new master whose 30-day month rate is 1100 with tax and 1000 without; an April
-        ' 2020 row not yet switched over takes 1000 as 日割り本体単価 and 1100 as 日割り単価.
+        ' The fixed monthly charge MP01 of the new master; an April 2020 row not yet switched over takes 1000 as
+        ' 日割り本体単価 and 1100 as 日割り単価.
         OnOwnDatabase(
             Sub()
-                For Each rec As cAdo In New SelectAppend(FirstCareV5.cデータ_登録_有料サービス_201910._TBL名, fc.AdoObj_Upd)
-                    rec.Append()
-                    rec.SetString("課金コード", "MP01")
-                    rec.SetString("有効フラグ", "1")
-                    rec.SetString("課金単位", "1.月単位")
-                    rec.SetString("料金計算単位", "1.固定")
-                    rec.SetInt("金額", 33000)
-                    rec.SetInt("金額_本体", 30000)
-                    rec.SetInt("月単位_月末が30日のときの金額", 1100)
-                    rec.SetInt("月単位_月末が30日のときの金額_本体", 1000)
-                Next
+                AddMonthlyChargeMP01()
                 For Each rec As cAdo In New SelectAppend("T_実績管理_居住サービス割当", fc.AdoObj_Upd)
                     rec.Append()
                     rec.SetString("課金コード", "MP01")
@@ -78,7 +68,6 @@ Partial Public Class DataLayerTests
                     rec.SetString("課金単位", "1.月単位")
                     rec.SetInt("単価", 33000)
                 Next
-                FirstCareV5.cデータ_登録_有料サービス_201910.CreateCash(True)
                 GetType(FirstCareV5.mMaintenance).GetMethod("Patch_R01年10月新保険外切替_居住サービス", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {fc.AdoObj_Upd, FirstCareV5.cデータ_登録_有料サービスBase.enサービス種類による絞込み.無指定と介護保険サービス種類})
                 fc.AdoObj_Seq.GetRs_SelectAll("T_実績管理_居住サービス割当", "[課金コード] = 'MP01'", "")
                 Assert.Equal(1000, fc.AdoObj_Seq.GetInt("日割り本体単価"))
